@@ -1,0 +1,54 @@
+Partial Class 提供サービス_実績フォロー
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tgl認知症対応型通所介護 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl地域密着型特定施設入居者生活介護短期利用以外 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl特定入所者介護地域密着型 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl介護予防認知症対応型共同生活介護短期利用以外 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl介護予防小規模多機能型居宅介護短期利用 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl複合型サービス短期利用 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl複合型サービス短期利用以外 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl認知症対応型共同生活介護短期利用 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl認知症対応型共同生活介護短期利用以外 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl小規模多機能型居宅介護短期利用 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl介護予防小規模多機能型居宅介護短期利用以外 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl介護予防認知症対応型共同生活介護短期利用 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl地域密着型通所介護 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl介護予防認知症対応型通所介護 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl地域密着型介護老人福祉施設入所者生活介護 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl小規模多機能型居宅介護短期利用以外 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl地域密着型特定施設入居者生活介護短期利用 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl夜間対応型訪問介護 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl定期巡回随時対応訪問介護訪問看護 As System.Windows.Forms.RadioButton
+    Friend WithEvents txt本人負担額 As System.Windows.Forms.TextBox
+    Friend WithEvents txt公費給付2 As System.Windows.Forms.TextBox
+    Friend WithEvents txt公費給付1 As System.Windows.Forms.TextBox
+    Friend WithEvents lbl円 As System.Windows.Forms.Label
+    Friend WithEvents lbl本人負担額 As System.Windows.Forms.Label
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Panel12 As System.Windows.Forms.Panel
+    Friend WithEvents DataGridView2 As System.Windows.Forms.DataGridView
+    Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents btn記入要領 As System.Windows.Forms.Button
+    Friend WithEvents txtサービスコード As System.Windows.Forms.TextBox
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents TextBox9 As System.Windows.Forms.TextBox
+    Friend WithEvents cmd削除 As System.Windows.Forms.Button
+    Friend WithEvents cmd入力 As System.Windows.Forms.Button
+    Friend WithEvents 時間帯2 As System.Windows.Forms.TextBox
+    Friend WithEvents 摘要 As System.Windows.Forms.TextBox
+    Friend WithEvents 時間帯1 As System.Windows.Forms.TextBox
+    Friend WithEvents 回数 As System.Windows.Forms.TextBox
+    Friend WithEvents cbo介護報酬割引率 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents TextBox14 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox10 As System.Windows.Forms.TextBox
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+End Class

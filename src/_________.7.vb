@@ -1,0 +1,370 @@
+Partial Public Class 種類支給限度基準額
+    Inherits Form
+
+    ''' <summary>
+    ''' On opening, this fills the dataset and loads the limit table. It copies grade values from
+    ''' the first row into the limit field for that row's service type, checks the care-benefit
+    ''' option and turns on help for the form.
+    ''' </summary>
+    Private Sub 種類支給限度基準額_Load(sender As Object, e As EventArgs)
+        ' This fills the typed dataset. The limit fields below are filled from a second, separate
+        ' read of the same table into dt, not from this dataset.
+        Me.種類支給限度基準額TableAdapter.Fill(Me.介護給付費請求業務_H27FYTrialDataSet.種類支給限度基準額)
+        SW = True
+
+        'ラジオボタン　介護をデフォルトに設定
+        Me.Refresh()
+        ' Setting Checked raises CheckedChanged, and auto-check clears the other option buttons in
+        ' the same container.
+        Me.opt介護給付.Checked = True
+
+
+        HelpProvider1.HelpNamespace = "C:\介護給付費請求業務体験版\「介護給付費請求業務」ヘルプ.chm"
+        ' The Jet 4.0 provider only loads in a 32-bit process. The database is at a fixed absolute
+        ' path, the same folder as the help file.
+        Dim cn As New OleDb.OleDbConnection(
+            "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
+        ' SELECT * has no ORDER BY, so which row counts as the first is whatever order Jet
+        ' returns. Every grade column named below must exist, or Item throws when it is read.
+        Dim da As New OleDb.OleDbDataAdapter(
+            "SELECT * FROM 種類支給限度基準額", cn) 'SQL文
+        Dim dt As New DataTable()
+        ' Fill opens the closed connection and closes it again afterwards. A missing file or
+        ' provider throws here, before any limit field is set, and the rest of Load does not run.
+        da.Fill(dt)
+
+        ' Only the first row of the result is read. At most one of the twelve fields changes, the
+        ' one whose service-type name equals that row's サービス種類. An empty table leaves every field
+        ' with the text it already had.
+        If dt.Rows.Count > 0 Then
+            '種類支給限度額1
+            If dt(0).Item("サービス種類").ToString = "訪問介護" And IsDBNull(dt(0).Item("要支援1").ToString) = False Then
+                種類支給限度額1.Text = dt(0).Item("要支援1").ToString
+            End If
+            ' Within each group these checks run in this order and each one overwrites the field,
+            ' so when several grade columns pass, the field keeps the text of the last one, down
+            ' to 要介護5.
+            If dt(0).Item("サービス種類").ToString = "訪問介護" And IsDBNull(dt(0).Item("要支援2").ToString) = False Then
+                種類支給限度額1.Text = dt(0).Item("要支援2").ToString
+            End If
+            ' The whole condition is evaluated before the test, because VB's And does not
+            ' short-circuit. The grade column is read even when the service type does not match,
+            ' so a missing column throws for every row.
+            If dt(0).Item("サービス種類").ToString = "訪問介護" And IsDBNull(dt(0).Item("経過的要介護").ToString) = False Then
+                種類支給限度額1.Text = dt(0).Item("経過的要介護").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "訪問介護" And IsDBNull(dt(0).Item("要介護1").ToString) = False Then
+                種類支給限度額1.Text = dt(0).Item("要介護1").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "訪問介護" And IsDBNull(dt(0).Item("要介護2").ToString) = False Then
+                種類支給限度額1.Text = dt(0).Item("要介護2").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "訪問介護" And IsDBNull(dt(0).Item("要介護3").ToString) = False Then
+                種類支給限度額1.Text = dt(0).Item("要介護3").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "訪問介護" And IsDBNull(dt(0).Item("要介護4").ToString) = False Then
+                種類支給限度額1.Text = dt(0).Item("要介護4").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "訪問介護" And IsDBNull(dt(0).Item("要介護5").ToString) = False Then
+                種類支給限度額1.Text = dt(0).Item("要介護5").ToString
+            End If
+
+            '種類支給限度額2
+            If dt(0).Item("サービス種類").ToString = "訪問入浴介護" And IsDBNull(dt(0).Item("要支援1").ToString) = False Then
+                種類支給限度額2.Text = dt(0).Item("要支援1").ToString
+            End If
+            ' The match is an exact string comparison with the name in this program. A stored name
+            ' with an extra space or a different spelling matches no group, and no field changes.
+            If dt(0).Item("サービス種類").ToString = "訪問入浴介護" And IsDBNull(dt(0).Item("要支援2").ToString) = False Then
+                種類支給限度額2.Text = dt(0).Item("要支援2").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "訪問入浴介護" And IsDBNull(dt(0).Item("経過的要介護").ToString) = False Then
+                種類支給限度額2.Text = dt(0).Item("経過的要介護").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "訪問入浴介護" And IsDBNull(dt(0).Item("要介護1").ToString) = False Then
+                種類支給限度額2.Text = dt(0).Item("要介護1").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "訪問入浴介護" And IsDBNull(dt(0).Item("要介護2").ToString) = False Then
+                種類支給限度額2.Text = dt(0).Item("要介護2").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "訪問入浴介護" And IsDBNull(dt(0).Item("要介護3").ToString) = False Then
+                種類支給限度額2.Text = dt(0).Item("要介護3").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "訪問入浴介護" And IsDBNull(dt(0).Item("要介護4").ToString) = False Then
+                種類支給限度額2.Text = dt(0).Item("要介護4").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "訪問入浴介護" And IsDBNull(dt(0).Item("要介護5").ToString) = False Then
+                種類支給限度額2.Text = dt(0).Item("要介護5").ToString
+            End If
+
+            '種類支給限度額3
+            If dt(0).Item("サービス種類").ToString = "訪問看護" And IsDBNull(dt(0).Item("要支援1").ToString) = False Then
+                種類支給限度額3.Text = dt(0).Item("要支援1").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "訪問看護" And IsDBNull(dt(0).Item("要支援2").ToString) = False Then
+                種類支給限度額3.Text = dt(0).Item("要支援2").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "訪問看護" And IsDBNull(dt(0).Item("経過的要介護").ToString) = False Then
+                種類支給限度額3.Text = dt(0).Item("経過的要介護").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "訪問看護" And IsDBNull(dt(0).Item("要介護1").ToString) = False Then
+                種類支給限度額3.Text = dt(0).Item("要介護1").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "訪問看護" And IsDBNull(dt(0).Item("要介護2").ToString) = False Then
+                種類支給限度額3.Text = dt(0).Item("要介護2").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "訪問看護" And IsDBNull(dt(0).Item("要介護3").ToString) = False Then
+                種類支給限度額3.Text = dt(0).Item("要介護3").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "訪問看護" And IsDBNull(dt(0).Item("要介護4").ToString) = False Then
+                種類支給限度額3.Text = dt(0).Item("要介護4").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "訪問看護" And IsDBNull(dt(0).Item("要介護5").ToString) = False Then
+                種類支給限度額3.Text = dt(0).Item("要介護5").ToString
+            End If
+
+            '種類支給限度額4
+            If dt(0).Item("サービス種類").ToString = "訪問リハ" And IsDBNull(dt(0).Item("要支援1").ToString) = False Then
+                種類支給限度額4.Text = dt(0).Item("要支援1").ToString
+            End If
+            ' This short name has to equal the stored サービス種類 text exactly as written here.
+            If dt(0).Item("サービス種類").ToString = "訪問リハ" And IsDBNull(dt(0).Item("要支援2").ToString) = False Then
+                種類支給限度額4.Text = dt(0).Item("要支援2").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "訪問リハ" And IsDBNull(dt(0).Item("経過的要介護").ToString) = False Then
+                種類支給限度額4.Text = dt(0).Item("経過的要介護").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "訪問リハ" And IsDBNull(dt(0).Item("要介護1").ToString) = False Then
+                種類支給限度額4.Text = dt(0).Item("要介護1").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "訪問リハ" And IsDBNull(dt(0).Item("要介護2").ToString) = False Then
+                種類支給限度額4.Text = dt(0).Item("要介護2").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "訪問リハ" And IsDBNull(dt(0).Item("要介護3").ToString) = False Then
+                種類支給限度額4.Text = dt(0).Item("要介護3").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "訪問リハ" And IsDBNull(dt(0).Item("要介護4").ToString) = False Then
+                種類支給限度額4.Text = dt(0).Item("要介護4").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "訪問リハ" And IsDBNull(dt(0).Item("要介護5").ToString) = False Then
+                種類支給限度額4.Text = dt(0).Item("要介護5").ToString
+            End If
+
+            '種類支給限度額5
+            If dt(0).Item("サービス種類").ToString = "通所介護" And IsDBNull(dt(0).Item("要支援1").ToString) = False Then
+                種類支給限度額5.Text = dt(0).Item("要支援1").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "通所介護" And IsDBNull(dt(0).Item("要支援2").ToString) = False Then
+                種類支給限度額5.Text = dt(0).Item("要支援2").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "通所介護" And IsDBNull(dt(0).Item("経過的要介護").ToString) = False Then
+                種類支給限度額5.Text = dt(0).Item("経過的要介護").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "通所介護" And IsDBNull(dt(0).Item("要介護1").ToString) = False Then
+                種類支給限度額5.Text = dt(0).Item("要介護1").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "通所介護" And IsDBNull(dt(0).Item("要介護2").ToString) = False Then
+                種類支給限度額5.Text = dt(0).Item("要介護2").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "通所介護" And IsDBNull(dt(0).Item("要介護3").ToString) = False Then
+                種類支給限度額5.Text = dt(0).Item("要介護3").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "通所介護" And IsDBNull(dt(0).Item("要介護4").ToString) = False Then
+                種類支給限度額5.Text = dt(0).Item("要介護4").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "通所介護" And IsDBNull(dt(0).Item("要介護5").ToString) = False Then
+                種類支給限度額5.Text = dt(0).Item("要介護5").ToString
+            End If
+
+            '種類支給限度額6
+            If dt(0).Item("サービス種類").ToString = "通所リハ" And IsDBNull(dt(0).Item("要支援1").ToString) = False Then
+                種類支給限度額6.Text = dt(0).Item("要支援1").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "通所リハ" And IsDBNull(dt(0).Item("要支援2").ToString) = False Then
+                種類支給限度額6.Text = dt(0).Item("要支援2").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "通所リハ" And IsDBNull(dt(0).Item("経過的要介護").ToString) = False Then
+                種類支給限度額6.Text = dt(0).Item("経過的要介護").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "通所リハ" And IsDBNull(dt(0).Item("要介護1").ToString) = False Then
+                種類支給限度額6.Text = dt(0).Item("要介護1").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "通所リハ" And IsDBNull(dt(0).Item("要介護2").ToString) = False Then
+                種類支給限度額6.Text = dt(0).Item("要介護2").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "通所リハ" And IsDBNull(dt(0).Item("要介護3").ToString) = False Then
+                種類支給限度額6.Text = dt(0).Item("要介護3").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "通所リハ" And IsDBNull(dt(0).Item("要介護4").ToString) = False Then
+                種類支給限度額6.Text = dt(0).Item("要介護4").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "通所リハ" And IsDBNull(dt(0).Item("要介護5").ToString) = False Then
+                種類支給限度額6.Text = dt(0).Item("要介護5").ToString
+            End If
+
+            '種類支給限度額7
+            If dt(0).Item("サービス種類").ToString = "福祉用具貸与" And IsDBNull(dt(0).Item("要支援1").ToString) = False Then
+                種類支給限度額7.Text = dt(0).Item("要支援1").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "福祉用具貸与" And IsDBNull(dt(0).Item("要支援2").ToString) = False Then
+                種類支給限度額7.Text = dt(0).Item("要支援2").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "福祉用具貸与" And IsDBNull(dt(0).Item("経過的要介護").ToString) = False Then
+                種類支給限度額7.Text = dt(0).Item("経過的要介護").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "福祉用具貸与" And IsDBNull(dt(0).Item("要介護1").ToString) = False Then
+                種類支給限度額7.Text = dt(0).Item("要介護1").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "福祉用具貸与" And IsDBNull(dt(0).Item("要介護2").ToString) = False Then
+                種類支給限度額7.Text = dt(0).Item("要介護2").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "福祉用具貸与" And IsDBNull(dt(0).Item("要介護3").ToString) = False Then
+                種類支給限度額7.Text = dt(0).Item("要介護3").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "福祉用具貸与" And IsDBNull(dt(0).Item("要介護4").ToString) = False Then
+                種類支給限度額7.Text = dt(0).Item("要介護4").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "福祉用具貸与" And IsDBNull(dt(0).Item("要介護5").ToString) = False Then
+                種類支給限度額7.Text = dt(0).Item("要介護5").ToString
+            End If
+
+            '種類支給限度額8
+            If dt(0).Item("サービス種類").ToString = "短期入所生活介護" And IsDBNull(dt(0).Item("要支援1").ToString) = False Then
+                種類支給限度額8.Text = dt(0).Item("要支援1").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "短期入所生活介護" And IsDBNull(dt(0).Item("要支援2").ToString) = False Then
+                種類支給限度額8.Text = dt(0).Item("要支援2").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "短期入所生活介護" And IsDBNull(dt(0).Item("経過的要介護").ToString) = False Then
+                種類支給限度額8.Text = dt(0).Item("経過的要介護").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "短期入所生活介護" And IsDBNull(dt(0).Item("要介護1").ToString) = False Then
+                種類支給限度額8.Text = dt(0).Item("要介護1").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "短期入所生活介護" And IsDBNull(dt(0).Item("要介護2").ToString) = False Then
+                種類支給限度額8.Text = dt(0).Item("要介護2").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "短期入所生活介護" And IsDBNull(dt(0).Item("要介護3").ToString) = False Then
+                種類支給限度額8.Text = dt(0).Item("要介護3").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "短期入所生活介護" And IsDBNull(dt(0).Item("要介護4").ToString) = False Then
+                種類支給限度額8.Text = dt(0).Item("要介護4").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "短期入所生活介護" And IsDBNull(dt(0).Item("要介護5").ToString) = False Then
+                種類支給限度額8.Text = dt(0).Item("要介護5").ToString
+            End If
+
+            '種類支給限度額9
+            If dt(0).Item("サービス種類").ToString = "短期入所療養介護(老健)" And IsDBNull(dt(0).Item("要支援1").ToString) = False Then
+                種類支給限度額9.Text = dt(0).Item("要支援1").ToString
+            End If
+            ' This name and the one in group 10 differ only in the bracketed suffix. The suffix
+            ' has to match exactly, or this field stays unchanged.
+            If dt(0).Item("サービス種類").ToString = "短期入所療養介護(老健)" And IsDBNull(dt(0).Item("要支援2").ToString) = False Then
+                種類支給限度額9.Text = dt(0).Item("要支援2").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "短期入所療養介護(老健)" And IsDBNull(dt(0).Item("経過的要介護").ToString) = False Then
+                種類支給限度額9.Text = dt(0).Item("経過的要介護").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "短期入所療養介護(老健)" And IsDBNull(dt(0).Item("要介護1").ToString) = False Then
+                種類支給限度額9.Text = dt(0).Item("要介護1").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "短期入所療養介護(老健)" And IsDBNull(dt(0).Item("要介護2").ToString) = False Then
+                種類支給限度額9.Text = dt(0).Item("要介護2").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "短期入所療養介護(老健)" And IsDBNull(dt(0).Item("要介護3").ToString) = False Then
+                種類支給限度額9.Text = dt(0).Item("要介護3").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "短期入所療養介護(老健)" And IsDBNull(dt(0).Item("要介護4").ToString) = False Then
+                種類支給限度額9.Text = dt(0).Item("要介護4").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "短期入所療養介護(老健)" And IsDBNull(dt(0).Item("要介護5").ToString) = False Then
+                種類支給限度額9.Text = dt(0).Item("要介護5").ToString
+            End If
+
+            '種類支給限度額10
+            If dt(0).Item("サービス種類").ToString = "短期入所療養介護(療養)" And IsDBNull(dt(0).Item("要支援1").ToString) = False Then
+                種類支給限度額10.Text = dt(0).Item("要支援1").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "短期入所療養介護(療養)" And IsDBNull(dt(0).Item("要支援2").ToString) = False Then
+                種類支給限度額10.Text = dt(0).Item("要支援2").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "短期入所療養介護(療養)" And IsDBNull(dt(0).Item("経過的要介護").ToString) = False Then
+                種類支給限度額10.Text = dt(0).Item("経過的要介護").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "短期入所療養介護(療養)" And IsDBNull(dt(0).Item("要介護1").ToString) = False Then
+                種類支給限度額10.Text = dt(0).Item("要介護1").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "短期入所療養介護(療養)" And IsDBNull(dt(0).Item("要介護2").ToString) = False Then
+                種類支給限度額10.Text = dt(0).Item("要介護2").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "短期入所療養介護(療養)" And IsDBNull(dt(0).Item("要介護3").ToString) = False Then
+                種類支給限度額10.Text = dt(0).Item("要介護3").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "短期入所療養介護(療養)" And IsDBNull(dt(0).Item("要介護4").ToString) = False Then
+                種類支給限度額10.Text = dt(0).Item("要介護4").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "短期入所療養介護(療養)" And IsDBNull(dt(0).Item("要介護5").ToString) = False Then
+                種類支給限度額10.Text = dt(0).Item("要介護5").ToString
+            End If
+
+            '種類支給限度額11
+            If dt(0).Item("サービス種類").ToString = "夜間対応型訪問介護" And IsDBNull(dt(0).Item("要支援1").ToString) = False Then
+                種類支給限度額11.Text = dt(0).Item("要支援1").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "夜間対応型訪問介護" And IsDBNull(dt(0).Item("要支援2").ToString) = False Then
+                種類支給限度額11.Text = dt(0).Item("要支援2").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "夜間対応型訪問介護" And IsDBNull(dt(0).Item("経過的要介護").ToString) = False Then
+                種類支給限度額11.Text = dt(0).Item("経過的要介護").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "夜間対応型訪問介護" And IsDBNull(dt(0).Item("要介護1").ToString) = False Then
+                種類支給限度額11.Text = dt(0).Item("要介護1").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "夜間対応型訪問介護" And IsDBNull(dt(0).Item("要介護2").ToString) = False Then
+                種類支給限度額11.Text = dt(0).Item("要介護2").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "夜間対応型訪問介護" And IsDBNull(dt(0).Item("要介護3").ToString) = False Then
+                種類支給限度額11.Text = dt(0).Item("要介護3").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "夜間対応型訪問介護" And IsDBNull(dt(0).Item("要介護4").ToString) = False Then
+                種類支給限度額11.Text = dt(0).Item("要介護4").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "夜間対応型訪問介護" And IsDBNull(dt(0).Item("要介護5").ToString) = False Then
+                種類支給限度額11.Text = dt(0).Item("要介護5").ToString
+            End If
+
+            '種類支給限度額12
+            If dt(0).Item("サービス種類").ToString = "認知症対応型通所介護" And IsDBNull(dt(0).Item("要支援1").ToString) = False Then
+                種類支給限度額12.Text = dt(0).Item("要支援1").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "認知症対応型通所介護" And IsDBNull(dt(0).Item("要支援2").ToString) = False Then
+                種類支給限度額12.Text = dt(0).Item("要支援2").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "認知症対応型通所介護" And IsDBNull(dt(0).Item("経過的要介護").ToString) = False Then
+                種類支給限度額12.Text = dt(0).Item("経過的要介護").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "認知症対応型通所介護" And IsDBNull(dt(0).Item("要介護1").ToString) = False Then
+                種類支給限度額12.Text = dt(0).Item("要介護1").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "認知症対応型通所介護" And IsDBNull(dt(0).Item("要介護2").ToString) = False Then
+                種類支給限度額12.Text = dt(0).Item("要介護2").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "認知症対応型通所介護" And IsDBNull(dt(0).Item("要介護3").ToString) = False Then
+                種類支給限度額12.Text = dt(0).Item("要介護3").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "認知症対応型通所介護" And IsDBNull(dt(0).Item("要介護4").ToString) = False Then
+                種類支給限度額12.Text = dt(0).Item("要介護4").ToString
+            End If
+            If dt(0).Item("サービス種類").ToString = "認知症対応型通所介護" And IsDBNull(dt(0).Item("要介護5").ToString) = False Then
+                種類支給限度額12.Text = dt(0).Item("要介護5").ToString
+            End If
+        End If
+
+        'ヘルプの設定
+        HelpProvider1.HelpNamespace = "C:\介護給付費請求業務体験版\「介護給付費請求業務」ヘルプ.chm"
+        ' Help is turned on for the form only after HelpNamespace has been set on the line above.
+        HelpProvider1.SetShowHelp(Me, True)
+    End Sub
+
+End Class

@@ -1,0 +1,597 @@
+Option Strict Off
+Option Explicit On
+
+Partial Public Class 介護給付費請求業務_H27FYTrialDataSet
+    Inherits Global.System.Data.DataSet
+    
+    Partial Public Class 様式第九Row
+        Inherits Global.System.Data.DataRow
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 費用額3() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.費用額3Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '費用額3' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.費用額3Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 費用額4() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.費用額4Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '費用額4' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.費用額4Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 保険分1() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.保険分1Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '保険分1' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.保険分1Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 保険分2() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.保険分2Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '保険分2' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.保険分2Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 保険分3() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.保険分3Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '保険分3' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.保険分3Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 保険分4() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.保険分4Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '保険分4' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.保険分4Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費日数11() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.公費日数11Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '公費日数11' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.公費日数11Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費日数12() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.公費日数12Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '公費日数12' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.公費日数12Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費日数13() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.公費日数13Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '公費日数13' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.公費日数13Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費日数14() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.公費日数14Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '公費日数14' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.公費日数14Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費日数21() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.公費日数21Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '公費日数21' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.公費日数21Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費日数22() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.公費日数22Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '公費日数22' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.公費日数22Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費日数23() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.公費日数23Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '公費日数23' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.公費日数23Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費日数24() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.公費日数24Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '公費日数24' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.公費日数24Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費日数31() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.公費日数31Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '公費日数31' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.公費日数31Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費日数32() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.公費日数32Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '公費日数32' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.公費日数32Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費日数33() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.公費日数33Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '公費日数33' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.公費日数33Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費日数34() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.公費日数34Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '公費日数34' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.公費日数34Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費分111() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.公費分111Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '公費分111' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.公費分111Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費分12() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.公費分12Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '公費分12' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.公費分12Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費分13() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.公費分13Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '公費分13' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.公費分13Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費分14() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.公費分14Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '公費分14' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.公費分14Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費分21() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.公費分21Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '公費分21' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.公費分21Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費分22() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.公費分22Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '公費分22' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.公費分22Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費分23() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.公費分23Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '公費分23' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.公費分23Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費分24() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.公費分24Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '公費分24' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.公費分24Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費分31() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.公費分31Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '公費分31' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.公費分31Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費分32() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.公費分32Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '公費分32' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.公費分32Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費分33() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.公費分33Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '公費分33' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.公費分33Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費分34() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.公費分34Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '公費分34' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.公費分34Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 利用者負担額1() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.利用者負担額1Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '利用者負担額1' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.利用者負担額1Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 利用者負担額2() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.利用者負担額2Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '利用者負担額2' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.利用者負担額2Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 利用者負担額3() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.利用者負担額3Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '利用者負担額3' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.利用者負担額3Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 利用者負担額4() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.利用者負担額4Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '利用者負担額4' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.利用者負担額4Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 費用額合計() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.費用額合計Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '費用額合計' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.費用額合計Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費分合計() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.公費分合計Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '公費分合計' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.公費分合計Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 利用者負担額合計() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.利用者負担額合計Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '利用者負担額合計' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.利用者負担額合計Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 保険分請求額() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.保険分請求額Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '保険分請求額' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.保険分請求額Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費分請求額() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第九.公費分請求額Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第九' にある列 '公費分請求額' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第九.公費分請求額Column) = value
+            End Set
+        End Property
+        
+    End Class
+    
+End Class

@@ -1,0 +1,583 @@
+Partial Public Class 介護給付費請求業務_H27FYTrialDataSet
+    Inherits Global.System.Data.DataSet
+    
+    Partial Public Class 様式第七の二_OldRow
+        Inherits Global.System.Data.DataRow
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Is請求金額3Null() As Boolean
+            Return Me.IsNull(Me.table様式第七の二_Old.請求金額3Column)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Set請求金額3Null()
+            Me(Me.table様式第七の二_Old.請求金額3Column) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Is請求金額4Null() As Boolean
+            Return Me.IsNull(Me.table様式第七の二_Old.請求金額4Column)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Set請求金額4Null()
+            Me(Me.table様式第七の二_Old.請求金額4Column) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Is請求金額5Null() As Boolean
+            Return Me.IsNull(Me.table様式第七の二_Old.請求金額5Column)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Set請求金額5Null()
+            Me(Me.table様式第七の二_Old.請求金額5Column) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Is摘要1Null() As Boolean
+            Return Me.IsNull(Me.table様式第七の二_Old.摘要1Column)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Set摘要1Null()
+            Me(Me.table様式第七の二_Old.摘要1Column) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Is摘要2Null() As Boolean
+            Return Me.IsNull(Me.table様式第七の二_Old.摘要2Column)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Set摘要2Null()
+            Me(Me.table様式第七の二_Old.摘要2Column) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Is摘要3Null() As Boolean
+            Return Me.IsNull(Me.table様式第七の二_Old.摘要3Column)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Set摘要3Null()
+            Me(Me.table様式第七の二_Old.摘要3Column) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Is摘要4Null() As Boolean
+            Return Me.IsNull(Me.table様式第七の二_Old.摘要4Column)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Set摘要4Null()
+            Me(Me.table様式第七の二_Old.摘要4Column) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Is摘要5Null() As Boolean
+            Return Me.IsNull(Me.table様式第七の二_Old.摘要5Column)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Set摘要5Null()
+            Me(Me.table様式第七の二_Old.摘要5Column) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Is担当介護支援専門員番号Null() As Boolean
+            Return Me.IsNull(Me.table様式第七の二_Old.担当介護支援専門員番号Column)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Set担当介護支援専門員番号Null()
+            Me(Me.table様式第七の二_Old.担当介護支援専門員番号Column) = Global.System.Convert.DBNull
+        End Sub
+    End Class
+    
+    '''<summary>
+    '''Represents strongly named DataRow class.
+    '''</summary>
+    Partial Public Class 様式第十Row
+        Inherits Global.System.Data.DataRow
+        
+        Private table様式第十 As 様式第十DataTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.table様式第十 = CType(Me.Table,様式第十DataTable)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 整理番号() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.整理番号Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 '整理番号' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.整理番号Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費1負担者番号() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.公費1負担者番号Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 '公費1負担者番号' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.公費1負担者番号Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費1受給者番号() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.公費1受給者番号Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 '公費1受給者番号' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.公費1受給者番号Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費2負担者番号() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.公費2負担者番号Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 '公費2負担者番号' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.公費2負担者番号Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費2受給者番号() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.公費2受給者番号Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 '公費2受給者番号' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.公費2受給者番号Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費3負担者番号() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.公費3負担者番号Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 '公費3負担者番号' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.公費3負担者番号Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 公費3受給者番号() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.公費3受給者番号Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 '公費3受給者番号' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.公費3受給者番号Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 被保険者番号() As String
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.被保険者番号Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 '被保険者番号' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.被保険者番号Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property フリガナ() As String
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.フリガナColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 'フリガナ' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.フリガナColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 氏名() As String
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.氏名Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 '氏名' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.氏名Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 生年月日() As String
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.生年月日Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 '生年月日' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.生年月日Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 性別() As String
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.性別Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 '性別' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.性別Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 要介護状態区分() As String
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.要介護状態区分Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 '要介護状態区分' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.要介護状態区分Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 認定有効期間開始() As String
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.認定有効期間開始Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 '認定有効期間開始' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.認定有効期間開始Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 認定有効期間終了() As String
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.認定有効期間終了Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 '認定有効期間終了' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.認定有効期間終了Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 実施年月() As String
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.実施年月Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 '実施年月' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.実施年月Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 保険者番号() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.保険者番号Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 '保険者番号' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.保険者番号Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 請求事業者事業所番号() As String
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.請求事業者事業所番号Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 '請求事業者事業所番号' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.請求事業者事業所番号Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 請求事業者事業所名称() As String
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.請求事業者事業所名称Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 '請求事業者事業所名称' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.請求事業者事業所名称Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 請求事業者郵便番号() As String
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.請求事業者郵便番号Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 '請求事業者郵便番号' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.請求事業者郵便番号Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 請求事業者所在地() As String
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.請求事業者所在地Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 '請求事業者所在地' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.請求事業者所在地Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 請求事業者連絡先() As String
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.請求事業者連絡先Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 '請求事業者連絡先' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.請求事業者連絡先Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 入所年月日() As String
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.入所年月日Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 '入所年月日' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.入所年月日Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 退所年月日() As String
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.退所年月日Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 '退所年月日' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.退所年月日Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 入所実日数() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.入所実日数Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 '入所実日数' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.入所実日数Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 外泊日数() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.外泊日数Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 '外泊日数' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.外泊日数Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 主傷病() As String
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.主傷病Column),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 '主傷病' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.主傷病Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 入所前の状況() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.入所前の状況Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 '入所前の状況' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.入所前の状況Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property 退所後の状況() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.退所後の状況Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 '退所後の状況' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.退所後の状況Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property サービス単位数合計() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.table様式第十.サービス単位数合計Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("テーブル '様式第十' にある列 'サービス単位数合計' の値は DBNull です。", e)
+                End Try
+            End Get
+            Set
+                Me(Me.table様式第十.サービス単位数合計Column) = value
+            End Set
+        End Property
+        
+    End Class
+    
+End Class

@@ -1,0 +1,51 @@
+Partial Class 提供サービス_実績フォロー
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmdNext As System.Windows.Forms.Button
+    Friend WithEvents cmdPrevious As System.Windows.Forms.Button
+    Friend WithEvents cmdFirst As System.Windows.Forms.Button
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents pnl介護給付 As System.Windows.Forms.Panel
+    Friend WithEvents TextBox11 As System.Windows.Forms.TextBox
+    Friend WithEvents pnl介護予防 As System.Windows.Forms.Panel
+    Friend WithEvents tgl介護予防短期入所生活介護 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl介護予防訪問入浴介護 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl介護予防福祉用具貸与 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl特定入所者介護予防 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl介護予防支援 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl介護予防通所リハ As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl介護予防通所介護 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl介護予防特定施設入居者生活介護 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl介護予防短期入所療養医療施設 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl介護予防療養管理指導 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl介護予防訪問リハ As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl介護予防短期入所療養老健 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl介護予防訪問看護 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl介護予防訪問介護 As System.Windows.Forms.RadioButton
+    Friend WithEvents pnl地域密着型 As System.Windows.Forms.Panel
+    Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents tgl居宅介護支援 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl福祉用具貸与 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl短期入所生活 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl訪問看護 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl特定施設入居者生活介護短期利用 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl特定施設入居者生活介護短期利用以外 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl通所リハ As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl特定入所者介護 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl介護老人療養施設 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl介護老人保健施設 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl介護老人福祉施設 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl短期入所療養医療 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl短期入所療養老健 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl通所介護 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl居宅療養管理指導 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl訪問リハ As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl訪問入浴介護 As System.Windows.Forms.RadioButton
+    Friend WithEvents tgl訪問介護 As System.Windows.Forms.RadioButton
+End Class
