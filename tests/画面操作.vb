@@ -1,0 +1,112 @@
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs test bodies on one UI thread with a message loop, answers the program's message boxes and
+''' modal dialogs, and gives each test class a fresh working folder (where C:\ paths land under MONO_IOMAP).
+''' </summary>
+Public Module 画面操作
+
+    Private uiThread As Thread
+    Private host As Form
+    Private ReadOnly started As New ManualResetEvent(False)
+
+    ''' <summary>Texts of the message boxes shown since the last Reset.</summary>
+    Public ReadOnly Messages As New List(Of String)
+    Private ReadOnly answers As New Queue(Of DialogResult)
+    Private ReadOnly dialogActions As New Queue(Of Action(Of Form))
+    Private ReadOnly handled As New HashSet(Of Form)
+
+    Public Sub Run(ByVal body As Action)
+        EnsureStarted()
+        Dim failure As Exception = Nothing
+        host.Invoke(New MethodInvoker(Sub()
+                                          Try
+                                              body()
+                                          Catch ex As Exception
+                                              failure = ex
+                                          End Try
+                                      End Sub))
+        If failure IsNot Nothing Then
+            Throw New Exception("UI thread: " & failure.Message, failure)
+        End If
+    End Sub
+
+    ''' <summary>Answers for the next message boxes, in order; a box with none left gets OK/Yes's first button.</summary>
+    Public Sub Answer(ByVal ParamArray results() As DialogResult)
+        For Each r In results
+            answers.Enqueue(r)
+        Next
+    End Sub
+
+    ''' <summary>What to do with the next modal form (not a message box) that opens.</summary>
+    Public Sub OnDialog(ByVal action As Action(Of Form))
+        dialogActions.Enqueue(action)
+    End Sub
+
+    Public Sub Reset()
+        Messages.Clear()
+        answers.Clear()
+        dialogActions.Clear()
+    End Sub
+
+    ''' <summary>Lets the message loop run so that shown forms load and paint.</summary>
+    Public Sub Pump()
+        For i = 1 To 5
+            Application.DoEvents()
+        Next
+    End Sub
+
+    ''' <summary>Closes every form but the host, so the next test starts from the menu.</summary>
+    Public Sub CloseAll()
+        Run(Sub()
+                For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                    If f IsNot host Then f.Dispose()
+                Next
+            End Sub)
+    End Sub
+
+    ''' <summary>A fresh folder to work in: the program's C:\ files land under it.</summary>
+    Public Function NewWorkFolder() As String
+        Dim dir = Path.Combine(Path.GetTempPath(), "vallato-tests", Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        Environment.CurrentDirectory = dir
+        Return dir
+    End Function
+
+    Private Sub EnsureStarted()
+        If uiThread IsNot Nothing Then
+            started.WaitOne()
+            Return
+        End If
+        uiThread = New Thread(Sub()
+                                  host = New Form() With {.ShowInTaskbar = False, .Text = "test host"}
+                                  Dim h = host.Handle
+                                  Dim t As New System.Windows.Forms.Timer() With {.Interval = 50}
+                                  AddHandler t.Tick, AddressOf Watch
+                                  t.Start()
+                                  started.Set()
+                                  Application.Run()
+                              End Sub)
+        uiThread.SetApartmentState(ApartmentState.STA)
+        uiThread.IsBackground = True
+        uiThread.Start()
+        started.WaitOne()
+    End Sub
+
+    Private Sub Watch(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            If f.GetType().Name = "MessageBoxForm" Then
+                If handled.Add(f) Then
+                    Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                    Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
+                    f.DialogResult = If(answers.Count > 0, answers.Dequeue(), DialogResult.OK)
+                End If
+            ElseIf f.Modal AndAlso dialogActions.Count > 0 AndAlso handled.Add(f) Then
+                dialogActions.Dequeue()(f)
+            End If
+        Next
+    End Sub
+End Module
