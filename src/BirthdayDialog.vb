@@ -52,14 +52,14 @@ Public Class BirthdayDialog
             ' one-digit year; otherwise the year is characters 2 and 3. The month is one or two
             ' digits, depending on where the next dot falls. Text starting with any other letter
             ' leaves lbl年齢 unchanged.
-            If Left(利用者登録.txt生年月日.Text, 1) = "M" Then
+            If Strings.Left(利用者登録.txt生年月日.Text, 1) = "M" Then
                 If Mid(利用者登録.txt生年月日.Text, 3, 1) = "." Then
                     If Mid(利用者登録.txt生年月日.Text, 5, 1) = "." Then
                         ' Meiji year plus 1867, with one-digit year and month: M5.4.05 gives
                         ' 1872.04.05. A year string plus a number adds as numbers here rather than
                         ' joining as text. CDate throws if the pieces do not make a real date, for
                         ' example month 02 with day 30 or an empty year.
-                        Dim verdate As Date = CDate(Mid(利用者登録.txt生年月日.Text, 2, 1) + 1867 & ".0" & Mid(利用者登録.txt生年月日.Text, 4, 1) & "." & Right(利用者登録.txt生年月日.Text, 2))
+                        Dim verdate As Date = CDate(Mid(利用者登録.txt生年月日.Text, 2, 1) + 1867 & ".0" & Mid(利用者登録.txt生年月日.Text, 4, 1) & "." & Strings.Right(利用者登録.txt生年月日.Text, 2))
                         ' DateDiff with "yyyy" counts only calendar-year boundaries, so it is the
                         ' plain difference of the years. One is taken off while this year's birth
                         ' month is still ahead.
@@ -81,7 +81,7 @@ Public Class BirthdayDialog
                         End If
                     Else
                         ' One-digit year with a two-digit month, such as M5.04.05.
-                        Dim verdate As Date = CDate(Mid(利用者登録.txt生年月日.Text, 2, 1) + 1867 & "." & Mid(利用者登録.txt生年月日.Text, 4, 2) & "." & Right(利用者登録.txt生年月日.Text, 2))
+                        Dim verdate As Date = CDate(Mid(利用者登録.txt生年月日.Text, 2, 1) + 1867 & "." & Mid(利用者登録.txt生年月日.Text, 4, 2) & "." & Strings.Right(利用者登録.txt生年月日.Text, 2))
                         If Month(Now) < Val(Mid(利用者登録.txt生年月日.Text, 4, 2)) Then
                             '誕生日来ていない場合
                             '→現在の歳=年（現在）－年（誕生日）－１
@@ -101,7 +101,7 @@ Public Class BirthdayDialog
                 Else
                     If Mid(利用者登録.txt生年月日.Text, 6, 1) = "." Then
                         ' Two-digit year with a one-digit month: M41.4.05 gives 1908.04.05.
-                        Dim verdate As Date = CDate(Mid(利用者登録.txt生年月日.Text, 2, 2) + 1867 & ".0" & Mid(利用者登録.txt生年月日.Text, 5, 1) & "." & Right(利用者登録.txt生年月日.Text, 2))
+                        Dim verdate As Date = CDate(Mid(利用者登録.txt生年月日.Text, 2, 2) + 1867 & ".0" & Mid(利用者登録.txt生年月日.Text, 5, 1) & "." & Strings.Right(利用者登録.txt生年月日.Text, 2))
                         If Month(Now) < Val(Mid(利用者登録.txt生年月日.Text, 5, 1)) Then
                             '誕生日来ていない場合
                             '→現在の歳=年（現在）－年（誕生日）－１
@@ -120,7 +120,7 @@ Public Class BirthdayDialog
                     Else
                         ' Two-digit year and month, the form the lists produce: M41.04.05 gives
                         ' 1908.04.05.
-                        Dim verdate As Date = CDate(Mid(利用者登録.txt生年月日.Text, 2, 2) + 1867 & "." & Mid(利用者登録.txt生年月日.Text, 5, 2) & "." & Right(利用者登録.txt生年月日.Text, 2))
+                        Dim verdate As Date = CDate(Mid(利用者登録.txt生年月日.Text, 2, 2) + 1867 & "." & Mid(利用者登録.txt生年月日.Text, 5, 2) & "." & Strings.Right(利用者登録.txt生年月日.Text, 2))
                         If Month(Now) < Val(Mid(利用者登録.txt生年月日.Text, 5, 2)) Then
                             '誕生日来ていない場合
                             '→現在の歳=年（現在）－年（誕生日）－１
@@ -139,11 +139,11 @@ Public Class BirthdayDialog
                     End If
                 End If
             End If
-            If Left(利用者登録.txt生年月日.Text, 1) = "T" Then
+            If Strings.Left(利用者登録.txt生年月日.Text, 1) = "T" Then
                 If Mid(利用者登録.txt生年月日.Text, 3, 1) = "." Then
                     If Mid(利用者登録.txt生年月日.Text, 5, 1) = "." Then
                         ' Taisho year plus 1911, so T1 gives 1912.
-                        Dim verdate As Date = CDate(Mid(利用者登録.txt生年月日.Text, 2, 1) + 1911 & ".0" & Mid(利用者登録.txt生年月日.Text, 4, 1) & "." & Right(利用者登録.txt生年月日.Text, 2))
+                        Dim verdate As Date = CDate(Mid(利用者登録.txt生年月日.Text, 2, 1) + 1911 & ".0" & Mid(利用者登録.txt生年月日.Text, 4, 1) & "." & Strings.Right(利用者登録.txt生年月日.Text, 2))
                         If Month(Now) < Val(Mid(利用者登録.txt生年月日.Text, 4, 1)) Then
                             '誕生日来ていない場合
                             '→現在の歳=年（現在）－年（誕生日）－１
@@ -160,7 +160,7 @@ Public Class BirthdayDialog
                             End If
                         End If
                     Else
-                        Dim verdate As Date = CDate(Mid(利用者登録.txt生年月日.Text, 2, 1) + 1911 & "." & Mid(利用者登録.txt生年月日.Text, 4, 2) & "." & Right(利用者登録.txt生年月日.Text, 2))
+                        Dim verdate As Date = CDate(Mid(利用者登録.txt生年月日.Text, 2, 1) + 1911 & "." & Mid(利用者登録.txt生年月日.Text, 4, 2) & "." & Strings.Right(利用者登録.txt生年月日.Text, 2))
                         If Month(Now) < Val(Mid(利用者登録.txt生年月日.Text, 4, 2)) Then
                             '誕生日来ていない場合
                             '→現在の歳=年（現在）－年（誕生日）－１
@@ -180,7 +180,7 @@ Public Class BirthdayDialog
                     End If
                 Else
                     If Mid(利用者登録.txt生年月日.Text, 6, 1) = "." Then
-                        Dim verdate As Date = CDate(Mid(利用者登録.txt生年月日.Text, 2, 2) + 1911 & ".0" & Mid(利用者登録.txt生年月日.Text, 5, 1) & "." & Right(利用者登録.txt生年月日.Text, 2))
+                        Dim verdate As Date = CDate(Mid(利用者登録.txt生年月日.Text, 2, 2) + 1911 & ".0" & Mid(利用者登録.txt生年月日.Text, 5, 1) & "." & Strings.Right(利用者登録.txt生年月日.Text, 2))
                         If Month(Now) < Val(Mid(利用者登録.txt生年月日.Text, 5, 1)) Then
                             '誕生日来ていない場合
                             '→現在の歳=年（現在）－年（誕生日）－１
@@ -198,7 +198,7 @@ Public Class BirthdayDialog
                         End If
                     Else
                         ' Two-digit year and month: T15.12.25 gives 1926.12.25.
-                        Dim verdate As Date = CDate(Mid(利用者登録.txt生年月日.Text, 2, 2) + 1911 & "." & Mid(利用者登録.txt生年月日.Text, 5, 2) & "." & Right(利用者登録.txt生年月日.Text, 2))
+                        Dim verdate As Date = CDate(Mid(利用者登録.txt生年月日.Text, 2, 2) + 1911 & "." & Mid(利用者登録.txt生年月日.Text, 5, 2) & "." & Strings.Right(利用者登録.txt生年月日.Text, 2))
                         If Month(Now) < Val(Mid(利用者登録.txt生年月日.Text, 5, 2)) Then
                             '誕生日来ていない場合
                             '→現在の歳=年（現在）－年（誕生日）－１
@@ -217,11 +217,11 @@ Public Class BirthdayDialog
                     End If
                 End If
             End If
-            If Left(利用者登録.txt生年月日.Text, 1) = "S" Then
+            If Strings.Left(利用者登録.txt生年月日.Text, 1) = "S" Then
                 If Mid(利用者登録.txt生年月日.Text, 3, 1) = "." Then
                     If Mid(利用者登録.txt生年月日.Text, 5, 1) = "." Then
                         ' Showa year plus 1925, so S1 gives 1926.
-                        Dim verdate As Date = CDate(Mid(利用者登録.txt生年月日.Text, 2, 1) + 1925 & ".0" & Mid(利用者登録.txt生年月日.Text, 4, 1) & "." & Right(利用者登録.txt生年月日.Text, 2))
+                        Dim verdate As Date = CDate(Mid(利用者登録.txt生年月日.Text, 2, 1) + 1925 & ".0" & Mid(利用者登録.txt生年月日.Text, 4, 1) & "." & Strings.Right(利用者登録.txt生年月日.Text, 2))
                         If Month(Now) < Val(Mid(利用者登録.txt生年月日.Text, 4, 1)) Then
                             '誕生日来ていない場合
                             '→現在の歳=年（現在）－年（誕生日）－１
@@ -239,7 +239,7 @@ Public Class BirthdayDialog
                             End If
                         End If
                     Else
-                        Dim verdate As Date = CDate(Mid(利用者登録.txt生年月日.Text, 2, 1) + 1925 & "." & Mid(利用者登録.txt生年月日.Text, 4, 2) & "." & Right(利用者登録.txt生年月日.Text, 2))
+                        Dim verdate As Date = CDate(Mid(利用者登録.txt生年月日.Text, 2, 1) + 1925 & "." & Mid(利用者登録.txt生年月日.Text, 4, 2) & "." & Strings.Right(利用者登録.txt生年月日.Text, 2))
                         If Month(Now) < Val(Mid(利用者登録.txt生年月日.Text, 4, 2)) Then
                             '誕生日来ていない場合
                             '→現在の歳=年（現在）－年（誕生日）－１
@@ -259,7 +259,7 @@ Public Class BirthdayDialog
                     End If
                 Else
                     If Mid(利用者登録.txt生年月日.Text, 6, 1) = "." Then
-                        Dim verdate As Date = CDate(Mid(利用者登録.txt生年月日.Text, 2, 2) + 1925 & ".0" & Mid(利用者登録.txt生年月日.Text, 5, 1) & "." & Right(利用者登録.txt生年月日.Text, 2))
+                        Dim verdate As Date = CDate(Mid(利用者登録.txt生年月日.Text, 2, 2) + 1925 & ".0" & Mid(利用者登録.txt生年月日.Text, 5, 1) & "." & Strings.Right(利用者登録.txt生年月日.Text, 2))
                         If Month(Now) < Val(Mid(利用者登録.txt生年月日.Text, 5, 1)) Then
                             '誕生日来ていない場合
                             '→現在の歳=年（現在）－年（誕生日）－１
@@ -277,7 +277,7 @@ Public Class BirthdayDialog
                         End If
                     Else
                         ' Two-digit year and month: S40.04.05 gives 1965.04.05.
-                        Dim verdate As Date = CDate(Mid(利用者登録.txt生年月日.Text, 2, 2) + 1925 & "." & Mid(利用者登録.txt生年月日.Text, 5, 2) & "." & Right(利用者登録.txt生年月日.Text, 2))
+                        Dim verdate As Date = CDate(Mid(利用者登録.txt生年月日.Text, 2, 2) + 1925 & "." & Mid(利用者登録.txt生年月日.Text, 5, 2) & "." & Strings.Right(利用者登録.txt生年月日.Text, 2))
                         If Month(Now) < Val(Mid(利用者登録.txt生年月日.Text, 5, 2)) Then
                             '誕生日来ていない場合
                             '→現在の歳=年（現在）－年（誕生日）－１
