@@ -384,7 +384,8 @@ Public Class CalendarDialog
 
         End If
 
-        If 自費支出記録.Visible Then
+        Dim 自費支出記録 As Object = My.Application.OpenForms("自費支出記録")
+        If 自費支出記録 IsNot Nothing AndAlso 自費支出記録.Visible Then
             Dim RowIndex As Integer
             ' The grid needs a current row here. The date goes into column 1 of that row.
             RowIndex = 自費支出記録.自費支出記録DataGridView.CurrentRow.Index

@@ -4,15 +4,14 @@ Partial Public Class 利用者登録
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' The certification start date and the discharge date open the same CalendarDialog, while the
-    ''' admission date uses CalendarDialog1. ShowDialog is modal, so the form waits until the
-    ''' calendar closes.
+    ''' The certification start date, the admission date and the discharge date open the same
+    ''' CalendarDialog. ShowDialog is modal, so the form waits until the calendar closes.
     ''' </summary>
     Private Sub txt認定有効期間開始_Enter(sender As Object, e As System.EventArgs) Handles txt認定有効期間開始.Enter
         CalendarDialog.ShowDialog()
     End Sub
     Private Sub txt入所日_Enter(sender As Object, e As System.EventArgs) Handles txt入所日.Enter
-        CalendarDialog1.ShowDialog()
+        CalendarDialog.ShowDialog()
     End Sub
     Private Sub txt退所日_Enter(sender As Object, e As System.EventArgs) Handles txt退所日.Enter
         CalendarDialog.ShowDialog()

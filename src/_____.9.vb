@@ -300,10 +300,10 @@ Partial Public Class 利用者登録
     End Sub
 
     ''' <summary>
-    ''' Uses a second picker instance, CalendarDialog1, so each date field has its own dialog.
+    ''' Opens the same date picker as the other date fields.
     ''' </summary>
     Private Sub txt受給中止日_Enter(sender As Object, e As EventArgs) Handles txt受給中止日.Enter
-        CalendarDialog1.ShowDialog()
+        CalendarDialog.ShowDialog()
     End Sub
 
     ''' <summary>
