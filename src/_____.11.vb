@@ -320,11 +320,11 @@ Partial Public Class 利用者登録
     End Sub
 
     ''' <summary>
-    ''' Saves the admission period and both situation panels, then commits the bound DataSet. opt居宅
-    ''' is itself one of the 退所後の状況 buttons, so when that panel is visible a click here writes
-    ''' 退所後の状況 ='1'.
+    ''' Saves the admission period and both situation panels, then commits the bound DataSet. It
+    ''' handles all eight 退所後の状況 buttons, so when that panel is visible a click on one of them
+    ''' writes its code, such as 退所後の状況 ='1' for opt居宅.
     ''' </summary>
-    Private Sub opt居宅_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt居宅.Click
+    Private Sub opt居宅_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt居宅.Click, opt介護施設2.Click, opt医療機関入院2.Click, opt死亡2.Click, optその他2.Click, opt介護福祉施設入所2.Click, opt介護保険施設入所2.Click, opt介護療養型医療施設入院2.Click
         Dim cn As New OleDbConnection( _
             "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         cn.Open()
@@ -403,5 +403,33 @@ Partial Public Class 利用者登録
             MessageBox.Show(ex.Message, "エラー通知")
         End Try
 
+    End Sub
+
+    ''' <summary>
+    ''' Saves the 中止理由 (reason the benefit stopped) when one of its eight buttons is clicked: the
+    ''' checked reason's column becomes True and the other seven False, so only one reason is stored.
+    ''' </summary>
+    Private Sub opt中止理由_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt非該当.Click, opt医療機関入院1.Click, opt介護施設1.Click, opt死亡1.Click, optその他1.Click, opt介護福祉施設入所1.Click, opt介護保険施設入所1.Click, opt介護療養型医療施設入院1.Click
+        Using cn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;" & _
+                                        "Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
+            Try
+                cn.Open()
+                Dim cmd As OleDbCommand = cn.CreateCommand()
+                cmd.CommandText = "UPDATE 共通項目 SET 非該当 =?, 医療機関入院 =?, 介護保険施設 =?, 死亡 =?, その他 =?, " & _
+                                  "介護老人福祉施設入所 =?, 介護老人保健施設入所 =?, 介護療養型医療施設入院 =? WHERE 整理番号=?"
+                cmd.Parameters.AddWithValue("非該当", opt非該当.Checked)
+                cmd.Parameters.AddWithValue("医療機関入院", opt医療機関入院1.Checked)
+                cmd.Parameters.AddWithValue("介護保険施設", opt介護施設1.Checked)
+                cmd.Parameters.AddWithValue("死亡", opt死亡1.Checked)
+                cmd.Parameters.AddWithValue("その他", optその他1.Checked)
+                cmd.Parameters.AddWithValue("介護老人福祉施設入所", opt介護福祉施設入所1.Checked)
+                cmd.Parameters.AddWithValue("介護老人保健施設入所", opt介護保険施設入所1.Checked)
+                cmd.Parameters.AddWithValue("介護療養型医療施設入院", opt介護療養型医療施設入院1.Checked)
+                cmd.Parameters.AddWithValue("整理番号", Val(txt整理番号.Text))
+                cmd.ExecuteNonQuery()
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, "エラー通知")
+            End Try
+        End Using
     End Sub
 End Class
