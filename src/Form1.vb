@@ -185,7 +185,7 @@ Partial Public Class 利用者登録
     ''' Both choice buttons are hidden here. The panel double-click is the handler that shows them
     ''' again.
     ''' </summary>
-    Private Sub opt社旗福祉法人等による軽減有_MouseDown(sender As System.Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub opt社旗福祉法人等による軽減有_MouseDown(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles opt社旗福祉法人等による軽減有.MouseDown
         opt社旗福祉法人等による軽減有.Visible = False
         opt社旗福祉法人等による軽減無.Visible = False
         txt軽減率.Visible = True
@@ -194,7 +194,7 @@ Partial Public Class 利用者登録
         lbl確認番号.Visible = True
     End Sub
 
-    Private Sub opt社旗福祉法人等による軽減無_MouseDown(sender As System.Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub opt社旗福祉法人等による軽減無_MouseDown(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles opt社旗福祉法人等による軽減無.MouseDown
         opt社旗福祉法人等による軽減有.Visible = True
         opt社旗福祉法人等による軽減無.Checked = True
         txt軽減率.Visible = False
@@ -275,7 +275,7 @@ Partial Public Class 利用者登録
         End If
     End Sub
 
-    Private Sub btn郵便番号住所変換2_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn郵便番号住所変換2_Click(sender As System.Object, e As System.EventArgs) Handles btn郵便番号住所変換2.Click
         Dim i As Integer = 0
         ' Zip.txt is built from temp1 only when it does not exist yet. Once it exists, temp1 is
         ' never read again, so Zip.txt must be deleted for changes in temp1 to take effect.

@@ -10,7 +10,7 @@ Partial Public Class 利用者登録
     ''' Saves the care-plan office details when focus leaves the mail address field. Nothing is
     ''' written unless a 共通項目 row with this 整理番号 already exists.
     ''' </summary>
-    Private Sub メールアドレス_Leave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub メールアドレス_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles メールアドレス.Leave
         Dim con_ As OleDb.OleDbConnection = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         Dim cmd As OleDb.OleDbDataAdapter
         Dim dt As DataTable

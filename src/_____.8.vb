@@ -22,7 +22,7 @@ Partial Public Class 利用者登録
     ''' 第八, 第九, 第十. If 整理番号 is blank, nothing is read or written. Each form is checked on its own,
     ''' so one resident can get an insert in some forms and an update in others.
     ''' </summary>
-    Private Sub txt退所日_Leave(sender As Object, e As System.EventArgs)
+    Private Sub txt退所日_Leave(sender As Object, e As System.EventArgs) Handles txt退所日.Leave
         ' This one connection serves all seven existence checks and is never opened here. Fill
         ' opens a closed connection for the call and closes it again.
         Dim accessConnection1 As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")

@@ -6,7 +6,7 @@ Partial Public Class 利用者登録
     ''' order 三, 四, 五, 六, 八, 九, 十. A table with no row for the number gets a new row; a table that
     ''' has one is updated in place.
     ''' </summary>
-    Private Sub txt入所日_Leave(sender As Object, e As EventArgs)
+    Private Sub txt入所日_Leave(sender As Object, e As EventArgs) Handles txt入所日.Leave
 
         Dim Connection As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
 
@@ -310,7 +310,7 @@ Partial Public Class 利用者登録
     ''' Fills the care-support office fields from the provider list. The match is on the text of
     ''' 居宅サービス業者番号, not on the combo box selection.
     ''' </summary>
-    Private Sub cbo介護支援事業所番号_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cbo介護支援事業所番号_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbo介護支援事業所番号.SelectedIndexChanged
 
         Dim Connection As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         Dim Adapter As New OleDb.OleDbDataAdapter("SELECT * FROM サービス提供事業者", Connection)

@@ -55,10 +55,7 @@ Partial Public Class 利用者登録
 
     End Sub
 
-    ''' <summary>
-    ''' This has no Handles clause, so it runs only where it is attached as a handler.
-    ''' </summary>
-    Private Sub 保険者番号_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub 保険者番号_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles 保険者番号.KeyPress
 
         Dim db1 As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         Dim da1 As New OleDbDataAdapter("SELECT * FROM 共通項目", db1)
@@ -81,7 +78,7 @@ Partial Public Class 利用者登録
     End Sub
 
 
-    Private Sub 保険者番号_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub 保険者番号_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles 保険者番号.Leave
 
         Dim db1 As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         Dim da1 As New OleDbDataAdapter("SELECT * FROM 共通項目", db1)
@@ -248,11 +245,11 @@ Partial Public Class 利用者登録
 
     End Sub
 
-    Private Sub rdb介護給付_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub rdb介護給付_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles rdb介護給付.MouseClick
         rdb介護給付_Click(sender, e)
     End Sub
 
-    Private Sub rdb予防給付_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub rdb予防給付_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles rdb予防給付.MouseClick
         rdb介護給付_Click(sender, e)
     End Sub
 
@@ -388,7 +385,7 @@ Partial Public Class 利用者登録
 
     End Sub
 
-    Private Sub txt被保険者番号_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txt被保険者番号_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txt被保険者番号.KeyPress
 
         Dim db1 As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         Dim da1 As New OleDbDataAdapter("SELECT 共通項目.* FROM 共通項目 WHERE 共通項目.整理番号=" & Val(txt整理番号.Text), db1)
@@ -419,7 +416,7 @@ Partial Public Class 利用者登録
 
     End Sub
 
-    Private Sub txt被保険者番号_Leave(sender As System.Object, e As System.EventArgs)
+    Private Sub txt被保険者番号_Leave(sender As System.Object, e As System.EventArgs) Handles txt被保険者番号.Leave
 
         Dim db1 As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         Dim da1 As New OleDbDataAdapter("SELECT 共通項目.* FROM 共通項目 WHERE 共通項目.整理番号=" & Val(txt整理番号.Text), db1)
