@@ -307,8 +307,8 @@ Partial Public Class 利用者登録
     End Sub
 
     ''' <summary>
-    ''' Fills the care-support office fields from the provider list. The match is on the text of
-    ''' 居宅サービス業者番号, not on the combo box selection.
+    ''' Fills the care-support office fields from the provider list, for the provider number picked
+    ''' in the combo box.
     ''' </summary>
     Private Sub cbo介護支援事業所番号_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbo介護支援事業所番号.SelectedIndexChanged
 
@@ -324,7 +324,7 @@ Partial Public Class 利用者登録
             For i = 0 To Table.Rows.Count - 1
 
                 ' The match is an exact string comparison, so leading zeros or spaces must agree.
-                If Table(i)("居宅サービス業者番号").ToString = 居宅サービス業者番号.Text Then
+                If Table(i)("居宅サービス業者番号").ToString = cbo介護支援事業所番号.Text Then
 
                     介護支援事業所.Text = Table(i)("居宅サービス業者事業所名").ToString
                     介護支援事業所郵便番号.Text = Table(i)("郵便番号").ToString
