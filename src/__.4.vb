@@ -1,7 +1,8 @@
 ''' <summary>
 ''' Each procedure checks one tab of 利用者登録 in a fixed order and stops at the first empty field. It
-''' shows a warning, switches to that tab and focuses the field. Nothing is returned, so the next
-''' empty field is reported only when the check is run again.
+''' shows a warning, switches to that tab and focuses the field. A procedure whose tab passes calls
+''' the next one (確認0 to 確認4), and 確認4 opens 提供サービス_実績フォロー, so an empty field stops the
+''' chain before that screen opens; the next empty field is reported when the check is run again.
 ''' </summary>
 Module 確認
 
@@ -170,6 +171,7 @@ Module 確認
 
         End If
 
+        確認1()
     End Sub
 
     Public Sub 確認1()
@@ -217,6 +219,7 @@ Module 確認
         Else
 
         End If
+        確認2()
     End Sub
 
     Public Sub 確認2()
@@ -281,6 +284,7 @@ Module 確認
         Else
 
         End If
+        確認3()
     End Sub
 
     Public Sub 確認3()
@@ -304,6 +308,7 @@ Module 確認
 
         End If
 
+        確認4()
     End Sub
 
     Public Sub 確認4()
