@@ -14,7 +14,7 @@ Partial Public Class 利用者登録
     Friend WithEvents opt居宅介護支援事業所作成 As System.Windows.Forms.RadioButton
 
     '各列の幅
-    Private haba() As SizeF
+    Private haba(6) As SizeF
     Private helpFileName As String
 
     ''' <summary>
