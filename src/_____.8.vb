@@ -51,7 +51,7 @@ Partial Public Class 利用者登録
                         .整理番号 = txt整理番号.Text
                         .退所年月日 = txt退所日.Text
                         Me.介護給付費請求業務_H27FYTrialDataSet.様式第三.Add様式第三Row(様式第三Row1)
-                        提供サービス_実績フォロー.様式第三TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.様式第三)
+                        提供サービス_実績フォロー.様式第三TableAdapter.Update(Me.介護給付費請求業務_H27FYTrialDataSet.様式第三)
                     End With
                 Catch ex As Exception
                     ' A failed insert ends the whole sub. Forms already written keep the new date,
@@ -112,7 +112,7 @@ Partial Public Class 利用者登録
                         .整理番号 = txt整理番号.Text
                         .退所年月日 = txt退所日.Text
                         Me.介護給付費請求業務_H27FYTrialDataSet.様式第四.Add様式第四Row(様式第四Row1)
-                        提供サービス_実績フォロー.様式第四TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.様式第四)
+                        提供サービス_実績フォロー.様式第四TableAdapter.Update(Me.介護給付費請求業務_H27FYTrialDataSet.様式第四)
                     End With
                 Catch ex As Exception
                     MsgBox(ex.Message, , Me.Text)
@@ -158,7 +158,7 @@ Partial Public Class 利用者登録
                         .整理番号 = txt整理番号.Text
                         .退所年月日 = txt退所日.Text
                         Me.介護給付費請求業務_H27FYTrialDataSet.様式第五.Add様式第五Row(様式第五Row1)
-                        提供サービス_実績フォロー.様式第五TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.様式第五)
+                        提供サービス_実績フォロー.様式第五TableAdapter.Update(Me.介護給付費請求業務_H27FYTrialDataSet.様式第五)
                     End With
                 Catch ex As Exception
                     MsgBox(ex.Message, , Me.Text)
@@ -205,7 +205,7 @@ Partial Public Class 利用者登録
                         .整理番号 = txt整理番号.Text
                         .退所年月日 = txt退所日.Text
                         Me.介護給付費請求業務_H27FYTrialDataSet.様式第六.Add様式第六Row(様式第六Row1)
-                        提供サービス_実績フォロー.様式第六TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.様式第六)
+                        提供サービス_実績フォロー.様式第六TableAdapter.Update(Me.介護給付費請求業務_H27FYTrialDataSet.様式第六)
                     End With
                 Catch ex As Exception
                     MsgBox(ex.Message, , Me.Text)
@@ -251,7 +251,7 @@ Partial Public Class 利用者登録
                         .整理番号 = txt整理番号.Text
                         .退所年月日 = txt退所日.Text
                         Me.介護給付費請求業務_H27FYTrialDataSet.様式第八.Add様式第八Row(様式第八Row1)
-                        提供サービス_実績フォロー.様式第八TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.様式第八)
+                        提供サービス_実績フォロー.様式第八TableAdapter.Update(Me.介護給付費請求業務_H27FYTrialDataSet.様式第八)
                     End With
                 Catch ex As Exception
                     MsgBox(ex.Message, , Me.Text)
@@ -296,7 +296,7 @@ Partial Public Class 利用者登録
                         .整理番号 = txt整理番号.Text
                         .退所年月日 = txt退所日.Text
                         Me.介護給付費請求業務_H27FYTrialDataSet.様式第九.Add様式第九Row(様式第九Row1)
-                        提供サービス_実績フォロー.様式第九TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.様式第九)
+                        提供サービス_実績フォロー.様式第九TableAdapter.Update(Me.介護給付費請求業務_H27FYTrialDataSet.様式第九)
                     End With
                 Catch ex As Exception
                     MsgBox(ex.Message, , Me.Text)
@@ -343,7 +343,7 @@ Partial Public Class 利用者登録
                         .整理番号 = txt整理番号.Text
                         .退所年月日 = txt退所日.Text
                         Me.介護給付費請求業務_H27FYTrialDataSet.様式第十.Add様式第十Row(様式第十Row1)
-                        提供サービス_実績フォロー.様式第十TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.様式第十)
+                        提供サービス_実績フォロー.様式第十TableAdapter.Update(Me.介護給付費請求業務_H27FYTrialDataSet.様式第十)
                     End With
                 Catch ex As Exception
                     MsgBox(ex.Message, , Me.Text)

@@ -35,7 +35,7 @@ Partial Public Class 利用者登録
                     'Add new row to the DataTable
                     Me.介護給付費請求業務_H27FYTrialDataSet.様式第三.Add様式第三Row(NewRow003)
                     'Save the changes
-                    提供サービス_実績フォロー.様式第三TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.様式第三)
+                    提供サービス_実績フォロー.様式第三TableAdapter.Update(Me.介護給付費請求業務_H27FYTrialDataSet.様式第三)
 
                 Catch UpdateException As Exception
                     ' A failed insert stops the whole handler, so the later tables keep their old
@@ -79,7 +79,7 @@ Partial Public Class 利用者登録
                     'Add new row to the DataTable
                     Me.介護給付費請求業務_H27FYTrialDataSet.様式第四.Add様式第四Row(NewRow004)
                     'Save the changes
-                    提供サービス_実績フォロー.様式第四TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.様式第四)
+                    提供サービス_実績フォロー.様式第四TableAdapter.Update(Me.介護給付費請求業務_H27FYTrialDataSet.様式第四)
 
                 Catch UpdateException As Exception
                     MsgBox(UpdateException.Message, , Me.Text)
@@ -116,7 +116,7 @@ Partial Public Class 利用者登録
                     'Add new row to the DataTable
                     Me.介護給付費請求業務_H27FYTrialDataSet.様式第五.Add様式第五Row(NewRow005)
                     'Save the changes
-                    提供サービス_実績フォロー.様式第五TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.様式第五)
+                    提供サービス_実績フォロー.様式第五TableAdapter.Update(Me.介護給付費請求業務_H27FYTrialDataSet.様式第五)
 
                 Catch UpdateException As Exception
                     MsgBox(UpdateException.Message, , Me.Text)
@@ -190,7 +190,7 @@ Partial Public Class 利用者登録
                     'Add new row to the DataTable
                     Me.介護給付費請求業務_H27FYTrialDataSet.様式第八.Add様式第八Row(NewRow008)
                     'Save the changes
-                    提供サービス_実績フォロー.様式第八TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.様式第八)
+                    提供サービス_実績フォロー.様式第八TableAdapter.Update(Me.介護給付費請求業務_H27FYTrialDataSet.様式第八)
 
                 Catch UpdateException As Exception
                     MsgBox(UpdateException.Message, , Me.Text)
@@ -228,7 +228,7 @@ Partial Public Class 利用者登録
                     'Add new row to the DataTable
                     Me.介護給付費請求業務_H27FYTrialDataSet.様式第九.Add様式第九Row(NewRow009)
                     'Save the changes
-                    提供サービス_実績フォロー.様式第九TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.様式第九)
+                    提供サービス_実績フォロー.様式第九TableAdapter.Update(Me.介護給付費請求業務_H27FYTrialDataSet.様式第九)
 
                 Catch UpdateException As Exception
                     MsgBox(UpdateException.Message, , Me.Text)
@@ -265,7 +265,7 @@ Partial Public Class 利用者登録
                     'Add new row to the DataTable
                     Me.介護給付費請求業務_H27FYTrialDataSet.様式第十.Add様式第十Row(NewRow010)
                     'Save the changes
-                    提供サービス_実績フォロー.様式第十TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.様式第十)
+                    提供サービス_実績フォロー.様式第十TableAdapter.Update(Me.介護給付費請求業務_H27FYTrialDataSet.様式第十)
 
                 Catch UpdateException As Exception
                     MsgBox(UpdateException.Message, , Me.Text)
