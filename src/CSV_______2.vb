@@ -328,10 +328,10 @@ Partial Public Class CSV形式データ保存2
                         Dim BookK As Microsoft.Office.Interop.Excel.Workbooks                       ''#テンボラリ：EXCELワークブック変数
                         Dim BookNew As Microsoft.Office.Interop.Excel.Workbook                      ''#結合先の新規ワークブック
 
-                        ' Excel is created late-bound from its CLSID, so Excel must be installed
+                        ' Excel is created late-bound from its ProgId, so Excel must be installed
                         ' on the machine. The returned Object is assigned to a typed variable
                         ' without a cast.
-                        ExcelApp = Activator.CreateInstance(System.Type.GetTypeFromCLSID(clsid))    ''#EXCELオブジェクト設定
+                        ExcelApp = CreateObject("Excel.Application")    ''#EXCELオブジェクト設定
                         BookK = ExcelApp.Workbooks                                                  ''#ワークブックコレクションを取得
                         ' Excel stays hidden, so no prompt it raises is visible to the user.
                         ExcelApp.Visible = False                                                    ''#EXCELアプリケーションを非表示(Task Managerからは終了不可)

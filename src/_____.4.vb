@@ -115,10 +115,10 @@ Partial Public Class 利用者登録
         Dim obj2 As Microsoft.Office.Interop.Excel.Application
         Dim ExcelClsid As Guid
 
-        ' Creates an Excel application through its COM class ID, so Excel must be installed for
+        ' Creates an Excel application through its ProgId, so Excel must be installed for
         ' readings to work.
         ExcelClsid = New Guid("00024500-0000-0000-C000-000000000046")
-        obj = System.Activator.CreateInstance(Type.GetTypeFromCLSID(ExcelClsid))
+        obj = CreateObject("Excel.Application")
 
         obj2 = obj
 

@@ -18,10 +18,10 @@ Partial Module 帳票様式第八作成
 
         'エクセルの準備
         Dim cls As New System.Guid("00024500-0000-0000-C000-000000000046")
-        ' The instance is created from a class ID instead of with New, and DirectCast throws
+        ' The instance is created from a ProgId instead of with New, and DirectCast throws
         ' InvalidCastException if the object created does not implement the Excel Application
         ' interface.
-        xlApp = DirectCast(System.Activator.CreateInstance(System.Type.GetTypeFromCLSID(cls)), Microsoft.Office.Interop.Excel.Application)
+        xlApp = DirectCast(CreateObject("Excel.Application"), Microsoft.Office.Interop.Excel.Application)
         xlBooks = xlApp.Workbooks
         ' The file name is built from the resident name and the service-month text on the form, so
         ' a workbook with exactly that name must already exist at the C:\ root; otherwise Open

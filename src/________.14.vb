@@ -16,11 +16,11 @@ Partial Module 帳票様式第八複数公費2作成
 
         Dim xlsApp_typ As System.Type
 
-        ' Excel is created late-bound from its COM class id, so no particular Excel version has to
+        ' Excel is created late-bound from its ProgId, so no particular Excel version has to
         ' be registered at build time. The object is used as an Excel Application from here on.
         xlsApp_typ = System.Type.GetTypeFromCLSID _
         (New Guid("00024500-0000-0000-C000-000000000046"))
-        xlsApp = Activator.CreateInstance(xlsApp_typ)
+        xlsApp = CreateObject("Excel.Application")
 
         xlsBooks = xlsApp.Workbooks
 
@@ -441,14 +441,14 @@ Partial Module 帳票様式第八複数公費2作成
         ' Alerts are turned back on before Quit, so the shared DisplayAlerts setting is restored.
         xlsApp.DisplayAlerts = True
         ' 取得したCOMオブジェクトを開放する
-        MRComObject(xlsSheet, False)
+        帳票様式第八複数公費3作成.MRComObject(xlsSheet, False)
         ' References are released from the innermost object outward. The Application is released
         ' only after Quit, so it can still receive that call.
-        MRComObject(xlsSheets, False)
-        MRComObject(xlsBook, False)
-        MRComObject(xlsBooks, False)
+        帳票様式第八複数公費3作成.MRComObject(xlsSheets, False)
+        帳票様式第八複数公費3作成.MRComObject(xlsBook, False)
+        帳票様式第八複数公費3作成.MRComObject(xlsBooks, False)
         xlsApp.Quit()
-        MRComObject(xlsApp, False)
+        帳票様式第八複数公費3作成.MRComObject(xlsApp, False)
 
     End Sub
 

@@ -46,9 +46,9 @@ Partial Module 帳票様式第九作成
 
         'Excel.Application のオブジェクトを取得
         CLSID = New Guid("00024500-0000-0000-C000-000000000046")
-        ' Each call starts a new Excel instance through its COM class ID, which is kept hidden by
+        ' Each call starts a new Excel instance through its ProgId, which is kept hidden by
         ' Visible = False below.
-        objApp = CType(Activator.CreateInstance(System.Type.GetTypeFromCLSID(CLSID)), Excel.Application)
+        objApp = CType(CreateObject("Excel.Application"), Excel.Application)
 
         '「ブック」コレクションを取得
         objBooks = objApp.Workbooks

@@ -12,11 +12,11 @@ Partial Module 帳票様式第四の二複数公費2作成
         Dim da As OleDbDataAdapter            'コマンドオブジェクト
         Dim dt As DataTable                   '選択レコード
 
-        ' The application object is created from a CLSID looked up in the registry. The result
+        ' The application object is created from a ProgId looked up in the registry. The result
         ' must cast to Excel.Application, or this line throws.
         Dim neko As New System.Guid("00024500-0000-0000-C000-000000000046")
         Dim xlsAppObj As Microsoft.Office.Interop.Excel.Application = _
-                        Activator.CreateInstance(Type.GetTypeFromCLSID(neko))
+                        CreateObject("Excel.Application")
         Dim xlsBookObj As Microsoft.Office.Interop.Excel.Workbook
         Dim xlsShtObj As Microsoft.Office.Interop.Excel.Worksheet
         Dim xlsShts As Microsoft.Office.Interop.Excel.Sheets

@@ -45,10 +45,10 @@ Partial Module 帳票様式第三複数公費2作成
             Kill(String.Concat(FileName))
         End If
 
-        ' This class ID must name an Excel application class, because the created object is used
+        ' This ProgId must name an Excel application class, because the created object is used
         ' as Excel.Application below.
         Dim ProcID As System.Guid = New System.Guid("00024500-0000-0000-C000-000000000046")
-        エクセル = Activator.CreateInstance(System.Type.GetTypeFromCLSID(ProcID))
+        エクセル = CreateObject("Excel.Application")
         ブックス = エクセル.Workbooks
         ファイル名 = "C:\介護給付費請求業務体験版\居宅サービス介護給付費明細書（様式第三複数公費）.xltx"
         ブック = ブックス.Open(Filename:=ファイル名, ReadOnly:=False)

@@ -23,9 +23,9 @@ Partial Module 帳票様式第九複数公費3作成
         Dim DS As DataTable
 
         Dim 保存ファイル名 As String
-        ' Excel is started through its COM class ID, and the result is cast to Excel.Application.
+        ' Excel is started through its ProgId, and the result is cast to Excel.Application.
         Excel施設サービス = System.Type.GetTypeFromCLSID(New System.Guid("00024500-0000-0000-C000-000000000046"))
-        施設サービス = CType(Activator.CreateInstance(Excel施設サービス), Microsoft.Office.Interop.Excel.Application)
+        施設サービス = CType(CreateObject("Excel.Application"), Microsoft.Office.Interop.Excel.Application)
         明細書s = 施設サービス.Workbooks
 
         ' The workbook is opened, not created, so a file with exactly this name must already exist

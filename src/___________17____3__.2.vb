@@ -21,10 +21,10 @@ Partial Module 帳票サービス提供証明書17複数公費3作成
 
         'オートメーション用エクセル作成
         Dim GuidEXCEL As New System.Guid("00024500-0000-0000-C000-000000000046")
-        ' The COM class is created from its CLSID, and the cast lets the result be used as
+        ' The COM class is created from its ProgId, and the cast lets the result be used as
         ' Excel.Application. xlApp must stay usable until Quit, so it is the last object handed to
         ' MRComObject.
-        Dim xlApp = CType(Activator.CreateInstance(Type.GetTypeFromCLSID(GuidEXCEL)), Excel.Application)
+        Dim xlApp = CType(CreateObject("Excel.Application"), Excel.Application)
 
         'エクセルファイルを開く
         Dim xlBooks As Excel.Workbooks = xlApp.Workbooks

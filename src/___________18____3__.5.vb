@@ -32,10 +32,9 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
 
         'Excelを起動
         Dim xlApp_type As Type = Type.GetTypeFromCLSID(New Guid("00024500-0000-0000-C000-000000000046"))
-        ' Starts Excel late-bound from the class id. GetTypeFromCLSID returns a Type even when
-        ' nothing is registered under that id, so the failure comes from CreateInstance as a COM
-        ' exception.
-        xlApp = Activator.CreateInstance(xlApp_type)
+        ' Starts Excel late-bound from its ProgId; CreateObject fails when nothing is registered
+        ' under that name.
+        xlApp = CreateObject("Excel.Application")
 
 
         xlBooks = xlApp.Workbooks

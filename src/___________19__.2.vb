@@ -26,7 +26,7 @@ Partial Module 帳票サービス提供証明書19作成
         Dim xlGuid As System.Guid = New Guid("00024500-0000-0000-C000-000000000046")
         ' Each call starts its own Excel process through COM activation, apart from any Excel the
         ' user already has open.
-        xlApp = CType(Activator.CreateInstance(Type.GetTypeFromCLSID(xlGuid)), Microsoft.Office.Interop.Excel.Application)
+        xlApp = CType(CreateObject("Excel.Application"), Microsoft.Office.Interop.Excel.Application)
 
         xlBooks = xlApp.Workbooks()
         ' The template must already exist at this path, named after the recipient and month; the

@@ -600,14 +600,14 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
 
         ' Objects are passed from the innermost out: sheet, sheets collection, workbook, then
         ' workbooks collection. This happens before Quit, while the application is still running.
-        MRComObject(oSheet, False)
-        MRComObject(oSheets, False)
-        MRComObject(oBook, False)
-        MRComObject(oBooks, False)
+        帳票サービス提供証明書2複数公費3作成.MRComObject(oSheet, False)
+        帳票サービス提供証明書2複数公費3作成.MRComObject(oSheets, False)
+        帳票サービス提供証明書2複数公費3作成.MRComObject(oBook, False)
+        帳票サービス提供証明書2複数公費3作成.MRComObject(oBooks, False)
 
         ' Quit needs oApp, so it must come before the last call, which receives oApp itself.
         oApp.Quit()
-        MRComObject(oApp, False)
+        帳票サービス提供証明書2複数公費3作成.MRComObject(oApp, False)
 
 
     End Sub

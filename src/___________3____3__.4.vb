@@ -14,11 +14,11 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
         Dim 文字列 As String
 
 
-        ' The object created from this CLSID is used as the Excel application for the whole
+        ' The object created from this ProgId is used as the Excel application for the whole
         ' routine, so every workbook below lives in this hidden instance.
         Dim xlsApobj As Guid = New Guid("00024500-0000-0000-C000-000000000046")
         'COMオブジェクトの作成
-        objXLApp = Activator.CreateInstance(Type.GetTypeFromCLSID(xlsApobj))
+        objXLApp = CreateObject("Excel.Application")
 
         objXLBooks = objXLApp.Workbooks
         Dim w_str文字列() As String = New String(4) {}

@@ -903,16 +903,16 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
         ACApp.DisplayAlerts = True
 
         'オブジェクトを解放する
-        MRComObject(sheet, False)
+        帳票サービス提供証明書4複数公費2作成.MRComObject(sheet, False)
         ' References are released children first, the workbook collection and workbook before the
         ' application, and ACApp only after Quit.
-        MRComObject(shs, False)
-        MRComObject(wb, False)
-        MRComObject(wbs, False)
+        帳票サービス提供証明書4複数公費2作成.MRComObject(shs, False)
+        帳票サービス提供証明書4複数公費2作成.MRComObject(wb, False)
+        帳票サービス提供証明書4複数公費2作成.MRComObject(wbs, False)
 
         'Excelを終了させる
         ACApp.Quit()
-        MRComObject(ACApp, False)
+        帳票サービス提供証明書4複数公費2作成.MRComObject(ACApp, False)
 
     End Sub
 

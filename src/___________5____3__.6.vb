@@ -19,7 +19,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
         Dim xlsPath As String
 
         '   COMオブジェクト生成 
-        ExcelApp = Activator.CreateInstance(Type.GetTypeFromCLSID(Formy))
+        ExcelApp = CreateObject("Excel.Application")
 
         ExcelBooks = ExcelApp.Workbooks
         ' The template must already exist at this path, named from the client name and the month

@@ -47,9 +47,9 @@ Module 帳票サービス提供証明書7複数公費2作成
 
         'エクセルの初期設定
         Dim clsid As New Guid("00024500-0000-0000-C000-000000000046")
-        ' Starts a new, hidden Excel instance through COM from its class ID. The only workbook
+        ' Starts a new, hidden Excel instance through COM from its ProgId. The only workbook
         ' this instance holds is the one opened below, so ActiveWorkbook refers to it when saving.
-        Excel = Activator.CreateInstance(Type.GetTypeFromCLSID(clsid))
+        Excel = CreateObject("Excel.Application")
         wbs = Excel.Workbooks()
 
 

@@ -30,7 +30,7 @@ Partial Module 帳票様式第五の二複数公費3作成
         End If
 
         ' Excelオブジェクトを作成し、ブックを開く
-        エクセルプログラム = Activator.CreateInstance(Type.GetTypeFromCLSID(オブジェクト))
+        エクセルプログラム = CreateObject("Excel.Application")
         WB = エクセルプログラム.Workbooks
         ブック名 = "C:\介護給付費請求業務体験版\居宅サービス介護給付費明細書（様式第五の二複数公費1）.xltx"
 
