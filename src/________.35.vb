@@ -34,7 +34,7 @@ Partial Public Class 生活保護法介護券
         End If
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ToolStripStatusLabel2.Text = System.DateTime.Now.ToLongDateString()
         ToolStripStatusLabel3.Text = System.DateTime.Now.ToLongTimeString()
     End Sub

@@ -8,7 +8,7 @@ Partial Public Class 生活保護法介護券
     ''' new row when its lookup finds none, and otherwise overwrites the existing row with UPDATE
     ''' statements. Both blocks run if both caller forms are visible.
     ''' </summary>
-    Private Sub btn戻る_Click(sender As Object, e As EventArgs)
+    Private Sub btn戻る_Click(sender As Object, e As EventArgs) Handles btn戻る.Click
 
         ' This connection serves only the two existence lookups. Updates open their own connection
         ' inside a Using block further down.
