@@ -1,20 +1,20 @@
 Partial Public Class 特定診療費
     Inherits System.Windows.Forms.Form
 
-    Private Sub cmdNext_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdNext_Click(sender As System.Object, e As System.EventArgs) Handles cmdNext.Click
         ' Goes through the navigator button so moving shares its click handling.
         Me.BindingNavigatorMoveNextItem.PerformClick()
     End Sub
-    Private Sub cmdPrevious_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdPrevious_Click(sender As System.Object, e As System.EventArgs) Handles cmdPrevious.Click
         Me.BindingNavigatorMovePreviousItem.PerformClick()
     End Sub
-    Private Sub 特定診療費BindingNavigatorSaveItem_Click_1(sender As System.Object, e As System.EventArgs) Handles 特定診療費BindingNavigatorSaveItem.Click
+    Private Sub 特定診療費BindingNavigatorSaveItem_Click_1(sender As System.Object, e As System.EventArgs)
         ' Validate first so the focused control's pending value reaches the binding before EndEdit
         ' commits it.
         Me.Validate()
         Me.特定診療費BindingSource.EndEdit()
     End Sub
-    Private Sub cmdヘルプ_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdヘルプ_Click(sender As System.Object, e As System.EventArgs) Handles cmdヘルプ.Click
         Try
             ' Every exception here is reported as a missing help file.
             Call Help.ShowHelp(Me, Me.helpFileName)

@@ -6,7 +6,7 @@ Partial Public Class 特定診療費
     '  機能     　：特定診療費データグリッドのクリックイベント
     '  返り値   　：なし
     ' -------------------------------------------------
-    Private Sub 特定診療費DataGridView_CellClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub 特定診療費DataGridView_CellClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles 特定診療費DataGridView.CellClick
         '回数が0以外を選択してから行選択を指示する（0だと計算してしまうエラーになるため）
         If NumericUpDown1.Value = 0 Then
             MsgBox("0以外の「回数」を選択してください。").ToString()
