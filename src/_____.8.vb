@@ -4,15 +4,14 @@ Partial Public Class 利用者登録
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' The certification start date and the discharge date open the same CalendarDialog, while the
-    ''' admission date uses CalendarDialog1. ShowDialog is modal, so the form waits until the
-    ''' calendar closes.
+    ''' The certification start date, the admission date and the discharge date open the same
+    ''' CalendarDialog. ShowDialog is modal, so the form waits until the calendar closes.
     ''' </summary>
     Private Sub txt認定有効期間開始_Enter(sender As Object, e As System.EventArgs) Handles txt認定有効期間開始.Enter
         CalendarDialog.ShowDialog()
     End Sub
     Private Sub txt入所日_Enter(sender As Object, e As System.EventArgs) Handles txt入所日.Enter
-        CalendarDialog1.ShowDialog()
+        CalendarDialog.ShowDialog()
     End Sub
     Private Sub txt退所日_Enter(sender As Object, e As System.EventArgs) Handles txt退所日.Enter
         CalendarDialog.ShowDialog()
@@ -23,7 +22,7 @@ Partial Public Class 利用者登録
     ''' 第八, 第九, 第十. If 整理番号 is blank, nothing is read or written. Each form is checked on its own,
     ''' so one resident can get an insert in some forms and an update in others.
     ''' </summary>
-    Private Sub txt退所日_Leave(sender As Object, e As System.EventArgs)
+    Private Sub txt退所日_Leave(sender As Object, e As System.EventArgs) Handles txt退所日.Leave
         ' This one connection serves all seven existence checks and is never opened here. Fill
         ' opens a closed connection for the call and closes it again.
         Dim accessConnection1 As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
@@ -52,7 +51,7 @@ Partial Public Class 利用者登録
                         .整理番号 = txt整理番号.Text
                         .退所年月日 = txt退所日.Text
                         Me.介護給付費請求業務_H27FYTrialDataSet.様式第三.Add様式第三Row(様式第三Row1)
-                        提供サービス_実績フォロー.様式第三TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.様式第三)
+                        提供サービス_実績フォロー.様式第三TableAdapter.Update(Me.介護給付費請求業務_H27FYTrialDataSet.様式第三)
                     End With
                 Catch ex As Exception
                     ' A failed insert ends the whole sub. Forms already written keep the new date,
@@ -113,7 +112,7 @@ Partial Public Class 利用者登録
                         .整理番号 = txt整理番号.Text
                         .退所年月日 = txt退所日.Text
                         Me.介護給付費請求業務_H27FYTrialDataSet.様式第四.Add様式第四Row(様式第四Row1)
-                        提供サービス_実績フォロー.様式第四TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.様式第四)
+                        提供サービス_実績フォロー.様式第四TableAdapter.Update(Me.介護給付費請求業務_H27FYTrialDataSet.様式第四)
                     End With
                 Catch ex As Exception
                     MsgBox(ex.Message, , Me.Text)
@@ -159,7 +158,7 @@ Partial Public Class 利用者登録
                         .整理番号 = txt整理番号.Text
                         .退所年月日 = txt退所日.Text
                         Me.介護給付費請求業務_H27FYTrialDataSet.様式第五.Add様式第五Row(様式第五Row1)
-                        提供サービス_実績フォロー.様式第五TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.様式第五)
+                        提供サービス_実績フォロー.様式第五TableAdapter.Update(Me.介護給付費請求業務_H27FYTrialDataSet.様式第五)
                     End With
                 Catch ex As Exception
                     MsgBox(ex.Message, , Me.Text)
@@ -206,7 +205,7 @@ Partial Public Class 利用者登録
                         .整理番号 = txt整理番号.Text
                         .退所年月日 = txt退所日.Text
                         Me.介護給付費請求業務_H27FYTrialDataSet.様式第六.Add様式第六Row(様式第六Row1)
-                        提供サービス_実績フォロー.様式第六TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.様式第六)
+                        提供サービス_実績フォロー.様式第六TableAdapter.Update(Me.介護給付費請求業務_H27FYTrialDataSet.様式第六)
                     End With
                 Catch ex As Exception
                     MsgBox(ex.Message, , Me.Text)
@@ -252,7 +251,7 @@ Partial Public Class 利用者登録
                         .整理番号 = txt整理番号.Text
                         .退所年月日 = txt退所日.Text
                         Me.介護給付費請求業務_H27FYTrialDataSet.様式第八.Add様式第八Row(様式第八Row1)
-                        提供サービス_実績フォロー.様式第八TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.様式第八)
+                        提供サービス_実績フォロー.様式第八TableAdapter.Update(Me.介護給付費請求業務_H27FYTrialDataSet.様式第八)
                     End With
                 Catch ex As Exception
                     MsgBox(ex.Message, , Me.Text)
@@ -297,7 +296,7 @@ Partial Public Class 利用者登録
                         .整理番号 = txt整理番号.Text
                         .退所年月日 = txt退所日.Text
                         Me.介護給付費請求業務_H27FYTrialDataSet.様式第九.Add様式第九Row(様式第九Row1)
-                        提供サービス_実績フォロー.様式第九TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.様式第九)
+                        提供サービス_実績フォロー.様式第九TableAdapter.Update(Me.介護給付費請求業務_H27FYTrialDataSet.様式第九)
                     End With
                 Catch ex As Exception
                     MsgBox(ex.Message, , Me.Text)
@@ -344,7 +343,7 @@ Partial Public Class 利用者登録
                         .整理番号 = txt整理番号.Text
                         .退所年月日 = txt退所日.Text
                         Me.介護給付費請求業務_H27FYTrialDataSet.様式第十.Add様式第十Row(様式第十Row1)
-                        提供サービス_実績フォロー.様式第十TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.様式第十)
+                        提供サービス_実績フォロー.様式第十TableAdapter.Update(Me.介護給付費請求業務_H27FYTrialDataSet.様式第十)
                     End With
                 Catch ex As Exception
                     MsgBox(ex.Message, , Me.Text)

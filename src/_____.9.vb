@@ -6,7 +6,7 @@ Partial Public Class 利用者登録
     ''' order 三, 四, 五, 六, 八, 九, 十. A table with no row for the number gets a new row; a table that
     ''' has one is updated in place.
     ''' </summary>
-    Private Sub txt入所日_Leave(sender As Object, e As EventArgs)
+    Private Sub txt入所日_Leave(sender As Object, e As EventArgs) Handles txt入所日.Leave
 
         Dim Connection As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
 
@@ -35,7 +35,7 @@ Partial Public Class 利用者登録
                     'Add new row to the DataTable
                     Me.介護給付費請求業務_H27FYTrialDataSet.様式第三.Add様式第三Row(NewRow003)
                     'Save the changes
-                    提供サービス_実績フォロー.様式第三TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.様式第三)
+                    提供サービス_実績フォロー.様式第三TableAdapter.Update(Me.介護給付費請求業務_H27FYTrialDataSet.様式第三)
 
                 Catch UpdateException As Exception
                     ' A failed insert stops the whole handler, so the later tables keep their old
@@ -79,7 +79,7 @@ Partial Public Class 利用者登録
                     'Add new row to the DataTable
                     Me.介護給付費請求業務_H27FYTrialDataSet.様式第四.Add様式第四Row(NewRow004)
                     'Save the changes
-                    提供サービス_実績フォロー.様式第四TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.様式第四)
+                    提供サービス_実績フォロー.様式第四TableAdapter.Update(Me.介護給付費請求業務_H27FYTrialDataSet.様式第四)
 
                 Catch UpdateException As Exception
                     MsgBox(UpdateException.Message, , Me.Text)
@@ -116,7 +116,7 @@ Partial Public Class 利用者登録
                     'Add new row to the DataTable
                     Me.介護給付費請求業務_H27FYTrialDataSet.様式第五.Add様式第五Row(NewRow005)
                     'Save the changes
-                    提供サービス_実績フォロー.様式第五TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.様式第五)
+                    提供サービス_実績フォロー.様式第五TableAdapter.Update(Me.介護給付費請求業務_H27FYTrialDataSet.様式第五)
 
                 Catch UpdateException As Exception
                     MsgBox(UpdateException.Message, , Me.Text)
@@ -190,7 +190,7 @@ Partial Public Class 利用者登録
                     'Add new row to the DataTable
                     Me.介護給付費請求業務_H27FYTrialDataSet.様式第八.Add様式第八Row(NewRow008)
                     'Save the changes
-                    提供サービス_実績フォロー.様式第八TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.様式第八)
+                    提供サービス_実績フォロー.様式第八TableAdapter.Update(Me.介護給付費請求業務_H27FYTrialDataSet.様式第八)
 
                 Catch UpdateException As Exception
                     MsgBox(UpdateException.Message, , Me.Text)
@@ -228,7 +228,7 @@ Partial Public Class 利用者登録
                     'Add new row to the DataTable
                     Me.介護給付費請求業務_H27FYTrialDataSet.様式第九.Add様式第九Row(NewRow009)
                     'Save the changes
-                    提供サービス_実績フォロー.様式第九TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.様式第九)
+                    提供サービス_実績フォロー.様式第九TableAdapter.Update(Me.介護給付費請求業務_H27FYTrialDataSet.様式第九)
 
                 Catch UpdateException As Exception
                     MsgBox(UpdateException.Message, , Me.Text)
@@ -265,7 +265,7 @@ Partial Public Class 利用者登録
                     'Add new row to the DataTable
                     Me.介護給付費請求業務_H27FYTrialDataSet.様式第十.Add様式第十Row(NewRow010)
                     'Save the changes
-                    提供サービス_実績フォロー.様式第十TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.様式第十)
+                    提供サービス_実績フォロー.様式第十TableAdapter.Update(Me.介護給付費請求業務_H27FYTrialDataSet.様式第十)
 
                 Catch UpdateException As Exception
                     MsgBox(UpdateException.Message, , Me.Text)
@@ -300,17 +300,17 @@ Partial Public Class 利用者登録
     End Sub
 
     ''' <summary>
-    ''' Uses a second picker instance, CalendarDialog1, so each date field has its own dialog.
+    ''' Opens the same date picker as the other date fields.
     ''' </summary>
     Private Sub txt受給中止日_Enter(sender As Object, e As EventArgs) Handles txt受給中止日.Enter
-        CalendarDialog1.ShowDialog()
+        CalendarDialog.ShowDialog()
     End Sub
 
     ''' <summary>
-    ''' Fills the care-support office fields from the provider list. The match is on the text of
-    ''' 居宅サービス業者番号, not on the combo box selection.
+    ''' Fills the care-support office fields from the provider list, for the provider number picked
+    ''' in the combo box.
     ''' </summary>
-    Private Sub cbo介護支援事業所番号_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cbo介護支援事業所番号_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbo介護支援事業所番号.SelectedIndexChanged
 
         Dim Connection As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         Dim Adapter As New OleDb.OleDbDataAdapter("SELECT * FROM サービス提供事業者", Connection)
@@ -324,7 +324,7 @@ Partial Public Class 利用者登録
             For i = 0 To Table.Rows.Count - 1
 
                 ' The match is an exact string comparison, so leading zeros or spaces must agree.
-                If Table(i)("居宅サービス業者番号").ToString = 居宅サービス業者番号.Text Then
+                If Table(i)("居宅サービス業者番号").ToString = cbo介護支援事業所番号.Text Then
 
                     介護支援事業所.Text = Table(i)("居宅サービス業者事業所名").ToString
                     介護支援事業所郵便番号.Text = Table(i)("郵便番号").ToString

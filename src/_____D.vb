@@ -14,7 +14,7 @@ Partial Public Class 利用者登録
     Friend WithEvents opt居宅介護支援事業所作成 As System.Windows.Forms.RadioButton
 
     '各列の幅
-    Private haba() As SizeF
+    Private haba(6) As SizeF
     Private helpFileName As String
 
     ''' <summary>
@@ -182,10 +182,6 @@ Partial Public Class 利用者登録
 
         保存.保存1()
         確認.確認0()
-        確認.確認1()
-        確認.確認2()
-        確認.確認3()
-        確認.確認4()
 
     End Sub
 
