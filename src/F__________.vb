@@ -137,7 +137,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i1).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i1).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i1).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i1).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i1).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i1).Cells(4).Value = txt算定単位.Text
 
                     ' Set only after both the write and the grid copy succeed. After an exception
@@ -154,7 +154,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i2).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i2).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i2).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i2).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i2).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i2).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -169,7 +169,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i3).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i3).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i3).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i3).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i3).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i3).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -184,7 +184,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i4).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i4).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i4).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i4).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i4).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i4).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -204,8 +204,8 @@ Partial Public Class 介護報酬単価の保守
                     ' neither, so nothing is written, the grid is untouched and no message is
                     ' shown. These strings must match the combo items exactly, including the
                     ' full-width "～" and the spaces.
-                    If cbo適用時期.Text = "H27.04 ～ H27.04" Then
-                        ' "H27.04 ～ H27.04" selects the (1) table.
+                    If cbo適用時期.Text = "H27.04 ～ H27.07" Then
+                        ' "H27.04 ～ H27.07" selects the (1) table.
                         ttlcmd.CommandText = "UPDATE 通所介護(1)" & " SET サービスコード =?, サービス内容略称=?, 算定項目=?, 合成単位数=?, 算定単位=?, 介護の種類=? WHERE サービスコード =?"
 
                         ttlcmd.ExecuteNonQuery()
@@ -214,7 +214,7 @@ Partial Public Class 介護報酬単価の保守
                         介護給付費単位数サービスコードDataGridView.Rows(i5).Cells(0).Value = txtサービスコード.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i5).Cells(1).Value = txサービス内容.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i5).Cells(2).Value = txt算定項目.Text
-                        介護給付費単位数サービスコードDataGridView.Rows(i5).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                        介護給付費単位数サービスコードDataGridView.Rows(i5).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                         介護給付費単位数サービスコードDataGridView.Rows(i5).Cells(4).Value = txt算定単位.Text
 
                         cmd更新追加.Visible = True
@@ -230,7 +230,7 @@ Partial Public Class 介護報酬単価の保守
                         介護給付費単位数サービスコードDataGridView.Rows(i6).Cells(0).Value = txtサービスコード.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i6).Cells(1).Value = txサービス内容.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i6).Cells(2).Value = txt算定項目.Text
-                        介護給付費単位数サービスコードDataGridView.Rows(i6).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                        介護給付費単位数サービスコードDataGridView.Rows(i6).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                         介護給付費単位数サービスコードDataGridView.Rows(i6).Cells(4).Value = txt算定単位.Text
 
                         cmd更新追加.Visible = True
@@ -246,7 +246,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i7).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i7).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i7).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i7).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i7).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i7).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -261,7 +261,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i8).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i8).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i8).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i8).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i8).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i8).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -275,7 +275,7 @@ Partial Public Class 介護報酬単価の保守
                         Exit Sub
                     End If
 
-                    If cbo適用時期.Text = "H27.04 ～ H27.04" Then
+                    If cbo適用時期.Text = "H27.04 ～ H27.07" Then
                         ttlcmd.CommandText = "UPDATE 短期入所生活介護(1)" & " SET サービスコード =?, サービス内容略称=?, 算定項目=?, 合成単位数=?, 算定単位=?, 介護の種類=? WHERE サービスコード =?"
 
                         ttlcmd.ExecuteNonQuery()
@@ -284,7 +284,7 @@ Partial Public Class 介護報酬単価の保守
                         介護給付費単位数サービスコードDataGridView.Rows(i9).Cells(0).Value = txtサービスコード.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i9).Cells(1).Value = txサービス内容.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i9).Cells(2).Value = txt算定項目.Text
-                        介護給付費単位数サービスコードDataGridView.Rows(i9).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                        介護給付費単位数サービスコードDataGridView.Rows(i9).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                         介護給付費単位数サービスコードDataGridView.Rows(i9).Cells(4).Value = txt算定単位.Text
 
                         cmd更新追加.Visible = True
@@ -300,7 +300,7 @@ Partial Public Class 介護報酬単価の保守
                         介護給付費単位数サービスコードDataGridView.Rows(i10).Cells(0).Value = txtサービスコード.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i10).Cells(1).Value = txサービス内容.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i10).Cells(2).Value = txt算定項目.Text
-                        介護給付費単位数サービスコードDataGridView.Rows(i10).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                        介護給付費単位数サービスコードDataGridView.Rows(i10).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                         介護給付費単位数サービスコードDataGridView.Rows(i10).Cells(4).Value = txt算定単位.Text
 
                         cmd更新追加.Visible = True
@@ -318,7 +318,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i11).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i11).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i11).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i11).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i11).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i11).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -333,7 +333,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i12).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i12).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i12).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i12).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i12).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i12).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -350,7 +350,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i13).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i13).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i13).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i13).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i13).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i13).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -364,7 +364,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i14).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i14).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i14).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i14).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i14).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i14).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -378,7 +378,7 @@ Partial Public Class 介護報酬単価の保守
                         Exit Sub
                     End If
 
-                    If cbo適用時期.Text = "H27.04 ～ H27.04" Then
+                    If cbo適用時期.Text = "H27.04 ～ H27.07" Then
                         ttlcmd.CommandText = "UPDATE 特定施設入居者生活介護(短期利用以外)(1)" & " SET サービスコード =?, サービス内容略称=?, 算定項目=?, 合成単位数=?, 算定単位=?, 介護の種類=? WHERE サービスコード =?"
 
                         ttlcmd.ExecuteNonQuery()
@@ -387,7 +387,7 @@ Partial Public Class 介護報酬単価の保守
                         介護給付費単位数サービスコードDataGridView.Rows(i15).Cells(0).Value = txtサービスコード.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i15).Cells(1).Value = txサービス内容.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i15).Cells(2).Value = txt算定項目.Text
-                        介護給付費単位数サービスコードDataGridView.Rows(i15).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                        介護給付費単位数サービスコードDataGridView.Rows(i15).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                         介護給付費単位数サービスコードDataGridView.Rows(i15).Cells(4).Value = txt算定単位.Text
 
                         cmd更新追加.Visible = True
@@ -403,7 +403,7 @@ Partial Public Class 介護報酬単価の保守
                         介護給付費単位数サービスコードDataGridView.Rows(i16).Cells(0).Value = txtサービスコード.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i16).Cells(1).Value = txサービス内容.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i16).Cells(2).Value = txt算定項目.Text
-                        介護給付費単位数サービスコードDataGridView.Rows(i16).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                        介護給付費単位数サービスコードDataGridView.Rows(i16).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                         介護給付費単位数サービスコードDataGridView.Rows(i16).Cells(4).Value = txt算定単位.Text
 
                         cmd更新追加.Visible = True
@@ -420,7 +420,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i17).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i17).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i17).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i17).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i17).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i17).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -434,7 +434,7 @@ Partial Public Class 介護報酬単価の保守
                         Exit Sub
                     End If
 
-                    If cbo適用時期.Text = "H27.04 ～ H27.04" Then
+                    If cbo適用時期.Text = "H27.04 ～ H27.07" Then
                         ttlcmd.CommandText = "UPDATE 介護老人福祉施設(1)" & " SET サービスコード =?, サービス内容略称=?, 算定項目=?, 合成単位数=?, 算定単位=?, 介護の種類=? WHERE サービスコード =?"
 
                         ttlcmd.ExecuteNonQuery()
@@ -443,7 +443,7 @@ Partial Public Class 介護報酬単価の保守
                         介護給付費単位数サービスコードDataGridView.Rows(i18).Cells(0).Value = txtサービスコード.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i18).Cells(1).Value = txサービス内容.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i18).Cells(2).Value = txt算定項目.Text
-                        介護給付費単位数サービスコードDataGridView.Rows(i18).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                        介護給付費単位数サービスコードDataGridView.Rows(i18).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                         介護給付費単位数サービスコードDataGridView.Rows(i18).Cells(4).Value = txt算定単位.Text
 
                         cmd更新追加.Visible = True
@@ -459,7 +459,7 @@ Partial Public Class 介護報酬単価の保守
                         介護給付費単位数サービスコードDataGridView.Rows(i19).Cells(0).Value = txtサービスコード.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i19).Cells(1).Value = txサービス内容.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i19).Cells(2).Value = txt算定項目.Text
-                        介護給付費単位数サービスコードDataGridView.Rows(i19).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                        介護給付費単位数サービスコードDataGridView.Rows(i19).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                         介護給付費単位数サービスコードDataGridView.Rows(i19).Cells(4).Value = txt算定単位.Text
 
                         cmd更新追加.Visible = True
@@ -476,7 +476,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i20).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i20).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i20).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i20).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i20).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i20).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -491,7 +491,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i21).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i21).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i21).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i21).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i21).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i21).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -507,7 +507,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i22).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i22).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i22).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i22).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i22).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i22).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -522,7 +522,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i23).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i23).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i23).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i23).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i23).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i23).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -537,7 +537,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i24).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i24).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i24).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i24).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i24).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i24).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -552,7 +552,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i25).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i25).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i25).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i25).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i25).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i25).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -567,7 +567,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i26).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i26).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i26).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i26).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i26).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i26).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -582,7 +582,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i27).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i27).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i27).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i27).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i27).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i27).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -597,7 +597,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i28).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i28).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i28).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i28).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i28).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i28).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -612,7 +612,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i29).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i29).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i29).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i29).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i29).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i29).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -625,7 +625,7 @@ Partial Public Class 介護報酬単価の保守
                         Exit Sub
                     End If
 
-                    If cbo適用時期.Text = "H27.04 ～ H27.04" Then
+                    If cbo適用時期.Text = "H27.04 ～ H27.07" Then
                         ttlcmd.CommandText = "UPDATE 介護予防短期入所生活介護(1)" & " SET サービスコード =?, サービス内容略称=?, 算定項目=?, 合成単位数=?, 算定単位=?, 介護の種類=? WHERE サービスコード =?"
 
                         ttlcmd.ExecuteNonQuery()
@@ -634,7 +634,7 @@ Partial Public Class 介護報酬単価の保守
                         介護給付費単位数サービスコードDataGridView.Rows(i30).Cells(0).Value = txtサービスコード.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i30).Cells(1).Value = txサービス内容.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i30).Cells(2).Value = txt算定項目.Text
-                        介護給付費単位数サービスコードDataGridView.Rows(i30).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                        介護給付費単位数サービスコードDataGridView.Rows(i30).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                         介護給付費単位数サービスコードDataGridView.Rows(i30).Cells(4).Value = txt算定単位.Text
 
                         cmd更新追加.Visible = True
@@ -650,7 +650,7 @@ Partial Public Class 介護報酬単価の保守
                         介護給付費単位数サービスコードDataGridView.Rows(i31).Cells(0).Value = txtサービスコード.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i31).Cells(1).Value = txサービス内容.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i31).Cells(2).Value = txt算定項目.Text
-                        介護給付費単位数サービスコードDataGridView.Rows(i31).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                        介護給付費単位数サービスコードDataGridView.Rows(i31).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                         介護給付費単位数サービスコードDataGridView.Rows(i31).Cells(4).Value = txt算定単位.Text
 
                         cmd更新追加.Visible = True
@@ -668,7 +668,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i32).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i32).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i32).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i32).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i32).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i32).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -683,7 +683,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i33).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i33).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i33).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i33).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i33).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i33).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -697,7 +697,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i34).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i34).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i34).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i34).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i34).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i34).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -711,7 +711,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i35).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i35).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i35).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i35).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i35).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i35).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -726,7 +726,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i36).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i36).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i36).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i36).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i36).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i36).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -741,7 +741,7 @@ Partial Public Class 介護報酬単価の保守
                         Exit Sub
                     End If
 
-                    If cbo適用時期.Text = "H27.04 ～ H27.04" Then
+                    If cbo適用時期.Text = "H27.04 ～ H27.07" Then
                         ttlcmd.CommandText = "UPDATE 特定入所者介護予防サービス(1)" & " SET サービスコード =?, サービス内容略称=?, 算定項目=?, 合成単位数=?, 算定単位=?, 介護の種類=? WHERE サービスコード =?"
 
                         ttlcmd.ExecuteNonQuery()
@@ -750,7 +750,7 @@ Partial Public Class 介護報酬単価の保守
                         介護給付費単位数サービスコードDataGridView.Rows(i37).Cells(0).Value = txtサービスコード.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i37).Cells(1).Value = txサービス内容.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i37).Cells(2).Value = txt算定項目.Text
-                        介護給付費単位数サービスコードDataGridView.Rows(i37).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                        介護給付費単位数サービスコードDataGridView.Rows(i37).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                         介護給付費単位数サービスコードDataGridView.Rows(i37).Cells(4).Value = txt算定単位.Text
 
                         cmd更新追加.Visible = True
@@ -766,7 +766,7 @@ Partial Public Class 介護報酬単価の保守
                         介護給付費単位数サービスコードDataGridView.Rows(i38).Cells(0).Value = txtサービスコード.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i38).Cells(1).Value = txサービス内容.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i38).Cells(2).Value = txt算定項目.Text
-                        介護給付費単位数サービスコードDataGridView.Rows(i38).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                        介護給付費単位数サービスコードDataGridView.Rows(i38).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                         介護給付費単位数サービスコードDataGridView.Rows(i38).Cells(4).Value = txt算定単位.Text
 
                         cmd更新追加.Visible = True
@@ -785,7 +785,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i39).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i39).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i39).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i39).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i39).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i39).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -800,7 +800,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i40).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i40).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i40).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i40).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i40).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i40).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -815,7 +815,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i41).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i41).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i41).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i41).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i41).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i41).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -830,7 +830,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i42).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i42).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i42).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i42).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i42).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i42).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -845,7 +845,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i43).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i43).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i43).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i43).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i43).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i43).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -860,7 +860,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i44).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i44).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i44).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i44).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i44).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i44).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -875,7 +875,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i45).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i45).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i45).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i45).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i45).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i45).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -890,7 +890,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i46).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i46).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i46).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i46).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i46).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i46).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -905,7 +905,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i47).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i47).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i47).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i47).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i47).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i47).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -920,7 +920,7 @@ Partial Public Class 介護報酬単価の保守
                         Exit Sub
                     End If
 
-                    If cbo適用時期.Text = "H27.04 ～ H27.04" Then
+                    If cbo適用時期.Text = "H27.04 ～ H27.07" Then
                         ttlcmd.CommandText = "UPDATE 地域密着型介護老人福祉施設(1)" & " SET サービスコード =?, サービス内容略称=?, 算定項目=?, 合成単位数=?, 算定単位=?, 介護の種類=? WHERE サービスコード =?"
 
                         ttlcmd.ExecuteNonQuery()
@@ -929,7 +929,7 @@ Partial Public Class 介護報酬単価の保守
                         介護給付費単位数サービスコードDataGridView.Rows(i48).Cells(0).Value = txtサービスコード.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i48).Cells(1).Value = txサービス内容.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i48).Cells(2).Value = txt算定項目.Text
-                        介護給付費単位数サービスコードDataGridView.Rows(i48).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                        介護給付費単位数サービスコードDataGridView.Rows(i48).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                         介護給付費単位数サービスコードDataGridView.Rows(i48).Cells(4).Value = txt算定単位.Text
 
                         cmd更新追加.Visible = True
@@ -943,7 +943,7 @@ Partial Public Class 介護報酬単価の保守
                         介護給付費単位数サービスコードDataGridView.Rows(i49).Cells(0).Value = txtサービスコード.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i49).Cells(1).Value = txサービス内容.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i49).Cells(2).Value = txt算定項目.Text
-                        介護給付費単位数サービスコードDataGridView.Rows(i49).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                        介護給付費単位数サービスコードDataGridView.Rows(i49).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                         介護給付費単位数サービスコードDataGridView.Rows(i49).Cells(4).Value = txt算定単位.Text
 
                         cmd更新追加.Visible = True
@@ -959,7 +959,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i50).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i50).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i50).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i50).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i50).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i50).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -974,7 +974,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i51).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i51).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i51).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i51).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i51).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i51).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -989,7 +989,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i52).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i52).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i52).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i52).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i52).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i52).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -1004,7 +1004,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i53).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i53).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i53).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i53).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i53).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i53).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -1019,7 +1019,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i54).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i54).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i54).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i54).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i54).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i54).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -1034,7 +1034,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i55).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i55).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i55).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i55).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i55).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i55).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -1049,7 +1049,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i56).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i56).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i56).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i56).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i56).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i56).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -1064,7 +1064,7 @@ Partial Public Class 介護報酬単価の保守
                     介護給付費単位数サービスコードDataGridView.Rows(i57).Cells(0).Value = txtサービスコード.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i57).Cells(1).Value = txサービス内容.Text
                     介護給付費単位数サービスコードDataGridView.Rows(i57).Cells(2).Value = txt算定項目.Text
-                    介護給付費単位数サービスコードDataGridView.Rows(i57).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                    介護給付費単位数サービスコードDataGridView.Rows(i57).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                     介護給付費単位数サービスコードDataGridView.Rows(i57).Cells(4).Value = txt算定単位.Text
 
                     cmd更新追加.Visible = True
@@ -1078,7 +1078,7 @@ Partial Public Class 介護報酬単価の保守
                     End If
 
                     ' The (1)/(2) suffix comes after the existing (地域密着型) in the table name.
-                    If cbo適用時期.Text = "H27.04 ～ H27.04" Then
+                    If cbo適用時期.Text = "H27.04 ～ H27.07" Then
                         ttlcmd.CommandText = "UPDATE 特定入所者介護(地域密着型)(1)" & " SET サービスコード =?, サービス内容略称=?, 算定項目=?, 合成単位数=?, 算定単位=?, 介護の種類=? WHERE サービスコード =?"
 
                         ttlcmd.ExecuteNonQuery()
@@ -1087,7 +1087,7 @@ Partial Public Class 介護報酬単価の保守
                         介護給付費単位数サービスコードDataGridView.Rows(i58).Cells(0).Value = txtサービスコード.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i58).Cells(1).Value = txサービス内容.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i58).Cells(2).Value = txt算定項目.Text
-                        介護給付費単位数サービスコードDataGridView.Rows(i58).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                        介護給付費単位数サービスコードDataGridView.Rows(i58).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                         介護給付費単位数サービスコードDataGridView.Rows(i58).Cells(4).Value = txt算定単位.Text
 
                         cmd更新追加.Visible = True
@@ -1103,7 +1103,7 @@ Partial Public Class 介護報酬単価の保守
                         介護給付費単位数サービスコードDataGridView.Rows(i59).Cells(0).Value = txtサービスコード.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i59).Cells(1).Value = txサービス内容.Text
                         介護給付費単位数サービスコードDataGridView.Rows(i59).Cells(2).Value = txt算定項目.Text
-                        介護給付費単位数サービスコードDataGridView.Rows(i59).Cells(3).Value = IIf(Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
+                        介護給付費単位数サービスコードDataGridView.Rows(i59).Cells(3).Value = IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text)
                         介護給付費単位数サービスコードDataGridView.Rows(i59).Cells(4).Value = txt算定単位.Text
 
                         cmd更新追加.Visible = True

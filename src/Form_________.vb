@@ -3,12 +3,12 @@ Imports System.Data.OleDb
 Partial Public Class 介護報酬単価の保守
     Inherits System.Windows.Forms.Form
 
-    Private Sub rdo介護給付_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rdo介護給付_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdb介護給付.CheckedChanged
         ' Opens the list so a service type can be chosen right away.
         cboサービス種類.DroppedDown = True
     End Sub
 
-    Private Sub rdo予防給付_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rdo予防給付_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdb予防給付.CheckedChanged
         cboサービス種類.DroppedDown = True
     End Sub
 

@@ -73,7 +73,7 @@ Partial Public Class 介護報酬単価の保守
         End If
     End Sub
 
-    Private Sub cboサービス種類_Click(sender As Object, e As EventArgs)
+    Private Sub cboサービス種類_Click(sender As Object, e As EventArgs) Handles cboサービス種類.Click
         ' A service type may be picked only after one of the four benefit categories is selected.
         If rdb介護給付.Checked = False And rdb予防給付.Checked = False And rdb地域密着型.Checked = False And rdb日常生活支援総合事業.Checked = False Then
             MsgBox("「予防給付」、「介護給付」、「地域密着型」又は「介護予防・日常生活支援総合事業」の何れかを選んでください。")

@@ -1,7 +1,7 @@
 Partial Public Class 介護報酬単価の保守
     Inherits System.Windows.Forms.Form
 
-    Private Sub 介護給付費単位数サービスコードDataGridView_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub 介護給付費単位数サービスコードDataGridView_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles 介護給付費単位数サービスコードDataGridView.CellContentClick
         ' Cells are read by position, so the grid columns must stay in the order code,
         ' description, calculation item, unit price, calculation unit.
         Dim i As Integer = 介護給付費単位数サービスコードDataGridView.CurrentRow.Index

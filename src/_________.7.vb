@@ -6,7 +6,7 @@ Partial Public Class 種類支給限度基準額
     ''' the first row into the limit field for that row's service type, checks the care-benefit
     ''' option and turns on help for the form.
     ''' </summary>
-    Private Sub 種類支給限度基準額_Load(sender As Object, e As EventArgs)
+    Private Sub 種類支給限度基準額_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' This fills the typed dataset. The limit fields below are filled from a second, separate
         ' read of the same table into dt, not from this dataset.
         Me.種類支給限度基準額TableAdapter.Fill(Me.介護給付費請求業務_H27FYTrialDataSet.種類支給限度基準額)

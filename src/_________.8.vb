@@ -25,7 +25,7 @@ Partial Public Class 種類支給限度基準額
     Friend WithEvents 種類支給限度額9 As System.Windows.Forms.TextBox
     Friend WithEvents lbl種類支給1 As System.Windows.Forms.Label
 
-    Private Sub cmd戻る_Click(sender As Object, e As EventArgs)
+    Private Sub cmd戻る_Click(sender As Object, e As EventArgs) Handles cmd戻る.Click
         Me.Close()
     End Sub
 
@@ -34,7 +34,7 @@ Partial Public Class 種類支給限度基準額
     ''' option is chosen changes nothing. The other handler must restore every text, visibility and
     ''' location set here.
     ''' </summary>
-    Private Sub opt予防給付_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub opt予防給付_CheckedChanged(sender As Object, e As EventArgs) Handles opt予防給付.CheckedChanged
         If opt予防給付.Checked = True Then
             Me.lbl種類支給1.Text = "介護予防訪問入浴介護:"
             Me.lbl種類支給2.Text = "介護予防訪問看護:"
@@ -75,7 +75,7 @@ Partial Public Class 種類支給限度基準額
         End If
     End Sub
 
-    Private Sub opt介護予防_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub opt介護予防_CheckedChanged(sender As Object, e As EventArgs) Handles opt介護給付.CheckedChanged
         ' Checks opt介護給付 despite this handler's name, and does nothing unless it is checked.
         If Me.opt介護給付.Checked = True Then
             Me.lbl種類支給1.Text = "訪問介護:"
@@ -121,7 +121,7 @@ Partial Public Class 種類支給限度基準額
 
     End Sub
 
-    Private Sub cmdヘルプ_Click(sender As Object, e As EventArgs)
+    Private Sub cmdヘルプ_Click(sender As Object, e As EventArgs) Handles cmdヘルプ.Click
         Try
             Call Help.ShowHelp(Me, Me.helpFileName)
         Catch ex As Exception

@@ -9,7 +9,7 @@ Partial Public Class 種類支給限度基準額
     '----------------------------------------------
     '更新ボタンを押した時の処理
     '----------------------------------------------
-    Private Sub cmd入力更新_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmd入力更新_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd入力更新.Click
         ' Runs when the update button is clicked. Only the column named by ComboBox1's text is
         ' written, and a blank box leaves its service alone. The path chooses itself by whether
         ' the table holds any row at all. An empty table gets the typed dataset row below. A
