@@ -153,7 +153,7 @@ Partial Public Class F_事業者登録
 
     End Sub
 
-    Private Sub cmdAddNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdAddNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddNew.Click
 
         Dim dbcon As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         Dim Adapter1 As New OleDb.OleDbDataAdapter("SELECT * FROM 介護支援事業者", dbcon)
@@ -174,7 +174,7 @@ Partial Public Class F_事業者登録
 
     End Sub
 
-    Private Sub cmdNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNext.Click
 
         Dim dbcon As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         Dim Adapter1 As New OleDb.OleDbDataAdapter("SELECT * FROM 介護支援事業者 ORDER BY 整理番号", dbcon)
@@ -208,7 +208,7 @@ Partial Public Class F_事業者登録
 
     End Sub
 
-    Private Sub cmdLast_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdLast_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLast.Click
 
         Dim dbcon As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         Dim Adapter1 As New OleDb.OleDbDataAdapter("SELECT * FROM 介護支援事業者 ORDER BY 整理番号", dbcon)
@@ -224,7 +224,7 @@ Partial Public Class F_事業者登録
 
     End Sub
 
-    Private Sub cmdPrevious_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdPrevious_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrevious.Click
 
         Dim dbcon As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         Dim Adapter1 As New OleDb.OleDbDataAdapter("SELECT * FROM 介護支援事業者 ORDER BY 整理番号", dbcon)
@@ -254,7 +254,7 @@ Partial Public Class F_事業者登録
         End If
 
     End Sub
-    Private Sub cmdFirst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdFirst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFirst.Click
 
         Dim dbcon As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         Dim Adapter1 As New OleDb.OleDbDataAdapter("SELECT * FROM 介護支援事業者 ORDER BY 整理番号", dbcon)
@@ -275,7 +275,7 @@ Partial Public Class F_事業者登録
 
     End Sub
 
-    Private Sub btn登録抹消_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn登録抹消_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn登録抹消.Click
         Dim dbcon As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         Dim danger As Integer
         danger = MsgBox("現在表示中の「" & txt介護支援事業所名.Text & "」のレコードを削除しますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "レコードの削除")

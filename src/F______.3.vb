@@ -9,7 +9,7 @@ Partial Public Class F_事業者登録
     ''' buttons and panel Enabled flags are never cleared here. A control set earlier in the session
     ''' stays set, even when the stored value is now empty or different.
     ''' </summary>
-    Private Sub TabControl1_SelectedIndexChanged1(sender As System.Object, e As System.EventArgs)
+    Private Sub TabControl1_SelectedIndexChanged1(sender As System.Object, e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
 
         'DBへ接続
         Dim DBConnection As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;" &
@@ -728,8 +728,8 @@ Partial Public Class F_事業者登録
                 If Val(jigyosyaDT(0)("介護老人福祉施設精神科医師定期的療養指導").ToString) = "1" Then
                     opt介護老人福祉精神科医師定期的療養指導1.Checked = True
                 End If
-                If Val(jigyosyaDT(0)("介護老人福祉施設精神科医師定期的療養指導").ToString) = "1" Then
-                    opt介護老人福祉精神科医師定期的療養指導1.Checked = True
+                If Val(jigyosyaDT(0)("介護老人福祉施設精神科医師定期的療養指導").ToString) = "2" Then
+                    opt介護老人福祉精神科医師定期的療養指導2.Checked = True
                 End If
                 If Val(jigyosyaDT(0)("介護老人福祉施設夜間勤務条件基準").ToString) = "1" Then
                     opt介護老人福祉夜間勤務条件基準1.Checked = True

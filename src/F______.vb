@@ -20,7 +20,7 @@ Partial Public Class F_事業者登録
     Friend WithEvents 介護支援事業者DataGridView As System.Windows.Forms.DataGridView
 
     '====郵便番号変換1================================================
-    Private Sub btn事業所住所変換_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn事業所住所変換_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn事業所住所変換.Click
 
         Dim lang As Integer = 0
         Dim a() As Char
@@ -168,7 +168,7 @@ Partial Public Class F_事業者登録
 
     End Sub
 
-    Private Sub txt事業所番号_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txt事業所番号_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt事業所番号.TextChanged
 
         ' This only warns and keeps the text. It fires on every change while the length stays
         ' above 10.
@@ -185,7 +185,7 @@ Partial Public Class F_事業者登録
         ToolStripStatusLabel3.Text = System.DateTime.Now.ToLongTimeString()
     End Sub
 
-    Private Sub cmdHelp_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmdHelp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdHelp.Click
         Try
             Help.ShowHelp(Me, Me.helpFileName)
         Catch ex As Exception
@@ -315,7 +315,7 @@ Partial Public Class F_事業者登録
 
     End Sub
 
-    Private Sub 介護支援事業者DataGridView_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub 介護支援事業者DataGridView_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles 介護支援事業者DataGridView.CellContentClick
 
         ' The row comes from CurrentCell, not from the event arguments. Grid columns 0 to 7 map in
         ' order to the eight fields below.
