@@ -85,6 +85,20 @@ Namespace Microsoft.Office.Interop.Excel
             _name = IO.Path.GetFileName(path.Replace("\", "/"))
         End Sub
 
+        ''' <summary>
+        ''' Prints nothing: appends a line (workbook name, TAB, copies) to PrintOut.log in the
+        ''' workbook's folder (Documents for a workbook never saved), so a run can be checked.
+        ''' </summary>
+        Public Sub PrintOut(Optional From As Object = Nothing, Optional [To] As Object = Nothing, Optional Copies As Object = Nothing,
+                            Optional Preview As Object = Nothing, Optional ActivePrinter As Object = Nothing,
+                            Optional PrintToFile As Object = Nothing, Optional Collate As Object = Nothing,
+                            Optional PrToFileName As Object = Nothing, Optional IgnorePrintAreas As Object = Nothing)
+            Dim folder As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+            If _fullName IsNot Nothing Then folder = IO.Path.GetDirectoryName(MapPath(_fullName))
+            Dim count As Integer = If(IsNumeric(Copies), CInt(Copies), 1)
+            IO.File.AppendAllText(IO.Path.Combine(folder, "PrintOut.log"), _name & vbTab & count & vbLf, New UTF8Encoding(False))
+        End Sub
+
         ''' <summary>Closes the workbook, saving it first when SaveChanges is True.</summary>
         Public Sub Close(Optional SaveChanges As Object = Nothing, Optional Filename As Object = Nothing,
                          Optional RouteWorkbook As Object = Nothing)
