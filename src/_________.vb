@@ -441,9 +441,10 @@ Partial Module サービス提供票保存
                     cn2.Open()
                     cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
 
-                    ' Dt0 was filled before any UPDATE in this method ran. Every value read from
-                    ' it below is the one stored before this run, so totals written by the 給付 = 2
-                    ' block above are not seen here until the next call.
+                    ' Dt0 is read again here and after each group of UPDATEs below, so every step
+                    ' uses what the step before it wrote, starting with the 給付 = 2 totals above.
+                    Dt0.Clear()
+                    da0.Fill(Dt0)
                     If Dt0.Rows.Count > 0 Then
                         ' A limit of 0 is treated as no per-type limit, so the overage is 0.
                         ' Otherwise the result is total minus limit and is not clamped. A total of
@@ -584,8 +585,9 @@ Partial Module サービス提供票保存
                         cmd.ExecuteNonQuery()
 
 
-                        ' wk1 to wk13 hold the thirteen per-type overages as stored before this
-                        ' run. Negative overages are summed as well, so 300 and -200 give a
+                        Dt0.Clear()
+                        da0.Fill(Dt0)
+                        ' wk1 to wk13 hold the thirteen per-type overages just written. Negative overages are summed as well, so 300 and -200 give a
                         ' 種類支給限度基準超過合計 of 100.
                         If IsDBNull(Dt0(0)("訪問介護限度超過").ToString) Then
                             wk1 = 0
@@ -786,17 +788,21 @@ Partial Module サービス提供票保存
                         cmd.CommandText = "UPDATE サービス提供票 SET サービス単位合計  ='" & wkKei & "' WHERE 実施年月=? AND 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cmd.ExecuteNonQuery()
 
+                        Dt0.Clear()
+                        da0.Fill(Dt0)
                         '種類支給限度基準以内の場合はゼロ  2015.09.01
                         cmd.CommandText = "UPDATE サービス提供票 SET 種類限度超過合計  ='" & IIf(IsDBNull(Dt0(0)("種類支給限度基準超過合計").ToString), 0, Val(Dt0(0)("種類支給限度基準超過合計").ToString)) & "' WHERE 実施年月=? AND 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                        ' 種類限度超過合計 is copied from 種類支給限度基準超過合計 as stored before this run, with
-                        ' null reading as 0.
+                        ' 種類限度超過合計 is copied from the 種類支給限度基準超過合計 just written, with null
+                        ' reading as 0.
                         cmd.ExecuteNonQuery()
 
+                        Dt0.Clear()
+                        da0.Fill(Dt0)
                         '種類支給限度基準以内合計  2015.08.20
                         cmd.CommandText = "UPDATE サービス提供票 SET 種類限度内合計 ='" & IIf(IsDBNull(Dt0(0)("種類支給限度基準超過合計").ToString), 0, Val(Dt0(0)("サービス単位合計").ToString)) - _
                                                                                                 IIf(IsDBNull(Dt0(0)("種類限度超過合計").ToString), 0, Val(Dt0(0)("種類限度超過合計").ToString)) & "' WHERE 実施年月=? AND 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                        ' The in-limit total is サービス単位合計 minus 種類限度超過合計, both as stored before
-                        ' this run, so 5000 - 300 = 4700. The subtraction binds tighter than &, so
+                        ' The in-limit total is サービス単位合計 minus 種類限度超過合計, both as just written,
+                        ' so 5000 - 300 = 4700. The subtraction binds tighter than &, so
                         ' the number is computed before it is quoted.
                         cmd.ExecuteNonQuery()
 
@@ -821,8 +827,9 @@ Partial Module サービス提供票保存
                             cmd.ExecuteNonQuery()
                         End If
 
-                        ' 区分超過合計 and 種類限度内合計 are read from Dt0, so they are the stored values from
-                        ' before the UPDATEs just above, not the ones written a moment ago.
+                        Dt0.Clear()
+                        da0.Fill(Dt0)
+                        ' 区分超過合計 and 種類限度内合計 are the values the UPDATEs just above wrote.
                         cmd.CommandText = "UPDATE サービス提供票 SET 区分限度内合計  ='" & _
                                             IIf(IsDBNull(Dt0(0)("種類支給限度基準超過合計").ToString), 0, Val(Dt0(0)("サービス単位合計").ToString)) - _
                                                 IIf(IsDBNull(Dt0(0)("区分超過合計").ToString), Val(Dt0(0)("区分超過合計").ToString), Val(Dt0(0)("種類限度内合計").ToString)) - _
