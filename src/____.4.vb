@@ -36,7 +36,7 @@ Partial Module 帳票作成
                 Case "認知症対応型共同生活介護(短期利用以外)"
                     MsgBox("サービス提供票適用外のため、作成されません。", , "帳票作成外")
                     Exit Sub
-                Case "認知症対応型共同で威喝介護(短期利用)"
+                Case "認知症対応型共同生活介護(短期利用)"
                     MsgBox("サービス提供票適用外のため、作成されません。", , "帳票作成外")
                     Exit Sub
                 Case "地域密着型特定施設入居者生活介護"
@@ -145,6 +145,8 @@ END1:
             Select Case ターゲット
 
                 Case 6
+                    プリント枚数1.印刷ファイル = {System.Environment.GetFolderPath(System.Environment.SpecialFolder.Personal) & "\サービス提供票(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx",
+                                          System.Environment.GetFolderPath(System.Environment.SpecialFolder.Personal) & "\サービス提供票別表(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"}
                     プリント枚数1.ShowDialog()
                 Case 7
                     Exit Sub

@@ -34,15 +34,16 @@ Partial Module 帳票作成
         Dim rc As String
 
         msg = 提供サービス_実績フォロー.氏名.Text & "さんの「介護給付費請求書」を作成しました。" & vbCrLf & vbCrLf
-        ' The path is composed here only for display, from the documents folder, the name and the
-        ' month fields; nothing here checks that the file exists.
-        rc = MsgBox(msg & CreateObject("WScript.Shell").SpecialFolders("MyDocuments") & "\介護給付費請求書（様式第一）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx" & vbCrLf & "に保存してあります。" & vbCrLf & "引き続き印刷しますか？", vbQuestion + vbYesNo, "確認")
+        ' The path is composed here only for display, from the documents folder and the name, as
+        ' 介護給付費請求書作成 saves it; nothing here checks that the file exists.
+        rc = MsgBox(msg & CreateObject("WScript.Shell").SpecialFolders("MyDocuments") & "\介護給付費請求書(様式第一）(" & 提供サービス_実績フォロー.氏名.Text & ").xlsx" & vbCrLf & "に保存してあります。" & vbCrLf & "引き続き印刷しますか？", vbQuestion + vbYesNo, "確認")
 
         ' Yesがクリックされたとき
         Select Case rc
             ' Printing is offered only after every sheet has been built, and the count dialog is
             ' modal.
             Case vbYes
+                プリント枚数1.印刷ファイル = {Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\介護給付費請求書(様式第一）(" & 提供サービス_実績フォロー.氏名.Text & ")" & ".xlsx"}
                 プリント枚数1.ShowDialog()
             ' Declining just ends; the saved workbook stays.
             Case vbNo
