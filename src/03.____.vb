@@ -5,7 +5,7 @@ Imports excel = Microsoft.Office.Interop.Excel
 
 ''' <summary>
 ''' The user picks a client, a month, a care type and a document kind, and the matching prepared
-''' workbook opens from the root of C: in Excel. No workbook is created here; each must already
+''' workbook opens from Documents, where the reports save it, in Excel. No workbook is created here; each must already
 ''' exist under a name built from 氏名 and, for most kinds, 実施年月.
 ''' </summary>
 Public Class 帳票抽出
@@ -431,10 +431,10 @@ Public Class 帳票抽出
                 ' workbook is opened for it.
                 Case Else
 
-                    Dim xlmyFileName1 As String = "C:\サービス提供票(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
+                    Dim xlmyFileName1 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供票(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     ' The third argument False opens the workbook for editing rather than
                     ' read-only. The file must already exist, because Open raises an error if it
-                    ' does not. For 実施年月 "H27.04" the name is C:\サービス提供票(<氏名>_H27.04).xlsx.
+                    ' does not. For 実施年月 "H27.04" the name is Documents\サービス提供票(<氏名>_H27.04).xlsx.
                     xlBook = xlBooks.Open( _
                       xlmyFileName1, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                        Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
@@ -454,7 +454,7 @@ Public Class 帳票抽出
         End If
         If cbo帳票の種類.Text = "介護給付費請求書" Then
             '介護給付費請求書
-            Dim xlmyFileName2 As String = "C:\介護給付費請求書(様式第一）(" & 氏名.Text & ").xlsx"
+            Dim xlmyFileName2 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\介護給付費請求書(様式第一）(" & 氏名.Text & ").xlsx"
             xlBook1 = xlBooks.Open( _
                xlmyFileName2, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                 Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
@@ -481,7 +481,7 @@ Public Class 帳票抽出
                      "小規模多機能型居宅介護", "居宅療養管理指導", "介護予防居宅療養管理指導", _
                      "介護予防認知症対応型通所介護", "介護予防小規模多機能型居宅介護"
                     ' 経過措置 様式第二
-                    Insert = "C:\居宅サービス" & cbo帳票の種類.Text & "（様式第二）(" & 氏名.Text & _
+                    Insert = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス" & cbo帳票の種類.Text & "（様式第二）(" & 氏名.Text & _
                         "_" & cbo実施年月.Text & ").xlsx"
                     xlBook1 = xlBooks.Open( _
                       Insert, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
@@ -502,7 +502,7 @@ Public Class 帳票抽出
             Select Case cbo介護の種類.Text
                 Case "短期入所生活介護", "介護予防短期入所生活介護"
                     ' 経過措置 様式第三
-                    Insert = "C:\居宅サービス" & cbo帳票の種類.Text & "（様式第三）(" & 氏名.Text & _
+                    Insert = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス" & cbo帳票の種類.Text & "（様式第三）(" & 氏名.Text & _
                         "_" & cbo実施年月.Text & ").xlsx"
                     xlBook2 = xlBooks.Open( _
                       Insert, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
@@ -520,7 +520,7 @@ Public Class 帳票抽出
             Select Case cbo介護の種類.Text
                 Case "短期入所療養介護(介護老人保健施設)", "介護予防短期入所療養介護(介護老人保健施設)"
                     ' 経過措置 様式第四
-                    Insert = "C:\居宅サービス" & cbo帳票の種類.Text & "（様式第四）(" & 氏名.Text & _
+                    Insert = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス" & cbo帳票の種類.Text & "（様式第四）(" & 氏名.Text & _
                         "_" & cbo実施年月.Text & ").xlsx"
                     xlBook1 = xlBooks.Open( _
                       Insert, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
@@ -538,7 +538,7 @@ Public Class 帳票抽出
             Select Case cbo介護の種類.Text
                 Case "短期入所療養介護(医療施設等)", "介護予防短期入所療養介護(医療施設等)"
                     ' 経過措置 様式第五
-                    Insert = "C:\居宅サービス" & cbo帳票の種類.Text & "（様式第五）(" & 氏名.Text & _
+                    Insert = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス" & cbo帳票の種類.Text & "（様式第五）(" & 氏名.Text & _
                         "_" & cbo実施年月.Text & ").xlsx"
                     xlBook2 = xlBooks.Open( _
                       Insert, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
@@ -558,7 +558,7 @@ Public Class 帳票抽出
                      "地域密着型特定施設入居者生活介護", "介護予防認知症対応型共同生活介護", _
                      "介護予防特定施設入居者生活介護"
                     ' 経過措置 様式第六
-                    Insert = "C:\居宅サービス" & cbo帳票の種類.Text & "（様式第六）(" & 氏名.Text & _
+                    Insert = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス" & cbo帳票の種類.Text & "（様式第六）(" & 氏名.Text & _
                         "_" & cbo実施年月.Text & ").xlsx"
                     xlBook4 = xlBooks.Open( _
                       Insert, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
@@ -575,7 +575,7 @@ Public Class 帳票抽出
             Select Case cbo介護の種類.Text
                 Case "居宅介護支援", "介護予防支援"
                     '経過措置 様式第七
-                    Insert = "C:\居宅サービス" & cbo帳票の種類.Text & "（様式第七）(" & 氏名.Text & _
+                    Insert = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス" & cbo帳票の種類.Text & "（様式第七）(" & 氏名.Text & _
                         "_" & cbo実施年月.Text & ").xlsx"
                     xlBook6 = xlBooks.Open( _
                       Insert, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
@@ -592,7 +592,7 @@ Public Class 帳票抽出
             Select Case cbo介護の種類.Text
                 Case "介護老人福祉施設", "地域密着型介護福祉施設"
                     '経過措置 様式第八
-                    Insert = "C:\居宅サービス" & cbo帳票の種類.Text & "（様式第八）(" & 氏名.Text & _
+                    Insert = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス" & cbo帳票の種類.Text & "（様式第八）(" & 氏名.Text & _
                         "_" & cbo実施年月.Text & ").xlsx"
                     xlBook8 = xlBooks.Open( _
                       Insert, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
@@ -609,7 +609,7 @@ Public Class 帳票抽出
             Select Case cbo介護の種類.Text
                 Case "介護老人保健施設"
                     ' 経過措置 様式第九
-                    Insert = "C:\居宅サービス" & cbo帳票の種類.Text & "（様式第九）(" & 氏名.Text & _
+                    Insert = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス" & cbo帳票の種類.Text & "（様式第九）(" & 氏名.Text & _
                         "_" & cbo実施年月.Text & ").xlsx"
                     xlBook10 = xlBooks.Open( _
                       Insert, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
@@ -626,7 +626,7 @@ Public Class 帳票抽出
             Select Case cbo介護の種類.Text
                 Case "介護老人療養施設"
                     ' 経過措置 様式第十
-                    Insert = "C:\居宅サービス" & cbo帳票の種類.Text & "（様式第十）(" & 氏名.Text & _
+                    Insert = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス" & cbo帳票の種類.Text & "（様式第十）(" & 氏名.Text & _
                         "_" & cbo実施年月.Text & ").xlsx"
                     xlBook12 = xlBooks.Open( _
                       Insert, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
@@ -651,7 +651,7 @@ Public Class 帳票抽出
 
                     ' The number after 証明書 selects the template for a service type: 1 is used for
                     ' these 介護給付 home and day services, 2 for their 介護予防 counterparts.
-                    Dim xlmyFileName3 As String = "C:\サービス提供証明書1(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
+                    Dim xlmyFileName3 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書1(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook14 = xlBooks.Open( _
                       xlmyFileName3, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                        Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
@@ -670,7 +670,7 @@ Public Class 帳票抽出
                      "介護予防通所リハビリテーション", "介護予防福祉用具貸与", _
                      "介護予防居宅療養管理指導", "介護予防認知症対応型通所介護", _
                      "介護予防小規模多機能型居宅介護"
-                    Dim xlmyFileName4 As String = "C:\サービス提供証明書2(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
+                    Dim xlmyFileName4 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書2(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook33 = xlBooks.Open( _
                       xlmyFileName4, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                       Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
@@ -685,7 +685,7 @@ Public Class 帳票抽出
             End Select
             Select Case cbo介護の種類.Text
                 Case "短期入所生活介護"
-                    Dim xlmyFileName5 As String = "C:\サービス提供証明書3(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
+                    Dim xlmyFileName5 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書3(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook16 = xlBooks.Open( _
                      xlmyFileName5, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                      Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
@@ -700,7 +700,7 @@ Public Class 帳票抽出
             End Select
             Select Case cbo介護の種類.Text
                 Case "介護予防短期入所生活介護"
-                    Dim xlmyFileName6 As String = "C:\サービス提供証明書4(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
+                    Dim xlmyFileName6 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書4(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook19 = xlBooks.Open( _
                      xlmyFileName6, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                      Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
@@ -715,7 +715,7 @@ Public Class 帳票抽出
             End Select
             Select Case cbo介護の種類.Text
                 Case "短期入所療養介護(介護老人保健施設)"
-                    Dim xlmyFileName7 As String = "C:\サービス提供証明書5(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
+                    Dim xlmyFileName7 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書5(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook21 = xlBooks.Open( _
                      xlmyFileName7, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                      Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
@@ -730,7 +730,7 @@ Public Class 帳票抽出
             End Select
             Select Case cbo介護の種類.Text
                 Case "介護予防短期入所療養介護(介護老人保健施設)"
-                    Dim xlmyFileName8 As String = "C:\サービス提供証明書6(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
+                    Dim xlmyFileName8 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書6(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook23 = xlBooks.Open( _
                      xlmyFileName8, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                      Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
@@ -745,7 +745,7 @@ Public Class 帳票抽出
             End Select
             Select Case cbo介護の種類.Text
                 Case "短期入所療養介護(医療施設等)"
-                    Dim xlmyFileName9 As String = "C:\サービス提供証明書7(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
+                    Dim xlmyFileName9 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書7(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook25 = xlBooks.Open( _
                      xlmyFileName9, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                      Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
@@ -760,7 +760,7 @@ Public Class 帳票抽出
             End Select
             Select Case cbo介護の種類.Text
                 Case "介護予防短期入所療養介護(医療施設等)"
-                    Dim xlmyFileName10 As String = "C:\サービス提供証明書8(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
+                    Dim xlmyFileName10 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書8(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook27 = xlBooks.Open( _
                      xlmyFileName10, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                      Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
@@ -776,7 +776,7 @@ Public Class 帳票抽出
             Select Case cbo介護の種類.Text
                 ' 特定施設入居者生活介護 shares template 9 with 認知症対応型共同生活介護(短期利用以外).
                 Case "認知症対応型共同生活介護(短期利用以外)", "特定施設入居者生活介護"
-                    Dim xlmyFileName11 As String = "C:\サービス提供証明書9(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
+                    Dim xlmyFileName11 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書9(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook29 = xlBooks.Open( _
                      xlmyFileName11, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                      Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
@@ -791,7 +791,7 @@ Public Class 帳票抽出
             End Select
             Select Case cbo介護の種類.Text
                 Case "介護予防認知症対応型共同生活介護(短期利用以外)"
-                    Dim xlmyFileName12 As String = "C:\サービス提供証明書10(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
+                    Dim xlmyFileName12 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書10(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook31 = xlBooks.Open( _
                      xlmyFileName12, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                      Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
@@ -806,7 +806,7 @@ Public Class 帳票抽出
             End Select
             Select Case cbo介護の種類.Text
                 Case "特定施設入所者生活介護", "地域密着型特定施設入所者生活介護"
-                    Dim xlmyFileName13 As String = "C:\サービス提供証明書11(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
+                    Dim xlmyFileName13 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書11(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook35 = xlBooks.Open( _
                      xlmyFileName13, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                      Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
@@ -821,7 +821,7 @@ Public Class 帳票抽出
             End Select
             Select Case cbo介護の種類.Text
                 Case "介護予防特定施設入所者生活介護"
-                    Dim xlmyFileName14 As String = "C:\サービス提供証明書12(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
+                    Dim xlmyFileName14 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書12(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook37 = xlBooks.Open( _
                      xlmyFileName14, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                      Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
@@ -836,7 +836,7 @@ Public Class 帳票抽出
             End Select
             Select Case cbo介護の種類.Text
                 Case "認知症対応型共同生活介護(短期利用)"
-                    Dim xlmyFileName15 As String = "C:\サービス提供証明書13(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
+                    Dim xlmyFileName15 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書13(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook39 = xlBooks.Open( _
                      xlmyFileName15, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                      Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
@@ -851,7 +851,7 @@ Public Class 帳票抽出
             End Select
             Select Case cbo介護の種類.Text
                 Case "介護予防認知症対応型共同生活介護(短期利用)"
-                    Dim xlmyFileName16 As String = "C:\サービス提供証明書14(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
+                    Dim xlmyFileName16 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書14(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook41 = xlBooks.Open( _
                      xlmyFileName16, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                      Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
@@ -866,7 +866,7 @@ Public Class 帳票抽出
             End Select
             Select Case cbo介護の種類.Text
                 Case "介護予防認知症対応型共同生活介護(短期利用)"
-                    Dim xlmyFileName17 As String = "C:\サービス提供証明書14(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
+                    Dim xlmyFileName17 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書14(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook41 = xlBooks.Open( _
                      xlmyFileName17, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                      Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
@@ -881,7 +881,7 @@ Public Class 帳票抽出
             End Select
             Select Case cbo介護の種類.Text
                 Case "居宅介護支援"
-                    Dim xlmyFileName18 As String = "C:\サービス提供証明書15(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
+                    Dim xlmyFileName18 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書15(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook43 = xlBooks.Open( _
                      xlmyFileName18, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                      Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
@@ -896,7 +896,7 @@ Public Class 帳票抽出
             End Select
             Select Case cbo介護の種類.Text
                 Case "介護予防支援"
-                    Dim xlmyFileName19 As String = "C:\サービス提供証明書16(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
+                    Dim xlmyFileName19 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書16(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook45 = xlBooks.Open( _
                      xlmyFileName19, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                      Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
@@ -911,7 +911,7 @@ Public Class 帳票抽出
             End Select
             Select Case cbo介護の種類.Text
                 Case "介護老人福祉施設", "地域密着型介護福祉施設"
-                    Dim xlmyFileName20 As String = "C:\サービス提供証明書17(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
+                    Dim xlmyFileName20 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書17(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook47 = xlBooks.Open( _
                      xlmyFileName20, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                      Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
@@ -926,7 +926,7 @@ Public Class 帳票抽出
             End Select
             Select Case cbo介護の種類.Text
                 Case "介護老人保健施設"
-                    Dim xlmyFileName21 As String = "C:\サービス提供証明書18(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
+                    Dim xlmyFileName21 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書18(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook49 = xlBooks.Open( _
                      xlmyFileName21, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                      Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
@@ -941,7 +941,7 @@ Public Class 帳票抽出
             End Select
             Select Case cbo介護の種類.Text
                 Case "介護老人療養施設"
-                    Dim xlmyFileName22 As String = "C:\サービス提供証明書19(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
+                    Dim xlmyFileName22 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書19(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook51 = xlBooks.Open( xlmyFileName22, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                                              Type.Missing, Type.Missing, Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
                                              Type.Missing, Type.Missing, Type.Missing)
