@@ -587,8 +587,8 @@ Partial Module サービス提供票保存
 
                         Dt0.Clear()
                         da0.Fill(Dt0)
-                        ' wk1 to wk13 hold the thirteen per-type overages just written. Negative overages are summed as well, so 300 and -200 give a
-                        ' 種類支給限度基準超過合計 of 100.
+                        ' wk1 to wk13 hold the thirteen per-type overages just written. Negative
+                        ' overages are summed as well, so 300 and -200 give a 種類支給限度基準超過合計 of 100.
                         If IsDBNull(Dt0(0)("訪問介護限度超過").ToString) Then
                             wk1 = 0
                         Else
