@@ -22,7 +22,7 @@ Namespace Global.System.Data.OleDb
     Friend NotInheritable Class JetSql
 
         ''' <summary>The Jet functions the program's SQL calls; each runs as JET_&lt;name&gt;.</summary>
-        Friend Shared ReadOnly Functions As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {
+        Private Shared ReadOnly Functions As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {
             "IIf", "IsNull", "Val", "DateAdd", "DateSerial", "DateDiff", "Year", "Month", "Day", "Now", "CDate",
             "Left", "Right", "Mid", "CInt", "Int"}
 
