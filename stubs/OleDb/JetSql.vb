@@ -3,7 +3,8 @@
 ' - table names holding parentheses, such as 短期入所生活介護(1), are bracketed where written bare
 '   (SQLite would read them as a call); [Table.Column] in one bracket pair becomes [Table].[Column];
 ' - an identifier that differs from a table or column name only by character width (･ for ・,
-'   full-width digits) is written as the name;
+'   full-width digits), or that spells the name as the typed DataSet does in code (単位数_点数 for
+'   the column 単位数・点数), is written as the name;
 ' - Jet functions (IIf, IsNull, Val, DateAdd, …) call the JET_ functions of JetFunctions;
 ' - & joins, and + next to a text literal, become ||;
 ' - a ? or text literal compared with a number made by Val, Year, … is read as a number, as Jet does;
@@ -56,6 +57,7 @@ Namespace Global.System.Data.OleDb
 
         Private ReadOnly _names As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
         Private ReadOnly _folded As New Dictionary(Of String, String)(StringComparer.Ordinal)
+        Private ReadOnly _spelled As New Dictionary(Of String, String)(StringComparer.Ordinal)
         Private ReadOnly _parenthesised As New List(Of String)()
 
         ''' <summary>Reads the table and column names of the database the connection is open on.</summary>
@@ -86,10 +88,16 @@ Namespace Global.System.Data.OleDb
             _names.Add(name)
             Dim key As String = Fold(name)
             If Not _folded.ContainsKey(key) Then _folded.Add(key, name)
+            If Not _spelled.ContainsKey(Spelled(key)) Then _spelled.Add(Spelled(key), name)
         End Sub
 
         Private Shared Function Fold(name As String) As String
             Return name.Normalize(NormalizationForm.FormKC).ToUpperInvariant()
+        End Function
+
+        ''' <summary>The name with each character that can't stand in a Visual Basic name written as _.</summary>
+        Private Shared Function Spelled(folded As String) As String
+            Return New String(folded.Select(Function(c) If(Char.IsLetterOrDigit(c), c, "_"c)).ToArray()).Trim("_"c)
         End Function
 
         ''' <summary>The name as the database spells it, where it differs only by width.</summary>
@@ -97,6 +105,7 @@ Namespace Global.System.Data.OleDb
             If _names.Contains(name) Then Return name
             Dim found As String = Nothing
             If _folded.TryGetValue(Fold(name), found) Then Return found
+            If _spelled.TryGetValue(Spelled(Fold(name)), found) Then Return found
             Return name
         End Function
 
