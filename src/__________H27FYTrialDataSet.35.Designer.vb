@@ -6,7 +6,7 @@ Partial Public Class 介護給付費請求業務_H27FYTrialDataSet
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Function Add介護予防日常生活支援総合事業請求書情報Row( _
+        Public Overloads Function Add介護予防日常生活支援総合事業請求書情報Row( _
                     ByVal 交換情報識別番号 As String,  _
                     ByVal サービス提供年月 As String,  _
                     ByVal 事業所番号 As String,  _
