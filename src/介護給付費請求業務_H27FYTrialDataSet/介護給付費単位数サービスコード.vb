@@ -1,0 +1,64 @@
+' Generated piece of the typed DataSet 介護給付費請求業務_H27FYTrialDataSet: the members of
+' table 介護給付費単位数サービスコード that the other pieces and the forms use and no piece holds, in the generated style.
+Option Strict Off
+Option Explicit On
+
+Partial Public Class 介護給付費請求業務_H27FYTrialDataSet
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub 介護給付費単位数サービスコードRowChangeEventHandler(ByVal sender As Object, ByVal e As 介護給付費単位数サービスコードRowChangeEvent)
+    
+    '''<summary>
+    '''Row event argument class
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Class 介護給付費単位数サービスコードRowChangeEvent
+        Inherits Global.System.EventArgs
+        
+        Private eventRow As 介護給付費単位数サービスコードRow
+        
+        Private eventAction As Global.System.Data.DataRowAction
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New(ByVal row As 介護給付費単位数サービスコードRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Row() As 介護給付費単位数サービスコードRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+    End Class
+    
+    '''<summary>
+    '''Represents strongly named DataRow class.
+    '''</summary>
+    Partial Public Class 介護給付費単位数サービスコードRow
+        Inherits Global.System.Data.DataRow
+        
+        Private table介護給付費単位数サービスコード As 介護給付費単位数サービスコードDataTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.table介護給付費単位数サービスコード = CType(Me.Table,介護給付費単位数サービスコードDataTable)
+        End Sub
+        
+    End Class
+    
+End Class
