@@ -1,0 +1,163 @@
+' Generated piece of the typed DataSet 介護給付費請求業務_H27FYTrialDataSet: the TableAdapter of table サービス提供事業者,
+' in the style of the generated TableAdapter pieces beside this file.
+Option Strict Off
+Option Explicit On
+
+Namespace 介護給付費請求業務_H27FYTrialDataSetTableAdapters
+    
+    '''<summary>
+    '''Represents the connection and commands used to retrieve and save data.
+    '''</summary>
+    <Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     Global.System.ComponentModel.ToolboxItem(true),  _
+     Global.System.ComponentModel.DataObjectAttribute(true),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+    Partial Public Class サービス提供事業者TableAdapter
+        Inherits Global.System.ComponentModel.Component
+        
+        Private WithEvents _adapter As Global.System.Data.OleDb.OleDbDataAdapter
+        
+        Private _connection As Global.System.Data.OleDb.OleDbConnection
+        
+        Private _clearBeforeFill As Boolean
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.ClearBeforeFill = true
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Friend ReadOnly Property Adapter() As Global.System.Data.OleDb.OleDbDataAdapter
+            Get
+                If (Me._adapter Is Nothing) Then
+                    Me.InitAdapter
+                End If
+                Return Me._adapter
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Property Connection() As Global.System.Data.OleDb.OleDbConnection
+            Get
+                If (Me._connection Is Nothing) Then
+                    Me.InitConnection
+                End If
+                Return Me._connection
+            End Get
+            Set
+                Me._connection = value
+                If (Not (Me.Adapter.SelectCommand) Is Nothing) Then
+                    Me.Adapter.SelectCommand.Connection = value
+                End If
+                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
+                    Me.Adapter.InsertCommand.Connection = value
+                End If
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property ClearBeforeFill() As Boolean
+            Get
+                Return Me._clearBeforeFill
+            End Get
+            Set
+                Me._clearBeforeFill = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitAdapter()
+            Me._adapter = New Global.System.Data.OleDb.OleDbDataAdapter()
+            Me._adapter.SelectCommand = New Global.System.Data.OleDb.OleDbCommand()
+            Me._adapter.SelectCommand.Connection = Me.Connection
+            Me._adapter.SelectCommand.CommandText = "SELECT 整理番号, 居宅サービス業者番号, 居宅サービス業者事業所名, 郵便番号, 居宅サービス業者事業所所在地, 居宅サービス業者事業所連絡先, 割引率設定, 基準該当事業所の介護報酬, 居宅"& _ 
+                "療養管理指導単価, 福祉用具貸与単価, 居宅介護支援単価, 訪問看護単価, 訪問リハビリ単価, 通所介護単価, 通所リハビリ単価, 短期入所生活介護単価, 短期入所療養単価, 介護福祉施設単価, 介護"& _ 
+                "保険施設単価, 介護療養施設単価, 訪問介護単価, 訪問入浴介護単価, 痴呆対応型共同生活介護単価, 特定施設入所者生活介護単価, 担当介護支援専門員番号, 級地区分, サービス識別, 介護の種類, "& _ 
+                "居住環境, 実施年月 FROM サービス提供事業者"
+            Me._adapter.SelectCommand.CommandType = Global.System.Data.CommandType.Text
+            Me._adapter.InsertCommand = New Global.System.Data.OleDb.OleDbCommand()
+            Me._adapter.InsertCommand.Connection = Me.Connection
+            Me._adapter.InsertCommand.CommandText = "INSERT INTO `サービス提供事業者` (`整理番号`, `居宅サービス業者番号`, `居宅サービス業者事業所名`, `郵便番号`, `居宅サービス業者事業所所在地`, `居宅サービス業者事業"& _ 
+                "所連絡先`, `割引率設定`, `基準該当事業所の介護報酬`, `居宅療養管理指導単価`, `福祉用具貸与単価`, `居宅介護支援単価`, `訪問看護単価`, `訪問リハビリ単価`, `通所介護単価`"& _ 
+                ", `通所リハビリ単価`, `短期入所生活介護単価`, `短期入所療養単価`, `介護福祉施設単価`, `介護保険施設単価`, `介護療養施設単価`, `訪問介護単価`, `訪問入浴介護単価`, `痴"& _ 
+                "呆対応型共同生活介護単価`, `特定施設入所者生活介護単価`, `担当介護支援専門員番号`, `級地区分`, `サービス識別`, `介護の種類`, `居住環境`, `実施年月`) VALUES (?,"& _ 
+                " ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)"
+            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("整理番号", Global.System.Data.OleDb.OleDbType.[Integer], 0, "整理番号"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("居宅サービス業者番号", Global.System.Data.OleDb.OleDbType.WChar, 0, "居宅サービス業者番号"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("居宅サービス業者事業所名", Global.System.Data.OleDb.OleDbType.WChar, 0, "居宅サービス業者事業所名"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("郵便番号", Global.System.Data.OleDb.OleDbType.WChar, 0, "郵便番号"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("居宅サービス業者事業所所在地", Global.System.Data.OleDb.OleDbType.WChar, 0, "居宅サービス業者事業所所在地"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("居宅サービス業者事業所連絡先", Global.System.Data.OleDb.OleDbType.WChar, 0, "居宅サービス業者事業所連絡先"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("割引率設定", Global.System.Data.OleDb.OleDbType.[Integer], 0, "割引率設定"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("基準該当事業所の介護報酬", Global.System.Data.OleDb.OleDbType.WChar, 0, "基準該当事業所の介護報酬"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("居宅療養管理指導単価", Global.System.Data.OleDb.OleDbType.Currency, 0, "居宅療養管理指導単価"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("福祉用具貸与単価", Global.System.Data.OleDb.OleDbType.Currency, 0, "福祉用具貸与単価"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("居宅介護支援単価", Global.System.Data.OleDb.OleDbType.Currency, 0, "居宅介護支援単価"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("訪問看護単価", Global.System.Data.OleDb.OleDbType.Currency, 0, "訪問看護単価"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("訪問リハビリ単価", Global.System.Data.OleDb.OleDbType.Currency, 0, "訪問リハビリ単価"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("通所介護単価", Global.System.Data.OleDb.OleDbType.Currency, 0, "通所介護単価"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("通所リハビリ単価", Global.System.Data.OleDb.OleDbType.Currency, 0, "通所リハビリ単価"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("短期入所生活介護単価", Global.System.Data.OleDb.OleDbType.Currency, 0, "短期入所生活介護単価"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("短期入所療養単価", Global.System.Data.OleDb.OleDbType.Currency, 0, "短期入所療養単価"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("介護福祉施設単価", Global.System.Data.OleDb.OleDbType.Currency, 0, "介護福祉施設単価"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("介護保険施設単価", Global.System.Data.OleDb.OleDbType.Currency, 0, "介護保険施設単価"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("介護療養施設単価", Global.System.Data.OleDb.OleDbType.Currency, 0, "介護療養施設単価"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("訪問介護単価", Global.System.Data.OleDb.OleDbType.Currency, 0, "訪問介護単価"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("訪問入浴介護単価", Global.System.Data.OleDb.OleDbType.Currency, 0, "訪問入浴介護単価"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("痴呆対応型共同生活介護単価", Global.System.Data.OleDb.OleDbType.Currency, 0, "痴呆対応型共同生活介護単価"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("特定施設入所者生活介護単価", Global.System.Data.OleDb.OleDbType.Currency, 0, "特定施設入所者生活介護単価"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("担当介護支援専門員番号", Global.System.Data.OleDb.OleDbType.WChar, 0, "担当介護支援専門員番号"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("級地区分", Global.System.Data.OleDb.OleDbType.WChar, 0, "級地区分"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("サービス識別", Global.System.Data.OleDb.OleDbType.WChar, 0, "サービス識別"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("介護の種類", Global.System.Data.OleDb.OleDbType.WChar, 0, "介護の種類"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("居住環境", Global.System.Data.OleDb.OleDbType.WChar, 0, "居住環境"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("実施年月", Global.System.Data.OleDb.OleDbType.WChar, 0, "実施年月"))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitConnection()
+            Me._connection = New Global.System.Data.OleDb.OleDbConnection()
+            Me._connection.ConnectionString = Global.VALLATO.My.MySettings.Default.介護給付費請求業務_H27FYTrialConnectionString
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
+        Public Overloads Overridable Function Fill(ByVal dataTable As 介護給付費請求業務_H27FYTrialDataSet.サービス提供事業者DataTable) As Integer
+            If (Me.ClearBeforeFill = true) Then
+                dataTable.Clear
+            End If
+            Dim returnValue As Integer = Me.Adapter.Fill(dataTable)
+            Return returnValue
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overloads Overridable Function Update(ByVal dataTable As 介護給付費請求業務_H27FYTrialDataSet.サービス提供事業者DataTable) As Integer
+            Return Me.Adapter.Update(dataTable)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overloads Overridable Function Update(ByVal dataSet As 介護給付費請求業務_H27FYTrialDataSet) As Integer
+            Return Me.Adapter.Update(dataSet, "サービス提供事業者")
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overloads Overridable Function Update(ByVal dataRows() As Global.System.Data.DataRow) As Integer
+            Return Me.Adapter.Update(dataRows)
+        End Function
+        
+    End Class
+    
+End Namespace

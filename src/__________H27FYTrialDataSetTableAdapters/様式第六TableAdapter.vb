@@ -1,0 +1,199 @@
+' Generated piece of the typed DataSet 介護給付費請求業務_H27FYTrialDataSet: the TableAdapter of table 様式第六,
+' in the style of the generated TableAdapter pieces beside this file.
+Option Strict Off
+Option Explicit On
+
+Namespace 介護給付費請求業務_H27FYTrialDataSetTableAdapters
+    
+    '''<summary>
+    '''Represents the connection and commands used to retrieve and save data.
+    '''</summary>
+    <Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     Global.System.ComponentModel.ToolboxItem(true),  _
+     Global.System.ComponentModel.DataObjectAttribute(true),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+    Partial Public Class 様式第六TableAdapter
+        Inherits Global.System.ComponentModel.Component
+        
+        Private WithEvents _adapter As Global.System.Data.OleDb.OleDbDataAdapter
+        
+        Private _connection As Global.System.Data.OleDb.OleDbConnection
+        
+        Private _clearBeforeFill As Boolean
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.ClearBeforeFill = true
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Friend ReadOnly Property Adapter() As Global.System.Data.OleDb.OleDbDataAdapter
+            Get
+                If (Me._adapter Is Nothing) Then
+                    Me.InitAdapter
+                End If
+                Return Me._adapter
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Property Connection() As Global.System.Data.OleDb.OleDbConnection
+            Get
+                If (Me._connection Is Nothing) Then
+                    Me.InitConnection
+                End If
+                Return Me._connection
+            End Get
+            Set
+                Me._connection = value
+                If (Not (Me.Adapter.SelectCommand) Is Nothing) Then
+                    Me.Adapter.SelectCommand.Connection = value
+                End If
+                If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
+                    Me.Adapter.InsertCommand.Connection = value
+                End If
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property ClearBeforeFill() As Boolean
+            Get
+                Return Me._clearBeforeFill
+            End Get
+            Set
+                Me._clearBeforeFill = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitAdapter()
+            Me._adapter = New Global.System.Data.OleDb.OleDbDataAdapter()
+            Me._adapter.SelectCommand = New Global.System.Data.OleDb.OleDbCommand()
+            Me._adapter.SelectCommand.Connection = Me.Connection
+            Me._adapter.SelectCommand.CommandText = "SELECT 整理番号, 公費1負担者番号, 公費1受給者番号, 公費2負担者番号, 公費2受給者番号, 公費3負担者番号, 公費3受給者番号, 被保険者番号, フリガナ, 氏名, 生年月日, 性別,"& _ 
+                " 要介護状態区分, 認定有効期間開始, 認定有効期間終了, 実施年月, 保険者番号, 請求事業者事業所番号, 請求事業者事業所名称, 請求事業者郵便番号, 請求事業者所在地, 請求事業者連絡先, 居宅"& _ 
+                "サービス計画, 居宅サービス計画事業所番号, 居宅サービス計画事業所名称, 入所年月日, 退所年月日, 入所実日数, 外泊日数, 退所後の状況, サービス単位数合計, 公費対象単位数合計, 保険給付率"& _ 
+                ", 公費1給付率, 公費2給付率, 公費3給付率, 単位数合計保険分, 単位数単価保険分, 請求額保険分, 利用者負担額保険分, 単位数合計公費1分, 単位数合計公費2分, 単位数合計公費3分, 単位"& _ 
+                "数単価公費分, 請求額公費1分, 請求額公費2分, 請求額公費3分, 利用者負担額公費1分, 利用者負担額公費2分, 利用者負担額公費3分, 外部利用型給付上限単位数, 外部利用型上限管理対象単位数,"& _ 
+                " 給付単位数保険分, 給付単位数公費分, 計画単位数, 限度額管理対象単位数, 限度額管理対象外単位数, 給付, 枚中, 枚目 FROM 様式第六"
+            Me._adapter.SelectCommand.CommandType = Global.System.Data.CommandType.Text
+            Me._adapter.InsertCommand = New Global.System.Data.OleDb.OleDbCommand()
+            Me._adapter.InsertCommand.Connection = Me.Connection
+            Me._adapter.InsertCommand.CommandText = "INSERT INTO `様式第六` (`整理番号`, `公費1負担者番号`, `公費1受給者番号`, `公費2負担者番号`, `公費2受給者番号`, `公費3負担者番号`, `公費3受給者番号`, "& _ 
+                "`被保険者番号`, `フリガナ`, `氏名`, `生年月日`, `性別`, `要介護状態区分`, `認定有効期間開始`, `認定有効期間終了`, `実施年月`, `保険者番号`, `請求事業者事業所番"& _ 
+                "号`, `請求事業者事業所名称`, `請求事業者郵便番号`, `請求事業者所在地`, `請求事業者連絡先`, `居宅サービス計画`, `居宅サービス計画事業所番号`, `居宅サービス計画事業所名称`,"& _ 
+                " `入所年月日`, `退所年月日`, `入所実日数`, `外泊日数`, `退所後の状況`, `サービス単位数合計`, `公費対象単位数合計`, `保険給付率`, `公費1給付率`, `公費2給付率`,"& _ 
+                " `公費3給付率`, `単位数合計保険分`, `単位数単価保険分`, `請求額保険分`, `利用者負担額保険分`, `単位数合計公費1分`, `単位数合計公費2分`, `単位数合計公費3分`, `単位"& _ 
+                "数単価公費分`, `請求額公費1分`, `請求額公費2分`, `請求額公費3分`, `利用者負担額公費1分`, `利用者負担額公費2分`, `利用者負担額公費3分`, `外部利用型給付上限単位数`, "& _ 
+                "`外部利用型上限管理対象単位数`, `給付単位数保険分`, `給付単位数公費分`, `計画単位数`, `限度額管理対象単位数`, `限度額管理対象外単位数`, `給付`, `枚中`, `枚目`) VA"& _ 
+                "LUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?"& _ 
+                ", ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)"
+            Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("整理番号", Global.System.Data.OleDb.OleDbType.[Integer], 0, "整理番号"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("公費1負担者番号", Global.System.Data.OleDb.OleDbType.[Integer], 0, "公費1負担者番号"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("公費1受給者番号", Global.System.Data.OleDb.OleDbType.[Integer], 0, "公費1受給者番号"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("公費2負担者番号", Global.System.Data.OleDb.OleDbType.[Integer], 0, "公費2負担者番号"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("公費2受給者番号", Global.System.Data.OleDb.OleDbType.[Integer], 0, "公費2受給者番号"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("公費3負担者番号", Global.System.Data.OleDb.OleDbType.[Integer], 0, "公費3負担者番号"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("公費3受給者番号", Global.System.Data.OleDb.OleDbType.[Integer], 0, "公費3受給者番号"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("被保険者番号", Global.System.Data.OleDb.OleDbType.WChar, 0, "被保険者番号"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("フリガナ", Global.System.Data.OleDb.OleDbType.WChar, 0, "フリガナ"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("氏名", Global.System.Data.OleDb.OleDbType.WChar, 0, "氏名"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("生年月日", Global.System.Data.OleDb.OleDbType.WChar, 0, "生年月日"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("性別", Global.System.Data.OleDb.OleDbType.WChar, 0, "性別"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("要介護状態区分", Global.System.Data.OleDb.OleDbType.WChar, 0, "要介護状態区分"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("認定有効期間開始", Global.System.Data.OleDb.OleDbType.WChar, 0, "認定有効期間開始"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("認定有効期間終了", Global.System.Data.OleDb.OleDbType.WChar, 0, "認定有効期間終了"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("実施年月", Global.System.Data.OleDb.OleDbType.WChar, 0, "実施年月"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("保険者番号", Global.System.Data.OleDb.OleDbType.[Integer], 0, "保険者番号"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("請求事業者事業所番号", Global.System.Data.OleDb.OleDbType.WChar, 0, "請求事業者事業所番号"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("請求事業者事業所名称", Global.System.Data.OleDb.OleDbType.WChar, 0, "請求事業者事業所名称"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("請求事業者郵便番号", Global.System.Data.OleDb.OleDbType.WChar, 0, "請求事業者郵便番号"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("請求事業者所在地", Global.System.Data.OleDb.OleDbType.WChar, 0, "請求事業者所在地"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("請求事業者連絡先", Global.System.Data.OleDb.OleDbType.WChar, 0, "請求事業者連絡先"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("居宅サービス計画", Global.System.Data.OleDb.OleDbType.WChar, 0, "居宅サービス計画"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("居宅サービス計画事業所番号", Global.System.Data.OleDb.OleDbType.WChar, 0, "居宅サービス計画事業所番号"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("居宅サービス計画事業所名称", Global.System.Data.OleDb.OleDbType.WChar, 0, "居宅サービス計画事業所名称"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("入所年月日", Global.System.Data.OleDb.OleDbType.WChar, 0, "入所年月日"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("退所年月日", Global.System.Data.OleDb.OleDbType.WChar, 0, "退所年月日"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("入所実日数", Global.System.Data.OleDb.OleDbType.[Integer], 0, "入所実日数"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("外泊日数", Global.System.Data.OleDb.OleDbType.[Integer], 0, "外泊日数"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("退所後の状況", Global.System.Data.OleDb.OleDbType.WChar, 0, "退所後の状況"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("サービス単位数合計", Global.System.Data.OleDb.OleDbType.[Integer], 0, "サービス単位数合計"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("公費対象単位数合計", Global.System.Data.OleDb.OleDbType.[Integer], 0, "公費対象単位数合計"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("保険給付率", Global.System.Data.OleDb.OleDbType.[Single], 0, "保険給付率"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("公費1給付率", Global.System.Data.OleDb.OleDbType.[Single], 0, "公費1給付率"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("公費2給付率", Global.System.Data.OleDb.OleDbType.[Single], 0, "公費2給付率"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("公費3給付率", Global.System.Data.OleDb.OleDbType.[Single], 0, "公費3給付率"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("単位数合計保険分", Global.System.Data.OleDb.OleDbType.[Double], 0, "単位数合計保険分"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("単位数単価保険分", Global.System.Data.OleDb.OleDbType.[Single], 0, "単位数単価保険分"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("請求額保険分", Global.System.Data.OleDb.OleDbType.[Integer], 0, "請求額保険分"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("利用者負担額保険分", Global.System.Data.OleDb.OleDbType.[Integer], 0, "利用者負担額保険分"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("単位数合計公費1分", Global.System.Data.OleDb.OleDbType.[Single], 0, "単位数合計公費1分"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("単位数合計公費2分", Global.System.Data.OleDb.OleDbType.[Single], 0, "単位数合計公費2分"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("単位数合計公費3分", Global.System.Data.OleDb.OleDbType.[Single], 0, "単位数合計公費3分"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("単位数単価公費分", Global.System.Data.OleDb.OleDbType.[Single], 0, "単位数単価公費分"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("請求額公費1分", Global.System.Data.OleDb.OleDbType.[Integer], 0, "請求額公費1分"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("請求額公費2分", Global.System.Data.OleDb.OleDbType.[Integer], 0, "請求額公費2分"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("請求額公費3分", Global.System.Data.OleDb.OleDbType.[Integer], 0, "請求額公費3分"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("利用者負担額公費1分", Global.System.Data.OleDb.OleDbType.[Integer], 0, "利用者負担額公費1分"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("利用者負担額公費2分", Global.System.Data.OleDb.OleDbType.[Integer], 0, "利用者負担額公費2分"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("利用者負担額公費3分", Global.System.Data.OleDb.OleDbType.[Integer], 0, "利用者負担額公費3分"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("外部利用型給付上限単位数", Global.System.Data.OleDb.OleDbType.[Integer], 0, "外部利用型給付上限単位数"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("外部利用型上限管理対象単位数", Global.System.Data.OleDb.OleDbType.[Integer], 0, "外部利用型上限管理対象単位数"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("給付単位数保険分", Global.System.Data.OleDb.OleDbType.[Integer], 0, "給付単位数保険分"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("給付単位数公費分", Global.System.Data.OleDb.OleDbType.[Integer], 0, "給付単位数公費分"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("計画単位数", Global.System.Data.OleDb.OleDbType.[Integer], 0, "計画単位数"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("限度額管理対象単位数", Global.System.Data.OleDb.OleDbType.[Integer], 0, "限度額管理対象単位数"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("限度額管理対象外単位数", Global.System.Data.OleDb.OleDbType.[Integer], 0, "限度額管理対象外単位数"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("給付", Global.System.Data.OleDb.OleDbType.[Integer], 0, "給付"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("枚中", Global.System.Data.OleDb.OleDbType.[Integer], 0, "枚中"))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("枚目", Global.System.Data.OleDb.OleDbType.[Integer], 0, "枚目"))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitConnection()
+            Me._connection = New Global.System.Data.OleDb.OleDbConnection()
+            Me._connection.ConnectionString = Global.VALLATO.My.MySettings.Default.介護給付費請求業務_H27FYTrialConnectionString
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
+        Public Overloads Overridable Function Fill(ByVal dataTable As 介護給付費請求業務_H27FYTrialDataSet.様式第六DataTable) As Integer
+            If (Me.ClearBeforeFill = true) Then
+                dataTable.Clear
+            End If
+            Dim returnValue As Integer = Me.Adapter.Fill(dataTable)
+            Return returnValue
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overloads Overridable Function Update(ByVal dataTable As 介護給付費請求業務_H27FYTrialDataSet.様式第六DataTable) As Integer
+            Return Me.Adapter.Update(dataTable)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overloads Overridable Function Update(ByVal dataSet As 介護給付費請求業務_H27FYTrialDataSet) As Integer
+            Return Me.Adapter.Update(dataSet, "様式第六")
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overloads Overridable Function Update(ByVal dataRows() As Global.System.Data.DataRow) As Integer
+            Return Me.Adapter.Update(dataRows)
+        End Function
+        
+    End Class
+    
+End Namespace
