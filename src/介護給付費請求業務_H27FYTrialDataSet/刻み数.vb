@@ -8,8 +8,7 @@ Partial Public Class 介護給付費請求業務_H27FYTrialDataSet
     '''<summary>
     '''Represents the strongly named DataTable class.
     '''</summary>
-    <Global.System.Serializable(),  _
-     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
+    <Global.System.Serializable()>  _
     Partial Public Class 刻み数DataTable
         Inherits Global.System.Data.TypedTableBase(Of 刻み数Row)
         
