@@ -46,7 +46,7 @@ Partial Public Class 提供サービス_実績フォロー
         If tglその他配食定額.Checked = True Then tglその他配食定額.BackColor = Color.LightCyan
     End Sub
 
-    Private Sub tglその他見守り定率_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tglその他見守り定率_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tglその他見守り定率.Click
         Dim cn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費単位数等サービスコード_H27FYRev.mdb")
         Dim da As New OleDbDataAdapter("SELECT * FROM 介護予防日常生活支援総合事業費 WHERE サービスコード Like 'AB%'", cn)
         Dim ds As New DataTable
@@ -99,7 +99,7 @@ Partial Public Class 提供サービス_実績フォロー
         If tglその他その他定率.Checked = True Then tglその他その他定率.BackColor = Color.LightCyan
     End Sub
 
-    Private Sub tglその他その他定額_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tglその他その他定額_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tglその他その他定額.Click
         Dim cn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費単位数等サービスコード_H27FYRev.mdb")
         Dim da As New OleDbDataAdapter("SELECT * FROM 介護予防日常生活支援総合事業費 WHERE サービスコード Like 'AE%'", cn)
         Dim ds As New DataTable

@@ -11,7 +11,7 @@ Partial Public Class 提供サービス_実績フォロー
     ''' Builds the postal-code cache once, then fills the office address by scanning it for the code
     ''' typed on 利用者登録.
     ''' </summary>
-    Private Sub btn郵便番号住所変換2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn郵便番号住所変換2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn郵便番号住所変換2.Click
         Dim i As Integer = 0
         Dim o As Integer = 0
 
@@ -122,7 +122,7 @@ Partial Public Class 提供サービス_実績フォロー
     ''' The four navigation handlers differ only in the button they click. Keep the order: move,
     ''' refresh the display, rerun the service-code handler, then show the first tab.
     ''' </summary>
-    Private Sub cmdNext_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdNext_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNext.Click
         BindingNavigatorMoveNextItem.PerformClick()
         提供サービス表示.介護の種類()
         提供サービス表示.提供表示()
@@ -134,7 +134,7 @@ Partial Public Class 提供サービス_実績フォロー
     ''' <summary>
     ''' DataGridView1 must have a current row, or CurrentRow is Nothing and reading its cell throws.
     ''' </summary>
-    Private Sub txtサービスコード_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtサービスコード_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtサービスコード.Click
         Dim MODB As OleDbConnection  'MDBファイルに「接続」する
         Dim MODT As OleDbDataAdapter 'MDBファイル内のテーブル「データアダプタ」
         Dim MODS As DataTable        'データアダプタの「テーブル」
@@ -354,7 +354,7 @@ Partial Public Class 提供サービス_実績フォロー
         End If
     End Sub
 
-    Private Sub cmdFirst_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdFirst_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFirst.Click
         BindingNavigatorMoveFirstItem.PerformClick()
         提供サービス表示.介護の種類()
         提供サービス表示.提供表示()
@@ -363,7 +363,7 @@ Partial Public Class 提供サービス_実績フォロー
         TabControl1.SelectedIndex = 0
     End Sub
 
-    Private Sub cmdPrevious_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdPrevious_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrevious.Click
         BindingNavigatorMovePreviousItem.PerformClick()
         提供サービス表示.介護の種類()
         提供サービス表示.提供表示()
@@ -372,7 +372,7 @@ Partial Public Class 提供サービス_実績フォロー
         TabControl1.SelectedIndex = 0
     End Sub
 
-    Private Sub cmdLast_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdLast_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLast.Click
         BindingNavigatorMoveLastItem.PerformClick()
         提供サービス表示.介護の種類()
         提供サービス表示.提供表示()
@@ -385,7 +385,7 @@ Partial Public Class 提供サービス_実績フォロー
     ''' The five reading buttons differ only in the first-letter range and the picker's x offset: タ
     ''' 560, ナ 580, ハ 600, マ 620, ヤ 640.
     ''' </summary>
-    Private Sub tglタ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tglタ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tglタ.Click
         よみ選択.Show()
         With よみ選択
             ' The picker is shown first and then placed relative to this form.
@@ -411,7 +411,7 @@ Partial Public Class 提供サービス_実績フォロー
         End With
     End Sub
 
-    Private Sub tglナ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tglナ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tglナ.Click
         よみ選択.Show()
         With よみ選択
             .Location = New Point(Me.Left + 580, Me.Top + 100)
@@ -432,7 +432,7 @@ Partial Public Class 提供サービス_実績フォロー
         End With
     End Sub
 
-    Private Sub tglハ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tglハ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tglハ.Click
         よみ選択.Show()
         With よみ選択
             .Location = New Point(Me.Left + 600, Me.Top + 100)
@@ -453,7 +453,7 @@ Partial Public Class 提供サービス_実績フォロー
         End With
     End Sub
 
-    Private Sub tglマ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tglマ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tglマ.Click
         よみ選択.Show()
         With よみ選択
             .Location = New Point(Me.Left + 620, Me.Top + 100)
@@ -474,7 +474,7 @@ Partial Public Class 提供サービス_実績フォロー
         End With
     End Sub
 
-    Private Sub tglヤ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tglヤ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tglヤ.Click
         よみ選択.Show()
         With よみ選択
             .Location = New Point(Me.Left + 640, Me.Top + 100)

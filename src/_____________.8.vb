@@ -216,7 +216,7 @@ Partial Public Class 提供サービス_実績フォロー
     Private Sub tgl小規模多機能型居宅介護短期利用_Click(sender As Object, e As EventArgs) Handles tgl小規模多機能型居宅介護短期利用.Click
         Dim cn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費単位数等サービスコード_H27FYRev.mdb")
         If rdb地域密着型.Checked = True Then
-            Dim da As New OleDbDataAdapter("SELECT [小規模多機能型居宅介護(短期利用以外)].* FROM [小規模多機能型居宅介護(短期利用以外)] ORDER BY [小規模多機能型居宅介護(短期利用以外)].サービスコード", cn)
+            Dim da As New OleDbDataAdapter("SELECT [小規模多機能型居宅介護(短期利用)].* FROM [小規模多機能型居宅介護(短期利用)] ORDER BY [小規模多機能型居宅介護(短期利用)].サービスコード", cn)
             Dim dt As New DataTable
             da.Fill(dt)
             Me.DataGridView1.DataSource = dt
@@ -400,7 +400,7 @@ Partial Public Class 提供サービス_実績フォロー
         Me.cmd入力.Enabled = True
     End Sub
 
-    Private Sub cbo実施年月_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cbo実施年月_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbo実施年月.SelectedIndexChanged
         If cbo実施年月.Text <> "" Then
             ' Position 1 holds the era letter and is not read. Positions 2-3 are the Heisei year
             ' and 5-6 are the month, and adding 1988 gives the Western year. For example, "H27.04"
@@ -408,7 +408,7 @@ Partial Public Class 提供サービス_実績フォロー
             Dim myDate As Date = CStr((CDbl(Mid(cbo実施年月.Text, 2, 2)) + 1988)) & "/" & Mid(cbo実施年月.Text, 5, 2) & "/01"
             Dim YY1 As String = CStr(Year(myDate))
             Dim MM1 As String = CStr(Month(myDate))
-            Dim DD1 As String = CStr(Day(myDate))
+            Dim DD1 As String = CStr(Microsoft.VisualBasic.Day(myDate))
             ' Rebuilding from the year, month and day gives the first of the month at midnight.
             ' This is the value DateTimePicker1 receives.
             Dim dt1 As Date = New DateTime(CInt(YY1), CInt(MM1), CInt(DD1))

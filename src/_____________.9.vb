@@ -225,23 +225,23 @@ Partial Public Class 提供サービス_実績フォロー
 
     End Sub
 
-    Private Sub cmdサービス提供票_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdサービス提供票_Click(sender As System.Object, e As System.EventArgs) Handles cmdサービス提供票.Click
         帳票作成.サービス提供票()
     End Sub
 
-    Private Sub cmdcmd介護給付費請求書_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdcmd介護給付費請求書_Click(sender As System.Object, e As System.EventArgs) Handles cmdcmd介護給付費請求書.Click
         帳票作成.介護給付費請求書()
     End Sub
 
-    Private Sub cmd介護給付費明細書_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmd介護給付費明細書_Click(sender As System.Object, e As System.EventArgs) Handles cmd介護給付費明細書.Click
         帳票作成.介護給付費明細書()
     End Sub
 
-    Private Sub cmdサービス提供証明書_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdサービス提供証明書_Click(sender As System.Object, e As System.EventArgs) Handles cmdサービス提供証明書.Click
         帳票作成.サービス提供証明書()
     End Sub
 
-    Private Sub cmdCSVファイル保存_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdCSVファイル保存_Click(sender As System.Object, e As System.EventArgs) Handles cmdCSVファイル保存.Click
         ' An unchecked radio button opens the first save screen, and a checked one opens the
         ' second.
         If rdb日常生活支援総合事業.Checked = False Then
@@ -252,7 +252,7 @@ Partial Public Class 提供サービス_実績フォロー
 
     End Sub
 
-    Private Sub cmdCSVファイル送信_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdCSVファイル送信_Click(sender As System.Object, e As System.EventArgs) Handles cmdCSVファイル送信.Click
         CSVファイル送信.Show()
     End Sub
 

@@ -9,7 +9,7 @@ Partial Public Class 提供サービス_実績フォロー
 
 #Region "氏名入力"
 
-    Private Sub tglすべて_Click(sender As Object, e As EventArgs)
+    Private Sub tglすべて_Click(sender As Object, e As EventArgs) Handles tglすべて.Click
 
         よみ選択.Show()
         With よみ選択
@@ -37,7 +37,7 @@ Partial Public Class 提供サービス_実績フォロー
 
     End Sub
 
-    Private Sub tglア_Click(sender As Object, e As EventArgs)
+    Private Sub tglア_Click(sender As Object, e As EventArgs) Handles tglア.Click
 
         よみ選択.Show()
         With よみ選択
@@ -58,7 +58,7 @@ Partial Public Class 提供サービス_実績フォロー
 
     End Sub
 
-    Private Sub tglカ_Click(sender As Object, e As EventArgs)
+    Private Sub tglカ_Click(sender As Object, e As EventArgs) Handles tglカ.Click
 
         よみ選択.Show()
         With よみ選択
@@ -78,7 +78,7 @@ Partial Public Class 提供サービス_実績フォロー
 
     End Sub
 
-    Private Sub tglサ_Click(sender As Object, e As EventArgs)
+    Private Sub tglサ_Click(sender As Object, e As EventArgs) Handles tglサ.Click
 
         よみ選択.Show()
         With よみ選択
