@@ -509,7 +509,7 @@ Module 日付曜日表示
             ' From here on only red is set, and always after the weekday blocks. A holiday that
             ' falls on a Saturday therefore turns from blue to red. Moving these checks above the
             ' weekday blocks would let blue win.
-            If Year(.DateTimePicker1.Value) = Year(Now) And Month(.DateTimePicker1.Value) = 1 And Microsoft.VisualBasic.Day(.DateTimePicker1.Value) = 1 Then
+            If Year(.DateTimePicker1.Value) = Year(Now) And Month(.DateTimePicker1.Value) = 1 And DateAndTime.Day(.DateTimePicker1.Value) = 1 Then
                 .DayofWeek1.ForeColor = Color.Red
             End If
 

@@ -408,7 +408,7 @@ Partial Public Class 提供サービス_実績フォロー
             Dim myDate As Date = CStr((CDbl(Mid(cbo実施年月.Text, 2, 2)) + 1988)) & "/" & Mid(cbo実施年月.Text, 5, 2) & "/01"
             Dim YY1 As String = CStr(Year(myDate))
             Dim MM1 As String = CStr(Month(myDate))
-            Dim DD1 As String = CStr(Microsoft.VisualBasic.Day(myDate))
+            Dim DD1 As String = CStr(DateAndTime.Day(myDate))
             ' Rebuilding from the year, month and day gives the first of the month at midnight.
             ' This is the value DateTimePicker1 receives.
             Dim dt1 As Date = New DateTime(CInt(YY1), CInt(MM1), CInt(DD1))

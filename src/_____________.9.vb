@@ -13,13 +13,13 @@ Partial Public Class 提供サービス_実績フォロー
         Dim con介護記録 As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
 
         '「サービスコード」が空欄の場合、
-        If cboサービスコード.Text = "" Then
+        If txtサービスコード.Text = "" Then
             MsgBox("左の「サービスコード」が空欄です。入力してください。", MsgBoxStyle.OkOnly, "入力")
-            cboサービスコード.Select()
+            txtサービスコード.Select()
             Exit Sub
         End If
         '「サービスコード」に「回数」が必要なコードが入っている場合、
-        If 回数.Text = "" And cboサービスコード.Text <> "118000" And cboサービスコード.Text <> "128000" And cboサービスコード.Text <> "138000" And cboサービスコード.Text <> "618000" And cboサービスコード.Text <> "628000" And cboサービスコード.Text <> "638000" Then
+        If 回数.Text = "" And txtサービスコード.Text <> "118000" And txtサービスコード.Text <> "128000" And txtサービスコード.Text <> "138000" And txtサービスコード.Text <> "618000" And txtサービスコード.Text <> "628000" And txtサービスコード.Text <> "638000" Then
             MsgBox("左の「回数」が空欄です。入力してください。", MsgBoxStyle.OkOnly, "入力")
             回数.Select()
             Exit Sub

@@ -632,7 +632,7 @@ Partial Class 提供サービス_実績フォロー
         Me.BindingNavigator1.Name = "BindingNavigator1"
         Me.BindingNavigator1.PositionItem = Me.BindingNavigatorPositionItem
         Me.BindingNavigator1.Size = New System.Drawing.Size(1001, 25)
-        Me.BindingNavigator1.TabIndex = 0
+        Me.BindingNavigator1.TabIndex = 318
         Me.BindingNavigator1.Text = "BindingNavigator1"
         Me.BindingNavigator1.Visible = False
         '
@@ -712,7 +712,7 @@ Partial Class 提供サービス_実績フォロー
         Me.Panel3.Location = New System.Drawing.Point(200, 100)
         Me.Panel3.Name = "Panel3"
         Me.Panel3.Size = New System.Drawing.Size(540, 28)
-        Me.Panel3.TabIndex = 1
+        Me.Panel3.TabIndex = 302
         Me.ToolTip1.SetToolTip(Me.Panel3, "初めに利用者のサービスの種類を選択してください。")
         '
         'rdb予防給付
@@ -771,7 +771,7 @@ Partial Class 提供サービス_実績フォロー
         Me.Panel238.Location = New System.Drawing.Point(200, 24)
         Me.Panel238.Name = "Panel238"
         Me.Panel238.Size = New System.Drawing.Size(475, 25)
-        Me.Panel238.TabIndex = 2
+        Me.Panel238.TabIndex = 239
         '
         'Label17
         '
@@ -790,7 +790,7 @@ Partial Class 提供サービス_実績フォロー
         Me.Panel239.Location = New System.Drawing.Point(204, 28)
         Me.Panel239.Name = "Panel239"
         Me.Panel239.Size = New System.Drawing.Size(475, 25)
-        Me.Panel239.TabIndex = 3
+        Me.Panel239.TabIndex = 238
         '
         'Panel9
         '
@@ -805,7 +805,7 @@ Partial Class 提供サービス_実績フォロー
         Me.Panel9.Location = New System.Drawing.Point(780, 26)
         Me.Panel9.Name = "Panel9"
         Me.Panel9.Size = New System.Drawing.Size(200, 72)
-        Me.Panel9.TabIndex = 4
+        Me.Panel9.TabIndex = 315
         '
         'cmdFirst
         '
@@ -877,7 +877,7 @@ Partial Class 提供サービス_実績フォロー
         Me.btn郵便番号住所変換2.Location = New System.Drawing.Point(780, 102)
         Me.btn郵便番号住所変換2.Name = "btn郵便番号住所変換2"
         Me.btn郵便番号住所変換2.Size = New System.Drawing.Size(103, 24)
-        Me.btn郵便番号住所変換2.TabIndex = 5
+        Me.btn郵便番号住所変換2.TabIndex = 316
         Me.btn郵便番号住所変換2.Text = "〒 ⇒ 住所変換"
         Me.btn郵便番号住所変換2.UseVisualStyleBackColor = False
         Me.Controls.Add(Me.btn郵便番号住所変換2)
@@ -890,7 +890,7 @@ Partial Class 提供サービス_実績フォロー
         Me.TabControl1.Name = "TabControl1"
         Me.TabControl1.SelectedIndex = 0
         Me.TabControl1.Size = New System.Drawing.Size(971, 656)
-        Me.TabControl1.TabIndex = 6
+        Me.TabControl1.TabIndex = 0
         ' Part2 adds Panel2 and Panel4 to TabPage1; the service panels, the meal-cost panel and their
         ' captions are added here.
         Me.TabPage1.Controls.Add(Me.TextBox11)
@@ -1156,24 +1156,24 @@ Partial Class 提供サービス_実績フォロー
         Me.LineShape1.Name = "LineShape1"
         Me.LineShape1.X1 = 0
         Me.LineShape1.X2 = 805
-        Me.LineShape1.Y1 = 33
-        Me.LineShape1.Y2 = 33
+        Me.LineShape1.Y1 = 35
+        Me.LineShape1.Y2 = 35
         '
         'LineShape2
         '
         Me.LineShape2.Name = "LineShape2"
         Me.LineShape2.X1 = 0
         Me.LineShape2.X2 = 805
-        Me.LineShape2.Y1 = 66
-        Me.LineShape2.Y2 = 66
+        Me.LineShape2.Y1 = 70
+        Me.LineShape2.Y2 = 70
         '
         'LineShape3
         '
         Me.LineShape3.Name = "LineShape3"
         Me.LineShape3.X1 = 0
         Me.LineShape3.X2 = 805
-        Me.LineShape3.Y1 = 99
-        Me.LineShape3.Y2 = 99
+        Me.LineShape3.Y1 = 106
+        Me.LineShape3.Y2 = 106
         '
         'Panel13
         '
@@ -1300,7 +1300,7 @@ Partial Class 提供サービス_実績フォロー
         Me.StatusStrip1.Location = New System.Drawing.Point(0, 793)
         Me.StatusStrip1.Name = "StatusStrip1"
         Me.StatusStrip1.Size = New System.Drawing.Size(1001, 22)
-        Me.StatusStrip1.TabIndex = 7
+        Me.StatusStrip1.TabIndex = 314
         Me.StatusStrip1.Text = "StatusStrip1"
         '
         'ToolStripStatusLabel1
@@ -1334,7 +1334,7 @@ Partial Class 提供サービス_実績フォロー
         Me.Button1.Location = New System.Drawing.Point(890, 102)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(75, 24)
-        Me.Button1.TabIndex = 8
+        Me.Button1.TabIndex = 317
         Me.Button1.Text = "Button1"
         Me.Button1.UseVisualStyleBackColor = True
         Me.Button1.Visible = False
@@ -1345,7 +1345,7 @@ Partial Class 提供サービス_実績フォロー
         Me.Label5.Location = New System.Drawing.Point(458, 82)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(232, 1)
-        Me.Label5.TabIndex = 9
+        Me.Label5.TabIndex = 312
         '
         'tglア
         '
@@ -1354,7 +1354,7 @@ Partial Class 提供サービス_実績フォロー
         Me.tglア.Location = New System.Drawing.Point(457, 58)
         Me.tglア.Name = "tglア"
         Me.tglア.Size = New System.Drawing.Size(24, 22)
-        Me.tglア.TabIndex = 10
+        Me.tglア.TabIndex = 303
         Me.tglア.TabStop = True
         Me.tglア.Text = "ア"
         Me.tglア.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -1367,7 +1367,7 @@ Partial Class 提供サービス_実績フォロー
         Me.tglカ.Location = New System.Drawing.Point(481, 58)
         Me.tglカ.Name = "tglカ"
         Me.tglカ.Size = New System.Drawing.Size(24, 22)
-        Me.tglカ.TabIndex = 11
+        Me.tglカ.TabIndex = 304
         Me.tglカ.TabStop = True
         Me.tglカ.Text = "カ"
         Me.tglカ.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -1380,7 +1380,7 @@ Partial Class 提供サービス_実績フォロー
         Me.tglサ.Location = New System.Drawing.Point(505, 58)
         Me.tglサ.Name = "tglサ"
         Me.tglサ.Size = New System.Drawing.Size(25, 22)
-        Me.tglサ.TabIndex = 12
+        Me.tglサ.TabIndex = 305
         Me.tglサ.TabStop = True
         Me.tglサ.Text = "サ"
         Me.tglサ.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -1393,7 +1393,7 @@ Partial Class 提供サービス_実績フォロー
         Me.tglタ.Location = New System.Drawing.Point(528, 58)
         Me.tglタ.Name = "tglタ"
         Me.tglタ.Size = New System.Drawing.Size(23, 22)
-        Me.tglタ.TabIndex = 13
+        Me.tglタ.TabIndex = 306
         Me.tglタ.TabStop = True
         Me.tglタ.Text = "タ"
         Me.tglタ.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -1406,7 +1406,7 @@ Partial Class 提供サービス_実績フォロー
         Me.tglナ.Location = New System.Drawing.Point(551, 58)
         Me.tglナ.Name = "tglナ"
         Me.tglナ.Size = New System.Drawing.Size(25, 22)
-        Me.tglナ.TabIndex = 14
+        Me.tglナ.TabIndex = 307
         Me.tglナ.TabStop = True
         Me.tglナ.Text = "ナ"
         Me.tglナ.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -1419,7 +1419,7 @@ Partial Class 提供サービス_実績フォロー
         Me.tglハ.Location = New System.Drawing.Point(574, 58)
         Me.tglハ.Name = "tglハ"
         Me.tglハ.Size = New System.Drawing.Size(25, 22)
-        Me.tglハ.TabIndex = 15
+        Me.tglハ.TabIndex = 308
         Me.tglハ.TabStop = True
         Me.tglハ.Text = "ハ"
         Me.tglハ.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -1432,7 +1432,7 @@ Partial Class 提供サービス_実績フォロー
         Me.tglマ.Location = New System.Drawing.Point(598, 58)
         Me.tglマ.Name = "tglマ"
         Me.tglマ.Size = New System.Drawing.Size(24, 22)
-        Me.tglマ.TabIndex = 16
+        Me.tglマ.TabIndex = 309
         Me.tglマ.TabStop = True
         Me.tglマ.Text = "マ"
         Me.tglマ.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -1445,7 +1445,7 @@ Partial Class 提供サービス_実績フォロー
         Me.tglヤ.Location = New System.Drawing.Point(621, 58)
         Me.tglヤ.Name = "tglヤ"
         Me.tglヤ.Size = New System.Drawing.Size(25, 22)
-        Me.tglヤ.TabIndex = 17
+        Me.tglヤ.TabIndex = 310
         Me.tglヤ.TabStop = True
         Me.tglヤ.Text = "ヤ"
         Me.tglヤ.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -1458,7 +1458,7 @@ Partial Class 提供サービス_実績フォロー
         Me.tglすべて.Location = New System.Drawing.Point(646, 58)
         Me.tglすべて.Name = "tglすべて"
         Me.tglすべて.Size = New System.Drawing.Size(44, 22)
-        Me.tglすべて.TabIndex = 18
+        Me.tglすべて.TabIndex = 311
         Me.tglすべて.TabStop = True
         Me.tglすべて.Text = "すべて"
         Me.tglすべて.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
