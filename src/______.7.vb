@@ -56,6 +56,7 @@ Partial Module 様式第十保存
 
         'この月の暦日数を求める
         Dim 月の日数1 As Integer
+        Dim 入所実日数1 As Integer
         月の日数1 = DateTime.DaysInMonth(Year(提供サービス_実績フォロー.DateTimePicker1.Value), Month(提供サービス_実績フォロー.DateTimePicker1.Value))
 
 

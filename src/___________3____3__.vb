@@ -1,4 +1,4 @@
-Module 帳票サービス提供証明書3複数公費3作成
+Partial Module 帳票サービス提供証明書3複数公費3作成
 
     ''' <summary>
     ''' Values match Excel's XlFileFormat enumeration; 56 saves as 97-2003 .xls.

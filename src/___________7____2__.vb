@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
 Imports excel = Microsoft.Office.Interop.Excel
-Module 帳票サービス提供証明書7複数公費2作成
+Partial Module 帳票サービス提供証明書7複数公費2作成
 
     ''' <summary>
     ''' Values match the Excel XlFileFormat members of the same names.

@@ -14,7 +14,7 @@ Partial Module 帳票様式第五の二複数公費2作成
         Dim App As Microsoft.Office.Interop.Excel.Application
         Dim Book As Microsoft.Office.Interop.Excel.Workbook
         Dim myBooks As Microsoft.Office.Interop.Excel.Workbooks
-        Dim My As String = ""
+        Dim MyFile As String = ""
         Dim Sheet1 As Microsoft.Office.Interop.Excel.Worksheet
         Dim Sheets As Microsoft.Office.Interop.Excel.Sheets
 
@@ -35,10 +35,10 @@ Partial Module 帳票様式第五の二複数公費2作成
         'Excelの設定
         App = New Microsoft.Office.Interop.Excel.Application
         myBooks = App.Workbooks
-        My = "C:\介護給付費請求業務体験版\居宅サービス介護給付費明細書（様式第五の二複数公費）.xltx"
+        MyFile = "C:\介護給付費請求業務体験版\居宅サービス介護給付費明細書（様式第五の二複数公費）.xltx"
         ' The third argument is ReadOnly. The template must exist at this fixed path for Open to
         ' succeed.
-        Book = myBooks.Open(My, , False)
+        Book = myBooks.Open(MyFile, , False)
 
         '作成するワークシートを設定
         Sheets = Book.Worksheets
