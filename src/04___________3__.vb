@@ -4,10 +4,10 @@ Imports System.Data.OleDb
 Partial Module 帳票様式第二複数公費3作成
 
     ''' <summary>
-    ''' Fills in the multi-fund statement form. It opens the prepared workbook and reads the month's
-    ''' 様式第二 record for the current 整理番号. It then writes the amounts digit by digit into the blocks
-    ''' at rows 54, 118 and 182 and saves the result to the documents folder. All inputs come from
-    ''' the open 提供サービス_実績フォロー and 利用者登録 forms.
+    ''' Fills in the multi-fund statement form. It opens the workbook the first step saved in
+    ''' Documents and reads the month's 様式第二 record for the current 整理番号. It then writes the amounts
+    ''' digit by digit into the blocks at rows 54, 118 and 182 and saves the result to the documents
+    ''' folder. All inputs come from the open 提供サービス_実績フォロー and 利用者登録 forms.
     ''' </summary>
     Public Sub 様式第二複数公費6()
         Dim 接続文字列 As String
@@ -32,11 +32,11 @@ Partial Module 帳票様式第二複数公費3作成
         'Excelを起動
         oExcel = New Excel.Application
         oBooks = oExcel.Workbooks
-        書き出しファイル = "C:\居宅サービス介護給付費明細書（様式第二複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        書き出しファイル = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第二複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
-        ' The workbook must already exist under C:\, named from the user's name and the service
-        ' month. The third argument is ReadOnly = False, so the form can be filled in. If the file
-        ' is missing, Open throws before the database is touched.
+        ' The workbook must already exist in Documents, where the first step saved it, named from
+        ' the user's name and the service month. The third argument is ReadOnly = False, so the form
+        ' can be filled in. If the file is missing, Open throws before the database is touched.
         oBook = oBooks.Open(書き出しファイル, , False)
         oSheets = oBook.Worksheets
         ' The form must be on the first worksheet.
@@ -438,7 +438,7 @@ Partial Module 帳票様式第二複数公費3作成
             oExcel.ActiveWorkbook.SaveAs(書き出しファイル)
             提供サービス_実績フォロー.Cursor = System.Windows.Forms.Cursors.Default
             ' After SaveAs the workbook points to the documents-folder file, so Close(True) saves
-            ' there and the file under C:\ is not written.
+            ' there again.
             oExcel.ActiveWorkbook.Close(True)
         End If
 

@@ -4,10 +4,10 @@ Imports Microsoft.Office.Core
 Partial Module 帳票様式第三複数公費2作成
 
     ''' <summary>
-    ''' Fills both 56-row pages of the Excel template from the first row of the 様式第三 table for the
-    ''' selected 整理番号 and 実施年月, then saves a copy to Documents. The template must already exist in
-    ''' the root of C: under the user's name and month. Every loop runs twice: pass 1 writes page 1
-    ''' and pass 2 writes the same cell shifted down 56 rows, onto page 2.
+    ''' Fills both 56-row pages of the Excel workbook from the first row of the 様式第三 table for the
+    ''' selected 整理番号 and 実施年月, then saves it back to Documents. The workbook must already exist in
+    ''' Documents under the user's name and month. Every loop runs twice: pass 1 writes page 1 and
+    ''' pass 2 writes the same cell shifted down 56 rows, onto page 2.
     ''' </summary>
     Public Sub 様式第三2()
 
@@ -62,7 +62,7 @@ Partial Module 帳票様式第三複数公費2作成
         Dim xlApp As New Microsoft.Office.Interop.Excel.Application
         oBooks = xlApp.Workbooks
 
-        oBook_Name = "C:\居宅サービス介護給付費明細書（様式第三複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        oBook_Name = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第三複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' Opened with read-only set to False, so the template must not be locked by another
         ' process.
         oBook = oBooks.Open(oBook_Name, , False)

@@ -28,7 +28,7 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
         axWorkbooks = axApp.Workbooks
         ' The workbook must already exist under this exact name, built from the user's name and
         ' the chosen month, or Open fails.
-        strFileName = "C:\サービス提供証明書1複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        strFileName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書1複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         axWorkbook = axWorkbooks.Open(strFileName, , False)
         axWorksheets = axWorkbook.Worksheets
         axWorksheet = axWorksheets.Item(1)
@@ -192,8 +192,8 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
             ' replaced without a prompt.
             axApp.ActiveWorkbook.SaveAs(strFileName)
             提供サービス_実績フォロー.Cursor = Cursors.Default
-            ' After SaveAs the workbook points at the Documents copy, so saving on close writes
-            ' there and leaves the file under C:\ as it was.
+            ' After SaveAs the workbook points at the Documents file, so saving on close writes
+            ' there again.
             axApp.ActiveWorkbook.Close(True) 'ここは普通に上書き保存
         End If
         axApp.DisplayAlerts = True

@@ -29,7 +29,7 @@ Partial Module 帳票様式第五複数公費3作成
         xlBooks = xlApp.Workbooks
         ' The workbook must already exist under this name, built from the client name and the
         ' month. Open fails if it is missing.
-        myPath = "C:\居宅サービス介護給付費明細書（様式第五複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        myPath = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第五複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' Passing False as the third argument opens the workbook read-write so it can be filled
         ' and saved.
         xlBook = xlBooks.Open(myPath, , False)
@@ -520,8 +520,8 @@ Partial Module 帳票様式第五複数公費3作成
             '名前をつけて保存
 
             提供サービス_実績フォロー.Cursor = Cursors.Default
-            ' After SaveAs, the active workbook is the copy in Documents, so Close(True) saves
-            ' that copy again rather than the file on C:\.
+            ' After SaveAs, the active workbook is the file in Documents, so Close(True) saves that
+            ' file again.
             xlApp.ActiveWorkbook.Close(True)
         End If
         ' Alerts are restored after the save so later use of this Excel instance prompts as usual.

@@ -23,7 +23,7 @@ Partial Module 帳票様式第三複数公費3作成
         workbooks = appExcel.Workbooks
         ' The template must already exist at this exact path, built from the client name and the
         ' month as typed on the form, or Open throws.
-        filename = "C:\居宅サービス介護給付費明細書（様式第三複数公費1）" & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"
+        filename = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第三複数公費1）" & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"
         workbook = workbooks.Open(filename, , False)
         worksheets = workbook.Worksheets
         worksheet = CType(worksheets.Item(1), Microsoft.Office.Interop.Excel.Worksheet)
@@ -216,7 +216,7 @@ Partial Module 帳票様式第三複数公費3作成
         ' The file is saved and closed only on version 12.0 or later. Otherwise the filled
         ' workbook is never saved before Quit.
         If appExcel.Version >= 12.0 Then
-            strFilePath = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\居宅サービス介護給付費明細書（様式第三複数公費）" & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"
+            strFilePath = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\居宅サービス介護給付費明細書（様式第三複数公費1）" & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"
             appExcel.ActiveWorkbook.SaveAs(strFilePath)
             提供サービス_実績フォロー.Cursor = Cursors.Default
 

@@ -34,10 +34,10 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
         myXLS = New Microsoft.Office.Interop.Excel.Application
 
         myXLSBooks = myXLS.Workbooks
-        ' The workbook must already exist at the root of C: under this name, built from the client
+        ' The workbook must already exist in Documents under this name, built from the client
         ' name and the chosen month. It is opened writable. The copy saved in Documents uses the
         ' same name built from the same two form fields.
-        sFile = "C:\サービス提供証明書4複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        sFile = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書4複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         myXLSBook = myXLSBooks.Open(sFile, , False)
         myXLSSheet = myXLSBook.Worksheets
         excel書込シート = myXLSSheet.Item(1)

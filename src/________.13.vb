@@ -24,9 +24,9 @@ Partial Module 帳票様式第八作成
         xlApp = DirectCast(System.Activator.CreateInstance(System.Type.GetTypeFromCLSID(cls)), Microsoft.Office.Interop.Excel.Application)
         xlBooks = xlApp.Workbooks
         ' The file name is built from the resident name and the service-month text on the form, so
-        ' a workbook with exactly that name must already exist at the C:\ root; otherwise Open
+        ' a workbook with exactly that name must already exist in Documents; otherwise Open
         ' raises an error before anything is filled in.
-        strPath = "C:\施設サービス介護給付費明細書（様式第八）(" + 提供サービス_実績フォロー.氏名.Text + "_" + 提供サービス_実績フォロー.cbo実施年月.Text + ").xlsx"
+        strPath = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\施設サービス介護給付費明細書（様式第八）(" + 提供サービス_実績フォロー.氏名.Text + "_" + 提供サービス_実績フォロー.cbo実施年月.Text + ").xlsx"
         ' The third argument is ReadOnly, passed as False so the workbook opens for editing.
         xlBook = xlBooks.Open(strPath, , False)
         xlWSheets = xlBook.Worksheets
@@ -373,7 +373,7 @@ Partial Module 帳票様式第八作成
             xlApp.ActiveWorkbook.SaveAs(Filename:=strFileName)
             提供サービス_実績フォロー.Cursor = Cursors.Default
             ' The workbook has already been saved under the Documents name, so SaveChanges:=True
-            ' writes to that copy and the workbook opened from the C:\ root keeps its contents.
+            ' writes to that file again.
             xlApp.ActiveWorkbook.Close(SaveChanges:=True)
         End If
         xlApp.DisplayAlerts = True

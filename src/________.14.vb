@@ -26,7 +26,7 @@ Partial Module 帳票様式第八複数公費2作成
 
         ' The template must already exist under exactly this name, built from the name box and the
         ' month combo text. Open fails if it is missing.
-        fname = "C:\施設サービス介護給付費明細書（様式第八複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").ToString.xlsx"
+        fname = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\施設サービス介護給付費明細書（様式第八複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").ToString.xlsx"
 
         ' The third argument opens the template with ReadOnly False, so the filled book can be
         ' saved.
@@ -424,8 +424,7 @@ Partial Module 帳票様式第八複数公費2作成
         ' and the book is not closed before Quit.
         If xlsApp.Version >= 12 Then
 
-            ' The result goes to the user's Documents folder, so the template under C:\ is left
-            ' unchanged.
+            ' The result is saved back to the same file in the user's Documents folder.
             fname = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\施設サービス介護給付費明細書（様式第八複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
             'エクセルファイルの最新情報への更新

@@ -3,9 +3,10 @@ Imports Microsoft.Office.Interop
 Partial Module 帳票様式第十作成
     ''' <summary>
     ''' Fills the facility-service detail statement for the month in cbo実施年月 and the reference
-    ''' number in txt整理番号, then saves a copy to the Documents folder. It reads controls on
+    ''' number in txt整理番号, then saves it back to the Documents folder. It reads controls on
     ''' 提供サービス_実績フォロー and 利用者登録 directly, so both forms must exist and be filled in before this
-    ''' runs. The template named in sTarget1 must already exist on C:\, or Open raises an error.
+    ''' runs. The workbook named in sTarget1 must already exist in Documents, or Open raises an
+    ''' error.
     ''' </summary>
     Public Sub 様式第十2()
         '整理番号に該当する実績をEXCELに出力
@@ -20,7 +21,7 @@ Partial Module 帳票様式第十作成
         ' The resident name and month go into the file name exactly as typed, so they must not
         ' contain characters that Windows forbids in file names. The same name is used again when
         ' saving.
-        sTarget1 = "C:\施設サービス介護給付費明細書（様式第十）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        sTarget1 = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\施設サービス介護給付費明細書（様式第十）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
         ' The third argument is ReadOnly. Passing False opens the template writable.
         xlBook = xlBooks.Open(sTarget1, , False)
@@ -460,9 +461,8 @@ Partial Module 帳票様式第十作成
             xlDoc = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) &
                               "\施設サービス介護給付費明細書（様式第十）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
-            ' SaveAs writes the filled sheet under the template's file name in Documents and makes
-            ' that the workbook's path. The template file on C:\ keeps its earlier contents on
-            ' disk.
+            ' SaveAs writes the filled sheet under the same file name in Documents, the file it was
+            ' opened from.
             xlApp.ActiveWorkbook.SaveAs(xlDoc)
             提供サービス_実績フォロー.Cursor = Cursors.Default
 

@@ -29,10 +29,10 @@ Partial Module 帳票様式第十作成
 
         wbc = Excel_APP.Workbooks
 
-        ' The workbook must already exist in the root of C:, named with the 氏名 and 実施年月 text
+        ' The workbook must already exist in Documents, named with the 氏名 and 実施年月 text
         ' exactly as the form shows it. The save path below reuses the same two values, so the
         ' output keeps the input's file name.
-        Workpath = "C:\施設サービス介護給付費明細書（様式第十）(" + CStr(提供サービス_実績フォロー.氏名.Text) + "_" + CStr(提供サービス_実績フォロー.cbo実施年月.Text) + ").xlsx"
+        Workpath = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\施設サービス介護給付費明細書（様式第十）(" + CStr(提供サービス_実績フォロー.氏名.Text) + "_" + CStr(提供サービス_実績フォロー.cbo実施年月.Text) + ").xlsx"
 
         wb = wbc.Open(Workpath, , False)
 

@@ -23,7 +23,7 @@ Partial Module 帳票様式第十作成
         XLBOOKS = XLAPP.Workbooks
         ' The file must already exist under this name, built from the on-screen name and month.
         ' Open fails if it does not, before any database work.
-        xlbooktatle = "C:\施設サービス介護給付費明細書（様式第十）(" & _
+        xlbooktatle = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\施設サービス介護給付費明細書（様式第十）(" & _
                         提供サービス_実績フォロー.氏名.Text & "_" & _
                         提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         XLBOOK = XLBOOKS.Open(xlbooktatle, , False)
@@ -291,7 +291,7 @@ Partial Module 帳票様式第十作成
             kohyo_mozi = (Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\施設サービス介護給付費明細書（様式第十）(" & _
                             提供サービス_実績フォロー.氏名.Text & "_" & _
                             提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx")
-            ' The opened file under C:\ is left unchanged; the filled copy goes to My Documents.
+            ' The filled workbook goes back to the same file in My Documents.
             XLAPP.ActiveWorkbook.SaveAs(kohyo_mozi)
             提供サービス_実績フォロー.Cursor = Cursors.Default
             ' The workbook now refers to the My Documents copy, so this save writes there.

@@ -14,7 +14,7 @@ Partial Module 帳票様式第九作成
 
         ' The template must already exist under this name, built from the client name and month.
         ' The saved copy uses the same name in Documents.
-        FileName = "C:\施設サービス介護給付費明細書（様式第九）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        FileName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\施設サービス介護給付費明細書（様式第九）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
         ' The third argument opens the template read-write.
         EXBook = EXBooks.Open(FileName, , False)
@@ -289,8 +289,7 @@ Partial Module 帳票様式第九作成
 
             filename3 = sPath & "\" & "施設サービス介護給付費明細書（様式第九）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
-            ' SaveAs moves the open workbook to the new path, so the template under C:\ is not
-            ' changed on disk.
+            ' SaveAs writes the workbook back to the same path in Documents.
             EXApp.ActiveWorkbook.SaveAs(filename3)
             提供サービス_実績フォロー.Cursor = Cursors.Default
             EXApp.ActiveWorkbook.Close(SaveChanges:=True)

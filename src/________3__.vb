@@ -39,7 +39,7 @@ Partial Module 帳票様式第二複数公費3作成
         ' The workbook must already exist at this path, or Open throws. The name is built from 氏名
         ' and cbo実施年月, the same pattern as myPath below, so the file read and the file saved share
         ' one name.
-        Fname = "C:\居宅サービス介護給付費明細書（様式第二複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        Fname = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第二複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The third argument is ReadOnly = False, so the book is opened for writing.
         xlBook = xlBooks.Open(Fname, , False)
         xlSheets = xlBook.Worksheets

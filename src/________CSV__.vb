@@ -25,9 +25,9 @@ Partial Module 帳票様式第四の二複数公費2作成
         Dim pass As String
 
         xlsWkBooks = xlsAppObj.Workbooks
-        ' The source workbook must already exist in the root of C: under the client's name and
+        ' The source workbook must already exist in Documents under the client's name and
         ' service month. The third argument opens it read-write.
-        xlsBookObj = xlsWkBooks.Open("C:\居宅サービス介護給付費明細書（様式第四の二複数公費）(" _
+        xlsBookObj = xlsWkBooks.Open(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第四の二複数公費）(" _
                                      & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx", , False)
         xlsShts = xlsBookObj.Worksheets
         ' Worksheets are numbered from 1, so this is the first sheet.

@@ -33,7 +33,7 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
         ' The path is built from the name and month fields, and the workbook must already exist
         ' there. The same two fields name the copy saved at the end, so changing either field
         ' between the two steps splits the pair.
-        ExcelFNM = "C:\" & "サービス提供証明書6複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        ExcelFNM = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書6複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The third argument, ReadOnly = False, opens the file for writing so that the edits can
         ' later be saved under the new name.
         ExcelBook = ExcelBooks.Open(ExcelFNM, , False)
@@ -465,8 +465,8 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
         If ExcelApp.Version >= 12 Then
             'xlsxは,12.0以上
             strFolderPath = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\サービス提供証明書6複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx" '20160331
-            ' SaveAs moves the open workbook to the Documents path, so the Close below writes
-            ' there. The source file under C:\ is left as it was opened.
+            ' SaveAs writes the workbook back to its Documents path, so the Close below writes there
+            ' again.
             ExcelApp.ActiveWorkbook.SaveAs(strFolderPath)
             提供サービス_実績フォロー.Cursor = Cursors.Default
             ' The book has just been saved, so SaveChanges = True has nothing more to write unless

@@ -23,12 +23,11 @@ Partial Module 帳票様式第八複数公費2作成
 
         ' Bookを開く
         Dim path As String
-        ' The workbook is opened from the root of C: under a name built from the resident's name
+        ' The workbook is opened from Documents under a name built from the resident's name
         ' and the chosen month, so that file must exist before this runs. The save below reuses
         ' the same name in My Documents.
-        path = "C:\施設サービス介護給付費明細書（様式第八複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
-        ' The workbook is opened writable, but nothing is written back to this path because it is
-        ' saved under a new path before it is closed.
+        path = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\施設サービス介護給付費明細書（様式第八複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        ' The workbook is opened writable and saved back to this path before it is closed.
         varXlBook = varXlBooks.Open(path, , False)
 
         ' Sheetsオブジェクトを取得 (Bookに含まれるSheetコレクション)
@@ -395,8 +394,8 @@ Partial Module 帳票様式第八複数公費2作成
             ' this Excel instance was started here and opened only that file.
             varXlApp.ActiveWorkbook.SaveAs(PATH2)
             提供サービス_実績フォロー.Cursor = System.Windows.Forms.Cursors.Default
-            ' After SaveAs, the workbook's path is the My Documents file, so Close(True) saves
-            ' there and the file under C:\ keeps its original content.
+            ' After SaveAs, the workbook's path is the My Documents file, so Close(True) saves there
+            ' again.
             varXlApp.ActiveWorkbook.Close(True)
         End If
         varXlApp.DisplayAlerts = True

@@ -4,8 +4,8 @@ Partial Module 帳票様式第二複数公費2作成
 
     ''' <summary>
     ''' Fills the first worksheet of the per-recipient, per-month workbook from the rows of
-    ''' DataGridView2, then saves a copy under the user's documents folder. The workbook must
-    ''' already exist at the C:\ path built from the name and month text, or Open throws.
+    ''' DataGridView2, then saves it back under the user's documents folder. The workbook must
+    ''' already exist at the Documents path built from the name and month text, or Open throws.
     ''' </summary>
     Public Sub 様式第二複数公費3()
 
@@ -22,7 +22,7 @@ Partial Module 帳票様式第二複数公費2作成
         workBooks = exobj.Workbooks
         ' The file name is built from the name and month text on the screen, so the same two
         ' values also name the saved copy further down.
-        book = "C:\居宅サービス介護給付費明細書（様式第二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        book = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         workBook = workBooks.Open(book, , False)
 
         'シート情報
@@ -278,8 +278,7 @@ Partial Module 帳票様式第二複数公費2作成
         If exobj.Version >= 12 Then
             'バージョン１２以上の場合
             book = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
-            ' SaveAs writes an .xlsx to the documents folder. The opened file on C:\ is left as it
-            ' was.
+            ' SaveAs writes the .xlsx back to the documents folder, to the file it was opened from.
             exobj.ActiveWorkbook.SaveAs(book)
 
             ' After SaveAs the workbook points at the new path, so SaveChanges:=True saves to the

@@ -16,7 +16,7 @@ Partial Module 帳票様式第二複数公費2作成
         Dim xlsApp1 As New Microsoft.Office.Interop.Excel.Application
         Dim xlsBooks1 As Microsoft.Office.Interop.Excel.Workbooks = xlsApp1.Workbooks
         Dim xlsBook1 As Microsoft.Office.Interop.Excel.Workbook
-        Dim strFldr As String = "C:\居宅サービス介護給付費明細書（様式第二複数公費）(" & _
+        Dim strFldr As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第二複数公費）(" & _
                             提供サービス_実績フォロー.氏名.Text & _
                             "_" & 提供サービス_実績フォロー.cbo実施年月.Text & _
                              ").xlsx"
@@ -475,18 +475,17 @@ Partial Module 帳票様式第二複数公費2作成
         ' Application.Version is a string, and comparing it with 12 converts it to a number. Below
         ' version 12 the book is neither saved nor closed here.
         If xlsApp1.Version >= 12 Then ' Excel 2007以降の場合
-            ' The Documents copy takes the same file name as the C:\ source.
+            ' The file is saved back under the name it was opened from.
             Dim strXLSXPath = System.Environment.GetFolderPath(System.Environment.SpecialFolder.MyDocuments) & _
             "\居宅サービス介護給付費明細書（様式第二複数公費）(" & _
             提供サービス_実績フォロー.氏名.Text & _
             "_" & 提供サービス_実績フォロー.cbo実施年月.Text & _
              ").xlsx"
-            ' With DisplayAlerts off, SaveAs replaces any file of the same name in Documents
-            ' without asking. The source book under C:\ is not changed by this step.
-            ' ActiveWorkbook is expected to be the book opened above.
+            ' With DisplayAlerts off, SaveAs replaces the file of the same name in Documents without
+            ' asking. ActiveWorkbook is expected to be the book opened above.
             CType(xlsApp1.ActiveWorkbook, Microsoft.Office.Interop.Excel._Workbook).SaveAs(strXLSXPath)
-            ' After SaveAs the workbook refers to the Documents copy, so Close(True) saves to that
-            ' copy again, not to the C:\ source.
+            ' After SaveAs the workbook refers to the Documents file, so Close(True) saves to that
+            ' file again.
             CType(xlsApp1.ActiveWorkbook, Microsoft.Office.Interop.Excel._Workbook).Close(True)
         End If
 

@@ -42,9 +42,9 @@ Partial Module 帳票様式第二複数公費2作成
         app = New Excel.Application
         books = app.Workbooks
 
-        ' The workbook must already exist in C:\ under this name, which is built from the client
-        ' name and month on the form. The same name is used for the saved copy.
-        pass = "C:\居宅サービス介護給付費明細書（様式第二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        ' The workbook must already exist in Documents under this name, which is built from the
+        ' client name and month on the form. The same name is used for the save.
+        pass = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The third argument, False, opens the file writable. SaveAs later gives the book a new
         ' path and leaves this file as it was.
         book = books.Open(pass, , False)

@@ -21,13 +21,12 @@ Partial Module 帳票様式第二複数公費2作成
 
         'ファイルを開く
         objWorkBooks = objXLAPP.Workbooks
-        ' The template is looked up by a name built from the screen's 氏名 and 実施年月 text. A file
-        ' with that exact name must already exist under C:\ for each user and month, or Open fails
+        ' The workbook is looked up by a name built from the screen's 氏名 and 実施年月 text. A file with
+        ' that exact name must already exist in Documents for each user and month, or Open fails
         ' before anything is written.
-        xlFile = "C:\居宅サービス介護給付費明細書（様式第二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
-        ' The omitted argument is UpdateLinks and False is ReadOnly, so the workbook opens
-        ' writable. The template on C:\ keeps its content because the result is written elsewhere
-        ' with SaveAs.
+        xlFile = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        ' The omitted argument is UpdateLinks and False is ReadOnly, so the workbook opens writable.
+        ' SaveAs below writes it back to the same path.
         objWorkBook = objWorkBooks.Open(xlFile, , False)
         objWorkSheets = objWorkBook.Worksheets
         objWorkSheet = objWorkSheets(1)
@@ -253,10 +252,10 @@ Partial Module 帳票様式第二複数公費2作成
             objXLAPP.ActiveWorkbook.SaveAs(strSaveFileName)
 
             提供サービス_実績フォロー.Cursor = Cursors.Default
-            ' This Close, the SaveAs above and the cursor reset only run when Excel reports
-            ' version 12 or later. On an older version nothing is saved and the workbook stays
-            ' open until Quit. Because SaveAs has already moved the workbook to the Documents
-            ' path, SaveChanges:=True writes there and not to the template on C:\.
+            ' This Close, the SaveAs above and the cursor reset only run when Excel reports version
+            ' 12 or later. On an older version nothing is saved and the workbook stays open until
+            ' Quit. SaveAs has already written the workbook to its Documents path, so
+            ' SaveChanges:=True writes there again.
             objXLAPP.ActiveWorkbook.Close(SaveChanges:=True)
         End If
         ' Alerts are turned back on before the Excel objects are released.

@@ -25,12 +25,11 @@ Partial Module 帳票様式第五複数公費2作成
         'Excelオブジェクトの作成
         xlApp = New Excel.Application
         xlBooks = xlApp.Workbooks
-        ' The workbook is opened from the drive root under the client name and service month. That
+        ' The workbook is opened from Documents under the client name and service month. That
         ' file must already exist there before this runs. It is written back to Documents under
         ' the same name.
-        xlFileName = "C:\居宅サービス介護給付費明細書（様式第五複数公費）(" & My.Forms.提供サービス_実績フォロー.氏名.Text & "_" & My.Forms.提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
-        ' The workbook is opened with read-only False. The output still goes to a new path by
-        ' SaveAs, so the file at the root is not overwritten by this code.
+        xlFileName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第五複数公費）(" & My.Forms.提供サービス_実績フォロー.氏名.Text & "_" & My.Forms.提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        ' The workbook is opened with read-only False and SaveAs writes it back to the same path.
         xlBook = xlBooks.Open(xlFileName, , False)
         xlSheets = xlBook.Worksheets
         xlSheet = xlSheets.Item(1)

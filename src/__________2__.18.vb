@@ -24,9 +24,8 @@ Partial Module 帳票様式第五複数公費2作成
         xlApp = New Excel.Application
         xlBooks = xlApp.Workbooks
         ' The workbook is opened, not created, so a file with this user's name and month must
-        ' already exist at the root of C:. This file is never saved back; the filled copy goes to
-        ' My Documents.
-        strFullPath = "C:\居宅サービス介護給付費明細書（様式第五複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        ' already exist in Documents. The filled workbook is saved back to it.
+        strFullPath = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第五複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' Excelブックを開く
         xlBook = xlBooks.Open(strFullPath, , False)
         xlSheets = xlBook.Worksheets
@@ -433,15 +432,14 @@ Partial Module 帳票様式第五複数公費2作成
         ' stays open.
         If xlApp.Version >= 12 Then
             ' Personal is the user's My Documents folder. The file name matches the one opened
-            ' from C:, so the two files differ only in folder.
+            ' above, so the file is saved back in place.
             strFullPath = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第五複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             ' ActiveWorkbook is the book opened above, the only one opened in this new Excel
             ' instance. SaveAs is given no format argument; the name ends in .xlsx.
             xlApp.ActiveWorkbook.SaveAs(strFullPath)
             提供サービス_実績フォロー.Cursor = Cursors.Default
 
-            ' True saves on close. After SaveAs, that save goes to the My Documents path, not to
-            ' the C: file.
+            ' True saves on close. After SaveAs, that save goes to the My Documents path again.
             xlApp.ActiveWorkbook.Close(True)
         End If
 

@@ -11,7 +11,7 @@ Partial Module 帳票様式第五複数公費2作成
         'Bookオブジェクトを取得
         Dim books As Microsoft.Office.Interop.Excel.Workbooks = app.Workbooks
         Dim strFileName As String
-        strFileName = "C:\居宅サービス介護給付費明細書（様式第五複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        strFileName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第五複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         'ブックを開く
         Dim book As Microsoft.Office.Interop.Excel.Workbook = books.Open(strFileName, , False)
 
@@ -439,8 +439,8 @@ Partial Module 帳票様式第五複数公費2作成
         If app.Version >= 12 Then
             'ファイル名を指定して保存
             Dim strSaveFileName As String
-            ' Personal is the user's documents folder. The name matches the input file, but in a
-            ' different folder, so the source in C:\ is left unchanged.
+            ' Personal is the user's documents folder. The name matches the input file, so the file
+            ' is saved back in place.
             strSaveFileName = System.Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第五複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             app.ActiveWorkbook.SaveAs(strSaveFileName)
             提供サービス_実績フォロー.Cursor = Cursors.Default

@@ -33,7 +33,7 @@ Partial Module 帳票様式第十複数公費2作成
         ' The template path is built from the resident name and the month shown on 提供サービス_実績フォロー.
         ' The workbook must already exist under exactly this name, or Open raises an error before
         ' anything is written.
-        strBookName = "C:\施設サービス介護給付費明細書（様式第十複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        strBookName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\施設サービス介護給付費明細書（様式第十複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The third argument opens the book writable (ReadOnly False), because the cells are
         ' filled in place before SaveAs.
         xlBook = xlBooks.Open(strBookName, , False)

@@ -26,10 +26,10 @@ Partial Module 帳票様式第十複数公費2作成
         MyExcel = New Microsoft.Office.Interop.Excel.Application
 
         MyBooks = MyExcel.Workbooks
-        ' The template must already exist on C:\ under a name built from the person's name and the
-        ' chosen month exactly as shown on screen. If it does not, Open fails before anything is
+        ' The workbook must already exist in Documents under a name built from the person's name and
+        ' the chosen month exactly as shown on screen. If it does not, Open fails before anything is
         ' written.
-        strFileName = "C:\施設サービス介護給付費明細書（様式第十複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        strFileName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\施設サービス介護給付費明細書（様式第十複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The third argument is ReadOnly = False, so the opened book can be changed and saved.
         MyBook = MyBooks.Open(strFileName, , False)
         MySheets = MyBook.Worksheets
@@ -310,8 +310,7 @@ Partial Module 帳票様式第十複数公費2作成
             ' overwritten without a prompt.
             MyExcel.ActiveWorkbook.SaveAs(str日付)
             提供サービス_実績フォロー.Cursor = Cursors.Default
-            ' Close(True) saves again, this time to the Documents path that SaveAs just set. The
-            ' template on C:\ is left as it was.
+            ' Close(True) saves again, this time to the Documents path that SaveAs just wrote.
             MyExcel.ActiveWorkbook.Close(True)
         End If
 

@@ -30,7 +30,7 @@ Partial Module 帳票様式第四の二複数公費2作成
         xlBooks = xlApp.Workbooks
         ' The file to fill must already exist at this exact name, built from the client name and
         ' the month text. Open throws if it is missing.
-        strBookPath1 = "C:\居宅サービス介護給付費明細書（様式第四の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        strBookPath1 = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第四の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The workbook is opened read-write. The filled result is written to Documents by SaveAs
         ' below, not back to this path.
         xlBook = xlBooks.Open(strBookPath1, , False)

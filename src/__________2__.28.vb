@@ -50,7 +50,7 @@ Partial Module 帳票様式第四複数公費2作成
         oBooks = oExcel.Workbooks
         ' The template is opened from a fixed path. The result is saved under a new name, so the
         ' template file itself is not overwritten.
-        strFileName = "C:\介護給付費請求業務版\居宅サービス介護給付費明細書（様式第四複数公費）.xltx"
+        strFileName = "C:\介護給付費請求業務体験版\居宅サービス介護給付費明細書（様式第四複数公費）.xltx"
         oBook = oBooks.Open(strFileName, , False)
         shs = oBook.Worksheets
         sh = shs.Item(1)

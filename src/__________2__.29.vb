@@ -61,8 +61,8 @@ Partial Module 帳票様式第四複数公費2作成
         xlBooks = xlApp.Workbooks
         'テンプレートを開く
 
-        Dim sFilePath As String = "C:\居宅サービス介護給付費明細書（様式第四複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
-        ' The file opened is a per-client, per-month workbook under C:\, named from the client
+        Dim sFilePath As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第四複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        ' The file opened is a per-client, per-month workbook in Documents, named from the client
         ' name and month shown on the form. It must already exist. The third argument opens it
         ' writable.
         xlBook = xlBooks.Open(sFilePath, , False)
@@ -472,7 +472,7 @@ Partial Module 帳票様式第四複数公費2作成
             xlApp.ActiveWorkbook.SaveAs(Path)
             提供サービス_実績フォロー.Cursor = System.Windows.Forms.Cursors.Default
             ' After SaveAs the workbook points at the Documents file, so closing with True saves
-            ' there. The source file under C:\ is never modified.
+            ' there again.
             xlApp.ActiveWorkbook.Close(True)
         End If
         ' Restores prompts for any later use of this Excel instance.

@@ -1,9 +1,9 @@
 Partial Module 帳票様式第三複数公費2作成
     ''' <summary>
-    ''' Fills the form-3 template for the client and month on 提供サービス_実績フォロー. It writes the grid
-    ''' rows, and the service names and codes of the matching 様式第三 record, then saves a copy to
-    ''' Documents. The template at C:\ must already exist under the exact name built from 氏名 and
-    ''' cbo実施年月.
+    ''' Fills the form-3 workbook for the client and month on 提供サービス_実績フォロー. It writes the grid
+    ''' rows, and the service names and codes of the matching 様式第三 record, then saves it back to
+    ''' Documents. The workbook must already exist in Documents under the exact name built from 氏名
+    ''' and cbo実施年月.
     ''' </summary>
     Sub 様式第三3()
 
@@ -22,9 +22,8 @@ Partial Module 帳票様式第三複数公費2作成
 
         wbs = app.Workbooks
         '原紙として使うエクセルファイルの存在ディレクトリを入力
-        path以外原紙 = "C:\居宅サービス介護給付費明細書（様式第三複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
-        ' Opened writable. The later SaveAs writes to a new path, so the template file keeps its
-        ' old content.
+        path以外原紙 = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第三複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        ' Opened writable. The later SaveAs writes it back to the same path.
         wb = wbs.Open(path以外原紙, , False)
 
         '使うシートを選択
@@ -309,7 +308,7 @@ Partial Module 帳票様式第三複数公費2作成
             提供サービス_実績フォロー.Cursor = Cursors.Default
 
             ' After SaveAs the workbook is bound to the Documents path, so saving on close writes
-            ' there and not to the C:\ template.
+            ' there again.
             app.ActiveWorkbook.Close(True)
         End If
         app.DisplayAlerts = True

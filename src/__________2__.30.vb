@@ -24,7 +24,7 @@ Partial Module 帳票様式第四複数公費2作成
         xlBooks = xlApp.Workbooks
 
         '帳票定型の定型式をセットする
-        filePath = "C:\居宅サービス介護給付費明細書（様式第四複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        filePath = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第四複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
         'エクセルファイルを開く
         xlBook1 = xlBooks.Open(filePath, , False)
@@ -372,8 +372,8 @@ Partial Module 帳票様式第四複数公費2作成
             Dim buf As String
             buf = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第四複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
-            ' After SaveAs, ActiveWorkbook refers to the Documents copy, so the template opened
-            ' from C:\ is left unchanged by the save and close below.
+            ' After SaveAs, ActiveWorkbook refers to the Documents file, so the close below saves it
+            ' there again.
             CType(xlApp.ActiveWorkbook, Excel._Workbook).SaveAs(FileName:=buf)
             提供サービス_実績フォロー.Cursor = Cursors.Default
 

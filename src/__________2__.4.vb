@@ -24,7 +24,7 @@ Partial Module 帳票様式第三複数公費2作成
 
         ' The workbook must already exist at this path. Its name is built from the same name and
         ' month fields as the saved copy.
-        strBookName1 = "C:\居宅サービス介護給付費明細書（様式第三複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        strBookName1 = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第三複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
         ' The changes reach disk only through SaveAs to the documents folder, so this file keeps
         ' its contents.

@@ -10,7 +10,7 @@ Partial Module 帳票様式第九複数公費2作成
         Dim xlBooks As Microsoft.Office.Interop.Excel.Workbooks = xlApp.Workbooks
         ' The template is opened by a name built from the client's name and the chosen month. A
         ' separate file must therefore already exist for each client and month, or Open fails.
-        Dim strFileName As String = "C:\施設サービス介護給付費明細書（様式第九複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        Dim strFileName As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\施設サービス介護給付費明細書（様式第九複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         Dim xlBook As Microsoft.Office.Interop.Excel.Workbook = xlBooks.Open(strFileName, , False)
         Dim xlSheets As Microsoft.Office.Interop.Excel.Sheets = xlBook.Worksheets
         Dim xlSheet As Microsoft.Office.Interop.Excel.Worksheet = xlSheets.Item(1)

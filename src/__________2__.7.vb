@@ -31,10 +31,10 @@ Partial Module 帳票様式第九複数公費2作成
         ExcelApp = New excel.Application
         wbs = ExcelApp.Workbooks
 
-        ' The workbook must already exist at the root of drive C, under a name built from the
+        ' The workbook must already exist in Documents, under a name built from the
         ' resident name and month exactly as the form shows them; Open fails otherwise. The
         ' Documents copy below uses the same file name.
-        XLSFILE = "C:\施設サービス介護給付費明細書（様式第九複数公費）" & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"
+        XLSFILE = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\施設サービス介護給付費明細書（様式第九複数公費）" & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"
 
         BOOK = wbs.Open(XLSFILE, ReadOnly:=False)
 
@@ -639,9 +639,8 @@ Partial Module 帳票様式第九複数公費2作成
         ' nor closed.
         If ExcelApp.Version >= 12 Then '2007,2010
             STRBook = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\施設サービス介護給付費明細書（様式第九複数公費）" & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"
-            ' After SaveAs the open workbook points at the copy in Documents, so the later Close
-            ' with SaveChanges saves that copy again. The workbook opened from drive C is never
-            ' written by this method and keeps its earlier contents.
+            ' After SaveAs the open workbook points at the file in Documents, so the later Close
+            ' with SaveChanges saves that file again.
             ExcelApp.ActiveWorkbook.SaveAs(STRBook)
 
             提供サービス_実績フォロー.Cursor = System.Windows.Forms.Cursors.Default

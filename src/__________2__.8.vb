@@ -11,9 +11,9 @@ Partial Module 帳票様式第九複数公費2作成
         ' MRComObject at the end.
         Dim oApp As Excel.Application = New Excel.Application
         Dim oBooks As Excel.Workbooks = oApp.Workbooks
-        Dim bookpath1 As String = "C:\施設サービス介護給付費明細書（様式第九複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
-        ' The workbook must already exist under C:\ with a name built from the same name and month
-        ' fields used for the saved copy. If it is missing, Open throws and none of the cleanup
+        Dim bookpath1 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\施設サービス介護給付費明細書（様式第九複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        ' The workbook must already exist in Documents with a name built from the same name and
+        ' month fields used for the save. If it is missing, Open throws and none of the cleanup
         ' below runs.
         Dim oBook As Excel.Workbook = oBooks.Open(bookpath1, , False)
         Dim oSheets As Excel.Sheets = oBook.Worksheets
@@ -235,8 +235,8 @@ Partial Module 帳票様式第九複数公費2作成
         ' without asking. Below version 12 nothing is saved, and the book is closed only through
         ' Quit.
         If oApp.Version >= 12 Then
-            ' The output keeps the input's file name but is written to My Documents, so the file
-            ' under C:\ is not overwritten.
+            ' The output keeps the input's file name in My Documents, so the file opened above is
+            ' saved back in place.
             Dim bookpath As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.MyDocuments) & "\" & "施設サービス介護給付費明細書（様式第九複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             'マイドキュメントに保存
 

@@ -13,7 +13,7 @@ Partial Module 帳票様式第二複数公費3作成
         Dim bookMyBook As Excel.Workbook
         Dim sMyBook As String
         'ブック設定
-        sMyBook = "C:\居宅サービス介護給付費明細書（様式第二複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        sMyBook = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第二複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
         ' The workbook must already exist at this path under the same name and month. Otherwise
         ' Open fails.

@@ -29,7 +29,7 @@ Partial Module 帳票様式第二複数公費3作成
         objBooks = objExcel.Workbooks
 
         'Workbooksオブジェクトのメソッド(Open)を呼び出します
-        strOpenFileName = "C:\居宅サービス介護給付費明細書（様式第二複数公費1）(" _
+        strOpenFileName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第二複数公費1）(" _
             & 提供サービス_実績フォロー.氏名.Text & "_" _
             & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The third argument is ReadOnly set to False, so the workbook opens editable. Open raises

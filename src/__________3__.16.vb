@@ -25,7 +25,7 @@ Partial Module 帳票様式第五複数公費3作成
 
         appXls = New Microsoft.Office.Interop.Excel.Application()
         bookSheets = appXls.Workbooks
-        path = "C:\介護給付費請求業務体験版\居宅サービス介護給付費明細書（様式第五複数公費1）.xlt"
+        path = "C:\介護給付費請求業務体験版\居宅サービス介護給付費明細書（様式第五複数公費1）.xltx"
         ' The template file itself is opened, not added as a new workbook. It stays unchanged only
         ' because the result is saved under another name.
         bookXls = bookSheets.Open(path, , False)

@@ -18,9 +18,9 @@ Partial Module 帳票様式第五複数公費3作成
         XLSBookList = XlsApp.Workbooks
 
         'エクセルブックをオープン
-        strPath = "C:\居宅サービス介護給付費明細書（様式第五複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        strPath = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第五複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The third argument is ReadOnly, so passing False opens the workbook for editing. The
-        ' file is read from the root of C: under the same name pattern used when saving, so it has
+        ' file is read from Documents under the same name pattern used when saving, so it has
         ' to exist there first.
         XLSBook = XLSBookList.Open(strPath, , False)
         ' Every cell written below goes to the first worksheet, so the three copies must stay on

@@ -4,8 +4,8 @@ Partial Module 帳票様式第五複数公費3作成
 
     ''' <summary>
     ''' Fills one statement from the 様式第五 record for the month and 整理番号 on the form, plus the rows
-    ''' of DataGridView2. The template workbook named after the client and month must already exist
-    ''' under C:\. The figures go into three blocks 61 rows apart, while the grid rows go only into
+    ''' of DataGridView2. The workbook named after the client and month must already exist in
+    ''' Documents. The figures go into three blocks 61 rows apart, while the grid rows go only into
     ''' the first block.
     ''' </summary>
     Public Sub 様式第五4()
@@ -15,7 +15,7 @@ Partial Module 帳票様式第五複数公費3作成
         Dim PATH As String
         ' The name and month text become part of the file name, so both must be characters a file
         ' name may hold, or Open fails. The save path at the end uses the same pair.
-        PATH = "C:\居宅サービス介護給付費明細書（様式第五複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        PATH = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第五複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The third argument is ReadOnly, so the template opens writable. A missing file raises an
         ' error here, before the database is touched.
         xlBook = xlBooks.Open(PATH, , False)
@@ -477,8 +477,8 @@ Partial Module 帳票様式第五複数公費3作成
         ' Version is text, and comparing it with 12 converts it to a number. Below 12, the
         ' workbook is neither saved nor closed.
         If xlApp.Version >= 12 Then
-            ' SaveAs writes a new file in the user's Documents folder under the same name pattern
-            ' as the template. The file opened under C:\ is not rewritten by this call.
+            ' SaveAs writes the file back to the user's Documents folder under the name it was
+            ' opened from.
             xlApp.ActiveWorkbook.SaveAs(Environment.GetFolderPath(System.Environment.SpecialFolder.MyDocuments) & "\居宅サービス介護給付費明細書（様式第五複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx", Excel.XlFileFormat.xlExcel8)
 
             'カーソルをビジー状態から元に戻す

@@ -25,9 +25,9 @@ Partial Module 帳票様式第五複数公費3作成
         ' A new Excel instance is started on every call and quit at the end.
         exObj = New Microsoft.Office.Interop.Excel.Application
         exBooks = exObj.Workbooks
-        ' The template is opened from the root of C: under a name built from the person and the
+        ' The template is opened from Documents under a name built from the person and the
         ' month. That file must already exist, or Open throws before any cell is written.
-        myFileName = "C:\居宅サービス介護給付費明細書（様式第五複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        myFileName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第五複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         exBook = exBooks.Open(myFileName)
         exSheets = exBook.Worksheets
         ' All three pages are areas of this first worksheet, not separate sheets.

@@ -21,10 +21,9 @@ Partial Module 帳票様式第八複数公費3作成
         ' ActiveWorkbook at save time refers to it.
         Dim xlApp As New Excel.Application
         oBooks = xlApp.Workbooks
-        ' The workbook must already exist at the root of C: under this name and month, or Open
-        ' fails. The result is saved under a Documents path, so this file is read and filled but
-        ' not written to.
-        Dim strFileName = "C:\施設サービス介護給付費明細書（様式第八複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        ' The workbook must already exist in Documents under this name and month, or Open fails. The
+        ' result is saved back to the same file.
+        Dim strFileName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\施設サービス介護給付費明細書（様式第八複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
         ' Opened with ReadOnly False because cells are filled in place before the copy is saved.
         oWB = oBooks.Open(strFileName, , False)
@@ -523,14 +522,14 @@ Partial Module 帳票様式第八複数公費3作成
         ' saved.
         If xlApp.Version >= 12 Then
             Dim stFilePas As String
-            ' Built from the same resident name and month as the opened file, but placed in the
-            ' user's Documents folder.
+            ' Built from the same resident name and month as the opened file, in the user's
+            ' Documents folder.
             stFilePas = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\施設サービス介護給付費明細書（様式第八複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             '名前をつけて保存 エクセル2007以降
             xlApp.ActiveWorkbook.SaveAs(stFilePas, AccessMode:=Excel.XlSaveAsAccessMode.xlNoChange)
             提供サービス_実績フォロー.Cursor = System.Windows.Forms.Cursors.Default
             ' After SaveAs the workbook refers to the Documents file. Saving on close therefore
-            ' writes there, not to the file opened from C:.
+            ' writes there again.
             xlApp.ActiveWorkbook.Close(SaveChanges:=True)
         End If
         xlApp.DisplayAlerts = True

@@ -28,7 +28,7 @@ Partial Module 帳票様式第十複数公費3作成
         xlApp = New Excel.Application
         ''--Excelブックを開く
         xlBooks = xlApp.Workbooks
-        ファイルパス = "C:\施設サービス介護給付費明細書（様式第十複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        ファイルパス = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\施設サービス介護給付費明細書（様式第十複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
         ' The third argument is ReadOnly; False opens the workbook for writing.
         xlBook = xlBooks.Open(ファイルパス, , False)
@@ -304,8 +304,8 @@ Partial Module 帳票様式第十複数公費3作成
             提供サービス_実績フォロー.Cursor = System.Windows.Forms.Cursors.Default
 
 
-            ' The workbook was just saved under the new path, so SaveChanges here writes to that
-            ' copy, not to the file on C:\.
+            ' The workbook was just saved under its Documents path, so SaveChanges here writes to
+            ' that file again.
             xlApp.ActiveWorkbook.Close(SaveChanges:=True)
 
         End If

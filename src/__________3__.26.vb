@@ -33,7 +33,7 @@ Partial Module 帳票様式第十複数公費3作成
         xlBooks = Excel.Workbooks
         ' The workbook must already exist at this path, named after the same person and month.
         ' Open throws if it is absent.
-        appPath = "C:\施設サービス介護給付費明細書（様式第十複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"
+        appPath = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\施設サービス介護給付費明細書（様式第十複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"
         Book = xlBooks.Open(appPath, , False)
         SheetList = Book.Worksheets
         '開く文書
@@ -690,8 +690,7 @@ Partial Module 帳票様式第十複数公費3作成
         ' it, nothing is saved or closed here.
         If Excel.Version >= 12 Then
 
-            ' The copy keeps the template's file name and goes to the user's Documents folder, not
-            ' back to C:\.
+            ' The file keeps its name and goes back to the user's Documents folder.
             appPath = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\施設サービス介護給付費明細書（様式第十複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"
 
             ' This Excel instance was created above and opened only Book, so ActiveWorkbook is

@@ -458,7 +458,7 @@ Partial Module 帳票様式第四複数公費3作成
             ' This path is built from the form's name and month fields at save time, not from the
             ' database row.
             SfilePath = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & _
-                        "\居宅サービス介護給付費明細書（様式第四複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+                        "\居宅サービス介護給付費明細書（様式第四複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
             ' This Excel instance was created above and has opened only the template, so
             ' ActiveWorkbook is that workbook. With alerts off, an existing file at the path is

@@ -30,9 +30,9 @@ Partial Module 帳票様式第四複数公費3作成
 
         oXlApp = New Excel.Application
         oXlBooks = oXlApp.Workbooks
-        ' The template is opened from the root of C: under a name built from the client name and
+        ' The template is opened from Documents under a name built from the client name and
         ' month; that file must already exist.
-        FileName = "C:\居宅サービス介護給付費明細書（様式第四複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        FileName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第四複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The third argument opens the template read-write.
         oXlBook = oXlBooks.Open(FileName, , False)
 
@@ -478,9 +478,8 @@ Partial Module 帳票様式第四複数公費3作成
         ' Version is text such as "12.0" and is compared as a number; below 12 the workbook is
         ' neither saved nor closed.
         If oXlApp.Version >= 12 Then
-            ' The saved name lacks the "1" in the template name and goes to Documents, so the
-            ' template on C: is not overwritten.
-            FileName = System.Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第四複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+            ' The saved name is the one the workbook was opened from in Documents.
+            FileName = System.Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第四複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             ' ActiveWorkbook is the book opened above, the only one in this new hidden instance.
             oXlApp.ActiveWorkbook.SaveAs(FileName)
             提供サービス_実績フォロー.Cursor = System.Windows.Forms.Cursors.Default ' 元に戻す

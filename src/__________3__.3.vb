@@ -31,7 +31,7 @@ Partial Module 帳票様式第三複数公費3作成
         ' from the same two form fields as the save path further down, so both places must change
         ' together. Characters in 氏名 or 実施年月 that Windows does not allow in file names make the
         ' Open fail.
-        strWorkSheet = "C:\居宅サービス介護給付費明細書（様式第三複数公費1）" & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        strWorkSheet = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第三複数公費1）" & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
         ' The third argument opens the file writable (ReadOnly False).
         objExcelBook = objExcelBooks.Open(strWorkSheet, , False)
@@ -428,8 +428,8 @@ Partial Module 帳票様式第三複数公費3作成
         ' On older Excel this block is skipped, so nothing is saved or closed.
         If CDbl(objExcel.Version) >= 12 Then
             Dim strFolder As String
-            ' Same file name as the opened workbook, placed in the user's Documents folder instead
-            ' of the root of C:\, so the opened file itself is not overwritten.
+            ' Same file name as the opened workbook, in the user's Documents folder, so the opened
+            ' file itself is saved back in place.
             strFolder = System.Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第三複数公費1）" & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
             objExcel.ActiveWorkbook.SaveAs(strFolder)

@@ -18,7 +18,7 @@ Partial Module 帳票様式第四複数公費3作成
 
         ' This workbook must already exist at this path. Open fails otherwise, because the name is
         ' built from the on-screen name and month and never checked.
-        CmpFFileName = "C:\居宅サービス介護給付費明細書（様式第四複数公費1）" & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"
+        CmpFFileName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第四複数公費1）" & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"
 
         'ベースとなるエクセルファイルを開く
         ExcelApp = New Excel.Application
@@ -229,9 +229,8 @@ Partial Module 帳票様式第四複数公費3作成
             ' Version is a string that VB converts to a number for this comparison. Below 12, the
             ' whole block is skipped, so nothing is saved or closed.
             If .Version >= 12 Then 'おそらくOSにより.NET Frameworkのバージョンが異なるため12=Excel2007
-                ' The saved name drops the "1" in the template name and uses My Documents, so the
-                ' template at C:\ is not overwritten.
-                CmpMName = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\居宅サービス介護給付費明細書（様式第四複数公費）" & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx" 'エクセル集計表
+                ' The saved name is the one the workbook was opened from in My Documents.
+                CmpMName = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\居宅サービス介護給付費明細書（様式第四複数公費1）" & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx" 'エクセル集計表
 
                 ' ActiveWorkbook is the workbook opened above, since it is the only one in this
                 ' new Excel instance.

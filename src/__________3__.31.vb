@@ -34,7 +34,7 @@ Partial Module 帳票様式第四複数公費3作成
         'Bookオブジェクトを返す
 
         '基準ファイルを開く
-        objBook = objBooks.Open("C:\居宅サービス介護給付費明細書（様式第四複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx", , False)
+        objBook = objBooks.Open(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第四複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx", , False)
 
         'エクセルの各セルを取得
         'Biikオブジェクトからシートコレクションを返す

@@ -2,9 +2,9 @@ Partial Module 帳票様式第三複数公費3作成
 
     ''' <summary>
     ''' Fills one client's statement. It opens the workbook named after the client and the 実施年月 from
-    ''' the C:\ root, and writes each DataGridView2 row into three sections starting at rows 26, 88
-    ''' and 135. It then writes the database record's service names and codes into each section and
-    ''' saves a copy to the user's Documents folder.
+    ''' Documents, and writes each DataGridView2 row into three sections starting at rows 26, 88 and
+    ''' 135. It then writes the database record's service names and codes into each section and
+    ''' saves it back to the user's Documents folder.
     ''' </summary>
     Public Sub 様式第三3()
         Dim cn3 As OleDb.OleDbConnection
@@ -32,9 +32,9 @@ Partial Module 帳票様式第三複数公費3作成
 
             objBooks6 = ExcelApp7.Workbooks()
             ' The client name and 実施年月 text from the form go straight into the path. The file must
-            ' already exist at the C:\ root under exactly this name, or Open throws and the Catch
+            ' already exist in Documents under exactly this name, or Open throws and the Catch
             ' message is shown.
-            FileName7 = "C:\居宅サービス介護給付費明細書（様式第三複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+            FileName7 = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第三複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             ' The third argument is ReadOnly, and it is False here, so the workbook opens for
             ' editing.
             objBook6 = objBooks6.Open(FileName7, , False)
@@ -560,14 +560,14 @@ Partial Module 帳票様式第三複数公費3作成
             ' Version is a string such as "12.0" and is compared as a number here. Below 12
             ' nothing is saved and the workbook is left open.
             If ExcelApp7.Version >= 12 Then
-                ' The saved name repeats the pattern used to open the source file, with the same
-                ' 氏名 and 実施年月 parts, but it goes into Documents instead of the C:\ root. If either
-                ' form's text changes between open and save, the names no longer match.
+                ' The saved name repeats the pattern used to open the source file, with the same 氏名
+                ' and 実施年月 parts, in Documents. If either form's text changes between open and save,
+                ' the names no longer match.
                 xSFile7 = System.Environment.GetFolderPath(System.Environment.SpecialFolder.MyDocuments) & "\居宅サービス介護給付費明細書（様式第三複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
                 ExcelApp7.ActiveWorkbook.SaveAs(xSFile7)
                 提供サービス_実績フォロー.Cursor = Cursors.Default   'なぜか２回目が動かない
-                ' This close runs after SaveAs, so SaveChanges:=True writes to the Documents copy,
-                ' not to the source under C:\.
+                ' This close runs after SaveAs, so SaveChanges:=True writes to the Documents file
+                ' again.
                 ExcelApp7.ActiveWorkbook.Close(SaveChanges:=True)
 
             End If

@@ -29,8 +29,8 @@ Partial Module 帳票様式第九複数公費3作成
         明細書s = 施設サービス.Workbooks
 
         ' The workbook is opened, not created, so a file with exactly this name must already exist
-        ' in C:\, built from the recipient name and month boxes. Open fails otherwise.
-        NewFile = "C:\施設サービス介護給付費明細書（様式第九複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx" 'Excelファイルのパスを指定します。
+        ' in Documents, built from the recipient name and month boxes. Open fails otherwise.
+        NewFile = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\施設サービス介護給付費明細書（様式第九複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx" 'Excelファイルのパスを指定します。
         明細書 = 明細書s.Open(NewFile, , False)
         Shts = 明細書.Worksheets
         明細書原紙 = Shts(1)

@@ -23,9 +23,9 @@ Partial Module 帳票様式第九複数公費3作成
 
         books9 = excel9.Workbooks
 
-        ' The template must already exist in the root of drive C, under a name built from the
+        ' The template must already exist in Documents, under a name built from the
         ' client name and the selected month. Open raises an exception if it is missing.
-        strFileName9 = "C:\施設サービス介護給付費明細書（様式第九複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & _
+        strFileName9 = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\施設サービス介護給付費明細書（様式第九複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & _
         提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"
         ' Opened read-write, since the third argument is ReadOnly.
         book9 = books9.Open(strFileName9, , False) 'ファイルを開く
@@ -496,8 +496,7 @@ Partial Module 帳票様式第九複数公費3作成
         ' Saving happens only for Excel 12.0 or later, which writes the .xlsx format named in the
         ' path. On an older version the workbook is neither saved nor closed here.
         If excel9.Version >= 12.0 Then
-            ' The filled workbook keeps the template's file name but is saved to the Documents
-            ' folder, so this save does not write over the file opened from drive C.
+            ' The filled workbook keeps its file name and is saved back to the Documents folder.
             ' ActiveWorkbook refers to book9, the only workbook this new instance opened.
             strSavePath9 = Environment.GetFolderPath(Environment.SpecialFolder.Personal) _
                     & "\施設サービス介護給付費明細書（様式第九複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"

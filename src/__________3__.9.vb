@@ -17,7 +17,7 @@ Partial Module 帳票様式第九複数公費3作成
         Dim MyBooks As Microsoft.Office.Interop.Excel.Workbooks = MyApp.Workbooks
 
         'ブックを開く
-        Dim MyBook As Microsoft.Office.Interop.Excel.Workbook = MyBooks.Open("C:\施設サービス介護給付費明細書（様式第九複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx", , False)
+        Dim MyBook As Microsoft.Office.Interop.Excel.Workbook = MyBooks.Open(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\施設サービス介護給付費明細書（様式第九複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx", , False)
 
         Dim MySheets As Microsoft.Office.Interop.Excel.Sheets = MyBook.Worksheets
         '利用者基本（様式第一）シートを選択
@@ -494,13 +494,12 @@ Partial Module 帳票様式第九複数公費3作成
         MyApp.DisplayAlerts = False
         'ExcelVer.12以上は「xlsx」として保存
         If MyApp.Version >= 12 Then
-            ' The book is saved only when Excel reports version 12 or later. Otherwise it is
-            ' neither saved nor closed before Quit. The saved name has 複数公費 where the opened file
-            ' has 複数公費1, so the opened file is not overwritten, and Close(True) saves to the new
-            ' path.
+            ' The book is saved only when Excel reports version 12 or later. Otherwise it is neither
+            ' saved nor closed before Quit. The saved name is the one the book was opened under, and
+            ' Close(True) saves to it again.
             Dim FilePath As String =
             System.Environment.GetFolderPath(Environment.SpecialFolder.Personal) &
-             "\施設サービス介護給付費明細書（様式第九複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+             "\施設サービス介護給付費明細書（様式第九複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             'ブックを保存する
             MyApp.ActiveWorkbook.SaveAs(FilePath)
             '現在の状態を「標準」にする（処理が終わっても砂時計に見える場合の対処）

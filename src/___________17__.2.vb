@@ -32,7 +32,7 @@ Partial Module 帳票サービス提供証明書17作成
         ' The workbook must already exist at this path. Its name is built from the user's name and
         ' the selected month, so both text boxes must hold the same values that were used when the
         ' file was made.
-        strBook = "C:\サービス提供証明書17(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        strBook = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書17(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The third argument is ReadOnly = False, so the book opens writable. All cell writes
         ' below go into this workbook.
         xlBook = xlBooks.Open(strBook, , False)
@@ -389,8 +389,8 @@ Partial Module 帳票サービス提供証明書17作成
             xlApp.ActiveWorkbook.SaveAs(savename)
 
             提供サービス_実績フォロー.Cursor = System.Windows.Forms.Cursors.Default
-            ' After SaveAs the workbook's path is the Documents copy. Close(True) writes there,
-            ' not back to the file under C:\.
+            ' After SaveAs the workbook's path is the Documents file. Close(True) writes there
+            ' again.
             xlApp.ActiveWorkbook.Close(True)
         End If
 

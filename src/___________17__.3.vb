@@ -44,7 +44,7 @@ Partial Module 帳票サービス提供証明書17作成
         BOOKS = oXlApp.Workbooks
 
         'ブック名
-        sFilename = "C:\サービス提供証明書17(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        sFilename = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書17(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
         '既に開いている時の処理
         BOOK = BOOKS.Open(sFilename, , False)

@@ -27,10 +27,10 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
         objXls = New Microsoft.Office.Interop.Excel.Application
 
         '(2)既存ファイルのフルパス+ファイル名をオブジェクト型変数に設定する。
-        台帳詳細 = "C:\サービス提供証明書17複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & _
+        台帳詳細 = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書17複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & _
             提供サービス_実績フォロー.cbo実施年月.Text & ").ToString.xlsx"
         objBooks = objXls.Workbooks
-        ' Opens, not read-only, a workbook that must already exist at the root of C:, named from
+        ' Opens, not read-only, a workbook that must already exist in Documents, named from
         ' the person's name and the service month on the form. Open raises an error if the file is
         ' missing.
         objBook = objBooks.Open(台帳詳細, , False)
@@ -433,7 +433,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
         If objXls.Version >= 12.0 Then
             ' Saving happens only when the Excel version number is at least 12, the first to write
             ' .xlsx. On an older version the filled workbook is neither saved nor closed. The file
-            ' name repeats the template's name, placed under My Documents.
+            ' name repeats the name it was opened under, in My Documents.
             strFileName = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & _
                                                     "\サービス提供証明書17複数公費(" & _
                                                     提供サービス_実績フォロー.氏名.Text & "_" & _
@@ -444,8 +444,8 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
             '通常の状態前に戻す
             'コントロールをデフォルトに設定
             提供サービス_実績フォロー.Cursor = System.Windows.Forms.Cursors.Default
-            ' Close with True saves once more. After SaveAs the workbook's path is the My
-            ' Documents copy, so the template at C: is left as it was.
+            ' Close with True saves once more. After SaveAs the workbook's path is the My Documents
+            ' file.
             objXls.ActiveWorkbook.Close(True)                        'オブジェクトを閉じる    
 
         End If

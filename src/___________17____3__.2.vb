@@ -33,10 +33,9 @@ Partial Module 帳票サービス提供証明書17複数公費3作成
 
         ' The file must already exist under the client name and month exactly as shown on screen,
         ' or Open throws. The same two texts build the saved file's name below.
-        strFILAname = "C:\居宅サービス介護給付費明細書（様式第八複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        strFILAname = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書17複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
-        ' The workbook is opened read-write, but only SaveAs writes it out, and that goes to a
-        ' different path.
+        ' The workbook is opened read-write, and only SaveAs writes it out, back to the same path.
         Dim xlBook As Excel.Workbook = xlBooks.Open(strFILAname, , False)
         Dim xlSheets As Excel.Sheets = xlBook.Worksheets
         ' Only the first worksheet is written; other sheets keep their template contents.
@@ -588,10 +587,9 @@ Partial Module 帳票サービス提供証明書17複数公費3作成
         ' 12, nothing is saved or closed here, and the filled sheet exists only in the hidden
         ' Excel instance until Quit.
         If xlApp.Version >= 12 Then
-            ' The copy goes to the user's Documents folder (SpecialFolder.Personal) under a name
-            ' different from the opened file. The opened workbook on C: is therefore never
-            ' overwritten and can be filled again. With DisplayAlerts off, an existing file of
-            ' this name is replaced without asking.
+            ' The workbook goes back to the user's Documents folder (SpecialFolder.Personal) under
+            ' the name it was opened from. With DisplayAlerts off, the existing file of this name is
+            ' replaced without asking.
             Dim FILE_NAME As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Personal) &
                                         "\サービス提供証明書17複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 

@@ -20,8 +20,8 @@ Partial Module 帳票サービス提供証明書18作成
         xl = New Excel.Application  '新しいインスタンスを作成。
         Wbs = xl.Workbooks
 
-        PathName = "C:\サービス提供証明書18(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
-        ' The form must already exist under C:\ with the client's name and month. On Error is not
+        PathName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書18(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        ' The form must already exist in Documents with the client's name and month. On Error is not
         ' active yet, so a missing file raises an exception to the caller.
         Wb = Wbs.Open(PathName, , False)
 
@@ -310,8 +310,8 @@ Partial Module 帳票サービス提供証明書18作成
         ' the workbook is closed unsaved below.
         If xl.Version >= 12 Then
 
-            ' Saved under Documents with the same file name as the form, so the form file under
-            ' C:\ is never written to.
+            ' Saved in Documents with the same file name as the form, so the form file is saved back
+            ' in place.
             PathName = System.Environment.GetFolderPath(System.Environment.SpecialFolder.MyDocuments) & "\サービス提供証明書18(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             xl.ActiveWorkbook.SaveAs(PathName)
 

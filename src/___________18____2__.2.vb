@@ -27,8 +27,8 @@ Partial Module 帳票サービス提供証明書18複数公費2作成
         objExcel = New Microsoft.Office.Interop.Excel.Application
         objBooks = objExcel.Workbooks
         ' The template path is built from the name and month fields, so a file with exactly that
-        ' name must already exist at the drive root before this runs.
-        strBookName = "C:\サービス提供証明書18複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        ' name must already exist in Documents before this runs.
+        strBookName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書18複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
         objBook = objBooks.Open(strBookName, , False)
         objSheets = objBook.Worksheets

@@ -29,10 +29,10 @@ Partial Module 帳票サービス提供証明書18複数公費2作成
         xlApp = New Excel.Application
         xlBooks = xlApp.Workbooks
 
-        ' The template must already exist at the root of C: under exactly this name, built from
+        ' The template must already exist in Documents under exactly this name, built from
         ' the client name and month shown on the form. The save path below uses the same pattern,
         ' so the two must change together.
-        nm = "C:\サービス提供証明書18複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        nm = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書18複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         'Ecxelブックを開く
         xlBook = xlBooks.Open(nm)
         'ブック内のシートのコレクション
@@ -354,9 +354,8 @@ Partial Module 帳票サービス提供証明書18複数公費2作成
             ' format it was opened in, which matches the .xlsx name.
             xlApp.ActiveWorkbook.SaveAs(nm)
             提供サービス_実績フォロー.Cursor = Cursors.Default
-            ' After SaveAs the open workbook points at the Documents copy. Close(True) therefore
-            ' saves into that copy, and the template under C:\ keeps its contents for the next
-            ' run.
+            ' After SaveAs the open workbook points at the Documents file. Close(True) therefore
+            ' saves into that file again.
             xlApp.ActiveWorkbook.Close(True)
         End If
         xlApp.DisplayAlerts = True '上書き確認メッセージを表示する

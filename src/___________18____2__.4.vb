@@ -18,7 +18,7 @@ Partial Module 帳票サービス提供証明書18複数公費2作成
         xlBooks = xlApp.Workbooks
         ' The template must already exist at this path with a name built from the recipient's name
         ' and the month, or Open fails.
-        strFileName = "C:\サービス提供証明書18複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"      '---Excelファイル名・パス
+        strFileName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書18複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"      '---Excelファイル名・パス
         xlBook = xlBooks.Open(strFileName, , False)      'Excelファイルを開く
         xlSheets = xlBook.Worksheets            'すべてのシートの取得
         ' Excel sheet indexes start at 1, so this is the first sheet.
@@ -239,8 +239,8 @@ Partial Module 帳票サービス提供証明書18複数公費2作成
         xlApp.DisplayAlerts = False             'メッセージOFF
         If xlApp.Version >= 12.0 Then           'バージョン12.0以降(Excel2007以降)の場合
             Dim strNewFileName As String        '  xlsx形式の場合的なファイル名
-            ' The output keeps the template's name but is saved in the user's Documents folder, so
-            ' the template at C:\ stays unchanged.
+            ' The output keeps the name it was opened under and is saved back in the user's
+            ' Documents folder.
             strNewFileName = System.Environment.GetFolderPath(System.Environment.SpecialFolder.MyDocuments) & "\サービス提供証明書18複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"        ' 保存するファイル名
             xlApp.ActiveWorkbook.SaveAs(strNewFileName)     'ファイル保存
             提供サービス_実績フォロー.Cursor = Cursors.Default              'カーソルをビジー→オリジナルへ

@@ -13,10 +13,10 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
         Dim SaveFileName As String
 
         'エクセルファイルを開く
-        strFileLPath = "C:\居宅サービス介護給付費明細書（様式第九複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
-        ' The workbook is opened from the root of C: under a name built from the client name and
-        ' service month. That file must already exist with exactly those texts in its name. It is
-        ' opened read-write, but the result is saved elsewhere.
+        strFileLPath = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第九複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        ' The workbook is opened from Documents under a name built from the client name and service
+        ' month. That file must already exist with exactly those texts in its name. It is opened
+        ' read-write and saved back under the same name.
         xlBook = oWorkBooks.Open(FileName:=strFileLPath, ReadOnly:=False)
         xlSheets = xlBook.Worksheets
         ' The form is on the first worksheet, and every write below goes to this one sheet.
@@ -391,8 +391,7 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
             ' overwrites the earlier output.
             SaveFileName2 = System.Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\" & "居宅サービス介護給付費明細書（様式第九複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             ' This Excel instance was started here and has opened only this workbook, so it is the
-            ' active one. SaveAs writes the Documents copy, and the file opened from C: keeps its
-            ' earlier contents on disk.
+            ' active one. SaveAs writes it back to the Documents file.
             app.ActiveWorkbook.SaveAs(SaveFileName2)
             提供サービス_実績フォロー.Cursor = Cursors.Default
 

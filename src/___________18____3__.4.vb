@@ -17,10 +17,10 @@ Module 帳票サービス提供証明書18複数公費3作成
         Dim p2 As String
 
         oDocsWord = oAppWord.Workbooks
-        ' The file must already exist in the root of drive C under a name built from the name and
+        ' The file must already exist in Documents under a name built from the name and
         ' month shown on the form. It is opened for editing, since the third argument, ReadOnly,
         ' is False.
-        p = "C:\" & "居宅サービス" & "介護給付費明細書（様式第九複数公費1）" _
+        p = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス" & "介護給付費明細書（様式第九複数公費1）" _
                                & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"
         oTempDocWord = oDocsWord.Open(p, , False)
         Dim wksheet As Excel.Sheets = oTempDocWord.Worksheets
@@ -372,8 +372,8 @@ Module 帳票サービス提供証明書18複数公費3作成
         ' closed.
         If oAppWord.Version >= 12 Then
 
-            ' Uses the same file name as the opened file but under My Documents, so SaveAs leaves
-            ' the file in the root of C as it was on disk.
+            ' Uses the same file name as the opened file in My Documents, so SaveAs writes the file
+            ' back in place.
             p2 = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) _
                 & "\居宅サービス" & "介護給付費明細書（様式第九複数公費1）" _
                                & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"

@@ -41,10 +41,10 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
         xlBooks = xlApp.Workbooks
 
 
-        ' The workbook must already exist at the root of C: under exactly this name. Name and
+        ' The workbook must already exist in Documents under exactly this name. Name and
         ' month come straight from the screen, so a character that is illegal in a file name makes
         ' Open fail.
-        xlFile = "C:\居宅サービス介護給付費明細書（様式第九複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        xlFile = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第九複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
 
         'ブックを開く
@@ -567,14 +567,14 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
         If (xlApp.Version >= 12) Then
 
             Dim xlFileNames As String
-            ' SpecialFolder.Personal is the user's Documents folder. Both the folder and the file
-            ' name differ from the template's, so saving does not overwrite the template.
-            xlFileNames = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第九複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+            ' SpecialFolder.Personal is the user's Documents folder. The file name is the one the
+            ' workbook was opened under.
+            xlFileNames = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第九複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             ' With alerts off, SaveAs overwrites an existing file of the same name without asking.
             ' ActiveWorkbook is xlBook here, the only workbook this new instance opened.
             xlApp.ActiveWorkbook.SaveAs(xlFileNames)
             提供サービス_実績フォロー.Cursor = Cursors.Default
-            ' Close(True) right after SaveAs saves to the new path, where nothing has changed
+            ' Close(True) right after SaveAs saves to the same path, where nothing has changed
             ' since.
             xlApp.ActiveWorkbook.Close(True)
         End If

@@ -14,11 +14,11 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
 
         books = app.Workbooks
 
-        ' The pre-filled template must already exist under C:\, named from the client's name and
-        ' the service month shown on the form.
-        Dim path As String = "C:\サービス提供証明書19複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
-        ' The third argument opens the template with ReadOnly set to False, so it can be saved
-        ' under a new path later.
+        ' The workbook must already exist in Documents, named from the client's name and the service
+        ' month shown on the form.
+        Dim path As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書19複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        ' The third argument opens the workbook with ReadOnly set to False, so it can be saved back
+        ' later.
         book = books.Open(path, , False)
 
         '書き込むシートを選択する

@@ -29,9 +29,9 @@ Partial Module 帳票サービス提供証明書19作成
         xlApp = CType(Activator.CreateInstance(Type.GetTypeFromCLSID(xlGuid)), Microsoft.Office.Interop.Excel.Application)
 
         xlBooks = xlApp.Workbooks()
-        ' The template must already exist at this path, named after the recipient and month; the
-        ' filled result is saved to another folder, so this file keeps its content.
-        strBook = "C:\サービス提供証明書19" & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"  '開くファイル名の変数設定
+        ' The workbook must already exist at this path in Documents, named after the recipient and
+        ' month; the filled result is saved back to it.
+        strBook = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書19" & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"  '開くファイル名の変数設定
 
         With xlBooks
             ' The third argument is ReadOnly, so the template opens writable.

@@ -30,9 +30,9 @@ Partial Module 帳票サービス提供証明書19作成
         'Excelブック指定(開く)
         xlBooks = xlApp.Workbooks
 
-        ' The workbook must already exist at the drive root, named after the client and month
+        ' The workbook must already exist in Documents, named after the client and month
         ' selected on the form. If it is missing, Open throws and nothing else runs.
-        strBookName = "C:\サービス提供証明書19(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        strBookName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書19(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The third argument opens the book read-write, because the filled sheet is later saved.
         xlBook = xlBooks.Open(strBookName, , False)
 
@@ -265,7 +265,7 @@ Partial Module 帳票サービス提供証明書19作成
 
 
             ' Closing with True saves any change made since SaveAs to the Documents copy, not to
-            ' the source file at the drive root.
+            ' the source file in Documents.
             CType(xlApp.ActiveWorkbook, Microsoft.Office.Interop.Excel._Workbook).Close(True)
 
         End If

@@ -26,10 +26,10 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
         Dim FileName As String
 
         objBooks = objApp.Workbooks
-        ' The template must already exist in the root of C: under a name built from the client
+        ' The template must already exist in Documents under a name built from the client
         ' name and month on the form; Open fails if it is missing. The third argument, False,
         ' opens it for writing rather than read-only.
-        mPath = "C:\サービス提供証明書19複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        mPath = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書19複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         objBook = objBooks.Open(mPath, , False)
         objSheets = objBook.Worksheets
         ' Excel collections are 1-based, so this is the first sheet of the workbook.
@@ -318,7 +318,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
             objApp.ActiveWorkbook.SaveAs(FileName)
             提供サービス_実績フォロー.Cursor = Cursors.Default
             ' SaveAs made the Documents file the workbook's path, so Close(True) saves any further
-            ' changes there, not to the template in C:.
+            ' changes there.
             objApp.ActiveWorkbook.Close(True)
 
         End If

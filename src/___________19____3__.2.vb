@@ -45,9 +45,9 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
         Dim ExcelSheet1 As Excel.Worksheet
 
         Dim path As String
-        ' Opens an existing workbook at the root of C:, named from the client name and the month.
+        ' Opens an existing workbook in Documents, named from the client name and the month.
         ' The file must already exist there or Open fails.
-        path = ("C:\サービス提供証明書19複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx")
+        path = (Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書19複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx")
 
         ExcelBooks = ExcelApp.Workbooks
         ExcelBook = ExcelBooks.Open(path)

@@ -21,7 +21,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
         ' The workbook must already exist at this path, with the recipient name and month in its
         ' file name. The same two values build the name of the saved copy, so characters not
         ' allowed in file names make both Open and SaveAs fail.
-        strSheetName = "C:\サービス提供証明書19複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        strSheetName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書19複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The third argument opens the workbook for writing, since the filled sheet is saved from
         ' this instance.
         xlsNewBook = xlsNewSheets.Open(strSheetName, , False)
@@ -311,8 +311,8 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
         ' is saved, the workbook is not closed, and the cursor is not reset.
         If xlsApp.Version >= 12 Then  ' Office 2007　以降
             ' ActiveWorkbook is the workbook opened above, because it is the only one open in this
-            ' Excel instance. The filled copy goes to the user's Documents folder, so the file
-            ' opened from drive C is not overwritten.
+            ' Excel instance. The filled workbook goes back to the same file in the user's Documents
+            ' folder.
             xlsApp.ActiveWorkbook.SaveAs(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書19複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx")
             提供サービス_実績フォロー.Cursor = Cursors.Default
             ' After SaveAs the workbook refers to the new file in Documents, so saving on close

@@ -14,7 +14,7 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
 
         appExcel = New Microsoft.Office.Interop.Excel.Application()
         objWorkbooks = appExcel.Workbooks
-        fileName = "C:\サービス提供証明書1複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        fileName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書1複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The template is opened per client and month from the name and month fields, so that file
         ' must already exist.
         book = objWorkbooks.Open(fileName, , False)

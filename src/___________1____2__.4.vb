@@ -29,11 +29,11 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
         'ブックを操作対象にする
         ExcelBooks = ExcelObj.Workbooks
         'シートを操作対象にする
-        strFileName = "C:\サービス提供証明書1複数公費(" _
+        strFileName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書1複数公費(" _
                     & 提供サービス_実績フォロー.氏名.Text & "_" _
                     & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The third argument is ReadOnly, so the book opens for writing. The file must already
-        ' exist at the root of C: under the client name and month shown on the form, or Open
+        ' exist in Documents under the client name and month shown on the form, or Open
         ' throws.
         ExcelBook = ExcelBooks.Open(strFileName, , False)
         ExcelSheets = ExcelBook.Worksheets
@@ -335,11 +335,11 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
             strFileName2 = System.Environment.GetFolderPath(Environment.SpecialFolder.Personal) _
                      & "\サービス提供証明書1複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             ' ActiveWorkbook is the book opened above, the only one this new Excel instance opens.
-            ' The copy goes to the Documents folder under the same file name as the book under C:.
+            ' It is saved back to the Documents folder under the same file name.
             ExcelObj.ActiveWorkbook.SaveAs(strFileName2)
             提供サービス_実績フォロー.Cursor = System.Windows.Forms.Cursors.Default
-            ' SaveAs has already moved the book to the new path, so saving on close writes there,
-            ' and the file under C: stays unchanged on disk.
+            ' SaveAs has already written the book to its path, so saving on close writes there
+            ' again.
             ExcelObj.ActiveWorkbook.Close(SaveChanges:=True)
         End If
         ExcelObj.DisplayAlerts = True

@@ -27,10 +27,10 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
 
         xlApp = New Excel.Application
         xlBooks = xlApp.Workbooks
-        ' Opens a workbook from the root of C: whose name is built from the client name and the
+        ' Opens a workbook from Documents whose name is built from the client name and the
         ' service month. That file must already exist. The save step further down reuses the same
         ' name pattern in the Documents folder.
-        filePath = "C:\サービス提供証明書1複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        filePath = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書1複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The third argument is ReadOnly = False.
         xlBook = xlBooks.Open(filePath, , False)
         xlSheets = xlBook.Worksheets
@@ -403,8 +403,7 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
         ' format the file name uses. On older versions the workbook is neither saved nor closed.
         If xlApp.Version >= 12 Then
 
-            ' Saves to the user's Documents folder, not to the C: path it was opened from. The
-            ' opened file is left unchanged on disk.
+            ' Saves back to the user's Documents folder, to the path it was opened from.
             filePath = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\サービス提供証明書1複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
             ' ActiveWorkbook is the one opened above, since it is the only workbook this instance

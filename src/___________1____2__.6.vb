@@ -2,8 +2,8 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
 
     ''' <summary>
     ''' Fills the multi-funding second-page form for the client and month selected on 提供サービス_実績フォロー.
-    ''' It opens the workbook under C:\, writes sheet 1 and saves a copy to Documents. Each figure
-    ''' goes one character per cell, and the same block appears twice, 64 rows apart.
+    ''' It opens the workbook in Documents, writes sheet 1 and saves it back to Documents. Each
+    ''' figure goes one character per cell, and the same block appears twice, 64 rows apart.
     ''' </summary>
     Public Sub 様式第二複数公費5()
 
@@ -23,9 +23,9 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
         oExcel = New Microsoft.Office.Interop.Excel.Application
         oBooks = oExcel.Workbooks
 
-        ' The workbook name is built from the client name and month fields. A file with exactly
-        ' this name must already exist under C:\, or Open fails.
-        strBook = "C:\サービス提供証明書1複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        ' The workbook name is built from the client name and month fields. A file with exactly this
+        ' name must already exist in Documents, or Open fails.
+        strBook = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書1複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
         ' The third argument opens the book writable, because it is later saved under a new name.
         oBook = oBooks.Open(strBook, , False)

@@ -14,7 +14,7 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
         Dim Osheet As Excel.Worksheet
         Dim Obooks As Excel.Workbooks = ExcelApp.Workbooks
         'Book1を展開
-        Obook = Obooks.Open("C:\サービス提供証明書1複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx", , False)
+        Obook = Obooks.Open(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書1複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx", , False)
         '1枚目のシートを選択
         Osheet = Obook.Worksheets(1)
 
@@ -223,9 +223,8 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
         ' Below version 12, nothing is saved and the workbook stays open.
         If ExcelApp.Version >= 12 Then
             Dim saveFileName As String = System.Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書1複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
-            ' The workbook opened above is the active one here. After SaveAs it points to the copy
-            ' in the documents folder, so the Close below writes to that copy and not to the file
-            ' opened from C:\.
+            ' The workbook opened above is the active one here. After SaveAs it points to the file
+            ' in the documents folder, so the Close below writes to that file again.
             ExcelApp.ActiveWorkbook.SaveAs(saveFileName)
 
             提供サービス_実績フォロー.Cursor = Cursors.Default 'カーソルを戻す

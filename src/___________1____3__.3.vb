@@ -22,9 +22,9 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
         '開かれているすべてのブックコレクションを取得
         oBooks = oApp.Workbooks
         'ブックを開く
-        Dim sFile As String = "C:\サービス提供証明書1複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
-        ' The source workbook under C:\ is named from the client name and month. The same pattern
-        ' names the copy saved below.
+        Dim sFile As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書1複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        ' The source workbook in Documents is named from the client name and month. The same pattern
+        ' names the file saved below.
         oBook = oBooks.Open(sFile, , False)
 
         'シートコレクションを取得

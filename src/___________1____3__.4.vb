@@ -29,8 +29,8 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
 
         ' The workbook to fill is found by recipient name and month. The saved copy in Documents
         ' reuses this same file name.
-        strFullPath = "C:\サービス提供証明書1複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
-        ' The third argument is ReadOnly = False. The workbook must already exist under C:\ with
+        strFullPath = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書1複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        ' The third argument is ReadOnly = False. The workbook must already exist in Documents with
         ' this exact name, or Open fails.
         ExcelBook = ExcelBooks.Open(strFullPath, , False)
         ExcelSheets = ExcelBook.Worksheets
@@ -557,7 +557,7 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
 
             ' This Excel instance opens only the workbook above, so ActiveWorkbook is that book.
             ' After SaveAs the book belongs to the Documents path, so the Close(True) below saves
-            ' there. The file under C:\ that was opened is never written by this method.
+            ' there again.
             ExcelApp.ActiveWorkbook.SaveAs(strFullPath)
             'SaveAsメソッドの引数は省略可
 

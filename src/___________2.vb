@@ -30,9 +30,9 @@ Partial Module 帳票様式第二複数公費2作成
         Dim 認定有効期間
 
         ブックコレクション = エクセル.Workbooks
-        ' The workbook must already exist at the C: root under this recipient-and-month name, or
+        ' The workbook must already exist in Documents under this recipient-and-month name, or
         ' Open fails.
-        FileName = "C:\居宅サービス介護給付費明細書（様式第二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        FileName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ブック = ブックコレクション.Open(FileName, , False)
         シートコレクション = ブック.Worksheets
         シート = シートコレクション(1)

@@ -18,9 +18,9 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
         Dim wbc As Excel.Workbooks = ex.Workbooks
         ' The workbook is looked up by recipient name and month as shown on 提供サービス_実績フォロー. The
         ' file must already exist at this path with exactly that name, or Open fails.
-        Dim ファイル As String = "C:\サービス提供証明書2複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        Dim ファイル As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書2複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The third argument is ReadOnly = False, which opens the workbook for editing. The result
-        ' is saved under a different path below, not back to this file.
+        ' is saved back to this file below.
         wb = wbc.Open(ファイル, , False)
         '各ワークシートをオブジェクト化
         Dim shs As Excel.Sheets = wb.Worksheets
@@ -574,8 +574,8 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
         ' Saving and closing happen only when Excel reports version 12 or later. Otherwise the
         ' filled workbook is neither saved nor closed here.
         If CDbl(ex.Version) >= 12 Then
-            ' The output name repeats the template's name, recipient and month, but in the user's
-            ' Documents folder. The opened template at the C: root is left as it was.
+            ' The output name repeats the name the workbook was opened under, recipient and month,
+            ' in the user's Documents folder.
             Dim 保存ファイル As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書2複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             ' SaveAs makes the Documents file the active workbook's path, so the Close(True) below
             ' saves to that file again, not to the template.

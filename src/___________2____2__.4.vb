@@ -51,8 +51,8 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
         xlBooks = xlApp.Workbooks
         ' The workbook must already exist at this path, named after the selected user and month.
         ' Open raises an error if it does not. It is opened writable because it is edited and then
-        ' saved under a new path.
-        FileName = "C:\サービス提供証明書2複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        ' saved back.
+        FileName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書2複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         xlBook = xlBooks.Open(FileName, , False)
         xlSheets = xlBook.Worksheets
         xlSheet = xlSheets.Item(1)
@@ -385,8 +385,8 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
         ' Versions below 12 do not save .xlsx. On those, the workbook is neither saved nor closed
         ' here.
         If xlApp.Version >= 12 Then
-            ' The saved name repeats the template's file name, but in the user's Documents folder,
-            ' so the template under C:\ is not overwritten.
+            ' The saved name repeats the file name it was opened under, in the user's Documents
+            ' folder.
             Dim saveFilePath As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書2複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             ' This Excel instance opened only xlBook, so ActiveWorkbook refers to it.
             xlApp.ActiveWorkbook.SaveAs(FileName:=saveFilePath, AccessMode:=Microsoft.Office.Interop.Excel.XlSaveAsAccessMode.xlNoChange)

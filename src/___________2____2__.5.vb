@@ -22,16 +22,15 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
         oApp = New Microsoft.Office.Interop.Excel.Application
 
         oBooks = oApp.Workbooks
-        ' The template is looked up at the root of C: under the same name as the output file,
+        ' The template is looked up in Documents under the same name as the output file,
         ' built from the name and month on the form. That file must already exist, or Open raises
         ' an error before anything is written.
-        myBook = "C:\サービス提供証明書2複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" _
+        myBook = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書2複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" _
                  & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
 
         ' The third argument of Workbooks.Open is ReadOnly, so the workbook opens for editing. The
-        ' template itself is left as it is because the result is saved under a new path further
-        ' down.
+        ' result is saved back to the same path further down.
         oBook = oBooks.Open(myBook, , False)
 
         oSheets = oBook.Worksheets
@@ -585,11 +584,10 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
             ' template is never saved over, it can be filled again.
             myBook2 = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\サービス提供証明書2複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" _
                          & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
-            ' SaveAs switches the open workbook to the new path. Everything after this, including
-            ' Close(True), acts on the copy in My Documents.
+            ' After SaveAs, everything including Close(True) acts on the file in My Documents.
             oApp.ActiveWorkbook.SaveAs(myBook2)
             提供サービス_実績フォロー.Cursor = Cursors.Default
-            ' Close with True saves to the path set by SaveAs, not to the template on C:.
+            ' Close with True saves to the path set by SaveAs again.
             oApp.ActiveWorkbook.Close(True)
 
 

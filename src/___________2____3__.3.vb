@@ -15,10 +15,10 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
         Dim newbook As Excel.Workbook
         Dim ebkBook As Excel.Workbooks = oApp.Workbooks
         Dim strFullPath As String
-        ' The template must already exist at the root of C: under a name built from the recipient
+        ' The template must already exist in Documents under a name built from the recipient
         ' name and the month text. Open raises an error if it does not. Both texts end up in file
         ' names, so they must not contain characters Windows forbids in paths, such as "/" or ":".
-        strFullPath = "C:\サービス提供証明書2複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        strFullPath = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書2複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The third argument opens the workbook writable, so the later SaveAs and Close can store
         ' the changes.
         newbook = ebkBook.Open(strFullPath, , False)
@@ -629,10 +629,8 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
         ' comparison. Saving as .xlsx needs Excel 2007, version 12, or later. On a lower version
         ' nothing is saved or closed.
         If oApp.Version >= 12 Then   'この条件をつけないと2003で動かない 
-            ' The copy goes to the user's Documents folder with the same file name as the
-            ' template. DisplayAlerts is off, so an earlier file with that name is replaced
-            ' without asking. The template under C:\ keeps its content, because SaveAs moves the
-            ' open workbook to the new path.
+            ' The workbook goes back to the user's Documents folder with the same file name.
+            ' DisplayAlerts is off, so the earlier file with that name is replaced without asking.
             Dim strFullPath2 As String = Environment.GetFolderPath(System.Environment.SpecialFolder.MyDocuments) & "\サービス提供証明書2複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             ' Open made this workbook the active one, so ActiveWorkbook here is newbook as long as
             ' nothing else has activated another workbook in this Excel instance.

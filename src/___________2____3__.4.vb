@@ -30,7 +30,7 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
 
         ' The template copy must already sit at this path. The name and month text become part of
         ' the file name, so a character a file name cannot hold makes Open fail.
-        PATH = "C:\サービス提供証明書2複数公費1(" & _
+        PATH = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書2複数公費1(" & _
             提供サービス_実績フォロー.氏名.Text & _
             "_" & _
             提供サービス_実績フォロー.cbo実施年月.Text & _
@@ -577,8 +577,7 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
         ' Version is text such as "12.0" and is compared here as a number. Version 12 is Excel
         ' 2007, the first to write .xlsx. On older versions this code saves nothing.
         If aplExcel.Version >= 12 Then
-            ' The filled copy goes to the user's Documents folder under the same file name, so the
-            ' file opened from C:\ is never written by this code.
+            ' The filled workbook goes back to the user's Documents folder under the same file name.
             PATH = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Personal) & _
                 "\サービス提供証明書2複数公費1(" & _
                 提供サービス_実績フォロー.氏名.Text & _

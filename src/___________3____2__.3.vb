@@ -21,9 +21,9 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
         oBooks = ExcelApp.Workbooks
 
         Dim ExcelFileName As String
-        ExcelFileName = "C:\サービス提供証明書3複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
-        ' The workbook must already exist on C:\ under the client's name and month. It is opened
-        ' writable, but it is saved under the Documents folder, not back to this path.
+        ExcelFileName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書3複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        ' The workbook must already exist in Documents under the client's name and month. It is
+        ' opened writable and saved back to this path.
         oBook = oBooks.Open(ExcelFileName, , False)
 
         Dim oXlSheet As Excel.Worksheet
@@ -348,8 +348,8 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
             ExcelApp.ActiveWorkbook.SaveAs(fn)
 
             提供サービス_実績フォロー.Cursor = Windows.Forms.Cursors.Default
-            ' True asks Excel to save changes, but the workbook was just saved under the Documents
-            ' name, so the file on C:\ is left unchanged.
+            ' True asks Excel to save changes; the workbook was just saved under the Documents name,
+            ' so it is saved there again.
             ExcelApp.ActiveWorkbook.Close(True)
             '******************************************************************************************
         End If

@@ -5,9 +5,9 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
         Dim appConst As New Excel.Application
         Dim bookConst As Excel.Workbook = Nothing
         Dim books As Excel.Workbooks = appConst.Workbooks
-        ' The workbook is opened from the C:\ root by client name and month, so it must already
+        ' The workbook is opened from Documents by client name and month, so it must already
         ' exist there.
-        Dim strFilter As String = "C:\サービス提供証明書3複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        Dim strFilter As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書3複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         bookConst = books.Open(strFilter, , False)
         Dim wsheets As Excel.Sheets = bookConst.Worksheets
         Dim wsheet As Excel.Worksheet = wsheets.Item(1)

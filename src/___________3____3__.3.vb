@@ -12,10 +12,10 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
 
         Dim ap As New Microsoft.Office.Interop.Excel.Application
         Dim bb As Workbooks = ap.Workbooks
-        ' The workbook must already exist at the root of C: under a name built from the form's 氏名
+        ' The workbook must already exist in Documents under a name built from the form's 氏名
         ' and 実施年月, in the form "サービス提供証明書3複数公費1(氏名_実施年月).xlsx". The third argument, ReadOnly, is
         ' False, so the file is opened writable.
-        Dim bk As Workbook = bb.Open("C:\サービス提供証明書3複数公費1(" & My.Forms.提供サービス_実績フォロー.氏名.Text & "_" & My.Forms.提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx", , False)
+        Dim bk As Workbook = bb.Open(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書3複数公費1(" & My.Forms.提供サービス_実績フォロー.氏名.Text & "_" & My.Forms.提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx", , False)
         Dim st As Sheets = bk.Worksheets
         Dim sh As Microsoft.Office.Interop.Excel.Worksheet = st.Item(1)
 
@@ -507,8 +507,7 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
         ' workbook is neither saved nor closed.
         If ap.Version >= 12 Then
             ' bk is the only workbook this Excel instance opened, so ActiveWorkbook refers to it.
-            ' The file name copies the template's, but the copy goes to the user's Documents
-            ' folder.
+            ' The file name is the one it was opened under, in the user's Documents folder.
             ap.ActiveWorkbook.SaveAs(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\サービス提供証明書3複数公費1(" & My.Forms.提供サービス_実績フォロー.氏名.Text & "_" & My.Forms.提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx", , , , , , xlNoChange)
             My.Forms.提供サービス_実績フォロー.Cursor = Cursors.Default
             ' After SaveAs the workbook refers to the file in Documents, so Close(True) saves any

@@ -22,7 +22,7 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
 
         objXLBooks = objXLApp.Workbooks
         Dim w_str文字列() As String = New String(4) {}
-        w_str文字列(0) = "C:\サービス提供証明書3複数公費1("
+        w_str文字列(0) = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書3複数公費1("
         w_str文字列(1) = 提供サービス_実績フォロー.氏名.Text
         w_str文字列(2) = "_"
         w_str文字列(3) = 提供サービス_実績フォロー.cbo実施年月.Text
@@ -139,14 +139,13 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
         If CDbl(objXLApp.Version) >= 12 Then
             w_str文字列 = New String(5) {}
             w_str文字列(0) = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
-            w_str文字列(1) = "\居宅サービス介護給付費明細書（様式第三複数公費）("
+            w_str文字列(1) = "\サービス提供証明書3複数公費1("
             w_str文字列(2) = 提供サービス_実績フォロー.氏名.Text
             w_str文字列(3) = "_"
             w_str文字列(4) = 提供サービス_実績フォロー.cbo実施年月.Text
             w_str文字列(5) = ").xlsx"
             文字列 = String.Concat(w_str文字列)
-            ' This saves under a new name in the Documents folder, so the source file on C:\ is
-            ' left unchanged.
+            ' This saves back under the same name in the Documents folder.
             objXLApp.ActiveWorkbook.SaveAs(文字列)
             提供サービス_実績フォロー.Cursor = Cursors.Default
             ' After SaveAs, the active workbook is the copy in Documents, so saving on close

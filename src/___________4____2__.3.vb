@@ -13,10 +13,10 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
         Dim xlApp As New Microsoft.Office.Interop.Excel.Application ' 新しいエクセルアプリケーション作成
         Dim xlBooks As Microsoft.Office.Interop.Excel.Workbooks = xlApp.Workbooks
 
-        ' The template is opened from the root of C: under the client's name and month, so that
+        ' The template is opened from Documents under the client's name and month, so that
         ' file must exist before this runs. The saved copy later uses the same name in the
         ' Documents folder.
-        Dim fileName As String = "C:\サービス提供証明書4複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        Dim fileName As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書4複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
         ' The third argument is ReadOnly, set to False so the workbook opens for editing.
         Dim xlBook As Microsoft.Office.Interop.Excel.Workbook = xlBooks.Open(fileName, , False)

@@ -52,7 +52,7 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
         xlBooks = xlApp.Workbooks
         ' The template name is built from the client name and month shown on the follow-up form,
         ' so both must be valid in a file name. The save path below uses the same pattern.
-        Front_File = "C:\サービス提供証明書4複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        Front_File = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書4複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The third argument is ReadOnly = False, so the template opens writable in this hidden
         ' Excel instance.
         xlBook = xlBooks.Open(Front_File, , False)
@@ -428,8 +428,7 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
             '******************************************************************************************************************************
             New_File = System.Environment.GetFolderPath(System.Environment.SpecialFolder.MyDocuments) & "\サービス提供証明書4複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             ' The workbook opened above is the only one in this instance, so it is the active
-            ' workbook. SaveAs moves it to the Documents path, and the template on C:\ is not
-            ' written.
+            ' workbook. SaveAs writes it back to its Documents path.
             xlApp.ActiveWorkbook.SaveAs(New_File)
             提供サービス_実績フォロー.Cursor = System.Windows.Forms.Cursors.Default
             ' Close(True) saves any remaining changes to the new Documents file.

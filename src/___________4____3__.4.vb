@@ -12,9 +12,9 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
         Dim wbs As Excel.Workbooks = ACApp.Workbooks
 
         '開くExcelファイルのパス
-        Dim wbPath = "C:\サービス提供証明書4複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        Dim wbPath = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書4複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
-        ' The template is opened writable from the root of C:, by a name built from the person's
+        ' The template is opened writable from Documents, by a name built from the person's
         ' name and the month shown on the form. If no such file exists, Open throws.
         Dim wb As Excel.Workbook = wbs.Open(wbPath, , False)
 
@@ -890,9 +890,8 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
         ' saved nor closed here.
         If ACApp.Version >= 12 Then
             Dim strSavePath As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書4複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
-            ' With DisplayAlerts off, SaveAs replaces a file of the same name in Documents without
-            ' asking. The template under C:\ keeps its contents, because the changes go to the new
-            ' path.
+            ' With DisplayAlerts off, SaveAs replaces the file of the same name in Documents without
+            ' asking.
             ACApp.ActiveWorkbook.SaveAs(strSavePath)
 
             提供サービス_実績フォロー.Cursor = System.Windows.Forms.Cursors.Default

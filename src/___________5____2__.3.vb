@@ -53,10 +53,10 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
 
         app = New Microsoft.Office.Interop.Excel.Application
         books = app.Workbooks
-        ' The workbook must already exist at this path, built from the client name and the month
-        ' text. Open fails if it is missing. The file is opened writable but is never saved back
-        ' to this path; the filled copy goes to Documents instead.
-        Dim SaveFILE As String = "C:\サービス提供証明書5複数公費(" & VALLATO.提供サービス_実績フォロー.氏名.Text & "_" & VALLATO.提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        ' The workbook must already exist at this path in Documents, built from the client name and
+        ' the month text. Open fails if it is missing. The file is opened writable and the filled
+        ' workbook is saved back to it.
+        Dim SaveFILE As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書5複数公費(" & VALLATO.提供サービス_実績フォロー.氏名.Text & "_" & VALLATO.提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         book = books.Open((SaveFILE), , False)
         shts = book.Worksheets
         sht = shts.Item(1)
@@ -850,7 +850,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
             '画面を砂時計からデフォルトに戻す
             提供サービス_実績フォロー.Cursor = System.Windows.Forms.Cursors.Default
             ' After SaveAs the workbook's path is the Documents file, so Close(True) saves to
-            ' Documents again. The file under C:\ is left as it was.
+            ' Documents again.
             app.ActiveWorkbook.Close(True)
         End If
         app.DisplayAlerts = True

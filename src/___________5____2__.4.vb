@@ -25,7 +25,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
         Excel2 = Excel1.Workbooks
         ' The workbook must already exist at this name, built from the name field and the month
         ' combo text. The saved copy uses the same name pattern in the documents folder.
-        Excel3 = Excel2.Open("C:\サービス提供証明書5複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx", , False)
+        Excel3 = Excel2.Open(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書5複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx", , False)
         Excel4 = Excel3.Worksheets
         ' Only the first worksheet is filled.
         Excel5 = Excel4.Item(1)
@@ -399,8 +399,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
         If Excel1.Version >= 12 Then
             保存時ファイル名 = Environment.GetFolderPath(System.Environment.SpecialFolder.Personal) & "\サービス提供証明書5複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             ' The new instance holds only the workbook opened above, so ActiveWorkbook is that
-            ' workbook. SaveAs points it at the documents folder, which leaves the file under C:\
-            ' unchanged.
+            ' workbook. SaveAs writes it back to the documents folder.
             Excel1.ActiveWorkbook.SaveAs(保存時ファイル名)
             提供サービス_実績フォロー.Cursor = System.Windows.Forms.Cursors.Default
             ' Close(True) saves to the path just set by SaveAs, the documents copy, and not to the

@@ -35,12 +35,11 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
         ExcelApp = New Excel.Application
         ExcelBooks = ExcelApp.Workbooks
 
-        ' The template must already exist at the drive root under the same name and month as the
+        ' The template must already exist in Documents under the same name and month as the
         ' output file. Open fails if it is missing.
-        filename = "C:\サービス提供証明書5複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        filename = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書5複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
-        ' False opens the file writable. The finished workbook is later written elsewhere with
-        ' SaveAs, so the template itself is left unchanged.
+        ' False opens the file writable. The finished workbook is later written back with SaveAs.
         ExcelBook = ExcelBooks.Open(filename, , False)
 
 
@@ -270,8 +269,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
             Const xlNoChange As Integer = 1
 
             Dim filename1 As String
-            ' The output name matches the template name, but the file goes under the user's
-            ' Documents folder instead of the drive root.
+            ' The output name matches the name it was opened under, in the user's Documents folder.
             filename1 = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書5複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
             ExcelApp.ActiveWorkbook.SaveAs(filename1, , , , , , xlNoChange)

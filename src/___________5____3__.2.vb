@@ -360,7 +360,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
         If EX_Sheet.Version >= 12 Then
             ' Only Excel version 12 or later saves the workbook as .xlsx. With an earlier version
             ' the workbook is neither saved nor closed.
-            EX_Sheet.ActiveWorkbook.SaveAs(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第四複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx")
+            EX_Sheet.ActiveWorkbook.SaveAs(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書5複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx")
             '保存後エクセルを閉じる（待機中カーソル解除前にExcelを終了するとスタック）
             提供サービス_実績フォロー.Cursor = Cursors.Default
             EX_Sheet.ActiveWorkbook.Close(True)

@@ -23,9 +23,9 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
         ' A separate Excel instance is started for this run.
         objXL = New Microsoft.Office.Interop.Excel.Application
         objBooks = objXL.Workbooks
-        ' The source workbook is read from the root of C: and named after the client and the month
+        ' The source workbook is read from Documents and named after the client and the month
         ' shown on the follow-up form. It must already exist there, or Open fails.
-        strBook = "C:\サービス提供証明書5複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        strBook = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書5複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The third argument opens the workbook for editing, not read-only.
         objBook = objBooks.Open(strBook, , False)
         objSheets = objBook.Worksheets
@@ -408,10 +408,10 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
         ' saved or closed.
         If objXL.Version >= 12 Then
 
-            ' The result is saved under a different name in the user's Documents folder. Because
-            ' the name is built from the client name and month, a rerun for the same client and
-            ' month targets the same file.
-            Dim strFileName As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第四複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+            ' The result is saved back under the name it was opened from in the user's Documents
+            ' folder. Because the name is built from the client name and month, a rerun for the same
+            ' client and month targets the same file.
+            Dim strFileName As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Personal) & "\サービス提供証明書5複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             ' ActiveWorkbook here is the workbook opened above, the only one in this hidden Excel
             ' instance.
             objXL.ActiveWorkbook.SaveAs(strFileName)

@@ -21,11 +21,11 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
         Dim dt As DataTable
 
         oBooks = oXls.Workbooks
-        sFileName = "C:\サービス提供証明書5複数公費1(" & _
+        sFileName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書5複数公費1(" & _
                     提供サービス_実績フォロー.氏名.Text & "_" & _
                     提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"
-        ' The workbook named from 氏名 and cbo実施年月 must already exist at C:\ with exactly this name;
-        ' Open raises an error if it is absent.
+        ' The workbook named from 氏名 and cbo実施年月 must already exist in Documents with exactly this
+        ' name; Open raises an error if it is absent.
         oBook = oBooks.Open(sFileName, , False)
 
         oSheets = oBook.Worksheets
@@ -531,11 +531,11 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
             Dim mypath2 As String
             mypath2 = Environment.GetFolderPath _
                       (Environment.SpecialFolder.Personal) _
-                      & "\" & "居宅サービス介護給付費明細書（様式第四複数公費）(" & _
+                      & "\" & "サービス提供証明書5複数公費1(" & _
                       提供サービス_実績フォロー.氏名.Text & "_" & _
                             提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"
-            ' After SaveAs the workbook belongs to the Documents path, so the file opened from C:\
-            ' keeps its earlier contents and Close(True) saves to the new copy.
+            ' After SaveAs the workbook belongs to the Documents path, so Close(True) saves to that
+            ' file again.
             oXls.ActiveWorkbook.SaveAs(mypath2)
             提供サービス_実績フォロー.Cursor = System.Windows.Forms.Cursors.Default
             oXls.ActiveWorkbook.Close(True)

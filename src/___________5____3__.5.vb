@@ -32,9 +32,9 @@ Module 帳票サービス提供証明書5複数公費3作成
         xlWB2 = sWORLD.Workbooks
 
         'エクセルファイルを開きます.
-        strPath = "C:\サービス提供証明書5複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        strPath = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書5複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
-        ' The file must already exist under C:\ with exactly the client name and month shown on
+        ' The file must already exist in Documents with exactly the client name and month shown on
         ' the screen, or Open throws. It is opened writable so the cells can be filled.
         xlWB1 = xlWB2.Open(strPath, , False)
 
@@ -283,9 +283,8 @@ Module 帳票サービス提供証明書5複数公費3作成
             'ファイルの設定'
             myPath = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
             ' The name starts with a backslash because the Personal folder path has no trailing
-            ' separator. The saved name differs from the opened one, so the file under C:\ is not
-            ' overwritten.
-            myName = "\居宅サービス介護給付費明細書（様式第四複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+            ' separator. The saved name is the one the workbook was opened under.
+            myName = "\サービス提供証明書5複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             myBook = myPath & myName
 
             '保存'

@@ -24,7 +24,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
         ExcelBooks = ExcelApp.Workbooks
         ' The template must already exist at this path, named from the client name and the month
         ' exactly as shown on the form; Open fails otherwise.
-        xlsPath = "C:\サービス提供証明書5複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        xlsPath = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書5複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
         ' The third argument, ReadOnly = False, keeps the book writable so that SaveAs can run on
         ' it later.

@@ -28,9 +28,9 @@ Partial Module 帳票サービス提供証明書6複数公費2作成
         XlsApp = New Microsoft.Office.Interop.Excel.Application
         xlBooks = XlsApp.Workbooks
 
-        ' The workbook must already exist at the C:\ root under the client name and month. Opening
+        ' The workbook must already exist in Documents under the client name and month. Opening
         ' throws if it is missing.
-        Dim filename As String = "C:\サービス提供証明書6複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        Dim filename As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書6複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' Microsoft.Office.Interop.Excel.Workbook を開く
         xlBook = xlBooks.Open(filename, , False)
         xlSheets = xlBook.Worksheets
@@ -551,8 +551,7 @@ Partial Module 帳票サービス提供証明書6複数公費2作成
         If XlsApp.Version >= 12 Then
             'ファイルに名前を付けて保存
             strPSaveName = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\サービス提供証明書6複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
-            ' SaveAs gives the open book its new path in My Documents, so the file at the C:\ root
-            ' is not written.
+            ' SaveAs writes the open book back to its path in My Documents.
             XlsApp.ActiveWorkbook.SaveAs(strPSaveName)
             提供サービス_実績フォロー.Cursor = System.Windows.Forms.Cursors.Default
             ' Close(True) saves to the new My Documents path set by SaveAs.

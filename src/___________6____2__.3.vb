@@ -55,8 +55,8 @@ Partial Module 帳票サービス提供証明書6複数公費2作成
 
         xlBooks = xlApp.Workbooks
         'テンプレートのブックを開く
-        strFileName = "C:\サービス提供証明書6複数公費(" + 提供サービス_実績フォロー.氏名.Text + "_" + 提供サービス_実績フォロー.cbo実施年月.Text + ").xlsx"
-        ' The workbook is opened read-write from the root of C:, under a name built from the
+        strFileName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書6複数公費(" + 提供サービス_実績フォロー.氏名.Text + "_" + 提供サービス_実績フォロー.cbo実施年月.Text + ").xlsx"
+        ' The workbook is opened read-write from Documents, under a name built from the
         ' resident's name and the selected month. That file must already exist, or Open throws
         ' before anything is written.
         xlBook = xlBooks.Open(strFileName, , False)

@@ -9,7 +9,7 @@ Partial Module 帳票サービス提供証明書6複数公費2作成
         Dim objBooks As Excel.Workbooks = objExcel.Workbooks
         ' The template must already exist under this exact name, built from the person's name and
         ' the service year-month. Open throws if no such file exists.
-        Dim strFileName As String = "C:\サービス提供証明書6複数公費(" & 提供サービス_実績フォロー.氏名.Text &
+        Dim strFileName As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書6複数公費(" & 提供サービス_実績フォロー.氏名.Text &
                                                          "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
         ' The third argument is ReadOnly, so False opens the workbook for editing.
@@ -232,8 +232,7 @@ Partial Module 帳票サービス提供証明書6複数公費2作成
         ' is off at this point, so a file of the same name in Documents is overwritten without a
         ' prompt.
         If objExcel.Version >= 12 Then
-            ' The output name matches the template name, but it goes to the user's Documents
-            ' folder. Saving under this new path leaves the template under C:\ unchanged.
+            ' The output name matches the name it was opened under, in the user's Documents folder.
             Sname = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\サービス提供証明書6複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             objExcel.ActiveWorkbook.SaveAs(Sname)
             提供サービス_実績フォロー.Cursor = Cursors.Default

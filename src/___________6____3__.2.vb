@@ -3,11 +3,11 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
     '様式第四から拾うパターン
     Public Sub 様式第四の二3()
 
-        ' Fills the first sheet of a prepared certificate workbook from one 様式第四 record and saves
-        ' a copy to Documents. It reads the client name, the 実施年月 and the 整理番号 from the
+        ' Fills the first sheet of the certificate workbook in Documents from one 様式第四 record and
+        ' saves it back to Documents. It reads the client name, the 実施年月 and the 整理番号 from the
         ' 提供サービス_実績フォロー form, so that form must be loaded and filled in first. It writes every
-        ' amount one digit per cell, right-aligned, and writes the same values three times, 64
-        ' rows apart (offsets 0, 64, 128), once for each copy of the form on the sheet.
+        ' amount one digit per cell, right-aligned, and writes the same values three times, 64 rows
+        ' apart (offsets 0, 64, 128), once for each copy of the form on the sheet.
         Dim cn As System.Data.OleDb.OleDbConnection
         Dim da As System.Data.OleDb.OleDbDataAdapter
         Dim tbl As System.Data.DataTable
@@ -28,10 +28,9 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
         app = New Excel.Application
         books = app.Workbooks
 
-        ' The workbook must already exist in C:\ under this exact name; Open fails if it is
-        ' missing. The saved copy uses the same name with the Documents folder in place of C:\, so
-        ' change both places together.
-        newFileName = "C:\" & "サービス提供証明書6複数公費1" & "(" & 提供サービス_実績フォロー.氏名.Text _
+        ' The workbook must already exist in Documents under this exact name; Open fails if it is
+        ' missing. The save uses the same name, so change both places together.
+        newFileName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書6複数公費1" & "(" & 提供サービス_実績フォロー.氏名.Text _
                 & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"
 
         ' The third argument opens the file for editing rather than read-only. The form must be
@@ -448,7 +447,7 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
             提供サービス_実績フォロー.Cursor = Cursors.Default
 
             ' Passing True saves any remaining changes. After SaveAs the workbook refers to the
-            ' Documents copy, so the file in C:\ is not changed.
+            ' Documents file.
             app.ActiveWorkbook.Close(True)
         End If
         app.DisplayAlerts = True

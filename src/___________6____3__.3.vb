@@ -30,7 +30,7 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
         xlBooks = xlApp.Workbooks
         ' The template must already exist at this path, named with the recipient and month exactly
         ' as the form shows them, or Open fails. The same two texts name the saved file.
-        FileToOpen = "C:\サービス提供証明書6複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        FileToOpen = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書6複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The file is opened for writing. Only the first worksheet is filled.
         xlBook = xlBooks.Open(FileToOpen, , False)
         xlSheets = xlBook.Worksheets
@@ -427,9 +427,8 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
         ' Only Excel 12 or later saves the .xlsx to the Documents folder and closes it. With an
         ' older version the filled workbook is neither saved nor closed here.
         If CDbl(xlApp.Version) >= 12 Then
-            s = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第四の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
-            ' SaveAs writes to the new path, so the file opened from C:\ is not rewritten and the
-            ' next run starts from it unchanged.
+            s = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書6複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+            ' SaveAs writes the workbook back to the Documents path it was opened from.
             xlApp.ActiveWorkbook.SaveAs(s, , , , , , Excel.XlSaveAsAccessMode.xlNoChange)
             提供サービス_実績フォロー.Cursor = Cursors.Default
             ' After SaveAs, ActiveWorkbook refers to the new file, so saving on close writes to

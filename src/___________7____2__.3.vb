@@ -9,8 +9,8 @@ Imports Microsoft.VisualBasic.PowerPacks
 Module 帳票サービス提供証明書7複数公費2作成
 
     ''' <summary>
-    ''' Opens the workbook named after the user and month on the C: root, fills sheet 1 and saves
-    ''' the result to the Documents folder under the same name. The C: file is left unchanged.
+    ''' Opens the workbook named after the user and month in Documents, fills sheet 1 and saves the
+    ''' result back to the Documents folder under the same name.
     ''' </summary>
     Public Sub 様式第五2()
         Dim objCon As System.Data.OleDb.OleDbConnection
@@ -54,7 +54,7 @@ Module 帳票サービス提供証明書7複数公費2作成
 
 
         'Excelファイル名
-        FileName = "C:\サービス提供証明書7複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        FileName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書7複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
         '既存のExcelファイルを開く
         wb = wbs.Open(FileName, [ReadOnly]:=False)
@@ -407,8 +407,7 @@ Module 帳票サービス提供証明書7複数公費2作成
             'ブックを保存します。
 
             FileName = System.Environment.GetFolderPath(System.Environment.SpecialFolder.MyDocuments) + "\サービス提供証明書7複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
-            ' Saves to the Documents folder, so the file opened from the C: root keeps its
-            ' contents.
+            ' Saves back to the same file in the Documents folder.
             Excel.ActiveWorkbook.SaveAs(FileName)
 
             提供サービス_実績フォロー.Cursor = Cursors.Default

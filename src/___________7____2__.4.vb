@@ -31,8 +31,8 @@ Partial Module 帳票サービス提供証明書7複数公費2作成
         '複数のブック操作の準備
         Books5 = xlApp5.Workbooks
         'ブックを開く
-        NewBook5 = "C:\" & "サービス提供証明書7複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
-        ' The workbook to fill must already exist in C:\, under a name built from the client's
+        NewBook5 = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書7複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        ' The workbook to fill must already exist in Documents, under a name built from the client's
         ' name and the month as they appear on the form. The third argument, False, opens it
         ' writable, not read-only.
         xlBook5 = Books5.Open(NewBook5, , False)
@@ -491,9 +491,8 @@ Partial Module 帳票サービス提供証明書7複数公費2作成
 
             提供サービス_実績フォロー.Cursor = System.Windows.Forms.Cursors.Default
 
-            ' After SaveAs, the workbook's path is the Documents copy. Close(True) therefore saves
-            ' any remaining changes to that copy, and the template opened from C:\ is never
-            ' written back.
+            ' After SaveAs, the workbook's path is the Documents file. Close(True) therefore saves
+            ' any remaining changes to that file.
             xlApp5.ActiveWorkbook.Close(True)
 
         End If

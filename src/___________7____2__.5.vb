@@ -2,8 +2,8 @@ Partial Module 帳票サービス提供証明書7複数公費2作成
     ''' <summary>
     ''' Fills one client's monthly certificate in two copies on the first worksheet: the first copy
     ''' starts at row 23 and the second repeats it lower down. Totals come from the 様式第五 record and
-    ''' detail rows from DataGridView2. The workbook must already exist at the C:\ path built below,
-    ''' and the result is saved under the same name in Documents.
+    ''' detail rows from DataGridView2. The workbook must already exist at the Documents path built
+    ''' below, and the result is saved back under the same name.
     ''' </summary>
     Sub 様式第五4()
 
@@ -33,7 +33,7 @@ Partial Module 帳票サービス提供証明書7複数公費2作成
         'Excel上のブックを操作するオブジェクトを取得
         Books = Excel.Workbooks
 
-        BookPass = "C:\サービス提供証明書7複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        BookPass = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書7複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
         'ブックを開く
         Book = Books.Open(BookPass, , False)
@@ -484,8 +484,7 @@ Partial Module 帳票サービス提供証明書7複数公費2作成
             ' one output file per client and month. Running it again for the same pair replaces
             ' the earlier file.
             SavefileName = System.Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書7複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
-            ' SaveAs writes the copy to the Documents folder, so the workbook at the C:\ path is
-            ' not overwritten.
+            ' SaveAs writes the workbook back to its path in the Documents folder.
             Excel.ActiveWorkbook.SaveAs(SavefileName)
             提供サービス_実績フォロー.Cursor = Cursors.Default
             ' Close(True) saves again, to the path given by SaveAs, before closing.

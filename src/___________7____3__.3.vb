@@ -54,7 +54,7 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
         ' The workbook must already exist at this path under exactly this name, built from the
         ' user's name and the selected year-month, or Open throws. The same name is reused for the
         ' saved copy.
-        strFile = "C:\サービス提供証明書7複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        strFile = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書7複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The third argument is ReadOnly = False, so the opened workbook can be written back with
         ' SaveAs.
         objBook = objBooks.Open(strFile, , False)
@@ -551,8 +551,7 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
         ' open.
         If objExcel_Sheet_Test.Version >= 12 Then
             Dim M_FILE_PATH As String
-            ' The saved copy keeps the template's file name but goes into the current user's
-            ' Documents folder.
+            ' The saved workbook keeps its file name in the current user's Documents folder.
             M_FILE_PATH = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\サービス提供証明書7複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             ' The hidden instance holds only objBook, so ActiveWorkbook is the workbook filled
             ' above.

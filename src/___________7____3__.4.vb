@@ -30,7 +30,7 @@ Module 帳票サービス提供証明書7複数公費3作成
         WBCs = APP1.Workbooks
         ' The workbook must already exist at this path. Its name is built from the person's name
         ' and the month shown on the form, and the same name is reused when saving to Documents.
-        WBCPath = "C:\サービス提供証明書7複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        WBCPath = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書7複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         WBC = WBCs.Open(WBCPath, ReadOnly:=False)
         '新規データ入力シート
         xlSheets = WBC.Worksheets
@@ -488,7 +488,7 @@ Module 帳票サービス提供証明書7複数公費3作成
             APP1.ActiveWorkbook.SaveAs(filePath)
             提供サービス_実績フォロー.Cursor = Cursors.Default
             ' After SaveAs, the workbook belongs to the Documents path, so Close(True) saves there
-            ' and not to the file on C:\.
+            ' again.
             APP1.ActiveWorkbook.Close(True)
         End If
         APP1.DisplayAlerts = True

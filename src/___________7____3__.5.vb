@@ -39,10 +39,9 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
         appEXL = New Microsoft.Office.Interop.Excel.Application
         bookEXL_s = appEXL.Workbooks
 
-        ' This name must match the workbook prepared for this user and month. Open fails if no
-        ' file under C:\ has this exact name. The save below uses the same pattern under
-        ' Documents.
-        fileName = "C:\サービス提供証明書7複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        ' This name must match the workbook the first step saved for this user and month. Open fails
+        ' if no file in Documents has this exact name. The save below uses the same pattern.
+        fileName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書7複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The third argument of Workbooks.Open is ReadOnly, so False opens the workbook for
         ' writing.
         bookEXL = bookEXL_s.Open(fileName, , False)
@@ -593,12 +592,11 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
             '使用中のファイルは上書き保存
             sourceName = System.Environment.GetFolderPath(System.Environment.SpecialFolder.MyDocuments) & "\サービス提供証明書7複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             ' ActiveWorkbook is the workbook opened above, since this hidden instance opened no
-            ' other. The copy goes to Documents, and the source file under C:\ keeps its contents
-            ' as opened.
+            ' other. It is saved back to Documents.
             appEXL.ActiveWorkbook.SaveAs(sourceName)
             提供サービス_実績フォロー.Cursor = Cursors.Default
             ' The True argument saves any pending changes to the Documents path the workbook was
-            ' saved under, not to the C:\ source.
+            ' saved under.
             appEXL.ActiveWorkbook.Close(True)
         End If
         ' Alerts are turned back on so later prompts from this Excel instance are shown again.

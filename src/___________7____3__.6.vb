@@ -10,7 +10,7 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
         Dim xlBooks As Excel.Workbooks = excelapp.Workbooks
         ' The workbook must already exist at this path, built from the name and month texts on the
         ' follow-up screen. Open fails if it does not.
-        Dim myFilePath As String = "C:\サービス提供証明書7複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        Dim myFilePath As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書7複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The third argument is ReadOnly. False opens the workbook writable so it can be filled
         ' and saved.
         Dim xlBook As Excel.Workbook = xlBooks.Open(myFilePath, , False)

@@ -26,11 +26,11 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
         '---------------------------------------------------------------
 
         objBooks = objExcel.Workbooks
-        ' The template must already exist under C:\ with the client name and month in its name.
-        ' The same name and month text builds the saved copy's name, so the two must stay in step.
-        Dim FileName As String = "C:\サービス提供証明書8複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx" 'エクセルファイル名
-        ' The third argument is ReadOnly, and False opens the template for writing. The template
-        ' is not overwritten, because the workbook is saved under a new path before it is closed.
+        ' The workbook must already exist in Documents with the client name and month in its name.
+        ' The same name and month text builds the saved file's name, so the two must stay in step.
+        Dim FileName As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書8複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx" 'エクセルファイル名
+        ' The third argument is ReadOnly, and False opens the workbook for writing. It is saved back
+        ' to the same path before it is closed.
         objBook = objBooks.Open(FileName, , False)
 
         objSheets = objBook.Worksheets
@@ -407,11 +407,11 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
             ' characters Windows forbids in file names, such as / or :, or SaveAs fails.
             Dim FileName2 As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\サービス提供証明書8複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             ' In this new Excel instance the workbook opened above is the active one. After SaveAs
-            ' it refers to the copy in Documents instead of the template.
+            ' it refers to the same file in Documents.
             objExcel.ActiveWorkbook.SaveAs(FileName2)
             提供サービス_実績フォロー.Cursor = Cursors.Default
-            ' True saves changes on close. Because SaveAs has already repointed the workbook, the
-            ' save goes to the Documents copy and the template under C:\ is left as it was.
+            ' True saves changes on close. SaveAs has already written the workbook, so the save goes
+            ' to the Documents file again.
             objExcel.ActiveWorkbook.Close(True)
         End If
         ' Prompts are turned back on so this Excel instance behaves normally again after the save.

@@ -16,7 +16,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
         ' The workbook is opened from this fixed path, built from the on-screen name and month.
         ' Open throws if the file is missing. The save further down uses the same file name in the
         ' Documents folder.
-        StrFname = "C:\サービス提供証明書8複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        StrFname = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書8複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
         objBook = objBooks.Open(StrFname, , False)
 

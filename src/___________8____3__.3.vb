@@ -18,10 +18,10 @@ Module 帳票サービス提供証明書8複数公費3作成
         oExcel = New Excel.Application
         oBooks = oExcel.Workbooks
 
-        ' The workbook is opened from the root of C: under a name built from the recipient name
+        ' The workbook is opened from Documents under a name built from the recipient name
         ' and the month. The same name is reused for the copy saved to Documents. The third
         ' argument opens it writable rather than read-only.
-        oBook = oBooks.Open("C:\サービス提供証明書8複数公費1(" & My.Forms.提供サービス_実績フォロー.氏名.Text & "_" & My.Forms.提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx", , False)
+        oBook = oBooks.Open(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書8複数公費1(" & My.Forms.提供サービス_実績フォロー.氏名.Text & "_" & My.Forms.提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx", , False)
         ' All values go to the first worksheet, in every one of its three copies of the form.
         MySheet = oBook.Worksheets(1)
 
@@ -325,8 +325,8 @@ Module 帳票サービス提供証明書8複数公費3作成
         If oExcel.Version >= 12 Then
             oExcel.ActiveWorkbook.SaveAs(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\サービス提供証明書8複数公費1(" & My.Forms.提供サービス_実績フォロー.氏名.Text & "_" & My.Forms.提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx")
             My.Forms.提供サービス_実績フォロー.Cursor = Cursors.Default
-            ' After SaveAs, the workbook's path is the Documents copy. Saving on close therefore
-            ' writes there, not to the file opened from C:.
+            ' After SaveAs, the workbook's path is the Documents file. Saving on close therefore
+            ' writes there again.
             oExcel.ActiveWorkbook.Close(True)
         End If
         oExcel.DisplayAlerts = True

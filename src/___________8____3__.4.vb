@@ -37,10 +37,10 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
         ' at the end.
         xlWorkBooks = oApp.Workbooks
 
-        ' The template must already exist at the drive root under exactly this name, built from
+        ' The template must already exist in Documents under exactly this name, built from
         ' the name and month as shown on screen. A missing file, or characters not allowed in a
         ' file name, make the Open call fail.
-        Fname = "C:\サービス提供証明書8複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"
+        Fname = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書8複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"
 
         ' Opened read-write, but nothing in this method saves back to this path.
         xlWork = xlWorkBooks.Open(Fname, , False)

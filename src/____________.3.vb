@@ -4,7 +4,7 @@ Partial Module 帳票様式第四複数公費2作成
     Public Sub 様式第四5()
         Dim xlApp As Excel.Application = New Excel.Application
         Dim xlBooks As Excel.Workbooks = xlApp.Workbooks
-        Dim filePath = "C:\居宅サービス介護給付費明細書（様式第四複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        Dim filePath = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第四複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         Dim xlBook = xlBooks.Open(filePath, , False)
         Dim xlSheets As Excel.Sheets = xlBook.Worksheets
         Dim xlSheet As Excel.Worksheet = xlSheets(1)

@@ -24,7 +24,7 @@ Partial Module 帳票サービス提供証明書19作成
 
         ' The template is looked up by the person's name and the selected month, so a workbook
         ' must exist at this path for each name and month pair before this runs.
-        sPath = "C:\サービス提供証明書19(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        sPath = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書19(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The third argument opens the workbook read-write.
         oBook = oBooks.Open(sPath, , False)
         oSheets = oBook.Worksheets
@@ -312,8 +312,7 @@ Partial Module 帳票サービス提供証明書19作成
 
             Dim strPath As String
 
-            ' The file name matches the template name, but the folder is the user's Documents
-            ' folder, so the template at C:\ keeps its own contents.
+            ' The file name matches the name it was opened under, in the user's Documents folder.
             strPath = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Personal) & "\サービス提供証明書19(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             ' This Application instance was created above and opened only oBook, so ActiveWorkbook
             ' is that workbook.

@@ -8,11 +8,11 @@ Partial Module 帳票様式第五の二複数公費2作成
         Dim xlBooks As Excel.Workbooks = xlExcel.Workbooks
         Dim xlBook As Excel.Workbook
 
-        ' The template must already exist at the root of C: under exactly this name, built from
+        ' The template must already exist in Documents under exactly this name, built from
         ' the client name and the month chosen on the form. Open raises an exception if the file
         ' is absent. The saved copy uses the same name under Documents, so both names must change
         ' together.
-        Dim Book As String = "C:\居宅サービス介護給付費明細書（様式第五の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        Dim Book As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第五の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         xlBook = xlBooks.Open(Book, , False)
         Dim ShtObj As Excel.Sheets = xlBook.Worksheets
         ' Only the first worksheet is filled, so the template must keep the form on sheet 1.
@@ -361,8 +361,8 @@ Partial Module 帳票様式第五の二複数公費2作成
 
             提供サービス_実績フォロー.Cursor = Cursors.Default
 
-            ' After SaveAs, the workbook's path is the one in Documents, so Close(True) saves
-            ' there again. The template on C: keeps its unfilled contents.
+            ' After SaveAs, the workbook's path is the one in Documents, so Close(True) saves there
+            ' again.
             xlExcel.ActiveWorkbook.Close(True)
 
         End If

@@ -33,7 +33,7 @@ Partial Module 帳票様式第五の二複数公費2作成
         myBooks = myExcel.Workbooks
 
         'ワークブックの作成
-        FileName = "C:\居宅サービス介護給付費明細書（様式第五の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        FileName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第五の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         'テンプレート複製
         myBook = myBooks.Open(FileName, , False)
 

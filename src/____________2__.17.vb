@@ -14,10 +14,9 @@ Partial Module 帳票様式第四の二複数公費2作成
         Dim ExlSheets As Excel.Sheets
         Dim ExlSheet As Excel.Worksheet
         ExlBooks = ExlApp.Workbooks
-        ' The workbook must already exist under C:\ with a name built from the client name and
-        ' month text. The same name is used for the copy saved in Documents, so the file on C:\
-        ' keeps its contents.
-        ExlBook = ExlBooks.Open("C:\居宅サービス介護給付費明細書（様式第四の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx", , False)
+        ' The workbook must already exist in Documents with a name built from the client name and
+        ' month text. The same name is used for the save.
+        ExlBook = ExlBooks.Open(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第四の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx", , False)
         ExlSheets = ExlBook.Worksheets
         ExlSheet = ExlSheets(1)
 
@@ -403,15 +402,15 @@ Partial Module 帳票様式第四の二複数公費2作成
         ' saved.
         If ExlApp.Version >= 12.0 Then
             ' SpecialFolder.Personal is the current user's Documents folder. The file name matches
-            ' the one opened on C:\.
+            ' the one opened above.
             Dim saveFileName As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Personal) & _
                                             "\居宅サービス介護給付費明細書（様式第四の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             ' The new Excel instance opened only this workbook, so ActiveWorkbook is the one
             ' filled above.
             ExlApp.ActiveWorkbook.SaveAs(saveFileName)
             提供サービス_実績フォロー.Cursor = Cursors.Default
-            ' The workbook has just been saved under the new name, so closing with True writes to
-            ' the Documents copy, not the file on C:\.
+            ' The workbook has just been saved under its name, so closing with True writes to the
+            ' Documents file again.
             ExlApp.ActiveWorkbook.Close(True)
         End If
         ExlApp.DisplayAlerts = True

@@ -1,7 +1,7 @@
 Module 帳票様式第三の二複数公費2作成
 
     ''' <summary>
-    ''' This fills the workbook opened from the C: root with the first 様式第三 row for the month and
+    ''' This fills the workbook opened from Documents with the first 様式第三 row for the month and
     ''' 整理番号 chosen on 提供サービス_実績フォロー. It then saves the result under the same file name in
     ''' Documents. Both copies of the form are on one sheet: cell rows for the second copy are 62
     ''' lower, and shapes are 821.25 points lower.
@@ -25,7 +25,7 @@ Module 帳票様式第三の二複数公費2作成
         oBooks = oExcel.Workbooks
         ' The workbook must already exist at this exact path. The name is built from the client
         ' name and month text, the same way as the save name further down.
-        FileName = "C:\居宅サービス介護給付費明細書（様式第三の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        FileName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第三の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         oBook = oBooks.Open(FileName, , False)
         oSheets = oBook.Worksheets
         ' All fields for both copies are written to this first worksheet.

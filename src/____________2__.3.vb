@@ -15,9 +15,10 @@ Partial Module 帳票様式第三の二複数公費2作成
     Dim xlBooks As Excel.Workbooks = xlApp.Workbooks
     Dim xlBook As Excel.Workbook
     Dim FileName As String
-    ' The template copy must already exist at the drive root under this exact name, built from the
-    ' client name and the month. Open fails if the name or month text differs from the saved copy.
-    FileName = "C:\居宅サービス介護給付費明細書（様式第三の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"
+    ' The workbook must already exist in Documents under this exact name, built from the client name
+    ' and the month. Open fails if the name or month text differs from the one the first step saved
+    ' under.
+    FileName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第三の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"
     ' The third argument is ReadOnly; False opens the copy for editing so it can be filled and
     ' saved under a new path.
     xlBook = xlBooks.Open(FileName, , False)

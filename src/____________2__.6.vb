@@ -31,9 +31,9 @@ Partial Module 帳票様式第二の二複数公費2作成
         wbs = app.Workbooks
 
         ' The name is built from the recipient name and month text exactly as the form shows them.
-        ' Both must match the file placed on C:\ beforehand, and the save path at the end follows
-        ' the same pattern.
-        s = "C:\居宅サービス介護給付費明細書（様式第二の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        ' Both must match the file the first step saved in Documents, and the save path at the end
+        ' follows the same pattern.
+        s = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第二の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
         ' The third argument is ReadOnly, so False opens the workbook for editing.
         wb = wbs.Open(s, , False)
@@ -662,15 +662,14 @@ Partial Module 帳票様式第二の二複数公費2作成
 
         ' Below version 12 the workbook is neither saved to Documents nor closed.
         If app.Version >= 12.0 Then
-            ' Personal is the user's Documents folder. The filled copy goes there, and the
-            ' workbook opened from C:\ is never saved.
+            ' Personal is the user's Documents folder. The filled workbook is saved back there.
             Dim name As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) + "\居宅サービス介護給付費明細書（様式第二の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             ' ActiveWorkbook is the one opened above because this Excel instance was created here
             ' and opened no other workbook.
             app.ActiveWorkbook.SaveAs(name)
             提供サービス_実績フォロー.Cursor = Cursors.Default
             ' After SaveAs the workbook is bound to the Documents path, so saving on close writes
-            ' there again, not to C:\.
+            ' there again.
             app.ActiveWorkbook.Close(True)
         End If
 

@@ -44,7 +44,7 @@ Partial Module 帳票様式第二の二複数公費2作成
         xlWorks = xlApp.Workbooks
         ' The workbook must already exist at this path, named with the client name and month
         ' exactly as they appear on the form. Open throws if it is missing.
-        strブック名 = "C:\居宅サービス介護給付費明細書（様式第二の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        strブック名 = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第二の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         xlBook = xlWorks.Open(strブック名)
         xlSheets = xlBook.Worksheets
         ' Only the first worksheet is filled.
@@ -404,8 +404,8 @@ Partial Module 帳票様式第二の二複数公費2作成
             strおとりよせ = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\居宅サービス介護給付費明細書（様式第二の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             xlApp.ActiveWorkbook.SaveAs(strおとりよせ)
             提供サービス_実績フォロー.Cursor = System.Windows.Forms.Cursors.Default
-            ' SaveAs has already pointed the workbook at the Documents copy, so this save goes to
-            ' that copy. The file opened from C:\ is never written by this routine.
+            ' SaveAs has already pointed the workbook at the Documents file, so this save goes to
+            ' that file again.
             xlApp.ActiveWorkbook.Close(SaveChanges:=True)
         End If
         xlApp.DisplayAlerts = True

@@ -17,9 +17,9 @@ Partial Module 帳票様式第二の二複数公費2作成
         Dim 対象ファイル As String
         app = New Microsoft.Office.Interop.Excel.Application 'Excel取得
         books = app.Workbooks
-        対象ファイル = "C:\居宅サービス介護給付費明細書（様式第二の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
-        ' The workbook is opened for editing from a fixed path on C:, named after the user and the
-        ' month on the follow-up form, so a file with that name must already exist there.
+        対象ファイル = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第二の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        ' The workbook is opened for editing from Documents, named after the user and the month on
+        ' the follow-up form, so a file with that name must already exist there.
         book = books.Open(対象ファイル, , False) 'ファイル開く
         sheets = book.Worksheets 'ワークシートコレクションの取得
         ' Worksheets are indexed from 1, so this is the first sheet.
@@ -366,8 +366,8 @@ Partial Module 帳票様式第二の二複数公費2作成
         ' closing run only for Excel 12 or later, the first release with the .xlsx format.
         If app.Version >= 12 Then 'Excelのバージョンが2007以降の場合
             対象ファイル = System.Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第二の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
-            ' With alerts off, SaveAs replaces a file of the same name in Documents without
-            ' asking. The workbook on C: is not saved, since the changes go to this new path.
+            ' With alerts off, SaveAs replaces the file of the same name in Documents without
+            ' asking.
             app.ActiveWorkbook.SaveAs(対象ファイル)
             提供サービス_実績フォロー.Cursor = System.Windows.Forms.Cursors.Default 'カーソルは矢印
             ' After SaveAs the active workbook is the copy in Documents, so this save writes

@@ -8,10 +8,10 @@ Partial Module 帳票様式第二の二複数公費2作成
 
     ''' <summary>
     ''' Fills the multi-public-funding statement for the recipient and month on the follow-up
-    ''' screen. It opens the workbook under C:\ named after that recipient and month, writes every
-    ''' value into two copies of the form 62 rows apart, saves the result to Documents under the
-    ''' same file name, and quits Excel. It throws if no billing record matches, so the workbook
-    ''' must exist and the record must be present before this runs.
+    ''' screen. It opens the workbook in Documents named after that recipient and month, writes
+    ''' every value into two copies of the form 62 rows apart, saves the result back to Documents
+    ''' under the same file name, and quits Excel. It throws if no billing record matches, so the
+    ''' workbook must exist and the record must be present before this runs.
     ''' </summary>
     Public Sub 様式第二5()
 
@@ -44,7 +44,7 @@ Partial Module 帳票様式第二の二複数公費2作成
 
         ' The file name is built from the name and year-month exactly as typed on the screen. The
         ' save name below uses the same pattern, so the two must be changed together.
-        strFileName = "C:\居宅サービス介護給付費明細書（様式第二の二複数公費）(" & _
+        strFileName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第二の二複数公費）(" & _
                         提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
         ' The third argument is ReadOnly = False, so the workbook opens writable. The template

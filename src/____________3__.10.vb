@@ -23,10 +23,9 @@ Partial Module 帳票様式第二の二複数公費3作成
         Dim subDataAdapter As System.Data.OleDb.OleDbDataAdapter
         Dim subDS As System.Data.DataTable
 
-        ' The template is opened from the root of C: under a name built from the client name and
-        ' service month, so that file must already exist there. The filled result is saved to a
-        ' different folder.
-        Dim path As String = "C:\居宅サービス介護給付費明細書（様式第二の二複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        ' The workbook is opened from Documents under a name built from the client name and service
+        ' month, so that file must already exist there. The filled result is saved back to it.
+        Dim path As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第二の二複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
 
         'オープンするExcelファイル
@@ -471,8 +470,8 @@ Partial Module 帳票様式第二の二複数公費3作成
             ' 2. Excel 2007以降の場合
             objEXCEL.ActiveWorkbook.SaveAs(Fname)
             提供サービス_実績フォロー.Cursor = Cursors.Default
-            ' After SaveAs, the active workbook is the file in Documents, so saving on close
-            ' writes there and not to the template on C:.
+            ' After SaveAs, the active workbook is the file in Documents, so saving on close writes
+            ' there again.
             objEXCEL.ActiveWorkbook.Close(SaveChanges:=True)
         End If
 

@@ -6,9 +6,9 @@ Imports System.Data.OleDb
 Partial Module 帳票様式第二の二複数公費3作成
 
     ''' <summary>
-    ''' Fills all three pages of the prepared statement workbook for the person and month on the
-    ''' 提供サービス_実績フォロー form. Amounts come from one 様式第二 record and service lines from DataGridView2.
-    ''' The result is saved as a copy in the user's Documents folder.
+    ''' Fills all three pages of the statement workbook the first step saved, for the person and
+    ''' month on the 提供サービス_実績フォロー form. Amounts come from one 様式第二 record and service lines from
+    ''' DataGridView2. The result is saved back to the user's Documents folder.
     ''' </summary>
     Public Sub 様式第二5()
 
@@ -27,10 +27,10 @@ Partial Module 帳票様式第二の二複数公費3作成
         xlBooks = xlApp.Workbooks
 
 
-        ' The workbook must already exist at the root of C:, named from the person's name and the
+        ' The workbook must already exist in Documents, named from the person's name and the
         ' month text exactly as shown on the form. Open fails if either text differs from the name
         ' the file was saved under.
-        p = "C:\居宅サービス介護給付費明細書（様式第二の二複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        p = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第二の二複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
         ' The False argument is UpdateLinks, so opening does not stop to refresh external links
         ' while Excel is hidden.
@@ -621,9 +621,8 @@ Partial Module 帳票様式第二の二複数公費3作成
         ' first version that writes .xlsx. On older versions nothing is saved, and the workbook is
         ' not closed here.
         If xlApp.Version >= 12 Then
-            ' The saved copy keeps the template's file name, but in the Documents folder. A second
-            ' run for the same person and month overwrites it, and the template in C: is not
-            ' changed.
+            ' The workbook keeps its file name in the Documents folder. A second run for the same
+            ' person and month overwrites it.
             Dim myFileName As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第二の二複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
             'ブックを保存する。

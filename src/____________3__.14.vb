@@ -17,10 +17,10 @@ Partial Module 帳票様式第五の二複数公費3作成
         Dim xlSheets As Microsoft.Office.Interop.Excel.Sheets
         'エクセルファイルを開く；起動
         xlBooks = xlApp.Workbooks
-        ' The workbook must already exist at the root of C: under this name, built from the name
+        ' The workbook must already exist in Documents under this name, built from the name
         ' and month shown on the form. The saved copy uses the same two values, so both must be
         ' valid in a file name.
-        xlBookPath = "C:\居宅サービス介護給付費明細書（様式第五の二複数公費1）(" + 提供サービス_実績フォロー.氏名.Text + "_" + 提供サービス_実績フォロー.cbo実施年月.Text + ").xlsx"
+        xlBookPath = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第五の二複数公費1）(" + 提供サービス_実績フォロー.氏名.Text + "_" + 提供サービス_実績フォロー.cbo実施年月.Text + ").xlsx"
         xlBook = xlBooks.Open(xlBookPath, [ReadOnly]:=False)
         xlSheets = xlBook.Worksheets
         ' Only the first worksheet is filled, so all three blocks must be on it.

@@ -12,7 +12,7 @@ Partial Module 帳票様式第四の二複数公費3作成
         objWorkBooks = objExcel.Workbooks
         ' The workbook must already exist at this path, built from the client name and service
         ' month on the form. Open fails if it does not.
-        strBookName = "C:\居宅サービス介護給付費明細書（様式第四の二複数公費1）(" & VALLATO.提供サービス_実績フォロー.氏名.Text & "_" & VALLATO.提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        strBookName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第四の二複数公費1）(" & VALLATO.提供サービス_実績フォロー.氏名.Text & "_" & VALLATO.提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         objWorkBook = objWorkBooks.Open(strBookName)
         objSheets = objWorkBook.Worksheets
         objSheet = objSheets.Item(1)
@@ -448,8 +448,7 @@ Partial Module 帳票様式第四の二複数公費3作成
         If objExcel.Version >= 12 Then
             'Excel2007以上で拡張子を指定
             strBookName = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第四の二複数公費1）(" & VALLATO.提供サービス_実績フォロー.氏名.Text & "_" & VALLATO.提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
-            ' Close(True) after SaveAs saves the workbook again under the documents-folder path,
-            ' not the C:\ path it was opened from.
+            ' Close(True) after SaveAs saves the workbook again under its documents-folder path.
             objExcel.ActiveWorkbook.SaveAs(strBookName)
 
             ' The cursor is reset only on the save path, so it stays as it was when the version

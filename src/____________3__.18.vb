@@ -35,7 +35,7 @@ Partial Module 帳票様式第四の二複数公費3作成
         excelBooks = excelApp.Workbooks
         ' The workbook must already exist at this path. Its name is built from the form's 氏名 and
         ' cbo実施年月 text, the same pair used for the save name at the end.
-        xlBook = "C:\居宅サービス介護給付費明細書（様式第四の二複数公費1）(" & My.Forms.提供サービス_実績フォロー.氏名.Text & "_" & My.Forms.提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        xlBook = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第四の二複数公費1）(" & My.Forms.提供サービス_実績フォロー.氏名.Text & "_" & My.Forms.提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The workbook is opened writable, because its cells are filled in place before SaveAs.
         excelBook = excelBooks.Open(xlBook, , False)
         excelSheets = excelBook.Worksheets
@@ -330,15 +330,15 @@ Partial Module 帳票様式第四の二複数公費3作成
         ' Saving happens only when Excel reports version 12.0 or later, the level that writes
         ' .xlsx by default. Below that, nothing is saved.
         If excelApp.Version >= 12.0 Then
-            ' The saved copy goes to the user's Documents folder under the same file name as the
-            ' workbook opened from C:\.
+            ' The workbook goes back to the user's Documents folder under the same file name it was
+            ' opened from.
             saveName = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\居宅サービス介護給付費明細書（様式第四の二複数公費1）(" & My.Forms.提供サービス_実績フォロー.氏名.Text & "_" & My.Forms.提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             ' SaveAs is called without a format argument, so the file type comes from the
             ' application's default for this version.
             excelApp.ActiveWorkbook.SaveAs(saveName)    ' 上書き保存
             My.Forms.提供サービス_実績フォロー.Cursor = Cursors.Default
-            ' Passing True saves again on close. The workbook already points at the Documents copy
-            ' after SaveAs, so the file opened from C:\ is not changed.
+            ' Passing True saves again on close. The workbook already points at the Documents file
+            ' after SaveAs.
             excelApp.ActiveWorkbook.Close(True)         ' 上書き保存と同じ
         End If
 

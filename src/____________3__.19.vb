@@ -6,12 +6,12 @@ Imports Microsoft.Office.Interop
 Partial Module 帳票様式第四の二複数公費3作成
 
     ''' <summary>
-    ''' Fills the three-page form on the first worksheet of the client's template, which must
-    ''' already exist in C:\ under a name built from the client's name and the service month. Open
-    ''' throws if it is missing. Each page is a block of 64 rows. Detail lines start at rows 23, 87
-    ''' and 151, and the page footers sit at rows 64, 128 and 192. Every row of DataGridView2 is
-    ''' written to all three blocks. Numbers are split into one character per box, with boxes three
-    ''' columns apart, and right-aligned by blanking the unused left boxes.
+    ''' Fills the three-page form on the first worksheet of the client's workbook, which must
+    ''' already exist in Documents under a name built from the client's name and the service month.
+    ''' Open throws if it is missing. Each page is a block of 64 rows. Detail lines start at rows
+    ''' 23, 87 and 151, and the page footers sit at rows 64, 128 and 192. Every row of DataGridView2
+    ''' is written to all three blocks. Numbers are split into one character per box, with boxes
+    ''' three columns apart, and right-aligned by blanking the unused left boxes.
     ''' </summary>
     Public Sub 様式第四の二4()
         'Excel(VBA)変数を作成 
@@ -39,7 +39,7 @@ Partial Module 帳票様式第四の二複数公費3作成
         '■基本2/5（エクセルブックの設定）
         COM_EXCELBOOKS = COM_EXCEL.Workbooks
         'OPENするファイル名を設定 
-        COM_EXCELNAME = "C:\居宅サービス介護給付費明細書（様式第四の二複数公費1）(" & _
+        COM_EXCELNAME = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第四の二複数公費1）(" & _
                         提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"
         'OPENしてエクセルブックを取得
         COM_EXCELBOOK = COM_EXCELBOOKS.Open(COM_EXCELNAME, , False)
@@ -464,11 +464,10 @@ Partial Module 帳票様式第四の二複数公費3作成
         ' Version is a string such as "16.0". With Option Strict Off it is compared as a number.
         ' Version 12 is Excel 2007, the first to write .xlsx. On older versions nothing is saved.
         If COM_EXCEL.Version >= 12 Then
-            ' The output name lacks the "1" of the template name, so the template in C:\ is not
-            ' overwritten. With alerts off, an existing file of this name in Documents is replaced
-            ' without a prompt.
+            ' The output name is the one the workbook was opened under. With alerts off, the
+            ' existing file of this name in Documents is replaced without a prompt.
             COM_EXCELNAME = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & _
-                              "\居宅サービス介護給付費明細書（様式第四の二複数公費）(" & _
+                              "\居宅サービス介護給付費明細書（様式第四の二複数公費1）(" & _
                               提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"
 
             ' ActiveWorkbook is the template opened above, since this hidden instance opens no

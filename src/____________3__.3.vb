@@ -13,7 +13,7 @@ Partial Module 帳票様式第三の二複数公費3作成
         ' The workbook must already exist at this path, named by the person's name and the month
         ' as shown on the form. The filled copy is later saved under the same file name in the
         ' user's documents folder.
-        fn1 = "C:\居宅サービス介護給付費明細書（様式第三の二複数公費1）(" & My.Forms.提供サービス_実績フォロー.氏名.Text & "_" & My.Forms.提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"   'Excelファイルを読み込む
+        fn1 = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第三の二複数公費1）(" & My.Forms.提供サービス_実績フォロー.氏名.Text & "_" & My.Forms.提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"   'Excelファイルを読み込む
 
         'ファイルを開く
         book1 = books1.Open(fn1, , False)                                'ブックを開く

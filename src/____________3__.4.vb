@@ -40,10 +40,10 @@ Partial Module 帳票様式第三の二複数公費3作成
         xlApp = New Excel.Application
         xlBooks = xlApp.Workbooks
 
-        ' The source workbook must already exist at the root of C: under exactly this name, built
+        ' The source workbook must already exist in Documents under exactly this name, built
         ' from the client's 氏名 and the selected 実施年月. Workbooks.Open raises an error if it does
         ' not.
-        path1 = "C:\居宅サービス介護給付費明細書（様式第三の二複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        path1 = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第三の二複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The third argument is ReadOnly, set to False so the filled workbook can be written back.
         xlBook = xlBooks.Open(path1, , False)
         xlSheets = xlBook.Worksheets

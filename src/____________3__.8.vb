@@ -9,8 +9,8 @@ Partial Module 帳票様式第二の二複数公費3作成
     ''' <summary>
     ''' Fills the statement workbook for the client and month shown on 提供サービス_実績フォロー from one 様式第二
     ''' record. It writes every field into all three page copies on the first worksheet and circles
-    ''' the chosen options. It then saves under the Documents folder. The workbook named from the
-    ''' client and month must already exist under C:\.
+    ''' the chosen options. It then saves it back to the Documents folder. The workbook named from
+    ''' the client and month must already exist in Documents.
     ''' </summary>
     Public Sub 様式第二2()
         Dim cn2 As System.Data.OleDb.OleDbConnection
@@ -68,7 +68,7 @@ Partial Module 帳票様式第二の二複数公費3作成
         objBooks = objXls.Workbooks
         ' Open throws if no file with exactly this name exists. The name is built from the 氏名 and
         ' cbo実施年月 texts, so both must match what was used when the file was made.
-        fname0 = "C:\居宅サービス介護給付費明細書（様式第二の二複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        fname0 = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第二の二複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The third argument sets ReadOnly to False.
         objBook = objBooks.Open(fname0, , False)
         xlWss = objBook.Worksheets
@@ -615,13 +615,11 @@ Partial Module 帳票様式第二の二複数公費3作成
             ' text, so a character that Windows does not allow in file names makes SaveAs fail.
             fname = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第二の二複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             ' ActiveWorkbook is objBook because this Excel instance was created in this method and
-            ' has opened only that book. SaveAs writes the filled sheet to the new name. The file
-            ' under C:\ is not written back.
+            ' has opened only that book. SaveAs writes the filled sheet back to its name.
             objXls.ActiveWorkbook.SaveAs(fname)  '(2009・2013用)
 
             提供サービス_実績フォロー.Cursor = Windows.Forms.Cursors.Default
-            ' After SaveAs the workbook's name is fname, so Close(True) saves to that file again
-            ' and not to the file under C:\.
+            ' After SaveAs the workbook's name is fname, so Close(True) saves to that file again.
             objXls.ActiveWorkbook.Close(True)
         End If
         objXls.DisplayAlerts = True

@@ -37,7 +37,7 @@ Partial Module 帳票様式第二の二複数公費3作成
 
         ' The per-client copy must already exist at this path, because Open on a missing file
         ' throws. The name is built from the client name and the service month.
-        Myファイル = "C:\居宅サービス介護給付費明細書（様式第二の二複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        Myファイル = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第二の二複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
         ' ReadOnly = False, so the workbook is opened for writing.
         theWorkBook2 = theWorkBooks2.Open(Myファイル, , False)

@@ -21,11 +21,11 @@ Partial Module 帳票様式第四複数公費3作成
 
         Dim ファイル名 As String
 
-        ファイル名 = "C:\居宅サービス介護給付費明細書（様式第四複数公費1）(" &
+        ファイル名 = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第四複数公費1）(" &
                     提供サービス_実績フォロー.氏名.Text & "_" &
                     提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"
 
-        ' The workbook is opened for writing from the root of C:. Its name is built from the
+        ' The workbook is opened for writing from Documents. Its name is built from the
         ' patient name and the month text, so that file must already exist for this pair, or Open
         ' fails.
         xlBook = xlBooks.Open(ファイル名, , False)
@@ -411,9 +411,9 @@ Partial Module 帳票様式第四複数公費3作成
         ' is off here so that an existing file of the same name in Documents is replaced without a
         ' prompt.
         If xlApp.Version >= 12 Then
-            ' The copy goes to the user's Documents folder, under a name without the trailing 1.
-            ' The opened source file in C: is not overwritten.
-            Dim SaveFile As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第四複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" &
+            ' The workbook goes back to the user's Documents folder under the name it was opened
+            ' from.
+            Dim SaveFile As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第四複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" &
                 提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"
             xlApp.ActiveWorkbook.SaveAs(SaveFile)
 

@@ -27,9 +27,9 @@ Partial Module 帳票様式第五の二複数公費3作成
         ObjectExcel = New Excel.Application
         Books = ObjectExcel.Workbooks 'ブック集合
 
-        ' The workbook is opened from the root of C: under a name built from the service user's
+        ' The workbook is opened from Documents under a name built from the service user's
         ' name and the month. It must already exist there, or Open throws.
-        strFileName1 = "C:\居宅サービス介護給付費明細書（様式第五の二複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        strFileName1 = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第五の二複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         objectBook1 = Books.Open(strFileName1) 'ワークブック作成
 
         objectSheets1 = objectBook1.Worksheets
