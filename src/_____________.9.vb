@@ -234,11 +234,13 @@ Partial Public Class 提供サービス_実績フォロー
     End Sub
 
     Private Sub cmd介護給付費明細書_Click(sender As System.Object, e As System.EventArgs)
-        帳票作成.介護給付費明細書()
+        ' 紙芝居（Timer2_Tick）がタブを送ってから帳票作成.介護給付費明細書を呼ぶ
+        Timer2.Start()
     End Sub
 
     Private Sub cmdサービス提供証明書_Click(sender As System.Object, e As System.EventArgs)
-        帳票作成.サービス提供証明書()
+        ' 紙芝居（Timer3_Tick）がタブを送ってから帳票作成.サービス提供証明書を呼ぶ
+        Timer3.Start()
     End Sub
 
     Private Sub cmdCSVファイル保存_Click(sender As System.Object, e As System.EventArgs)
