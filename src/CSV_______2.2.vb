@@ -7,9 +7,40 @@ Partial Public Class CSV形式データ保存2
 
 #Region " 開く前の処理を記述します。 "
 
+    ''' <summary>
+    ''' 表示中の利用者・実施年月の総合事業のCSV形式データを作成し、各テーブルを読み込みます。
+    ''' </summary>
+    Private Sub CSV形式データ保存2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        整理番号.Text = 提供サービス_実績フォロー.txt整理番号.Text
+        実施年月.Text = 提供サービス_実績フォロー.cbo実施年月.Text
+        氏名.Text = 提供サービス_実績フォロー.氏名.Text
+
+        'CSV形式データの作成(介護予防・日常生活支援総合事業)
+        介護予防_日常生活総合事業費請求書情報保存.新規保存()
+        介護予防_日常生活総合事業費請求書情報保存.更新保存()
+        新規保存_更新保存.新規保存()
+        新規保存_更新保存.更新保存()
+        介護予防_日常生活支援総合事業明細情報保存.新規保存()
+        介護予防_日常生活支援総合事業明細情報保存.更新保存()
+        介護予防_日常生活支援総合事業_住所地特例明細書保存.新規保存()
+        介護予防_日常生活支援総合事業_住所地特例明細書保存.更新保存()
+        介護予防_日常生活支援総合事業_介護予防ケアマネジメント_集計情報保存.新規保存()
+        介護予防_日常生活支援総合事業_介護予防ケアマネジメント_集計情報保存.更新保存()
+
+        Me.介護予防日常生活支援総合事業請求書情報TableAdapter.Fill(Me.介護給付費請求業務_H27FYTrialDataSet.介護予防日常生活支援総合事業請求書情報)
+        Me.介護予防日常生活支援総合事業_介護予防ケアマネジメント_基本情報TableAdapter.Fill(Me.介護給付費請求業務_H27FYTrialDataSet.介護予防日常生活支援総合事業_介護予防ケアマネジメント_基本情報)
+        Me.介護予防日常生活支援総合事業_介護予防ケアマネジメント_明細情報TableAdapter.Fill(Me.介護給付費請求業務_H27FYTrialDataSet.介護予防日常生活支援総合事業_介護予防ケアマネジメント_明細情報)
+        Me.介護予防日常生活支援総合事業_介護予防ケアマネジメント_明細情報_住所地特例TableAdapter.Fill(Me.介護給付費請求業務_H27FYTrialDataSet.介護予防日常生活支援総合事業_介護予防ケアマネジメント_明細情報_住所地特例)
+        Me.介護予防日常生活支援総合事業_介護予防ケアマネジメント_集計情報TableAdapter.Fill(Me.介護給付費請求業務_H27FYTrialDataSet.介護予防日常生活支援総合事業_介護予防ケアマネジメント_集計情報)
+    End Sub
+
 #End Region
 
 #Region " 閉じる前の処理を記述します。 "
+
+    Private Sub cmd閉じる_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd閉じる.Click
+        Me.Close()
+    End Sub
 
 #End Region
 
