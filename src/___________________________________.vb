@@ -67,41 +67,41 @@ Module 介護予防_日常生活支援総合事業_介護予防ケアマネジ�
                             ' The four slots are checked in order and each filled slot overwrites
                             ' the same fields, so the last filled slot wins. If all four are
                             ' empty, only the header fields are saved.
-                            If dt予防実績情報.Item(0).Item("サービス種類1").ToString <> "" Then
+                            If dt予防実績情報.Rows(0).Item("サービス種類1").ToString <> "" Then
                                 NEW集計予祢.サービス種類コード = "AF"
-                                NEW集計予祢.保険単位数合計 = dt予防実績情報.Item(0).Item("給付単位数1").ToString
-                                NEW集計予祢.保険単位数単価 = dt予防実績情報.Item(0).Item("単位数単価1").ToString
-                                NEW集計予祢.保険請求額 = dt予防実績情報.Item(0).Item("保険請求額1").ToString
-                                NEW集計予祢.公費1単位数合計 = dt予防実績情報.Item(0).Item("公費分単位数11").ToString
-                                NEW集計予祢.公費1請求額 = dt予防実績情報.Item(0).Item("公費請求額11").ToString
+                                NEW集計予祢.保険単位数合計 = dt予防実績情報.Rows(0).Item("給付単位数1").ToString
+                                NEW集計予祢.保険単位数単価 = dt予防実績情報.Rows(0).Item("単位数単価1").ToString
+                                NEW集計予祢.保険請求額 = dt予防実績情報.Rows(0).Item("保険請求額1").ToString
+                                NEW集計予祢.公費1単位数合計 = dt予防実績情報.Rows(0).Item("公費分単位数11").ToString
+                                NEW集計予祢.公費1請求額 = dt予防実績情報.Rows(0).Item("公費請求額11").ToString
                             End If
 
-                            If dt予防実績情報.Item(0).Item("サービス種類2").ToString <> "" Then
+                            If dt予防実績情報.Rows(0).Item("サービス種類2").ToString <> "" Then
                                 NEW集計予祢.サービス種類コード = "AF"
-                                NEW集計予祢.保険単位数合計 = dt予防実績情報.Item(0).Item("給付単位数2").ToString
-                                NEW集計予祢.保険単位数単価 = dt予防実績情報.Item(0).Item("単位数単価2").ToString
-                                NEW集計予祢.保険請求額 = dt予防実績情報.Item(0).Item("保険請求額2").ToString
-                                NEW集計予祢.公費1単位数合計 = dt予防実績情報.Item(0).Item("公費分単位数12").ToString
-                                NEW集計予祢.公費1請求額 = dt予防実績情報.Item(0).Item("公費請求額12").ToString
+                                NEW集計予祢.保険単位数合計 = dt予防実績情報.Rows(0).Item("給付単位数2").ToString
+                                NEW集計予祢.保険単位数単価 = dt予防実績情報.Rows(0).Item("単位数単価2").ToString
+                                NEW集計予祢.保険請求額 = dt予防実績情報.Rows(0).Item("保険請求額2").ToString
+                                NEW集計予祢.公費1単位数合計 = dt予防実績情報.Rows(0).Item("公費分単位数12").ToString
+                                NEW集計予祢.公費1請求額 = dt予防実績情報.Rows(0).Item("公費請求額12").ToString
                             End If
 
 
-                            If dt予防実績情報.Item(0).Item("サービス種類3").ToString <> "" Then
+                            If dt予防実績情報.Rows(0).Item("サービス種類3").ToString <> "" Then
                                 NEW集計予祢.サービス種類コード = "AF"
-                                NEW集計予祢.保険単位数合計 = dt予防実績情報.Item(0).Item("給付単位数3").ToString
-                                NEW集計予祢.保険単位数単価 = dt予防実績情報.Item(0).Item("単位数単価3").ToString
-                                NEW集計予祢.保険請求額 = dt予防実績情報.Item(0).Item("保険請求額3").ToString
-                                NEW集計予祢.公費1単位数合計 = dt予防実績情報.Item(0).Item("公費分単位数13").ToString
-                                NEW集計予祢.公費1請求額 = dt予防実績情報.Item(0).Item("公費請求額13").ToString
+                                NEW集計予祢.保険単位数合計 = dt予防実績情報.Rows(0).Item("給付単位数3").ToString
+                                NEW集計予祢.保険単位数単価 = dt予防実績情報.Rows(0).Item("単位数単価3").ToString
+                                NEW集計予祢.保険請求額 = dt予防実績情報.Rows(0).Item("保険請求額3").ToString
+                                NEW集計予祢.公費1単位数合計 = dt予防実績情報.Rows(0).Item("公費分単位数13").ToString
+                                NEW集計予祢.公費1請求額 = dt予防実績情報.Rows(0).Item("公費請求額13").ToString
                             End If
 
-                            If dt予防実績情報.Item(0).Item("サービス種類4").ToString <> "" Then
+                            If dt予防実績情報.Rows(0).Item("サービス種類4").ToString <> "" Then
                                 NEW集計予祢.サービス種類コード = "AF"
-                                NEW集計予祢.保険単位数合計 = dt予防実績情報.Item(0).Item("給付単位数4").ToString
-                                NEW集計予祢.保険単位数単価 = dt予防実績情報.Item(0).Item("単位数単価4").ToString
-                                NEW集計予祢.保険請求額 = dt予防実績情報.Item(0).Item("保険請求額4").ToString
-                                NEW集計予祢.公費1単位数合計 = dt予防実績情報.Item(0).Item("公費分単位数14").ToString
-                                NEW集計予祢.公費1請求額 = dt予防実績情報.Item(0).Item("公費請求額14").ToString
+                                NEW集計予祢.保険単位数合計 = dt予防実績情報.Rows(0).Item("給付単位数4").ToString
+                                NEW集計予祢.保険単位数単価 = dt予防実績情報.Rows(0).Item("単位数単価4").ToString
+                                NEW集計予祢.保険請求額 = dt予防実績情報.Rows(0).Item("保険請求額4").ToString
+                                NEW集計予祢.公費1単位数合計 = dt予防実績情報.Rows(0).Item("公費分単位数14").ToString
+                                NEW集計予祢.公費1請求額 = dt予防実績情報.Rows(0).Item("公費請求額14").ToString
                             End If
 
                             ' The row must be added to the table before Update, or Update has
@@ -203,7 +203,7 @@ Module 介護予防_日常生活支援総合事業_介護予防ケアマネジ�
                                 ' As in 新規保存, each filled slot overwrites the amounts in turn, so
                                 ' the last filled slot's figures remain. Unlike slots 2–4, slot 1
                                 ' leaves 保険利用者負担額 unchanged.
-                                If dt予防実績情報.Item(0).Item("サービス種類1").ToString <> "" Then
+                                If dt予防実績情報.Rows(0).Item("サービス種類1").ToString <> "" Then
                                     cmd2.CommandText = "UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_集計情報" &
                                                                     " SET" &
                                                                     " " & "被保険者番号" & " = ?, " &
@@ -216,11 +216,11 @@ Module 介護予防_日常生活支援総合事業_介護予防ケアマネジ�
                                                                     "WHERE 被保険者番号 = ? AND サービス提供年月 = ?"
                                     cmd2.Parameters.Clear()
                                     cmd2.Parameters.AddWithValue("被保険者番号", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
-                                    cmd2.Parameters.AddWithValue("保険単位数合計", IIf(dt予防実績情報.Item(0).Item("給付単位数1").ToString = "", "", dt予防実績情報.Item(0).Item("給付単位数1").ToString))
-                                    cmd2.Parameters.AddWithValue("保険単位数単価", IIf(dt予防実績情報.Item(0).Item("単位数単価1").ToString = "", "", dt予防実績情報.Item(0).Item("単位数単価1").ToString))
-                                    cmd2.Parameters.AddWithValue("保険請求額", IIf(dt予防実績情報.Item(0).Item("保険請求額1").ToString = "", "", dt予防実績情報.Item(0).Item("保険請求額1").ToString))
-                                    cmd2.Parameters.AddWithValue("公費1単位数合計", IIf(dt予防実績情報.Item(0).Item("公費分単位数11").ToString = "", "", dt予防実績情報.Item(0).Item("公費分単位数11").ToString))
-                                    cmd2.Parameters.AddWithValue("公費1請求額", IIf(dt予防実績情報.Item(0).Item("公費請求額11").ToString = "", "", dt予防実績情報.Item(0).Item("公費請求額11").ToString))
+                                    cmd2.Parameters.AddWithValue("保険単位数合計", IIf(dt予防実績情報.Rows(0).Item("給付単位数1").ToString = "", "", dt予防実績情報.Rows(0).Item("給付単位数1").ToString))
+                                    cmd2.Parameters.AddWithValue("保険単位数単価", IIf(dt予防実績情報.Rows(0).Item("単位数単価1").ToString = "", "", dt予防実績情報.Rows(0).Item("単位数単価1").ToString))
+                                    cmd2.Parameters.AddWithValue("保険請求額", IIf(dt予防実績情報.Rows(0).Item("保険請求額1").ToString = "", "", dt予防実績情報.Rows(0).Item("保険請求額1").ToString))
+                                    cmd2.Parameters.AddWithValue("公費1単位数合計", IIf(dt予防実績情報.Rows(0).Item("公費分単位数11").ToString = "", "", dt予防実績情報.Rows(0).Item("公費分単位数11").ToString))
+                                    cmd2.Parameters.AddWithValue("公費1請求額", IIf(dt予防実績情報.Rows(0).Item("公費請求額11").ToString = "", "", dt予防実績情報.Rows(0).Item("公費請求額11").ToString))
                                     cmd2.Parameters.AddWithValue("条件被保険者番号", .txt被保険者番号.Text)
                                     cmd2.Parameters.AddWithValue("条件サービス提供年月", 提供年月)
                                     cmd2.ExecuteNonQuery()
@@ -229,7 +229,7 @@ Module 介護予防_日常生活支援総合事業_介護予防ケアマネジ�
 
 
                                 ' Sets 保険利用者負担額 from 利用者負担額2, a field 新規保存 never writes.
-                                If dt予防実績情報.Item(0).Item("サービス種類2").ToString <> "" Then
+                                If dt予防実績情報.Rows(0).Item("サービス種類2").ToString <> "" Then
                                     cmd2.CommandText = "UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_集計情報" &
                                                                     " SET" &
                                                                     " " & "被保険者番号" & " = ?, " &
@@ -243,19 +243,19 @@ Module 介護予防_日常生活支援総合事業_介護予防ケアマネジ�
                                                                     "WHERE 被保険者番号 = ? AND サービス提供年月 = ?"
                                     cmd2.Parameters.Clear()
                                     cmd2.Parameters.AddWithValue("被保険者番号", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
-                                    cmd2.Parameters.AddWithValue("保険単位数合計", IIf(dt予防実績情報.Item(0).Item("給付単位数2").ToString = "", "", dt予防実績情報.Item(0).Item("給付単位数2").ToString))
-                                    cmd2.Parameters.AddWithValue("保険単位数単価", IIf(dt予防実績情報.Item(0).Item("単位数単価2").ToString = "", "", dt予防実績情報.Item(0).Item("単位数単価2").ToString))
-                                    cmd2.Parameters.AddWithValue("保険請求額", IIf(dt予防実績情報.Item(0).Item("保険請求額2").ToString = "", "", dt予防実績情報.Item(0).Item("保険請求額2").ToString))
-                                    cmd2.Parameters.AddWithValue("保険利用者負担額", IIf(dt予防実績情報.Item(0).Item("利用者負担額2").ToString = "", "", dt予防実績情報.Item(0).Item("利用者負担額2").ToString))
-                                    cmd2.Parameters.AddWithValue("公費1単位数合計", IIf(dt予防実績情報.Item(0).Item("公費分単位数12").ToString = "", "", dt予防実績情報.Item(0).Item("公費分単位数12").ToString))
-                                    cmd2.Parameters.AddWithValue("公費1請求額", IIf(dt予防実績情報.Item(0).Item("公費請求額12").ToString = "", "", dt予防実績情報.Item(0).Item("公費請求額12").ToString))
+                                    cmd2.Parameters.AddWithValue("保険単位数合計", IIf(dt予防実績情報.Rows(0).Item("給付単位数2").ToString = "", "", dt予防実績情報.Rows(0).Item("給付単位数2").ToString))
+                                    cmd2.Parameters.AddWithValue("保険単位数単価", IIf(dt予防実績情報.Rows(0).Item("単位数単価2").ToString = "", "", dt予防実績情報.Rows(0).Item("単位数単価2").ToString))
+                                    cmd2.Parameters.AddWithValue("保険請求額", IIf(dt予防実績情報.Rows(0).Item("保険請求額2").ToString = "", "", dt予防実績情報.Rows(0).Item("保険請求額2").ToString))
+                                    cmd2.Parameters.AddWithValue("保険利用者負担額", IIf(dt予防実績情報.Rows(0).Item("利用者負担額2").ToString = "", "", dt予防実績情報.Rows(0).Item("利用者負担額2").ToString))
+                                    cmd2.Parameters.AddWithValue("公費1単位数合計", IIf(dt予防実績情報.Rows(0).Item("公費分単位数12").ToString = "", "", dt予防実績情報.Rows(0).Item("公費分単位数12").ToString))
+                                    cmd2.Parameters.AddWithValue("公費1請求額", IIf(dt予防実績情報.Rows(0).Item("公費請求額12").ToString = "", "", dt予防実績情報.Rows(0).Item("公費請求額12").ToString))
                                     cmd2.Parameters.AddWithValue("条件被保険者番号", .txt被保険者番号.Text)
                                     cmd2.Parameters.AddWithValue("条件サービス提供年月", 提供年月)
                                     cmd2.ExecuteNonQuery()
 
                                 End If
 
-                                If dt予防実績情報.Item(0).Item("サービス種類3").ToString <> "" Then
+                                If dt予防実績情報.Rows(0).Item("サービス種類3").ToString <> "" Then
                                     cmd2.CommandText = "UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_集計情報" &
                                                                     " SET" &
                                                                     " " & "被保険者番号" & " = ?, " &
@@ -269,19 +269,19 @@ Module 介護予防_日常生活支援総合事業_介護予防ケアマネジ�
                                                                     "WHERE 被保険者番号 = ? AND サービス提供年月 = ?"
                                     cmd2.Parameters.Clear()
                                     cmd2.Parameters.AddWithValue("被保険者番号", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
-                                    cmd2.Parameters.AddWithValue("保険単位数合計", IIf(dt予防実績情報.Item(0).Item("給付単位数3").ToString = "", "", dt予防実績情報.Item(0).Item("給付単位数3").ToString))
-                                    cmd2.Parameters.AddWithValue("保険単位数単価", IIf(dt予防実績情報.Item(0).Item("単位数単価3").ToString = "", "", dt予防実績情報.Item(0).Item("単位数単価3").ToString))
-                                    cmd2.Parameters.AddWithValue("保険請求額", IIf(dt予防実績情報.Item(0).Item("保険請求額3").ToString = "", "", dt予防実績情報.Item(0).Item("保険請求額3").ToString))
-                                    cmd2.Parameters.AddWithValue("保険利用者負担額", IIf(dt予防実績情報.Item(0).Item("利用者負担額3").ToString = "", "", dt予防実績情報.Item(0).Item("利用者負担額3").ToString))
-                                    cmd2.Parameters.AddWithValue("公費1単位数合計", IIf(dt予防実績情報.Item(0).Item("公費分単位数13").ToString = "", "", dt予防実績情報.Item(0).Item("公費分単位数13").ToString))
-                                    cmd2.Parameters.AddWithValue("公費1請求額", IIf(dt予防実績情報.Item(0).Item("公費請求額13").ToString = "", "", dt予防実績情報.Item(0).Item("公費請求額13").ToString))
+                                    cmd2.Parameters.AddWithValue("保険単位数合計", IIf(dt予防実績情報.Rows(0).Item("給付単位数3").ToString = "", "", dt予防実績情報.Rows(0).Item("給付単位数3").ToString))
+                                    cmd2.Parameters.AddWithValue("保険単位数単価", IIf(dt予防実績情報.Rows(0).Item("単位数単価3").ToString = "", "", dt予防実績情報.Rows(0).Item("単位数単価3").ToString))
+                                    cmd2.Parameters.AddWithValue("保険請求額", IIf(dt予防実績情報.Rows(0).Item("保険請求額3").ToString = "", "", dt予防実績情報.Rows(0).Item("保険請求額3").ToString))
+                                    cmd2.Parameters.AddWithValue("保険利用者負担額", IIf(dt予防実績情報.Rows(0).Item("利用者負担額3").ToString = "", "", dt予防実績情報.Rows(0).Item("利用者負担額3").ToString))
+                                    cmd2.Parameters.AddWithValue("公費1単位数合計", IIf(dt予防実績情報.Rows(0).Item("公費分単位数13").ToString = "", "", dt予防実績情報.Rows(0).Item("公費分単位数13").ToString))
+                                    cmd2.Parameters.AddWithValue("公費1請求額", IIf(dt予防実績情報.Rows(0).Item("公費請求額13").ToString = "", "", dt予防実績情報.Rows(0).Item("公費請求額13").ToString))
                                     cmd2.Parameters.AddWithValue("条件被保険者番号", .txt被保険者番号.Text)
                                     cmd2.Parameters.AddWithValue("条件サービス提供年月", 提供年月)
                                     cmd2.ExecuteNonQuery()
 
                                 End If
 
-                                If dt予防実績情報.Item(0).Item("サービス種類4").ToString <> "" Then
+                                If dt予防実績情報.Rows(0).Item("サービス種類4").ToString <> "" Then
                                     cmd2.CommandText = "UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_集計情報" &
                                                                     " SET" &
                                                                     " " & "被保険者番号" & " = ?, " &
@@ -295,12 +295,12 @@ Module 介護予防_日常生活支援総合事業_介護予防ケアマネジ�
                                                                     "WHERE 被保険者番号 = ? AND サービス提供年月 = ?"
                                     cmd2.Parameters.Clear()
                                     cmd2.Parameters.AddWithValue("被保険者番号", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
-                                    cmd2.Parameters.AddWithValue("保険単位数合計", IIf(dt予防実績情報.Item(0).Item("給付単位数4").ToString = "", "", dt予防実績情報.Item(0).Item("給付単位数4").ToString))
-                                    cmd2.Parameters.AddWithValue("保険単位数単価", IIf(dt予防実績情報.Item(0).Item("単位数単価4").ToString = "", "", dt予防実績情報.Item(0).Item("単位数単価4").ToString))
-                                    cmd2.Parameters.AddWithValue("保険請求額", IIf(dt予防実績情報.Item(0).Item("保険請求額4").ToString = "", "", dt予防実績情報.Item(0).Item("保険請求額4").ToString))
-                                    cmd2.Parameters.AddWithValue("保険利用者負担額", IIf(dt予防実績情報.Item(0).Item("利用者負担額4").ToString = "", "", dt予防実績情報.Item(0).Item("利用者負担額4").ToString))
-                                    cmd2.Parameters.AddWithValue("公費1単位数合計", IIf(dt予防実績情報.Item(0).Item("公費分単位数14").ToString = "", "", dt予防実績情報.Item(0).Item("公費分単位数14").ToString))
-                                    cmd2.Parameters.AddWithValue("公費1請求額", IIf(dt予防実績情報.Item(0).Item("公費請求額14").ToString = "", "", dt予防実績情報.Item(0).Item("公費請求額14").ToString))
+                                    cmd2.Parameters.AddWithValue("保険単位数合計", IIf(dt予防実績情報.Rows(0).Item("給付単位数4").ToString = "", "", dt予防実績情報.Rows(0).Item("給付単位数4").ToString))
+                                    cmd2.Parameters.AddWithValue("保険単位数単価", IIf(dt予防実績情報.Rows(0).Item("単位数単価4").ToString = "", "", dt予防実績情報.Rows(0).Item("単位数単価4").ToString))
+                                    cmd2.Parameters.AddWithValue("保険請求額", IIf(dt予防実績情報.Rows(0).Item("保険請求額4").ToString = "", "", dt予防実績情報.Rows(0).Item("保険請求額4").ToString))
+                                    cmd2.Parameters.AddWithValue("保険利用者負担額", IIf(dt予防実績情報.Rows(0).Item("利用者負担額4").ToString = "", "", dt予防実績情報.Rows(0).Item("利用者負担額4").ToString))
+                                    cmd2.Parameters.AddWithValue("公費1単位数合計", IIf(dt予防実績情報.Rows(0).Item("公費分単位数14").ToString = "", "", dt予防実績情報.Rows(0).Item("公費分単位数14").ToString))
+                                    cmd2.Parameters.AddWithValue("公費1請求額", IIf(dt予防実績情報.Rows(0).Item("公費請求額14").ToString = "", "", dt予防実績情報.Rows(0).Item("公費請求額14").ToString))
                                     cmd2.Parameters.AddWithValue("条件被保険者番号", .txt被保険者番号.Text)
                                     cmd2.Parameters.AddWithValue("条件サービス提供年月", 提供年月)
                                     cmd2.ExecuteNonQuery()
