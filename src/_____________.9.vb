@@ -13,13 +13,13 @@ Partial Public Class 提供サービス_実績フォロー
         Dim con介護記録 As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
 
         '「サービスコード」が空欄の場合、
-        If cboサービスコード.Text = "" Then
+        If txtサービスコード.Text = "" Then
             MsgBox("左の「サービスコード」が空欄です。入力してください。", MsgBoxStyle.OkOnly, "入力")
-            cboサービスコード.Select()
+            txtサービスコード.Select()
             Exit Sub
         End If
         '「サービスコード」に「回数」が必要なコードが入っている場合、
-        If 回数.Text = "" And cboサービスコード.Text <> "118000" And cboサービスコード.Text <> "128000" And cboサービスコード.Text <> "138000" And cboサービスコード.Text <> "618000" And cboサービスコード.Text <> "628000" And cboサービスコード.Text <> "638000" Then
+        If 回数.Text = "" And txtサービスコード.Text <> "118000" And txtサービスコード.Text <> "128000" And txtサービスコード.Text <> "138000" And txtサービスコード.Text <> "618000" And txtサービスコード.Text <> "628000" And txtサービスコード.Text <> "638000" Then
             MsgBox("左の「回数」が空欄です。入力してください。", MsgBoxStyle.OkOnly, "入力")
             回数.Select()
             Exit Sub
@@ -225,23 +225,23 @@ Partial Public Class 提供サービス_実績フォロー
 
     End Sub
 
-    Private Sub cmdサービス提供票_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdサービス提供票_Click(sender As System.Object, e As System.EventArgs) Handles cmdサービス提供票.Click
         帳票作成.サービス提供票()
     End Sub
 
-    Private Sub cmdcmd介護給付費請求書_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdcmd介護給付費請求書_Click(sender As System.Object, e As System.EventArgs) Handles cmdcmd介護給付費請求書.Click
         帳票作成.介護給付費請求書()
     End Sub
 
-    Private Sub cmd介護給付費明細書_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmd介護給付費明細書_Click(sender As System.Object, e As System.EventArgs) Handles cmd介護給付費明細書.Click
         帳票作成.介護給付費明細書()
     End Sub
 
-    Private Sub cmdサービス提供証明書_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdサービス提供証明書_Click(sender As System.Object, e As System.EventArgs) Handles cmdサービス提供証明書.Click
         帳票作成.サービス提供証明書()
     End Sub
 
-    Private Sub cmdCSVファイル保存_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdCSVファイル保存_Click(sender As System.Object, e As System.EventArgs) Handles cmdCSVファイル保存.Click
         ' An unchecked radio button opens the first save screen, and a checked one opens the
         ' second.
         If rdb日常生活支援総合事業.Checked = False Then
@@ -252,7 +252,7 @@ Partial Public Class 提供サービス_実績フォロー
 
     End Sub
 
-    Private Sub cmdCSVファイル送信_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdCSVファイル送信_Click(sender As System.Object, e As System.EventArgs) Handles cmdCSVファイル送信.Click
         CSVファイル送信.Show()
     End Sub
 
