@@ -71,7 +71,12 @@ Public Module 画面操作
     ''' <summary>A fresh folder to work in: the program's C:\ files land under it.</summary>
     Public Function NewWorkFolder() As String
         Dim dir = Path.Combine(Path.GetTempPath(), "vallato-tests", Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(dir)
+        Dim install = Path.Combine(dir, "C:", "介護給付費請求業務体験版")
+        Directory.CreateDirectory(install)
+        Dim templates = Path.Combine(Path.GetDirectoryName(New Uri(GetType(画面操作).Assembly.CodeBase).LocalPath), "templates")
+        For Each t In Directory.GetFiles(templates)
+            File.Copy(t, Path.Combine(install, Path.GetFileName(t)))
+        Next
         Environment.CurrentDirectory = dir
         Return dir
     End Function

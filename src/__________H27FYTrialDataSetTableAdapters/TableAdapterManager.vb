@@ -1387,16 +1387,6 @@ Namespace 介護給付費請求業務_H27FYTrialDataSetTableAdapters
     End Class
     
     '''<summary>
-    '''TableAdapter of table 区分支給限度基準額. The program only hands it to the TableAdapterManager (as Nothing),
-    '''so it holds no commands.
-    '''</summary>
-    <Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     Global.System.ComponentModel.ToolboxItem(true)>  _
-    Partial Public Class 区分支給限度基準額TableAdapter
-        Inherits Global.System.ComponentModel.Component
-    End Class
-    
-    '''<summary>
     '''TableAdapter of table 大正年号. The program only hands it to the TableAdapterManager (as Nothing),
     '''so it holds no commands.
     '''</summary>

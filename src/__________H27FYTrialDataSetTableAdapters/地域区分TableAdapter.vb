@@ -56,6 +56,9 @@ Namespace 介護給付費請求業務_H27FYTrialDataSetTableAdapters
                 If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
                     Me.Adapter.InsertCommand.Connection = value
                 End If
+                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
+                    Me.Adapter.UpdateCommand.Connection = value
+                End If
             End Set
         End Property
         
@@ -93,6 +96,22 @@ Namespace 介護給付費請求業務_H27FYTrialDataSetTableAdapters
             Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("7級地", Global.System.Data.OleDb.OleDbType.[Double], 0, "7級地"))
             Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("その他", Global.System.Data.OleDb.OleDbType.[Double], 0, "その他"))
             Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("サービス種類コード", Global.System.Data.OleDb.OleDbType.[Double], 0, "サービス種類コード"))
+            Me._adapter.UpdateCommand = New Global.System.Data.OleDb.OleDbCommand()
+            Me._adapter.UpdateCommand.Connection = Me.Connection
+            Me._adapter.UpdateCommand.CommandText = "UPDATE `地域区分` SET `サービス種類` = ?, `1級地` = ?, `2級地` = ?, `3級地` = ?, `4級地` = ?, `5級地` = ?, `6級地` = ?, `7級地` = ?, `その他` = ?, `サービス種類コード` = ? WHERE (`サービス種類コード` = ?)"
+            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("サービス種類", Global.System.Data.OleDb.OleDbType.WChar, 0, "サービス種類"))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("1級地", Global.System.Data.OleDb.OleDbType.[Double], 0, "1級地"))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("2級地", Global.System.Data.OleDb.OleDbType.[Double], 0, "2級地"))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("3級地", Global.System.Data.OleDb.OleDbType.[Double], 0, "3級地"))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("4級地", Global.System.Data.OleDb.OleDbType.[Double], 0, "4級地"))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("5級地", Global.System.Data.OleDb.OleDbType.[Double], 0, "5級地"))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("6級地", Global.System.Data.OleDb.OleDbType.[Double], 0, "6級地"))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("7級地", Global.System.Data.OleDb.OleDbType.[Double], 0, "7級地"))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("その他", Global.System.Data.OleDb.OleDbType.[Double], 0, "その他"))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("サービス種類コード", Global.System.Data.OleDb.OleDbType.[Double], 0, "サービス種類コード"))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("Original_サービス種類コード", Global.System.Data.OleDb.OleDbType.[Double], 0, "サービス種類コード"))
+            Me._adapter.UpdateCommand.Parameters(10).SourceVersion = Global.System.Data.DataRowVersion.Original
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -56,6 +56,9 @@ Namespace 介護給付費請求業務_H27FYTrialDataSetTableAdapters
                 If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
                     Me.Adapter.InsertCommand.Connection = value
                 End If
+                If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
+                    Me.Adapter.UpdateCommand.Connection = value
+                End If
             End Set
         End Property
         
@@ -90,6 +93,19 @@ Namespace 介護給付費請求業務_H27FYTrialDataSetTableAdapters
             Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("乙地", Global.System.Data.OleDb.OleDbType.[Double], 0, "乙地"))
             Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("その他", Global.System.Data.OleDb.OleDbType.[Double], 0, "その他"))
             Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("サービス種類コード", Global.System.Data.OleDb.OleDbType.[Double], 0, "サービス種類コード"))
+            Me._adapter.UpdateCommand = New Global.System.Data.OleDb.OleDbCommand()
+            Me._adapter.UpdateCommand.Connection = Me.Connection
+            Me._adapter.UpdateCommand.CommandText = "UPDATE `級地区分` SET `サービス種類` = ?, `特別区` = ?, `特甲地` = ?, `甲地` = ?, `乙地` = ?, `その他` = ?, `サービス種類コード` = ? WHERE (`サービス種類コード` = ?)"
+            Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("サービス種類", Global.System.Data.OleDb.OleDbType.WChar, 0, "サービス種類"))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("特別区", Global.System.Data.OleDb.OleDbType.[Double], 0, "特別区"))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("特甲地", Global.System.Data.OleDb.OleDbType.[Double], 0, "特甲地"))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("甲地", Global.System.Data.OleDb.OleDbType.[Double], 0, "甲地"))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("乙地", Global.System.Data.OleDb.OleDbType.[Double], 0, "乙地"))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("その他", Global.System.Data.OleDb.OleDbType.[Double], 0, "その他"))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("サービス種類コード", Global.System.Data.OleDb.OleDbType.[Double], 0, "サービス種類コード"))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("Original_サービス種類コード", Global.System.Data.OleDb.OleDbType.[Double], 0, "サービス種類コード"))
+            Me._adapter.UpdateCommand.Parameters(7).SourceVersion = Global.System.Data.DataRowVersion.Original
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
