@@ -61,7 +61,7 @@ Module 登録
                         ' literal, so the first value here fills 氏名.
                         cmd1_1.Parameters.AddWithValue("?", IIf(.氏名.Text = "", "", .氏名.Text))
                         cmd1_1.Parameters.AddWithValue("?", IIf(.よみ.Text = "", "", .よみ.Text))
-                        cmd1_1.Parameters.AddWithValue("?", .郵便番号.Text)
+                        cmd1_1.Parameters.AddWithValue("?", .利用者郵便番号.Text)
                         cmd1_1.Parameters.AddWithValue("?", .利用者住所.Text)
                         cmd1_1.Parameters.AddWithValue("?", .利用者連絡先TEL.Text)
                         cmd1_1.Parameters.AddWithValue("?", .利用者連絡先FAX.Text)

@@ -398,7 +398,7 @@ Partial Public Class 利用者登録
                             Exit Sub
                         End If
                         row.よみ = IIf(Me.よみ.Text = "", "", Me.よみ.Text)
-                        row.郵便番号 = 郵便番号.Text
+                        row.郵便番号 = 利用者郵便番号.Text
                         row.住所 = Me.利用者住所.Text
                         row.連絡先TEL = Me.利用者連絡先TEL.Text
                         row.連絡先FAX = Me.利用者連絡先FAX.Text
@@ -505,7 +505,7 @@ Partial Public Class 利用者登録
                     cmd.Parameters.AddWithValue("?", IIf(Me.よみ.Text = "", "", Me.よみ.Text))
                     cmd.Parameters.AddWithValue("?", IIf(Me.cbo介護の種類.Text = "", "", Me.cbo介護の種類.Text))
                     cmd.Parameters.AddWithValue("?", IIf(Me.cbo性別.Text = "男", "男", "女"))
-                    cmd.Parameters.AddWithValue("?", 郵便番号.Text)
+                    cmd.Parameters.AddWithValue("?", 利用者郵便番号.Text)
                     cmd.Parameters.AddWithValue("?", Me.利用者住所.Text)
                     cmd.Parameters.AddWithValue("?", 利用者連絡先TEL.Text)
                     cmd.Parameters.AddWithValue("?", Me.利用者連絡先FAX.Text)

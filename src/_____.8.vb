@@ -4,8 +4,8 @@ Partial Public Class 利用者登録
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' The certification start date, the admission date and the discharge date open the same
-    ''' CalendarDialog. ShowDialog is modal, so the form waits until the calendar closes.
+    ''' The certification start date, the admission date, the discharge date and the care-plan
+    ''' request date open the same CalendarDialog. ShowDialog is modal, so the form waits until the calendar closes.
     ''' </summary>
     Private Sub txt認定有効期間開始_Enter(sender As Object, e As System.EventArgs) Handles txt認定有効期間開始.Enter
         CalendarDialog.ShowDialog()
@@ -14,6 +14,9 @@ Partial Public Class 利用者登録
         CalendarDialog.ShowDialog()
     End Sub
     Private Sub txt退所日_Enter(sender As Object, e As System.EventArgs) Handles txt退所日.Enter
+        CalendarDialog.ShowDialog()
+    End Sub
+    Private Sub 居宅サービス計画作成依頼届出月日_Enter(sender As Object, e As System.EventArgs) Handles 居宅サービス計画作成依頼届出月日.Enter
         CalendarDialog.ShowDialog()
     End Sub
 

@@ -190,6 +190,8 @@ Namespace Global.System.Data.OleDb
         Private Sub Create(name As String)
             Dim script As String = ReadScript(IO.Path.ChangeExtension(name, ".sql"))
             If script Is Nothing Then Throw New FileNotFoundException("Could not find file '" & Path & "'.", Path)
+            ' A Jet Yes/No column never holds Null: a row that leaves it out, or writes Null, has No.
+            script = Text.RegularExpressions.Regex.Replace(script, "(?m)^([ \t]*\[[^\]]+\] BIT)(,?)[ \t]*$", "$1 NOT NULL ON CONFLICT REPLACE DEFAULT 0$2")
             Directory.CreateDirectory(IO.Path.GetDirectoryName(Path))
             Dim building As String = Path & ".new"
             If File.Exists(building) Then File.Delete(building)
