@@ -292,14 +292,18 @@ Public Class CalendarDialog
 
         Dim dr As 介護給付費請求業務_H27FYTrialDataSet.共通項目Row
         ' Fields are filled only while the registration form is shown. Tab 0 sets both start and
-        ' end, tab 1 depends on the visible panel, and tab 4 saves at once.
+        ' end, tab 1 depends on the box and the visible panel, and tab 4 saves at once.
         If 利用者登録.Visible Then
             If 利用者登録.TabControl1.SelectedIndex = 0 Then
                 利用者登録.txt認定有効期間開始.Text = H_date
                 利用者登録.txt認定有効期間終了.Text = "H" & (CStr((Strings.Left(enddate, 4) - 1988))) & "." & (CStr(Mid(enddate, 6, 2))) & "." & (CStr(Strings.Right(enddate, 2)))
             End If
 
-            If 利用者登録.TabControl1.SelectedIndex = 1 Then
+            ' On tab 1 the admission date and the stop date take the day they were opened from; the
+            ' panel's other date (discharge, start) takes it otherwise.
+            If 利用者登録.TabControl1.SelectedIndex = 1 AndAlso (利用者登録.ActiveControl Is 利用者登録.txt入所日 OrElse 利用者登録.ActiveControl Is 利用者登録.txt受給中止日) Then
+                利用者登録.ActiveControl.Text = H_date
+            ElseIf 利用者登録.TabControl1.SelectedIndex = 1 Then
                 If 利用者登録.pnl入所期間.Visible = True Then
                     利用者登録.txt退所日.Text = H_date
                     ' With no row for this 整理番号, a new row is added through the registration
@@ -377,6 +381,9 @@ Public Class CalendarDialog
             ' date would not be saved.
             If 利用者登録.TabControl1.SelectedIndex = 4 Then
                 利用者登録.居宅サービス計画作成依頼届出月日.Text = H_date
+                ' Under .NET, EndEdit first writes every bound box into the row; Mono's does not, and
+                ' would put the row's old values back into the boxes not yet left.
+                For Each b As Binding In 利用者登録.BindingContext(利用者登録.共通項目BindingSource).Bindings : b.WriteValue() : Next
                 利用者登録.共通項目BindingSource.EndEdit()
                 利用者登録.共通項目TableAdapter.Update(利用者登録.介護給付費請求業務_H27FYTrialDataSet.共通項目)
 

@@ -336,11 +336,9 @@ Partial Public Class 利用者登録
 
         '2列目に郵便番号が取得できる（全国判定機能が必要）
         Dim spl As Char() = " ".ToCharArray()
-        ' Zip.txt is written as Shift_JIS but read back with Encoding.Default, the system ANSI
-        ' code page. The two only match on a system whose ANSI code page is Shift_JIS.
         Dim sra As New System.IO.StreamReader( _
             "C:\Windows\temp\Zip.txt", _
-            System.Text.Encoding.Default)
+            System.Text.Encoding.GetEncoding("Shift_JIS"))
         While sra.Peek() >= 0
             Dim s As String = sra.ReadLine()
             Dim sArr As String() = s.Split(spl)
@@ -413,7 +411,7 @@ Partial Public Class 利用者登録
         Dim spl As Char() = " ".ToCharArray()
         Dim sra As New System.IO.StreamReader( _
             "C:\Windows\temp\Zip.txt", _
-            System.Text.Encoding.Default)
+            System.Text.Encoding.GetEncoding("Shift_JIS"))
         While sra.Peek() >= 0
             Dim s As String = sra.ReadLine()
             Dim sArr As String() = s.Split(spl)

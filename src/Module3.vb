@@ -82,6 +82,18 @@ Partial Module 提供サービス表示
                 If dt.Rows(0).Item("その他") = True Then
                     .optその他1.Checked = True
                 End If
+
+                If dt.Rows(0).Item("介護老人福祉施設入所") = True Then
+                    .opt介護福祉施設入所1.Checked = True
+                End If
+
+                If dt.Rows(0).Item("介護老人保健施設入所") = True Then
+                    .opt介護保険施設入所1.Checked = True
+                End If
+
+                If dt.Rows(0).Item("介護療養型医療施設入院") = True Then
+                    .opt介護療養型医療施設入院1.Checked = True
+                End If
             End With
 
             '----------------------公費情報---------------------------------------------

@@ -30,7 +30,7 @@ Partial Module 保存
                 Try
                     r11.整理番号 = 利用者登録.txt整理番号.Text
                     r11.実施年月 = 利用者登録.cbo実施年月.Text
-                    r11.割引率 = IIf(IsDBNull(dt(0).Item("割引率").ToString), 0, 提供サービス_実績フォロー.DataGridView2.Columns(8))
+                    r11.割引率 = IIf(提供サービス_実績フォロー.cbo介護報酬割引率.Text = "", 0, Val(提供サービス_実績フォロー.cbo介護報酬割引率.Text))
 
                     提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.介護記録サブ.Add介護記録サブRow(r11)
                     提供サービス_実績フォロー.介護記録サブTableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.介護記録サブ)

@@ -221,9 +221,7 @@ Partial Public Class 利用者登録
         End If
 
         Dim Column() As Char = " ".ToCharArray
-        ' Encoding.Default is the system ANSI code page, while Zip.txt was written as Shift_JIS.
-        ' The two agree only where that code page is Shift_JIS.
-        Dim stReadr As New System.IO.StreamReader("C:\Windows\temp\Zip.txt", System.Text.Encoding.Default)
+        Dim stReadr As New System.IO.StreamReader("C:\Windows\temp\Zip.txt", System.Text.Encoding.GetEncoding("Shift_JIS"))
         Do While stReadr.Peek() >= 0
             Dim line As String
             line = stReadr.ReadLine()

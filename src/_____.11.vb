@@ -396,6 +396,8 @@ Partial Public Class 利用者登録
                                            "' WHERE 整理番号=" & Val(.txt整理番号.Text), cn)
                     cmd.ExecuteNonQuery()
                 End If
+                ' As EndEdit does under .NET (Mono's does not): every bound box into the row first.
+                For Each b As Binding In BindingContext(共通項目BindingSource).Bindings : b.WriteValue() : Next
                 共通項目BindingSource.EndEdit()
                 Me.共通項目TableAdapter.Update(Me.介護給付費請求業務_H27FYTrialDataSet.共通項目)
             End With

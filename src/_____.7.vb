@@ -229,6 +229,9 @@ Partial Public Class 利用者登録
                 If dts(0)("医療機関入院") = True Then Me.opt医療機関入院1.Checked = True
                 If dts(0)("死亡") = True Then Me.opt死亡1.Checked = True
                 If dts(0)("その他") = True Then Me.optその他1.Checked = True
+                If dts(0)("介護老人福祉施設入所") = True Then Me.opt介護福祉施設入所1.Checked = True
+                If dts(0)("介護老人保健施設入所") = True Then Me.opt介護保険施設入所1.Checked = True
+                If dts(0)("介護療養型医療施設入院") = True Then Me.opt介護療養型医療施設入院1.Checked = True
                 ' The stay fields are only loaded while their panel is visible, which the
                 ' care-type check above decides.
                 If Me.pnl入所期間.Visible = True Then

@@ -83,15 +83,13 @@ Partial Public Class 提供サービス_実績フォロー
             ' unfilled stay Nothing and still take part in the sort.
             Array.Sort(strList) '配列を並び替える
             CSVFILE2 = Join(strList, "")
-            ' Written as Shift_JIS but read back with Encoding.Default, which is the system ANSI
-            ' code page. The two agree only on a system whose ANSI code page is Shift_JIS.
             IO.File.WriteAllText("C:\Windows\temp\Zip.txt", CSVFILE2, System.Text.Encoding.GetEncoding("Shift_JIS"))
 
         End If
 
         tonuma = " ".ToCharArray
 
-        reader = New StreamReader("C:\Windows\temp\Zip.txt", System.Text.Encoding.Default)
+        reader = New StreamReader("C:\Windows\temp\Zip.txt", System.Text.Encoding.GetEncoding("Shift_JIS"))
         '読み込みたいファイル名は各自定義してください。
 
         While reader.Peek >= 0 'EOFになるまでループ

@@ -4061,6 +4061,7 @@ INSERT INTO [介護給付費請求書別紙情報] ([交換情報識別番号], 
 INSERT INTO [YUBIN] ([CODE1], [ZIP_OLD], [ZIPCODE], [KEN_KANA], [SHI_KANA], [CHO_KANA], [KEN_KANJI], [SHI_KANJI], [CHO_KANJI], [KUBUN]) VALUES (13101.0, 100.0, '1000001', 'ﾄｳｷｮｳﾄ', 'ﾁﾖﾀﾞｸ', 'ﾁﾖﾀﾞ', '東京都', '千代田区', '千代田', '1級地');
 
 INSERT INTO [ZIPJIS] ([YUBIN], [SIGAI]) VALUES ('1000001', '03');
+INSERT INTO [ZIPJIS] ([YUBIN], [SIGAI]) VALUES ('100-0001', '03');
 
 INSERT INTO [介護給付費単位数サービスコード] ([サービスコード], [サービス内容略称]) VALUES ('111111', '身体介護1');
 INSERT INTO [介護給付費単位数サービスコード] ([サービスコード], [サービス内容略称]) VALUES ('111211', '身体介護2');

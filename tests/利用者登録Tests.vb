@@ -1,0 +1,352 @@
+Imports System.Reflection
+Imports System.Text
+Imports VALLATO
+
+''' <summary>
+''' 利用者登録 as a user runs it from the main menu: a recipient registered tab by tab, found by the
+''' kana of the reading, browsed, the postal code turned into an address, the stop reasons, the
+''' move on to the month's record with its required-field checks, and the trial's delete; what is
+''' saved is read back after the program is closed and opened again in the same folder.
+''' </summary>
+Public Class 利用者登録Tests
+    Implements IDisposable
+
+    Private ReadOnly culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+
+    Public Sub New()
+        NewWorkFolder()
+        Reset()
+        ' The program is written for Japanese Windows: dates become text in the ja-JP form
+        ' (yyyy/MM/dd). The culture flows with each Run to the UI thread.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("ja-JP")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+        Threading.Thread.CurrentThread.CurrentCulture = culture
+    End Sub
+
+#Region "操作"
+
+    ''' <summary>Raises a control's protected On… method, as a key press or click on it does.</summary>
+    Private Shared Sub Raise(c As Control, name As String, e As EventArgs)
+        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
+    End Sub
+
+    ''' <summary>What to do with the next modal T that opens. The program reuses its default dialog
+    ''' instances (CalendarDialog, BirthdayDialog), which the shared OnDialog answers only once.</summary>
+    Private Shared Sub NextDialog(Of T As Form)(action As Action(Of T))
+        Dim timer As New Timer() With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim d = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible AndAlso x.Modal)
+                                   If d Is Nothing Then Return
+                                   timer.Dispose()
+                                   action(d)
+                               End Sub
+        timer.Start()
+    End Sub
+
+    ''' <summary>Clicks day n of the month the calendar shows (this month).</summary>
+    Private Shared Sub Day(d As CalendarDialog, n As Integer)
+        Dim label = d.Controls.OfType(Of Label)().First(Function(x) x.Visible AndAlso x.Tag IsNot Nothing AndAlso x.Text = CStr(n))
+        Raise(label, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>The date the calendar writes for day n of this month, e.g. H38.12.03.</summary>
+    Private Shared Function 今月(n As Integer) As String
+        Return "H" & (Date.Today.Year - 1988) & "." & Date.Today.Month.ToString("00") & "." & n.ToString("00")
+    End Function
+
+    Private Shared Function 開く() As 利用者登録
+        Dim menu = Global.VALLATO.My.MyProject.Forms.LoginSeikyu
+        menu.Show()
+        menu.cmd利用者登録.PerformClick()
+        Pump()
+        Return Global.VALLATO.My.MyProject.Forms.利用者登録
+    End Function
+
+    Private Shared Sub 種類(f As 利用者登録, kind As String)
+        f.cbo介護の種類.SelectedIndex = f.cbo介護の種類.FindStringExact(kind)
+    End Sub
+
+    ''' <summary>Enters a recipient tab by tab as the user does: name (Enter fills the reading),
+    ''' care kind, birthday dialog, certification period from the calendar, then each tab in turn
+    ''' (each switch saves), the insurer and care level, and the care-plan office with its date.</summary>
+    Private Shared Sub 登録する(f As 利用者登録, 氏名 As String, kind As String, 性別 As String, 被保険者番号 As String, 年 As Integer, 日 As Integer)
+        f.氏名.Text = 氏名
+        Raise(f.氏名, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+        f.rdb介護給付.PerformClick()
+        種類(f, kind)
+        f.txt被保険者番号.Text = 被保険者番号
+        f.cbo性別.Text = 性別
+        NextDialog(Of BirthdayDialog)(Sub(b)
+                                          Pump()
+                                          b.tgl昭和.Checked = True
+                                          b.cbo年.SelectedItem = 年
+                                          b.cbo月.Text = "04"
+                                          b.Controls.Find("tglDays" & 日, True).OfType(Of RadioButton)().First().Checked = True
+                                          b.OK_Button.PerformClick()
+                                      End Sub)
+        f.txt生年月日.Focus()
+        Pump()
+        f.cbo介護区分.Text = "要介護１"
+        f.cbo認定1.Text = "認定済"
+        NextDialog(Of CalendarDialog)(Sub(d) Day(d, 1))
+        f.txt認定有効期間開始.Focus()
+        Pump()
+        f.txt前月までの短期入所利用日数.Text = "0"
+        For i = 1 To 3
+            f.TabControl1.SelectedIndex = i
+            Pump()
+        Next
+        f.保険者番号.Text = "131001"
+        f.保険者名.Text = "千代田区"
+        Raise(f.ComboBox1, "OnClick", EventArgs.Empty)
+        f.ComboBox1.SelectedIndex = 2
+        f.TabControl1.SelectedIndex = 4
+        Pump()
+        If f.pnl居宅サービス計画.Enabled Then
+            f.opt居宅介護支援事業所作成.Checked = True
+            f.cbo介護支援事業所番号.SelectedIndex = 0
+            f.担当者名.Text = "介護 花子"
+            NextDialog(Of CalendarDialog)(Sub(d) Day(d, 3))
+            f.居宅サービス計画作成依頼届出月日.Focus()
+            Pump()
+        End If
+    End Sub
+
+    ''' <summary>Two recipients: 山田太郎 (訪問介護, 1) and, after 新規, 佐藤花子 (訪問入浴介護, 2).</summary>
+    Private Shared Sub 二人登録する(f As 利用者登録)
+        登録する(f, "山田太郎", "訪問介護", "男", "0000000001", 25, 5)
+        f.btn提供サービス実績フォロー.PerformClick()
+        Pump()
+        f.cmdAddNew.PerformClick()
+        Pump()
+        登録する(f, "佐藤花子", "訪問入浴介護", "女", "0000000002", 30, 20)
+        f.btn提供サービス実績フォロー.PerformClick()
+        Pump()
+    End Sub
+
+    Private Shared Function 再起動() As 利用者登録
+        CloseAll()
+        Dim f As 利用者登録 = Nothing
+        Run(Sub() f = 開く())
+        Return f
+    End Function
+
+    Private Shared Function 年齢(birth As Date) As String
+        Dim age = Date.Today.Year - birth.Year
+        If Date.Today < birth.AddYears(age) Then age -= 1
+        Return age & " 歳"
+    End Function
+
+#End Region
+
+    <Fact>
+    Public Sub 二人を一タブずつ登録すると再起動の後も前後に移って読み戻せる()
+        Run(Sub()
+                Dim f = 開く()
+                二人登録する(f)
+                Assert.Empty(Messages)
+                Assert.Equal("2", f.txt整理番号.Text)
+                Assert.Equal("サトウハナコ", f.よみ.Text)
+                Assert.Equal("S30.04.20", f.txt生年月日.Text)
+                Assert.Equal(年齢(#4/20/1955#), f.lbl年齢.Text)
+            End Sub)
+        Dim g = 再起動()
+        Run(Sub()
+                g.cmdLast.PerformClick()
+                Pump()
+                Assert.Equal("2", g.txt整理番号.Text)
+                Assert.Equal("佐藤花子", g.氏名.Text)
+                g.cmdFirst.PerformClick()
+                Pump()
+                Assert.Equal("1", g.txt整理番号.Text)
+                Assert.Equal("山田太郎", g.氏名.Text)
+                Assert.Equal("ヤマダタロウ", g.よみ.Text)
+                Assert.Equal("訪問介護", g.cbo介護の種類.Text)
+                Assert.Equal("S25.04.05", g.txt生年月日.Text)
+                Assert.Equal(年齢(#4/5/1950#).Replace(" ", ""), g.lbl年齢.Text.Replace(" ", ""))
+                Assert.Equal("男", g.cbo性別.Text)
+                Assert.Equal("要介護１", g.cbo介護区分.Text)
+                Assert.Equal(今月(1), g.txt認定有効期間開始.Text)
+                g.cmdNext.PerformClick()
+                Pump()
+                Assert.Equal("佐藤花子", g.氏名.Text)
+                Assert.Equal("訪問入浴介護", g.cbo介護の種類.Text)
+                Assert.Equal("女", g.cbo性別.Text)
+                g.TabControl1.SelectedIndex = 2
+                Pump()
+                Assert.Equal("1310000001", g.居宅サービス業者番号.Text)
+                Assert.Equal("1級地", g.txt級地区分.Text)
+                g.TabControl1.SelectedIndex = 3
+                Pump()
+                Assert.Equal("131001", g.保険者番号.Text)
+                Assert.Equal("千代田区", g.保険者名.Text)
+                Assert.Equal("0000000002", g.txt被保険者番号.Text)
+                g.TabControl1.SelectedIndex = 4
+                Pump()
+                Assert.True(g.opt居宅介護支援事業所作成.Checked)
+                Assert.Equal(今月(3), g.居宅サービス計画作成依頼届出月日.Text)
+                Assert.Equal("1310000001", g.cbo介護支援事業所番号.Text)
+                Assert.Equal("介護 花子", g.担当者名.Text)
+                g.cmdPrevious.PerformClick()
+                Pump()
+                Assert.Equal("山田太郎", g.氏名.Text)
+                Assert.Equal(0, g.TabControl1.SelectedIndex)
+                Assert.Empty(Messages)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 読みの頭文字で探すとその行の人だけが並び選ぶとその人が出る()
+        Run(Sub() 二人登録する(開く()))
+        Dim f = 再起動()
+        Run(Sub()
+                Dim y = Global.VALLATO.My.MyProject.Forms.よみ選択
+                f.tglヤ.PerformClick()
+                Pump()
+                Assert.Equal({"山田太郎"}, y.ListBox1.Items.Cast(Of String)().ToArray())
+                f.tglア.PerformClick()
+                Pump()
+                Assert.Empty(y.ListBox1.Items)
+                f.tglサ.PerformClick()
+                Pump()
+                Assert.Equal({"佐藤花子"}, y.ListBox1.Items.Cast(Of String)().ToArray())
+                y.ListBox1.SelectedIndex = 0
+                Raise(y.ListBox1, "OnClick", EventArgs.Empty)
+                Pump()
+                Assert.False(y.Visible)
+                Assert.Equal("2", f.txt整理番号.Text)
+                Assert.Equal("サトウハナコ", f.よみ.Text)
+                Assert.Equal("S30.04.20", f.txt生年月日.Text)
+                Assert.Equal("訪問入浴介護", f.cbo介護の種類.Text)
+                Assert.Empty(Messages)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 郵便番号から利用者と事業所と支援事業所の住所が入り利用者の住所は再起動後も残る()
+        ' The postal file is the user's own (Japan Post's CSV): Shift_JIS, CRLF; field 2 is the
+        ' 7-digit code, 7 the city, 8 the town.
+        Dim temp = Path.Combine(Environment.CurrentDirectory, "C:", "Windows", "temp")
+        Directory.CreateDirectory(temp)
+        File.WriteAllText(Path.Combine(temp, "temp1"),
+                          "13101,""100  "",""1000001"",""ﾄｳｷｮｳﾄ"",""ﾁﾖﾀﾞｸ"",""ﾁﾖﾀﾞ"",""東京都"",""千代田区"",""千代田"",0,0,0,0,0,0" & vbCrLf &
+                          "27128,""540  "",""5400002"",""ｵｵｻｶﾌ"",""ｵｵｻｶｼﾁｭｳｵｳｸ"",""ｵｵｻｶｼﾞｮｳ"",""大阪府"",""大阪市中央区"",""大阪城"",0,0,0,0,0,0" & vbCrLf,
+                          Encoding.GetEncoding("Shift_JIS"))
+        Run(Sub()
+                Dim f = 開く()
+                f.利用者郵便番号.Text = "1000001"
+                f.btn郵便番号住所変換0.PerformClick()
+                Assert.Equal("東京都千代田区千代田", f.利用者住所.Text)
+                Assert.StartsWith("  03", f.利用者連絡先TEL.Text)
+                登録する(f, "山田太郎", "訪問介護", "男", "0000000001", 25, 5)
+                f.TabControl1.SelectedIndex = 2
+                Pump()
+                f.郵便番号.Text = "1000001"
+                f.btn郵便番号住所変換1.PerformClick()
+                Assert.Equal("東京都千代田区千代田", f.居宅サービス業者事業所所在地.Text)
+                Assert.Equal("(03)-", f.居宅サービス業者事業所連絡先.Text)
+                f.TabControl1.SelectedIndex = 4
+                Pump()
+                f.介護支援事業所郵便番号.Text = "1000001"
+                f.btn郵便番号住所変換2.PerformClick()
+                Assert.Equal("千代田区千代田", f.介護支援事業所所在地.Text)
+                Assert.Empty(Messages)
+            End Sub)
+        Dim g = 再起動()
+        Run(Sub()
+                Assert.Equal("100-0001", g.利用者郵便番号.Text)
+                Assert.Equal("東京都千代田区千代田", g.利用者住所.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 中止理由と退所後の状況と入退所日は押したものが残る()
+        Run(Sub()
+                Dim f = 開く()
+                登録する(f, "山田太郎", "訪問介護", "男", "0000000001", 25, 5)
+                f.TabControl1.SelectedIndex = 1
+                Pump()
+                Assert.True(f.pnl受給期間.Visible)
+                NextDialog(Of CalendarDialog)(Sub(d) Day(d, 10))
+                f.txt受給中止日.Focus()
+                Pump()
+                Assert.Equal(今月(10), f.txt受給中止日.Text)
+                Assert.NotEqual(今月(10), f.txt受給開始日.Text)
+                f.opt介護保険施設入所1.PerformClick()
+                f.TabControl1.SelectedIndex = 2
+                Pump()
+                f.cmdAddNew.PerformClick()
+                Pump()
+                登録する(f, "佐藤花子", "介護老人福祉施設", "女", "0000000002", 30, 20)
+                f.TabControl1.SelectedIndex = 1
+                Pump()
+                Assert.True(f.pnl入所期間.Visible)
+                NextDialog(Of CalendarDialog)(Sub(d) Day(d, 2))
+                f.txt入所日.Focus()
+                Pump()
+                Assert.Equal(今月(2), f.txt入所日.Text)
+                f.rdo居宅.Checked = True
+                f.opt医療機関入院2.PerformClick()
+                Assert.Empty(Messages)
+            End Sub)
+        Dim g = 再起動()
+        Run(Sub()
+                g.TabControl1.SelectedIndex = 1
+                Pump()
+                Assert.True(g.opt介護保険施設入所1.Checked)
+                Assert.Equal(今月(10), g.txt受給中止日.Text)
+                g.cmdNext.PerformClick()
+                Pump()
+                Assert.Equal("佐藤花子", g.氏名.Text)
+                g.TabControl1.SelectedIndex = 1
+                Pump()
+                Assert.Equal(今月(2), g.txt入所日.Text)
+                Assert.True(g.rdo居宅.Checked)
+                Assert.True(g.opt医療機関入院2.Checked)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 月の記録へは必須項目が空だと進めず埋めると進む()
+        Run(Sub()
+                Dim f = 開く()
+                Dim follow = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+                登録する(f, "山田太郎", "訪問介護", "男", "", 25, 5)
+                f.btn提供サービス実績フォロー.PerformClick()
+                Pump()
+                Assert.Equal({"「被保険者番号」を入力してください。"}, Messages)
+                Assert.False(follow.Visible)
+                Assert.Equal(0, f.TabControl1.SelectedIndex)
+                Reset()
+                f.txt被保険者番号.Text = "0000000001"
+                f.btn提供サービス実績フォロー.PerformClick()
+                Pump()
+                Assert.Empty(Messages)
+                Assert.True(follow.Visible)
+                ' With the month's record open, the next recipient goes on to it as well.
+                f.cmdAddNew.PerformClick()
+                Pump()
+                登録する(f, "佐藤花子", "訪問入浴介護", "女", "0000000002", 30, 20)
+                f.btn提供サービス実績フォロー.PerformClick()
+                Pump()
+                Assert.Empty(Messages)
+                Assert.True(follow.Visible)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 登録抹消は体験版の案内だけで記録は消えない()
+        Run(Sub()
+                Dim f = 開く()
+                登録する(f, "山田太郎", "訪問介護", "男", "0000000001", 25, 5)
+                f.btn登録抹消.PerformClick()
+                Pump()
+                Assert.Equal({"正規版では、現在表示中の「山田太郎さん」のレコードを削除しますが、体験版のためこの機能を割愛してあります。"}, Messages)
+            End Sub)
+        Dim g = 再起動()
+        Run(Sub() Assert.Equal("山田太郎", g.氏名.Text))
+    End Sub
+End Class
