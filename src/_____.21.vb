@@ -210,8 +210,6 @@ Module 登録
 
         End If
 
-        ' The lookup uses 利用者登録's 整理番号, while the insert and update use 提供サービス_実績フォロー's. Both
-        ' forms must hold the same number for the right row to be written.
         Dim da3_1 As OleDbDataAdapter = New OleDbDataAdapter("SELECT * FROM 介護記録マスタ " _
                       & "WHERE 整理番号=" & Val(利用者登録.txt整理番号.Text), con1)
         Dim dt3_1 As DataTable = New DataTable
@@ -220,7 +218,7 @@ Module 登録
         If dt3_1.Rows.Count = 0 Then
             'レコードはなし
             'INSERT INTO文で新規登録
-            With 提供サービス_実績フォロー
+            With 利用者登録
                 Using con3_1 As OleDbConnection = New OleDbConnection _
                     ("Provider=Microsoft.Jet.OLEDB.4.0;" _
                     & "Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
@@ -240,7 +238,7 @@ Module 登録
         Else
             'すでに登録されている
             'UPDATE文で上書き
-            With 提供サービス_実績フォロー
+            With 利用者登録
                 Using con3_1 As OleDbConnection = New OleDbConnection _
                     ("Provider=Microsoft.Jet.OLEDB.4.0;" _
                     & "Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
