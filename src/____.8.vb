@@ -63,7 +63,7 @@ Partial Module 明細情報保存
             Dim dt介護記録サブ As DataTable
 
             da介護記録サブ = New OleDbDataAdapter(
-                "SELECT * FROM 介護記録サブ WHERE 介護記録サブ.サービスコード Like '1%' Or 介護記録サブ.サービスコード Like '31%' Or 介護記録サブ.サービスコード Like '71%' Or 介護記録サブ.サービスコード Like '72%' Or 介護記録サブ.サービスコード Like '73%' Or 介護記録サブ.サービスコード Like '6%' Or 介護記録サブ.サービスコード Like '34%' Or 介護記録サブ.サービスコード Like '74%' Or 介護記録サブ.サービスコード Like '75%' And 介護記録サブ.整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text), cn)
+                "SELECT * FROM 介護記録サブ WHERE (介護記録サブ.サービスコード Like '1%' Or 介護記録サブ.サービスコード Like '31%' Or 介護記録サブ.サービスコード Like '71%' Or 介護記録サブ.サービスコード Like '72%' Or 介護記録サブ.サービスコード Like '73%' Or 介護記録サブ.サービスコード Like '6%' Or 介護記録サブ.サービスコード Like '34%' Or 介護記録サブ.サービスコード Like '74%' Or 介護記録サブ.サービスコード Like '75%') And 介護記録サブ.整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text), cn)
             dt介護記録サブ = New DataTable()
             '　実績をデータテーブルにセット
             da介護記録サブ.Fill(dt介護記録サブ)

@@ -456,7 +456,7 @@ Partial Public Class 介護給付費請求業務_H27FYTrialDataSet
             Me.column証記載保険者番号.MaxLength = 8
             Me.column被保険者番号.MaxLength = 10
             Me.columnサービス種類コード.MaxLength = 2
-            Me.columnサービス項目コード.MaxLength = 2
+            Me.columnサービス項目コード.MaxLength = 4
             Me.column単位数.MaxLength = 4
             Me.column日数_回数.MaxLength = 2
             Me.column公費1対象日数_回数.MaxLength = 2

@@ -104,7 +104,7 @@ Module 介護予防_日常生活支援総合事業明細情報保存
                             ' The row must be in the dataset table before the adapter's Update
                             ' call can write it to the database.
                             .介護給付費請求業務_H27FYTrialDataSet.介護予防日常生活支援総合事業_介護予防ケアマネジメント_明細情報.Add介護予防日常生活支援総合事業_介護予防ケアマネジメント_明細情報Row(r)
-                            提供サービス_実績フォロー.明細情報TableAdapter.Update(.介護給付費請求業務_H27FYTrialDataSet.明細情報)
+                            .介護予防日常生活支援総合事業_介護予防ケアマネジメント_明細情報TableAdapter.Update(.介護給付費請求業務_H27FYTrialDataSet.介護予防日常生活支援総合事業_介護予防ケアマネジメント_明細情報)
 
                         Catch ex As Exception
                             ' The message uses the form caption. Nothing is retried, and the rest
