@@ -74,6 +74,8 @@ Partial Module 提供サービス表示
 
                 Dim i As Integer = 0
                 For i = 0 To 提供サービス_実績フォロー.DataGridView2.RowCount - 1
+                    ' The last row is the blank new-entry row: it has no record behind it to take values.
+                    If 提供サービス_実績フォロー.DataGridView2.Rows(i).IsNewRow Then Exit For
                     ' Codes ending in 8000 carry a total instead of units per visit: the unit
                     ' value moves to column 5 and units and count become 0. Columns 6 and 7 keep
                     ' the values computed by the SQL.

@@ -32,6 +32,10 @@ Partial Module 保存
             ' not through cn.
             Dim dr As 介護給付費請求業務_H27FYTrialDataSet.介護記録マスタRow = 提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.介護記録マスタ.New介護記録マスタRow
             Try
+                ' The three keys the lookup above and the updates below match on.
+                dr.整理番号 = Val(提供サービス_実績フォロー.txt整理番号.Text)
+                dr.サービスコード = 提供サービス_実績フォロー.cboサービスコード.Text
+                dr.実施年月 = 提供サービス_実績フォロー.cbo実施年月.Text
                 ' A blank label leaves the column unset. Val reads only the leading number, so
                 ' "3件" stores 3 and "x" stores 0.
                 If 提供サービス_実績フォロー.lbl計1.Text <> "" Then dr.計1 = Val(提供サービス_実績フォロー.lbl計1.Text)
@@ -179,4 +183,41 @@ Partial Module 保存
         End Using
 
     End Sub   '実績フォロー計画保存
+
+    ''' <summary>
+    ''' Saves the actual counts 実1–31 the same way: the row for the month, service code and 整理番号 is
+    ''' made or its plan saved first by 実績フォロー計画保存, then the actuals are written, a blank label
+    ''' as 0.
+    ''' </summary>
+    Public Sub 実績フォロー実績保存()
+
+        Call 実績フォロー計画保存()
+
+        Dim 実() As Label = {提供サービス_実績フォロー.lbl実1, 提供サービス_実績フォロー.lbl実2, 提供サービス_実績フォロー.lbl実3, 提供サービス_実績フォロー.lbl実4, 提供サービス_実績フォロー.lbl実5, 提供サービス_実績フォロー.lbl実6, 提供サービス_実績フォロー.lbl実7, 提供サービス_実績フォロー.lbl実8, 提供サービス_実績フォロー.lbl実9, 提供サービス_実績フォロー.lbl実10, 提供サービス_実績フォロー.lbl実11, 提供サービス_実績フォロー.lbl実12, 提供サービス_実績フォロー.lbl実13, 提供サービス_実績フォロー.lbl実14, 提供サービス_実績フォロー.lbl実15, 提供サービス_実績フォロー.lbl実16, 提供サービス_実績フォロー.lbl実17, 提供サービス_実績フォロー.lbl実18, 提供サービス_実績フォロー.lbl実19, 提供サービス_実績フォロー.lbl実20, 提供サービス_実績フォロー.lbl実21, 提供サービス_実績フォロー.lbl実22, 提供サービス_実績フォロー.lbl実23, 提供サービス_実績フォロー.lbl実24, 提供サービス_実績フォロー.lbl実25, 提供サービス_実績フォロー.lbl実26, 提供サービス_実績フォロー.lbl実27, 提供サービス_実績フォロー.lbl実28, 提供サービス_実績フォロー.lbl実29, 提供サービス_実績フォロー.lbl実30, 提供サービス_実績フォロー.lbl実31}
+        Using cn2 As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
+            Dim cmd2 As OleDb.OleDbCommand
+            Dim 列 As New List(Of String)
+
+            Try
+
+                cmd2 = cn2.CreateCommand
+
+                cn2.Open()
+
+                For 日 As Integer = 1 To 31
+                    列.Add("実" & 日 & " = ?")
+                    cmd2.Parameters.AddWithValue("@実" & 日, CInt(IIf(実(日 - 1).Text = "", 0, Val(実(日 - 1).Text))))
+                Next
+                cmd2.CommandText = "UPDATE 介護記録マスタ SET " & Join(列.ToArray(), ", ") & " WHERE 実施年月 = ? AND サービスコード = ? AND 整理番号 = ?"
+                cmd2.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
+                cmd2.Parameters.AddWithValue("@サービスコード", 提供サービス_実績フォロー.cboサービスコード.Text)
+                cmd2.Parameters.AddWithValue("@整理番号", Val(提供サービス_実績フォロー.txt整理番号.Text))
+                cmd2.ExecuteNonQuery()
+
+            Catch ex As Exception
+                MsgBox("更新が失敗しました" + vbCrLf + vbCrLf + ex.Message)
+            End Try
+        End Using
+
+    End Sub   '実績フォロー実績保存
 End Module

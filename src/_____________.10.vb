@@ -83,15 +83,13 @@ Partial Public Class 提供サービス_実績フォロー
             ' unfilled stay Nothing and still take part in the sort.
             Array.Sort(strList) '配列を並び替える
             CSVFILE2 = Join(strList, "")
-            ' Written as Shift_JIS but read back with Encoding.Default, which is the system ANSI
-            ' code page. The two agree only on a system whose ANSI code page is Shift_JIS.
             IO.File.WriteAllText("C:\Windows\temp\Zip.txt", CSVFILE2, System.Text.Encoding.GetEncoding("Shift_JIS"))
 
         End If
 
         tonuma = " ".ToCharArray
 
-        reader = New StreamReader("C:\Windows\temp\Zip.txt", System.Text.Encoding.Default)
+        reader = New StreamReader("C:\Windows\temp\Zip.txt", System.Text.Encoding.GetEncoding("Shift_JIS"))
         '読み込みたいファイル名は各自定義してください。
 
         While reader.Peek >= 0 'EOFになるまでループ
@@ -132,7 +130,8 @@ Partial Public Class 提供サービス_実績フォロー
     End Sub
 
     ''' <summary>
-    ''' DataGridView1 must have a current row, or CurrentRow is Nothing and reading its cell throws.
+    ''' With no current row in DataGridView1 (an empty list) the code table is listed as for a row that
+    ''' differs from the code.
     ''' </summary>
     Private Sub txtサービスコード_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtサービスコード.Click
         Dim MODB As OleDbConnection  'MDBファイルに「接続」する
@@ -142,7 +141,7 @@ Partial Public Class 提供サービス_実績フォロー
         '利用者のサービスコードではなく、サービスコード単位数表のサービスコードが利用者のサービスコードよりも前にある場合になぜか3つずつ連続してデータが同じになる
         '取り急ぐ目的で利用者のサービスコードと同じものから下のものだけ表示させるようにした
 
-        If DataGridView1.CurrentRow.Cells(2).Value <> txtサービスコード.Text Then
+        If DataGridView1.CurrentRow Is Nothing OrElse DataGridView1.CurrentRow.Cells(2).Value <> txtサービスコード.Text Then
             ' OleDb binds ? by position; the parameter name below is ignored.
             MODT = New OleDbDataAdapter("SELECT * FROM 介護給付費単位数サービスコード WHERE サービスコード >= ? ORDER BY サービスコード", MODB)
             MODT.SelectCommand.Parameters.AddWithValue("@サービスコード", txtサービスコード.Text)

@@ -428,4 +428,31 @@ Module 実績フォロー2
         End If
 
     End Sub
+
+    ''' <summary>
+    ''' Shows in the lbl計 and lbl実 slots the counts saved for the month, service code and 整理番号 on
+    ''' the screen. The saves write a blank slot as 0, so 0 and nothing saved both show blank.
+    ''' </summary>
+    Public Sub 計画実績表示()
+        With 提供サービス_実績フォロー
+            Dim 計() As Label = {.lbl計1, .lbl計2, .lbl計3, .lbl計4, .lbl計5, .lbl計6, .lbl計7, .lbl計8, .lbl計9, .lbl計10, .lbl計11, .lbl計12, .lbl計13, .lbl計14, .lbl計15, .lbl計16, .lbl計17, .lbl計18, .lbl計19, .lbl計20, .lbl計21, .lbl計22, .lbl計23, .lbl計24, .lbl計25, .lbl計26, .lbl計27, .lbl計28, .lbl計29, .lbl計30, .lbl計31}
+            Dim 実() As Label = {.lbl実1, .lbl実2, .lbl実3, .lbl実4, .lbl実5, .lbl実6, .lbl実7, .lbl実8, .lbl実9, .lbl実10, .lbl実11, .lbl実12, .lbl実13, .lbl実14, .lbl実15, .lbl実16, .lbl実17, .lbl実18, .lbl実19, .lbl実20, .lbl実21, .lbl実22, .lbl実23, .lbl実24, .lbl実25, .lbl実26, .lbl実27, .lbl実28, .lbl実29, .lbl実30, .lbl実31}
+            Dim cn As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
+            Dim da As New OleDb.OleDbDataAdapter("SELECT * FROM 介護記録マスタ WHERE 実施年月 = ? AND サービスコード = ? AND 整理番号 = ?", cn)
+            da.SelectCommand.Parameters.AddWithValue("@実施年月", .cbo実施年月.Text)
+            da.SelectCommand.Parameters.AddWithValue("@サービスコード", .cboサービスコード.Text)
+            da.SelectCommand.Parameters.AddWithValue("@整理番号", Val(.txt整理番号.Text))
+            Dim dt As New DataTable
+            da.Fill(dt)
+            For 日 As Integer = 1 To 31
+                計(日 - 1).Text = ""
+                実(日 - 1).Text = ""
+                If dt.Rows.Count > 0 Then
+                    If Val(dt.Rows(0)("計" & 日).ToString) <> 0 Then 計(日 - 1).Text = dt.Rows(0)("計" & 日).ToString
+                    If Val(dt.Rows(0)("実" & 日).ToString) <> 0 Then 実(日 - 1).Text = dt.Rows(0)("実" & 日).ToString
+                End If
+            Next
+        End With
+    End Sub
+
 End Module

@@ -16,6 +16,7 @@ Partial Class 提供サービス_実績フォロー
         '
         '氏名
         '
+        Me.氏名.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.共通項目BindingSource, "氏名", True))
         Me.氏名.Font = New System.Drawing.Font("HG正楷書体-PRO", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.氏名.ImeMode = System.Windows.Forms.ImeMode.Hiragana
         Me.氏名.Location = New System.Drawing.Point(262, 70)
@@ -57,6 +58,7 @@ Partial Class 提供サービス_実績フォロー
         '
         'txt整理番号
         '
+        Me.txt整理番号.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.共通項目BindingSource, "整理番号", True))
         Me.txt整理番号.Font = New System.Drawing.Font("MS UI Gothic", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txt整理番号.ImeMode = System.Windows.Forms.ImeMode.Off
         Me.txt整理番号.Location = New System.Drawing.Point(123, 48)

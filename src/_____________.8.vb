@@ -418,6 +418,8 @@ Partial Public Class 提供サービス_実績フォロー
         ' skipped.
         Me.cboサービスコード.Text = Me.txtサービスコード.Text
         Call 提供サービス表示.提供表示()
+        ' The counts on the 実績フォロー tab follow the month too.
+        Call 実績フォロー2.計画実績表示()
     End Sub
 
 End Class

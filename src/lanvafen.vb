@@ -114,6 +114,8 @@ Partial Public Class 提供サービス_実績フォロー
 
         'データソース設定
         共通項目BindingSource.DataSource = data2
+        ' The browse buttons move from the recipient 利用者登録 shows.
+        共通項目BindingSource.Position = 共通項目BindingSource.Find("整理番号", 利用者登録.txt整理番号.Text)
 
         ' Recipient details are copied from the 利用者登録 form, which must already hold the selected
         ' recipient. txt整理番号 drives both queries on 介護記録マスタ below.

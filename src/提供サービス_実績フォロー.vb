@@ -8,7 +8,8 @@ Partial Public Class 提供サービス_実績フォロー
 
     ''' <summary>
     ''' Tab 0 shows the month's service lines again (cmd入力 and cmd削除 move to another tab and back
-    ''' for this). Tab 1 takes the current service code and rebuilds the weekday row for the month.
+    ''' for this). Tab 1 takes the current service code, rebuilds the weekday row for the month and
+    ''' shows the plan and actual counts saved for the code.
     ''' </summary>
     Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControl1.SelectedIndexChanged
         If TabControl1.SelectedIndex = 0 Then
@@ -17,7 +18,15 @@ Partial Public Class 提供サービス_実績フォロー
         If TabControl1.SelectedIndex = 1 Then
             Me.cboサービスコード.Text = Me.txtサービスコード.Text
             Call 日付曜日表示.表示()
+            Call 実績フォロー2.計画実績表示()
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Another service code on the 実績フォロー tab shows that code's counts.
+    ''' </summary>
+    Private Sub cboサービスコード_TextChanged(sender As Object, e As EventArgs) Handles cboサービスコード.TextChanged
+        Call 実績フォロー2.計画実績表示()
     End Sub
 
     Private Sub cmdAddNew_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdAddNew.Click
@@ -779,8 +788,7 @@ Partial Public Class 提供サービス_実績フォロー
 
     ''' <summary>
     ''' 計画 writes NumericUpDown計画 into the plan slot of the day picked in DateTimePicker1 and saves the
-    ''' month's plan; 削除 clears that slot and saves. 実績 and its 削除 do the same for the actual slot,
-    ''' which nothing saves.
+    ''' month's plan; 削除 clears that slot and saves. 実績 and its 削除 do the same for the actual slot.
     ''' </summary>
     Private Sub tgl計画_Click(sender As Object, e As EventArgs) Handles tgl計画.Click
         Call 実績フォロー2.計画入力()
@@ -794,10 +802,12 @@ Partial Public Class 提供サービス_実績フォロー
 
     Private Sub tgl実績_Click(sender As Object, e As EventArgs) Handles tgl実績.Click
         Call 実績フォロー2.実績入力()
+        Call 保存.実績フォロー実績保存()
     End Sub
 
     Private Sub tgl実績削除_Click(sender As Object, e As EventArgs) Handles tgl実績削除.Click
         Call 実績フォロー2.実績削除()
+        Call 保存.実績フォロー実績保存()
     End Sub
 
 End Class

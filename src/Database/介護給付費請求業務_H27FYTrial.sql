@@ -1043,12 +1043,13 @@ CREATE TABLE [介護記録サブ] (
   [算定単位] VARCHAR(50)
 );
 
+-- Its Yes/No (BIT) columns are never Null, as in Jet: a Null written to one stores No.
 CREATE TABLE [介護記録マスタ] (
   [整理番号] INT,
   [サービスコード] VARCHAR(50),
   [時間帯] VARCHAR(50),
-  [入院有] BIT,
-  [入院無] BIT,
+  [入院有] BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  [入院無] BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
   [入院年月日] VARCHAR(50),
   [退院年月日] VARCHAR(50),
   [外泊日数] INT,
@@ -1058,7 +1059,7 @@ CREATE TABLE [介護記録マスタ] (
   [介護の型] VARCHAR(50),
   [認定要否1] VARCHAR(50),
   [認定要否2] VARCHAR(50),
-  [申請中] BIT,
+  [申請中] BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
   [実施年月] VARCHAR(50),
   [届出年月日] DATETIME,
   [区分支給限度基準額] INT,
@@ -1133,8 +1134,8 @@ CREATE TABLE [介護記録マスタ] (
   [予定計] SMALLINT,
   [サービス識別] VARCHAR(50),
   [基準該当] VARCHAR(50),
-  [緊急時診療有] BIT,
-  [緊急時診療無] BIT,
+  [緊急時診療有] BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  [緊急時診療無] BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
   [単位数単価] DECIMAL,
   [緊急時傷病名1] VARCHAR(50),
   [緊急時傷病名2] VARCHAR(50),
@@ -1169,7 +1170,7 @@ CREATE TABLE [介護記録マスタ] (
   [回数4] INT,
   [回数5] INT,
   [特定診療摘要] VARCHAR(50),
-  [低所得者対策] BIT,
+  [低所得者対策] BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
   [認識番号] VARCHAR(50),
   [特定診療の内容] VARCHAR(50),
   [特定診療単位数] INT,
@@ -1220,8 +1221,8 @@ CREATE TABLE [介護記録マスタ] (
   [保険分請求額] DECIMAL,
   [公費分請求額] DECIMAL,
   [公費分本人負担月額] DECIMAL,
-  [特定診療有] BIT,
-  [特定診療無] BIT,
+  [特定診療有] BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  [特定診療無] BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
   [旧措置入所者特例] VARCHAR(50)
 );
 

@@ -1,5 +1,5 @@
 ' Stand-in for Visual Basic Power Packs line shapes, written for VALLATO from its form designers:
-' a ShapeContainer is a transparent control that draws the lines of the LineShapes it holds.
+' a ShapeContainer draws the lines of the LineShapes it holds on its parent, under the parent's controls.
 Imports System.Drawing
 Imports System.Windows.Forms
 
@@ -22,7 +22,7 @@ Namespace Microsoft.VisualBasic.PowerPacks
             End Get
             Set(value As Boolean)
                 _visible = value
-                If Parent IsNot Nothing Then Parent.Invalidate()
+                If Parent IsNot Nothing Then Parent.Redraw()
             End Set
         End Property
 
@@ -61,7 +61,7 @@ Namespace Microsoft.VisualBasic.PowerPacks
                 s.Parent = _owner
                 _list.Add(s)
             Next
-            _owner.Invalidate()
+            _owner.Redraw()
         End Sub
 
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
@@ -70,16 +70,40 @@ Namespace Microsoft.VisualBasic.PowerPacks
 
     End Class
 
-    ''' <summary>A transparent control that draws its visible shapes.</summary>
+    ''' <summary>
+    ''' Draws its visible shapes on its parent's background. It is not shown as a control of its own:
+    ''' under Mono such a control, though transparent, hides the labels of the parent whose windows are
+    ''' made after it (a label that starts with no text).
+    ''' </summary>
     Public Class ShapeContainer
         Inherits UserControl
 
         Private ReadOnly _shapes As ShapeCollection
+        Private _host As Control
 
         Public Sub New()
             _shapes = New ShapeCollection(Me)
-            SetStyle(ControlStyles.SupportsTransparentBackColor Or ControlStyles.ResizeRedraw, True)
-            BackColor = Color.Transparent
+            Visible = False
+        End Sub
+
+        Friend Sub Redraw()
+            If _host IsNot Nothing Then _host.Invalidate()
+        End Sub
+
+        Protected Overrides Sub OnParentChanged(e As EventArgs)
+            MyBase.OnParentChanged(e)
+            If _host IsNot Nothing Then RemoveHandler _host.Paint, AddressOf PaintOnHost
+            _host = Parent
+            If _host IsNot Nothing Then AddHandler _host.Paint, AddressOf PaintOnHost
+            Redraw()
+        End Sub
+
+        Private Sub PaintOnHost(sender As Object, e As PaintEventArgs)
+            e.Graphics.TranslateTransform(Left, Top)
+            For Each s As Shape In _shapes
+                If s.Visible Then s.Draw(e.Graphics)
+            Next
+            e.Graphics.ResetTransform()
         End Sub
 
         Public ReadOnly Property Shapes As ShapeCollection
@@ -87,13 +111,6 @@ Namespace Microsoft.VisualBasic.PowerPacks
                 Return _shapes
             End Get
         End Property
-
-        Protected Overrides Sub OnPaint(e As PaintEventArgs)
-            MyBase.OnPaint(e)
-            For Each s As Shape In _shapes
-                If s.Visible Then s.Draw(e.Graphics)
-            Next
-        End Sub
 
     End Class
 
