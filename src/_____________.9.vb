@@ -98,11 +98,11 @@ Partial Public Class 提供サービス_実績フォロー
                 Dim RowNumberDGV1 As Integer = DataGridView1.CurrentCell.RowIndex
                 Dim SQL As OleDb.OleDbCommand = CN.CreateCommand()
                 CN.Open()
-                ' The order of the ten AddWithValue calls must match the ten ? markers. The names
+                ' The order of the eleven AddWithValue calls must match the eleven ? markers. The names
                 ' after @ play no part in binding.
                 SQL.CommandText = "UPDATE 介護記録サブ SET " & "サービスコード = ?, " & "合成単位数 = ?, " & "実績計 = ?, " & "時間帯開始 = ?, " _
                     & "時間帯終了 = ?, " & "摘要 = ?, " & "実施年月 = ?, " & "割引率 = ?, " & "算定単位 = ? " & _
-                    "WHERE 整理番号 = ?"
+                    "WHERE 整理番号 = ? AND サービスコード = ?"
                 SQL.Parameters.AddWithValue("@サービスコード", txtサービスコード.Text)
                 ' If() evaluates only the branch it picks, so the InputBox appears only when
                 ' column 3 of the current row is DBNull.
@@ -115,6 +115,7 @@ Partial Public Class 提供サービス_実績フォロー
                 SQL.Parameters.AddWithValue("@割引率", cbo介護報酬割引率.Text)
                 SQL.Parameters.AddWithValue("@算定単位", CStr(IIf(IsDBNull(DataGridView1.Item(4, RowNumberDGV1).Value) = True, "", DataGridView1.Item(4, RowNumberDGV1).Value)))
                 SQL.Parameters.AddWithValue("@整理番号", Val(txt整理番号.Text))
+                SQL.Parameters.AddWithValue("@サービスコード", txtサービスコード.Text)
                 SQL.ExecuteNonQuery()
             Catch ex As Exception
                 ' A failed update shows its message and carries on, so the master step and refresh
@@ -185,7 +186,7 @@ Partial Public Class 提供サービス_実績フォロー
                 CN.Open()
                 ' SET takes the number from 利用者登録.txt整理番号, but WHERE matches this form's txt整理番号.
                 ' The record's number can change when the two differ.
-                SQL.CommandText = "UPDATE 介護記録マスタ SET " & "整理番号 = ?, " & "サービスコード = ?, " & "実施年月 = ?, " & "入院年月日 = ?, " & "退院年月日 = ?, " & "外泊日数 = ?, " & "主傷病 = ? " & "WHERE 整理番号 = ?"
+                SQL.CommandText = "UPDATE 介護記録マスタ SET " & "整理番号 = ?, " & "サービスコード = ?, " & "実施年月 = ?, " & "入院年月日 = ?, " & "退院年月日 = ?, " & "外泊日数 = ?, " & "主傷病 = ? " & "WHERE 整理番号 = ? AND サービスコード = ?"
                 SQL.Parameters.AddWithValue("@新整理番号", 利用者登録.txt整理番号.Text)
                 SQL.Parameters.AddWithValue("@サービスコード", txtサービスコード.Text)
                 SQL.Parameters.AddWithValue("@実施年月", 利用者登録.cbo実施年月.Text)
@@ -196,6 +197,7 @@ Partial Public Class 提供サービス_実績フォロー
                 ' A blank 主傷病 is stored as "-".
                 SQL.Parameters.AddWithValue("@主傷病", CStr(IIf(利用者登録.txt主傷病.Text = "", "-", 利用者登録.txt主傷病.Text)))
                 SQL.Parameters.AddWithValue("@整理番号", txt整理番号.Text)
+                SQL.Parameters.AddWithValue("@サービスコード", cboサービスコード.Text)
                 SQL.ExecuteNonQuery()
             Catch ex As Exception
                 MsgBox("更新が失敗しました" & vbCrLf & vbCrLf & ex.Message)
