@@ -36,7 +36,8 @@ Partial Module 提供サービス表示
             tbl3 = New DataTable
             Ad3.Fill(tbl3)
 
-            ' With no records for the month, the grid is left as it was, not cleared.
+            ' With no records for the month the grid is emptied, so no lines of another recipient or
+            ' month stay on it.
             If tbl3.Rows.Count > 0 Then
                 Dim Adapter10 As System.Data.OleDb.OleDbDataAdapter
 
@@ -228,6 +229,8 @@ Partial Module 提供サービス表示
                 If 提供サービス_実績フォロー.DataGridView2.Rows.Count >= 2 Then
                     提供サービス_実績フォロー.DataGridView2.Sort(提供サービス_実績フォロー.DataGridView2.Columns(2), System.ComponentModel.ListSortDirection.Ascending)
                 End If
+            Else
+                提供サービス_実績フォロー.DataGridView2.DataSource = Nothing
             End If
         End If
 

@@ -66,8 +66,6 @@ Partial Public Class 提供サービス_実績フォロー
             CN.Dispose()
         End Try
 
-        ' 提供表示 leaves the grid as it was when the month has no line left, so it is emptied first.
-        DataGridView2.DataSource = Nothing
         TabControl1.SelectedIndex = 2
         TabControl1.SelectedIndex = 0
         cbo実施年月_SelectedIndexChanged(sender, e)
