@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
 ''' <summary>
-''' These four subs share one rule. The picker's day of month (1 to 31) selects exactly one slot
+''' The first four subs share one rule. The picker's day of month (1 to 31) selects exactly one slot
 ''' among the lbl計 and lbl実 labels, and only that slot changes. The picker's month, year and time
 ''' are ignored, so 5 March and 5 April both land in slot 5. Every other slot keeps whatever text it
 ''' already had.
