@@ -168,7 +168,8 @@ Partial Public Class 利用者登録
                 sda地域区分.SelectCommand.Parameters.AddWithValue("?", cbo介護の種類.Text)
                 Dim dtb地域区分2 As New DataTable
                 sda地域区分.Fill(dtb地域区分2)
-                txt地域区分単位単価.Text = dtb地域区分2(0)(txt級地区分.Text).ToString()
+                ' No kind chosen yet (a new entry, or the provider tab before the kind): no row, no price.
+                If dtb地域区分2.Rows.Count > 0 Then txt地域区分単位単価.Text = dtb地域区分2(0)(txt級地区分.Text).ToString()
         End Select
     End Sub
 
