@@ -1020,8 +1020,9 @@ Partial Public Class F_事業者登録
                 If Val(jigyosyaDT(0)("地域密着型特定施設入居者介護施設等の区分").ToString) = "6" Then
                     opt地域密着型特定施設施設等の区分6.Checked = True
                 End If
-                ' Code 8 has its own button. There is no button for 7, so a stored 7, like 0 or
-                ' any other unlisted value, leaves the current choice unchanged.
+                If Val(jigyosyaDT(0)("地域密着型特定施設入居者介護施設等の区分").ToString) = "7" Then
+                    opt地域密着型特定施設施設等の区分7.Checked = True
+                End If
                 If Val(jigyosyaDT(0)("地域密着型特定施設入居者介護施設等の区分").ToString) = "8" Then
                     opt地域密着型特定施設施設等の区分8.Checked = True
                 End If

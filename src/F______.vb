@@ -93,7 +93,7 @@ Partial Public Class F_事業者登録
 
         a = " ".ToCharArray
 
-        Dim sr As New System.IO.StreamReader("C:\Windows\temp\Zip.txt", System.Text.Encoding.Default)
+        Dim sr As New System.IO.StreamReader("C:\Windows\temp\Zip.txt", System.Text.Encoding.GetEncoding("Shift_JIS"))
 
         While sr.Peek() >= 0
 
@@ -281,7 +281,7 @@ Partial Public Class F_事業者登録
 
         a = " ".ToCharArray
 
-        Dim sr As New System.IO.StreamReader("C:\Windows\temp\Zip.txt", System.Text.Encoding.Default)
+        Dim sr As New System.IO.StreamReader("C:\Windows\temp\Zip.txt", System.Text.Encoding.GetEncoding("Shift_JIS"))
 
         While sr.Peek() >= 0
 
