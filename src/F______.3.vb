@@ -1040,6 +1040,8 @@ Partial Public Class F_事業者登録
         ' The care-support provider's details come from a second table. It is read only when this
         ' page is shown, through the same connection, which Fill again opens and closes.
         If TabControl1.SelectedIndex = 8 Then
+            ' The list the ◀▶ buttons move over, read again so that offices added since Load are on it.
+            Me.介護支援事業者TableAdapter.Fill(Me.介護給付費請求業務_H27FYTrialDataSet.介護支援事業者)
             Dim kaigosienjigyosyaAdapter As New OleDbDataAdapter("SELECT * FROM " & "介護支援事業者", DBConnection)
             Dim kaigosienjigyosyaDT As New DataTable
             'データアダプタのFillメソッドを使って、DataTableにデータをセット

@@ -95,6 +95,44 @@ Public Class 保守Tests
         Assert.Empty(Messages)
     End Sub
 
+    ''' <summary>Enter pressed in a text box (raises its KeyPress as the keyboard does).</summary>
+    Private Shared Sub Enter押下(ByVal t As Control)
+        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t, {New KeyPressEventArgs(ChrW(13))})
+    End Sub
+
+    <Fact>
+    Public Sub 介護支援事業者を二件登録して順に送れる()
+        Run(Sub()
+                保守メニュー().cmdサービス提供事業者.PerformClick()
+                Pump()
+                Dim f = Global.VALLATO.My.MyProject.Forms.F_事業者登録
+                f.TabControl1.SelectedIndex = 8
+                For Each 名 In {"あおば居宅支援", "みどり居宅支援"}
+                    f.cmdAddNew.PerformClick()
+                    f.txt介護支援事業所番号.Text = "13" & 名.Length & "0000001"
+                    f.txt介護支援事業所名.Text = 名
+                    f.txt介護支援事業所担当.Text = "担当 " & 名
+                    Enter押下(f.txt介護支援事業所担当)
+                Next
+                Pump()
+                f.cmdFirst.PerformClick()
+                Assert.Equal("あおば居宅支援", f.txt介護支援事業所名.Text)
+                f.cmdNext.PerformClick()
+                Assert.Equal("みどり居宅支援", f.txt介護支援事業所名.Text)
+                Assert.Equal("2", f.txt介護支援事業者整理番号.Text)
+            End Sub)
+        Assert.Empty(Messages)
+        CloseAll()
+        Run(Sub()
+                保守メニュー().cmdサービス提供事業者.PerformClick()
+                Pump()
+                Dim f = Global.VALLATO.My.MyProject.Forms.F_事業者登録
+                f.TabControl1.SelectedIndex = 8
+                Assert.Equal(2, f.介護支援事業者DataGridView.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+                Assert.Equal("あおば居宅支援", f.txt介護支援事業所名.Text)
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub 探索()
         Run(Sub()
