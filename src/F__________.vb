@@ -98,11 +98,11 @@ Partial Public Class 介護報酬単価の保守
             ttlcmd.Parameters.AddWithValue("@サービスコード", txtサービスコード.Text)
             ttlcmd.Parameters.AddWithValue("@サービス内容略称", txサービス内容.Text)
             ttlcmd.Parameters.AddWithValue("@算定項目", txt算定項目.Text)
-            ' 合成単位数 gets the text box content unchanged, including a leading "\" if one was typed;
-            ' only the grid copy removes it. Every parameter is passed as a string, so the
+            ' The grid click shows the units with a leading "\"; the stored value is the number, as
+            ' the grid copy below shows it. Every parameter is passed as a string, so the
             ' database has to convert it to the column's type. Text it cannot convert makes
             ' ExecuteNonQuery throw into the Catch.
-            ttlcmd.Parameters.AddWithValue("@合成単位数", txt介護報酬単価.Text)
+            ttlcmd.Parameters.AddWithValue("@合成単位数", IIf(Strings.Left(txt介護報酬単価.Text, 1) = "\", Mid(txt介護報酬単価.Text, 2), txt介護報酬単価.Text))
             ttlcmd.Parameters.AddWithValue("@算定単位", txt算定単位.Text)
             ttlcmd.Parameters.AddWithValue("@介護の種類", cboサービス種類.Text)
             ' Both the SET サービスコード value and this WHERE key come from txtサービスコード, so the key

@@ -65,20 +65,23 @@ Partial Public Class 介護報酬単価の保守
             Case ("居宅療養管理指導")
                 Label9.Visible = False
                 cbo適用時期.Visible = False
-                Dim dad19 As New OleDbDataAdapter("SELECT * FROM 宅療養管理指導", con_db)
+                Dim dad19 As New OleDbDataAdapter("SELECT * FROM 居宅療養管理指導", con_db)
                 Dim dt19 As New DataTable
 
                 dad19.Fill(dt19)
                 Me.介護給付費単位数サービスコードDataGridView.DataSource = dt19
 
             Case ("通所介護")
-                Label9.Visible = False
-                cbo適用時期.Visible = False
-                Dim dad20 As New OleDbDataAdapter("SELECT * FROM 通所介護", con_db)
-                Dim dt20 As New DataTable
+                ' One table per validity period, as 更新／追加 writes them.
+                Label9.Visible = True
+                cbo適用時期.Visible = True
+                If cbo適用時期.Text = "H27.04 ～ H27.07" Or cbo適用時期.Text = "H27.08 ～" Then
+                    Dim dad20 As New OleDbDataAdapter("SELECT * FROM 通所介護(" & IIf(cbo適用時期.Text = "H27.08 ～", 2, 1) & ")", con_db)
+                    Dim dt20 As New DataTable
 
-                dad20.Fill(dt20)
-                Me.介護給付費単位数サービスコードDataGridView.DataSource = dt20
+                    dad20.Fill(dt20)
+                    Me.介護給付費単位数サービスコードDataGridView.DataSource = dt20
+                End If
 
             Case ("通所リハビリテーション")
                 Label9.Visible = False
@@ -115,7 +118,7 @@ Partial Public Class 介護報酬単価の保守
                     dad222.Fill(dt222)
                     Me.介護給付費単位数サービスコードDataGridView.DataSource = dt222
                 End If
-            Case ("短期入所療養(介護老人保健施設)")
+            Case ("短期入所療養介護(介護老人保健施設)")
 
                 Label9.Visible = False
                 cbo適用時期.Visible = False
@@ -127,7 +130,7 @@ Partial Public Class 介護報酬単価の保守
                 dad23.Fill(dt23)
                 Me.介護給付費単位数サービスコードDataGridView.DataSource = dt23
 
-            Case ("短期入所療養(医療施設等)")
+            Case ("短期入所療養介護(医療施設等)")
                 Label9.Visible = False
                 cbo適用時期.Visible = False
                 Dim dad24 As New OleDbDataAdapter("SELECT * FROM 短期入所療養介護(医療施設等)", con_db)
@@ -367,7 +370,7 @@ Partial Public Class 介護報酬単価の保守
                 Label9.Visible = True
                 cbo適用時期.Visible = True
                 If cbo適用時期.Text = "H27.04 ～ H27.07" Then
-                    Dim dad481 As New OleDbDataAdapter("SELECT * FROM 介特定入所者介護予防サービス", con_db)
+                    Dim dad481 As New OleDbDataAdapter("SELECT * FROM 特定入所者介護予防サービス(1)", con_db)
                     Dim dt481 As New DataTable
 
                     dad481.Fill(dt481)
@@ -376,7 +379,7 @@ Partial Public Class 介護報酬単価の保守
                 End If
 
                 If cbo適用時期.Text = "H27.08 ～" Then
-                    Dim dad482 As New OleDbDataAdapter("SELECT * FROM 介特定入所者介護予防サービス", con_db)
+                    Dim dad482 As New OleDbDataAdapter("SELECT * FROM 特定入所者介護予防サービス(2)", con_db)
                     Dim dt482 As New DataTable
 
                     dad482.Fill(dt482)
@@ -387,7 +390,7 @@ Partial Public Class 介護報酬単価の保守
             Case ("定期巡回・随時対応型訪問介護 訪問看護")
                 Label9.Visible = False
                 cbo適用時期.Visible = False
-                Dim dad49 As New OleDbDataAdapter("SELECT * FROM 介定期巡回・随時対応型訪問介護", con_db)
+                Dim dad49 As New OleDbDataAdapter("SELECT * FROM 定期巡回・随時対応型訪問介護", con_db)
                 Dim dt49 As New DataTable
 
                 dad49.Fill(dt49)
@@ -409,10 +412,10 @@ Partial Public Class 介護報酬単価の保守
 
                 dad51.Fill(dt51)
                 Me.介護給付費単位数サービスコードDataGridView.DataSource = dt51
-            Case ("小規模多機能型居宅介護(短期利用)")
+            Case ("小規模多機能型居宅介護(短期利用以外)")
                 Label9.Visible = False
                 cbo適用時期.Visible = False
-                Dim dad52 As New OleDbDataAdapter("SELECT * FROM 小規模多機能型居宅介護(短期利用)", con_db)
+                Dim dad52 As New OleDbDataAdapter("SELECT * FROM 小規模多機能型居宅介護(短期利用以外)", con_db)
                 Dim dt52 As New DataTable
 
                 dad52.Fill(dt52)
@@ -488,7 +491,7 @@ Partial Public Class 介護報酬単価の保守
             Case ("複合型サービス(短期利用以外)")
                 Label9.Visible = False
                 cbo適用時期.Visible = False
-                Dim dad60 As New OleDbDataAdapter("SELECT * FROM 介複合型サービス(短期利用以外)", con_db)
+                Dim dad60 As New OleDbDataAdapter("SELECT * FROM 複合型サービス(短期利用以外)(短期利用以外)", con_db)
                 Dim dt60 As New DataTable
 
                 dad60.Fill(dt60)
@@ -497,7 +500,7 @@ Partial Public Class 介護報酬単価の保守
             Case ("複合型サービス(短期利用)")
                 Label9.Visible = False
                 cbo適用時期.Visible = False
-                Dim dad61 As New OleDbDataAdapter("SELECT * FROM 介複合型サービス(短期利用)", con_db)
+                Dim dad61 As New OleDbDataAdapter("SELECT * FROM 複合型サービス(短期利用以外)(短期利用)", con_db)
                 Dim dt61 As New DataTable
 
                 dad61.Fill(dt61)
@@ -561,7 +564,7 @@ Partial Public Class 介護報酬単価の保守
                 Label9.Visible = True
                 cbo適用時期.Visible = True
                 If cbo適用時期.Text = "H27.04 ～ H27.07" Then
-                    Dim dad681 As New OleDbDataAdapter("SELECT * FROM 特定入所者介護サービス(地域密着型)(1)", con_db)
+                    Dim dad681 As New OleDbDataAdapter("SELECT * FROM 特定入所者介護(地域密着型)(1)", con_db)
                     Dim dt681 As New DataTable
 
                     dad681.Fill(dt681)
@@ -569,7 +572,7 @@ Partial Public Class 介護報酬単価の保守
                 End If
 
                 If cbo適用時期.Text = "H27.08 ～" Then
-                    Dim dad682 As New OleDbDataAdapter("SELECT * FROM 特定入所者介護サービス(地域密着型)(2)", con_db)
+                    Dim dad682 As New OleDbDataAdapter("SELECT * FROM 特定入所者介護(地域密着型)(2)", con_db)
                     Dim dt682 As New DataTable
 
                     dad682.Fill(dt682)
@@ -609,7 +612,7 @@ Partial Public Class 介護報酬単価の保守
 
             ' The label text here must match the combo item character for character, or this
             ' branch never runs.
-            Case ("訪問護型サービス(独自／定額)")
+            Case ("訪問型サービス(独自／定額)")
                 Label9.Visible = False
                 cbo適用時期.Visible = False
                 Dim dad72 As New OleDbDataAdapter("SELECT * FROM 介護予防日常生活支援総合事業費 WHERE サービスコード Like 'A4%'", con_db)

@@ -3,7 +3,7 @@ Partial Public Class 種類支給限度基準額
 
     ''' <summary>
     ''' On opening, this fills the dataset and loads the limit table. It copies grade values from
-    ''' the first row into the limit field for that row's service type, checks the care-benefit
+    ''' each row into the limit field for that row's service type, checks the care-benefit
     ''' option and turns on help for the form.
     ''' </summary>
     Private Sub 種類支給限度基準額_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -24,8 +24,7 @@ Partial Public Class 種類支給限度基準額
         ' path, the same folder as the help file.
         Dim cn As New OleDb.OleDbConnection(
             "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
-        ' SELECT * has no ORDER BY, so which row counts as the first is whatever order Jet
-        ' returns. Every grade column named below must exist, or Item throws when it is read.
+        ' Every grade column named below must exist, or Item throws when it is read.
         Dim da As New OleDb.OleDbDataAdapter(
             "SELECT * FROM 種類支給限度基準額", cn) 'SQL文
         Dim dt As New DataTable()
@@ -33,10 +32,10 @@ Partial Public Class 種類支給限度基準額
         ' provider throws here, before any limit field is set, and the rest of Load does not run.
         da.Fill(dt)
 
-        ' Only the first row of the result is read. At most one of the twelve fields changes, the
-        ' one whose service-type name equals that row's サービス種類. An empty table leaves every field
+        ' Each row in turn is dt(0): the row read is removed at the end of the loop. A row changes
+        ' the field whose service-type name equals its サービス種類. An empty table leaves every field
         ' with the text it already had.
-        If dt.Rows.Count > 0 Then
+        Do While dt.Rows.Count > 0
             '種類支給限度額1
             If dt(0).Item("サービス種類").ToString = "訪問介護" And IsDBNull(dt(0).Item("要支援1").ToString) = False Then
                 種類支給限度額1.Text = dt(0).Item("要支援1").ToString
@@ -359,7 +358,8 @@ Partial Public Class 種類支給限度基準額
             If dt(0).Item("サービス種類").ToString = "認知症対応型通所介護" And IsDBNull(dt(0).Item("要介護5").ToString) = False Then
                 種類支給限度額12.Text = dt(0).Item("要介護5").ToString
             End If
-        End If
+            dt.Rows.RemoveAt(0)
+        Loop
 
         'ヘルプの設定
         HelpProvider1.HelpNamespace = "C:\介護給付費請求業務体験版\「介護給付費請求業務」ヘルプ.chm"

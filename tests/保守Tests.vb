@@ -134,6 +134,86 @@ Public Class 保守Tests
     End Sub
 
     <Fact>
+    Public Sub 種類支給限度基準額を二つ直すと開き直しても残る()
+        Run(Sub()
+                保守メニュー().cmd種類支給限度基準額のの保守.PerformClick()
+                Pump()
+                Dim f = Global.VALLATO.My.MyProject.Forms.種類支給限度基準額
+                Assert.Equal("36065", f.種類支給限度額3.Text)
+                f.ComboBox1.Text = "要介護5"
+                f.種類支給限度額1.Text = "30000"
+                f.種類支給限度額3.Text = "31000"
+                f.cmd入力更新.PerformClick()
+                Pump()
+            End Sub)
+        CloseAll()
+        Run(Sub()
+                保守メニュー().cmd種類支給限度基準額のの保守.PerformClick()
+                Pump()
+                Dim f = Global.VALLATO.My.MyProject.Forms.種類支給限度基準額
+                Assert.Equal("30000", f.種類支給限度額1.Text)
+                Assert.Equal("36065", f.種類支給限度額2.Text)
+                Assert.Equal("31000", f.種類支給限度額3.Text)
+            End Sub)
+    End Sub
+
+    Private Shared Function 介護報酬単価(ByVal 種類 As String) As 介護報酬単価の保守
+        保守メニュー().cmd介護報酬単価の保守.PerformClick()
+        Pump()
+        Dim f = Global.VALLATO.My.MyProject.Forms.介護報酬単価の保守
+        f.rdb介護給付.PerformClick()
+        f.cboサービス種類.SelectedItem = 種類
+        Return f
+    End Function
+
+    ''' <summary>A click on a row of the code grid (CellContentClick, as the mouse raises it).</summary>
+    Private Shared Sub 行クリック(ByVal f As 介護報酬単価の保守, ByVal 行 As Integer)
+        Dim g = f.介護給付費単位数サービスコードDataGridView
+        g.CurrentCell = g.Rows(行).Cells(0)
+        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(0, 行)})
+    End Sub
+
+    <Fact>
+    Public Sub 介護報酬単価を二行直すと開き直しても残る()
+        Run(Sub()
+                Dim f = 介護報酬単価("短期入所療養介護(介護老人保健施設)")
+                Assert.Equal("221111", f.txtサービスコード.Text)
+                行クリック(f, 0)
+                Assert.Equal("\750", f.txt介護報酬単価.Text)
+                f.txt介護報酬単価.Text = "\760"
+                f.cmd更新追加.PerformClick()
+                行クリック(f, 1)
+                f.txt算定単位.Text = "1回につき"
+                f.cmd更新追加.PerformClick()
+            End Sub)
+        Assert.Empty(Messages)
+        CloseAll()
+        Run(Sub()
+                Dim g = 介護報酬単価("短期入所療養介護(介護老人保健施設)").介護給付費単位数サービスコードDataGridView
+                Assert.Equal("221111", g.Rows(0).Cells(0).Value.ToString)
+                Assert.Equal("760", g.Rows(0).Cells(3).Value.ToString)
+                Assert.Equal("511", g.Rows(1).Cells(3).Value.ToString)
+                Assert.Equal("1回につき", g.Rows(1).Cells(4).Value.ToString)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 介護報酬単価の新規は登録済みのコードを断る()
+        Run(Sub()
+                Dim f = 介護報酬単価("特定施設入居者生活介護(短期利用)")
+                Dim 件数 = f.介護給付費単位数サービスコードDataGridView.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow)
+                Dim 既存 = f.txtサービスコード.Text
+                f.cmd新規.PerformClick()
+                f.txtサービスコード.Text = "279999"
+                f.txサービス内容.Text = "保守テスト"
+                f.txt介護報酬単価.Text = "500"
+                f.cmd新規.PerformClick()
+                Assert.Equal(件数 + 1, f.介護給付費単位数サービスコードDataGridView.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+                Assert.Equal({"「サービスコード」" & 既存 & "は登録済みです。" & vbCrLf & "「更新／追加」で更新してください。", "登録しました。"}, Messages)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 探索()
         Run(Sub()
                 Dim m = 保守メニュー()
