@@ -11,8 +11,12 @@ Partial Public Class 級地区分単位数単価の保守
     Private helpFileName As String = "C:\介護給付費請求業務体験版\「介護給付費請求業務」ヘルプ.chm"
 
     Private Sub 級地区分単位数単価の保守_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' The grid is bound again once its table is filled: a grid bound to the empty table takes its
+        ' new-row line as current and (under Mono) adds that row to the table when the fill moves it.
+        Me.地域区分DataGridView.DataSource = Nothing
         Me.級地区分TableAdapter.Fill(Me.介護給付費請求業務_H27FYTrialDataSet.級地区分)
         Me.地域区分TableAdapter.Fill(Me.介護給付費請求業務_H27FYTrialDataSet.地域区分)
+        Me.地域区分DataGridView.DataSource = Me.地域区分BindingSource
 
         '単位数単価の欄は地域区分の現在の行
         txtサービス種類.DataBindings.Add("Text", 地域区分BindingSource, "サービス種類")

@@ -101,7 +101,7 @@ Public Class 保守Tests
     End Sub
 
     <Fact>
-    Public Sub 介護支援事業者を二件登録して順に送れる()
+    Public Sub 介護支援事業者を二件登録して送り一件抹消する()
         Run(Sub()
                 保守メニュー().cmdサービス提供事業者.PerformClick()
                 Pump()
@@ -120,15 +120,18 @@ Public Class 保守Tests
                 f.cmdNext.PerformClick()
                 Assert.Equal("みどり居宅支援", f.txt介護支援事業所名.Text)
                 Assert.Equal("2", f.txt介護支援事業者整理番号.Text)
+                Answer(DialogResult.Yes, DialogResult.Yes)
+                f.btn登録抹消.PerformClick()
             End Sub)
-        Assert.Empty(Messages)
+        Assert.Equal(3, Messages.Count)
+        Assert.Equal("削除しました。", Messages(2))
         CloseAll()
         Run(Sub()
                 保守メニュー().cmdサービス提供事業者.PerformClick()
                 Pump()
                 Dim f = Global.VALLATO.My.MyProject.Forms.F_事業者登録
                 f.TabControl1.SelectedIndex = 8
-                Assert.Equal(2, f.介護支援事業者DataGridView.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+                Assert.Equal(1, f.介護支援事業者DataGridView.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
                 Assert.Equal("あおば居宅支援", f.txt介護支援事業所名.Text)
             End Sub)
     End Sub
@@ -213,25 +216,86 @@ Public Class 保守Tests
             End Sub)
     End Sub
 
+    ''' <summary>Types into a box and moves the focus on, as a user does (the bound value is taken then).</summary>
+    Private Shared Sub 入力(ByVal t As Control, ByVal 値 As String, ByVal 次 As Control)
+        t.Focus()
+        t.Text = 値
+        次.Focus()
+    End Sub
+
     <Fact>
-    Public Sub 探索()
+    Public Sub 級地区分単位数単価を二行直すと開き直しても残る()
         Run(Sub()
-                Dim m = 保守メニュー()
-                m.cmdサービス提供事業者.PerformClick()
+                保守メニュー().cmd級地区分単価の保守.PerformClick()
                 Pump()
-                m.cmd種類支給限度基準額のの保守.PerformClick()
+                Dim f = Global.VALLATO.My.MyProject.Forms.級地区分単位数単価の保守
+                Assert.Equal("訪問介護", f.txtサービス種類.Text)
+                入力(f.txt1級地, "11.5", f.cmdNext)
+                f.cmdNext.PerformClick()
+                Assert.Equal("訪問入浴介護", f.txtサービス種類.Text)
+                入力(f.txt2級地, "11.25", f.cmd更新)
+                f.cmd更新.PerformClick()
                 Pump()
-                m.cmd介護報酬単価の保守.PerformClick()
+            End Sub)
+        Assert.Equal({"更新しました。"}, Messages)
+        CloseAll()
+        Run(Sub()
+                保守メニュー().cmd級地区分単価の保守.PerformClick()
                 Pump()
-                m.cmd級地区分単価の保守.PerformClick()
+                Dim f = Global.VALLATO.My.MyProject.Forms.級地区分単位数単価の保守
+                Assert.Equal("11.5", f.txt1級地.Text)
+                f.cmdNext.PerformClick()
+                Assert.Equal("11.25", f.txt2級地.Text)
+                Assert.Equal("11.25", f.地域区分DataGridView.Rows(1).Cells(2).Value.ToString)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 郵便番号からも地名からも地域区分が出る()
+        Run(Sub()
+                保守メニュー().cmd級地区分単価の保守.PerformClick()
                 Pump()
-                m.cmd支給限度基準額の保守.PerformClick()
+                Dim f = Global.VALLATO.My.MyProject.Forms.級地区分単位数単価の保守
+                f.txt郵便番号.Text = "100-0001"
+                f.Button1.PerformClick()
+                Assert.Equal("東京都千代田区千代田", f.txt適用地域.Text)
+                Assert.Equal("1級地", f.txt地域区分.Text)
+                Assert.Equal("1級地", f.地域区分DataGridView.Columns(f.地域区分DataGridView.CurrentCell.ColumnIndex).DataPropertyName)
+                f.txt適用地域.Text = ""
+                f.txt地域区分.Text = ""
+                f.tglた.Checked = True
+                f.opt県名検索.Checked = True
+                Assert.Equal({"東京都"}, f.lst県名.Items.Cast(Of String)())
+                f.lst県名.SelectedIndex = 0
+                f.lst市名.SelectedIndex = 0
+                f.lst町名.SelectedIndex = 0
+                Assert.Equal("東京都千代田区千代田", f.txt適用地域.Text)
+                Assert.Equal("1級地", f.txt地域区分.Text)
+            End Sub)
+        Assert.Empty(Messages)
+    End Sub
+
+    <Fact>
+    Public Sub 支給限度基準額を二行直すと開き直しても残る()
+        Run(Sub()
+                保守メニュー().cmd支給限度基準額の保守.PerformClick()
                 Pump()
-                Assert.Empty(Messages)
-                For Each f As Form In New Form() {Global.VALLATO.My.MyProject.Forms.F_事業者登録, Global.VALLATO.My.MyProject.Forms.種類支給限度基準額, Global.VALLATO.My.MyProject.Forms.介護報酬単価の保守, Global.VALLATO.My.MyProject.Forms.級地区分単位数単価の保守, Global.VALLATO.My.MyProject.Forms.支給限度基準額の保守}
-                    f.BringToFront() : f.Activate() : Pump() : Threading.Thread.Sleep(300) : Pump()
-                    Diagnostics.Process.Start("import", "-window root /tmp/rmaint_" & f.Name & ".png").WaitForExit()
-                Next
+                Dim g = Global.VALLATO.My.MyProject.Forms.支給限度基準額の保守.区分支給限度基準額DataGridView
+                Assert.Equal("要介護1", g.Rows(2).Cells(0).Value.ToString)
+                g.Rows(2).Cells(1).Value = 16800
+                g.Rows(6).Cells(2).Value = 24600
+                Global.VALLATO.My.MyProject.Forms.支給限度基準額の保守.cmd更新.PerformClick()
+                Pump()
+            End Sub)
+        Assert.Equal({"更新しました。"}, Messages)
+        CloseAll()
+        Run(Sub()
+                保守メニュー().cmd支給限度基準額の保守.PerformClick()
+                Pump()
+                Dim g = Global.VALLATO.My.MyProject.Forms.支給限度基準額の保守.区分支給限度基準額DataGridView
+                Assert.Equal("16800", g.Rows(2).Cells(1).Value.ToString)
+                Assert.Equal("16355", g.Rows(2).Cells(2).Value.ToString)
+                Assert.Equal("24600", g.Rows(6).Cells(2).Value.ToString)
             End Sub)
     End Sub
 End Class
