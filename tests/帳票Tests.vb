@@ -1,0 +1,286 @@
+Imports VALLATO
+Imports VALLATO.介護給付費請求業務_H27FYTrialDataSetTableAdapters
+Imports Excel = Microsoft.Office.Interop.Excel
+
+''' <summary>
+''' The reports of 提供サービス_実績フォロー's report tab (サービス提供票, 介護給付費請求書 様式第一) and 帳票抽出, which
+''' reopens a saved report. Reports save to Documents ($HOME under Mono); each test deletes the workbooks it made
+''' and restores PrintOut.log.
+''' </summary>
+Public Class 帳票Tests
+    Implements IDisposable
+
+    Private ReadOnly documents As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
+    Private ReadOnly printLog As String = Path.Combine(documents, "PrintOut.log")
+    Private ReadOnly printLogBefore As String
+
+    Public Sub New()
+        NewWorkFolder()
+        Reset()
+        printLogBefore = If(File.Exists(printLog), File.ReadAllText(printLog), Nothing)
+        削除()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+        ' The copies dialog is closed, not disposed, after ShowDialog; its default instance would come back in the
+        ' next test as a form the dialog handler has already met.
+        Run(Sub() Global.VALLATO.My.MyProject.Forms.プリント枚数1 = Nothing)
+        削除()
+        If printLogBefore Is Nothing Then
+            File.Delete(printLog)
+        Else
+            File.WriteAllText(printLog, printLogBefore)
+        End If
+    End Sub
+
+    <Fact>
+    Public Sub サービス提供票は利用者と月のコードと単位数と金額を書き印刷枚数を印刷に渡す()
+        Run(Sub()
+                Dim f = 月を開く("帳票一郎", "チョウヒョウイチロウ", False, "訪問介護", "要介護1", "111111", 245, 4)
+                Answer(DialogResult.OK, DialogResult.OK, DialogResult.Yes)
+                OnDialog(Sub(d)
+                             Dim p = DirectCast(d, プリント枚数1)
+                             p.nud枚数.Value = 2
+                             p.OK_Button.PerformClick()
+                         End Sub)
+                f.cmdサービス提供票.PerformClick()
+                Pump()
+
+                Dim 票 = 開く("サービス提供票(帳票一郎_H27.10).xlsx")
+                Assert.Equal("帳票一郎", 票.Cells(7, 17).Value)
+                Assert.Equal("チョウヒョウイチロウ", 票.Cells(6, 17).Value)
+                Assert.Equal(27.0, 票.Cells(1, 22).Value)
+                Assert.Equal(10.0, 票.Cells(1, 24).Value)
+                Assert.Equal("身体介護1", 票.Cells(15, 3).Value)
+                Assert.Equal(4.0, 票.Cells(15, 56).Value)
+                Assert.Equal("木", 票.Cells(14, 15).Value)        ' H27.10.01
+                Dim 別表 = 開く("サービス提供票別表(帳票一郎_H27.10).xlsx")
+                Assert.Equal("帳票一郎", 別表.Cells(2, 8).Value)
+                Assert.Equal("111111", 別表.Cells(5, 4).Value.ToString)
+                Assert.Equal(980.0, 別表.Cells(5, 7).Value)       ' 4回 × 245単位
+                Assert.Equal(9800.0, 別表.Cells(5, 13).Value)     ' × 10円 (その他)
+                Assert.Equal(8820.0, 別表.Cells(5, 15).Value)     ' 90 %
+                Assert.Equal(980.0, 別表.Cells(5, 16).Value)
+                Assert.Equal(980.0, 別表.Cells(25, 7).Value)
+                Assert.Equal(8820.0, 別表.Cells(25, 15).Value)
+                Assert.Equal(980.0, 別表.Cells(25, 16).Value)
+                Assert.Equal(0.0, 別表.Cells(25, 17).Value)
+
+                Dim printed = 印刷記録()
+                Assert.Contains("サービス提供票(帳票一郎_H27.10).xlsx" & vbTab & "2", printed)
+                Assert.Contains("サービス提供票別表(帳票一郎_H27.10).xlsx" & vbTab & "2", printed)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 予防給付のサービス提供票は要支援と予防のコードを書く()
+        Run(Sub()
+                Dim f = 月を開く("帳票花子", "チョウヒョウハナコ", True, "介護予防訪問介護", "要支援1", "611111", 1168, 1)
+                Answer(DialogResult.OK, DialogResult.OK, DialogResult.No)
+                f.cmdサービス提供票.PerformClick()
+                Pump()
+
+                Dim 票 = 開く("サービス提供票(帳票花子_H27.10).xlsx")
+                Assert.Equal("帳票花子", 票.Cells(7, 17).Value)
+                Assert.Equal("要支援　１　２　３　４　５", 票.Cells(8, 16).Value)
+                Assert.Equal(5003.0, 票.Cells(9, 30).Value)
+                Assert.Equal("予防訪問介護1", 票.Cells(15, 3).Value)
+                Dim 別表 = 開く("サービス提供票別表(帳票花子_H27.10).xlsx")
+                Assert.Equal("611111", 別表.Cells(5, 4).Value.ToString)
+                Assert.Equal(1168.0, 別表.Cells(5, 7).Value)
+                Assert.Equal(11680.0, 別表.Cells(5, 13).Value)
+                Assert.Equal(10512.0, 別表.Cells(5, 15).Value)
+                Assert.Equal(1168.0, 別表.Cells(5, 16).Value)
+                Assert.DoesNotContain("サービス提供票(帳票花子_H27.10).xlsx", 印刷記録())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 介護給付費請求書は月と事業所と請求額を書き印刷する()
+        Run(Sub()
+                Dim f = 月を開く("帳票一郎", "チョウヒョウイチロウ", False, "訪問介護", "要介護1", "111111", 245, 4)
+                Answer(DialogResult.Yes)
+                OnDialog(Sub(d) DirectCast(d, プリント枚数1).OK_Button.PerformClick())
+                f.cmdcmd介護給付費請求書.PerformClick()
+                Pump()
+
+                Dim 請求書 = 開く("介護給付費請求書(様式第一）(帳票一郎).xlsx")
+                Assert.Equal({"2", "7", "1", "0"}, {請求書.Cells(2, 5).Value.ToString, 請求書.Cells(2, 6).Value.ToString,
+                                                  請求書.Cells(2, 9).Value.ToString, 請求書.Cells(2, 10).Value.ToString})
+                Assert.Equal("千代田ケアセンター", 請求書.Cells(7, 32).Value)
+                Assert.Equal(1.0, 請求書.Cells(17, 8).Value)
+                Assert.Equal(980.0, 請求書.Cells(17, 11).Value)
+                Assert.Equal(9800.0, 請求書.Cells(17, 12).Value)
+                Assert.Equal(8820.0, 請求書.Cells(17, 17).Value)
+                Assert.Equal(980.0, 請求書.Cells(17, 21).Value)
+                Assert.Equal(8820.0, 請求書.Cells(21, 17).Value)
+                Assert.Contains("介護給付費請求書(様式第一）(帳票一郎).xlsx" & vbTab & "1", 印刷記録())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 施設のサービス提供票は作られない()
+        Run(Sub()
+                Dim f = 月を開く("帳票三郎", "チョウヒョウサブロウ", False, "介護老人福祉施設", "要介護3", "111111", 245, 4)
+                f.cmdサービス提供票.PerformClick()
+                Pump()
+                Assert.Contains("サービス提供票適用外のため、作成されません。", Messages)
+                Assert.False(File.Exists(Path.Combine(documents, "サービス提供票(帳票三郎_H27.10).xlsx")))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 帳票抽出は保存したサービス提供票を選んだ利用者と月で開く()
+        Run(Sub()
+                Dim f = 月を開く("帳票一郎", "チョウヒョウイチロウ", False, "訪問介護", "要介護1", "111111", 245, 4)
+                Answer(DialogResult.OK, DialogResult.OK, DialogResult.No)
+                f.cmdサービス提供票.PerformClick()
+                Pump()
+            End Sub)
+        CloseAll()
+        Reset()
+        Run(Sub()
+                Dim c = 帳票抽出で選ぶ("帳票一郎", "H27.10", "サービス提供票")
+                Assert.Equal("訪問介護", c.cbo介護の種類.Text)
+                c.cmd抽出.PerformClick()
+                Assert.Empty(Messages)
+                ' A month without a saved report: Open fails as Excel's does, naming the file it looked for.
+                c.cbo実施年月.Text = "H27.11"
+                Dim ex = Assert.ThrowsAny(Of Runtime.InteropServices.COMException)(Sub() c.cmd抽出.PerformClick())
+                Assert.Contains("サービス提供票(帳票一郎_H27.11).xlsx", ex.Message)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 帳票抽出は施設の利用者のサービス提供票を断る()
+        Run(Sub()
+                利用者を保存(3, "帳票三郎", "チョウヒョウサブロウ", False, "介護老人保健施設", "要介護3", "H27.10", "111111", 245, 4)
+                Dim c = 帳票抽出で選ぶ("帳票三郎", "H27.10", "サービス提供票")
+                c.cmd抽出.PerformClick()
+                Assert.Contains("サービス提供票適用外のため、作成されません。", Messages)
+            End Sub)
+    End Sub
+
+    ''' <summary>LoginSeikyu → 帳票抽出: the kana toggle of the reading, the name in よみ選択, the month and the kind.</summary>
+    Private Function 帳票抽出で選ぶ(氏名 As String, 実施年月 As String, 種類 As String) As 帳票抽出
+        Dim menu = Global.VALLATO.My.MyProject.Forms.LoginSeikyu
+        menu.Show()
+        menu.cmd帳票抽出.PerformClick()
+        Pump()
+        Dim c = Global.VALLATO.My.MyProject.Forms.帳票抽出
+        c.tglタ.PerformClick()
+        Pump()
+        Dim picker = Global.VALLATO.My.MyProject.Forms.よみ選択
+        picker.ListBox1.SelectedItem = 氏名
+        ' A click on the list (ListBox has no PerformClick).
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(picker.ListBox1, {EventArgs.Empty})
+        Pump()
+        Assert.Equal(氏名, c.氏名.Text)
+        c.cbo実施年月.Text = 実施年月
+        c.cbo帳票の種類.Text = 種類
+        Return c
+    End Function
+
+    ''' <summary>
+    ''' The user's way to a month: 利用者登録 from the menu, the recipient's fields, 提供サービス_実績フォロー and its
+    ''' month H27.10, then its report tab. The recipient and the month's service line are saved through the
+    ''' program's typed DataSet and TableAdapters, as 利用者登録's save and cmd入力 write them.
+    ''' </summary>
+    Private Function 月を開く(氏名 As String, よみ As String, 予防 As Boolean, 介護の種類 As String, 介護区分 As String,
+                          サービスコード As String, 合成単位数 As Integer, 回数 As Integer) As 提供サービス_実績フォロー
+        Dim menu = Global.VALLATO.My.MyProject.Forms.LoginSeikyu
+        menu.Show()
+        menu.cmd利用者登録.PerformClick()
+        Pump()
+        Dim r = Global.VALLATO.My.MyProject.Forms.利用者登録
+        r.cbo実施年月.Text = "H27.10"
+        If 予防 Then r.rdb予防給付.PerformClick() Else r.rdb介護給付.PerformClick()
+        r.cbo介護の種類.Text = 介護の種類
+        r.opt公費給付無.Checked = True
+        r.氏名.Text = 氏名
+        r.よみ.Text = よみ
+        r.cbo性別.Text = "男"
+        r.txt生年月日.Text = "S10.01.01"
+        r.cbo介護区分.Text = 介護区分
+        r.cbo認定1.Text = "認定済"
+        r.txt認定有効期間開始.Text = "H27.04.01"
+        r.txt認定有効期間終了.Text = "H28.03.31"
+        r.txt被保険者番号.Text = "0000012345"
+        r.保険者番号.Text = "131011"
+        r.保険者名.Text = "千代田区"
+        r.txt保険給付率.Text = "90"
+        r.txt前月までの短期入所利用日数.Text = "0"
+        r.opt特定診療無.Checked = True
+        r.居宅サービス業者番号.Text = "1310100001"
+        r.居宅サービス業者事業所名.Text = "千代田ケアセンター"
+        r.郵便番号.Text = "100-0001"
+        r.居宅サービス業者事業所所在地.Text = "東京都千代田区1-1"
+        r.居宅サービス業者事業所連絡先.Text = "03-0000-0000"
+        r.txt級地区分.Text = "その他"
+        r.cboサービス識別.Text = "1"
+        r.opt自己作成.Checked = True
+        r.btn提供サービス実績フォロー.PerformClick()
+        Pump()
+        Dim f = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+        f.cbo実施年月.Text = "H27.10"
+        Pump()
+        利用者を保存(CInt(f.txt整理番号.Text), 氏名, よみ, 予防, 介護の種類, 介護区分, "H27.10", サービスコード, 合成単位数, 回数)
+        f.TabControl1.SelectedIndex = 1
+        Pump()
+        Return f
+    End Function
+
+    ''' <summary>The recipient (共通項目, サービス提供事業者) and one service line of a month (介護記録マスタ, 介護記録サブ).</summary>
+    Private Sub 利用者を保存(整理番号 As Integer, 氏名 As String, よみ As String, 予防 As Boolean, 介護の種類 As String, 介護区分 As String,
+                       実施年月 As String, サービスコード As String, 合成単位数 As Integer, 回数 As Integer)
+        Dim ds As New 介護給付費請求業務_H27FYTrialDataSet
+        Dim k = ds.共通項目.New共通項目Row
+        k.整理番号 = 整理番号 : k.氏名 = 氏名 : k.よみ = よみ : k.給付 = If(予防, 1, 2) : k.介護の種類 = 介護の種類
+        k.保険者番号 = "131011" : k.保険者名 = "千代田区" : k.被保険者番号 = "0000012345"
+        k.生年月日 = "S10.01.01" : k.性別 = "男" : k.介護区分 = 介護区分 : k.認定 = "認定済"
+        k.認定有効期間開始 = "H27.04.01" : k.認定有効期間終了 = "H28.03.31"
+        k.保険給付率 = 90 : k.公費給付 = 0 : k.前月までの短期入所利用日数 = "0"
+        ds.共通項目.Add共通項目Row(k)
+        Call New 共通項目TableAdapter().Update(ds.共通項目)
+        Dim s = ds.サービス提供事業者.Newサービス提供事業者Row
+        s.整理番号 = 整理番号 : s.実施年月 = 実施年月 : s.介護の種類 = 介護の種類
+        s.居宅サービス業者番号 = "1310100001" : s.居宅サービス業者事業所名 = "千代田ケアセンター" : s.郵便番号 = "100-0001"
+        s.居宅サービス業者事業所所在地 = "東京都千代田区1-1" : s.居宅サービス業者事業所連絡先 = "03-0000-0000"
+        s.級地区分 = "その他" : s.サービス識別 = "1"
+        ds.サービス提供事業者.Addサービス提供事業者Row(s)
+        Call New サービス提供事業者TableAdapter().Update(ds.サービス提供事業者)
+        Dim m = ds.介護記録マスタ.New介護記録マスタRow
+        m.整理番号 = 整理番号 : m.サービスコード = サービスコード : m.実施年月 = 実施年月 : m.認定要否1 = "認定済"
+        m.区分支給限度基準額 = If(予防, 5003, 16692)
+        ds.介護記録マスタ.Add介護記録マスタRow(m)
+        Call New 介護記録マスタTableAdapter().Update(ds.介護記録マスタ)
+        Dim b = ds.介護記録サブ.New介護記録サブRow
+        b.整理番号 = 整理番号 : b.サービスコード = サービスコード : b.実施年月 = 実施年月 : b.合成単位数 = 合成単位数 : b.実績計 = 回数
+        b.時間帯開始 = "09:00" : b.時間帯終了 = "09:30" : b.割引率 = 0 : b.摘要 = "" : b.算定単位 = "1回につき"
+        ds.介護記録サブ.Add介護記録サブRow(b)
+        Call New 介護記録サブTableAdapter().Update(ds.介護記録サブ)
+    End Sub
+
+    ''' <summary>The first sheet of a saved report, read back through the Excel stand-in.</summary>
+    Private Function 開く(name As String) As Excel.Worksheet
+        Dim xl As New Excel.Application
+        Return xl.Workbooks.Open(Path.Combine(documents, name)).Worksheets(1)
+    End Function
+
+    ''' <summary>What PrintOut noted since the test began.</summary>
+    Private Function 印刷記録() As String()
+        If Not File.Exists(printLog) Then Return New String() {}
+        Dim text = File.ReadAllText(printLog)
+        If printLogBefore IsNot Nothing AndAlso text.StartsWith(printLogBefore) Then text = text.Substring(printLogBefore.Length)
+        Return text.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+    End Function
+
+    Private Sub 削除()
+        For Each name In {"帳票一郎", "帳票花子", "帳票三郎"}
+            For Each f In Directory.GetFiles(documents, "*(" & name & "*.xlsx")
+                File.Delete(f)
+            Next
+        Next
+    End Sub
+End Class
