@@ -175,11 +175,12 @@ Partial Module サービス提供票保存
                         ' the rows together, so 4 × 250 = 1000 and 2 × 400 = 800 give a 訪問介護合計単位数
                         ' of 1800.
                         Dim dc1 As New OleDbDataAdapter("SELECT Sum([実績計]*[合成単位数]) AS 計画単位数, 介護記録サブ.サービスコード, 介護記録サブ.整理番号 " &
-                                      "From 介護記録サブ " &
+                                      "From 介護記録サブ WHERE 介護記録サブ.実施年月=? " &
                                       "GROUP BY 介護記録サブ.サービスコード, 介護記録サブ.整理番号 " &
                                       "HAVING 介護記録サブ.サービスコード Like '11%' And 介護記録サブ.サービスコード <> '118000' And 介護記録サブ.整理番号 = " & Val(提供サービス_実績フォロー.txt整理番号.Text), cn0)
                         Dim Dtc1 As New DataTable
 
+                        dc1.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                         dc1.Fill(Dtc1)
 
                         ' When no codes match, the UPDATE is skipped and the column keeps whatever
@@ -201,11 +202,12 @@ Partial Module サービス提供票保存
                         End If
 
                         Dim dc2 As New OleDbDataAdapter("SELECT Sum([実績計]*[合成単位数]) AS 計画単位数, 介護記録サブ.サービスコード, 介護記録サブ.整理番号 " &
-                                      "From 介護記録サブ " &
+                                      "From 介護記録サブ WHERE 介護記録サブ.実施年月=? " &
                                       "GROUP BY 介護記録サブ.サービスコード, 介護記録サブ.整理番号 " &
                                       "HAVING 介護記録サブ.サービスコード Like '12%' And 介護記録サブ.サービスコード <> '128000' And 介護記録サブ.整理番号 = " & Val(提供サービス_実績フォロー.txt整理番号.Text), cn0)
                         Dim Dtc2 As New DataTable
 
+                        dc2.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                         dc2.Fill(Dtc2)
 
                         If Dtc2.Rows.Count > 0 Then
@@ -220,13 +222,14 @@ Partial Module サービス提供票保存
                         End If
 
                         Dim dc3 As New OleDbDataAdapter("SELECT Sum([実績計]*[合成単位数]) AS 計画単位数, 介護記録サブ.サービスコード, 介護記録サブ.整理番号 " &
-                                      "From 介護記録サブ " &
+                                      "From 介護記録サブ WHERE 介護記録サブ.実施年月=? " &
                                       "GROUP BY 介護記録サブ.サービスコード, 介護記録サブ.整理番号 " &
                                       "HAVING 介護記録サブ.サービスコード Like '13%' And 介護記録サブ.サービスコード <> '138000' And 介護記録サブ.サービスコード <> '637000' And 介護記録サブ.サービスコード <> '634000' And 介護記録サブ.整理番号 = " & Val(提供サービス_実績フォロー.txt整理番号.Text), cn0)
                         ' These Dt3 to Dt10 are new tables local to this Try. The Dt3 to Dt8
                         ' filled earlier were scoped to their If blocks and no longer exist here.
                         Dim Dt3 As New DataTable
 
+                        dc3.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                         dc3.Fill(Dt3)
 
                         If Dt3.Rows.Count > 0 Then
@@ -241,11 +244,12 @@ Partial Module サービス提供票保存
                         End If
 
                         Dim dc4 As New OleDbDataAdapter("SELECT Sum([実績計]*[合成単位数]) AS 計画単位数, 介護記録サブ.サービスコード, 介護記録サブ.整理番号 " &
-                                      "From 介護記録サブ " &
+                                      "From 介護記録サブ WHERE 介護記録サブ.実施年月=? " &
                                       "GROUP BY 介護記録サブ.サービスコード, 介護記録サブ.整理番号 " &
                                       "HAVING 介護記録サブ.サービスコード Like '14%' And 介護記録サブ.整理番号 = " & Val(提供サービス_実績フォロー.txt整理番号.Text), cn0)
                         Dim Dt4 As New DataTable
 
+                        dc4.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                         dc4.Fill(Dt4)
 
                         If Dt4.Rows.Count > 0 Then
@@ -260,11 +264,12 @@ Partial Module サービス提供票保存
                         End If
 
                         Dim dc5 As New OleDbDataAdapter("SELECT Sum([実績計]*[合成単位数]) AS 計画単位数, 介護記録サブ.サービスコード, 介護記録サブ.整理番号 " &
-                                      "From 介護記録サブ " &
+                                      "From 介護記録サブ WHERE 介護記録サブ.実施年月=? " &
                                       "GROUP BY 介護記録サブ.サービスコード, 介護記録サブ.整理番号 " &
                                       "HAVING 介護記録サブ.サービスコード Like '15%' And 介護記録サブ.整理番号 = " & Val(提供サービス_実績フォロー.txt整理番号.Text), cn0)
                         Dim Dt5 As New DataTable
 
+                        dc5.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                         dc5.Fill(Dt5)
 
                         If Dt5.Rows.Count > 0 Then
@@ -279,11 +284,12 @@ Partial Module サービス提供票保存
                         End If
 
                         Dim dc6 As New OleDbDataAdapter("SELECT Sum([実績計]*[合成単位数]) AS 計画単位数, 介護記録サブ.サービスコード, 介護記録サブ.整理番号 " &
-                                      "From 介護記録サブ " &
+                                      "From 介護記録サブ WHERE 介護記録サブ.実施年月=? " &
                                       "GROUP BY 介護記録サブ.サービスコード, 介護記録サブ.整理番号 " &
                                       "HAVING 介護記録サブ.サービスコード Like '16%' And 介護記録サブ.整理番号 = " & Val(提供サービス_実績フォロー.txt整理番号.Text), cn0)
                         Dim Dt6 As New DataTable
 
+                        dc6.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                         dc6.Fill(Dt6)
 
                         If Dt6.Rows.Count > 0 Then
@@ -298,11 +304,12 @@ Partial Module サービス提供票保存
                         End If
 
                         Dim dc7 As New OleDbDataAdapter("SELECT Sum([実績計]*[合成単位数]) AS 計画単位数, 介護記録サブ.サービスコード, 介護記録サブ.整理番号 " &
-                                      "From 介護記録サブ " &
+                                      "From 介護記録サブ WHERE 介護記録サブ.実施年月=? " &
                                       "GROUP BY 介護記録サブ.サービスコード, 介護記録サブ.整理番号 " &
                                       "HAVING 介護記録サブ.サービスコード Like '17%' And 介護記録サブ.整理番号 = " & Val(提供サービス_実績フォロー.txt整理番号.Text), cn0)
                         Dim Dt7 As New DataTable
 
+                        dc7.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                         dc7.Fill(Dt7)
 
                         If Dt7.Rows.Count > 0 Then
@@ -317,11 +324,12 @@ Partial Module サービス提供票保存
                         End If
 
                         Dim dc8 As New OleDbDataAdapter("SELECT Sum([実績計]*[合成単位数]) AS 計画単位数, 介護記録サブ.サービスコード, 介護記録サブ.整理番号 " &
-                                      "From 介護記録サブ " &
+                                      "From 介護記録サブ WHERE 介護記録サブ.実施年月=? " &
                                       "GROUP BY 介護記録サブ.サービスコード, 介護記録サブ.整理番号 " &
                                       "HAVING 介護記録サブ.サービスコード Like '21%' And 介護記録サブ.整理番号 = " & Val(提供サービス_実績フォロー.txt整理番号.Text), cn0)
                         Dim Dt8 As New DataTable
 
+                        dc8.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                         dc8.Fill(Dt8)
 
                         If Dt8.Rows.Count > 0 Then
@@ -336,11 +344,12 @@ Partial Module サービス提供票保存
                         End If
 
                         Dim dc9 As New OleDbDataAdapter("SELECT Sum([実績計]*[合成単位数]) AS 計画単位数, 介護記録サブ.サービスコード, 介護記録サブ.整理番号 " &
-                                      "From 介護記録サブ " &
+                                      "From 介護記録サブ WHERE 介護記録サブ.実施年月=? " &
                                       "GROUP BY 介護記録サブ.サービスコード, 介護記録サブ.整理番号 " &
                                       "HAVING 介護記録サブ.サービスコード Like '22%' And サービスコード <> '259000' And 介護記録サブ.整理番号 = " & Val(提供サービス_実績フォロー.txt整理番号.Text), cn0)
                         Dim Dt9 As New DataTable
 
+                        dc9.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                         dc9.Fill(Dt9)
 
                         If Dt9.Rows.Count > 0 Then
@@ -355,11 +364,12 @@ Partial Module サービス提供票保存
                         End If
 
                         Dim dc10 As New OleDbDataAdapter("SELECT Sum([実績計]*[合成単位数]) AS 計画単位数, 介護記録サブ.サービスコード, 介護記録サブ.整理番号 " &
-                                      "From 介護記録サブ " &
+                                      "From 介護記録サブ WHERE 介護記録サブ.実施年月=? " &
                                       "GROUP BY 介護記録サブ.サービスコード, 介護記録サブ.整理番号 " &
                                       "HAVING 介護記録サブ.サービスコード Like '23%' And 介護記録サブ.整理番号 = " & Val(提供サービス_実績フォロー.txt整理番号.Text), cn0)
                         Dim Dt10 As New DataTable
 
+                        dc10.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                         dc10.Fill(Dt10)
 
                         If Dt10.Rows.Count > 0 Then
@@ -374,11 +384,12 @@ Partial Module サービス提供票保存
                         End If
 
                         Dim dc13 As New OleDbDataAdapter("SELECT Sum([実績計]*[合成単位数]) AS 計画単位数, 介護記録サブ.サービスコード, 介護記録サブ.整理番号 " &
-                                      "From 介護記録サブ " &
+                                      "From 介護記録サブ WHERE 介護記録サブ.実施年月=? " &
                                       "GROUP BY 介護記録サブ.サービスコード, 介護記録サブ.整理番号 " &
                                       "HAVING 介護記録サブ.サービスコード Like '72%' And 介護記録サブ.整理番号 = " & Val(提供サービス_実績フォロー.txt整理番号.Text), cn0)
                         Dim Dt13 As New DataTable
 
+                        dc13.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                         dc13.Fill(Dt13)
 
                         If Dt13.Rows.Count > 0 Then
@@ -395,11 +406,12 @@ Partial Module サービス提供票保存
                         ' Codes starting with 32 and 38 are added into a single 認知症対応型共同生活介護
                         ' total.
                         Dim dc14 As New OleDbDataAdapter("SELECT Sum([実績計]*[合成単位数]) AS 計画単位数, 介護記録サブ.サービスコード, 介護記録サブ.整理番号 " &
-                                      "From 介護記録サブ " &
+                                      "From 介護記録サブ WHERE 介護記録サブ.実施年月=? " &
                                       "GROUP BY 介護記録サブ.サービスコード, 介護記録サブ.整理番号 " &
                                       "HAVING (介護記録サブ.サービスコード Like '32%' Or 介護記録サブ.サービスコード Like '38%') And 介護記録サブ.整理番号 = " & Val(提供サービス_実績フォロー.txt整理番号.Text), cn0)
                         Dim Dt14 As New DataTable
 
+                        dc14.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                         dc14.Fill(Dt14)
 
                         If Dt14.Rows.Count > 0 Then

@@ -120,6 +120,20 @@ Public Class 帳票Tests
     End Sub
 
     <Fact>
+    Public Sub サービス提供票の種類別合計単位数はその月の分だけ()
+        Run(Sub()
+                Dim f = 月を開く("帳票一郎", "チョウヒョウイチロウ", False, "訪問介護", "要介護1", "111111", 245, 4)
+                サービス行を保存(CInt(f.txt整理番号.Text), "H27.09", "111111", 245, 2)
+                Answer(DialogResult.OK, DialogResult.OK, DialogResult.No)
+                f.cmdサービス提供票.PerformClick()
+                Pump()
+                Dim 別表 = 開く("サービス提供票別表(帳票一郎_H27.10).xlsx")
+                Assert.Equal("訪問介護", 別表.Cells(28, 1).Value)
+                Assert.Equal(980.0, 別表.Cells(28, 7).Value)      ' H27.10 only, without the 490 of H27.09
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 施設のサービス提供票は作られない()
         Run(Sub()
                 Dim f = 月を開く("帳票三郎", "チョウヒョウサブロウ", False, "介護老人福祉施設", "要介護3", "111111", 245, 4)
@@ -255,6 +269,12 @@ Public Class 帳票Tests
         m.区分支給限度基準額 = If(予防, 5003, 16692)
         ds.介護記録マスタ.Add介護記録マスタRow(m)
         Call New 介護記録マスタTableAdapter().Update(ds.介護記録マスタ)
+        サービス行を保存(整理番号, 実施年月, サービスコード, 合成単位数, 回数)
+    End Sub
+
+    ''' <summary>A service line of a month (介護記録サブ), as cmd入力 adds it.</summary>
+    Private Sub サービス行を保存(整理番号 As Integer, 実施年月 As String, サービスコード As String, 合成単位数 As Integer, 回数 As Integer)
+        Dim ds As New 介護給付費請求業務_H27FYTrialDataSet
         Dim b = ds.介護記録サブ.New介護記録サブRow
         b.整理番号 = 整理番号 : b.サービスコード = サービスコード : b.実施年月 = 実施年月 : b.合成単位数 = 合成単位数 : b.実績計 = 回数
         b.時間帯開始 = "09:00" : b.時間帯終了 = "09:30" : b.割引率 = 0 : b.摘要 = "" : b.算定単位 = "1回につき"
