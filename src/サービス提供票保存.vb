@@ -76,10 +76,11 @@ Partial Module サービス提供票保存
                 cmd.Parameters.AddWithValue("@届出年月日", .Item("居宅サービス計画作成依頼届出月日").ToString)
             End With
             ' The limit and its period come from the month's first 介護記録マスタ row; with none they stay empty.
+            ' The period is written yyyy/MM/dd, as the sheet reads its year and month by position.
             If Dt2.Rows.Count > 0 Then
                 cmd.Parameters.AddWithValue("@区分支給限度基準額", Val(Dt2(0)("区分支給限度基準額").ToString))
-                cmd.Parameters.AddWithValue("@限度額適用期間開始", Dt2(0)("限度額適用期間開始").ToString)
-                cmd.Parameters.AddWithValue("@限度額適用期間終了", Dt2(0)("限度額適用期間終了").ToString)
+                cmd.Parameters.AddWithValue("@限度額適用期間開始", If(IsDBNull(Dt2(0)("限度額適用期間開始")), "", Format(Dt2(0)("限度額適用期間開始"), "yyyy/MM/dd")))
+                cmd.Parameters.AddWithValue("@限度額適用期間終了", If(IsDBNull(Dt2(0)("限度額適用期間終了")), "", Format(Dt2(0)("限度額適用期間終了"), "yyyy/MM/dd")))
             Else
                 cmd.Parameters.AddWithValue("@区分支給限度基準額", 0)
                 cmd.Parameters.AddWithValue("@限度額適用期間開始", "")

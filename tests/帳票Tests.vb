@@ -55,6 +55,8 @@ Public Class 帳票Tests
                 Assert.Equal("身体介護1", 票.Cells(15, 3).Value)
                 Assert.Equal(4.0, 票.Cells(15, 56).Value)
                 Assert.Equal("木", 票.Cells(14, 15).Value)        ' H27.10.01
+                Assert.Equal(16692.0, 票.Cells(9, 30).Value)
+                Assert.Equal({27.0, 4.0, 28.0, 3.0}, {票.Cells(8, 43).Value, 票.Cells(8, 46).Value, 票.Cells(10, 43).Value, 票.Cells(10, 46).Value})
                 Dim 別表 = 開く("サービス提供票別表(帳票一郎_H27.10).xlsx")
                 Assert.Equal("帳票一郎", 別表.Cells(2, 8).Value)
                 Assert.Equal("111111", 別表.Cells(5, 4).Value.ToString)
@@ -266,7 +268,7 @@ Public Class 帳票Tests
         Call New サービス提供事業者TableAdapter().Update(ds.サービス提供事業者)
         Dim m = ds.介護記録マスタ.New介護記録マスタRow
         m.整理番号 = 整理番号 : m.サービスコード = サービスコード : m.実施年月 = 実施年月 : m.認定要否1 = "認定済"
-        m.区分支給限度基準額 = If(予防, 5003, 16692)
+        m.区分支給限度基準額 = If(予防, 5003, 16692) : m.限度額適用期間開始 = #4/1/2015# : m.限度額適用期間終了 = #3/31/2016#
         ds.介護記録マスタ.Add介護記録マスタRow(m)
         Call New 介護記録マスタTableAdapter().Update(ds.介護記録マスタ)
         サービス行を保存(整理番号, 実施年月, サービスコード, 合成単位数, 回数)
