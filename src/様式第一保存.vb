@@ -141,6 +141,10 @@ Module 様式第一保存
 
         Dim 負担者番号() As String = {利用者登録.txt公費1負担者番号.Text, 利用者登録.txt公費2負担者番号.Text, 利用者登録.txt公費3負担者番号.Text}
         Dim 給付率() As Double = {Val(利用者登録.txt公費1給付率.Text), Val(利用者登録.txt公費2給付率.Text), Val(利用者登録.txt公費3給付率.Text)}
+        ' 利用者登録 shows a rate of 100 % as 1 (保存.保存1 stores the box × 100).
+        For n = 0 To 2
+            If 給付率(n) <= 1 Then 給付率(n) = 給付率(n) * 100
+        Next
         Dim 件数 As Long = Val(Dt1(0)("居宅サービス施設サービス件数").ToString)
         Dim 単位 As Long = Val(Dt1(0)("居宅サービス施設サービス単位数").ToString)
         Dim 費用 As Long = Val(Dt1(0)("居宅サービス施設サービス費用合計").ToString)

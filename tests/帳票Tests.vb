@@ -136,6 +136,25 @@ Public Class 帳票Tests
     End Sub
 
     <Fact>
+    Public Sub 介護給付費請求書は生活保護の公費分を公費請求に書く()
+        Run(Sub()
+                Dim f = 月を開く("帳票一郎", "チョウヒョウイチロウ", False, "訪問介護", "要介護1", "111111", 245, 4)
+                ' 利用者登録 shows a 100 % public expense as 1.
+                Global.VALLATO.My.MyProject.Forms.利用者登録.txt公費1負担者番号.Text = "12131010"
+                Global.VALLATO.My.MyProject.Forms.利用者登録.txt公費1給付率.Text = "1"
+                Answer(DialogResult.No)
+                f.cmdcmd介護給付費請求書.PerformClick()
+                Pump()
+                Dim 請求書 = 開く("介護給付費請求書(様式第一）(帳票一郎).xlsx")
+                Assert.Equal(9800.0, 請求書.Cells(27, 12).Value)   ' 生保 row: the cost
+                Assert.Equal(980.0, 請求書.Cells(27, 20).Value)    ' and the 10 % above the insurance
+                Assert.Equal(980.0, 請求書.Cells(17, 20).Value)
+                Assert.Equal(0.0, 請求書.Cells(17, 21).Value)      ' nothing left to the recipient
+                Assert.Equal(980.0, 請求書.Cells(17, 79).Value)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 施設のサービス提供票は作られない()
         Run(Sub()
                 Dim f = 月を開く("帳票三郎", "チョウヒョウサブロウ", False, "介護老人福祉施設", "要介護3", "111111", 245, 4)
