@@ -480,8 +480,9 @@ Public Class 帳票抽出
                      "夜間対応型訪問介護", "認知症対応型通所介護", _
                      "小規模多機能型居宅介護", "居宅療養管理指導", "介護予防居宅療養管理指導", _
                      "介護予防認知症対応型通所介護", "介護予防小規模多機能型居宅介護"
-                    ' 経過措置 様式第二
-                    Insert = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス" & cbo帳票の種類.Text & "（様式第二）(" & 氏名.Text & _
+                    ' 経過措置 様式第二. The 明細書 open under the names the 帳票様式… modules save them for a
+                    ' recipient with up to two public expenses (with three, they end in 複数公費1).
+                    Insert = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス" & cbo帳票の種類.Text & IIf(cbo介護の種類.Text Like "介護予防*", "（様式第二の二複数公費）(", "（様式第二複数公費）(") & 氏名.Text & _
                         "_" & cbo実施年月.Text & ").xlsx"
                     xlBook1 = xlBooks.Open( _
                       Insert, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
@@ -502,7 +503,7 @@ Public Class 帳票抽出
             Select Case cbo介護の種類.Text
                 Case "短期入所生活介護", "介護予防短期入所生活介護"
                     ' 経過措置 様式第三
-                    Insert = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス" & cbo帳票の種類.Text & "（様式第三）(" & 氏名.Text & _
+                    Insert = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス" & cbo帳票の種類.Text & IIf(cbo介護の種類.Text Like "介護予防*", "（様式第三の二複数公費）(", "（様式第三複数公費）(") & 氏名.Text & _
                         "_" & cbo実施年月.Text & ").xlsx"
                     xlBook2 = xlBooks.Open( _
                       Insert, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
@@ -520,7 +521,7 @@ Public Class 帳票抽出
             Select Case cbo介護の種類.Text
                 Case "短期入所療養介護(介護老人保健施設)", "介護予防短期入所療養介護(介護老人保健施設)"
                     ' 経過措置 様式第四
-                    Insert = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス" & cbo帳票の種類.Text & "（様式第四）(" & 氏名.Text & _
+                    Insert = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス" & cbo帳票の種類.Text & IIf(cbo介護の種類.Text Like "介護予防*", "（様式第四の二複数公費）(", "（様式第四複数公費）(") & 氏名.Text & _
                         "_" & cbo実施年月.Text & ").xlsx"
                     xlBook1 = xlBooks.Open( _
                       Insert, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
@@ -538,7 +539,7 @@ Public Class 帳票抽出
             Select Case cbo介護の種類.Text
                 Case "短期入所療養介護(医療施設等)", "介護予防短期入所療養介護(医療施設等)"
                     ' 経過措置 様式第五
-                    Insert = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス" & cbo帳票の種類.Text & "（様式第五）(" & 氏名.Text & _
+                    Insert = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス" & cbo帳票の種類.Text & IIf(cbo介護の種類.Text Like "介護予防*", "（様式第五の二複数公費）(", "（様式第五複数公費）(") & 氏名.Text & _
                         "_" & cbo実施年月.Text & ").xlsx"
                     xlBook2 = xlBooks.Open( _
                       Insert, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
@@ -554,11 +555,11 @@ Public Class 帳票抽出
             End Select
 
             Select Case cbo介護の種類.Text
-                Case "認知症対応型共同生活介護", "特定施設入居者生活介護", _
-                     "地域密着型特定施設入居者生活介護", "介護予防認知症対応型共同生活介護", _
-                     "介護予防特定施設入居者生活介護"
+                Case "認知症対応型共同生活介護(短期利用以外)", "認知症対応型共同生活介護(短期利用)", "特定施設入居者生活介護", _
+                     "地域密着型特定施設入居者生活介護", "介護予防認知症対応型共同生活介護(短期利用以外)", _
+                     "介護予防認知症対応型共同生活介護(短期利用)", "介護予防特定施設入居者生活介護"
                     ' 経過措置 様式第六
-                    Insert = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス" & cbo帳票の種類.Text & "（様式第六）(" & 氏名.Text & _
+                    Insert = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス" & cbo帳票の種類.Text & "（様式第六の三）(" & 氏名.Text & _
                         "_" & cbo実施年月.Text & ").xlsx"
                     xlBook4 = xlBooks.Open( _
                       Insert, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
@@ -575,7 +576,7 @@ Public Class 帳票抽出
             Select Case cbo介護の種類.Text
                 Case "居宅介護支援", "介護予防支援"
                     '経過措置 様式第七
-                    Insert = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス" & cbo帳票の種類.Text & "（様式第七）(" & 氏名.Text & _
+                    Insert = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス" & cbo帳票の種類.Text & "（様式第七の二）(" & 氏名.Text & _
                         "_" & cbo実施年月.Text & ").xlsx"
                     xlBook6 = xlBooks.Open( _
                       Insert, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
@@ -592,7 +593,7 @@ Public Class 帳票抽出
             Select Case cbo介護の種類.Text
                 Case "介護老人福祉施設", "地域密着型介護福祉施設"
                     '経過措置 様式第八
-                    Insert = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス" & cbo帳票の種類.Text & "（様式第八）(" & 氏名.Text & _
+                    Insert = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\施設サービス" & cbo帳票の種類.Text & "（様式第八）(" & 氏名.Text & _
                         "_" & cbo実施年月.Text & ").xlsx"
                     xlBook8 = xlBooks.Open( _
                       Insert, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
@@ -609,7 +610,7 @@ Public Class 帳票抽出
             Select Case cbo介護の種類.Text
                 Case "介護老人保健施設"
                     ' 経過措置 様式第九
-                    Insert = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス" & cbo帳票の種類.Text & "（様式第九）(" & 氏名.Text & _
+                    Insert = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\施設サービス" & cbo帳票の種類.Text & "（様式第九）(" & 氏名.Text & _
                         "_" & cbo実施年月.Text & ").xlsx"
                     xlBook10 = xlBooks.Open( _
                       Insert, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
@@ -626,7 +627,7 @@ Public Class 帳票抽出
             Select Case cbo介護の種類.Text
                 Case "介護老人療養施設"
                     ' 経過措置 様式第十
-                    Insert = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス" & cbo帳票の種類.Text & "（様式第十）(" & 氏名.Text & _
+                    Insert = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\施設サービス" & cbo帳票の種類.Text & "（様式第十）(" & 氏名.Text & _
                         "_" & cbo実施年月.Text & ").xlsx"
                     xlBook12 = xlBooks.Open( _
                       Insert, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
@@ -670,7 +671,7 @@ Public Class 帳票抽出
                      "介護予防通所リハビリテーション", "介護予防福祉用具貸与", _
                      "介護予防居宅療養管理指導", "介護予防認知症対応型通所介護", _
                      "介護予防小規模多機能型居宅介護"
-                    Dim xlmyFileName4 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書2(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
+                    Dim xlmyFileName4 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書2複数公費(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook33 = xlBooks.Open( _
                       xlmyFileName4, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                       Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
@@ -685,7 +686,7 @@ Public Class 帳票抽出
             End Select
             Select Case cbo介護の種類.Text
                 Case "短期入所生活介護"
-                    Dim xlmyFileName5 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書3(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
+                    Dim xlmyFileName5 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書3複数公費(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook16 = xlBooks.Open( _
                      xlmyFileName5, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                      Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
@@ -700,7 +701,7 @@ Public Class 帳票抽出
             End Select
             Select Case cbo介護の種類.Text
                 Case "介護予防短期入所生活介護"
-                    Dim xlmyFileName6 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書4(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
+                    Dim xlmyFileName6 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書4複数公費(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook19 = xlBooks.Open( _
                      xlmyFileName6, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                      Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
@@ -715,7 +716,7 @@ Public Class 帳票抽出
             End Select
             Select Case cbo介護の種類.Text
                 Case "短期入所療養介護(介護老人保健施設)"
-                    Dim xlmyFileName7 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書5(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
+                    Dim xlmyFileName7 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書5複数公費(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook21 = xlBooks.Open( _
                      xlmyFileName7, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                      Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
@@ -730,7 +731,7 @@ Public Class 帳票抽出
             End Select
             Select Case cbo介護の種類.Text
                 Case "介護予防短期入所療養介護(介護老人保健施設)"
-                    Dim xlmyFileName8 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書6(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
+                    Dim xlmyFileName8 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書6複数公費(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook23 = xlBooks.Open( _
                      xlmyFileName8, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                      Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
@@ -745,7 +746,7 @@ Public Class 帳票抽出
             End Select
             Select Case cbo介護の種類.Text
                 Case "短期入所療養介護(医療施設等)"
-                    Dim xlmyFileName9 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書7(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
+                    Dim xlmyFileName9 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書7複数公費(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook25 = xlBooks.Open( _
                      xlmyFileName9, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                      Type.Missing, Type.Missing, Type.Missing, Type.Missing, _
@@ -760,7 +761,7 @@ Public Class 帳票抽出
             End Select
             Select Case cbo介護の種類.Text
                 Case "介護予防短期入所療養介護(医療施設等)"
-                    Dim xlmyFileName10 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書8(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
+                    Dim xlmyFileName10 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書8複数公費(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook27 = xlBooks.Open( _
                      xlmyFileName10, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
                      Type.Missing, Type.Missing, Type.Missing, Type.Missing, _

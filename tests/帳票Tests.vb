@@ -197,6 +197,16 @@ Public Class 帳票Tests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub 帳票抽出は明細書を明細書の保存名で探す()
+        Run(Sub()
+                利用者を保存(1, "帳票一郎", "チョウヒョウイチロウ", False, "訪問介護", "要介護1", "H27.10", "111111", 245, 4)
+                Dim c = 帳票抽出で選ぶ("帳票一郎", "H27.10", "介護給付費明細書")
+                Dim ex = Assert.ThrowsAny(Of Runtime.InteropServices.COMException)(Sub() c.cmd抽出.PerformClick())
+                Assert.Contains("居宅サービス介護給付費明細書（様式第二複数公費）(帳票一郎_H27.10).xlsx", ex.Message)
+            End Sub)
+    End Sub
+
     ''' <summary>LoginSeikyu → 帳票抽出: the kana toggle of the reading, the name in よみ選択, the month and the kind.</summary>
     Private Function 帳票抽出で選ぶ(氏名 As String, 実施年月 As String, 種類 As String) As 帳票抽出
         Dim menu = Global.VALLATO.My.MyProject.Forms.LoginSeikyu
