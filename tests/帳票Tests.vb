@@ -166,6 +166,21 @@ Public Class 帳票Tests
     End Sub
 
     <Fact>
+    Public Sub 地域密着型の施設のサービス提供票も作られない()
+        Run(Sub()
+                Dim f = 月を開く("帳票三郎", "チョウヒョウサブロウ", False, "介護老人福祉施設", "要介護3", "111111", 245, 4)
+                ' The names 利用者登録's 地域密着型 list (介護の種類) gives these services.
+                For Each 種類 In {"地域密着型介護老人福祉施設入所者生活介護", "地域密着型特定施設入居者生活介護(短期利用以外)"}
+                    Global.VALLATO.My.MyProject.Forms.利用者登録.cbo介護の種類.Text = 種類
+                    Messages.Clear()
+                    f.cmdサービス提供票.PerformClick()
+                    Pump()
+                    Assert.Equal({"サービス提供票適用外のため、作成されません。"}, Messages.ToArray())
+                Next
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 帳票抽出は保存したサービス提供票を選んだ利用者と月で開く()
         Run(Sub()
                 Dim f = 月を開く("帳票一郎", "チョウヒョウイチロウ", False, "訪問介護", "要介護1", "111111", 245, 4)
