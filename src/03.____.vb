@@ -410,10 +410,10 @@ Public Class 帳票抽出
                 Case "認知症対応型共同生活介護(短期利用)"
                     MsgBox("サービス提供票適用外のため、作成されません。", , "帳票作成外")
                     Exit Sub
-                Case "地域密着型特定施設入居者生活介護"
+                Case "地域密着型特定施設入居者生活介護", "地域密着型特定施設入居者生活介護(短期利用以外)", "地域密着型特定施設入居者生活介護(短期利用)"
                     MsgBox("サービス提供票適用外のため、作成されません。", , "帳票作成外")
                     Exit Sub
-                Case "地域密着型介護福祉施設"
+                Case "地域密着型介護福祉施設", "地域密着型介護老人福祉施設入所者生活介護"
                     MsgBox("サービス提供票適用外のため、作成されません。", , "帳票作成外")
                     Exit Sub
                 ' This case has no Exit Sub. Control leaves the Select and reaches the later If

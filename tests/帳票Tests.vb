@@ -206,9 +206,13 @@ Public Class 帳票Tests
     Public Sub 帳票抽出は施設の利用者のサービス提供票を断る()
         Run(Sub()
                 利用者を保存(3, "帳票三郎", "チョウヒョウサブロウ", False, "介護老人保健施設", "要介護3", "H27.10", "111111", 245, 4)
-                Dim c = 帳票抽出で選ぶ("帳票三郎", "H27.10", "サービス提供票")
-                c.cmd抽出.PerformClick()
-                Assert.Contains("サービス提供票適用外のため、作成されません。", Messages)
+                利用者を保存(4, "帳票四郎", "チョウヒョウシロウ", False, "地域密着型介護老人福祉施設入所者生活介護", "要介護3", "H27.10", "111111", 245, 4)
+                For Each 氏名 In {"帳票三郎", "帳票四郎"}
+                    Messages.Clear()
+                    Dim c = 帳票抽出で選ぶ(氏名, "H27.10", "サービス提供票")
+                    c.cmd抽出.PerformClick()
+                    Assert.Equal({"サービス提供票適用外のため、作成されません。"}, Messages.ToArray())
+                Next
             End Sub)
     End Sub
 
