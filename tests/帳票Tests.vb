@@ -298,27 +298,38 @@ Public Class 帳票Tests
     ''' <summary>The recipient (共通項目, サービス提供事業者) and one service line of a month (介護記録マスタ, 介護記録サブ).</summary>
     Private Sub 利用者を保存(整理番号 As Integer, 氏名 As String, よみ As String, 予防 As Boolean, 介護の種類 As String, 介護区分 As String,
                        実施年月 As String, サービスコード As String, 合成単位数 As Integer, 回数 As Integer)
+        ' Rows the screens' own saves already wrote are kept.
         Dim ds As New 介護給付費請求業務_H27FYTrialDataSet
-        Dim k = ds.共通項目.New共通項目Row
-        k.整理番号 = 整理番号 : k.氏名 = 氏名 : k.よみ = よみ : k.給付 = If(予防, 1, 2) : k.介護の種類 = 介護の種類
-        k.保険者番号 = "131011" : k.保険者名 = "千代田区" : k.被保険者番号 = "0000012345"
-        k.生年月日 = "S10.01.01" : k.性別 = "男" : k.介護区分 = 介護区分 : k.認定 = "認定済"
-        k.認定有効期間開始 = "H27.04.01" : k.認定有効期間終了 = "H28.03.31"
-        k.保険給付率 = 90 : k.公費給付 = 0 : k.前月までの短期入所利用日数 = "0"
-        ds.共通項目.Add共通項目Row(k)
-        Call New 共通項目TableAdapter().Update(ds.共通項目)
-        Dim s = ds.サービス提供事業者.Newサービス提供事業者Row
-        s.整理番号 = 整理番号 : s.実施年月 = 実施年月 : s.介護の種類 = 介護の種類
-        s.居宅サービス業者番号 = "1310100001" : s.居宅サービス業者事業所名 = "千代田ケアセンター" : s.郵便番号 = "100-0001"
-        s.居宅サービス業者事業所所在地 = "東京都千代田区1-1" : s.居宅サービス業者事業所連絡先 = "03-0000-0000"
-        s.級地区分 = "その他" : s.サービス識別 = "1"
-        ds.サービス提供事業者.Addサービス提供事業者Row(s)
-        Call New サービス提供事業者TableAdapter().Update(ds.サービス提供事業者)
-        Dim m = ds.介護記録マスタ.New介護記録マスタRow
-        m.整理番号 = 整理番号 : m.サービスコード = サービスコード : m.実施年月 = 実施年月 : m.認定要否1 = "認定済"
-        m.区分支給限度基準額 = If(予防, 5003, 16692) : m.限度額適用期間開始 = #4/1/2015# : m.限度額適用期間終了 = #3/31/2016#
-        ds.介護記録マスタ.Add介護記録マスタRow(m)
-        Call New 介護記録マスタTableAdapter().Update(ds.介護記録マスタ)
+        Call New 共通項目TableAdapter().Fill(ds.共通項目)
+        If ds.共通項目.Select("整理番号=" & 整理番号).Length = 0 Then
+            Dim k = ds.共通項目.New共通項目Row
+            k.整理番号 = 整理番号 : k.氏名 = 氏名 : k.よみ = よみ : k.給付 = If(予防, 1, 2) : k.介護の種類 = 介護の種類
+            k.保険者番号 = "131011" : k.保険者名 = "千代田区" : k.被保険者番号 = "0000012345"
+            k.生年月日 = "S10.01.01" : k.性別 = "男" : k.介護区分 = 介護区分 : k.認定 = "認定済"
+            k.認定有効期間開始 = "H27.04.01" : k.認定有効期間終了 = "H28.03.31"
+            k.保険給付率 = 90 : k.公費給付 = 0 : k.前月までの短期入所利用日数 = "0"
+            ds.共通項目.Add共通項目Row(k)
+            Call New 共通項目TableAdapter().Update(ds.共通項目)
+        End If
+        Call New サービス提供事業者TableAdapter().Fill(ds.サービス提供事業者)
+        If ds.サービス提供事業者.Select("整理番号=" & 整理番号 & " AND 実施年月='" & 実施年月 & "'").Length = 0 Then
+            Dim s = ds.サービス提供事業者.Newサービス提供事業者Row
+            s.整理番号 = 整理番号 : s.実施年月 = 実施年月 : s.介護の種類 = 介護の種類
+            s.居宅サービス業者番号 = "1310100001" : s.居宅サービス業者事業所名 = "千代田ケアセンター" : s.郵便番号 = "100-0001"
+            s.居宅サービス業者事業所所在地 = "東京都千代田区1-1" : s.居宅サービス業者事業所連絡先 = "03-0000-0000"
+            s.級地区分 = "その他" : s.サービス識別 = "1"
+            ds.サービス提供事業者.Addサービス提供事業者Row(s)
+            Call New サービス提供事業者TableAdapter().Update(ds.サービス提供事業者)
+        End If
+        ' The month's limit (区分支給限度基準額 of the care level) and its period, as 保存.保存2 writes them.
+        Call New 介護記録マスタTableAdapter().Fill(ds.介護記録マスタ)
+        If ds.介護記録マスタ.Select("整理番号=" & 整理番号 & " AND 実施年月='" & 実施年月 & "' AND サービスコード='" & サービスコード & "'").Length = 0 Then
+            Dim m = ds.介護記録マスタ.New介護記録マスタRow
+            m.整理番号 = 整理番号 : m.サービスコード = サービスコード : m.実施年月 = 実施年月 : m.認定要否1 = "認定済"
+            m.区分支給限度基準額 = If(予防, 5003, 16692) : m.限度額適用期間開始 = #4/1/2015# : m.限度額適用期間終了 = #3/31/2016#
+            ds.介護記録マスタ.Add介護記録マスタRow(m)
+            Call New 介護記録マスタTableAdapter().Update(ds.介護記録マスタ)
+        End If
         サービス行を保存(整理番号, 実施年月, サービスコード, 合成単位数, 回数)
     End Sub
 
