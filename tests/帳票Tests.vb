@@ -23,9 +23,6 @@ Public Class 帳票Tests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
-        ' The copies dialog is closed, not disposed, after ShowDialog; its default instance would come back in the
-        ' next test as a form the dialog handler has already met.
-        Run(Sub() Global.VALLATO.My.MyProject.Forms.プリント枚数1 = Nothing)
         削除()
         If printLogBefore Is Nothing Then
             File.Delete(printLog)

@@ -102,6 +102,8 @@ Public Module 画面操作
     End Sub
 
     Private Sub Watch(ByVal sender As Object, ByVal e As EventArgs)
+        ' A dialog shown again (a default instance reused after ShowDialog) is answered again.
+        handled.RemoveWhere(Function(f) f.IsDisposed OrElse Not f.Visible)
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             If f.GetType().Name = "MessageBoxForm" Then
                 If handled.Add(f) Then
