@@ -185,46 +185,46 @@ Partial Module 様式第九保存
                         ' work. An empty value throws and ends in the Catch at the bottom, leaving
                         ' the earlier updates in place.
                         If DT6(0)("緊急時診療有").ToString Then
-                            If Not IsDBNull(DT6(0)("緊急時傷病名①").ToString) Then
+                            If Not IsDBNull(DT6(0)("緊急時傷病名1").ToString) Then
                                 cmd2.CommandText = "UPDATE 様式第九 SET 緊急時傷病名1 =? " & _
                                 "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                                cmd2.Parameters.AddWithValue("?", IIf(IsDBNull(DT6(0)("緊急時傷病名①").ToString), "", DT6(0)("緊急時傷病名①").ToString))
+                                cmd2.Parameters.AddWithValue("?", IIf(IsDBNull(DT6(0)("緊急時傷病名1").ToString), "", DT6(0)("緊急時傷病名1").ToString))
                                 cmd2.ExecuteNonQuery()
                                 cmd2.Parameters.Clear()
                             End If
-                            If Not IsDBNull(DT6(0)("緊急時傷病名②").ToString) Then
+                            If Not IsDBNull(DT6(0)("緊急時傷病名2").ToString) Then
                                 cmd2.CommandText = "UPDATE 様式第九 SET 緊急時傷病名2 =? " & _
                             "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                                cmd2.Parameters.AddWithValue("?", IIf(IsDBNull(DT6(0)("緊急時傷病名②").ToString), "", DT6(0)("緊急時傷病名②").ToString))
+                                cmd2.Parameters.AddWithValue("?", IIf(IsDBNull(DT6(0)("緊急時傷病名2").ToString), "", DT6(0)("緊急時傷病名2").ToString))
                                 cmd2.ExecuteNonQuery()
                                 cmd2.Parameters.Clear()
                             End If
-                            If Not IsDBNull(DT6(0)("緊急時傷病名③").ToString) Then
+                            If Not IsDBNull(DT6(0)("緊急時傷病名3").ToString) Then
                                 cmd2.CommandText = "UPDATE 様式第九 SET " & _
                                 "緊急時傷病名3 =? " & _
                                 "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                                cmd2.Parameters.AddWithValue("?", IIf(IsDBNull(DT6(0)("緊急時傷病名③").ToString), "", DT6(0)("緊急時傷病名③").ToString))
+                                cmd2.Parameters.AddWithValue("?", IIf(IsDBNull(DT6(0)("緊急時傷病名3").ToString), "", DT6(0)("緊急時傷病名3").ToString))
                                 cmd2.ExecuteNonQuery()
                                 cmd2.Parameters.Clear()
                             End If
-                            If Not IsDBNull(DT6(0)("緊急時治療開始月日①").ToString) Then
+                            If Not IsDBNull(DT6(0)("緊急時治療開始月日1").ToString) Then
                                 cmd2.CommandText = "UPDATE 様式第九 SET 緊急治療開始年月日1 =? " & _
                                   "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                                cmd2.Parameters.AddWithValue("?", IIf(IsDBNull(DT6(0)("緊急時治療開始月日①").ToString), "", DT6(0)("緊急時治療開始月日①").ToString))
+                                cmd2.Parameters.AddWithValue("?", IIf(IsDBNull(DT6(0)("緊急時治療開始月日1").ToString), "", DT6(0)("緊急時治療開始月日1").ToString))
                                 cmd2.ExecuteNonQuery()
                                 cmd2.Parameters.Clear()
                             End If
-                            If Not IsDBNull(DT6(0)("緊急時治療開始月日②").ToString) Then
+                            If Not IsDBNull(DT6(0)("緊急時治療開始月日2").ToString) Then
                                 cmd2.CommandText = "UPDATE 様式第九 SET 緊急治療開始年月日2 =? " & _
                                 "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                                cmd2.Parameters.AddWithValue("?", IIf(IsDBNull(DT6(0)("緊急時治療開始月日②").ToString), "", DT6(0)("緊急時治療開始月日②").ToString))
+                                cmd2.Parameters.AddWithValue("?", IIf(IsDBNull(DT6(0)("緊急時治療開始月日2").ToString), "", DT6(0)("緊急時治療開始月日2").ToString))
                                 cmd2.ExecuteNonQuery()
                                 cmd2.Parameters.Clear()
                             End If
-                            If Not IsDBNull(DT6(0)("緊急時治療開始月日③").ToString) Then
+                            If Not IsDBNull(DT6(0)("緊急時治療開始月日3").ToString) Then
                                 cmd2.CommandText = "UPDATE 様式第九 SET 緊急治療開始年月日3 =? " & _
                             "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                                cmd2.Parameters.AddWithValue("?", IIf(IsDBNull(DT6(0)("緊急時治療開始月日③").ToString), "", DT6(0)("緊急時治療開始月日③").ToString))
+                                cmd2.Parameters.AddWithValue("?", IIf(IsDBNull(DT6(0)("緊急時治療開始月日3").ToString), "", DT6(0)("緊急時治療開始月日3").ToString))
                                 cmd2.ExecuteNonQuery()
                                 cmd2.Parameters.Clear()
                             End If

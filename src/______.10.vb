@@ -111,6 +111,7 @@ Partial Module 様式第四保存
                         ' Writes to the database at once. On failure the Return below skips the
                         ' invoice step.
                         .様式第四TableAdapter.Update(.介護給付費請求業務_H27FYTrialDataSet.様式第四)
+                        da1.Fill(dt1)
 
                     Catch exc As Exception
                         MsgBox(exc.Message, , .Text)

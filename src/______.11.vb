@@ -23,8 +23,8 @@ Partial Module 様式第四保存
             Dim Da As New OleDbDataAdapter("SELECT * FROM 様式第四 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text), Con)
 
             Dim DT1 As New DataTable()
-            ' DT1 is a snapshot taken before any UPDATE below. Every later read of DT1 sees the
-            ' values stored by the previous save, not the ones this call writes.
+            ' DT1 is read again after the UPDATEs below whose results later steps use, so each step
+            ' sees the values this call has written.
             Da.Fill(DT1)
 
             '利用者
@@ -283,29 +283,29 @@ Partial Module 様式第四保存
                                    "緊急時傷病名2 =?, " & _
                                    "緊急時傷病名3 =? " & _
                                    "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                                cm.Parameters.AddWithValue("緊急時傷病名1", CStr(IIf(IsDBNull(DT(0).Item("緊急時傷病名①").ToString), "", DT(0).Item("緊急時傷病名①").ToString)))
-                                cm.Parameters.AddWithValue("緊急時傷病名2", CStr(IIf(IsDBNull(DT(0).Item("緊急時傷病名②").ToString), "", DT(0).Item("緊急時傷病名②").ToString)))
-                                cm.Parameters.AddWithValue("緊急時傷病名3", CStr(IIf(IsDBNull(DT(0).Item("緊急時傷病名③").ToString), "", DT(0).Item("緊急時傷病名③").ToString)))
+                                cm.Parameters.AddWithValue("緊急時傷病名1", CStr(IIf(IsDBNull(DT(0).Item("緊急時傷病名1").ToString), "", DT(0).Item("緊急時傷病名1").ToString)))
+                                cm.Parameters.AddWithValue("緊急時傷病名2", CStr(IIf(IsDBNull(DT(0).Item("緊急時傷病名2").ToString), "", DT(0).Item("緊急時傷病名2").ToString)))
+                                cm.Parameters.AddWithValue("緊急時傷病名3", CStr(IIf(IsDBNull(DT(0).Item("緊急時傷病名3").ToString), "", DT(0).Item("緊急時傷病名3").ToString)))
                                 cm.ExecuteNonQuery()
                                 cm.Parameters.Clear()
 
                                 cm.CommandText = "UPDATE 様式第四 SET 緊急治療開始年月日1 =? " & _
                                  "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                                cm.Parameters.AddWithValue("緊急治療開始年月日1", CStr(IIf(IsDBNull(DT(0).Item("緊急時治療開始月日①").ToString), "", DT(0).Item("緊急時治療開始月日①").ToString)))
+                                cm.Parameters.AddWithValue("緊急治療開始年月日1", CStr(IIf(IsDBNull(DT(0).Item("緊急時治療開始月日1").ToString), "", DT(0).Item("緊急時治療開始月日1").ToString)))
                                 cm.ExecuteNonQuery()
                                 cm.Parameters.Clear()
 
-                                If IsDBNull(DT(0).Item("緊急時治療開始月日②").ToString) <> True Then
+                                If IsDBNull(DT(0).Item("緊急時治療開始月日2").ToString) <> True Then
                                     cm.CommandText = "UPDATE 様式第四 SET 緊急治療開始年月日2 =? " & _
                                       "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                                    cm.Parameters.AddWithValue("緊急治療開始年月日2", CStr(IIf(IsDBNull(DT(0).Item("緊急時治療開始月日②").ToString), "", DT(0).Item("緊急時治療開始月日②").ToString)))
+                                    cm.Parameters.AddWithValue("緊急治療開始年月日2", CStr(IIf(IsDBNull(DT(0).Item("緊急時治療開始月日2").ToString), "", DT(0).Item("緊急時治療開始月日2").ToString)))
                                     cm.ExecuteNonQuery()
                                     cm.Parameters.Clear()
                                 End If
-                                If IsDBNull(DT(0).Item("緊急時治療開始月日③").ToString) <> True Then
+                                If IsDBNull(DT(0).Item("緊急時治療開始月日3").ToString) <> True Then
                                     cm.CommandText = "UPDATE 様式第四 SET 緊急治療開始年月日3 =? " & _
                                      "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                                    cm.Parameters.AddWithValue("緊急治療開始年月日3", CStr(IIf(IsDBNull(DT(0).Item("緊急時治療開始月日③").ToString), "", DT(0).Item("緊急時治療開始月日③").ToString)))
+                                    cm.Parameters.AddWithValue("緊急治療開始年月日3", CStr(IIf(IsDBNull(DT(0).Item("緊急時治療開始月日3").ToString), "", DT(0).Item("緊急時治療開始月日3").ToString)))
                                     cm.ExecuteNonQuery()
                                     cm.Parameters.Clear()
                                 End If
@@ -394,8 +394,8 @@ Partial Module 様式第四保存
                                 cm.ExecuteNonQuery()
                             End If
 
-                            ' These come from the DT1 snapshot, so they are the values stored
-                            ' before this call, not the totals written just above.
+                            ' 計画単位数 and the limit totals as written just above.
+                            DT1.Clear() : Da.Fill(DT1)
                             If IsDBNull(DT1(0).Item("計画単位数").ToString) = True Then
                                 span = 0
                             Else
@@ -414,8 +414,7 @@ Partial Module 様式第四保存
                                 X3 = 0
                             End If
 
-                            ' 給付単位数保険分 takes 計画単位数 as it stood in DT1 before this call, not the
-                            ' grid total stored a few statements earlier.
+                            ' 給付単位数保険分 takes the 計画単位数 written above.
                             cm.CommandText = "UPDATE 様式第四 SET 給付単位数保険分 ='" & span & "' " & _
                              "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             cm.ExecuteNonQuery()
@@ -509,12 +508,13 @@ Partial Module 様式第四保存
                             End If
 
                             ' Int truncates toward negative infinity, so a product of 11261.48 is
-                            ' stored as 11261 and -2.5 would become -3. All inputs come from the
-                            ' DT1 snapshot.
+                            ' stored as 11261 and -2.5 would become -3. The unit price and units are those written
+                            ' above.
+                            DT1.Clear() : Da.Fill(DT1)
                             If IsDBNull(DT1(0).Item("単位数単価").ToString) = True Then
                                 XT = 0
                             Else
-                                XT = Int(IIf(IsDBNull(DT1(0).Item("給付単位数保険分").ToString), 0, Val(DT1(0).Item("給付単位数保険分").ToString)) * IIf(IsDBNull(DT1(0).Item("単位数単価").ToString), 0, DT1(0).Item("単位数単価")) * IIf(IsDBNull(DT1(0).Item("保険給付率").ToString * 100), 0, Val(DT1(0).Item("保険給付率").ToString * 100 / 100)))
+                                XT = Int(IIf(IsDBNull(DT1(0).Item("給付単位数保険分").ToString), 0, Val(DT1(0).Item("給付単位数保険分").ToString)) * IIf(IsDBNull(DT1(0).Item("単位数単価").ToString), 0, DT1(0).Item("単位数単価")) * IIf(IsDBNull(DT1(0).Item("保険給付率").ToString * 100), 0, Val(DT1(0).Item("保険給付率").ToString) / 100))
                             End If
 
                             cm.CommandText = "UPDATE 様式第四 SET 保険請求額保険分 ='" & XT & "' " & _
@@ -545,6 +545,7 @@ Partial Module 様式第四保存
                                  "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cm.ExecuteNonQuery()
 
+                                DT1.Clear() : Da.Fill(DT1)
                                 If 利用者登録.txt公費1負担者番号.Text <> "" Then
                                     If IsDBNull(DT1(0).Item("単位数単価").ToString) = True Then
                                         XT = Int((0 - IIf(IsDBNull(DT1(0).Item("利用者負担額公費分").ToString), 0, Val(DT1(0).Item("利用者負担額公費分").ToString))))
@@ -554,7 +555,7 @@ Partial Module 様式第四保存
                                         ' 1000. The text boxes are converted implicitly under
                                         ' Option Strict Off, so non-numeric or empty text throws
                                         ' and ends the block through the Catch.
-                                        XT = Int(IIf(IsDBNull(DT1(0).Item("給付単位数公費分").ToString), 0, Val(DT1(0).Item("給付単位数公費分").ToString)) * IIf(IsDBNull(DT1(0).Item("単位数単価").ToString), 0, DT1(0).Item("単位数単価")) * ((.txt公費1給付率.Text * 100) - .txt保険給付率.Text) / 100 - IIf(IsDBNull(DT1(0).Item("利用者負担額公費分").ToString), 0, Val(DT1(0).Item("利用者負担額公費分").ToString)))
+                                        XT = Int(IIf(IsDBNull(DT1(0).Item("給付単位数公費分").ToString), 0, Val(DT1(0).Item("給付単位数公費分").ToString)) * IIf(IsDBNull(DT1(0).Item("単位数単価").ToString), 0, DT1(0).Item("単位数単価")) * ((Val(.txt公費1給付率.Text) * 100) - .txt保険給付率.Text) / 100 - IIf(IsDBNull(DT1(0).Item("利用者負担額公費分").ToString), 0, Val(DT1(0).Item("利用者負担額公費分").ToString)))
 
                                     End If
 
@@ -591,19 +592,19 @@ Partial Module 様式第四保存
 
                             End If
 
+                            DT1.Clear() : Da.Fill(DT1)
                             If IsDBNull(DT1(0).Item("単位数単価").ToString) = True Then
                                 XT = 0
                             Else
-                                ' The subtracted amounts come from DT1, so they are the ones
-                                ' stored by the previous save.
-                                XT = Int(IIf(IsDBNull(DT1(0).Item("給付単位数保険分").ToString), 0, Val(DT1(0).Item("給付単位数保険分").ToString)) * IIf(IsDBNull(DT1(0).Item("単位数単価").ToString), 0, Val(DT1(0).Item("単位数単価")) - IIf(IsDBNull(DT1(0).Item("保険請求額保険分").ToString), 0, Val(DT1(0).Item("保険請求額保険分").ToString)) - IIf(IsDBNull(DT1(0).Item("保険請求額公費分").ToString), 0, Val(DT1(0).Item("保険請求額公費分").ToString)) - IIf(IsDBNull(DT1(0).Item("利用者負担額公費分").ToString), 0, Val(DT1(0).Item("利用者負担額公費分").ToString))))
+                                ' The subtracted amounts are the claims written above.
+                                XT = Int(IIf(IsDBNull(DT1(0).Item("給付単位数保険分").ToString), 0, Val(DT1(0).Item("給付単位数保険分").ToString)) * IIf(IsDBNull(DT1(0).Item("単位数単価").ToString), 0, Val(DT1(0).Item("単位数単価")))) - IIf(IsDBNull(DT1(0).Item("保険請求額保険分").ToString), 0, Val(DT1(0).Item("保険請求額保険分").ToString)) - IIf(IsDBNull(DT1(0).Item("保険請求額公費分").ToString), 0, Val(DT1(0).Item("保険請求額公費分").ToString)) - IIf(IsDBNull(DT1(0).Item("利用者負担額公費分").ToString), 0, Val(DT1(0).Item("利用者負担額公費分").ToString))
                             End If
                             ' A result of 1 or less, including any negative amount, is stored as
                             ' 0.
                             If XT <= 1 Then
                                 XT = 0
                             Else
-                                XT = Int(IIf(IsDBNull(DT1(0).Item("給付単位数保険分").ToString), 0, Val(DT1(0).Item("給付単位数保険分").ToString)) * IIf(IsDBNull(DT1(0).Item("単位数単価").ToString), 0, Val(DT1(0).Item("単位数単価")) - IIf(IsDBNull(DT1(0).Item("保険請求額保険分").ToString), 0, Val(DT1(0).Item("保険請求額保険分").ToString)) - IIf(IsDBNull(DT1(0).Item("保険請求額公費分").ToString), 0, Val(DT1(0).Item("保険請求額公費分").ToString)) - IIf(IsDBNull(DT1(0).Item("利用者負担額公費分").ToString), 0, Val(DT1(0).Item("利用者負担額公費分").ToString))))
+                                XT = Int(IIf(IsDBNull(DT1(0).Item("給付単位数保険分").ToString), 0, Val(DT1(0).Item("給付単位数保険分").ToString)) * IIf(IsDBNull(DT1(0).Item("単位数単価").ToString), 0, Val(DT1(0).Item("単位数単価")))) - IIf(IsDBNull(DT1(0).Item("保険請求額保険分").ToString), 0, Val(DT1(0).Item("保険請求額保険分").ToString)) - IIf(IsDBNull(DT1(0).Item("保険請求額公費分").ToString), 0, Val(DT1(0).Item("保険請求額公費分").ToString)) - IIf(IsDBNull(DT1(0).Item("利用者負担額公費分").ToString), 0, Val(DT1(0).Item("利用者負担額公費分").ToString))
                             End If
                             cm.CommandText = "UPDATE 様式第四 SET 利用者負担額保険分 ='" & XT & "' " & _
                                  "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
@@ -769,7 +770,7 @@ Partial Module 様式第四保存
                             Else
                                 X = Val(DT1(0).Item("合計").ToString)
                             End If
-                            ' X is 合計 from the DT1 snapshot. Only 保険分特定治療給付率 is a ? parameter; the
+                            ' X is 合計. Only 保険分特定治療給付率 is a ? parameter; the
                             ' other values are concatenated. Example with X 35, 保険給付率 90 and
                             ' 公費1給付率 1: 請求額 35×10×90/100 = 315; 利用者負担額 350 − 315 − 35 = 0; 公費分請求額
                             ' 35×10×(100−90)/100 = 35; 公費分利用者負担額 35 − 35 = 0.
@@ -778,9 +779,9 @@ Partial Module 様式第四保存
                                                   ", 保険分特定治療請求額='" & X * 10 * .txt保険給付率.Text / 100 & _
                                                   "', 保険分特定治療利用者負担額='" & (X * 10) - X * 10 * .txt保険給付率.Text / 100 - X & _
                                                   "', 公費分特定治療給付単位数='" & X & _
-                                                  "', 公費分特定治療給付率='" & .txt公費1給付率.Text * 100 & _
-                                                  "', 公費分特定治療請求額='" & X * 10 * ((.txt公費1給付率.Text * 100) - .txt保険給付率.Text) / 100 & _
-                                                  "', 公費分特定治療利用者負担額='" & X - X * 10 * ((.txt公費1給付率.Text * 100) - .txt保険給付率.Text) / 100 & _
+                                                  "', 公費分特定治療給付率='" & Val(.txt公費1給付率.Text) * 100 & _
+                                                  "', 公費分特定治療請求額='" & X * 10 * ((Val(.txt公費1給付率.Text) * 100) - .txt保険給付率.Text) / 100 & _
+                                                  "', 公費分特定治療利用者負担額='" & X - X * 10 * ((Val(.txt公費1給付率.Text) * 100) - .txt保険給付率.Text) / 100 & _
                                                   "' WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             cm.Parameters.AddWithValue("保険分特定治療給付率", CStr(.txt保険給付率.Text))
                             cm.ExecuteNonQuery()
@@ -795,9 +796,10 @@ Partial Module 様式第四保存
             End If
 
             ' This block runs whether or not the block above succeeded. It needs a 請求書 row
-            ' matching the two-digit key built earlier. It reads DT1 as well, so the amounts it
-            ' copies are those stored before this call. With no 様式第四 row it fails at the first DT1
+            ' matching the two-digit key built earlier. It reads DT1 again, so the amounts it
+            ' copies are those written above. With no 様式第四 row it fails at the first DT1
             ' read and reaches the Catch.
+            DT1.Clear() : Da.Fill(DT1)
             If DT20.Rows.Count > 0 Then
 
                 '請求書更新

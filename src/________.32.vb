@@ -248,16 +248,16 @@ Module 様式第四の二保存
                         m6.枚目 = 1
 
                         If dt4.Rows.Count <> 0 Then
-                            m6.緊急時傷病名1 = IIf(IsDBNull(dt4(0).Item("緊急時傷病名①").ToString()), "", dt4(0).Item("緊急時傷病名①").ToString())
-                            m6.緊急時傷病名2 = IIf(IsDBNull(dt4(0).Item("緊急時傷病名②").ToString()), "", dt4(0).Item("緊急時傷病名②").ToString())
-                            m6.緊急時傷病名3 = IIf(IsDBNull(dt4(0).Item("緊急時傷病名③").ToString()), "", dt4(0).Item("緊急時傷病名③").ToString())
-                            m6.緊急治療開始年月日1 = IIf(IsDBNull(dt4(0).Item("緊急時治療開始月日①").ToString()), "", dt4(0).Item("緊急時治療開始月日①").ToString())
+                            m6.緊急時傷病名1 = IIf(IsDBNull(dt4(0).Item("緊急時傷病名1").ToString()), "", dt4(0).Item("緊急時傷病名1").ToString())
+                            m6.緊急時傷病名2 = IIf(IsDBNull(dt4(0).Item("緊急時傷病名2").ToString()), "", dt4(0).Item("緊急時傷病名2").ToString())
+                            m6.緊急時傷病名3 = IIf(IsDBNull(dt4(0).Item("緊急時傷病名3").ToString()), "", dt4(0).Item("緊急時傷病名3").ToString())
+                            m6.緊急治療開始年月日1 = IIf(IsDBNull(dt4(0).Item("緊急時治療開始月日1").ToString()), "", dt4(0).Item("緊急時治療開始月日1").ToString())
 
-                            If Not IsDBNull(dt4(0).Item("緊急時治療開始月日②").ToString()) Then
-                                m6.緊急治療開始年月日2 = dt4(0).Item("緊急時治療開始月日②").ToString()
+                            If Not IsDBNull(dt4(0).Item("緊急時治療開始月日2").ToString()) Then
+                                m6.緊急治療開始年月日2 = dt4(0).Item("緊急時治療開始月日2").ToString()
                             End If
-                            If Not IsDBNull(dt4(0).Item("緊急時治療開始月日③").ToString()) Then
-                                m6.緊急治療開始年月日3 = dt4(0).Item("緊急時治療開始月日③").ToString()
+                            If Not IsDBNull(dt4(0).Item("緊急時治療開始月日3").ToString()) Then
+                                m6.緊急治療開始年月日3 = dt4(0).Item("緊急時治療開始月日3").ToString()
                             End If
                             For j = 1 To dt5.Rows.Count
                                 If CDbl(dt5(0).Item("サービスコード").ToString()) = 229000 Then

@@ -386,9 +386,8 @@ Partial Module 帳票様式第四複数公費2作成
                     ' The formula is public-2 units × unit price × (public-2 rate − insurance rate
                     ' as a percentage) / 100, truncated by Int, minus the public user share.
                     ' Example: 1000 units × 10.72 × (100 − 90) / 100 = 1072; with a user share of
-                    ' 0 this gives 1072. Only 保険給付率 is scaled by 100, because it is stored as a
-                    ' fraction while 公費2給付率 is already a percentage.
-                    int保険請求額公費分 = Int(dtbDB(0).Item("給付単位数公費分").ToString * dtbDB(0).Item("単位数単価").ToString * (Val(dtbDB(0).Item("公費2給付率").ToString) - Val(dtbDB(0).Item("保険給付率").ToString * 100)) / 100) - dtbDB(0).Item("利用者負担額公費分").ToString
+                    ' 0 this gives 1072. Both rates are stored as percentages.
+                    int保険請求額公費分 = Int(Val(dtbDB(0).Item("給付単位数公費分").ToString) * Val(dtbDB(0).Item("単位数単価").ToString) * (Val(dtbDB(0).Item("公費2給付率").ToString) - Val(dtbDB(0).Item("保険給付率").ToString)) / 100) - Val(dtbDB(0).Item("利用者負担額公費分").ToString)
 
                     If Not IsDBNull(int保険請求額公費分) Then
                         ' The same right-aligned six-box split, applied to the computed integer
