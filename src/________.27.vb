@@ -53,7 +53,7 @@ Partial Module 様式第三の二保存
 
             ' Items whose service code ends in "9000" are counted as outside the benefit limit.
             ' Their units are subtracted at the 限度額管理対象単位数 step.
-            Dim 限度単位数data As New System.Data.OleDb.OleDbDataAdapter("SELECT IIf(IsNull([実績計])=False, Sum([実績計]*[単位数],[単位数])) AS 限度額管理対象外単位数, 介護記録サブ.整理番号, 介護記録サブ.サービスコード FROM(介護記録サブ) GROUP BY 介護記録サブ.サービスコード, 介護記録サブ.整理番号 HAVING (((Val(介護記録サブ.整理番号))=?) AND ((介護記録サブ.サービスコード) Like '*9000'));", Connection)
+            Dim 限度単位数data As New System.Data.OleDb.OleDbDataAdapter("SELECT Sum(IIf(IsNull([実績計])=False, [実績計]*[単位数],[単位数])) AS 限度額管理対象外単位数, 介護記録サブ.整理番号, 介護記録サブ.サービスコード FROM(介護記録サブ) GROUP BY 介護記録サブ.サービスコード, 介護記録サブ.整理番号 HAVING (((Val(介護記録サブ.整理番号))=?) AND ((介護記録サブ.サービスコード) Like '*9000'));", Connection)
             限度単位数data.SelectCommand.Parameters.AddWithValue("@整理番号", 提供サービス_実績フォロー.txt整理番号.Text)
             Dim 限度単位数DataTable As New System.Data.DataTable
             限度単位数data.Fill(限度単位数DataTable)

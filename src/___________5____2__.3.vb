@@ -637,12 +637,11 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
             End If
             If KYOTAKUSABISUKEIKAKUJIGYOUSHO_10_RNum = 2 Then
                 ' The second copy's public-fund claim is not read from the record. It is
-                ' public-fund units × unit price × (公費2給付率 minus 保険給付率 as a percent) / 100, cut to
+                ' public-fund units × unit price × (公費2給付率 minus 保険給付率) / 100, cut to
                 ' a whole number by Int, minus 利用者負担額公費分. Example: 1000 units, price 10.21, 公費2給付率
-                ' 100, 保険給付率 0.9 gives Int(1000 × 10.21 × 10 / 100) = 1021, and a burden of 0
-                ' leaves 1021. Every field used here is text converted implicitly, so each must
-                ' hold numeric text.
-                intSERVICETANIGOUKEI_rnum21 = Int(CStr(dt(0).Item("給付単位数公費分").ToString) * CStr(dt(0).Item("単位数単価").ToString) * (Val(CStr(dt(0).Item("公費2給付率").ToString)) - Val(dt(0).Item("保険給付率").ToString * 100)) / 100) - CStr(dt(0).Item("利用者負担額公費分").ToString)
+                ' 100, 保険給付率 90 gives Int(1000 × 10.21 × 10 / 100) = 1021, and a burden of 0
+                ' leaves 1021. Both rates are stored as percentages.
+                intSERVICETANIGOUKEI_rnum21 = Int(Val(dt(0).Item("給付単位数公費分").ToString) * Val(dt(0).Item("単位数単価").ToString) * (Val(CStr(dt(0).Item("公費2給付率").ToString)) - Val(dt(0).Item("保険給付率").ToString)) / 100) - Val(dt(0).Item("利用者負担額公費分").ToString)
                 If IsDBNull(intSERVICETANIGOUKEI_rnum21) = False Then
                     ' The derived amount is split the same way as the stored amounts:
                     ' right-aligned over six boxes, with only the last digit kept when it is
