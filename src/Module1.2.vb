@@ -395,9 +395,9 @@ Partial Module 様式第九保存
                     For DP = 0 To 提供サービス_実績フォロー.DataGridView2.Rows.Count - 1
                         DK = DK + Val(提供サービス_実績フォロー.DataGridView2.Rows(DP).Cells(5).Value)
                     Next
-                    ' Every DT2 value used from here on was read at the top, before any UPDATE in
-                    ' this method ran. Amounts written above, such as 単位数合計保険分, 単位数単価保険分 or 保険給付率,
-                    ' reach these formulas only on the next save.
+                    ' DT2 is read again here and after the later updates, so the formulas use the amounts
+                    ' written above (単位数合計保険分, 単位数単価保険分, 保険給付率 ...).
+                    DT2.Clear() : DA2.Fill(DT2)
                     If DT2(0)("単位数単価保険分").ToString = "" Then
                         XT = 0
                     Else
@@ -448,10 +448,12 @@ Partial Module 様式第九保存
                     For DP = 0 To 提供サービス_実績フォロー.DataGridView2.Rows.Count - 1
                         DK = DK + Val(提供サービス_実績フォロー.DataGridView2.Rows(DP).Cells(5).Value)
                     Next
+                    DT2.Clear() : DA2.Fill(DT2)
                     If .opt公費給付無.Checked Then
 
 
                         XT = Int(IIf(IsDBNull(DT2(0)("単位数合計保険分").ToString), 0, (Val(DT2(0)("単位数合計保険分").ToString))) * (IIf(IsDBNull(DT2(0)("単位数単価保険分").ToString), 0, Val(DT2(0)("単位数単価保険分").ToString))) - IIf(IsDBNull(DT2(0)("請求額保険分").ToString), 0, Val(DT2(0)("請求額保険分").ToString)) - IIf(IsDBNull(DT2(0)("請求額公費分").ToString), 0, Val(DT2(0)("請求額公費分").ToString)) - IIf(IsDBNull(DT2(0)("利用者負担額公費分").ToString), 0, Val(DT2(0)("利用者負担額公費分").ToString)))
+                        DT2.Clear() : DA2.Fill(DT2)
                         If DT2(0)("単位数単価保険分").ToString = "" Then
 
                             XT = Int(0 - IIf(IsDBNull(DT2(0)("請求額保険分").ToString), 0, Val(DT2(0)("請求額保険分").ToString)) - IIf(IsDBNull(DT2(0)("請求額公費分").ToString), 0, Val(DT2(0)("請求額公費分").ToString)) - IIf(IsDBNull(DT2(0)("利用者負担額公費分").ToString), 0, Val(DT2(0)("利用者負担額公費分").ToString)))
@@ -477,6 +479,7 @@ Partial Module 様式第九保存
                             cmd2.ExecuteNonQuery()
                         End If
                     End If
+                    DT2.Clear() : DA2.Fill(DT2)
                     If Not IsDBNull(DT2(0)("合計").ToString) Then
                         cmd2.CommandText = "UPDATE 様式第九 SET 保険分特定治療単位数合計 = '" & IIf(IsDBNull(DT2(0)("合計").ToString), 0, Val(DT2(0)("合計").ToString)) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cmd2.ExecuteNonQuery()
@@ -487,6 +490,7 @@ Partial Module 様式第九保存
                         cmd2.ExecuteNonQuery()
                     End If
 
+                    DT2.Clear() : DA2.Fill(DT2)
                     If Not IsDBNull(DT2(0)("保険分特定治療単位数合計").ToString) Then
                         ' Special-treatment insurer claim = units × 10 × rate / 100. Example: 200
                         ' × 10 × 90 / 100 = 1800. A blank rate gives 0.
@@ -513,6 +517,7 @@ Partial Module 様式第九保存
                     cmd2.CommandText = "UPDATE 様式第九 SET 公費分特定治療給付率 ='" & DK7 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     cmd2.ExecuteNonQuery()
 
+                    DT2.Clear() : DA2.Fill(DT2)
                     If IsDBNull(DT2(0)("公費分特定治療単位数合計").ToString) Then
                         cmd2.CommandText = "UPDATE 様式第九 SET 公費分特定治療請求額 = 0 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cmd2.ExecuteNonQuery()
@@ -723,6 +728,7 @@ Partial Module 様式第九保存
         ' The key is characters 2–3 and the last two characters of the month text, joined by "/".
         ' Example: "27" and "04" give "27/04".
         DA3.SelectCommand.Parameters.AddWithValue("?", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
+        DT2.Clear() : DA2.Fill(DT2)
         Dim DT3 As DataTable = New DataTable
         DA3.Fill(DT3)
 

@@ -147,7 +147,7 @@ Partial Module 様式第九保存
 
                         ' Total cost is the insurance claim plus the public claim plus the user
                         ' share, e.g. 9000 + 500 + 1000 = 10500.
-                        X = Int(IIf(IsDBNull(ds公費給付.AsEnumerable().ElementAtOrDefault(0)("請求額保険分").ToString), 0, Val(ds公費給付.AsEnumerable().ElementAtOrDefault(0)("請求額保険分").ToString)) + IIf(IsDBNull(ds公費給付.AsEnumerable().ElementAtOrDefault(0)("請求額公費分").ToString), 0, Val(ds公費給付.AsEnumerable().ElementAtOrDefault(0)("請求額公費分")).ToString) + IIf(IsDBNull(ds公費給付.AsEnumerable().ElementAtOrDefault(0)("利用者負担額保険分").ToString), 0, Val(ds公費給付.AsEnumerable().ElementAtOrDefault(0)("利用者負担額保険分").ToString)))
+                        X = Int(IIf(IsDBNull(ds公費給付.AsEnumerable().ElementAtOrDefault(0)("請求額保険分").ToString), 0, Val(ds公費給付.AsEnumerable().ElementAtOrDefault(0)("請求額保険分").ToString)) + IIf(IsDBNull(ds公費給付.AsEnumerable().ElementAtOrDefault(0)("請求額公費分").ToString), 0, Val(ds公費給付.AsEnumerable().ElementAtOrDefault(0)("請求額公費分").ToString)) + IIf(IsDBNull(ds公費給付.AsEnumerable().ElementAtOrDefault(0)("利用者負担額保険分").ToString), 0, Val(ds公費給付.AsEnumerable().ElementAtOrDefault(0)("利用者負担額保険分").ToString)))
 
                         dr新規1.費用合計 = X
                         dr新規1.保険請求額 = X1

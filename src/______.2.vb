@@ -7,7 +7,7 @@ Imports System.Data.OleDb
 Module 様式第七保存
     ''' <summary>
     ''' Does nothing unless the service code starts with 43. With no Form 7 row for the 整理番号 it
-    ''' inserts one and may add a billing row; otherwise it overwrites the existing row.
+    ''' inserts one and may add a billing row; then it fills the row with this month's services.
     ''' </summary>
     Sub 保存1()
 
@@ -105,7 +105,7 @@ Module 様式第七保存
                     End With
 
                 End If
-            Else
+            End If
 
                 With 利用者登録
                     Using cn2 As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
@@ -221,7 +221,6 @@ Module 様式第七保存
                     End Using
                 End With
 
-            End If
         End If
     End Sub
 

@@ -99,12 +99,12 @@ Partial Module 様式第三の二保存
                     ' statement and no billing row are stored.
                     Try
                         R.整理番号 = .txt整理番号.Text
-                        R.公費1負担者番号 = IIf(.txt公費1負担者番号.Text = "", "", .txt公費1負担者番号.Text)
-                        R.公費1受給者番号 = IIf(.txt公費1受給者番号.Text = "", "", .txt公費1受給者番号.Text)
-                        R.公費2負担者番号 = IIf(.txt公費2負担者番号.Text = "", "", .txt公費2負担者番号.Text)
-                        R.公費2受給者番号 = IIf(.txt公費2受給者番号.Text = "", "", .txt公費2受給者番号.Text)
-                        R.公費3負担者番号 = IIf(.txt公費3負担者番号.Text = "", "", .txt公費3負担者番号.Text)
-                        R.公費3受給者番号 = IIf(.txt公費3受給者番号.Text = "", "", .txt公費3受給者番号.Text)
+                        R.公費1負担者番号 = IIf(.txt公費1負担者番号.Text = "", 0, .txt公費1負担者番号.Text)
+                        R.公費1受給者番号 = IIf(.txt公費1受給者番号.Text = "", 0, .txt公費1受給者番号.Text)
+                        R.公費2負担者番号 = IIf(.txt公費2負担者番号.Text = "", 0, .txt公費2負担者番号.Text)
+                        R.公費2受給者番号 = IIf(.txt公費2受給者番号.Text = "", 0, .txt公費2受給者番号.Text)
+                        R.公費3負担者番号 = IIf(.txt公費3負担者番号.Text = "", 0, .txt公費3負担者番号.Text)
+                        R.公費3受給者番号 = IIf(.txt公費3受給者番号.Text = "", 0, .txt公費3受給者番号.Text)
                         R.被保険者番号 = IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text)
                         R.フリガナ = IIf(.よみ.Text = "", "", .よみ.Text)
                         R.氏名 = IIf(.氏名.Text = "", "", .氏名.Text)
@@ -114,7 +114,7 @@ Partial Module 様式第三の二保存
                         R.認定有効期間開始 = IIf(.txt認定有効期間開始.Text = "", "", .txt認定有効期間開始.Text)
                         R.認定有効期間終了 = IIf(.txt認定有効期間終了.Text = "", "", .txt認定有効期間終了.Text)
                         R.実施年月 = IIf(.cbo実施年月.Text = "", "", .cbo実施年月.Text)
-                        R.保険者番号 = IIf(.保険者番号.Text = "", "", .保険者番号.Text)
+                        R.保険者番号 = IIf(.保険者番号.Text = "", 0, .保険者番号.Text)
                         R.請求事業者事業所番号 = IIf(.居宅サービス業者番号.Text = "", "", .居宅サービス業者番号.Text)
                         R.請求事業者事業所名称 = IIf(.居宅サービス業者事業所名.Text = "", "", .居宅サービス業者事業所名.Text)
                         R.請求事業者郵便番号 = IIf(.郵便番号.Text = "", "", .郵便番号.Text)

@@ -365,7 +365,7 @@ Partial Module 帳票様式第九作成
 
             ' Entry and discharge dates use the birth-date layout, and an empty field leaves the
             ' boxes blank.
-            If IsDBNull(Dt1(0).Item("入所年月日").ToString) = False Then
+            If IsDBNull(Dt1(0).Item("入所年月日")) = False Then
                 .Cells(18, 16) = Mid(Dt1(0).Item("入所年月日").ToString, 2, 1)
                 .Cells(18, 19) = Mid(Dt1(0).Item("入所年月日").ToString, 3, 1)
                 .Cells(18, 25) = Mid(Dt1(0).Item("入所年月日").ToString, 5, 1)
@@ -375,7 +375,7 @@ Partial Module 帳票様式第九作成
 
             End If
 
-            If IsDBNull(Dt1(0).Item("退所年月日").ToString) = False Then
+            If IsDBNull(Dt1(0).Item("退所年月日")) = False Then
                 .Cells(18, 52) = Mid(Dt1(0).Item("退所年月日").ToString, 2, 1)
                 .Cells(18, 55) = Mid(Dt1(0).Item("退所年月日").ToString, 3, 1)
                 .Cells(18, 61) = Mid(Dt1(0).Item("退所年月日").ToString, 5, 1)
@@ -537,7 +537,7 @@ Partial Module 帳票様式第九作成
                 WSShapes.Line.Weight = 1
             End If
 
-            If IsDBNull(Dt1(0).Item("単位数合計保険分").ToString) = False Then
+            If IsDBNull(Dt1(0).Item("単位数合計保険分")) = False Then
 
                 ' Amounts are right-aligned into six boxes five columns apart. Each box takes the
                 ' digit at its place counted from the right, and boxes left of the first digit
@@ -555,7 +555,7 @@ Partial Module 帳票様式第九作成
 
             End If
 
-            If IsDBNull(Dt1(0).Item("単位数合計公費分").ToString) = False Then
+            If IsDBNull(Dt1(0).Item("単位数合計公費分")) = False Then
                 .Cells(48, 55) = IIf(Len(Dt1(0).Item("単位数合計公費分").ToString) = 6, Left(Dt1(0).Item("単位数合計公費分").ToString, 1), "")
                 .Cells(48, 60) = IIf(Len(Dt1(0).Item("単位数合計公費分").ToString) = 6, Mid(Dt1(0).Item("単位数合計公費分").ToString, 2, 1), IIf(Len(Dt1(0).Item("単位数合計公費分").ToString) = 5, Left(Dt1(0).Item("単位数合計公費分").ToString, 1), ""))
                 .Cells(48, 65) = IIf(Len(Dt1(0).Item("単位数合計公費分").ToString) = 6, Mid(Dt1(0).Item("単位数合計公費分").ToString, 3, 1), IIf(Len(Dt1(0).Item("単位数合計公費分").ToString) = 5, Mid(Dt1(0).Item("単位数合計公費分").ToString, 2, 1), IIf(Len(Dt1(0).Item("単位数合計公費分").ToString) = 4, Left(Dt1(0).Item("単位数合計公費分").ToString, 1), "")))
@@ -568,7 +568,7 @@ Partial Module 帳票様式第九作成
             End If
 
 
-            If IsDBNull(Dt1(0).Item("保険分特定治療単位数合計").ToString) = False Then
+            If IsDBNull(Dt1(0).Item("保険分特定治療単位数合計")) = False Then
                 .Cells(48, 85) = IIf(Len(Dt1(0).Item("保険分特定治療単位数合計").ToString) = 6, Left(Dt1(0).Item("保険分特定治療単位数合計").ToString, 1), "")
                 .Cells(48, 90) = IIf(Len(Dt1(0).Item("保険分特定治療単位数合計").ToString) = 6, Mid(Dt1(0).Item("保険分特定治療単位数合計").ToString, 2, 1), IIf(Len(Dt1(0).Item("保険分特定治療単位数合計").ToString) = 5, Left(Dt1(0).Item("保険分特定治療単位数合計").ToString, 1), ""))
                 .Cells(48, 95) = IIf(Len(Dt1(0).Item("保険分特定治療単位数合計").ToString) = 6, Mid(Dt1(0).Item("保険分特定治療単位数合計").ToString, 3, 1), IIf(Len(Dt1(0).Item("保険分特定治療単位数合計").ToString) = 5, Mid(Dt1(0).Item("保険分特定治療単位数合計").ToString, 2, 1), IIf(Len(Dt1(0).Item("保険分特定治療単位数合計").ToString) = 4, Left(Dt1(0).Item("保険分特定治療単位数合計").ToString, 1), "")))
@@ -580,7 +580,7 @@ Partial Module 帳票様式第九作成
             End If
 
 
-            If IsDBNull(Dt1(0).Item("公費分特定治療単位数合計").ToString) = False Then
+            If IsDBNull(Dt1(0).Item("公費分特定治療単位数合計")) = False Then
                 .Cells(48, 115) = IIf(Len(Dt1(0).Item("公費分特定治療単位数合計").ToString) = 6, Left(Dt1(0).Item("公費分特定治療単位数合計").ToString, 1), "")
                 .Cells(48, 120) = IIf(Len(Dt1(0).Item("公費分特定治療単位数合計").ToString) = 6, Mid(Dt1(0).Item("公費分特定治療単位数合計").ToString, 2, 1), IIf(Len(Dt1(0).Item("公費分特定治療単位数合計").ToString) = 5, Left(Dt1(0).Item("公費分特定治療単位数合計").ToString, 1), ""))
                 .Cells(48, 125) = IIf(Len(Dt1(0).Item("公費分特定治療単位数合計").ToString) = 6, Mid(Dt1(0).Item("公費分特定治療単位数合計").ToString, 3, 1), IIf(Len(Dt1(0).Item("公費分特定治療単位数合計").ToString) = 5, Mid(Dt1(0).Item("公費分特定治療単位数合計").ToString, 2, 1), IIf(Len(Dt1(0).Item("公費分特定治療単位数合計").ToString) = 4, Left(Dt1(0).Item("公費分特定治療単位数合計").ToString, 1), "")))
@@ -647,7 +647,7 @@ Partial Module 帳票様式第九作成
 
             End If
 
-            If IsDBNull(Dt1(0).Item("請求額保険分").ToString) = False Then
+            If IsDBNull(Dt1(0).Item("請求額保険分")) = False Then
                 .Cells(51, 25) = IIf(Len(Dt1(0).Item("請求額保険分").ToString) = 6, Left(Dt1(0).Item("請求額保険分").ToString, 1), "")
                 .Cells(51, 30) = IIf(Len(Dt1(0).Item("請求額保険分").ToString) = 6, Mid(Dt1(0).Item("請求額保険分").ToString, 2, 1), IIf(Len(Dt1(0).Item("請求額保険分").ToString) = 5, Left(Dt1(0).Item("請求額保険分").ToString, 1), ""))
                 .Cells(51, 35) = IIf(Len(Dt1(0).Item("請求額保険分").ToString) = 6, Mid(Dt1(0).Item("請求額保険分").ToString, 3, 1), IIf(Len(Dt1(0).Item("請求額保険分").ToString) = 5, Mid(Dt1(0).Item("請求額保険分").ToString, 2, 1), IIf(Len(Dt1(0).Item("請求額保険分").ToString) = 4, Left(Dt1(0).Item("請求額保険分").ToString, 1), "")))
@@ -657,7 +657,7 @@ Partial Module 帳票様式第九作成
             End If
 
 
-            If IsDBNull(Dt1(0).Item("請求額公費分").ToString) = False Then
+            If IsDBNull(Dt1(0).Item("請求額公費分")) = False Then
                 .Cells(51, 55) = IIf(Len(Dt1(0).Item("請求額公費分").ToString) = 6, Left(Dt1(0).Item("請求額公費分").ToString, 1), "")
                 .Cells(51, 60) = IIf(Len(Dt1(0).Item("請求額公費分").ToString) = 6, Mid(Dt1(0).Item("請求額公費分").ToString, 2, 1), IIf(Len(Dt1(0).Item("請求額公費分").ToString) = 5, Left(Dt1(0).Item("請求額公費分").ToString, 1), ""))
                 .Cells(51, 65) = IIf(Len(Dt1(0).Item("請求額公費分").ToString) = 6, Mid(Dt1(0).Item("請求額公費分").ToString, 3, 1), IIf(Len(Dt1(0).Item("請求額公費分").ToString) = 5, Mid(Dt1(0).Item("請求額公費分").ToString, 2, 1), IIf(Len(Dt1(0).Item("請求額公費分").ToString) = 4, Left(Dt1(0).Item("請求額公費分").ToString, 1), "")))
@@ -666,7 +666,7 @@ Partial Module 帳票様式第九作成
                 .Cells(51, 80) = Right(Dt1(0).Item("請求額公費分").ToString, 1)
             End If
 
-            If IsDBNull(Dt1(0).Item("保険分特定治療請求額").ToString) = False Then
+            If IsDBNull(Dt1(0).Item("保険分特定治療請求額")) = False Then
                 .Cells(51, 85) = IIf(Len(Dt1(0).Item("保険分特定治療請求額").ToString) = 6, Left(Dt1(0).Item("保険分特定治療請求額").ToString, 1), "")
                 .Cells(51, 90) = IIf(Len(Dt1(0).Item("保険分特定治療請求額").ToString) = 6, Mid(Dt1(0).Item("保険分特定治療請求額").ToString, 2, 1), IIf(Len(Dt1(0).Item("保険分特定治療請求額").ToString) = 5, Left(Dt1(0).Item("保険分特定治療請求額").ToString, 1), ""))
                 .Cells(51, 95) = IIf(Len(Dt1(0).Item("保険分特定治療請求額").ToString) = 6, Mid(Dt1(0).Item("保険分特定治療請求額").ToString, 3, 1), IIf(Len(Dt1(0).Item("保険分特定治療請求額").ToString) = 5, Mid(Dt1(0).Item("保険分特定治療請求額").ToString, 2, 1), IIf(Len(Dt1(0).Item("保険分特定治療請求額").ToString) = 4, Left(Dt1(0).Item("保険分特定治療請求額").ToString, 1), "")))
@@ -675,7 +675,7 @@ Partial Module 帳票様式第九作成
                 .Cells(51, 110) = IIf(Dt1(0).Item("保険分特定治療請求額").ToString = 0, "", Right(Dt1(0).Item("保険分特定治療請求額").ToString, 1))
             End If
 
-            If IsDBNull(Dt1(0).Item("公費分特定治療請求額").ToString) = False Then
+            If IsDBNull(Dt1(0).Item("公費分特定治療請求額")) = False Then
                 ' Whether the public special-treatment claim prints depends on cell (45,112). This
                 ' routine never writes that cell, so its value comes from the template as opened.
                 ' When the cell is empty, all six boxes are cleared even if the record holds an
@@ -700,7 +700,7 @@ Partial Module 帳票様式第九作成
             End If
 
 
-            If IsDBNull(Dt1(0).Item("利用者負担額保険分").ToString) = False Then
+            If IsDBNull(Dt1(0).Item("利用者負担額保険分")) = False Then
 
                 ' The printed user charge is not the stored 利用者負担額保険分 field, which only decides
                 ' whether this block runs. The value is total units times unit price, minus the
@@ -709,16 +709,16 @@ Partial Module 帳票様式第九作成
                 ' zeros leaves 1090, printed right-aligned as 1, 0, 9, 0 in the last four boxes.
                 XT = Int(IIf(IsDBNull(Dt1(0).Item("単位数合計保険分").ToString.ToString) = True, 0, Val(Dt1(0).Item("単位数合計保険分").ToString.ToString)) * IIf(IsDBNull(Dt1(0).Item("単位数単価保険分").ToString) = True, 0, Dt1(0).Item("単位数単価保険分").ToString) - IIf(IsDBNull(Dt1(0).Item("請求額保険分").ToString.ToString) = True, 0, Val(Dt1(0).Item("請求額保険分").ToString.ToString)) - IIf(IsDBNull(Dt1(0).Item("請求額公費分").ToString.ToString) = True, 0, Val(Dt1(0).Item("請求額公費分").ToString.ToString)) - IIf(IsDBNull(Dt1(0).Item("利用者負担額公費分").ToString.ToString) = True, 0, Val(Dt1(0).Item("利用者負担額公費分").ToString.ToString)))
 
-                .Cells(52, 25) = IIf(Len(XT) = 6, Left(XT, 1), "")
-                .Cells(52, 30) = IIf(Len(XT) = 6, Mid(XT, 2, 1), IIf(Len(XT) = 5, Left(XT, 1), ""))
-                .Cells(52, 35) = IIf(Len(XT) = 6, Mid(XT, 3, 1), IIf(Len(XT) = 5, Mid(XT, 2, 1), IIf(Len(XT) = 4, Left(XT, 1), "")))
-                .Cells(52, 40) = IIf(Len(XT) = 6, Mid(XT, 4, 1), IIf(Len(XT) = 5, Mid(XT, 3, 1), IIf(Len(XT) = 4, Mid(XT, 2, 1), IIf(Len(XT) = 3, Left(XT, 1), ""))))
-                .Cells(52, 45) = IIf(Len(XT) = 6, Mid(XT, 5, 1), IIf(Len(XT) = 5, Mid(XT, 4, 1), IIf(Len(XT) = 4, Mid(XT, 3, 1), IIf(Len(XT) = 3, Mid(XT, 2, 1), IIf(Len(XT) = 2, Left(XT, 1), "")))))
+                .Cells(52, 25) = IIf(Len(CStr(XT)) = 6, Left(XT, 1), "")
+                .Cells(52, 30) = IIf(Len(CStr(XT)) = 6, Mid(XT, 2, 1), IIf(Len(CStr(XT)) = 5, Left(XT, 1), ""))
+                .Cells(52, 35) = IIf(Len(CStr(XT)) = 6, Mid(XT, 3, 1), IIf(Len(CStr(XT)) = 5, Mid(XT, 2, 1), IIf(Len(CStr(XT)) = 4, Left(XT, 1), "")))
+                .Cells(52, 40) = IIf(Len(CStr(XT)) = 6, Mid(XT, 4, 1), IIf(Len(CStr(XT)) = 5, Mid(XT, 3, 1), IIf(Len(CStr(XT)) = 4, Mid(XT, 2, 1), IIf(Len(CStr(XT)) = 3, Left(XT, 1), ""))))
+                .Cells(52, 45) = IIf(Len(CStr(XT)) = 6, Mid(XT, 5, 1), IIf(Len(CStr(XT)) = 5, Mid(XT, 4, 1), IIf(Len(CStr(XT)) = 4, Mid(XT, 3, 1), IIf(Len(CStr(XT)) = 3, Mid(XT, 2, 1), IIf(Len(CStr(XT)) = 2, Left(XT, 1), "")))))
                 .Cells(52, 50) = Right(XT, 1)
 
             End If
 
-            If IsDBNull(Dt1(0).Item("利用者負担額公費分").ToString) = False Then
+            If IsDBNull(Dt1(0).Item("利用者負担額公費分")) = False Then
                 .Cells(52, 55) = IIf(Len(Dt1(0).Item("利用者負担額公費分").ToString) = 6, Left(Dt1(0).Item("利用者負担額公費分").ToString, 1), "")
                 .Cells(52, 60) = IIf(Len(Dt1(0).Item("利用者負担額公費分").ToString) = 6, Mid(Dt1(0).Item("利用者負担額公費分").ToString, 2, 1), IIf(Len(Dt1(0).Item("利用者負担額公費分").ToString) = 5, Left(Dt1(0).Item("利用者負担額公費分").ToString, 1), ""))
                 .Cells(52, 65) = IIf(Len(Dt1(0).Item("利用者負担額公費分").ToString) = 6, Mid(Dt1(0).Item("利用者負担額公費分").ToString, 3, 1), IIf(Len(Dt1(0).Item("利用者負担額公費分").ToString) = 5, Mid(Dt1(0).Item("利用者負担額公費分").ToString, 2, 1), IIf(Len(Dt1(0).Item("利用者負担額公費分").ToString) = 4, Left(Dt1(0).Item("利用者負担額公費分").ToString, 1), "")))

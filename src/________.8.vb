@@ -49,7 +49,7 @@ Partial Module 帳票様式第九作成
 
 
         With objSheet
-            If IsDBNull(dt(0)("保険分特定治療利用者負担額").ToString) = False Then
+            If IsDBNull(dt(0)("保険分特定治療利用者負担額")) = False Then
 
                 ' Amounts are right-aligned over six cells five columns apart. For example, 12345
                 ' leaves column 85 blank and puts 1 through 5 into columns 90 to 110. Only lengths
@@ -64,7 +64,7 @@ Partial Module 帳票様式第九作成
                 .Cells(52, 110) = IIf(dt(0)("保険分特定治療利用者負担額").ToString = 0, "", Right(dt(0)("保険分特定治療利用者負担額").ToString, 1))
             End If
 
-            If IsDBNull(dt(0)("公費分特定治療利用者負担額").ToString) = False Then
+            If IsDBNull(dt(0)("公費分特定治療利用者負担額")) = False Then
 
                 .Cells(52, 115) = IIf(Len(dt(0)("公費分特定治療利用者負担額").ToString) = 6, Left(dt(0)("公費分特定治療利用者負担額").ToString, 1), "")
                 .Cells(52, 120) = IIf(Len(dt(0)("公費分特定治療利用者負担額").ToString) = 6, Mid(dt(0)("公費分特定治療利用者負担額").ToString, 2, 1), IIf(Len(dt(0)("公費分特定治療利用者負担額").ToString) = 5, Left(dt(0)("公費分特定治療利用者負担額").ToString, 1), ""))
@@ -81,7 +81,7 @@ Partial Module 帳票様式第九作成
             .Cells(30, 23) = IIf(IsDBNull(dt(0)("緊急時傷病名2").ToString), "", dt(0)("緊急時傷病名2").ToString)
             .Cells(31, 23) = IIf(IsDBNull(dt(0)("緊急時傷病名3").ToString), "", dt(0)("緊急時傷病名3").ToString)
 
-            If IsDBNull(dt(0)("緊急治療開始年月日1").ToString) = False Then
+            If IsDBNull(dt(0)("緊急治療開始年月日1")) = False Then
                 ' Only characters 2, 3, 5, 6 and 8 and the last character are copied. Characters
                 ' 1, 4 and 7 are skipped, so the stored text must keep its digits at exactly those
                 ' positions.
@@ -92,7 +92,7 @@ Partial Module 帳票様式第九作成
                 .Cells(29, 130) = Mid(dt(0)("緊急治療開始年月日1").ToString, 8, 1)
                 .Cells(29, 135) = Right(dt(0)("緊急治療開始年月日1").ToString, 1)
             End If
-            If IsDBNull(dt(0)("緊急治療開始年月日2").ToString) = False Then
+            If IsDBNull(dt(0)("緊急治療開始年月日2")) = False Then
                 .Cells(30, 100) = Mid(dt(0)("緊急治療開始年月日2").ToString, 2, 1)
                 .Cells(30, 105) = Mid(dt(0)("緊急治療開始年月日2").ToString, 3, 1)
                 .Cells(30, 115) = Mid(dt(0)("緊急治療開始年月日2").ToString, 5, 1)
@@ -100,7 +100,7 @@ Partial Module 帳票様式第九作成
                 .Cells(30, 130) = Mid(dt(0)("緊急治療開始年月日2").ToString, 8, 1)
                 .Cells(30, 135) = Right(dt(0)("緊急治療開始年月日2").ToString, 1)
             End If
-            If IsDBNull(dt(0)("緊急治療開始年月日3").ToString) = False Then
+            If IsDBNull(dt(0)("緊急治療開始年月日3")) = False Then
                 .Cells(31, 100) = Mid(dt(0)("緊急治療開始年月日3").ToString, 2, 1)
                 .Cells(31, 105) = Mid(dt(0)("緊急治療開始年月日3").ToString, 3, 1)
                 .Cells(31, 115) = Mid(dt(0)("緊急治療開始年月日3").ToString, 5, 1)
@@ -109,56 +109,56 @@ Partial Module 帳票様式第九作成
                 .Cells(31, 135) = Right(dt(0)("緊急治療開始年月日3").ToString, 1)
             End If
 
-            If IsDBNull(dt(0)("緊急時治療管理単位数計").ToString) = False Then
+            If IsDBNull(dt(0)("緊急時治療管理単位数計")) = False Then
                 .Cells(32, 36) = dt(0)("緊急時治療管理単位数計").ToString
             End If
-            If IsDBNull(dt(0)("緊急時治療管理単位数").ToString) = False Then
+            If IsDBNull(dt(0)("緊急時治療管理単位数")) = False Then
                 .Cells(32, 54) = IIf(dt(0)("緊急時治療管理単位数").ToString = 0, "", dt(0)("緊急時治療管理単位数").ToString)
             End If
-            If IsDBNull(dt(0)("緊急時治療管理日").ToString) = False Then
+            If IsDBNull(dt(0)("緊急時治療管理日")) = False Then
                 ' A two-digit day count splits into tens and units cells. A one-digit count leaves
                 ' the tens cell blank.
                 .Cells(32, 72) = IIf(Len(dt(0)("緊急時治療管理日").ToString) = 2, Left(dt(0)("緊急時治療管理日").ToString, 1), "")
                 .Cells(32, 76) = IIf(dt(0)("緊急時治療管理日").ToString = 0, "", Right(dt(0)("緊急時治療管理日").ToString, 1))
             End If
 
-            If IsDBNull(dt(0)("リハビリテーション").ToString) = False Then
+            If IsDBNull(dt(0)("リハビリテーション")) = False Then
                 .Cells(33, 36) = dt(0)("リハビリテーション").ToString
             End If
-            If IsDBNull(dt(0)("処置").ToString) = False Then
+            If IsDBNull(dt(0)("処置")) = False Then
                 .Cells(34, 36) = dt(0)("処置").ToString
             End If
-            If IsDBNull(dt(0)("手術").ToString) = False Then
+            If IsDBNull(dt(0)("手術")) = False Then
                 .Cells(35, 36) = dt(0)("手術").ToString
             End If
-            If IsDBNull(dt(0)("麻酔").ToString) = False Then
+            If IsDBNull(dt(0)("麻酔")) = False Then
                 .Cells(36, 36) = dt(0)("麻酔").ToString
             End If
-            If IsDBNull(dt(0)("放射線治療").ToString) = False Then
+            If IsDBNull(dt(0)("放射線治療")) = False Then
                 .Cells(37, 36) = dt(0)("放射線治療").ToString
             End If
-            If IsDBNull(dt(0)("合計").ToString) = False Then
+            If IsDBNull(dt(0)("合計")) = False Then
                 ' The total is recomputed from the five component columns with Val, where empty
                 ' text counts as 0. For example, 10 + 20 + 0 + 0 + 5 prints 35. The 合計 column only
                 ' gates the write and its own value is not used.
                 .Cells(38, 36) = IIf(IsDBNull(dt(0)("リハビリテーション").ToString) = True, 0, Val(dt(0)("リハビリテーション").ToString)) + IIf(IsDBNull(dt(0)("処置").ToString) = True, 0, Val(dt(0)("処置").ToString)) + IIf(IsDBNull(dt(0)("手術").ToString) = True, 0, Val(dt(0)("手術").ToString)) + IIf(IsDBNull(dt(0)("麻酔").ToString) = True, 0, Val(dt(0)("麻酔").ToString)) + IIf(IsDBNull(dt(0)("放射線治療").ToString) = True, 0, Val(dt(0)("放射線治療").ToString))
             End If
-            If IsDBNull(dt(0)("往診日数").ToString) = False Then
+            If IsDBNull(dt(0)("往診日数")) = False Then
                 .Cells(39, 19) = IIf(Len(dt(0)("往診日数").ToString) = 2, Left(dt(0)("往診日数").ToString, 1), "")
                 .Cells(39, 23) = Right(dt(0)("往診日数").ToString, 1)
             End If
-            If IsDBNull(dt(0)("往診医療機関名").ToString) = False Then
+            If IsDBNull(dt(0)("往診医療機関名")) = False Then
                 .Cells(39, 44) = dt(0)("往診医療機関名").ToString
             End If
-            If IsDBNull(dt(0)("通院日数").ToString) = False Then
+            If IsDBNull(dt(0)("通院日数")) = False Then
                 .Cells(39, 91) = IIf(Len(dt(0)("通院日数").ToString) = 2, Left(dt(0)("通院日数").ToString, 1), "")
                 .Cells(39, 95) = Right(dt(0)("通院日数").ToString, 1)
             End If
-            If IsDBNull(dt(0)("通院医療機関名").ToString) = False Then
+            If IsDBNull(dt(0)("通院医療機関名")) = False Then
                 .Cells(39, 116) = dt(0)("通院医療機関名").ToString
             End If
 
-            If IsDBNull(dt(0)("摘要").ToString) = False Then
+            If IsDBNull(dt(0)("摘要")) = False Then
                 .Cells(34, 54) = dt(0)("摘要").ToString
             End If
 
@@ -184,7 +184,7 @@ Partial Module 帳票様式第九作成
             .Cells(43, 48) = IIf(Len(dt2(0)("特定診療単位数").ToString.ToString) = 4, Mid(dt2(0)("特定診療単位数").ToString.ToString, 2, 1), IIf(Len(dt2(0)("特定診療単位数").ToString.ToString) = 3, Left(dt2(0)("特定診療単位数").ToString.ToString, 1), ""))
             .Cells(43, 52) = IIf(Len(dt2(0)("特定診療単位数").ToString.ToString) = 4, Mid(dt2(0)("特定診療単位数").ToString.ToString, 3, 1), IIf(Len(dt2(0)("特定診療単位数").ToString.ToString) = 3, Mid(dt2(0)("特定診療単位数").ToString.ToString, 2, 1), IIf(Len(dt2(0)("特定診療単位数").ToString.ToString) = 2, Left(dt2(0)("特定診療単位数").ToString.ToString, 1), "")))
             .Cells(43, 56) = IIf(IsDBNull(dt2(0)("特定診療単位数").ToString.ToString) = True, "", Right(dt2(0)("特定診療単位数").ToString.ToString, 1))
-            If dt2(0)("特定診療単位数").ToString.ToString = 0 Then
+            If Val(dt2(0)("特定診療単位数").ToString) = 0 Then
                 .Cells(43, 44) = ""
                 .Cells(43, 48) = ""
                 .Cells(43, 52) = ""
@@ -193,19 +193,17 @@ Partial Module 帳票様式第九作成
 
 
             .Cells(43, 60) = IIf(Len(dt2(0)("回数").ToString.ToString) = 2, Left(dt2(0)("回数").ToString.ToString, 1), "")
-            .Cells(43, 64) = IIf(dt2(0)("回数").ToString.ToString = 0, "", Right(dt2(0)("回数").ToString.ToString, 1))
+            .Cells(43, 64) = IIf(Val(dt2(0)("回数").ToString) = 0, "", Right(dt2(0)("回数").ToString.ToString, 1))
             ' Val returns Double, and assigning the product to an Integer raises an overflow above
             ' Integer range, which goes to L0. For example, 850 units × 3 times gives 2550.
-            xxxx = Val(dt2(0)("特定診療費単位数").ToString.ToString) * Val(dt2(0)("回数").ToString.ToString)
-            .Cells(43, 68) = IIf(Len(xxxx) = 5, Left(xxxx, 1), "")
+            xxxx = Val(dt2(0)("特定診療単位数").ToString.ToString) * Val(dt2(0)("回数").ToString.ToString)
+            .Cells(43, 68) = IIf(Len(CStr(xxxx)) = 5, Left(xxxx, 1), "")
 
-            .Cells(43, 72) = IIf(Len(xxxx) = 5, Mid(xxxx, 2, 1), IIf(Len(xxxx) = 4, Left(xxxx, 1), ""))
-            .Cells(43, 76) = IIf(Len(xxxx) = 5, Mid(xxxx, 3, 1), IIf(Len(xxxx) = 3, Mid(xxxx, 2, 1), IIf(Len(xxxx) = 2, Left(xxxx, 1), "")))
-            .Cells(43, 80) = IIf(Len(xxxx) = 5, Mid(xxxx, 4, 1), IIf(Len(xxxx) = 3, Mid(xxxx, 3, 1), IIf(Len(xxxx) = 2, Mid(xxxx, 2, 1), IIf(Len(xxxx) = 2, Left(xxxx, 1), ""))))
+            .Cells(43, 72) = IIf(Len(CStr(xxxx)) = 5, Mid(xxxx, 2, 1), IIf(Len(CStr(xxxx)) = 4, Left(xxxx, 1), ""))
+            .Cells(43, 76) = IIf(Len(CStr(xxxx)) = 5, Mid(xxxx, 3, 1), IIf(Len(CStr(xxxx)) = 3, Mid(xxxx, 2, 1), IIf(Len(CStr(xxxx)) = 2, Left(xxxx, 1), "")))
+            .Cells(43, 80) = IIf(Len(CStr(xxxx)) = 5, Mid(xxxx, 4, 1), IIf(Len(CStr(xxxx)) = 3, Mid(xxxx, 3, 1), IIf(Len(CStr(xxxx)) = 2, Mid(xxxx, 2, 1), IIf(Len(CStr(xxxx)) = 2, Left(xxxx, 1), ""))))
             .Cells(43, 84) = IIf(IsDBNull(xxxx) = True, "", Right(xxxx, 1))
-            ' Clearing here depends on column X of the 様式第九 row, not on the product computed
-            ' above.
-            If dt(0)("X").ToString = 0 Then
+            If CStr(xxxx) = 0 Then
                 .Cells(43, 68) = ""
                 .Cells(43, 72) = ""
                 .Cells(43, 76) = ""
@@ -218,9 +216,9 @@ Partial Module 帳票様式第九作成
             If 利用者登録.txt公費1負担者番号.Text <> "" Then
                 ' For example, 3 times at a ratio of 1 gives 3. A ratio left empty gives 0 through
                 ' Val, which clears the day cells below.
-                xxxx = Val(dt(0)("回数").ToString) * Val(利用者登録.txt公費日数の割合1.Text)
-                .Cells(43, 88) = IIf(Len(dt(0)("X").ToString) = 2, Left(dt(0)("X").ToString, 1), "")
-                .Cells(43, 92) = IIf(IsDBNull(dt(0)("X").ToString) = True, "", Right(dt(0)("X").ToString, 1))
+                xxxx = Val(dt2(0)("回数").ToString) * Val(利用者登録.txt公費日数の割合1.Text)
+                .Cells(43, 88) = IIf(Len(CStr(xxxx)) = 2, Left(CStr(xxxx), 1), "")
+                .Cells(43, 92) = IIf(IsDBNull(CStr(xxxx)) = True, "", Right(CStr(xxxx), 1))
                 If xxxx = 0 Then
                     .Cells(43, 88) = ""
                     .Cells(43, 92) = ""
@@ -231,13 +229,13 @@ Partial Module 帳票様式第九作成
 
                 ' This is the public-expense unit total. For example, 3 × 850 gives 2550, with the
                 ' same Integer overflow rule as above.
-                xxxxー = xxxx * Val(dt2(0)("特定診療費単位数").ToString.ToString)
+                xxxxー = xxxx * Val(dt2(0)("特定診療単位数").ToString.ToString)
 
-                .Cells(43, 96) = IIf(Len(xxxxー) = 5, Left(xxxxー, 1), "")
+                .Cells(43, 96) = IIf(Len(CStr(xxxxー)) = 5, Left(xxxxー, 1), "")
 
-                .Cells(43, 100) = IIf(Len(xxxxー) = 5, Mid(xxxxー, 2, 1), IIf(Len(xxxxー) = 4, Left(xxxxー, 1), ""))
-                .Cells(43, 104) = IIf(Len(xxxxー) = 5, Mid(xxxxー, 3, 1), IIf(Len(xxxxー) = 4, Mid(xxxxー, 2, 1), IIf(Len(xxxxー) = 3, Left(xxxxー, 1), "")))
-                .Cells(43, 108) = IIf(Len(xxxxー) = 5, Mid(xxxxー, 4, 1), IIf(Len(xxxxー) = 4, Mid(xxxxー, 3, 1), IIf(Len(xxxxー) = 3, Mid(xxxxー, 2, 1), IIf(Len(xxxxー) = 2, Left(xxxxー, 1), ""))))
+                .Cells(43, 100) = IIf(Len(CStr(xxxxー)) = 5, Mid(xxxxー, 2, 1), IIf(Len(CStr(xxxxー)) = 4, Left(xxxxー, 1), ""))
+                .Cells(43, 104) = IIf(Len(CStr(xxxxー)) = 5, Mid(xxxxー, 3, 1), IIf(Len(CStr(xxxxー)) = 4, Mid(xxxxー, 2, 1), IIf(Len(CStr(xxxxー)) = 3, Left(xxxxー, 1), "")))
+                .Cells(43, 108) = IIf(Len(CStr(xxxxー)) = 5, Mid(xxxxー, 4, 1), IIf(Len(CStr(xxxxー)) = 4, Mid(xxxxー, 3, 1), IIf(Len(CStr(xxxxー)) = 3, Mid(xxxxー, 2, 1), IIf(Len(CStr(xxxxー)) = 2, Left(xxxxー, 1), ""))))
                 .Cells(43, 112) = IIf(IsDBNull(xxxxー) = True, "", Right(xxxxー, 1))
                 If xxxxー = 0 Then
                     .Cells(43, 96) = ""
@@ -252,19 +250,19 @@ Partial Module 帳票様式第九作成
             .Cells(43, 116) = IIf(IsDBNull(dt2(0)("特定診療摘要").ToString.ToString) = True, "", dt2(0)("特定診療摘要").ToString.ToString)
 
 
-            If IsDBNull(dt(0)("保険分単位数合計").ToString) = False Then
-                .Cells(45, 68) = IIf(Len(dt(0)("保険分単位数合計").ToString) = 5, Left(dt(0)("保険分単位数合計").ToString, 1), "")
-                .Cells(45, 72) = IIf(Len(dt(0)("保険分単位数合計").ToString) = 5, Mid(dt(0)("保険分単位数合計").ToString, 2, 1), IIf(Len(dt(0)("保険分単位数合計").ToString) = 4, Left(dt(0)("保険分単位数合計").ToString, 1), ""))
-                .Cells(45, 76) = IIf(Len(dt(0)("保険分単位数合計").ToString) = 5, Mid(dt(0)("保険分単位数合計").ToString, 3, 1), IIf(Len(dt(0)("保険分単位数合計").ToString) = 4, Mid(dt(0)("保険分単位数合計").ToString, 2, 1), IIf(Len(dt(0)("保険分単位数合計").ToString) = 3, Left(dt(0)("保険分単位数合計").ToString, 1), "")))
-                .Cells(45, 80) = IIf(Len(dt(0)("保険分単位数合計").ToString) = 5, Mid(dt(0)("保険分単位数合計").ToString, 4, 1), IIf(Len(dt(0)("保険分単位数合計").ToString) = 4, Mid(dt(0)("保険分単位数合計").ToString, 3, 1), IIf(Len(dt(0)("保険分単位数合計").ToString) = 3, Mid(dt(0)("保険分単位数合計").ToString, 2, 1), IIf(Len(dt(0)("保険分単位数合計").ToString) = 2, Left(dt(0)("保険分単位数合計").ToString, 1), ""))))
-                .Cells(45, 84) = IIf(dt(0)("保険分単位数合計").ToString = 0, "", Right(dt(0)("保険分単位数合計").ToString, 1))
+            If IsDBNull(dt(0)("保険分特定治療単位数合計")) = False Then
+                .Cells(45, 68) = IIf(Len(dt(0)("保険分特定治療単位数合計").ToString) = 5, Left(dt(0)("保険分特定治療単位数合計").ToString, 1), "")
+                .Cells(45, 72) = IIf(Len(dt(0)("保険分特定治療単位数合計").ToString) = 5, Mid(dt(0)("保険分特定治療単位数合計").ToString, 2, 1), IIf(Len(dt(0)("保険分特定治療単位数合計").ToString) = 4, Left(dt(0)("保険分特定治療単位数合計").ToString, 1), ""))
+                .Cells(45, 76) = IIf(Len(dt(0)("保険分特定治療単位数合計").ToString) = 5, Mid(dt(0)("保険分特定治療単位数合計").ToString, 3, 1), IIf(Len(dt(0)("保険分特定治療単位数合計").ToString) = 4, Mid(dt(0)("保険分特定治療単位数合計").ToString, 2, 1), IIf(Len(dt(0)("保険分特定治療単位数合計").ToString) = 3, Left(dt(0)("保険分特定治療単位数合計").ToString, 1), "")))
+                .Cells(45, 80) = IIf(Len(dt(0)("保険分特定治療単位数合計").ToString) = 5, Mid(dt(0)("保険分特定治療単位数合計").ToString, 4, 1), IIf(Len(dt(0)("保険分特定治療単位数合計").ToString) = 4, Mid(dt(0)("保険分特定治療単位数合計").ToString, 3, 1), IIf(Len(dt(0)("保険分特定治療単位数合計").ToString) = 3, Mid(dt(0)("保険分特定治療単位数合計").ToString, 2, 1), IIf(Len(dt(0)("保険分特定治療単位数合計").ToString) = 2, Left(dt(0)("保険分特定治療単位数合計").ToString, 1), ""))))
+                .Cells(45, 84) = IIf(dt(0)("保険分特定治療単位数合計").ToString = 0, "", Right(dt(0)("保険分特定治療単位数合計").ToString, 1))
             End If
-            If dt(0)("公費分単位数合計").ToString <> 0 Then
-                .Cells(45, 96) = dt(0)("公費分単位数合計").ToString
-                .Cells(45, 100) = dt(0)("公費分単位数合計").ToString
-                .Cells(45, 104) = dt(0)("公費分単位数合計").ToString
-                .Cells(45, 108) = dt(0)("公費分単位数合計").ToString
-                .Cells(45, 112) = dt(0)("公費分単位数合計").ToString
+            If dt(0)("公費分特定治療単位数合計").ToString <> 0 Then
+                .Cells(45, 96) = dt(0)("公費分特定治療単位数合計").ToString
+                .Cells(45, 100) = dt(0)("公費分特定治療単位数合計").ToString
+                .Cells(45, 104) = dt(0)("公費分特定治療単位数合計").ToString
+                .Cells(45, 108) = dt(0)("公費分特定治療単位数合計").ToString
+                .Cells(45, 112) = dt(0)("公費分特定治療単位数合計").ToString
             Else
                 .Cells(45, 96) = ""
                 .Cells(45, 100) = ""
@@ -297,7 +295,8 @@ Partial Module 帳票様式第九作成
         End If
         提供サービス_実績フォロー.ToolStripProgressBar1.Value = 90
         EXApp.DisplayAlerts = True
-' Both normal completion and any error after On Error reach this label.
+        Exit Sub
+' Any error after On Error reaches this label.
 L0:
 
 
