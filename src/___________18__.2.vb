@@ -361,7 +361,7 @@ Partial Module 帳票サービス提供証明書18作成
                     .Cells(15, 108) = IIf(IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者連絡先").ToString), "", DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者連絡先").ToString)
 
                     ' 入所年月日
-                    If IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("入所年月日").ToString) = False Then
+                    If IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("入所年月日")) = False Then
                         ' Because the tested value is already a String, this block runs for every
                         ' row. A DBNull date just produces blanks through the "" rule. The boxes
                         ' use the same character positions as 生年月日.
@@ -374,7 +374,7 @@ Partial Module 帳票サービス提供証明書18作成
                     End If
 
                     ' 退所年月日
-                    If IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("退所年月日").ToString) = False Then
+                    If IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("退所年月日")) = False Then
                         ' This follows the same layout as 入所年月日, shifted to columns 52–73.
                         .Cells(18, 52) = Mid((DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("退所年月日").ToString), 2, 1)
                         .Cells(18, 55) = Mid((DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("退所年月日").ToString), 3, 1)
@@ -554,7 +554,7 @@ Partial Module 帳票サービス提供証明書18作成
                     ' example, "4521" gives blank, blank, 4, 5, 2, 1, and "123456" fills all six.
                     ' Values longer than six characters leave the first five boxes blank and show
                     ' only the last digit. A minus sign counts as a character and takes a box.
-                    If IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("単位数合計保険分").ToString) = False Then
+                    If IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("単位数合計保険分")) = False Then
                         .Cells(48, 25) = IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("単位数合計保険分").ToString) = 6, Left(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("単位数合計保険分").ToString, 1), "")
                         .Cells(48, 30) = IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("単位数合計保険分").ToString) = 6, Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("単位数合計保険分").ToString, 2, 1), IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("単位数合計保険分").ToString) = 5, Left(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("単位数合計保険分").ToString, 1), ""))
                         .Cells(48, 35) = IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("単位数合計保険分").ToString) = 6, Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("単位数合計保険分").ToString, 3, 1), IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("単位数合計保険分").ToString) = 5, Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("単位数合計保険分").ToString, 2, 1), IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("単位数合計保険分").ToString) = 4, Left(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("単位数合計保険分").ToString, 1), "")))
@@ -566,7 +566,7 @@ Partial Module 帳票サービス提供証明書18作成
                     End If
 
                     ' This uses the same right-aligned six-box layout as the insurance total.
-                    If IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("単位数合計公費分").ToString) = False Then
+                    If IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("単位数合計公費分")) = False Then
                         .Cells(48, 55) = IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("単位数合計公費分").ToString) = 6, Left(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("単位数合計公費分").ToString, 1), "")
                         .Cells(48, 60) = IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("単位数合計公費分").ToString) = 6, Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("単位数合計公費分").ToString, 2, 1), IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("単位数合計公費分").ToString) = 5, Left(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("単位数合計公費分").ToString, 1), ""))
                         .Cells(48, 65) = IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("単位数合計公費分").ToString) = 6, Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("単位数合計公費分").ToString, 3, 1), IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("単位数合計公費分").ToString) = 5, Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("単位数合計公費分").ToString, 2, 1), IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("単位数合計公費分").ToString) = 4, Left(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("単位数合計公費分").ToString, 1), "")))
@@ -581,7 +581,7 @@ Partial Module 帳票サービス提供証明書18作成
 
                     ' This uses the same right-aligned six-box layout, with the same zero-blank
                     ' last box and the same failure on an empty value.
-                    If IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療単位数合計").ToString) = False Then
+                    If IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療単位数合計")) = False Then
                         .Cells(48, 85) = IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療単位数合計").ToString) = 6, Left(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療単位数合計").ToString, 1), "")
                         .Cells(48, 90) = IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療単位数合計").ToString) = 6, Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療単位数合計").ToString, 2, 1), IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療単位数合計").ToString) = 5, Left(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療単位数合計").ToString, 1), ""))
                         .Cells(48, 95) = IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療単位数合計").ToString) = 6, Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療単位数合計").ToString, 3, 1), IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療単位数合計").ToString) = 5, Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療単位数合計").ToString, 2, 1), IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療単位数合計").ToString) = 4, Left(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療単位数合計").ToString, 1), "")))
@@ -593,7 +593,7 @@ Partial Module 帳票サービス提供証明書18作成
 
                     ' This uses the same right-aligned six-box layout and zero rule as the block
                     ' above.
-                    If IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("公費分特定治療単位数合計").ToString) = False Then
+                    If IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("公費分特定治療単位数合計")) = False Then
                         .Cells(48, 115) = IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("公費分特定治療単位数合計").ToString) = 6, Left(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("公費分特定治療単位数合計").ToString, 1), "")
                         .Cells(48, 120) = IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("公費分特定治療単位数合計").ToString) = 6, Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("公費分特定治療単位数合計").ToString, 2, 1), IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("公費分特定治療単位数合計").ToString) = 5, Left(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("公費分特定治療単位数合計").ToString, 1), ""))
                         .Cells(48, 125) = IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("公費分特定治療単位数合計").ToString) = 6, Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("公費分特定治療単位数合計").ToString, 3, 1), IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("公費分特定治療単位数合計").ToString) = 5, Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("公費分特定治療単位数合計").ToString, 2, 1), IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("公費分特定治療単位数合計").ToString) = 4, Left(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("公費分特定治療単位数合計").ToString, 1), "")))
@@ -648,7 +648,7 @@ Partial Module 帳票サービス提供証明書18作成
 
                     ' This uses the same right-aligned six-box layout as row 48. The last box
                     ' always shows the final digit, so 0 prints as 0.
-                    If IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求額保険分").ToString) = False Then
+                    If IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求額保険分")) = False Then
                         .Cells(51, 25) = IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求額保険分").ToString) = 6, Left(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求額保険分").ToString, 1), "")
                         .Cells(51, 30) = IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求額保険分").ToString) = 6, Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求額保険分").ToString, 2, 1), IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求額保険分").ToString) = 5, Left(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求額保険分").ToString, 1), ""))
                         .Cells(51, 35) = IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求額保険分").ToString) = 6, Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求額保険分").ToString, 3, 1), IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求額保険分").ToString) = 5, Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求額保険分").ToString, 2, 1), IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求額保険分").ToString) = 4, Left(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求額保険分").ToString, 1), "")))
@@ -659,7 +659,7 @@ Partial Module 帳票サービス提供証明書18作成
 
                     ' This uses the same right-aligned six-box layout, and here too the last box
                     ' is written without a zero test.
-                    If IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求額公費分").ToString) = False Then
+                    If IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求額公費分")) = False Then
                         .Cells(51, 55) = IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求額公費分").ToString) = 6, Left(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求額公費分").ToString, 1), "")
                         .Cells(51, 60) = IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求額公費分").ToString) = 6, Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求額公費分").ToString, 2, 1), IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求額公費分").ToString) = 5, Left(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求額公費分").ToString, 1), ""))
                         .Cells(51, 65) = IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求額公費分").ToString) = 6, Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求額公費分").ToString, 3, 1), IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求額公費分").ToString) = 5, Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求額公費分").ToString, 2, 1), IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求額公費分").ToString) = 4, Left(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求額公費分").ToString, 1), "")))
@@ -671,7 +671,7 @@ Partial Module 帳票サービス提供証明書18作成
 
                     ' This uses the same right-aligned six-box layout, with a zero total leaving
                     ' the last box blank.
-                    If IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療請求額").ToString) = False Then
+                    If IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療請求額")) = False Then
                         .Cells(51, 85) = IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療請求額").ToString) = 6, Left(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療請求額").ToString, 1), "")
                         .Cells(51, 90) = IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療請求額").ToString) = 6, Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療請求額").ToString, 2, 1), IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療請求額").ToString) = 5, Left(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療請求額").ToString, 1), ""))
                         .Cells(51, 95) = IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療請求額").ToString) = 6, Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療請求額").ToString, 3, 1), IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療請求額").ToString) = 5, Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療請求額").ToString, 2, 1), IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療請求額").ToString) = 4, Left(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療請求額").ToString, 1), "")))
@@ -680,7 +680,7 @@ Partial Module 帳票サービス提供証明書18作成
                         .Cells(51, 110) = IIf(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療請求額").ToString = 0, "", (Right(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("保険分特定治療請求額").ToString, 1)))
                     End If
 
-                    If IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("公費分特定治療請求額").ToString) = False Then
+                    If IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("公費分特定治療請求額")) = False Then
                         ' Row 45, column 112 is not written anywhere in this method. Whether this
                         ' amount prints therefore depends only on what the template holds in that
                         ' cell. When that cell is empty, all six boxes are cleared.
@@ -704,7 +704,7 @@ Partial Module 帳票サービス提供証明書18作成
 
                     ' This uses the same right-aligned six-box layout. The last box is always
                     ' written, so zero prints 0.
-                    If IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("利用者負担額保険分").ToString) = False Then
+                    If IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("利用者負担額保険分")) = False Then
                         .Cells(52, 25) = IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("利用者負担額保険分").ToString) = 6, Left(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("利用者負担額保険分").ToString, 1), "")
                         .Cells(52, 30) = IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("利用者負担額保険分").ToString) = 6, Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("利用者負担額保険分").ToString, 2, 1), IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("利用者負担額保険分").ToString) = 5, Left(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("利用者負担額保険分").ToString, 1), ""))
                         .Cells(52, 35) = IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("利用者負担額保険分").ToString) = 6, Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("利用者負担額保険分").ToString, 3, 1), IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("利用者負担額保険分").ToString) = 5, Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("利用者負担額保険分").ToString, 2, 1), IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("利用者負担額保険分").ToString) = 4, Left(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("利用者負担額保険分").ToString, 1), "")))
@@ -716,7 +716,7 @@ Partial Module 帳票サービス提供証明書18作成
 
                     ' This uses the same right-aligned six-box layout as the other public-expense
                     ' amounts.
-                    If IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("利用者負担額公費分").ToString) = False Then
+                    If IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("利用者負担額公費分")) = False Then
                         .Cells(52, 55) = IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("利用者負担額公費分").ToString) = 6, Left(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("利用者負担額公費分").ToString, 1), "")
                         .Cells(52, 60) = IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("利用者負担額公費分").ToString) = 6, Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("利用者負担額公費分").ToString, 2, 1), IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("利用者負担額公費分").ToString) = 5, Left(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("利用者負担額公費分").ToString, 1), ""))
                         .Cells(52, 65) = IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("利用者負担額公費分").ToString) = 6, Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("利用者負担額公費分").ToString, 3, 1), IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("利用者負担額公費分").ToString) = 5, Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("利用者負担額公費分").ToString, 2, 1), IIf(Len(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("利用者負担額公費分").ToString) = 4, Left(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("利用者負担額公費分").ToString, 1), "")))

@@ -55,7 +55,7 @@ Partial Module 帳票サービス提供証明書18作成
         ' This includes a query that returns no row, because dt(0) and gyosha(0) then fail.
         With Ws
 
-            If IsDBNull(dt(0)("保険分特定治療利用者負担額").ToString) = False Then
+            If IsDBNull(dt(0)("保険分特定治療利用者負担額")) = False Then
                 ' Amounts are right-aligned across six boxes spaced five columns apart, one digit
                 ' per box, with unused leading boxes left blank. For example, "1234" gives blank,
                 ' blank, 1, 2, 3, 4 in columns 85 to 110.
@@ -70,7 +70,7 @@ Partial Module 帳票サービス提供証明書18作成
             End If
 
 
-            If IsDBNull(dt(0)("公費分特定治療利用者負担額").ToString) = False Then
+            If IsDBNull(dt(0)("公費分特定治療利用者負担額")) = False Then
                 ' Same six-box layout as the insurance share, in columns 115 to 140.
                 .Cells(52, 115) = IIf(Len(dt(0)("公費分特定治療利用者負担額").ToString) = 6, Left(dt(0)("公費分特定治療利用者負担額").ToString, 1), "")
                 .Cells(52, 120) = IIf(Len(dt(0)("公費分特定治療利用者負担額").ToString) = 6, Mid(dt(0)("公費分特定治療利用者負担額").ToString, 2, 1), IIf(Len(dt(0)("公費分特定治療利用者負担額").ToString) = 5, Left(dt(0)("公費分特定治療利用者負担額").ToString, 1), ""))
@@ -85,7 +85,7 @@ Partial Module 帳票サービス提供証明書18作成
             .Cells(30, 23) = IIf(IsDBNull(dt(0)("緊急時傷病名2").ToString) = True, "", dt(0)("緊急時傷病名2").ToString)
             .Cells(31, 23) = IIf(IsDBNull(dt(0)("緊急時傷病名3").ToString) = True, "", dt(0)("緊急時傷病名3").ToString)
 
-            If IsDBNull(dt(0)("緊急治療開始年月日1").ToString) = False Then
+            If IsDBNull(dt(0)("緊急治療開始年月日1")) = False Then
                 ' Characters 1, 4 and 7 are skipped. The text is read as one leading character,
                 ' then a two-digit year, month and day, each after one separator character. The
                 ' day's second digit is taken from the end, which is position 9 only when the
@@ -98,7 +98,7 @@ Partial Module 帳票サービス提供証明書18作成
                 .Cells(29, 135) = Right(dt(0)("緊急治療開始年月日1").ToString, 1)
             End If
 
-            If IsDBNull(dt(0)("緊急治療開始年月日2").ToString) = False Then
+            If IsDBNull(dt(0)("緊急治療開始年月日2")) = False Then
                 .Cells(30, 100) = Mid(dt(0)("緊急治療開始年月日2").ToString, 2, 1)
                 .Cells(30, 105) = Mid(dt(0)("緊急治療開始年月日2").ToString, 3, 1)
                 .Cells(30, 115) = Mid(dt(0)("緊急治療開始年月日2").ToString, 5, 1)
@@ -107,7 +107,7 @@ Partial Module 帳票サービス提供証明書18作成
                 .Cells(30, 135) = Right(dt(0)("緊急治療開始年月日2").ToString, 1)
             End If
 
-            If IsDBNull(dt(0)("緊急治療開始年月日3").ToString) = False Then
+            If IsDBNull(dt(0)("緊急治療開始年月日3")) = False Then
                 .Cells(31, 100) = Mid(dt(0)("緊急治療開始年月日3").ToString, 2, 1)
                 .Cells(31, 105) = Mid(dt(0)("緊急治療開始年月日3").ToString, 3, 1)
                 .Cells(31, 115) = Mid(dt(0)("緊急治療開始年月日3").ToString, 5, 1)
@@ -116,44 +116,44 @@ Partial Module 帳票サービス提供証明書18作成
                 .Cells(31, 135) = Right(dt(0)("緊急治療開始年月日3").ToString, 1)
             End If
 
-            If IsDBNull(dt(0)("緊急時治療管理単位数計").ToString) = False Then
+            If IsDBNull(dt(0)("緊急時治療管理単位数計")) = False Then
                 .Cells(32, 36) = dt(0)("緊急時治療管理単位数計").ToString
             End If
 
-            If IsDBNull(dt(0)("緊急時治療管理単位数").ToString) = False Then
+            If IsDBNull(dt(0)("緊急時治療管理単位数")) = False Then
                 ' A unit count of 0 leaves the cell blank instead of printing 0.
                 .Cells(32, 54) = IIf(dt(0)("緊急時治療管理単位数").ToString = 0, "", dt(0)("緊急時治療管理単位数").ToString)
             End If
 
-            If IsDBNull(dt(0)("緊急時治療管理日").ToString) = False Then
+            If IsDBNull(dt(0)("緊急時治療管理日")) = False Then
                 ' The day goes in two boxes. A one-digit day leaves the left box blank, and day 0
                 ' blanks the right box too.
                 .Cells(32, 72) = IIf(Len(dt(0)("緊急時治療管理日").ToString) = 2, Left(dt(0)("緊急時治療管理日").ToString, 1), "")
                 .Cells(32, 76) = IIf(dt(0)("緊急時治療管理日").ToString = 0, "", Right(dt(0)("緊急時治療管理日").ToString, 1))
             End If
 
-            If IsDBNull(dt(0)("リハビリテーション").ToString) = False Then
+            If IsDBNull(dt(0)("リハビリテーション")) = False Then
                 .Cells(33, 36) = dt(0)("リハビリテーション").ToString
             End If
 
-            If IsDBNull(dt(0)("処置").ToString) = False Then
+            If IsDBNull(dt(0)("処置")) = False Then
                 .Cells(34, 36) = dt(0)("処置").ToString
             End If
 
 
-            If IsDBNull(dt(0)("手術").ToString) = False Then
+            If IsDBNull(dt(0)("手術")) = False Then
                 .Cells(35, 36) = dt(0)("手術").ToString
             End If
 
-            If IsDBNull(dt(0)("麻酔").ToString) = False Then
+            If IsDBNull(dt(0)("麻酔")) = False Then
                 .Cells(36, 36) = dt(0)("麻酔").ToString
             End If
 
-            If IsDBNull(dt(0)("放射線治療").ToString) = False Then
+            If IsDBNull(dt(0)("放射線治療")) = False Then
                 .Cells(37, 36) = dt(0)("放射線治療").ToString
             End If
 
-            If IsDBNull(dt(0)("合計").ToString) = False Then
+            If IsDBNull(dt(0)("合計")) = False Then
 
                 ' The total written here is recomputed from the five item columns and is not
                 ' copied from 合計. 合計 only has to be present. Val turns a blank item into 0, so
@@ -162,26 +162,26 @@ Partial Module 帳票サービス提供証明書18作成
 
             End If
 
-            If IsDBNull(dt(0)("往診日数").ToString) = False Then
+            If IsDBNull(dt(0)("往診日数")) = False Then
                 ' Two-box day count as above, except that 0 is printed.
                 .Cells(39, 19) = IIf(Len(dt(0)("往診日数").ToString) = 2, Left(dt(0)("往診日数").ToString, 1), "")
                 .Cells(39, 23) = Right(dt(0)("往診日数").ToString, 1)
             End If
 
-            If IsDBNull(dt(0)("往診医療機関名").ToString) = False Then
+            If IsDBNull(dt(0)("往診医療機関名")) = False Then
                 .Cells(39, 44) = dt(0)("往診医療機関名").ToString
             End If
 
-            If IsDBNull(dt(0)("通院日数").ToString) = False Then
+            If IsDBNull(dt(0)("通院日数")) = False Then
                 .Cells(39, 91) = IIf(Len(dt(0)("通院日数").ToString) = 2, Left(dt(0)("通院日数").ToString, 1), "")
                 .Cells(39, 95) = Right(dt(0)("通院日数").ToString, 1)
             End If
 
-            If IsDBNull(dt(0)("通院医療機関名").ToString) = False Then
+            If IsDBNull(dt(0)("通院医療機関名")) = False Then
                 .Cells(39, 116) = dt(0)("通院医療機関名").ToString
             End If
 
-            If IsDBNull(dt(0)("摘要").ToString) = False Then
+            If IsDBNull(dt(0)("摘要")) = False Then
                 .Cells(34, 54) = dt(0)("摘要").ToString
             End If
 
@@ -210,7 +210,7 @@ Partial Module 帳票サービス提供証明書18作成
             .Cells(43, 56) = IIf(IsDBNull(gyosha(0)("特定診療単位数").ToString.ToString) = True, "", Right(gyosha(0)("特定診療単位数").ToString.ToString, 1))
             ' This check runs after the boxes are filled, so a zero unit count overrides whatever
             ' was written.
-            If gyosha(0)("特定診療単位数").ToString.ToString = 0 Then
+            If Val(gyosha(0)("特定診療単位数").ToString) = 0 Then
                 .Cells(43, 44) = ""
                 .Cells(43, 48) = ""
                 .Cells(43, 52) = ""
@@ -219,22 +219,22 @@ Partial Module 帳票サービス提供証明書18作成
 
             '回数
             .Cells(43, 60) = IIf(Len(gyosha(0)("回数").ToString.ToString) = 2, Left(gyosha(0)("回数").ToString.ToString, 1), "")
-            .Cells(43, 64) = IIf(gyosha(0)("回数").ToString.ToString = 0, "", Right(gyosha(0)("回数").ToString.ToString, 1))
+            .Cells(43, 64) = IIf(Val(gyosha(0)("回数").ToString) = 0, "", Right(gyosha(0)("回数").ToString.ToString, 1))
 
             ' Val returns a Double, so storing the product in the Integer rounds it to a whole
             ' number. A product beyond the Integer range raises an error that jumps to
             ' linePassEx1.
-            itj = Val(gyosha(0)("特定診療費単位数").ToString.ToString) * Val(gyosha(0)("回数").ToString.ToString)
+            itj = Val(gyosha(0)("特定診療単位数").ToString.ToString) * Val(gyosha(0)("回数").ToString.ToString)
 
-            .Cells(43, 68) = IIf(Len(itj) = 5, Left(itj, 1), "")
-            .Cells(43, 72) = IIf(Len(itj) = 5, Mid(itj, 2, 1), IIf(Len(itj) = 4, Left(itj, 1), ""))
-            .Cells(43, 76) = IIf(Len(itj) = 5, Mid(itj, 3, 1), IIf(Len(itj) = 3, Mid(itj, 2, 1), IIf(Len(itj) = 2, Left(itj, 1), "")))
-            .Cells(43, 80) = IIf(Len(itj) = 5, Mid(itj, 4, 1), IIf(Len(itj) = 3, Mid(itj, 3, 1), IIf(Len(itj) = 2, Mid(itj, 2, 1), IIf(Len(itj) = 2, Left(itj, 1), ""))))
+            .Cells(43, 68) = IIf(Len(CStr(itj)) = 5, Left(itj, 1), "")
+            .Cells(43, 72) = IIf(Len(CStr(itj)) = 5, Mid(itj, 2, 1), IIf(Len(CStr(itj)) = 4, Left(itj, 1), ""))
+            .Cells(43, 76) = IIf(Len(CStr(itj)) = 5, Mid(itj, 3, 1), IIf(Len(CStr(itj)) = 3, Mid(itj, 2, 1), IIf(Len(CStr(itj)) = 2, Left(itj, 1), "")))
+            .Cells(43, 80) = IIf(Len(CStr(itj)) = 5, Mid(itj, 4, 1), IIf(Len(CStr(itj)) = 3, Mid(itj, 3, 1), IIf(Len(CStr(itj)) = 2, Mid(itj, 2, 1), IIf(Len(CStr(itj)) = 2, Left(itj, 1), ""))))
             .Cells(43, 84) = IIf(IsDBNull(itj) = True, "", Right(itj, 1))
 
             ' Runs after the five boxes above are filled, so a zero in X blanks them regardless of
             ' itj.
-            If dt(0)("X").ToString = 0 Then
+            If CStr(itj) = 0 Then
                 .Cells(43, 68) = "" : .Cells(43, 72) = ""
                 .Cells(43, 76) = "" : .Cells(43, 80) = ""
                 .Cells(43, 84) = ""
@@ -245,10 +245,10 @@ Partial Module 帳票サービス提供証明書18作成
             If 利用者登録.txt公費1負担者番号.Text <> "" Then
                 ' The public-expense day count is the row's count times the ratio typed on the
                 ' client form. Val of a blank ratio yields 0, which blanks the boxes below.
-                itj = Val(dt(0)("回数").ToString) * Val(利用者登録.txt公費日数の割合1.Text)  '日数（回数）
+                itj = Val(gyosha(0)("回数").ToString) * Val(利用者登録.txt公費日数の割合1.Text)  '日数（回数）
 
-                .Cells(43, 88) = IIf(Len(dt(0)("X").ToString) = 2, Left(dt(0)("X").ToString, 1), "")
-                .Cells(43, 92) = IIf(IsDBNull(dt(0)("X").ToString) = True, "", Right(dt(0)("X").ToString, 1))
+                .Cells(43, 88) = IIf(Len(CStr(itj)) = 2, Left(CStr(itj), 1), "")
+                .Cells(43, 92) = IIf(IsDBNull(CStr(itj)) = True, "", Right(CStr(itj), 1))
 
                 If itj = 0 Then
                     .Cells(43, 88) = "" : .Cells(43, 92) = ""
@@ -258,12 +258,12 @@ Partial Module 帳票サービス提供証明書18作成
 
                 ' itj now holds the public-expense units: the scaled count times the units per
                 ' time.
-                itj = itj * Val(gyosha(0)("特定診療費単位数").ToString.ToString)
+                itj = itj * Val(gyosha(0)("特定診療単位数").ToString.ToString)
 
-                .Cells(43, 96) = IIf(Len(itj) = 5, Left(itj, 1), "")
-                .Cells(43, 100) = IIf(Len(itj) = 5, Mid(itj, 2, 1), IIf(Len(itj) = 4, Left(itj, 1), ""))
-                .Cells(43, 104) = IIf(Len(itj) = 5, Mid(itj, 3, 1), IIf(Len(itj) = 4, Mid(itj, 2, 1), IIf(Len(itj) = 3, Left(itj, 1), "")))
-                .Cells(43, 108) = IIf(Len(itj) = 5, Mid(itj, 4, 1), IIf(Len(itj) = 4, Mid(itj, 3, 1), IIf(Len(itj) = 3, Mid(itj, 2, 1), IIf(Len(itj) = 2, Left(itj, 1), ""))))
+                .Cells(43, 96) = IIf(Len(CStr(itj)) = 5, Left(itj, 1), "")
+                .Cells(43, 100) = IIf(Len(CStr(itj)) = 5, Mid(itj, 2, 1), IIf(Len(CStr(itj)) = 4, Left(itj, 1), ""))
+                .Cells(43, 104) = IIf(Len(CStr(itj)) = 5, Mid(itj, 3, 1), IIf(Len(CStr(itj)) = 4, Mid(itj, 2, 1), IIf(Len(CStr(itj)) = 3, Left(itj, 1), "")))
+                .Cells(43, 108) = IIf(Len(CStr(itj)) = 5, Mid(itj, 4, 1), IIf(Len(CStr(itj)) = 4, Mid(itj, 3, 1), IIf(Len(CStr(itj)) = 3, Mid(itj, 2, 1), IIf(Len(CStr(itj)) = 2, Left(itj, 1), ""))))
                 .Cells(43, 112) = IIf(IsDBNull(itj) = True, "", Right(itj, 1))
 
                 If itj = 0 Then
@@ -276,23 +276,23 @@ Partial Module 帳票サービス提供証明書18作成
 
             .Cells(43, 116) = IIf(IsDBNull(gyosha(0)("特定診療摘要").ToString.ToString) = True, "", gyosha(0)("特定診療摘要").ToString.ToString)
 
-            If IsDBNull(dt(0)("保険分単位数合計").ToString) = False Then
+            If IsDBNull(dt(0)("保険分特定治療単位数合計")) = False Then
                 ' Five-box right alignment: "3456" gives blank, 3, 4, 5, 6 in columns 68 to 84. A
                 ' total of 0 leaves the last box blank.
-                .Cells(45, 68) = IIf(Len(dt(0)("保険分単位数合計").ToString) = 5, Left(dt(0)("保険分単位数合計").ToString, 1), "")
-                .Cells(45, 72) = IIf(Len(dt(0)("保険分単位数合計").ToString) = 5, Mid(dt(0)("保険分単位数合計").ToString, 2, 1), IIf(Len(dt(0)("保険分単位数合計").ToString) = 4, Left(dt(0)("保険分単位数合計").ToString, 1), ""))
-                .Cells(45, 76) = IIf(Len(dt(0)("保険分単位数合計").ToString) = 5, Mid(dt(0)("保険分単位数合計").ToString, 3, 1), IIf(Len(dt(0)("保険分単位数合計").ToString) = 4, Mid(dt(0)("保険分単位数合計").ToString, 2, 1), IIf(Len(dt(0)("保険分単位数合計").ToString) = 3, Left(dt(0)("保険分単位数合計").ToString, 1), "")))
-                .Cells(45, 80) = IIf(Len(dt(0)("保険分単位数合計").ToString) = 5, Mid(dt(0)("保険分単位数合計").ToString, 4, 1), IIf(Len(dt(0)("保険分単位数合計").ToString) = 4, Mid(dt(0)("保険分単位数合計").ToString, 3, 1), IIf(Len(dt(0)("保険分単位数合計").ToString) = 3, Mid(dt(0)("保険分単位数合計").ToString, 2, 1), IIf(Len(dt(0)("保険分単位数合計").ToString) = 2, Left(dt(0)("保険分単位数合計").ToString, 1), ""))))
-                .Cells(45, 84) = IIf(dt(0)("保険分単位数合計").ToString = 000000, "", Right(dt(0)("保険分単位数合計").ToString, 1))
+                .Cells(45, 68) = IIf(Len(dt(0)("保険分特定治療単位数合計").ToString) = 5, Left(dt(0)("保険分特定治療単位数合計").ToString, 1), "")
+                .Cells(45, 72) = IIf(Len(dt(0)("保険分特定治療単位数合計").ToString) = 5, Mid(dt(0)("保険分特定治療単位数合計").ToString, 2, 1), IIf(Len(dt(0)("保険分特定治療単位数合計").ToString) = 4, Left(dt(0)("保険分特定治療単位数合計").ToString, 1), ""))
+                .Cells(45, 76) = IIf(Len(dt(0)("保険分特定治療単位数合計").ToString) = 5, Mid(dt(0)("保険分特定治療単位数合計").ToString, 3, 1), IIf(Len(dt(0)("保険分特定治療単位数合計").ToString) = 4, Mid(dt(0)("保険分特定治療単位数合計").ToString, 2, 1), IIf(Len(dt(0)("保険分特定治療単位数合計").ToString) = 3, Left(dt(0)("保険分特定治療単位数合計").ToString, 1), "")))
+                .Cells(45, 80) = IIf(Len(dt(0)("保険分特定治療単位数合計").ToString) = 5, Mid(dt(0)("保険分特定治療単位数合計").ToString, 4, 1), IIf(Len(dt(0)("保険分特定治療単位数合計").ToString) = 4, Mid(dt(0)("保険分特定治療単位数合計").ToString, 3, 1), IIf(Len(dt(0)("保険分特定治療単位数合計").ToString) = 3, Mid(dt(0)("保険分特定治療単位数合計").ToString, 2, 1), IIf(Len(dt(0)("保険分特定治療単位数合計").ToString) = 2, Left(dt(0)("保険分特定治療単位数合計").ToString, 1), ""))))
+                .Cells(45, 84) = IIf(dt(0)("保険分特定治療単位数合計").ToString = 000000, "", Right(dt(0)("保険分特定治療単位数合計").ToString, 1))
             End If
 
             ' A public-expense total of 0 blanks all five boxes.
-            If dt(0)("公費分単位数合計").ToString <> 0 Then
-                .Cells(45, 96) = dt(0)("公費分単位数合計").ToString
-                .Cells(45, 100) = dt(0)("公費分単位数合計").ToString
-                .Cells(45, 104) = dt(0)("公費分単位数合計").ToString
-                .Cells(45, 108) = dt(0)("公費分単位数合計").ToString
-                .Cells(45, 112) = dt(0)("公費分単位数合計").ToString
+            If dt(0)("公費分特定治療単位数合計").ToString <> 0 Then
+                .Cells(45, 96) = dt(0)("公費分特定治療単位数合計").ToString
+                .Cells(45, 100) = dt(0)("公費分特定治療単位数合計").ToString
+                .Cells(45, 104) = dt(0)("公費分特定治療単位数合計").ToString
+                .Cells(45, 108) = dt(0)("公費分特定治療単位数合計").ToString
+                .Cells(45, 112) = dt(0)("公費分特定治療単位数合計").ToString
             Else
                 .Cells(45, 96) = ""
                 .Cells(45, 100) = ""
@@ -325,8 +325,8 @@ Partial Module 帳票サービス提供証明書18作成
         xl.DisplayAlerts = True
 
 
-' Reached both after a normal run and from any error. When an error jumps here, the progress-bar
-' update and the DisplayAlerts reset above are skipped.
+        Exit Sub
+' Reached from any error; the progress-bar update and the DisplayAlerts reset above are skipped.
 linePassEx1:
 
         ' Discards any edits not yet saved.
