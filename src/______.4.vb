@@ -392,12 +392,10 @@ Module 様式第八保存
                             COM文.ExecuteNonQuery()
                         End If
                         .ToolStripProgressBar1.Value = 66
-                        ' Table was filled before any UPDATE in this method ran, so the unit
-                        ' total, unit price and benefit rate read here are the values stored by
-                        ' the previous save, not the ones written just above. A change made now
-                        ' reaches the claim only on the next save. Int truncates toward negative
-                        ' infinity; e.g. 1234 units × 10.72 × 90 / 100 = 11905.632, stored as
-                        ' 11905.
+                        ' Table is read again, so the unit total, unit price and benefit rate are
+                        ' the ones written just above. Int truncates toward negative infinity;
+                        ' e.g. 1234 units × 10.72 × 90 / 100 = 11905.632, stored as 11905.
+                        Table.Clear() : Adapter.Fill(Table)
                         XT = Int(IIf(IsDBNull(Table(0)("単位数合計保険分").ToString), 0, (Val(Table(0)("単位数合計保険分").ToString) * IIf(IsDBNull(Table(0)("単位数単価保険分").ToString), 0, Val(Table(0)("単位数単価保険分").ToString))) * IIf(IsDBNull(Table(0)("保険給付率").ToString), 0, (Val(Table(0)("保険給付率").ToString) / 100))))    'ROUNDUPまたはROUNDDOWNで、0.5の位で四捨五入、切り下げが発生しているので注意
                         SQL文 = "UPDATE 様式第八 SET 請求額保険分 ='" & IIf(IsDBNull(Table(0)("単位数単価保険分").ToString), 0, XT) &
                         "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
@@ -421,6 +419,7 @@ Module 様式第八保存
                             SQL文 = "UPDATE 様式第八 SET 単位数合計公費分 ='" & TB & "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
                             COM文.ExecuteNonQuery()
+                            Table.Clear() : Adapter.Fill(Table)
                             ' The price is compared as text, so only a stored "0" takes this
                             ' branch; the claim is then just the negated self-pay, e.g. 5000
                             ' becomes −5000.
@@ -624,9 +623,10 @@ Module 様式第八保存
                         Dim COM文 As OleDbCommand
                         COM文 = cn.CreateCommand
                         cn.Open()
-                        ' 費用合計 = Int(insurance claim + public claim + user burden) from the
-                        ' start-of-method snapshot, e.g. 11905 + 700 + 1300 = 13905. 法別 is the
-                        ' first two digits of 公費1負担者番号.
+                        ' 費用合計 = Int(insurance claim + public claim + user burden) as written
+                        ' above, e.g. 11905 + 700 + 1300 = 13905. 法別 is the first two digits of
+                        ' 公費1負担者番号.
+                        Table.Clear() : Adapter.Fill(Table)
                         SQL文 = "UPDATE 請求書 SET ファイル名 =?, " & "作成日付 =?, " & "サービス提供年月 =?, " &
                "法別 ='" & IIf(IsDBNull(Table(0)("公費1負担者番号").ToString), 0, Val(Left(Table(0)("公費1負担者番号").ToString, 2))) &
                "', " & "件数 = 1, " & "保険請求額 ='" & IIf(IsDBNull(Table(0)("請求額保険分").ToString), 0, Val(Table(0)("請求額保険分").ToString)) &
