@@ -388,15 +388,13 @@ Partial Module 帳票様式第四複数公費3作成
 
                 If xviii = 2 Then
                     ' For copy 2 the 公費分 claim is computed, not read: Int(units × unit price ×
-                    ' (公費2給付率 − 保険給付率×100) / 100) − 利用者負担額公費分. The two rates use different units:
-                    ' 公費2給付率 is a whole percent and 保険給付率 is a fraction. Example: 1234 units at
-                    ' 10.84 with rates 100 and 0.9 gives Int(1234 × 10.84 × 10 / 100) =
+                    ' (公費2給付率 − 保険給付率) / 100) − 利用者負担額公費分, both rates whole percents. Example:
+                    ' 1234 units at 10.84 with rates 100 and 90 gives Int(1234 × 10.84 × 10 / 100) =
                     ' Int(1337.656) = 1337; with a burden of 0 the result is 1337. Int drops the
-                    ' fraction before the burden is subtracted. Val turns an empty 公費2給付率 into 0.
-                    ' The other operands are converted implicitly, so they must hold numeric text.
+                    ' fraction before the burden is subtracted. Val turns an empty value into 0.
                     Dim 保険請求額公費分 As Integer
 
-                    保険請求額公費分 = (Int((dtAccess(0).Item("給付単位数公費分").ToString) * (dtAccess(0).Item("単位数単価").ToString) * ((Val(dtAccess(0).Item("公費2給付率").ToString)) - (Val(dtAccess(0).Item("保険給付率").ToString * 100))) / 100) - (dtAccess(0).Item("利用者負担額公費分").ToString))
+                    保険請求額公費分 = (Int(Val(dtAccess(0).Item("給付単位数公費分").ToString) * Val(dtAccess(0).Item("単位数単価").ToString) * ((Val(dtAccess(0).Item("公費2給付率").ToString)) - (Val(dtAccess(0).Item("保険給付率").ToString))) / 100) - Val(dtAccess(0).Item("利用者負担額公費分").ToString))
                     '' 給付単位数公費分 * 単位数単価  * Val(公費2給付率-Val（保険給付率）)) / 100) - 利用者負担額公費分
 
                     If (Not IsDBNull(保険請求額公費分)) Then

@@ -1,0 +1,289 @@
+Imports VALLATO
+Imports Excel = Microsoft.Office.Interop.Excel
+
+''' <summary>
+''' Steps the 明細書 and 証明書 tests share: a recipient registered and a month's service entered as
+''' the user does (利用者登録 → 提供サービス_実績フォロー → code → cmd入力), the report button pressed,
+''' and the workbook it saves in Documents read back through the Excel stand-in.
+''' </summary>
+Friend Module 帳票テスト
+
+    Friend Const 実施年月 As String = "H27.10"
+
+    Friend Sub 利用者を登録(ByVal 氏名 As String, ByVal 給付 As String, ByVal 種類 As String, ByVal 公費数 As Integer)
+        Dim menu = Global.VALLATO.My.MyProject.Forms.LoginSeikyu
+        menu.Show()
+        menu.cmd利用者登録.PerformClick()
+        Pump()
+        Dim f = Global.VALLATO.My.MyProject.Forms.利用者登録
+        f.cmdAddNew.PerformClick()
+        Pump()
+        f.氏名.Text = 氏名
+        f.よみ.Text = "テスト"
+        Select Case 給付
+            Case "地域" : f.rdb地域密着型.PerformClick()
+            Case Else : f.rdb介護給付.PerformClick()
+        End Select
+        Pump()
+        f.cbo介護の種類.Text = 種類
+        Pump()
+        f.cbo実施年月.Text = 実施年月
+        f.txt被保険者番号.Text = "1234567890"
+        f.txt生年月日.Text = "S10.05.20"
+        f.cbo性別.Text = "男"
+        f.cbo介護区分.Text = "要介護3"
+        f.cbo認定1.Text = "認定済"
+        f.txt認定有効期間開始.Text = "H27.04.01"
+        f.txt認定有効期間終了.Text = "H28.03.31"
+        f.txt保険給付率.Text = "90"
+        f.txt前月までの短期入所利用日数.Text = "0"
+        f.opt特定診療無.Checked = True
+        If 公費数 = 0 Then
+            f.opt公費給付無.Checked = True
+        Else
+            f.opt公費給付有.Checked = True
+            f.txt公費1負担者番号.Text = "51136018"
+            f.txt公費1受給者番号.Text = "1234566"
+            f.txt公費1給付率.Text = "1"
+            f.txt公費日数の割合1.Text = "1"
+            If 公費数 >= 2 Then
+                f.txt公費2負担者番号.Text = "12131010"
+                f.txt公費2受給者番号.Text = "7654321"
+                f.txt公費2給付率.Text = "1"
+                f.txt公費日数の割合2.Text = "1"
+            End If
+            If 公費数 >= 3 Then
+                f.txt公費3負担者番号.Text = "81136015"
+                f.txt公費3受給者番号.Text = "1111111"
+                f.txt公費3給付率.Text = "1"
+                f.txt公費日数の割合3.Text = "1"
+            End If
+        End If
+        f.txt入所日.Text = "H27.10.05"
+        f.txt退所日.Text = "H27.10.12"
+        f.txt外泊日数.Text = "0"
+        f.opt居宅.Checked = True
+        For i = 1 To 3
+            f.TabControl1.SelectedIndex = i
+            Pump()
+        Next
+        If Not f.pnl居宅サービス計画.Enabled Then
+            ' 施設・居住系: the provider tab saves its row only while the care-plan panel is enabled
+            ' (利用者登録 tab 3), which it never is for these kinds; the row is saved here with the
+            ' form's own adapter, as that block saves it, until the registration saves it itself.
+            Dim row = f.介護給付費請求業務_H27FYTrialDataSet.サービス提供事業者.Newサービス提供事業者Row
+            row.整理番号 = f.txt整理番号.Text
+            row.居宅サービス業者番号 = f.居宅サービス業者番号.Text
+            row.居宅サービス業者事業所名 = f.居宅サービス業者事業所名.Text
+            row.郵便番号 = f.郵便番号.Text
+            row.居宅サービス業者事業所所在地 = f.居宅サービス業者事業所所在地.Text
+            row.居宅サービス業者事業所連絡先 = f.居宅サービス業者事業所連絡先.Text
+            row.級地区分 = f.txt級地区分.Text
+            row.サービス識別 = f.cboサービス識別.Text
+            row.実施年月 = f.cbo実施年月.Text
+            row.介護の種類 = f.cbo介護の種類.Text
+            f.介護給付費請求業務_H27FYTrialDataSet.サービス提供事業者.Addサービス提供事業者Row(row)
+            f.サービス提供事業者TableAdapter.Update(f.介護給付費請求業務_H27FYTrialDataSet.サービス提供事業者)
+        End If
+        f.保険者番号.Text = "131011"
+        f.保険者名.Text = "千代田区"
+        f.TabControl1.SelectedIndex = 4
+        Pump()
+        f.opt居宅介護支援事業所作成.Checked = True
+        f.居宅サービス計画作成依頼届出月日.Text = "H27.04.01"
+        f.cbo介護支援事業所番号.Text = "1370000001"
+        f.介護支援事業所.Text = "ケアプランさくら"
+        f.介護支援事業所連絡先.Text = "03-0000-1111"
+        f.担当者名.Text = "計画一郎"
+        f.btn提供サービス実績フォロー.PerformClick()
+        Pump()
+        Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+        Assert.True(g.Visible, "提供サービス_実績フォロー: " & String.Join(" | ", Messages))
+        g.cbo実施年月.Text = 実施年月
+        Pump()
+    End Sub
+
+    ''' <summary>Picks the code in the code list, types the count and presses 入力.</summary>
+    Friend Sub サービスを入力(ByVal コード As String, ByVal 回数 As Integer)
+        Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+        Dim r As Integer = -1
+        For i = 0 To g.DataGridView1.RowCount - 1
+            If Convert.ToString(g.DataGridView1.Item(0, i).Value) = コード Then r = i
+        Next
+        Assert.True(r >= 0, コード & " is not in the code list")
+        g.DataGridView1.CurrentCell = g.DataGridView1.Item(0, r)
+        g.txtサービスコード.Text = コード
+        g.回数.Text = CStr(回数)
+        g.cmd入力.PerformClick()
+        Pump()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the tab the button sits on, presses it, and lets the message loop run until the
+    ''' button's timer (the 紙芝居) has stepped the tabs and made the report.
+    ''' </summary>
+    Friend Sub 帳票ボタンを押す(ByVal ボタン As Button, ByVal 紙芝居 As Timer)
+        Dim c As Control = ボタン.Parent
+        Do While c IsNot Nothing AndAlso Not TypeOf c Is TabPage
+            c = c.Parent
+        Loop
+        If c IsNot Nothing Then CType(c.Parent, TabControl).SelectedTab = CType(c, TabPage)
+        Pump()
+        Answer(DialogResult.No)
+        ボタン.PerformClick()
+        Dim 期限 = Now.AddSeconds(20)
+        Do While 紙芝居.Enabled AndAlso Now < 期限
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Assert.False(紙芝居.Enabled, "the report timer never reached the last tab")
+        Pump()
+    End Sub
+
+    ''' <summary>Documents\帳票名(氏名_月).xlsx, where the reports save.</summary>
+    Friend Function 帳票ファイル(ByVal 帳票名 As String, ByVal 氏名 As String) As String
+        Return Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), 帳票名 & "(" & 氏名 & "_" & 実施年月 & ").xlsx")
+    End Function
+
+    Friend Function 帳票を開く(ByVal ファイル As String) As Excel.Worksheet
+        Assert.True(File.Exists(ファイル), ファイル & " was not made; " & String.Join(" | ", Messages))
+        Return CType(New Excel.Application().Workbooks.Open(ファイル).Worksheets.Item(1), Excel.Worksheet)
+    End Function
+
+    ''' <summary>The text of the cells named, joined: a number written one digit per box.</summary>
+    Friend Function 枠(ByVal シート As Excel.Worksheet, ByVal ParamArray 番地() As String) As String
+        Return String.Join("", 番地.Select(Function(a) Convert.ToString(シート.Range(a).Value).Trim()))
+    End Function
+
+    Friend Sub 帳票を消す(ByVal ParamArray 氏名() As String)
+        For Each n In 氏名
+            For Each f In Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "*(" & n & "_*).xlsx")
+                File.Delete(f)
+            Next
+        Next
+    End Sub
+
+End Module
+
+''' <summary>
+''' 介護給付費明細書 (提供サービス_実績フォロー.cmd介護給付費明細書 → 紙芝居 → 帳票作成.介護給付費明細書):
+''' the builder for the recipient's kind fills its 様式 table and the 帳票様式 module writes the workbook.
+''' </summary>
+Public Class 明細書Tests
+    Implements IDisposable
+
+    Public Sub New()
+        NewWorkFolder()
+        Reset()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+        帳票を消す("明細四郎", "明細公費", "明細居宅", "明細老健", "明細三公")
+    End Sub
+
+    Private Shared Sub 明細書を作る()
+        Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+        帳票ボタンを押す(g.cmd介護給付費明細書, g.Timer2)
+    End Sub
+
+    <Fact>
+    Public Sub 短期入所療養介護の明細書に単位数と請求額が入る()
+        Run(Sub()
+                利用者を登録("明細四郎", "介護", "短期入所療養介護(介護老人保健施設)", 0)
+                サービスを入力("221111", 7)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第四複数公費）", "明細四郎"))
+                Assert.Equal("明細四郎", 枠(ws, "U10"))
+                ' 給付費明細欄: 短期療養老健1, 221111, 750 units × 7 days = 5250
+                Assert.Equal("短期療養老健1", 枠(ws, "F23"))
+                Assert.Equal("221111", 枠(ws, "AI23", "AL23", "AO23", "AR23", "AU23", "AX23"))
+                Assert.Equal("7507", 枠(ws, "BD23", "BG23", "BJ23", "BP23"))
+                Assert.Equal("5250", 枠(ws, "BY23", "CB23", "CE23", "CH23"))
+                ' 請求額集計欄: 5250 units, 10.72 yen, 90 %: claim Int(5250 × 10.72 × 0.9) = 50652, user 5628
+                Assert.Equal("5250", 枠(ws, "AI46", "AN46", "AS46", "AX46"))
+                Assert.Equal("5250", 枠(ws, "AI49", "AN49", "AS49", "AX49"))
+                Assert.Equal("1072", 枠(ws, "Y50", "AD50", "AI50", "AN50"))
+                Assert.Equal("50652", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
+                Assert.Equal("5628", 枠(ws, "AI53", "AN53", "AS53", "AX53"))
+                Assert.Contains(Messages, Function(m) m.Contains("「介護給付費明細書」を作成しました。"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費二つの短期入所療養介護は公費の単位数と請求額も入る()
+        Run(Sub()
+                利用者を登録("明細公費", "介護", "短期入所療養介護(介護老人保健施設)", 2)
+                サービスを入力("221111", 7)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第四複数公費）", "明細公費"))
+                Assert.Equal("51136018", 枠(ws, "X3", "AC3", "AH3", "AM3", "AR3", "AW3", "BB3", "BG3"))
+                Assert.Equal("50652", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
+                ' 公費分: the same 5250 units; the public claim is the 10 % the insurance leaves
+                Assert.Equal("5250", 枠(ws, "BM49", "BR49", "BW49", "CB49"))
+                Assert.Equal("5628", 枠(ws, "BM52", "BR52", "BW52", "CB52"))
+                ' the user pays nothing
+                Assert.Equal("", 枠(ws, "AI53", "AN53", "AS53"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 二度作っても請求額は一月分のまま()
+        Run(Sub()
+                利用者を登録("明細四郎", "介護", "短期入所療養介護(介護老人保健施設)", 0)
+                サービスを入力("221111", 7)
+                明細書を作る()
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第四複数公費）", "明細四郎"))
+                Assert.Equal("5250", 枠(ws, "AI46", "AN46", "AS46", "AX46"))
+                Assert.Equal("50652", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 居宅介護支援の明細書にサービスと請求額が入る()
+        Run(Sub()
+                利用者を登録("明細居宅", "介護", "居宅介護支援", 0)
+                サービスを入力("431111", 1)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第七の二）", "明細居宅"))
+                Assert.Equal("明細居宅", 枠(ws, "CB18"))
+                Assert.Equal("居宅介護支援1", 枠(ws, "I29"))
+                Assert.Equal("431111", 枠(ws, "AO29", "AS29", "AW29", "BA29", "BE29", "BI29"))
+                ' 1042 units once, at the 1級地 price 11.40: 11878 yen
+                Assert.Equal("1042", 枠(ws, "BM29", "BQ29", "BU29", "BY29"))
+                Assert.Equal("1042", 枠(ws, "DY29", "EC29", "EG29", "EK29"))
+                Assert.Equal("11878", 枠(ws, "DU31", "DY31", "EC31", "EG31", "EK31"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 介護老人保健施設の明細書に単位数と請求額が入る()
+        Run(Sub()
+                利用者を登録("明細老健", "介護", "介護老人保健施設", 0)
+                サービスを入力("521111", 7)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("施設サービス介護給付費明細書（様式第九）", "明細老健"))
+                Assert.Equal("明細老健", 枠(ws, "U10"))
+                ' 入所 H27.10.05, 退所 H27.10.12
+                Assert.Equal("271005", 枠(ws, "P18", "S18", "Y18", "AB18", "AH18", "AK18"))
+                ' 695 units × 7 = 4865 at 10.90 yen, 90 %: claim 47725, user 5303
+                Assert.Equal("4865", 枠(ws, "AI48", "AN48", "AS48", "AX48"))
+                Assert.Equal("1090", 枠(ws, "Y49", "AD49", "AI49", "AN49"))
+                Assert.Equal("47725", 枠(ws, "AD51", "AI51", "AN51", "AS51", "AX51"))
+                Assert.Equal("5303", 枠(ws, "AI52", "AN52", "AS52", "AX52"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費三つなら三枚目のある様式で作る()
+        Run(Sub()
+                利用者を登録("明細三公", "介護", "短期入所療養介護(介護老人保健施設)", 3)
+                サービスを入力("221111", 7)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第四複数公費1）", "明細三公"))
+                Assert.Equal("50652", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
+                Assert.False(File.Exists(帳票ファイル("居宅サービス介護給付費明細書（様式第四複数公費）", "明細三公")))
+            End Sub)
+    End Sub
+End Class

@@ -1,0 +1,100 @@
+Imports VALLATO
+
+''' <summary>
+''' サービス提供証明書 (提供サービス_実績フォロー.cmdサービス提供証明書 → 紙芝居 → 帳票作成.サービス提供証明書):
+''' the certificate for the recipient's kind of service, with the services, dates and amounts of the month.
+''' </summary>
+Public Class 証明書Tests
+    Implements IDisposable
+
+    Public Sub New()
+        NewWorkFolder()
+        Reset()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+        帳票を消す("証明四郎", "証明公費", "証明老健", "証明特養", "証明居宅")
+    End Sub
+
+    Private Shared Sub 証明書を作る()
+        Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+        帳票ボタンを押す(g.cmdサービス提供証明書, g.Timer3)
+    End Sub
+
+    <Fact>
+    Public Sub 短期入所療養介護の証明書にサービスと日付と金額が入る()
+        Run(Sub()
+                利用者を登録("証明四郎", "介護", "短期入所療養介護(介護老人保健施設)", 0)
+                サービスを入力("221111", 7)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書5複数公費", "証明四郎"))
+                Assert.Equal("証明四郎", 枠(ws, "U10"))
+                ' 入所 H27.10.05 – 退所 H27.10.12
+                Assert.Equal("271005", 枠(ws, "DE18", "DI18", "DQ18", "DU18", "EC18", "EG18"))
+                Assert.Equal("271012", 枠(ws, "DE19", "DI19", "DQ19", "DU19", "EC19", "EG19"))
+                Assert.Equal("短期療養老健1", 枠(ws, "F23"))
+                Assert.Equal("221111", 枠(ws, "AI23", "AL23", "AO23", "AR23", "AU23", "AX23"))
+                Assert.Equal("5250", 枠(ws, "BY23", "CB23", "CE23", "CH23"))
+                Assert.Equal("50652", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
+                Assert.Equal("5628", 枠(ws, "AI53", "AN53", "AS53", "AX53"))
+                Assert.Contains(Messages, Function(m) m.Contains("「サービス提供証明書」を作成しました。"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費二つの短期入所療養介護の証明書は公費の金額も入る()
+        Run(Sub()
+                利用者を登録("証明公費", "介護", "短期入所療養介護(介護老人保健施設)", 2)
+                サービスを入力("221111", 7)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書5複数公費", "証明公費"))
+                Assert.Equal("5250", 枠(ws, "BM49", "BR49", "BW49", "CB49"))
+                Assert.Equal("5628", 枠(ws, "BM52", "BR52", "BW52", "CB52"))
+                Assert.Equal("", 枠(ws, "AI53", "AN53", "AS53"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 介護老人保健施設の証明書に入退所日と金額が入る()
+        Run(Sub()
+                利用者を登録("証明老健", "介護", "介護老人保健施設", 0)
+                サービスを入力("521111", 7)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書18", "証明老健"))
+                Assert.Equal("271005", 枠(ws, "P18", "S18", "Y18", "AB18", "AH18", "AK18"))
+                Assert.Equal("271012", 枠(ws, "AZ18", "BC18", "BI18", "BL18", "BR18", "BU18"))
+                Assert.Equal("4865", 枠(ws, "AI48", "AN48", "AS48", "AX48"))
+                Assert.Equal("47725", 枠(ws, "AD51", "AI51", "AN51", "AS51", "AX51"))
+                Assert.Equal("5303", 枠(ws, "AI52", "AN52", "AS52", "AX52"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 介護老人福祉施設の証明書にサービスと日付と金額が入る()
+        Run(Sub()
+                利用者を登録("証明特養", "介護", "介護老人福祉施設", 0)
+                サービスを入力("511111", 7)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書17", "証明特養"))
+                Assert.Equal("271005", 枠(ws, "P18", "S18", "Y18", "AB18", "AH18", "AK18"))
+                Assert.Equal("福祉施設1", 枠(ws, "F23"))
+                Assert.Equal("511111", 枠(ws, "AI23", "AL23", "AO23", "AR23", "AU23", "AX23"))
+                ' 547 units × 7 = 3829 at 10.90 yen, 90 %: claim 37562, user 4174
+                Assert.Equal("3829", 枠(ws, "BY23", "CB23", "CE23", "CH23"))
+                Assert.Equal("37562", 枠(ws, "AD38", "AI38", "AN38", "AS38", "AX38"))
+                Assert.Equal("4174", 枠(ws, "AI39", "AN39", "AS39", "AX39"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 証明書のない介護の種類は適用外と告げる()
+        Run(Sub()
+                利用者を登録("証明居宅", "介護", "居宅介護支援", 0)
+                サービスを入力("431111", 1)
+                証明書を作る()
+                Assert.Contains("サービス提供証明書適用外のため、作成されません。", Messages)
+                Assert.Empty(Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "*(証明居宅_*"))
+            End Sub)
+    End Sub
+End Class
