@@ -67,7 +67,9 @@ Friend Module 帳票テスト
             f.TabControl1.SelectedIndex = i
             Pump()
         Next
-        If Not f.pnl居宅サービス計画.Enabled Then
+        Dim 事業者 = f.介護給付費請求業務_H27FYTrialDataSet.サービス提供事業者
+        f.サービス提供事業者TableAdapter.Fill(事業者)
+        If Not 事業者.Any(Function(r) CStr(r("整理番号")) = f.txt整理番号.Text) Then
             ' 施設・居住系: the provider tab saves its row only while the care-plan panel is enabled
             ' (利用者登録 tab 3), which it never is for these kinds; the row is saved here with the
             ' form's own adapter, as that block saves it, until the registration saves it itself.
