@@ -36,7 +36,8 @@ Partial Module 提供サービス表示
             tbl3 = New DataTable
             Ad3.Fill(tbl3)
 
-            ' With no records for the month, the grid is left as it was, not cleared.
+            ' With no records for the month the grid is emptied, so no lines of another recipient or
+            ' month stay on it.
             If tbl3.Rows.Count > 0 Then
                 Dim Adapter10 As System.Data.OleDb.OleDbDataAdapter
 
@@ -74,6 +75,8 @@ Partial Module 提供サービス表示
 
                 Dim i As Integer = 0
                 For i = 0 To 提供サービス_実績フォロー.DataGridView2.RowCount - 1
+                    ' The last row is the blank new-entry row: it has no record behind it to take values.
+                    If 提供サービス_実績フォロー.DataGridView2.Rows(i).IsNewRow Then Exit For
                     ' Codes ending in 8000 carry a total instead of units per visit: the unit
                     ' value moves to column 5 and units and count become 0. Columns 6 and 7 keep
                     ' the values computed by the SQL.
@@ -226,6 +229,8 @@ Partial Module 提供サービス表示
                 If 提供サービス_実績フォロー.DataGridView2.Rows.Count >= 2 Then
                     提供サービス_実績フォロー.DataGridView2.Sort(提供サービス_実績フォロー.DataGridView2.Columns(2), System.ComponentModel.ListSortDirection.Ascending)
                 End If
+            Else
+                提供サービス_実績フォロー.DataGridView2.DataSource = Nothing
             End If
         End If
 
