@@ -26,7 +26,7 @@ Partial Module 帳票様式第八複数公費2作成
 
         ' The template must already exist under exactly this name, built from the name box and the
         ' month combo text. Open fails if it is missing.
-        fname = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\施設サービス介護給付費明細書（様式第八複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").ToString.xlsx"
+        fname = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\施設サービス介護給付費明細書（様式第八複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
         ' The third argument opens the template with ReadOnly False, so the filled book can be
         ' saved.

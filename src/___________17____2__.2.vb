@@ -28,7 +28,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
 
         '(2)既存ファイルのフルパス+ファイル名をオブジェクト型変数に設定する。
         台帳詳細 = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書17複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & _
-            提供サービス_実績フォロー.cbo実施年月.Text & ").ToString.xlsx"
+            提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         objBooks = objXls.Workbooks
         ' Opens, not read-only, a workbook that must already exist in Documents, named from
         ' the person's name and the service month on the form. Open raises an error if the file is
@@ -437,7 +437,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
             strFileName = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & _
                                                     "\サービス提供証明書17複数公費(" & _
                                                     提供サービス_実績フォロー.氏名.Text & "_" & _
-                                                    提供サービス_実績フォロー.cbo実施年月.Text & ").ToString.xlsx"
+                                                    提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             ' SaveAs is called on ActiveWorkbook, which in this hidden instance is the workbook
             ' opened above.
             objXls.ActiveWorkbook.SaveAs(strFileName)              'ファイルを保存する

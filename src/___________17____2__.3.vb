@@ -21,7 +21,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
         ' The workbook for this client and month must already exist at this path. The same name,
         ' built from 氏名 and cbo実施年月, is reused for the saved copy in Documents, so the two must be
         ' changed together. The third argument of Open is ReadOnly, set to False here.
-        OpenFile = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書17複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").ToString.xlsx"
+        OpenFile = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書17複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         SampleWorkbook = Workbooks.Open(OpenFile, , False)
 
         SampleSheets = SampleWorkbook.Worksheets
@@ -323,7 +323,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
         ' first version with the .xlsx format. Below that, the filled workbook is not saved
         ' anywhere.
         If appExcel.Version >= 12 Then
-            OpenFile = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\サービス提供証明書17複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").ToString.xlsx"
+            OpenFile = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\サービス提供証明書17複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             ' ActiveWorkbook is the one opened above in this new Excel instance. After SaveAs it
             ' refers to the same file in Documents.
             appExcel.ActiveWorkbook.SaveAs(OpenFile)
