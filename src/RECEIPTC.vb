@@ -86,6 +86,7 @@ Partial Module 様式第九保存
 
                     利用者登録.介護給付費請求業務_H27FYTrialDataSet.様式第九.Add様式第九Row(dr新規)
                     利用者登録.様式第九TableAdapter.Update(利用者登録.介護給付費請求業務_H27FYTrialDataSet.様式第九)
+                    da1.Fill(ds公費給付)
                 Catch ex As Exception
                     ' Exiting here means no invoice is attempted when the form row failed to save.
                     MsgBox(ex.Message, , 利用者登録.Text)
@@ -146,7 +147,7 @@ Partial Module 様式第九保存
 
                         ' Total cost is the insurance claim plus the public claim plus the user
                         ' share, e.g. 9000 + 500 + 1000 = 10500.
-                        X = Int(IIf(IsDBNull(ds公費給付.AsEnumerable().ElementAtOrDefault(0)("請求額保険分").ToString), 0, Val(ds公費給付.AsEnumerable().ElementAtOrDefault(0)("請求額保険分").ToString)) + IIf(IsDBNull(ds公費給付.AsEnumerable().ElementAtOrDefault(0)("請求額公費分").ToString), 0, Val(ds公費給付.AsEnumerable().ElementAtOrDefault(0)("請求額公費分")).ToString) + IIf(IsDBNull(ds公費給付.AsEnumerable().ElementAtOrDefault(0)("利用者負担額保険分").ToString), 0, Val(ds公費給付.AsEnumerable().ElementAtOrDefault(0)("利用者負担額保険分").ToString)))
+                        X = Int(IIf(IsDBNull(ds公費給付.AsEnumerable().ElementAtOrDefault(0)("請求額保険分").ToString), 0, Val(ds公費給付.AsEnumerable().ElementAtOrDefault(0)("請求額保険分").ToString)) + IIf(IsDBNull(ds公費給付.AsEnumerable().ElementAtOrDefault(0)("請求額公費分").ToString), 0, Val(ds公費給付.AsEnumerable().ElementAtOrDefault(0)("請求額公費分").ToString)) + IIf(IsDBNull(ds公費給付.AsEnumerable().ElementAtOrDefault(0)("利用者負担額保険分").ToString), 0, Val(ds公費給付.AsEnumerable().ElementAtOrDefault(0)("利用者負担額保険分").ToString)))
 
                         dr新規1.費用合計 = X
                         dr新規1.保険請求額 = X1
