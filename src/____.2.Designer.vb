@@ -1025,7 +1025,9 @@ Partial Public Class 生活保護法介護券
         '
         Me.有効期間2.BackColor = System.Drawing.SystemColors.Control
         Me.有効期間2.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.有効期間2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.公費給付BindingSource, "有効期間終了", True))
+        ' Load shows the certification period from 利用者登録 (H27.04.01), which the whole-number column
+        ' cannot take back: the box only shows, or the form could not be validated and closed.
+        Me.有効期間2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.公費給付BindingSource, "有効期間終了", True, System.Windows.Forms.DataSourceUpdateMode.Never))
         Me.有効期間2.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.有効期間2.Location = New System.Drawing.Point(655, 25)
         Me.有効期間2.Name = "有効期間2"
@@ -1046,7 +1048,7 @@ Partial Public Class 生活保護法介護券
         '
         Me.有効期間1.BackColor = System.Drawing.SystemColors.Control
         Me.有効期間1.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.有効期間1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.公費給付BindingSource, "有効期間開始", True))
+        Me.有効期間1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.公費給付BindingSource, "有効期間開始", True, System.Windows.Forms.DataSourceUpdateMode.Never))
         Me.有効期間1.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
     End Sub
 

@@ -275,7 +275,7 @@ Partial Public Class 保険優先公費一覧
                 newRow = 介護給付費請求業務_H27FYTrialDataSet.公費給付.New公費給付Row
                 Try
                     'フィールドに値を設定する
-                    newRow.整理番号 = 提供サービス_実績フォロー.txt整理番号.Text
+                    newRow.整理番号 = 利用者登録.txt整理番号.Text
                     newRow.実施年月 = 利用者登録.cbo実施年月.Text
                     ' A rate is written only for payer slots that have a number. Empty slots leave
                     ' that rate field unset.
@@ -339,7 +339,7 @@ Partial Public Class 保険優先公費一覧
                         olecn2.Open()
                         ' This WHERE has no month condition, so every row with this 整理番号 gets the
                         ' month from this screen.
-                        cmd.CommandText = "UPDATE 公費給付 SET 実施年月 =? WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd.CommandText = "UPDATE 公費給付 SET 実施年月 =? WHERE 整理番号 =" & Val(利用者登録.txt整理番号.Text)
                         cmd.Parameters.AddWithValue("?", 実施年月.Text)
                         cmd.ExecuteNonQuery()
                         ' The statements that follow build their values into the text and have no

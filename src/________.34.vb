@@ -778,13 +778,13 @@ Partial Public Class 生活保護法介護券
                 End If
                 If Not IsDBNull(db_dtb(0)("介護老人保険施設その他")) Then
                     If db_dtb(0)("介護老人保険施設その他") = "有" Then
-                        介護療養型医療施設その他有.Checked = True
+                        介護老人保健施設その他有.Checked = True
                     Else
-                        介護療養型医療施設その他無.Checked = True
+                        介護老人保健施設その他無.Checked = True
 
                     End If
                 Else
-                    介護療養型医療施設その他無.Checked = True
+                    介護老人保健施設その他無.Checked = True
                 End If
             End If
 

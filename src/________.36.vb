@@ -33,12 +33,11 @@ Partial Public Class 生活保護法介護券
                     ' The typed row is filled column by column inside the Try. Any assignment that
                     ' fails to convert, such as a key or date the column type cannot accept, is
                     ' caught and shown instead of saving part of a row.
-                    Dim dr As 介護給付費請求業務_H27FYTrialDataSet.公費給付Row = 利用者登録.介護給付費請求業務_H27FYTrialDataSet.公費給付.New公費給付Row
+                    Dim dr As 介護給付費請求業務_H27FYTrialDataSet.公費給付Row = .介護給付費請求業務_H27FYTrialDataSet.公費給付.New公費給付Row
 
                     Try
-                        ' The row's 整理番号 is taken from 提供サービス_実績フォロー's box, not from this form's
-                        ' 整理番号 box used in the lookup above.
-                        dr.整理番号 = 提供サービス_実績フォロー.txt整理番号.Text
+                        ' The row's 整理番号 is this form's box, set from 利用者登録 and used in the lookup above.
+                        dr.整理番号 = .整理番号.Text
                         ' The 公費負担者番号 text is assigned as typed. The UPDATE path passes it through
                         ' Val, which drops leading zeros, so "0012" is written there as 12.
                         dr.介護券公費負担者番号 = .txt公費負担者番号.Text      '--介護券公費負担者番号
@@ -99,17 +98,17 @@ Partial Public Class 生活保護法介護券
                         dr.通所介護介護保険 = IIf(.通所介護介護保険有.Checked = True, "有", IIf(.通所介護介護保険無.Checked = True, "無", ""))
                         dr.通所介護結核 = IIf(.通所介護結核有.Checked = True, "有", IIf(.通所介護結核無.Checked = True, "無", ""))
                         dr.通所介護精神 = IIf(.通所介護精神有.Checked = True, "有", IIf(.通所介護精神無.Checked = True, "無", ""))
-                        dr.通所介護その他 = IIf(.訪問看護その他有.Checked = True, "有", IIf(.訪問看護その他無.Checked = True, "無", ""))
+                        dr.通所介護その他 = IIf(.通所介護その他有.Checked = True, "有", IIf(.通所介護その他無.Checked = True, "無", ""))
                         dr.通所介護本人負担額 = IIf(.通所介護本人負担額.Text = "", 0, Val(.通所介護本人負担額.Text))
                         dr.通所リハ介護保険 = IIf(.通所リハ介護保険有.Checked = True, "有", IIf(.通所リハ介護保険無.Checked = True, "無", ""))
                         dr.通所リハ結核 = IIf(.通所リハ結核有.Checked = True, "有", IIf(.通所リハ結核無.Checked = True, "無", ""))
                         dr.通所リハ精神 = IIf(.通所リハ精神有.Checked = True, "有", IIf(.通所リハ精神無.Checked = True, "無", ""))
-                        dr.通所リハその他 = IIf(.訪問看護その他有.Checked = True, "有", IIf(.訪問看護その他無.Checked = True, "無", ""))
+                        dr.通所リハその他 = IIf(.通所リハその他有.Checked = True, "有", IIf(.通所リハその他無.Checked = True, "無", ""))
                         dr.通所リハ本人負担額 = IIf(.通所リハ本人負担額.Text = "", 0, Val(.通所リハ本人負担額.Text))
                         dr.居宅療養管理指導介護保険 = IIf(.居宅療養管理指導介護保険有.Checked = True, "有", IIf(.居宅療養管理指導介護保険無.Checked = True, "無", ""))
                         dr.居宅療養管理指導結核 = IIf(.居宅療養管理指導結核有.Checked = True, "有", IIf(.居宅療養管理指導結核無.Checked = True, "無", ""))
                         dr.居宅療養管理指導精神 = IIf(.居宅療養管理指導精神有.Checked = True, "有", IIf(.居宅療養管理指導精神無.Checked = True, "無", ""))
-                        dr.居宅療養管理指導その他 = IIf(.訪問看護その他有.Checked = True, "有", IIf(.訪問看護その他無.Checked = True, "無", ""))
+                        dr.居宅療養管理指導その他 = IIf(.居宅療養管理指導その他有.Checked = True, "有", IIf(.居宅療養管理指導その他無.Checked = True, "無", ""))
                         dr.居宅療養管理指導本人負担額 = IIf(.居宅療養管理指導本人負担額.Text = "", 0, Val(.居宅療養管理指導本人負担額.Text))
                         dr.居宅介護支援 = IIf(CheckBox16.Checked = True, 1, 0)
                         dr.短期入所生活介護介護保険 = IIf(.短期入所生活介護介護保険有.Checked = True, "有", IIf(.短期入所生活介護介護保険無.Checked = True, "無", ""))
@@ -140,7 +139,7 @@ Partial Public Class 生活保護法介護券
                         dr.介護老人保険施設介護保険 = IIf(.介護老人保険施設介護保険有.Checked = True, "有", IIf(.介護老人保険施設介護保険無.Checked = True, "無", ""))
                         dr.介護老人保険施設結核 = IIf(.介護老人保険施設結核有.Checked = True, "有", IIf(.介護老人保険施設結核無.Checked = True, "無", ""))
                         dr.介護老人保険施設精神 = IIf(.介護老人保険施設精神有.Checked = True, "有", IIf(.介護老人保険施設精神無.Checked = True, "無", ""))
-                        dr.介護老人保険施設その他 = IIf(.訪問看護その他有.Checked = True, "有", IIf(.訪問看護その他無.Checked = True, "無", ""))
+                        dr.介護老人保険施設その他 = IIf(.介護老人保健施設その他有.Checked = True, "有", IIf(.介護老人保健施設その他無.Checked = True, "無", ""))
                         dr.介護老人保険施設本人負担額 = IIf(.介護老人保険施設本人負担額.Text = "", 0, Val(.介護老人保険施設本人負担額.Text))
                         dr.介護療養型医療施設介護保険 = IIf(.介護療養型医療施設介護保険有.Checked = True, "有", IIf(.介護療養型医療施設介護保険無.Checked = True, "無", ""))
                         dr.介護療養型医療施設結核 = IIf(.介護療養型医療施設結核有.Checked = True, "有", IIf(.介護療養型医療施設結核無.Checked = True, "無", ""))
@@ -215,45 +214,45 @@ Partial Public Class 生活保護法介護券
                                                 & "訪問介護結核='" & IIf(.訪問介護結核有.Checked = True, "有", IIf(.訪問介護結核無.Checked = True, "無", "")) & "', " _
                                                 & "訪問介護精神='" & IIf(.訪問介護精神有.Checked = True, "有", IIf(.訪問介護精神無.Checked = True, "無", "")) & "', " _
                                                 & "訪問介護その他='" & IIf(.訪問介護その他有.Checked = True, "有", IIf(.訪問介護その他無.Checked = True, "無", "")) & "', " _
-                                                & "訪問介護本人負担額='" & IIf(.訪問介護本人負担額.Text = 0, 0, Val(.訪問介護本人負担額.Text)) & "', " _
+                                                & "訪問介護本人負担額='" & IIf(.訪問介護本人負担額.Text = "", 0, Val(.訪問介護本人負担額.Text)) & "', " _
                                                 & "訪問入浴介護介護保険='" & IIf(.訪問入浴介護介護保険有.Checked = True, "有", IIf(.訪問入浴介護介護保険無.Checked = True, "無", "")) & "', " _
                                                 & "訪問入浴介護結核='" & IIf(.訪問入浴介護結核有.Checked = True, "有", IIf(.訪問入浴介護結核無.Checked = True, "無", "")) & "', " _
                                                 & "訪問入浴介護精神='" & IIf(.訪問入浴介護精神有.Checked = True, "有", IIf(.訪問入浴介護精神無.Checked = True, "無", "")) & "', " _
                                                 & "訪問入浴介護その他='" & IIf(.訪問入浴介護その他有.Checked = True, "有", IIf(.訪問入浴介護その他無.Checked = True, "無", "")) & "', " _
-                                                & "訪問入浴介護本人負担額='" & IIf(.訪問入浴介護本人負担額.Text = 0, 0, Val(.訪問入浴介護本人負担額.Text)) & "', " _
+                                                & "訪問入浴介護本人負担額='" & IIf(.訪問入浴介護本人負担額.Text = "", 0, Val(.訪問入浴介護本人負担額.Text)) & "', " _
                                                 & "福祉用具貸与介護保険='" & IIf(.福祉用具貸与介護保険有.Checked = True, "有", IIf(.福祉用具貸与介護保険無.Checked = True, "無", "")) & "', " _
                                                 & "福祉用具貸与結核='" & IIf(.福祉用具貸与結核有.Checked = True, "有", IIf(.福祉用具貸与結核無.Checked = True, "無", "")) & "', " _
                                                 & "福祉用具貸与精神='" & IIf(.福祉用具貸与精神有.Checked = True, "有", IIf(.福祉用具貸与精神無.Checked = True, "無", "")) & "', " _
                                                 & "福祉用具貸与その他='" & IIf(.福祉用具貸与その他有.Checked = True, "有", IIf(.福祉用具貸与その他無.Checked = True, "無", "")) & "', " _
-                                                & "福祉用具貸与本人負担額='" & IIf(.福祉用具貸与本人負担額.Text = 0, 0, Val(.福祉用具貸与本人負担額.Text)) & "' " _
+                                                & "福祉用具貸与本人負担額='" & IIf(.福祉用具貸与本人負担額.Text = "", 0, Val(.福祉用具貸与本人負担額.Text)) & "' " _
                                                 & "WHERE 整理番号=" & Val(利用者登録.txt整理番号.Text)
                             oleCmd.ExecuteNonQuery()
                             oleCmd.CommandText = "UPDATE 公費給付 SET 訪問看護介護保険='" & IIf(.訪問看護介護保険有.Checked = True, "有", IIf(.訪問看護介護保険無.Checked = True, "無", "")) & "', " _
                                                 & "訪問看護結核='" & IIf(.訪問看護結核有.Checked = True, "有", IIf(.訪問看護結核無.Checked = True, "無", "")) & "', " _
                                                 & "訪問看護精神='" & IIf(.訪問看護精神有.Checked = True, "有", IIf(.訪問看護精神無.Checked = True, "無", "")) & "', " _
                                                 & "訪問看護その他='" & IIf(.訪問看護その他有.Checked = True, "有", IIf(.訪問看護その他無.Checked = True, "無", "")) & "', " _
-                                                & "訪問看護本人負担額='" & IIf(.訪問看護本人負担額.Text = 0, 0, Val(.訪問看護本人負担額.Text)) & "', " _
+                                                & "訪問看護本人負担額='" & IIf(.訪問看護本人負担額.Text = "", 0, Val(.訪問看護本人負担額.Text)) & "', " _
                                                 & "訪問リハ介護保険='" & IIf(.訪問リハ介護保険有.Checked = True, "有", IIf(.訪問リハ介護保険無.Checked = True, "無", "")) & "', " _
                                                 & "訪問リハ結核='" & IIf(.訪問リハ結核有.Checked = True, "有", IIf(.訪問リハ結核無.Checked = True, "無", "")) & "', " _
                                                 & "訪問リハ精神='" & IIf(.訪問リハ精神有.Checked = True, "有", IIf(.訪問リハ精神無.Checked = True, "無", "")) & "', " _
                                                 & "訪問リハその他='" & IIf(.訪問リハその他有.Checked = True, "有", IIf(.訪問リハその他無.Checked = True, "無", "")) & "', " _
-                                                & "訪問リハ本人負担額='" & IIf(.訪問リハ本人負担額.Text = 0, 0, Val(.訪問リハ本人負担額.Text)) & "', " _
+                                                & "訪問リハ本人負担額='" & IIf(.訪問リハ本人負担額.Text = "", 0, Val(.訪問リハ本人負担額.Text)) & "', " _
                                                 & "通所介護介護保険='" & IIf(.通所介護介護保険有.Checked = True, "有", IIf(.通所介護介護保険無.Checked = True, "無", "")) & "', " _
                                                 & "通所介護結核='" & IIf(.通所介護結核有.Checked = True, "有", IIf(.通所介護結核無.Checked = True, "無", "")) & "', " _
                                                 & "通所介護精神='" & IIf(.通所介護精神有.Checked = True, "有", IIf(.通所介護精神無.Checked = True, "無", "")) & "', " _
-                                                & "通所介護その他='" & IIf(.訪問看護その他有.Checked = True, "有", IIf(.訪問看護その他無.Checked = True, "無", "")) & "', " _
-                                                & "通所介護本人負担額='" & IIf(.通所介護本人負担額.Text = 0, 0, Val(.通所介護本人負担額.Text)) & "' " _
+                                                & "通所介護その他='" & IIf(.通所介護その他有.Checked = True, "有", IIf(.通所介護その他無.Checked = True, "無", "")) & "', " _
+                                                & "通所介護本人負担額='" & IIf(.通所介護本人負担額.Text = "", 0, Val(.通所介護本人負担額.Text)) & "' " _
                                                 & "WHERE 整理番号=" & Val(利用者登録.txt整理番号.Text)
                             oleCmd.ExecuteNonQuery()
                             oleCmd.CommandText = "UPDATE 公費給付 SET 通所リハ介護保険='" & IIf(.通所リハ介護保険有.Checked = True, "有", IIf(.通所リハ介護保険無.Checked = True, "無", "")) & "', " _
                                                 & "通所リハ結核='" & IIf(.通所リハ結核有.Checked = True, "有", IIf(.通所リハ結核無.Checked = True, "無", "")) & "', " _
                                                 & "通所リハ精神='" & IIf(.通所リハ精神有.Checked = True, "有", IIf(.通所リハ精神無.Checked = True, "無", "")) & "', " _
-                                                & "通所リハその他='" & IIf(.訪問看護その他有.Checked = True, "有", IIf(.訪問看護その他無.Checked = True, "無", "")) & "', " _
-                                                & "通所リハ本人負担額='" & IIf(.通所リハ本人負担額.Text = 0, 0, .通所リハ本人負担額.Text) & "', " _
+                                                & "通所リハその他='" & IIf(.通所リハその他有.Checked = True, "有", IIf(.通所リハその他無.Checked = True, "無", "")) & "', " _
+                                                & "通所リハ本人負担額='" & IIf(.通所リハ本人負担額.Text = "", 0, .通所リハ本人負担額.Text) & "', " _
                                                 & "居宅療養管理指導介護保険='" & IIf(.居宅療養管理指導介護保険有.Checked = True, "有", IIf(.居宅療養管理指導介護保険無.Checked = True, "無", "")) & "', " _
                                                 & "居宅療養管理指導結核='" & IIf(.居宅療養管理指導結核有.Checked = True, "有", IIf(.居宅療養管理指導結核無.Checked = True, "無", "")) & "', " _
                                                 & "居宅療養管理指導精神='" & IIf(.居宅療養管理指導精神有.Checked = True, "有", IIf(.居宅療養管理指導精神無.Checked = True, "無", "")) & "', " _
-                                                & "居宅療養管理指導その他='" & IIf(.訪問看護その他有.Checked = True, "有", IIf(.訪問看護その他無.Checked = True, "無", "")) & "', " _
+                                                & "居宅療養管理指導その他='" & IIf(.居宅療養管理指導その他有.Checked = True, "有", IIf(.居宅療養管理指導その他無.Checked = True, "無", "")) & "', " _
                                                 & "居宅療養管理指導本人負担額='" & IIf(.居宅療養管理指導本人負担額.Text = "", 0, Val(.居宅療養管理指導本人負担額.Text)) & "' " _
                                                 & "WHERE 整理番号=" & Val(利用者登録.txt整理番号.Text)
                             oleCmd.ExecuteNonQuery()
@@ -263,12 +262,12 @@ Partial Public Class 生活保護法介護券
                                                 & "短期入所生活介護結核='" & IIf(.短期入所生活介護結核有.Checked = True, "有", IIf(.短期入所生活介護結核無.Checked = True, "無", "")) & "', " _
                                                 & "短期入所生活介護精神='" & IIf(.短期入所生活介護精神有.Checked = True, "有", IIf(.短期入所生活介護精神無.Checked = True, "無", "")) & "', " _
                                                 & "短期入所生活介護その他='" & IIf(.短期入所生活介護その他有.Checked = True, "有", IIf(.短期入所生活介護その他無.Checked = True, "無", "")) & "', " _
-                                                & "短期入所生活介護本人負担額='" & IIf(.短期入所生活介護本人負担額.Text = 0, 0, Val(.短期入所生活介護本人負担額.Text)) & "', " _
+                                                & "短期入所生活介護本人負担額='" & IIf(.短期入所生活介護本人負担額.Text = "", 0, Val(.短期入所生活介護本人負担額.Text)) & "', " _
                                                 & "短期入所療養介護介護保険='" & IIf(.短期入所療養介護介護保険有.Checked = True, "有", IIf(.短期入所療養介護介護保険無.Checked = True, "無", "")) & "', " _
                                                 & "短期入所療養介護結核='" & IIf(.短期入所療養介護結核有.Checked = True, "有", IIf(.短期入所療養介護結核無.Checked = True, "無", "")) & "', " _
                                                 & "短期入所療養介護精神='" & IIf(.短期入所療養介護精神有.Checked = True, "有", IIf(.短期入所療養介護精神無.Checked = True, "無", "")) & "', " _
                                                 & "短期入所療養介護その他='" & IIf(.短期入所療養介護その他有.Checked = True, "有", IIf(.短期入所療養介護その他無.Checked = True, "無", "")) & "', " _
-                                                & "短期入所療養介護本人負担額='" & IIf(.短期入所療養介護本人負担額.Text = 0, 0, Val(.短期入所療養介護本人負担額.Text)) & "' " _
+                                                & "短期入所療養介護本人負担額='" & IIf(.短期入所療養介護本人負担額.Text = "", 0, Val(.短期入所療養介護本人負担額.Text)) & "' " _
                                                 & "WHERE 整理番号=" & Val(利用者登録.txt整理番号.Text)
                             oleCmd.ExecuteNonQuery()
 
@@ -276,12 +275,12 @@ Partial Public Class 生活保護法介護券
                                                 & "痴呆対応型共同生活介護結核='" & IIf(.痴呆対応型共同生活介護結核有.Checked = True, "有", IIf(.痴呆対応型共同生活介護結核無.Checked = True, "無", "")) & "', " _
                                                 & "痴呆対応型共同生活介護精神='" & IIf(.痴呆対応型共同生活介護精神有.Checked = True, "有", IIf(.痴呆対応型共同生活介護精神無.Checked = True, "無", "")) & "', " _
                                                 & "痴呆対応型共同生活介護その他='" & IIf(.痴呆対応型共同生活介護その他有.Checked = True, "有", IIf(.痴呆対応型共同生活介護その他無.Checked = True, "無", "")) & "', " _
-                                                & "痴呆対応型共同生活介護本人負担額='" & IIf(.痴呆対応型共同生活介護本人負担額.Text = 0, 0, Val(.痴呆対応型共同生活介護本人負担額.Text)) & "', " _
+                                                & "痴呆対応型共同生活介護本人負担額='" & IIf(.痴呆対応型共同生活介護本人負担額.Text = "", 0, Val(.痴呆対応型共同生活介護本人負担額.Text)) & "', " _
                                                 & "特定施設入所者生活介護介護保険='" & IIf(.特定施設入所者生活介護介護保険有.Checked = True, "有", IIf(.特定施設入所者生活介護介護保険無.Checked = True, "無", "")) & "', " _
                                                 & "特定施設入所者生活介護結核='" & IIf(.特定施設入所者生活介護結核有.Checked = True, "有", IIf(.特定施設入所者生活介護結核無.Checked = True, "無", "")) & "', " _
                                                 & "特定施設入所者生活介護精神='" & IIf(.特定施設入所者生活介護精神有.Checked = True, "有", IIf(.特定施設入所者生活介護精神無.Checked = True, "無", "")) & "', " _
                                                 & "特定施設入所者生活介護その他='" & IIf(.特定施設入所者生活介護その他有.Checked = True, "有", IIf(.特定施設入所者生活介護その他無.Checked = True, "無", "")) & "', " _
-                                                & "特定施設入所者生活介護本人負担額='" & IIf(.特定施設入所者生活介護本人負担額.Text = 0, 0, Val(.特定施設入所者生活介護本人負担額.Text)) & "' " _
+                                                & "特定施設入所者生活介護本人負担額='" & IIf(.特定施設入所者生活介護本人負担額.Text = "", 0, Val(.特定施設入所者生活介護本人負担額.Text)) & "' " _
                                                 & "WHERE 整理番号=" & Val(利用者登録.txt整理番号.Text)
                             oleCmd.ExecuteNonQuery()
 
@@ -289,21 +288,21 @@ Partial Public Class 生活保護法介護券
                                                 & "介護老人福祉施設結核='" & IIf(.介護老人福祉施設結核有.Checked = True, "有", IIf(.介護老人福祉施設結核無.Checked = True, "無", "")) & "', " _
                                                 & "介護老人福祉施設精神='" & IIf(.介護老人福祉施設精神有.Checked = True, "有", IIf(.介護老人福祉施設精神無.Checked = True, "無", "")) & "', " _
                                                 & "介護老人福祉施設その他='" & IIf(.介護老人福祉施設その他有.Checked = True, "有", IIf(.介護老人福祉施設その他無.Checked = True, "無", "")) & "', " _
-                                                & "介護老人福祉施設本人負担額='" & IIf(.介護老人福祉施設本人負担額.Text = 0, 0, Val(.介護老人福祉施設本人負担額.Text)) & "' " _
+                                                & "介護老人福祉施設本人負担額='" & IIf(.介護老人福祉施設本人負担額.Text = "", 0, Val(.介護老人福祉施設本人負担額.Text)) & "' " _
                                                 & "WHERE 整理番号=" & Val(利用者登録.txt整理番号.Text)
                             oleCmd.ExecuteNonQuery()
                             oleCmd.CommandText = "UPDATE 公費給付 SET 介護老人保険施設介護保険='" & IIf(.介護老人保険施設介護保険有.Checked = True, "有", IIf(.介護老人保険施設介護保険無.Checked = True, "無", "")) & "', " _
                                                 & "介護老人保険施設結核='" & IIf(.介護老人保険施設結核有.Checked = True, "有", IIf(.介護老人保険施設結核無.Checked = True, "無", "")) & "', " _
                                                 & "介護老人保険施設精神='" & IIf(.介護老人保険施設精神有.Checked = True, "有", IIf(.介護老人保険施設精神無.Checked = True, "無", "")) & "', " _
-                                                & "介護老人保険施設その他='" & IIf(.訪問看護その他有.Checked = True, "有", IIf(.訪問看護その他無.Checked = True, "無", "")) & "', " _
-                                                & "介護老人保険施設本人負担額='" & IIf(.介護老人保険施設本人負担額.Text = 0, 0, Val(.介護老人保険施設本人負担額.Text)) & "' " _
+                                                & "介護老人保険施設その他='" & IIf(.介護老人保健施設その他有.Checked = True, "有", IIf(.介護老人保健施設その他無.Checked = True, "無", "")) & "', " _
+                                                & "介護老人保険施設本人負担額='" & IIf(.介護老人保険施設本人負担額.Text = "", 0, Val(.介護老人保険施設本人負担額.Text)) & "' " _
                                                 & "WHERE 整理番号=" & Val(利用者登録.txt整理番号.Text)
                             oleCmd.ExecuteNonQuery()
                             oleCmd.CommandText = "UPDATE 公費給付 SET 介護療養型医療施設介護保険='" & IIf(.介護療養型医療施設介護保険有.Checked = True, "有", IIf(.介護療養型医療施設介護保険無.Checked = True, "無", "")) & "', " _
                                                 & "介護療養型医療施設結核='" & IIf(.介護療養型医療施設結核有.Checked = True, "有", IIf(.介護療養型医療施設結核無.Checked = True, "無", "")) & "', " _
                                                 & "介護療養型医療施設精神='" & IIf(.介護療養型医療施設精神有.Checked = True, "有", IIf(.介護療養型医療施設精神無.Checked = True, "無", "")) & "', " _
                                                 & "介護療養型医療施設その他='" & IIf(.介護療養型医療施設その他有.Checked = True, "有", IIf(.介護療養型医療施設その他無.Checked = True, "無", "")) & "', " _
-                                                & "介護療養型医療施設本人負担額='" & IIf(.介護療養型医療施設本人負担額.Text = 0, 0, Val(.介護療養型医療施設本人負担額.Text)) & "' " _
+                                                & "介護療養型医療施設本人負担額='" & IIf(.介護療養型医療施設本人負担額.Text = "", 0, Val(.介護療養型医療施設本人負担額.Text)) & "' " _
                                                 & "WHERE 整理番号=" & Val(利用者登録.txt整理番号.Text)
                             oleCmd.ExecuteNonQuery()
 
@@ -311,7 +310,7 @@ Partial Public Class 生活保護法介護券
                                                 & "居宅介護支援結核='" & IIf(.居宅介護支援結核有.Checked = True, "有", IIf(.居宅介護支援結核無.Checked = True, "無", "")) & "', " _
                                                 & "居宅介護支援精神='" & IIf(.居宅介護支援精神有.Checked = True, "有", IIf(.居宅介護支援精神無.Checked = True, "無", "")) & "', " _
                                                 & "居宅介護支援その他='" & IIf(.居宅介護支援その他有.Checked = True, "有", IIf(.居宅介護支援その他無.Checked = True, "無", "")) & "', " _
-                                                & "居宅介護支援本人負担額='" & IIf(.居宅介護支援本人負担額.Text = 0, 0, Val(.居宅介護支援本人負担額.Text)) & "' " _
+                                                & "居宅介護支援本人負担額='" & IIf(.居宅介護支援本人負担額.Text = "", 0, Val(.居宅介護支援本人負担額.Text)) & "' " _
                                                 & "WHERE 整理番号=" & Val(利用者登録.txt整理番号.Text)
                             oleCmd.ExecuteNonQuery()
 
@@ -347,7 +346,7 @@ Partial Public Class 生活保護法介護券
                 With Me
                     ' As in the first block, the row is filled inside the Try, so a conversion
                     ' error on any column is reported and nothing is added or saved.
-                    Dim dr As 介護給付費請求業務_H27FYTrialDataSet.公費給付Row = 利用者登録.介護給付費請求業務_H27FYTrialDataSet.公費給付.New公費給付Row
+                    Dim dr As 介護給付費請求業務_H27FYTrialDataSet.公費給付Row = .介護給付費請求業務_H27FYTrialDataSet.公費給付.New公費給付Row
 
                     Try
                         ' The key is taken from 提供サービス_実績フォロー's box, and 実施年月 from this form's box
@@ -411,17 +410,17 @@ Partial Public Class 生活保護法介護券
                         dr.通所介護介護保険 = IIf(.通所介護介護保険有.Checked = True, "有", IIf(.通所介護介護保険無.Checked = True, "無", ""))       '--通所介護介護保険
                         dr.通所介護結核 = IIf(.通所介護結核有.Checked = True, "有", IIf(.通所介護結核無.Checked = True, "無", ""))                     '--通所介護結核
                         dr.通所介護精神 = IIf(.通所介護精神有.Checked = True, "有", IIf(.通所介護精神無.Checked = True, "無", ""))                     '--通所介護精神
-                        dr.通所介護その他 = IIf(.訪問看護その他有.Checked = True, "有", IIf(.訪問看護その他無.Checked = True, "無", ""))             '--通所介護その他
+                        dr.通所介護その他 = IIf(.通所介護その他有.Checked = True, "有", IIf(.通所介護その他無.Checked = True, "無", ""))             '--通所介護その他
                         dr.通所介護本人負担額 = IIf(.通所介護本人負担額.Text = "", 0, Val(.通所介護本人負担額.Text))                                 '--通所介護本人負担額
                         dr.通所リハ介護保険 = IIf(.通所リハ介護保険有.Checked = True, "有", IIf(.通所リハ介護保険無.Checked = True, "無", ""))          '--通所リハ介護保険
                         dr.通所リハ結核 = IIf(.通所リハ結核有.Checked = True, "有", IIf(.通所リハ結核無.Checked = True, "無", ""))                     '--通所リハ結核
                         dr.通所リハ精神 = IIf(.通所リハ精神有.Checked = True, "有", IIf(.通所リハ精神無.Checked = True, "無", ""))                     '--通所リハ精神
-                        dr.通所リハその他 = IIf(.訪問看護その他有.Checked = True, "有", IIf(.訪問看護その他無.Checked = True, "無", ""))                     '--通所リハその他
+                        dr.通所リハその他 = IIf(.通所リハその他有.Checked = True, "有", IIf(.通所リハその他無.Checked = True, "無", ""))                     '--通所リハその他
                         dr.通所リハ本人負担額 = IIf(.通所リハ本人負担額.Text = "", 0, Val(.通所リハ本人負担額.Text))                                          '--通所リハ本人負担額
                         dr.居宅療養管理指導介護保険 = IIf(.居宅療養管理指導介護保険有.Checked = True, "有", IIf(.居宅療養管理指導介護保険無.Checked = True, "無", ""))      '--居宅療養管理指導介護保険
                         dr.居宅療養管理指導結核 = IIf(.居宅療養管理指導結核有.Checked = True, "有", IIf(.居宅療養管理指導結核無.Checked = True, "無", ""))                  '--居宅療養管理指導結核
                         dr.居宅療養管理指導精神 = IIf(.居宅療養管理指導精神有.Checked = True, "有", IIf(.居宅療養管理指導精神無.Checked = True, "無", ""))                  '--居宅療養管理指導精神
-                        dr.居宅療養管理指導その他 = IIf(.訪問看護その他有.Checked = True, "有", IIf(.訪問看護その他無.Checked = True, "無", ""))              '--居宅療養管理指導その他
+                        dr.居宅療養管理指導その他 = IIf(.居宅療養管理指導その他有.Checked = True, "有", IIf(.居宅療養管理指導その他無.Checked = True, "無", ""))              '--居宅療養管理指導その他
                         dr.居宅療養管理指導本人負担額 = IIf(.居宅療養管理指導本人負担額.Text = "", 0, Val(.居宅療養管理指導本人負担額.Text))                          '--居宅療養管理指導本人負担額
                         dr.居宅介護支援 = IIf(CheckBox16.Checked = True, 1, 0)         '--居宅介護支援
                         dr.短期入所生活介護介護保険 = IIf(.短期入所生活介護介護保険有.Checked = True, "有", IIf(.短期入所生活介護介護保険無.Checked = True, "無", ""))        '--短期入所生活介護介護保険
@@ -452,7 +451,7 @@ Partial Public Class 生活保護法介護券
                         dr.介護老人保険施設介護保険 = IIf(.介護老人保険施設介護保険有.Checked = True, "有", IIf(.介護老人保険施設介護保険無.Checked = True, "無", ""))   '--介護老人保険施設介護保険
                         dr.介護老人保険施設結核 = IIf(.介護老人保険施設結核有.Checked = True, "有", IIf(.介護老人保険施設結核無.Checked = True, "無", ""))         '--介護老人保険施設結核
                         dr.介護老人保険施設精神 = IIf(.介護老人保険施設精神有.Checked = True, "有", IIf(.介護老人保険施設精神無.Checked = True, "無", ""))         '--介護老人保険施設精神
-                        dr.介護老人保険施設その他 = IIf(.訪問看護その他有.Checked = True, "有", IIf(.訪問看護その他無.Checked = True, "無", ""))         '--介護老人保険施設その他
+                        dr.介護老人保険施設その他 = IIf(.介護老人保健施設その他有.Checked = True, "有", IIf(.介護老人保健施設その他無.Checked = True, "無", ""))         '--介護老人保険施設その他
                         dr.介護老人保険施設本人負担額 = IIf(.介護老人保険施設本人負担額.Text = "", 0, Val(.介護老人保険施設本人負担額.Text))                       '--介護老人保険施設本人負担額
                         dr.介護療養型医療施設介護保険 = IIf(.介護療養型医療施設介護保険有.Checked = True, "有", IIf(.介護療養型医療施設介護保険無.Checked = True, "無", ""))   '--介護療養型医療施設介護保険
                         dr.介護療養型医療施設結核 = IIf(.介護療養型医療施設結核有.Checked = True, "有", IIf(.介護療養型医療施設結核無.Checked = True, "無", ""))         '--介護療養型医療施設結核
@@ -538,17 +537,17 @@ Partial Public Class 生活保護法介護券
                                                 & "通所介護介護保険='" & IIf(.通所介護介護保険有.Checked = True, "有", IIf(.通所介護介護保険無.Checked = True, "無", "")) & "', " _
                                                 & "通所介護結核='" & IIf(.通所介護結核有.Checked = True, "有", IIf(.通所介護結核無.Checked = True, "無", "")) & "', " _
                                                 & "通所介護精神='" & IIf(.通所介護精神有.Checked = True, "有", IIf(.通所介護精神無.Checked = True, "無", "")) & "', " _
-                                                & "通所介護その他='" & IIf(.訪問看護その他有.Checked = True, "有", IIf(.訪問看護その他無.Checked = True, "無", "")) & "', " _
+                                                & "通所介護その他='" & IIf(.通所介護その他有.Checked = True, "有", IIf(.通所介護その他無.Checked = True, "無", "")) & "', " _
                                                 & "通所介護本人負担額='" & IIf(.通所介護本人負担額.Text = "", 0, Val(.通所介護本人負担額.Text)) & "', " _
                                                 & "通所リハ介護保険='" & IIf(.通所リハ介護保険有.Checked = True, "有", IIf(.通所リハ介護保険無.Checked = True, "無", "")) & "', " _
                                                 & "通所リハ結核='" & IIf(.通所リハ結核有.Checked = True, "有", IIf(.通所リハ結核無.Checked = True, "無", "")) & "', " _
                                                 & "通所リハ精神='" & IIf(.通所リハ精神有.Checked = True, "有", IIf(.通所リハ精神無.Checked = True, "無", "")) & "', " _
-                                                & "通所リハその他='" & IIf(.訪問看護その他有.Checked = True, "有", IIf(.訪問看護その他無.Checked = True, "無", "")) & "', " _
+                                                & "通所リハその他='" & IIf(.通所リハその他有.Checked = True, "有", IIf(.通所リハその他無.Checked = True, "無", "")) & "', " _
                                                 & "通所リハ本人負担額='" & IIf(.通所リハ本人負担額.Text = "", 0, Val(.通所リハ本人負担額.Text)) & "', " _
                                                 & "居宅療養管理指導介護保険='" & IIf(.居宅療養管理指導介護保険有.Checked = True, "有", IIf(.居宅療養管理指導介護保険無.Checked = True, "無", "")) & "', " _
                                                 & "居宅療養管理指導結核='" & IIf(.居宅療養管理指導結核有.Checked = True, "有", IIf(.居宅療養管理指導結核無.Checked = True, "無", "")) & "', " _
                                                 & "居宅療養管理指導精神='" & IIf(.居宅療養管理指導精神有.Checked = True, "有", IIf(.居宅療養管理指導精神無.Checked = True, "無", "")) & "', " _
-                                                & "居宅療養管理指導その他='" & IIf(.訪問看護その他有.Checked = True, "有", IIf(.訪問看護その他無.Checked = True, "無", "")) & "', " _
+                                                & "居宅療養管理指導その他='" & IIf(.居宅療養管理指導その他有.Checked = True, "有", IIf(.居宅療養管理指導その他無.Checked = True, "無", "")) & "', " _
                                                 & "居宅療養管理指導本人負担額='" & IIf(.居宅療養管理指導本人負担額.Text = "", 0, Val(.居宅療養管理指導本人負担額.Text)) & "' " _
                                                 & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             ' This fills the one ? placeholder, which is 実施年月 at the start of the
@@ -591,7 +590,7 @@ Partial Public Class 生活保護法介護券
                                                 & "介護老人保険施設介護保険='" & IIf(.介護老人保険施設介護保険有.Checked = True, "有", IIf(.介護老人保険施設介護保険無.Checked = True, "無", "")) & "', " _
                                                 & "介護老人保険施設結核='" & IIf(.介護老人保険施設結核有.Checked = True, "有", IIf(.介護老人保険施設結核無.Checked = True, "無", "")) & "', " _
                                                 & "介護老人保険施設精神='" & IIf(.介護老人保険施設精神有.Checked = True, "有", IIf(.介護老人保険施設精神無.Checked = True, "無", "")) & "', " _
-                                                & "介護老人保険施設その他='" & IIf(.訪問看護その他有.Checked = True, "有", IIf(.訪問看護その他無.Checked = True, "無", "")) & "', " _
+                                                & "介護老人保険施設その他='" & IIf(.介護老人保健施設その他有.Checked = True, "有", IIf(.介護老人保健施設その他無.Checked = True, "無", "")) & "', " _
                                                 & "介護老人保険施設本人負担額='" & IIf(.介護老人保険施設本人負担額.Text = "", 0, Val(.介護老人保険施設本人負担額.Text)) & "', " _
                                                 & "介護療養型医療施設介護保険='" & IIf(.介護療養型医療施設介護保険有.Checked = True, "有", IIf(.介護療養型医療施設介護保険無.Checked = True, "無", "")) & "', " _
                                                 & "介護療養型医療施設結核='" & IIf(.介護療養型医療施設結核有.Checked = True, "有", IIf(.介護療養型医療施設結核無.Checked = True, "無", "")) & "', " _

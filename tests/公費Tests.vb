@@ -1,0 +1,359 @@
+Imports System.Reflection
+Imports VALLATO
+Imports VALLATO.介護給付費請求業務_H27FYTrialDataSetTableAdapters
+
+''' <summary>
+''' The forms 利用者登録 opens for public expense and medical care: 公費給付適用区分 → 保険優先公費一覧 →
+''' 生活保護法介護券 (公費給付), 特定診療費 (様式第五), 緊急時施設診療費 and 特定入所者介護サービス費
+''' (介護記録マスタ, read by the 様式第四 builder).
+''' </summary>
+Public Class 公費Tests
+    Implements IDisposable
+
+    Private Const 月 As String = "H27.08"
+    Private Const 氏名 As String = "公費花子"
+
+    Public Sub New()
+        NewWorkFolder()
+        Reset()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    ''' <summary>
+    ''' A recipient as 利用者登録 and 提供サービス_実績フォロー leave one: the 共通項目 row, the provider of
+    ''' the month and the month's service line (介護記録マスタ and 介護記録サブ) with the code given.
+    ''' </summary>
+    Private Shared Sub 利用者がいる(ByVal 整理番号 As Integer, ByVal 種類 As String, ByVal コード As String)
+        Dim ds As New 介護給付費請求業務_H27FYTrialDataSet
+        Dim k = ds.共通項目.New共通項目Row
+        For Each c As DataColumn In ds.共通項目.Columns
+            If c.DataType Is GetType(Boolean) Then k(c) = False
+        Next
+        k.整理番号 = 整理番号 : k.氏名 = 氏名 : k.よみ = "ｺｳﾋﾊﾅｺ" : k.介護の種類 = 種類 : k.性別 = "女"
+        k.生年月日 = "S10.01.01" : k.介護区分 = "要介護３" : k.被保険者番号 = "0000012345" : k.保険者番号 = "131011" : k.保険給付率 = 90
+        k.認定 = "認定済" : k.認定有効期間開始 = "H27.04.01" : k.認定有効期間終了 = "H28.03.31"
+        ds.共通項目.Add共通項目Row(k)
+        Call New 共通項目TableAdapter().Update(ds.共通項目)
+        Dim j = ds.サービス提供事業者.Newサービス提供事業者Row
+        j.整理番号 = 整理番号 : j.実施年月 = 月 : j.居宅サービス業者番号 = "1370000002" : j.居宅サービス業者事業所名 = "さくら" : j.級地区分 = "1級地"
+        ds.サービス提供事業者.Addサービス提供事業者Row(j)
+        Call New サービス提供事業者TableAdapter().Update(ds.サービス提供事業者)
+        Dim m = ds.介護記録マスタ.New介護記録マスタRow
+        m.整理番号 = 整理番号 : m.サービスコード = コード : m.実施年月 = 月
+        m.入院有 = False : m.入院無 = False : m.緊急時診療有 = False : m.緊急時診療無 = True : m.申請中 = False
+        m.低所得者対策 = False : m.特定診療有 = False : m.特定診療無 = True
+        ds.介護記録マスタ.Add介護記録マスタRow(m)
+        Call New 介護記録マスタTableAdapter().Update(ds.介護記録マスタ)
+        Dim b = ds.介護記録サブ.New介護記録サブRow
+        b.整理番号 = 整理番号 : b.サービスコード = コード : b.実施年月 = 月 : b.実績計 = 10 : b.合成単位数 = 750
+        ds.介護記録サブ.Add介護記録サブRow(b)
+        Call New 介護記録サブTableAdapter().Update(ds.介護記録サブ)
+    End Sub
+
+    Private Shared Function 利用者登録を開く(ByVal 種類 As String) As 利用者登録
+        Dim menu = Global.VALLATO.My.MyProject.Forms.LoginSeikyu
+        menu.Show()
+        menu.cmd利用者登録.PerformClick()
+        Pump()
+        Dim r = Global.VALLATO.My.MyProject.Forms.利用者登録
+        Assert.True(r.Visible)
+        r.cbo介護の種類.Text = 種類
+        Return r
+    End Function
+
+    ''' <summary>Enter typed into a box (its KeyPress handler is what the program joins).</summary>
+    Private Shared Sub Enterを押す(ByVal c As Control)
+        GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {New KeyPressEventArgs(ChrW(13))})
+        Pump()
+    End Sub
+
+    ''' <summary>
+    ''' The 明細書 builders read the recipient, month and code from 提供サービス_実績フォロー as its month
+    ''' list shows them. The month is chosen before the number so that the list's own display does not run.
+    ''' </summary>
+    Private Shared Sub 実績フォローの月(ByVal 整理番号 As Integer, ByVal コード As String)
+        Dim f = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+        f.txt整理番号.Text = ""
+        f.cbo実施年月.Text = 月
+        f.txt整理番号.Text = CStr(整理番号)
+        f.氏名.Text = 氏名
+        f.txtサービスコード.Text = コード
+    End Sub
+
+    ''' <summary>
+    ''' 様式第四 as the 明細書 of 短期入所療養介護(介護老人保健施設) builds it (帳票作成.介護給付費明細書 runs
+    ''' 保存 and 保存2). 保存2 is run twice, as a second click of the 明細書 button: its first run on a new
+    ''' 様式第四 row stops at the unit price it has not read back yet.
+    ''' </summary>
+    Private Shared Function 様式第四() As DataRow
+        実績フォローの月(2, "221111")
+        様式第四保存.保存()
+        様式第四保存.保存2()
+        様式第四保存.保存2()
+        Dim t As New 介護給付費請求業務_H27FYTrialDataSet.様式第四DataTable
+        Call New 様式第四TableAdapter().Fill(t)
+        Return t.Single(Function(x) x.整理番号 = 2)
+    End Function
+
+    Private Shared Function 公費給付(ByVal 整理番号 As Integer) As 介護給付費請求業務_H27FYTrialDataSet.公費給付Row
+        Dim t As New 介護給付費請求業務_H27FYTrialDataSet.公費給付DataTable
+        Call New 公費給付TableAdapter().Fill(t)
+        Return t.SingleOrDefault(Function(x) x.整理番号 = 整理番号 AndAlso x.実施年月 = 月)
+    End Function
+
+    Private Shared Function 介護記録マスタ() As DataRow
+        Dim t As New 介護給付費請求業務_H27FYTrialDataSet.介護記録マスタDataTable
+        Call New 介護記録マスタTableAdapter().Fill(t)
+        Return t.Single(Function(x) x.整理番号 = 2 AndAlso x.実施年月 = 月)
+    End Function
+
+    <Fact>
+    Public Sub 公費日数の割合でEnterを押すと適用区分から保険優先公費一覧の給付率が明細書に届く()
+        Run(Sub()
+                利用者がいる(2, "短期入所療養介護(介護老人保健施設)", "221111")
+                Dim r = 利用者登録を開く("短期入所療養介護(介護老人保健施設)")
+                r.txt公費1負担者番号.Text = "10136012"
+                r.txt公費1受給者番号.Text = "1234567"
+                r.txt公費1給付率.Text = "1"
+                r.txt公費日数の割合1.Text = "1"
+                Enterを押す(r.txt公費日数の割合1)
+                Dim k = Global.VALLATO.My.MyProject.Forms.公費給付適用区分
+                Assert.True(k.Visible)
+                Assert.Equal("2", k.整理番号.Text)
+                Assert.Equal(月, k.実施年月.Text)
+                k.btn保険優先公費一覧.PerformClick()
+                Pump()
+                Dim h = Global.VALLATO.My.MyProject.Forms.保険優先公費一覧
+                Assert.True(h.Visible)
+                ' 10 (感染症): insurance first, 95 % by the public expense
+                Assert.True(h.opt保険優先公費1.Checked)
+                h.btn戻る.PerformClick()
+                Pump()
+                Assert.False(h.Visible)
+                Assert.Empty(Messages)
+                Assert.Equal(95.0, 公費給付(2).公費給付率1)
+                Assert.Equal(95.0, CDbl(様式第四()("公費1給付率")))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 給付率を保存し直すと同じ行が新しい率になる()
+        Run(Sub()
+                利用者がいる(2, "短期入所療養介護(介護老人保健施設)", "221111")
+                Dim r = 利用者登録を開く("短期入所療養介護(介護老人保健施設)")
+                r.txt公費1負担者番号.Text = "10136012"
+                r.opt公費給付有.PerformClick()
+                Pump()
+                Global.VALLATO.My.MyProject.Forms.公費給付適用区分.btn保険優先公費一覧.PerformClick()
+                Global.VALLATO.My.MyProject.Forms.保険優先公費一覧.btn戻る.PerformClick()
+                Pump()
+                ' 21 (精神通院): the rest after insurance, 100 %; saved over the row of the month
+                r.txt公費1負担者番号.Text = "21136010"
+                r.opt公費給付有.PerformClick()
+                Pump()
+                Global.VALLATO.My.MyProject.Forms.公費給付適用区分.btn保険優先公費一覧.PerformClick()
+                Global.VALLATO.My.MyProject.Forms.保険優先公費一覧.btn戻る.PerformClick()
+                Pump()
+                Assert.Empty(Messages)
+                Assert.Equal(100.0, 公費給付(2).公費給付率1)
+            End Sub)
+    End Sub
+
+    ''' <summary>利用者登録 → 公費給付有 → 適用区分 → 保険優先公費一覧 → 生活保護対象者: the voucher shown.</summary>
+    Private Shared Function 介護券を開く(ByVal r As 利用者登録) As 生活保護法介護券
+        r.txt公費1負担者番号.Text = "12136019"
+        r.txt公費1受給者番号.Text = "7654321"
+        r.opt公費給付有.PerformClick()
+        Pump()
+        Global.VALLATO.My.MyProject.Forms.公費給付適用区分.btn保険優先公費一覧.PerformClick()
+        Pump()
+        Dim h = Global.VALLATO.My.MyProject.Forms.保険優先公費一覧
+        Assert.True(h.btn生活保護対象者.Enabled)
+        h.btn生活保護対象者.PerformClick()
+        Pump()
+        Dim v = Global.VALLATO.My.MyProject.Forms.生活保護法介護券
+        Assert.True(v.Visible)
+        Return v
+    End Function
+
+    <Fact>
+    Public Sub 生活保護対象者の介護券を保存すると開き直しても同じに見える()
+        Run(Sub()
+                利用者がいる(2, "介護老人保健施設", "521111")
+                Dim v = 介護券を開く(利用者登録を開く("介護老人保健施設"))
+                ' saved under the recipient 利用者登録 shows (提供サービス_実績フォロー still holds its default 1)
+                Assert.Equal(100.0, 公費給付(2).公費給付率1)
+                Assert.Null(公費給付(1))
+                Assert.Equal("2", v.整理番号.Text)
+                Assert.Equal("12136019", v.txt公費負担者番号.Text)
+                v.CheckBox6.Checked = True
+                v.通所介護その他有.Checked = True
+                v.CheckBox14.Checked = True
+                v.介護老人保健施設その他有.Checked = True
+                v.訪問介護本人負担額.Text = "1500"
+                v.btn戻る.PerformClick()
+                Pump()
+                Assert.Empty(Messages)
+                Assert.False(v.Visible)
+                Dim row = 公費給付(2)
+                Assert.Equal("有", row.通所介護その他)
+                Assert.Equal("無", row.訪問看護その他)
+                Assert.Equal("有", row.介護老人保険施設その他)
+                Assert.Equal(1500.0, CDbl(row("訪問介護本人負担額")))
+            End Sub)
+        CloseAll()
+        Run(Sub()
+                Dim v = 介護券を開く(利用者登録を開く("介護老人保健施設"))
+                Assert.True(v.通所介護その他有.Checked)
+                Assert.True(v.訪問看護その他無.Checked)
+                Assert.True(v.介護老人保健施設その他有.Checked)
+                Assert.True(v.介護療養型医療施設その他無.Checked)
+                Assert.Equal("1500", v.訪問介護本人負担額.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 介護券の本人負担額を空にして保存すると0になる()
+        Run(Sub()
+                利用者がいる(2, "介護老人保健施設", "521111")
+                Dim v = 介護券を開く(利用者登録を開く("介護老人保健施設"))
+                v.訪問入浴介護本人負担額.Text = ""
+                v.btn戻る.PerformClick()
+                Pump()
+                Assert.Empty(Messages)
+                Assert.Equal(0.0, CDbl(公費給付(2)("訪問入浴介護本人負担額")))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 特定診療費の行を足すと単位数が出て様式第五に残る()
+        Run(Sub()
+                利用者がいる(2, "短期入所療養介護(医療施設等)", "231111")
+                Dim r = 利用者登録を開く("短期入所療養介護(医療施設等)")
+                ' the 明細書 made once: 様式第五保存1 adds the recipient's 様式第五 row
+                実績フォローの月(2, "231111")
+                様式第五保存1.保存()
+                Messages.Clear()
+                r.opt特定診療有.Checked = True
+                Pump()
+                Dim s = Global.VALLATO.My.MyProject.Forms.特定診療費
+                Assert.True(s.Visible)
+                Assert.Equal("2", s.整理番号.Text)
+                Dim g = s.特定診療費DataGridView
+                Dim i = Enumerable.Range(0, g.RowCount).First(Function(n) Convert.ToString(g.Item(0, n).Value) = "04")
+                g.CurrentCell = g.Item(0, i)
+                s.NumericUpDown1.Value = 3
+                s.btn入力.PerformClick()
+                Pump()
+                Assert.Equal("04", s.識別番号1.Text)
+                Assert.Equal("重度療養管理", s.内容1.Text)
+                Assert.Equal("360", s.保険分単位数1.Text)
+                Assert.Equal("360", s.保険分単位数合計.Text)
+                Assert.Equal("", s.識別番号2.Text)
+                s.cmd戻る.PerformClick()
+                Pump()
+                Assert.Empty(Messages)
+                Assert.False(s.Visible)
+                Dim t As New 介護給付費請求業務_H27FYTrialDataSet.様式第五DataTable
+                Call New 様式第五TableAdapter().Fill(t)
+                Dim row = t.Single(Function(x) x.整理番号 = 2)
+                Assert.Equal("04", row("識別番号1").ToString)
+                Assert.Equal(3, CInt(row("回数1")))
+                Assert.Equal(360, CInt(row("保険分単位数合計")))
+            End Sub)
+        CloseAll()
+        Run(Sub()
+                Dim r = 利用者登録を開く("短期入所療養介護(医療施設等)")
+                r.opt特定診療有.Checked = True
+                Pump()
+                Dim s = Global.VALLATO.My.MyProject.Forms.特定診療費
+                Assert.Equal("04", s.識別番号1.Text)
+                Assert.Equal("重度療養管理", s.内容1.Text)
+                Assert.Equal("360", s.保険分単位数1.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 緊急時施設療養を保存すると開き直して読めて様式第四に載る()
+        Run(Sub()
+                利用者がいる(2, "短期入所療養介護(介護老人保健施設)", "221111")
+                Dim r = 利用者登録を開く("短期入所療養介護(介護老人保健施設)")
+                r.opt緊急時施設治療有.Checked = True
+                Pump()
+                Dim q = Global.VALLATO.My.MyProject.Forms.緊急時施設診療費
+                Assert.True(q.Visible)
+                Assert.Equal("2", q.整理番号.Text)
+                q.Controls("txt緊急時傷病名1").Text = "肺炎"
+                q.Controls("txt緊急時治療開始月日1").Text = "H27.08.03"
+                q.Controls("txt処置").Text = "120"
+                q.btn戻る.PerformClick()
+                Pump()
+                Assert.Empty(Messages)
+                Assert.False(q.Visible)
+                Assert.Equal("肺炎", 介護記録マスタ()("緊急時傷病名1").ToString)
+            End Sub)
+        CloseAll()
+        Run(Sub()
+                ' the recipient's 緊急時診療有 checks 緊急時施設治療有 on opening, and that shows the form
+                Dim r = 利用者登録を開く("短期入所療養介護(介護老人保健施設)")
+                Assert.True(r.opt緊急時施設治療有.Checked)
+                Dim q = Global.VALLATO.My.MyProject.Forms.緊急時施設診療費
+                Assert.True(q.Visible)
+                Assert.Equal("肺炎", q.Controls("txt緊急時傷病名1").Text)
+                Assert.Equal("120", q.Controls("txt処置").Text)
+                q.Close()
+
+                Dim y = 様式第四()
+                Assert.Equal("肺炎", y("緊急時傷病名1").ToString)
+                Assert.Equal("H27.08.03", y("緊急治療開始年月日1").ToString)
+                Assert.Equal(120, CInt(y("処置")))
+                Assert.Equal(120, CInt(y("合計")))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 特定入所者介護サービス費を保存すると開き直して読めて様式第四に載る()
+        Run(Sub()
+                利用者がいる(2, "短期入所療養介護(介護老人保健施設)", "221111")
+                Dim r = 利用者登録を開く("短期入所療養介護(介護老人保健施設)")
+                r.cmd負担限度表示.PerformClick()
+                Pump()
+                Dim t = Global.VALLATO.My.MyProject.Forms.特定入所者介護サービス費
+                Assert.True(t.Visible)
+                t.Controls("txtサービスコード1").Text = "225511"
+                t.Controls("txtサービス内容1").Text = "短期療養食費"
+                t.Controls("txt費用単価1").Text = "1380"
+                t.Controls("txt負担限度額1").Text = "390"
+                t.Controls("txt日数1").Text = "10"
+                t.Controls("txt費用額1").Text = "13800"
+                t.Controls("txt保険分1").Text = "9900"
+                t.Controls("txt利用者負担額1").Text = "3900"
+                t.Controls("txt費用額合計").Text = "13800"
+                t.Controls("txt保険分請求額").Text = "9900"
+                t.Controls("txt利用者負担額合計").Text = "3900"
+                t.btn戻る.PerformClick()
+                Pump()
+                Assert.Empty(Messages)
+                Assert.Equal("225511", 介護記録マスタ()("サービスコード1").ToString)
+            End Sub)
+        CloseAll()
+        Run(Sub()
+                Dim r = 利用者登録を開く("短期入所療養介護(介護老人保健施設)")
+                r.cmd負担限度表示.PerformClick()
+                Pump()
+                Dim t = Global.VALLATO.My.MyProject.Forms.特定入所者介護サービス費
+                Assert.Equal("13800", t.Controls("txt費用額1").Text)
+                Assert.Equal("3900", t.Controls("txt利用者負担額合計").Text)
+                t.Close()
+
+                Dim y = 様式第四()
+                Assert.Equal("225511", y("サービスコード1").ToString)
+                Assert.Equal(13800, CInt(y("費用額1")))
+                Assert.Equal(9900, CInt(y("保険分請求額")))
+                Assert.Equal(3900, CInt(y("利用者負担額合計")))
+            End Sub)
+    End Sub
+End Class
