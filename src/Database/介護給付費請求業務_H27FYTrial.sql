@@ -1143,14 +1143,6 @@ CREATE TABLE [介護記録マスタ] (
   [緊急時治療開始月日1] VARCHAR(50),
   [緊急時治療開始月日2] VARCHAR(50),
   [緊急時治療開始月日3] VARCHAR(50),
-  -- The 様式 builders read the six columns above as 緊急時傷病名①… (circled digits), the typed DataSet
-  -- and the SQL as 緊急時傷病名1…: the same columns under both spellings.
-  [緊急時傷病名①] VARCHAR(50) GENERATED ALWAYS AS ([緊急時傷病名1]),
-  [緊急時傷病名②] VARCHAR(50) GENERATED ALWAYS AS ([緊急時傷病名2]),
-  [緊急時傷病名③] VARCHAR(50) GENERATED ALWAYS AS ([緊急時傷病名3]),
-  [緊急時治療開始月日①] VARCHAR(50) GENERATED ALWAYS AS ([緊急時治療開始月日1]),
-  [緊急時治療開始月日②] VARCHAR(50) GENERATED ALWAYS AS ([緊急時治療開始月日2]),
-  [緊急時治療開始月日③] VARCHAR(50) GENERATED ALWAYS AS ([緊急時治療開始月日3]),
   [リハビリテーション] INT,
   [処置] INT,
   [手術] INT,
