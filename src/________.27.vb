@@ -53,7 +53,7 @@ Partial Module 様式第三の二保存
 
             ' Items whose service code ends in "9000" are counted as outside the benefit limit.
             ' Their units are subtracted at the 限度額管理対象単位数 step.
-            Dim 限度単位数data As New System.Data.OleDb.OleDbDataAdapter("SELECT IIf(IsNull([実績計])=False, Sum([実績計]*[単位数],[単位数])) AS 限度額管理対象外単位数, 介護記録サブ.整理番号, 介護記録サブ.サービスコード FROM(介護記録サブ) GROUP BY 介護記録サブ.サービスコード, 介護記録サブ.整理番号 HAVING (((Val(介護記録サブ.整理番号))=?) AND ((介護記録サブ.サービスコード) Like '*9000'));", Connection)
+            Dim 限度単位数data As New System.Data.OleDb.OleDbDataAdapter("SELECT Sum(IIf(IsNull([実績計])=False, [実績計]*[単位数],[単位数])) AS 限度額管理対象外単位数, 介護記録サブ.整理番号, 介護記録サブ.サービスコード FROM(介護記録サブ) GROUP BY 介護記録サブ.サービスコード, 介護記録サブ.整理番号 HAVING (((Val(介護記録サブ.整理番号))=?) AND ((介護記録サブ.サービスコード) Like '*9000'));", Connection)
             限度単位数data.SelectCommand.Parameters.AddWithValue("@整理番号", 提供サービス_実績フォロー.txt整理番号.Text)
             Dim 限度単位数DataTable As New System.Data.DataTable
             限度単位数data.Fill(限度単位数DataTable)
@@ -99,12 +99,12 @@ Partial Module 様式第三の二保存
                     ' statement and no billing row are stored.
                     Try
                         R.整理番号 = .txt整理番号.Text
-                        R.公費1負担者番号 = IIf(.txt公費1負担者番号.Text = "", "", .txt公費1負担者番号.Text)
-                        R.公費1受給者番号 = IIf(.txt公費1受給者番号.Text = "", "", .txt公費1受給者番号.Text)
-                        R.公費2負担者番号 = IIf(.txt公費2負担者番号.Text = "", "", .txt公費2負担者番号.Text)
-                        R.公費2受給者番号 = IIf(.txt公費2受給者番号.Text = "", "", .txt公費2受給者番号.Text)
-                        R.公費3負担者番号 = IIf(.txt公費3負担者番号.Text = "", "", .txt公費3負担者番号.Text)
-                        R.公費3受給者番号 = IIf(.txt公費3受給者番号.Text = "", "", .txt公費3受給者番号.Text)
+                        R.公費1負担者番号 = IIf(.txt公費1負担者番号.Text = "", 0, .txt公費1負担者番号.Text)
+                        R.公費1受給者番号 = IIf(.txt公費1受給者番号.Text = "", 0, .txt公費1受給者番号.Text)
+                        R.公費2負担者番号 = IIf(.txt公費2負担者番号.Text = "", 0, .txt公費2負担者番号.Text)
+                        R.公費2受給者番号 = IIf(.txt公費2受給者番号.Text = "", 0, .txt公費2受給者番号.Text)
+                        R.公費3負担者番号 = IIf(.txt公費3負担者番号.Text = "", 0, .txt公費3負担者番号.Text)
+                        R.公費3受給者番号 = IIf(.txt公費3受給者番号.Text = "", 0, .txt公費3受給者番号.Text)
                         R.被保険者番号 = IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text)
                         R.フリガナ = IIf(.よみ.Text = "", "", .よみ.Text)
                         R.氏名 = IIf(.氏名.Text = "", "", .氏名.Text)
@@ -114,7 +114,7 @@ Partial Module 様式第三の二保存
                         R.認定有効期間開始 = IIf(.txt認定有効期間開始.Text = "", "", .txt認定有効期間開始.Text)
                         R.認定有効期間終了 = IIf(.txt認定有効期間終了.Text = "", "", .txt認定有効期間終了.Text)
                         R.実施年月 = IIf(.cbo実施年月.Text = "", "", .cbo実施年月.Text)
-                        R.保険者番号 = IIf(.保険者番号.Text = "", "", .保険者番号.Text)
+                        R.保険者番号 = IIf(.保険者番号.Text = "", 0, .保険者番号.Text)
                         R.請求事業者事業所番号 = IIf(.居宅サービス業者番号.Text = "", "", .居宅サービス業者番号.Text)
                         R.請求事業者事業所名称 = IIf(.居宅サービス業者事業所名.Text = "", "", .居宅サービス業者事業所名.Text)
                         R.請求事業者郵便番号 = IIf(.郵便番号.Text = "", "", .郵便番号.Text)
