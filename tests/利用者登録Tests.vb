@@ -11,19 +11,13 @@ Imports VALLATO
 Public Class 利用者登録Tests
     Implements IDisposable
 
-    Private ReadOnly culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-
     Public Sub New()
         NewWorkFolder()
         Reset()
-        ' The program is written for Japanese Windows: dates become text in the ja-JP form
-        ' (yyyy/MM/dd). The culture flows with each Run to the UI thread.
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("ja-JP")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
-        Threading.Thread.CurrentThread.CurrentCulture = culture
     End Sub
 
 #Region "操作"
@@ -33,23 +27,32 @@ Public Class 利用者登録Tests
         GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
     End Sub
 
-    ''' <summary>What to do with the next modal T that opens. The program reuses its default dialog
-    ''' instances (CalendarDialog, BirthdayDialog), which the shared OnDialog answers only once.</summary>
-    Private Shared Sub NextDialog(Of T As Form)(action As Action(Of T))
-        Dim timer As New Timer() With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   Dim d = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible AndAlso x.Modal)
-                                   If d Is Nothing Then Return
-                                   timer.Dispose()
-                                   action(d)
-                               End Sub
-        timer.Start()
-    End Sub
-
     ''' <summary>Clicks day n of the month the calendar shows (this month).</summary>
     Private Shared Sub Day(d As CalendarDialog, n As Integer)
+        Shown(d)
         Dim label = d.Controls.OfType(Of Label)().First(Function(x) x.Visible AndAlso x.Tag IsNot Nothing AndAlso x.Text = CStr(n))
         Raise(label, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Enters a box whose Enter opens a dialog (answered by the OnDialog queued before).
+    ''' The dialog is a reused default instance: the shared watcher answers it again only once it
+    ''' has seen it closed, so the loop first runs long enough for the watcher to look.</summary>
+    Private Shared Sub 開く(box As Control)
+        For i = 1 To 5
+            Threading.Thread.Sleep(20)
+            Pump()
+        Next
+        box.Focus()
+        Pump()
+    End Sub
+
+    ''' <summary>Lets a dialog that is opening load and show before it is answered.</summary>
+    Private Shared Sub Shown(d As Form)
+        For i = 1 To 100
+            If d.Visible Then Exit For
+            Pump()
+        Next
+        Pump()
     End Sub
 
     ''' <summary>The date the calendar writes for day n of this month, e.g. H38.12.03.</summary>
@@ -79,20 +82,21 @@ Public Class 利用者登録Tests
         種類(f, kind)
         f.txt被保険者番号.Text = 被保険者番号
         f.cbo性別.Text = 性別
-        NextDialog(Of BirthdayDialog)(Sub(b)
-                                          Pump()
-                                          b.tgl昭和.Checked = True
-                                          b.cbo年.SelectedItem = 年
-                                          b.cbo月.Text = "04"
-                                          b.Controls.Find("tglDays" & 日, True).OfType(Of RadioButton)().First().Checked = True
-                                          b.OK_Button.PerformClick()
-                                      End Sub)
-        f.txt生年月日.Focus()
+        OnDialog(Sub(d)
+                     Dim b = CType(d, BirthdayDialog)
+                     Shown(b)
+                     b.tgl昭和.Checked = True
+                     b.cbo年.SelectedItem = 年
+                     b.cbo月.Text = "04"
+                     b.Controls.Find("tglDays" & 日, True).OfType(Of RadioButton)().First().Checked = True
+                     b.OK_Button.PerformClick()
+                 End Sub)
+        開く(f.txt生年月日)
         Pump()
         f.cbo介護区分.Text = "要介護１"
         f.cbo認定1.Text = "認定済"
-        NextDialog(Of CalendarDialog)(Sub(d) Day(d, 1))
-        f.txt認定有効期間開始.Focus()
+        OnDialog(Sub(d) Day(CType(d, CalendarDialog), 1))
+        開く(f.txt認定有効期間開始)
         Pump()
         f.txt前月までの短期入所利用日数.Text = "0"
         For i = 1 To 3
@@ -109,8 +113,8 @@ Public Class 利用者登録Tests
             f.opt居宅介護支援事業所作成.Checked = True
             f.cbo介護支援事業所番号.SelectedIndex = 0
             f.担当者名.Text = "介護 花子"
-            NextDialog(Of CalendarDialog)(Sub(d) Day(d, 3))
-            f.居宅サービス計画作成依頼届出月日.Focus()
+            OnDialog(Sub(d) Day(CType(d, CalendarDialog), 3))
+            開く(f.居宅サービス計画作成依頼届出月日)
             Pump()
         End If
     End Sub
@@ -270,8 +274,8 @@ Public Class 利用者登録Tests
                 f.TabControl1.SelectedIndex = 1
                 Pump()
                 Assert.True(f.pnl受給期間.Visible)
-                NextDialog(Of CalendarDialog)(Sub(d) Day(d, 10))
-                f.txt受給中止日.Focus()
+                OnDialog(Sub(d) Day(CType(d, CalendarDialog), 10))
+                開く(f.txt受給中止日)
                 Pump()
                 Assert.Equal(今月(10), f.txt受給中止日.Text)
                 Assert.NotEqual(今月(10), f.txt受給開始日.Text)
@@ -284,8 +288,8 @@ Public Class 利用者登録Tests
                 f.TabControl1.SelectedIndex = 1
                 Pump()
                 Assert.True(f.pnl入所期間.Visible)
-                NextDialog(Of CalendarDialog)(Sub(d) Day(d, 2))
-                f.txt入所日.Focus()
+                OnDialog(Sub(d) Day(CType(d, CalendarDialog), 2))
+                開く(f.txt入所日)
                 Pump()
                 Assert.Equal(今月(2), f.txt入所日.Text)
                 f.rdo居宅.Checked = True
