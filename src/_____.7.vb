@@ -613,10 +613,6 @@ Partial Public Class 利用者登録
                 Using dbAccess As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
                     Dim row As 介護給付費請求業務_H27FYTrialDataSet.サービス提供事業者Row = Me.介護給付費請求業務_H27FYTrialDataSet.サービス提供事業者.Newサービス提供事業者Row
 
-                    ' Enabled comes from the care-type check at the end of this handler on an
-                    ' earlier switch. If that check disabled the panel, no provider row is
-                    ' inserted and nothing is reported.
-                    If Me.pnl居宅サービス計画.Enabled = True Then
                         Try
                             ' The typed row converts the text on assignment. Text that does not
                             ' convert throws, which the Catch reports as a failed update.
@@ -650,14 +646,12 @@ Partial Public Class 利用者登録
                         Catch ex As Exception
                             MsgBox("更新が失敗しました" & vbCrLf & vbCrLf & ex.Message)
                         End Try
-                    End If
                 End Using
             Else
                 Using dbAccess As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
                     Try
                         Dim cmd As OleDbCommand = dbAccess.CreateCommand
                         dbAccess.Open()
-                        If Me.pnl居宅サービス計画.Enabled = True Then
                             ' The parameters are positional: the seven SET values in order, then
                             ' 整理番号 for the last placeholder.
                             cmd.CommandText = "UPDATE サービス提供事業者 SET 郵便番号 =?, 級地区分 =?, サービス識別 =?, 担当介護支援専門員番号 =?, 居住環境 =?, 実施年月 =?, 介護の種類 =? WHERE 整理番号 =?"
@@ -706,7 +700,6 @@ Partial Public Class 利用者登録
                                 cmd.Parameters.Clear()
                             End If
 
-                        End If
                     Catch ex As Exception
                         MsgBox("更新が失敗しました" & vbCrLf & vbCrLf & ex.Message)
                     End Try
@@ -1106,10 +1099,8 @@ Partial Public Class 利用者登録
 
         ' This check runs after the tab blocks on every switch. So for these residential and
         ' facility care types it blanks the care-plan fields that the tab 4 block has just loaded.
-        ' The Enabled state set here is what the tab 3 save checks on a later switch, so tab 3
-        ' only stores provider data if an earlier switch left this panel enabled. The list leaves
-        ' out the short-stay types, so those keep the panel enabled even though the earlier
-        ' visibility check treats them as stays.
+        ' The list leaves out the short-stay types, so those keep the panel enabled even though
+        ' the earlier visibility check treats them as stays.
         If Me.cbo介護の種類.Text = "特定施設入居者生活介護" Or Me.cbo介護の種類.Text = "認知症対応型共同生活介護(短期利用以外)" Or Me.cbo介護の種類.Text = "認知症対応型共同生活介護(短期利用)" Or Me.cbo介護の種類.Text = "特定施設入居者生活介護" Or Me.cbo介護の種類.Text = "認知症対応型共同生活介護(短期利用以外)" Or Me.cbo介護の種類.Text = "認知症対応型共同生活介護(短期利用)" Or Me.cbo介護の種類.Text = "地域密着型特定施設入居者生活介護" Or Me.cbo介護の種類.Text = "介護予防特定施設入居者生活介護" Or Me.cbo介護の種類.Text = "介護予防認知症対応型共同生活介護(短期利用以外)" Or Me.cbo介護の種類.Text = "介護予防認知症対応型共同生活介護(短期利用)" Or Me.cbo介護の種類.Text = "介護老人福祉施設" Or Me.cbo介護の種類.Text = "介護老人保健施設" Or Me.cbo介護の種類.Text = "介護老人療養施設" Then
             Me.pnl居宅サービス計画.Enabled = False
             Me.居宅サービス計画作成依頼届出月日.Text = ""

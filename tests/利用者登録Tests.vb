@@ -2,6 +2,134 @@ Imports System.Reflection
 Imports System.Text
 Imports VALLATO
 
+''' <summary>Steps on 利用者登録 as the user takes them, shared by the tests of its jobs and of the database.</summary>
+Friend Module 利用者登録操作
+
+
+    ''' <summary>Raises a control's protected On… method, as a key press or click on it does.</summary>
+    Friend Sub 起こす(c As Control, name As String, e As EventArgs)
+        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
+    End Sub
+
+    ''' <summary>Clicks day n of the month the calendar shows (this month).</summary>
+    Friend Sub 日を選ぶ(d As CalendarDialog, n As Integer)
+        開くまで待つ(d)
+        Dim label = d.Controls.OfType(Of Label)().First(Function(x) x.Visible AndAlso x.Tag IsNot Nothing AndAlso x.Text = CStr(n))
+        起こす(label, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Enters a box whose Enter opens a dialog (answered by the OnDialog queued before).
+    ''' The dialog is a reused default instance: the shared watcher answers it again only once it
+    ''' has seen it closed, so the loop first runs long enough for the watcher to look.</summary>
+    Friend Sub 日付欄に入る(box As Control)
+        For i = 1 To 5
+            Threading.Thread.Sleep(20)
+            Pump()
+        Next
+        box.Focus()
+        Pump()
+    End Sub
+
+    ''' <summary>Lets a dialog that is opening load and show before it is answered.</summary>
+    Friend Sub 開くまで待つ(d As Form)
+        For i = 1 To 100
+            If d.Visible Then Exit For
+            Pump()
+        Next
+        Pump()
+    End Sub
+
+    ''' <summary>The date the calendar writes for day n of this month, e.g. H38.12.03.</summary>
+    Friend Function 今月の日(n As Integer) As String
+        Return "H" & (Date.Today.Year - 1988) & "." & Date.Today.Month.ToString("00") & "." & n.ToString("00")
+    End Function
+
+    Friend Function 利用者登録を開く() As 利用者登録
+        Dim menu = Global.VALLATO.My.MyProject.Forms.LoginSeikyu
+        menu.Show()
+        menu.cmd利用者登録.PerformClick()
+        Pump()
+        Return Global.VALLATO.My.MyProject.Forms.利用者登録
+    End Function
+
+    Friend Sub 介護の種類を選ぶ(f As 利用者登録, kind As String)
+        f.cbo介護の種類.SelectedIndex = f.cbo介護の種類.FindStringExact(kind)
+    End Sub
+
+    ''' <summary>Enters a recipient tab by tab as the user does: name (Enter fills the reading),
+    ''' care kind, birthday dialog, certification period from the calendar, then each tab in turn
+    ''' (each switch saves), the insurer and care level, and the care-plan office with its date.</summary>
+    Friend Sub 一人登録する(f As 利用者登録, 氏名 As String, kind As String, 性別 As String, 被保険者番号 As String, 年 As Integer, 日 As Integer, Optional 予防 As Boolean = False)
+        f.氏名.Text = 氏名
+        起こす(f.氏名, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+        If 予防 Then f.rdb予防給付.PerformClick() Else f.rdb介護給付.PerformClick()
+        介護の種類を選ぶ(f, kind)
+        f.txt被保険者番号.Text = 被保険者番号
+        f.cbo性別.Text = 性別
+        OnDialog(Sub(d)
+                     Dim b = CType(d, BirthdayDialog)
+                     開くまで待つ(b)
+                     b.tgl昭和.Checked = True
+                     b.cbo年.SelectedItem = 年
+                     b.cbo月.Text = "04"
+                     b.Controls.Find("tglDays" & 日, True).OfType(Of RadioButton)().First().Checked = True
+                     b.OK_Button.PerformClick()
+                 End Sub)
+        日付欄に入る(f.txt生年月日)
+        Pump()
+        f.cbo介護区分.Text = If(予防, "要支援１", "要介護１")
+        f.cbo認定1.Text = "認定済"
+        OnDialog(Sub(d) 日を選ぶ(CType(d, CalendarDialog), 1))
+        日付欄に入る(f.txt認定有効期間開始)
+        Pump()
+        f.txt前月までの短期入所利用日数.Text = "0"
+        For i = 1 To 3
+            f.TabControl1.SelectedIndex = i
+            Pump()
+        Next
+        f.保険者番号.Text = "131001"
+        f.保険者名.Text = "千代田区"
+        起こす(f.ComboBox1, "OnClick", EventArgs.Empty)
+        f.ComboBox1.SelectedIndex = 2
+        f.TabControl1.SelectedIndex = 4
+        Pump()
+        If f.pnl居宅サービス計画.Enabled Then
+            f.opt居宅介護支援事業所作成.Checked = True
+            f.cbo介護支援事業所番号.SelectedIndex = 0
+            f.担当者名.Text = "介護 花子"
+            OnDialog(Sub(d) 日を選ぶ(CType(d, CalendarDialog), 3))
+            日付欄に入る(f.居宅サービス計画作成依頼届出月日)
+            Pump()
+        End If
+    End Sub
+
+    ''' <summary>Two recipients: 山田太郎 (訪問介護, 1) and, after 新規, 佐藤花子 (訪問入浴介護, 2).</summary>
+    Friend Sub 二人登録する(f As 利用者登録)
+        一人登録する(f, "山田太郎", "訪問介護", "男", "0000000001", 25, 5)
+        f.btn提供サービス実績フォロー.PerformClick()
+        Pump()
+        f.cmdAddNew.PerformClick()
+        Pump()
+        一人登録する(f, "佐藤花子", "訪問入浴介護", "女", "0000000002", 30, 20)
+        f.btn提供サービス実績フォロー.PerformClick()
+        Pump()
+    End Sub
+
+    Friend Function 閉じて開き直す() As 利用者登録
+        CloseAll()
+        Dim f As 利用者登録 = Nothing
+        Run(Sub() f = 利用者登録を開く())
+        Return f
+    End Function
+
+    Friend Function 満年齢(birth As Date) As String
+        Dim age = Date.Today.Year - birth.Year
+        If Date.Today < birth.AddYears(age) Then age -= 1
+        Return age & " 歳"
+    End Function
+
+End Module
+
 ''' <summary>
 ''' 利用者登録 as a user runs it from the main menu: a recipient registered tab by tab, found by the
 ''' kana of the reading, browsed, the postal code turned into an address, the stop reasons, the
@@ -20,144 +148,20 @@ Public Class 利用者登録Tests
         CloseAll()
     End Sub
 
-#Region "操作"
 
-    ''' <summary>Raises a control's protected On… method, as a key press or click on it does.</summary>
-    Private Shared Sub Raise(c As Control, name As String, e As EventArgs)
-        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
-    End Sub
-
-    ''' <summary>Clicks day n of the month the calendar shows (this month).</summary>
-    Private Shared Sub Day(d As CalendarDialog, n As Integer)
-        Shown(d)
-        Dim label = d.Controls.OfType(Of Label)().First(Function(x) x.Visible AndAlso x.Tag IsNot Nothing AndAlso x.Text = CStr(n))
-        Raise(label, "OnClick", EventArgs.Empty)
-    End Sub
-
-    ''' <summary>Enters a box whose Enter opens a dialog (answered by the OnDialog queued before).
-    ''' The dialog is a reused default instance: the shared watcher answers it again only once it
-    ''' has seen it closed, so the loop first runs long enough for the watcher to look.</summary>
-    Private Shared Sub 開く(box As Control)
-        For i = 1 To 5
-            Threading.Thread.Sleep(20)
-            Pump()
-        Next
-        box.Focus()
-        Pump()
-    End Sub
-
-    ''' <summary>Lets a dialog that is opening load and show before it is answered.</summary>
-    Private Shared Sub Shown(d As Form)
-        For i = 1 To 100
-            If d.Visible Then Exit For
-            Pump()
-        Next
-        Pump()
-    End Sub
-
-    ''' <summary>The date the calendar writes for day n of this month, e.g. H38.12.03.</summary>
-    Private Shared Function 今月(n As Integer) As String
-        Return "H" & (Date.Today.Year - 1988) & "." & Date.Today.Month.ToString("00") & "." & n.ToString("00")
-    End Function
-
-    Private Shared Function 開く() As 利用者登録
-        Dim menu = Global.VALLATO.My.MyProject.Forms.LoginSeikyu
-        menu.Show()
-        menu.cmd利用者登録.PerformClick()
-        Pump()
-        Return Global.VALLATO.My.MyProject.Forms.利用者登録
-    End Function
-
-    Private Shared Sub 種類(f As 利用者登録, kind As String)
-        f.cbo介護の種類.SelectedIndex = f.cbo介護の種類.FindStringExact(kind)
-    End Sub
-
-    ''' <summary>Enters a recipient tab by tab as the user does: name (Enter fills the reading),
-    ''' care kind, birthday dialog, certification period from the calendar, then each tab in turn
-    ''' (each switch saves), the insurer and care level, and the care-plan office with its date.</summary>
-    Private Shared Sub 登録する(f As 利用者登録, 氏名 As String, kind As String, 性別 As String, 被保険者番号 As String, 年 As Integer, 日 As Integer)
-        f.氏名.Text = 氏名
-        Raise(f.氏名, "OnKeyDown", New KeyEventArgs(Keys.Enter))
-        f.rdb介護給付.PerformClick()
-        種類(f, kind)
-        f.txt被保険者番号.Text = 被保険者番号
-        f.cbo性別.Text = 性別
-        OnDialog(Sub(d)
-                     Dim b = CType(d, BirthdayDialog)
-                     Shown(b)
-                     b.tgl昭和.Checked = True
-                     b.cbo年.SelectedItem = 年
-                     b.cbo月.Text = "04"
-                     b.Controls.Find("tglDays" & 日, True).OfType(Of RadioButton)().First().Checked = True
-                     b.OK_Button.PerformClick()
-                 End Sub)
-        開く(f.txt生年月日)
-        Pump()
-        f.cbo介護区分.Text = "要介護１"
-        f.cbo認定1.Text = "認定済"
-        OnDialog(Sub(d) Day(CType(d, CalendarDialog), 1))
-        開く(f.txt認定有効期間開始)
-        Pump()
-        f.txt前月までの短期入所利用日数.Text = "0"
-        For i = 1 To 3
-            f.TabControl1.SelectedIndex = i
-            Pump()
-        Next
-        f.保険者番号.Text = "131001"
-        f.保険者名.Text = "千代田区"
-        Raise(f.ComboBox1, "OnClick", EventArgs.Empty)
-        f.ComboBox1.SelectedIndex = 2
-        f.TabControl1.SelectedIndex = 4
-        Pump()
-        If f.pnl居宅サービス計画.Enabled Then
-            f.opt居宅介護支援事業所作成.Checked = True
-            f.cbo介護支援事業所番号.SelectedIndex = 0
-            f.担当者名.Text = "介護 花子"
-            OnDialog(Sub(d) Day(CType(d, CalendarDialog), 3))
-            開く(f.居宅サービス計画作成依頼届出月日)
-            Pump()
-        End If
-    End Sub
-
-    ''' <summary>Two recipients: 山田太郎 (訪問介護, 1) and, after 新規, 佐藤花子 (訪問入浴介護, 2).</summary>
-    Private Shared Sub 二人登録する(f As 利用者登録)
-        登録する(f, "山田太郎", "訪問介護", "男", "0000000001", 25, 5)
-        f.btn提供サービス実績フォロー.PerformClick()
-        Pump()
-        f.cmdAddNew.PerformClick()
-        Pump()
-        登録する(f, "佐藤花子", "訪問入浴介護", "女", "0000000002", 30, 20)
-        f.btn提供サービス実績フォロー.PerformClick()
-        Pump()
-    End Sub
-
-    Private Shared Function 再起動() As 利用者登録
-        CloseAll()
-        Dim f As 利用者登録 = Nothing
-        Run(Sub() f = 開く())
-        Return f
-    End Function
-
-    Private Shared Function 年齢(birth As Date) As String
-        Dim age = Date.Today.Year - birth.Year
-        If Date.Today < birth.AddYears(age) Then age -= 1
-        Return age & " 歳"
-    End Function
-
-#End Region
 
     <Fact>
     Public Sub 二人を一タブずつ登録すると再起動の後も前後に移って読み戻せる()
         Run(Sub()
-                Dim f = 開く()
+                Dim f = 利用者登録を開く()
                 二人登録する(f)
                 Assert.Empty(Messages)
                 Assert.Equal("2", f.txt整理番号.Text)
                 Assert.Equal("サトウハナコ", f.よみ.Text)
                 Assert.Equal("S30.04.20", f.txt生年月日.Text)
-                Assert.Equal(年齢(#4/20/1955#), f.lbl年齢.Text)
+                Assert.Equal(満年齢(#4/20/1955#), f.lbl年齢.Text)
             End Sub)
-        Dim g = 再起動()
+        Dim g = 閉じて開き直す()
         Run(Sub()
                 g.cmdLast.PerformClick()
                 Pump()
@@ -170,10 +174,10 @@ Public Class 利用者登録Tests
                 Assert.Equal("ヤマダタロウ", g.よみ.Text)
                 Assert.Equal("訪問介護", g.cbo介護の種類.Text)
                 Assert.Equal("S25.04.05", g.txt生年月日.Text)
-                Assert.Equal(年齢(#4/5/1950#).Replace(" ", ""), g.lbl年齢.Text.Replace(" ", ""))
+                Assert.Equal(満年齢(#4/5/1950#).Replace(" ", ""), g.lbl年齢.Text.Replace(" ", ""))
                 Assert.Equal("男", g.cbo性別.Text)
                 Assert.Equal("要介護１", g.cbo介護区分.Text)
-                Assert.Equal(今月(1), g.txt認定有効期間開始.Text)
+                Assert.Equal(今月の日(1), g.txt認定有効期間開始.Text)
                 g.cmdNext.PerformClick()
                 Pump()
                 Assert.Equal("佐藤花子", g.氏名.Text)
@@ -191,7 +195,7 @@ Public Class 利用者登録Tests
                 g.TabControl1.SelectedIndex = 4
                 Pump()
                 Assert.True(g.opt居宅介護支援事業所作成.Checked)
-                Assert.Equal(今月(3), g.居宅サービス計画作成依頼届出月日.Text)
+                Assert.Equal(今月の日(3), g.居宅サービス計画作成依頼届出月日.Text)
                 Assert.Equal("1310000001", g.cbo介護支援事業所番号.Text)
                 Assert.Equal("介護 花子", g.担当者名.Text)
                 g.cmdPrevious.PerformClick()
@@ -204,8 +208,8 @@ Public Class 利用者登録Tests
 
     <Fact>
     Public Sub 読みの頭文字で探すとその行の人だけが並び選ぶとその人が出る()
-        Run(Sub() 二人登録する(開く()))
-        Dim f = 再起動()
+        Run(Sub() 二人登録する(利用者登録を開く()))
+        Dim f = 閉じて開き直す()
         Run(Sub()
                 Dim y = Global.VALLATO.My.MyProject.Forms.よみ選択
                 f.tglヤ.PerformClick()
@@ -218,7 +222,7 @@ Public Class 利用者登録Tests
                 Pump()
                 Assert.Equal({"佐藤花子"}, y.ListBox1.Items.Cast(Of String)().ToArray())
                 y.ListBox1.SelectedIndex = 0
-                Raise(y.ListBox1, "OnClick", EventArgs.Empty)
+                起こす(y.ListBox1, "OnClick", EventArgs.Empty)
                 Pump()
                 Assert.False(y.Visible)
                 Assert.Equal("2", f.txt整理番号.Text)
@@ -240,12 +244,12 @@ Public Class 利用者登録Tests
                           "27128,""540  "",""5400002"",""ｵｵｻｶﾌ"",""ｵｵｻｶｼﾁｭｳｵｳｸ"",""ｵｵｻｶｼﾞｮｳ"",""大阪府"",""大阪市中央区"",""大阪城"",0,0,0,0,0,0" & vbCrLf,
                           Encoding.GetEncoding("Shift_JIS"))
         Run(Sub()
-                Dim f = 開く()
+                Dim f = 利用者登録を開く()
                 f.利用者郵便番号.Text = "1000001"
                 f.btn郵便番号住所変換0.PerformClick()
                 Assert.Equal("東京都千代田区千代田", f.利用者住所.Text)
                 Assert.StartsWith("  03", f.利用者連絡先TEL.Text)
-                登録する(f, "山田太郎", "訪問介護", "男", "0000000001", 25, 5)
+                一人登録する(f, "山田太郎", "訪問介護", "男", "0000000001", 25, 5)
                 f.TabControl1.SelectedIndex = 2
                 Pump()
                 f.郵便番号.Text = "1000001"
@@ -259,7 +263,7 @@ Public Class 利用者登録Tests
                 Assert.Equal("千代田区千代田", f.介護支援事業所所在地.Text)
                 Assert.Empty(Messages)
             End Sub)
-        Dim g = 再起動()
+        Dim g = 閉じて開き直す()
         Run(Sub()
                 Assert.Equal("100-0001", g.利用者郵便番号.Text)
                 Assert.Equal("東京都千代田区千代田", g.利用者住所.Text)
@@ -269,45 +273,45 @@ Public Class 利用者登録Tests
     <Fact>
     Public Sub 中止理由と退所後の状況と入退所日は押したものが残る()
         Run(Sub()
-                Dim f = 開く()
-                登録する(f, "山田太郎", "訪問介護", "男", "0000000001", 25, 5)
+                Dim f = 利用者登録を開く()
+                一人登録する(f, "山田太郎", "訪問介護", "男", "0000000001", 25, 5)
                 f.TabControl1.SelectedIndex = 1
                 Pump()
                 Assert.True(f.pnl受給期間.Visible)
-                OnDialog(Sub(d) Day(CType(d, CalendarDialog), 10))
-                開く(f.txt受給中止日)
+                OnDialog(Sub(d) 日を選ぶ(CType(d, CalendarDialog), 10))
+                日付欄に入る(f.txt受給中止日)
                 Pump()
-                Assert.Equal(今月(10), f.txt受給中止日.Text)
-                Assert.NotEqual(今月(10), f.txt受給開始日.Text)
+                Assert.Equal(今月の日(10), f.txt受給中止日.Text)
+                Assert.NotEqual(今月の日(10), f.txt受給開始日.Text)
                 f.opt介護保険施設入所1.PerformClick()
                 f.TabControl1.SelectedIndex = 2
                 Pump()
                 f.cmdAddNew.PerformClick()
                 Pump()
-                登録する(f, "佐藤花子", "介護老人福祉施設", "女", "0000000002", 30, 20)
+                一人登録する(f, "佐藤花子", "介護老人福祉施設", "女", "0000000002", 30, 20)
                 f.TabControl1.SelectedIndex = 1
                 Pump()
                 Assert.True(f.pnl入所期間.Visible)
-                OnDialog(Sub(d) Day(CType(d, CalendarDialog), 2))
-                開く(f.txt入所日)
+                OnDialog(Sub(d) 日を選ぶ(CType(d, CalendarDialog), 2))
+                日付欄に入る(f.txt入所日)
                 Pump()
-                Assert.Equal(今月(2), f.txt入所日.Text)
+                Assert.Equal(今月の日(2), f.txt入所日.Text)
                 f.rdo居宅.Checked = True
                 f.opt医療機関入院2.PerformClick()
                 Assert.Empty(Messages)
             End Sub)
-        Dim g = 再起動()
+        Dim g = 閉じて開き直す()
         Run(Sub()
                 g.TabControl1.SelectedIndex = 1
                 Pump()
                 Assert.True(g.opt介護保険施設入所1.Checked)
-                Assert.Equal(今月(10), g.txt受給中止日.Text)
+                Assert.Equal(今月の日(10), g.txt受給中止日.Text)
                 g.cmdNext.PerformClick()
                 Pump()
                 Assert.Equal("佐藤花子", g.氏名.Text)
                 g.TabControl1.SelectedIndex = 1
                 Pump()
-                Assert.Equal(今月(2), g.txt入所日.Text)
+                Assert.Equal(今月の日(2), g.txt入所日.Text)
                 Assert.True(g.rdo居宅.Checked)
                 Assert.True(g.opt医療機関入院2.Checked)
             End Sub)
@@ -316,9 +320,9 @@ Public Class 利用者登録Tests
     <Fact>
     Public Sub 月の記録へは必須項目が空だと進めず埋めると進む()
         Run(Sub()
-                Dim f = 開く()
+                Dim f = 利用者登録を開く()
                 Dim follow = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
-                登録する(f, "山田太郎", "訪問介護", "男", "", 25, 5)
+                一人登録する(f, "山田太郎", "訪問介護", "男", "", 25, 5)
                 f.btn提供サービス実績フォロー.PerformClick()
                 Pump()
                 Assert.Equal({"「被保険者番号」を入力してください。"}, Messages)
@@ -333,7 +337,7 @@ Public Class 利用者登録Tests
                 ' With the month's record open, the next recipient goes on to it as well.
                 f.cmdAddNew.PerformClick()
                 Pump()
-                登録する(f, "佐藤花子", "訪問入浴介護", "女", "0000000002", 30, 20)
+                一人登録する(f, "佐藤花子", "訪問入浴介護", "女", "0000000002", 30, 20)
                 f.btn提供サービス実績フォロー.PerformClick()
                 Pump()
                 Assert.Empty(Messages)
@@ -344,13 +348,13 @@ Public Class 利用者登録Tests
     <Fact>
     Public Sub 登録抹消は体験版の案内だけで記録は消えない()
         Run(Sub()
-                Dim f = 開く()
-                登録する(f, "山田太郎", "訪問介護", "男", "0000000001", 25, 5)
+                Dim f = 利用者登録を開く()
+                一人登録する(f, "山田太郎", "訪問介護", "男", "0000000001", 25, 5)
                 f.btn登録抹消.PerformClick()
                 Pump()
                 Assert.Equal({"正規版では、現在表示中の「山田太郎さん」のレコードを削除しますが、体験版のためこの機能を割愛してあります。"}, Messages)
             End Sub)
-        Dim g = 再起動()
+        Dim g = 閉じて開き直す()
         Run(Sub() Assert.Equal("山田太郎", g.氏名.Text))
     End Sub
 End Class
