@@ -101,9 +101,15 @@ Public Module 画面操作
         started.WaitOne()
     End Sub
 
+    Private Sub Forget(ByVal sender As Object, ByVal e As EventArgs)
+        Dim f = DirectCast(sender, Form)
+        If Not f.Visible Then
+            RemoveHandler f.VisibleChanged, AddressOf Forget
+            handled.Remove(f)
+        End If
+    End Sub
+
     Private Sub Watch(ByVal sender As Object, ByVal e As EventArgs)
-        ' A dialog shown again (a default instance reused after ShowDialog) is answered again.
-        handled.RemoveWhere(Function(f) f.IsDisposed OrElse Not f.Visible)
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             If f.GetType().Name = "MessageBoxForm" Then
                 If handled.Add(f) Then
@@ -112,6 +118,8 @@ Public Module 画面操作
                     f.DialogResult = If(answers.Count > 0, answers.Dequeue(), DialogResult.OK)
                 End If
             ElseIf f.Modal AndAlso dialogActions.Count > 0 AndAlso handled.Add(f) Then
+                ' A dialog shown again (a default instance reused after ShowDialog) is handled again.
+                AddHandler f.VisibleChanged, AddressOf Forget
                 dialogActions.Dequeue()(f)
             End If
         Next
