@@ -245,7 +245,6 @@ Partial Module 帳票様式第二複数公費3作成
                     xlShape.Line.ForeColor.SchemeColor = 0
                     xlShape.Line.Weight = 0.75
                     MRComObject(xlShape, False)
-                    MRComObject(xlShapes, False)
                 End If
                 If dsC(0)("要介護状態区分").ToString = "要介護4" Then
                     .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５" '割愛
@@ -368,7 +367,6 @@ Partial Module 帳票様式第二複数公費3作成
                     xlShape.Line.ForeColor.SchemeColor = 0
                     xlShape.Line.Weight = 0.75
                     MRComObject(xlShape, False)
-                    MRComObject(xlShapes, False)
                 ElseIf 理由 = "8" Then
                     xlShape = xlShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 423, 296.25 + (821.25 * (t - 1)), 12, 12)
                     xlShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse

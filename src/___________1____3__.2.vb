@@ -260,7 +260,6 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
                     objShape.Line.ForeColor.SchemeColor = 0 'msoBlack
                     objShape.Line.Weight = 0.75 'ポイント
                     MRComObject(objShape, False)
-                    MRComObject(objShapes, False)
                 End If
                 If DT1(0).Item("要介護状態区分").ToString = "要介護4" Then
                     .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
@@ -381,7 +380,6 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
                         objShape.Line.ForeColor.SchemeColor = 0 'msoBlack
                         objShape.Line.Weight = 0.75 'ポイント
                         MRComObject(objShape, False)
-                        MRComObject(objShapes, False)
                     Case "8"
                         objShape = objShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 423, 296.25 + (821.25 * (j - 1)), 12, 12)
                         objShape.Fill.Visible = 0 ' False

@@ -181,7 +181,7 @@ Public Class 明細書Tests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
-        帳票を消す("明細四郎", "明細公費", "明細居宅", "明細老健", "明細三公")
+        帳票を消す("明細四郎", "明細公費", "明細居宅", "明細老健", "明細三公", "明細訪介", "明細訪看")
     End Sub
 
     Private Shared Sub 明細書を作る()
@@ -286,6 +286,36 @@ Public Class 明細書Tests
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第四複数公費1）", "明細三公"))
                 Assert.Equal("50652", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
                 Assert.False(File.Exists(帳票ファイル("居宅サービス介護給付費明細書（様式第四複数公費）", "明細三公")))
+            End Sub)
+    End Sub
+    <Fact>
+    Public Sub 訪問介護の明細書にサービスと単位数と請求額が入る()
+        Run(Sub()
+                利用者を登録("明細訪介", "介護", "訪問介護", 0)
+                サービスを入力("111111", 7)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第二複数公費）", "明細訪介"))
+                Assert.Equal("身体介護1", 枠(ws, "F26"))
+                Assert.Equal("111111", 枠(ws, "AI26", "AL26", "AO26", "AR26", "AU26", "AX26"))
+                Assert.Equal("1715", 枠(ws, "BY26", "CB26", "CE26", "CH26"))
+                ' 請求額集計欄: 種類 11 訪問介護, 245 units × 7 = 1715 at the 1級地 price 11.40, 90 %: Int(17595.9)
+                Assert.Equal("11訪問介護", 枠(ws, "Y41", "AC41", "AG41"))
+                Assert.Equal("1715", 枠(ws, "AG48", "AK48", "AO48", "AS48"))
+                Assert.Equal("1140", 枠(ws, "Y51", "AC51", "AG51", "AK51"))
+                Assert.Equal("17595", 枠(ws, "AC52", "AG52", "AK52", "AO52", "AS52"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費三つの訪問看護の明細書は公費の請求額も入る()
+        Run(Sub()
+                利用者を登録("明細訪看", "介護", "訪問看護", 3)
+                サービスを入力("131111", 7)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第二複数公費1）", "明細訪看"))
+                ' 310 units × 7 = 2170; the 公費 pays what the insurance leaves: Int(2170 × 11.40) − Int(2170 × 11.40 × 0.9)
+                Assert.Equal("2170", 枠(ws, "AG48", "AK48", "AO48", "AS48"))
+                Assert.Equal("2474", 枠(ws, "AG54", "AK54", "AO54", "AS54"))
             End Sub)
     End Sub
 End Class

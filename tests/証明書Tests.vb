@@ -14,7 +14,7 @@ Public Class 証明書Tests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
-        帳票を消す("証明四郎", "証明公費", "証明老健", "証明特養", "証明居宅")
+        帳票を消す("証明四郎", "証明公費", "証明老健", "証明特養", "証明居宅", "証明訪介", "証明訪看", "証明三公")
     End Sub
 
     Private Shared Sub 証明書を作る()
@@ -95,6 +95,45 @@ Public Class 証明書Tests
                 証明書を作る()
                 Assert.Contains("サービス提供証明書適用外のため、作成されません。", Messages)
                 Assert.Empty(Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "*(証明居宅_*"))
+            End Sub)
+    End Sub
+    <Fact>
+    Public Sub 訪問介護の証明書にサービスと請求額と利用者負担額が入る()
+        Run(Sub()
+                利用者を登録("証明訪介", "介護", "訪問介護", 0)
+                サービスを入力("111111", 7)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書1", "証明訪介"))
+                Assert.Equal("身体介護1", 枠(ws, "F26"))
+                Assert.Equal("1715", 枠(ws, "BY26", "CB26", "CE26", "CH26"))
+                ' 1715 units at 11.40: claim Int(17595.9) = 17595, user 19551 − 17595
+                Assert.Equal("17595", 枠(ws, "AC52", "AG52", "AK52", "AO52", "AS52"))
+                Assert.Equal("1956", 枠(ws, "AG53", "AK53", "AO53", "AS53"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費二つの訪問看護の証明書は公費の請求額も入る()
+        Run(Sub()
+                利用者を登録("証明訪看", "介護", "訪問看護", 2)
+                サービスを入力("131111", 7)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書1複数公費", "証明訪看"))
+                Assert.Equal("2170", 枠(ws, "AG48", "AK48", "AO48", "AS48"))
+                Assert.Equal("22264", 枠(ws, "AC52", "AG52", "AK52", "AO52", "AS52"))
+                Assert.Equal("2474", 枠(ws, "DY54", "EC54", "EG54", "EK54"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費三つの訪問看護の証明書は三枚目のある様式で作る()
+        Run(Sub()
+                利用者を登録("証明三公", "介護", "訪問看護", 3)
+                サービスを入力("131111", 7)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書1複数公費1", "証明三公"))
+                Assert.Equal("13訪問看護", 枠(ws, "Y41", "AC41", "AG41"))
+                Assert.Equal("2170", 枠(ws, "AG48", "AK48", "AO48", "AS48"))
             End Sub)
     End Sub
 End Class
