@@ -7,9 +7,10 @@ Partial Module 帳票様式第三複数公費2作成
     ''' Fills both 56-row pages of the Excel workbook from the first row of the 様式第三 table for the
     ''' selected 整理番号 and 実施年月, then saves it back to Documents. The workbook must already exist in
     ''' Documents under the user's name and month. Every loop runs twice: pass 1 writes page 1 and
-    ''' pass 2 writes the same cell shifted down 56 rows, onto page 2.
+    ''' pass 2 writes the same cell shifted down 56 rows, onto page 2. サービス提供証明書3 has the same
+    ''' layout and is filled under its own name (帳票名).
     ''' </summary>
-    Public Sub 様式第三2()
+    Public Sub 様式第三2(Optional ByVal 帳票名 As String = "居宅サービス介護給付費明細書（様式第三複数公費）")
 
         Dim con As System.Data.OleDb.OleDbConnection
         Dim da As System.Data.OleDb.OleDbDataAdapter
@@ -62,7 +63,7 @@ Partial Module 帳票様式第三複数公費2作成
         Dim xlApp As New Microsoft.Office.Interop.Excel.Application
         oBooks = xlApp.Workbooks
 
-        oBook_Name = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第三複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        oBook_Name = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\" & 帳票名 & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' Opened with read-only set to False, so the template must not be locked by another
         ' process.
         oBook = oBooks.Open(oBook_Name, , False)
@@ -454,7 +455,7 @@ Partial Module 帳票様式第三複数公費2作成
         If xlApp.Version >= 12 Then
             ' The output name repeats the template name, built from the user's name and the month,
             ' but in the Documents folder.
-            oBook_Name = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\居宅サービス介護給付費明細書（様式第三複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+            oBook_Name = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & 帳票名 & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             ' ActiveWorkbook is assumed to be the template opened above, the only workbook in this
             ' Excel instance.
             xlApp.ActiveWorkbook.SaveAs(oBook_Name)

@@ -137,6 +137,7 @@ Module 様式第五保存1
                     ' message carries that form's title and the whole save stops, so no invoice is
                     ' added.
                     KOBETU.様式第五TableAdapter.Update(KOBETU.介護給付費請求業務_H27FYTrialDataSet.様式第五)
+                    KIHON_Adp.Fill(KIHON_TBL)
 
                 Catch ex As Exception
                     MsgBox(ex.Message, , KOBETU.Text)
@@ -159,7 +160,7 @@ Module 様式第五保存1
                         r2.ファイル名 = "様式第五(" & 利用者登録.氏名.Text & 利用者登録.cbo実施年月.Text & ")"
                         ' The date is stored as text in the current culture's short date format.
                         r2.作成日付 = Date.Now.ToShortDateString
-                        r2.サービス提供年月 = Mid(KOBETU.cbo実施年月.Text, 2, 2) & Mid(KOBETU.cbo実施年月.Text, 5, 2)
+                        r2.サービス提供年月 = Mid(KOBETU.cbo実施年月.Text, 2, 2) & "/" & Mid(KOBETU.cbo実施年月.Text, 5, 2)
                         If KIHON_TBL(0).Item("公費1負担者番号").ToString = "" Then
                             r2.法別 = 0
                         Else

@@ -669,9 +669,7 @@ Partial Module 帳票様式第五複数公費3作成
         ' objects was reached through the one before it.
         MRComObject(Of Microsoft.Office.Interop.Excel.Worksheet)(exSheet, False)
         MRComObject(Of Microsoft.Office.Interop.Excel.Sheets)(exSheets, False)
-        ' This takes the workbook back out of the Workbooks collection by index 1 rather than
-        ' using exBook. It relies on this Excel instance having only the one book opened above.
-        MRComObject(Of Microsoft.Office.Interop.Excel.Workbook)(exBooks.Item(1), False)
+        MRComObject(Of Microsoft.Office.Interop.Excel.Workbook)(exBook, False)
         MRComObject(Of Microsoft.Office.Interop.Excel.Workbooks)(exBooks, False)
 
         exObj.Quit()

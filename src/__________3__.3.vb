@@ -11,9 +11,9 @@ Partial Module 帳票様式第三複数公費3作成
     ''' Fills the workbook for the person and month shown on 提供サービス_実績フォロー. One 様式第三 record is
     ''' written into three page blocks stacked down one sheet. Most values repeat in every block;
     ''' the 公費 rates and claim cells differ per block. Every row number in the loops below is a
-    ''' block-1 row.
+    ''' block-1 row. サービス提供証明書3 has the same layout and is filled under its own name (帳票名).
     ''' </summary>
-    Public Sub 様式第三2()
+    Public Sub 様式第三2(Optional ByVal 帳票名 As String = "居宅サービス介護給付費明細書（様式第三複数公費1）")
         Dim objExcel As Microsoft.Office.Interop.Excel.Application
         Dim objExcelBooks As Microsoft.Office.Interop.Excel.Workbooks
         Dim objExcelBook As Microsoft.Office.Interop.Excel.Workbook
@@ -31,7 +31,7 @@ Partial Module 帳票様式第三複数公費3作成
         ' from the same two form fields as the save path further down, so both places must change
         ' together. Characters in 氏名 or 実施年月 that Windows does not allow in file names make the
         ' Open fail.
-        strWorkSheet = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第三複数公費1）" & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        strWorkSheet = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\" & 帳票名 & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
         ' The third argument opens the file writable (ReadOnly False).
         objExcelBook = objExcelBooks.Open(strWorkSheet, , False)
@@ -430,7 +430,7 @@ Partial Module 帳票様式第三複数公費3作成
             Dim strFolder As String
             ' Same file name as the opened workbook, in the user's Documents folder, so the opened
             ' file itself is saved back in place.
-            strFolder = System.Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第三複数公費1）" & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+            strFolder = System.Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\" & 帳票名 & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
             objExcel.ActiveWorkbook.SaveAs(strFolder)
             提供サービス_実績フォロー.Cursor = Cursors.Default

@@ -181,7 +181,7 @@ Public Class 明細書Tests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
-        帳票を消す("明細四郎", "明細公費", "明細居宅", "明細老健", "明細三公", "明細訪介", "明細訪看")
+        帳票を消す("明細四郎", "明細公費", "明細居宅", "明細老健", "明細三公", "明細訪介", "明細訪看", "明細短生", "明細短病", "明細病三")
     End Sub
 
     Private Shared Sub 明細書を作る()
@@ -316,6 +316,49 @@ Public Class 明細書Tests
                 ' 310 units × 7 = 2170; the 公費 pays what the insurance leaves: Int(2170 × 11.40) − Int(2170 × 11.40 × 0.9)
                 Assert.Equal("2170", 枠(ws, "AG48", "AK48", "AO48", "AS48"))
                 Assert.Equal("2474", 枠(ws, "AG54", "AK54", "AO54", "AS54"))
+            End Sub)
+    End Sub
+    <Fact>
+    Public Sub 短期入所生活介護の明細書に単位数と請求額が入る()
+        Run(Sub()
+                利用者を登録("明細短生", "介護", "短期入所生活介護", 0)
+                サービスを入力("211111", 7)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第三複数公費）", "明細短生"))
+                Assert.Equal("271005", 枠(ws, "DE18", "DI18", "DQ18", "DU18", "EC18", "EG18"))
+                Assert.Equal("短期生活1", 枠(ws, "F26"))
+                ' 620 units × 7 = 4340 at 11.10 yen, 90 %: claim Int(43356.6), user 48174 − 43356
+                Assert.Equal("4340", 枠(ws, "AI38", "AN38", "AS38", "AX38"))
+                Assert.Equal("1110", 枠(ws, "Y39", "AD39", "AI39", "AN39"))
+                Assert.Equal("43356", 枠(ws, "AD41", "AI41", "AN41", "AS41", "AX41"))
+                Assert.Equal("4818", 枠(ws, "AI42", "AN42", "AS42", "AX42"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 短期入所療養介護_医療施設等_の明細書に単位数と請求額が入る()
+        Run(Sub()
+                利用者を登録("明細短病", "介護", "短期入所療養介護(医療施設等)", 0)
+                サービスを入力("231111", 7)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第五複数公費）", "明細短病"))
+                Assert.Equal("短期療養病院1", 枠(ws, "F23"))
+                ' 691 units × 7 = 4837 at 10.90 yen, 90 %: claim Int(47450.97), user 52723 − 47450
+                Assert.Equal("4837", 枠(ws, "AI46", "AN46", "AS46", "AX46"))
+                Assert.Equal("1090", 枠(ws, "Y47", "AD47", "AI47", "AN47"))
+                Assert.Equal("47450", 枠(ws, "AD49", "AI49", "AN49", "AS49", "AX49"))
+                Assert.Equal("5273", 枠(ws, "AI50", "AN50", "AS50", "AX50"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費三つの短期入所療養介護_医療施設等_は三枚目のある様式で作る()
+        Run(Sub()
+                利用者を登録("明細病三", "介護", "短期入所療養介護(医療施設等)", 3)
+                サービスを入力("231111", 7)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第五複数公費1）", "明細病三"))
+                Assert.Equal("47450", 枠(ws, "AD49", "AI49", "AN49", "AS49", "AX49"))
             End Sub)
     End Sub
 End Class

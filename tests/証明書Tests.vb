@@ -14,7 +14,7 @@ Public Class 証明書Tests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
-        帳票を消す("証明四郎", "証明公費", "証明老健", "証明特養", "証明居宅", "証明訪介", "証明訪看", "証明三公")
+        帳票を消す("証明四郎", "証明公費", "証明老健", "証明特養", "証明居宅", "証明訪介", "証明訪看", "証明三公", "証明短生", "証明短病")
     End Sub
 
     Private Shared Sub 証明書を作る()
@@ -134,6 +134,32 @@ Public Class 証明書Tests
                 Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書1複数公費1", "証明三公"))
                 Assert.Equal("13訪問看護", 枠(ws, "Y41", "AC41", "AG41"))
                 Assert.Equal("2170", 枠(ws, "AG48", "AK48", "AO48", "AS48"))
+            End Sub)
+    End Sub
+    <Fact>
+    Public Sub 短期入所生活介護の証明書に入所日と請求額が入る()
+        Run(Sub()
+                利用者を登録("証明短生", "介護", "短期入所生活介護", 0)
+                サービスを入力("211111", 7)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書3複数公費", "証明短生"))
+                Assert.Equal("271005", 枠(ws, "DE18", "DI18", "DQ18", "DU18", "EC18", "EG18"))
+                Assert.Equal("短期生活1", 枠(ws, "F26"))
+                Assert.Equal("43356", 枠(ws, "AD41", "AI41", "AN41", "AS41", "AX41"))
+                Assert.Equal("4818", 枠(ws, "AI42", "AN42", "AS42", "AX42"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 短期入所療養介護_医療施設等_の証明書に請求額が入る()
+        Run(Sub()
+                利用者を登録("証明短病", "介護", "短期入所療養介護(医療施設等)", 0)
+                サービスを入力("231111", 7)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書7複数公費", "証明短病"))
+                Assert.Equal("短期療養病院1", 枠(ws, "F23"))
+                Assert.Equal("47450", 枠(ws, "AD49", "AI49", "AN49", "AS49", "AX49"))
+                Assert.Equal("5273", 枠(ws, "AI50", "AN50", "AS50", "AX50"))
             End Sub)
     End Sub
 End Class
