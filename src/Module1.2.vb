@@ -184,6 +184,9 @@ Partial Module 様式第九保存
                         ' The column text is converted to Boolean. "True", "False" or a number
                         ' work. An empty value throws and ends in the Catch at the bottom, leaving
                         ' the earlier updates in place.
+                        ' 緊急時治療管理のない月は 0（帳票は 0 を空欄にする）。
+                        cmd2.CommandText = "UPDATE 様式第九 SET 緊急時治療管理単位数計 =0, 緊急時治療管理単位数 =0, 緊急時治療管理日 =0 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.ExecuteNonQuery()
                         If DT6(0)("緊急時診療有").ToString Then
                             If Not IsDBNull(DT6(0)("緊急時傷病名1").ToString) Then
                                 cmd2.CommandText = "UPDATE 様式第九 SET 緊急時傷病名1 =? " & _
@@ -229,7 +232,7 @@ Partial Module 様式第九保存
                                 cmd2.Parameters.Clear()
                             End If
                             For j = 1 To DT7.Rows.Count
-                                If DT7(0)("サービスコード") = "229000" Then
+                                If DT7(0)("サービスコード") = "529000" Then
                                     ' Total units = 実績計 × 合成単位数. Example: 3 × 500 = 1500. Val
                                     ' reads a blank value as 0, so a blank factor makes the total
                                     ' 0.
@@ -306,6 +309,12 @@ Partial Module 様式第九保存
                             cmd2.ExecuteNonQuery()
                         End If
                     End If
+                    ' 公費2・公費3 の給付率も同じく、1 は 100 として（入力のないときは 0）。利用者負担額公費分は 0 から
+                    ' （法別12 の本人負担額は下で入れる）。特定診療費・特別療養費の欄は記録がないので 0（帳票は 0 を空欄にする）。
+                    cmd2.CommandText = "UPDATE 様式第九 SET 公費2給付率 ='" & IIf(.txt公費2給付率.Text = "1", 100, Val(.txt公費2給付率.Text)) & "', 公費3給付率 ='" & IIf(.txt公費3給付率.Text = "1", 100, Val(.txt公費3給付率.Text)) & "', 利用者負担額公費分 =0, " &
+                        "識別番号1 ='0', 識別番号2 ='0', 保険分単位数1 =0, 保険分単位数2 =0, 保険分単位数合計 =0, 公費回数1 =0, 公費回数2 =0, 公費分単位数1 =0, 公費分単位数2 =0, 公費分単位数合計 =0, " &
+                        "特別療養費単位数1 =0, 特別療養費単位数2 =0, 特別療養費回数1 =0, 特別療養費回数2 =0, 公費日数1 =0, 公費日数2 =0, 公費分1 =0, 公費分2 =0 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    cmd2.ExecuteNonQuery()
 
                     Dim DK As Integer = 0
                     ' Column 5 of DataGridView2 holds the insurance units per row. Val reads empty

@@ -558,8 +558,8 @@ Module 様式第八保存
                         .ToolStripProgressBar1.Value = 66
                         If Table2.Rows.Count > 0 Then
                             ' Allowance type 3 or 5 marks the sheet as two pages; any other type
-                            ' marks it as one. A null type throws on comparison.
-                            If Table2(0)("公費摘要区分") = 3 Or Table2(0)("公費摘要区分") = 5 Then
+                            ' marks it as one; a blank type counts as neither.
+                            If Val(Table2(0)("公費摘要区分").ToString) = 3 Or Val(Table2(0)("公費摘要区分").ToString) = 5 Then
                                 SQL文 = "UPDATE 様式第八 SET 枚中 = 2, 枚目 = 1 WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                                 COM文.CommandText = SQL文
                                 COM文.ExecuteNonQuery()

@@ -90,6 +90,7 @@ Partial Module 様式第十保存
 
                     .介護給付費請求業務_H27FYTrialDataSet.様式第十.Add様式第十Row(r様式第十)
                     .様式第十TableAdapter.Update(.介護給付費請求業務_H27FYTrialDataSet.様式第十)
+                    da.Fill(dt_様式第十)
                 Catch ex As Exception
                     ' On any failure the message is shown under the form's caption, and the method
                     ' returns before the 請求書 step.

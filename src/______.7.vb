@@ -196,14 +196,14 @@ Partial Module 様式第十保存
 
                     'コマンドを実行
                     DBコマンド2.CommandText = "UPDATE 様式第十 SET " & _
-                    "入所前の状況 ='" & IIf(利用者DT(0)("入所前の状況").ToString = 1, 1, IIf(利用者DT(0)("入所前の状況").ToString = 2, 2, IIf(利用者DT(0)("入所前の状況").ToString = 3, 3, IIf(利用者DT(0)("入所前の状況").ToString = 4, 4, IIf(利用者DT(0)("入所前の状況").ToString = 5, 5, IIf(利用者DT(0)("入所前の状況").ToString = 6, 6, IIf(利用者DT(0)("入所前の状況").ToString = 7, 7, IIf(利用者DT(0)("入所前の状況").ToString = 8, 8, 0)))))))) & "' " & _
+                    "入所前の状況 ='" & IIf(Val(利用者DT(0)("入所前の状況").ToString) = 1, 1, IIf(Val(利用者DT(0)("入所前の状況").ToString) = 2, 2, IIf(Val(利用者DT(0)("入所前の状況").ToString) = 3, 3, IIf(Val(利用者DT(0)("入所前の状況").ToString) = 4, 4, IIf(Val(利用者DT(0)("入所前の状況").ToString) = 5, 5, IIf(Val(利用者DT(0)("入所前の状況").ToString) = 6, 6, IIf(Val(利用者DT(0)("入所前の状況").ToString) = 7, 7, IIf(Val(利用者DT(0)("入所前の状況").ToString) = 8, 8, 0)))))))) & "' " & _
                     "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
 
                     DBコマンド2.ExecuteNonQuery()
 
 
                     DBコマンド2.CommandText = "UPDATE 様式第十 SET " & _
-                    "退所後の状況 ='" & IIf(利用者DT(0)("退所後の状況").ToString = 1, 1, IIf(利用者DT(0)("退所後の状況").ToString = 2, 2, IIf(利用者DT(0)("退所後の状況").ToString = 3, 3, IIf(利用者DT(0)("退所後の状況").ToString = 4, 4, IIf(利用者DT(0)("退所後の状況").ToString = 5, 5, IIf(利用者DT(0)("退所後の状況").ToString = 6, 6, IIf(利用者DT(0)("退所後の状況").ToString = 7, 7, IIf(利用者DT(0)("退所後の状況").ToString = 8, 8, 0)))))))) & "' " & _
+                    "退所後の状況 ='" & IIf(Val(利用者DT(0)("退所後の状況").ToString) = 1, 1, IIf(Val(利用者DT(0)("退所後の状況").ToString) = 2, 2, IIf(Val(利用者DT(0)("退所後の状況").ToString) = 3, 3, IIf(Val(利用者DT(0)("退所後の状況").ToString) = 4, 4, IIf(Val(利用者DT(0)("退所後の状況").ToString) = 5, 5, IIf(Val(利用者DT(0)("退所後の状況").ToString) = 6, 6, IIf(Val(利用者DT(0)("退所後の状況").ToString) = 7, 7, IIf(Val(利用者DT(0)("退所後の状況").ToString) = 8, 8, 0)))))))) & "' " & _
                     "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
 
                     DBコマンド2.ExecuteNonQuery()
@@ -222,6 +222,81 @@ Partial Module 様式第十保存
             End Using
             利用者f = Nothing
 
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' 様式第十の行に、介護記録マスタの特定診療費（識別番号・内容・単位数・回数・摘要、傷病名）と特定入所者介護
+    ''' サービス費の明細（サービス内容・費用単価・負担限度額・日数・費用額・保険分・公費分・利用者負担額と合計）を
+    ''' 書き込み、公費2・特定診療費の給付率と、公費の単位数・請求額・利用者負担額の初期値（0）を入れます
+    ''' （様式第九保存.様式第九2 と同じ写し方）。
+    ''' 請求額は続く 様式第十4・様式第十5 が計算します。
+    ''' </summary>
+    Public Sub 様式第十3()
+
+        Dim 接続文字列 As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
+        Dim 記録 As New OleDbDataAdapter("SELECT 介護記録マスタ.* FROM 介護記録マスタ WHERE 介護記録マスタ.サービスコード Like '53%' AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " ORDER BY 介護記録マスタ.サービスコード", 接続文字列)
+        Dim 記録DT As DataTable = New DataTable
+        記録.Fill(記録DT)
+
+        If 記録DT.Rows.Count > 0 Then
+            Dim 利用者f As 利用者登録 = My.Forms.利用者登録
+            Using DBコネクション3 As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
+                Try
+                    Dim DBコマンド3 As OleDbCommand = DBコネクション3.CreateCommand
+                    DBコネクション3.Open()
+                    Dim 列 As String = ""
+                    Dim k As Integer
+
+                    '特定診療費（1行目は特定診療の内容と単位数、各行の識別番号・回数・摘要）
+                    For k = 1 To 5
+                        列 = 列 & "識別番号" & k & " =?, 内容" & k & " =?, 単位数" & k & " =?, 回数" & k & " =?, 保険分単位数" & k & " =?, 摘要" & k & " =?, "
+                    Next
+                    '特定入所者介護サービス費
+                    For k = 1 To 4
+                        列 = 列 & "サービス内容" & k & " =?, サービスコード" & k & " =?, 費用単価" & k & " =?, 負担限度額" & k & " =?, 日数" & k & " =?, 費用額" & k & " =?, 保険分" & k & " =?, 公費日数1" & k & " =?, 公費分1" & k & " =?, 公費日数" & k & " =?, 公費分" & k & " =?, 利用者負担額" & k & " =?, "
+                    Next
+                    DBコマンド3.CommandText = "UPDATE 様式第十 SET " & 列 & "傷病名 =?, 費用額合計 =?, 公費分合計 =?, 利用者負担額合計 =?, 保険分請求額 =?, 公費分請求額 =?, 公費分本人負担月額 =?, " &
+                        "公費2給付率 =?, 保険分特定診療費給付率 =?, 公費分特定診療費給付率 =?, 利用者負担額公費分 =0, 公費対象単位数合計 =0, 単位数合計公費分 =0, 請求額公費分 =0 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    For k = 1 To 5
+                        DBコマンド3.Parameters.AddWithValue("?", 記録DT(0)("識別番号" & k).ToString)
+                        DBコマンド3.Parameters.AddWithValue("?", IIf(k = 1, 記録DT(0)("特定診療の内容").ToString, ""))
+                        DBコマンド3.Parameters.AddWithValue("?", IIf(k = 1, Val(記録DT(0)("特定診療単位数").ToString), 0))
+                        DBコマンド3.Parameters.AddWithValue("?", Val(記録DT(0)("回数" & k).ToString))
+                        DBコマンド3.Parameters.AddWithValue("?", IIf(k = 1, Val(記録DT(0)("特定診療単位数").ToString), 0) * Val(記録DT(0)("回数" & k).ToString))
+                        DBコマンド3.Parameters.AddWithValue("?", 記録DT(0)("摘要" & k).ToString)
+                    Next
+                    For k = 1 To 4
+                        DBコマンド3.Parameters.AddWithValue("?", 記録DT(0)("サービス内容" & k).ToString)
+                        DBコマンド3.Parameters.AddWithValue("?", 記録DT(0)("サービスコード" & k).ToString)
+                        DBコマンド3.Parameters.AddWithValue("?", Val(記録DT(0)("費用単価" & k).ToString))
+                        DBコマンド3.Parameters.AddWithValue("?", Val(記録DT(0)("負担限度額" & k).ToString))
+                        DBコマンド3.Parameters.AddWithValue("?", Val(記録DT(0)("日数" & k).ToString))
+                        DBコマンド3.Parameters.AddWithValue("?", Val(記録DT(0)("費用額" & k).ToString))
+                        DBコマンド3.Parameters.AddWithValue("?", Val(記録DT(0)("保険分" & k).ToString))
+                        DBコマンド3.Parameters.AddWithValue("?", Val(記録DT(0)("公費日数" & k).ToString))
+                        DBコマンド3.Parameters.AddWithValue("?", Val(記録DT(0)("公費分" & k).ToString))
+                        DBコマンド3.Parameters.AddWithValue("?", Val(記録DT(0)("公費日数" & k).ToString))
+                        DBコマンド3.Parameters.AddWithValue("?", Val(記録DT(0)("公費分" & k).ToString))
+                        DBコマンド3.Parameters.AddWithValue("?", Val(記録DT(0)("利用者負担額" & k).ToString))
+                    Next
+                    DBコマンド3.Parameters.AddWithValue("?", 記録DT(0)("特定診療傷病名").ToString)
+                    For Each 項目 As String In New String() {"費用額合計", "公費分合計", "利用者負担額合計", "保険分請求額", "公費分請求額", "公費分本人負担月額"}
+                        DBコマンド3.Parameters.AddWithValue("?", Val(記録DT(0)(項目).ToString))
+                    Next
+                    ' A rate entered as 1 is stored as 100, as 様式第十4 stores 公費1給付率.
+                    DBコマンド3.Parameters.AddWithValue("?", IIf(利用者f.txt公費2給付率.Text = "1", 100, Val(利用者f.txt公費2給付率.Text)))
+                    DBコマンド3.Parameters.AddWithValue("?", Val(利用者f.txt保険給付率.Text))
+                    DBコマンド3.Parameters.AddWithValue("?", IIf(利用者f.txt公費1給付率.Text = "1", 100, Val(利用者f.txt公費1給付率.Text)))
+                    DBコマンド3.ExecuteNonQuery()
+                    DBコマンド3.Parameters.Clear()
+
+                Catch ex As Exception
+                    MsgBox("更新が失敗しました" + vbCrLf + vbCrLf + ex.Message)
+                End Try
+            End Using
+            利用者f = Nothing
         End If
 
     End Sub

@@ -137,10 +137,11 @@ Partial Module 様式第十保存
                         End If
                         cmd.CommandText = "UPDATE 様式第十 SET 請求額保険分 ='" & (XT) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cmd.ExecuteNonQuery()
+                        dt9.Clear() : da9.Fill(dt9)
                         If dt10.Rows.Count > 0 Then
                             ' Only public payer numbers beginning with "12" copy 介護老人保険施設本人負担額
                             ' into the user's public share.
-                            If dt10(0).Item("介護券公費負担者番号") Like "12*" Then
+                            If dt10(0).Item("介護券公費負担者番号").ToString Like "12*" Then
                                 If IsDBNull(dt10(0).Item("介護老人保険施設本人負担額").ToString) = True Then
                                     cmd.CommandText = "UPDATE 様式第十 SET 利用者負担額公費分 =0 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                     cmd.ExecuteNonQuery()
@@ -159,6 +160,7 @@ Partial Module 様式第十保存
                                 cmd.CommandText = "UPDATE 様式第十 SET 単位数合計公費分 ='" & (IIf(IsDBNull(dt9(0).Item("公費対象単位数合計").ToString) = True, 0, Val(dt9(0).Item("公費対象単位数合計").ToString))) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             End If
+                            dt9.Clear() : da9.Fill(dt9)
                             If IsDBNull(dt9(0).Item("単位数単価保険分").ToString) = True Then
                                 ' Without a unit price the public claim is just the negative
                                 ' of the user's public share.
@@ -176,6 +178,7 @@ Partial Module 様式第十保存
                                 cmd.ExecuteNonQuery()
                             End If
                         End If
+                        dt9.Clear() : da9.Fill(dt9)
                         .ToolStripProgressBar1.Value = 81
 
                         If .txt公費1負担者番号.Text <> "" Then
@@ -295,6 +298,7 @@ Partial Module 様式第十保存
         Dim dt55 As New DataTable
         adp55.Fill(dt55)
 
+        dt9.Clear() : da9.Fill(dt9)
         If dt55.Rows.Count > 0 Then
             With 利用者登録
                 Using cnn4 As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")

@@ -239,7 +239,7 @@ Partial Module 様式第十保存
                         If dtK.Rows.Count > 0 Then
                             ' The public co-payment is copied only when the public payer number
                             ' starts with "12". Otherwise 利用者負担額公費分 keeps its stored value.
-                            If dtK(0).Item("介護券公費負担者番号") Like "12*" Then
+                            If dtK(0).Item("介護券公費負担者番号").ToString Like "12*" Then
                                 cm.CommandText = "UPDATE 様式第十 SET 利用者負担額公費分 ='" & Val(dtK(0).Item("介護療養型医療施設本人負担額").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cm.ExecuteNonQuery()
                             End If

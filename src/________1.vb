@@ -5,7 +5,7 @@ Partial Module 帳票様式第九複数公費3作成
     ''' first sheet, then saves the workbook to My Documents. Most fields go into single-character
     ''' boxes, so values are split character by character.
     ''' </summary>
-    Public Sub 様式第九1()
+    Public Sub 様式第九1(Optional ByVal 帳票名 As String = "施設サービス介護給付費明細書（様式第九複数公費1）")
 
         Dim strFilepath As String
         Dim strFilename As String
@@ -13,12 +13,12 @@ Partial Module 帳票様式第九複数公費3作成
         strFilepath = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         ' The file name carries the resident name and the month from the form. Characters that
         ' Windows forbids in file names make this path invalid, and the save then fails.
-        strFilename = strFilepath & "\施設サービス介護給付費明細書（様式第九複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        strFilename = strFilepath & "\" & 帳票名 & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
         ' The same path is rebuilt before SaveAs, so both must change together. If the file is
         ' open in Excel, Kill raises an error before any work starts.
         If System.IO.File.Exists(strFilename) Then
-            Kill(System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\施設サービス介護給付費明細書（様式第九複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx")
+            Kill(System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & 帳票名 & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx")
         End If
 
         Dim MySelectCommand As OleDb.OleDbDataAdapter
@@ -35,7 +35,7 @@ Partial Module 帳票様式第九複数公費3作成
         Dim strfullPath As String
 
         xlsBooks = xlsApp.Workbooks
-        strfullPath = "C:\介護給付費請求業務体験版\施設サービス介護給付費明細書（様式第九複数公費1）.xltx"
+        strfullPath = "C:\介護給付費請求業務体験版\" & 帳票名 & ".xltx"
 
         ' The template file is opened directly rather than added as a new workbook. SaveAs later
         ' points the workbook at the My Documents file, so the .xltx on disk is left as it was.
@@ -713,7 +713,7 @@ Partial Module 帳票様式第九複数公費3作成
         ' format needs version 12 or later, and the save happens only in this branch.
         If xlsApp.Version >= 12 Then
             Dim strSave As String
-            strSave = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\施設サービス介護給付費明細書（様式第九複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+            strSave = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & 帳票名 & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             ' ActiveWorkbook is the template opened above, because this new instance has opened no
             ' other workbook.
             xlsApp.ActiveWorkbook.SaveAs(strSave)

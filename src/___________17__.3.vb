@@ -8,7 +8,7 @@ Partial Module 帳票サービス提供証明書17作成
     ''' under the same file name in Documents, closes the workbook and quits Excel. Numbers are
     ''' written one character per cell, right-aligned in a fixed group of columns.
     ''' </summary>
-    Sub サービス提供証明書17_3()
+    Sub サービス提供証明書17_3(Optional ByVal 帳票名 As String = "サービス提供証明書17")
 
         'ADOオブジェクト
         Dim CN As System.Data.OleDb.OleDbConnection
@@ -44,7 +44,7 @@ Partial Module 帳票サービス提供証明書17作成
         BOOKS = oXlApp.Workbooks
 
         'ブック名
-        sFilename = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書17(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        sFilename = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\" & 帳票名 & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
         '既に開いている時の処理
         BOOK = BOOKS.Open(sFilename, , False)
@@ -571,7 +571,7 @@ Partial Module 帳票サービス提供証明書17作成
             '上書き保存　ファイルや保存場所を変更しても勝手に上書きしてしまう
             oXlApp.ActiveWorkbook.SaveAs(System.Environment.GetFolderPath(
                                          Environment.SpecialFolder.MyDocuments) &
-                                         "\サービス提供証明書17(" & 提供サービス_実績フォロー.氏名.Text & "_" &
+                                         "\" & 帳票名 & "(" & 提供サービス_実績フォロー.氏名.Text & "_" &
                                          提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx")
             'ブックを閉じる
             提供サービス_実績フォロー.Cursor = Cursors.Default

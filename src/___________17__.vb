@@ -8,7 +8,7 @@ Partial Module 帳票サービス提供証明書17作成
     ''' that form and 利用者登録. It needs one matching row in each of 様式第八, 介護記録マスタ and, for payer
     ''' numbers starting with "12", 公費給付.
     ''' </summary>
-    Public Sub サービス提供証明書17_1()
+    Public Sub サービス提供証明書17_1(Optional ByVal 帳票名 As String = "サービス提供証明書17")
 
         Dim con As OleDbConnection
         Dim da1 As OleDbDataAdapter
@@ -31,13 +31,13 @@ Partial Module 帳票サービス提供証明書17作成
 
         'Excelファイルを開く（テンプレートファイル）
         If System.IO.File.Exists(Environment.GetFolderPath(System.Environment.SpecialFolder.MyDocuments) _
-                & "\サービス提供証明書17(" & 提供サービス_実績フォロー.氏名.Text & "_" _
+                & "\" & 帳票名 & "(" & 提供サービス_実績フォロー.氏名.Text & "_" _
                 & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx") = True Then
             ' The output name is built from the resident's name and the month. Any earlier file
             ' for the same pair is removed, so that SaveAs writes a fresh workbook. Kill raises an
             ' error if the file is open in another program.
             Kill(Environment.GetFolderPath(System.Environment.SpecialFolder.MyDocuments) _
-                 & "\サービス提供証明書17(" & 提供サービス_実績フォロー.氏名.Text & "_" _
+                 & "\" & 帳票名 & "(" & 提供サービス_実績フォロー.氏名.Text & "_" _
                  & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx")
         End If
 
@@ -46,7 +46,7 @@ Partial Module 帳票サービス提供証明書17作成
         xlBooks = xlApp.Workbooks
 
         '※    テンプレートファイル名　　★必須　対象テンプレートExcelファイル名を記述。
-        tempFile = "C:\介護給付費請求業務体験版\サービス提供証明書17.xltx"
+        tempFile = "C:\介護給付費請求業務体験版\" & 帳票名 & ".xltx"
         ' Workbooks.Open on an .xltx opens the template file itself rather than a new copy. The
         ' filled sheet is kept apart from the template only because SaveAs later writes it under a
         ' new name in Documents. The file must exist at this fixed path, or Open raises an error.
@@ -768,7 +768,7 @@ Partial Module 帳票サービス提供証明書17作成
 
             '保存するファイル名を作成
             strFile = Environment.GetFolderPath(System.Environment.SpecialFolder.MyDocuments) _
-                & "\サービス提供証明書17(" & 提供サービス_実績フォロー.氏名.Text & "_" _
+                & "\" & 帳票名 & "(" & 提供サービス_実績フォロー.氏名.Text & "_" _
                 & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
 

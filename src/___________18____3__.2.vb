@@ -8,7 +8,7 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
     ''' and the month. Only the first matching row is used. If the query returns no row, dt(0)
     ''' throws before anything is written to the sheet.
     ''' </summary>
-    Sub 様式第九1()
+    Sub 様式第九1(Optional ByVal 帳票名 As String = "居宅サービス介護給付費明細書（様式第九複数公費1）")
 
         Dim appExcel As Microsoft.Office.Interop.Excel.Application
         Dim wbBook As Microsoft.Office.Interop.Excel.Workbook
@@ -31,16 +31,16 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
         ' This path must match the one built for SaveAs character for character. Deleting the old
         ' file first means the save never meets an existing workbook of the same name.
         If System.IO.File.Exists(System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & _
-            "\居宅サービス介護給付費明細書（様式第九複数公費1）(" & VALLATO.提供サービス_実績フォロー.氏名.Text & "_" & VALLATO.提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx") = True Then
+            "\" & 帳票名 & "(" & VALLATO.提供サービス_実績フォロー.氏名.Text & "_" & VALLATO.提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx") = True Then
             Kill(System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & _
-           "\居宅サービス介護給付費明細書（様式第九複数公費1）(" & VALLATO.提供サービス_実績フォロー.氏名.Text & "_" & VALLATO.提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx")
+           "\" & 帳票名 & "(" & VALLATO.提供サービス_実績フォロー.氏名.Text & "_" & VALLATO.提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx")
         End If
 
         'Excelインスタンスの生成
         appExcel = New Microsoft.Office.Interop.Excel.Application
 
         wbBooks = appExcel.Workbooks
-        strFile = "C:\介護給付費請求業務体験版\居宅サービス介護給付費明細書（様式第九複数公費1）.xltx"
+        strFile = "C:\介護給付費請求業務体験版\" & 帳票名 & ".xltx"
 
         'ブックを開く
         wbBook = wbBooks.Open(strFile, , False)
@@ -724,7 +724,7 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
         ' neither saved nor closed.
         If appExcel.Version >= 12 Then  '2007以降の場合
             書込1 = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & _
-            "\居宅サービス介護給付費明細書（様式第九複数公費1）(" & VALLATO.提供サービス_実績フォロー.氏名.Text & "_" & VALLATO.提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+            "\" & 帳票名 & "(" & VALLATO.提供サービス_実績フォロー.氏名.Text & "_" & VALLATO.提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
             ' ActiveWorkbook is the template opened above, because this new, hidden Excel instance
             ' has no other workbook open.

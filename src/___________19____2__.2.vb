@@ -9,7 +9,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
     ''' need at least one row, because the code reads only row 0 and fails with no row. Some values
     ''' are read from the 利用者登録 form instead of the database.
     ''' </summary>
-    Sub 様式第十1()
+    Sub 様式第十1(Optional ByVal 帳票名 As String = "サービス提供証明書19複数公費")
 
         Dim cn As System.Data.OleDb.OleDbConnection
         Dim da1, da2 As System.Data.OleDb.OleDbDataAdapter
@@ -23,11 +23,11 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
 
         '①dataset利用
 
-        If System.IO.File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\サービス提供証明書19複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx") = True Then
+        If System.IO.File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & 帳票名 & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx") = True Then
 
             ' Any earlier output for the same name and month is removed first. Kill raises an
             ' error if the file is still open in Excel.
-            Kill(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\サービス提供証明書19複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx")
+            Kill(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & 帳票名 & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx")
 
         End If
 
@@ -36,7 +36,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
         xlToro = xlApp.Workbooks
 
         'エクセルのファイル名
-        Dim xlFile1 As String = "C:\介護給付費請求業務体験版\サービス提供証明書19複数公費.xltx"
+        Dim xlFile1 As String = "C:\介護給付費請求業務体験版\" & 帳票名 & ".xltx"
 
         ' The third argument is ReadOnly, so the workbook opened from the template is not
         ' read-only.
@@ -563,7 +563,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                 ' Days fit two boxes. A one-digit value leaves the tens box blank, so "9" prints
                 ' blank, 9. The text is compared numerically with 0, so it must convert to a
                 ' number.
-                If dt1(0)("入所実日数").ToString >= 0 Then
+                If Val(dt1(0)("入所実日数").ToString) >= 0 Then
                     .Cells(18 + 58 * (I - 1), 114) = IIf(Len(dt1(0)("入所実日数").ToString) = 2, Left(dt1(0)("入所実日数").ToString, 1), "")
                     .Cells(18 + 58 * (I - 1), 117) = Right(dt1(0)("入所実日数").ToString, 1)
                 End If
@@ -1036,7 +1036,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
         If xlApp.Version >= 12 Then   '//Excelのバージョンが2007以降の場合
 
             Dim strFile As String  '//ファイルの保存名称
-            strFile = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\サービス提供証明書19複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+            strFile = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & 帳票名 & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
             ' ActiveWorkbook is the workbook opened from the template, because this new Excel
             ' instance has no other workbook open. The file name must match the one deleted at the

@@ -6,7 +6,7 @@ Partial Module 帳票様式第十複数公費2作成
     ''' 提供サービス_実績フォロー. It writes the same data into both copies on the sheet and saves the
     ''' result to the user's documents folder.
     ''' </summary>
-    Public Sub 様式第十1()
+    Public Sub 様式第十1(Optional ByVal 帳票名 As String = "施設サービス介護給付費明細書（様式第十複数公費）")
 
         ' 複数公費用
         Dim db As OleDb.OleDbConnection
@@ -28,16 +28,16 @@ Partial Module 帳票様式第十複数公費2作成
         '---------------------------------------------------------------------------------
 
         '施設サービス---------------------------------------------------------------
-        If System.IO.File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\施設サービス介護給付費明細書（様式第十複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx") = True Then
+        If System.IO.File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\" & 帳票名 & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx") = True Then
             ' An earlier output for the same resident and month is deleted first. Kill raises
             ' an error if that file is still open. The path must match the one built for
             ' SaveAs below.
-            Kill(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\施設サービス介護給付費明細書（様式第十複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx")
+            Kill(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\" & 帳票名 & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx")
         End If
 
         appXls = New Microsoft.Office.Interop.Excel.Application
         wbsXls = appXls.Workbooks
-        bookName = "C:\介護給付費請求業務体験版\施設サービス介護給付費明細書（様式第十複数公費）.xltx"
+        bookName = "C:\介護給付費請求業務体験版\" & 帳票名 & ".xltx"
         ' The third argument is ReadOnly = False. The template is opened directly rather than
         ' as a new workbook. It stays unchanged because the result is written only through
         ' SaveAs to another path.
@@ -387,7 +387,7 @@ Partial Module 帳票様式第十複数公費2作成
             Next
 
             For JIGYOUSHORENRAKU = 1 To 2
-                If dt(0).Item("入所実日数").ToString >= 0 Then
+                If Val(dt(0).Item("入所実日数").ToString) >= 0 Then
                     ' Day counts fill two cells. The tens cell is written only for a
                     ' two-character value, so "7" prints as blank and 7, and "30" as 3 and 0.
                     .Cells(18 + (58 * (JIGYOUSHORENRAKU - 1)), 114) = IIf(Len(dt(0).Item("入所実日数").ToString) = 2, Microsoft.VisualBasic.Left(dt(0).Item("入所実日数").ToString, 1), "")
@@ -700,7 +700,7 @@ Partial Module 帳票様式第十複数公費2作成
         If appXls.Version >= 12.0 Then
             ' The file name combines the resident's name and the month text from the form. It
             ' is the same path removed at the start, so change both together.
-            File = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\施設サービス介護給付費明細書（様式第十複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+            File = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\" & 帳票名 & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             appXls.ActiveWorkbook.SaveAs(File)
             提供サービス_実績フォロー.Cursor = Cursors.Default
             ' Close(True) saves again to the path just used by SaveAs.

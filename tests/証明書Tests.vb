@@ -14,7 +14,7 @@ Public Class 証明書Tests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
-        帳票を消す("証明四郎", "証明公費", "証明老健", "証明特養", "証明居宅", "証明訪介", "証明訪看", "証明三公", "証明短生", "証明短病")
+        帳票を消す("証明四郎", "証明公費", "証明老健", "証明特養", "証明居宅", "証明訪介", "証明訪看", "証明三公", "証明短生", "証明短病", "証明療養", "証明特公", "証明老公")
     End Sub
 
     Private Shared Sub 証明書を作る()
@@ -160,6 +160,42 @@ Public Class 証明書Tests
                 Assert.Equal("短期療養病院1", 枠(ws, "F23"))
                 Assert.Equal("47450", 枠(ws, "AD49", "AI49", "AN49", "AS49", "AX49"))
                 Assert.Equal("5273", 枠(ws, "AI50", "AN50", "AS50", "AX50"))
+            End Sub)
+    End Sub
+    <Fact>
+    Public Sub 介護老人療養施設の証明書に単位数と請求額が入る()
+        Run(Sub()
+                利用者を登録("証明療養", "介護", "介護老人療養施設", 0)
+                サービスを入力("531111", 7)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書19", "証明療養"))
+                Assert.Equal("療養施設1", 枠(ws, "F23"))
+                Assert.Equal("4487", 枠(ws, "AI43", "AN43", "AS43", "AX43"))
+                Assert.Equal("44017", 枠(ws, "AD46", "AI46", "AN46", "AS46", "AX46"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費二つの介護老人福祉施設の証明書は複数公費の様式で作る()
+        Run(Sub()
+                利用者を登録("証明特公", "介護", "介護老人福祉施設", 2)
+                サービスを入力("511111", 7)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書17複数公費", "証明特公"))
+                Assert.Equal("福祉施設1", 枠(ws, "F23"))
+                Assert.Equal("37562", 枠(ws, "AD38", "AI38", "AN38", "AS38", "AX38"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費二つの介護老人保健施設の証明書は複数公費の様式で作る()
+        Run(Sub()
+                利用者を登録("証明老公", "介護", "介護老人保健施設", 2)
+                サービスを入力("521111", 7)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書18複数公費", "証明老公"))
+                Assert.Equal("4865", 枠(ws, "AI48", "AN48", "AS48", "AX48"))
+                Assert.Equal("47725", 枠(ws, "AD51", "AI51", "AN51", "AS51", "AX51"))
             End Sub)
     End Sub
 End Class

@@ -2196,7 +2196,30 @@ CREATE TABLE [様式第九] (
   [給付] INT,
   [枚中] INT,
   [枚目] INT,
-  [請求額公費2分] INT
+  [請求額公費2分] INT,
+  [識別番号1] VARCHAR(50),
+  [識別番号2] VARCHAR(50),
+  [内容1] VARCHAR(50),
+  [内容2] VARCHAR(50),
+  [摘要1] VARCHAR(50),
+  [摘要2] VARCHAR(50),
+  [傷病名] VARCHAR(50),
+  [保険分単位数1] INT,
+  [保険分単位数2] INT,
+  [保険分単位数合計] INT,
+  [公費回数1] INT,
+  [公費回数2] INT,
+  [公費分単位数1] INT,
+  [公費分単位数2] INT,
+  [公費分単位数合計] INT,
+  [特別療養費単位数1] INT,
+  [特別療養費単位数2] INT,
+  [特別療養費回数1] INT,
+  [特別療養費回数2] INT,
+  [公費日数1] INT,
+  [公費日数2] INT,
+  [公費分1] DECIMAL,
+  [公費分2] DECIMAL
 );
 
 CREATE TABLE [様式第二] (
@@ -3150,7 +3173,17 @@ CREATE TABLE [様式第十] (
   [公費分本人負担月額] DECIMAL,
   [給付] INT,
   [枚中] INT,
-  [枚目] INT
+  [枚目] INT,
+  [公費日数1] INT,
+  [公費日数2] INT,
+  [公費日数3] INT,
+  [公費日数4] INT,
+  [公費分1] DECIMAL,
+  [公費分2] DECIMAL,
+  [公費分3] DECIMAL,
+  [公費分4] DECIMAL,
+  [保険分特定診療費給付率] INT,
+  [公費分特定診療費給付率] INT
 );
 
 CREATE TABLE [様式第四] (

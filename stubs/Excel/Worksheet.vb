@@ -166,6 +166,15 @@ Namespace Microsoft.Office.Interop.Excel
             End Set
         End Property
 
+        ''' <summary>Compared with a value, a range compares its value, as Excel's Range does through its default member (.Cells(r, c) = 0).</summary>
+        Public Shared Operator =(range As Range, value As Object) As Object
+            Return Microsoft.VisualBasic.CompilerServices.Operators.CompareObjectEqual(range.Value, value, False)
+        End Operator
+
+        Public Shared Operator <>(range As Range, value As Object) As Object
+            Return Microsoft.VisualBasic.CompilerServices.Operators.CompareObjectNotEqual(range.Value, value, False)
+        End Operator
+
         ''' <summary>The top-left cell's value (Nothing when empty); setting it fills every cell of the range.</summary>
         Public Property Value As Object
             Get
