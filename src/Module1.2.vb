@@ -364,38 +364,38 @@ Partial Module 様式第九保存
                     Dim DT1 As DataTable = New DataTable
                     DA1.Fill(DT1)
 
-                    ' At most one of these branches matches, since they all test the same column
-                    ' name. A name not in the list leaves 単位数単価保険分 unchanged.
-                    If DT8.Columns(1).ColumnName = "1級地" Then
+                    ' The provider's 級地区分 for the month picks the 地域区分 column of that name. A
+                    ' 級地区分 not in the list leaves 単位数単価保険分 unchanged.
+                    If DT1(0)("級地区分").ToString = "1級地" Then
                         cmd2.CommandText = "UPDATE 様式第九 SET 単位数単価保険分 ='" & Val(DT8(0)("1級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cmd2.ExecuteNonQuery()
                     End If
-                    If DT8.Columns(1).ColumnName = "2級地" Then
+                    If DT1(0)("級地区分").ToString = "2級地" Then
                         cmd2.CommandText = "UPDATE 様式第九 SET 単位数単価保険分 ='" & Val(DT8(0)("2級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cmd2.ExecuteNonQuery()
                     End If
-                    If DT8.Columns(1).ColumnName = "3級地" Then
+                    If DT1(0)("級地区分").ToString = "3級地" Then
                         cmd2.CommandText = "UPDATE 様式第九 SET 単位数単価保険分 ='" & Val(DT8(0)("3級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cmd2.ExecuteNonQuery()
                     End If
-                    If DT8.Columns(1).ColumnName = "4級地" Then
+                    If DT1(0)("級地区分").ToString = "4級地" Then
                         cmd2.CommandText = "UPDATE 様式第九 SET 単位数単価保険分 ='" & Val(DT8(0)("4級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cmd2.ExecuteNonQuery()
                     End If
-                    If DT8.Columns(1).ColumnName = "5級地" Then
+                    If DT1(0)("級地区分").ToString = "5級地" Then
                         cmd2.CommandText = "UPDATE 様式第九 SET 単位数単価保険分 ='" & Val(DT8(0)("5級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cmd2.ExecuteNonQuery()
                     End If
-                    If DT8.Columns(1).ColumnName = "6級地" Then
+                    If DT1(0)("級地区分").ToString = "6級地" Then
                         cmd2.CommandText = "UPDATE 様式第九 SET 単位数単価保険分 ='" & Val(DT8(0)("6級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cmd2.ExecuteNonQuery()
                     End If
-                    If DT8.Columns(1).ColumnName = "7級地" Then
+                    If DT1(0)("級地区分").ToString = "7級地" Then
                         cmd2.CommandText = "UPDATE 様式第九 SET 単位数単価保険分 ='" & Val(DT8(0)("7級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cmd2.ExecuteNonQuery()
                     End If
-                    If DT8.Columns(1).ColumnName = "その地" Then
-                        cmd2.CommandText = "UPDATE 様式第九 SET 単位数単価保険分 ='" & Val(DT8(0)("その地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    If DT1(0)("級地区分").ToString = "その他" Then
+                        cmd2.CommandText = "UPDATE 様式第九 SET 単位数単価保険分 ='" & Val(DT8(0)("その他").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cmd2.ExecuteNonQuery()
                     End If
                     .ToolStripProgressBar1.Value = 66

@@ -426,12 +426,11 @@ Partial Module 様式第四保存
                             If DT6.Rows.Count > 0 Then
                                 If DT7(0).Item("級地区分").ToString = 利用者登録.txt級地区分.Text Then
                                     i = 1
-                                    ' Each pass overwrites 単位数単価, so the last branch whose
-                                    ' column-name check passes decides the stored price. Loop
-                                    ' Until i > 5 ends the loop after the pass with i = 5.
+                                    ' The branch for the provider's 級地区分 (1級地～7級地, その他) writes
+                                    ' the 地域区分 column of that name.
                                     Do
                                         If i = 1 Then
-                                            If DT6.Columns(1).ColumnName = "1級地" Then
+                                            If DT7(0).Item("級地区分").ToString = "1級地" Then
                                                 cm.CommandText = "UPDATE 様式第四 SET 単位数単価 =? " & _
                                                  "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                                 cm.Parameters.AddWithValue("単位数単価", DT6.Rows(0).Item("1級地").ToString)
@@ -440,7 +439,7 @@ Partial Module 様式第四保存
                                             End If
                                         End If
                                         If i = 2 Then
-                                            If DT6.Columns(2).ColumnName = "2級地" Then
+                                            If DT7(0).Item("級地区分").ToString = "2級地" Then
                                                 cm.CommandText = "UPDATE 様式第四 SET 単位数単価 =? " & _
                                                  "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                                 cm.Parameters.AddWithValue("単位数単価", DT6.Rows(0).Item("2級地").ToString)
@@ -449,7 +448,7 @@ Partial Module 様式第四保存
                                             End If
                                         End If
                                         If i = 3 Then
-                                            If DT6.Columns(1).ColumnName = "3級地" Then
+                                            If DT7(0).Item("級地区分").ToString = "3級地" Then
                                                 cm.CommandText = "UPDATE 様式第四 SET 単位数単価 =? " & _
                                                  "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                                 cm.Parameters.AddWithValue("単位数単価", DT6.Rows(0).Item("3級地").ToString)
@@ -458,7 +457,7 @@ Partial Module 様式第四保存
                                             End If
                                         End If
                                         If i = 4 Then
-                                            If DT6.Columns(1).ColumnName = "4級地" Then
+                                            If DT7(0).Item("級地区分").ToString = "4級地" Then
                                                 cm.CommandText = "UPDATE 様式第四 SET 単位数単価 =? " & _
                                                  "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                                 cm.Parameters.AddWithValue("単位数単価", DT6.Rows(0).Item("4級地").ToString)
@@ -467,7 +466,7 @@ Partial Module 様式第四保存
                                             End If
                                         End If
                                         If i = 5 Then
-                                            If DT6.Columns(2).ColumnName = "5級地" Then
+                                            If DT7(0).Item("級地区分").ToString = "5級地" Then
                                                 cm.CommandText = "UPDATE 様式第四 SET 単位数単価 =? " & _
                                                  "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                                 cm.Parameters.AddWithValue("単位数単価", DT6.Rows(0).Item("5級地").ToString)
@@ -476,7 +475,7 @@ Partial Module 様式第四保存
                                             End If
                                         End If
                                         If i = 6 Then
-                                            If DT6.Columns(1).ColumnName = "6級地" Then
+                                            If DT7(0).Item("級地区分").ToString = "6級地" Then
                                                 cm.CommandText = "UPDATE 様式第四 SET 単位数単価 =? " & _
                                                  "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                                 cm.Parameters.AddWithValue("単位数単価", DT6.Rows(0).Item("6級地").ToString)
@@ -485,7 +484,7 @@ Partial Module 様式第四保存
                                             End If
                                         End If
                                         If i = 7 Then
-                                            If DT6.Columns(1).ColumnName = "7級地" Then
+                                            If DT7(0).Item("級地区分").ToString = "7級地" Then
                                                 cm.CommandText = "UPDATE 様式第四 SET 単位数単価 =? " & _
                                                  "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                                 cm.Parameters.AddWithValue("単位数単価", DT6.Rows(0).Item("7級地").ToString)
@@ -494,7 +493,7 @@ Partial Module 様式第四保存
                                             End If
                                         End If
                                         If i = 8 Then
-                                            If DT6.Columns(1).ColumnName = "その他" Then
+                                            If DT7(0).Item("級地区分").ToString = "その他" Then
                                                 cm.CommandText = "UPDATE 様式第四 SET 単位数単価 =? " & _
                                                  "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                                 cm.Parameters.AddWithValue("単位数単価", DT6.Rows(0).Item("その他").ToString)
@@ -503,7 +502,7 @@ Partial Module 様式第四保存
                                             End If
                                         End If
                                         i = i + 1
-                                    Loop Until i > 5
+                                    Loop Until i > 8
                                 End If
                             End If
 

@@ -347,47 +347,47 @@ Module 様式第八保存
                         Dim Table4a As New DataTable
                         Adapter4a.Fill(Table4a)
 
-                        ' Only the name of the second column of 地域区分 chooses which rate is used,
-                        ' and only the first row is read. If that column matches none of these
-                        ' names, 単位数単価保険分 keeps its old value. With no rows, tableKB2(0) throws
-                        ' and the Catch ends the update.
-                        If tableKB2.Columns(1).ColumnName = "1級地" Then
+                        ' The provider's 級地区分 for the month picks the 地域区分 column of that name;
+                        ' only the first row is read. A 級地区分 not in the list leaves 単位数単価保険分
+                        ' unchanged. With no rows, tableKB2(0) or Table4a(0) throws and the Catch ends
+                        ' the update.
+                        If Table4a(0)("級地区分").ToString = "1級地" Then
                             SQL文 = "UPDATE 様式第八 SET 単位数単価保険分 ='" & Val(tableKB2(0)("1級地").ToString) & "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
                             COM文.ExecuteNonQuery()
                         End If
-                        If tableKB2.Columns(1).ColumnName = "2級地" Then
+                        If Table4a(0)("級地区分").ToString = "2級地" Then
                             SQL文 = "UPDATE 様式第八 SET 単位数単価保険分 ='" & Val(tableKB2(0)("2級地").ToString) & "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
                             COM文.ExecuteNonQuery()
                         End If
-                        If tableKB2.Columns(1).ColumnName = "3級地" Then
+                        If Table4a(0)("級地区分").ToString = "3級地" Then
                             SQL文 = "UPDATE 様式第八 SET 単位数単価保険分 ='" & Val(tableKB2(0)("3級地").ToString) & "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
                             COM文.ExecuteNonQuery()
                         End If
-                        If tableKB2.Columns(1).ColumnName = "4級地" Then
+                        If Table4a(0)("級地区分").ToString = "4級地" Then
                             SQL文 = "UPDATE 様式第八 SET 単位数単価保険分 ='" & Val(tableKB2(0)("4級地").ToString) & "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
                             COM文.ExecuteNonQuery()
                         End If
-                        If tableKB2.Columns(1).ColumnName = "5級地" Then
+                        If Table4a(0)("級地区分").ToString = "5級地" Then
                             SQL文 = "UPDATE 様式第八 SET 単位数単価保険分 ='" & Val(tableKB2(0)("5級地").ToString) & "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
                             COM文.ExecuteNonQuery()
                         End If
-                        If tableKB2.Columns(1).ColumnName = "6級地" Then
+                        If Table4a(0)("級地区分").ToString = "6級地" Then
                             SQL文 = "UPDATE 様式第八 SET 単位数単価保険分 ='" & Val(tableKB2(0)("6級地").ToString) & "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
                             COM文.ExecuteNonQuery()
                         End If
-                        If tableKB2.Columns(1).ColumnName = "7級地" Then
+                        If Table4a(0)("級地区分").ToString = "7級地" Then
                             SQL文 = "UPDATE 様式第八 SET 単位数単価保険分 ='" & Val(tableKB2(0)("7級地").ToString) & "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
                             COM文.ExecuteNonQuery()
                         End If
-                        If tableKB2.Columns(1).ColumnName = "その地" Then
-                            SQL文 = "UPDATE 様式第八 SET 単位数単価保険分 ='" & Val(tableKB2(0)("その地").ToString) & "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                        If Table4a(0)("級地区分").ToString = "その他" Then
+                            SQL文 = "UPDATE 様式第八 SET 単位数単価保険分 ='" & Val(tableKB2(0)("その他").ToString) & "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
                             COM文.ExecuteNonQuery()
                         End If

@@ -227,8 +227,8 @@ Partial Module 様式第十保存
                             cm.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(Ad(0).Item("7級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             cm.ExecuteNonQuery()
                         End If
-                        If H(0).Item("級地区分") = "その地" Then
-                            cm.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(Ad(0).Item("その地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        If H(0).Item("級地区分") = "その他" Then
+                            cm.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(Ad(0).Item("その他").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             cm.ExecuteNonQuery()
                         End If
 

@@ -55,15 +55,17 @@ Module 様式第六の三保存
             Adapter各.Fill(Table各)
 
             Adapter請 = New OleDb.OleDbDataAdapter("SELECT 介護記録マスタ.* FROM 共通項目 INNER JOIN 介護記録マスタ ON 共通項目.整理番号 = 介護記録マスタ.整理番号 " & _
-                                                   "Where (((共通項目.氏名) = ?) And ((介護記録マスタ.サービスコード) Like '32%'))ORDER BY 介護記録マスタ.サービスコード;", con)
+                                                   "Where (((共通項目.氏名) = ?) And ((介護記録マスタ.サービスコード) Like ?))ORDER BY 介護記録マスタ.サービスコード;", con)
             ' Through the Jet OLE DB provider, % is the wildcard in this Like.
             Adapter請.SelectCommand.Parameters.AddWithValue("@氏名", 提供サービス_実績フォロー.氏名.Text)
+            Adapter請.SelectCommand.Parameters.AddWithValue("@サービスコード", Left(提供サービス_実績フォロー.txtサービスコード.Text, 2) & "%")
             Table請 = New DataTable()   　　'　介護記録マスタテーブル
             Adapter請.Fill(Table請)
 
             Adapter主 = New OleDb.OleDbDataAdapter("SELECT 介護記録サブ.* FROM 共通項目 INNER JOIN 介護記録サブ ON 共通項目.整理番号 = 介護記録サブ.整理番号 " & _
-                                                   "Where (((共通項目.氏名) = ?) And ((介護記録サブ.サービスコード) Like '32%'))ORDER BY 介護記録サブ.サービスコード;", con)
+                                                   "Where (((共通項目.氏名) = ?) And ((介護記録サブ.サービスコード) Like ?))ORDER BY 介護記録サブ.サービスコード;", con)
             Adapter主.SelectCommand.Parameters.AddWithValue("@氏名", 提供サービス_実績フォロー.氏名.Text)
+            Adapter主.SelectCommand.Parameters.AddWithValue("@サービスコード", Left(提供サービス_実績フォロー.txtサービスコード.Text, 2) & "%")
             Table主 = New DataTable()   　　'　介護記録サブテーブル
             Adapter主.Fill(Table主)
 
@@ -154,6 +156,7 @@ Module 様式第六の三保存
                     rowB.給付 = IIf(str.rdb予防給付.Checked, 1, 2).ToString
                     str.介護給付費請求業務_H27FYTrialDataSet.様式第六.Add様式第六Row(rowB)
                     提供サービス_実績フォロー.様式第六TableAdapter.Update(str.介護給付費請求業務_H27FYTrialDataSet.様式第六)
+                    AdapterA.Fill(TableA)
                 Catch exp As Exception
                     ' On failure the message carries the form's title and the sub ends here, so
                     ' the invoice step does not run.
@@ -268,14 +271,16 @@ Module 様式第六の三保存
             Adapter各.Fill(Table各)
 
             Adapter請 = New OleDb.OleDbDataAdapter("SELECT 介護記録マスタ.* FROM 共通項目 INNER JOIN 介護記録マスタ ON 共通項目.整理番号 = 介護記録マスタ.整理番号 " & _
-                                                   "Where (((共通項目.氏名) = ?) And ((介護記録マスタ.サービスコード) Like '32%'))ORDER BY 介護記録マスタ.サービスコード;", con)
+                                                   "Where (((共通項目.氏名) = ?) And ((介護記録マスタ.サービスコード) Like ?))ORDER BY 介護記録マスタ.サービスコード;", con)
             Adapter請.SelectCommand.Parameters.AddWithValue("@氏名", 提供サービス_実績フォロー.氏名.Text)
+            Adapter請.SelectCommand.Parameters.AddWithValue("@サービスコード", Left(提供サービス_実績フォロー.txtサービスコード.Text, 2) & "%")
             Table請 = New DataTable()   　　'　介護記録マスタテーブル
             Adapter請.Fill(Table請)
 
             Dim Adapter主 As New OleDb.OleDbDataAdapter("SELECT 介護記録サブ.* FROM 共通項目 INNER JOIN 介護記録サブ ON 共通項目.整理番号 = 介護記録サブ.整理番号 " & _
-                                                   "Where (((共通項目.氏名) = ?) And ((介護記録サブ.サービスコード) Like '32%'))ORDER BY 介護記録サブ.サービスコード;", con)
+                                                   "Where (((共通項目.氏名) = ?) And ((介護記録サブ.サービスコード) Like ?))ORDER BY 介護記録サブ.サービスコード;", con)
             Adapter主.SelectCommand.Parameters.AddWithValue("@氏名", 提供サービス_実績フォロー.氏名.Text)
+            Adapter主.SelectCommand.Parameters.AddWithValue("@サービスコード", Left(提供サービス_実績フォロー.txtサービスコード.Text, 2) & "%")
             Dim Table主 As New DataTable()
             Adapter主.Fill(Table主)
 
@@ -308,7 +313,7 @@ Module 様式第六の三保存
             Adapter作.Fill(Table作)
 
             日数 = DateTime.DaysInMonth(Year(提供サービス_実績フォロー.DateTimePicker1.Value), Month(提供サービス_実績フォロー.DateTimePicker1.Value))
-            If TableA.Rows.Count = 0 Then
+            If TableA.Rows.Count > 0 Then
                 Dim str As 利用者登録
                 str = 利用者登録
                 ' Each UPDATE below commits on its own, with no transaction. If one fails, the
@@ -462,7 +467,7 @@ Module 様式第六の三保存
                     cm.ExecuteNonQuery()
                     For cn As Integer = 1 To Table主.Rows.Count
                         If IsDBNull(str.txt公費日数の割合1.Text) = False Then
-                            公単 += IIf(IsDBNull(Table主(0)("実績計").ToString), 0, Val(Table主(0)("実績計").ToString)) * IIf(IsDBNull(Table主(0)("合成単位数").ToString), 0, Val(Table主(0)("合成単位数").ToString)) * str.txt公費日数の割合1.Text
+                            公単 += IIf(IsDBNull(Table主(0)("実績計").ToString), 0, Val(Table主(0)("実績計").ToString)) * IIf(IsDBNull(Table主(0)("合成単位数").ToString), 0, Val(Table主(0)("合成単位数").ToString)) * Val(str.txt公費日数の割合1.Text)
                         End If
                     Next
                     cm.CommandText = "UPDATE 様式第六 SET 公費対象単位数合計 ='" & 公単 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
@@ -478,41 +483,41 @@ Module 様式第六の三保存
                     ' The text of 級地区分 selects the 地域区分 column of the same name. A value that
                     ' matches none of these eight leaves 単位数単価保険分 unchanged.
                     If Tableサ事(0)("級地区分").ToString = "1級地" Then
-                        cm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(Table地(0)("1級地").ToString, "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(Table地(0)("1級地"), "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cm.ExecuteNonQuery()
                     End If
                     If Tableサ事(0)("級地区分").ToString = "2級地" Then
-                        cm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(Table地(0)("2級地").ToString, "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(Table地(0)("2級地"), "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cm.ExecuteNonQuery()
                     End If
                     If Tableサ事(0)("級地区分").ToString = "3級地" Then
-                        cm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(Table地(0)("3級地").ToString, "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(Table地(0)("3級地"), "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cm.ExecuteNonQuery()
                     End If
                     If Tableサ事(0)("級地区分").ToString = "4級地" Then
-                        cm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(Table地(0)("4級地").ToString, "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(Table地(0)("4級地"), "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cm.ExecuteNonQuery()
                     End If
                     If Tableサ事(0)("級地区分").ToString = "5級地" Then
-                        cm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(Table地(0)("5級地").ToString, "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(Table地(0)("5級地"), "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cm.ExecuteNonQuery()
                     End If
                     If Tableサ事(0)("級地区分").ToString = "6級地" Then
-                        cm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(Table地(0)("6級地").ToString, "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(Table地(0)("6級地"), "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cm.ExecuteNonQuery()
                     End If
                     If Tableサ事(0)("級地区分").ToString = "7級地" Then
-                        cm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(Table地(0)("7級地").ToString, "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(Table地(0)("7級地"), "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cm.ExecuteNonQuery()
                     End If
-                    If Tableサ事(0)("級地区分").ToString = "その地" Then
-                        cm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(Table地(0)("その地").ToString, "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    If Tableサ事(0)("級地区分").ToString = "その他" Then
+                        cm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(Table地(0)("その他"), "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cm.ExecuteNonQuery()
                     End If
+                    TableA.Clear() : AdapterA.Fill(TableA)
                     請求額 = Int(Int(サ単数 * Val(TableA(0)("単位数単価保険分").ToString)) * 利 / 100)
-                    ' TableA was filled before any UPDATE in this block ran, so every TableA read
-                    ' from here on gives the row's earlier values, not the units, price or rate
-                    ' just written. The insurance claim is Int(units × unit price) × rate / 100.
+                    ' TableA is read again above, so the reads from here on give the units, price
+                    ' and rate just written. The insurance claim is Int(units × unit price) × rate / 100.
                     ' For example, 24000 units at 10.27 gives 246480, and at a rate of 90 that
                     ' becomes 221832.
                     If IsDBNull(TableA(0)("単位数単価保険分").ToString) Then

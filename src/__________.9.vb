@@ -558,7 +558,7 @@ Partial Module 帳票様式第六の三作成
                 End If
 
                 ' A zero 公費 visit count is blanked for the same reason as the zero total above.
-                If dt4(i)("公費分回数").ToString = 0 Then
+                If Val(dt4(i)("公費分回数").ToString) = 0 Then
                     .Cells(23 + i, 89) = ""
                     .Cells(23 + i, 92) = ""
                 End If

@@ -117,6 +117,7 @@ Module 様式第六保存
                         .介護給付費請求業務_H27FYTrialDataSet.様式第六.Add様式第六Row(dr)
                         'データへの反映
                         .様式第六TableAdapter.Update(.介護給付費請求業務_H27FYTrialDataSet.様式第六)
+                        da1.Fill(dt1)
                     Catch ex As Exception
                         ' The message carries the registration form's caption. The method returns
                         ' here, so no invoice line is added for a statement that was not saved.
@@ -140,9 +141,9 @@ Module 様式第六保存
                             dr.ファイル名 = "様式第六(" + 提供サービス_実績フォロー.氏名.Text + 提供サービス_実績フォロー.cbo実施年月.Text + ")"
                             ' The date is stored as the short date of the current culture.
                             dr.作成日付 = DateTime.Now.ToShortDateString
-                            ' Characters 2–3 and 5–6 of cbo実施年月 are joined with no separator.
-                            ' Example: 27 and 04 give "2704".
-                            dr.サービス提供年月 = Mid(.cbo実施年月.Text, 2, 2) & Mid(.cbo実施年月.Text, 5, 2)
+                            ' Characters 2–3 and 5–6 of cbo実施年月 joined by a slash, the key the
+                            ' 請求書 rows are looked up by. Example: 27 and 04 give "27/04".
+                            dr.サービス提供年月 = Mid(.cbo実施年月.Text, 2, 2) & "/" & Mid(.cbo実施年月.Text, 5, 2)
                             ' 法別 is the first two digits of the payer number as a number, so
                             ' "12345678" gives 12. An empty payer number gives 0.
                             If dt1(0)("公費1負担者番号").ToString = "" Then dr.法別 = 0 Else dr.法別 = IIf(IsDBNull(dt1(0)("公費1負担者番号").ToString), "", Val(Left(dt1(0)("公費1負担者番号").ToString, 2)))
@@ -425,7 +426,7 @@ Module 様式第六保存
                         Dim intc As Integer = 0
                         For i = 1 To dt14.Rows.Count
                             If Not IsDBNull(.txt公費日数の割合1.Text) Then
-                                intc += IIf(IsDBNull(dt14(0)("実績計").ToString), 0, Val(dt14(0)("実績計").ToString)) * IIf(IsDBNull(dt14(0)("合成単位数").ToString), 0, Val(dt14(0)("合成単位数").ToString)) * .txt公費日数の割合1.Text
+                                intc += IIf(IsDBNull(dt14(0)("実績計").ToString), 0, Val(dt14(0)("実績計").ToString)) * IIf(IsDBNull(dt14(0)("合成単位数").ToString), 0, Val(dt14(0)("合成単位数").ToString)) * Val(.txt公費日数の割合1.Text)
                             End If
                         Next i
                         comm.CommandText = "UPDATE 様式第六 SET 公費対象単位数合計 ='" & intc & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
@@ -447,45 +448,45 @@ Module 様式第六保存
                         ' form. Otherwise 単位数単価保険分 keeps its stored value.
                         If dt21.Rows.Count > 0 Then
                             If dt22(0)("級地区分").ToString = 利用者登録.txt級地区分.Text Then
-                                For intI = 1 To 5
+                                For intI = 1 To 8
                                     If intI = 1 Then
-                                        If dt21.Columns(1).ColumnName = "1級地" Then
-                                            comm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & dt21.Rows(0)(1).ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                        If dt22(0)("級地区分").ToString = "1級地" Then
+                                            comm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & dt21.Rows(0)("1級地").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                             comm.ExecuteNonQuery()
                                         End If
                                     ElseIf intI = 2 Then
-                                        If dt21.Columns(2).ColumnName = "2級地" Then
-                                            comm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & dt21.Rows(0)(2).ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                        If dt22(0)("級地区分").ToString = "2級地" Then
+                                            comm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & dt21.Rows(0)("2級地").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                             comm.ExecuteNonQuery()
                                         End If
                                     ElseIf intI = 3 Then
-                                        If dt21.Columns(1).ColumnName = "3級地" Then
-                                            comm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & dt21.Rows(0)(3).ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                        If dt22(0)("級地区分").ToString = "3級地" Then
+                                            comm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & dt21.Rows(0)("3級地").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                             comm.ExecuteNonQuery()
                                         End If
                                     ElseIf intI = 4 Then
-                                        If dt21.Columns(1).ColumnName = "4級地" Then
-                                            comm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & dt21.Rows(0)(4).ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                        If dt22(0)("級地区分").ToString = "4級地" Then
+                                            comm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & dt21.Rows(0)("4級地").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                             comm.ExecuteNonQuery()
                                         End If
                                     ElseIf intI = 5 Then
-                                        If dt21.Columns(2).ColumnName = "5級地" Then
-                                            comm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & dt21.Rows(0)(2).ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                        If dt22(0)("級地区分").ToString = "5級地" Then
+                                            comm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & dt21.Rows(0)("5級地").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                             comm.ExecuteNonQuery()
                                         End If
                                     ElseIf intI = 6 Then
-                                        If dt21.Columns(1).ColumnName = "6級地" Then
-                                            comm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & dt21.Rows(0)(3).ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                        If dt22(0)("級地区分").ToString = "6級地" Then
+                                            comm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & dt21.Rows(0)("6級地").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                             comm.ExecuteNonQuery()
                                         End If
                                     ElseIf intI = 7 Then
-                                        If dt21.Columns(1).ColumnName = "7級地" Then
-                                            comm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & dt21.Rows(0)(4).ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                        If dt22(0)("級地区分").ToString = "7級地" Then
+                                            comm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & dt21.Rows(0)("7級地").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                             comm.ExecuteNonQuery()
                                         End If
                                     ElseIf intI = 8 Then
-                                        If dt21.Columns(1).ColumnName = "その他" Then
-                                            comm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & dt21.Rows(0)(5).ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                        If dt22(0)("級地区分").ToString = "その他" Then
+                                            comm.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & dt21.Rows(0)("その他").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                             comm.ExecuteNonQuery()
                                         End If
                                     End If
@@ -493,13 +494,12 @@ Module 様式第六保存
                             End If
                         End If
 
+                        dt1.Clear() : da1.Fill(dt1)
                         If IsDBNull(dt1(0)("単位数単価保険分").ToString) Then
                             i = 0
                         Else
-                            ' dt1 was filled at the start of this method, before any of the UPDATE
-                            ' statements above, so these amounts use the totals, unit price and
-                            ' co-payments stored by the previous save, not the values just
-                            ' written. Example: 8,000 units at a unit price of 10 with txt保険給付率 90
+                            ' dt1 is read again above, so these amounts use the totals and unit
+                            ' price just written. Example: 8,000 units at a unit price of 10 with txt保険給付率 90
                             ' gives Int(8000 × 10 × 90 / 100) = 72,000.
                             i = Int(IIf(IsDBNull(dt1(0)("単位数合計保険分").ToString), 0, Val(dt1(0)("単位数合計保険分").ToString)) * IIf(IsDBNull(dt1(0)("単位数単価保険分").ToString), 0, dt1(0)("単位数単価保険分")) * .txt保険給付率.Text / 100)
                         End If
@@ -650,11 +650,11 @@ Module 様式第六保存
                     comm.Parameters.AddWithValue("?", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) + 1988 & "/" & Mid(提供サービス_実績フォロー.cbo実施年月.Text, 5, 2))
                     comm.ExecuteNonQuery()
                     comm.Parameters.Clear()
-                    If IsDBNull(dt1(0)("公費負担者番号").ToString) Then
+                    If IsDBNull(dt1(0)("公費1負担者番号").ToString) Then
                         comm.CommandText = "UPDATE 請求書 SET 法別 ='0' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         comm.ExecuteNonQuery()
                     Else
-                        comm.CommandText = "UPDATE 請求書 SET 法別 ='" & Val(Left(dt1(0)("公費負担者番号").ToString, 2)) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        comm.CommandText = "UPDATE 請求書 SET 法別 ='" & Val(Left(dt1(0)("公費1負担者番号").ToString, 2)) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         comm.ExecuteNonQuery()
                     End If
                     comm.CommandText = "UPDATE 請求書 SET 件数 ='1' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
@@ -680,7 +680,7 @@ Module 様式第六保存
                     comm.ExecuteNonQuery()
                     comm.CommandText = "UPDATE 請求書 SET 費用合計 ='" & j & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     comm.ExecuteNonQuery() '保険請求額と同じ
-                    If Not IsDBNull(dt1(0)("公費負担者番号").ToString) Then
+                    If Not IsDBNull(dt1(0)("公費1負担者番号").ToString) Then
                         comm.CommandText = "UPDATE 請求書 SET 公費請求額 ='" & k & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         comm.ExecuteNonQuery()
                     Else

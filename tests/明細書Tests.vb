@@ -181,7 +181,7 @@ Public Class 明細書Tests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
-        帳票を消す("明細四郎", "明細公費", "明細居宅", "明細老健", "明細三公", "明細訪介", "明細訪看", "明細短生", "明細短病", "明細病三", "明細療養", "明細療公", "明細特養", "明細特公", "明細老公")
+        帳票を消す("明細四郎", "明細公費", "明細居宅", "明細老健", "明細三公", "明細訪介", "明細訪看", "明細短生", "明細短病", "明細病三", "明細療養", "明細療公", "明細特養", "明細特公", "明細老公", "明細GH", "明細特定")
     End Sub
 
     Private Shared Sub 明細書を作る()
@@ -202,12 +202,12 @@ Public Class 明細書Tests
                 Assert.Equal("221111", 枠(ws, "AI23", "AL23", "AO23", "AR23", "AU23", "AX23"))
                 Assert.Equal("7507", 枠(ws, "BD23", "BG23", "BJ23", "BP23"))
                 Assert.Equal("5250", 枠(ws, "BY23", "CB23", "CE23", "CH23"))
-                ' 請求額集計欄: 5250 units, 10.72 yen, 90 %: claim Int(5250 × 10.72 × 0.9) = 50652, user 5628
+                ' 請求額集計欄: 5250 units at the provider's 1級地 price 10.90, 90 %: claim Int(5250 × 10.90 × 0.9) = 51502, user 5722
                 Assert.Equal("5250", 枠(ws, "AI46", "AN46", "AS46", "AX46"))
                 Assert.Equal("5250", 枠(ws, "AI49", "AN49", "AS49", "AX49"))
-                Assert.Equal("1072", 枠(ws, "Y50", "AD50", "AI50", "AN50"))
-                Assert.Equal("50652", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
-                Assert.Equal("5628", 枠(ws, "AI53", "AN53", "AS53", "AX53"))
+                Assert.Equal("1090", 枠(ws, "Y50", "AD50", "AI50", "AN50"))
+                Assert.Equal("51502", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
+                Assert.Equal("5722", 枠(ws, "AI53", "AN53", "AS53", "AX53"))
                 Assert.Contains(Messages, Function(m) m.Contains("「介護給付費明細書」を作成しました。"))
             End Sub)
     End Sub
@@ -220,10 +220,10 @@ Public Class 明細書Tests
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第四複数公費）", "明細公費"))
                 Assert.Equal("51136018", 枠(ws, "X3", "AC3", "AH3", "AM3", "AR3", "AW3", "BB3", "BG3"))
-                Assert.Equal("50652", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
+                Assert.Equal("51502", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
                 ' 公費分: the same 5250 units; the public claim is the 10 % the insurance leaves
                 Assert.Equal("5250", 枠(ws, "BM49", "BR49", "BW49", "CB49"))
-                Assert.Equal("5628", 枠(ws, "BM52", "BR52", "BW52", "CB52"))
+                Assert.Equal("5722", 枠(ws, "BM52", "BR52", "BW52", "CB52"))
                 ' the user pays nothing
                 Assert.Equal("", 枠(ws, "AI53", "AN53", "AS53"))
             End Sub)
@@ -238,7 +238,7 @@ Public Class 明細書Tests
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第四複数公費）", "明細四郎"))
                 Assert.Equal("5250", 枠(ws, "AI46", "AN46", "AS46", "AX46"))
-                Assert.Equal("50652", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
+                Assert.Equal("51502", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
             End Sub)
     End Sub
 
@@ -284,7 +284,7 @@ Public Class 明細書Tests
                 サービスを入力("221111", 7)
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第四複数公費1）", "明細三公"))
-                Assert.Equal("50652", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
+                Assert.Equal("51502", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
                 Assert.False(File.Exists(帳票ファイル("居宅サービス介護給付費明細書（様式第四複数公費）", "明細三公")))
             End Sub)
     End Sub
@@ -428,6 +428,33 @@ Public Class 明細書Tests
                 Assert.Equal("明細老公", 枠(ws, "U10"))
                 Assert.Equal("4865", 枠(ws, "AI48", "AN48", "AS48", "AX48"))
                 Assert.Equal("47725", 枠(ws, "AD51", "AI51", "AN51", "AS51", "AX51"))
+            End Sub)
+    End Sub
+    <Fact>
+    Public Sub 認知症対応型共同生活介護の明細書に単位数と請求額が入る()
+        Run(Sub()
+                利用者を登録("明細GH", "介護", "認知症対応型共同生活介護(短期利用以外)", 0)
+                サービスを入力("321111", 7)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第六の三）", "明細GH"))
+                Assert.Equal("認知症共同生活介護1", 枠(ws, "F23"))
+                ' 759 units × 7 = 5313 at the provider's 1級地 price 10.90, 90 %: Int(52120.5)
+                Assert.Equal("5313", 枠(ws, "AI39", "AN39", "AS39", "AX39"))
+                Assert.Equal("1090", 枠(ws, "Y40", "AD40", "AI40", "AN40"))
+                Assert.Equal("52120", 枠(ws, "AD42", "AI42", "AN42", "AS42", "AX42"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 特定施設入居者生活介護の明細書に単位数が入る()
+        Run(Sub()
+                利用者を登録("明細特定", "介護", "特定施設入居者生活介護", 0)
+                サービスを入力("331111", 7)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第六の三）", "明細特定"))
+                Assert.Equal("明細特定", 枠(ws, "U10"))
+                Assert.Equal("3731", 枠(ws, "AI39", "AN39", "AS39", "AX39"))
+                Assert.Equal("1090", 枠(ws, "Y40", "AD40", "AI40", "AN40"))
             End Sub)
     End Sub
 End Class

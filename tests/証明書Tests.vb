@@ -36,8 +36,8 @@ Public Class 証明書Tests
                 Assert.Equal("短期療養老健1", 枠(ws, "F23"))
                 Assert.Equal("221111", 枠(ws, "AI23", "AL23", "AO23", "AR23", "AU23", "AX23"))
                 Assert.Equal("5250", 枠(ws, "BY23", "CB23", "CE23", "CH23"))
-                Assert.Equal("50652", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
-                Assert.Equal("5628", 枠(ws, "AI53", "AN53", "AS53", "AX53"))
+                Assert.Equal("51502", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
+                Assert.Equal("5722", 枠(ws, "AI53", "AN53", "AS53", "AX53"))
                 Assert.Contains(Messages, Function(m) m.Contains("「サービス提供証明書」を作成しました。"))
             End Sub)
     End Sub
@@ -50,7 +50,7 @@ Public Class 証明書Tests
                 証明書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書5複数公費", "証明公費"))
                 Assert.Equal("5250", 枠(ws, "BM49", "BR49", "BW49", "CB49"))
-                Assert.Equal("5628", 枠(ws, "BM52", "BR52", "BW52", "CB52"))
+                Assert.Equal("5722", 枠(ws, "BM52", "BR52", "BW52", "CB52"))
                 Assert.Equal("", 枠(ws, "AI53", "AN53", "AS53"))
             End Sub)
     End Sub
