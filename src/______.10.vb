@@ -136,8 +136,8 @@ Partial Module 様式第四保存
                             newRow1.ファイル名 = "様式第四(" & 利用者登録.氏名.Text & 利用者登録.cbo実施年月.Text & ")"
                             ' The date text follows the current culture's short date format.
                             newRow1.作成日付 = DateTime.Now.ToShortDateString
-                            ' For a value shaped like H27/04, this builds "2704".
-                            newRow1.サービス提供年月 = Mid(.cbo実施年月.Text, 2, 2) & Mid(.cbo実施年月.Text, 5, 2)
+                            ' For a value shaped like H27/04, this builds "27/04", the key the row is looked up by.
+                            newRow1.サービス提供年月 = Mid(.cbo実施年月.Text, 2, 2) & "/" & Mid(.cbo実施年月.Text, 5, 2)
 
                             ' DBNull.ToString gives "", so null and empty both give 0. Otherwise
                             ' the first two characters are used, e.g. "12345678" gives 12.

@@ -815,10 +815,8 @@ Partial Module 様式第四保存
                                 "サービス提供年月 =? " & _
                                     "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cm.Parameters.AddWithValue("ファイル名", "様式第四(" & 提供サービス_実績フォロー.氏名.Text & 提供サービス_実績フォロー.cbo実施年月.Text & ")")
-                        ' & binds looser than +, so 1988 is added before the parts are joined.
-                        ' Positions 2-3 "27" give 2015, followed by "/" and positions 5-6. This
-                        ' four-digit form differs from the two-digit key used to find the row.
-                        cm.Parameters.AddWithValue("サービス提供年月", CDbl(Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2)) + 1988 & "/" & Mid(提供サービス_実績フォロー.cbo実施年月.Text, 5, 2))
+                        ' The same two-digit key the row is found by, e.g. "27/04".
+                        cm.Parameters.AddWithValue("サービス提供年月", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Mid(提供サービス_実績フォロー.cbo実施年月.Text, 5, 2))
                         cm.ExecuteNonQuery()
                         cm.Parameters.Clear()
 
@@ -838,8 +836,7 @@ Partial Module 様式第四保存
                                "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cm.ExecuteNonQuery()
 
-                        ' The column name uses a half-width middle dot and must match exactly.
-                        cm.CommandText = "UPDATE 請求書 SET 単位数･点数 ='" & Val(DT1(0).Item("計画単位数").ToString) & "' " & _
+                        cm.CommandText = "UPDATE 請求書 SET 単位数・点数 ='" & Val(DT1(0).Item("計画単位数").ToString) & "' " & _
                                "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cm.ExecuteNonQuery()
 
@@ -853,13 +850,13 @@ Partial Module 様式第四保存
                         End If
 
                         X3 = Val(DT1(0).Item("利用者負担額保険分").ToString)
-                        ' The next statement overwrites 費用合計, so the stored value ends as X1
-                        ' alone. With X1 9000, X2 500 and X3 1000, it is 10500 and then 9000.
+                        ' 費用合計 is the three amounts together, 保険請求額 the insurance claim X1.
+                        ' With X1 9000, X2 500 and X3 1000, they are 10500 and 9000.
                         cm.CommandText = "UPDATE 請求書 SET 費用合計 ='" & Int(X1 + X2 + X3) & "' " & _
                                             "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cm.ExecuteNonQuery()
 
-                        cm.CommandText = "UPDATE 請求書 SET 費用合計 ='" & X1 & "' " & _
+                        cm.CommandText = "UPDATE 請求書 SET 保険請求額 ='" & X1 & "' " & _
                                             "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cm.ExecuteNonQuery()
 

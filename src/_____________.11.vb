@@ -636,6 +636,7 @@ Module 様式第六保存
                     End Try
                 End With
             End If
+            dt1.Clear() : da1.Fill(dt1)
             If dt23.Rows.Count > 0 Then
                 Dim oledbcnn2 As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
                 Try
@@ -645,9 +646,8 @@ Module 様式第六保存
                     ' month. The creation date goes into the SQL text directly.
                     comm.CommandText = "UPDATE 請求書 SET ファイル名 =?, 作成日付 ='" & DateTime.Now.ToShortDateString & "', サービス提供年月 =? WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     comm.Parameters.AddWithValue("?", "様式第六(" & 提供サービス_実績フォロー.氏名.Text & 提供サービス_実績フォロー.cbo実施年月.Text & ")")
-                    ' "+ 1988" adds numerically to the two-digit text. Example: characters 27 and
-                    ' 04 give "2015/04".
-                    comm.Parameters.AddWithValue("?", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) + 1988 & "/" & Mid(提供サービス_実績フォロー.cbo実施年月.Text, 5, 2))
+                    ' The same two-digit key the row is found by, e.g. "27/04".
+                    comm.Parameters.AddWithValue("?", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Mid(提供サービス_実績フォロー.cbo実施年月.Text, 5, 2))
                     comm.ExecuteNonQuery()
                     comm.Parameters.Clear()
                     If IsDBNull(dt1(0)("公費1負担者番号").ToString) Then
@@ -659,7 +659,7 @@ Module 様式第六保存
                     End If
                     comm.CommandText = "UPDATE 請求書 SET 件数 ='1' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     comm.ExecuteNonQuery()
-                    comm.CommandText = "UPDATE 請求書 SET 単位数･点数 ='" & Val(dt1(0)("計画単位数").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    comm.CommandText = "UPDATE 請求書 SET 単位数・点数 ='" & Val(dt1(0)("計画単位数").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     comm.ExecuteNonQuery()
                     If IsDBNull(dt1(0)("請求額保険分").ToString) Then
                         j = 0
@@ -678,7 +678,7 @@ Module 様式第六保存
                     End If
                     comm.CommandText = "UPDATE 請求書 SET 費用合計 ='" & Int(j + k + l) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     comm.ExecuteNonQuery()
-                    comm.CommandText = "UPDATE 請求書 SET 費用合計 ='" & j & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    comm.CommandText = "UPDATE 請求書 SET 保険請求額 ='" & j & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     comm.ExecuteNonQuery() '保険請求額と同じ
                     If Not IsDBNull(dt1(0)("公費1負担者番号").ToString) Then
                         comm.CommandText = "UPDATE 請求書 SET 公費請求額 ='" & k & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
