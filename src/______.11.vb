@@ -426,12 +426,11 @@ Partial Module 様式第四保存
                             If DT6.Rows.Count > 0 Then
                                 If DT7(0).Item("級地区分").ToString = 利用者登録.txt級地区分.Text Then
                                     i = 1
-                                    ' Each pass overwrites 単位数単価, so the last branch whose
-                                    ' column-name check passes decides the stored price. Loop
-                                    ' Until i > 5 ends the loop after the pass with i = 5.
+                                    ' The branch for the provider's 級地区分 (1級地～7級地, その他) writes
+                                    ' the 地域区分 column of that name.
                                     Do
                                         If i = 1 Then
-                                            If DT6.Columns(1).ColumnName = "1級地" Then
+                                            If DT7(0).Item("級地区分").ToString = "1級地" Then
                                                 cm.CommandText = "UPDATE 様式第四 SET 単位数単価 =? " & _
                                                  "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                                 cm.Parameters.AddWithValue("単位数単価", DT6.Rows(0).Item("1級地").ToString)
@@ -440,7 +439,7 @@ Partial Module 様式第四保存
                                             End If
                                         End If
                                         If i = 2 Then
-                                            If DT6.Columns(2).ColumnName = "2級地" Then
+                                            If DT7(0).Item("級地区分").ToString = "2級地" Then
                                                 cm.CommandText = "UPDATE 様式第四 SET 単位数単価 =? " & _
                                                  "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                                 cm.Parameters.AddWithValue("単位数単価", DT6.Rows(0).Item("2級地").ToString)
@@ -449,7 +448,7 @@ Partial Module 様式第四保存
                                             End If
                                         End If
                                         If i = 3 Then
-                                            If DT6.Columns(1).ColumnName = "3級地" Then
+                                            If DT7(0).Item("級地区分").ToString = "3級地" Then
                                                 cm.CommandText = "UPDATE 様式第四 SET 単位数単価 =? " & _
                                                  "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                                 cm.Parameters.AddWithValue("単位数単価", DT6.Rows(0).Item("3級地").ToString)
@@ -458,7 +457,7 @@ Partial Module 様式第四保存
                                             End If
                                         End If
                                         If i = 4 Then
-                                            If DT6.Columns(1).ColumnName = "4級地" Then
+                                            If DT7(0).Item("級地区分").ToString = "4級地" Then
                                                 cm.CommandText = "UPDATE 様式第四 SET 単位数単価 =? " & _
                                                  "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                                 cm.Parameters.AddWithValue("単位数単価", DT6.Rows(0).Item("4級地").ToString)
@@ -467,7 +466,7 @@ Partial Module 様式第四保存
                                             End If
                                         End If
                                         If i = 5 Then
-                                            If DT6.Columns(2).ColumnName = "5級地" Then
+                                            If DT7(0).Item("級地区分").ToString = "5級地" Then
                                                 cm.CommandText = "UPDATE 様式第四 SET 単位数単価 =? " & _
                                                  "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                                 cm.Parameters.AddWithValue("単位数単価", DT6.Rows(0).Item("5級地").ToString)
@@ -476,7 +475,7 @@ Partial Module 様式第四保存
                                             End If
                                         End If
                                         If i = 6 Then
-                                            If DT6.Columns(1).ColumnName = "6級地" Then
+                                            If DT7(0).Item("級地区分").ToString = "6級地" Then
                                                 cm.CommandText = "UPDATE 様式第四 SET 単位数単価 =? " & _
                                                  "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                                 cm.Parameters.AddWithValue("単位数単価", DT6.Rows(0).Item("6級地").ToString)
@@ -485,7 +484,7 @@ Partial Module 様式第四保存
                                             End If
                                         End If
                                         If i = 7 Then
-                                            If DT6.Columns(1).ColumnName = "7級地" Then
+                                            If DT7(0).Item("級地区分").ToString = "7級地" Then
                                                 cm.CommandText = "UPDATE 様式第四 SET 単位数単価 =? " & _
                                                  "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                                 cm.Parameters.AddWithValue("単位数単価", DT6.Rows(0).Item("7級地").ToString)
@@ -494,7 +493,7 @@ Partial Module 様式第四保存
                                             End If
                                         End If
                                         If i = 8 Then
-                                            If DT6.Columns(1).ColumnName = "その他" Then
+                                            If DT7(0).Item("級地区分").ToString = "その他" Then
                                                 cm.CommandText = "UPDATE 様式第四 SET 単位数単価 =? " & _
                                                  "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                                 cm.Parameters.AddWithValue("単位数単価", DT6.Rows(0).Item("その他").ToString)
@@ -503,7 +502,7 @@ Partial Module 様式第四保存
                                             End If
                                         End If
                                         i = i + 1
-                                    Loop Until i > 5
+                                    Loop Until i > 8
                                 End If
                             End If
 
@@ -816,10 +815,8 @@ Partial Module 様式第四保存
                                 "サービス提供年月 =? " & _
                                     "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cm.Parameters.AddWithValue("ファイル名", "様式第四(" & 提供サービス_実績フォロー.氏名.Text & 提供サービス_実績フォロー.cbo実施年月.Text & ")")
-                        ' & binds looser than +, so 1988 is added before the parts are joined.
-                        ' Positions 2-3 "27" give 2015, followed by "/" and positions 5-6. This
-                        ' four-digit form differs from the two-digit key used to find the row.
-                        cm.Parameters.AddWithValue("サービス提供年月", CDbl(Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2)) + 1988 & "/" & Mid(提供サービス_実績フォロー.cbo実施年月.Text, 5, 2))
+                        ' The same two-digit key the row is found by, e.g. "27/04".
+                        cm.Parameters.AddWithValue("サービス提供年月", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Mid(提供サービス_実績フォロー.cbo実施年月.Text, 5, 2))
                         cm.ExecuteNonQuery()
                         cm.Parameters.Clear()
 
@@ -839,8 +836,7 @@ Partial Module 様式第四保存
                                "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cm.ExecuteNonQuery()
 
-                        ' The column name uses a half-width middle dot and must match exactly.
-                        cm.CommandText = "UPDATE 請求書 SET 単位数･点数 ='" & Val(DT1(0).Item("計画単位数").ToString) & "' " & _
+                        cm.CommandText = "UPDATE 請求書 SET 単位数・点数 ='" & Val(DT1(0).Item("計画単位数").ToString) & "' " & _
                                "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cm.ExecuteNonQuery()
 
@@ -854,13 +850,13 @@ Partial Module 様式第四保存
                         End If
 
                         X3 = Val(DT1(0).Item("利用者負担額保険分").ToString)
-                        ' The next statement overwrites 費用合計, so the stored value ends as X1
-                        ' alone. With X1 9000, X2 500 and X3 1000, it is 10500 and then 9000.
+                        ' 費用合計 is the three amounts together, 保険請求額 the insurance claim X1.
+                        ' With X1 9000, X2 500 and X3 1000, they are 10500 and 9000.
                         cm.CommandText = "UPDATE 請求書 SET 費用合計 ='" & Int(X1 + X2 + X3) & "' " & _
                                             "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cm.ExecuteNonQuery()
 
-                        cm.CommandText = "UPDATE 請求書 SET 費用合計 ='" & X1 & "' " & _
+                        cm.CommandText = "UPDATE 請求書 SET 保険請求額 ='" & X1 & "' " & _
                                             "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cm.ExecuteNonQuery()
 

@@ -181,7 +181,7 @@ Public Class 明細書Tests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
-        帳票を消す("明細四郎", "明細公費", "明細居宅", "明細老健", "明細三公")
+        帳票を消す("明細四郎", "明細公費", "明細居宅", "明細老健", "明細三公", "明細訪介", "明細訪看", "明細短生", "明細短病", "明細病三", "明細療養", "明細療公", "明細特養", "明細特公", "明細老公", "明細GH", "明細特定")
     End Sub
 
     Private Shared Sub 明細書を作る()
@@ -202,12 +202,12 @@ Public Class 明細書Tests
                 Assert.Equal("221111", 枠(ws, "AI23", "AL23", "AO23", "AR23", "AU23", "AX23"))
                 Assert.Equal("7507", 枠(ws, "BD23", "BG23", "BJ23", "BP23"))
                 Assert.Equal("5250", 枠(ws, "BY23", "CB23", "CE23", "CH23"))
-                ' 請求額集計欄: 5250 units, 10.72 yen, 90 %: claim Int(5250 × 10.72 × 0.9) = 50652, user 5628
+                ' 請求額集計欄: 5250 units at the provider's 1級地 price 10.90, 90 %: claim Int(5250 × 10.90 × 0.9) = 51502, user 5722
                 Assert.Equal("5250", 枠(ws, "AI46", "AN46", "AS46", "AX46"))
                 Assert.Equal("5250", 枠(ws, "AI49", "AN49", "AS49", "AX49"))
-                Assert.Equal("1072", 枠(ws, "Y50", "AD50", "AI50", "AN50"))
-                Assert.Equal("50652", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
-                Assert.Equal("5628", 枠(ws, "AI53", "AN53", "AS53", "AX53"))
+                Assert.Equal("1090", 枠(ws, "Y50", "AD50", "AI50", "AN50"))
+                Assert.Equal("51502", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
+                Assert.Equal("5722", 枠(ws, "AI53", "AN53", "AS53", "AX53"))
                 Assert.Contains(Messages, Function(m) m.Contains("「介護給付費明細書」を作成しました。"))
             End Sub)
     End Sub
@@ -220,10 +220,10 @@ Public Class 明細書Tests
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第四複数公費）", "明細公費"))
                 Assert.Equal("51136018", 枠(ws, "X3", "AC3", "AH3", "AM3", "AR3", "AW3", "BB3", "BG3"))
-                Assert.Equal("50652", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
+                Assert.Equal("51502", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
                 ' 公費分: the same 5250 units; the public claim is the 10 % the insurance leaves
                 Assert.Equal("5250", 枠(ws, "BM49", "BR49", "BW49", "CB49"))
-                Assert.Equal("5628", 枠(ws, "BM52", "BR52", "BW52", "CB52"))
+                Assert.Equal("5722", 枠(ws, "BM52", "BR52", "BW52", "CB52"))
                 ' the user pays nothing
                 Assert.Equal("", 枠(ws, "AI53", "AN53", "AS53"))
             End Sub)
@@ -238,7 +238,7 @@ Public Class 明細書Tests
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第四複数公費）", "明細四郎"))
                 Assert.Equal("5250", 枠(ws, "AI46", "AN46", "AS46", "AX46"))
-                Assert.Equal("50652", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
+                Assert.Equal("51502", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
             End Sub)
     End Sub
 
@@ -284,8 +284,177 @@ Public Class 明細書Tests
                 サービスを入力("221111", 7)
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第四複数公費1）", "明細三公"))
-                Assert.Equal("50652", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
+                Assert.Equal("51502", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
                 Assert.False(File.Exists(帳票ファイル("居宅サービス介護給付費明細書（様式第四複数公費）", "明細三公")))
+            End Sub)
+    End Sub
+    <Fact>
+    Public Sub 訪問介護の明細書にサービスと単位数と請求額が入る()
+        Run(Sub()
+                利用者を登録("明細訪介", "介護", "訪問介護", 0)
+                サービスを入力("111111", 7)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第二複数公費）", "明細訪介"))
+                Assert.Equal("身体介護1", 枠(ws, "F26"))
+                Assert.Equal("111111", 枠(ws, "AI26", "AL26", "AO26", "AR26", "AU26", "AX26"))
+                Assert.Equal("1715", 枠(ws, "BY26", "CB26", "CE26", "CH26"))
+                ' 請求額集計欄: 種類 11 訪問介護, 245 units × 7 = 1715 at the 1級地 price 11.40, 90 %: Int(17595.9)
+                Assert.Equal("11訪問介護", 枠(ws, "Y41", "AC41", "AG41"))
+                Assert.Equal("1715", 枠(ws, "AG48", "AK48", "AO48", "AS48"))
+                Assert.Equal("1140", 枠(ws, "Y51", "AC51", "AG51", "AK51"))
+                Assert.Equal("17595", 枠(ws, "AC52", "AG52", "AK52", "AO52", "AS52"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費三つの訪問看護の明細書は公費の請求額も入る()
+        Run(Sub()
+                利用者を登録("明細訪看", "介護", "訪問看護", 3)
+                サービスを入力("131111", 7)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第二複数公費1）", "明細訪看"))
+                ' 310 units × 7 = 2170; the 公費 pays what the insurance leaves: Int(2170 × 11.40) − Int(2170 × 11.40 × 0.9)
+                Assert.Equal("2170", 枠(ws, "AG48", "AK48", "AO48", "AS48"))
+                Assert.Equal("2474", 枠(ws, "AG54", "AK54", "AO54", "AS54"))
+            End Sub)
+    End Sub
+    <Fact>
+    Public Sub 短期入所生活介護の明細書に単位数と請求額が入る()
+        Run(Sub()
+                利用者を登録("明細短生", "介護", "短期入所生活介護", 0)
+                サービスを入力("211111", 7)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第三複数公費）", "明細短生"))
+                Assert.Equal("271005", 枠(ws, "DE18", "DI18", "DQ18", "DU18", "EC18", "EG18"))
+                Assert.Equal("短期生活1", 枠(ws, "F26"))
+                ' 620 units × 7 = 4340 at 11.10 yen, 90 %: claim Int(43356.6), user 48174 − 43356
+                Assert.Equal("4340", 枠(ws, "AI38", "AN38", "AS38", "AX38"))
+                Assert.Equal("1110", 枠(ws, "Y39", "AD39", "AI39", "AN39"))
+                Assert.Equal("43356", 枠(ws, "AD41", "AI41", "AN41", "AS41", "AX41"))
+                Assert.Equal("4818", 枠(ws, "AI42", "AN42", "AS42", "AX42"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 短期入所療養介護_医療施設等_の明細書に単位数と請求額が入る()
+        Run(Sub()
+                利用者を登録("明細短病", "介護", "短期入所療養介護(医療施設等)", 0)
+                サービスを入力("231111", 7)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第五複数公費）", "明細短病"))
+                Assert.Equal("短期療養病院1", 枠(ws, "F23"))
+                ' 691 units × 7 = 4837 at 10.90 yen, 90 %: claim Int(47450.97), user 52723 − 47450
+                Assert.Equal("4837", 枠(ws, "AI46", "AN46", "AS46", "AX46"))
+                Assert.Equal("1090", 枠(ws, "Y47", "AD47", "AI47", "AN47"))
+                Assert.Equal("47450", 枠(ws, "AD49", "AI49", "AN49", "AS49", "AX49"))
+                Assert.Equal("5273", 枠(ws, "AI50", "AN50", "AS50", "AX50"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費三つの短期入所療養介護_医療施設等_は三枚目のある様式で作る()
+        Run(Sub()
+                利用者を登録("明細病三", "介護", "短期入所療養介護(医療施設等)", 3)
+                サービスを入力("231111", 7)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第五複数公費1）", "明細病三"))
+                Assert.Equal("47450", 枠(ws, "AD49", "AI49", "AN49", "AS49", "AX49"))
+            End Sub)
+    End Sub
+    <Fact>
+    Public Sub 介護老人療養施設の明細書に単位数と請求額が入る()
+        Run(Sub()
+                利用者を登録("明細療養", "介護", "介護老人療養施設", 0)
+                サービスを入力("531111", 7)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("施設サービス介護給付費明細書（様式第十）", "明細療養"))
+                Assert.Equal("明細療養", 枠(ws, "U10"))
+                Assert.Equal("療養施設1", 枠(ws, "F23"))
+                ' 641 units × 7 = 4487 at 10.90 yen, 90 %: claim Int(44017.47)
+                Assert.Equal("4487", 枠(ws, "AI43", "AN43", "AS43", "AX43"))
+                Assert.Equal("1090", 枠(ws, "Y44", "AD44", "AI44", "AN44"))
+                Assert.Equal("44017", 枠(ws, "AD46", "AI46", "AN46", "AS46", "AX46"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費二つの介護老人療養施設は公費の請求額も入る()
+        Run(Sub()
+                利用者を登録("明細療公", "介護", "介護老人療養施設", 2)
+                サービスを入力("531111", 7)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("施設サービス介護給付費明細書（様式第十複数公費）", "明細療公"))
+                Assert.Equal("44017", 枠(ws, "AD46", "AI46", "AN46", "AS46", "AX46"))
+                ' 公費 51 covers 療養施設: Int(4487 × 10.90 × 10 / 100)
+                Assert.Equal("4890", 枠(ws, "BM46", "BR46", "BW46", "CB46"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 介護老人福祉施設の明細書にサービスと請求額が入る()
+        Run(Sub()
+                利用者を登録("明細特養", "介護", "介護老人福祉施設", 0)
+                サービスを入力("511111", 7)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("施設サービス介護給付費明細書（様式第八）", "明細特養"))
+                Assert.Equal("271005", 枠(ws, "P18", "S18", "Y18", "AB18", "AH18", "AK18"))
+                Assert.Equal("福祉施設1", 枠(ws, "F23"))
+                ' 547 units × 7 = 3829 at 10.90 yen, 90 %: claim 37562, user 4174
+                Assert.Equal("3829", 枠(ws, "AI35", "AN35", "AS35", "AX35"))
+                Assert.Equal("37562", 枠(ws, "AD38", "AI38", "AN38", "AS38", "AX38"))
+                Assert.Equal("4174", 枠(ws, "AI39", "AN39", "AS39", "AX39"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費二つの介護老人福祉施設は複数公費の様式で作る()
+        Run(Sub()
+                利用者を登録("明細特公", "介護", "介護老人福祉施設", 2)
+                サービスを入力("511111", 7)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("施設サービス介護給付費明細書（様式第八複数公費）", "明細特公"))
+                Assert.Equal("福祉施設1", 枠(ws, "F23"))
+                Assert.Equal("37562", 枠(ws, "AD38", "AI38", "AN38", "AS38", "AX38"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費二つの介護老人保健施設は複数公費の様式で作る()
+        Run(Sub()
+                利用者を登録("明細老公", "介護", "介護老人保健施設", 2)
+                サービスを入力("521111", 7)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("施設サービス介護給付費明細書（様式第九複数公費）", "明細老公"))
+                Assert.Equal("明細老公", 枠(ws, "U10"))
+                Assert.Equal("4865", 枠(ws, "AI48", "AN48", "AS48", "AX48"))
+                Assert.Equal("47725", 枠(ws, "AD51", "AI51", "AN51", "AS51", "AX51"))
+            End Sub)
+    End Sub
+    <Fact>
+    Public Sub 認知症対応型共同生活介護の明細書に単位数と請求額が入る()
+        Run(Sub()
+                利用者を登録("明細GH", "介護", "認知症対応型共同生活介護(短期利用以外)", 0)
+                サービスを入力("321111", 7)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第六の三）", "明細GH"))
+                Assert.Equal("認知症共同生活介護1", 枠(ws, "F23"))
+                ' 759 units × 7 = 5313 at the provider's 1級地 price 10.90, 90 %: Int(52120.5)
+                Assert.Equal("5313", 枠(ws, "AI39", "AN39", "AS39", "AX39"))
+                Assert.Equal("1090", 枠(ws, "Y40", "AD40", "AI40", "AN40"))
+                Assert.Equal("52120", 枠(ws, "AD42", "AI42", "AN42", "AS42", "AX42"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 特定施設入居者生活介護の明細書に単位数が入る()
+        Run(Sub()
+                利用者を登録("明細特定", "介護", "特定施設入居者生活介護", 0)
+                サービスを入力("331111", 7)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第六の三）", "明細特定"))
+                Assert.Equal("明細特定", 枠(ws, "U10"))
+                Assert.Equal("3731", 枠(ws, "AI39", "AN39", "AS39", "AX39"))
+                Assert.Equal("1090", 枠(ws, "Y40", "AD40", "AI40", "AN40"))
             End Sub)
     End Sub
 End Class
