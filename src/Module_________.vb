@@ -82,8 +82,8 @@ Module 様式第六の二保存
             Dim tb12 As New DataTable
             cmdSQL12.Fill(tb12)
 
-            Dim cmdSQL13 As New OleDbDataAdapter("SELECT DATEADD(day, -1, CONVERT(date, CONVERT(varchar,YEAR(DATEADD(month,1, ?))) + '/' + " & _
-                                                "CONVERT(varchar, month(DATEADD(month,1, ?))) + '/01'))", Cn)
+            Dim cmdSQL13 As New OleDbDataAdapter("SELECT DateAdd('d', -1, DateSerial(Year(?), " & _
+                                                "Month(?) + 1, 1))", Cn)
             cmdSQL13.SelectCommand.Parameters.AddWithValue("?", 提供サービス_実績フォロー.DateTimePicker1.Text)
             cmdSQL13.SelectCommand.Parameters.AddWithValue("?", 提供サービス_実績フォロー.DateTimePicker1.Text)
             Dim tb13 As New DataTable
@@ -141,6 +141,7 @@ Module 様式第六の二保存
                         mR様式第六Row.給付 = IIf(.rdb予防給付.Checked = True, 1, 2).ToString
                         .介護給付費請求業務_H27FYTrialDataSet.様式第六.Add様式第六Row(mR様式第六Row)
                         提供サービス_実績フォロー.様式第六TableAdapter.Update(.介護給付費請求業務_H27FYTrialDataSet.様式第六)
+                        cmdSQL.Fill(tb)
                     Catch ex As Exception
                         ' Returning here skips the 請求書 step, so no invoice row is written after a
                         ' failed claim insert.
@@ -170,19 +171,19 @@ Module 様式第六の二保存
                             mR請求書Row.サービス提供年月 = Mid(.cbo実施年月.Text, 2, 2) & "/" & Mid(.cbo実施年月.Text, 5, 2)
                             ' 法別 is the first two characters of the public payer number, e.g. "12"
                             ' from "12345678".
-                            mR請求書Row.法別 = IIf(IsDBNull(tb(0).Item("公費負担者番号").ToString) = True, 0, Left(tb(0).Item("公費負担者番号").ToString, 2))
+                            mR請求書Row.法別 = IIf(IsDBNull(tb(0).Item("公費1負担者番号").ToString) = True, 0, Left(tb(0).Item("公費1負担者番号").ToString, 2))
                             mR請求書Row.件数 = 1
-                            mR請求書Row._単位数_点数 = IIf(IsDBNull(tb(0).Item("単位数合計保険分").ToString) = True, "", tb(0).Item("計画単位数単位数合計保険分").ToString)
+                            mR請求書Row._単位数_点数 = Val(IIf(IsDBNull(tb(0).Item("単位数合計保険分").ToString) = True, "", tb(0).Item("単位数合計保険分").ToString))
 
                             ' Despite their names, these three hold the insurer claim, the subsidy
                             ' claim and the copay read from the claim row. Val returns a Double,
                             ' and assigning it to Integer rounds half to even, so 2.5 becomes 2.
-                            Dim 単位数合計保険分 As Integer = Val(tb(0).Item("保険請求額保険分").ToString)
+                            Dim 単位数合計保険分 As Integer = Val(tb(0).Item("請求額保険分").ToString)
                             Dim 単位数単価保険分 As Integer
                             Dim 保険給付率 As Integer
 
-                            If IsDBNull(tb(0).Item("保険請求額公費分").ToString) = False Then
-                                単位数単価保険分 = Val(tb(0).Item("保険請求額公費分").ToString)
+                            If IsDBNull(tb(0).Item("請求額公費1分").ToString) = False Then
+                                単位数単価保険分 = Val(tb(0).Item("請求額公費1分").ToString)
                             Else
                                 単位数単価保険分 = 0
                             End If
@@ -194,7 +195,7 @@ Module 様式第六の二保存
                             mR請求書Row.費用合計 = Int(単位数合計保険分 + 単位数単価保険分 + 保険給付率)
                             mR請求書Row.保険請求額 = 単位数合計保険分
 
-                            If IsDBNull(tb(0).Item("公費負担者番号").ToString) = False Then
+                            If IsDBNull(tb(0).Item("公費1負担者番号").ToString) = False Then
                                 mR請求書Row.公費請求額 = 単位数単価保険分
                             Else
                                 mR請求書Row.公費請求額 = 0
@@ -236,9 +237,9 @@ Module 様式第六の二保存
             Dim tb02 As New DataTable
             cmdSQL02.Fill(tb02)
 
-            Dim cmdSQL03 As New OleDbDataAdapter("SELECT 公費給付.* FROM 公費給付 INNER JOIN 共通項目 ON 公費給付.整理番 = 共通項目.整理番号 " & _
+            Dim cmdSQL03 As New OleDbDataAdapter("SELECT 公費給付.* FROM 公費給付 INNER JOIN 共通項目 ON 公費給付.整理番号 = 共通項目.整理番号 " & _
                                                  " Where (共通項目.氏名) = ? And (公費給付.実施年月)=?" & _
-                                                 " AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " ORDER BY 共通項目.氏名;", Cn)
+                                                 " AND 共通項目.整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " ORDER BY 共通項目.氏名;", Cn)
             cmdSQL03.SelectCommand.Parameters.AddWithValue("?", 提供サービス_実績フォロー.氏名.Text)
             cmdSQL03.SelectCommand.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
             Dim tb03 As New DataTable
@@ -287,8 +288,8 @@ Module 様式第六の二保存
             Dim tb12 As New DataTable
             cmdSQL12.Fill(tb12)
 
-            Dim cmdSQL13 As New OleDbDataAdapter("SELECT DATEADD(day, -1, CONVERT(date, CONVERT(varchar,YEAR(DATEADD(month,1, ?))) + '/' + " & _
-                                                "CONVERT(varchar, month(DATEADD(month,1, ?))) + '/01'))", Cn)
+            Dim cmdSQL13 As New OleDbDataAdapter("SELECT DateAdd('d', -1, DateSerial(Year(?), " & _
+                                                "Month(?) + 1, 1))", Cn)
             cmdSQL13.SelectCommand.Parameters.AddWithValue("?", 提供サービス_実績フォロー.DateTimePicker1.Text)
             cmdSQL13.SelectCommand.Parameters.AddWithValue("?", 提供サービス_実績フォロー.DateTimePicker1.Text)
             Dim tb13 As New DataTable
@@ -479,7 +480,7 @@ Module 様式第六の二保存
                             Dim 公費対象単位数合計 As Integer = 0
                             For ループ = 1 To tb05.Rows.Count
                                 If IsDBNull(.txt公費日数の割合1.Text) = False Then
-                                    公費対象単位数合計 = 公費対象単位数合計 + IIf(IsDBNull(tb05.Rows(ループ - 1).Item("実績計").ToString), 0, Val(tb05.Rows(ループ - 1).Item("実績計").ToString)) * IIf(IsDBNull(tb05.Rows(ループ - 1).Item("合成単位数").ToString), 0, Val(tb05.Rows(ループ - 1).Item("合成単位数").ToString)) * .txt公費日数の割合1.Text
+                                    公費対象単位数合計 = 公費対象単位数合計 + IIf(IsDBNull(tb05.Rows(ループ - 1).Item("実績計").ToString), 0, Val(tb05.Rows(ループ - 1).Item("実績計").ToString)) * IIf(IsDBNull(tb05.Rows(ループ - 1).Item("合成単位数").ToString), 0, Val(tb05.Rows(ループ - 1).Item("合成単位数").ToString)) * Val(.txt公費日数の割合1.Text)
                                 End If
 
                             Next
@@ -514,56 +515,56 @@ Module 様式第六の二保存
                             ' provider row for this month.
                             If tb11(0).Item("級地区分").ToString = "1級地" Then
                                 Command03.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 =? WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                                Command03.Parameters.AddWithValue("?", Format(tb10(0).Item("1級地").ToString, "##.#0").ToString)
+                                Command03.Parameters.AddWithValue("?", Format(tb10(0).Item("1級地"), "##.#0").ToString)
                                 Command03.ExecuteNonQuery()
                                 Command03.Parameters.Clear()
                             End If
 
                             If tb11(0).Item("級地区分").ToString = "2級地" Then
                                 Command03.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 =? WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                                Command03.Parameters.AddWithValue("?", Format(tb10(0).Item("2級地").ToString, "##.#0").ToString)
+                                Command03.Parameters.AddWithValue("?", Format(tb10(0).Item("2級地"), "##.#0").ToString)
                                 Command03.ExecuteNonQuery()
                                 Command03.Parameters.Clear()
                             End If
 
                             If tb11(0).Item("級地区分").ToString = "3級地" Then
                                 Command03.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 =? WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                                Command03.Parameters.AddWithValue("?", Format(tb10(0).Item("3級地").ToString, "##.#0").ToString)
+                                Command03.Parameters.AddWithValue("?", Format(tb10(0).Item("3級地"), "##.#0").ToString)
                                 Command03.ExecuteNonQuery()
                                 Command03.Parameters.Clear()
                             End If
 
                             If tb11(0).Item("級地区分").ToString = "4級地" Then
                                 Command03.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 =? WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                                Command03.Parameters.AddWithValue("?", Format(tb10(0).Item("4級地").ToString, "##.#0").ToString)
+                                Command03.Parameters.AddWithValue("?", Format(tb10(0).Item("4級地"), "##.#0").ToString)
                                 Command03.ExecuteNonQuery()
                                 Command03.Parameters.Clear()
                             End If
 
                             If tb11(0).Item("級地区分").ToString = "5級地" Then
                                 Command03.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 =? WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                                Command03.Parameters.AddWithValue("?", Format(tb10(0).Item("5級地").ToString, "##.#0").ToString)
+                                Command03.Parameters.AddWithValue("?", Format(tb10(0).Item("5級地"), "##.#0").ToString)
                                 Command03.ExecuteNonQuery()
                                 Command03.Parameters.Clear()
                             End If
 
                             If tb11(0).Item("級地区分").ToString = "6級地" Then
                                 Command03.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 =? WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                                Command03.Parameters.AddWithValue("?", Format(tb10(0).Item("6級地").ToString, "##.#0").ToString)
+                                Command03.Parameters.AddWithValue("?", Format(tb10(0).Item("6級地"), "##.#0").ToString)
                                 Command03.ExecuteNonQuery()
                                 Command03.Parameters.Clear()
                             End If
 
                             If tb11(0).Item("級地区分").ToString = "7級地" Then
                                 Command03.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 =? WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                                Command03.Parameters.AddWithValue("?", Format(tb10(0).Item("7級地").ToString, "##.#0").ToString)
+                                Command03.Parameters.AddWithValue("?", Format(tb10(0).Item("7級地"), "##.#0").ToString)
                                 Command03.ExecuteNonQuery()
                                 Command03.Parameters.Clear()
                             End If
 
-                            If tb11(0).Item("級地区分").ToString = "その地" Then
+                            If tb11(0).Item("級地区分").ToString = "その他" Then
                                 Command03.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 =? WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                                Command03.Parameters.AddWithValue("?", Format(tb10(0).Item("その地").ToString, "##.#0").ToString)
+                                Command03.Parameters.AddWithValue("?", Format(tb10(0).Item("その他"), "##.#0").ToString)
                                 Command03.ExecuteNonQuery()
                                 Command03.Parameters.Clear()
                             End If
@@ -575,10 +576,9 @@ Module 様式第六の二保存
                             ' -3.
                             Dim 請求額保険分 As Integer
 
-                            ' tb was filled at the start of this method, before any of the UPDATE
-                            ' statements above ran. This amount and the ones below therefore use
-                            ' the unit totals, price and rates stored by the previous save, not
-                            ' the ones just written.
+                            ' tb is read again here, so this amount and the ones below use the
+                            ' unit totals, price and rates just written.
+                            tb.Clear() : cmdSQL.Fill(tb)
                             If IsDBNull(tb(0).Item("単位数単価保険分").ToString) = True Then
                                 請求額保険分 = 0
                             Else
@@ -674,11 +674,11 @@ Module 様式第六の二保存
                             ' and subsidy shares. Example: 1,000 units at 10.00 is 10,000; less an
                             ' insurer claim of 9,000 and no subsidy, the copay is 1,000.
                             If IsDBNull(tb(0).Item("単位数単価保険分").ToString) = True Then
-                                請求額保険分 = 0 - IIf(IsDBNull(tb(0).Item("請求額公費分").ToString), 0, Val(tb(0).Item("請求額公費分").ToString)) - IIf(IsDBNull(tb(0).Item("利用者負担額公費分").ToString), 0, Val(tb(0).Item("利用者負担額公費分").ToString))
+                                請求額保険分 = 0 - IIf(IsDBNull(tb(0).Item("請求額公費1分").ToString), 0, Val(tb(0).Item("請求額公費1分").ToString)) - IIf(IsDBNull(tb(0).Item("利用者負担額公費分").ToString), 0, Val(tb(0).Item("利用者負担額公費分").ToString))
                             Else
                                 請求額保険分 = Int(IIf(IsDBNull(tb(0).Item("単位数合計保険分").ToString), 0, Val(tb(0).Item("単位数合計保険分").ToString)) * IIf(IsDBNull(tb(0).Item("単位数単価保険分").ToString), 0, tb(0).Item("単位数単価保険分")) - _
                                 IIf(IsDBNull(tb(0).Item("請求額保険分").ToString), 0, Val(tb(0).Item("請求額保険分").ToString)) - _
-                                IIf(IsDBNull(tb(0).Item("請求額公費分").ToString), 0, Val(tb(0).Item("請求額公費分").ToString)) - _
+                                IIf(IsDBNull(tb(0).Item("請求額公費1分").ToString), 0, Val(tb(0).Item("請求額公費1分").ToString)) - _
                                 IIf(IsDBNull(tb(0).Item("利用者負担額公費分").ToString), 0, Val(tb(0).Item("利用者負担額公費分").ToString)))
                             End If
 
@@ -702,6 +702,7 @@ Module 様式第六の二保存
 
             ' Reached only when the claim update did not fail, since its Catch returns early.
             If tb12.Rows.Count > 0 Then
+                tb.Clear() : cmdSQL.Fill(tb)
                 Using CN02 As OleDbConnection = New OleDbConnection _
                  ("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
                     '請求書のデータを更新処理'
@@ -723,17 +724,17 @@ Module 様式第六の二保存
                             "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         Command02.Parameters.AddWithValue("?", "様式第六(" & 提供サービス_実績フォロー.氏名.Text & 提供サービス_実績フォロー.cbo実施年月.Text & ")")
                         Command02.Parameters.AddWithValue("?", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Mid(提供サービス_実績フォロー.cbo実施年月.Text, 5, 2))
-                        Command02.Parameters.AddWithValue("?", IIf(IsDBNull(tb(0).Item("公費負担者番号").ToString) = True, 0, Left(tb(0).Item("公費負担者番号").ToString, 2)))
+                        Command02.Parameters.AddWithValue("?", IIf(IsDBNull(tb(0).Item("公費1負担者番号").ToString) = True, 0, Left(tb(0).Item("公費1負担者番号").ToString, 2)))
                         Command02.Parameters.AddWithValue("?", IIf(IsDBNull(tb(0).Item("計画単位数").ToString) = True, "", tb(0).Item("計画単位数").ToString))
                         Command02.ExecuteNonQuery()
                         Command02.Parameters.Clear()
 
-                        Dim 単位数合計保険分 As Integer = Val(tb(0).Item("保険請求額保険分").ToString)
+                        Dim 単位数合計保険分 As Integer = Val(tb(0).Item("請求額保険分").ToString)
                         Dim 単位数単価保険分 As Integer
                         Dim 保険給付率 As Integer
 
-                        If IsDBNull(tb(0).Item("保険請求額公費分").ToString) = False Then
-                            単位数単価保険分 = Val(tb(0).Item("保険請求額公費分").ToString)
+                        If IsDBNull(tb(0).Item("請求額公費1分").ToString) = False Then
+                            単位数単価保険分 = Val(tb(0).Item("請求額公費1分").ToString)
                         Else
                             単位数単価保険分 = 0
                         End If
@@ -746,7 +747,7 @@ Module 様式第六の二保存
 
                         ' With a public payer number present, the subsidy share goes to 公費請求額;
                         ' otherwise it is written as 0.
-                        If IsDBNull(tb(0).Item("公費負担者番号").ToString) = False Then
+                        If IsDBNull(tb(0).Item("公費1負担者番号").ToString) = False Then
                             Command02.CommandText = "UPDATE 請求書 SET 公費請求額 ='" & 単位数単価保険分 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             Command02.ExecuteNonQuery()
                         Else

@@ -111,6 +111,7 @@ Module 様式第六の四保存
                                                 IIf(.txt退所日.Text = "", "", 引用符処理(.txt退所日.Text)) & "', '" & _
                                                 IIf(.rdb予防給付.Checked, 1, 2).ToString & "')"
                             cmd.ExecuteNonQuery()
+                            ADOda.Fill(ADOds0)
 
                         Catch ex As Exception
                             MsgBox("登録が失敗しました" & vbCrLf & vbCrLf & ex.Message)
@@ -129,20 +130,20 @@ Module 様式第六の四保存
                             drow.ファイル名 = "様式第六(" & 提供サービス_実績フォロー.氏名.Text & 提供サービス_実績フォロー.cbo実施年月.Text & ")"
                             drow.作成日付 = System.DateTime.Now.ToShortDateString
                             drow.サービス提供年月 = Mid(.cbo実施年月.Text, 2, 2) & "/" & Mid(.cbo実施年月.Text, 5, 2)
-                            drow.法別 = IIf(IsDBNull(ADOds0.AsEnumerable()(0).Item("公費負担者番号").ToString), 0, Left(ADOds0.AsEnumerable()(0).Item("公費負担者番号").ToString, 2))
+                            drow.法別 = IIf(IsDBNull(ADOds0.AsEnumerable()(0).Item("公費1負担者番号").ToString), 0, Left(ADOds0.AsEnumerable()(0).Item("公費1負担者番号").ToString, 2))
                             drow.件数 = 1
-                            drow._単位数_点数 = IIf(IsDBNull(ADOds0.AsEnumerable()(0).Item("単位数合計保険分").ToString), "", ADOds0.AsEnumerable()(0).Item("計画単位数単位数合計保険分").ToString)
+                            drow._単位数_点数 = Val(IIf(IsDBNull(ADOds0.AsEnumerable()(0).Item("単位数合計保険分").ToString), "", ADOds0.AsEnumerable()(0).Item("単位数合計保険分").ToString))
                             '請求額保険分＋請求額公費分＝請求額単位数合計の請求
                             Dim 金額1 As Integer
                             Dim 金額2 As Integer
                             Dim 金額3 As Integer
 
-                            金額1 = Val(ADOds0.AsEnumerable()(0).Item("保険請求額保険分").ToString)
-                            If Not IsDBNull(ADOds0.AsEnumerable()(0).Item("保険請求額公費分").ToString) = True Then 金額2 = Val(ADOds0.AsEnumerable()(0).Item("保険請求額公費分").ToString) Else 金額2 = 0
+                            金額1 = Val(ADOds0.AsEnumerable()(0).Item("請求額保険分").ToString)
+                            If Not IsDBNull(ADOds0.AsEnumerable()(0).Item("請求額公費1分").ToString) = True Then 金額2 = Val(ADOds0.AsEnumerable()(0).Item("請求額公費1分").ToString) Else 金額2 = 0
                             金額3 = Val(ADOds0.AsEnumerable()(0).Item("利用者負担額保険分").ToString)
                             drow.費用合計 = Int(金額1 + 金額2 + 金額3)
                             drow.保険請求額 = 金額1
-                            If Not IsDBNull(ADOds0.AsEnumerable()(0).Item("公費負担者番号").ToString) Then drow.公費請求額 = 金額2 Else drow.公費請求額 = 0
+                            If Not IsDBNull(ADOds0.AsEnumerable()(0).Item("公費1負担者番号").ToString) Then drow.公費請求額 = 金額2 Else drow.公費請求額 = 0
                             drow.利用者負担額 = 金額3
                             .介護給付費請求業務_H27FYTrialDataSet.請求書.Add請求書Row(drow)
 
@@ -192,9 +193,9 @@ Module 様式第六の四保存
             ADOda2.Fill(ADOds1)
 
             ADOda3 = New OleDbDataAdapter("SELECT 公費給付.* FROM 公費給付 INNER JOIN " & _
-            "共通項目 ON 公費給付.整理番 = 共通項目.整理番号  Where (共通項目.氏名) = '" & _
+            "共通項目 ON 公費給付.整理番号 = 共通項目.整理番号  Where (共通項目.氏名) = '" & _
             引用符処理(提供サービス_実績フォロー.氏名.Text) & "' And (公費給付.実施年月)='" & 引用符処理(提供サービス_実績フォロー.cbo実施年月.Text) & _
-           "' AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " ORDER BY 共通項目.氏名;", ADOcon)
+           "' AND 共通項目.整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " ORDER BY 共通項目.氏名;", ADOcon)
             ADOda3.Fill(ADOds2)
 
             ADOda4 = New OleDbDataAdapter("SELECT 介護記録マスタ.* FROM 共通項目 INNER JOIN 介護記録マスタ ON 共通項目.整理番号 = 介護記録マスタ.整理番号 Where (((共通項目.氏名) = '" & 引用符処理(提供サービス_実績フォロー.氏名.Text) & "') And ((介護記録マスタ.サービスコード) Like '35%'))" & "ORDER BY 介護記録マスタ.サービスコード;", ADOcon)
@@ -347,7 +348,7 @@ Module 様式第六の四保存
 
                             For i As Integer = 1 To ADOds4.Rows.Count
                                 If IsDBNull(.txt公費日数の割合1.Text) = False Then
-                                    S単位割 = S単位割 + (IIf(IsDBNull(ADOds4.AsEnumerable()(0).Item("実績計").ToString), 0, Val(ADOds4.AsEnumerable()(0).Item("実績計").ToString)) * IIf(IsDBNull(ADOds4.AsEnumerable()(0).Item("合成単位数").ToString), 0, Val(ADOds4.AsEnumerable()(0).Item("合成単位数").ToString))) * .txt公費日数の割合1.Text
+                                    S単位割 = S単位割 + (IIf(IsDBNull(ADOds4.AsEnumerable()(0).Item("実績計").ToString), 0, Val(ADOds4.AsEnumerable()(0).Item("実績計").ToString)) * IIf(IsDBNull(ADOds4.AsEnumerable()(0).Item("合成単位数").ToString), 0, Val(ADOds4.AsEnumerable()(0).Item("合成単位数").ToString))) * Val(.txt公費日数の割合1.Text)
                                 End If
                             Next
 
@@ -370,40 +371,41 @@ Module 様式第六の四保存
                             cmd.ExecuteNonQuery()
 
                             If ADOds8.AsEnumerable()(0).Item("級地区分").ToString = "1級地" Then
-                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(ADOds7.AsEnumerable()(0).Item("1級地").ToString, "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(ADOds7.AsEnumerable()(0).Item("1級地"), "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             End If
 
                             If ADOds8.AsEnumerable()(0).Item("級地区分").ToString = "2級地" Then
-                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(ADOds7.AsEnumerable()(0).Item("2級地").ToString, "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(ADOds7.AsEnumerable()(0).Item("2級地"), "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             End If
 
                             If ADOds8.AsEnumerable()(0).Item("級地区分").ToString = "3級地" Then
-                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(ADOds7.AsEnumerable()(0).Item("3級地").ToString, "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(ADOds7.AsEnumerable()(0).Item("3級地"), "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             End If
                             If ADOds8.AsEnumerable()(0).Item("級地区分").ToString = "4級地" Then
-                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(ADOds7.AsEnumerable()(0).Item("4級地").ToString, "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(ADOds7.AsEnumerable()(0).Item("4級地"), "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             End If
                             If ADOds8.AsEnumerable()(0).Item("級地区分").ToString = "5級地" Then
-                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(ADOds7.AsEnumerable()(0).Item("5級地").ToString, "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(ADOds7.AsEnumerable()(0).Item("5級地"), "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             End If
                             If ADOds8.AsEnumerable()(0).Item("級地区分").ToString = "6級地" Then
-                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(ADOds7.AsEnumerable()(0).Item("6級地").ToString, "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(ADOds7.AsEnumerable()(0).Item("6級地"), "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             End If
                             If ADOds8.AsEnumerable()(0).Item("級地区分").ToString = "7級地" Then
-                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(ADOds7.AsEnumerable()(0).Item("7級地").ToString, "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(ADOds7.AsEnumerable()(0).Item("7級地"), "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             End If
-                            If ADOds8.AsEnumerable()(0).Item("級地区分").ToString = "その地" Then
-                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(ADOds7.AsEnumerable()(0).Item("その地").ToString, "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            If ADOds8.AsEnumerable()(0).Item("級地区分").ToString = "その他" Then
+                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(ADOds7.AsEnumerable()(0).Item("その他"), "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             End If
 
+                            ADOds0.Clear() : ADOda.Fill(ADOds0)
                             Dim 金額7 As Integer
 
                             If IsDBNull(ADOds0.AsEnumerable()(0).Item("単位数単価保険分").ToString) Then
@@ -469,8 +471,8 @@ Module 様式第六の四保存
                             Dim S請求額保険分 As Integer = Val(ADOds0.AsEnumerable()(0).Item("請求額保険分").ToString)
                             Dim S請求額公費分 As Integer
 
-                            If Not IsDBNull(ADOds0.AsEnumerable()(0).Item("請求額公費分").ToString) Then
-                                S請求額公費分 = Val(ADOds0.AsEnumerable()(0).Item("請求額公費分").ToString)
+                            If Not IsDBNull(ADOds0.AsEnumerable()(0).Item("請求額公費1分").ToString) Then
+                                S請求額公費分 = Val(ADOds0.AsEnumerable()(0).Item("請求額公費1分").ToString)
                             Else
                                 S請求額公費分 = 0
                             End If
@@ -496,6 +498,7 @@ Module 様式第六の四保存
             End If
 
             If ADOds9.Rows.Count > 0 Then
+                ADOds0.Clear() : ADOda.Fill(ADOds0)
                 Using con3 As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
 
                     Try
@@ -504,22 +507,22 @@ Module 様式第六の四保存
                         cmd.CommandText = "UPDATE 請求書 SET ファイル名 ='様式第六(" & 引用符処理(提供サービス_実績フォロー.氏名.Text) & 引用符処理(提供サービス_実績フォロー.cbo実施年月.Text) & ")" & "', " & _
                                           "作成日付 ='" & System.DateTime.Now.ToShortDateString & "', " & _
                                           "サービス提供年月 ='" & 引用符処理(Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2)) & "/" & 引用符処理(Mid(提供サービス_実績フォロー.cbo実施年月.Text, 5, 2)) & "', " & _
-                                          "法別 ='" & IIf(IsDBNull(ADOds0.AsEnumerable()(0).Item("公費負担者番号").ToString), 0, Left(ADOds0.AsEnumerable()(0).Item("公費負担者番号").ToString, 2)) & "', " & _
+                                          "法別 ='" & IIf(IsDBNull(ADOds0.AsEnumerable()(0).Item("公費1負担者番号").ToString), 0, Left(ADOds0.AsEnumerable()(0).Item("公費1負担者番号").ToString, 2)) & "', " & _
                                           "件数 = '1', " & _
                                           "単位数_点数 ='" & IIf(IsDBNull(ADOds0.AsEnumerable()(0).Item("計画単位数").ToString), "", ADOds0.AsEnumerable()(0).Item("計画単位数").ToString) & "' " & _
                                               "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cmd.ExecuteNonQuery()
 
-                        Dim S請求額保険分display As Integer = Val(ADOds0.AsEnumerable()(0).Item("保険請求額保険分").ToString)
+                        Dim S請求額保険分display As Integer = Val(ADOds0.AsEnumerable()(0).Item("請求額保険分").ToString)
                         Dim S請求額公費分display As Integer
-                        If Not IsDBNull(ADOds0.AsEnumerable()(0).Item("保険請求額公費分").ToString) Then S請求額公費分display = Val(ADOds0.AsEnumerable()(0).Item("保険請求額公費分").ToString) Else S請求額公費分display = 0
+                        If Not IsDBNull(ADOds0.AsEnumerable()(0).Item("請求額公費1分").ToString) Then S請求額公費分display = Val(ADOds0.AsEnumerable()(0).Item("請求額公費1分").ToString) Else S請求額公費分display = 0
 
                         Dim S利用者負担額display As Integer = Val(ADOds0.AsEnumerable()(0).Item("利用者負担額保険分").ToString)
 
                         cmd.CommandText = "UPDATE 請求書 SET 保険請求額='" & S請求額保険分display & "', 費用合計 ='" & Int(S請求額保険分display + S請求額公費分display + S利用者負担額display) & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cmd.ExecuteNonQuery()
 
-                        If Not IsDBNull(ADOds0.AsEnumerable()(0).Item("公費負担者番号").ToString) Then
+                        If Not IsDBNull(ADOds0.AsEnumerable()(0).Item("公費1負担者番号").ToString) Then
                             cmd.CommandText = "UPDATE 請求書 SET 公費請求額 ='" & S請求額公費分display & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             cmd.ExecuteNonQuery()
                         Else

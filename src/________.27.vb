@@ -59,7 +59,7 @@ Partial Module 様式第三の二保存
             限度単位数data.Fill(限度単位数DataTable)
 
             ' Only the first row of this result is read. It holds one unit-price column per grade,
-            ' 1級地 through その地.
+            ' 1級地 through その他.
             Dim 地域区分DataAdapter As New System.Data.OleDb.OleDbDataAdapter("SELECT 地域区分.* From 地域区分 WHERE (((地域区分.サービス種類コード)=24));", Connection)
             Dim 地域区分DataTable As New System.Data.DataTable
             地域区分DataAdapter.Fill(地域区分DataTable)
@@ -93,9 +93,8 @@ Partial Module 様式第三の二保存
                 With 利用者登録
                     Dim R As 介護給付費請求業務_H27FYTrialDataSet.様式第三Row = .介護給付費請求業務_H27FYTrialDataSet.様式第三.New様式第三Row
 
-                    ' Every ServDataTable(0), 共通項目DataTable(0), 単位数計算DataTable(0),
-                    ' 限度単位数DataTable(0) and 地域区分2DataTable(0) read below throws when its query
-                    ' returned no rows. The Catch then shows the message and returns, so no
+                    ' Every ServDataTable(0), 共通項目DataTable(0), 単位数計算DataTable(0) and
+                    ' 地域区分2DataTable(0) read below throws when its query returned no rows. The Catch then shows the message and returns, so no
                     ' statement and no billing row are stored.
                     Try
                         R.整理番号 = .txt整理番号.Text
@@ -192,11 +191,13 @@ Partial Module 様式第三の二保存
                         R.計画単位数 = totalunit
 
                         ' Limit-managed units are the total units for the "24" codes minus the
-                        ' units of items outside the limit. For example, 8000 − 300 = 7700.
-                        R.限度額管理対象単位数 = 単位数計算DataTable(0)("サービス単位数").ToString - (IIf(IsDBNull(限度単位数DataTable(0)("限度額管理対象外単位数").ToString), 0, 限度単位数DataTable(0)("限度額管理対象外単位数").ToString))
+                        ' units of items outside the limit. For example, 8000 − 300 = 7700. With no
+                        ' item outside the limit (no row, or a Sum of nulls) that is 0.
+                        Dim 限度額管理対象外 As String = If(限度単位数DataTable.Rows.Count = 0, "", 限度単位数DataTable(0)("限度額管理対象外単位数").ToString)
+                        R.限度額管理対象単位数 = 単位数計算DataTable(0)("サービス単位数").ToString - Val(限度額管理対象外)
 
-                        If Not IsDBNull(限度単位数DataTable(0)("限度額管理対象外単位数").ToString) Then
-                            R.限度額管理対象外単位数 = Val(限度単位数DataTable(0)("限度額管理対象外単位数").ToString)
+                        If Not IsDBNull(限度額管理対象外) Then
+                            R.限度額管理対象外単位数 = Val(限度額管理対象外)
                         End If
 
                         totalHoken = Val(R.計画単位数)
@@ -222,28 +223,28 @@ Partial Module 様式第三の二保存
                         ' regional price row is used. If the value matches none of the eight
                         ' labels, 単位数単価 is not assigned here.
                         If 地域区分2DataTable(0)("級地区分").ToString = "1級地" Then
-                            R.単位数単価 = Format(地域区分DataTable(0)("1級地").ToString, "##.#0").ToString
+                            R.単位数単価 = Format(地域区分DataTable(0)("1級地"), "##.#0").ToString
                         End If
                         If 地域区分2DataTable(0)("級地区分").ToString = "2級地" Then
-                            R.単位数単価 = Format(地域区分DataTable(0)("2級地").ToString, "##.#0").ToString
+                            R.単位数単価 = Format(地域区分DataTable(0)("2級地"), "##.#0").ToString
                         End If
                         If 地域区分2DataTable(0)("級地区分").ToString = "3級地" Then
-                            R.単位数単価 = Format(地域区分DataTable(0)("3級地").ToString, "##.#0").ToString
+                            R.単位数単価 = Format(地域区分DataTable(0)("3級地"), "##.#0").ToString
                         End If
                         If 地域区分2DataTable(0)("級地区分").ToString = "4級地" Then
-                            R.単位数単価 = Format(地域区分DataTable(0)("4級地").ToString, "##.#0").ToString
+                            R.単位数単価 = Format(地域区分DataTable(0)("4級地"), "##.#0").ToString
                         End If
                         If 地域区分2DataTable(0)("級地区分").ToString = "5級地" Then
-                            R.単位数単価 = Format(地域区分DataTable(0)("5級地").ToString, "##.#0").ToString
+                            R.単位数単価 = Format(地域区分DataTable(0)("5級地"), "##.#0").ToString
                         End If
                         If 地域区分2DataTable(0)("級地区分").ToString = "6級地" Then
-                            R.単位数単価 = Format(地域区分DataTable(0)("6級地").ToString, "##.#0").ToString
+                            R.単位数単価 = Format(地域区分DataTable(0)("6級地"), "##.#0").ToString
                         End If
                         If 地域区分2DataTable(0)("級地区分").ToString = "7級地" Then
-                            R.単位数単価 = Format(地域区分DataTable(0)("7級地").ToString, "##.#0").ToString
+                            R.単位数単価 = Format(地域区分DataTable(0)("7級地"), "##.#0").ToString
                         End If
-                        If 地域区分2DataTable(0)("級地区分").ToString = "その地" Then
-                            R.単位数単価 = Format(地域区分DataTable(0)("その地").ToString, "##.#0").ToString
+                        If 地域区分2DataTable(0)("級地区分").ToString = "その他" Then
+                            R.単位数単価 = Format(地域区分DataTable(0)("その他"), "##.#0").ToString
                         End If
 
                         totalHoken = Val(R.給付単位数保険分)
@@ -284,7 +285,7 @@ Partial Module 様式第三の二保存
                             totalKohi1 = Val(R.公費1給付率)
                             totalKoufu1 = Int(HokenAll * totalKohi1)
 
-                            R.利用者負担額公費分 = 公費給付DataTable(0)("短期入所生活介護本人負担額").ToString()
+                            R.利用者負担額公費分 = Val(公費給付DataTable(0)("短期入所生活介護本人負担額").ToString())
                             riyouTan = Val(R.利用者負担額公費分)
 
                             HokenAnbun = Int(Int(totalHoken * Val(R.単位数単価)) * (Val(R.公費1給付率) - (Val(R.保険給付率) / 100))) - Val(R.利用者負担額公費分)
@@ -295,13 +296,13 @@ Partial Module 様式第三の二保存
                         totalKohi1 = Val(R.単位数単価)
                         HokenAll = Int(Int(totalHoken * Val(R.単位数単価)) * Val(R.保険給付率) / 100)
 
-                        If Not IsDBNull(R.保険請求額公費分) Then
+                        If Not IsDBNull(R("保険請求額公費分")) Then
                             HokenAnbun = Val(R.保険請求額公費分)
                         Else
                             HokenAnbun = 0
                         End If
 
-                        If Not IsDBNull(R.利用者負担額公費分) Then
+                        If Not IsDBNull(R("利用者負担額公費分")) Then
                             totalKoufu1 = Val(R.利用者負担額公費分)
                         Else
                             totalKoufu1 = 0
@@ -339,82 +340,82 @@ Partial Module 様式第三の二保存
                         R.サービスコード2 = IIf(IsDBNull(ServDataTable(0)("サービスコード2").ToString), "", ServDataTable(0)("サービスコード2").ToString)
                         R.サービスコード3 = IIf(IsDBNull(ServDataTable(0)("サービスコード3").ToString), "", ServDataTable(0)("サービスコード3").ToString)
                         R.サービスコード4 = IIf(IsDBNull(ServDataTable(0)("サービスコード4").ToString), "", ServDataTable(0)("サービスコード4").ToString)
-                        R.費用単価1 = IIf(IsDBNull(ServDataTable(0)("費用単価1").ToString), "", ServDataTable(0)("費用単価1").ToString)
-                        R.費用単価2 = IIf(IsDBNull(ServDataTable(0)("費用単価2").ToString), "", ServDataTable(0)("費用単価2").ToString)
-                        R.費用単価3 = IIf(IsDBNull(ServDataTable(0)("費用単価3").ToString), "", ServDataTable(0)("費用単価3").ToString)
-                        R.費用単価4 = IIf(IsDBNull(ServDataTable(0)("費用単価4").ToString), "", ServDataTable(0)("費用単価4").ToString)
+                        R.費用単価1 = IIf(IsDBNull(ServDataTable(0)("費用単価1").ToString), 0, Val(ServDataTable(0)("費用単価1").ToString))
+                        R.費用単価2 = IIf(IsDBNull(ServDataTable(0)("費用単価2").ToString), 0, Val(ServDataTable(0)("費用単価2").ToString))
+                        R.費用単価3 = IIf(IsDBNull(ServDataTable(0)("費用単価3").ToString), 0, Val(ServDataTable(0)("費用単価3").ToString))
+                        R.費用単価4 = IIf(IsDBNull(ServDataTable(0)("費用単価4").ToString), 0, Val(ServDataTable(0)("費用単価4").ToString))
 
-                        R.負担限度額1 = IIf(IsDBNull(ServDataTable(0)("負担限度額1").ToString), "", ServDataTable(0)("負担限度額1").ToString)
-                        R.負担限度額2 = IIf(IsDBNull(ServDataTable(0)("負担限度額2").ToString), "", ServDataTable(0)("負担限度額2").ToString)
-                        R.負担限度額3 = IIf(IsDBNull(ServDataTable(0)("負担限度額3").ToString), "", ServDataTable(0)("負担限度額3").ToString)
-                        R.負担限度額4 = IIf(IsDBNull(ServDataTable(0)("負担限度額4").ToString), "", ServDataTable(0)("負担限度額4").ToString)
+                        R.負担限度額1 = IIf(IsDBNull(ServDataTable(0)("負担限度額1").ToString), 0, Val(ServDataTable(0)("負担限度額1").ToString))
+                        R.負担限度額2 = IIf(IsDBNull(ServDataTable(0)("負担限度額2").ToString), 0, Val(ServDataTable(0)("負担限度額2").ToString))
+                        R.負担限度額3 = IIf(IsDBNull(ServDataTable(0)("負担限度額3").ToString), 0, Val(ServDataTable(0)("負担限度額3").ToString))
+                        R.負担限度額4 = IIf(IsDBNull(ServDataTable(0)("負担限度額4").ToString), 0, Val(ServDataTable(0)("負担限度額4").ToString))
 
-                        R.日数1 = IIf(IsDBNull(ServDataTable(0)("日数1").ToString), "", ServDataTable(0)("日数1").ToString)
-                        R.日数2 = IIf(IsDBNull(ServDataTable(0)("日数2").ToString), "", ServDataTable(0)("日数2").ToString)
-                        R.日数3 = IIf(IsDBNull(ServDataTable(0)("日数3").ToString), "", ServDataTable(0)("日数3").ToString)
-                        R.日数4 = IIf(IsDBNull(ServDataTable(0)("日数3").ToString), "", ServDataTable(0)("日数4").ToString)
-                        R.費用額1 = IIf(IsDBNull(ServDataTable(0)("費用額1").ToString), "", ServDataTable(0)("費用額1").ToString)
-                        R.費用額2 = IIf(IsDBNull(ServDataTable(0)("費用額2").ToString), "", ServDataTable(0)("費用額2").ToString)
-                        R.費用額3 = IIf(IsDBNull(ServDataTable(0)("費用額3").ToString), "", ServDataTable(0)("費用額3").ToString)
-                        R.費用額4 = IIf(IsDBNull(ServDataTable(0)("費用額4").ToString), "", ServDataTable(0)("費用額4").ToString)
-                        R.保険分1 = IIf(IsDBNull(ServDataTable(0)("保険分1").ToString), "", ServDataTable(0)("保険分1").ToString)
-                        R.保険分2 = IIf(IsDBNull(ServDataTable(0)("保険分2").ToString), "", ServDataTable(0)("保険分2").ToString)
-                        R.保険分3 = IIf(IsDBNull(ServDataTable(0)("保険分3").ToString), "", ServDataTable(0)("保険分3").ToString)
-                        R.保険分4 = IIf(IsDBNull(ServDataTable(0)("保険分4").ToString), "", ServDataTable(0)("保険分4").ToString)
+                        R.日数1 = IIf(IsDBNull(ServDataTable(0)("日数1").ToString), 0, Val(ServDataTable(0)("日数1").ToString))
+                        R.日数2 = IIf(IsDBNull(ServDataTable(0)("日数2").ToString), 0, Val(ServDataTable(0)("日数2").ToString))
+                        R.日数3 = IIf(IsDBNull(ServDataTable(0)("日数3").ToString), 0, Val(ServDataTable(0)("日数3").ToString))
+                        R.日数4 = IIf(IsDBNull(ServDataTable(0)("日数3").ToString), 0, Val(ServDataTable(0)("日数4").ToString))
+                        R.費用額1 = IIf(IsDBNull(ServDataTable(0)("費用額1").ToString), 0, Val(ServDataTable(0)("費用額1").ToString))
+                        R.費用額2 = IIf(IsDBNull(ServDataTable(0)("費用額2").ToString), 0, Val(ServDataTable(0)("費用額2").ToString))
+                        R.費用額3 = IIf(IsDBNull(ServDataTable(0)("費用額3").ToString), 0, Val(ServDataTable(0)("費用額3").ToString))
+                        R.費用額4 = IIf(IsDBNull(ServDataTable(0)("費用額4").ToString), 0, Val(ServDataTable(0)("費用額4").ToString))
+                        R.保険分1 = IIf(IsDBNull(ServDataTable(0)("保険分1").ToString), 0, Val(ServDataTable(0)("保険分1").ToString))
+                        R.保険分2 = IIf(IsDBNull(ServDataTable(0)("保険分2").ToString), 0, Val(ServDataTable(0)("保険分2").ToString))
+                        R.保険分3 = IIf(IsDBNull(ServDataTable(0)("保険分3").ToString), 0, Val(ServDataTable(0)("保険分3").ToString))
+                        R.保険分4 = IIf(IsDBNull(ServDataTable(0)("保険分4").ToString), 0, Val(ServDataTable(0)("保険分4").ToString))
 
                         If 利用者登録.txt公費1受給者番号.Text <> "" Then
-                            R.公費日数11 = IIf(IsDBNull(ServDataTable(0)("公費日数1").ToString), "", ServDataTable(0)("公費日数1").ToString)
-                            R.公費日数12 = IIf(IsDBNull(ServDataTable(0)("公費日数2").ToString), "", ServDataTable(0)("公費日数2").ToString)
-                            R.公費日数13 = IIf(IsDBNull(ServDataTable(0)("公費日数3").ToString), "", ServDataTable(0)("公費日数3").ToString)
-                            R.公費日数14 = IIf(IsDBNull(ServDataTable(0)("公費日数4").ToString), "", ServDataTable(0)("公費日数4").ToString)
-                            R.公費分11 = IIf(IsDBNull(ServDataTable(0)("公費分1").ToString), "", ServDataTable(0)("公費分1").ToString)
-                            R.公費分12 = IIf(IsDBNull(ServDataTable(0)("公費分2").ToString), "", ServDataTable(0)("公費分2").ToString)
-                            R.公費分13 = IIf(IsDBNull(ServDataTable(0)("公費分3").ToString), "", ServDataTable(0)("公費分3").ToString)
-                            R.公費分14 = IIf(IsDBNull(ServDataTable(0)("公費分4").ToString), "", ServDataTable(0)("公費分4").ToString)
+                            R.公費日数11 = IIf(IsDBNull(ServDataTable(0)("公費日数1").ToString), 0, Val(ServDataTable(0)("公費日数1").ToString))
+                            R.公費日数12 = IIf(IsDBNull(ServDataTable(0)("公費日数2").ToString), 0, Val(ServDataTable(0)("公費日数2").ToString))
+                            R.公費日数13 = IIf(IsDBNull(ServDataTable(0)("公費日数3").ToString), 0, Val(ServDataTable(0)("公費日数3").ToString))
+                            R.公費日数14 = IIf(IsDBNull(ServDataTable(0)("公費日数4").ToString), 0, Val(ServDataTable(0)("公費日数4").ToString))
+                            R.公費分11 = IIf(IsDBNull(ServDataTable(0)("公費分1").ToString), 0, Val(ServDataTable(0)("公費分1").ToString))
+                            R.公費分12 = IIf(IsDBNull(ServDataTable(0)("公費分2").ToString), 0, Val(ServDataTable(0)("公費分2").ToString))
+                            R.公費分13 = IIf(IsDBNull(ServDataTable(0)("公費分3").ToString), 0, Val(ServDataTable(0)("公費分3").ToString))
+                            R.公費分14 = IIf(IsDBNull(ServDataTable(0)("公費分4").ToString), 0, Val(ServDataTable(0)("公費分4").ToString))
                         End If
                         ' Subsidy 2 and subsidy 3 copy the same 公費分 columns as subsidy 1. The
                         ' recipient number entered for each one only decides whether its columns
                         ' are filled.
                         If 利用者登録.txt公費2受給者番号.Text <> "" Then
-                            R.公費分21 = IIf(IsDBNull(ServDataTable(0)("公費分1").ToString), "", ServDataTable(0)("公費分1").ToString)
-                            R.公費分22 = IIf(IsDBNull(ServDataTable(0)("公費分2").ToString), "", ServDataTable(0)("公費分2").ToString)
-                            R.公費分23 = IIf(IsDBNull(ServDataTable(0)("公費分3").ToString), "", ServDataTable(0)("公費分3").ToString)
-                            R.公費分24 = IIf(IsDBNull(ServDataTable(0)("公費分4").ToString), "", ServDataTable(0)("公費分4").ToString)
+                            R.公費分21 = IIf(IsDBNull(ServDataTable(0)("公費分1").ToString), 0, Val(ServDataTable(0)("公費分1").ToString))
+                            R.公費分22 = IIf(IsDBNull(ServDataTable(0)("公費分2").ToString), 0, Val(ServDataTable(0)("公費分2").ToString))
+                            R.公費分23 = IIf(IsDBNull(ServDataTable(0)("公費分3").ToString), 0, Val(ServDataTable(0)("公費分3").ToString))
+                            R.公費分24 = IIf(IsDBNull(ServDataTable(0)("公費分4").ToString), 0, Val(ServDataTable(0)("公費分4").ToString))
 
                         End If
 
                         If 利用者登録.txt公費3受給者番号.Text <> "" Then
-                            R.公費分31 = IIf(IsDBNull(ServDataTable(0)("公費分1").ToString), "", ServDataTable(0)("公費分1").ToString)
-                            R.公費分32 = IIf(IsDBNull(ServDataTable(0)("公費分2").ToString), "", ServDataTable(0)("公費分2").ToString)
-                            R.公費分33 = IIf(IsDBNull(ServDataTable(0)("公費分3").ToString), "", ServDataTable(0)("公費分3").ToString)
-                            R.公費分34 = IIf(IsDBNull(ServDataTable(0)("公費分4").ToString), "", ServDataTable(0)("公費分4").ToString)
+                            R.公費分31 = IIf(IsDBNull(ServDataTable(0)("公費分1").ToString), 0, Val(ServDataTable(0)("公費分1").ToString))
+                            R.公費分32 = IIf(IsDBNull(ServDataTable(0)("公費分2").ToString), 0, Val(ServDataTable(0)("公費分2").ToString))
+                            R.公費分33 = IIf(IsDBNull(ServDataTable(0)("公費分3").ToString), 0, Val(ServDataTable(0)("公費分3").ToString))
+                            R.公費分34 = IIf(IsDBNull(ServDataTable(0)("公費分4").ToString), 0, Val(ServDataTable(0)("公費分4").ToString))
                         End If
-                        R.利用者負担額1 = IIf(IsDBNull(ServDataTable(0)("利用者負担額1").ToString), "", ServDataTable(0)("利用者負担額1").ToString)
-                        R.利用者負担額2 = IIf(IsDBNull(ServDataTable(0)("利用者負担額2").ToString), "", ServDataTable(0)("利用者負担額2").ToString)
-                        R.利用者負担額3 = IIf(IsDBNull(ServDataTable(0)("利用者負担額3").ToString), "", ServDataTable(0)("利用者負担額3").ToString)
-                        R.利用者負担額4 = IIf(IsDBNull(ServDataTable(0)("利用者負担額4").ToString), "", ServDataTable(0)("利用者負担額4").ToString)
-                        R.費用額合計 = IIf(IsDBNull(ServDataTable(0)("費用額合計").ToString), "", ServDataTable(0)("費用額合計").ToString)
-                        R.公費分合計 = IIf(IsDBNull(ServDataTable(0)("公費分合計").ToString), "", ServDataTable(0)("公費分合計").ToString)
-                        R.利用者負担額合計 = IIf(IsDBNull(ServDataTable(0)("利用者負担額合計").ToString), "", ServDataTable(0)("利用者負担額合計").ToString)
-                        R.保険分請求額 = IIf(IsDBNull(ServDataTable(0)("保険分請求額").ToString), "", ServDataTable(0)("保険分請求額").ToString)
+                        R.利用者負担額1 = IIf(IsDBNull(ServDataTable(0)("利用者負担額1").ToString), 0, Val(ServDataTable(0)("利用者負担額1").ToString))
+                        R.利用者負担額2 = IIf(IsDBNull(ServDataTable(0)("利用者負担額2").ToString), 0, Val(ServDataTable(0)("利用者負担額2").ToString))
+                        R.利用者負担額3 = IIf(IsDBNull(ServDataTable(0)("利用者負担額3").ToString), 0, Val(ServDataTable(0)("利用者負担額3").ToString))
+                        R.利用者負担額4 = IIf(IsDBNull(ServDataTable(0)("利用者負担額4").ToString), 0, Val(ServDataTable(0)("利用者負担額4").ToString))
+                        R.費用額合計 = IIf(IsDBNull(ServDataTable(0)("費用額合計").ToString), 0, Val(ServDataTable(0)("費用額合計").ToString))
+                        R.公費分合計 = IIf(IsDBNull(ServDataTable(0)("公費分合計").ToString), 0, Val(ServDataTable(0)("公費分合計").ToString))
+                        R.利用者負担額合計 = IIf(IsDBNull(ServDataTable(0)("利用者負担額合計").ToString), 0, Val(ServDataTable(0)("利用者負担額合計").ToString))
+                        R.保険分請求額 = IIf(IsDBNull(ServDataTable(0)("保険分請求額").ToString), 0, Val(ServDataTable(0)("保険分請求額").ToString))
                         If 利用者登録.txt公費1受給者番号.Text <> "" Then
-                            R.公費1分請求額 = IIf(IsDBNull(ServDataTable(0)("公費分請求額").ToString), "", ServDataTable(0)("公費分請求額").ToString)
+                            R.公費1分請求額 = IIf(IsDBNull(ServDataTable(0)("公費分請求額").ToString), 0, Val(ServDataTable(0)("公費分請求額").ToString))
                         End If
                         If 利用者登録.txt公費2受給者番号.Text <> "" Then
-                            R.公費2分請求額 = IIf(IsDBNull(ServDataTable(0)("公費分請求額").ToString), "", ServDataTable(0)("公費分請求額").ToString)
+                            R.公費2分請求額 = IIf(IsDBNull(ServDataTable(0)("公費分請求額").ToString), 0, Val(ServDataTable(0)("公費分請求額").ToString))
                         End If
                         If 利用者登録.txt公費3受給者番号.Text <> "" Then
-                            R.公費3分請求額 = IIf(IsDBNull(ServDataTable(0)("公費分請求額").ToString), "", ServDataTable(0)("公費分請求額").ToString)
+                            R.公費3分請求額 = IIf(IsDBNull(ServDataTable(0)("公費分請求額").ToString), 0, Val(ServDataTable(0)("公費分請求額").ToString))
                         End If
 
                         If 利用者登録.txt公費1受給者番号.Text <> "" Then
-                            R.公費1分本人負担月額 = IIf(IsDBNull(ServDataTable(0)("公費分本人負担月額").ToString), "", ServDataTable(0)("公費分本人負担月額").ToString)
+                            R.公費1分本人負担月額 = IIf(IsDBNull(ServDataTable(0)("公費分本人負担月額").ToString), 0, Val(ServDataTable(0)("公費分本人負担月額").ToString))
                         End If
                         If 利用者登録.txt公費2受給者番号.Text <> "" Then
-                            R.公費2分本人負担月額 = IIf(IsDBNull(ServDataTable(0)("公費分本人負担月額").ToString), "", ServDataTable(0)("公費分本人負担月額").ToString)
+                            R.公費2分本人負担月額 = IIf(IsDBNull(ServDataTable(0)("公費分本人負担月額").ToString), 0, Val(ServDataTable(0)("公費分本人負担月額").ToString))
                         End If
                         If 利用者登録.txt公費3受給者番号.Text <> "" Then
-                            R.公費3分本人負担月額 = IIf(IsDBNull(ServDataTable(0)("公費分本人負担月額").ToString), "", ServDataTable(0)("公費分本人負担月額").ToString)
+                            R.公費3分本人負担月額 = IIf(IsDBNull(ServDataTable(0)("公費分本人負担月額").ToString), 0, Val(ServDataTable(0)("公費分本人負担月額").ToString))
                         End If
 
                         ' The row is added to the in-memory table before Update runs. If Update
@@ -423,6 +424,7 @@ Partial Module 様式第三の二保存
                         .介護給付費請求業務_H27FYTrialDataSet.様式第三.Add様式第三Row(R)
 
                         提供サービス_実績フォロー.様式第三TableAdapter.Update(.介護給付費請求業務_H27FYTrialDataSet.様式第三)
+                        様式第三DataAdapter.Fill(様式第三DataTable)
                     Catch ex As Exception
                         ' The error is shown with 利用者登録's caption as the title, and the Return
                         ' skips the billing entry.
@@ -445,9 +447,9 @@ Partial Module 様式第三の二保存
                                 ' the same key as the lookup used to check for an existing billing
                                 ' row.
                                 W請求書R.サービス提供年月 = Mid(.cbo実施年月.Text, 2, 2) & "/" & Mid(.cbo実施年月.Text, 5, 2)
-                                W請求書R.法別 = IIf(IsDBNull(様式第三DataTable(0)("公費負担者番号").ToString), 0, Left(様式第三DataTable(0)("公費負担者番号").ToString, 2))
+                                W請求書R.法別 = IIf(IsDBNull(様式第三DataTable(0)("公費1負担者番号").ToString), 0, Left(様式第三DataTable(0)("公費1負担者番号").ToString, 2))
                                 W請求書R.件数 = 1
-                                W請求書R._単位数_点数 = IIf(IsDBNull(様式第三DataTable(0)("単位数合計保険分").ToString), "", 様式第三DataTable(0)("計画単位数単位数合計保険分").ToString)
+                                W請求書R._単位数_点数 = Val(IIf(IsDBNull(様式第三DataTable(0)("計画単位数").ToString), "", 様式第三DataTable(0)("計画単位数").ToString))
 
                                 totalHoken = Val(様式第三DataTable(0)("保険請求額保険分").ToString)
                                 If Not IsDBNull(様式第三DataTable(0)("保険請求額公費分").ToString) Then
@@ -461,7 +463,7 @@ Partial Module 様式第三の二保存
                                 ' amount.
                                 W請求書R.費用合計 = Int((totalHoken + totalKohi1 + totalKoufu1))
                                 W請求書R.保険請求額 = totalHoken
-                                If Not IsDBNull(様式第三DataTable(0)("公費負担者番号").ToString) Then
+                                If Not IsDBNull(様式第三DataTable(0)("公費1負担者番号").ToString) Then
                                     W請求書R.公費請求額 = totalKohi1
                                 Else
                                     W請求書R.公費請求額 = 0

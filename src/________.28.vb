@@ -21,12 +21,12 @@ Partial Module 様式第三の二保存
             ' query then matches 整理番号 = 0.
             Dim DbAdapter1 = New OleDb.OleDbDataAdapter("SELECT * FROM 様式第三 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text), ConString1)
             Dim DbAdapter2 = New OleDb.OleDbDataAdapter("SELECT 共通項目.* FROM 共通項目 WHERE ([共通項目].氏名='" & SQL文字列(提供サービス_実績フォロー.氏名.Text) & "')", ConString1)
-            Dim DbAdapter3 = New OleDb.OleDbDataAdapter("SELECT 公費給付.* FROM 公費給付 INNER JOIN 共通項目 ON 公費給付.整理番 = 共通項目.整理番号  Where (共通項目.氏名) = '" & SQL文字列(提供サービス_実績フォロー.氏名.Text) & "' And (公費給付.実施年月)='" & SQL文字列(提供サービス_実績フォロー.cbo実施年月.Text) & "' AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " ORDER BY 共通項目.氏名;", ConString1)
+            Dim DbAdapter3 = New OleDb.OleDbDataAdapter("SELECT 公費給付.* FROM 公費給付 INNER JOIN 共通項目 ON 公費給付.整理番号 = 共通項目.整理番号  Where (共通項目.氏名) = '" & SQL文字列(提供サービス_実績フォロー.氏名.Text) & "' And (公費給付.実施年月)='" & SQL文字列(提供サービス_実績フォロー.cbo実施年月.Text) & "' AND 共通項目.整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " ORDER BY 共通項目.氏名;", ConString1)
             ' Queries sent through the Jet OLE DB provider use ANSI wildcards, so '24%' matches
             ' every service code starting with 24.
             Dim DbAdapter4 = New OleDb.OleDbDataAdapter("SELECT 介護記録マスタ.* FROM 共通項目 INNER JOIN 介護記録マスタ ON 共通項目.整理番号 = 介護記録マスタ.整理番号 Where (((共通項目.氏名) = '" & SQL文字列(提供サービス_実績フォロー.氏名.Text) & "') And ((介護記録マスタ.サービスコード) Like '24%'))ORDER BY 介護記録マスタ.サービスコード;", ConString1)
             Dim DbAdapter5 = New OleDb.OleDbDataAdapter("SELECT 介護記録サブ.* FROM 共通項目 INNER JOIN 介護記録サブ ON 共通項目.整理番号 = 介護記録サブ.整理番号 Where (((共通項目.氏名) = '" & SQL文字列(提供サービス_実績フォロー.氏名.Text) & "') And ((介護記録サブ.サービスコード) Like '24%'))ORDER BY 介護記録サブ.サービスコード;", ConString1)
-            Dim DbAdapter6 = New OleDb.OleDbDataAdapter("SELECT Sum([実績計]*[合成単位数]) AS サービス単位数, 介護記録サブ.サービスコード, 介護記録サブ.整理番号 FROM(介護記録サブ) GROUP BY 介護記録サブ.サービスコード, 介護記録サブ.整理番号 HAVING (((介護記録サブ.サービスコード) Like '21*') AND ((Val(介護記録サブ.整理番号))='" & SQL文字列(提供サービス_実績フォロー.txt整理番号.Text) & "'));", ConString1)
+            Dim DbAdapter6 = New OleDb.OleDbDataAdapter("SELECT Sum([実績計]*[合成単位数]) AS サービス単位数, 介護記録サブ.サービスコード, 介護記録サブ.整理番号 FROM(介護記録サブ) GROUP BY 介護記録サブ.サービスコード, 介護記録サブ.整理番号 HAVING (((介護記録サブ.サービスコード) Like '24*') AND ((Val(介護記録サブ.整理番号))='" & SQL文字列(提供サービス_実績フォロー.txt整理番号.Text) & "'));", ConString1)
             Dim DbAdapter7 = New OleDb.OleDbDataAdapter("SELECT Sum([実績計]*[単位数]) AS 限度額管理対象外単位数, 介護記録サブ.整理番号, 介護記録サブ.サービスコード FROM (介護記録サブ) GROUP BY 介護記録サブ.サービスコード, 介護記録サブ.整理番号 HAVING (((Val(介護記録サブ.整理番号))='" & SQL文字列(提供サービス_実績フォロー.txt整理番号.Text) & "') AND ((介護記録サブ.サービスコード) Like '*9000'));", ConString1)
             Dim DbAdapter8 = New OleDb.OleDbDataAdapter("SELECT 地域区分.* From 地域区分 WHERE (((地域区分.サービス種類コード)=24));", ConString1)
             Dim DbAdapter9 = New OleDb.OleDbDataAdapter("SELECT サービス提供事業者.* FROM サービス提供事業者 WHERE 実施年月='" & SQL文字列(提供サービス_実績フォロー.cbo実施年月.Text) & "' AND ((整理番号)='" & SQL文字列(提供サービス_実績フォロー.txt整理番号.Text) & "')", ConString1)
@@ -103,7 +103,7 @@ Partial Module 様式第三の二保存
                                     Insert1.ExecuteNonQuery()
                                 End If
 
-                                If 利用者登録.txt公費2給付率.Text = 1 Then
+                                If Val(利用者登録.txt公費2給付率.Text) = 1 Then
                                     Insert1.CommandText = "UPDATE 様式第三 SET 公費2給付率 ='100' WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                     Insert1.ExecuteNonQuery()
                                 Else
@@ -111,7 +111,7 @@ Partial Module 様式第三の二保存
                                     Insert1.ExecuteNonQuery()
                                 End If
 
-                                If 利用者登録.txt公費3給付率.Text = 1 Then
+                                If Val(利用者登録.txt公費3給付率.Text) = 1 Then
                                     Insert1.CommandText = "UPDATE 様式第三 SET 公費3給付率 ='100' WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                     Insert1.ExecuteNonQuery()
                                 Else
@@ -156,13 +156,15 @@ Partial Module 様式第三の二保存
 
                         ' Limit-managed units are the summed service units minus the units outside
                         ' limit management. For example, 10500 − 500 gives 10000. Only row 0 of
-                        ' each grouped result is used. If either query returned no row, the index
-                        ' throws and the Catch ends the remaining updates.
-                        Insert1.CommandText = "UPDATE 様式第三 SET 限度額管理対象単位数 ='" & DbTable6(0)("サービス単位数").ToString - IIf(IsDBNull(DbTable7(0)("限度額管理対象外単位数").ToString), 0, DbTable7(0)("限度額管理対象外単位数").ToString) & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        ' each grouped result is used. If the service-unit query returned no row,
+                        ' the index throws and the Catch ends the remaining updates; with no unit
+                        ' outside the limit (no row, or a Sum of nulls) that part is 0.
+                        Dim 限度額管理対象外 As String = If(DbTable7.Rows.Count = 0, "", DbTable7(0)("限度額管理対象外単位数").ToString)
+                        Insert1.CommandText = "UPDATE 様式第三 SET 限度額管理対象単位数 ='" & DbTable6(0)("サービス単位数").ToString - Val(限度額管理対象外) & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         Insert1.ExecuteNonQuery()
 
-                        If Not IsDBNull(DbTable7(0)("限度額管理対象外単位数").ToString) Then
-                            Insert1.CommandText = "UPDATE 様式第三 SET 限度額管理対象外単位数 ='" & SQL文字列(IIf(IsDBNull(DbTable7(0)("限度額管理対象外単位数").ToString), "", DbTable7(0)("限度額管理対象外単位数").ToString)) & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        If Not IsDBNull(限度額管理対象外) Then
+                            Insert1.CommandText = "UPDATE 様式第三 SET 限度額管理対象外単位数 ='" & Val(限度額管理対象外) & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             Insert1.ExecuteNonQuery()
                         End If
 
@@ -362,7 +364,7 @@ Partial Module 様式第三の二保存
                         dr.サービス提供年月 = Mid(請求.cbo実施年月.Text, 2, 2) & "/" & Mid(請求.cbo実施年月.Text, 5, 2)
                         ' 法別 is the first two characters of the public payer number. For example,
                         ' "12345678" gives "12".
-                        dr.法別 = IIf(IsDBNull(DbTable1(0)("公費負担者番号").ToString), 0, Left(DbTable1(0)("公費負担者番号").ToString, 2))
+                        dr.法別 = IIf(IsDBNull(DbTable1(0)("公費1負担者番号").ToString), 0, Left(DbTable1(0)("公費1負担者番号").ToString, 2))
                         dr.件数 = 1
                         dr._単位数_点数 = IIf(IsDBNull(DbTable1(0)("計画単位数").ToString), "", DbTable1(0)("計画単位数").ToString)
 
@@ -378,7 +380,7 @@ Partial Module 様式第三の二保存
                         ' the user share. For example, 98100 + 0 + 10900 gives 109000.
                         dr.費用合計 = Int(利用者数単位数保険分 + 公費請求額 + 単位数)
                         dr.保険請求額 = 利用者数単位数保険分
-                        If Not IsDBNull(DbTable1(0)("公費負担者番号").ToString) Then
+                        If Not IsDBNull(DbTable1(0)("公費1負担者番号").ToString) Then
                             dr.公費請求額 = 公費請求額
                         Else
                             dr.公費請求額 = 0
@@ -396,7 +398,7 @@ Partial Module 様式第三の二保存
                         Dim Insert = ConString.CreateCommand
                         ConString.Open()
                         Insert.CommandText = "UPDATE 請求書 SET ファイル名 ='様式第三(" & SQL文字列(提供サービス_実績フォロー.氏名.Text) & SQL文字列(提供サービス_実績フォロー.cbo実施年月.Text) & ")', " & "作成日付 ='" & Date.Now.ToShortDateString & "', " &
-                                             "サービス提供年月 ='" & SQL文字列(Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2)) & " / " & SQL文字列(Mid(提供サービス_実績フォロー.cbo実施年月.Text, 5, 2)) & "', " & "法別 ='" & SQL文字列(IIf(IsDBNull(DbTable1(0)("公費負担者番号").ToString), 0, Left(DbTable1(0)("公費負担者番号").ToString, 2))) & "', " &
+                                             "サービス提供年月 ='" & SQL文字列(Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2)) & "/" & SQL文字列(Mid(提供サービス_実績フォロー.cbo実施年月.Text, 5, 2)) & "', " & "法別 ='" & SQL文字列(IIf(IsDBNull(DbTable1(0)("公費1負担者番号").ToString), 0, Left(DbTable1(0)("公費1負担者番号").ToString, 2))) & "', " &
                             "件数 = '1', " & "単位数_点数 ='" & SQL文字列(IIf(IsDBNull(DbTable1(0)("計画単位数").ToString), "", DbTable1(0)("計画単位数").ToString)) & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         Insert.ExecuteNonQuery()
 
@@ -411,7 +413,7 @@ Partial Module 様式第三の二保存
                                               "保険請求額='" & 利用者数単位数保険分 & "', " & "費用合計 ='" & Int(利用者数単位数保険分 + 公費請求額 + 単位数) & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         Insert.ExecuteNonQuery()
 
-                        If Not IsDBNull(DbTable1(0)("公費負担者番号").ToString) Then
+                        If Not IsDBNull(DbTable1(0)("公費1負担者番号").ToString) Then
                             Insert.CommandText = "UPDATE 請求書 SET 公費請求額 ='" & 公費請求額 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             Insert.ExecuteNonQuery()
                         Else
@@ -434,7 +436,7 @@ Partial Module 様式第三の二保存
                         Dim Insert = ConString.CreateCommand
                         ConString.Open()
                         Insert.CommandText = "UPDATE 請求書 SET ファイル名 ='様式第三(" & SQL文字列(提供サービス_実績フォロー.氏名.Text) & SQL文字列(提供サービス_実績フォロー.cbo実施年月.Text) & ")', " & "作成日付 ='" & Date.Now.ToShortDateString & "', " &
-                                             "サービス提供年月 ='" & SQL文字列(Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2)) & "/" & SQL文字列(Mid(提供サービス_実績フォロー.cbo実施年月.Text, 5, 2)) & "', " & "法別 ='" & SQL文字列(IIf(IsDBNull(DbTable1(0)("公費負担者番号").ToString), 0, Left(DbTable1(0)("公費負担者番号").ToString, 2))) & "', " &
+                                             "サービス提供年月 ='" & SQL文字列(Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2)) & "/" & SQL文字列(Mid(提供サービス_実績フォロー.cbo実施年月.Text, 5, 2)) & "', " & "法別 ='" & SQL文字列(IIf(IsDBNull(DbTable1(0)("公費1負担者番号").ToString), 0, Left(DbTable1(0)("公費1負担者番号").ToString, 2))) & "', " &
                             "件数 = '1', " & "単位数_点数 ='" & SQL文字列(IIf(IsDBNull(DbTable1(0)("計画単位数").ToString), "", DbTable1(0)("計画単位数").ToString)) & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         Insert.ExecuteNonQuery()
 
@@ -449,7 +451,7 @@ Partial Module 様式第三の二保存
                                               "保険請求額='" & 利用者数単位数保険分 & "', " & "費用合計 ='" & Int(利用者数単位数保険分 + 公費請求額 + 単位数) & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         Insert.ExecuteNonQuery()
 
-                        If Not IsDBNull(DbTable1(0)("公費負担者番号").ToString) Then
+                        If Not IsDBNull(DbTable1(0)("公費1負担者番号").ToString) Then
                             Insert.CommandText = "UPDATE 請求書 SET 公費請求額 ='" & 公費請求額 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             Insert.ExecuteNonQuery()
                         Else

@@ -79,7 +79,7 @@ Module 様式第六の七保存
             ' ③データベース内を検索し該当レコードをデータテーブルにロード 
             da3.Fill(table3)
             '日数
-            da4 = New OleDb.OleDbDataAdapter("SELECT 介護記録マスタ.* FROM 共通項目 INNER JOIN 介護記録マスタ ON 共通項目.整理番号 = 介護記録マスタ.整理番号 Where (((共通項目.氏名) = ?) And ((介護記録マスタ.サービスコード) Like '27%')) Or ((介護記録マスタ.サービスコード) Like '28%'))ORDER BY 介護記録マスタ.サービスコード;", con1)
+            da4 = New OleDb.OleDbDataAdapter("SELECT 介護記録マスタ.* FROM 共通項目 INNER JOIN 介護記録マスタ ON 共通項目.整理番号 = 介護記録マスタ.整理番号 Where (((共通項目.氏名) = ?) And ((介護記録マスタ.サービスコード) Like '39%'))ORDER BY 介護記録マスタ.サービスコード;", con1)
             da4.SelectCommand.Parameters.AddWithValue("?", 提供サービス_実績フォロー.氏名.Text)
             ' ②データーセットに格納するデータテーブルの作成
             'DataTableオブジェクトを生成
@@ -87,7 +87,7 @@ Module 様式第六の七保存
             ' ③データベース内を検索し該当レコードをデータテーブルにロード 
             da4.Fill(table4)
             '明細
-            da5 = New OleDb.OleDbDataAdapter("SELECT 介護記録サブ.* FROM 共通項目 INNER JOIN 介護記録サブ ON 共通項目.整理番号 = 介護記録サブ.整理番号 Where (((共通項目.氏名) = ?) And ((介護記録サブ.サービスコード) Like '27%')) Or ((介護記録サブ.サービスコード) Like '28%'))ORDER BY 介護記録サブ.サービスコード;", con1)
+            da5 = New OleDb.OleDbDataAdapter("SELECT 介護記録サブ.* FROM 共通項目 INNER JOIN 介護記録サブ ON 共通項目.整理番号 = 介護記録サブ.整理番号 Where (((共通項目.氏名) = ?) And ((介護記録サブ.サービスコード) Like '39%'))ORDER BY 介護記録サブ.サービスコード;", con1)
             da5.SelectCommand.Parameters.AddWithValue("?", 提供サービス_実績フォロー.氏名.Text)
             ' ②データーセットに格納するデータテーブルの作成
             'DataTableオブジェクトを生成
@@ -188,6 +188,7 @@ Module 様式第六の七保存
                         .介護給付費請求業務_H27FYTrialDataSet.様式第六.Add様式第六Row(dr1)
                         '利用者情報データアダプタを更新
                         提供サービス_実績フォロー.様式第六TableAdapter.Update(.介護給付費請求業務_H27FYTrialDataSet.様式第六)
+                        da1.Fill(table1)
                     Catch ex As Exception
                         ' Leaving here skips the 請求書 step, so a failed 様式第六 insert never creates a
                         ' summary row.
@@ -213,15 +214,14 @@ Module 様式第六の七保存
                             ' none entered, the row is added with only 整理番号, ファイル名, 作成日付 and
                             ' サービス提供年月 set.
                             If .txt公費1受給者番号.Text <> "" Then
-                                ' table1 was filled before the insert at 167. When that insert ran
-                                ' in this same call, table1 is still empty, Rows(0) throws, and
-                                ' the catch at 251 shows the message without adding the row. 法別 is
-                                ' the first two characters of the 負担者番号 text, so "12345678" gives
-                                ' "12". IIf evaluates both branches, so Left always runs.
+                                ' table1 is read again after the insert above, so it holds the row
+                                ' just added. 法別 is the first two characters of the 負担者番号 text,
+                                ' so "12345678" gives "12". IIf evaluates both branches, so Left
+                                ' always runs.
                                 dr1.法別 = IIf(IsDBNull(table1.Rows(0).Item("公費1負担者番号").ToString), 0, Left(table1.Rows(0).Item("公費1負担者番号").ToString, 2))
                                 dr1.件数 = 1
-                                dr1._単位数_点数 = IIf(IsDBNull(table1.Rows(0).Item("単位数合計保険分").ToString), "", table1.Rows(0).Item("単位数合計保険分").ToString)
-                                p = table1.Rows(0).Item("請求額保険分").ToString
+                                dr1._単位数_点数 = Val(IIf(IsDBNull(table1.Rows(0).Item("単位数合計保険分").ToString), "", table1.Rows(0).Item("単位数合計保険分").ToString))
+                                p = Val(table1.Rows(0).Item("請求額保険分").ToString)
                                 If Not IsDBNull(table1.Rows(0).Item("請求額公費1分").ToString) Then
                                     限度額管理対象外単位数 = Val(table1.Rows(0).Item("請求額公費1分").ToString)
                                 Else
@@ -245,8 +245,8 @@ Module 様式第六の七保存
                             If .txt公費2受給者番号.Text <> "" Then
                                 dr1.法別 = IIf(IsDBNull(table1.Rows(0).Item("公費2負担者番号").ToString), 0, Left(table1.Rows(0).Item("公費2負担者番号").ToString, 2))
                                 dr1.件数 = 1
-                                dr1._単位数_点数 = IIf(IsDBNull(table1.Rows(0).Item("単位数合計保険分").ToString), "", table1.Rows(0).Item("単位数合計保険分").ToString)
-                                p = table1.Rows(0).Item("請求額保険分").ToString
+                                dr1._単位数_点数 = Val(IIf(IsDBNull(table1.Rows(0).Item("単位数合計保険分").ToString), "", table1.Rows(0).Item("単位数合計保険分").ToString))
+                                p = Val(table1.Rows(0).Item("請求額保険分").ToString)
                                 If Not IsDBNull(table1.Rows(0).Item("請求額公費2分").ToString) Then
                                     限度額管理対象外単位数 = table1.Rows(0).Item("請求額公費2分").ToString
                                 Else
@@ -265,8 +265,8 @@ Module 様式第六の七保存
                             If .txt公費3受給者番号.Text <> "" Then
                                 dr1.法別 = IIf(IsDBNull(table1.Rows(0).Item("公費3負担者番号").ToString), 0, Left(table1.Rows(0).Item("公費3負担者番号").ToString, 2))
                                 dr1.件数 = 1
-                                dr1._単位数_点数 = IIf(IsDBNull(table1.Rows(0).Item("単位数合計保険分").ToString), "", table1.Rows(0).Item("単位数合計保険分").ToString)
-                                p = table1.Rows(0).Item("請求額保険分").ToString
+                                dr1._単位数_点数 = Val(IIf(IsDBNull(table1.Rows(0).Item("単位数合計保険分").ToString), "", table1.Rows(0).Item("単位数合計保険分").ToString))
+                                p = Val(table1.Rows(0).Item("請求額保険分").ToString)
                                 If Not IsDBNull(table1.Rows(0).Item("請求額公費3分").ToString) Then
                                     限度額管理対象外単位数 = Val(table1.Rows(0).Item("請求額公費3分").ToString)
                                 Else
@@ -550,27 +550,27 @@ Module 様式第六の七保存
 
                             End If
                             If table2.Rows.Count <> 0 Then
-                                ' Uses the same scaling as 保険給付率: 1 becomes 100 and 0.5 becomes
-                                ' 50.
-                                If table2.Rows(0).Item("公費1給付率").ToString = 1 Then
+                                ' The rates the registration form holds (共通項目 has none), scaled as 保険給付率:
+                                ' 1 becomes 100 and 0.5 becomes 50.
+                                If Val(.txt公費1給付率.Text) = 1 Then
                                     cmd.CommandText = "UPDATE 様式第六 SET 公費1給付率 ='" & 100 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                     cmd.ExecuteNonQuery()
                                 Else
-                                    cmd.CommandText = "UPDATE 様式第六 SET 公費1給付率 ='" & Val(table2.Rows(0).Item("公費1給付率").ToString) * 100 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                    cmd.CommandText = "UPDATE 様式第六 SET 公費1給付率 ='" & Val(.txt公費1給付率.Text) * 100 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                     cmd.ExecuteNonQuery()
                                 End If
-                                If table2.Rows(0).Item("公費2給付率").ToString = 1 Then
+                                If Val(.txt公費2給付率.Text) = 1 Then
                                     cmd.CommandText = "UPDATE 様式第六 SET 公費2給付率 ='" & 100 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                     cmd.ExecuteNonQuery()
                                 Else
-                                    cmd.CommandText = "UPDATE 様式第六 SET 公費2給付率 ='" & Val(table2.Rows(0).Item("公費2給付率").ToString) * 100 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                    cmd.CommandText = "UPDATE 様式第六 SET 公費2給付率 ='" & Val(.txt公費2給付率.Text) * 100 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                     cmd.ExecuteNonQuery()
                                 End If
-                                If table2.Rows(0).Item("公費3給付率").ToString = 1 Then
+                                If Val(.txt公費3給付率.Text) = 1 Then
                                     cmd.CommandText = "UPDATE 様式第六 SET 公費3給付率 ='" & 100 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                     cmd.ExecuteNonQuery()
                                 Else
-                                    cmd.CommandText = "UPDATE 様式第六 SET 公費3給付率 ='" & Val(table2.Rows(0).Item("公費3給付率").ToString) * 100 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                    cmd.CommandText = "UPDATE 様式第六 SET 公費3給付率 ='" & Val(.txt公費3給付率.Text) * 100 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                     cmd.ExecuteNonQuery()
                                 End If
                             End If
@@ -594,7 +594,7 @@ Module 様式第六の七保存
                                 ' × 0.5 = 12000 public units.
                                 If Not IsDBNull(.txt公費日数の割合1.Text) Then
                                     rev2 += IIf(IsDBNull(table5.Rows(j - 1).Item("実績計").ToString), 0, Val(table5.Rows(j - 1).Item("実績計").ToString)) * _
-                                    IIf(IsDBNull(table5.Rows(j - 1).Item("合成単位数").ToString), 0, Val(table5.Rows(j - 1).Item("合成単位数").ToString)) * .txt公費日数の割合1.Text
+                                    IIf(IsDBNull(table5.Rows(j - 1).Item("合成単位数").ToString), 0, Val(table5.Rows(j - 1).Item("合成単位数").ToString)) * Val(.txt公費日数の割合1.Text)
                                 End If
                             Next
                             cmd.CommandText = "UPDATE 様式第六 SET 公費対象単位数合計 ='" & rev2 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
@@ -624,37 +624,38 @@ Module 様式第六の七保存
                             ' 単位数単価保険分 unchanged. An empty table9 or table8 throws and ends the
                             ' method.
                             If table9.Rows(0).Item("級地区分").ToString = "1級地" Then
-                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(table8.Rows(0).Item("1級地").ToString, "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(table8.Rows(0).Item("1級地"), "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             End If
                             If table9.Rows(0).Item("級地区分").ToString = "2級地" Then
-                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(table8.Rows(0).Item("2級地").ToString, "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(table8.Rows(0).Item("2級地"), "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             End If
                             If table9.Rows(0).Item("級地区分").ToString = "3級地" Then
-                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(table8.Rows(0).Item("3級地").ToString, "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(table8.Rows(0).Item("3級地"), "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             End If
                             If table9.Rows(0).Item("級地区分").ToString = "4級地" Then
-                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(table8.Rows(0).Item("4級地").ToString, "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(table8.Rows(0).Item("4級地"), "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             End If
                             If table9.Rows(0).Item("級地区分").ToString = "5級地" Then
-                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(table8.Rows(0).Item("5級地").ToString, "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(table8.Rows(0).Item("5級地"), "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             End If
                             If table9.Rows(0).Item("級地区分").ToString = "6級地" Then
-                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(table8.Rows(0).Item("6級地").ToString, "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(table8.Rows(0).Item("6級地"), "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             End If
                             If table9.Rows(0).Item("級地区分").ToString = "7級地" Then
-                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(table8.Rows(0).Item("7級地").ToString, "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(table8.Rows(0).Item("7級地"), "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             End If
-                            If table9.Rows(0).Item("級地区分").ToString = "その地" Then
-                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(table8.Rows(0).Item("その地").ToString, "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            If table9.Rows(0).Item("級地区分").ToString = "その他" Then
+                                cmd.CommandText = "UPDATE 様式第六 SET 単位数単価保険分 ='" & Format(table8.Rows(0).Item("その他"), "##.#0").ToString & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             End If
+                            table1.Clear() : da1.Fill(table1)
                             ' 公費1分 is not assigned in this method before this line, so it is 0
                             ' here, and the result is replaced at 574–578.
                             Dim nyukin日数 As Integer = Int(Int(rev4 * Val(table1.Rows(0).Item("単位数単価保険分").ToString)) * 公費1分 / 100)
@@ -662,9 +663,8 @@ Module 様式第六の七保存
                             If IsDBNull(table1.Rows(0).Item("単位数単価保険分").ToString) Then
                                 nyukin日数 = 0
                             Else
-                                ' table1 still holds the 様式第六 row as loaded before this save, so
-                                ' 単位数合計保険分, 単位数単価保険分 and 保険給付率 here are the stored values, not the
-                                ' ones just written at 536 and 541. Units times unit price is cut
+                                ' table1 is read again above, so 単位数合計保険分, 単位数単価保険分 and
+                                ' 保険給付率 here are the ones just written. Units times unit price is cut
                                 ' to a whole number by Int first, for example 24000 × 10.9 =
                                 ' 261600. That result is then multiplied by Val(保険給付率 × 100) /
                                 ' 100, which is the stored rate itself.
@@ -774,6 +774,7 @@ Module 様式第六の七保存
             ' The statements below match on 整理番号 alone, so every 請求書 row with that number is
             ' changed, whatever its month.
             If table10.Rows.Count > 0 Then
+                table1.Clear() : da1.Fill(table1)
                 '指定された帳票がすでに保存されていた
                 Using con2 As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
                     Try
@@ -797,7 +798,7 @@ Module 様式第六の七保存
                             cmd.Parameters.Clear()
                             p = Val(table1.Rows(0).Item("請求額保険分").ToString)
                             If Not IsDBNull(table1.Rows(0).Item("請求額公費1分").ToString) Then
-                                公費1分 = table1.Rows(0).Item("保険請求額公費1分").ToString
+                                公費1分 = table1.Rows(0).Item("請求額公費1分").ToString
                             Else
                                 公費1分 = 0
                             End If
@@ -809,7 +810,7 @@ Module 様式第六の七保存
                                 "費用合計 ='" & Int(p + 公費1分 + 請求額保険分) & "' " & _
                                 "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             cmd.ExecuteNonQuery()
-                            If Not IsDBNull(table1.Rows(0).Item("公費負担者番号").ToString) Then
+                            If Not IsDBNull(table1.Rows(0).Item("公費1負担者番号").ToString) Then
                                 cmd.CommandText = "UPDATE 請求書 SET 公費請求額 ='" & 公費1分 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             Else
@@ -842,7 +843,7 @@ Module 様式第六の七保存
                                 "費用合計 ='" & Int(p + 公費1分 + 請求額保険分) & "' " & _
                                 "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             cmd.ExecuteNonQuery()
-                            If Not IsDBNull(table1.Rows(0).Item("公費負担者番号").ToString) Then
+                            If Not IsDBNull(table1.Rows(0).Item("公費2負担者番号").ToString) Then
                                 cmd.CommandText = "UPDATE 請求書 SET 公費請求額 ='" & 公費1分 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             Else
@@ -877,7 +878,7 @@ Module 様式第六の七保存
                                 "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             cmd.ExecuteNonQuery()
 
-                            If Not IsDBNull(table1.Rows(0).Item("公費負担者番号").ToString) Then
+                            If Not IsDBNull(table1.Rows(0).Item("公費3負担者番号").ToString) Then
                                 cmd.CommandText = "UPDATE 請求書 SET 公費請求額 ='" & 公費1分 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             Else

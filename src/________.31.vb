@@ -82,9 +82,9 @@ Module 様式第六の五保存
             Dim DtK As New DataTable
             AdpK.Fill(DtK)
             ' DateTimePicker1 goes into both "?" marks, because they bind by position. The SQL
-            ' moves one month on, builds the first of that month and steps back a day. A date in
+            ' builds the first of the next month and steps back a day. A date in
             ' February of a non-leap year gives February 28.
-            Dim Adp1 As New System.Data.OleDb.OleDbDataAdapter("SELECT DATEADD(day, -1, CONVERT(date, CONVERT(varchar,YEAR(DATEADD(month,1, ?))) + '/' + CONVERT(varchar, month(DATEADD(month,1, ?))) + '/01'))", cn)
+            Dim Adp1 As New System.Data.OleDb.OleDbDataAdapter("SELECT DateAdd('d', -1, DateSerial(Year(?), Month(?) + 1, 1))", cn)
             Adp1.SelectCommand.Parameters.AddWithValue("@日付1", 提供サービス_実績フォロー.DateTimePicker1.Text)
             Adp1.SelectCommand.Parameters.AddWithValue("@日付2", 提供サービス_実績フォロー.DateTimePicker1.Text)
             Dim Dt1 As New DataTable
@@ -134,6 +134,7 @@ Module 様式第六の五保存
                         ' adapter.
                         .介護給付費請求業務_H27FYTrialDataSet.様式第六.Add様式第六Row(addrecord)
                         提供サービス_実績フォロー.様式第六TableAdapter.Update(.介護給付費請求業務_H27FYTrialDataSet.様式第六)
+                        Y2Adp.Fill(Y2Dt)
                     Catch exp As Exception
                         ' Leaving the Sub here means no 請求書 row is inserted after a failed 様式第六
                         ' insert.
@@ -156,16 +157,16 @@ Module 様式第六の五保存
                             addrecord.ファイル名 = "様式第六(" & 提供サービス_実績フォロー.氏名.Text & 提供サービス_実績フォロー.cbo実施年月.Text & ")"
                             addrecord.作成日付 = Date.Now.ToShortDateString
                             addrecord.サービス提供年月 = Mid(.cbo実施年月.Text, 2, 2) & "/" & Mid(.cbo実施年月.Text, 5, 2)
-                            addrecord.法別 = IIf(IsDBNull(Y2Dt.AsEnumerable(0)("公費負担者番号").ToString), 0, Left(Y2Dt.AsEnumerable(0)("公費負担者番号").ToString, 2))
+                            addrecord.法別 = IIf(IsDBNull(Y2Dt.AsEnumerable(0)("公費1負担者番号").ToString), 0, Left(Y2Dt.AsEnumerable(0)("公費1負担者番号").ToString, 2))
                             ' 件数 is always 1: one invoice row per client per month.
                             addrecord.件数 = 1
-                            addrecord._単位数_点数 = IIf(IsDBNull(Y2Dt.AsEnumerable(0)("単位数合計保険分").ToString), "", Y2Dt.AsEnumerable(0)("計画単位数単位数合計保険分").ToString)
+                            addrecord._単位数_点数 = Val(IIf(IsDBNull(Y2Dt.AsEnumerable(0)("単位数合計保険分").ToString), "", Y2Dt.AsEnumerable(0)("単位数合計保険分").ToString))
                             ' Val returns a Double. Storing it in an Integer rounds to the nearest
                             ' whole number, with halves going to the even number: 2.5 becomes 2.
-                            Dim i As Integer = Val(Y2Dt.AsEnumerable(0)("保険請求額保険分").ToString)
+                            Dim i As Integer = Val(Y2Dt.AsEnumerable(0)("請求額保険分").ToString)
                             Dim j As Integer
-                            If Not IsDBNull(Y2Dt.AsEnumerable(0)("保険請求額公費分").ToString) Then
-                                j = Val(Y2Dt.AsEnumerable(0)("保険請求額公費分").ToString)
+                            If Not IsDBNull(Y2Dt.AsEnumerable(0)("請求額公費1分").ToString) Then
+                                j = Val(Y2Dt.AsEnumerable(0)("請求額公費1分").ToString)
                             Else
                                 j = 0
                             End If
@@ -174,7 +175,7 @@ Module 様式第六の五保存
                             ' 500 + 1000 = 10500.
                             addrecord.費用合計 = Int(i + j + k)
                             addrecord.保険請求額 = i
-                            If Not IsDBNull(Y2Dt.AsEnumerable(0)("公費負担者番号").ToString) Then
+                            If Not IsDBNull(Y2Dt.AsEnumerable(0)("公費1負担者番号").ToString) Then
                                 addrecord.公費請求額 = j
                             Else
                                 addrecord.公費請求額 = 0
@@ -256,7 +257,7 @@ Module 様式第六の五保存
             AdpK.SelectCommand.Parameters.AddWithValue("@サービス提供年月", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
             Dim DtK As New DataTable
             AdpK.Fill(DtK)
-            Dim Adp1 As New System.Data.OleDb.OleDbDataAdapter("SELECT DATEADD(day, -1, CONVERT(date, CONVERT(varchar,YEAR(DATEADD(month,1, ?))) + '/' + CONVERT(varchar, month(DATEADD(month,1, ?))) + '/01'))", cn)
+            Dim Adp1 As New System.Data.OleDb.OleDbDataAdapter("SELECT DateAdd('d', -1, DateSerial(Year(?), Month(?) + 1, 1))", cn)
             Adp1.SelectCommand.Parameters.AddWithValue("@日付1", 提供サービス_実績フォロー.DateTimePicker1.Text)
             Adp1.SelectCommand.Parameters.AddWithValue("@日付2", 提供サービス_実績フォロー.DateTimePicker1.Text)
             Dim Dt1 As New DataTable
@@ -344,14 +345,14 @@ Module 様式第六の五保存
                                     cm.CommandText = ("UPDATE 様式第六" & " SET 公費1給付率 ='" & Val(.txt公費1給付率.Text) * 100 & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
                                     cm.ExecuteNonQuery()
                                 End If
-                                If .txt公費2給付率.Text = 1 Then
+                                If Val(.txt公費2給付率.Text) = 1 Then
                                     cm.CommandText = ("UPDATE 様式第六" & " SET 公費2給付率 ='" & "100" & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
                                     cm.ExecuteNonQuery()
                                 Else
                                     cm.CommandText = ("UPDATE 様式第六" & " SET 公費2給付率 ='" & Val(.txt公費2給付率.Text) * 100 & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
                                     cm.ExecuteNonQuery()
                                 End If
-                                If .txt公費3給付率.Text = 1 Then
+                                If Val(.txt公費3給付率.Text) = 1 Then
                                     cm.CommandText = ("UPDATE 様式第六" & " SET 公費3給付率 ='" & "100" & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
                                     cm.ExecuteNonQuery()
                                 Else
@@ -398,42 +399,42 @@ Module 様式第六の五保存
                         ' unit price. If none of the eight names match, 単位数単価保険分 is left as it
                         ' was.
                         If DtI.Rows(0)("級地区分").ToString = "1級地" Then
-                            cm.CommandText = ("UPDATE 様式第六" & " SET 単位数単価保険分 ='" & Format(DtH.Rows(0)("1級地").ToString, "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
+                            cm.CommandText = ("UPDATE 様式第六" & " SET 単位数単価保険分 ='" & Format(DtH.Rows(0)("1級地"), "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
                             cm.ExecuteNonQuery()
                         End If
                         If DtI.Rows(0)("級地区分").ToString = "2級地" Then
 
-                            cm.CommandText = ("UPDATE 様式第六" & " SET 単位数単価保険分 ='" & Format(DtH.Rows(0)("2級地").ToString, "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
+                            cm.CommandText = ("UPDATE 様式第六" & " SET 単位数単価保険分 ='" & Format(DtH.Rows(0)("2級地"), "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
                             cm.ExecuteNonQuery()
                         End If
                         If DtI.Rows(0)("級地区分").ToString = "3級地" Then
-                            cm.CommandText = ("UPDATE 様式第六" & " SET 単位数単価保険分 ='" & Format(DtH.Rows(0)("3級地").ToString, "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
+                            cm.CommandText = ("UPDATE 様式第六" & " SET 単位数単価保険分 ='" & Format(DtH.Rows(0)("3級地"), "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
                             cm.ExecuteNonQuery()
                         End If
                         If DtI.Rows(0)("級地区分").ToString = "4級地" Then
-                            cm.CommandText = ("UPDATE 様式第六" & " SET 単位数単価保険分 ='" & Format(DtH.Rows(0)("4級地").ToString, "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
+                            cm.CommandText = ("UPDATE 様式第六" & " SET 単位数単価保険分 ='" & Format(DtH.Rows(0)("4級地"), "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
                             cm.ExecuteNonQuery()
                         End If
                         If DtI.Rows(0)("級地区分").ToString = "5級地" Then
-                            cm.CommandText = ("UPDATE 様式第六" & " SET 単位数単価保険分 ='" & Format(DtH.Rows(0)("5級地").ToString, "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
+                            cm.CommandText = ("UPDATE 様式第六" & " SET 単位数単価保険分 ='" & Format(DtH.Rows(0)("5級地"), "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
                             cm.ExecuteNonQuery()
                         End If
                         If DtI.Rows(0)("級地区分").ToString = "6級地" Then
-                            cm.CommandText = ("UPDATE 様式第六" & " SET 単位数単価保険分 ='" & Format(DtH.Rows(0)("6級地").ToString, "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
+                            cm.CommandText = ("UPDATE 様式第六" & " SET 単位数単価保険分 ='" & Format(DtH.Rows(0)("6級地"), "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
                             cm.ExecuteNonQuery()
                         End If
                         If DtI.Rows(0)("級地区分").ToString = "7級地" Then
-                            cm.CommandText = ("UPDATE 様式第六" & " SET 単位数単価保険分 ='" & Format(DtH.Rows(0)("7級地").ToString, "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
+                            cm.CommandText = ("UPDATE 様式第六" & " SET 単位数単価保険分 ='" & Format(DtH.Rows(0)("7級地"), "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
                             cm.ExecuteNonQuery()
                         End If
-                        If DtI.Rows(0)("級地区分").ToString = "その地" Then
-                            cm.CommandText = ("UPDATE 様式第六" & " SET 単位数単価保険分 ='" & Format(DtH.Rows(0)("その地").ToString, "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
+                        If DtI.Rows(0)("級地区分").ToString = "その他" Then
+                            cm.CommandText = ("UPDATE 様式第六" & " SET 単位数単価保険分 ='" & Format(DtH.Rows(0)("その他"), "##.#0").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
                             cm.ExecuteNonQuery()
                         End If
                         Dim k1 As Integer
-                        ' dt2 was filled at the top of this Sub, before any UPDATE here ran. So
-                        ' every dt2 value used from here on is the one stored by the previous
-                        ' save, not the totals, price or rate just written above.
+                        ' dt2 is read again here, so the values used from here on are the totals, price
+                        ' and rate just written above.
+                        dt2.Clear() : adp2.Fill(dt2)
                         If IsDBNull(dt2.AsEnumerable(0)("単位数単価保険分").ToString) Then
                             k1 = 0
                         Else '法別が定額の介護予防の場合の「請求額保険分」
@@ -531,6 +532,7 @@ Module 様式第六の五保存
             End If
             ' This runs only when a 請求書 row for this month was found at the top of the Sub.
             If DtK.Rows.Count > 0 Then
+                dt2.Clear() : adp2.Fill(dt2)
                 Dim cn3 As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
                 Dim cm2 As OleDb.OleDbCommand
                 Try
@@ -538,18 +540,18 @@ Module 様式第六の五保存
                     cn3.Open()
                     ' Only ファイル名 and サービス提供年月 are "?" parameters. They are added below in that
                     ' order, and the other values are built into the text.
-                    cm2.CommandText = ("UPDATE 請求書" & " SET ファイル名 =?, " & "作成日付 ='" & Date.Now.ToShortDateString & "', " & "サービス提供年月 =?, " & "法別 ='" & IIf(IsDBNull(dt2.AsEnumerable(0)("公費負担者番号").ToString), 0, Left(dt2.AsEnumerable(0)("公費負担者番号").ToString, 2)) & "', " & "件数 = '1', " & "単位数_点数 ='" & IIf(IsDBNull(dt2.AsEnumerable(0)("計画単位数").ToString), "", dt2.AsEnumerable(0)("計画単位数").ToString) _
+                    cm2.CommandText = ("UPDATE 請求書" & " SET ファイル名 =?, " & "作成日付 ='" & Date.Now.ToShortDateString & "', " & "サービス提供年月 =?, " & "法別 ='" & IIf(IsDBNull(dt2.AsEnumerable(0)("公費1負担者番号").ToString), 0, Left(dt2.AsEnumerable(0)("公費1負担者番号").ToString, 2)) & "', " & "件数 = '1', " & "単位数_点数 ='" & IIf(IsDBNull(dt2.AsEnumerable(0)("計画単位数").ToString), "", dt2.AsEnumerable(0)("計画単位数").ToString) _
                                             & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
                     cm2.Parameters.AddWithValue("@ファイル名", "様式第六(" & 提供サービス_実績フォロー.氏名.Text & 提供サービス_実績フォロー.cbo実施年月.Text & ")")
                     cm2.Parameters.AddWithValue("@サービス提供年月", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Mid(提供サービス_実績フォロー.cbo実施年月.Text, 5, 2))
                     cm2.ExecuteNonQuery()
                     cm2.Parameters.Clear()
-                    ' The amounts come from dt2 as it was read at the start, and are added up with
+                    ' The amounts come from dt2 as read again above, and are added up with
                     ' the same formula as in 保存1.
-                    Dim i As Integer = Val(dt2.AsEnumerable(0)("保険請求額保険分").ToString)
+                    Dim i As Integer = Val(dt2.AsEnumerable(0)("請求額保険分").ToString)
                     Dim j As Integer
-                    If Not IsDBNull(dt2.AsEnumerable(0)("保険請求額公費分").ToString) Then
-                        j = Val(dt2.AsEnumerable(0)("保険請求額公費分").ToString)
+                    If Not IsDBNull(dt2.AsEnumerable(0)("請求額公費1分").ToString) Then
+                        j = Val(dt2.AsEnumerable(0)("請求額公費1分").ToString)
                     Else
                         j = 0
                     End If
@@ -557,7 +559,7 @@ Module 様式第六の五保存
                     cm2.CommandText = ("UPDATE 請求書" & " SET 保険請求額='" & i & "', " & "費用合計 ='" & Int(i + j + k) & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
                     cm2.ExecuteNonQuery()
                     ' 公費請求額 is j when a public-fund payer number is stored, otherwise 0.
-                    If Not IsDBNull(dt2.AsEnumerable(0)("公費負担者番号").ToString) Then
+                    If Not IsDBNull(dt2.AsEnumerable(0)("公費1負担者番号").ToString) Then
                         cm2.CommandText = ("UPDATE 請求書" & " SET 公費請求額 ='" & j & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
                         cm2.ExecuteNonQuery()
                     Else

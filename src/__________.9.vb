@@ -457,9 +457,10 @@ Partial Module 帳票様式第六の三作成
             ' Jet lets later expressions reuse the aliases 回数, 単位数 and 公費分回数 defined earlier in
             ' the same SELECT. 単位数 is the composite units reduced by the discount and made whole,
             ' e.g. 割引率 0.1 on 600 gives 540. 公費分回数 truncates, e.g. ratio 0.5 on 7 visits gives 3.
-            ' Only codes beginning "32" are listed. ORDER BY decides the order of the rows on the
-            ' form.
-            da4 = New OleDb.OleDbDataAdapter("SELECT 介護給付費単位数サービスコード.サービス内容略称 AS サービス内容, Left(介護記録サブ.サービスコード,1) AS サービスコード1, Mid([介護記録サブ.サービスコード],2,1) AS サービスコード2, Mid([介護記録サブ.サービスコード],3,1) AS サービスコード3, Mid(介護記録サブ.サービスコード,4,1) AS サービスコード4, Mid([介護記録サブ.サービスコード],5,1) AS サービスコード5, Mid(介護記録サブ.サービスコード,6,1) AS サービスコード6, 介護記録サブ.摘要, 介護記録サブ.実績計 AS 回数, CInt((1-介護記録サブ.割引率)*介護記録サブ.合成単位数) AS 単位数, [回数]*[単位数] AS サービス単位数, Int([公費日数の割合1]*[回数]) AS 公費分回数, [公費分回数]*[単位数] AS 公費対象単位数, 介護記録サブ.実施年月, 共通項目.氏名, 介護記録サブ.整理番号 FROM 共通項目 INNER JOIN (介護給付費単位数サービスコード INNER JOIN 介護記録サブ ON 介護給付費単位数サービスコード.サービスコード = 介護記録サブ.サービスコード) ON 共通項目.整理番号 = 介護記録サブ.整理番号 WHERE (((介護記録サブ.サービスコード) Like '32%') AND ((Val(介護記録サブ.整理番号))=?)) ORDER BY 介護記録サブ.サービスコード;", cnn)
+            ' Only codes of the entered code's kind (its first two digits) are listed. ORDER BY
+            ' decides the order of the rows on the form.
+            da4 = New OleDb.OleDbDataAdapter("SELECT 介護給付費単位数サービスコード.サービス内容略称 AS サービス内容, Left(介護記録サブ.サービスコード,1) AS サービスコード1, Mid([介護記録サブ.サービスコード],2,1) AS サービスコード2, Mid([介護記録サブ.サービスコード],3,1) AS サービスコード3, Mid(介護記録サブ.サービスコード,4,1) AS サービスコード4, Mid([介護記録サブ.サービスコード],5,1) AS サービスコード5, Mid(介護記録サブ.サービスコード,6,1) AS サービスコード6, 介護記録サブ.摘要, 介護記録サブ.実績計 AS 回数, CInt((1-介護記録サブ.割引率)*介護記録サブ.合成単位数) AS 単位数, [回数]*[単位数] AS サービス単位数, Int([公費日数の割合1]*[回数]) AS 公費分回数, [公費分回数]*[単位数] AS 公費対象単位数, 介護記録サブ.実施年月, 共通項目.氏名, 介護記録サブ.整理番号 FROM 共通項目 INNER JOIN (介護給付費単位数サービスコード INNER JOIN 介護記録サブ ON 介護給付費単位数サービスコード.サービスコード = 介護記録サブ.サービスコード) ON 共通項目.整理番号 = 介護記録サブ.整理番号 WHERE (((介護記録サブ.サービスコード) Like ?) AND ((Val(介護記録サブ.整理番号))=?)) ORDER BY 介護記録サブ.サービスコード;", cnn)
+            da4.SelectCommand.Parameters.AddWithValue("@サービスコード", Left(提供サービス_実績フォロー.txtサービスコード.Text, 2) & "%")
             da4.SelectCommand.Parameters.AddWithValue("@整理番号", 提供サービス_実績フォロー.txt整理番号.Text)
             dt4 = New DataTable
             da4.Fill(dt4)

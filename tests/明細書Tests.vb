@@ -10,7 +10,8 @@ Friend Module 帳票テスト
 
     Friend Const 実施年月 As String = "H27.10"
 
-    Friend Sub 利用者を登録(ByVal 氏名 As String, ByVal 給付 As String, ByVal 種類 As String, ByVal 公費数 As Integer)
+    Friend Sub 利用者を登録(ByVal 氏名 As String, ByVal 給付 As String, ByVal 種類 As String, ByVal 公費数 As Integer,
+                             Optional ByVal 公費日数の割合 As String = "1")
         Dim menu = Global.VALLATO.My.MyProject.Forms.LoginSeikyu
         menu.Show()
         menu.cmd利用者登録.PerformClick()
@@ -22,6 +23,7 @@ Friend Module 帳票テスト
         f.よみ.Text = "テスト"
         Select Case 給付
             Case "地域" : f.rdb地域密着型.PerformClick()
+            Case "予防" : f.rdb予防給付.PerformClick()
             Case Else : f.rdb介護給付.PerformClick()
         End Select
         Pump()
@@ -45,7 +47,7 @@ Friend Module 帳票テスト
             f.txt公費1負担者番号.Text = "51136018"
             f.txt公費1受給者番号.Text = "1234566"
             f.txt公費1給付率.Text = "1"
-            f.txt公費日数の割合1.Text = "1"
+            f.txt公費日数の割合1.Text = 公費日数の割合
             If 公費数 >= 2 Then
                 f.txt公費2負担者番号.Text = "12131010"
                 f.txt公費2受給者番号.Text = "7654321"
@@ -181,7 +183,8 @@ Public Class 明細書Tests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
-        帳票を消す("明細四郎", "明細公費", "明細居宅", "明細老健", "明細三公", "明細訪介", "明細訪看", "明細短生", "明細短病", "明細病三", "明細療養", "明細療公", "明細特養", "明細特公", "明細老公", "明細GH", "明細特定")
+        帳票を消す("明細四郎", "明細公費", "明細居宅", "明細老健", "明細三公", "明細訪介", "明細訪看", "明細短生", "明細短病", "明細病三", "明細療養", "明細療公", "明細特養", "明細特公", "明細老公", "明細GH", "明細特定",
+                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二")
     End Sub
 
     Private Shared Sub 明細書を作る()
@@ -455,6 +458,100 @@ Public Class 明細書Tests
                 Assert.Equal("明細特定", 枠(ws, "U10"))
                 Assert.Equal("3731", 枠(ws, "AI39", "AN39", "AS39", "AX39"))
                 Assert.Equal("1090", 枠(ws, "Y40", "AD40", "AI40", "AN40"))
+            End Sub)
+    End Sub
+
+    ''' <summary>The sheet has no failure message and was made as many times as asked.</summary>
+    Private Shared Sub 失敗なく作った(ByVal 回数 As Integer)
+        Assert.DoesNotContain(Messages, Function(m) m.Contains("失敗"))
+        Assert.Equal(回数, Messages.Where(Function(m) m.Contains("「介護給付費明細書」を作成しました。")).Count())
+    End Sub
+
+    <Fact>
+    Public Sub 介護予防特定施設入居者生活介護の明細書はコードを一桁ずつと公費分の回数を書き二度目も作れる()
+        Run(Sub()
+                利用者を登録("明細六四", "予防", "介護予防特定施設入居者生活介護", 1, 公費日数の割合:="0.5")
+                サービスを入力("351111", 7)
+                明細書を作る()
+                ' The second time, 様式第六の四保存 reads back the 請求書 row whose 作成日付 the first
+                ' wrote as yyyy/MM/dd text (SELECT * FROM 請求書 …).
+                明細書を作る()
+                失敗なく作った(2)
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第六の三）", "明細六四"))
+                ' 帳票様式第六の三作成's line: Left/Mid of the code, CInt((1 − 割引率) × 合成単位数) = 179,
+                ' 7 days, Int(公費日数の割合1 0.5 × 7) = 3 public days of 179 units
+                Assert.Equal("予防特定施設生活介護1", 枠(ws, "F23"))
+                Assert.Equal("351111", 枠(ws, "AI23", "AL23", "AO23", "AR23", "AU23", "AX23"))
+                Assert.Equal("179", 枠(ws, "BA23", "BD23", "BG23", "BJ23"))
+                Assert.Equal("7", 枠(ws, "BM23", "BP23"))
+                Assert.Equal("3", 枠(ws, "CK23", "CN23"))
+                Assert.Equal("537", 枠(ws, "CQ23", "CT23", "CW23", "CZ23", "DC23"))
+                Assert.Equal("1253", 枠(ws, "AI39", "AN39", "AS39", "AX39"))
+                Assert.Equal("1090", 枠(ws, "Y40", "AD40", "AI40", "AN40"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 介護予防認知症対応型共同生活介護_短期利用_の明細書に単位数が入る()
+        Run(Sub()
+                ' 様式第六の七保存 takes the month's last day from DateAdd('d', -1, DateSerial(Year(?), Month(?) + 1, 1))
+                利用者を登録("明細六七", "地域", "介護予防認知症対応型共同生活介護(短期利用)", 0)
+                サービスを入力("391111", 7)
+                明細書を作る()
+                失敗なく作った(1)
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第六の三）", "明細六七"))
+                Assert.Equal("391111", 枠(ws, "AI23", "AL23", "AO23", "AR23", "AU23", "AX23"))
+                ' 783 units × 7 at the 1級地 price 10.90
+                Assert.Equal("5481", 枠(ws, "AI39", "AN39", "AS39", "AX39"))
+                Assert.Equal("1090", 枠(ws, "Y40", "AD40", "AI40", "AN40"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 認知症対応型共同生活介護_短期利用_の明細書に単位数が入る()
+        Run(Sub()
+                ' 様式第六の五保存: the same month end, with the date given as the picker's text
+                利用者を登録("明細六五", "地域", "認知症対応型共同生活介護(短期利用)", 0)
+                サービスを入力("381111", 7)
+                明細書を作る()
+                失敗なく作った(1)
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第六の三）", "明細六五"))
+                Assert.Equal("短期認知症共同生活1", 枠(ws, "F23"))
+                Assert.Equal("5509", 枠(ws, "AI39", "AN39", "AS39", "AX39"))
+                Assert.Equal("1090", 枠(ws, "Y40", "AD40", "AI40", "AN40"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 介護予防認知症対応型共同生活介護_短期利用以外_の明細書に単位数が入る()
+        Run(Sub()
+                ' 様式第六の二保存: Like '37*' sums, Sum(IIf(IsNull(…))) of the '*9000' items, the month end
+                利用者を登録("明細六二", "地域", "介護予防認知症対応型共同生活介護(短期利用以外)", 0)
+                サービスを入力("371111", 7)
+                明細書を作る()
+                失敗なく作った(1)
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第六の三）", "明細六二"))
+                Assert.Equal("予防認知症共同生活介護", 枠(ws, "F23"))
+                Assert.Equal("5285", 枠(ws, "AI39", "AN39", "AS39", "AX39"))
+                Assert.Equal("1090", 枠(ws, "Y40", "AD40", "AI40", "AN40"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 介護予防短期入所生活介護の明細書は限度額管理対象外のない単位数をすべて限度額管理対象にする()
+        Run(Sub()
+                利用者を登録("明細三二", "予防", "介護予防短期入所生活介護", 0)
+                サービスを入力("241111", 7)
+                明細書を作る()
+                失敗なく作った(1)
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第三の二複数公費）", "明細三二"))
+                Assert.Equal("予防短期生活1", 枠(ws, "F26"))
+                Assert.Equal("241111", 枠(ws, "AI26", "AL26", "AO26", "AR26", "AU26", "AX26"))
+                ' 461 units × 7; Sum(IIf(IsNull([実績計])=False, …)) of the Like '*9000' items finds none: 0
+                Assert.Equal("3227", 枠(ws, "Y35", "AD35", "AI35", "AN35", "AS35", "AX35"))
+                Assert.Equal("3227", 枠(ws, "Y36", "AD36", "AI36", "AN36", "AS36", "AX36"))
+                Assert.Equal("0", 枠(ws, "Y37", "AD37", "AI37", "AN37", "AS37", "AX37"))
+                Assert.Equal("1110", 枠(ws, "Y39", "AD39", "AI39", "AN39"))
             End Sub)
     End Sub
 End Class
