@@ -409,14 +409,14 @@ Module 様式第六の二保存
                             Command03.ExecuteNonQuery()
 
 
-                            ' The rate is held as a fraction and stored as a percentage: 1 is
-                            ' written as 100, otherwise 0.9 becomes 90. This reads tb02.Rows(0),
-                            ' so the resident needs at least one 共通項目 row.
+                            ' The rate is held and stored as a percentage: 1 is written as 100,
+                            ' otherwise 90 stays 90. This reads tb02.Rows(0), so the resident
+                            ' needs at least one 共通項目 row.
                             If tb02.Rows(0).Item("保険給付率").ToString = 1 Then
                                 Command03.CommandText = "UPDATE 様式第六 SET 保険給付率 ='100' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 Command03.ExecuteNonQuery()
                             Else
-                                Command03.CommandText = "UPDATE 様式第六 SET 保険給付率 ='" & Val(tb02.Rows(0).Item("保険給付率").ToString) * 100 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                Command03.CommandText = "UPDATE 様式第六 SET 保険給付率 ='" & Val(tb02.Rows(0).Item("保険給付率").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 Command03.ExecuteNonQuery()
                             End If
 
@@ -584,10 +584,11 @@ Module 様式第六の二保存
                             Else
                                 請求額保険分 = Int(IIf(IsDBNull(tb(0).Item("単位数合計保険分").ToString), 0, Val(tb(0).Item("単位数合計保険分").ToString)) * _
                                         IIf(IsDBNull(tb(0).Item("単位数単価保険分").ToString), 0, tb(0).Item("単位数単価保険分")) * _
-                                        IIf(IsDBNull(tb(0).Item("保険給付率").ToString * 100), 0, Val(tb(0).Item("保険給付率").ToString * 100 / 100)))
+                                        IIf(IsDBNull(tb(0).Item("保険給付率").ToString * 100), 0, Val(tb(0).Item("保険給付率").ToString) / 100))
                             End If
                             Command03.CommandText = "UPDATE 様式第六 SET 請求額保険分 ='" & 請求額保険分 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             Command03.ExecuteNonQuery()
+                            tb.Clear() : cmdSQL.Fill(tb)
 
 
                             ' The subsidy copay is taken from the first matching 公費給付 row. With no

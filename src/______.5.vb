@@ -300,7 +300,7 @@ Module 様式第六の四保存
                                 cmd.ExecuteNonQuery()
 
                             Else
-                                cmd.CommandText = "UPDATE 様式第六 SET 保険給付率 ='" & Val(ADOds1.AsEnumerable()(0).Item("保険給付率").ToString) * 100 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第六 SET 保険給付率 ='" & Val(ADOds1.AsEnumerable()(0).Item("保険給付率").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             End If
                             If ADOds1.Rows.Count <> 0 Then
@@ -411,7 +411,7 @@ Module 様式第六の四保存
                             If IsDBNull(ADOds0.AsEnumerable()(0).Item("単位数単価保険分").ToString) Then
                                 金額7 = 0
                             Else
-                                金額7 = Int(IIf(IsDBNull(ADOds0.AsEnumerable()(0).Item("単位数合計保険分").ToString), 0, Val(ADOds0.AsEnumerable()(0).Item("単位数合計保険分").ToString)) * IIf(IsDBNull(ADOds0.AsEnumerable()(0).Item("単位数単価保険分").ToString), 0, ADOds0.AsEnumerable()(0).Item("単位数単価保険分")) * IIf(IsDBNull(ADOds0.AsEnumerable()(0).Item("保険給付率").ToString * 100), 0, (ADOds0.AsEnumerable()(0).Item("保険給付率").ToString * 100) / 100))
+                                金額7 = Int(IIf(IsDBNull(ADOds0.AsEnumerable()(0).Item("単位数合計保険分").ToString), 0, Val(ADOds0.AsEnumerable()(0).Item("単位数合計保険分").ToString)) * IIf(IsDBNull(ADOds0.AsEnumerable()(0).Item("単位数単価保険分").ToString), 0, ADOds0.AsEnumerable()(0).Item("単位数単価保険分")) * IIf(IsDBNull(ADOds0.AsEnumerable()(0).Item("保険給付率").ToString * 100), 0, Val(ADOds0.AsEnumerable()(0).Item("保険給付率").ToString) / 100))
                             End If
 
                             cmd.CommandText = "UPDATE 様式第六 SET 請求額保険分 ='" & 金額7 & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
@@ -466,6 +466,7 @@ Module 様式第六の四保存
                                 End If
                             End If
 
+                            ADOds0.Clear() : ADOda.Fill(ADOds0)
                             Dim S単位保険分 As Integer = Val(ADOds0.AsEnumerable()(0).Item("単位数合計保険分").ToString)
                             Dim S単位数単価保険分 As Integer = Val(ADOds0.AsEnumerable()(0).Item("単位数単価保険分").ToString)
                             Dim S請求額保険分 As Integer = Val(ADOds0.AsEnumerable()(0).Item("請求額保険分").ToString)

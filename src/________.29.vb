@@ -538,20 +538,20 @@ Module 様式第六の七保存
 
                             ' table2 is selected by 氏名 alone, and this line reads its first row
                             ' before the count check at 481, so with no match Rows(0) throws and
-                            ' the catch ends the method. A stored rate of 1 becomes 100; any other
-                            ' value is scaled, so 0.9 gives 90. An empty rate text cannot be
-                            ' compared with 1 and also throws.
+                            ' the catch ends the method. 共通項目 holds the rate as a percent, as
+                            ' 様式第六 does: a stored rate of 1 becomes 100 and 90 stays 90. An empty
+                            ' rate text cannot be compared with 1 and also throws.
                             If table2.Rows(0).Item("保険給付率").ToString = 1 Then
                                 cmd.CommandText = "UPDATE 様式第六 SET 保険給付率 ='" & 100 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             Else
-                                cmd.CommandText = "UPDATE 様式第六 SET 保険給付率 ='" & Val(table2.Rows(0).Item("保険給付率").ToString) * 100 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第六 SET 保険給付率 ='" & Val(table2.Rows(0).Item("保険給付率").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
 
                             End If
                             If table2.Rows.Count <> 0 Then
-                                ' The rates the registration form holds (共通項目 has none), scaled as 保険給付率:
-                                ' 1 becomes 100 and 0.5 becomes 50.
+                                ' The rates the registration form holds (共通項目 has none) are fractions,
+                                ' written as percents: 1 becomes 100 and 0.5 becomes 50.
                                 If Val(.txt公費1給付率.Text) = 1 Then
                                     cmd.CommandText = "UPDATE 様式第六 SET 公費1給付率 ='" & 100 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                     cmd.ExecuteNonQuery()
@@ -664,15 +664,15 @@ Module 様式第六の七保存
                                 nyukin日数 = 0
                             Else
                                 ' table1 is read again above, so 単位数合計保険分, 単位数単価保険分 and
-                                ' 保険給付率 here are the ones just written. Units times unit price is cut
-                                ' to a whole number by Int first, for example 24000 × 10.9 =
-                                ' 261600. That result is then multiplied by Val(保険給付率 × 100) /
-                                ' 100, which is the stored rate itself.
-                                nyukin日数 = Int(IIf(IsDBNull(table1.Rows(0).Item("単位数合計保険分").ToString), 0, Val(table1.Rows(0).Item("単位数合計保険分").ToString)) * IIf(IsDBNull(table1.Rows(0).Item("単位数単価保険分").ToString), 0, table1.Rows(0).Item("単位数単価保険分").ToString)) * IIf(IsDBNull(table1.Rows(0).Item("保険給付率").ToString * 100), 0, Val(table1.Rows(0).Item("保険給付率").ToString * 100) / 100)
+                                ' 保険給付率 here are the ones just written. The claim is units × unit
+                                ' price × the percent rate / 100, cut to a whole number by Int, for
+                                ' example Int(24000 × 10.9 × 90 / 100) = 235440.
+                                nyukin日数 = Int(IIf(IsDBNull(table1.Rows(0).Item("単位数合計保険分").ToString), 0, Val(table1.Rows(0).Item("単位数合計保険分").ToString)) * IIf(IsDBNull(table1.Rows(0).Item("単位数単価保険分").ToString), 0, table1.Rows(0).Item("単位数単価保険分").ToString) * IIf(IsDBNull(table1.Rows(0).Item("保険給付率").ToString * 100), 0, Val(table1.Rows(0).Item("保険給付率").ToString) / 100))
                             End If
 
                             cmd.CommandText = "UPDATE 様式第六 SET 請求額保険分 ='" & nyukin日数 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             cmd.ExecuteNonQuery()
+                            table1.Clear() : da1.Fill(table1)
                             ' Set only when a 公費給付 row matches the name, month and 整理番号.
                             If table3.Rows.Count <> 0 Then
                                 If Not IsDBNull(table3.Rows(0).Item("痴呆対応型共同生活介護本人負担額").ToString) Then
@@ -737,8 +737,8 @@ Module 様式第六の七保存
                                     ' this program's public claim and its public copayment:
                                     ' Int(24000 × 10.9 − 235440 − 0 − 0) = 26160. All three blocks
                                     ' write the same column, so when several programs are entered
-                                    ' the 公費3 result is kept. The inputs come from table1 as
-                                    ' loaded, not from the claims written above.
+                                    ' the 公費3 result is kept. table1 is read again after the
+                                    ' insurance claim, not after the public claims written above.
                                     nyukin日数 = Int((IIf(IsDBNull(table1.Rows(0).Item("単位数合計保険分").ToString), 0, Val(table1.Rows(0).Item("単位数合計保険分").ToString))) * (IIf(IsDBNull(table1.Rows(0).Item("単位数単価保険分").ToString), 0, table1.Rows(0).Item("単位数単価保険分"))) - IIf(IsDBNull(table1.Rows(0).Item("請求額保険分").ToString), 0, Val(table1.Rows(0).Item("請求額保険分").ToString)) - IIf(IsDBNull(table1.Rows(0).Item("請求額公費1分").ToString), 0, Val(table1.Rows(0).Item("請求額公費1分").ToString)) - IIf(IsDBNull(table1.Rows(0).Item("利用者負担額公費1分").ToString), 0, Val(table1.Rows(0).Item("利用者負担額公費1分").ToString)))
                                 End If
                                 cmd.CommandText = "UPDATE 様式第六 SET 利用者負担額保険分 ='" & nyukin日数 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)

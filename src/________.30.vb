@@ -414,17 +414,17 @@ Module 様式第六の三保存
                     End If
                     cm.CommandText = "UPDATE 様式第六 SET 外泊日数 ='" & Val(str.txt外泊日数.Text) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     cm.ExecuteNonQuery()
-                    ' 共通項目 holds the rate as a fraction while 様式第六 holds a percent, so "1" becomes
-                    ' 100 and "0.9" becomes 90.
+                    ' 共通項目 holds the rate as a percent, as 様式第六 does, so "1" becomes 100 and
+                    ' "90" stays 90.
                     If Tableキ(0)("保険給付率").ToString = "1" Then
                         cm.CommandText = "UPDATE 様式第六 SET 保険給付率 = 100 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cm.ExecuteNonQuery()
                     Else
-                        cm.CommandText = "UPDATE 様式第六 SET 保険給付率 ='" & Val(Tableキ(0)("保険給付率").ToString) * 100 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cm.CommandText = "UPDATE 様式第六 SET 保険給付率 ='" & Val(Tableキ(0)("保険給付率").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cm.ExecuteNonQuery()
                     End If
-                    ' A 公費 rate is written only when that 公費's 受給者番号 is filled, with the same
-                    ' fraction-to-percent rule.
+                    ' A 公費 rate is written only when that 公費's 受給者番号 is filled; the form holds
+                    ' it as a fraction, written as a percent ("1" becomes 100).
                     If Tableキ.Rows.Count <> 0 Then
                         If str.txt公費1受給者番号.Text <> "" Then
                             If str.txt公費1給付率.Text = "1" Then
@@ -517,16 +517,17 @@ Module 様式第六の三保存
                     TableA.Clear() : AdapterA.Fill(TableA)
                     請求額 = Int(Int(サ単数 * Val(TableA(0)("単位数単価保険分").ToString)) * 利 / 100)
                     ' TableA is read again above, so the reads from here on give the units, price
-                    ' and rate just written. The insurance claim is Int(units × unit price) × rate / 100.
+                    ' and rate just written. The insurance claim is Int(units × unit price × rate / 100).
                     ' For example, 24000 units at 10.27 gives 246480, and at a rate of 90 that
                     ' becomes 221832.
                     If IsDBNull(TableA(0)("単位数単価保険分").ToString) Then
                         請求額 = 0
                     Else
-                        請求額 = Int(IIf(IsDBNull(TableA(0)("単位数合計保険分").ToString), 0, Val(TableA(0)("単位数合計保険分").ToString)) * IIf(IsDBNull(TableA(0)("単位数単価保険分").ToString), 0, TableA(0)("単位数単価保険分").ToString)) * IIf(IsDBNull(TableA(0)("保険給付率").ToString * 100), 0, Val(TableA(0)("保険給付率").ToString * 100) / 100)
+                        請求額 = Int(IIf(IsDBNull(TableA(0)("単位数合計保険分").ToString), 0, Val(TableA(0)("単位数合計保険分").ToString)) * IIf(IsDBNull(TableA(0)("単位数単価保険分").ToString), 0, TableA(0)("単位数単価保険分").ToString) * IIf(IsDBNull(TableA(0)("保険給付率").ToString * 100), 0, Val(TableA(0)("保険給付率").ToString) / 100))
                     End If
                     cm.CommandText = "UPDATE 様式第六 SET 請求額保険分 ='" & 請求額 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     cm.ExecuteNonQuery()
+                    TableA.Clear() : AdapterA.Fill(TableA)
                     If Table各.Rows.Count <> 0 Then
                         If str.txt公費1受給者番号.Text <> "" Then
                             ' Every filled 公費 takes its co-payment from the same 痴呆対応型共同生活介護本人負担額

@@ -324,19 +324,20 @@ Module 様式第六の五保存
                         '外泊日数
                         cm.CommandText = ("UPDATE 様式第六" & " SET 外泊日数 ='" & Val(.txt外泊日数.Text) & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
                         cm.ExecuteNonQuery()
-                        ' 保険給付率 is stored as a fraction and written as a percent: 0.9 becomes 90,
-                        ' and exactly 1 is written as "100". Only the first 共通項目 row with this
+                        ' 保険給付率 is stored as a percent and written as it is: 90 stays 90, and
+                        ' exactly 1 is written as "100". Only the first 共通項目 row with this
                         ' name is read.
                         If DtA.AsEnumerable(0)("保険給付率").ToString = 1 Then
                             cm.CommandText = ("UPDATE 様式第六" & " SET 保険給付率 ='" & "100" & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
                             cm.ExecuteNonQuery()
                         Else
-                            cm.CommandText = ("UPDATE 様式第六" & " SET 保険給付率 ='" & Val(DtA.AsEnumerable(0)("保険給付率").ToString) * 100 & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
+                            cm.CommandText = ("UPDATE 様式第六" & " SET 保険給付率 ='" & Val(DtA.AsEnumerable(0)("保険給付率").ToString) & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
                             cm.ExecuteNonQuery()
                         End If
                         If DtA.Rows.Count <> 0 Then
                             ' The 公費2 and 公費3 rates are written only when the 公費1 rate text is
-                            ' filled in. Each rate is turned into a percent the same way as 保険給付率.
+                            ' filled in. Each rate is a fraction on the form, written as a percent
+                            ' (1 becomes 100, 0.5 becomes 50).
                             If .txt公費1給付率.Text <> "" Then
                                 If .txt公費1給付率.Text = 1 Then
                                     cm.CommandText = ("UPDATE 様式第六" & " SET 公費1給付率 ='" & "100" & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
@@ -438,9 +439,9 @@ Module 様式第六の五保存
                         If IsDBNull(dt2.AsEnumerable(0)("単位数単価保険分").ToString) Then
                             k1 = 0
                         Else '法別が定額の介護予防の場合の「請求額保険分」
-                            ' 請求額保険分 is 単位数合計保険分 × 単位数単価保険分 × the rate term, cut to a whole number
-                            ' by Int. For example, 9810.9 becomes 9810.
-                            k1 = Int(IIf(IsDBNull(dt2.AsEnumerable(0)("単位数合計保険分").ToString), 0, Val(dt2.AsEnumerable(0)("単位数合計保険分").ToString)) * IIf(IsDBNull(dt2.AsEnumerable(0)("単位数単価保険分").ToString), 0, dt2.AsEnumerable(0)("単位数単価保険分")) * IIf(IsDBNull(dt2.AsEnumerable(0)("保険給付率").ToString * 100), 0, Val(dt2.AsEnumerable(0)("保険給付率").ToString * 100) / 100))
+                            ' 請求額保険分 is 単位数合計保険分 × 単位数単価保険分 × 保険給付率 / 100, cut to a whole
+                            ' number by Int. For example, 9810.9 becomes 9810.
+                            k1 = Int(IIf(IsDBNull(dt2.AsEnumerable(0)("単位数合計保険分").ToString), 0, Val(dt2.AsEnumerable(0)("単位数合計保険分").ToString)) * IIf(IsDBNull(dt2.AsEnumerable(0)("単位数単価保険分").ToString), 0, dt2.AsEnumerable(0)("単位数単価保険分")) * IIf(IsDBNull(dt2.AsEnumerable(0)("保険給付率").ToString * 100), 0, Val(dt2.AsEnumerable(0)("保険給付率").ToString) / 100))
                         End If
                         cm.CommandText = ("UPDATE 様式第六" & " SET 請求額保険分 ='" & k1 & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
                         cm.ExecuteNonQuery()
@@ -488,6 +489,7 @@ Module 様式第六の五保存
                                 cm.ExecuteNonQuery()
                             End If
                         End If
+                        dt2.Clear() : adp2.Fill(dt2)
                         ' Each filled 公費 slot writes 利用者負担額保険分 again, so the last filled slot (3,
                         ' then 2, then 1 in reverse) decides the stored value.
                         If .txt公費1受給者番号.Text <> "" Then

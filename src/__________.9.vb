@@ -359,15 +359,15 @@ Partial Module 帳票様式第六の三作成
             .Cells(40, 35) = IIf(Len(dt(0)("単位数単価保険分").ToString) = 2, 0, Mid(dt(0)("単位数単価保険分").ToString, 4, 1))
             .Cells(40, 40) = IIf(Len(dt(0)("単位数単価保険分").ToString) = 4, 0, Microsoft.VisualBasic.Right(dt(0)("単位数単価保険分").ToString, 1))
 
-            ' 保険給付率 is held as a fraction and scaled to a percentage here. 0.9 becomes 90 and
-            ' prints as blank,9,0. 1 becomes 100 and prints as 1,0,0. The string-times-number
-            ' arithmetic depends on implicit conversion.
-            .Cells(41, 25) = IIf(dt(0)("保険給付率").ToString * 100 = 100, 1, "")
-            .Cells(41, 30) = IIf(dt(0)("保険給付率").ToString * 100 < 100, Left(dt(0)("保険給付率").ToString * 100, 1), 0)
-            .Cells(41, 35) = Microsoft.VisualBasic.Right(dt(0)("保険給付率").ToString * 100, 1)
+            ' 保険給付率 is held as a percentage, as the builders write it. 90 prints as
+            ' blank,9,0 and 100 prints as 1,0,0. The string-to-number comparisons depend on
+            ' implicit conversion.
+            .Cells(41, 25) = IIf(dt(0)("保険給付率").ToString = 100, 1, "")
+            .Cells(41, 30) = IIf(dt(0)("保険給付率").ToString < 100, Left(dt(0)("保険給付率").ToString, 1), 0)
+            .Cells(41, 35) = Microsoft.VisualBasic.Right(dt(0)("保険給付率").ToString, 1)
             If 利用者登録.txt公費1受給者番号.Text <> "" Then
                 If IsDBNull(dt(0)("公費1給付率").ToString) = False Then
-                    ' Unlike 保険給付率, the 公費 rates are compared and split without scaling, so they
+                    ' Like 保険給付率, the 公費 rates are compared and split without scaling, so they
                     ' are expected to be stored as percentages already. For example, 100 prints as
                     ' 1,0,0.
                     .Cells(41, 55) = IIf(dt(0)("公費1給付率").ToString = 100, 1, "")

@@ -478,12 +478,12 @@ Partial Module 帳票サービス提供証明書10作成
         excelsheet.Cells(40, 35) = IIf(Len(dtA(0).Item("単位数単価保険分").ToString) = 2, 0, Mid(dtA(0).Item("単位数単価保険分").ToString, 4, 1))
         excelsheet.Cells(40, 40) = IIf(Len(dtA(0).Item("単位数単価保険分").ToString) = 4, 0, Right(dtA(0).Item("単位数単価保険分").ToString, 1))
 
-        ' Here the rate string is multiplied by 100, so it is expected as a fraction. For example,
-        ' 0.9 gives 90, which fills the boxes as blank, 9, 0, and 1 gives 100, which fills them as
-        ' 1, 0, 0. A value that does not convert to a number throws.
-        excelsheet.Cells(41, 25) = IIf(dtA(0).Item("保険給付率").ToString * 100 = 100, 1, "")
-        excelsheet.Cells(41, 30) = IIf(dtA(0).Item("保険給付率").ToString * 100 < 100, Left(dtA(0).Item("保険給付率").ToString * 100, 1), 0)
-        excelsheet.Cells(41, 35) = Right(dtA(0).Item("保険給付率").ToString * 100, 1)
+        ' The rate is held as a percentage, as the 様式第六 builders write it. For example, 90 fills
+        ' the boxes as blank, 9, 0, and 100 fills them as 1, 0, 0. A value that does not convert
+        ' to a number throws.
+        excelsheet.Cells(41, 25) = IIf(dtA(0).Item("保険給付率").ToString = 100, 1, "")
+        excelsheet.Cells(41, 30) = IIf(dtA(0).Item("保険給付率").ToString < 100, Left(dtA(0).Item("保険給付率").ToString, 1), 0)
+        excelsheet.Cells(41, 35) = Right(dtA(0).Item("保険給付率").ToString, 1)
 
         ' A public-fund rate is written only when the matching 受給者番号 box on the 利用者登録 form is not
         ' empty.

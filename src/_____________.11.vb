@@ -506,6 +506,7 @@ Module 様式第六保存
 
                         comm.CommandText = "UPDATE 様式第六 SET 請求額保険分 ='" & i & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         comm.ExecuteNonQuery()
+                        dt1.Clear() : da1.Fill(dt1)
 
                         If Not dt6.Rows.Count = 0 Then
                             ' The same co-payment from the month's public-benefit history goes to

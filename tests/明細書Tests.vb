@@ -461,6 +461,21 @@ Public Class 明細書Tests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub 公費のある特定施設入居者生活介護は給付率九十で保険に請求する()
+        Run(Sub()
+                利用者を登録("明細特定", "介護", "特定施設入居者生活介護", 1)
+                サービスを入力("331111", 7)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第六の三）", "明細特定"))
+                ' 共通項目 holds 90 (percent): the boxes read blank, 9, 0 and the 公費 1 (100) reads 1, 0, 0;
+                ' 3731 units at 10.90, 90 %: claim Int(36601.11)
+                Assert.Equal("90", 枠(ws, "Y41", "AD41", "AI41"))
+                Assert.Equal("100", 枠(ws, "BC41", "BH41", "BM41"))
+                Assert.Equal("36601", 枠(ws, "AD42", "AI42", "AN42", "AS42", "AX42"))
+            End Sub)
+    End Sub
+
     ''' <summary>The sheet has no failure message and was made as many times as asked.</summary>
     Private Shared Sub 失敗なく作った(ByVal 回数 As Integer)
         Assert.DoesNotContain(Messages, Function(m) m.Contains("失敗"))
