@@ -59,11 +59,19 @@ Public Module 画面操作
         Next
     End Sub
 
-    ''' <summary>Closes every form but the host, so the next test starts from the menu.</summary>
+    ''' <summary>
+    ''' Closes every form but the host, and the default instances that are hidden (no longer among the
+    ''' open forms), so the next test starts from the menu with new forms.
+    ''' </summary>
     Public Sub CloseAll()
         Run(Sub()
                 For Each f In Application.OpenForms.Cast(Of Form)().ToList()
                     If f IsNot host Then f.Dispose()
+                Next
+                Dim forms = Global.VALLATO.My.MyProject.Forms
+                For Each field In forms.GetType().GetFields(BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance)
+                    Dim f = TryCast(field.GetValue(forms), Form)
+                    If f IsNot Nothing Then f.Dispose()
                 Next
             End Sub)
     End Sub
