@@ -126,13 +126,13 @@ Partial Module 様式第三の二保存
                         R.退所年月日 = IIf(.txt退所日.Text = "", "", .txt退所日.Text)
 
                         R.短期入所実日数 = IIf(IsDBNull(ServDataTable(0)("予定計").ToString), "", ServDataTable(0)("予定計").ToString)
-                        ' A stored rate of exactly 1 is recorded as 100. Any other value is
-                        ' multiplied by 100, so "0.9" becomes 90. The comparison converts the text
+                        ' A stored rate of exactly 1 is recorded as 100. Any other value is a
+                        ' percent and kept, so "90" stays 90. The comparison converts the text
                         ' to a number, so non-numeric text throws and falls into the Catch.
                         If 共通項目DataTable(0)("保険給付率").ToString = 1 Then
                             R.保険給付率 = 100
                         Else
-                            R.保険給付率 = Val(IIf(IsDBNull(共通項目DataTable(0)("保険給付率").ToString), 0, 共通項目DataTable(0)("保険給付率").ToString)) * 100
+                            R.保険給付率 = Val(IIf(IsDBNull(共通項目DataTable(0)("保険給付率").ToString), 0, 共通項目DataTable(0)("保険給付率").ToString))
                         End If
 
                         ' Subsidy rates are filled only when a subsidy record exists for this

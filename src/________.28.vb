@@ -78,14 +78,14 @@ Partial Module 様式第三の二保存
                         Insert1.CommandText = "UPDATE 様式第三 SET 短期入所実日数 ='" & SQL文字列(IIf(IsDBNull(DbTable4(0)("予定計").ToString), "", DbTable4(0)("予定計").ToString)) & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         Insert1.ExecuteNonQuery()
 
-                        ' The stored 保険給付率 is a fraction, and the form column gets a percentage.
-                        ' For example, 1 is written as '100' and 0.9 as 90. Comparing the text
+                        ' The stored 保険給付率 is a percentage, and the form column gets it as it is.
+                        ' For example, 1 is written as '100' and 90 as 90. Comparing the text
                         ' with 1 converts it to Double, so non-numeric text throws into the Catch.
                         If DbTable2(0)("保険給付率").ToString = 1 Then
                             Insert1.CommandText = "UPDATE 様式第三 SET 保険給付率 ='100' WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             Insert1.ExecuteNonQuery()
                         Else
-                            Insert1.CommandText = "UPDATE 様式第三 SET 保険給付率 ='" & Val(IIf(IsDBNull(DbTable2(0)("保険給付率").ToString), 0, DbTable2(0)("保険給付率").ToString)) * 100 & "' WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            Insert1.CommandText = "UPDATE 様式第三 SET 保険給付率 ='" & Val(IIf(IsDBNull(DbTable2(0)("保険給付率").ToString), 0, DbTable2(0)("保険給付率").ToString)) & "' WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             Insert1.ExecuteNonQuery()
                         End If
 
@@ -215,8 +215,8 @@ Partial Module 様式第三の二保存
                             保険分請求額 = 0
                             公費請求額 = 0
                         Else
-                            保険分請求額 = IIf(IsDBNull(DbTable1(0)("給付単位数保険分").ToString), 0, Val(DbTable1(0)("給付単位数保険分").ToString)) * IIf(IsDBNull(DbTable1(0)("単位数単価").ToString), 0, DbTable1(0)("単位数単価")) * IIf(IsDBNull(DbTable1(0)("保険給付率").ToString * 100), 0, Val(DbTable1(0)("保険給付率").ToString * 100)) / 100
-                            公費請求額 = Int(IIf(IsDBNull(DbTable1(0)("給付単位数保険分").ToString), 0, Val(DbTable1(0)("給付単位数保険分").ToString)) * IIf(IsDBNull(DbTable1(0)("単位数単価").ToString), 0, DbTable1(0)("単位数単価")) * IIf(IsDBNull(DbTable1(0)("保険給付率").ToString * 100), 0, Val(DbTable1(0)("保険給付率").ToString * 100) / 100))
+                            保険分請求額 = IIf(IsDBNull(DbTable1(0)("給付単位数保険分").ToString), 0, Val(DbTable1(0)("給付単位数保険分").ToString)) * IIf(IsDBNull(DbTable1(0)("単位数単価").ToString), 0, DbTable1(0)("単位数単価")) * IIf(IsDBNull(DbTable1(0)("保険給付率").ToString * 100), 0, Val(DbTable1(0)("保険給付率").ToString)) / 100
+                            公費請求額 = Int(IIf(IsDBNull(DbTable1(0)("給付単位数保険分").ToString), 0, Val(DbTable1(0)("給付単位数保険分").ToString)) * IIf(IsDBNull(DbTable1(0)("単位数単価").ToString), 0, DbTable1(0)("単位数単価")) * IIf(IsDBNull(DbTable1(0)("保険給付率").ToString * 100), 0, Val(DbTable1(0)("保険給付率").ToString) / 100))
                         End If
 
                         ' Both amounts come from the same product; the first is rounded on

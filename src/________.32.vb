@@ -186,12 +186,12 @@ Module 様式第四の二保存
                         m6.退所年月日 = IIf(.txt退所日.Text = "", "", .txt退所日.Text)
                         m6.短期入所実日数 = IIf(IsDBNull(dt4(0).Item("予定計").ToString) = True, "", dt4(0).Item("予定計").ToString)
 
-                        ' Rates are held as fractions and stored as percentages: 0.9 becomes 90,
-                        ' and 1 becomes 100.
+                        ' 保険給付率 is held as a percentage and stored as it is (90 stays 90, 1
+                        ' becomes 100); the 公費 rates are fractions stored as percentages.
                         If CDbl(dt2(0).Item("保険給付率").ToString) = 1 Then
                             m6.保険給付率 = 100
                         Else
-                            m6.保険給付率 = Val(IIf(IsDBNull(dt2(0).Item("保険給付率").ToString) = True, 0, dt2(0).Item("保険給付率").ToString)) * 100
+                            m6.保険給付率 = Val(IIf(IsDBNull(dt2(0).Item("保険給付率").ToString) = True, 0, dt2(0).Item("保険給付率").ToString))
                         End If
 
                         ' Public-fund rates are filled only when a 公費給付 row matches the name,

@@ -17,7 +17,7 @@ Partial Module 様式第四の二保存
             da2.SelectCommand.Parameters.AddWithValue("氏名", 提供サービス_実績フォロー.氏名.Text)
             Dim ds2 As New DataTable
             da2.Fill(ds2)
-            Dim da3 As New OleDb.OleDbDataAdapter("SELECT 公費給付.* FROM 公費給付 INNER JOIN 共通項目 ON 公費給付.整理番 = 共通項目.整理番号  Where (共通項目.氏名) = ? And (公費給付.実施年月)=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " ORDER BY 共通項目.氏名;", cn)
+            Dim da3 As New OleDb.OleDbDataAdapter("SELECT 公費給付.* FROM 公費給付 INNER JOIN 共通項目 ON 公費給付.整理番号 = 共通項目.整理番号  Where (共通項目.氏名) = ? And (公費給付.実施年月)=? AND 共通項目.整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " ORDER BY 共通項目.氏名;", cn)
             da3.SelectCommand.Parameters.AddWithValue("氏名", 提供サービス_実績フォロー.氏名.Text)
             da3.SelectCommand.Parameters.AddWithValue("実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
             Dim ds3 As New DataTable()
@@ -123,7 +123,7 @@ Partial Module 様式第四の二保存
                         cmd.Parameters.Clear()
                         ' The string is compared with the number 1 under late binding, so it is
                         ' converted to Double first. A rate of exactly 1 is stored as '100'; any
-                        ' other rate is stored as Val × 100, e.g. 0.9 gives '90'. An empty rate
+                        ' other rate is a percentage stored as Val, e.g. 90 gives '90'. An empty rate
                         ' makes the conversion throw.
                         If ds2(0)("保険給付率").ToString = 1 Then
                             cmd.CommandText = "UPDATE 様式第四 SET 保険給付率 ='100' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
@@ -131,7 +131,7 @@ Partial Module 様式第四の二保存
                         Else
                             ' Val stops at the first non-numeric character and gives 0 for empty
                             ' text, so an unreadable rate is stored as '0'.
-                            cmd.CommandText = "UPDATE 様式第四 SET 保険給付率 ='" & Val(IIf(IsDBNull(ds2(0)("保険給付率").ToString), 0, ds2(0)("保険給付率").ToString)) * 100 & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd.CommandText = "UPDATE 様式第四 SET 保険給付率 ='" & Val(IIf(IsDBNull(ds2(0)("保険給付率").ToString), 0, ds2(0)("保険給付率").ToString)) & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             cmd.ExecuteNonQuery()
                         End If
 
@@ -310,8 +310,8 @@ Partial Module 様式第四の二保存
                             ' the same product truncated by Int; the larger of the two is stored.
                             ' The inputs come from the ds1 snapshot, so a unit price written above
                             ' is not seen until the next save.
-                            num6 = IIf(IsDBNull(ds1(0)("給付単位数保険分").ToString), 0, Val(ds1(0)("給付単位数保険分").ToString)) * IIf(IsDBNull(ds1(0)("単位数単価").ToString), 0, Val(ds1(0)("単位数単価"))) * IIf(IsDBNull(ds1(0)("保険給付率").ToString * 100), 0, Val(ds1(0)("保険給付率").ToString * 100)) / 100
-                            num7 = Int(IIf(IsDBNull(ds1(0)("給付単位数保険分").ToString), 0, Val(ds1(0)("給付単位数保険分").ToString)) * IIf(IsDBNull(ds1(0)("単位数単価").ToString), 0, Val(ds1(0)("単位数単価"))) * IIf(IsDBNull(ds1(0)("保険給付率").ToString * 100), 0, Val(ds1(0)("保険給付率").ToString * 100)) / 100)
+                            num6 = IIf(IsDBNull(ds1(0)("給付単位数保険分").ToString), 0, Val(ds1(0)("給付単位数保険分").ToString)) * IIf(IsDBNull(ds1(0)("単位数単価").ToString), 0, Val(ds1(0)("単位数単価"))) * IIf(IsDBNull(ds1(0)("保険給付率").ToString * 100), 0, Val(ds1(0)("保険給付率").ToString)) / 100
+                            num7 = Int(IIf(IsDBNull(ds1(0)("給付単位数保険分").ToString), 0, Val(ds1(0)("給付単位数保険分").ToString)) * IIf(IsDBNull(ds1(0)("単位数単価").ToString), 0, Val(ds1(0)("単位数単価"))) * IIf(IsDBNull(ds1(0)("保険給付率").ToString * 100), 0, Val(ds1(0)("保険給付率").ToString)) / 100)
 
                         End If
                         If num6 >= num7 Then
@@ -364,10 +364,10 @@ Partial Module 様式第四の二保存
                                 End If
                                 num6 = Int(IIf(IsDBNull(ds1(0)("給付単位数公費分").ToString), 0, Val(ds1(0)("給付単位数公費分").ToString)) * (.txt公費1給付率.Text * 100 - .txt保険給付率.Text) / 100 - IIf(IsDBNull(ds1(0)("利用者負担額公費分").ToString), 0, Val(ds1(0)("利用者負担額公費分").ToString)))
                                 ' num1 still holds the snapshot's 計画単位数 here. The amount is
-                                ' Int(Int(units × price) × (公費1給付率 − 保険給付率 × 100) / 100) −
+                                ' Int(Int(units × price) × (公費1給付率 − 保険給付率) / 100) −
                                 ' 利用者負担額公費分, and every input is the stored value from before this
                                 ' save.
-                                cmd.CommandText = "UPDATE 様式第四 SET 保険請求額公費分 ='" & Int(Int(num1 * Val(ds1(0)("単位数単価").ToString)) * Val((ds1(0)("公費1給付率").ToString - Val(ds1(0)("保険給付率").ToString * 100)) / 100)) - Val(ds1(0)("利用者負担額公費分").ToString) & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第四 SET 保険請求額公費分 ='" & Int(Int(num1 * Val(ds1(0)("単位数単価").ToString)) * Val((ds1(0)("公費1給付率").ToString - Val(ds1(0)("保険給付率").ToString)) / 100)) - Val(ds1(0)("利用者負担額公費分").ToString) & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             End If
                             If .txt公費2受給者番号.Text <> "" Then
@@ -392,10 +392,10 @@ Partial Module 様式第四の二保存
                                 cmd.ExecuteNonQuery()
                                 cmd.Parameters.Clear()
                                 Dim num11 As Integer = ds1(0)("利用者負担額公費分").ToString
-                                num6 = Int(Int(num1 * Val(ds1(0)("単位数単価").ToString)) * (Val(ds1(0)("公費2給付率").ToString) - Val((ds1(0)("保険給付率").ToString * 100)) / 100) - Val(ds1(0)("利用者負担額公費分").ToString))
+                                num6 = Int(Int(num1 * Val(ds1(0)("単位数単価").ToString)) * (Val(ds1(0)("公費2給付率").ToString) - Val((ds1(0)("保険給付率").ToString)) / 100) - Val(ds1(0)("利用者負担額公費分").ToString))
                                 ' This has the same structure as the 公費1 amount, but uses 公費2給付率,
                                 ' with num1 now holding the stored 給付単位数公費分.
-                                cmd.CommandText = "UPDATE 様式第四 SET 保険請求額公費分 ='" & Int(Int(num1 * Val(ds1(0)("単位数単価").ToString)) * (Val(ds1(0)("公費2給付率").ToString) - Val((ds1(0)("保険給付率").ToString * 100)) / 100) - Val(ds1(0)("利用者負担額公費分").ToString)) & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第四 SET 保険請求額公費分 ='" & Int(Int(num1 * Val(ds1(0)("単位数単価").ToString)) * (Val(ds1(0)("公費2給付率").ToString) - Val((ds1(0)("保険給付率").ToString)) / 100) - Val(ds1(0)("利用者負担額公費分").ToString)) & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             End If
                             If .txt公費3受給者番号.Text <> "" Then
@@ -421,16 +421,16 @@ Partial Module 様式第四の二保存
 
                                 Dim num11 As Integer = ds1(0)("利用者負担額公費分").ToString
 
-                                num6 = Int(Int(num1 * Val(ds1(0)("単位数単価").ToString)) * (Val(ds1(0)("公費3給付率").ToString) - Val((ds1(0)("保険給付率").ToString * 100)) / 100) - Val(ds1(0)("利用者負担額公費分").ToString))
+                                num6 = Int(Int(num1 * Val(ds1(0)("単位数単価").ToString)) * (Val(ds1(0)("公費3給付率").ToString) - Val((ds1(0)("保険給付率").ToString)) / 100) - Val(ds1(0)("利用者負担額公費分").ToString))
                                 ' This matches the 公費2 amount, using 公費3給付率.
-                                cmd.CommandText = "UPDATE 様式第四 SET 保険請求額公費分 ='" & Int(Int(num1 * Val(ds1(0)("単位数単価").ToString)) * (Val(ds1(0)("公費3給付率").ToString) - Val((ds1(0)("保険給付率").ToString * 100)) / 100) - Val(ds1(0)("利用者負担額公費分").ToString)) & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第四 SET 保険請求額公費分 ='" & Int(Int(num1 * Val(ds1(0)("単位数単価").ToString)) * (Val(ds1(0)("公費3給付率").ToString) - Val((ds1(0)("保険給付率").ToString)) / 100) - Val(ds1(0)("利用者負担額公費分").ToString)) & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             End If
                         End If
 
                         num4 = Val(ds1(0)("給付単位数保険分").ToString)
                         num6 = Val(ds1(0)("単位数単価").ToString)
-                        num7 = Int(Int(num4 * Val(ds1(0)("単位数単価").ToString)) * Val(ds1(0)("保険給付率").ToString * 100) / 100)
+                        num7 = Int(Int(num4 * Val(ds1(0)("単位数単価").ToString)) * Val(ds1(0)("保険給付率").ToString) / 100)
 
                         If IsDBNull(ds1(0)("保険請求額公費分").ToString) = False Then
 

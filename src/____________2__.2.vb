@@ -370,12 +370,11 @@ Module 帳票様式第三の二複数公費2作成
 
         For j As Integer = 1 To 2
             With oSheet
-                ' 保険給付率 is read as a fraction and scaled to a percentage, with the string
-                ' converted implicitly. For 0.9 the result is 90, giving blank, 9, 0. For 1 it is
-                ' 100, giving 1, 0, 0.
-                .Cells(40 + 62 * (j - 1), 25) = IIf(dt(0)("保険給付率").ToString * 100 = 100, 1, "")
-                .Cells(40 + 62 * (j - 1), 30) = IIf(dt(0)("保険給付率").ToString * 100 < 100, Left(dt(0)("保険給付率").ToString * 100, 1), 0)
-                .Cells(40 + 62 * (j - 1), 35) = Right(dt(0)("保険給付率").ToString * 100, 1)
+                ' 保険給付率 is read as the percentage the builders store, with the string
+                ' converted implicitly. 90 gives blank, 9, 0, and 100 gives 1, 0, 0.
+                .Cells(40 + 62 * (j - 1), 25) = IIf(dt(0)("保険給付率").ToString = 100, 1, "")
+                .Cells(40 + 62 * (j - 1), 30) = IIf(dt(0)("保険給付率").ToString < 100, Left(dt(0)("保険給付率").ToString, 1), 0)
+                .Cells(40 + 62 * (j - 1), 35) = Right(dt(0)("保険給付率").ToString, 1)
 
             End With
         Next
@@ -389,7 +388,7 @@ Module 帳票様式第三の二複数公費2作成
                     If IsDBNull(dt(0)("公費1給付率").ToString) = False Then
                         With oSheet
                             ' 公費1給付率 is compared with 100 directly, with no scaling, so it must
-                            ' already be a percentage, unlike 保険給付率. For 90 the cells get blank,
+                            ' already be a percentage, like 保険給付率. For 90 the cells get blank,
                             ' 9, 0. A non-numeric value throws on the comparison.
                             .Cells(40 + 62 * (j - 1), 55) = IIf(dt(0)("公費1給付率").ToString = 100, 1, "")
                             .Cells(40 + 62 * (j - 1), 60) = IIf(dt(0)("公費1給付率").ToString < 100, Left(dt(0)("公費1給付率").ToString, 1), 0)

@@ -316,14 +316,14 @@ Partial Module 帳票様式第三の二複数公費3作成
             Next
 
             For i1 = 1 To 3 Step 1
-                ' The insurance rate is stored as a fraction and multiplied by 100 here. For
-                ' example, 0.9 becomes 90: blank, 9, 0. A rate of 1 becomes 100: 1, 0, 0. The
+                ' The insurance rate is stored as a percentage and split as it is. For
+                ' example, 90 gives blank, 9, 0, and 100 gives 1, 0, 0. The
                 ' string-to-number conversion relies on Option Strict being off.
-                .Cells(40 + 62 * (i1 - 1), 25) = IIf(CStr(dtOrders1(0)("保険給付率").ToString) * 100 = 100, 1, "")
+                .Cells(40 + 62 * (i1 - 1), 25) = IIf(CStr(dtOrders1(0)("保険給付率").ToString) = 100, 1, "")
 
                 ' Only rates below 100 put their tens digit here. At 100 this box shows 0.
-                .Cells(40 + 62 * (i1 - 1), 30) = IIf(CStr(dtOrders1(0)("保険給付率").ToString) * 100 < 100, Left(CStr(CStr(dtOrders1(0)("保険給付率").ToString) * 100), 1), 0)
-                .Cells(40 + 62 * (i1 - 1), 35) = Right(CStr(CStr(dtOrders1(0)("保険給付率").ToString) * 100), 1)
+                .Cells(40 + 62 * (i1 - 1), 30) = IIf(CStr(dtOrders1(0)("保険給付率").ToString) < 100, Left(CStr(CStr(dtOrders1(0)("保険給付率").ToString)), 1), 0)
+                .Cells(40 + 62 * (i1 - 1), 35) = Right(CStr(CStr(dtOrders1(0)("保険給付率").ToString)), 1)
             Next
 
             ' Public rates are stored as whole percentages, with no multiplying by 100. The first

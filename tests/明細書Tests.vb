@@ -569,4 +569,18 @@ Public Class 明細書Tests
                 Assert.Equal("1110", 枠(ws, "Y39", "AD39", "AI39", "AN39"))
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub 介護予防短期入所生活介護は給付率九十で保険に請求する()
+        Run(Sub()
+                利用者を登録("明細三二", "予防", "介護予防短期入所生活介護", 0)
+                サービスを入力("241111", 7)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第三の二複数公費）", "明細三二"))
+                ' 共通項目 holds 90 (percent): the boxes read blank, 9, 0;
+                ' 3227 units at 11.10, 90 %: claim 32237.73, the larger rounding kept
+                Assert.Equal("90", 枠(ws, "Y40", "AD40", "AI40"))
+                Assert.Equal("32238", 枠(ws, "Y41", "AD41", "AI41", "AN41", "AS41", "AX41"))
+            End Sub)
+    End Sub
 End Class
