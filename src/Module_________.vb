@@ -284,7 +284,7 @@ Module 様式第六の二保存
             cmdSQL11.Fill(tb11)
 
             Dim cmdSQL12 As New OleDbDataAdapter("SELECT * FROM 請求書 WHERE ファイル名=?", Cn)
-            cmdSQL12.SelectCommand.Parameters.AddWithValue("?", "様式第六(" & 提供サービス_実績フォロー.氏名.Text & 提供サービス_実績フォロー.cbo実施年月.Text & ").ToString")
+            cmdSQL12.SelectCommand.Parameters.AddWithValue("?", "様式第六(" & 提供サービス_実績フォロー.氏名.Text & 提供サービス_実績フォロー.cbo実施年月.Text & ")")
             Dim tb12 As New DataTable
             cmdSQL12.Fill(tb12)
 
@@ -610,6 +610,7 @@ Module 様式第六の二保存
                                         Command03.ExecuteNonQuery()
                                         Command03.Parameters.Clear()
                                     End If
+                                    tb.Clear() : cmdSQL.Fill(tb)
 
                                     ' The subsidy pays the gap between its own rate and the
                                     ' insurer's, less the subsidy-side copay. Example: with a
@@ -635,6 +636,7 @@ Module 様式第六の二保存
                                         Command03.ExecuteNonQuery()
                                         Command03.Parameters.Clear()
                                     End If
+                                    tb.Clear() : cmdSQL.Fill(tb)
 
                                     If IsDBNull(tb(0).Item("単位数単価保険分").ToString) = True Then
                                         請求額保険分 = Int(0 - IIf(IsDBNull(tb(0).Item("利用者負担額公費2分").ToString), 0, Val(tb(0).Item("利用者負担額公費2分").ToString)))
@@ -655,6 +657,7 @@ Module 様式第六の二保存
                                         Command03.ExecuteNonQuery()
                                         Command03.Parameters.Clear()
                                     End If
+                                    tb.Clear() : cmdSQL.Fill(tb)
 
                                     If IsDBNull(tb(0).Item("単位数単価保険分").ToString) = True Then
                                         請求額保険分 = Int(0 - IIf(IsDBNull(tb(0).Item("利用者負担額公費3分").ToString), 0, Val(tb(0).Item("利用者負担額公費3分").ToString)))
@@ -671,6 +674,7 @@ Module 様式第六の二保存
 
                             End If
 
+                            tb.Clear() : cmdSQL.Fill(tb)
                             ' The user copay is what remains of the full cost after the insurer
                             ' and subsidy shares. Example: 1,000 units at 10.00 is 10,000; less an
                             ' insurer claim of 9,000 and no subsidy, the copay is 1,000.

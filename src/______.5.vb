@@ -428,6 +428,7 @@ Module 様式第六の四保存
                                         cmd.CommandText = "UPDATE 様式第六 SET 単位数合計公費1分 ='" & ADOds0.AsEnumerable()(0).Item("公費対象単位数合計").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                         cmd.ExecuteNonQuery()
                                     End If
+                                    ADOds0.Clear() : ADOda.Fill(ADOds0)
                                     If IsDBNull(ADOds0.AsEnumerable()(0).Item("単位数単価保険分").ToString) Then
                                         金額7 = Int(0 - IIf(IsDBNull(ADOds0.AsEnumerable()(0).Item("利用者負担額公費1分").ToString), 0, Val(ADOds0.AsEnumerable()(0).Item("利用者負担額公費1分").ToString)))
                                     Else
@@ -443,6 +444,7 @@ Module 様式第六の四保存
                                         cmd.CommandText = "UPDATE 様式第六 SET 単位数合計公費2分 ='" & ADOds0.AsEnumerable()(0).Item("公費対象単位数合計").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                         cmd.ExecuteNonQuery()
                                     End If
+                                    ADOds0.Clear() : ADOda.Fill(ADOds0)
                                     If IsDBNull(ADOds0.AsEnumerable()(0).Item("単位数単価保険分").ToString) Then
                                         金額7 = Int(0 - IIf(IsDBNull(ADOds0.AsEnumerable()(0).Item("利用者負担額公費2分").ToString), 0, Val(ADOds0.AsEnumerable()(0).Item("利用者負担額公費2分").ToString)))
                                     Else
@@ -456,6 +458,7 @@ Module 様式第六の四保存
                                         cmd.CommandText = "UPDATE 様式第六 SET 単位数合計公費3分 ='" & ADOds0.AsEnumerable()(0).Item("公費対象単位数合計").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                         cmd.ExecuteNonQuery()
                                     End If
+                                    ADOds0.Clear() : ADOda.Fill(ADOds0)
                                     If IsDBNull(ADOds0.AsEnumerable()(0).Item("単位数単価保険分").ToString) Then
                                         金額7 = Int(0 - IIf(IsDBNull(ADOds0.AsEnumerable()(0).Item("利用者負担額公費3分").ToString), 0, Val(ADOds0.AsEnumerable()(0).Item("利用者負担額公費3分").ToString)))
                                     Else

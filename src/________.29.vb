@@ -229,7 +229,7 @@ Module 様式第六の七保存
                                 End If
                                 請求額保険分 = Val(table1.Rows(0).Item("利用者負担額保険分").ToString)
                                 ' 費用合計 is the insurance claim plus the public claim plus the
-                                ' copayment, for example 235440 + 125800 + 26160 = 387400. Here
+                                ' copayment, for example 235440 + 26160 + 0 = 261600. Here
                                 ' 限度額管理対象外単位数 holds 請求額公費1分 and 請求額保険分 holds 利用者負担額保険分. p is an
                                 ' Integer, so at 191 an empty 請求額保険分 cannot convert and the catch
                                 ' at 251 takes over.
@@ -248,7 +248,7 @@ Module 様式第六の七保存
                                 dr1._単位数_点数 = Val(IIf(IsDBNull(table1.Rows(0).Item("単位数合計保険分").ToString), "", table1.Rows(0).Item("単位数合計保険分").ToString))
                                 p = Val(table1.Rows(0).Item("請求額保険分").ToString)
                                 If Not IsDBNull(table1.Rows(0).Item("請求額公費2分").ToString) Then
-                                    限度額管理対象外単位数 = table1.Rows(0).Item("請求額公費2分").ToString
+                                    限度額管理対象外単位数 = Val(table1.Rows(0).Item("請求額公費2分").ToString)
                                 Else
                                     限度額管理対象外単位数 = 0
                                 End If
@@ -689,13 +689,14 @@ Module 様式第六の七保存
                                         cmd.CommandText = "UPDATE 様式第六 SET 単位数合計公費1分 ='" & Val(table1.Rows(0).Item("公費対象単位数合計").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                         cmd.ExecuteNonQuery()
                                     End If
+                                    table1.Clear() : da1.Fill(table1)
                                     If IsDBNull(table1.Rows(0).Item("単位数単価保険分").ToString) Then
                                         nyukin日数 = Int(0 - IIf(IsDBNull(table1.Rows(0).Item("利用者負担額公費1分").ToString), 0, Val(table1.Rows(0).Item("利用者負担額公費1分").ToString)))
                                     Else
                                         ' The public claim is the program's unit total times the
-                                        ' unit price, less the recipient's public copayment:
-                                        ' Int(12000 × 10.9 − 5000) = 125800.
-                                        nyukin日数 = Int((IIf(IsDBNull(table1.Rows(0).Item("単位数合計公費1分").ToString), 0, Val(table1.Rows(0).Item("単位数合計公費1分").ToString))) * (IIf(IsDBNull(table1.Rows(0).Item("単位数単価保険分").ToString), 0, table1.Rows(0).Item("単位数単価保険分"))) - IIf(IsDBNull(table1.Rows(0).Item("利用者負担額公費1分").ToString), 0, Val(table1.Rows(0).Item("利用者負担額公費1分").ToString)))
+                                        ' unit price, less the insurance claim and the recipient's
+                                        ' public copayment: Int(24000 × 10.9 − 235440 − 0) = 26160.
+                                        nyukin日数 = Int((IIf(IsDBNull(table1.Rows(0).Item("単位数合計公費1分").ToString), 0, Val(table1.Rows(0).Item("単位数合計公費1分").ToString))) * (IIf(IsDBNull(table1.Rows(0).Item("単位数単価保険分").ToString), 0, table1.Rows(0).Item("単位数単価保険分"))) - IIf(IsDBNull(table1.Rows(0).Item("請求額保険分").ToString), 0, Val(table1.Rows(0).Item("請求額保険分").ToString)) - IIf(IsDBNull(table1.Rows(0).Item("利用者負担額公費1分").ToString), 0, Val(table1.Rows(0).Item("利用者負担額公費1分").ToString)))
                                     End If
                                     cmd.CommandText = "UPDATE 様式第六 SET 請求額公費1分 ='" & nyukin日数 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                     cmd.ExecuteNonQuery()
@@ -706,10 +707,11 @@ Module 様式第六の七保存
                                         cmd.CommandText = "UPDATE 様式第六 SET 単位数合計公費2分 ='" & Val(table1.Rows(0).Item("公費対象単位数合計").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                         cmd.ExecuteNonQuery()
                                     End If
+                                    table1.Clear() : da1.Fill(table1)
                                     If IsDBNull(table1.Rows(0).Item("単位数単価保険分").ToString) Then
                                         nyukin日数 = Int(0 - IIf(IsDBNull(table1.Rows(0).Item("利用者負担額公費2分").ToString), 0, Val(table1.Rows(0).Item("利用者負担額公費2分").ToString)))
                                     Else
-                                        nyukin日数 = Int((IIf(IsDBNull(table1.Rows(0).Item("単位数合計公費2分").ToString), 0, Val(table1.Rows(0).Item("単位数合計公費2分").ToString))) * (IIf(IsDBNull(table1.Rows(0).Item("単位数単価保険分").ToString), 0, table1.Rows(0).Item("単位数単価保険分"))) - IIf(IsDBNull(table1.Rows(0).Item("利用者負担額公費2分").ToString), 0, Val(table1.Rows(0).Item("利用者負担額公費2分").ToString)))
+                                        nyukin日数 = Int((IIf(IsDBNull(table1.Rows(0).Item("単位数合計公費2分").ToString), 0, Val(table1.Rows(0).Item("単位数合計公費2分").ToString))) * (IIf(IsDBNull(table1.Rows(0).Item("単位数単価保険分").ToString), 0, table1.Rows(0).Item("単位数単価保険分"))) - IIf(IsDBNull(table1.Rows(0).Item("請求額保険分").ToString), 0, Val(table1.Rows(0).Item("請求額保険分").ToString)) - IIf(IsDBNull(table1.Rows(0).Item("利用者負担額公費2分").ToString), 0, Val(table1.Rows(0).Item("利用者負担額公費2分").ToString)))
                                     End If
                                     cmd.CommandText = "UPDATE 様式第六 SET 請求額公費2分 ='" & nyukin日数 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                     cmd.ExecuteNonQuery()
@@ -719,16 +721,18 @@ Module 様式第六の七保存
                                         cmd.CommandText = "UPDATE 様式第六 SET 単位数合計公費3分 ='" & Val(table1.Rows(0).Item("公費対象単位数合計").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                         cmd.ExecuteNonQuery()
                                     End If
+                                    table1.Clear() : da1.Fill(table1)
                                     If IsDBNull(table1.Rows(0).Item("単位数単価保険分").ToString) Then
                                         nyukin日数 = Int(0 - IIf(IsDBNull(table1.Rows(0).Item("利用者負担額公費3分").ToString), 0, Val(table1.Rows(0).Item("利用者負担額公費3分").ToString)))
                                     Else
-                                        nyukin日数 = Int((IIf(IsDBNull(table1.Rows(0).Item("単位数合計公費3分").ToString), 0, Val(table1.Rows(0).Item("単位数合計公費3分").ToString))) * (IIf(IsDBNull(table1.Rows(0).Item("単位数単価保険分").ToString), 0, table1.Rows(0).Item("単位数単価保険分"))) - IIf(IsDBNull(table1.Rows(0).Item("利用者負担額公費3分").ToString), 0, Val(table1.Rows(0).Item("利用者負担額公費3分").ToString)))
+                                        nyukin日数 = Int((IIf(IsDBNull(table1.Rows(0).Item("単位数合計公費3分").ToString), 0, Val(table1.Rows(0).Item("単位数合計公費3分").ToString))) * (IIf(IsDBNull(table1.Rows(0).Item("単位数単価保険分").ToString), 0, table1.Rows(0).Item("単位数単価保険分"))) - IIf(IsDBNull(table1.Rows(0).Item("請求額保険分").ToString), 0, Val(table1.Rows(0).Item("請求額保険分").ToString)) - IIf(IsDBNull(table1.Rows(0).Item("利用者負担額公費3分").ToString), 0, Val(table1.Rows(0).Item("利用者負担額公費3分").ToString)))
                                     End If
                                     cmd.CommandText = "UPDATE 様式第六 SET 請求額公費3分 ='" & nyukin日数 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                     cmd.ExecuteNonQuery()
                                 End If
                             End If
 
+                            table1.Clear() : da1.Fill(table1)
                             If .txt公費1受給者番号.Text <> "" Then
                                 If IsDBNull(table1.Rows(0).Item("単位数単価保険分").ToString) Then
                                     nyukin日数 = Int(0 - IIf(IsDBNull(table1.Rows(0).Item("利用者負担額公費1分").ToString), 0, Val(table1.Rows(0).Item("利用者負担額公費1分").ToString)))
@@ -738,7 +742,7 @@ Module 様式第六の七保存
                                     ' Int(24000 × 10.9 − 235440 − 0 − 0) = 26160. All three blocks
                                     ' write the same column, so when several programs are entered
                                     ' the 公費3 result is kept. table1 is read again after the
-                                    ' insurance claim, not after the public claims written above.
+                                    ' public claims written above.
                                     nyukin日数 = Int((IIf(IsDBNull(table1.Rows(0).Item("単位数合計保険分").ToString), 0, Val(table1.Rows(0).Item("単位数合計保険分").ToString))) * (IIf(IsDBNull(table1.Rows(0).Item("単位数単価保険分").ToString), 0, table1.Rows(0).Item("単位数単価保険分"))) - IIf(IsDBNull(table1.Rows(0).Item("請求額保険分").ToString), 0, Val(table1.Rows(0).Item("請求額保険分").ToString)) - IIf(IsDBNull(table1.Rows(0).Item("請求額公費1分").ToString), 0, Val(table1.Rows(0).Item("請求額公費1分").ToString)) - IIf(IsDBNull(table1.Rows(0).Item("利用者負担額公費1分").ToString), 0, Val(table1.Rows(0).Item("利用者負担額公費1分").ToString)))
                                 End If
                                 cmd.CommandText = "UPDATE 様式第六 SET 利用者負担額保険分 ='" & nyukin日数 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
@@ -793,7 +797,7 @@ Module 様式第六の七保存
                 "単位数_点数 ='" & IIf(IsDBNull(table1.Rows(0).Item("計画単位数").ToString), "", table1.Rows(0).Item("計画単位数").ToString) & "' " & _
                 "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             cmd.Parameters.AddWithValue("?", "様式第六" & "(" & 提供サービス_実績フォロー.氏名.Text & 提供サービス_実績フォロー.cbo実施年月.Text & ")")
-                            cmd.Parameters.AddWithValue("?", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & " / " & Mid(提供サービス_実績フォロー.cbo実施年月.Text, 5, 2))
+                            cmd.Parameters.AddWithValue("?", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Mid(提供サービス_実績フォロー.cbo実施年月.Text, 5, 2))
                             cmd.ExecuteNonQuery()
                             cmd.Parameters.Clear()
                             p = Val(table1.Rows(0).Item("請求額保険分").ToString)
@@ -828,12 +832,12 @@ Module 様式第六の七保存
                 "単位数_点数 ='" & IIf(IsDBNull(table1.Rows(0).Item("計画単位数").ToString), "", table1.Rows(0).Item("計画単位数").ToString) & "' " & _
                 "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             cmd.Parameters.AddWithValue("?", "様式第六" & "(" & 提供サービス_実績フォロー.氏名.Text & 提供サービス_実績フォロー.cbo実施年月.Text & ")")
-                            cmd.Parameters.AddWithValue("?", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & " / " & Mid(提供サービス_実績フォロー.cbo実施年月.Text, 5, 2))
+                            cmd.Parameters.AddWithValue("?", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Mid(提供サービス_実績フォロー.cbo実施年月.Text, 5, 2))
                             cmd.ExecuteNonQuery()
                             cmd.Parameters.Clear()
                             p = Val(table1.Rows(0).Item("請求額保険分").ToString)
                             If Not IsDBNull(table1.Rows(0).Item("請求額公費2分").ToString) Then
-                                公費1分 = Val(table1.Rows(0).Item("保険請求額公費2分").ToString)
+                                公費1分 = Val(table1.Rows(0).Item("請求額公費2分").ToString)
                             Else
                                 公費1分 = 0
                             End If
@@ -867,7 +871,7 @@ Module 様式第六の七保存
                             cmd.Parameters.Clear()
                             p = table1.Rows(0).Item("請求額保険分").ToString
                             If Not IsDBNull(table1.Rows(0).Item("請求額公費3分").ToString) Then
-                                公費1分 = Val(table1.Rows(0).Item("保険請求額公費3分").ToString)
+                                公費1分 = Val(table1.Rows(0).Item("請求額公費3分").ToString)
                             Else
                                 公費1分 = 0
                             End If

@@ -2,7 +2,7 @@ Module 様式第六の三保存
     ''' <summary>
     ''' When no statement row exists for the resident, this builds one from the registration screen
     ''' and writes it through the TableAdapter. When no invoice row exists for the month, it
-    ''' prepares an invoice row from the statement values.
+    ''' adds an invoice row from the statement values.
     ''' </summary>
     Public Sub 保存1()
 
@@ -210,6 +210,8 @@ Module 様式第六の三保存
                             rowB.公費請求額 = 0
                         End If
                         rowB.利用者負担額 = 負担割合
+                        cn6.介護給付費請求業務_H27FYTrialDataSet.請求書.Add請求書Row(rowB)
+                        提供サービス_実績フォロー.請求書TableAdapter.Update(cn6.介護給付費請求業務_H27FYTrialDataSet.請求書)
                     Catch exp As Exception
                         MsgBox("更新が失敗しました" & vbCrLf & vbCrLf & exp.Message)
                     End Try
@@ -551,13 +553,14 @@ Module 様式第六の三保存
                                 cm.CommandText = "UPDATE 様式第六 SET 単位数合計公費1分 ='" & Val(TableA(0)("公費対象単位数合計").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cm.ExecuteNonQuery()
                             End If
+                            TableA.Clear() : AdapterA.Fill(TableA)
                             ' The 公費 claim is that 公費's units × the insurance unit price, minus
-                            ' its own co-payment, with Int cutting the fraction. For example,
-                            ' 24000 × 10.27 = 246480, and minus 5000 that gives 241480.
+                            ' the insurance claim and its own co-payment, with Int cutting the
+                            ' fraction. For example, 246480 − 221832 − 0 gives 24648.
                             If IsDBNull(TableA(0)("単位数単価保険分").ToString) Then
                                 請求額 = Int(0 - IIf(IsDBNull(TableA(0)("利用者負担額公費1分").ToString), 0, Val(TableA(0)("利用者負担額公費1分").ToString)))
                             Else
-                                請求額 = Int((IIf(IsDBNull(TableA(0)("単位数合計公費1分").ToString), 0, Val(TableA(0)("単位数合計公費1分").ToString)) * IIf(IsDBNull(TableA(0)("単位数単価保険分").ToString), 0, TableA(0)("単位数単価保険分"))) - IIf(IsDBNull(TableA(0)("利用者負担額公費1分").ToString), 0, Val(TableA(0)("利用者負担額公費1分").ToString)))
+                                請求額 = Int((IIf(IsDBNull(TableA(0)("単位数合計公費1分").ToString), 0, Val(TableA(0)("単位数合計公費1分").ToString)) * IIf(IsDBNull(TableA(0)("単位数単価保険分").ToString), 0, TableA(0)("単位数単価保険分"))) - IIf(IsDBNull(TableA(0)("請求額保険分").ToString), 0, Val(TableA(0)("請求額保険分").ToString)) - IIf(IsDBNull(TableA(0)("利用者負担額公費1分").ToString), 0, Val(TableA(0)("利用者負担額公費1分").ToString)))
                             End If
                             cm.CommandText = "UPDATE 様式第六 SET 請求額公費1分 ='" & 請求額 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             cm.ExecuteNonQuery()
@@ -567,10 +570,11 @@ Module 様式第六の三保存
                                 cm.CommandText = "UPDATE 様式第六 SET 単位数合計公費2分 ='" & Val(TableA(0)("公費対象単位数合計").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cm.ExecuteNonQuery()
                             End If
+                            TableA.Clear() : AdapterA.Fill(TableA)
                             If IsDBNull(TableA(0)("単位数単価保険分").ToString) Then
                                 請求額 = Int(0 - IIf(IsDBNull(TableA(0)("利用者負担額公費2分").ToString), 0, Val(TableA(0)("利用者負担額公費2分").ToString)))
                             Else
-                                請求額 = Int((IIf(IsDBNull(TableA(0)("単位数合計公費2分").ToString), 0, Val(TableA(0)("単位数合計公費2分").ToString)) * IIf(IsDBNull(TableA(0)("単位数単価保険分").ToString), 0, TableA(0)("単位数単価保険分"))) - IIf(IsDBNull(TableA(0)("利用者負担額公費2分").ToString), 0, Val(TableA(0)("利用者負担額公費2分").ToString)))
+                                請求額 = Int((IIf(IsDBNull(TableA(0)("単位数合計公費2分").ToString), 0, Val(TableA(0)("単位数合計公費2分").ToString)) * IIf(IsDBNull(TableA(0)("単位数単価保険分").ToString), 0, TableA(0)("単位数単価保険分"))) - IIf(IsDBNull(TableA(0)("請求額保険分").ToString), 0, Val(TableA(0)("請求額保険分").ToString)) - IIf(IsDBNull(TableA(0)("利用者負担額公費2分").ToString), 0, Val(TableA(0)("利用者負担額公費2分").ToString)))
                             End If
                             cm.CommandText = "UPDATE 様式第六 SET 請求額公費2分 ='" & 請求額 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             cm.ExecuteNonQuery()
@@ -580,16 +584,18 @@ Module 様式第六の三保存
                                 cm.CommandText = "UPDATE 様式第六 SET 単位数合計公費3分 ='" & Val(TableA(0)("公費対象単位数合計").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cm.ExecuteNonQuery()
                             End If
+                            TableA.Clear() : AdapterA.Fill(TableA)
                             If IsDBNull(TableA(0)("単位数単価保険分").ToString) Then
                                 請求額 = Int(0 - IIf(IsDBNull(TableA(0)("利用者負担額公費3分").ToString), 0, Val(TableA(0)("利用者負担額公費3分").ToString)))
                             Else
-                                請求額 = Int((IIf(IsDBNull(TableA(0)("単位数合計公費3分").ToString), 0, Val(TableA(0)("単位数合計公費3分").ToString)) * IIf(IsDBNull(TableA(0)("単位数単価保険分").ToString), 0, TableA(0)("単位数単価保険分"))) - IIf(IsDBNull(TableA(0)("利用者負担額公費3分").ToString), 0, Val(TableA(0)("利用者負担額公費3分").ToString)))
+                                請求額 = Int((IIf(IsDBNull(TableA(0)("単位数合計公費3分").ToString), 0, Val(TableA(0)("単位数合計公費3分").ToString)) * IIf(IsDBNull(TableA(0)("単位数単価保険分").ToString), 0, TableA(0)("単位数単価保険分"))) - IIf(IsDBNull(TableA(0)("請求額保険分").ToString), 0, Val(TableA(0)("請求額保険分").ToString)) - IIf(IsDBNull(TableA(0)("利用者負担額公費3分").ToString), 0, Val(TableA(0)("利用者負担額公費3分").ToString)))
                             End If
                             cm.CommandText = "UPDATE 様式第六 SET 請求額公費3分 ='" & 請求額 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             cm.ExecuteNonQuery()
                         End If
                     End If
 
+                    TableA.Clear() : AdapterA.Fill(TableA)
                     ' Each 公費 whose 受給者番号 is filled rewrites 利用者負担額保険分, so when several are filled
                     ' the last one (3 over 2 over 1) decides the stored value. The value is units
                     ' × price, minus the insurance claim, minus that 公費's claim and co-payment.
@@ -637,6 +643,7 @@ Module 様式第六の三保存
             ' These UPDATEs filter on 整理番号 only, not on サービス提供年月, so every 請求書 row of this
             ' resident receives the same values.
             If Table作.Rows.Count > 0 Then
+                TableA.Clear() : AdapterA.Fill(TableA)
                 Dim conC As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
                 Dim 請求額 As Integer
                 Dim 公費請求額 As Integer

@@ -454,6 +454,7 @@ Module 様式第六の五保存
                         If DtC.Rows.Count <> 0 Then
                             If .txt公費1受給者番号.Text <> "" Then
                                 If Not IsDBNull(dt2.AsEnumerable(0)("公費対象単位数合計").ToString) Then cm.CommandText = ("UPDATE 様式第六" & " SET 単位数合計公費1分 ='" & dt2.AsEnumerable(0)("公費対象単位数合計").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)) : cm.ExecuteNonQuery()
+                                dt2.Clear() : adp2.Fill(dt2)
                                 ' With no unit price, the claim is only the negated personal
                                 ' share, so a share of 500 gives −500. Int rounds down, so a
                                 ' negative fraction moves away from zero: −2.5 becomes −3.
@@ -470,6 +471,7 @@ Module 様式第六の五保存
                             End If
                             If .txt公費2受給者番号.Text <> "" Then
                                 If Not IsDBNull(dt2.AsEnumerable(0)("公費対象単位数合計").ToString) Then cm.CommandText = ("UPDATE 様式第六" & " SET 単位数合計公費2分 ='" & dt2.AsEnumerable(0)("公費対象単位数合計").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)) : cm.ExecuteNonQuery()
+                                dt2.Clear() : adp2.Fill(dt2)
                                 If IsDBNull(dt2.AsEnumerable(0)("単位数単価保険分").ToString) Then
                                     k1 = Int(0 - IIf(IsDBNull(dt2.AsEnumerable(0)("利用者負担額公費2分").ToString), 0, Val(dt2.AsEnumerable(0)("利用者負担額公費2分").ToString)))
                                 Else '法別が定額の介護予防の場合の「請求額保険分」
@@ -480,6 +482,7 @@ Module 様式第六の五保存
                             End If
                             If .txt公費3受給者番号.Text <> "" Then
                                 If Not IsDBNull(dt2.AsEnumerable(0)("公費対象単位数合計").ToString) Then cm.CommandText = ("UPDATE 様式第六" & " SET 単位数合計公費3分 ='" & dt2.AsEnumerable(0)("公費対象単位数合計").ToString & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)) : cm.ExecuteNonQuery()
+                                dt2.Clear() : adp2.Fill(dt2)
                                 If IsDBNull(dt2.AsEnumerable(0)("単位数単価保険分").ToString) Then
                                     k1 = Int(0 - IIf(IsDBNull(dt2.AsEnumerable(0)("利用者負担額公費3分").ToString), 0, Val(dt2.AsEnumerable(0)("利用者負担額公費3分").ToString)))
                                 Else '法別が定額の介護予防の場合の「請求額保険分」

@@ -538,6 +538,7 @@ Module 様式第六保存
                                     comm.CommandText = "UPDATE 様式第六 SET 単位数合計公費1分 ='" & Val(dt1(0)("公費対象単位数合計").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                     comm.ExecuteNonQuery()
                                 End If
+                                dt1.Clear() : da1.Fill(dt1)
                                 ' Without a unit price, the claim is minus the public co-payment.
                                 If IsDBNull(dt1(0)("単位数単価保険分").ToString) Then
                                     i = Int(0 - IIf(IsDBNull(dt1(0)("利用者負担額公費1分").ToString), 0, Val(dt1(0)("利用者負担額公費1分").ToString)))
@@ -557,6 +558,7 @@ Module 様式第六保存
                                     comm.CommandText = "UPDATE 様式第六 SET 単位数合計公費2分 ='" & Val(dt1(0)("公費対象単位数合計").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                     comm.ExecuteNonQuery()
                                 End If
+                                dt1.Clear() : da1.Fill(dt1)
                                 If IsDBNull(dt1(0)("単位数単価保険分").ToString) Then
                                     i = Int(0 - IIf(IsDBNull(dt1(0)("利用者負担額公費2分").ToString), 0, Val(dt1(0)("利用者負担額公費2分").ToString)))
                                 Else
@@ -570,6 +572,7 @@ Module 様式第六保存
                                     comm.CommandText = "UPDATE 様式第六 SET 単位数合計公費3分 ='" & Val(dt1(0)("公費対象単位数合計").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                     comm.ExecuteNonQuery()
                                 End If
+                                dt1.Clear() : da1.Fill(dt1)
                                 If IsDBNull(dt1(0)("単位数単価保険分").ToString) Then
                                     i = Int(0 - IIf(IsDBNull(dt1(0)("利用者負担額公費3分").ToString), 0, Val(dt1(0)("利用者負担額公費3分").ToString)))
                                 Else
@@ -580,8 +583,7 @@ Module 様式第六保存
                             End If
                         End If
                         '利用者負担額
-                        If .txt公費1受給者番号.Text = "" Then
-                        Else
+                        dt1.Clear() : da1.Fill(dt1)
                             If IsDBNull(dt1(0)("単位数単価保険分").ToString) Then
                                 i = Int(0 - IIf(IsDBNull(dt1(0)("請求額保険分").ToString), 0, Val(dt1(0)("請求額保険分").ToString)) - IIf(IsDBNull(dt1(0)("請求額公費1分").ToString), 0, Val(dt1(0)("請求額公費1分").ToString)) - IIf(IsDBNull(dt1(0)("利用者負担額公費1分").ToString), 0, Val(dt1(0)("利用者負担額公費1分").ToString)))
                             Else
@@ -598,10 +600,9 @@ Module 様式第六保存
                             End If
                             comm.CommandText = "UPDATE 様式第六 SET 利用者負担額保険分 ='" & i & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             comm.ExecuteNonQuery()
-                        End If
 
                         ' When fund 2 or fund 3 has a recipient number, its result replaces the
-                        ' 利用者負担額保険分 written for fund 1, so the last fund with a recipient number
+                        ' 利用者負担額保険分 written above, so the last fund with a recipient number
                         ' sets the stored value.
                         If Not .txt公費2受給者番号.Text = "" Then
                             i = Int(IIf(IsDBNull(dt1(0)("単位数合計保険分").ToString), 0, Val(dt1(0)("単位数合計保険分").ToString)) * IIf(IsDBNull(dt1(0)("単位数単価保険分").ToString), 0, dt1(0)("単位数単価保険分")) - IIf(IsDBNull(dt1(0)("請求額保険分").ToString), 0, Val(dt1(0)("請求額保険分").ToString)) - IIf(IsDBNull(dt1(0)("請求額公費2分").ToString), 0, Val(dt1(0)("請求額公費2分").ToString)) - IIf(IsDBNull(dt1(0)("利用者負担額公費2分").ToString), 0, Val(dt1(0)("利用者負担額公費2分").ToString)))

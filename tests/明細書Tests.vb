@@ -445,6 +445,8 @@ Public Class 明細書Tests
                 Assert.Equal("5313", 枠(ws, "AI39", "AN39", "AS39", "AX39"))
                 Assert.Equal("1090", 枠(ws, "Y40", "AD40", "AI40", "AN40"))
                 Assert.Equal("52120", 枠(ws, "AD42", "AI42", "AN42", "AS42", "AX42"))
+                ' without 公費 the user pays what the insurance leaves: Int(57911.7 − 52120)
+                Assert.Equal("5791", 枠(ws, "AI43", "AN43", "AS43", "AX43"))
             End Sub)
     End Sub
 
@@ -473,6 +475,13 @@ Public Class 明細書Tests
                 Assert.Equal("90", 枠(ws, "Y41", "AD41", "AI41"))
                 Assert.Equal("100", 枠(ws, "BC41", "BH41", "BM41"))
                 Assert.Equal("36601", 枠(ws, "AD42", "AI42", "AN42", "AS42", "AX42"))
+                ' the 公費 pays the 10 % left, Int(40667.9 − 36601), and the user nothing; the month's 請求書 row says so
+                Assert.Equal("4066", 枠(ws, "BM42", "BR42", "BW42", "CB42"))
+                Assert.Equal("0", 枠(ws, "AI43", "AN43", "AS43", "AX43"))
+                Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+                g.請求書TableAdapter.Fill(g.介護給付費請求業務_H27FYTrialDataSet.請求書)
+                Dim r = g.介護給付費請求業務_H27FYTrialDataSet.請求書(0)
+                Assert.Equal({40667, 36601, 4066, 0}, {r.費用合計, r.保険請求額, r.公費請求額, r.利用者負担額})
             End Sub)
     End Sub
 
