@@ -652,12 +652,12 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
 
             For 保険給付率 = 1 To 3 Step 1
 
-                ' The insurance rate is stored as a fraction and the text is multiplied by 100
-                ' through implicit conversion. "0.9" gives 90 and boxes blank,9,0; "1" gives 100
-                ' and boxes 1,0,0.
-                .Cells(51 + ((保険給付率 - 1) * 64), 25) = IIf(((dt(0).Item("保険給付率").ToString) * 100) = 100, 1, "")
-                .Cells(51 + ((保険給付率 - 1) * 64), 30) = IIf(((dt(0).Item("保険給付率").ToString) * 100) < 100, Left((dt(0).Item("保険給付率").ToString) * 100, 1), 0)
-                .Cells(51 + ((保険給付率 - 1) * 64), 35) = Right((dt(0).Item("保険給付率").ToString) * 100, 1)
+                ' The insurance rate is stored as a percentage and the text is compared
+                ' through implicit conversion. "90" gives boxes blank,9,0; "100" gives
+                ' boxes 1,0,0.
+                .Cells(51 + ((保険給付率 - 1) * 64), 25) = IIf(((dt(0).Item("保険給付率").ToString)) = 100, 1, "")
+                .Cells(51 + ((保険給付率 - 1) * 64), 30) = IIf(((dt(0).Item("保険給付率").ToString)) < 100, Left((dt(0).Item("保険給付率").ToString), 1), 0)
+                .Cells(51 + ((保険給付率 - 1) * 64), 35) = Right((dt(0).Item("保険給付率").ToString), 1)
 
             Next
 
@@ -671,7 +671,7 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
                     If (IsDBNull(dt(0).Item("公費1給付率").ToString) = False) Then
 
                         ' Public rates are compared with 100 directly, so they are stored as whole
-                        ' percentages, unlike the insurance rate. "100" gives 1,0,0 and "90" gives
+                        ' percentages, like the insurance rate. "100" gives 1,0,0 and "90" gives
                         ' blank,9,0.
                         .Cells(51 + ((公費給付率 - 1) * 64), 55) = IIf(((dt(0).Item("公費1給付率").ToString) = 100), 1, "")
                         .Cells(51 + ((公費給付率 - 1) * 64), 60) = IIf(((dt(0).Item("公費1給付率").ToString) < 100), Left(dt(0).Item("公費1給付率").ToString, 1), 0)

@@ -439,12 +439,12 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
             Next
 
             For i給付単位金額1 = 1 To 2
-                ' The insurance rate is held as a fraction and scaled to a percent, and the
-                ' multiplication turns the text into a number. 0.9 becomes 90 and fills blank, 9,
-                ' 0. 1 becomes 100 and fills 1, 0, 0.
-                .Cells(40 + (i給付単位金額1 - 1) * 62, 25) = IIf(dt(0)("保険給付率").ToString * 100 = 100, 1, "")
-                .Cells(40 + (i給付単位金額1 - 1) * 62, 30) = IIf(dt(0)("保険給付率").ToString * 100 < 100, Microsoft.VisualBasic.Strings.Left(dt(0)("保険給付率").ToString * 100, 1), 0)
-                .Cells(40 + (i給付単位金額1 - 1) * 62, 35) = Microsoft.VisualBasic.Right(dt(0)("保険給付率").ToString * 100, 1)
+                ' The insurance rate is held as a percent and split as it is, and the
+                ' comparison turns the text into a number. 90 fills blank, 9,
+                ' 0. 100 fills 1, 0, 0.
+                .Cells(40 + (i給付単位金額1 - 1) * 62, 25) = IIf(dt(0)("保険給付率").ToString = 100, 1, "")
+                .Cells(40 + (i給付単位金額1 - 1) * 62, 30) = IIf(dt(0)("保険給付率").ToString < 100, Microsoft.VisualBasic.Strings.Left(dt(0)("保険給付率").ToString, 1), 0)
+                .Cells(40 + (i給付単位金額1 - 1) * 62, 35) = Microsoft.VisualBasic.Right(dt(0)("保険給付率").ToString, 1)
             Next
 
             For i給付単位金額1 = 1 To 2

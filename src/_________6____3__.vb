@@ -91,12 +91,12 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
                 End If
                 If i = 2 Then
                     ' k is the second public-scheme share: Int(units × unit price × (公費2給付率 −
-                    ' 保険給付率 × 100) / 100) − 利用者負担額公費分. 保険給付率 is scaled by 100 and 公費2給付率 is not,
-                    ' so the first is read as a fraction and the second as a percent. Example:
-                    ' 1000 units × 10 × (100 − 0.9 × 100) / 100 = 1000, and 1000 − 200 = 800. Int
+                    ' 保険給付率) / 100) − 利用者負担額公費分. Both rates are read as the percents
+                    ' they are stored as. Example:
+                    ' 1000 units × 10 × (100 − 90) / 100 = 1000, and 1000 − 200 = 800. Int
                     ' rounds toward negative infinity, so Int(-0.5) is -1. CDbl throws if any of
                     ' these columns is empty or not numeric.
-                    k = Int(CDbl(ExTable(0).Item("給付単位数公費分").ToString) * CDbl(ExTable(0).Item("単位数単価").ToString) * (Val(ExTable(0).Item("公費2給付率").ToString) - Val(CDbl(ExTable(0).Item("保険給付率").ToString) * 100)) / 100) - CDbl(ExTable(0).Item("利用者負担額公費分").ToString)
+                    k = Int(CDbl(ExTable(0).Item("給付単位数公費分").ToString) * CDbl(ExTable(0).Item("単位数単価").ToString) * (Val(ExTable(0).Item("公費2給付率").ToString) - Val(CDbl(ExTable(0).Item("保険給付率").ToString))) / 100) - CDbl(ExTable(0).Item("利用者負担額公費分").ToString)
                     ' k is an Integer used as text here. A negative k keeps its minus sign as a
                     ' character in a box. For example, -450 has length 4, so columns 65 to 80 get
                     ' "-", "4", "5" and "0".

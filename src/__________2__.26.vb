@@ -290,13 +290,13 @@ Partial Module 帳票様式第四の二複数公費2作成
 
             '保険給付率
             For i As Integer = 1 To 2
-                ' 保険給付率 is stored as a fraction and multiplied by 100 before splitting. For
-                ' example, 0.9 gives 90, which prints blank, 9, 0, and 1.0 gives 100, which prints
+                ' 保険給付率 is stored as a percentage and split as it is. For
+                ' example, 90 prints blank, 9, 0, and 100 prints
                 ' 1, 0, 0. CDbl throws when the column is empty, which stops the sub before the
                 ' workbook is saved.
-                .Cells(51 + (64 * (i - 1)), 25) = IIf(CDbl(newDataTable1(0)("保険給付率").ToString) * 100 = 100, 1, "")
-                .Cells(51 + (64 * (i - 1)), 30) = IIf(CDbl(newDataTable1(0)("保険給付率").ToString) * 100 < 100, Strings.Left(CDbl(newDataTable1(0)("保険給付率").ToString) * 100, 1), 0)
-                .Cells(51 + (64 * (i - 1)), 35) = Strings.Right(CDbl(newDataTable1(0)("保険給付率").ToString) * 100, 1)
+                .Cells(51 + (64 * (i - 1)), 25) = IIf(CDbl(newDataTable1(0)("保険給付率").ToString) = 100, 1, "")
+                .Cells(51 + (64 * (i - 1)), 30) = IIf(CDbl(newDataTable1(0)("保険給付率").ToString) < 100, Strings.Left(CDbl(newDataTable1(0)("保険給付率").ToString), 1), 0)
+                .Cells(51 + (64 * (i - 1)), 35) = Strings.Right(CDbl(newDataTable1(0)("保険給付率").ToString), 1)
 
             Next
 
@@ -359,12 +359,12 @@ Partial Module 帳票様式第四の二複数公費2作成
                 End If
                 If i = 2 Then
                     ' The second copy's fund amount is computed here rather than read from the
-                    ' row: Int((給付単位数公費分 × 単位数単価 × (公費2給付率 − 保険給付率 × 100)) / 100) − 利用者負担額公費分. For
+                    ' row: Int((給付単位数公費分 × 単位数単価 × (公費2給付率 − 保険給付率)) / 100) − 利用者負担額公費分. For
                     ' example, 1000 units × 10.9 × (100 − 90) / 100 = 1090, minus a burden of 0,
                     ' prints 1090. Int rounds down, so 1090.9 becomes 1090. Val turns an empty
                     ' fund-2 rate into 0, but CDbl throws on an empty value in any of the other
                     ' three columns.
-                    Dim keisan_t As Integer = Int((CDbl(newDataTable1(0)("給付単位数公費分").ToString) * CDbl(newDataTable1(0)("単位数単価").ToString) * (Val((newDataTable1(0)("公費2給付率").ToString)) - Val((CDbl(newDataTable1(0)("保険給付率").ToString) * 100)))) / 100) - CDbl(newDataTable1(0)("利用者負担額公費分").ToString)
+                    Dim keisan_t As Integer = Int((CDbl(newDataTable1(0)("給付単位数公費分").ToString) * CDbl(newDataTable1(0)("単位数単価").ToString) * (Val((newDataTable1(0)("公費2給付率").ToString)) - Val((CDbl(newDataTable1(0)("保険給付率").ToString))))) / 100) - CDbl(newDataTable1(0)("利用者負担額公費分").ToString)
                     If Not IsDBNull(keisan_t) Then
                         ' keisan_t is an Integer, so its text is all digits unless the result is
                         ' negative.

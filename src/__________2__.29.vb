@@ -321,12 +321,12 @@ Partial Module 帳票様式第四複数公費2作成
 
             For xx = 1 To 2
 
-                ' 保険給付率 is held as a fraction and scaled by 100 to fill three boxes. Example: 0.9
-                ' gives 90, printed as blank, 9, 0; 1 gives 100, printed as 1, 0, 0. The field
-                ' must convert to a number, because the string is multiplied directly.
-                .Cells(51 + 64 * (xx - 1), 25) = IIf(dtbDB(0).Item("保険給付率").ToString * 100 = 100, 1, "")
-                .Cells(51 + 64 * (xx - 1), 30) = IIf((dtbDB(0).Item("保険給付率").ToString * 100 < 100), Left(dtbDB(0).Item("保険給付率").ToString * 100, 1), 0)
-                .Cells(51 + 64 * (xx - 1), 35) = Right(dtbDB(0).Item("保険給付率").ToString * 100, 1)
+                ' 保険給付率 is held as a percentage and split as it is into three boxes. Example:
+                ' 90 is printed as blank, 9, 0; 100 is printed as 1, 0, 0. The field
+                ' must convert to a number, because the string is compared directly.
+                .Cells(51 + 64 * (xx - 1), 25) = IIf(dtbDB(0).Item("保険給付率").ToString = 100, 1, "")
+                .Cells(51 + 64 * (xx - 1), 30) = IIf((dtbDB(0).Item("保険給付率").ToString < 100), Left(dtbDB(0).Item("保険給付率").ToString, 1), 0)
+                .Cells(51 + 64 * (xx - 1), 35) = Right(dtbDB(0).Item("保険給付率").ToString, 1)
             Next xx
 
             For xxi = 1 To 2
@@ -339,7 +339,7 @@ Partial Module 帳票様式第四複数公費2作成
                     If 利用者登録.txt公費1受給者番号.Text <> "" Then
                         If Not IsDBNull(dtbDB(0).Item("公費1給付率").ToString) Then
                             ' Public rates are compared with 100 without scaling, so 公費1給付率 and
-                            ' 公費2給付率 are stored as whole percentages, unlike 保険給付率. Example: 90
+                            ' 公費2給付率 are stored as whole percentages, like 保険給付率. Example: 90
                             ' prints blank, 9, 0.
                             .Cells(51 + 64 * (xxi - 1), 55) = IIf(dtbDB(0).Item("公費1給付率").ToString = 100, 1, "")
                             .Cells(51 + 64 * (xxi - 1), 60) = IIf((dtbDB(0).Item("公費1給付率").ToString < 100), Left(dtbDB(0).Item("公費1給付率").ToString, 1), 0)

@@ -310,12 +310,12 @@ Partial Module 帳票様式第四複数公費3作成
 
 
             For xv = 1 To 3
-                ' 保険給付率 is a fraction. Its text is converted to a number and multiplied by 100
-                ' before the digits are taken: 0.9 → 90 → "",9,0 and 1 → 100 → 1,0,0. The
+                ' 保険給付率 is a percentage. Its text is converted to a number and split as it
+                ' stands: 90 → "",9,0 and 100 → 1,0,0. The
                 ' conversion needs numeric text, and an empty value does not convert.
-                .Cells(51 + (64 * (xv - 1)), 25) = IIf(dtAccess(0).Item("保険給付率").ToString * 100 = 100, 1, "") '保険給付率１００％時に１表示
-                .Cells(51 + (64 * (xv - 1)), 30) = IIf(dtAccess(0).Item("保険給付率").ToString * 100 < 100, Left(dtAccess(0).Item("保険給付率").ToString * 100, 1), 0) '保険給付率１００％未満時の十の位、
-                .Cells(51 + (64 * (xv - 1)), 35) = Right(dtAccess(0).Item("保険給付率").ToString * 100, 1) '保険給付率(1位)
+                .Cells(51 + (64 * (xv - 1)), 25) = IIf(dtAccess(0).Item("保険給付率").ToString = 100, 1, "") '保険給付率１００％時に１表示
+                .Cells(51 + (64 * (xv - 1)), 30) = IIf(dtAccess(0).Item("保険給付率").ToString < 100, Left(dtAccess(0).Item("保険給付率").ToString, 1), 0) '保険給付率１００％未満時の十の位、
+                .Cells(51 + (64 * (xv - 1)), 35) = Right(dtAccess(0).Item("保険給付率").ToString, 1) '保険給付率(1位)
             Next
 
 
@@ -327,7 +327,7 @@ Partial Module 帳票様式第四複数公費3作成
                 If xvi = 1 Then
                     If 利用者登録.txt公費1受給者番号.Text <> "" Then
                         If (Not IsDBNull(dtAccess(0).Item("公費1給付率").ToString)) Then
-                            ' Unlike 保険給付率, the 公費 rates are compared with 100 as they stand, so
+                            ' Like 保険給付率, the 公費 rates are compared with 100 as they stand, so
                             ' they are stored as whole percentages: 100 → 1,0,0 and 90 → "",9,0.
                             .Cells(51 + (64 * (xvi - 1)), 55) = IIf(dtAccess(0).Item("公費1給付率").ToString = 100, 1, "") '公費1給付率100%時に１表示
                             .Cells(51 + (64 * (xvi - 1)), 60) = IIf(dtAccess(0).Item("公費1給付率").ToString < 100, Left(dtAccess(0).Item("公費1給付率").ToString, 1), 0) '公費1給付率100%未満時に１位数表示

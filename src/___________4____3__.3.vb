@@ -359,12 +359,12 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
 
             '（様式第三の二）保険給付率
             For AE = 1 To 3
-                ' This rate is stored as a fraction and scaled here. For 0.9 the value is 90,
-                ' giving blank, 9, 0. For 1 it is 100, giving 1, 0, 0. The layout assumes a result
+                ' This rate is stored as a percentage and split as it is. 90 gives
+                ' blank, 9, 0. 100 gives 1, 0, 0. The layout assumes a result
                 ' of two or three digits.
-                .Cells(40 + (62) * (AE - 1), 25) = IIf(objDs(0)("保険給付率").ToString * 100 = 100, 1, "")
-                .Cells(40 + (62) * (AE - 1), 30) = IIf(objDs(0)("保険給付率").ToString * 100 < 100, Left(objDs(0)("保険給付率").ToString * 100, 1), 0)
-                .Cells(40 + (62) * (AE - 1), 35) = Right(objDs(0)("保険給付率").ToString * 100, 1)
+                .Cells(40 + (62) * (AE - 1), 25) = IIf(objDs(0)("保険給付率").ToString = 100, 1, "")
+                .Cells(40 + (62) * (AE - 1), 30) = IIf(objDs(0)("保険給付率").ToString < 100, Left(objDs(0)("保険給付率").ToString, 1), 0)
+                .Cells(40 + (62) * (AE - 1), 35) = Right(objDs(0)("保険給付率").ToString, 1)
             Next AE
 
             '（様式第三の二）公費給付率
@@ -377,7 +377,7 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
                     ' is filled.
                     If 利用者登録.txt公費1受給者番号.Text <> "" Then
                         If IsDBNull(objDs(0)("公費1給付率").ToString) = False Then
-                            ' Unlike the insurance rate, this rate is compared with 100 without
+                            ' Like the insurance rate, this rate is compared with 100 without
                             ' scaling, so it is expected as a whole percentage. For example, 90
                             ' gives blank, 9, 0.
                             .Cells(40 + (62) * (AF - 1), 55) = IIf(objDs(0)("公費1給付率").ToString = 100, 1, "")

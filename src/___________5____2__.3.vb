@@ -516,11 +516,11 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
         For intSEIKYUSHOJIGYOUSHARENRAKU_9_Rnum = 1 To 2 Step +1
             '保険給付率
             mySheet.Cells(51 + (64 * (intSEIKYUSHOJIGYOUSHARENRAKU_9_Rnum - 1)), 25) =
-                     IIf(dt(0).Item("保険給付率").ToString * 100 = 100, 1, "") '単位をｴﾘｱ分ける
+                     IIf(dt(0).Item("保険給付率").ToString = 100, 1, "") '単位をｴﾘｱ分ける
             mySheet.Cells(51 + (64 * (intSEIKYUSHOJIGYOUSHARENRAKU_9_Rnum - 1)), 30) =
-                     IIf(dt(0).Item("保険給付率").ToString * 100 < 100, Left(dt(0).Item("保険給付率").ToString * 100, 1), 0) '単位をｴﾘｱ分ける
+                     IIf(dt(0).Item("保険給付率").ToString < 100, Left(dt(0).Item("保険給付率").ToString, 1), 0) '単位をｴﾘｱ分ける
             mySheet.Cells(51 + (64 * (intSEIKYUSHOJIGYOUSHARENRAKU_9_Rnum - 1)), 35) =
-                     Right(dt(0).Item("保険給付率").ToString * 100, 1) '単位をｴﾘｱ分ける
+                     Right(dt(0).Item("保険給付率").ToString, 1) '単位をｴﾘｱ分ける
         Next
 
         For KYOTAKUSABISUKEIKAKU_PAREA = 1 To 2 Step +1
@@ -531,7 +531,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
                 If VALLATO.利用者登録.txt公費1受給者番号.Text <> "" Then
                     If IsDBNull(dt(0).Item("公費1給付率").ToString) = False Then
                         ' 公費n給付率 is stored as a whole percentage and compared with 100 directly.
-                        ' 保険給付率, by contrast, is scaled by 100 first. A rate of 100 gives 1, 0, 0
+                        ' 保険給付率 is the same. A rate of 100 gives 1, 0, 0
                         ' across the three boxes, and 90 gives blank, 9, 0.
                         mySheet.Cells(51 + (64 * (KYOTAKUSABISUKEIKAKU_PAREA - 1)), 55) =
                                     IIf(dt(0).Item("公費1給付率").ToString = 100, 1, "") '単位をｴﾘｱ分ける

@@ -261,12 +261,12 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
         Next
 
         For 保険給付率 As Integer = 1 To 3
-            ' 保険給付率 is a fraction, so it is multiplied by 100 before the digits are split. For 0.9
-            ' the result is 90: column 25 is blank, 30 gets 9, 35 gets 0. For 1 the result is 100:
+            ' 保険給付率 is a percentage, so its digits are split as they are. For 90
+            ' column 25 is blank, 30 gets 9, 35 gets 0. For 100
             ' the cells get 1, 0, 0.
-            objSheet.Cells(51 + (64 * (保険給付率 - 1)), 25) = IIf(tbTable(0).Item("保険給付率").ToString * 100 = 100, 1, "")
-            objSheet.Cells(51 + (64 * (保険給付率 - 1)), 30) = IIf(tbTable(0).Item("保険給付率").ToString * 100 < 100, Left(tbTable(0).Item("保険給付率").ToString * 100, 1), 0)
-            objSheet.Cells(51 + (64 * (保険給付率 - 1)), 35) = Right(tbTable(0).Item("保険給付率").ToString * 100, 1)
+            objSheet.Cells(51 + (64 * (保険給付率 - 1)), 25) = IIf(tbTable(0).Item("保険給付率").ToString = 100, 1, "")
+            objSheet.Cells(51 + (64 * (保険給付率 - 1)), 30) = IIf(tbTable(0).Item("保険給付率").ToString < 100, Left(tbTable(0).Item("保険給付率").ToString, 1), 0)
+            objSheet.Cells(51 + (64 * (保険給付率 - 1)), 35) = Right(tbTable(0).Item("保険給付率").ToString, 1)
         Next
 
         For 公費1給付率 As Integer = 1 To 3
@@ -277,7 +277,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
                 If Not 利用者登録.txt公費1受給者番号.Text = "" Then
                     If Not IsDBNull(tbTable(0).Item("公費1給付率").ToString) Then
                         ' Public-fund rates are stored as whole percentages and compared directly
-                        ' with 100, unlike 保険給付率, which is a fraction scaled by 100. A rate of 100
+                        ' with 100, like 保険給付率. A rate of 100
                         ' writes 1, 0, 0. A rate of 90 writes blank, 9, 0.
                         objSheet.Cells(51 + (64 * (公費1給付率 - 1)), 55) = IIf(tbTable(0).Item("公費1給付率").ToString = 100, 1, "")
                         objSheet.Cells(51 + (64 * (公費1給付率 - 1)), 60) = IIf(tbTable(0).Item("公費1給付率").ToString < 100, Left(tbTable(0).Item("公費1給付率").ToString, 1), 0)
@@ -328,12 +328,12 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
                 End If
             ElseIf 保険請求額公費分 = 2 Then
                 ' Copy 2's public-expense claim is computed here, not read from a column. The
-                ' formula is Int(給付単位数公費分 × 単位数単価 × (公費2給付率 − 保険給付率×100) / 100) − 利用者負担額公費分. For
+                ' formula is Int(給付単位数公費分 × 単位数単価 × (公費2給付率 − 保険給付率) / 100) − 利用者負担額公費分. For
                 ' example, 1000 units × 10 × (100 − 90) / 100 = 1000, and 1000 − 200 = 800. Int
                 ' rounds toward negative infinity before the subtraction. A negative result keeps
                 ' its minus sign, and that sign takes one of the digit cells. An empty column
                 ' cannot convert to a number, so the arithmetic throws.
-                Dim 利用者負担額公費分1 As String = CStr(CInt(Int((tbTable(0).Item("給付単位数公費分").ToString * tbTable(0).Item("単位数単価").ToString * (Val(tbTable(0).Item("公費2給付率").ToString) - Val(tbTable(0).Item("保険給付率").ToString * 100))) / 100) - tbTable(0).Item("利用者負担額公費分").ToString))
+                Dim 利用者負担額公費分1 As String = CStr(CInt(Int((tbTable(0).Item("給付単位数公費分").ToString * tbTable(0).Item("単位数単価").ToString * (Val(tbTable(0).Item("公費2給付率").ToString) - Val(tbTable(0).Item("保険給付率").ToString))) / 100) - tbTable(0).Item("利用者負担額公費分").ToString))
                 If Not IsDBNull(利用者負担額公費分1) Then
                     objSheet.Cells(52 + (64 * (保険請求額公費分 - 1)), 55) = IIf(Len(利用者負担額公費分1) = 6, Left(利用者負担額公費分1, 1), "")
                     objSheet.Cells(52 + (64 * (保険請求額公費分 - 1)), 60) = IIf(Len(利用者負担額公費分1) = 6, Mid(利用者負担額公費分1, 2, 1), IIf(Len(利用者負担額公費分1) = 5, Left(利用者負担額公費分1, 1), ""))

@@ -368,13 +368,13 @@ Partial Module 帳票サービス提供証明書6複数公費2作成
             '    '100
             '    '90.0'
             For jjj = 1 To 2
-                ' 保険給付率 is stored as a fraction and is scaled by 100 through implicit
-                ' string-to-number conversion. For example, 0.9 becomes 90 and fills blank, 9, 0,
-                ' while 1 becomes 100 and fills 1, 0, 0. Any other value that scales to three
+                ' 保険給付率 is stored as a percentage and is compared through implicit
+                ' string-to-number conversion. For example, 90 fills blank, 9, 0,
+                ' while 100 fills 1, 0, 0. Any other value of three
                 ' digits would also reach the last box only through Right.
-                .Cells(51 + (64 * (jjj - 1)), 25) = IIf(mydatatable(0)("保険給付率").ToString * 100 = 100, 1, "")
-                .Cells(51 + (64 * (jjj - 1)), 30) = IIf(mydatatable(0)("保険給付率").ToString * 100 < 100, Left(mydatatable(0)("保険給付率").ToString * 100, 1), 0)
-                .Cells(51 + (64 * (jjj - 1)), 35) = Right(mydatatable(0)("保険給付率").ToString * 100, 1)
+                .Cells(51 + (64 * (jjj - 1)), 25) = IIf(mydatatable(0)("保険給付率").ToString = 100, 1, "")
+                .Cells(51 + (64 * (jjj - 1)), 30) = IIf(mydatatable(0)("保険給付率").ToString < 100, Left(mydatatable(0)("保険給付率").ToString, 1), 0)
+                .Cells(51 + (64 * (jjj - 1)), 35) = Right(mydatatable(0)("保険給付率").ToString, 1)
             Next
             '    '(2)公費給付率
 
@@ -389,7 +389,7 @@ Partial Module 帳票サービス提供証明書6複数公費2作成
                 If jjj = 1 Then
                     If 利用者登録.txt公費1受給者番号.Text <> "" Then
                         If Not IsDBNull(mydatatable(0)("公費1給付率").ToString) Then
-                            ' Unlike the insurance rate, the public rates are stored as
+                            ' Like the insurance rate, the public rates are stored as
                             ' percentages and are not multiplied by 100. For example, 100 fills 1,
                             ' 0, 0 and 90 fills blank, 9, 0.
                             .Cells(51 + (64 * (jjj - 1)), 55) = IIf(mydatatable(0)("公費1給付率").ToString = 100, 1, "")
@@ -444,12 +444,12 @@ Partial Module 帳票サービス提供証明書6複数公費2作成
                 If jjj = 2 Then
                     Dim strbox As String
                     ' On the second copy the public claim amount is worked out, not read:
-                    ' floor(public units × unit price × (payer-2 rate − insurance rate × 100) /
+                    ' floor(public units × unit price × (payer-2 rate − insurance rate) /
                     ' 100) − public user burden. For example, 1000 units at 10.84 with payer-2
-                    ' rate 100 and insurance rate 0.9 gives 10840 × 10 / 100 = 1084, minus a
+                    ' rate 100 and insurance rate 90 gives 10840 × 10 / 100 = 1084, minus a
                     ' burden of 0, so 1084. Int rounds toward negative infinity before CInt, and
                     ' an empty field in this formula throws on conversion.
-                    strbox = CInt(Int(mydatatable(0)("給付単位数公費分").ToString * mydatatable(0)("単位数単価").ToString * (Val(mydatatable(0)("公費2給付率").ToString) - Val(mydatatable(0)("保険給付率").ToString * 100)) / 100) - mydatatable(0)("利用者負担額公費分").ToString)
+                    strbox = CInt(Int(mydatatable(0)("給付単位数公費分").ToString * mydatatable(0)("単位数単価").ToString * (Val(mydatatable(0)("公費2給付率").ToString) - Val(mydatatable(0)("保険給付率").ToString)) / 100) - mydatatable(0)("利用者負担額公費分").ToString)
 
 
                     If Not IsDBNull(strbox) Then

@@ -533,12 +533,12 @@ Partial Module 帳票様式第四の二複数公費3作成
 
         Next
         For i As Integer = 1 To 3
-            ' The insurance rate is treated as a fraction and scaled to a percentage. "0.9"
-            ' becomes 90, giving blank, 9, 0. "1" becomes 100, giving 1, 0, 0, since Right of
+            ' The insurance rate is stored as a percentage and split as it is. "90"
+            ' gives blank, 9, 0. "100" gives 1, 0, 0, since Right of
             ' "100" is "0".
-            objXlBook.Worksheets(1).Cells(((i)) * 64 - 13, 25) = IIf(帳票パターン帳票パターンDataTable(0)("保険給付率").ToString * 100 = 100, 1, "")
-            objXlBook.Worksheets(1).Cells(((i)) * 64 - 13, 30) = IIf(帳票パターン帳票パターンDataTable(0)("保険給付率").ToString * 100 < 100, Left(帳票パターン帳票パターンDataTable(0)("保険給付率").ToString * 100, 1), 0)
-            objXlBook.Worksheets(1).Cells(((i)) * 64 - 13, 35) = Right(帳票パターン帳票パターンDataTable(0)("保険給付率").ToString * 100, 1)
+            objXlBook.Worksheets(1).Cells(((i)) * 64 - 13, 25) = IIf(帳票パターン帳票パターンDataTable(0)("保険給付率").ToString = 100, 1, "")
+            objXlBook.Worksheets(1).Cells(((i)) * 64 - 13, 30) = IIf(帳票パターン帳票パターンDataTable(0)("保険給付率").ToString < 100, Left(帳票パターン帳票パターンDataTable(0)("保険給付率").ToString, 1), 0)
+            objXlBook.Worksheets(1).Cells(((i)) * 64 - 13, 35) = Right(帳票パターン帳票パターンDataTable(0)("保険給付率").ToString, 1)
         Next
 
 

@@ -69,12 +69,12 @@ Partial Module 帳票様式第四の二複数公費3作成
 
                 If p = 2 Then
                     Dim intkyufugyoseihiyo As Integer
-                    ' The formula treats 公費2給付率 as a percentage and 保険給付率 as a fraction, which is
-                    ' why only the latter is multiplied by 100. For example, 給付単位数公費分 1000, 単位数単価
-                    ' 10, 公費2給付率 100, 保険給付率 0.9 and 利用者負担額公費分 0 give Int(1000 * 10 * (100 - 90) /
+                    ' The formula treats 公費2給付率 and 保険給付率 as percentages, as they are
+                    ' stored. For example, 給付単位数公費分 1000, 単位数単価
+                    ' 10, 公費2給付率 100, 保険給付率 90 and 利用者負担額公費分 0 give Int(1000 * 10 * (100 - 90) /
                     ' 100) - 0 = 1000. The fields are multiplied as strings through late-bound
                     ' conversion, so non-numeric text throws here.
-                    intkyufugyoseihiyo = Int(j(0).Item("給付単位数公費分").ToString * j(0).Item("単位数単価").ToString * (Val(j(0).Item("公費2給付率").ToString) - Val(j(0).Item("保険給付率").ToString * 100)) / 100) - j(0).Item("利用者負担額公費分").ToString
+                    intkyufugyoseihiyo = Int(j(0).Item("給付単位数公費分").ToString * j(0).Item("単位数単価").ToString * (Val(j(0).Item("公費2給付率").ToString) - Val(j(0).Item("保険給付率").ToString)) / 100) - j(0).Item("利用者負担額公費分").ToString
                     .Cells(52 + (64 * (p - 1)), 55) = IIf(Len(CStr(intkyufugyoseihiyo)) = 6, Left(intkyufugyoseihiyo, 1), "")
                     .Cells(52 + (64 * (p - 1)), 60) = IIf(Len(CStr(intkyufugyoseihiyo)) = 6, Mid(intkyufugyoseihiyo, 2, 1), IIf(Len(CStr(intkyufugyoseihiyo)) = 5, Left(intkyufugyoseihiyo, 1), ""))
                     .Cells(52 + (64 * (p - 1)), 65) = IIf(Len(CStr(intkyufugyoseihiyo)) = 6, Mid(intkyufugyoseihiyo, 3, 1), IIf(Len(CStr(intkyufugyoseihiyo)) = 5, Mid(intkyufugyoseihiyo, 2, 1), IIf(Len(CStr(intkyufugyoseihiyo)) = 4, Left(intkyufugyoseihiyo, 1), "")))

@@ -246,6 +246,18 @@ Public Class 明細書Tests
     End Sub
 
     <Fact>
+    Public Sub 短期入所療養介護の明細書は給付率九十を書く()
+        Run(Sub()
+                利用者を登録("明細四郎", "介護", "短期入所療養介護(介護老人保健施設)", 0)
+                サービスを入力("221111", 7)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第四複数公費）", "明細四郎"))
+                ' 様式第四 holds 90 (percent): the boxes read blank, 9, 0
+                Assert.Equal("90", 枠(ws, "Y51", "AD51", "AI51"))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 居宅介護支援の明細書にサービスと請求額が入る()
         Run(Sub()
                 利用者を登録("明細居宅", "介護", "居宅介護支援", 0)
