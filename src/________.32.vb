@@ -156,12 +156,12 @@ Module 様式第四の二保存
 
                         m6.整理番号 = CInt(.txt整理番号.Text)
 
-                        m6.公費1負担者番号 = IIf(.txt公費1負担者番号.Text = "", "", .txt公費1負担者番号.Text)
-                        m6.公費1受給者番号 = IIf(.txt公費1受給者番号.Text = "", "", .txt公費1受給者番号.Text)
-                        m6.公費2負担者番号 = IIf(.txt公費2負担者番号.Text = "", "", .txt公費2負担者番号.Text)
-                        m6.公費2受給者番号 = IIf(.txt公費2受給者番号.Text = "", "", .txt公費2受給者番号.Text)
-                        m6.公費3負担者番号 = IIf(.txt公費3負担者番号.Text = "", "", .txt公費3負担者番号.Text)
-                        m6.公費3受給者番号 = IIf(.txt公費3受給者番号.Text = "", "", .txt公費3受給者番号.Text)
+                        m6.公費1負担者番号 = IIf(.txt公費1負担者番号.Text = "", 0, .txt公費1負担者番号.Text)
+                        m6.公費1受給者番号 = IIf(.txt公費1受給者番号.Text = "", 0, .txt公費1受給者番号.Text)
+                        m6.公費2負担者番号 = IIf(.txt公費2負担者番号.Text = "", 0, .txt公費2負担者番号.Text)
+                        m6.公費2受給者番号 = IIf(.txt公費2受給者番号.Text = "", 0, .txt公費2受給者番号.Text)
+                        m6.公費3負担者番号 = IIf(.txt公費3負担者番号.Text = "", 0, .txt公費3負担者番号.Text)
+                        m6.公費3受給者番号 = IIf(.txt公費3受給者番号.Text = "", 0, .txt公費3受給者番号.Text)
                         m6.被保険者番号 = IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text)
                         m6.フリガナ = IIf(.よみ.Text = "", "", .よみ.Text)
                         m6.氏名 = IIf(.氏名.Text = "", "", .氏名.Text)
@@ -268,7 +268,7 @@ Module 様式第四の二保存
                             Next
 
                         End If
-                        m6.リハビリテーション = Val(dt4(0).Item("!リハビリテーション").ToString)
+                        m6.リハビリテーション = Val(dt4(0).Item("リハビリテーション").ToString)
                         m6.処置 = IIf(IsDBNull(dt4(0).Item("処置").ToString) = True, "", Val(dt4(0).Item("処置").ToString))
                         m6.手術 = IIf(IsDBNull(dt4(0).Item("手術").ToString) = True, "", Val(dt4(0).Item("手術").ToString))
                         m6.麻酔 = IIf(IsDBNull(dt4(0).Item("麻酔").ToString) = True, "", Val(dt4(0).Item("麻酔").ToString))
@@ -279,9 +279,9 @@ Module 様式第四の二保存
                                 IIf(IsDBNull(dt4(0).Item("手術").ToString) = True, 0, Val(dt4(0).Item("手術").ToString)) + _
                                 IIf(IsDBNull(dt4(0).Item("麻酔").ToString) = True, 0, Val(dt4(0).Item("麻酔").ToString)) + _
                                 IIf(IsDBNull(dt4(0).Item("放射線治療").ToString) = True, 0, Val(dt4(0).Item("放射線治療").ToString))
-                        m6.往診日数 = IIf(IsDBNull(dt4(0).Item("往診日数").ToString) = True, "", dt4(0).Item("往診日数").ToString())
+                        m6.往診日数 = IIf(IsDBNull(dt4(0).Item("往診日数").ToString) = True, "", Val(dt4(0).Item("往診日数").ToString()))
                         m6.往診医療機関名 = IIf(IsDBNull(dt4(0).Item("医療機関名往診").ToString) = True, "", dt4(0).Item("医療機関名往診").ToString())
-                        m6.通院日数 = IIf(IsDBNull(dt4(0).Item("通院日数").ToString) = True, "", dt4(0).Item("通院日数").ToString())
+                        m6.通院日数 = IIf(IsDBNull(dt4(0).Item("通院日数").ToString) = True, "", Val(dt4(0).Item("通院日数").ToString()))
                         m6.通院医療機関名 = IIf(IsDBNull(dt4(0).Item("医療機関名通院").ToString) = True, "", dt4(0).Item("医療機関名通院").ToString())
                         m6.摘要 = IIf(IsDBNull(dt4(0).Item("摘要").ToString) = True, "", dt4(0).Item("摘要").ToString())
 
@@ -293,13 +293,13 @@ Module 様式第四の二保存
 
 
                         ' Limit-managed units are the summed units from dt6's first row minus the
-                        ' 9000-code units from dt10's first row. Both queries must return a row,
-                        ' or indexing throws into the catch.
-                        m6.限度額管理対象単位数 = Val(dt6(0).Item("サービス単位数").ToString) - _
-                                                 IIf(IsDBNull(dt10(0).Item("限度額管理対象外単位数").ToString) = True, 0, Val(dt10(0).Item("限度額管理対象外単位数").ToString))
+                        ' 9000-code units from dt10's first row; with no 9000 code dt10 has no row
+                        ' and those units are 0. dt6 must return a row, or indexing throws into the catch.
+                        Dim 限度額管理対象外 As String = If(dt10.Rows.Count = 0, "", dt10(0).Item("限度額管理対象外単位数").ToString)
+                        m6.限度額管理対象単位数 = Val(dt6(0).Item("サービス単位数").ToString) - Val(限度額管理対象外)
 
-                        If Not IsDBNull(dt10(0).Item("限度額管理対象外単位数").ToString) Then
-                            m6.限度額管理対象外単位数 = Val(dt10(0).Item("限度額管理対象外単位数").ToString)
+                        If Not IsDBNull(限度額管理対象外) Then
+                            m6.限度額管理対象外単位数 = Val(限度額管理対象外)
                         End If
 
 
@@ -325,33 +325,33 @@ Module 様式第四の二保存
                         ' The price column is picked by the grade text stored for the provider in
                         ' this month. Text matching no branch leaves 単位数単価 unset.
                         If dt12(0).Item("級地区分").ToString = "1級地" Then
-                            m6.単位数単価 = Format(dt11(0).Item("1級地").ToString, "##.#0").ToString
+                            m6.単位数単価 = Format(dt11(0).Item("1級地"), "##.#0").ToString
 
                         ElseIf dt12(0).Item("級地区分").ToString = "2級地" Then
-                            m6.単位数単価 = Format(dt11(0).Item("2級地").ToString, "##.#0").ToString
+                            m6.単位数単価 = Format(dt11(0).Item("2級地"), "##.#0").ToString
 
                         ElseIf dt12(0).Item("級地区分").ToString = "3級地" Then
-                            m6.単位数単価 = Format(dt11(0).Item("3級地").ToString, "##.#0").ToString
+                            m6.単位数単価 = Format(dt11(0).Item("3級地"), "##.#0").ToString
 
 
                         ElseIf dt12(0).Item("級地区分").ToString = "4級地" Then
-                            m6.単位数単価 = Format(dt11(0).Item("4級地").ToString, "##.#0").ToString
+                            m6.単位数単価 = Format(dt11(0).Item("4級地"), "##.#0").ToString
 
 
                         ElseIf dt12(0).Item("級地区分").ToString = "5級地" Then
-                            m6.単位数単価 = Format(dt11(0).Item("5級地").ToString, "##.#0").ToString
+                            m6.単位数単価 = Format(dt11(0).Item("5級地"), "##.#0").ToString
 
 
                         ElseIf dt12(0).Item("級地区分").ToString = "6級地" Then
-                            m6.単位数単価 = Format(dt11(0).Item("6級地").ToString, "##.#0").ToString
+                            m6.単位数単価 = Format(dt11(0).Item("6級地"), "##.#0").ToString
 
 
                         ElseIf dt12(0).Item("級地区分").ToString = "7級地" Then
-                            m6.単位数単価 = Format(dt11(0).Item("7級地").ToString, "##.#0").ToString
+                            m6.単位数単価 = Format(dt11(0).Item("7級地"), "##.#0").ToString
 
 
-                        ElseIf dt12(0).Item("級地区分").ToString = "その地" Then
-                            m6.単位数単価 = Format(dt11(0).Item("その地").ToString, "##.#0").ToString
+                        ElseIf dt12(0).Item("級地区分").ToString = "その他" Then
+                            m6.単位数単価 = Format(dt11(0).Item("その他"), "##.#0").ToString
 
                         End If
 
@@ -435,13 +435,13 @@ Module 様式第四の二保存
                         t計画単位数 = Val(m6.単位数単価)
                         t限度額対象単位数 = Int(Int((tサービス単位数 * Val(m6.単位数単価))) * Val(m6.保険給付率) / 100)
 
-                        If Not IsDBNull(m6.保険請求額公費分) Then
+                        If Not IsDBNull(m6("保険請求額公費分")) Then
                             t保険請求額 = Val(m6.保険請求額公費分)
                         Else
                             t保険請求額 = 0
                         End If
 
-                        If Not IsDBNull(m6.利用者負担額公費分) Then
+                        If Not IsDBNull(m6("利用者負担額公費分")) Then
                             t限度額適用単位数 = Val(m6.利用者負担額公費分)
                         Else
                             t限度額適用単位数 = 0
@@ -460,80 +460,80 @@ Module 様式第四の二保存
                         m6.サービスコード3 = IIf(IsDBNull(dt4(0).Item("サービスコード3").ToString) = True, "", dt4(0).Item("サービスコード3").ToString)
                         m6.サービスコード4 = IIf(IsDBNull(dt4(0).Item("サービスコード4").ToString) = True, "", dt4(0).Item("サービスコード4").ToString)
 
-                        m6.費用単価1 = IIf(IsDBNull(dt4(0).Item("費用単価1").ToString) = True, "", dt4(0).Item("費用単価1").ToString)
-                        m6.費用単価2 = IIf(IsDBNull(dt4(0).Item("費用単価2").ToString) = True, "", dt4(0).Item("費用単価2").ToString)
-                        m6.費用単価3 = IIf(IsDBNull(dt4(0).Item("費用単価3").ToString) = True, "", dt4(0).Item("費用単価3").ToString)
-                        m6.費用単価4 = IIf(IsDBNull(dt4(0).Item("費用単価4").ToString) = True, "", dt4(0).Item("費用単価4").ToString)
+                        m6.費用単価1 = IIf(IsDBNull(dt4(0).Item("費用単価1").ToString) = True, "", Val(dt4(0).Item("費用単価1").ToString))
+                        m6.費用単価2 = IIf(IsDBNull(dt4(0).Item("費用単価2").ToString) = True, "", Val(dt4(0).Item("費用単価2").ToString))
+                        m6.費用単価3 = IIf(IsDBNull(dt4(0).Item("費用単価3").ToString) = True, "", Val(dt4(0).Item("費用単価3").ToString))
+                        m6.費用単価4 = IIf(IsDBNull(dt4(0).Item("費用単価4").ToString) = True, "", Val(dt4(0).Item("費用単価4").ToString))
 
-                        m6.負担限度額1 = IIf(IsDBNull(dt4(0).Item("負担限度額1").ToString) = True, "", dt4(0).Item("負担限度額1").ToString)
-                        m6.負担限度額2 = IIf(IsDBNull(dt4(0).Item("負担限度額2").ToString) = True, "", dt4(0).Item("負担限度額2").ToString)
-                        m6.負担限度額3 = IIf(IsDBNull(dt4(0).Item("負担限度額3").ToString) = True, "", dt4(0).Item("負担限度額3").ToString)
-                        m6.負担限度額4 = IIf(IsDBNull(dt4(0).Item("負担限度額4").ToString) = True, "", dt4(0).Item("負担限度額4").ToString)
+                        m6.負担限度額1 = IIf(IsDBNull(dt4(0).Item("負担限度額1").ToString) = True, "", Val(dt4(0).Item("負担限度額1").ToString))
+                        m6.負担限度額2 = IIf(IsDBNull(dt4(0).Item("負担限度額2").ToString) = True, "", Val(dt4(0).Item("負担限度額2").ToString))
+                        m6.負担限度額3 = IIf(IsDBNull(dt4(0).Item("負担限度額3").ToString) = True, "", Val(dt4(0).Item("負担限度額3").ToString))
+                        m6.負担限度額4 = IIf(IsDBNull(dt4(0).Item("負担限度額4").ToString) = True, "", Val(dt4(0).Item("負担限度額4").ToString))
 
 
-                        m6.日数1 = IIf(IsDBNull(dt4(0).Item("日数1").ToString) = True, "", dt4(0).Item("日数1").ToString)
-                        m6.日数2 = IIf(IsDBNull(dt4(0).Item("日数2").ToString) = True, "", dt4(0).Item("日数2").ToString)
-                        m6.日数3 = IIf(IsDBNull(dt4(0).Item("日数3").ToString) = True, "", dt4(0).Item("日数3").ToString)
-                        m6.日数4 = IIf(IsDBNull(dt4(0).Item("日数4").ToString) = True, "", dt4(0).Item("日数4").ToString)
+                        m6.日数1 = IIf(IsDBNull(dt4(0).Item("日数1").ToString) = True, "", Val(dt4(0).Item("日数1").ToString))
+                        m6.日数2 = IIf(IsDBNull(dt4(0).Item("日数2").ToString) = True, "", Val(dt4(0).Item("日数2").ToString))
+                        m6.日数3 = IIf(IsDBNull(dt4(0).Item("日数3").ToString) = True, "", Val(dt4(0).Item("日数3").ToString))
+                        m6.日数4 = IIf(IsDBNull(dt4(0).Item("日数4").ToString) = True, "", Val(dt4(0).Item("日数4").ToString))
 
-                        m6.費用額1 = IIf(IsDBNull(dt4(0).Item("費用額1").ToString) = True, "", dt4(0).Item("費用額1").ToString)
-                        m6.費用額2 = IIf(IsDBNull(dt4(0).Item("費用額2").ToString) = True, "", dt4(0).Item("費用額2").ToString)
-                        m6.費用額3 = IIf(IsDBNull(dt4(0).Item("費用額3").ToString) = True, "", dt4(0).Item("費用額3").ToString)
-                        m6.費用額4 = IIf(IsDBNull(dt4(0).Item("費用額4").ToString) = True, "", dt4(0).Item("費用額4").ToString)
+                        m6.費用額1 = IIf(IsDBNull(dt4(0).Item("費用額1").ToString) = True, "", Val(dt4(0).Item("費用額1").ToString))
+                        m6.費用額2 = IIf(IsDBNull(dt4(0).Item("費用額2").ToString) = True, "", Val(dt4(0).Item("費用額2").ToString))
+                        m6.費用額3 = IIf(IsDBNull(dt4(0).Item("費用額3").ToString) = True, "", Val(dt4(0).Item("費用額3").ToString))
+                        m6.費用額4 = IIf(IsDBNull(dt4(0).Item("費用額4").ToString) = True, "", Val(dt4(0).Item("費用額4").ToString))
 
-                        m6.保険分1 = IIf(IsDBNull(dt4(0).Item("保険分1").ToString) = True, "", dt4(0).Item("保険分1").ToString)
-                        m6.保険分2 = IIf(IsDBNull(dt4(0).Item("保険分2").ToString) = True, "", dt4(0).Item("保険分2").ToString)
-                        m6.保険分3 = IIf(IsDBNull(dt4(0).Item("保険分3").ToString) = True, "", dt4(0).Item("保険分3").ToString)
-                        m6.保険分4 = IIf(IsDBNull(dt4(0).Item("保険分4").ToString) = True, "", dt4(0).Item("保険分4").ToString)
+                        m6.保険分1 = IIf(IsDBNull(dt4(0).Item("保険分1").ToString) = True, "", Val(dt4(0).Item("保険分1").ToString))
+                        m6.保険分2 = IIf(IsDBNull(dt4(0).Item("保険分2").ToString) = True, "", Val(dt4(0).Item("保険分2").ToString))
+                        m6.保険分3 = IIf(IsDBNull(dt4(0).Item("保険分3").ToString) = True, "", Val(dt4(0).Item("保険分3").ToString))
+                        m6.保険分4 = IIf(IsDBNull(dt4(0).Item("保険分4").ToString) = True, "", Val(dt4(0).Item("保険分4").ToString))
 
                         If .txt公費1受給者番号.Text <> "" Then
-                            m6.公費日数11 = IIf(IsDBNull(dt4(0).Item("公費日数1").ToString) = True, "", dt4(0).Item("公費日数1").ToString)
-                            m6.公費日数12 = IIf(IsDBNull(dt4(0).Item("公費日数2").ToString) = True, "", dt4(0).Item("公費日数2").ToString)
-                            m6.公費日数13 = IIf(IsDBNull(dt4(0).Item("公費日数3").ToString) = True, "", dt4(0).Item("公費日数3").ToString)
-                            m6.公費日数14 = IIf(IsDBNull(dt4(0).Item("公費日数4").ToString) = True, "", dt4(0).Item("公費日数4").ToString)
+                            m6.公費日数11 = IIf(IsDBNull(dt4(0).Item("公費日数1").ToString) = True, "", Val(dt4(0).Item("公費日数1").ToString))
+                            m6.公費日数12 = IIf(IsDBNull(dt4(0).Item("公費日数2").ToString) = True, "", Val(dt4(0).Item("公費日数2").ToString))
+                            m6.公費日数13 = IIf(IsDBNull(dt4(0).Item("公費日数3").ToString) = True, "", Val(dt4(0).Item("公費日数3").ToString))
+                            m6.公費日数14 = IIf(IsDBNull(dt4(0).Item("公費日数4").ToString) = True, "", Val(dt4(0).Item("公費日数4").ToString))
 
-                            m6.公費分11 = IIf(IsDBNull(dt4(0).Item("公費分1").ToString) = True, "", dt4(0).Item("公費分1").ToString)
-                            m6.公費分12 = IIf(IsDBNull(dt4(0).Item("公費分2").ToString) = True, "", dt4(0).Item("公費分2").ToString)
-                            m6.公費分13 = IIf(IsDBNull(dt4(0).Item("公費分3").ToString) = True, "", dt4(0).Item("公費分3").ToString)
-                            m6.公費分14 = IIf(IsDBNull(dt4(0).Item("公費分4").ToString) = True, "", dt4(0).Item("公費分4").ToString)
+                            m6.公費分11 = IIf(IsDBNull(dt4(0).Item("公費分1").ToString) = True, "", Val(dt4(0).Item("公費分1").ToString))
+                            m6.公費分12 = IIf(IsDBNull(dt4(0).Item("公費分2").ToString) = True, "", Val(dt4(0).Item("公費分2").ToString))
+                            m6.公費分13 = IIf(IsDBNull(dt4(0).Item("公費分3").ToString) = True, "", Val(dt4(0).Item("公費分3").ToString))
+                            m6.公費分14 = IIf(IsDBNull(dt4(0).Item("公費分4").ToString) = True, "", Val(dt4(0).Item("公費分4").ToString))
 
                         End If
                         If .txt公費2受給者番号.Text <> "" Then
-                            m6.公費日数21 = IIf(IsDBNull(dt4(0).Item("公費日数1").ToString) = True, "", dt4(0).Item("公費日数1").ToString)
-                            m6.公費日数22 = IIf(IsDBNull(dt4(0).Item("公費日数2").ToString) = True, "", dt4(0).Item("公費日数2").ToString)
-                            m6.公費日数23 = IIf(IsDBNull(dt4(0).Item("公費日数3").ToString) = True, "", dt4(0).Item("公費日数3").ToString)
-                            m6.公費日数24 = IIf(IsDBNull(dt4(0).Item("公費日数4").ToString) = True, "", dt4(0).Item("公費日数4").ToString)
+                            m6.公費日数21 = IIf(IsDBNull(dt4(0).Item("公費日数1").ToString) = True, "", Val(dt4(0).Item("公費日数1").ToString))
+                            m6.公費日数22 = IIf(IsDBNull(dt4(0).Item("公費日数2").ToString) = True, "", Val(dt4(0).Item("公費日数2").ToString))
+                            m6.公費日数23 = IIf(IsDBNull(dt4(0).Item("公費日数3").ToString) = True, "", Val(dt4(0).Item("公費日数3").ToString))
+                            m6.公費日数24 = IIf(IsDBNull(dt4(0).Item("公費日数4").ToString) = True, "", Val(dt4(0).Item("公費日数4").ToString))
 
-                            m6.公費分21 = IIf(IsDBNull(dt4(0).Item("公費分1").ToString) = True, "", dt4(0).Item("公費分1").ToString)
-                            m6.公費分22 = IIf(IsDBNull(dt4(0).Item("公費分2").ToString) = True, "", dt4(0).Item("公費分2").ToString)
-                            m6.公費分23 = IIf(IsDBNull(dt4(0).Item("公費分3").ToString) = True, "", dt4(0).Item("公費分3").ToString)
-                            m6.公費分24 = IIf(IsDBNull(dt4(0).Item("公費分4").ToString) = True, "", dt4(0).Item("公費分4").ToString)
+                            m6.公費分21 = IIf(IsDBNull(dt4(0).Item("公費分1").ToString) = True, "", Val(dt4(0).Item("公費分1").ToString))
+                            m6.公費分22 = IIf(IsDBNull(dt4(0).Item("公費分2").ToString) = True, "", Val(dt4(0).Item("公費分2").ToString))
+                            m6.公費分23 = IIf(IsDBNull(dt4(0).Item("公費分3").ToString) = True, "", Val(dt4(0).Item("公費分3").ToString))
+                            m6.公費分24 = IIf(IsDBNull(dt4(0).Item("公費分4").ToString) = True, "", Val(dt4(0).Item("公費分4").ToString))
                         End If
                         If .txt公費3受給者番号.Text <> "" Then
-                            m6.公費日数31 = IIf(IsDBNull(dt4(0).Item("公費日数1").ToString) = True, "", dt4(0).Item("公費日数1").ToString)
-                            m6.公費日数32 = IIf(IsDBNull(dt4(0).Item("公費日数2").ToString) = True, "", dt4(0).Item("公費日数2").ToString)
-                            m6.公費日数33 = IIf(IsDBNull(dt4(0).Item("公費日数3").ToString) = True, "", dt4(0).Item("公費日数3").ToString)
-                            m6.公費日数34 = IIf(IsDBNull(dt4(0).Item("公費日数4").ToString) = True, "", dt4(0).Item("公費日数4").ToString)
+                            m6.公費日数31 = IIf(IsDBNull(dt4(0).Item("公費日数1").ToString) = True, "", Val(dt4(0).Item("公費日数1").ToString))
+                            m6.公費日数32 = IIf(IsDBNull(dt4(0).Item("公費日数2").ToString) = True, "", Val(dt4(0).Item("公費日数2").ToString))
+                            m6.公費日数33 = IIf(IsDBNull(dt4(0).Item("公費日数3").ToString) = True, "", Val(dt4(0).Item("公費日数3").ToString))
+                            m6.公費日数34 = IIf(IsDBNull(dt4(0).Item("公費日数4").ToString) = True, "", Val(dt4(0).Item("公費日数4").ToString))
 
-                            m6.公費分31 = IIf(IsDBNull(dt4(0).Item("公費分1").ToString) = True, "", dt4(0).Item("公費分1").ToString)
-                            m6.公費分32 = IIf(IsDBNull(dt4(0).Item("公費分2").ToString) = True, "", dt4(0).Item("公費分2").ToString)
-                            m6.公費分33 = IIf(IsDBNull(dt4(0).Item("公費分3").ToString) = True, "", dt4(0).Item("公費分3").ToString)
-                            m6.公費分34 = IIf(IsDBNull(dt4(0).Item("公費分4").ToString) = True, "", dt4(0).Item("公費分4").ToString)
+                            m6.公費分31 = IIf(IsDBNull(dt4(0).Item("公費分1").ToString) = True, "", Val(dt4(0).Item("公費分1").ToString))
+                            m6.公費分32 = IIf(IsDBNull(dt4(0).Item("公費分2").ToString) = True, "", Val(dt4(0).Item("公費分2").ToString))
+                            m6.公費分33 = IIf(IsDBNull(dt4(0).Item("公費分3").ToString) = True, "", Val(dt4(0).Item("公費分3").ToString))
+                            m6.公費分34 = IIf(IsDBNull(dt4(0).Item("公費分4").ToString) = True, "", Val(dt4(0).Item("公費分4").ToString))
                         End If
 
 
-                        m6.利用者負担額1 = IIf(IsDBNull(dt4(0).Item("利用者負担額1").ToString) = True, "", dt4(0).Item("利用者負担額1").ToString)
-                        m6.利用者負担額2 = IIf(IsDBNull(dt4(0).Item("利用者負担額2").ToString) = True, "", dt4(0).Item("利用者負担額2").ToString)
-                        m6.利用者負担額3 = IIf(IsDBNull(dt4(0).Item("利用者負担額3").ToString) = True, "", dt4(0).Item("利用者負担額3").ToString)
-                        m6.利用者負担額4 = IIf(IsDBNull(dt4(0).Item("利用者負担額4").ToString) = True, "", dt4(0).Item("利用者負担額4").ToString)
+                        m6.利用者負担額1 = IIf(IsDBNull(dt4(0).Item("利用者負担額1").ToString) = True, "", Val(dt4(0).Item("利用者負担額1").ToString))
+                        m6.利用者負担額2 = IIf(IsDBNull(dt4(0).Item("利用者負担額2").ToString) = True, "", Val(dt4(0).Item("利用者負担額2").ToString))
+                        m6.利用者負担額3 = IIf(IsDBNull(dt4(0).Item("利用者負担額3").ToString) = True, "", Val(dt4(0).Item("利用者負担額3").ToString))
+                        m6.利用者負担額4 = IIf(IsDBNull(dt4(0).Item("利用者負担額4").ToString) = True, "", Val(dt4(0).Item("利用者負担額4").ToString))
 
 
-                        m6.費用額合計 = IIf(IsDBNull(dt4(0).Item("費用額合計").ToString) = True, "", dt4(0).Item("費用額合計").ToString)
-                        m6.公費分合計 = IIf(IsDBNull(dt4(0).Item("公費分合計").ToString) = True, "", dt4(0).Item("公費分合計").ToString)
-                        m6.利用者負担額合計 = IIf(IsDBNull(dt4(0).Item("利用者負担額合計").ToString) = True, "", dt4(0).Item("利用者負担額合計").ToString)
-                        m6.保険分請求額 = IIf(IsDBNull(dt4(0).Item("保険分請求額").ToString) = True, "", dt4(0).Item("保険分請求額").ToString)
-                        m6.公費分請求額 = IIf(IsDBNull(dt4(0).Item("公費分請求額").ToString) = True, "", dt4(0).Item("公費分請求額").ToString)
-                        m6.公費分本人負担月額 = IIf(IsDBNull(dt4(0).Item("公費分本人負担月額").ToString) = True, "", dt4(0).Item("公費分本人負担月額").ToString)
+                        m6.費用額合計 = IIf(IsDBNull(dt4(0).Item("費用額合計").ToString) = True, "", Val(dt4(0).Item("費用額合計").ToString))
+                        m6.公費分合計 = IIf(IsDBNull(dt4(0).Item("公費分合計").ToString) = True, "", Val(dt4(0).Item("公費分合計").ToString))
+                        m6.利用者負担額合計 = IIf(IsDBNull(dt4(0).Item("利用者負担額合計").ToString) = True, "", Val(dt4(0).Item("利用者負担額合計").ToString))
+                        m6.保険分請求額 = IIf(IsDBNull(dt4(0).Item("保険分請求額").ToString) = True, "", Val(dt4(0).Item("保険分請求額").ToString))
+                        m6.公費分請求額 = IIf(IsDBNull(dt4(0).Item("公費分請求額").ToString) = True, "", Val(dt4(0).Item("公費分請求額").ToString))
+                        m6.公費分本人負担月額 = IIf(IsDBNull(dt4(0).Item("公費分本人負担月額").ToString) = True, "", Val(dt4(0).Item("公費分本人負担月額").ToString))
 
 
                         ' The row joins the table in 利用者登録's DataSet and is written to the
@@ -549,7 +549,8 @@ Module 様式第四の二保存
                 End With
 
                 ' dt13 was read before the statement was saved. An invoice already filed for this
-                ' month and number is never added twice.
+                ' month and number is never added twice. dt is read again for the statement just saved.
+                dt.Clear() : da.Fill(dt)
                 If dt13.Rows.Count = 0 Then
                     With 提供サービス_実績フォロー
 
@@ -568,7 +569,7 @@ Module 様式第四の二保存
                                 m7.作成日付 = Date.Now.ToShortDateString()
                                 m7.サービス提供年月 = Mid(.cbo実施年月.Text, 2, 2) & "/" & Mid(.cbo実施年月.Text, 5, 2)
                                 ' 法別 is the first two digits of the payer number, as an integer.
-                                m7.法別 = CInt(IIf(IsDBNull(dt(0).Item("公費負担者番号").ToString), 0, Left(dt(0).Item("公費負担者番号").ToString, 2)))
+                                m7.法別 = CInt(IIf(IsDBNull(dt(0).Item("公費負担者番号").ToString), 0, Val(Left(dt(0).Item("公費負担者番号").ToString, 2))))
                                 m7.件数 = 1 '住所合止利用件数（ 複数事業所を利用する方がいる場合、その件数） 
                                 m7._単位数_点数 = IIf(IsDBNull(dt(0).Item("計画単位数").ToString), "", dt(0).Item("計画単位数").ToString)
                                 t保険請求額 = Val(dt(0).Item("保険請求額保険分").ToString)

@@ -40,8 +40,7 @@ Partial Module 様式第四の二保存
             da9.SelectCommand.Parameters.AddWithValue("整理番号", 提供サービス_実績フォロー.txt整理番号.Text)
             Dim ds9 As New DataTable()
             da9.Fill(ds9)
-            ' ds6(0) is read without a count check. An empty result throws when 限度額管理対象単位数 is
-            ' computed, and the rest of the save stops at the Catch.
+            ' No row here (no code ending in 9000) counts as 0 units outside the limit.
             Dim da6 As New OleDb.OleDbDataAdapter("SELECT Sum([実績計]*[単位数]) AS 限度額管理対象外単位数, 介護記録サブ.整理番号, 介護記録サブ.サービスコード FROM (介護記録サブ) GROUP BY 介護記録サブ.サービスコード, 介護記録サブ.整理番号 HAVING (((Val(介護記録サブ.整理番号))=?) AND ((介護記録サブ.サービスコード) Like '*9000'));", cn)
             da6.SelectCommand.Parameters.AddWithValue("整理番号", 提供サービス_実績フォロー.txt整理番号.Text)
             Dim ds6 As New DataTable()
@@ -73,7 +72,7 @@ Partial Module 様式第四の二保存
                 With 利用者登録
                     Dim cn1 As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
                     ' There is no transaction. Each ExecuteNonQuery takes effect at once. An
-                    ' exception partway through, such as an empty ds4, ds6 or ds8, jumps to the
+                    ' exception partway through, such as an empty ds4 or ds8, jumps to the
                     ' Catch and leaves the earlier UPDATEs in place.
                     Try
                         Dim cmd As OleDb.OleDbCommand = cn1.CreateCommand
@@ -223,15 +222,15 @@ Partial Module 様式第四の二保存
                         cmd.CommandText = "UPDATE 様式第四 SET 計画単位数 ='" & num & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cmd.ExecuteNonQuery()
                         ' Limit-managed units are the first ds9 total minus the first ds6 total,
-                        ' e.g. 4240 − 240 = 4000. Both operands are strings subtracted under late
-                        ' binding, so an empty value throws.
-                        cmd.CommandText = "UPDATE 様式第四 SET 限度額管理対象単位数 ='" & ds9(0)("サービス単位数").ToString - IIf(IsDBNull(ds6(0)("限度額管理対象外単位数").ToString), 0, ds6(0)("限度額管理対象外単位数").ToString) & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        ' e.g. 4240 − 240 = 4000; with no 9000 code ds6 has no row and 0 is taken.
+                        Dim 限度額管理対象外 As String = If(ds6.Rows.Count = 0, "", ds6(0)("限度額管理対象外単位数").ToString)
+                        cmd.CommandText = "UPDATE 様式第四 SET 限度額管理対象単位数 ='" & ds9(0)("サービス単位数").ToString - Val(限度額管理対象外) & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cmd.ExecuteNonQuery()
 
-                        If IsDBNull(ds6(0)("限度額管理対象外単位数").ToString) = False Then
+                        If IsDBNull(限度額管理対象外) = False Then
 
                             cmd.CommandText = "UPDATE 様式第四 SET 限度額管理対象外単位数 =? " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                            cmd.Parameters.AddWithValue("限度額管理対象外単位数", IIf(IsDBNull(ds6(0)("限度額管理対象外単位数").ToString), "", ds6(0)("限度額管理対象外単位数").ToString))
+                            cmd.Parameters.AddWithValue("限度額管理対象外単位数", Val(限度額管理対象外))
                             cmd.ExecuteNonQuery()
                             cmd.Parameters.Clear()
 
@@ -434,20 +433,20 @@ Partial Module 様式第四の二保存
 
                         If IsDBNull(ds1(0)("保険請求額公費分").ToString) = False Then
 
-                            num6 = ds1(0)("保険請求額公費分").ToString
+                            num6 = Val(ds1(0)("保険請求額公費分").ToString)
 
                         Else
                             num6 = 0
                         End If
 
                         If IsDBNull(ds1(0)("単位数単価").ToString) = True Then
-                            num6 = Int(0 * IIf(IsDBNull(ds1(0)("単位数単価").ToString), 0, ds1(0)("単位数単価")) - IIf(IsDBNull(ds1(0)("保険分請求額保険分").ToString), 0, ds1(0)("保険請求額保険分").ToString)) - IIf(IsDBNull(ds1(0)("保険分請求額公費分").ToString), 0, Val(ds1(0)("保険請求額公費分").ToString)) - IIf(IsDBNull(ds1(0)("利用者負担額公費分").ToString), 0, Val(ds1(0)("利用者負担額公費分").ToString))
+                            num6 = Int(0 * IIf(IsDBNull(ds1(0)("単位数単価").ToString), 0, ds1(0)("単位数単価")) - IIf(IsDBNull(ds1(0)("保険請求額保険分").ToString), 0, ds1(0)("保険請求額保険分").ToString)) - IIf(IsDBNull(ds1(0)("保険請求額公費分").ToString), 0, Val(ds1(0)("保険請求額公費分").ToString)) - IIf(IsDBNull(ds1(0)("利用者負担額公費分").ToString), 0, Val(ds1(0)("利用者負担額公費分").ToString))
 
                         Else
                             ' The user share is Int(units × price − insurance claim) − public
                             ' claim − public user share, e.g. Int(4000 × 10.72 − 38592) − 0 − 0 =
                             ' 4288. Only the first subtraction sits inside Int.
-                            num6 = Int(IIf(IsDBNull(ds1(0)("給付単位数保険分").ToString), 0, Val(ds1(0)("給付単位数保険分").ToString)) * IIf(IsDBNull(ds1(0)("単位数単価").ToString), 0, ds1(0)("単位数単価")) - IIf(IsDBNull(ds1(0)("保険分請求額保険分").ToString), 0, ds1(0)("保険請求額保険分").ToString)) - IIf(IsDBNull(ds1(0)("保険分請求額公費分").ToString), 0, Val(ds1(0)("保険請求額公費分").ToString)) - IIf(IsDBNull(ds1(0)("利用者負担額公費分").ToString), 0, Val(ds1(0)("利用者負担額公費分").ToString))
+                            num6 = Int(IIf(IsDBNull(ds1(0)("給付単位数保険分").ToString), 0, Val(ds1(0)("給付単位数保険分").ToString)) * IIf(IsDBNull(ds1(0)("単位数単価").ToString), 0, ds1(0)("単位数単価")) - IIf(IsDBNull(ds1(0)("保険請求額保険分").ToString), 0, ds1(0)("保険請求額保険分").ToString)) - IIf(IsDBNull(ds1(0)("保険請求額公費分").ToString), 0, Val(ds1(0)("保険請求額公費分").ToString)) - IIf(IsDBNull(ds1(0)("利用者負担額公費分").ToString), 0, Val(ds1(0)("利用者負担額公費分").ToString))
                         End If
 
                         cmd.CommandText = "UPDATE 様式第四 SET 利用者負担額保険分 ='" & num6 & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)

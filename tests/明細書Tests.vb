@@ -184,7 +184,7 @@ Public Class 明細書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("明細四郎", "明細公費", "明細居宅", "明細老健", "明細三公", "明細訪介", "明細訪看", "明細短生", "明細短病", "明細病三", "明細療養", "明細療公", "明細特養", "明細特公", "明細老公", "明細GH", "明細特定",
-                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二")
+                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二")
     End Sub
 
     Private Shared Sub 明細書を作る()
@@ -581,6 +581,23 @@ Public Class 明細書Tests
                 ' 3227 units at 11.10, 90 %: claim 32237.73, the larger rounding kept
                 Assert.Equal("90", 枠(ws, "Y40", "AD40", "AI40"))
                 Assert.Equal("32238", 枠(ws, "Y41", "AD41", "AI41", "AN41", "AS41", "AX41"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 介護予防短期入所療養介護_老健_の明細書の行に単位数と保険請求額が入る()
+        Run(Sub()
+                利用者を登録("明細四二", "予防", "介護予防短期入所療養介護(介護老人保健施設)", 0)
+                サービスを入力("251111", 7)
+                ' the builders 帳票作成.介護給付費明細書 runs for this kind
+                様式第四の二保存.保存()
+                様式第四の二保存.保存2()
+                Assert.Empty(Messages.Where(Function(m) m.Contains("失敗") OrElse m.Contains("not valid")))
+                Dim t As New 介護給付費請求業務_H27FYTrialDataSet.様式第四DataTable
+                Call New 介護給付費請求業務_H27FYTrialDataSetTableAdapters.様式第四TableAdapter().Fill(t)
+                ' 575 units × 7 = 4025 at the 1級地 price 10.90, 90 %: 39484.95, the larger rounding kept
+                Assert.Equal(4025, t.Single().給付単位数保険分)
+                Assert.Equal(39485, t.Single().保険請求額保険分)
             End Sub)
     End Sub
 End Class
