@@ -362,9 +362,9 @@ Partial Module 帳票様式第四の二複数公費2作成
                     ' row: Int((給付単位数公費分 × 単位数単価 × (公費2給付率 − 保険給付率)) / 100) − 利用者負担額公費分. For
                     ' example, 1000 units × 10.9 × (100 − 90) / 100 = 1090, minus a burden of 0,
                     ' prints 1090. Int rounds down, so 1090.9 becomes 1090. Val turns an empty
-                    ' fund-2 rate into 0, but CDbl throws on an empty value in any of the other
-                    ' three columns.
-                    Dim keisan_t As Integer = Int((CDbl(newDataTable1(0)("給付単位数公費分").ToString) * CDbl(newDataTable1(0)("単位数単価").ToString) * (Val((newDataTable1(0)("公費2給付率").ToString)) - Val((CDbl(newDataTable1(0)("保険給付率").ToString))))) / 100) - CDbl(newDataTable1(0)("利用者負担額公費分").ToString)
+                    ' fund-2 rate, fund units or burden (no 公費) into 0; CDbl throws on an empty
+                    ' unit price or rate.
+                    Dim keisan_t As Integer = Int((Val(newDataTable1(0)("給付単位数公費分").ToString) * CDbl(newDataTable1(0)("単位数単価").ToString) * (Val((newDataTable1(0)("公費2給付率").ToString)) - Val((CDbl(newDataTable1(0)("保険給付率").ToString))))) / 100) - Val(newDataTable1(0)("利用者負担額公費分").ToString)
                     If Not IsDBNull(keisan_t) Then
                         ' keisan_t is an Integer, so its text is all digits unless the result is
                         ' negative.

@@ -606,19 +606,17 @@ Public Class 明細書Tests
     End Sub
 
     <Fact>
-    Public Sub 介護予防短期入所療養介護_老健_の明細書の行に単位数と保険請求額が入る()
+    Public Sub 介護予防短期入所療養介護_老健_の明細書に単位数と保険請求額が入る()
         Run(Sub()
                 利用者を登録("明細四二", "予防", "介護予防短期入所療養介護(介護老人保健施設)", 0)
                 サービスを入力("251111", 7)
-                ' the builders 帳票作成.介護給付費明細書 runs for this kind
-                様式第四の二保存.保存()
-                様式第四の二保存.保存2()
+                明細書を作る()
                 Assert.Empty(Messages.Where(Function(m) m.Contains("失敗") OrElse m.Contains("not valid")))
-                Dim t As New 介護給付費請求業務_H27FYTrialDataSet.様式第四DataTable
-                Call New 介護給付費請求業務_H27FYTrialDataSetTableAdapters.様式第四TableAdapter().Fill(t)
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第四の二複数公費）", "明細四二"))
                 ' 575 units × 7 = 4025 at the 1級地 price 10.90, 90 %: 39484.95, the larger rounding kept
-                Assert.Equal(4025, t.Single().給付単位数保険分)
-                Assert.Equal(39485, t.Single().保険請求額保険分)
+                Assert.Equal("4025", 枠(ws, "Y49", "AD49", "AI49", "AN49", "AS49", "AX49"))
+                Assert.Equal("1090", 枠(ws, "Y50", "AD50", "AI50", "AN50"))
+                Assert.Equal("39485", 枠(ws, "Y52", "AD52", "AI52", "AN52", "AS52", "AX52"))
             End Sub)
     End Sub
 End Class
