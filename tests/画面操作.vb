@@ -71,9 +71,14 @@ Public Module 画面操作
                 Dim forms = Global.VALLATO.My.MyProject.Forms
                 For Each field In forms.GetType().GetFields(BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance)
                     Dim f = TryCast(field.GetValue(forms), Form)
-                    If f IsNot Nothing Then f.Dispose()
+                    If f IsNot Nothing Then f.Dispose() : field.SetValue(forms, Nothing)
                 Next
             End Sub)
+        ' libgdiplus frees a finalized Font through fontconfig, which is not thread-safe (a finalizer
+        ' beside the UI thread's text work can corrupt the heap): the closed forms' fonts are
+        ' finalized here, while the UI thread is idle.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
     End Sub
 
     ''' <summary>A fresh folder to work in: the program's C:\ files land under it.</summary>
