@@ -256,25 +256,7 @@ Partial Module 様式第三保存
                             cm.Parameters.Clear()
                         End If
 
-                        '請求書（法別は入力のある最後の公費の負担者番号の上2桁）
-                        If ds011.Rows.Count = 0 Then
-                            cm.CommandText = "INSERT INTO 請求書 (整理番号, ファイル名, 作成日付, サービス提供年月, 法別, 件数, [単位数・点数], 費用合計, 保険請求額, 公費請求額, 利用者負担額) VALUES (" & Val(提供サービス_実績フォロー.txt整理番号.Text) & ", ?, ?, ?, ?, 1, ?, ?, ?, ?, ?)"
-                        Else
-                            cm.CommandText = "UPDATE 請求書 SET ファイル名 =?, 作成日付 =?, サービス提供年月 =?, 法別 =?, 件数 =1, [単位数・点数] =?, 費用合計 =?, 保険請求額 =?, 公費請求額 =?, 利用者負担額 =? " &
-                                "WHERE サービス提供年月=? AND 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                        End If
-                        cm.Parameters.AddWithValue("ファイル名", "様式第三(" & 提供サービス_実績フォロー.氏名.Text & 提供サービス_実績フォロー.cbo実施年月.Text & ")")
-                        cm.Parameters.AddWithValue("作成日付", Date.Today)
-                        cm.Parameters.AddWithValue("サービス提供年月", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
-                        cm.Parameters.AddWithValue("法別", Val(Left(IIf(利用者登録.txt公費3負担者番号.Text <> "", 利用者登録.txt公費3負担者番号.Text, IIf(利用者登録.txt公費2負担者番号.Text <> "", 利用者登録.txt公費2負担者番号.Text, 利用者登録.txt公費1負担者番号.Text)), 2)))
-                        cm.Parameters.AddWithValue("単位数・点数", X)
-                        cm.Parameters.AddWithValue("費用合計", Int(X * 単価))
-                        cm.Parameters.AddWithValue("保険請求額", XT)
-                        cm.Parameters.AddWithValue("公費請求額", XT1)
-                        cm.Parameters.AddWithValue("利用者負担額", X3)
-                        If ds011.Rows.Count > 0 Then cm.Parameters.AddWithValue("キー", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
-                        cm.ExecuteNonQuery()
-                        cm.Parameters.Clear()
+                        請求書保存(cm, "様式第三", ds011.Rows.Count > 0, X, Int(X * 単価), XT, XT1, X3)
                     Catch ex As Exception
                         MsgBox("更新が失敗しました" & vbCrLf & vbCrLf & ex.Message)
                     End Try
@@ -282,6 +264,31 @@ Partial Module 様式第三保存
             End If
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' 請求書の月の行を、明細書の額で追加（行がない）または更新します。法別は入力のある最後の公費の負担者番号の上2桁。
+    ''' 様式第三2 と 様式第五保存2.保存2 が呼びます。
+    ''' </summary>
+    Friend Sub 請求書保存(ByVal cm As OleDbCommand, ByVal 様式 As String, ByVal 行がある As Boolean, ByVal 単位数 As Long, ByVal 費用合計 As Double, ByVal 保険請求額 As Long, ByVal 公費請求額 As Long, ByVal 利用者負担額 As Long)
+        If Not 行がある Then
+            cm.CommandText = "INSERT INTO 請求書 (整理番号, ファイル名, 作成日付, サービス提供年月, 法別, 件数, [単位数・点数], 費用合計, 保険請求額, 公費請求額, 利用者負担額) VALUES (" & Val(提供サービス_実績フォロー.txt整理番号.Text) & ", ?, ?, ?, ?, 1, ?, ?, ?, ?, ?)"
+        Else
+            cm.CommandText = "UPDATE 請求書 SET ファイル名 =?, 作成日付 =?, サービス提供年月 =?, 法別 =?, 件数 =1, [単位数・点数] =?, 費用合計 =?, 保険請求額 =?, 公費請求額 =?, 利用者負担額 =? " &
+                "WHERE サービス提供年月=? AND 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+        End If
+        cm.Parameters.AddWithValue("ファイル名", 様式 & "(" & 提供サービス_実績フォロー.氏名.Text & 提供サービス_実績フォロー.cbo実施年月.Text & ")")
+        cm.Parameters.AddWithValue("作成日付", Date.Today)
+        cm.Parameters.AddWithValue("サービス提供年月", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
+        cm.Parameters.AddWithValue("法別", Val(Left(IIf(利用者登録.txt公費3負担者番号.Text <> "", 利用者登録.txt公費3負担者番号.Text, IIf(利用者登録.txt公費2負担者番号.Text <> "", 利用者登録.txt公費2負担者番号.Text, 利用者登録.txt公費1負担者番号.Text)), 2)))
+        cm.Parameters.AddWithValue("単位数・点数", 単位数)
+        cm.Parameters.AddWithValue("費用合計", 費用合計)
+        cm.Parameters.AddWithValue("保険請求額", 保険請求額)
+        cm.Parameters.AddWithValue("公費請求額", 公費請求額)
+        cm.Parameters.AddWithValue("利用者負担額", 利用者負担額)
+        If 行がある Then cm.Parameters.AddWithValue("キー", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
+        cm.ExecuteNonQuery()
+        cm.Parameters.Clear()
     End Sub
 
 End Module
