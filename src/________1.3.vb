@@ -29,12 +29,12 @@ Module 様式第二の二保存1
                     Dim row As 介護給付費請求業務_H27FYTrialDataSet.様式第二Row = .介護給付費請求業務_H27FYTrialDataSet.様式第二.New様式第二Row
                     Try
                         row.整理番号 = .txt整理番号.Text
-                        row.公費1負担者番号 = IIf(.txt公費1負担者番号.Text = "", "", .txt公費1負担者番号.Text)
-                        row.公費1受給者番号 = IIf(.txt公費1受給者番号.Text = "", "", .txt公費1受給者番号.Text)
-                        row.公費2負担者番号 = IIf(.txt公費2負担者番号.Text = "", "", .txt公費2負担者番号.Text)
-                        row.公費2受給者番号 = IIf(.txt公費2受給者番号.Text = "", "", .txt公費2受給者番号.Text)
-                        row.公費3負担者番号 = IIf(.txt公費3負担者番号.Text = "", "", .txt公費3負担者番号.Text)
-                        row.公費3受給者番号 = IIf(.txt公費3受給者番号.Text = "", "", .txt公費3受給者番号.Text)
+                        row.公費1負担者番号 = IIf(.txt公費1負担者番号.Text = "", 0, .txt公費1負担者番号.Text)
+                        row.公費1受給者番号 = IIf(.txt公費1受給者番号.Text = "", 0, .txt公費1受給者番号.Text)
+                        row.公費2負担者番号 = IIf(.txt公費2負担者番号.Text = "", 0, .txt公費2負担者番号.Text)
+                        row.公費2受給者番号 = IIf(.txt公費2受給者番号.Text = "", 0, .txt公費2受給者番号.Text)
+                        row.公費3負担者番号 = IIf(.txt公費3負担者番号.Text = "", 0, .txt公費3負担者番号.Text)
+                        row.公費3受給者番号 = IIf(.txt公費3受給者番号.Text = "", 0, .txt公費3受給者番号.Text)
                         row.被保険者番号 = IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text)
                         row.フリガナ = IIf(.よみ.Text = "", "", .よみ.Text)
                         row.氏名 = IIf(.氏名.Text = "", "", .氏名.Text)
