@@ -161,8 +161,8 @@ Partial Public Class F_事業者登録
         Adapter1.Fill(wTable1)
 
 
-        '新規レコード追加時にデーターベース上のレコード数にプラス１をして表示
-        txt介護支援事業者整理番号.Text = wTable1.Rows.Count + 1
+        '新規レコード追加時にデーターベース上の最大の整理番号にプラス１をして表示
+        txt介護支援事業者整理番号.Text = Val(wTable1.Compute("Max(整理番号)", "").ToString) + 1
         '新規レコードの各テキストボックスをブランク状態にして表示
         txt介護支援事業所番号.Text = ""
         txt介護支援事業者住所.Text = ""
@@ -182,27 +182,27 @@ Partial Public Class F_事業者登録
         Adapter1.Fill(wTable1)
 
         If wTable1.Rows.Count > 0 Then
-            ' The grid row index is taken as 整理番号 minus 1. All the navigation handlers rely on the
-            ' numbers running 1, 2, 3 and so on in grid order.
-            If 介護支援事業者DataGridView.Rows(0).Cells(0).Selected And 介護支援事業者DataGridView.Rows(Val(Me.txt介護支援事業者整理番号.Text()) - 1).Selected Then
+            ' The grid row of the office shown is the list position the ◀▶ buttons move (the grid and
+            ' the list hold the offices in the same order, whatever their numbers).
+            If 介護支援事業者DataGridView.Rows(0).Cells(0).Selected And 介護支援事業者DataGridView.Rows(介護支援事業者BindingSource.Position).Selected Then
                 介護支援事業者DataGridView.Rows(0).Cells(0).Selected = False
-                介護支援事業者DataGridView.Rows(Val(txt介護支援事業者整理番号.Text()) - 1).Selected = False
+                介護支援事業者DataGridView.Rows(介護支援事業者BindingSource.Position).Selected = False
             End If
 
-            ' The row selected afterwards is worked out from the box's text as it reads after this
+            ' The row selected afterwards is worked out from the list position after this
             ' move.
             Me.BindingNavigator1.MoveNextItem.PerformClick()
 
             '１つ先の行を選択状態にする
             介護支援事業者DataGridView.Rows(0).Selected = False
-            ' This guard keeps the index at or above zero when the number is 1.
-            If Val(txt介護支援事業者整理番号.Text()) >= 2 Then
-                If 介護支援事業者DataGridView.Rows(Val(txt介護支援事業者整理番号.Text()) - 2).Selected Then
-                    介護支援事業者DataGridView.Rows(Val(Me.txt介護支援事業者整理番号.Text()) - 2).Selected = False
+            ' This guard keeps the index at or above zero on the first office.
+            If 介護支援事業者BindingSource.Position >= 1 Then
+                If 介護支援事業者DataGridView.Rows(介護支援事業者BindingSource.Position - 1).Selected Then
+                    介護支援事業者DataGridView.Rows(介護支援事業者BindingSource.Position - 1).Selected = False
                 End If
             End If
 
-            介護支援事業者DataGridView.Rows(Val(Me.txt介護支援事業者整理番号.Text()) - 1).Selected = True
+            介護支援事業者DataGridView.Rows(介護支援事業者BindingSource.Position).Selected = True
 
         End If
 
@@ -217,7 +217,7 @@ Partial Public Class F_事業者登録
 
         If wTable1.Rows.Count > 0 Then
             介護支援事業者DataGridView.Rows(0).Selected = False
-            介護支援事業者DataGridView.Rows(Val(Me.txt介護支援事業者整理番号.Text()) - 1).Selected = False
+            介護支援事業者DataGridView.Rows(介護支援事業者BindingSource.Position).Selected = False
             Me.BindingNavigator1.MoveLastItem.PerformClick()
             介護支援事業者DataGridView.Rows(Me.介護支援事業者DataGridView.Rows.Count - 2).Selected = True
         End If
@@ -233,20 +233,20 @@ Partial Public Class F_事業者登録
 
 
         If wTable1.Rows.Count > 0 Then
-            ' Moving back happens only from number 2 or above, so the indexes used below never
+            ' Moving back happens only from the second office on, so the indexes used below never
             ' fall under zero.
-            If Val(txt介護支援事業者整理番号.Text) > 1 Then
+            If 介護支援事業者BindingSource.Position > 0 Then
                 介護支援事業者DataGridView.Rows(0).Cells(0).Selected = False
                 If Val(txt介護支援事業者整理番号.Text) - 1 >= 0 Then
-                    介護支援事業者DataGridView.Rows(Val(txt介護支援事業者整理番号.Text) - 1).Selected = False
+                    介護支援事業者DataGridView.Rows(介護支援事業者BindingSource.Position).Selected = False
                 End If
 
 
                 Me.BindingNavigator1.MovePreviousItem.PerformClick()
 
-                介護支援事業者DataGridView.Rows(Val(Me.txt介護支援事業者整理番号.Text())).Selected = False
+                介護支援事業者DataGridView.Rows(介護支援事業者BindingSource.Position + 1).Selected = False
                 If Val(txt介護支援事業者整理番号.Text) - 1 >= 0 Then
-                    介護支援事業者DataGridView.Rows(Val(Me.txt介護支援事業者整理番号.Text()) - 1).Selected = True
+                    介護支援事業者DataGridView.Rows(介護支援事業者BindingSource.Position).Selected = True
                 End If
 
             End If
@@ -264,7 +264,7 @@ Partial Public Class F_事業者登録
 
         If wTable1.Rows.Count > 0 Then
             介護支援事業者DataGridView.Rows(0).Cells(0).Selected = False
-            介護支援事業者DataGridView.Rows(Val(txt介護支援事業者整理番号.Text()) - 1).Selected = False
+            介護支援事業者DataGridView.Rows(介護支援事業者BindingSource.Position).Selected = False
 
             Me.BindingNavigator1.MoveFirstItem.PerformClick()
             '先頭の行を選択状態にする

@@ -45,8 +45,8 @@ Partial Public Class 種類支給限度基準額
             Me.lbl種類支給7.Text = "介護予防短期入所療養介護(療養):"
             Me.lbl種類支給8.Text = "介護予防認知症対応型通所介護:"
             ' Preventive care uses only eight rows, so rows 9 to 12 are hidden along with their
-            ' unit labels and boxes. Hiding a box does not clear its Text, so values typed in
-            ' standard mode stay in it.
+            ' unit labels and boxes. Boxes 1 to 8 show the services of these captions and the hidden
+            ' ones none (種類, 限度額表示).
             Me.lbl種類支給9.Visible = False
             Me.lbl種類支給10.Visible = False
             Me.lbl種類支給11.Visible = False

@@ -470,6 +470,16 @@ Partial Public Class 種類支給限度基準額
             ' One command serves every statement in this branch. Only its CommandText and the
             ' value of its single parameter change between runs.
             Dim objOleDbCommand As OleDbCommand
+            ' With 予防給付 the boxes show the services their captions name (種類), while the statements
+            ' below write box N to the Nth 介護給付 service: for them each service's box holds the amount
+            ' shown for that service (none if no box shows it), and every box gets its own back after.
+            Dim 箱() As TextBox = 限度額の箱()
+            Dim 表示() As String = Array.ConvertAll(箱, Function(b) b.Text)
+            Dim 示す種類() As String = Array.ConvertAll(介護給付の種類, AddressOf 種類)
+            For n = 0 To 11
+                Dim k = Array.IndexOf(示す種類, 介護給付の種類(n))
+                箱(n).Text = If(k < 0, "", 表示(k))
+            Next
 
             Try
                 ' CreateCommand already ties the command to this connection, so no Connection
@@ -1005,6 +1015,9 @@ Partial Public Class 種類支給限度基準額
                     ' コネクションが閉じられていない場合ここで閉じる
                     CType(更新処理, IDisposable).Dispose()
                 End If
+                For n = 0 To 11
+                    箱(n).Text = 表示(n)
+                Next
             End Try
         End If
     End Sub

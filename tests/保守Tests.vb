@@ -137,27 +137,69 @@ Public Class 保守Tests
     End Sub
 
     <Fact>
-    Public Sub 種類支給限度基準額を二つ直すと開き直しても残る()
+    Public Sub 種類支給限度基準額は選んだ区分の額を出し直した所だけを残す()
         Run(Sub()
                 保守メニュー().cmd種類支給限度基準額のの保守.PerformClick()
                 Pump()
                 Dim f = Global.VALLATO.My.MyProject.Forms.種類支給限度基準額
-                Assert.Equal("36065", f.種類支給限度額3.Text)
-                f.ComboBox1.Text = "要介護5"
-                f.種類支給限度額1.Text = "30000"
-                f.種類支給限度額3.Text = "31000"
+                f.ComboBox1.Text = "要介護2"
+                Assert.Equal("19616", f.種類支給限度額1.Text)
+                f.種類支給限度額1.Text = "19000"
+                f.種類支給限度額3.Text = "18500"
                 f.cmd入力更新.PerformClick()
-                Pump()
+                ' 予防給付: box 1 is 介護予防訪問入浴介護, box 2 介護予防訪問看護; the hidden 9-12 show and write nothing.
+                f.ComboBox1.Text = "要支援2"
+                f.種類支給限度額9.Text = "1"
+                f.opt予防給付.Checked = True
+                Assert.Equal("", f.種類支給限度額9.Text)
+                f.種類支給限度額1.Text = "9000"
+                f.cmd入力更新.PerformClick()
+                f.ComboBox1.Text = "要介護2"
+                Assert.Equal({"19616", "18500"}, {f.種類支給限度額1.Text, f.種類支給限度額2.Text})
             End Sub)
+        Assert.Empty(Messages)
         CloseAll()
         Run(Sub()
                 保守メニュー().cmd種類支給限度基準額のの保守.PerformClick()
                 Pump()
                 Dim f = Global.VALLATO.My.MyProject.Forms.種類支給限度基準額
-                Assert.Equal("30000", f.種類支給限度額1.Text)
-                Assert.Equal("36065", f.種類支給限度額2.Text)
-                Assert.Equal("31000", f.種類支給限度額3.Text)
+                Dim 額 = Function() {f.種類支給限度額1.Text, f.種類支給限度額2.Text, f.種類支給限度額3.Text, f.種類支給限度額4.Text, f.種類支給限度額5.Text, f.種類支給限度額6.Text, f.種類支給限度額7.Text, f.種類支給限度額8.Text, f.種類支給限度額9.Text, f.種類支給限度額10.Text, f.種類支給限度額11.Text, f.種類支給限度額12.Text}
+                f.ComboBox1.Text = "要介護2"
+                Assert.Equal({"19000", "19616", "18500", "19616", "19616", "19616", "19616", "19616", "19616", "19616", "19616", "19616"}, 額())
+                f.ComboBox1.Text = "要支援2"
+                Assert.Equal({"10473", "9000", "10473", "10473", "10473", "10473", "10473", "10473", "10473", "10473", "10473", "10473"}, 額())
             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 介護支援事業者を抹消した後の新規は新しい番号で送りも動く()
+        Run(Sub()
+                保守メニュー().cmdサービス提供事業者.PerformClick()
+                Pump()
+                Dim f = Global.VALLATO.My.MyProject.Forms.F_事業者登録
+                f.TabControl1.SelectedIndex = 8
+                For Each 名 In {"あおば居宅支援", "みどり居宅支援", "さくら居宅支援"}
+                    If 名 = "さくら居宅支援" Then
+                        f.cmdFirst.PerformClick()
+                        Answer(DialogResult.Yes, DialogResult.Yes)
+                        f.btn登録抹消.PerformClick()
+                    End If
+                    f.cmdAddNew.PerformClick()
+                    f.txt介護支援事業所名.Text = 名
+                    Enter押下(f.txt介護支援事業所担当)
+                Next
+                Dim g = f.介護支援事業者DataGridView
+                Assert.Equal({"2", "3"}, g.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(0).Value.ToString))
+                f.cmdLast.PerformClick()
+                f.cmdPrevious.PerformClick()
+                Assert.Equal("みどり居宅支援", f.txt介護支援事業所名.Text)
+                Assert.Equal({True, False}, {g.Rows(0).Selected, g.Rows(1).Selected})
+                f.cmdPrevious.PerformClick()
+                f.cmdNext.PerformClick()
+                Assert.Equal("さくら居宅支援", f.txt介護支援事業所名.Text)
+                Assert.Equal({False, True}, {g.Rows(0).Selected, g.Rows(1).Selected})
+            End Sub)
+        Assert.Equal("削除しました。", Messages.Single(Function(m) m.StartsWith("削除")))
     End Sub
 
     Private Shared Function 介護報酬単価(ByVal 種類 As String) As 介護報酬単価の保守
@@ -247,6 +289,15 @@ Public Class 保守Tests
                 f.cmdNext.PerformClick()
                 Assert.Equal("11.25", f.txt2級地.Text)
                 Assert.Equal("11.25", f.地域区分DataGridView.Rows(1).Cells(2).Value.ToString)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 級地区分単位数単価の保守に地域区分の表が見える()
+        Run(Sub()
+                保守メニュー().cmd級地区分単価の保守.PerformClick()
+                Pump()
+                Assert.True(Global.VALLATO.My.MyProject.Forms.級地区分単位数単価の保守.地域区分DataGridView.Visible)
             End Sub)
     End Sub
 

@@ -1,5 +1,6 @@
 ' Stand-in for Visual Basic Power Packs line shapes, written for VALLATO from its form designers:
-' a ShapeContainer draws the lines of the LineShapes it holds on its parent, under the parent's controls.
+' a ShapeContainer draws the lines of the LineShapes it holds on its parent, under the parent's controls,
+' and shows the controls put in it there.
 Imports System.Drawing
 Imports System.Windows.Forms
 
@@ -73,7 +74,7 @@ Namespace Microsoft.VisualBasic.PowerPacks
     ''' <summary>
     ''' Draws its visible shapes on its parent's background. It is not shown as a control of its own:
     ''' under Mono such a control, though transparent, hides the labels of the parent whose windows are
-    ''' made after it (a label that starts with no text).
+    ''' made after it (a label that starts with no text). The controls put in it go to its parent.
     ''' </summary>
     Public Class ShapeContainer
         Inherits UserControl
@@ -96,6 +97,11 @@ Namespace Microsoft.VisualBasic.PowerPacks
             _host = Parent
             If _host IsNot Nothing Then AddHandler _host.Paint, AddressOf PaintOnHost
             Redraw()
+        End Sub
+
+        Protected Overrides Sub OnControlAdded(e As ControlEventArgs)
+            MyBase.OnControlAdded(e)
+            If _host IsNot Nothing Then _host.Controls.Add(e.Control)
         End Sub
 
         Private Sub PaintOnHost(sender As Object, e As PaintEventArgs)
