@@ -410,11 +410,11 @@ Partial Module 様式第九保存
                     If DT2(0)("単位数単価保険分").ToString = "" Then
                         XT = 0
                     Else
-                        ' Insurer claim = Int(units × unit price × rate / 100). Example: 12345
-                        ' units × 10 × 90 / 100 = 111105. IIf evaluates all of its arguments, so
+                        ' Insurer claim = Int(Int(units × unit price) × rate / 100). Example: 12345
+                        ' units × 10 = 123450, × 90 / 100 = 111105. IIf evaluates all of its arguments, so
                         ' every Val and string-to-number conversion inside it runs even when the
                         ' other branch is chosen.
-                        XT = Int(IIf(IsDBNull(DT2(0)("単位数合計保険分").ToString), 0, (Val(DT2(0)("単位数合計保険分").ToString)) * IIf(DT2(0)("単位数単価保険分").ToString = "", 0, Val(DT2(0)("単位数単価保険分").ToString)) * IIf(IsDBNull(DT2(0)("保険給付率").ToString), 0, DT2(0)("保険給付率").ToString / 100)))
+                        XT = Int(IIf(IsDBNull(DT2(0)("単位数合計保険分").ToString), 0, Int((Val(DT2(0)("単位数合計保険分").ToString)) * IIf(DT2(0)("単位数単価保険分").ToString = "", 0, Val(DT2(0)("単位数単価保険分").ToString))) * IIf(IsDBNull(DT2(0)("保険給付率").ToString), 0, DT2(0)("保険給付率").ToString / 100)))
                     End If
                     cmd2.CommandText = "UPDATE 様式第九 SET 請求額保険分 ='" & XT & "' WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     cmd2.ExecuteNonQuery()

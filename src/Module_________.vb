@@ -583,7 +583,7 @@ Module 様式第六の二保存
                                 請求額保険分 = 0
                             Else
                                 請求額保険分 = Int(IIf(IsDBNull(tb(0).Item("単位数合計保険分").ToString), 0, Val(tb(0).Item("単位数合計保険分").ToString)) * _
-                                        IIf(IsDBNull(tb(0).Item("単位数単価保険分").ToString), 0, tb(0).Item("単位数単価保険分")) * _
+                                        IIf(IsDBNull(tb(0).Item("単位数単価保険分").ToString), 0, Val(tb(0).Item("単位数単価保険分").ToString)) * _
                                         IIf(IsDBNull(tb(0).Item("保険給付率").ToString * 100), 0, Val(tb(0).Item("保険給付率").ToString) / 100))
                             End If
                             Command03.CommandText = "UPDATE 様式第六 SET 請求額保険分 ='" & 請求額保険分 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
@@ -621,7 +621,7 @@ Module 様式第六の二保存
                                         請求額保険分 = Int(0 - IIf(IsDBNull(tb(0).Item("利用者負担額公費1分").ToString), 0, Val(tb(0).Item("利用者負担額公費1分").ToString)))
                                     Else
                                         請求額保険分 = Int((IIf(IsDBNull(tb(0).Item("単位数合計公費1分").ToString), 0, Val(tb(0).Item("単位数合計公費1分").ToString)) * _
-                                                IIf(IsDBNull(tb(0).Item("単位数単価保険分").ToString), 0, tb(0).Item("単位数単価保険分")) * _
+                                                IIf(IsDBNull(tb(0).Item("単位数単価保険分").ToString), 0, Val(tb(0).Item("単位数単価保険分").ToString)) * _
                                                 (.txt公費1給付率.Text * 100 - .txt保険給付率.Text)) / 100 - _
                                                 IIf(IsDBNull(tb(0).Item("利用者負担額公費1分").ToString), 0, Val(tb(0).Item("利用者負担額公費1分").ToString)))
                                     End If
@@ -642,7 +642,7 @@ Module 様式第六の二保存
                                         請求額保険分 = Int(0 - IIf(IsDBNull(tb(0).Item("利用者負担額公費2分").ToString), 0, Val(tb(0).Item("利用者負担額公費2分").ToString)))
                                     Else
                                         請求額保険分 = Int((IIf(IsDBNull(tb(0).Item("単位数合計公費2分").ToString), 0, Val(tb(0).Item("単位数合計公費2分").ToString)) * _
-                                                IIf(IsDBNull(tb(0).Item("単位数単価保険分").ToString), 0, tb(0).Item("単位数単価保険分")) * _
+                                                IIf(IsDBNull(tb(0).Item("単位数単価保険分").ToString), 0, Val(tb(0).Item("単位数単価保険分").ToString)) * _
                                                 (.txt公費2給付率.Text * 100 - .txt保険給付率.Text)) / 100 - _
                                                 IIf(IsDBNull(tb(0).Item("利用者負担額公費2分").ToString), 0, Val(tb(0).Item("利用者負担額公費2分").ToString)))
                                     End If
@@ -663,7 +663,7 @@ Module 様式第六の二保存
                                         請求額保険分 = Int(0 - IIf(IsDBNull(tb(0).Item("利用者負担額公費3分").ToString), 0, Val(tb(0).Item("利用者負担額公費3分").ToString)))
                                     Else
                                         請求額保険分 = Int((IIf(IsDBNull(tb(0).Item("単位数合計公費3分").ToString), 0, Val(tb(0).Item("単位数合計公費3分").ToString)) * _
-                                                IIf(IsDBNull(tb(0).Item("単位数単価保険分").ToString), 0, tb(0).Item("単位数単価保険分")) * _
+                                                IIf(IsDBNull(tb(0).Item("単位数単価保険分").ToString), 0, Val(tb(0).Item("単位数単価保険分").ToString)) * _
                                                 (.txt公費3給付率.Text * 100 - .txt保険給付率.Text)) / 100 - _
                                                 IIf(IsDBNull(tb(0).Item("利用者負担額公費3分").ToString), 0, Val(tb(0).Item("利用者負担額公費3分").ToString)))
                                     End If
@@ -681,7 +681,7 @@ Module 様式第六の二保存
                             If IsDBNull(tb(0).Item("単位数単価保険分").ToString) = True Then
                                 請求額保険分 = 0 - IIf(IsDBNull(tb(0).Item("請求額公費1分").ToString), 0, Val(tb(0).Item("請求額公費1分").ToString)) - IIf(IsDBNull(tb(0).Item("利用者負担額公費分").ToString), 0, Val(tb(0).Item("利用者負担額公費分").ToString))
                             Else
-                                請求額保険分 = Int(IIf(IsDBNull(tb(0).Item("単位数合計保険分").ToString), 0, Val(tb(0).Item("単位数合計保険分").ToString)) * IIf(IsDBNull(tb(0).Item("単位数単価保険分").ToString), 0, tb(0).Item("単位数単価保険分")) - _
+                                請求額保険分 = Int(IIf(IsDBNull(tb(0).Item("単位数合計保険分").ToString), 0, Val(tb(0).Item("単位数合計保険分").ToString)) * IIf(IsDBNull(tb(0).Item("単位数単価保険分").ToString), 0, Val(tb(0).Item("単位数単価保険分").ToString)) - _
                                 IIf(IsDBNull(tb(0).Item("請求額保険分").ToString), 0, Val(tb(0).Item("請求額保険分").ToString)) - _
                                 IIf(IsDBNull(tb(0).Item("請求額公費1分").ToString), 0, Val(tb(0).Item("請求額公費1分").ToString)) - _
                                 IIf(IsDBNull(tb(0).Item("利用者負担額公費分").ToString), 0, Val(tb(0).Item("利用者負担額公費分").ToString)))

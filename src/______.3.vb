@@ -218,7 +218,7 @@ Partial Module 様式第三保存
                         cm.Parameters.AddWithValue("居宅サービス計画", CStr(IIf(利用者登録.opt居宅介護支援事業所作成.Checked = True, "1", IIf(利用者登録.opt自己作成.Checked = True, "2", IIf(利用者登録.opt介護予防支援事業所作成.Checked = True, "3", "")))))
                         cm.Parameters.AddWithValue("居宅サービス計画事業所番号", 利用者登録.cbo介護支援事業所番号.Text)
                         cm.Parameters.AddWithValue("居宅サービス計画事業所名称", 利用者登録.介護支援事業所.Text)
-                        cm.Parameters.AddWithValue("短期入所実日数", CStr(IIf(ds005.Rows.Count = 0, 0, Val(ds005(0).Item("実績計").ToString))))
+                        cm.Parameters.AddWithValue("短期入所実日数", CStr(ds005.AsEnumerable().Sum(Function(r) Val(r("実績計").ToString))))
                         cm.Parameters.AddWithValue("サービス単位数合計", X)
                         cm.Parameters.AddWithValue("公費対象単位数合計", X1)
                         cm.Parameters.AddWithValue("計画単位数", X)

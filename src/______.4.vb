@@ -433,6 +433,11 @@ Module 様式第八保存
                                 ' ends the whole sheet update.
                                 XT = Int(((Val(Table(0)("単位数合計公費分").ToString) * Val(Table(0)("単位数単価保険分").ToString) * ((.txt公費1給付率.Text * 100) - .txt保険給付率.Text)) / 100) - (IIf(IsDBNull(Table2(0)("介護老人福祉施設本人負担額").ToString), 0, Val(Table2(0)("介護老人福祉施設本人負担額").ToString))))
                             End If
+                            ' 公費2は、保険と公費1が給付した残りを公費2の給付率まで給付する（対象はサービス単位数×公費日数の割合2）。
+                            If .txt公費2負担者番号.Text <> "" Then
+                                Dim 公費2費用 As Double = tanni * Val(.txt公費日数の割合2.Text) * Val(Table(0)("単位数単価保険分").ToString)
+                                XT = XT + Math.Max(Int(公費2費用 * Val(.txt公費2給付率.Text)) - Int(公費2費用 * IIf(TB = 0, Val(.txt保険給付率.Text), Val(.txt公費1給付率.Text) * 100) / 100), 0)
+                            End If
                             SQL文 = "UPDATE 様式第八 SET 請求額公費分 ='" & XT &
                             "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文

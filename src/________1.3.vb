@@ -48,6 +48,7 @@ Module 様式第二の二保存1
                         row.請求事業者事業所番号 = IIf(.居宅サービス業者番号.Text = "", "", .居宅サービス業者番号.Text)
                         row.請求事業者事業所名称 = IIf(.居宅サービス業者事業所名.Text = "", "", .居宅サービス業者事業所名.Text)
                         row.請求事業者郵便番号 = IIf(.郵便番号.Text = "", "", .郵便番号.Text)
+                        row.請求事業者所在地 = .居宅サービス業者事業所所在地.Text
                         row.請求事業者連絡先 = IIf(.居宅サービス業者事業所連絡先.Text = "", "", .居宅サービス業者事業所連絡先.Text)
                         row.受給開始日 = IIf(.txt受給開始日.Text = "", "", .txt受給開始日.Text)
                         row.受給中止日 = IIf(.txt受給中止日.Text = "", "", .txt受給中止日.Text)
@@ -55,8 +56,10 @@ Module 様式第二の二保存1
                         ' empty.
                         row.中止理由 = IIf(.opt非該当.Checked = True, "非該当", IIf(.opt介護施設1.Checked = True, "介護保険施設", IIf(.opt医療機関入院1.Checked = True, "医療機関入院", IIf(.opt死亡1.Checked = True, "死亡", IIf(.optその他1.Checked = True, "その他", "")))))
                         row.保険給付率 = IIf(.txt保険給付率.Text = "", "", .txt保険給付率.Text)
+                        row.軽減率 = Val(.txt軽減率.Text)
                         .介護給付費請求業務_H27FYTrialDataSet.様式第二.Add様式第二Row(row)
-                        提供サービス_実績フォロー.様式第二TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.様式第二)
+                        提供サービス_実績フォロー.様式第二TableAdapter.Update(.介護給付費請求業務_H27FYTrialDataSet.様式第二)
+                        da1.Fill(dt1)
                     Catch ex As Exception
                         ' Exiting here means no invoice is written when the form record could not
                         ' be saved.
@@ -80,8 +83,8 @@ Module 様式第二の二保存1
                             row.作成日付 = Date.Now.ToShortDateString
                             row.サービス提供年月 = Mid(.cbo実施年月.Text, 2, 2) & "/" & Mid(.cbo実施年月.Text, 5, 2)
                             If 利用者登録.txt公費1負担者番号.Text <> "" Then
-                                ' All amounts below come from the 様式第二 row loaded at the start. A
-                                ' row added above in this call is not in dt1.
+                                ' All amounts below come from the 様式第二 row, read again above when
+                                ' this call added it.
                                 row.法別 = IIf(IsDBNull(dt1(0)("公費1負担者番号").ToString), 0, Microsoft.VisualBasic.Strings.Left(dt1(0)("公費1負担者番号").ToString, 2))
                             End If
                             If 利用者登録.txt公費2負担者番号.Text <> "" Then
@@ -94,10 +97,10 @@ Module 様式第二の二保存1
                                 row.法別 = IIf(IsDBNull(dt1(0)("公費3負担者番号").ToString), 0, Microsoft.VisualBasic.Strings.Left(dt1(0)("公費3負担者番号").ToString, 2))
                             End If
                             row.件数 = 1
-                            row._単位数_点数 = IIf(IsDBNull(dt1(0)("計画単位数1").ToString), "", dt1(0)("計画単位数1").ToString)
+                            row._単位数_点数 = Val(dt1(0)("計画単位数1").ToString)
                             intTmp = Val(dt1(0)("保険請求額1").ToString)
-                            If Not IsDBNull(dt1(0)("公費請求額1").ToString) Then
-                                intTmp1 = Val(dt1(0)("公費請求額1").ToString)
+                            If Not IsDBNull(dt1(0)("公費請求額11").ToString) Then
+                                intTmp1 = Val(dt1(0)("公費請求額11").ToString)
                             Else
                                 intTmp1 = 0
                             End If

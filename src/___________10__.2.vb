@@ -83,22 +83,22 @@ Partial Module 帳票サービス提供証明書10作成
         excelsheet.Cells(3, 133) = IIf(IsDBNull(dtA(0).Item("実施年月").ToString) = True, "", Right(dtA(0).Item("実施年月").ToString, 1))
         ' The eight boxes, five columns apart, assume exactly eight characters. Right() always
         ' fills the last box with the final character.
-        excelsheet.Cells(3, 24) = IIf(IsDBNull(dtA(0).Item("公費負担者番号").ToString) = True, "", Left(dtA(0).Item("公費負担者番号").ToString, 1))
-        excelsheet.Cells(3, 29) = IIf(IsDBNull(dtA(0).Item("公費負担者番号").ToString) = True, "", Mid(dtA(0).Item("公費負担者番号").ToString, 2, 1))
-        excelsheet.Cells(3, 34) = IIf(IsDBNull(dtA(0).Item("公費負担者番号").ToString) = True, "", Mid(dtA(0).Item("公費負担者番号").ToString, 3, 1))
-        excelsheet.Cells(3, 39) = IIf(IsDBNull(dtA(0).Item("公費負担者番号").ToString) = True, "", Mid(dtA(0).Item("公費負担者番号").ToString, 4, 1))
-        excelsheet.Cells(3, 44) = IIf(IsDBNull(dtA(0).Item("公費負担者番号").ToString) = True, "", Mid(dtA(0).Item("公費負担者番号").ToString, 5, 1))
-        excelsheet.Cells(3, 49) = IIf(IsDBNull(dtA(0).Item("公費負担者番号").ToString) = True, "", Mid(dtA(0).Item("公費負担者番号").ToString, 6, 1))
-        excelsheet.Cells(3, 54) = IIf(IsDBNull(dtA(0).Item("公費負担者番号").ToString) = True, "", Mid(dtA(0).Item("公費負担者番号").ToString, 7, 1))
-        excelsheet.Cells(3, 59) = IIf(IsDBNull(dtA(0).Item("公費負担者番号").ToString) = True, "", Right(dtA(0).Item("公費負担者番号").ToString, 1))
+        excelsheet.Cells(3, 24) = IIf(IsDBNull(dtA(0).Item("公費1負担者番号").ToString) = True, "", Left(dtA(0).Item("公費1負担者番号").ToString, 1))
+        excelsheet.Cells(3, 29) = IIf(IsDBNull(dtA(0).Item("公費1負担者番号").ToString) = True, "", Mid(dtA(0).Item("公費1負担者番号").ToString, 2, 1))
+        excelsheet.Cells(3, 34) = IIf(IsDBNull(dtA(0).Item("公費1負担者番号").ToString) = True, "", Mid(dtA(0).Item("公費1負担者番号").ToString, 3, 1))
+        excelsheet.Cells(3, 39) = IIf(IsDBNull(dtA(0).Item("公費1負担者番号").ToString) = True, "", Mid(dtA(0).Item("公費1負担者番号").ToString, 4, 1))
+        excelsheet.Cells(3, 44) = IIf(IsDBNull(dtA(0).Item("公費1負担者番号").ToString) = True, "", Mid(dtA(0).Item("公費1負担者番号").ToString, 5, 1))
+        excelsheet.Cells(3, 49) = IIf(IsDBNull(dtA(0).Item("公費1負担者番号").ToString) = True, "", Mid(dtA(0).Item("公費1負担者番号").ToString, 6, 1))
+        excelsheet.Cells(3, 54) = IIf(IsDBNull(dtA(0).Item("公費1負担者番号").ToString) = True, "", Mid(dtA(0).Item("公費1負担者番号").ToString, 7, 1))
+        excelsheet.Cells(3, 59) = IIf(IsDBNull(dtA(0).Item("公費1負担者番号").ToString) = True, "", Right(dtA(0).Item("公費1負担者番号").ToString, 1))
 
-        excelsheet.Cells(4, 24) = IIf(IsDBNull(dtA(0).Item("公費受給者番号").ToString) = True, "", Left(dtA(0).Item("公費受給者番号").ToString, 1))
-        excelsheet.Cells(4, 29) = IIf(IsDBNull(dtA(0).Item("公費受給者番号").ToString) = True, "", Mid(dtA(0).Item("公費受給者番号").ToString, 2, 1))
-        excelsheet.Cells(4, 34) = IIf(IsDBNull(dtA(0).Item("公費受給者番号").ToString) = True, "", Mid(dtA(0).Item("公費受給者番号").ToString, 3, 1))
-        excelsheet.Cells(4, 39) = IIf(IsDBNull(dtA(0).Item("公費受給者番号").ToString) = True, "", Mid(dtA(0).Item("公費受給者番号").ToString, 4, 1))
-        excelsheet.Cells(4, 44) = IIf(IsDBNull(dtA(0).Item("公費受給者番号").ToString) = True, "", Mid(dtA(0).Item("公費受給者番号").ToString, 5, 1))
-        excelsheet.Cells(4, 49) = IIf(IsDBNull(dtA(0).Item("公費受給者番号").ToString) = True, "", Mid(dtA(0).Item("公費受給者番号").ToString, 6, 1))
-        excelsheet.Cells(4, 54) = IIf(IsDBNull(dtA(0).Item("公費受給者番号").ToString) = True, "", Right(dtA(0).Item("公費受給者番号").ToString, 1))
+        excelsheet.Cells(4, 24) = IIf(IsDBNull(dtA(0).Item("公費1受給者番号").ToString) = True, "", Left(dtA(0).Item("公費1受給者番号").ToString, 1))
+        excelsheet.Cells(4, 29) = IIf(IsDBNull(dtA(0).Item("公費1受給者番号").ToString) = True, "", Mid(dtA(0).Item("公費1受給者番号").ToString, 2, 1))
+        excelsheet.Cells(4, 34) = IIf(IsDBNull(dtA(0).Item("公費1受給者番号").ToString) = True, "", Mid(dtA(0).Item("公費1受給者番号").ToString, 3, 1))
+        excelsheet.Cells(4, 39) = IIf(IsDBNull(dtA(0).Item("公費1受給者番号").ToString) = True, "", Mid(dtA(0).Item("公費1受給者番号").ToString, 4, 1))
+        excelsheet.Cells(4, 44) = IIf(IsDBNull(dtA(0).Item("公費1受給者番号").ToString) = True, "", Mid(dtA(0).Item("公費1受給者番号").ToString, 5, 1))
+        excelsheet.Cells(4, 49) = IIf(IsDBNull(dtA(0).Item("公費1受給者番号").ToString) = True, "", Mid(dtA(0).Item("公費1受給者番号").ToString, 6, 1))
+        excelsheet.Cells(4, 54) = IIf(IsDBNull(dtA(0).Item("公費1受給者番号").ToString) = True, "", Right(dtA(0).Item("公費1受給者番号").ToString, 1))
 
 
         ' The six boxes, four columns apart, assume exactly six characters.
@@ -459,13 +459,13 @@ Partial Module 帳票サービス提供証明書10作成
 
 
         End If
-        If IsDBNull(dtA(0).Item("単位数合計公費分").ToString) = False Then
-            excelsheet.Cells(39, 55) = IIf(Len(dtA(0).Item("単位数合計公費分").ToString) = 6, Left(dtA(0).Item("単位数合計公費分").ToString, 1), "")
-            excelsheet.Cells(39, 60) = IIf(Len(dtA(0).Item("単位数合計公費分").ToString) = 6, Mid(dtA(0).Item("単位数合計公費分").ToString, 2, 1), IIf(Len(dtA(0).Item("単位数合計公費分").ToString) = 5, Left(dtA(0).Item("単位数合計公費分").ToString, 1), ""))
-            excelsheet.Cells(39, 65) = IIf(Len(dtA(0).Item("単位数合計公費分").ToString) = 6, Mid(dtA(0).Item("単位数合計公費分").ToString, 3, 1), IIf(Len(dtA(0).Item("単位数合計公費分").ToString) = 5, Mid(dtA(0).Item("単位数合計公費分").ToString, 2, 1), IIf(Len(dtA(0).Item("単位数合計公費分").ToString) = 4, Left(dtA(0).Item("単位数合計公費分").ToString, 1), "")))
-            excelsheet.Cells(39, 70) = IIf(Len(dtA(0).Item("単位数合計公費分").ToString) = 6, Mid(dtA(0).Item("単位数合計公費分").ToString, 4, 1), IIf(Len(dtA(0).Item("単位数合計公費分").ToString) = 5, Mid(dtA(0).Item("単位数合計公費分").ToString, 3, 1), IIf(Len(dtA(0).Item("単位数合計公費分").ToString) = 4, Mid(dtA(0).Item("単位数合計公費分").ToString, 2, 1), IIf(Len(dtA(0).Item("単位数合計公費分").ToString) = 3, Left(dtA(0).Item("単位数合計公費分").ToString, 1), ""))))
-            excelsheet.Cells(39, 75) = IIf(Len(dtA(0).Item("単位数合計公費分").ToString) = 6, Mid(dtA(0).Item("単位数合計公費分").ToString, 5, 1), IIf(Len(dtA(0).Item("単位数合計公費分").ToString) = 5, Mid(dtA(0).Item("単位数合計公費分").ToString, 4, 1), IIf(Len(dtA(0).Item("単位数合計公費分").ToString) = 4, Mid(dtA(0).Item("単位数合計公費分").ToString, 3, 1), IIf(Len(dtA(0).Item("単位数合計公費分").ToString) = 3, Mid(dtA(0).Item("単位数合計公費分").ToString, 2, 1), IIf(Len(dtA(0).Item("単位数合計公費分").ToString) = 2, Left(dtA(0).Item("単位数合計公費分").ToString, 1), "")))))
-            excelsheet.Cells(39, 80) = Right(dtA(0).Item("単位数合計公費分").ToString, 1)
+        If IsDBNull(dtA(0).Item("単位数合計公費1分").ToString) = False Then
+            excelsheet.Cells(39, 55) = IIf(Len(dtA(0).Item("単位数合計公費1分").ToString) = 6, Left(dtA(0).Item("単位数合計公費1分").ToString, 1), "")
+            excelsheet.Cells(39, 60) = IIf(Len(dtA(0).Item("単位数合計公費1分").ToString) = 6, Mid(dtA(0).Item("単位数合計公費1分").ToString, 2, 1), IIf(Len(dtA(0).Item("単位数合計公費1分").ToString) = 5, Left(dtA(0).Item("単位数合計公費1分").ToString, 1), ""))
+            excelsheet.Cells(39, 65) = IIf(Len(dtA(0).Item("単位数合計公費1分").ToString) = 6, Mid(dtA(0).Item("単位数合計公費1分").ToString, 3, 1), IIf(Len(dtA(0).Item("単位数合計公費1分").ToString) = 5, Mid(dtA(0).Item("単位数合計公費1分").ToString, 2, 1), IIf(Len(dtA(0).Item("単位数合計公費1分").ToString) = 4, Left(dtA(0).Item("単位数合計公費1分").ToString, 1), "")))
+            excelsheet.Cells(39, 70) = IIf(Len(dtA(0).Item("単位数合計公費1分").ToString) = 6, Mid(dtA(0).Item("単位数合計公費1分").ToString, 4, 1), IIf(Len(dtA(0).Item("単位数合計公費1分").ToString) = 5, Mid(dtA(0).Item("単位数合計公費1分").ToString, 3, 1), IIf(Len(dtA(0).Item("単位数合計公費1分").ToString) = 4, Mid(dtA(0).Item("単位数合計公費1分").ToString, 2, 1), IIf(Len(dtA(0).Item("単位数合計公費1分").ToString) = 3, Left(dtA(0).Item("単位数合計公費1分").ToString, 1), ""))))
+            excelsheet.Cells(39, 75) = IIf(Len(dtA(0).Item("単位数合計公費1分").ToString) = 6, Mid(dtA(0).Item("単位数合計公費1分").ToString, 5, 1), IIf(Len(dtA(0).Item("単位数合計公費1分").ToString) = 5, Mid(dtA(0).Item("単位数合計公費1分").ToString, 4, 1), IIf(Len(dtA(0).Item("単位数合計公費1分").ToString) = 4, Mid(dtA(0).Item("単位数合計公費1分").ToString, 3, 1), IIf(Len(dtA(0).Item("単位数合計公費1分").ToString) = 3, Mid(dtA(0).Item("単位数合計公費1分").ToString, 2, 1), IIf(Len(dtA(0).Item("単位数合計公費1分").ToString) = 2, Left(dtA(0).Item("単位数合計公費1分").ToString, 1), "")))))
+            excelsheet.Cells(39, 80) = Right(dtA(0).Item("単位数合計公費1分").ToString, 1)
 
 
 
@@ -526,13 +526,13 @@ Partial Module 帳票サービス提供証明書10作成
 
         End If
 
-        If IsDBNull(dtA(0).Item("請求額公費分").ToString) = False Then
-            excelsheet.Cells(42, 55) = IIf(Len(dtA(0).Item("請求額公費分").ToString) = 6, Left(dtA(0).Item("請求額公費分").ToString, 1), "")
-            excelsheet.Cells(42, 60) = IIf(Len(dtA(0).Item("請求額公費分").ToString) = 6, Mid(dtA(0).Item("請求額公費分").ToString, 2, 1), IIf(Len(dtA(0).Item("請求額公費分").ToString) = 5, Left(dtA(0).Item("請求額公費分").ToString, 1), ""))
-            excelsheet.Cells(42, 65) = IIf(Len(dtA(0).Item("請求額公費分").ToString) = 6, Mid(dtA(0).Item("請求額公費分").ToString, 3, 1), IIf(Len(dtA(0).Item("請求額公費分").ToString) = 5, Mid(dtA(0).Item("請求額公費分").ToString, 2, 1), IIf(Len(dtA(0).Item("請求額公費分").ToString) = 4, Left(dtA(0).Item("請求額公費分").ToString, 1), "")))
-            excelsheet.Cells(42, 70) = IIf(Len(dtA(0).Item("請求額公費分").ToString) = 6, Mid(dtA(0).Item("請求額公費分").ToString, 4, 1), IIf(Len(dtA(0).Item("請求額公費分").ToString) = 5, Mid(dtA(0).Item("請求額公費分").ToString, 3, 1), IIf(Len(dtA(0).Item("請求額公費分").ToString) = 4, Mid(dtA(0).Item("請求額公費分").ToString, 2, 1), IIf(Len(dtA(0).Item("請求額公費分").ToString) = 3, Left(dtA(0).Item("請求額公費分").ToString, 1), ""))))
-            excelsheet.Cells(42, 75) = IIf(Len(dtA(0).Item("請求額公費分").ToString) = 6, Mid(dtA(0).Item("請求額公費分").ToString, 5, 1), IIf(Len(dtA(0).Item("請求額公費分").ToString) = 5, Mid(dtA(0).Item("請求額公費分").ToString, 4, 1), IIf(Len(dtA(0).Item("請求額公費分").ToString) = 4, Mid(dtA(0).Item("請求額公費分").ToString, 3, 1), IIf(Len(dtA(0).Item("請求額公費分").ToString) = 3, Mid(dtA(0).Item("請求額公費分").ToString, 2, 1), IIf(Len(dtA(0).Item("請求額公費分").ToString) = 2, Left(dtA(0).Item("請求額公費分").ToString, 1), "")))))
-            excelsheet.Cells(42, 80) = Right(dtA(0).Item("請求額公費分").ToString, 1)
+        If IsDBNull(dtA(0).Item("請求額公費1分").ToString) = False Then
+            excelsheet.Cells(42, 55) = IIf(Len(dtA(0).Item("請求額公費1分").ToString) = 6, Left(dtA(0).Item("請求額公費1分").ToString, 1), "")
+            excelsheet.Cells(42, 60) = IIf(Len(dtA(0).Item("請求額公費1分").ToString) = 6, Mid(dtA(0).Item("請求額公費1分").ToString, 2, 1), IIf(Len(dtA(0).Item("請求額公費1分").ToString) = 5, Left(dtA(0).Item("請求額公費1分").ToString, 1), ""))
+            excelsheet.Cells(42, 65) = IIf(Len(dtA(0).Item("請求額公費1分").ToString) = 6, Mid(dtA(0).Item("請求額公費1分").ToString, 3, 1), IIf(Len(dtA(0).Item("請求額公費1分").ToString) = 5, Mid(dtA(0).Item("請求額公費1分").ToString, 2, 1), IIf(Len(dtA(0).Item("請求額公費1分").ToString) = 4, Left(dtA(0).Item("請求額公費1分").ToString, 1), "")))
+            excelsheet.Cells(42, 70) = IIf(Len(dtA(0).Item("請求額公費1分").ToString) = 6, Mid(dtA(0).Item("請求額公費1分").ToString, 4, 1), IIf(Len(dtA(0).Item("請求額公費1分").ToString) = 5, Mid(dtA(0).Item("請求額公費1分").ToString, 3, 1), IIf(Len(dtA(0).Item("請求額公費1分").ToString) = 4, Mid(dtA(0).Item("請求額公費1分").ToString, 2, 1), IIf(Len(dtA(0).Item("請求額公費1分").ToString) = 3, Left(dtA(0).Item("請求額公費1分").ToString, 1), ""))))
+            excelsheet.Cells(42, 75) = IIf(Len(dtA(0).Item("請求額公費1分").ToString) = 6, Mid(dtA(0).Item("請求額公費1分").ToString, 5, 1), IIf(Len(dtA(0).Item("請求額公費1分").ToString) = 5, Mid(dtA(0).Item("請求額公費1分").ToString, 4, 1), IIf(Len(dtA(0).Item("請求額公費1分").ToString) = 4, Mid(dtA(0).Item("請求額公費1分").ToString, 3, 1), IIf(Len(dtA(0).Item("請求額公費1分").ToString) = 3, Mid(dtA(0).Item("請求額公費1分").ToString, 2, 1), IIf(Len(dtA(0).Item("請求額公費1分").ToString) = 2, Left(dtA(0).Item("請求額公費1分").ToString, 1), "")))))
+            excelsheet.Cells(42, 80) = Right(dtA(0).Item("請求額公費1分").ToString, 1)
 
         End If
 

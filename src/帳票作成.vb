@@ -74,6 +74,7 @@ Partial Module 帳票作成
                  "その他の生活支援サービス(その他／定率)", "その他の生活支援サービス(その他／定額)"
                 ' 様式第二の三
                 様式第二の三保存1.保存1()
+                様式第二の三保存2.保存2()
                 提供サービス_実績フォロー.ToolStripProgressBar1.Value = 40
                 帳票様式第二の三作成.様式第二の三()
                 帳票名 = "居宅サービス介護給付費明細書（様式第二の三）"
@@ -366,6 +367,7 @@ Partial Module 帳票作成
                  "介護予防認知症対応型通所介護", "介護予防小規模多機能型居宅介護(短期利用以外)", "介護予防小規模多機能型居宅介護(短期利用)"
                 ' サービス提供証明書2（様式第二の二）
                 様式第二の二保存1.保存1()
+                様式第二の三保存2.保存2("様式第二", "保険請求額")
                 提供サービス_実績フォロー.ToolStripProgressBar1.Value = 40
                 If 公費数 = 3 Then
                     帳票サービス提供証明書2複数公費3作成.様式第二1()
@@ -574,6 +576,7 @@ Partial Module 帳票作成
                  "その他の生活支援サービス(その他／定率)", "その他の生活支援サービス(その他／定額)"
                 ' サービス提供証明書21（様式第二の三）
                 様式第二の三保存1.保存1()
+                様式第二の三保存2.保存2()
                 提供サービス_実績フォロー.ToolStripProgressBar1.Value = 40
                 帳票サービス提供証明書21作成.サービス提供証明書21()
                 帳票名 = "サービス提供証明書21"
@@ -687,7 +690,7 @@ Partial Module 帳票作成
             '請求事業者
             枠書込(xlSheet, 7, 95, 5, r("請求事業者事業所番号").ToString)
             .Cells(9, 95) = r("請求事業者事業所名称").ToString
-            文字書込(xlSheet, 11, r("請求事業者郵便番号").ToString, New Integer() {1, 2, 3, 4, 5, 6, 7}, New Integer() {99, 103, 107, 115, 119, 123, 127})
+            文字書込(xlSheet, 11, r("請求事業者郵便番号").ToString, New Integer() {1, 2, 3, 5, 6, 7, 8}, New Integer() {99, 103, 107, 115, 119, 123, 127})
             .Cells(12, 95) = r("請求事業者所在地").ToString
             .Cells(15, 108) = r("請求事業者連絡先").ToString
 
@@ -774,7 +777,7 @@ Partial Module 帳票作成
     ''' <summary>
     ''' 値を1文字ずつ、列から間隔ごとの枠に書き込みます。
     ''' </summary>
-    Private Sub 枠書込(ByVal シート As Excel.Worksheet, ByVal 行 As Integer, ByVal 列 As Integer, ByVal 間隔 As Integer, ByVal 値 As String)
+    Friend Sub 枠書込(ByVal シート As Excel.Worksheet, ByVal 行 As Integer, ByVal 列 As Integer, ByVal 間隔 As Integer, ByVal 値 As String)
         Dim i As Integer
         For i = 1 To Len(値)
             シート.Cells(行, 列 + 間隔 * (i - 1)) = Mid(値, i, 1)
@@ -794,7 +797,7 @@ Partial Module 帳票作成
     ''' <summary>
     ''' 数値を桁数分の枠に右詰めで書き込みます。空欄や0のときは枠を空にします。
     ''' </summary>
-    Private Sub 右詰め書込(ByVal シート As Excel.Worksheet, ByVal 行 As Integer, ByVal 列 As Integer, ByVal 間隔 As Integer, ByVal 桁数 As Integer, ByVal 値 As String)
+    Friend Sub 右詰め書込(ByVal シート As Excel.Worksheet, ByVal 行 As Integer, ByVal 列 As Integer, ByVal 間隔 As Integer, ByVal 桁数 As Integer, ByVal 値 As String)
         Dim i, 位置 As Integer
         If Val(値) = 0 Then 値 = ""
         For i = 1 To 桁数

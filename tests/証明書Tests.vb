@@ -14,7 +14,8 @@ Public Class 証明書Tests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
-        帳票を消す("証明四郎", "証明公費", "証明老健", "証明特養", "証明居宅", "証明訪介", "証明訪看", "証明三公", "証明短生", "証明短病", "証明療養", "証明特公", "証明老公")
+        帳票を消す("証明四郎", "証明公費", "証明老健", "証明特養", "証明居宅", "証明訪介", "証明訪看", "証明三公", "証明短生", "証明短病", "証明療養", "証明特公", "証明老公",
+                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二")
     End Sub
 
     Private Shared Sub 証明書を作る()
@@ -196,6 +197,122 @@ Public Class 証明書Tests
                 Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書18複数公費", "証明老公"))
                 Assert.Equal("4865", 枠(ws, "AI48", "AN48", "AS48", "AX48"))
                 Assert.Equal("47725", 枠(ws, "AD51", "AI51", "AN51", "AS51", "AX51"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 介護予防通所リハビリテーションの証明書に明細と請求額が入る()
+        Run(Sub()
+                ' 様式第二の二保存1 saved its 様式第二 row into the other form's DataSet (no row, so
+                ' 様式第二1 threw), and nothing wrote the amounts of the 予防 lines
+                利用者を登録("証明予リ", "予防", "介護予防通所リハビリテーション", 0)
+                サービスを入力("661121", 1)
+                サービスを入力("661111", 1)
+                証明書を作る()
+                Assert.DoesNotContain(Messages, Function(m) m.Contains("失敗"))
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書2複数公費", "証明予リ"))
+                Assert.Equal("予防通所リハ1", 枠(ws, "F26"))
+                Assert.Equal("予防通所リハ2", 枠(ws, "F27"))
+                Assert.Equal("東京都千代田区千代田1-1", 枠(ws, "CQ12"))
+                ' 1812 + 3715 = 5527 units at 11.10: cost Int(61349.7), claim Int(61349 × 0.9), user 61349 − 55214
+                Assert.Equal("5527", 枠(ws, "AG48", "AK48", "AO48", "AS48"))
+                Assert.Equal("55214", 枠(ws, "DU52", "DY52", "EC52", "EG52", "EK52"))
+                Assert.Equal("6135", 枠(ws, "DY53", "EC53", "EG53", "EK53"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 介護予防認知症対応型共同生活介護の証明書に明細と請求額が入る()
+        Run(Sub()
+                ' 帳票サービス提供証明書10作成 read 公費負担者番号 …, which 様式第六 names 公費1負担者番号 …
+                利用者を登録("証明予GH", "地域", "介護予防認知症対応型共同生活介護(短期利用以外)", 0)
+                サービスを入力("371111", 20)
+                サービスを入力("379000", 1)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書10", "証明予GH"))
+                Assert.Equal("予防認知症共同生活介護", 枠(ws, "F24"))
+                Assert.Equal("予防認知症共同生活退居時相談援助加算", 枠(ws, "F25"))
+                ' 755 × 20 + 400 = 15500 units at 10.90: cost 168950, claim Int(168950 × 0.9), user 16895
+                Assert.Equal("15500", 枠(ws, "AD39", "AI39", "AN39", "AS39", "AX39"))
+                Assert.Equal("152055", 枠(ws, "Y42", "AD42", "AI42", "AN42", "AS42", "AX42"))
+                Assert.Equal("16895", 枠(ws, "AD43", "AI43", "AN43", "AS43", "AX43"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 介護老人保健施設の証明書は明細を書き請求額を費用額の九割で切り捨てる()
+        Run(Sub()
+                利用者を登録("証明老二", "介護", "介護老人保健施設", 0)
+                サービスを入力("521111", 6)
+                サービスを入力("529000", 2)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書18", "証明老二"))
+                Assert.Equal("保健施設1", 枠(ws, "F23"))
+                Assert.Equal("521111", 枠(ws, "AI23", "AL23", "AO23", "AR23", "AU23", "AX23"))
+                Assert.Equal("4170", 枠(ws, "BY23", "CB23", "CE23", "CH23"))
+                Assert.Equal("緊急時治療管理", 枠(ws, "F24"))
+                ' 695 × 6 + 511 × 2 = 5192 units at 10.90: cost Int(56592.8), claim Int(56592 × 0.9) = 50932, user 5660
+                Assert.Equal("5192", 枠(ws, "AI48", "AN48", "AS48", "AX48"))
+                Assert.Equal("50932", 枠(ws, "AD51", "AI51", "AN51", "AS51", "AX51"))
+                Assert.Equal("5660", 枠(ws, "AI52", "AN52", "AS52", "AX52"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費二つの介護老人福祉施設の証明書は二つ目の公費の請求額も入る()
+        Run(Sub()
+                ' 公費1 (51) covers no 51* line; 公費2 (12) pays what the insurance leaves
+                利用者を登録("証明特二", "介護", "介護老人福祉施設", 2)
+                サービスを入力("511111", 5)
+                サービスを入力("511121", 3)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書17複数公費", "証明特二"))
+                ' 547 × 5 + 614 × 3 = 4577 units at 10.90: cost 49889, insurance Int(49889.3 × 0.9) = 44900, 公費 4989
+                Assert.Equal("44900", 枠(ws, "AD38", "AI38", "AN38", "AS38", "AX38"))
+                Assert.Equal("4989", 枠(ws, "BM38", "BR38", "BW38", "CB38"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 総合事業の証明書に種類ごとの単位数と請求額と郵便番号が入る()
+        Run(Sub()
+                利用者を登録("証明総合", "地域", "訪問型サービス(独自)", 0)
+                サービスを入力("A21111", 1)
+                Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+                g.tgl訪問型.PerformClick()
+                Pump()
+                サービスを入力("A11111", 1)
+                証明書を作る()
+                Assert.DoesNotContain(Messages, Function(m) m.Contains("失敗"))
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書21", "証明総合"))
+                Assert.Equal("訪問型サービス1", 枠(ws, "F26"))
+                Assert.Equal("訪問型独自サービス1", 枠(ws, "F27"))
+                ' 〒100-0001 and the office's address
+                Assert.Equal("1000001", 枠(ws, "CU11", "CY11", "DC11", "DK11", "DO11", "DS11", "DW11"))
+                Assert.Equal("東京都千代田区千代田1-1", 枠(ws, "CQ12"))
+                ' each kind (A1, A2): 1168 units at 10.00 (地域区分 has no row for them): cost 11680, claim 10512, user 1168
+                For Each 列 In {New String() {"Y", "AC", "AG", "AK", "AO", "AS"}, New String() {"AW", "BA", "BE", "BI", "BM", "BQ"}}
+                    Assert.Equal("1168", 枠(ws, 列.Skip(2).Select(Function(c) c & "48").ToArray()))
+                    Assert.Equal("1000", 枠(ws, 列.Take(4).Select(Function(c) c & "51").ToArray()))
+                    Assert.Equal("10512", 枠(ws, 列.Select(Function(c) c & "52").ToArray()))
+                    Assert.Equal("1168", 枠(ws, 列.Select(Function(c) c & "53").ToArray()))
+                Next
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 短期入所生活介護の証明書は実日数を全ての明細から数える()
+        Run(Sub()
+                利用者を登録("証明短二", "介護", "短期入所生活介護", 0)
+                サービスを入力("211111", 4)
+                サービスを入力("211121", 3)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書3複数公費", "証明短二"))
+                Assert.Equal("7", 枠(ws, "EG20", "EK20"))
+                ' 620 × 4 + 687 × 3 = 4541 units at 11.10: cost 50405, claim Int(45364.5), user 5041
+                Assert.Equal("4541", 枠(ws, "AI38", "AN38", "AS38", "AX38"))
+                Assert.Equal("45364", 枠(ws, "AD41", "AI41", "AN41", "AS41", "AX41"))
+                Assert.Equal("5041", 枠(ws, "AI42", "AN42", "AS42", "AX42"))
             End Sub)
     End Sub
 End Class
