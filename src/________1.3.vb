@@ -56,7 +56,7 @@ Module 様式第二の二保存1
                         row.中止理由 = IIf(.opt非該当.Checked = True, "非該当", IIf(.opt介護施設1.Checked = True, "介護保険施設", IIf(.opt医療機関入院1.Checked = True, "医療機関入院", IIf(.opt死亡1.Checked = True, "死亡", IIf(.optその他1.Checked = True, "その他", "")))))
                         row.保険給付率 = IIf(.txt保険給付率.Text = "", "", .txt保険給付率.Text)
                         .介護給付費請求業務_H27FYTrialDataSet.様式第二.Add様式第二Row(row)
-                        提供サービス_実績フォロー.様式第二TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.様式第二)
+                        提供サービス_実績フォロー.様式第二TableAdapter.Update(.介護給付費請求業務_H27FYTrialDataSet.様式第二)
                     Catch ex As Exception
                         ' Exiting here means no invoice is written when the form record could not
                         ' be saved.

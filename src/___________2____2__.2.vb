@@ -7,18 +7,18 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
     ''' month, in two copies. Both copies get the same values: each copy starts 62 rows or 821.25
     ''' points below the one above it. The workbook is then saved under the user's documents.
     ''' </summary>
-    Public Sub 様式第二1()
+    Public Sub 様式第二1(Optional ByVal 帳票名 As String = "サービス提供証明書2複数公費")
 
         ' The path is built from the client name and the month on the form. For example, a name A
-        ' and a month B give "...\サービス提供証明書2複数公費(A_B).xlsx". The same pieces are rebuilt before
+        ' and a month B give "...\帳票名(A_B).xlsx". The same pieces are rebuilt before
         ' SaveAs, so both places must stay identical.
-        Dim file_name As String() = {System.Environment.GetFolderPath(Environment.SpecialFolder.Personal), "\サービス提供証明書2複数公費(", 提供サービス_実績フォロー.氏名.Text, "_", 提供サービス_実績フォロー.cbo実施年月.Text, ").xlsx"}
+        Dim file_name As String() = {System.Environment.GetFolderPath(Environment.SpecialFolder.Personal), "\" & 帳票名 & "(", 提供サービス_実績フォロー.氏名.Text, "_", 提供サービス_実績フォロー.cbo実施年月.Text, ").xlsx"}
 
         ' Removes earlier output for the same client and month, so SaveAs below writes a new file
         ' to that path.
         If System.IO.File.Exists(String.Concat(file_name)) Then
 
-            Dim file_name2 As String() = {System.Environment.GetFolderPath(Environment.SpecialFolder.Personal), "\サービス提供証明書2複数公費(", 提供サービス_実績フォロー.氏名.Text, "_", 提供サービス_実績フォロー.cbo実施年月.Text, ").xlsx"}
+            Dim file_name2 As String() = {System.Environment.GetFolderPath(Environment.SpecialFolder.Personal), "\" & 帳票名 & "(", 提供サービス_実績フォロー.氏名.Text, "_", 提供サービス_実績フォロー.cbo実施年月.Text, ").xlsx"}
             'ファイルを削除
             Kill(String.Concat(file_name2))
         End If
@@ -28,7 +28,7 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
         Dim oBook As Excel.Workbook
         ' The template and the database both sit under this fixed folder, so the program only runs
         ' where that folder exists.
-        Dim filepath = "C:\介護給付費請求業務体験版\サービス提供証明書2複数公費.xltx"     'テンプレートファイルのパスを記入
+        Dim filepath = "C:\介護給付費請求業務体験版\" & 帳票名 & ".xltx"     'テンプレートファイルのパスを記入
 
         oBooks = oExcel.Workbooks
         ' This is a fresh Excel instance with only this workbook open, so ActiveWorkbook at save
@@ -349,7 +349,7 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
         If oExcel.Version >= 12 Then
 
             '名前をつける名前は自分が名前を付けたいのを付ける
-            Dim file_name2 As String() = {System.Environment.GetFolderPath(Environment.SpecialFolder.Personal), "\サービス提供証明書2複数公費(", 提供サービス_実績フォロー.氏名.Text, "_", 提供サービス_実績フォロー.cbo実施年月.Text, ").xlsx"}
+            Dim file_name2 As String() = {System.Environment.GetFolderPath(Environment.SpecialFolder.Personal), "\" & 帳票名 & "(", 提供サービス_実績フォロー.氏名.Text, "_", 提供サービス_実績フォロー.cbo実施年月.Text, ").xlsx"}
             Dim file_path As String = String.Concat(file_name2)
 
             oExcel.ActiveWorkbook.SaveAs(file_path)
