@@ -438,6 +438,7 @@ Partial Module 様式第九保存
                                  "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             cmd2.ExecuteNonQuery()
                         End If
+                        DT2.Clear() : DA2.Fill(DT2)
                         If DT2(0)("単位数単価保険分").ToString = "" Then
 
                             XT = Int(0 - IIf(IsDBNull(DT2(0)("利用者負担額公費分").ToString), 0, Val(DT2(0)("利用者負担額公費分").ToString)))
@@ -517,11 +518,11 @@ Partial Module 様式第九保存
                     cmd2.CommandText = "UPDATE 様式第九 SET 公費分特定治療単位数合計 ='" & DK & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     cmd2.ExecuteNonQuery()
 
-                    ' A blank public rate is stored as 0.
+                    ' The public rate is stored as a percentage (1 as 100); a blank one as 0.
                     If 利用者登録.txt公費1給付率.Text = "" Then
                         DK7 = 0
                     Else
-                        DK7 = Val(利用者登録.txt公費1給付率.Text)
+                        DK7 = Val(利用者登録.txt公費1給付率.Text) * 100
                     End If
                     cmd2.CommandText = "UPDATE 様式第九 SET 公費分特定治療給付率 ='" & DK7 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     cmd2.ExecuteNonQuery()
@@ -543,7 +544,7 @@ Partial Module 様式第九保存
                                 cmd2.CommandText = "UPDATE 様式第九 SET 公費分特定治療請求額 =0 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd2.ExecuteNonQuery()
                             Else
-                                DK = IIf(IsDBNull(DT2(0)("公費分特定治療単位数合計").ToString), 0, Val(DT2(0)("公費分特定治療単位数合計").ToString)) * 10 * IIf(IsDBNull(DT2(0)("公費分特定治療給付率").ToString), 0, Val(DT2(0)("公費分特定治療給付率").ToString)) - IIf(IsDBNull(DT2(0)("保険分特定治療給付率").ToString), 0, Val(DT2(0)("保険分特定治療給付率").ToString)) / 100 - IIf(IsDBNull(DT2(0)("利用者負担額公費分").ToString), 0, Val(DT2(0)("利用者負担額公費分").ToString))
+                                DK = IIf(IsDBNull(DT2(0)("公費分特定治療単位数合計").ToString), 0, Val(DT2(0)("公費分特定治療単位数合計").ToString)) * 10 * (IIf(IsDBNull(DT2(0)("公費分特定治療給付率").ToString), 0, Val(DT2(0)("公費分特定治療給付率").ToString)) - IIf(IsDBNull(DT2(0)("保険分特定治療給付率").ToString), 0, Val(DT2(0)("保険分特定治療給付率").ToString))) / 100 - IIf(IsDBNull(DT2(0)("利用者負担額公費分").ToString), 0, Val(DT2(0)("利用者負担額公費分").ToString))
                                 cmd2.CommandText = "UPDATE 様式第九 SET 公費分特定治療請求額 ='" & DK & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd2.ExecuteNonQuery()
                             End If

@@ -623,15 +623,16 @@ Module 様式第八保存
                         Dim COM文 As OleDbCommand
                         COM文 = cn.CreateCommand
                         cn.Open()
-                        ' 費用合計 = Int(insurance claim + public claim + user burden) as written
-                        ' above, e.g. 11905 + 700 + 1300 = 13905. 法別 is the first two digits of
-                        ' 公費1負担者番号.
+                        ' 費用合計 = Int(units × unit price), e.g. Int(1234 × 10.72) = 13228, and the
+                        ' user burden is what the insurance and public claims leave of it. 法別 is
+                        ' the first two digits of 公費1負担者番号.
                         Table.Clear() : Adapter.Fill(Table)
                         SQL文 = "UPDATE 請求書 SET ファイル名 =?, " & "作成日付 =?, " & "サービス提供年月 =?, " &
                "法別 ='" & IIf(IsDBNull(Table(0)("公費1負担者番号").ToString), 0, Val(Left(Table(0)("公費1負担者番号").ToString, 2))) &
                "', " & "件数 = 1, " & "保険請求額 ='" & IIf(IsDBNull(Table(0)("請求額保険分").ToString), 0, Val(Table(0)("請求額保険分").ToString)) &
                "', " & "公費請求額 ='" & IIf(IsDBNull(Table(0)("請求額公費分").ToString), 0, Val(Table(0)("請求額公費分").ToString)) &
-               "', " & "費用合計 = '" & Int((IIf(IsDBNull(Table(0)("請求額保険分").ToString), 0, Val(Table(0)("請求額保険分").ToString)) + IIf(IsDBNull(Table(0)("請求額公費分").ToString), 0, Val(Table(0)("請求額公費分").ToString))) + IIf(IsDBNull(Table(0)("利用者負担額保険分").ToString), 0, Val(Table(0)("利用者負担額保険分").ToString))) &
+               "', " & "費用合計 = '" & Int(Val(Table(0)("単位数合計保険分").ToString) * Val(Table(0)("単位数単価保険分").ToString)) &
+               "', " & "利用者負担額 = '" & Int(Val(Table(0)("単位数合計保険分").ToString) * Val(Table(0)("単位数単価保険分").ToString)) - Val(Table(0)("請求額保険分").ToString) - Val(Table(0)("請求額公費分").ToString) &
                "', " & "単位数・点数 ='" & IIf(IsDBNull(Table(0)("単位数合計保険分").ToString), 0, Val(Table(0)("単位数合計保険分").ToString)) &
                                  "' " & "WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                         COM文.CommandText = SQL文

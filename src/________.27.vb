@@ -44,8 +44,8 @@ Partial Module 様式第三の二保存
             Dim SubDataTable As New System.Data.DataTable
             SubData.Fill(SubDataTable)
 
-            ' The total units per service code are summed in the query, but only the first group
-            ' returned is read at the limit step.
+            ' The total units are summed in the query per service code; the limit step adds the
+            ' groups up.
             Dim 単位数数計算data As New System.Data.OleDb.OleDbDataAdapter("SELECT Sum([実績計]*[合成単位数]) AS サービス単位数, 介護記録サブ.サービスコード, 介護記録サブ.整理番号 FROM(介護記録サブ) GROUP BY 介護記録サブ.サービスコード, 介護記録サブ.整理番号 HAVING (((介護記録サブ.サービスコード) Like '24*') AND ((Val(介護記録サブ.整理番号))=?));", Connection)
             単位数数計算data.SelectCommand.Parameters.AddWithValue("@整理番号", 提供サービス_実績フォロー.txt整理番号.Text)
             Dim 単位数計算DataTable As New System.Data.DataTable
@@ -86,7 +86,6 @@ Partial Module 様式第三の二保存
                 Dim totalunit As Integer
                 Dim totalKohi1 As Integer
                 Dim totalHoken As Integer
-                Dim HokenTan As Integer
                 Dim HokenAll As Integer
                 Dim HokenAnbun As Integer
                 Dim riyouTan As Integer
@@ -166,7 +165,7 @@ Partial Module 様式第三の二保存
                         ' each step rounds to the nearest integer. A total beyond the Integer
                         ' range throws OverflowException.
                         For 単位数サービス = 1 To SubDataTable.Rows.Count
-                            TotalRiyou = TotalRiyou + Val(IIf(IsDBNull(SubDataTable(0)("実績計").ToString), 0, SubDataTable(0)("実績計").ToString)) * Val(IIf(IsDBNull(SubDataTable(0)("合成単位数").ToString), 0, SubDataTable(0)("合成単位数").ToString))
+                            TotalRiyou = TotalRiyou + Val(IIf(IsDBNull(SubDataTable(単位数サービス - 1)("実績計").ToString), 0, SubDataTable(単位数サービス - 1)("実績計").ToString)) * Val(IIf(IsDBNull(SubDataTable(単位数サービス - 1)("合成単位数").ToString), 0, SubDataTable(単位数サービス - 1)("合成単位数").ToString))
                         Next
                         R.サービス単位数合計 = TotalRiyou
 
@@ -175,7 +174,7 @@ Partial Module 様式第三の二保存
                                 ' Subsidy units scale each service by the subsidy day ratio,
                                 ' entered as a percentage. For example, 10 days × 800 units × 50 /
                                 ' 100 = 4000.
-                                totalKoufu1 += Val(IIf(IsDBNull(SubDataTable(0)("実績計").ToString), 0, SubDataTable(0)("実績計").ToString)) * Val(IIf(IsDBNull(SubDataTable(0)("合成単位数").ToString), 0, SubDataTable(0)("合成単位数").ToString)) *
+                                totalKoufu1 += Val(IIf(IsDBNull(SubDataTable(単位数サービス - 1)("実績計").ToString), 0, SubDataTable(単位数サービス - 1)("実績計").ToString)) * Val(IIf(IsDBNull(SubDataTable(単位数サービス - 1)("合成単位数").ToString), 0, SubDataTable(単位数サービス - 1)("合成単位数").ToString)) *
                                     Val(IIf(利用者登録.txt公費日数の割合1.Text = "", 0, 利用者登録.txt公費日数の割合1.Text)) / 100 '公費日数の割合
                             End If
                         Next
@@ -186,7 +185,7 @@ Partial Module 様式第三の二保存
 
                         totalunit = 0
                         For 月間サービス単位 = 1 To SubDataTable.Rows.Count
-                            totalunit = totalunit + (IIf(IsDBNull(SubDataTable(0)("実績計").ToString), 0, SubDataTable(0)("実績計").ToString) * IIf(IsDBNull(SubDataTable(0)("合成単位数").ToString), 0, SubDataTable(0)("合成単位数").ToString))
+                            totalunit = totalunit + (IIf(IsDBNull(SubDataTable(月間サービス単位 - 1)("実績計").ToString), 0, SubDataTable(月間サービス単位 - 1)("実績計").ToString) * IIf(IsDBNull(SubDataTable(月間サービス単位 - 1)("合成単位数").ToString), 0, SubDataTable(月間サービス単位 - 1)("合成単位数").ToString))
                         Next
                         R.計画単位数 = totalunit
 
@@ -194,7 +193,7 @@ Partial Module 様式第三の二保存
                         ' units of items outside the limit. For example, 8000 − 300 = 7700. With no
                         ' item outside the limit (no row, or a Sum of nulls) that is 0.
                         Dim 限度額管理対象外 As String = If(限度単位数DataTable.Rows.Count = 0, "", 限度単位数DataTable(0)("限度額管理対象外単位数").ToString)
-                        R.限度額管理対象単位数 = 単位数計算DataTable(0)("サービス単位数").ToString - Val(限度額管理対象外)
+                        R.限度額管理対象単位数 = 単位数計算DataTable.AsEnumerable().Sum(Function(g) Val(g("サービス単位数").ToString)) - Val(限度額管理対象外)
 
                         If Not IsDBNull(限度額管理対象外) Then
                             R.限度額管理対象外単位数 = Val(限度額管理対象外)
@@ -251,19 +250,11 @@ Partial Module 様式第三の二保存
                         totalKohi1 = Val(R.単位数単価)
                         totalKoufu1 = R.保険給付率
 
-                        HokenTan = totalHoken * IIf(IsDBNull(Val(R.単位数単価)), 0, Val(R.単位数単価)) * IIf(IsDBNull(Val(R.保険給付率)), 0, Val(R.保険給付率)) / 100
-
-                        ' Two roundings of units × price × rate are computed, and the larger one
-                        ' is kept. HokenAll truncates the cost before applying the rate and again
-                        ' after it. HokenTan keeps the fraction until the Integer assignment
-                        ' rounds it. For example, 7701 units × 10.90 = 83940.9: HokenAll =
-                        ' Int(83940 × 90 / 100) = 75546, and HokenTan = 75546.81, which rounds to
-                        ' 75547. The claim is therefore 75547.
+                        ' The claim truncates the cost before applying the rate and again after
+                        ' it. For example, 7701 units × 10.90 = 83940.9: Int(83940 × 90 / 100) =
+                        ' 75546.
                         HokenAll = Int(Int(totalHoken * IIf(IsDBNull(Val(R.単位数単価)), 0, Val(R.単位数単価))) * IIf(IsDBNull(R.保険給付率), 0, Val(R.保険給付率)) / 100)
-                        If HokenTan >= HokenAll Then
-                            R.保険請求額保険分 = HokenTan
-                        Else : R.保険請求額保険分 = HokenAll
-                        End If
+                        R.保険請求額保険分 = HokenAll
 
                         If 公費給付DataTable.Rows.Count <> 0 Then
                             If 公費給付DataTable(0)("認定証公費負担者番号").ToString Like "12%" Then
@@ -274,7 +265,7 @@ Partial Module 様式第三の二保存
                         If 公費給付DataTable.Rows.Count <> 0 Then
                             totalunit = 0
                             For 月間サービス単位 = 1 To SubDataTable.Rows.Count
-                                totalunit = totalunit + (IIf(IsDBNull(SubDataTable(0)("実績計").ToString), 0, Val(SubDataTable(0)("実績計").ToString)) * IIf(利用者登録.txt公費日数の割合1.Text = "", 0, Val(利用者登録.txt公費日数の割合1.Text = "")) * IIf(IsDBNull(SubDataTable(0)("合成単位数").ToString), 0, Val(SubDataTable(0)("合成単位数").ToString)))
+                                totalunit = totalunit + (IIf(IsDBNull(SubDataTable(月間サービス単位 - 1)("実績計").ToString), 0, Val(SubDataTable(月間サービス単位 - 1)("実績計").ToString)) * IIf(利用者登録.txt公費日数の割合1.Text = "", 0, Val(利用者登録.txt公費日数の割合1.Text = "")) * IIf(IsDBNull(SubDataTable(月間サービス単位 - 1)("合成単位数").ToString), 0, Val(SubDataTable(月間サービス単位 - 1)("合成単位数").ToString)))
                             Next
                             R.給付単位数公費分 = totalunit
 

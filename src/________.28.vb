@@ -124,7 +124,7 @@ Partial Module 様式第三の二保存
                         ' Val returns Double, and each += is rounded back to Integer with banker's
                         ' rounding, so 2.5 becomes 2 and 3.5 becomes 4.
                         For I As Integer = 1 To DbTable5.Rows.Count
-                            実績計 += Val(IIf(IsDBNull(DbTable5(0)("実績計").ToString), 0, DbTable5(0)("実績計").ToString)) * Val(IIf(IsDBNull(DbTable5(0)("合成単位数").ToString), 0, DbTable5(0)("合成単位数").ToString))
+                            実績計 += Val(IIf(IsDBNull(DbTable5(I - 1)("実績計").ToString), 0, DbTable5(I - 1)("実績計").ToString)) * Val(IIf(IsDBNull(DbTable5(I - 1)("合成単位数").ToString), 0, DbTable5(I - 1)("合成単位数").ToString))
                         Next
 
                         Insert1.CommandText = "UPDATE 様式第三 SET サービス単位数合計 ='" & 実績計 & "' WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
@@ -135,7 +135,7 @@ Partial Module 様式第三の二保存
                         ' When the percentage box is empty nothing is added, and 0 is written.
                         For I As Integer = 1 To DbTable5.Rows.Count '公費対象単位数
                             If My.Forms.利用者登録.txt公費日数の割合1.Text <> "" Then
-                                計 += Val(IIf(IsDBNull(DbTable5(0)("実績計").ToString), 0, DbTable5(0)("実績計").ToString)) * Val(IIf(IsDBNull(DbTable5(0)("合成単位数").ToString), 0, DbTable5(0)("合成単位数").ToString)) * Val(IIf(My.Forms.利用者登録.txt公費日数の割合1.Text = "", 0, My.Forms.利用者登録.txt公費日数の割合1.Text)) / 100
+                                計 += Val(IIf(IsDBNull(DbTable5(I - 1)("実績計").ToString), 0, DbTable5(I - 1)("実績計").ToString)) * Val(IIf(IsDBNull(DbTable5(I - 1)("合成単位数").ToString), 0, DbTable5(I - 1)("合成単位数").ToString)) * Val(IIf(My.Forms.利用者登録.txt公費日数の割合1.Text = "", 0, My.Forms.利用者登録.txt公費日数の割合1.Text)) / 100
                             End If
                         Next
                         Insert1.CommandText = "UPDATE 様式第三 SET 公費対象単位数合計 ='" & 計 & "' WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
@@ -149,18 +149,18 @@ Partial Module 様式第三の二保存
                         ' Without Val, the text operands are multiplied by converting them to
                         ' Double. Non-numeric text throws into the Catch instead of counting as 0.
                         For I As Integer = 1 To DbTable5.Rows.Count ' 単位数
-                            単位数 += IIf(IsDBNull(DbTable5(0)("実績計").ToString), 0, DbTable5(0)("実績計").ToString) * IIf(IsDBNull(DbTable5(0)("合成単位数").ToString), 0, DbTable5(0)("合成単位数").ToString)
+                            単位数 += IIf(IsDBNull(DbTable5(I - 1)("実績計").ToString), 0, DbTable5(I - 1)("実績計").ToString) * IIf(IsDBNull(DbTable5(I - 1)("合成単位数").ToString), 0, DbTable5(I - 1)("合成単位数").ToString)
                         Next
                         Insert1.CommandText = "UPDATE 様式第三 SET 計画単位数 ='" & 単位数 & "' WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         Insert1.ExecuteNonQuery()
 
                         ' Limit-managed units are the summed service units minus the units outside
-                        ' limit management. For example, 10500 − 500 gives 10000. Only row 0 of
-                        ' each grouped result is used. If the service-unit query returned no row,
-                        ' the index throws and the Catch ends the remaining updates; with no unit
-                        ' outside the limit (no row, or a Sum of nulls) that part is 0.
+                        ' limit management. For example, 10500 − 500 gives 10000. The service units
+                        ' are summed over the groups of the first query; only row 0 of the second is
+                        ' used, and with no unit outside the limit (no row, or a Sum of nulls) that
+                        ' part is 0.
                         Dim 限度額管理対象外 As String = If(DbTable7.Rows.Count = 0, "", DbTable7(0)("限度額管理対象外単位数").ToString)
-                        Insert1.CommandText = "UPDATE 様式第三 SET 限度額管理対象単位数 ='" & DbTable6(0)("サービス単位数").ToString - Val(限度額管理対象外) & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        Insert1.CommandText = "UPDATE 様式第三 SET 限度額管理対象単位数 ='" & DbTable6.AsEnumerable().Sum(Function(g) Val(g("サービス単位数").ToString)) - Val(限度額管理対象外) & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         Insert1.ExecuteNonQuery()
 
                         If Not IsDBNull(限度額管理対象外) Then
@@ -208,28 +208,19 @@ Partial Module 様式第三の二保存
                             Insert1.ExecuteNonQuery()
                         End If
 
-                        ' Any zero factor makes both amounts 0, and the comparison at 175 then
-                        ' stores 0.
+                        ' Any zero factor makes the amount 0.
                         Dim 保険分請求額 As Integer
                         If IsDBNull(DbTable1(0)("単位数単価").ToString) Then
                             保険分請求額 = 0
                             公費請求額 = 0
                         Else
-                            保険分請求額 = IIf(IsDBNull(DbTable1(0)("給付単位数保険分").ToString), 0, Val(DbTable1(0)("給付単位数保険分").ToString)) * IIf(IsDBNull(DbTable1(0)("単位数単価").ToString), 0, DbTable1(0)("単位数単価")) * IIf(IsDBNull(DbTable1(0)("保険給付率").ToString * 100), 0, Val(DbTable1(0)("保険給付率").ToString)) / 100
-                            公費請求額 = Int(IIf(IsDBNull(DbTable1(0)("給付単位数保険分").ToString), 0, Val(DbTable1(0)("給付単位数保険分").ToString)) * IIf(IsDBNull(DbTable1(0)("単位数単価").ToString), 0, DbTable1(0)("単位数単価")) * IIf(IsDBNull(DbTable1(0)("保険給付率").ToString * 100), 0, Val(DbTable1(0)("保険給付率").ToString) / 100))
+                            ' The cost is truncated before the rate is applied, and the claim again
+                            ' after it. For example, 98100.6 gives Int(98100 × 90 / 100) = 88290.
+                            保険分請求額 = Int(Int(IIf(IsDBNull(DbTable1(0)("給付単位数保険分").ToString), 0, Val(DbTable1(0)("給付単位数保険分").ToString)) * IIf(IsDBNull(DbTable1(0)("単位数単価").ToString), 0, DbTable1(0)("単位数単価"))) * IIf(IsDBNull(DbTable1(0)("保険給付率").ToString * 100), 0, Val(DbTable1(0)("保険給付率").ToString)) / 100)
                         End If
 
-                        ' Both amounts come from the same product; the first is rounded on
-                        ' assignment to Integer and the second is truncated by Int. The larger one
-                        ' is kept. For example, a product of 98100.6 gives 98101 and 98100, and
-                        ' 98101 is stored. At 98100.5, banker's rounding gives 98100 for both.
-                        If 保険分請求額 >= 公費請求額 Then
-                            Insert1.CommandText = "UPDATE 様式第三 SET 保険請求額保険分 ='" & 保険分請求額 & "' WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                            Insert1.ExecuteNonQuery()
-                        Else
-                            Insert1.CommandText = "UPDATE 様式第三 SET 保険請求額保険分 ='" & 公費請求額 & "' WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                            Insert1.ExecuteNonQuery()
-                        End If
+                        Insert1.CommandText = "UPDATE 様式第三 SET 保険請求額保険分 ='" & 保険分請求額 & "' WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        Insert1.ExecuteNonQuery()
 
                         If DbTable3.Rows.Count Then
                             If DbTable3(0)("認定証公費負担者番号").ToString Like "12%" Then
@@ -294,7 +285,7 @@ Partial Module 様式第三の二保存
                         If IsDBNull(DbTable1(0)("単位数単価").ToString) Then
                             公費請求額 = Int(0 - IIf(IsDBNull(DbTable1(0)("利用者負担額公費分").ToString), 0, Val(DbTable1(0)("利用者負担額公費分").ToString)))
                         Else
-                            公費請求額 = Int(IIf(IsDBNull(DbTable1(0)("給付単位数保険分").ToString), 0, Val(DbTable1(0)("給付単位数保険分").ToString)) * IIf(IsDBNull(DbTable1(0)("単位数単価").ToString), 0, DbTable1(0)("単位数単価")) - IIf(IsDBNull(DbTable1(0)("保険分請求額").ToString), 0, Val(DbTable1(0)("保険分請求額").ToString)) - IIf(IsDBNull(DbTable1(0)("保険請求額公費分").ToString), 0, Val(DbTable1(0)("保険請求額公費分").ToString)) - IIf(IsDBNull(DbTable1(0)("利用者負担額公費分").ToString), 0, Val(DbTable1(0)("利用者負担額公費分").ToString)))
+                            公費請求額 = Int(IIf(IsDBNull(DbTable1(0)("給付単位数保険分").ToString), 0, Val(DbTable1(0)("給付単位数保険分").ToString)) * IIf(IsDBNull(DbTable1(0)("単位数単価").ToString), 0, DbTable1(0)("単位数単価")) - IIf(IsDBNull(DbTable1(0)("保険請求額保険分").ToString), 0, Val(DbTable1(0)("保険請求額保険分").ToString)) - IIf(IsDBNull(DbTable1(0)("保険請求額公費分").ToString), 0, Val(DbTable1(0)("保険請求額公費分").ToString)) - IIf(IsDBNull(DbTable1(0)("利用者負担額公費分").ToString), 0, Val(DbTable1(0)("利用者負担額公費分").ToString)))
                         End If
                         Insert1.CommandText = "UPDATE 様式第三 SET 利用者負担額保険分 ='" & 公費請求額 & "' WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         Insert1.ExecuteNonQuery()

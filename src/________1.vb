@@ -684,13 +684,14 @@ Partial Module 帳票様式第九複数公費3作成
                 If 印字位置 = 2 Then
                     Dim wk請求額保険外公費1 As Integer
                     ' Copy 2's public-fund claim is computed here rather than read from 請求額公費分.
-                    ' The formula is units × unit price × (fund 2 rate − insurance rate) / 100,
-                    ' truncated by Int, minus 利用者負担額公費分. For example, 10000 units at 10.9 with
-                    ' rates 100 and 90 gives Int(10000 × 10.9 × 10 / 100) = 10900, and with a
-                    ' charge of 0 the boxes read 1,0,9,0,0. The string columns are converted to
-                    ' numbers at run time, so an empty or non-numeric value in any of them raises
-                    ' an error here.
-                    wk請求額保険外公費1 = Int(MyDataTable(0).Item("単位数合計公費分").ToString * MyDataTable(0).Item("単位数単価保険分").ToString * (Val(MyDataTable(0).Item("公費2給付率").ToString) - Val(MyDataTable(0).Item("保険給付率").ToString)) / 100) - MyDataTable(0).Item("利用者負担額公費分").ToString
+                    ' Fund 2 pays what the insurance and fund 1 leave: units × unit price × (fund 2
+                    ' rate − the larger of the insurance and fund 1 rates) / 100, truncated by Int,
+                    ' minus 利用者負担額公費分. For example, 10000 units at 10.9 with rates 100 and 90
+                    ' (fund 1 without a rate) gives Int(10000 × 10.9 × 10 / 100) = 10900, and with a
+                    ' charge of 0 the boxes read 1,0,9,0,0; after a fund 1 of 100 it is 0. The
+                    ' string columns are converted to numbers at run time, so an empty or
+                    ' non-numeric value in any of them raises an error here.
+                    wk請求額保険外公費1 = Int(MyDataTable(0).Item("単位数合計公費分").ToString * MyDataTable(0).Item("単位数単価保険分").ToString * (Val(MyDataTable(0).Item("公費2給付率").ToString) - Math.Max(Val(MyDataTable(0).Item("保険給付率").ToString), Val(MyDataTable(0).Item("公費1給付率").ToString))) / 100) - MyDataTable(0).Item("利用者負担額公費分").ToString
                     ' This uses the same right-aligned six-box layout as the stored amounts, with
                     ' the length taken from CStr of the result. A negative result keeps its minus
                     ' sign as the first character, and that sign occupies a box.

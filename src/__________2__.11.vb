@@ -134,9 +134,9 @@ Partial Module 帳票様式第二複数公費2作成
             'サービス実日数1
             For i = 1 To 2
                 If Not (IsDBNull((dt(0)("サービス実日数1").ToString))) Then
-                    ' The day count is split into a tens cell and a units cell in the same way as
-                    ' the service code, so "12" writes 1 and 2.
-                    .Cells(42 + 64 * (i - 1), 25) = Left(dt(0)("サービス実日数1").ToString, 1)
+                    ' The day count is split into a tens cell and a units cell, so "12" writes 1
+                    ' and 2, and "5" leaves the tens cell blank.
+                    .Cells(42 + 64 * (i - 1), 25) = IIf(Len(dt(0)("サービス実日数1").ToString) = 2, Left(dt(0)("サービス実日数1").ToString, 1), "")
                     .Cells(42 + 64 * (i - 1), 29) = Right(dt(0)("サービス実日数1").ToString, 1)
                 Else
                     .Cells(42 + 64 * (i - 1), 25) = ""
@@ -144,7 +144,7 @@ Partial Module 帳票様式第二複数公費2作成
                 End If
                 'サービス実日数2
                 If Not (IsDBNull((dt(0)("サービス実日数2").ToString))) Then
-                    .Cells(42 + 64 * (i - 1), 49) = Left(dt(0)("サービス実日数2").ToString, 1)
+                    .Cells(42 + 64 * (i - 1), 49) = IIf(Len(dt(0)("サービス実日数2").ToString) = 2, Left(dt(0)("サービス実日数2").ToString, 1), "")
                     .Cells(42 + 64 * (i - 1), 53) = Right(dt(0)("サービス実日数2").ToString, 1)
                 Else
                     .Cells(42 + 64 * (i - 1), 49) = ""
@@ -152,7 +152,7 @@ Partial Module 帳票様式第二複数公費2作成
                 End If
                 'サービス実日数3
                 If Not (IsDBNull((dt(0)("サービス実日数3").ToString))) Then
-                    .Cells(42 + 64 * (i - 1), 73) = Left(dt(0)("サービス実日数3").ToString, 1)
+                    .Cells(42 + 64 * (i - 1), 73) = IIf(Len(dt(0)("サービス実日数3").ToString) = 2, Left(dt(0)("サービス実日数3").ToString, 1), "")
                     .Cells(42 + 64 * (i - 1), 77) = Right(dt(0)("サービス実日数3").ToString, 1)
                 Else
                     .Cells(42 + 64 * (i - 1), 73) = ""
@@ -160,7 +160,7 @@ Partial Module 帳票様式第二複数公費2作成
                 End If
                 'サービス実日数4
                 If Not (IsDBNull((dt(0)("サービス実日数4").ToString))) Then
-                    .Cells(42 + 64 * (i - 1), 97) = Left(dt(0)("サービス実日数4").ToString, 1)
+                    .Cells(42 + 64 * (i - 1), 97) = IIf(Len(dt(0)("サービス実日数4").ToString) = 2, Left(dt(0)("サービス実日数4").ToString, 1), "")
                     .Cells(42 + 64 * (i - 1), 101) = Right(dt(0)("サービス実日数4").ToString, 1)
                 Else
                     .Cells(42 + 64 * (i - 1), 97) = ""

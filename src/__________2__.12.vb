@@ -170,15 +170,19 @@ Partial Module 帳票様式第二複数公費2作成
 
             Next
 
-            ' On row 53 the first block gets 0 in the last cell of each service column. In the
-            ' second block, row 117 is cleared, six cells per column.
+            ' On row 53 the first block gets each service column's 利用者負担額, right-aligned over
+            ' its six cells as on row 52. In the second block, row 117 is cleared, six cells per
+            ' column.
             For iiii = 1 To 2
 
                 If iiii = 1 Then
-                    If Not IsDBNull(tab様式一(0)("サービス種類1").ToString) Then .Cells(53 + 64 * (iiii - 1), 45) = 0
-                    If Not IsDBNull(tab様式一(0)("サービス種類2").ToString) Then .Cells(53 + 64 * (iiii - 1), 69) = 0
-                    If Not IsDBNull(tab様式一(0)("サービス種類3").ToString) Then .Cells(53 + 64 * (iiii - 1), 93) = 0
-                    If Not IsDBNull(tab様式一(0)("サービス種類4").ToString) Then .Cells(53 + 64 * (iiii - 1), 117) = 0
+                    For iii = 1 To 4
+                        If tab様式一(0)("利用者負担額" & iii).ToString <> "" Then
+                            For i = 1 To 6
+                                .Cells(53 + 64 * (iiii - 1), 1 + 24 * iii + 4 * (i - 1)) = If(Len(tab様式一(0)("利用者負担額" & iii).ToString) >= 7 - i, Mid(tab様式一(0)("利用者負担額" & iii).ToString, Len(tab様式一(0)("利用者負担額" & iii).ToString) - 6 + i, 1), "")
+                            Next
+                        End If
+                    Next
 
                 End If
 

@@ -55,42 +55,42 @@ Partial Module 帳票様式第三複数公費2作成
         '氏名
         With ws以外用紙
 
-            ' Grid row i goes to sheet row 26 + i, and j = 2 repeats it 64 rows lower. For
-            ' example, row 0 fills sheet rows 26 and 90.
+            ' Grid row i goes to sheet row 26 + i, and j = 2 repeats it 56 rows lower. For
+            ' example, row 0 fills sheet rows 26 and 82.
             For i = 0 To 提供サービス_実績フォロー.DataGridView2.RowCount - 1
                 For j = 1 To 2
-                    .Cells(26 + i + 64 * (j - 1), 6) = 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(1).Value
+                    .Cells(26 + i + 56 * (j - 1), 6) = 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(1).Value
                     ' Cells(2) is spread one character per cell across columns 35 to 50, three
                     ' columns apart. It assumes six characters. With fewer, the Mid cells come out
                     ' empty but Right still repeats the last character.
-                    .Cells(26 + i + 64 * (j - 1), 35) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 1)
-                    .Cells(26 + i + 64 * (j - 1), 38) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 2, 1)
-                    .Cells(26 + i + 64 * (j - 1), 41) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 3, 1)
-                    .Cells(26 + i + 64 * (j - 1), 44) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 4, 1)
-                    .Cells(26 + i + 64 * (j - 1), 47) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 5, 1)
-                    .Cells(26 + i + 64 * (j - 1), 50) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 1)
+                    .Cells(26 + i + 56 * (j - 1), 35) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 1)
+                    .Cells(26 + i + 56 * (j - 1), 38) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 2, 1)
+                    .Cells(26 + i + 56 * (j - 1), 41) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 3, 1)
+                    .Cells(26 + i + 56 * (j - 1), 44) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 4, 1)
+                    .Cells(26 + i + 56 * (j - 1), 47) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 5, 1)
+                    .Cells(26 + i + 56 * (j - 1), 50) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 1)
 
                     ' The value is right-aligned into columns 53 to 62, with unused leading cells
                     ' blanked. For example, "123" gives 53 = "", 56 = "1", 59 = "2", 62 = "3". A
                     ' length other than 2 to 4 writes nothing and leaves whatever the template
                     ' holds.
                     If Len(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value) = 4 Then
-                        .Cells(26 + i + 64 * (j - 1), 53) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
-                        .Cells(26 + i + 64 * (j - 1), 56) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 2, 1)
-                        .Cells(26 + i + 64 * (j - 1), 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 3, 1)
-                        .Cells(26 + i + 64 * (j - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(26 + i + 56 * (j - 1), 53) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(26 + i + 56 * (j - 1), 56) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 2, 1)
+                        .Cells(26 + i + 56 * (j - 1), 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 3, 1)
+                        .Cells(26 + i + 56 * (j - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value)) = 3 Then
-                        .Cells(26 + i + 64 * (j - 1), 53) = ""
-                        .Cells(26 + i + 64 * (j - 1), 56) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
-                        .Cells(26 + i + 64 * (j - 1), 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 2, 1)
-                        .Cells(26 + i + 64 * (j - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(26 + i + 56 * (j - 1), 53) = ""
+                        .Cells(26 + i + 56 * (j - 1), 56) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(26 + i + 56 * (j - 1), 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 2, 1)
+                        .Cells(26 + i + 56 * (j - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value)) = 2 Then
-                        .Cells(26 + i + 64 * (j - 1), 53) = ""
-                        .Cells(26 + i + 64 * (j - 1), 56) = ""
-                        .Cells(26 + i + 64 * (j - 1), 59) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
-                        .Cells(26 + i + 64 * (j - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(26 + i + 56 * (j - 1), 53) = ""
+                        .Cells(26 + i + 56 * (j - 1), 56) = ""
+                        .Cells(26 + i + 56 * (j - 1), 59) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(26 + i + 56 * (j - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
                     End If
 
                     ' The DBNull test must come first, because CStr on DBNull throws
@@ -163,16 +163,16 @@ Partial Module 帳票様式第三複数公費2作成
                     ' 89 is blanked.
                     If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value) Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value)) = 2 Then
-                            .Cells(26 + i + 64 * (j - 1), 89) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
-                            .Cells(26 + i + 64 * (j - 1), 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 89) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value)) = 1 Then
-                            .Cells(26 + i + 64 * (j - 1), 89) = ""
-                            .Cells(26 + i + 64 * (j - 1), 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 89) = ""
+                            .Cells(26 + i + 56 * (j - 1), 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
                         End If
                     Else
-                        .Cells(26 + i + 64 * (j - 1), 89) = ""
-                        .Cells(26 + i + 64 * (j - 1), 92) = ""
+                        .Cells(26 + i + 56 * (j - 1), 89) = ""
+                        .Cells(26 + i + 56 * (j - 1), 92) = ""
                     End If
 
                     ' Five-digit field, right-aligned into columns 95 to 107. For example, "340"
@@ -180,59 +180,58 @@ Partial Module 帳票様式第三複数公費2作成
                     ' nothing.
                     If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value) Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)) = 5 Then
-                            .Cells(26 + i + 64 * (j - 1), 95) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
-                            .Cells(26 + i + 64 * (j - 1), 98) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
-                            .Cells(26 + i + 64 * (j - 1), 101) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 3, 1)
-                            .Cells(26 + i + 64 * (j - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 4, 1)
-                            .Cells(26 + i + 64 * (j - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 95) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 98) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
+                            .Cells(26 + i + 56 * (j - 1), 101) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 3, 1)
+                            .Cells(26 + i + 56 * (j - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 4, 1)
+                            .Cells(26 + i + 56 * (j - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)) = 4 Then
-                            .Cells(26 + i + 64 * (j - 1), 95) = ""
-                            .Cells(26 + i + 64 * (j - 1), 98) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
-                            .Cells(26 + i + 64 * (j - 1), 101) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
-                            .Cells(26 + i + 64 * (j - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 3, 1)
-                            .Cells(26 + i + 64 * (j - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 95) = ""
+                            .Cells(26 + i + 56 * (j - 1), 98) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 101) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
+                            .Cells(26 + i + 56 * (j - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 3, 1)
+                            .Cells(26 + i + 56 * (j - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)) = 3 Then
-                            .Cells(26 + i + 64 * (j - 1), 95) = ""
-                            .Cells(26 + i + 64 * (j - 1), 98) = ""
-                            .Cells(26 + i + 64 * (j - 1), 101) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
-                            .Cells(26 + i + 64 * (j - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
-                            .Cells(26 + i + 64 * (j - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 95) = ""
+                            .Cells(26 + i + 56 * (j - 1), 98) = ""
+                            .Cells(26 + i + 56 * (j - 1), 101) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
+                            .Cells(26 + i + 56 * (j - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)) = 2 Then
-                            .Cells(26 + i + 64 * (j - 1), 95) = ""
-                            .Cells(26 + i + 64 * (j - 1), 98) = ""
-                            .Cells(26 + i + 64 * (j - 1), 101) = ""
-                            .Cells(26 + i + 64 * (j - 1), 104) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
-                            .Cells(26 + i + 64 * (j - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 95) = ""
+                            .Cells(26 + i + 56 * (j - 1), 98) = ""
+                            .Cells(26 + i + 56 * (j - 1), 101) = ""
+                            .Cells(26 + i + 56 * (j - 1), 104) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)) = 1 Then
-                            .Cells(26 + i + 64 * (j - 1), 95) = ""
-                            .Cells(26 + i + 64 * (j - 1), 98) = ""
-                            .Cells(26 + i + 64 * (j - 1), 101) = ""
-                            .Cells(26 + i + 64 * (j - 1), 104) = ""
+                            .Cells(26 + i + 56 * (j - 1), 95) = ""
+                            .Cells(26 + i + 56 * (j - 1), 98) = ""
+                            .Cells(26 + i + 56 * (j - 1), 101) = ""
+                            .Cells(26 + i + 56 * (j - 1), 104) = ""
                             ' A lone "0" prints as a blank cell rather than a zero.
-                            .Cells(26 + i + 64 * (j - 1), 107) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1))
+                            .Cells(26 + i + 56 * (j - 1), 107) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1))
                         End If
                     Else
-                        .Cells(26 + i + 64 * (j - 1), 95) = ""
-                        .Cells(26 + i + 64 * (j - 1), 98) = ""
-                        .Cells(26 + i + 64 * (j - 1), 101) = ""
-                        .Cells(26 + i + 64 * (j - 1), 104) = ""
-                        .Cells(26 + i + 64 * (j - 1), 107) = ""
+                        .Cells(26 + i + 56 * (j - 1), 95) = ""
+                        .Cells(26 + i + 56 * (j - 1), 98) = ""
+                        .Cells(26 + i + 56 * (j - 1), 101) = ""
+                        .Cells(26 + i + 56 * (j - 1), 104) = ""
+                        .Cells(26 + i + 56 * (j - 1), 107) = ""
                     End If
 
                     ' The cell is written whole instead of digit by digit, and DBNull becomes an
                     ' empty cell.
-                    .Cells(26 + i + 64 * (j - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+                    .Cells(26 + i + 56 * (j - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
                 Next
             Next
 
             ' Only the first matching record is used. Rows(0) throws when the query returned no
             ' row, so a 様式第三 record for this month and 整理番号 must exist. Service names go to rows
-            ' 45 to 48, and the second copy is 56 rows lower (101 to 104). This spacing differs
-            ' from the 64-row spacing used for the grid rows.
+            ' 45 to 48, and the second copy is 56 rows lower (101 to 104), as for the grid rows.
             For x = 1 To 2
                 If Not IsDBNull(dtset3.Rows(0).Item("サービス内容1").ToString) Then
                     ' A name of five or more characters ending in 食費 prints as "食費", and any name

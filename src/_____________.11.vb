@@ -418,7 +418,7 @@ Module 様式第六保存
 
                         Dim intS As Integer = 0
                         For i = 1 To dt14.Rows.Count
-                            intS += IIf(IsDBNull(dt14(0)("実績計").ToString), 0, Val(dt14(0)("実績計").ToString)) * IIf(IsDBNull(dt14.Rows(0)("合成単位数").ToString), 0, Val(dt14.Rows(0)("合成単位数").ToString))
+                            intS += IIf(IsDBNull(dt14(i - 1)("実績計").ToString), 0, Val(dt14(i - 1)("実績計").ToString)) * IIf(IsDBNull(dt14.Rows(i - 1)("合成単位数").ToString), 0, Val(dt14.Rows(i - 1)("合成単位数").ToString))
                         Next i
 
                         comm.CommandText = "UPDATE 様式第六 SET サービス単位数合計 ='" & intS & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text) : comm.ExecuteNonQuery()
@@ -426,7 +426,7 @@ Module 様式第六保存
                         Dim intc As Integer = 0
                         For i = 1 To dt14.Rows.Count
                             If Not IsDBNull(.txt公費日数の割合1.Text) Then
-                                intc += IIf(IsDBNull(dt14(0)("実績計").ToString), 0, Val(dt14(0)("実績計").ToString)) * IIf(IsDBNull(dt14(0)("合成単位数").ToString), 0, Val(dt14(0)("合成単位数").ToString)) * Val(.txt公費日数の割合1.Text)
+                                intc += IIf(IsDBNull(dt14(i - 1)("実績計").ToString), 0, Val(dt14(i - 1)("実績計").ToString)) * IIf(IsDBNull(dt14(i - 1)("合成単位数").ToString), 0, Val(dt14(i - 1)("合成単位数").ToString)) * Val(.txt公費日数の割合1.Text)
                             End If
                         Next i
                         comm.CommandText = "UPDATE 様式第六 SET 公費対象単位数合計 ='" & intc & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
@@ -434,7 +434,7 @@ Module 様式第六保存
 
                         Dim intK As Integer = 0
                         For i = 1 To dt14.Rows.Count
-                            intK += Val(dt14(0)("実績計").ToString) * Val(dt14(0)("合成単位数").ToString) * CInt(1 - IIf(IsDBNull(dt14(0)("割引率").ToString), 0, Val(dt14(0)("割引率").ToString)))
+                            intK += Val(dt14(i - 1)("実績計").ToString) * Val(dt14(i - 1)("合成単位数").ToString) * CInt(1 - IIf(IsDBNull(dt14(i - 1)("割引率").ToString), 0, Val(dt14(i - 1)("割引率").ToString)))
                         Next i
                         ' This overwrites the サービス単位数合計 written above and also sets 単位数合計保険分 to
                         ' the same figure. The value from this step is the one that stays.
@@ -590,13 +590,13 @@ Module 様式第六保存
                                 ' The co-payment is what is left of the full cost after the
                                 ' insurer claim, the public claim and the public co-payment.
                                 ' Example: 8000 × 10 − 72,000 − 8,000 − 0 = 0.
-                                i = Int(IIf(IsDBNull(dt1(0)("単位数合計保険分").ToString), 0, Val(dt1(0)("単位数合計保険分").ToString)) * IIf(IsDBNull(dt1(0)("単位数単価保険分").ToString), 0, dt1(0)("単位数単価保険分")) - IIf(IsDBNull(dt1(0)("請求額保険分").ToString), 0, Val(dt1(0)("請求額保険分").ToString)) - IIf(IsDBNull(dt1(0)("請求額公費1分").ToString), 0, Val(dt1(0)("請求額公費1分").ToString)) - IIf(IsDBNull(dt1(0)("利用者負担額公費1分").ToString), 0, Val(dt1(0)("利用者負担額公費1分").ToString)))
+                                i = Int(IIf(IsDBNull(dt1(0)("単位数合計保険分").ToString), 0, Val(dt1(0)("単位数合計保険分").ToString)) * IIf(IsDBNull(dt1(0)("単位数単価保険分").ToString), 0, Val(dt1(0)("単位数単価保険分").ToString)) - IIf(IsDBNull(dt1(0)("請求額保険分").ToString), 0, Val(dt1(0)("請求額保険分").ToString)) - IIf(IsDBNull(dt1(0)("請求額公費1分").ToString), 0, Val(dt1(0)("請求額公費1分").ToString)) - IIf(IsDBNull(dt1(0)("利用者負担額公費1分").ToString), 0, Val(dt1(0)("利用者負担額公費1分").ToString)))
                             End If
                             ' A remainder of 1 or less is stored as 0.
                             If i <= 1 Then
                                 i = 0
                             Else
-                                i = Int(IIf(IsDBNull(dt1(0)("単位数合計保険分").ToString), 0, Val(dt1(0)("単位数合計保険分").ToString)) * IIf(IsDBNull(dt1(0)("単位数単価保険分").ToString), 0, dt1(0)("単位数単価保険分")) - IIf(IsDBNull(dt1(0)("請求額保険分").ToString), 0, Val(dt1(0)("請求額保険分").ToString)) - IIf(IsDBNull(dt1(0)("請求額公費1分").ToString), 0, Val(dt1(0)("請求額公費1分").ToString)) - IIf(IsDBNull(dt1(0)("利用者負担額公費1分").ToString), 0, Val(dt1(0)("利用者負担額公費1分").ToString)))
+                                i = Int(IIf(IsDBNull(dt1(0)("単位数合計保険分").ToString), 0, Val(dt1(0)("単位数合計保険分").ToString)) * IIf(IsDBNull(dt1(0)("単位数単価保険分").ToString), 0, Val(dt1(0)("単位数単価保険分").ToString)) - IIf(IsDBNull(dt1(0)("請求額保険分").ToString), 0, Val(dt1(0)("請求額保険分").ToString)) - IIf(IsDBNull(dt1(0)("請求額公費1分").ToString), 0, Val(dt1(0)("請求額公費1分").ToString)) - IIf(IsDBNull(dt1(0)("利用者負担額公費1分").ToString), 0, Val(dt1(0)("利用者負担額公費1分").ToString)))
                             End If
                             comm.CommandText = "UPDATE 様式第六 SET 利用者負担額保険分 ='" & i & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             comm.ExecuteNonQuery()
@@ -605,18 +605,18 @@ Module 様式第六保存
                         ' 利用者負担額保険分 written above, so the last fund with a recipient number
                         ' sets the stored value.
                         If Not .txt公費2受給者番号.Text = "" Then
-                            i = Int(IIf(IsDBNull(dt1(0)("単位数合計保険分").ToString), 0, Val(dt1(0)("単位数合計保険分").ToString)) * IIf(IsDBNull(dt1(0)("単位数単価保険分").ToString), 0, dt1(0)("単位数単価保険分")) - IIf(IsDBNull(dt1(0)("請求額保険分").ToString), 0, Val(dt1(0)("請求額保険分").ToString)) - IIf(IsDBNull(dt1(0)("請求額公費2分").ToString), 0, Val(dt1(0)("請求額公費2分").ToString)) - IIf(IsDBNull(dt1(0)("利用者負担額公費2分").ToString), 0, Val(dt1(0)("利用者負担額公費2分").ToString)))
+                            i = Int(IIf(IsDBNull(dt1(0)("単位数合計保険分").ToString), 0, Val(dt1(0)("単位数合計保険分").ToString)) * IIf(IsDBNull(dt1(0)("単位数単価保険分").ToString), 0, Val(dt1(0)("単位数単価保険分").ToString)) - IIf(IsDBNull(dt1(0)("請求額保険分").ToString), 0, Val(dt1(0)("請求額保険分").ToString)) - IIf(IsDBNull(dt1(0)("請求額公費2分").ToString), 0, Val(dt1(0)("請求額公費2分").ToString)) - IIf(IsDBNull(dt1(0)("利用者負担額公費2分").ToString), 0, Val(dt1(0)("利用者負担額公費2分").ToString)))
                             If i <= 1 Then
                                 i = 0
                             Else
-                                i = Int(IIf(IsDBNull(dt1(0)("単位数合計保険分").ToString), 0, Val(dt1(0)("単位数合計保険分").ToString)) * IIf(IsDBNull(dt1(0)("単位数単価保険分").ToString), 0, dt1(0)("単位数単価保険分")) - IIf(IsDBNull(dt1(0)("請求額保険分").ToString), 0, Val(dt1(0)("請求額保険分").ToString)) - IIf(IsDBNull(dt1(0)("請求額公費2分").ToString), 0, Val(dt1(0)("請求額公費2分").ToString)) - IIf(IsDBNull(dt1(0)("利用者負担額公費2分").ToString), 0, Val(dt1(0)("利用者負担額公費2分").ToString)))
+                                i = Int(IIf(IsDBNull(dt1(0)("単位数合計保険分").ToString), 0, Val(dt1(0)("単位数合計保険分").ToString)) * IIf(IsDBNull(dt1(0)("単位数単価保険分").ToString), 0, Val(dt1(0)("単位数単価保険分").ToString)) - IIf(IsDBNull(dt1(0)("請求額保険分").ToString), 0, Val(dt1(0)("請求額保険分").ToString)) - IIf(IsDBNull(dt1(0)("請求額公費2分").ToString), 0, Val(dt1(0)("請求額公費2分").ToString)) - IIf(IsDBNull(dt1(0)("利用者負担額公費2分").ToString), 0, Val(dt1(0)("利用者負担額公費2分").ToString)))
                             End If
                             comm.CommandText = "UPDATE 様式第六 SET 利用者負担額保険分 ='" & i & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             comm.ExecuteNonQuery()
                         End If
 
                         If Not .txt公費3受給者番号.Text = "" Then
-                            i = Int(IIf(IsDBNull(dt1(0)("単位数合計保険分").ToString), 0, Val(dt1(0)("単位数合計保険分").ToString)) * IIf(IsDBNull(dt1(0)("単位数単価保険分").ToString), 0, dt1(0)("単位数単価保険分")) - IIf(IsDBNull(dt1(0)("請求額保険分").ToString), 0, Val(dt1(0)("請求額保険分").ToString)) - IIf(IsDBNull(dt1(0)("請求額公費3分").ToString), 0, Val(dt1(0)("請求額公費3分").ToString)) - IIf(IsDBNull(dt1(0)("利用者負担額公費3分").ToString), 0, Val(dt1(0)("利用者負担額公費3分").ToString)))
+                            i = Int(IIf(IsDBNull(dt1(0)("単位数合計保険分").ToString), 0, Val(dt1(0)("単位数合計保険分").ToString)) * IIf(IsDBNull(dt1(0)("単位数単価保険分").ToString), 0, Val(dt1(0)("単位数単価保険分").ToString)) - IIf(IsDBNull(dt1(0)("請求額保険分").ToString), 0, Val(dt1(0)("請求額保険分").ToString)) - IIf(IsDBNull(dt1(0)("請求額公費3分").ToString), 0, Val(dt1(0)("請求額公費3分").ToString)) - IIf(IsDBNull(dt1(0)("利用者負担額公費3分").ToString), 0, Val(dt1(0)("利用者負担額公費3分").ToString)))
                             If i <= 1 Then
                                 i = 0
                             Else

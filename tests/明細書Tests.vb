@@ -11,7 +11,7 @@ Friend Module 帳票テスト
     Friend Const 実施年月 As String = "H27.10"
 
     Friend Sub 利用者を登録(ByVal 氏名 As String, ByVal 給付 As String, ByVal 種類 As String, ByVal 公費数 As Integer,
-                             Optional ByVal 公費日数の割合 As String = "1")
+                             Optional ByVal 公費日数の割合 As String = "1", Optional ByVal 公費1と2を入れ替える As Boolean = False)
         Dim menu = Global.VALLATO.My.MyProject.Forms.LoginSeikyu
         menu.Show()
         menu.cmd利用者登録.PerformClick()
@@ -44,12 +44,12 @@ Friend Module 帳票テスト
             f.opt公費給付無.Checked = True
         Else
             f.opt公費給付有.Checked = True
-            f.txt公費1負担者番号.Text = "51136018"
+            f.txt公費1負担者番号.Text = If(公費1と2を入れ替える, "12131010", "51136018")
             f.txt公費1受給者番号.Text = "1234566"
             f.txt公費1給付率.Text = "1"
             f.txt公費日数の割合1.Text = 公費日数の割合
             If 公費数 >= 2 Then
-                f.txt公費2負担者番号.Text = "12131010"
+                f.txt公費2負担者番号.Text = If(公費1と2を入れ替える, "51136018", "12131010")
                 f.txt公費2受給者番号.Text = "7654321"
                 f.txt公費2給付率.Text = "1"
                 f.txt公費日数の割合2.Text = "1"
@@ -318,6 +318,12 @@ Public Class 明細書Tests
                 Assert.Equal("1715", 枠(ws, "AG48", "AK48", "AO48", "AS48"))
                 Assert.Equal("1140", 枠(ws, "Y51", "AC51", "AG51", "AK51"))
                 Assert.Equal("17595", 枠(ws, "AC52", "AG52", "AK52", "AO52", "AS52"))
+                ' サービス実日数 7 in its two boxes: the tens box stays blank
+                Assert.Equal("", 枠(ws, "Y42"))
+                Assert.Equal("7", 枠(ws, "AC42"))
+                ' 利用者負担額: what the insurance leaves of Int(1715 × 11.40) = 19551; the 請求書 row says so
+                Assert.Equal("1956", 枠(ws, "Y53", "AC53", "AG53", "AK53", "AO53", "AS53"))
+                Assert.Equal({19551, 17595, 0, 1956}, 請求書の金額())
             End Sub)
     End Sub
 
@@ -337,16 +343,25 @@ Public Class 明細書Tests
     Public Sub 短期入所生活介護の明細書に単位数と請求額が入る()
         Run(Sub()
                 利用者を登録("明細短生", "介護", "短期入所生活介護", 0)
-                サービスを入力("211111", 7)
+                サービスを入力("211111", 3)
+                サービスを入力("211121", 2)
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第三複数公費）", "明細短生"))
                 Assert.Equal("271005", 枠(ws, "DE18", "DI18", "DQ18", "DU18", "EC18", "EG18"))
                 Assert.Equal("短期生活1", 枠(ws, "F26"))
-                ' 620 units × 7 = 4340 at 11.10 yen, 90 %: claim Int(43356.6), user 48174 − 43356
-                Assert.Equal("4340", 枠(ws, "AI38", "AN38", "AS38", "AX38"))
+                Assert.Equal("短期生活2", 枠(ws, "F27"))
+                ' the second copy, 56 rows lower, has the same lines above its own 請求額集計欄
+                Assert.Equal("短期生活2", 枠(ws, "F83"))
+                Assert.Equal("211121", 枠(ws, "AI83", "AL83", "AO83", "AR83", "AU83", "AX83"))
+                Assert.Equal("", 枠(ws, "F90"))
+                ' 620 × 3 + 687 × 2 = 3234 units at 11.10 yen: cost Int(35897.4), 90 %: claim Int(35897 × 0.9), user 35897 − 32307
+                Assert.Equal("3234", 枠(ws, "AI35", "AN35", "AS35", "AX35"))
+                Assert.Equal("3234", 枠(ws, "AI91", "AN91", "AS91", "AX91"))
+                Assert.Equal("3234", 枠(ws, "AI38", "AN38", "AS38", "AX38"))
                 Assert.Equal("1110", 枠(ws, "Y39", "AD39", "AI39", "AN39"))
-                Assert.Equal("43356", 枠(ws, "AD41", "AI41", "AN41", "AS41", "AX41"))
-                Assert.Equal("4818", 枠(ws, "AI42", "AN42", "AS42", "AX42"))
+                Assert.Equal("32307", 枠(ws, "AD41", "AI41", "AN41", "AS41", "AX41"))
+                Assert.Equal("3590", 枠(ws, "AI42", "AN42", "AS42", "AX42"))
+                Assert.Equal({35897, 32307, 0, 3590}, 請求書の金額())
             End Sub)
     End Sub
 
@@ -409,15 +424,18 @@ Public Class 明細書Tests
     Public Sub 介護老人福祉施設の明細書にサービスと請求額が入る()
         Run(Sub()
                 利用者を登録("明細特養", "介護", "介護老人福祉施設", 0)
-                サービスを入力("511111", 7)
+                サービスを入力("511111", 10)
+                サービスを入力("511121", 5)
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("施設サービス介護給付費明細書（様式第八）", "明細特養"))
                 Assert.Equal("271005", 枠(ws, "P18", "S18", "Y18", "AB18", "AH18", "AK18"))
                 Assert.Equal("福祉施設1", 枠(ws, "F23"))
-                ' 547 units × 7 = 3829 at 10.90 yen, 90 %: claim 37562, user 4174
-                Assert.Equal("3829", 枠(ws, "AI35", "AN35", "AS35", "AX35"))
-                Assert.Equal("37562", 枠(ws, "AD38", "AI38", "AN38", "AS38", "AX38"))
-                Assert.Equal("4174", 枠(ws, "AI39", "AN39", "AS39", "AX39"))
+                ' 547 × 10 + 614 × 5 = 8540 units at 10.90 yen: cost 93086, 90 %: claim 83777, user 9309;
+                ' the 請求書 row has the cost and the user's share, not the claim twice
+                Assert.Equal("8540", 枠(ws, "AI35", "AN35", "AS35", "AX35"))
+                Assert.Equal("83777", 枠(ws, "AD38", "AI38", "AN38", "AS38", "AX38"))
+                Assert.Equal("9309", 枠(ws, "AI39", "AN39", "AS39", "AX39"))
+                Assert.Equal({93086, 83777, 0, 9309}, 請求書の金額())
             End Sub)
     End Sub
 
@@ -436,29 +454,43 @@ Public Class 明細書Tests
     <Fact>
     Public Sub 公費二つの介護老人保健施設は複数公費の様式で作る()
         Run(Sub()
-                利用者を登録("明細老公", "介護", "介護老人保健施設", 2)
-                サービスを入力("521111", 7)
+                ' 公費1 12 (100 %), 公費2 51 (100 %)
+                利用者を登録("明細老公", "介護", "介護老人保健施設", 2, 公費1と2を入れ替える:=True)
+                サービスを入力("521111", 11)
+                サービスを入力("529000", 5)
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("施設サービス介護給付費明細書（様式第九複数公費）", "明細老公"))
                 Assert.Equal("明細老公", 枠(ws, "U10"))
-                Assert.Equal("4865", 枠(ws, "AI48", "AN48", "AS48", "AX48"))
-                Assert.Equal("47725", 枠(ws, "AD51", "AI51", "AN51", "AS51", "AX51"))
+                ' 695 × 11 + 511 × 5 = 10200 units at 10.90 yen: cost 111180, 90 %: claim 100062;
+                ' 公費1 pays the 10 % left (page 1), 公費2 nothing more (page 2), the user nothing
+                Assert.Equal("10200", 枠(ws, "AD48", "AI48", "AN48", "AS48", "AX48"))
+                Assert.Equal("100062", 枠(ws, "Y51", "AD51", "AI51", "AN51", "AS51", "AX51"))
+                Assert.Equal("11118", 枠(ws, "BH51", "BM51", "BR51", "BW51", "CB51"))
+                Assert.Equal("0", 枠(ws, "BC112", "BH112", "BM112", "BR112", "BW112", "CB112"))
+                Assert.Equal({111180, 100062, 11118, 0}, 請求書の金額())
+                ' no 特定治療 in the month: its 公費 claim is 0, at the 公費 rate of 100 %
+                Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+                g.様式第九TableAdapter.Fill(g.介護給付費請求業務_H27FYTrialDataSet.様式第九)
+                Assert.Equal("0", g.介護給付費請求業務_H27FYTrialDataSet.様式第九(0)("公費分特定治療請求額").ToString)
+                Assert.Equal("100", g.介護給付費請求業務_H27FYTrialDataSet.様式第九(0)("公費分特定治療給付率").ToString)
             End Sub)
     End Sub
     <Fact>
     Public Sub 認知症対応型共同生活介護の明細書に単位数と請求額が入る()
         Run(Sub()
                 利用者を登録("明細GH", "介護", "認知症対応型共同生活介護(短期利用以外)", 0)
-                サービスを入力("321111", 7)
+                サービスを入力("321111", 20)
+                サービスを入力("321121", 10)
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第六の三）", "明細GH"))
                 Assert.Equal("認知症共同生活介護1", 枠(ws, "F23"))
-                ' 759 units × 7 = 5313 at the provider's 1級地 price 10.90, 90 %: Int(52120.5)
-                Assert.Equal("5313", 枠(ws, "AI39", "AN39", "AS39", "AX39"))
+                ' 759 × 20 + 795 × 10 = 23130 units at the provider's 1級地 price 10.90: cost 252117, 90 %: Int(226905.3)
+                Assert.Equal("23130", 枠(ws, "AD39", "AI39", "AN39", "AS39", "AX39"))
                 Assert.Equal("1090", 枠(ws, "Y40", "AD40", "AI40", "AN40"))
-                Assert.Equal("52120", 枠(ws, "AD42", "AI42", "AN42", "AS42", "AX42"))
-                ' without 公費 the user pays what the insurance leaves: Int(57911.7 − 52120)
-                Assert.Equal("5791", 枠(ws, "AI43", "AN43", "AS43", "AX43"))
+                Assert.Equal("226905", 枠(ws, "Y42", "AD42", "AI42", "AN42", "AS42", "AX42"))
+                ' without 公費 the user pays what the insurance leaves: 252117 − 226905
+                Assert.Equal("25212", 枠(ws, "AD43", "AI43", "AN43", "AS43", "AX43"))
+                Assert.Equal({252117, 226905, 0, 25212}, 請求書の金額())
             End Sub)
     End Sub
 
@@ -496,6 +528,14 @@ Public Class 明細書Tests
                 Assert.Equal({40667, 36601, 4066, 0}, {r.費用合計, r.保険請求額, r.公費請求額, r.利用者負担額})
             End Sub)
     End Sub
+
+    ''' <summary>The month's 請求書 row: 費用合計, 保険請求額, 公費請求額, 利用者負担額.</summary>
+    Private Shared Function 請求書の金額() As Integer()
+        Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+        g.請求書TableAdapter.Fill(g.介護給付費請求業務_H27FYTrialDataSet.請求書)
+        Dim r = g.介護給付費請求業務_H27FYTrialDataSet.請求書(0)
+        Return {r.費用合計, r.保険請求額, r.公費請求額, r.利用者負担額}
+    End Function
 
     ''' <summary>The sheet has no failure message and was made as many times as asked.</summary>
     Private Shared Sub 失敗なく作った(ByVal 回数 As Integer)
@@ -595,13 +635,22 @@ Public Class 明細書Tests
     Public Sub 介護予防短期入所生活介護は給付率九十で保険に請求する()
         Run(Sub()
                 利用者を登録("明細三二", "予防", "介護予防短期入所生活介護", 0)
-                サービスを入力("241111", 7)
+                サービスを入力("241111", 3)
+                サービスを入力("241121", 2)
                 明細書を作る()
+                ' made again, the 請求書 row keeps the month's amounts
+                明細書を作る()
+                失敗なく作った(2)
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第三の二複数公費）", "明細三二"))
+                ' 461 × 3 + 572 × 2 = 2527 units, all of them planned, limit-managed and claimed
+                Assert.Equal("2527", 枠(ws, "Y35", "AD35", "AI35", "AN35", "AS35", "AX35"))
+                Assert.Equal("2527", 枠(ws, "Y36", "AD36", "AI36", "AN36", "AS36", "AX36"))
+                Assert.Equal("2527", 枠(ws, "Y38", "AD38", "AI38", "AN38", "AS38", "AX38"))
                 ' 共通項目 holds 90 (percent): the boxes read blank, 9, 0;
-                ' 3227 units at 11.10, 90 %: claim 32237.73, the larger rounding kept
+                ' at 11.10 the cost is Int(28049.7), the claim Int(28049 × 0.9) and the user pays 28049 − 25244
                 Assert.Equal("90", 枠(ws, "Y40", "AD40", "AI40"))
-                Assert.Equal("32238", 枠(ws, "Y41", "AD41", "AI41", "AN41", "AS41", "AX41"))
+                Assert.Equal("25244", 枠(ws, "Y41", "AD41", "AI41", "AN41", "AS41", "AX41"))
+                Assert.Equal({28049, 25244, 0, 2805}, 請求書の金額())
             End Sub)
     End Sub
 
