@@ -52,8 +52,7 @@ Partial Module 提供サービス表示
                 .txt介護区分変更日.Text = dt.Rows(0).Item("介護区分変更日").ToString
                 .txt認定有効期間開始.Text = dt.Rows(0).Item("認定有効期間開始").ToString
                 .txt認定有効期間終了.Text = dt.Rows(0).Item("認定有効期間終了").ToString
-                ' The insurance rate is always set to 90 here and is not read from the record.
-                .txt保険給付率.Text = 90
+                .txt保険給付率.Text = dt.Rows(0).Item("保険給付率").ToString
                 .txt前月までの短期入所利用日数.Text = dt.Rows(0).Item("前月までの短期入所利用日数").ToString
                 .cbo認定1.Text = dt.Rows(0).Item("認定").ToString
                 .cbo認定2.Text = dt.Rows(0).Item("変更後認定").ToString
@@ -107,10 +106,9 @@ Partial Module 提供サービス表示
 
             If dt4.Rows.Count > 0 Then
 
-                ' The branch depends on the text already in txt公費1負担者番号 when this block starts,
-                ' not on the 公費給付 row just read. An empty box takes the "none" branch, which
-                ' clears and disables all three funding slots.
-                If 利用者登録.txt公費1負担者番号.Text <> "" Then
+                ' The branch depends on the recipient's 公費負担者番号1 in 共通項目. An empty number takes
+                ' the "none" branch, which clears and disables all three funding slots.
+                If dt.Rows(0).Item("公費負担者番号1").ToString <> "" Then
                     With 利用者登録
 
                         .opt公費給付有.Checked = True
@@ -127,12 +125,12 @@ Partial Module 提供サービス表示
                         .txt公費日数の割合2.Text = dt.Rows(0).Item("公費日数の割合2").ToString
                         .txt公費日数の割合3.Text = dt.Rows(0).Item("公費日数の割合3").ToString
 
-                        ' A stored rate of "100" is shown as "1"; any other value is shown as
-                        ' stored. For example, 100 becomes 1 and 90 stays 90. The same rule
+                        ' The stored percentage is shown as the fraction the box takes (saving
+                        ' multiplies it by 100): 100 becomes 1 and 95 becomes 0.95. The same rule
                         ' applies to slots 2 and 3.
-                        .txt公費1給付率.Text = IIf(IsDBNull(dt4.Rows(0).Item("公費給付率1").ToString), "", IIf(dt4.Rows(0).Item("公費給付率1").ToString = "100", "1", dt4.Rows(0).Item("公費給付率1").ToString))
-                        .txt公費2給付率.Text = IIf(IsDBNull(dt4.Rows(0).Item("公費給付率2").ToString), "", IIf(dt4.Rows(0).Item("公費給付率2").ToString = "100", "1", dt4.Rows(0).Item("公費給付率2").ToString))
-                        .txt公費3給付率.Text = IIf(IsDBNull(dt4.Rows(0).Item("公費給付率3").ToString), "", IIf(dt4.Rows(0).Item("公費給付率3").ToString = "100", "1", dt4.Rows(0).Item("公費給付率3").ToString))
+                        .txt公費1給付率.Text = IIf(IsDBNull(dt4.Rows(0).Item("公費給付率1").ToString), "", IIf(dt4.Rows(0).Item("公費給付率1").ToString = "", "", Val(dt4.Rows(0).Item("公費給付率1").ToString) / 100))
+                        .txt公費2給付率.Text = IIf(IsDBNull(dt4.Rows(0).Item("公費給付率2").ToString), "", IIf(dt4.Rows(0).Item("公費給付率2").ToString = "", "", Val(dt4.Rows(0).Item("公費給付率2").ToString) / 100))
+                        .txt公費3給付率.Text = IIf(IsDBNull(dt4.Rows(0).Item("公費給付率3").ToString), "", IIf(dt4.Rows(0).Item("公費給付率3").ToString = "", "", Val(dt4.Rows(0).Item("公費給付率3").ToString) / 100))
 
                         .txt公費1負担者番号.Enabled = True
                         .txt公費1受給者番号.Enabled = True

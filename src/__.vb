@@ -127,7 +127,8 @@ Partial Module 保存
                         ' Exit Sub here also skips the benefit date update below.
                         Exit Sub
                     End Try
-                Else
+                End If
+            Else
                     Using cn1 As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
                         Try
                             Dim cmd11 As OleDbCommand = cn1.CreateCommand
@@ -199,7 +200,6 @@ Partial Module 保存
                             MsgBox("更新が失敗しました" & vbCrLf & vbCrLf & ex.Message)
                         End Try
                     End Using
-                End If
             End If
 
             ' "0" means no date. The dates are written only when both the start and stop dates are

@@ -162,6 +162,53 @@ Public Class 公費Tests
             End Sub)
     End Sub
 
+    ''' <summary>利用者登録 → 公費 numbers → Enter on 公費日数の割合1 (登録2 saves 共通項目) → 適用区分 → 保険優先公費一覧 → 戻る.</summary>
+    Private Shared Function 公費を適用区分から保存する() As 利用者登録
+        利用者がいる(2, "短期入所療養介護(介護老人保健施設)", "221111")
+        Dim r = 利用者登録を開く("短期入所療養介護(介護老人保健施設)")
+        r.txt公費1負担者番号.Text = "10131015"
+        r.txt公費1受給者番号.Text = "1234567"
+        r.txt公費日数の割合1.Text = "1"
+        Enterを押す(r.txt公費日数の割合1)
+        Global.VALLATO.My.MyProject.Forms.公費給付適用区分.btn保険優先公費一覧.PerformClick()
+        Pump()
+        Global.VALLATO.My.MyProject.Forms.保険優先公費一覧.btn戻る.PerformClick()
+        Pump()
+        Return r
+    End Function
+
+    <Fact>
+    Public Sub 適用区分から保存した公費は開き直しても利用者登録と明細書に出る()
+        Run(Sub() 公費を適用区分から保存する())
+        CloseAll()
+        Run(Sub()
+                Dim r = 利用者登録を開く("短期入所療養介護(介護老人保健施設)")
+                Assert.True(r.opt公費給付有.Checked)
+                Assert.True(r.txt公費1負担者番号.Enabled)
+                Assert.Equal("10131015", r.txt公費1負担者番号.Text)
+                Assert.Equal("1234567", r.txt公費1受給者番号.Text)
+                Assert.Equal("0.95", r.txt公費1給付率.Text)
+                Dim y = 様式第四()
+                Assert.Equal(10131015, CInt(y("公費1負担者番号")))
+                Assert.Equal(95.0, CDbl(y("公費1給付率")))
+                Assert.Empty(Messages)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 閉じると公費給付に認定証の公費負担者番号と受給者番号が入る()
+        Run(Sub()
+                Dim r = 公費を適用区分から保存する()
+                r.btn閉じる.PerformClick()
+                Pump()
+                Assert.Empty(Messages)
+                Dim row = 公費給付(2)
+                Assert.Equal(10131015, row.認定証公費負担者番号)
+                Assert.Equal(1234567, row.公費受給者番号)
+                Assert.Equal(95.0, row.公費給付率1)
+            End Sub)
+    End Sub
+
     ''' <summary>利用者登録 → 公費給付有 → 適用区分 → 保険優先公費一覧 → 生活保護対象者: the voucher shown.</summary>
     Private Shared Function 介護券を開く(ByVal r As 利用者登録) As 生活保護法介護券
         r.txt公費1負担者番号.Text = "12136019"

@@ -207,6 +207,26 @@ Public Class 利用者登録Tests
     End Sub
 
     <Fact>
+    Public Sub 保険給付率は再起動の後も登録した率のままでタブを移っても変わらない()
+        Run(Sub()
+                Dim f = 利用者登録を開く()
+                一人登録する(f, "山田太郎", "訪問介護", "男", "0000000001", 25, 5)
+                f.txt保険給付率.Text = "80"
+                f.TabControl1.SelectedIndex = 2
+                Pump()
+            End Sub)
+        Dim g = 閉じて開き直す()
+        Run(Sub()
+                Assert.Equal("80", g.txt保険給付率.Text)
+                g.TabControl1.SelectedIndex = 2
+                Pump()
+                Dim t As New 介護給付費請求業務_H27FYTrialDataSet.共通項目DataTable
+                Call New 介護給付費請求業務_H27FYTrialDataSetTableAdapters.共通項目TableAdapter().Fill(t)
+                Assert.Equal(80.0, t.Single().保険給付率)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 読みの頭文字で探すとその行の人だけが並び選ぶとその人が出る()
         Run(Sub() 二人登録する(利用者登録を開く()))
         Dim f = 閉じて開き直す()
