@@ -50,6 +50,7 @@ Public Class 特定入所者介護サービス費
                     txt.TextAlign = HorizontalAlignment.Right
                 End If
                 入力欄.Add(明細項目(j, 0) & i, txt)
+                If j >= 2 And j <= 4 Then AddHandler txt.TextChanged, AddressOf 金額を計算
                 Me.Controls.Add(txt)
             Next
             x += w + 6
@@ -72,6 +73,28 @@ Public Class 特定入所者介護サービス費
         Me.Text = "特定入所者介護サービス費"
         Me.ResumeLayout(False)
         Me.PerformLayout()
+    End Sub
+
+    ''' <summary>
+    ''' Works each line with a 費用単価 out as its 費用単価, 負担限度額 and 日数 are typed: 費用額 = 費用単価 ×
+    ''' 日数, 利用者負担額 = 負担限度額 × 日数, 保険分 = the difference; and the totals 費用額合計, 保険分請求額
+    ''' and 利用者負担額合計 of the four lines.
+    ''' </summary>
+    Private Sub 金額を計算(ByVal sender As Object, ByVal e As EventArgs)
+        Dim 費用額合計, 保険分請求額, 利用者負担額合計 As Double
+        For i As Integer = 1 To 4
+            If 入力欄("費用単価" & i).Text <> "" Then
+                入力欄("費用額" & i).Text = CStr(Val(入力欄("費用単価" & i).Text) * Val(入力欄("日数" & i).Text))
+                入力欄("利用者負担額" & i).Text = CStr(Val(入力欄("負担限度額" & i).Text) * Val(入力欄("日数" & i).Text))
+                入力欄("保険分" & i).Text = CStr(Val(入力欄("費用額" & i).Text) - Val(入力欄("利用者負担額" & i).Text))
+            End If
+            費用額合計 += Val(入力欄("費用額" & i).Text)
+            保険分請求額 += Val(入力欄("保険分" & i).Text)
+            利用者負担額合計 += Val(入力欄("利用者負担額" & i).Text)
+        Next
+        入力欄("費用額合計").Text = CStr(費用額合計)
+        入力欄("保険分請求額").Text = CStr(保険分請求額)
+        入力欄("利用者負担額合計").Text = CStr(利用者負担額合計)
     End Sub
 
     Private Sub 特定入所者介護サービス費_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

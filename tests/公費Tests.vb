@@ -403,4 +403,33 @@ Public Class 公費Tests
                 Assert.Equal(3900, CInt(y("利用者負担額合計")))
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub 特定入所者介護サービス費は単価と負担限度額と日数から費用額と保険分と利用者負担額を出す()
+        Run(Sub()
+                利用者がいる(2, "短期入所療養介護(医療施設等)", "231111")
+                Dim r = 利用者登録を開く("短期入所療養介護(医療施設等)")
+                r.cmd負担限度表示.PerformClick()
+                Pump()
+                Dim t = Global.VALLATO.My.MyProject.Forms.特定入所者介護サービス費
+                Assert.True(t.Visible)
+                t.Controls("txtサービスコード1").Text = "235511"
+                t.Controls("txt費用単価1").Text = "1380"
+                t.Controls("txt負担限度額1").Text = "650"
+                t.Controls("txt日数1").Text = "6"
+                t.Controls("txtサービスコード2").Text = "235521"
+                t.Controls("txt費用単価2").Text = "370"
+                t.Controls("txt負担限度額2").Text = "370"
+                t.Controls("txt日数2").Text = "6"
+                ' 1380 × 6 = 8280, the user 650 × 6 = 3900, the insurance the rest; 370 × 6 = 2220 all the user's
+                Assert.Equal({"8280", "4380", "3900"}, {t.Controls("txt費用額1").Text, t.Controls("txt保険分1").Text, t.Controls("txt利用者負担額1").Text})
+                Assert.Equal({"2220", "0", "2220"}, {t.Controls("txt費用額2").Text, t.Controls("txt保険分2").Text, t.Controls("txt利用者負担額2").Text})
+                Assert.Equal({"10500", "4380", "6120"}, {t.Controls("txt費用額合計").Text, t.Controls("txt保険分請求額").Text, t.Controls("txt利用者負担額合計").Text})
+                t.btn戻る.PerformClick()
+                Pump()
+                Assert.Empty(Messages)
+                Assert.Equal(10500, CInt(介護記録マスタ()("費用額合計")))
+                Assert.Equal(4380, CInt(介護記録マスタ()("保険分請求額")))
+            End Sub)
+    End Sub
 End Class
