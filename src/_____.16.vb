@@ -4,8 +4,8 @@ Partial Public Class 特定診療費
 
     ''' <summary>
     ''' Runs once when the form opens. It fills the bound tables, takes the resident's number from
-    ''' whichever calling form is showing, copies one claim row into the five charge lines, and then
-    ''' works out the insured and public-funded units.
+    ''' whichever calling form is showing, copies the month's saved lines (特定診療の行) into the five
+    ''' charge lines, and then works out the insured and public-funded units.
     ''' </summary>
     Private Sub 特定診療費_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         特定診療費TableAdapter.Fill(Me.介護給付費請求業務_H27FYTrialDataSet.特定診療費)
@@ -21,9 +21,11 @@ Partial Public Class 特定診療費
         ' 提供サービス_実績フォロー is shown.
         If 利用者登録.Visible = True Then
             整理番号.Text = 利用者登録.txt整理番号.Text
+            実施年月 = 利用者登録.cbo実施年月.Text
         End If
         If 提供サービス_実績フォロー.Visible = True Then
             整理番号.Text = 提供サービス_実績フォロー.txt整理番号.Text
+            実施年月 = 提供サービス_実績フォロー.cbo実施年月.Text
         End If
 
 
@@ -39,11 +41,7 @@ Partial Public Class 特定診療費
             If 利用者登録.cbo介護の種類.Text = "短期入所療養介護(医療施設等)" Then
                 ' Val reads only leading digits, so "12A" queries 12, and an empty or non-numeric
                 ' number queries 整理番号 = 0.
-                Dim SQLText_S As String = ("SELECT 様式第五.* FROM 様式第五 " & _
-                                           "Where 整理番号=" & Val(利用者登録.txt整理番号.Text))
-                Dim da_S As New OleDb.OleDbDataAdapter(SQLText_S, cn)
-                Dim DT_S As DataTable = New DataTable
-                da_S.Fill(DT_S)
+                Dim DT_S As DataTable = 特定診療の行(利用者登録.txt整理番号.Text, 利用者登録.cbo実施年月.Text)
                 ' Only the first matching row is used. With no row the fields keep whatever they
                 ' already held.
                 If DT_S.Rows.Count > 0 Then
@@ -187,14 +185,10 @@ Partial Public Class 特定診療費
                     End With
                 End If
             End If
-            ' These are the same steps as above, but read from 様式第十 for this care type. The two
+            ' These are the same steps as above, for the 様式第十 care type. The two
             ' type texts differ, so for one calling form at most one of the two blocks runs.
             If 利用者登録.cbo介護の種類.Text = "介護老人療養施設" Then
-                Dim SQLText_R As String = ("SELECT 様式第十.* FROM 様式第十 " & _
-                                           "Where 整理番号=" & Val(利用者登録.txt整理番号.Text))
-                Dim da_R As New OleDb.OleDbDataAdapter(SQLText_R, cn)
-                Dim DT_R As DataTable = New DataTable
-                da_R.Fill(DT_R)
+                Dim DT_R As DataTable = 特定診療の行(利用者登録.txt整理番号.Text, 利用者登録.cbo実施年月.Text)
                 If DT_R.Rows.Count > 0 Then
                     With Me
                         txt傷病名.Text = DT_R(0)("傷病名").ToString
@@ -326,11 +320,7 @@ Partial Public Class 特定診療費
         ' still read from 利用者登録. That form must therefore hold this resident's settings.
         If 提供サービス_実績フォロー.Visible = True Then
             If 利用者登録.cbo介護の種類.Text = "短期入所療養介護(医療施設等)" Then
-                Dim SQLText_S As String = ("SELECT 様式第五.* FROM 様式第五 " & _
-                                           "Where 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
-                Dim da_S As New OleDb.OleDbDataAdapter(SQLText_S, cn)
-                Dim DT_S As DataTable = New DataTable
-                da_S.Fill(DT_S)
+                Dim DT_S As DataTable = 特定診療の行(提供サービス_実績フォロー.txt整理番号.Text, 提供サービス_実績フォロー.cbo実施年月.Text)
                 ' With no row here, fields filled by the earlier block stay as they were.
                 If DT_S.Rows.Count > 0 Then
                     With Me
@@ -460,11 +450,7 @@ Partial Public Class 特定診療費
             End If
 
             If 利用者登録.cbo介護の種類.Text = "介護老人療養施設" Then
-                Dim SQLText_R As String = ("SELECT 様式第十.* FROM 様式第十 " & _
-                                           "Where 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
-                Dim da_R As New OleDb.OleDbDataAdapter(SQLText_R, cn)
-                Dim DT_R As DataTable = New DataTable
-                da_R.Fill(DT_R)
+                Dim DT_R As DataTable = 特定診療の行(提供サービス_実績フォロー.txt整理番号.Text, 提供サービス_実績フォロー.cbo実施年月.Text)
                 If DT_R.Rows.Count > 0 Then
                     With Me
                         txt傷病名.Text = DT_R(0)("傷病名").ToString

@@ -227,7 +227,7 @@ Partial Module 様式第十保存
     End Sub
 
     ''' <summary>
-    ''' 様式第十の行に、介護記録マスタの特定診療費（識別番号・内容・単位数・回数・摘要、傷病名）と特定入所者介護
+    ''' 様式第十の行に、その月の特定診療費の行（識別番号・内容・単位数・回数・摘要、傷病名）と介護記録マスタの特定入所者介護
     ''' サービス費の明細（サービス内容・費用単価・負担限度額・日数・費用額・保険分・公費分・利用者負担額と合計）を
     ''' 書き込み、公費2・特定診療費の給付率と、公費の単位数・請求額・利用者負担額の初期値（0）を入れます
     ''' （様式第九保存.様式第九2 と同じ写し方）。
@@ -249,7 +249,7 @@ Partial Module 様式第十保存
                     Dim 列 As String = ""
                     Dim k As Integer
 
-                    '特定診療費（1行目は特定診療の内容と単位数、各行の識別番号・回数・摘要）
+                    '特定診療費（特定診療費画面が介護記録マスタに残したその月の行）
                     For k = 1 To 5
                         列 = 列 & "識別番号" & k & " =?, 内容" & k & " =?, 単位数" & k & " =?, 回数" & k & " =?, 保険分単位数" & k & " =?, 摘要" & k & " =?, "
                     Next
@@ -259,13 +259,15 @@ Partial Module 様式第十保存
                     Next
                     DBコマンド3.CommandText = "UPDATE 様式第十 SET " & 列 & "傷病名 =?, 費用額合計 =?, 公費分合計 =?, 利用者負担額合計 =?, 保険分請求額 =?, 公費分請求額 =?, 公費分本人負担月額 =?, " &
                         "公費2給付率 =?, 保険分特定診療費給付率 =?, 公費分特定診療費給付率 =?, 利用者負担額公費分 =0, 公費対象単位数合計 =0, 単位数合計公費分 =0, 請求額公費分 =0 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    Dim 診療 As DataTable = 特定診療費.特定診療の行(提供サービス_実績フォロー.txt整理番号.Text, 提供サービス_実績フォロー.cbo実施年月.Text)
+                    If 診療.Rows.Count = 0 Then 診療.Rows.Add()
                     For k = 1 To 5
-                        DBコマンド3.Parameters.AddWithValue("?", 記録DT(0)("識別番号" & k).ToString)
-                        DBコマンド3.Parameters.AddWithValue("?", IIf(k = 1, 記録DT(0)("特定診療の内容").ToString, ""))
-                        DBコマンド3.Parameters.AddWithValue("?", IIf(k = 1, Val(記録DT(0)("特定診療単位数").ToString), 0))
-                        DBコマンド3.Parameters.AddWithValue("?", Val(記録DT(0)("回数" & k).ToString))
-                        DBコマンド3.Parameters.AddWithValue("?", IIf(k = 1, Val(記録DT(0)("特定診療単位数").ToString), 0) * Val(記録DT(0)("回数" & k).ToString))
-                        DBコマンド3.Parameters.AddWithValue("?", 記録DT(0)("摘要" & k).ToString)
+                        DBコマンド3.Parameters.AddWithValue("?", 診療(0)("識別番号" & k).ToString)
+                        DBコマンド3.Parameters.AddWithValue("?", 診療(0)("内容" & k).ToString)
+                        DBコマンド3.Parameters.AddWithValue("?", Val(診療(0)("単位数" & k).ToString))
+                        DBコマンド3.Parameters.AddWithValue("?", Val(診療(0)("回数" & k).ToString))
+                        DBコマンド3.Parameters.AddWithValue("?", Val(診療(0)("単位数" & k).ToString) * Val(診療(0)("回数" & k).ToString))
+                        DBコマンド3.Parameters.AddWithValue("?", 診療(0)("摘要" & k).ToString)
                     Next
                     For k = 1 To 4
                         DBコマンド3.Parameters.AddWithValue("?", 記録DT(0)("サービス内容" & k).ToString)
@@ -281,7 +283,7 @@ Partial Module 様式第十保存
                         DBコマンド3.Parameters.AddWithValue("?", Val(記録DT(0)("公費分" & k).ToString))
                         DBコマンド3.Parameters.AddWithValue("?", Val(記録DT(0)("利用者負担額" & k).ToString))
                     Next
-                    DBコマンド3.Parameters.AddWithValue("?", 記録DT(0)("特定診療傷病名").ToString)
+                    DBコマンド3.Parameters.AddWithValue("?", 診療(0)("傷病名").ToString)
                     For Each 項目 As String In New String() {"費用額合計", "公費分合計", "利用者負担額合計", "保険分請求額", "公費分請求額", "公費分本人負担月額"}
                         DBコマンド3.Parameters.AddWithValue("?", Val(記録DT(0)(項目).ToString))
                     Next

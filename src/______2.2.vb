@@ -110,15 +110,25 @@ Partial Module 様式第五保存2
                         cm.ExecuteNonQuery()
                         cm.Parameters.Clear()
 
-                        '特定診療費（記録のない欄は0）、特定治療（介護記録マスタのリハビリテーション～放射線治療の点数、1点10円）、
+                        '特定診療費（特定診療費画面が介護記録マスタに残したその月の行、公費分は0）、特定治療（介護記録マスタのリハビリテーション～放射線治療の点数、1点10円）、
                         '特定入所者介護サービス（介護記録マスタの明細）
                         X5 = 0
                         If ds004.Rows.Count > 0 Then X5 = Val(ds004(0).Item("リハビリテーション").ToString) + Val(ds004(0).Item("処置").ToString) + Val(ds004(0).Item("手術").ToString) + Val(ds004(0).Item("麻酔").ToString) + Val(ds004(0).Item("放射線治療").ToString)
                         X6 = Int(X5 * 10 * 給付率(0) / 100)
                         X7 = IIf(給付率(1) > 給付率(0), Int(X5 * 10 * 給付率(1) / 100) - X6, 0)
-                        Dim 列 As String = ""
+                        Dim 診療 As DataTable = 特定診療費.特定診療の行(提供サービス_実績フォロー.txt整理番号.Text, 提供サービス_実績フォロー.cbo実施年月.Text)
+                        If 診療.Rows.Count = 0 Then 診療.Rows.Add()
+                        Dim 列 As String = "傷病名 =?, 保険分単位数合計 =?, "
+                        cm.Parameters.AddWithValue("傷病名", 診療(0)("傷病名").ToString)
+                        cm.Parameters.AddWithValue("保険分単位数合計", Enumerable.Range(1, 5).Sum(Function(n) Val(診療(0)("単位数" & n).ToString) * Val(診療(0)("回数" & n).ToString)))
                         For k = 1 To 5
-                            列 = 列 & "単位数" & k & " =0, 保険分単位数" & k & " =0, "
+                            列 = 列 & "識別番号" & k & " =?, 内容" & k & " =?, 単位数" & k & " =?, 回数" & k & " =?, 保険分単位数" & k & " =?, 摘要" & k & " =?, "
+                            cm.Parameters.AddWithValue("識別番号" & k, 診療(0)("識別番号" & k).ToString)
+                            cm.Parameters.AddWithValue("内容" & k, 診療(0)("内容" & k).ToString)
+                            cm.Parameters.AddWithValue("単位数" & k, Val(診療(0)("単位数" & k).ToString))
+                            cm.Parameters.AddWithValue("回数" & k, Val(診療(0)("回数" & k).ToString))
+                            cm.Parameters.AddWithValue("保険分単位数" & k, Val(診療(0)("単位数" & k).ToString) * Val(診療(0)("回数" & k).ToString))
+                            cm.Parameters.AddWithValue("摘要" & k, 診療(0)("摘要" & k).ToString)
                             For i = 1 To 3
                                 列 = 列 & "公費回数" & i & k & " =0, 公費分単位数" & i & k & " =0, "
                             Next

@@ -20,6 +20,7 @@ Public Class 公費Tests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
+        帳票を消す("公費特定")
     End Sub
 
     ''' <summary>
@@ -276,50 +277,46 @@ Public Class 公費Tests
     End Sub
 
     <Fact>
-    Public Sub 特定診療費の行を足すと単位数が出て様式第五に残る()
+    Public Sub 明細書の前に入れた特定診療費の行が開き直しても出てその月の様式第五に載る()
         Run(Sub()
-                利用者がいる(2, "短期入所療養介護(医療施設等)", "231111")
-                Dim r = 利用者登録を開く("短期入所療養介護(医療施設等)")
-                ' the 明細書 made once: 様式第五保存1 adds the recipient's 様式第五 row
-                実績フォローの月(2, "231111")
-                様式第五保存1.保存()
-                Messages.Clear()
+                利用者を登録("公費特定", "介護", "短期入所療養介護(医療施設等)", 0)
+                サービスを入力("231111", 7)
+                Dim r = Global.VALLATO.My.MyProject.Forms.利用者登録
                 r.opt特定診療有.Checked = True
                 Pump()
                 Dim s = Global.VALLATO.My.MyProject.Forms.特定診療費
                 Assert.True(s.Visible)
-                Assert.Equal("2", s.整理番号.Text)
-                Dim g = s.特定診療費DataGridView
-                Dim i = Enumerable.Range(0, g.RowCount).First(Function(n) Convert.ToString(g.Item(0, n).Value) = "04")
-                g.CurrentCell = g.Item(0, i)
-                s.NumericUpDown1.Value = 3
-                s.btn入力.PerformClick()
-                Pump()
-                Assert.Equal("04", s.識別番号1.Text)
-                Assert.Equal("重度療養管理", s.内容1.Text)
-                Assert.Equal("360", s.保険分単位数1.Text)
-                Assert.Equal("360", s.保険分単位数合計.Text)
-                Assert.Equal("", s.識別番号2.Text)
+                For Each 行 In {Tuple.Create("05", 4), Tuple.Create("02", 10)}
+                    Dim g = s.特定診療費DataGridView
+                    g.CurrentCell = g.Item(0, Enumerable.Range(0, g.RowCount).First(Function(n) Convert.ToString(g.Item(0, n).Value) = 行.Item1))
+                    s.NumericUpDown1.Value = 行.Item2
+                    s.btn入力.PerformClick()
+                    Pump()
+                Next
+                Assert.Equal("552", s.保険分単位数合計.Text)
                 s.cmd戻る.PerformClick()
                 Pump()
-                Assert.Empty(Messages)
                 Assert.False(s.Visible)
-                Dim t As New 介護給付費請求業務_H27FYTrialDataSet.様式第五DataTable
-                Call New 様式第五TableAdapter().Fill(t)
-                Dim row = t.Single(Function(x) x.整理番号 = 2)
-                Assert.Equal("04", row("識別番号1").ToString)
-                Assert.Equal(3, CInt(row("回数1")))
-                Assert.Equal(360, CInt(row("保険分単位数合計")))
-            End Sub)
-        CloseAll()
-        Run(Sub()
-                Dim r = 利用者登録を開く("短期入所療養介護(医療施設等)")
+                Dim t As New 介護給付費請求業務_H27FYTrialDataSet.介護記録マスタDataTable
+                Call New 介護記録マスタTableAdapter().Fill(t)
+                Assert.True(t.Where(Function(x) x.実施年月 = 帳票テスト.実施年月).All(Function(x) x.特定診療有))
+                ' chosen again, the form reads the month's lines back
+                r.opt特定診療無.Checked = True
                 r.opt特定診療有.Checked = True
                 Pump()
-                Dim s = Global.VALLATO.My.MyProject.Forms.特定診療費
-                Assert.Equal("04", s.識別番号1.Text)
-                Assert.Equal("重度療養管理", s.内容1.Text)
-                Assert.Equal("360", s.保険分単位数1.Text)
+                s = Global.VALLATO.My.MyProject.Forms.特定診療費
+                Assert.Equal("05", s.識別番号1.Text)
+                Assert.Equal("理学療法(1)", s.内容1.Text)
+                Assert.Equal("492", s.保険分単位数1.Text)
+                Assert.Equal("02", s.識別番号2.Text)
+                Assert.Equal("60", s.保険分単位数2.Text)
+                s.Close()
+                帳票ボタンを押す(Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー.cmd介護給付費明細書, Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー.Timer2)
+                Assert.DoesNotContain(Messages, Function(m) m.Contains("失敗"))
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第五複数公費）", "公費特定"))
+                ' 特定診療費 lines: 識別番号, 内容, 単位数, 回数, 保険分単位数
+                Assert.Equal({"05", "理学療法(1)", "123", "4", "492"}, {枠(ws, "F35"), 枠(ws, "T35"), 枠(ws, "AV35"), 枠(ws, "BD35"), 枠(ws, "BJ35")})
+                Assert.Equal({"02", "褥瘡対策指導管理", "6", "10", "60"}, {枠(ws, "F36"), 枠(ws, "T36"), 枠(ws, "AV36"), 枠(ws, "BD36"), 枠(ws, "BJ36")})
             End Sub)
     End Sub
 
