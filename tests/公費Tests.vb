@@ -20,6 +20,7 @@ Public Class 公費Tests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
+        帳票を消す("公費特定")
     End Sub
 
     ''' <summary>
@@ -162,6 +163,53 @@ Public Class 公費Tests
             End Sub)
     End Sub
 
+    ''' <summary>利用者登録 → 公費 numbers → Enter on 公費日数の割合1 (登録2 saves 共通項目) → 適用区分 → 保険優先公費一覧 → 戻る.</summary>
+    Private Shared Function 公費を適用区分から保存する() As 利用者登録
+        利用者がいる(2, "短期入所療養介護(介護老人保健施設)", "221111")
+        Dim r = 利用者登録を開く("短期入所療養介護(介護老人保健施設)")
+        r.txt公費1負担者番号.Text = "10131015"
+        r.txt公費1受給者番号.Text = "1234567"
+        r.txt公費日数の割合1.Text = "1"
+        Enterを押す(r.txt公費日数の割合1)
+        Global.VALLATO.My.MyProject.Forms.公費給付適用区分.btn保険優先公費一覧.PerformClick()
+        Pump()
+        Global.VALLATO.My.MyProject.Forms.保険優先公費一覧.btn戻る.PerformClick()
+        Pump()
+        Return r
+    End Function
+
+    <Fact>
+    Public Sub 適用区分から保存した公費は開き直しても利用者登録と明細書に出る()
+        Run(Sub() 公費を適用区分から保存する())
+        CloseAll()
+        Run(Sub()
+                Dim r = 利用者登録を開く("短期入所療養介護(介護老人保健施設)")
+                Assert.True(r.opt公費給付有.Checked)
+                Assert.True(r.txt公費1負担者番号.Enabled)
+                Assert.Equal("10131015", r.txt公費1負担者番号.Text)
+                Assert.Equal("1234567", r.txt公費1受給者番号.Text)
+                Assert.Equal("0.95", r.txt公費1給付率.Text)
+                Dim y = 様式第四()
+                Assert.Equal(10131015, CInt(y("公費1負担者番号")))
+                Assert.Equal(95.0, CDbl(y("公費1給付率")))
+                Assert.Empty(Messages)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 閉じると公費給付に認定証の公費負担者番号と受給者番号が入る()
+        Run(Sub()
+                Dim r = 公費を適用区分から保存する()
+                r.btn閉じる.PerformClick()
+                Pump()
+                Assert.Empty(Messages)
+                Dim row = 公費給付(2)
+                Assert.Equal(10131015, row.認定証公費負担者番号)
+                Assert.Equal(1234567, row.公費受給者番号)
+                Assert.Equal(95.0, row.公費給付率1)
+            End Sub)
+    End Sub
+
     ''' <summary>利用者登録 → 公費給付有 → 適用区分 → 保険優先公費一覧 → 生活保護対象者: the voucher shown.</summary>
     Private Shared Function 介護券を開く(ByVal r As 利用者登録) As 生活保護法介護券
         r.txt公費1負担者番号.Text = "12136019"
@@ -229,50 +277,46 @@ Public Class 公費Tests
     End Sub
 
     <Fact>
-    Public Sub 特定診療費の行を足すと単位数が出て様式第五に残る()
+    Public Sub 明細書の前に入れた特定診療費の行が開き直しても出てその月の様式第五に載る()
         Run(Sub()
-                利用者がいる(2, "短期入所療養介護(医療施設等)", "231111")
-                Dim r = 利用者登録を開く("短期入所療養介護(医療施設等)")
-                ' the 明細書 made once: 様式第五保存1 adds the recipient's 様式第五 row
-                実績フォローの月(2, "231111")
-                様式第五保存1.保存()
-                Messages.Clear()
+                利用者を登録("公費特定", "介護", "短期入所療養介護(医療施設等)", 0)
+                サービスを入力("231111", 7)
+                Dim r = Global.VALLATO.My.MyProject.Forms.利用者登録
                 r.opt特定診療有.Checked = True
                 Pump()
                 Dim s = Global.VALLATO.My.MyProject.Forms.特定診療費
                 Assert.True(s.Visible)
-                Assert.Equal("2", s.整理番号.Text)
-                Dim g = s.特定診療費DataGridView
-                Dim i = Enumerable.Range(0, g.RowCount).First(Function(n) Convert.ToString(g.Item(0, n).Value) = "04")
-                g.CurrentCell = g.Item(0, i)
-                s.NumericUpDown1.Value = 3
-                s.btn入力.PerformClick()
-                Pump()
-                Assert.Equal("04", s.識別番号1.Text)
-                Assert.Equal("重度療養管理", s.内容1.Text)
-                Assert.Equal("360", s.保険分単位数1.Text)
-                Assert.Equal("360", s.保険分単位数合計.Text)
-                Assert.Equal("", s.識別番号2.Text)
+                For Each 行 In {Tuple.Create("05", 4), Tuple.Create("02", 10)}
+                    Dim g = s.特定診療費DataGridView
+                    g.CurrentCell = g.Item(0, Enumerable.Range(0, g.RowCount).First(Function(n) Convert.ToString(g.Item(0, n).Value) = 行.Item1))
+                    s.NumericUpDown1.Value = 行.Item2
+                    s.btn入力.PerformClick()
+                    Pump()
+                Next
+                Assert.Equal("552", s.保険分単位数合計.Text)
                 s.cmd戻る.PerformClick()
                 Pump()
-                Assert.Empty(Messages)
                 Assert.False(s.Visible)
-                Dim t As New 介護給付費請求業務_H27FYTrialDataSet.様式第五DataTable
-                Call New 様式第五TableAdapter().Fill(t)
-                Dim row = t.Single(Function(x) x.整理番号 = 2)
-                Assert.Equal("04", row("識別番号1").ToString)
-                Assert.Equal(3, CInt(row("回数1")))
-                Assert.Equal(360, CInt(row("保険分単位数合計")))
-            End Sub)
-        CloseAll()
-        Run(Sub()
-                Dim r = 利用者登録を開く("短期入所療養介護(医療施設等)")
+                Dim t As New 介護給付費請求業務_H27FYTrialDataSet.介護記録マスタDataTable
+                Call New 介護記録マスタTableAdapter().Fill(t)
+                Assert.True(t.Where(Function(x) x.実施年月 = 帳票テスト.実施年月).All(Function(x) x.特定診療有))
+                ' chosen again, the form reads the month's lines back
+                r.opt特定診療無.Checked = True
                 r.opt特定診療有.Checked = True
                 Pump()
-                Dim s = Global.VALLATO.My.MyProject.Forms.特定診療費
-                Assert.Equal("04", s.識別番号1.Text)
-                Assert.Equal("重度療養管理", s.内容1.Text)
-                Assert.Equal("360", s.保険分単位数1.Text)
+                s = Global.VALLATO.My.MyProject.Forms.特定診療費
+                Assert.Equal("05", s.識別番号1.Text)
+                Assert.Equal("理学療法(1)", s.内容1.Text)
+                Assert.Equal("492", s.保険分単位数1.Text)
+                Assert.Equal("02", s.識別番号2.Text)
+                Assert.Equal("60", s.保険分単位数2.Text)
+                s.Close()
+                帳票ボタンを押す(Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー.cmd介護給付費明細書, Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー.Timer2)
+                Assert.DoesNotContain(Messages, Function(m) m.Contains("失敗"))
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第五複数公費）", "公費特定"))
+                ' 特定診療費 lines: 識別番号, 内容, 単位数, 回数, 保険分単位数
+                Assert.Equal({"05", "理学療法(1)", "123", "4", "492"}, {枠(ws, "F35"), 枠(ws, "T35"), 枠(ws, "AV35"), 枠(ws, "BD35"), 枠(ws, "BJ35")})
+                Assert.Equal({"02", "褥瘡対策指導管理", "6", "10", "60"}, {枠(ws, "F36"), 枠(ws, "T36"), 枠(ws, "AV36"), 枠(ws, "BD36"), 枠(ws, "BJ36")})
             End Sub)
     End Sub
 
@@ -354,6 +398,35 @@ Public Class 公費Tests
                 Assert.Equal(13800, CInt(y("費用額1")))
                 Assert.Equal(9900, CInt(y("保険分請求額")))
                 Assert.Equal(3900, CInt(y("利用者負担額合計")))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 特定入所者介護サービス費は単価と負担限度額と日数から費用額と保険分と利用者負担額を出す()
+        Run(Sub()
+                利用者がいる(2, "短期入所療養介護(医療施設等)", "231111")
+                Dim r = 利用者登録を開く("短期入所療養介護(医療施設等)")
+                r.cmd負担限度表示.PerformClick()
+                Pump()
+                Dim t = Global.VALLATO.My.MyProject.Forms.特定入所者介護サービス費
+                Assert.True(t.Visible)
+                t.Controls("txtサービスコード1").Text = "235511"
+                t.Controls("txt費用単価1").Text = "1380"
+                t.Controls("txt負担限度額1").Text = "650"
+                t.Controls("txt日数1").Text = "6"
+                t.Controls("txtサービスコード2").Text = "235521"
+                t.Controls("txt費用単価2").Text = "370"
+                t.Controls("txt負担限度額2").Text = "370"
+                t.Controls("txt日数2").Text = "6"
+                ' 1380 × 6 = 8280, the user 650 × 6 = 3900, the insurance the rest; 370 × 6 = 2220 all the user's
+                Assert.Equal({"8280", "4380", "3900"}, {t.Controls("txt費用額1").Text, t.Controls("txt保険分1").Text, t.Controls("txt利用者負担額1").Text})
+                Assert.Equal({"2220", "0", "2220"}, {t.Controls("txt費用額2").Text, t.Controls("txt保険分2").Text, t.Controls("txt利用者負担額2").Text})
+                Assert.Equal({"10500", "4380", "6120"}, {t.Controls("txt費用額合計").Text, t.Controls("txt保険分請求額").Text, t.Controls("txt利用者負担額合計").Text})
+                t.btn戻る.PerformClick()
+                Pump()
+                Assert.Empty(Messages)
+                Assert.Equal(10500, CInt(介護記録マスタ()("費用額合計")))
+                Assert.Equal(4380, CInt(介護記録マスタ()("保険分請求額")))
             End Sub)
     End Sub
 End Class
