@@ -4,7 +4,9 @@ Partial Module 保存
 
     ''' <summary>
     ''' For each service row of the month in the grid, this adds a 介護記録マスタ record when none exists
-    ''' for that code, month and 整理番号, and updates the existing one otherwise.
+    ''' for that code, month and 整理番号, and updates the existing one otherwise. Then it writes the care
+    ''' level's limit and the certification period to the recipient's records (cmd入力 calls it after
+    ''' saving a line).
     ''' </summary>
     Public Sub 保存2()
         ' Fill opens this connection when it is closed and closes it again afterwards, so the
@@ -17,10 +19,6 @@ Partial Module 保存
         da提供.SelectCommand.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
         Dim dt提供 As New DataTable
         da提供.Fill(dt提供)
-
-        ' All saving happens only when the recipient has no record for the chosen month. If even
-        ' one exists, the sub returns without changing anything.
-        If dt提供.Rows.Count = 0 Then
 
             Dim row As Integer = 0
             ' The loop stops one row short of RowCount, which leaves out the grid's last row, the
@@ -120,7 +118,7 @@ Partial Module 保存
                         ' month comes from 利用者登録, not from the month combo used in the search.
                         command.Parameters.AddWithValue("?", Convert.ToString(提供サービス_実績フォロー.DataGridView2.Rows(row).Cells(2).Value))
                         command.Parameters.AddWithValue("?", 利用者登録.cbo実施年月.Text)
-                        command.Parameters.AddWithValue("?", 提供サービス_実績フォロー.txtサービスコード.Text)
+                        command.Parameters.AddWithValue("?", Convert.ToString(提供サービス_実績フォロー.DataGridView2.Rows(row).Cells(2).Value))
 
                         ' Unlike the insert path, an update failure is only reported, and the loop
                         ' goes on to the next grid row.
@@ -141,6 +139,7 @@ Partial Module 保存
                 da選択項目.SelectCommand.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                 da選択項目.SelectCommand.Parameters.AddWithValue("?", Convert.ToString(提供サービス_実績フォロー.DataGridView2.Rows(row).Cells(2).Value))
                 Dim dt提供項目 As New DataTable
+                da選択項目.Fill(dt提供項目)
 
                 ' The seven limit tables are fetched again for every grid row. They are loaded
                 ' before the branches because the nested IIf reads every one of them.
@@ -174,7 +173,7 @@ Partial Module 保存
                 da区分支給限度基準額要介護5.Fill(dt要介護5)
 
 
-                Do While (dt提供項目.Rows.Count <> 0)
+                If (dt提供項目.Rows.Count <> 0) Then
 
                     ' The care type picks the limit column: 特定施設入居者生活介護 writes 外部サービス利用型の限度額, and
                     ' other types write 区分支給限度基準額. The 予防給付 radio picks between the 要支援1-2 levels
@@ -195,14 +194,12 @@ Partial Module 保存
                                 ' The Date is turned into text by the current culture's short date
                                 ' format before it is quoted into the SQL.
                                 command2.CommandText = "UPDATE 介護記録マスタ SET " &
-                                    "サービスコード =?, " &
                                     "限度額適用期間開始='" & DateSerial((Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Microsoft.VisualBasic.Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " &
-                                    "限度額適用期間終了 ='" & DateSerial((Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Microsoft.VisualBasic.Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " &
+                                    "限度額適用期間終了 ='" & DateSerial((Mid(利用者登録.txt認定有効期間終了.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間終了.Text, 5, 2)), CInt(Microsoft.VisualBasic.Right(利用者登録.txt認定有効期間終了.Text, 2))) & "', " &
                                      "限度額管理期間開始='" & DateSerial((Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Microsoft.VisualBasic.Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " &
                                      "限度額管理期間開始='" & DateSerial((Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Microsoft.VisualBasic.Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " &
                             "指定居宅特定施設入居者生活介護費 ='" & IIf(利用者登録.cbo介護区分.Text = "要支援1", dt区分支給限度基準額1.AsEnumerable()(0)("外部サービス利用型の限度額"), IIf(利用者登録.cbo介護区分.Text = "要支援2", dt区分支給限度基準額2.AsEnumerable()(0)("外部サービス利用型の限度額"), "")) & "' " &
                                     "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                                command2.Parameters.AddWithValue("?", Convert.ToString(提供サービス_実績フォロー.DataGridView2.Rows(row).Cells(2).Value))
 
                                 command2.ExecuteNonQuery()
                             Catch ex As Exception
@@ -228,14 +225,12 @@ Partial Module 保存
                                 ' failure message appears. A level that matches none writes an
                                 ' empty string.
                                 command3.CommandText = "UPDATE 介護記録マスタ SET " &
-                                    "サービスコード =?, " &
                                     "限度額適用期間開始='" & DateSerial((Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Microsoft.VisualBasic.Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " &
-                                    "限度額適用期間終了 ='" & DateSerial((Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Microsoft.VisualBasic.Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " &
+                                    "限度額適用期間終了 ='" & DateSerial((Mid(利用者登録.txt認定有効期間終了.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間終了.Text, 5, 2)), CInt(Microsoft.VisualBasic.Right(利用者登録.txt認定有効期間終了.Text, 2))) & "', " &
                                      "限度額管理期間開始='" & DateSerial((Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Microsoft.VisualBasic.Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " &
                                      "限度額管理期間開始='" & DateSerial((Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Microsoft.VisualBasic.Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " &
                             "指定居宅特定施設入居者生活介護費 ='" & IIf(利用者登録.cbo介護区分.Text = "要介護1", dt区分支給限度基準額要介護1.AsEnumerable()(0)("外部サービス利用型の限度額"), IIf(利用者登録.cbo介護区分.Text = "要介護2", dt区分支給限度基準額要介護2.AsEnumerable()(0)("外部サービス利用型の限度額"), IIf(利用者登録.cbo介護区分.Text = "要介護3", dt区分支給限度基準額要介護3.AsEnumerable()(0)("外部サービス利用型の限度額"), IIf(利用者登録.cbo介護区分.Text = "要介護4", dt区分支給限度基準額要介護4.AsEnumerable()(0)("外部サービス利用型の限度額"), IIf(利用者登録.cbo介護区分.Text = "要介護5", dt要介護5.AsEnumerable()(0)("外部サービス利用型の限度額"), ""))))) & "' " &
                                     "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                                command3.Parameters.AddWithValue("?", Convert.ToString(提供サービス_実績フォロー.DataGridView2.Rows(row).Cells(2).Value))
 
                                 command3.ExecuteNonQuery()
                             Catch ex As Exception
@@ -262,14 +257,12 @@ Partial Module 保存
                                 ' have a row in 区分支給限度基準額, even when the recipient is at the other
                                 ' level.
                                 command2.CommandText = "UPDATE 介護記録マスタ SET " &
-                                    "サービスコード =?, " &
                                     "限度額適用期間開始='" & DateSerial((Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Microsoft.VisualBasic.Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " &
-                                    "限度額適用期間終了 ='" & DateSerial((Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Microsoft.VisualBasic.Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " &
+                                    "限度額適用期間終了 ='" & DateSerial((Mid(利用者登録.txt認定有効期間終了.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間終了.Text, 5, 2)), CInt(Microsoft.VisualBasic.Right(利用者登録.txt認定有効期間終了.Text, 2))) & "', " &
                                      "限度額管理期間開始='" & DateSerial((Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Microsoft.VisualBasic.Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " &
                                      "限度額管理期間開始='" & DateSerial((Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Microsoft.VisualBasic.Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " &
-                            "指定居宅特定施設入居者生活介護費 ='" & IIf(利用者登録.cbo介護区分.Text = "要支援1", dt区分支給限度基準額1.AsEnumerable()(0)("区分支給限度基準額"), IIf(利用者登録.cbo介護区分.Text = "要支援2", dt区分支給限度基準額2.AsEnumerable()(0)("区分支給限度基準額"), "")) & "' " &
+                            "区分支給限度基準額 ='" & IIf(利用者登録.cbo介護区分.Text = "要支援1", dt区分支給限度基準額1.AsEnumerable()(0)("区分支給限度基準額"), IIf(利用者登録.cbo介護区分.Text = "要支援2", dt区分支給限度基準額2.AsEnumerable()(0)("区分支給限度基準額"), "")) & "' " &
                                     "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                                command2.Parameters.AddWithValue("?", Convert.ToString(提供サービス_実績フォロー.DataGridView2.Rows(row).Cells(2).Value))
 
                                 command2.ExecuteNonQuery()
                             Catch ex As Exception
@@ -290,14 +283,12 @@ Partial Module 保存
                                 connection3.Open()
 
                                 command3.CommandText = "UPDATE 介護記録マスタ SET " &
-                                    "サービスコード =?, " &
                                     "限度額適用期間開始='" & DateSerial((Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Microsoft.VisualBasic.Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " &
-                                    "限度額適用期間終了 ='" & DateSerial((Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Microsoft.VisualBasic.Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " &
+                                    "限度額適用期間終了 ='" & DateSerial((Mid(利用者登録.txt認定有効期間終了.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間終了.Text, 5, 2)), CInt(Microsoft.VisualBasic.Right(利用者登録.txt認定有効期間終了.Text, 2))) & "', " &
                                      "限度額管理期間開始='" & DateSerial((Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Microsoft.VisualBasic.Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " &
                                      "限度額管理期間開始='" & DateSerial((Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Microsoft.VisualBasic.Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " &
-                            "指定居宅特定施設入居者生活介護費 ='" & IIf(利用者登録.cbo介護区分.Text = "要介護1", dt区分支給限度基準額要介護1.AsEnumerable()(0)("区分支給限度基準額"), IIf(利用者登録.cbo介護区分.Text = "要介護2", dt区分支給限度基準額要介護2.AsEnumerable()(0)("区分支給限度基準額"), IIf(利用者登録.cbo介護区分.Text = "要介護3", dt区分支給限度基準額要介護3.AsEnumerable()(0)("区分支給限度基準額"), IIf(利用者登録.cbo介護区分.Text = "要介護4", dt区分支給限度基準額要介護4.AsEnumerable()(0)("区分支給限度基準額"), IIf(利用者登録.cbo介護区分.Text = "要介護5", dt要介護5.AsEnumerable()(0)("区分支給限度基準額"), ""))))) & "' " &
+                            "区分支給限度基準額 ='" & IIf(利用者登録.cbo介護区分.Text = "要介護1", dt区分支給限度基準額要介護1.AsEnumerable()(0)("区分支給限度基準額"), IIf(利用者登録.cbo介護区分.Text = "要介護2", dt区分支給限度基準額要介護2.AsEnumerable()(0)("区分支給限度基準額"), IIf(利用者登録.cbo介護区分.Text = "要介護3", dt区分支給限度基準額要介護3.AsEnumerable()(0)("区分支給限度基準額"), IIf(利用者登録.cbo介護区分.Text = "要介護4", dt区分支給限度基準額要介護4.AsEnumerable()(0)("区分支給限度基準額"), IIf(利用者登録.cbo介護区分.Text = "要介護5", dt要介護5.AsEnumerable()(0)("区分支給限度基準額"), ""))))) & "' " &
                                     "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                                command3.Parameters.AddWithValue("?", Convert.ToString(提供サービス_実績フォロー.DataGridView2.Rows(row).Cells(2).Value))
 
                                 command3.ExecuteNonQuery()
                             Catch ex As Exception
@@ -313,13 +304,9 @@ Partial Module 保存
 
                     End If
 
-                Loop
+                End If
 
             Next
-
-            Exit Sub
-
-        End If
 
 
     End Sub

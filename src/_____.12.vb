@@ -30,13 +30,13 @@ Partial Public Class 利用者登録
         ' rebuilt even when the option is not checked.
         cbo介護区分.Items.Clear()                      'cbo介護区分の項目をクリア
         cbo介護区分.Items.Add("事業対象者")            'cbo介護区分に「事業対象者」を追加
-        cbo介護区分.Items.Add("要支援１")              'cbo介護区分に「要支援１」を追加
-        cbo介護区分.Items.Add("要支援２")              'cbo介護区分に「要支援２」を追加
+        cbo介護区分.Items.Add("要支援1")              'cbo介護区分に「要支援１」を追加
+        cbo介護区分.Items.Add("要支援2")              'cbo介護区分に「要支援２」を追加
 
         cbo変更後介護区分.Items.Clear()               'cbo変更後介護区分の項目をクリア
         cbo変更後介護区分.Items.Add("事業対象者")     'cbo変更後介護区分に「事業対象者」を追加
-        cbo変更後介護区分.Items.Add("要支援１")       'cbo変更後介護区分に「要支援１」を追加
-        cbo変更後介護区分.Items.Add("要支援２")       'cbo変更後介護区分に「要支援２」を追加
+        cbo変更後介護区分.Items.Add("要支援1")       'cbo変更後介護区分に「要支援１」を追加
+        cbo変更後介護区分.Items.Add("要支援2")       'cbo変更後介護区分に「要支援２」を追加
 
     End Sub
 

@@ -281,17 +281,17 @@ Partial Public Class 利用者登録
         If opt日常生活支援総合事業.Checked = True Then
             cbo介護区分.Items.Clear()
             cbo介護区分.Items.Add("事業対象者")
-            cbo介護区分.Items.Add("要支援１")
-            cbo介護区分.Items.Add("要支援２")
+            cbo介護区分.Items.Add("要支援1")
+            cbo介護区分.Items.Add("要支援2")
         ElseIf rdb介護給付.Checked = True Or rdb予防給付.Checked = True Or rdb地域密着型.Checked = True Then
             cbo介護区分.Items.Clear()
-            cbo介護区分.Items.Add("要支援１")
-            cbo介護区分.Items.Add("要支援２")
-            cbo介護区分.Items.Add("要介護１")
-            cbo介護区分.Items.Add("要介護２")
-            cbo介護区分.Items.Add("要介護３")
-            cbo介護区分.Items.Add("要介護４")
-            cbo介護区分.Items.Add("要介護５")
+            cbo介護区分.Items.Add("要支援1")
+            cbo介護区分.Items.Add("要支援2")
+            cbo介護区分.Items.Add("要介護1")
+            cbo介護区分.Items.Add("要介護2")
+            cbo介護区分.Items.Add("要介護3")
+            cbo介護区分.Items.Add("要介護4")
+            cbo介護区分.Items.Add("要介護5")
         End If
 
         ' Val makes the concatenated value numeric, so it needs no quotes.

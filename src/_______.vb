@@ -275,23 +275,23 @@ Partial Public Class 利用者登録
         ' Clearing and re-adding resets the list, so any care level chosen before the click is
         ' lost.
         cbo介護区分.Items.Clear()
-        cbo介護区分.Items.Add("要支援１")
-        cbo介護区分.Items.Add("要支援２")
-        cbo介護区分.Items.Add("要介護１")
-        cbo介護区分.Items.Add("要介護２")
-        cbo介護区分.Items.Add("要介護３")
-        cbo介護区分.Items.Add("要介護４")
-        cbo介護区分.Items.Add("要介護５")
+        cbo介護区分.Items.Add("要支援1")
+        cbo介護区分.Items.Add("要支援2")
+        cbo介護区分.Items.Add("要介護1")
+        cbo介護区分.Items.Add("要介護2")
+        cbo介護区分.Items.Add("要介護3")
+        cbo介護区分.Items.Add("要介護4")
+        cbo介護区分.Items.Add("要介護5")
 
         ' This list starts at 要支援２ and has 6 items, against 7 in cbo介護区分. Index 0 therefore means
         ' 要支援２ here but 要支援１ above.
         cbo変更後介護区分.Items.Clear()
-        cbo変更後介護区分.Items.Add("要支援２")
-        cbo変更後介護区分.Items.Add("要介護１")
-        cbo変更後介護区分.Items.Add("要介護２")
-        cbo変更後介護区分.Items.Add("要介護３")
-        cbo変更後介護区分.Items.Add("要介護４")
-        cbo変更後介護区分.Items.Add("要介護５")
+        cbo変更後介護区分.Items.Add("要支援2")
+        cbo変更後介護区分.Items.Add("要介護1")
+        cbo変更後介護区分.Items.Add("要介護2")
+        cbo変更後介護区分.Items.Add("要介護3")
+        cbo変更後介護区分.Items.Add("要介護4")
+        cbo変更後介護区分.Items.Add("要介護5")
 
     End Sub
 
@@ -311,21 +311,21 @@ Partial Public Class 利用者登録
         End If
 
         cbo介護区分.Items.Clear()
-        cbo介護区分.Items.Add("要支援１")
-        cbo介護区分.Items.Add("要支援２")
-        cbo介護区分.Items.Add("要介護１")
-        cbo介護区分.Items.Add("要介護２")
-        cbo介護区分.Items.Add("要介護３")
-        cbo介護区分.Items.Add("要介護４")
-        cbo介護区分.Items.Add("要介護５")
+        cbo介護区分.Items.Add("要支援1")
+        cbo介護区分.Items.Add("要支援2")
+        cbo介護区分.Items.Add("要介護1")
+        cbo介護区分.Items.Add("要介護2")
+        cbo介護区分.Items.Add("要介護3")
+        cbo介護区分.Items.Add("要介護4")
+        cbo介護区分.Items.Add("要介護5")
 
         cbo変更後介護区分.Items.Clear()
-        cbo変更後介護区分.Items.Add("要支援２")
-        cbo変更後介護区分.Items.Add("要介護１")
-        cbo変更後介護区分.Items.Add("要介護２")
-        cbo変更後介護区分.Items.Add("要介護３")
-        cbo変更後介護区分.Items.Add("要介護４")
-        cbo変更後介護区分.Items.Add("要介護５")
+        cbo変更後介護区分.Items.Add("要支援2")
+        cbo変更後介護区分.Items.Add("要介護1")
+        cbo変更後介護区分.Items.Add("要介護2")
+        cbo変更後介護区分.Items.Add("要介護3")
+        cbo変更後介護区分.Items.Add("要介護4")
+        cbo変更後介護区分.Items.Add("要介護5")
 
     End Sub
 
@@ -345,21 +345,21 @@ Partial Public Class 利用者登録
         End If
 
         cbo介護区分.Items.Clear()
-        cbo介護区分.Items.Add("要支援１")
-        cbo介護区分.Items.Add("要支援２")
-        cbo介護区分.Items.Add("要介護１")
-        cbo介護区分.Items.Add("要介護２")
-        cbo介護区分.Items.Add("要介護３")
-        cbo介護区分.Items.Add("要介護４")
-        cbo介護区分.Items.Add("要介護５")
+        cbo介護区分.Items.Add("要支援1")
+        cbo介護区分.Items.Add("要支援2")
+        cbo介護区分.Items.Add("要介護1")
+        cbo介護区分.Items.Add("要介護2")
+        cbo介護区分.Items.Add("要介護3")
+        cbo介護区分.Items.Add("要介護4")
+        cbo介護区分.Items.Add("要介護5")
 
         cbo変更後介護区分.Items.Clear()
-        cbo変更後介護区分.Items.Add("要支援２")
-        cbo変更後介護区分.Items.Add("要介護１")
-        cbo変更後介護区分.Items.Add("要介護２")
-        cbo変更後介護区分.Items.Add("要介護３")
-        cbo変更後介護区分.Items.Add("要介護４")
-        cbo変更後介護区分.Items.Add("要介護５")
+        cbo変更後介護区分.Items.Add("要支援2")
+        cbo変更後介護区分.Items.Add("要介護1")
+        cbo変更後介護区分.Items.Add("要介護2")
+        cbo変更後介護区分.Items.Add("要介護3")
+        cbo変更後介護区分.Items.Add("要介護4")
+        cbo変更後介護区分.Items.Add("要介護5")
 
     End Sub
 

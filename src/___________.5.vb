@@ -87,8 +87,7 @@ Partial Module 帳票サービス提供票作成
                                                                              "WHERE (介護記録マスタ.サービスコード Like '6%' Or 介護記録マスタ.サービスコード Like '24%' Or 介護記録マスタ.サービスコード Like '25%' Or 介護記録マスタ.サービスコード Like '26%' Or 介護記録マスタ.サービスコード Like '34%' Or 介護記録マスタ.サービスコード Like '35%' Or 介護記録マスタ.サービスコード Like '37%' Or 介護記録マスタ.サービスコード Like '39%' Or 介護記録マスタ.サービスコード Like '46%' Or 介護記録マスタ.サービスコード Like '74%' Or 介護記録マスタ.サービスコード Like '75%') " &
                                                                              "AND 介護記録マスタ.実施年月=? AND 介護記録マスタ.整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text) & "ORDER BY 介護記録マスタ.サービスコード", cn)
                 ' This query keeps only service codes that start with the prefixes listed in its
-                ' WHERE clause. The next query uses the same list, and the two must stay identical
-                ' or the rows written below will not line up.
+                ' WHERE clause. The next query uses the same list.
                 da2.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                 dt2 = New DataTable
                 da2.Fill(dt2)
@@ -130,12 +129,11 @@ Partial Module 帳票サービス提供票作成
 
                         Next
 
-                        ' Each service code takes two sheet rows, starting at row 15: the planned
+                        ' Each service line takes two sheet rows, starting at row 15: the planned
                         ' counts go in row 15 + 2n and the actual counts in row 16 + 2n. For
-                        ' example, the third record (n = 2) uses rows 19 and 20. This loop and the
-                        ' one above match records by position only. Both queries sort by サービスコード,
-                        ' so the time slot, name and provider line up with the day counts only
-                        ' while both return the same codes in the same order.
+                        ' example, the third line (n = 2) uses rows 19 and 20. The counts of line n
+                        ' are the 介護記録マスタ row of its own サービスコード.
+                        dt2 = 行ごとの記録(dt2, dt2_2)
                         For rowcnt2 = 0 To dt2.Rows.Count - 1
 
                             ' Days 1 to 31 map to columns 15 to 55, but the columns are not
@@ -272,9 +270,8 @@ Partial Module 帳票サービス提供票作成
 
                         Next
 
-                        ' Same row pairing and day-to-column layout as the preventive block. The
-                        ' counts line up with the names above only while both queries return the
-                        ' same service codes in the same order.
+                        ' Same row pairing and day-to-column layout as the preventive block.
+                        dt2 = 行ごとの記録(dt2, dt2_2)
                         For rowcnt2 = 0 To dt2.Rows.Count - 1
 
                             .Cells((15 + 2 * rowcnt2), 15) = IIf(IsDBNull(dt2(rowcnt2)("計1").ToString), "", dt2(rowcnt2)("計1").ToString)
@@ -371,4 +368,17 @@ Partial Module 帳票サービス提供票作成
         appobj.DisplayAlerts = True
 
     End Sub
+
+    ''' <summary>
+    ''' The month's 介護記録マスタ rows in the order of the service lines: for each line the row of its
+    ''' サービスコード (column 4 of the line query), or an empty row when the code has none.
+    ''' </summary>
+    Private Function 行ごとの記録(記録 As DataTable, 行 As DataTable) As DataTable
+        Dim 組 As DataTable = 記録.Clone()
+        For Each r As DataRow In 行.Rows
+            Dim m = 記録.Select("サービスコード='" & r(4).ToString & "'")
+            If m.Length > 0 Then 組.ImportRow(m(0)) Else 組.Rows.Add()
+        Next
+        Return 組
+    End Function
 End Module

@@ -327,11 +327,11 @@ Partial Public Class 提供サービス_実績フォロー
         ' The search runs after 介護の種類別DGV表示.表示, so it sees the grid as that call leaves it.
         Call 介護の種類別DGV表示.表示()
         Dim i As Integer
-        ' Every row whose code equals the text is selected, without clearing earlier selections.
-        ' The grid ends up scrolled to the last match.
+        ' The row whose code equals the text becomes the current row, the one 入力 reads its units from,
+        ' and the grid is scrolled to it.
         For i = 0 To DataGridView1.RowCount - 1
             If DataGridView1.Rows(i).Cells(0).Value = txtサービスコード.Text Then
-                DataGridView1.Rows(i).Selected = True
+                DataGridView1.CurrentCell = DataGridView1.Rows(i).Cells(0)
                 DataGridView1.FirstDisplayedScrollingRowIndex = i
             End If
         Next
@@ -352,7 +352,7 @@ Partial Public Class 提供サービス_実績フォロー
             Dim i As Integer
             For i = 0 To DataGridView1.RowCount - 1
                 If DataGridView1.Rows(i).Cells(0).Value = txtサービスコード.Text Then
-                    DataGridView1.Rows(i).Selected = True
+                    DataGridView1.CurrentCell = DataGridView1.Rows(i).Cells(0)
                     DataGridView1.FirstDisplayedScrollingRowIndex = i
                 End If
             Next
@@ -371,7 +371,7 @@ Partial Public Class 提供サービス_実績フォロー
         Dim i As Integer
         For i = 0 To DataGridView1.RowCount - 1
             If DataGridView1.Rows(i).Cells(0).Value = txtサービスコード.Text Then
-                DataGridView1.Rows(i).Selected = True
+                DataGridView1.CurrentCell = DataGridView1.Rows(i).Cells(0)
                 DataGridView1.FirstDisplayedScrollingRowIndex = i
             End If
         Next

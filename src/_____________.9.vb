@@ -108,8 +108,8 @@ Partial Public Class 提供サービス_実績フォロー
                 ' column 3 of the current row is DBNull.
                 SQL.Parameters.AddWithValue("@合成単位数", CStr(If(IsDBNull(DataGridView1.Item(3, RowNumberDGV1).Value), InputBox("合成単位数を入力してください。", "合成単位数"), DataGridView1.Item(3, RowNumberDGV1).Value)))
                 SQL.Parameters.AddWithValue("@実績計", 回数.Text)
-                SQL.Parameters.AddWithValue("@時間帯開始", CStr(IIf(txtサービスコード.Text Like "1%" Or txtサービスコード.Text Like "7%", 時間帯1.Text, "")))
-                SQL.Parameters.AddWithValue("@時間帯終了", CStr(IIf(利用者登録.cbo介護の種類.Text Like "1%" Or 利用者登録.cbo介護の種類.Text Like "7%", 時間帯2.Text, "")))
+                SQL.Parameters.AddWithValue("@時間帯開始", CStr(IIf(txtサービスコード.Text Like "1*" Or txtサービスコード.Text Like "7*", 時間帯1.Text, "")))
+                SQL.Parameters.AddWithValue("@時間帯終了", CStr(IIf(txtサービスコード.Text Like "1*" Or txtサービスコード.Text Like "7*", 時間帯2.Text, "")))
                 SQL.Parameters.AddWithValue("@摘要", 摘要.Text)
                 SQL.Parameters.AddWithValue("@実施年月", cbo実施年月.Text)
                 SQL.Parameters.AddWithValue("@割引率", cbo介護報酬割引率.Text)
@@ -209,6 +209,7 @@ Partial Public Class 提供サービス_実績フォロー
 
 
         End If
+        保存.保存2()
         介護の種類別DGV表示.表示()
 
         If DataGridView2.Rows.Count > 0 Then

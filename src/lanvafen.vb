@@ -1004,7 +1004,7 @@ Partial Public Class 提供サービス_実績フォロー
 
                 rdb予防給付.Checked = True
                 提供サービス表示.介護の種類()
-                Dim da4 = New OleDbDataAdapter("SELECT 介護予防通所介護.* FROM 介護予防通所介護 ORDER BY 介護予防通所介護.サービスコード", cn1)
+                Dim da4 = New OleDbDataAdapter("SELECT 介護予防通所介護.* FROM 介護予防通所介護 ORDER BY 介護予防通所介護.サービスコード", cn2)
 
                 Dim ds As DataTable = New DataTable
 

@@ -43,8 +43,9 @@ Partial Public Class 提供サービス_実績フォロー
     End Sub
 
     ''' <summary>
-    ''' Deletes the recipient's 介護記録サブ line of the month for the code in txtサービスコード, then
-    ''' shows the month's lines again as cmd入力 does.
+    ''' Deletes the recipient's 介護記録サブ line of the month for the code in txtサービスコード and its
+    ''' 介護記録マスタ row (the line's plan and actual counts), then shows the month's lines again as
+    ''' cmd入力 does.
     ''' </summary>
     Private Sub cmd削除_Click(sender As System.Object, e As System.EventArgs) Handles cmd削除.Click
         If MsgBox("「サービスコード」" & txtサービスコード.Text & "のレコードを削除します。よろしいですか？", MsgBoxStyle.YesNo, "削除") <> MsgBoxResult.Yes Then
@@ -58,6 +59,8 @@ Partial Public Class 提供サービス_実績フォロー
             SQL.Parameters.AddWithValue("@整理番号", Val(txt整理番号.Text))
             SQL.Parameters.AddWithValue("@サービスコード", txtサービスコード.Text)
             SQL.Parameters.AddWithValue("@実施年月", cbo実施年月.Text)
+            SQL.ExecuteNonQuery()
+            SQL.CommandText = "DELETE FROM 介護記録マスタ WHERE 整理番号 = ? AND サービスコード = ? AND 実施年月 = ?"
             SQL.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox("削除が失敗しました" & vbCrLf & vbCrLf & ex.Message)

@@ -96,6 +96,74 @@ Public Class 帳票Tests
     End Sub
 
     <Fact>
+    Public Sub 一覧から選んだ要介護の利用者のサービス提供票は限度額と区分と九割の保険給付を書く()
+        Run(Sub()
+                ' Registered and entered on the screens: the level from 利用者登録's list, the lines through 入力.
+                利用者を登録("帳票一郎", "介護", "訪問介護", 0, 一覧から:=True)
+                サービスを入力("111211", 6)
+                サービスを入力("112111", 4)
+                Dim f = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+                f.TabControl1.SelectedIndex = 1
+                Answer(DialogResult.OK, DialogResult.OK, DialogResult.No)
+                f.cmdサービス提供票.PerformClick()
+                Pump()
+
+                Dim 票 = 開く("サービス提供票(帳票一郎_H27.10).xlsx")
+                Assert.Equal(26931.0, 票.Cells(9, 30).Value)       ' 要介護3's limit
+                Assert.Equal({27.0, 4.0, 28.0, 3.0}, {票.Cells(8, 43).Value, 票.Cells(8, 46).Value, 票.Cells(10, 43).Value, 票.Cells(10, 46).Value})
+                Assert.Equal("要介護　１　２　３　４　５", 票.Cells(8, 16).Value)
+                Assert.Contains(票.Shapes.Cast(Of Excel.Shape)(), Function(s) s.Left = 325.5 AndAlso s.Top = 101.25)   ' ３ circled
+                Dim 別表 = 開く("サービス提供票別表(帳票一郎_H27.10).xlsx")
+                ' 2328 + 732 units × 11.4円 (1級地): 90 % insurance, 10 % copay, nothing over the limit.
+                Assert.Equal({3060.0, 34883.0, 31394.0, 3489.0, 0.0}, {別表.Cells(25, 7).Value, 別表.Cells(25, 13).Value, 別表.Cells(25, 15).Value,
+                                                                   別表.Cells(25, 16).Value, 別表.Cells(25, 17).Value})
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub サービス提供票の日ごとの回数はその行のコードの行に書く()
+        Run(Sub()
+                利用者を登録("帳票一郎", "介護", "訪問介護", 0)
+                サービスを入力("111211", 2)
+                サービスを入力("112111", 4)
+                Dim f = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+                f.TabControl1.SelectedIndex = 1
+                ' 111111 has a plan but no line (its 介護記録マスタ row sorts before 111211's).
+                For Each 回 In {New With {.コード = "111111", .日 = 5, .計画 = True, .回数 = 2},
+                               New With {.コード = "111211", .日 = 3, .計画 = True, .回数 = 1},
+                               New With {.コード = "111211", .日 = 10, .計画 = False, .回数 = 2},
+                               New With {.コード = "112111", .日 = 7, .計画 = True, .回数 = 1}}
+                    f.cboサービスコード.Text = 回.コード
+                    f.DateTimePicker1.Value = New Date(2015, 10, 回.日)
+                    If 回.計画 Then
+                        f.NumericUpDown計画.Value = 回.回数
+                        f.tgl計画.PerformClick()
+                    Else
+                        f.NumericUpDown実績.Value = 回.回数
+                        f.tgl実績.PerformClick()
+                    End If
+                Next
+                ' 削除 of the 112111 line takes its counts with it.
+                f.TabControl1.SelectedIndex = 0
+                f.txtサービスコード.Text = "112111"
+                Answer(DialogResult.Yes)
+                f.cmd削除.PerformClick()
+                f.TabControl1.SelectedIndex = 1
+                f.cboサービスコード.Text = "112111"
+                Assert.Equal("", f.lbl計7.Text)
+
+                Answer(DialogResult.OK, DialogResult.OK, DialogResult.No)
+                f.cmdサービス提供票.PerformClick()
+                Pump()
+                Dim 票 = 開く("サービス提供票(帳票一郎_H27.10).xlsx")
+                Assert.Equal("身体介護2", 票.Cells(15, 3).Value)
+                Assert.Equal({1.0, 2.0}, {票.Cells(15, 18).Value, 票.Cells(16, 26).Value})   ' 111211: plan day 3, actual day 10
+                Assert.NotEqual(Of Object)(2.0, 票.Cells(15, 20).Value)                     ' 111111's plan of day 5
+                Assert.Equal({Nothing, Nothing}, {票.Cells(17, 3).Value, 票.Cells(17, 22).Value})  ' no line, no counts
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 介護給付費請求書は月と事業所と請求額を書き印刷する()
         Run(Sub()
                 Dim f = 月を開く("帳票一郎", "チョウヒョウイチロウ", False, "訪問介護", "要介護1", "111111", 245, 4)

@@ -109,6 +109,27 @@ Public Class 提供サービス実績フォローTests
     End Sub
 
     <Fact>
+    Public Sub 利用者の介護の種類ごとに記録が開きその種類のコードが並ぶ()
+        Run(Sub()
+                Dim f = 実績フォローを開く()
+                Dim r = Global.VALLATO.My.MyProject.Forms.利用者登録
+                For Each 種類 In {New With {.予防 = False, .名前 = "通所介護", .コード = "151111"},
+                                 New With {.予防 = True, .名前 = "介護予防訪問介護", .コード = "611111"},
+                                 New With {.予防 = True, .名前 = "介護予防通所介護", .コード = "651111"}}
+                    f.btn閉じる.PerformClick()
+                    If 種類.予防 Then r.rdb予防給付.PerformClick() Else r.rdb介護給付.PerformClick()
+                    r.cbo介護の種類.Text = 種類.名前
+                    r.btn提供サービス実績フォロー.PerformClick()
+                    Pump()
+                    f = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+                    Assert.True(f.Visible, 種類.名前)
+                    Assert.Equal(種類.コード, f.DataGridView1.Rows(0).Cells(0).Value.ToString())
+                Next
+                Assert.Empty(Messages)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 予防給付の種類からコードを選ぶ()
         Run(Sub()
                 Dim f = 実績フォローを開く()
@@ -205,6 +226,39 @@ Public Class 提供サービス実績フォローTests
                 行を入力(f, f.tgl訪問介護, 1, "6")
                 Assert.Contains("[更新」の対象は、「サービスコード」以外の項目です。「サービスコード」を変更する場合は該当レコードを「削除」の上「新規入力」してください。", Messages)
                 Assert.Equal({"111211×6", "131111×2"}, 行(f))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 行の更新は時間帯を残す()
+        Run(Sub()
+                Dim f = 実績フォローを開く()
+                For Each 回数 In {"4", "6"}
+                    f.tgl訪問介護.PerformClick()
+                    コードをクリック(f, 1)
+                    f.回数.Text = 回数
+                    f.時間帯1.Text = "09:00"
+                    f.時間帯2.Text = "10:00"
+                    f.cmd入力.PerformClick()
+                    Pump()
+                Next
+                Assert.Equal({"111211×6"}, 行(f))
+                Assert.Equal("09:00～10:00", f.DataGridView2.Rows(0).Cells(0).Value.ToString())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 打ち込んだコードの行はそのコードの単位数で入る()
+        Run(Sub()
+                Dim f = 実績フォローを開く()
+                ' Typed and left: the code list finds 112111 (183 units); row 0 is 111111 (245).
+                f.txtサービスコード.Text = "112111"
+                起こす(f.txtサービスコード, "OnLeave", EventArgs.Empty)
+                f.回数.Text = "2"
+                f.cmd入力.PerformClick()
+                Pump()
+                Assert.Equal({"112111×2"}, 行(f))
+                Assert.Equal("183", f.DataGridView2.Rows(0).Cells(3).Value.ToString())
             End Sub)
     End Sub
 

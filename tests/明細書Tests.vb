@@ -11,7 +11,7 @@ Friend Module 帳票テスト
     Friend Const 実施年月 As String = "H27.10"
 
     Friend Sub 利用者を登録(ByVal 氏名 As String, ByVal 給付 As String, ByVal 種類 As String, ByVal 公費数 As Integer,
-                             Optional ByVal 公費日数の割合 As String = "1")
+                             Optional ByVal 公費日数の割合 As String = "1", Optional ByVal 一覧から As Boolean = False)
         Dim menu = Global.VALLATO.My.MyProject.Forms.LoginSeikyu
         menu.Show()
         menu.cmd利用者登録.PerformClick()
@@ -33,7 +33,7 @@ Friend Module 帳票テスト
         f.txt被保険者番号.Text = "1234567890"
         f.txt生年月日.Text = "S10.05.20"
         f.cbo性別.Text = "男"
-        f.cbo介護区分.Text = "要介護3"
+        If 一覧から Then f.cbo介護区分.SelectedItem = "要介護3" Else f.cbo介護区分.Text = "要介護3"
         f.cbo認定1.Text = "認定済"
         f.txt認定有効期間開始.Text = "H27.04.01"
         f.txt認定有効期間終了.Text = "H28.03.31"
