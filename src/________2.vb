@@ -41,7 +41,7 @@ Partial Module 様式第二の三保存2
                     If k >= 0 Then
                         種類(k) = Left(.Cells(2).Value.ToString, 2)
                         単位数(k) = 単位数(k) + Val(.Cells(5).Value)
-                        公費単位数(k) = 公費単位数(k) + Val(.Cells(7).Value)
+                        公費単位数(k) = 公費単位数(k) + Val(.Cells(7).Value.ToString)
                         If Val(.Cells(4).Value) > 実日数(k) Then 実日数(k) = Val(.Cells(4).Value)
                     End If
                 End If

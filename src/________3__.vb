@@ -315,31 +315,31 @@ Partial Module 帳票様式第二複数公費3作成
             Next h
             'サービス
             For j = 1 To 3
-                ' Each day count is split into two cells, first character and last character. It
-                ' is expected to be two characters; for example, "08" gives 0 and 8.
+                ' Each day count is split into a tens cell and a units cell; for example, "12"
+                ' gives 1 and 2, and "8" leaves the tens cell blank.
                 If Not IsDBNull(ds(0)("サービス実日数1").ToString) Then
-                    .Cells(42 + 64 * (j - 1), 25) = Microsoft.VisualBasic.Left(ds(0)("サービス実日数1").ToString, 1)
+                    .Cells(42 + 64 * (j - 1), 25) = IIf(Len(ds(0)("サービス実日数1").ToString) = 2, Microsoft.VisualBasic.Left(ds(0)("サービス実日数1").ToString, 1), "")
                     .Cells(42 + 64 * (j - 1), 29) = Microsoft.VisualBasic.Right(ds(0)("サービス実日数1").ToString, 1)
                 Else
                     .Cells(42 + 64 * (j - 1), 25) = ""
                     .Cells(42 + 64 * (j - 1), 29) = ""
                 End If
                 If Not IsDBNull(ds(0)("サービス実日数2").ToString) Then
-                    .Cells(42 + 64 * (j - 1), 49) = Microsoft.VisualBasic.Left(ds(0)("サービス実日数2").ToString, 1)
+                    .Cells(42 + 64 * (j - 1), 49) = IIf(Len(ds(0)("サービス実日数2").ToString) = 2, Microsoft.VisualBasic.Left(ds(0)("サービス実日数2").ToString, 1), "")
                     .Cells(42 + 64 * (j - 1), 53) = Microsoft.VisualBasic.Right(ds(0)("サービス実日数2").ToString, 1)
                 Else
                     .Cells(42 + 64 * (j - 1), 49) = ""
                     .Cells(42 + 64 * (j - 1), 53) = ""
                 End If
                 If Not IsDBNull(ds(0)("サービス実日数3").ToString) Then
-                    .Cells(42 + 64 * (j - 1), 73) = Microsoft.VisualBasic.Left(ds(0)("サービス実日数3").ToString, 1)
+                    .Cells(42 + 64 * (j - 1), 73) = IIf(Len(ds(0)("サービス実日数3").ToString) = 2, Microsoft.VisualBasic.Left(ds(0)("サービス実日数3").ToString, 1), "")
                     .Cells(42 + 64 * (j - 1), 77) = Microsoft.VisualBasic.Right(ds(0)("サービス実日数3").ToString, 1)
                 Else
                     .Cells(42 + 64 * (j - 1), 73) = ""
                     .Cells(42 + 64 * (j - 1), 77) = ""
                 End If
                 If Not IsDBNull(ds(0)("サービス実日数4").ToString) Then
-                    .Cells(42 + 64 * (j - 1), 97) = Microsoft.VisualBasic.Left(ds(0)("サービス実日数4").ToString, 1)
+                    .Cells(42 + 64 * (j - 1), 97) = IIf(Len(ds(0)("サービス実日数4").ToString) = 2, Microsoft.VisualBasic.Left(ds(0)("サービス実日数4").ToString, 1), "")
                     .Cells(42 + 64 * (j - 1), 101) = Microsoft.VisualBasic.Right(ds(0)("サービス実日数4").ToString, 1)
                 Else
                     .Cells(42 + 64 * (j - 1), 97) = ""

@@ -117,33 +117,33 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
                 End If
             Next
 
-            ' Row 42 holds the actual service days as two boxes per slot, using the same
-            ' two-character split as the service types.
+            ' Row 42 holds the actual service days as two boxes per slot, tens and units; a
+            ' one-digit count leaves the tens box blank.
             For i1 = 1 To 2
 
                 If Not IsDBNull(dt(0).Item("サービス実日数1").ToString) Then
-                    .Cells(42 + (64 * (i1 - 1)), 25) = Left(dt(0).Item("サービス実日数1").ToString, 1)
+                    .Cells(42 + (64 * (i1 - 1)), 25) = IIf(Len(dt(0).Item("サービス実日数1").ToString) = 2, Left(dt(0).Item("サービス実日数1").ToString, 1), "")
                     .Cells(42 + (64 * (i1 - 1)), 29) = Right(dt(0).Item("サービス実日数1").ToString, 1)
                 Else
                     .Cells(42 + (64 * (i1 - 1)), 25) = ""
                     .Cells(42 + (64 * (i1 - 1)), 29) = ""
                 End If
                 If Not IsDBNull(dt(0).Item("サービス実日数2").ToString) Then
-                    .Cells(42 + (64 * (i1 - 1)), 49) = Left(dt(0).Item("サービス実日数2").ToString, 1)
+                    .Cells(42 + (64 * (i1 - 1)), 49) = IIf(Len(dt(0).Item("サービス実日数2").ToString) = 2, Left(dt(0).Item("サービス実日数2").ToString, 1), "")
                     .Cells(42 + (64 * (i1 - 1)), 53) = Right(dt(0).Item("サービス実日数2").ToString, 1)
                 Else
                     .Cells(42 + (64 * (i1 - 1)), 49) = ""
                     .Cells(42 + (64 * (i1 - 1)), 53) = ""
                 End If
                 If Not IsDBNull(dt(0).Item("サービス実日数3").ToString) Then
-                    .Cells(42 + (64 * (i1 - 1)), 73) = Left(dt(0).Item("サービス実日数3").ToString, 1)
+                    .Cells(42 + (64 * (i1 - 1)), 73) = IIf(Len(dt(0).Item("サービス実日数3").ToString) = 2, Left(dt(0).Item("サービス実日数3").ToString, 1), "")
                     .Cells(42 + (64 * (i1 - 1)), 77) = Right(dt(0).Item("サービス実日数3").ToString, 1)
                 Else
                     .Cells(42 + (64 * (i1 - 1)), 73) = ""
                     .Cells(42 + (64 * (i1 - 1)), 77) = ""
                 End If
                 If Not IsDBNull(dt(0).Item("サービス実日数4").ToString) Then
-                    .Cells(42 + (64 * (i1 - 1)), 97) = Left(dt(0).Item("サービス実日数4").ToString, 1)
+                    .Cells(42 + (64 * (i1 - 1)), 97) = IIf(Len(dt(0).Item("サービス実日数4").ToString) = 2, Left(dt(0).Item("サービス実日数4").ToString, 1), "")
                     .Cells(42 + (64 * (i1 - 1)), 101) = Right(dt(0).Item("サービス実日数4").ToString, 1)
                 Else
                     .Cells(42 + (64 * (i1 - 1)), 97) = ""

@@ -325,30 +325,30 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
 
         For i = 1 To 3
             If Not (IsDBNull(ds1(0)("サービス実日数1").ToString)) Then
-                ' A day count is expected as two characters. The first goes to the tens cell and
-                ' the last to the units cell.
-                ExcelSheet1.Cells(42 + (64 * (i - 1)), 25) = Microsoft.VisualBasic.Left(ds1(0)("サービス実日数1").ToString, 1)
+                ' A day count goes to a tens cell and a units cell; a one-digit count leaves the
+                ' tens cell blank.
+                ExcelSheet1.Cells(42 + (64 * (i - 1)), 25) = IIf(Len(ds1(0)("サービス実日数1").ToString) = 2, Microsoft.VisualBasic.Left(ds1(0)("サービス実日数1").ToString, 1), "")
                 ExcelSheet1.Cells(42 + (64 * (i - 1)), 29) = Microsoft.VisualBasic.Right(ds1(0)("サービス実日数1").ToString, 1)
             Else
                 ExcelSheet1.Cells(42 + (64 * (i - 1)), 25) = ""
                 ExcelSheet1.Cells(42 + (64 * (i - 1)), 29) = ""
             End If
             If Not (IsDBNull(ds1(0)("サービス実日数2").ToString)) Then
-                ExcelSheet1.Cells(42 + (64 * (i - 1)), 49) = Microsoft.VisualBasic.Left(ds1(0)("サービス実日数2").ToString, 1)
+                ExcelSheet1.Cells(42 + (64 * (i - 1)), 49) = IIf(Len(ds1(0)("サービス実日数2").ToString) = 2, Microsoft.VisualBasic.Left(ds1(0)("サービス実日数2").ToString, 1), "")
                 ExcelSheet1.Cells(42 + (64 * (i - 1)), 53) = Microsoft.VisualBasic.Right(ds1(0)("サービス実日数2").ToString, 1)
             Else
                 ExcelSheet1.Cells(42 + (64 * (i - 1)), 49) = ""
                 ExcelSheet1.Cells(42 + (64 * (i - 1)), 53) = ""
             End If
             If Not (IsDBNull(ds1(0)("サービス実日数3").ToString)) Then
-                ExcelSheet1.Cells(42 + (64 * (i - 1)), 73) = Microsoft.VisualBasic.Left(ds1(0)("サービス実日数3").ToString, 1)
+                ExcelSheet1.Cells(42 + (64 * (i - 1)), 73) = IIf(Len(ds1(0)("サービス実日数3").ToString) = 2, Microsoft.VisualBasic.Left(ds1(0)("サービス実日数3").ToString, 1), "")
                 ExcelSheet1.Cells(42 + (64 * (i - 1)), 77) = Microsoft.VisualBasic.Right(ds1(0)("サービス実日数3").ToString, 1)
             Else
                 ExcelSheet1.Cells(42 + (64 * (i - 1)), 73) = ""
                 ExcelSheet1.Cells(42 + (64 * (i - 1)), 77) = ""
             End If
             If Not (IsDBNull(ds1(0)("サービス実日数4").ToString)) Then
-                ExcelSheet1.Cells(42 + (64 * (i - 1)), 97) = Microsoft.VisualBasic.Left(ds1(0)("サービス実日数4").ToString, 1)
+                ExcelSheet1.Cells(42 + (64 * (i - 1)), 97) = IIf(Len(ds1(0)("サービス実日数4").ToString) = 2, Microsoft.VisualBasic.Left(ds1(0)("サービス実日数4").ToString, 1), "")
                 ExcelSheet1.Cells(42 + (64 * (i - 1)), 101) = Microsoft.VisualBasic.Right(ds1(0)("サービス実日数4").ToString, 1)
             Else
                 ExcelSheet1.Cells(42 + (64 * (i - 1)), 97) = ""

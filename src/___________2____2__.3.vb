@@ -326,10 +326,9 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
             'サービス種類別の実日数及び提供実績
             For 明細行 As Integer = 1 To 2
                 If IsDBNull(dt(0)("サービス実日数1").ToString) = False Then
-                    ' The day count uses the same two-character rule as the service type: first
-                    ' character left, last character right. A one-character count would appear in
-                    ' both cells.
-                    .Cells(42 + 62 * (明細行 - 1), 25) = Left(dt(0)("サービス実日数1").ToString, 1)
+                    ' The day count goes to a tens cell and a units cell; a one-character count
+                    ' leaves the tens cell blank.
+                    .Cells(42 + 62 * (明細行 - 1), 25) = IIf(Len(dt(0)("サービス実日数1").ToString) = 2, Left(dt(0)("サービス実日数1").ToString, 1), "")
                     .Cells(42 + 62 * (明細行 - 1), 29) = Right(dt(0)("サービス実日数1").ToString, 1)
                 Else
                     .Cells(42 + 62 * (明細行 - 1), 25) = ""
@@ -338,13 +337,13 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
             Next
             For 明細行 As Integer = 1 To 2
                 If IsDBNull(dt(0)("サービス実日数2").ToString) = False Then
-                    .Cells(42 + 62 * (明細行 - 1), 49) = Left(dt(0)("サービス実日数2").ToString, 1)
+                    .Cells(42 + 62 * (明細行 - 1), 49) = IIf(Len(dt(0)("サービス実日数2").ToString) = 2, Left(dt(0)("サービス実日数2").ToString, 1), "")
                     .Cells(42 + 62 * (明細行 - 1), 53) = Right(dt(0)("サービス実日数2").ToString, 1)
                 End If
             Next
             For 明細行 As Integer = 1 To 2
                 If IsDBNull(dt(0)("サービス実日数3").ToString) = False Then
-                    .Cells(42 + 62 * (明細行 - 1), 73) = Left(dt(0)("サービス実日数3").ToString, 1)
+                    .Cells(42 + 62 * (明細行 - 1), 73) = IIf(Len(dt(0)("サービス実日数3").ToString) = 2, Left(dt(0)("サービス実日数3").ToString, 1), "")
                     .Cells(42 + 62 * (明細行 - 1), 77) = Right(dt(0)("サービス実日数3").ToString, 1)
                 Else
                     .Cells(42 + 62 * (明細行 - 1), 73) = ""
@@ -353,7 +352,7 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
             Next
             For 明細行 As Integer = 1 To 2
                 If IsDBNull(dt(0)("サービス実日数4").ToString) = False Then
-                    .Cells(42 + 62 * (明細行 - 1), 97) = Left(dt(0)("サービス実日数4").ToString, 1)
+                    .Cells(42 + 62 * (明細行 - 1), 97) = IIf(Len(dt(0)("サービス実日数4").ToString) = 2, Left(dt(0)("サービス実日数4").ToString, 1), "")
                     .Cells(42 + 62 * (明細行 - 1), 101) = Right(dt(0)("サービス実日数4").ToString, 1)
                 Else
                     .Cells(42 + 62 * (明細行 - 1), 97) = ""

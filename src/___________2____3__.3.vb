@@ -350,9 +350,9 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
             'サービス実日数１を処理します
             For icnt = 1 To 3
                 If IsDBNull(dt(0)("サービス実日数1").ToString) = False Then
-                    ' Actual service days use the same two-cell pattern in row 42, first character
-                    ' then last, for a two-character value such as "05".
-                    .Cells(42 + (icnt - 1) * 62, 25) = Left(dt(0)("サービス実日数1").ToString, 1)
+                    ' Actual service days go to a tens cell and a units cell in row 42; a
+                    ' one-digit value such as "5" leaves the tens cell blank.
+                    .Cells(42 + (icnt - 1) * 62, 25) = IIf(Len(dt(0)("サービス実日数1").ToString) = 2, Left(dt(0)("サービス実日数1").ToString, 1), "")
                     .Cells(42 + (icnt - 1) * 62, 29) = Right(dt(0)("サービス実日数1").ToString, 1)
                 Else
                     .Cells(42 + (icnt - 1) * 62, 25) = ""
@@ -363,14 +363,14 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
             'サービス実日数２を処理します
             For icnt = 1 To 3
                 If IsDBNull(dt(0)("サービス実日数2").ToString) = False Then
-                    .Cells(42 + (icnt - 1) * 62, 49) = Left(dt(0)("サービス実日数2").ToString, 1)
+                    .Cells(42 + (icnt - 1) * 62, 49) = IIf(Len(dt(0)("サービス実日数2").ToString) = 2, Left(dt(0)("サービス実日数2").ToString, 1), "")
                     .Cells(42 + (icnt - 1) * 62, 53) = Right(dt(0)("サービス実日数2").ToString, 1)
                 End If
             Next
             'サービス実日数３を処理します
             For icnt = 1 To 3
                 If IsDBNull(dt(0)("サービス実日数3").ToString) = False Then
-                    .Cells(42 + (icnt - 1) * 62, 73) = Left(dt(0)("サービス実日数3").ToString, 1)
+                    .Cells(42 + (icnt - 1) * 62, 73) = IIf(Len(dt(0)("サービス実日数3").ToString) = 2, Left(dt(0)("サービス実日数3").ToString, 1), "")
                     .Cells(42 + (icnt - 1) * 62, 77) = Right(dt(0)("サービス実日数3").ToString, 1)
                 Else
                     .Cells(42 + (icnt - 1) * 62, 73) = ""
@@ -380,7 +380,7 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
             'サービス実日数４を処理します
             For icnt = 1 To 3
                 If IsDBNull(dt(0)("サービス実日数4").ToString) = False Then
-                    .Cells(42 + (icnt - 1) * 62, 97) = Left(dt(0)("サービス実日数4").ToString, 1)
+                    .Cells(42 + (icnt - 1) * 62, 97) = IIf(Len(dt(0)("サービス実日数4").ToString) = 2, Left(dt(0)("サービス実日数4").ToString, 1), "")
                     .Cells(42 + (icnt - 1) * 62, 101) = Right(dt(0)("サービス実日数4").ToString, 1)
                 Else
                     .Cells(42 + (icnt - 1) * 62, 97) = ""

@@ -347,10 +347,10 @@ Partial Module 帳票様式第二の二複数公費2作成
 
             'サービス日数
             For i = 1 To 2
-                ' This uses the same two-cell split as the service type, so a one-digit count such
-                ' as "5" shows as 5 in both cells.
+                ' This is split into a tens cell and a units cell, so a one-digit count such as
+                ' "5" leaves the tens cell blank.
                 If Not IsDBNull(dt2(0)("サービス実日数1").ToString) Then
-                    .Cells(42 + 62 * (i - 1), 25) = Left(dt2(0)("サービス実日数1").ToString, 1)
+                    .Cells(42 + 62 * (i - 1), 25) = IIf(Len(dt2(0)("サービス実日数1").ToString) = 2, Left(dt2(0)("サービス実日数1").ToString, 1), "")
                     .Cells(42 + 62 * (i - 1), 29) = Right(dt2(0)("サービス実日数1").ToString, 1)
                 Else
                     .Cells(42 + 62 * (i - 1), 25) = ""
@@ -360,14 +360,14 @@ Partial Module 帳票様式第二の二複数公費2作成
 
             For i = 1 To 2
                 If Not IsDBNull(dt2(0)("サービス実日数2").ToString) Then
-                    .Cells(42 + 62 * (i - 1), 49) = Left(dt2(0)("サービス実日数2").ToString, 1)
+                    .Cells(42 + 62 * (i - 1), 49) = IIf(Len(dt2(0)("サービス実日数2").ToString) = 2, Left(dt2(0)("サービス実日数2").ToString, 1), "")
                     .Cells(42 + 62 * (i - 1), 53) = Right(dt2(0)("サービス実日数2").ToString, 1)
                 End If
             Next
 
             For i = 1 To 2
                 If Not IsDBNull(dt2(0)("サービス実日数3").ToString) Then
-                    .Cells(42 + 62 * (i - 1), 73) = Left(dt2(0)("サービス実日数3").ToString, 1)
+                    .Cells(42 + 62 * (i - 1), 73) = IIf(Len(dt2(0)("サービス実日数3").ToString) = 2, Left(dt2(0)("サービス実日数3").ToString, 1), "")
                     .Cells(42 + 62 * (i - 1), 77) = Right(dt2(0)("サービス実日数3").ToString, 1)
                 Else
                     .Cells(42 + 62 * (i - 1), 73) = ""
@@ -377,7 +377,7 @@ Partial Module 帳票様式第二の二複数公費2作成
 
             For i = 1 To 2
                 If Not IsDBNull(dt2(0)("サービス実日数4").ToString) Then
-                    .Cells(42 + 62 * (i - 1), 97) = Left(dt2(0)("サービス実日数4").ToString, 1)
+                    .Cells(42 + 62 * (i - 1), 97) = IIf(Len(dt2(0)("サービス実日数4").ToString) = 2, Left(dt2(0)("サービス実日数4").ToString, 1), "")
                     .Cells(42 + 62 * (i - 1), 101) = Right(dt2(0)("サービス実日数4").ToString, 1)
                 Else
                     .Cells(42 + 62 * (i - 1), 97) = ""

@@ -73,19 +73,15 @@ Partial Module 帳票様式第二の二複数公費2作成
         ' 73–93 and 97–117. Most blocks below write the same figures twice, at the shown row and
         ' again 62 rows lower, so both blocks on the sheet are filled.
         With xlSheet
-            Dim KAI21 As Integer
-
-            ' The rate is the text before "%". Three characters, as in "100%", write 1, 0, 0. Two,
-            ' as in "90%", write blank, 9, 0. Without "%", InStr returns 0 and Left with length -1
-            ' throws.
+            ' The rate is held in percent. Three characters, as in 100, write 1, 0, 0. Two, as in
+            ' 90, write blank, 9, 0.
             For i = 1 To 2
-                KAI21 = InStr(dt(0).Item("保険給付率").ToString, "%").ToString
-                If Len(Left(dt(0).Item("保険給付率").ToString, KAI21 - 1)) = 3 Then
+                If Len(dt(0).Item("保険給付率").ToString) = 3 Then
                     .Cells(48 + 62 * (i - 1), 133) = 1
                     .Cells(48 + 62 * (i - 1), 137) = "0"
                     .Cells(48 + 62 * (i - 1), 141) = "0"
                 End If
-                If Len(Left(dt(0).Item("保険給付率").ToString, KAI21 - 1)) = 2 Then
+                If Len(dt(0).Item("保険給付率").ToString) = 2 Then
                     .Cells(48 + 62 * (i - 1), 133) = ""
                     .Cells(48 + 62 * (i - 1), 137) = Left(dt(0).Item("保険給付率").ToString, 1)
                     .Cells(48 + 62 * (i - 1), 141) = Mid(dt(0).Item("保険給付率").ToString, 2, 1)
@@ -117,49 +113,49 @@ Partial Module 帳票様式第二の二複数公費2作成
             ' 29 to 45 and blanks column 25. A value of seven or more characters leaves the first
             ' five cells blank and writes only its last character.
             For ok = 1 To 2
-                If IsDBNull(dt(0).Item("公費分単位数1").ToString) = False Then
-                    .Cells(50 + 62 * (ok - 1), 25) = IIf(Len(dt(0).Item("公費分単位数1").ToString) = 6, Left(dt(0).Item("公費分単位数1").ToString, 1), "")
-                    .Cells(50 + 62 * (ok - 1), 29) = IIf(Len(dt(0).Item("公費分単位数1").ToString) = 6, Mid(dt(0).Item("公費分単位数1").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数1").ToString) = 5, Left(dt(0).Item("公費分単位数1").ToString, 1), ""))
-                    .Cells(50 + 62 * (ok - 1), 33) = IIf(Len(dt(0).Item("公費分単位数1").ToString) = 6, Mid(dt(0).Item("公費分単位数1").ToString, 3, 1), IIf(Len(dt(0).Item("公費分単位数1").ToString) = 5, Mid(dt(0).Item("公費分単位数1").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数1").ToString) = 4, Left(dt(0).Item("公費分単位数1").ToString, 1), "")))
-                    .Cells(50 + 62 * (ok - 1), 37) = IIf(Len(dt(0).Item("公費分単位数1").ToString) = 6, Mid(dt(0).Item("公費分単位数1").ToString, 4, 1), IIf(Len(dt(0).Item("公費分単位数1").ToString) = 5, Mid(dt(0).Item("公費分単位数1").ToString, 3, 1), IIf(Len(dt(0).Item("公費分単位数1").ToString) = 4, Mid(dt(0).Item("公費分単位数1").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数1").ToString) = 3, Left(dt(0).Item("公費分単位数1").ToString, 1), ""))))
-                    .Cells(50 + 62 * (ok - 1), 41) = IIf(Len(dt(0).Item("公費分単位数1").ToString) = 6, Mid(dt(0).Item("公費分単位数1").ToString, 5, 1), IIf(Len(dt(0).Item("公費分単位数1").ToString) = 5, Mid(dt(0).Item("公費分単位数1").ToString, 4, 1), IIf(Len(dt(0).Item("公費分単位数1").ToString) = 4, Mid(dt(0).Item("公費分単位数1").ToString, 3, 1), IIf(Len(dt(0).Item("公費分単位数1").ToString) = 3, Mid(dt(0).Item("公費分単位数1").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数1").ToString) = 2, Left(dt(0).Item("公費分単位数1").ToString, 1), "")))))
+                If IsDBNull(dt(0).Item("公費分単位数11").ToString) = False Then
+                    .Cells(50 + 62 * (ok - 1), 25) = IIf(Len(dt(0).Item("公費分単位数11").ToString) = 6, Left(dt(0).Item("公費分単位数11").ToString, 1), "")
+                    .Cells(50 + 62 * (ok - 1), 29) = IIf(Len(dt(0).Item("公費分単位数11").ToString) = 6, Mid(dt(0).Item("公費分単位数11").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数11").ToString) = 5, Left(dt(0).Item("公費分単位数11").ToString, 1), ""))
+                    .Cells(50 + 62 * (ok - 1), 33) = IIf(Len(dt(0).Item("公費分単位数11").ToString) = 6, Mid(dt(0).Item("公費分単位数11").ToString, 3, 1), IIf(Len(dt(0).Item("公費分単位数11").ToString) = 5, Mid(dt(0).Item("公費分単位数11").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数11").ToString) = 4, Left(dt(0).Item("公費分単位数11").ToString, 1), "")))
+                    .Cells(50 + 62 * (ok - 1), 37) = IIf(Len(dt(0).Item("公費分単位数11").ToString) = 6, Mid(dt(0).Item("公費分単位数11").ToString, 4, 1), IIf(Len(dt(0).Item("公費分単位数11").ToString) = 5, Mid(dt(0).Item("公費分単位数11").ToString, 3, 1), IIf(Len(dt(0).Item("公費分単位数11").ToString) = 4, Mid(dt(0).Item("公費分単位数11").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数11").ToString) = 3, Left(dt(0).Item("公費分単位数11").ToString, 1), ""))))
+                    .Cells(50 + 62 * (ok - 1), 41) = IIf(Len(dt(0).Item("公費分単位数11").ToString) = 6, Mid(dt(0).Item("公費分単位数11").ToString, 5, 1), IIf(Len(dt(0).Item("公費分単位数11").ToString) = 5, Mid(dt(0).Item("公費分単位数11").ToString, 4, 1), IIf(Len(dt(0).Item("公費分単位数11").ToString) = 4, Mid(dt(0).Item("公費分単位数11").ToString, 3, 1), IIf(Len(dt(0).Item("公費分単位数11").ToString) = 3, Mid(dt(0).Item("公費分単位数11").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数11").ToString) = 2, Left(dt(0).Item("公費分単位数11").ToString, 1), "")))))
                     ' A zero amount leaves even the last cell blank, so the slot prints nothing.
                     ' The comparison converts the text to a number, so the value must be numeric
                     ' text.
-                    .Cells(50 + 62 * (ok - 1), 45) = IIf(dt(0).Item("公費分単位数1").ToString = 0, "", Right(dt(0).Item("公費分単位数1").ToString, 1))
+                    .Cells(50 + 62 * (ok - 1), 45) = IIf(dt(0).Item("公費分単位数11").ToString = 0, "", Right(dt(0).Item("公費分単位数11").ToString, 1))
                 End If
             Next
 
             For o = 1 To 2
-                If IsDBNull(dt(0).Item("公費分単位数2").ToString) = False Then
-                    .Cells(50 + 62 * (o - 1), 49) = IIf(Len(dt(0).Item("公費分単位数2").ToString) = 6, Left(dt(0).Item("公費分単位数2").ToString, 1), "")
-                    .Cells(50 + 62 * (o - 1), 53) = IIf(Len(dt(0).Item("公費分単位数2").ToString) = 6, Mid(dt(0).Item("公費分単位数2").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数2").ToString) = 5, Left(dt(0).Item("公費分単位数2").ToString, 1), ""))
-                    .Cells(50 + 62 * (o - 1), 57) = IIf(Len(dt(0).Item("公費分単位数2").ToString) = 6, Mid(dt(0).Item("公費分単位数2").ToString, 3, 1), IIf(Len(dt(0).Item("公費分単位数2").ToString) = 5, Mid(dt(0).Item("公費分単位数2").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数2").ToString) = 4, Left(dt(0).Item("公費分単位数2").ToString, 1), "")))
-                    .Cells(50 + 62 * (o - 1), 61) = IIf(Len(dt(0).Item("公費分単位数2").ToString) = 6, Mid(dt(0).Item("公費分単位数2").ToString, 4, 1), IIf(Len(dt(0).Item("公費分単位数2").ToString) = 5, Mid(dt(0).Item("公費分単位数2").ToString, 3, 1), IIf(Len(dt(0).Item("公費分単位数2").ToString) = 4, Mid(dt(0).Item("公費分単位数2").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数2").ToString) = 3, Left(dt(0).Item("公費分単位数2").ToString, 1), ""))))
-                    .Cells(50 + 62 * (o - 1), 65) = IIf(Len(dt(0).Item("公費分単位数2").ToString) = 6, Mid(dt(0).Item("公費分単位数2").ToString, 5, 1), IIf(Len(dt(0).Item("公費分単位数2").ToString) = 5, Mid(dt(0).Item("公費分単位数2").ToString, 4, 1), IIf(Len(dt(0).Item("公費分単位数2").ToString) = 4, Mid(dt(0).Item("公費分単位数2").ToString, 3, 1), IIf(Len(dt(0).Item("公費分単位数2").ToString) = 3, Mid(dt(0).Item("公費分単位数2").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数2").ToString) = 2, Left(dt(0).Item("公費分単位数2").ToString, 1), "")))))
-                    .Cells(50 + 62 * (o - 1), 69) = IIf(dt(0).Item("公費分単位数2").ToString = 0, "", Right(dt(0).Item("公費分単位数2").ToString, 1))
+                If IsDBNull(dt(0).Item("公費分単位数12").ToString) = False Then
+                    .Cells(50 + 62 * (o - 1), 49) = IIf(Len(dt(0).Item("公費分単位数12").ToString) = 6, Left(dt(0).Item("公費分単位数12").ToString, 1), "")
+                    .Cells(50 + 62 * (o - 1), 53) = IIf(Len(dt(0).Item("公費分単位数12").ToString) = 6, Mid(dt(0).Item("公費分単位数12").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数12").ToString) = 5, Left(dt(0).Item("公費分単位数12").ToString, 1), ""))
+                    .Cells(50 + 62 * (o - 1), 57) = IIf(Len(dt(0).Item("公費分単位数12").ToString) = 6, Mid(dt(0).Item("公費分単位数12").ToString, 3, 1), IIf(Len(dt(0).Item("公費分単位数12").ToString) = 5, Mid(dt(0).Item("公費分単位数12").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数12").ToString) = 4, Left(dt(0).Item("公費分単位数12").ToString, 1), "")))
+                    .Cells(50 + 62 * (o - 1), 61) = IIf(Len(dt(0).Item("公費分単位数12").ToString) = 6, Mid(dt(0).Item("公費分単位数12").ToString, 4, 1), IIf(Len(dt(0).Item("公費分単位数12").ToString) = 5, Mid(dt(0).Item("公費分単位数12").ToString, 3, 1), IIf(Len(dt(0).Item("公費分単位数12").ToString) = 4, Mid(dt(0).Item("公費分単位数12").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数12").ToString) = 3, Left(dt(0).Item("公費分単位数12").ToString, 1), ""))))
+                    .Cells(50 + 62 * (o - 1), 65) = IIf(Len(dt(0).Item("公費分単位数12").ToString) = 6, Mid(dt(0).Item("公費分単位数12").ToString, 5, 1), IIf(Len(dt(0).Item("公費分単位数12").ToString) = 5, Mid(dt(0).Item("公費分単位数12").ToString, 4, 1), IIf(Len(dt(0).Item("公費分単位数12").ToString) = 4, Mid(dt(0).Item("公費分単位数12").ToString, 3, 1), IIf(Len(dt(0).Item("公費分単位数12").ToString) = 3, Mid(dt(0).Item("公費分単位数12").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数12").ToString) = 2, Left(dt(0).Item("公費分単位数12").ToString, 1), "")))))
+                    .Cells(50 + 62 * (o - 1), 69) = IIf(dt(0).Item("公費分単位数12").ToString = 0, "", Right(dt(0).Item("公費分単位数12").ToString, 1))
                 End If
             Next
 
             For p = 1 To 2
-                If IsDBNull(dt(0).Item("公費分単位数3").ToString) = False Then
-                    .Cells(50 + 62 * (p - 1), 73) = IIf(Len(dt(0).Item("公費分単位数3").ToString) = 6, Left(dt(0).Item("公費分単位数3").ToString, 1), "")
-                    .Cells(50 + 62 * (p - 1), 77) = IIf(Len(dt(0).Item("公費分単位数3").ToString) = 6, Mid(dt(0).Item("公費分単位数3").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数3").ToString) = 5, Left(dt(0).Item("公費分単位数3").ToString, 1), ""))
-                    .Cells(50 + 62 * (p - 1), 81) = IIf(Len(dt(0).Item("公費分単位数3").ToString) = 6, Mid(dt(0).Item("公費分単位数3").ToString, 3, 1), IIf(Len(dt(0).Item("公費分単位数3").ToString) = 5, Mid(dt(0).Item("公費分単位数3").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数3").ToString) = 4, Left(dt(0).Item("公費分単位数3").ToString, 1), "")))
-                    .Cells(50 + 62 * (p - 1), 85) = IIf(Len(dt(0).Item("公費分単位数3").ToString) = 6, Mid(dt(0).Item("公費分単位数3").ToString, 4, 1), IIf(Len(dt(0).Item("公費分単位数3").ToString) = 5, Mid(dt(0).Item("公費分単位数3").ToString, 3, 1), IIf(Len(dt(0).Item("公費分単位数3").ToString) = 4, Mid(dt(0).Item("公費分単位数3").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数3").ToString) = 3, Left(dt(0).Item("公費分単位数3").ToString, 1), ""))))
-                    .Cells(50 + 62 * (p - 1), 89) = IIf(Len(dt(0).Item("公費分単位数3").ToString) = 6, Mid(dt(0).Item("公費分単位数3").ToString, 5, 1), IIf(Len(dt(0).Item("公費分単位数3").ToString) = 5, Mid(dt(0).Item("公費分単位数3").ToString, 4, 1), IIf(Len(dt(0).Item("公費分単位数3").ToString) = 4, Mid(dt(0).Item("公費分単位数3").ToString, 3, 1), IIf(Len(dt(0).Item("公費分単位数3").ToString) = 3, Mid(dt(0).Item("公費分単位数3").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数3").ToString) = 2, Left(dt(0).Item("公費分単位数3").ToString, 1), "")))))
-                    .Cells(50 + 62 * (p - 1), 93) = IIf(dt(0).Item("公費分単位数3").ToString = 0, "", Right(dt(0).Item("公費分単位数3").ToString, 1))
+                If IsDBNull(dt(0).Item("公費分単位数13").ToString) = False Then
+                    .Cells(50 + 62 * (p - 1), 73) = IIf(Len(dt(0).Item("公費分単位数13").ToString) = 6, Left(dt(0).Item("公費分単位数13").ToString, 1), "")
+                    .Cells(50 + 62 * (p - 1), 77) = IIf(Len(dt(0).Item("公費分単位数13").ToString) = 6, Mid(dt(0).Item("公費分単位数13").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数13").ToString) = 5, Left(dt(0).Item("公費分単位数13").ToString, 1), ""))
+                    .Cells(50 + 62 * (p - 1), 81) = IIf(Len(dt(0).Item("公費分単位数13").ToString) = 6, Mid(dt(0).Item("公費分単位数13").ToString, 3, 1), IIf(Len(dt(0).Item("公費分単位数13").ToString) = 5, Mid(dt(0).Item("公費分単位数13").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数13").ToString) = 4, Left(dt(0).Item("公費分単位数13").ToString, 1), "")))
+                    .Cells(50 + 62 * (p - 1), 85) = IIf(Len(dt(0).Item("公費分単位数13").ToString) = 6, Mid(dt(0).Item("公費分単位数13").ToString, 4, 1), IIf(Len(dt(0).Item("公費分単位数13").ToString) = 5, Mid(dt(0).Item("公費分単位数13").ToString, 3, 1), IIf(Len(dt(0).Item("公費分単位数13").ToString) = 4, Mid(dt(0).Item("公費分単位数13").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数13").ToString) = 3, Left(dt(0).Item("公費分単位数13").ToString, 1), ""))))
+                    .Cells(50 + 62 * (p - 1), 89) = IIf(Len(dt(0).Item("公費分単位数13").ToString) = 6, Mid(dt(0).Item("公費分単位数13").ToString, 5, 1), IIf(Len(dt(0).Item("公費分単位数13").ToString) = 5, Mid(dt(0).Item("公費分単位数13").ToString, 4, 1), IIf(Len(dt(0).Item("公費分単位数13").ToString) = 4, Mid(dt(0).Item("公費分単位数13").ToString, 3, 1), IIf(Len(dt(0).Item("公費分単位数13").ToString) = 3, Mid(dt(0).Item("公費分単位数13").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数13").ToString) = 2, Left(dt(0).Item("公費分単位数13").ToString, 1), "")))))
+                    .Cells(50 + 62 * (p - 1), 93) = IIf(dt(0).Item("公費分単位数13").ToString = 0, "", Right(dt(0).Item("公費分単位数13").ToString, 1))
                 End If
             Next
 
             For c = 1 To 2
-                If IsDBNull(dt(0).Item("公費分単位数4").ToString) = False Then
-                    .Cells(50 + 62 * (c - 1), 97) = IIf(Len(dt(0).Item("公費分単位数4").ToString) = 6, Left(dt(0).Item("公費分単位数4").ToString, 1), "")
-                    .Cells(50 + 62 * (c - 1), 101) = IIf(Len(dt(0).Item("公費分単位数4").ToString) = 6, Mid(dt(0).Item("公費分単位数4").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数4").ToString) = 5, Left(dt(0).Item("公費分単位数4").ToString, 1), ""))
-                    .Cells(50 + 62 * (c - 1), 105) = IIf(Len(dt(0).Item("公費分単位数4").ToString) = 6, Mid(dt(0).Item("公費分単位数4").ToString, 3, 1), IIf(Len(dt(0).Item("公費分単位数4").ToString) = 5, Mid(dt(0).Item("公費分単位数4").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数4").ToString) = 4, Left(dt(0).Item("公費分単位数4").ToString, 1), "")))
-                    .Cells(50 + 62 * (c - 1), 109) = IIf(Len(dt(0).Item("公費分単位数4").ToString) = 6, Mid(dt(0).Item("公費分単位数4").ToString, 4, 1), IIf(Len(dt(0).Item("公費分単位数4").ToString) = 5, Mid(dt(0).Item("公費分単位数4").ToString, 3, 1), IIf(Len(dt(0).Item("公費分単位数4").ToString) = 4, Mid(dt(0).Item("公費分単位数4").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数4").ToString) = 3, Left(dt(0).Item("公費分単位数4").ToString, 1), ""))))
-                    .Cells(50 + 62 * (c - 1), 113) = IIf(Len(dt(0).Item("公費分単位数4").ToString) = 6, Mid(dt(0).Item("公費分単位数4").ToString, 5, 1), IIf(Len(dt(0).Item("公費分単位数4").ToString) = 5, Mid(dt(0).Item("公費分単位数4").ToString, 4, 1), IIf(Len(dt(0).Item("公費分単位数4").ToString) = 4, Mid(dt(0).Item("公費分単位数4").ToString, 3, 1), IIf(Len(dt(0).Item("公費分単位数4").ToString) = 3, Mid(dt(0).Item("公費分単位数4").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数4").ToString) = 2, Left(dt(0).Item("公費分単位数4").ToString, 1), "")))))
-                    .Cells(50 + 62 * (c - 1), 117) = IIf(dt(0).Item("公費分単位数4").ToString = 0, "", Right(dt(0).Item("公費分単位数4").ToString, 1))
+                If IsDBNull(dt(0).Item("公費分単位数14").ToString) = False Then
+                    .Cells(50 + 62 * (c - 1), 97) = IIf(Len(dt(0).Item("公費分単位数14").ToString) = 6, Left(dt(0).Item("公費分単位数14").ToString, 1), "")
+                    .Cells(50 + 62 * (c - 1), 101) = IIf(Len(dt(0).Item("公費分単位数14").ToString) = 6, Mid(dt(0).Item("公費分単位数14").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数14").ToString) = 5, Left(dt(0).Item("公費分単位数14").ToString, 1), ""))
+                    .Cells(50 + 62 * (c - 1), 105) = IIf(Len(dt(0).Item("公費分単位数14").ToString) = 6, Mid(dt(0).Item("公費分単位数14").ToString, 3, 1), IIf(Len(dt(0).Item("公費分単位数14").ToString) = 5, Mid(dt(0).Item("公費分単位数14").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数14").ToString) = 4, Left(dt(0).Item("公費分単位数14").ToString, 1), "")))
+                    .Cells(50 + 62 * (c - 1), 109) = IIf(Len(dt(0).Item("公費分単位数14").ToString) = 6, Mid(dt(0).Item("公費分単位数14").ToString, 4, 1), IIf(Len(dt(0).Item("公費分単位数14").ToString) = 5, Mid(dt(0).Item("公費分単位数14").ToString, 3, 1), IIf(Len(dt(0).Item("公費分単位数14").ToString) = 4, Mid(dt(0).Item("公費分単位数14").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数14").ToString) = 3, Left(dt(0).Item("公費分単位数14").ToString, 1), ""))))
+                    .Cells(50 + 62 * (c - 1), 113) = IIf(Len(dt(0).Item("公費分単位数14").ToString) = 6, Mid(dt(0).Item("公費分単位数14").ToString, 5, 1), IIf(Len(dt(0).Item("公費分単位数14").ToString) = 5, Mid(dt(0).Item("公費分単位数14").ToString, 4, 1), IIf(Len(dt(0).Item("公費分単位数14").ToString) = 4, Mid(dt(0).Item("公費分単位数14").ToString, 3, 1), IIf(Len(dt(0).Item("公費分単位数14").ToString) = 3, Mid(dt(0).Item("公費分単位数14").ToString, 2, 1), IIf(Len(dt(0).Item("公費分単位数14").ToString) = 2, Left(dt(0).Item("公費分単位数14").ToString, 1), "")))))
+                    .Cells(50 + 62 * (c - 1), 117) = IIf(dt(0).Item("公費分単位数14").ToString = 0, "", Right(dt(0).Item("公費分単位数14").ToString, 1))
                 End If
             Next
 
@@ -205,11 +201,9 @@ Partial Module 帳票様式第二の二複数公費2作成
             ' amounts go to rows 52 and 114.
             For o2 = 1 To 2
                 If IsDBNull(dt(0).Item("給付単位数1").ToString) = False And IsDBNull(dt(0).Item("単位数単価1").ToString) = False And IsDBNull(dt(0).Item("保険給付率").ToString) = False Then
-                    ' The amount is units × unit price × the first two characters of the insurance
-                    ' rate / 100. Example: 1000 units at 10.84 with "90%" gives 9756. Assigning
-                    ' the Double to an Integer rounds to the nearest whole number, with halves
-                    ' going to the even number.
-                    TK1 = (Val(dt(0).Item("給付単位数1").ToString) * Val(dt(0).Item("単位数単価1").ToString) * Val(Left(dt(0).Item("保険給付率").ToString, 2) / 100))
+                    ' The amount is Int(Int(units × unit price) × insurance rate / 100). Example:
+                    ' 1000 units at 10.84 with 90 gives 9756.
+                    TK1 = Int(Int(Val(dt(0).Item("給付単位数1").ToString) * Val(dt(0).Item("単位数単価1").ToString)) * Val(dt(0).Item("保険給付率").ToString) / 100)
                     .Cells(52 + 62 * (o2 - 1), 25) = IIf(Len(CStr(TK1)) = 6, Left(TK1, 1), "")
                     .Cells(52 + 62 * (o2 - 1), 29) = IIf(Len(CStr(TK1)) = 6, Mid(TK1, 2, 1), IIf(Len(CStr(TK1)) = 5, Left(TK1, 1), ""))
                     .Cells(52 + 62 * (o2 - 1), 33) = IIf(Len(CStr(TK1)) = 6, Mid(TK1, 3, 1), IIf(Len(CStr(TK1)) = 5, Mid(TK1, 2, 1), IIf(Len(CStr(TK1)) = 4, Left(TK1, 1), "")))
@@ -223,7 +217,7 @@ Partial Module 帳票様式第二の二複数公費2作成
 
             For o3 = 1 To 2
                 If IsDBNull(dt(0).Item("給付単位数2").ToString) = False And IsDBNull(dt(0).Item("単位数単価2").ToString) = False And IsDBNull(dt(0).Item("保険給付率").ToString) = False Then
-                    TK2 = (Val(dt(0).Item("給付単位数2").ToString) * Val(dt(0).Item("単位数単価2").ToString) * Val(Left(dt(0).Item("保険給付率").ToString, 2) / 100))
+                    TK2 = Int(Int(Val(dt(0).Item("給付単位数2").ToString) * Val(dt(0).Item("単位数単価2").ToString)) * Val(dt(0).Item("保険給付率").ToString) / 100)
                     .Cells(52 + 62 * (o3 - 1), 49) = IIf(Len(CStr(TK2)) = 6, Left(TK2, 1), "")
                     .Cells(52 + 62 * (o3 - 1), 53) = IIf(Len(CStr(TK2)) = 6, Mid(TK2, 2, 1), IIf(Len(CStr(TK2)) = 5, Left(TK2, 1), ""))
                     .Cells(52 + 62 * (o3 - 1), 57) = IIf(Len(CStr(TK2)) = 6, Mid(TK2, 3, 1), IIf(Len(CStr(TK2)) = 5, Mid(TK2, 2, 1), IIf(Len(CStr(TK2)) = 4, Left(TK2, 1), "")))
@@ -237,7 +231,7 @@ Partial Module 帳票様式第二の二複数公費2作成
             For K1 = 1 To 2
                 If IsDBNull(dt(0).Item("給付単位数3").ToString) = False And IsDBNull(dt(0).Item("単位数単価3").ToString) = False And IsDBNull(dt(0).Item("保険給付率").ToString) = False Then
                     Dim TK3 As Integer
-                    TK3 = (Val(dt(0).Item("給付単位数3").ToString) * Val(dt(0).Item("単位数単価3").ToString) * Val(Left(dt(0).Item("保険給付率").ToString, 2) / 100))
+                    TK3 = Int(Int(Val(dt(0).Item("給付単位数3").ToString) * Val(dt(0).Item("単位数単価3").ToString)) * Val(dt(0).Item("保険給付率").ToString) / 100)
                     .Cells(52 + 62 * (K1 - 1), 73) = IIf(Len(CStr(TK3)) = 6, Left(TK3, 1), "")
                     .Cells(52 + 62 * (K1 - 1), 77) = IIf(Len(CStr(TK3)) = 6, Mid(TK3, 2, 1), IIf(Len(CStr(TK3)) = 5, Left(TK3, 1), ""))
                     .Cells(52 + 62 * (K1 - 1), 81) = IIf(Len(CStr(TK3)) = 6, Mid(TK3, 3, 1), IIf(Len(CStr(TK3)) = 5, Mid(TK3, 2, 1), IIf(Len(CStr(TK3)) = 4, Left(TK3, 1), "")))
@@ -252,7 +246,7 @@ Partial Module 帳票様式第二の二複数公費2作成
             For TK1 = 1 To 2
                 If IsDBNull(dt(0).Item("給付単位数4").ToString) = False And IsDBNull(dt(0).Item("単位数単価4").ToString) = False And IsDBNull(dt(0).Item("保険給付率").ToString) = False Then
                     Dim TK4 As Integer
-                    TK4 = (Val(dt(0).Item("給付単位数4").ToString) * Val(dt(0).Item("単位数単価4").ToString) * Val(Left(dt(0).Item("保険給付率").ToString, 2) / 100))
+                    TK4 = Int(Int(Val(dt(0).Item("給付単位数4").ToString) * Val(dt(0).Item("単位数単価4").ToString)) * Val(dt(0).Item("保険給付率").ToString) / 100)
                     .Cells(52 + 62 * (TK1 - 1), 97) = IIf(Len(CStr(TK4)) = 6, Left(TK4, 1), "")
                     .Cells(52 + 62 * (TK1 - 1), 101) = IIf(Len(CStr(TK4)) = 6, Mid(TK4, 2, 1), IIf(Len(CStr(TK4)) = 5, Left(TK4, 1), ""))
                     .Cells(52 + 62 * (TK1 - 1), 105) = IIf(Len(CStr(TK4)) = 6, Mid(TK4, 3, 1), IIf(Len(CStr(TK4)) = 5, Mid(TK4, 2, 1), IIf(Len(CStr(TK4)) = 4, Left(TK4, 1), "")))
@@ -356,14 +350,14 @@ Partial Module 帳票様式第二の二複数公費2作成
                 If X121 = 1 Then
                     ' This uses the same code list for the public 2 payer number. With any other
                     ' prefix, the slot-2 cells of row 54 are cleared and the last one is set to 0.
-                    If Left(利用者登録.txt公費2負担者番号.Text, 2) = 21 Or Left(利用者登録.txt公費2負担者番号.Text, 2) = 15 Or Left(利用者登録.txt公費2負担者番号.Text, 2) = 86 Or Left(利用者登録.txt公費2負担者番号.Text, 2) = 51 Or Left(利用者登録.txt公費2負担者番号.Text, 2) = 58 Or Left(利用者登録.txt公費2負担者番号.Text, 2) = 81 Or Left(利用者登録.txt公費2負担者番号.Text, 2) = 25 Or Left(利用者登録.txt公費2負担者番号.Text, 2) = 12 Then
-                        If IsDBNull(dt(0).Item("公費請求額2").ToString) = False Then
-                            .Cells(54 + 62 * (X121 - 1), 49) = IIf(Len(dt(0).Item("公費請求額2").ToString) = 6, Left(dt(0).Item("公費請求額2").ToString, 1), "")
-                            .Cells(54 + 62 * (X121 - 1), 53) = IIf(Len(dt(0).Item("公費請求額2").ToString) = 6, Mid(dt(0).Item("公費請求額2").ToString, 2, 1), IIf(Len(dt(0).Item("公費請求額2").ToString) = 5, Left(dt(0).Item("公費請求額2").ToString, 1), ""))
-                            .Cells(54 + 62 * (X121 - 1), 57) = IIf(Len(dt(0).Item("公費請求額2").ToString) = 6, Mid(dt(0).Item("公費請求額2").ToString, 3, 1), IIf(Len(dt(0).Item("公費請求額2").ToString) = 5, Mid(dt(0).Item("公費請求額2").ToString, 2, 1), IIf(Len(dt(0).Item("公費請求額2").ToString) = 4, Left(dt(0).Item("公費請求額2").ToString, 1), "")))
-                            .Cells(54 + 62 * (X121 - 1), 61) = IIf(Len(dt(0).Item("公費請求額2").ToString) = 6, Mid(dt(0).Item("公費請求額2").ToString, 4, 1), IIf(Len(dt(0).Item("公費請求額2").ToString) = 5, Mid(dt(0).Item("公費請求額2").ToString, 3, 1), IIf(Len(dt(0).Item("公費請求額2").ToString) = 4, Mid(dt(0).Item("公費請求額2").ToString, 2, 1), IIf(Len(dt(0).Item("公費請求額2").ToString) = 3, Left(dt(0).Item("公費請求額2").ToString, 1), ""))))
-                            .Cells(54 + 62 * (X121 - 1), 65) = IIf(Len(dt(0).Item("公費請求額2").ToString) = 6, Mid(dt(0).Item("公費請求額2").ToString, 5, 1), IIf(Len(dt(0).Item("公費請求額2").ToString) = 5, Mid(dt(0).Item("公費請求額2").ToString, 4, 1), IIf(Len(dt(0).Item("公費請求額2").ToString) = 4, Mid(dt(0).Item("公費請求額2").ToString, 3, 1), IIf(Len(dt(0).Item("公費請求額2").ToString) = 3, Mid(dt(0).Item("公費請求額2").ToString, 2, 1), IIf(Len(dt(0).Item("公費請求額2").ToString) = 2, Left(dt(0).Item("公費請求額2").ToString, 1), "")))))
-                            .Cells(54 + 62 * (X121 - 1), 69) = IIf(dt(0).Item("公費請求額2").ToString = 0, "", Right(dt(0).Item("公費請求額2").ToString, 1))
+                    If Val(Left(利用者登録.txt公費2負担者番号.Text, 2)) = 21 Or Val(Left(利用者登録.txt公費2負担者番号.Text, 2)) = 15 Or Val(Left(利用者登録.txt公費2負担者番号.Text, 2)) = 86 Or Val(Left(利用者登録.txt公費2負担者番号.Text, 2)) = 51 Or Val(Left(利用者登録.txt公費2負担者番号.Text, 2)) = 58 Or Val(Left(利用者登録.txt公費2負担者番号.Text, 2)) = 81 Or Val(Left(利用者登録.txt公費2負担者番号.Text, 2)) = 25 Or Val(Left(利用者登録.txt公費2負担者番号.Text, 2)) = 12 Then
+                        If IsDBNull(dt(0).Item("公費請求額12").ToString) = False Then
+                            .Cells(54 + 62 * (X121 - 1), 49) = IIf(Len(dt(0).Item("公費請求額12").ToString) = 6, Left(dt(0).Item("公費請求額12").ToString, 1), "")
+                            .Cells(54 + 62 * (X121 - 1), 53) = IIf(Len(dt(0).Item("公費請求額12").ToString) = 6, Mid(dt(0).Item("公費請求額12").ToString, 2, 1), IIf(Len(dt(0).Item("公費請求額12").ToString) = 5, Left(dt(0).Item("公費請求額12").ToString, 1), ""))
+                            .Cells(54 + 62 * (X121 - 1), 57) = IIf(Len(dt(0).Item("公費請求額12").ToString) = 6, Mid(dt(0).Item("公費請求額12").ToString, 3, 1), IIf(Len(dt(0).Item("公費請求額12").ToString) = 5, Mid(dt(0).Item("公費請求額12").ToString, 2, 1), IIf(Len(dt(0).Item("公費請求額12").ToString) = 4, Left(dt(0).Item("公費請求額12").ToString, 1), "")))
+                            .Cells(54 + 62 * (X121 - 1), 61) = IIf(Len(dt(0).Item("公費請求額12").ToString) = 6, Mid(dt(0).Item("公費請求額12").ToString, 4, 1), IIf(Len(dt(0).Item("公費請求額12").ToString) = 5, Mid(dt(0).Item("公費請求額12").ToString, 3, 1), IIf(Len(dt(0).Item("公費請求額12").ToString) = 4, Mid(dt(0).Item("公費請求額12").ToString, 2, 1), IIf(Len(dt(0).Item("公費請求額12").ToString) = 3, Left(dt(0).Item("公費請求額12").ToString, 1), ""))))
+                            .Cells(54 + 62 * (X121 - 1), 65) = IIf(Len(dt(0).Item("公費請求額12").ToString) = 6, Mid(dt(0).Item("公費請求額12").ToString, 5, 1), IIf(Len(dt(0).Item("公費請求額12").ToString) = 5, Mid(dt(0).Item("公費請求額12").ToString, 4, 1), IIf(Len(dt(0).Item("公費請求額12").ToString) = 4, Mid(dt(0).Item("公費請求額12").ToString, 3, 1), IIf(Len(dt(0).Item("公費請求額12").ToString) = 3, Mid(dt(0).Item("公費請求額12").ToString, 2, 1), IIf(Len(dt(0).Item("公費請求額12").ToString) = 2, Left(dt(0).Item("公費請求額12").ToString, 1), "")))))
+                            .Cells(54 + 62 * (X121 - 1), 69) = IIf(dt(0).Item("公費請求額12").ToString = 0, "", Right(dt(0).Item("公費請求額12").ToString, 1))
                         End If
                     Else
                         .Cells(54 + 62 * (X121 - 1), 49) = ""
@@ -378,9 +372,9 @@ Partial Module 帳票様式第二の二複数公費2作成
                 If X121 = 2 Then
                     ' Val reads only the leading digits, so "90%" counts as 90. Example: 1000
                     ' units at 10 with public rate 100 and insurance rate "90%" gives Int(1000 ×
-                    ' 10 × 10 / 100) = 1000. Minus a user share of 200, that leaves 800. The
-                    ' column texts are multiplied as numbers, so each must be numeric text.
-                    H123 = Int(dt(0).Item("公費分単位数2").ToString * dt(0).Item("単位数単価2").ToString * (Val(dt(0).Item("公費2給付率").ToString) - Val(dt(0).Item("保険給付率").ToString)) / 100) - dt(0).Item("利用者負担額2").ToString
+                    ' 10 × 10 / 100) = 1000. Minus a user share of 200, that leaves 800. A blank
+                    ' column counts as 0.
+                    H123 = Int(Val(dt(0).Item("公費分単位数12").ToString) * Val(dt(0).Item("単位数単価2").ToString) * (Val(dt(0).Item("公費2給付率").ToString) - Val(dt(0).Item("保険給付率").ToString)) / 100) - Val(dt(0).Item("利用者負担額2").ToString)
                     ' A negative result keeps its minus sign as a character. So -35 puts "-", "3"
                     ' and "5" in columns 37, 41 and 45.
                     .Cells(54 + 62 * (X121 - 1), 25) = IIf(Len(H123) = 6, Left(H123, 1), "")

@@ -58,32 +58,31 @@ Partial Module 帳票様式第二の二複数公費2作成
             'Physical Process
             For i As Integer = 1 To 2
                 ' Unlike the later loops, the two passes here write different values. Pass 1
-                ' copies 公費請求額3 into row 54, columns 73 to 93. Pass 2 writes a computed amount
+                ' copies 公費請求額13 into row 54, columns 73 to 93. Pass 2 writes a computed amount
                 ' into row 116, columns 25 to 45.
                 If i = 1 Then
-                    If IsDBNull(データセット(0)("公費請求額3").ToString) = False Then
+                    If IsDBNull(データセット(0)("公費請求額13").ToString) = False Then
                         ' This is the digit-box rule used throughout: six boxes four columns
                         ' apart. A value of n characters fills the rightmost n boxes and leaves
                         ' the rest blank, so 12345 reads blank,1,2,3,4,5. A value longer than six
                         ' characters fills only the last box.
-                        .Cells(54 + 62 * (i - 1), 73) = IIf(Len(データセット(0)("公費請求額3").ToString) = 6, Left(データセット(0)("公費請求額3").ToString, 1), "")
-                        .Cells(54 + 62 * (i - 1), 77) = IIf(Len(データセット(0)("公費請求額3").ToString) = 6, Mid(データセット(0)("公費請求額3").ToString, 2, 1), IIf(Len(データセット(0)("公費請求額3").ToString) = 5, Left(データセット(0)("公費請求額3").ToString, 1), ""))
-                        .Cells(54 + 62 * (i - 1), 81) = IIf(Len(データセット(0)("公費請求額3").ToString) = 6, Mid(データセット(0)("公費請求額3").ToString, 3, 1), IIf(Len(データセット(0)("公費請求額3").ToString) = 5, Mid(データセット(0)("公費請求額3").ToString, 2, 1), IIf(Len(データセット(0)("公費請求額3").ToString) = 4, Left(データセット(0)("公費請求額3").ToString, 1), "")))
-                        .Cells(54 + 62 * (i - 1), 85) = IIf(Len(データセット(0)("公費請求額3").ToString) = 6, Mid(データセット(0)("公費請求額3").ToString, 4, 1), IIf(Len(データセット(0)("公費請求額3").ToString) = 5, Mid(データセット(0)("公費請求額3").ToString, 3, 1), IIf(Len(データセット(0)("公費請求額3").ToString) = 4, Mid(データセット(0)("公費請求額3").ToString, 2, 1), IIf(Len(データセット(0)("公費請求額3").ToString) = 3, Left(データセット(0)("公費請求額3").ToString, 1), ""))))
-                        .Cells(54 + 62 * (i - 1), 89) = IIf(Len(データセット(0)("公費請求額3").ToString) = 6, Mid(データセット(0)("公費請求額3").ToString, 5, 1), IIf(Len(データセット(0)("公費請求額3").ToString) = 5, Mid(データセット(0)("公費請求額3").ToString, 4, 1), IIf(Len(データセット(0)("公費請求額3").ToString) = 4, Mid(データセット(0)("公費請求額3").ToString, 3, 1), IIf(Len(データセット(0)("公費請求額3").ToString) = 3, Mid(データセット(0)("公費請求額3").ToString, 2, 1), IIf(Len(データセット(0)("公費請求額3").ToString) = 2, Left(データセット(0)("公費請求額3").ToString, 1), "")))))
+                        .Cells(54 + 62 * (i - 1), 73) = IIf(Len(データセット(0)("公費請求額13").ToString) = 6, Left(データセット(0)("公費請求額13").ToString, 1), "")
+                        .Cells(54 + 62 * (i - 1), 77) = IIf(Len(データセット(0)("公費請求額13").ToString) = 6, Mid(データセット(0)("公費請求額13").ToString, 2, 1), IIf(Len(データセット(0)("公費請求額13").ToString) = 5, Left(データセット(0)("公費請求額13").ToString, 1), ""))
+                        .Cells(54 + 62 * (i - 1), 81) = IIf(Len(データセット(0)("公費請求額13").ToString) = 6, Mid(データセット(0)("公費請求額13").ToString, 3, 1), IIf(Len(データセット(0)("公費請求額13").ToString) = 5, Mid(データセット(0)("公費請求額13").ToString, 2, 1), IIf(Len(データセット(0)("公費請求額13").ToString) = 4, Left(データセット(0)("公費請求額13").ToString, 1), "")))
+                        .Cells(54 + 62 * (i - 1), 85) = IIf(Len(データセット(0)("公費請求額13").ToString) = 6, Mid(データセット(0)("公費請求額13").ToString, 4, 1), IIf(Len(データセット(0)("公費請求額13").ToString) = 5, Mid(データセット(0)("公費請求額13").ToString, 3, 1), IIf(Len(データセット(0)("公費請求額13").ToString) = 4, Mid(データセット(0)("公費請求額13").ToString, 2, 1), IIf(Len(データセット(0)("公費請求額13").ToString) = 3, Left(データセット(0)("公費請求額13").ToString, 1), ""))))
+                        .Cells(54 + 62 * (i - 1), 89) = IIf(Len(データセット(0)("公費請求額13").ToString) = 6, Mid(データセット(0)("公費請求額13").ToString, 5, 1), IIf(Len(データセット(0)("公費請求額13").ToString) = 5, Mid(データセット(0)("公費請求額13").ToString, 4, 1), IIf(Len(データセット(0)("公費請求額13").ToString) = 4, Mid(データセット(0)("公費請求額13").ToString, 3, 1), IIf(Len(データセット(0)("公費請求額13").ToString) = 3, Mid(データセット(0)("公費請求額13").ToString, 2, 1), IIf(Len(データセット(0)("公費請求額13").ToString) = 2, Left(データセット(0)("公費請求額13").ToString, 1), "")))))
                         ' The last box is blanked when the value is 0, so a zero amount leaves all
                         ' six boxes empty.
-                        .Cells(54 + 62 * (i - 1), 93) = IIf(データセット(0)("公費請求額3").ToString = 0, "", Right(データセット(0)("公費請求額3").ToString, 1))
+                        .Cells(54 + 62 * (i - 1), 93) = IIf(データセット(0)("公費請求額13").ToString = 0, "", Right(データセット(0)("公費請求額13").ToString, 1))
                     End If
                 End If
                 If i = 2 Then
                     ' Units times unit price times the rate difference in percent, floored by Int,
                     ' minus the user's charge. With 1000 units, price 10.0, rates 100 and 90, and
                     ' charge 0: Int(1000*10*10/100) = 1000, which shows as blank,blank,1,0,0,0.
-                    ' The text fields are turned into numbers by late binding, so each must hold a
-                    ' number. A negative result puts the minus sign in a box of its own, e.g. -50
-                    ' gives "-",5,0 in the last three boxes.
-                    SA保険請求額 = Int(データセット(0)("公費分単位数3").ToString * データセット(0)("単位数単価3").ToString * (Val(データセット(0)("公費2給付率").ToString) - Val(データセット(0)("保険給付率").ToString)) / 100) - データセット(0)("利用者負担額3").ToString
+                    ' A blank field counts as 0. A negative result puts the minus sign in a box of
+                    ' its own, e.g. -50 gives "-",5,0 in the last three boxes.
+                    SA保険請求額 = Int(Val(データセット(0)("公費分単位数13").ToString) * Val(データセット(0)("単位数単価3").ToString) * (Val(データセット(0)("公費2給付率").ToString) - Val(データセット(0)("保険給付率").ToString)) / 100) - Val(データセット(0)("利用者負担額3").ToString)
                     .Cells(54 + 62 * (i - 1), 25) = IIf(Len(CStr(SA保険請求額)) = 6, Left(SA保険請求額, 1), "")
                     .Cells(54 + 62 * (i - 1), 29) = IIf(Len(CStr(SA保険請求額)) = 6, Mid(SA保険請求額, 2, 1), IIf(Len(CStr(SA保険請求額)) = 5, Left(SA保険請求額, 1), ""))
                     .Cells(54 + 62 * (i - 1), 33) = IIf(Len(CStr(SA保険請求額)) = 6, Mid(SA保険請求額, 3, 1), IIf(Len(CStr(SA保険請求額)) = 5, Mid(SA保険請求額, 2, 1), IIf(Len(CStr(SA保険請求額)) = 4, Left(SA保険請求額, 1), "")))
@@ -95,19 +94,19 @@ Partial Module 帳票様式第二の二複数公費2作成
             'Physical Process
             For i As Integer = 1 To 2
                 If i = 1 Then
-                    If IsDBNull(データセット(0)("公費請求額4").ToString) = False Then
-                        .Cells(54 + 62 * (i - 1), 97) = IIf(Len(データセット(0)("公費請求額4").ToString) = 6, Left(データセット(0)("公費請求額4").ToString, 1), "")
-                        .Cells(54 + 62 * (i - 1), 101) = IIf(Len(データセット(0)("公費請求額4").ToString) = 6, Mid(データセット(0)("公費請求額4").ToString, 2, 1), IIf(Len(データセット(0)("公費請求額4").ToString) = 5, Left(データセット(0)("公費請求額4").ToString, 1), ""))
-                        .Cells(54 + 62 * (i - 1), 105) = IIf(Len(データセット(0)("公費請求額4").ToString) = 6, Mid(データセット(0)("公費請求額4").ToString, 3, 1), IIf(Len(データセット(0)("公費請求額4").ToString) = 5, Mid(データセット(0)("公費請求額4").ToString, 2, 1), IIf(Len(データセット(0)("公費請求額4").ToString) = 4, Left(データセット(0)("公費請求額4").ToString, 1), "")))
-                        .Cells(54 + 62 * (i - 1), 109) = IIf(Len(データセット(0)("公費請求額4").ToString) = 6, Mid(データセット(0)("公費請求額4").ToString, 4, 1), IIf(Len(データセット(0)("公費請求額4").ToString) = 5, Mid(データセット(0)("公費請求額4").ToString, 3, 1), IIf(Len(データセット(0)("公費請求額4").ToString) = 4, Mid(データセット(0)("公費請求額4").ToString, 2, 1), IIf(Len(データセット(0)("公費請求額4").ToString) = 3, Left(データセット(0)("公費請求額4").ToString, 1), ""))))
-                        .Cells(54 + 62 * (i - 1), 113) = IIf(Len(データセット(0)("公費請求額4").ToString) = 6, Mid(データセット(0)("公費請求額4").ToString, 5, 1), IIf(Len(データセット(0)("公費請求額4").ToString) = 5, Mid(データセット(0)("公費請求額4").ToString, 4, 1), IIf(Len(データセット(0)("公費請求額4").ToString) = 4, Mid(データセット(0)("公費請求額4").ToString, 3, 1), IIf(Len(データセット(0)("公費請求額4").ToString) = 3, Mid(データセット(0)("公費請求額4").ToString, 2, 1), IIf(Len(データセット(0)("公費請求額4").ToString) = 2, Left(データセット(0)("公費請求額4").ToString, 1), "")))))
-                        .Cells(54 + 62 * (i - 1), 117) = IIf(データセット(0)("公費請求額4").ToString = 0, "", Right(データセット(0)("公費請求額4").ToString, 1))
+                    If IsDBNull(データセット(0)("公費請求額14").ToString) = False Then
+                        .Cells(54 + 62 * (i - 1), 97) = IIf(Len(データセット(0)("公費請求額14").ToString) = 6, Left(データセット(0)("公費請求額14").ToString, 1), "")
+                        .Cells(54 + 62 * (i - 1), 101) = IIf(Len(データセット(0)("公費請求額14").ToString) = 6, Mid(データセット(0)("公費請求額14").ToString, 2, 1), IIf(Len(データセット(0)("公費請求額14").ToString) = 5, Left(データセット(0)("公費請求額14").ToString, 1), ""))
+                        .Cells(54 + 62 * (i - 1), 105) = IIf(Len(データセット(0)("公費請求額14").ToString) = 6, Mid(データセット(0)("公費請求額14").ToString, 3, 1), IIf(Len(データセット(0)("公費請求額14").ToString) = 5, Mid(データセット(0)("公費請求額14").ToString, 2, 1), IIf(Len(データセット(0)("公費請求額14").ToString) = 4, Left(データセット(0)("公費請求額14").ToString, 1), "")))
+                        .Cells(54 + 62 * (i - 1), 109) = IIf(Len(データセット(0)("公費請求額14").ToString) = 6, Mid(データセット(0)("公費請求額14").ToString, 4, 1), IIf(Len(データセット(0)("公費請求額14").ToString) = 5, Mid(データセット(0)("公費請求額14").ToString, 3, 1), IIf(Len(データセット(0)("公費請求額14").ToString) = 4, Mid(データセット(0)("公費請求額14").ToString, 2, 1), IIf(Len(データセット(0)("公費請求額14").ToString) = 3, Left(データセット(0)("公費請求額14").ToString, 1), ""))))
+                        .Cells(54 + 62 * (i - 1), 113) = IIf(Len(データセット(0)("公費請求額14").ToString) = 6, Mid(データセット(0)("公費請求額14").ToString, 5, 1), IIf(Len(データセット(0)("公費請求額14").ToString) = 5, Mid(データセット(0)("公費請求額14").ToString, 4, 1), IIf(Len(データセット(0)("公費請求額14").ToString) = 4, Mid(データセット(0)("公費請求額14").ToString, 3, 1), IIf(Len(データセット(0)("公費請求額14").ToString) = 3, Mid(データセット(0)("公費請求額14").ToString, 2, 1), IIf(Len(データセット(0)("公費請求額14").ToString) = 2, Left(データセット(0)("公費請求額14").ToString, 1), "")))))
+                        .Cells(54 + 62 * (i - 1), 117) = IIf(データセット(0)("公費請求額14").ToString = 0, "", Right(データセット(0)("公費請求額14").ToString, 1))
                     End If
                 End If
                 If i = 2 Then
                     ' This writes the same row-116 boxes as the pass above, so whichever loop runs
                     ' later is what shows there.
-                    SA公費請求額 = Int(データセット(0)("公費分単位数4").ToString * データセット(0)("単位数単価4").ToString * (Val(データセット(0)("公費2給付率").ToString) - Val(データセット(0)("保険給付率").ToString)) / 100) - データセット(0)("利用者負担額4").ToString
+                    SA公費請求額 = Int(Val(データセット(0)("公費分単位数14").ToString) * Val(データセット(0)("単位数単価4").ToString) * (Val(データセット(0)("公費2給付率").ToString) - Val(データセット(0)("保険給付率").ToString)) / 100) - Val(データセット(0)("利用者負担額4").ToString)
                     .Cells(54 + 62 * (i - 1), 25) = IIf(Len(CStr(SA公費請求額)) = 6, Left(SA公費請求額, 1), "")
                     .Cells(54 + 62 * (i - 1), 29) = IIf(Len(CStr(SA公費請求額)) = 6, Mid(SA公費請求額, 2, 1), IIf(Len(CStr(SA公費請求額)) = 5, Left(SA公費請求額, 1), ""))
                     .Cells(54 + 62 * (i - 1), 33) = IIf(Len(CStr(SA公費請求額)) = 6, Mid(SA公費請求額, 3, 1), IIf(Len(CStr(SA公費請求額)) = 5, Mid(SA公費請求額, 2, 1), IIf(Len(CStr(SA公費請求額)) = 4, Left(SA公費請求額, 1), "")))
@@ -120,45 +119,45 @@ Partial Module 帳票様式第二の二複数公費2作成
             For i As Integer = 1 To 2
                 ' This loop and the ones that follow write the same value into both copies of the
                 ' form, 62 rows apart; here those are rows 55 and 117.
-                If IsDBNull(データセット(0)("公費分本人負担1").ToString) = False Then
-                    .Cells(55 + 62 * (i - 1), 25) = IIf(Len(データセット(0)("公費分本人負担1").ToString) = 6, Left(データセット(0)("公費分本人負担1").ToString, 1), "")
-                    .Cells(55 + 62 * (i - 1), 29) = IIf(Len(データセット(0)("公費分本人負担1").ToString) = 6, Mid(データセット(0)("公費分本人負担1").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担1").ToString) = 5, Left(データセット(0)("公費分本人負担1").ToString, 1), ""))
-                    .Cells(55 + 62 * (i - 1), 33) = IIf(Len(データセット(0)("公費分本人負担1").ToString) = 6, Mid(データセット(0)("公費分本人負担1").ToString, 3, 1), IIf(Len(データセット(0)("公費分本人負担1").ToString) = 5, Mid(データセット(0)("公費分本人負担1").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担1").ToString) = 4, Left(データセット(0)("公費分本人負担1").ToString, 1), "")))
-                    .Cells(55 + 62 * (i - 1), 37) = IIf(Len(データセット(0)("公費分本人負担1").ToString) = 6, Mid(データセット(0)("公費分本人負担1").ToString, 4, 1), IIf(Len(データセット(0)("公費分本人負担1").ToString) = 5, Mid(データセット(0)("公費分本人負担1").ToString, 3, 1), IIf(Len(データセット(0)("公費分本人負担1").ToString) = 4, Mid(データセット(0)("公費分本人負担1").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担1").ToString) = 3, Left(データセット(0)("公費分本人負担1").ToString, 1), ""))))
-                    .Cells(55 + 62 * (i - 1), 41) = IIf(Len(データセット(0)("公費分本人負担1").ToString) = 6, Mid(データセット(0)("公費分本人負担1").ToString, 5, 1), IIf(Len(データセット(0)("公費分本人負担1").ToString) = 5, Mid(データセット(0)("公費分本人負担1").ToString, 4, 1), IIf(Len(データセット(0)("公費分本人負担1").ToString) = 4, Mid(データセット(0)("公費分本人負担1").ToString, 3, 1), IIf(Len(データセット(0)("公費分本人負担1").ToString) = 3, Mid(データセット(0)("公費分本人負担1").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担1").ToString) = 2, Left(データセット(0)("公費分本人負担1").ToString, 1), "")))))
+                If IsDBNull(データセット(0)("公費分本人負担11").ToString) = False Then
+                    .Cells(55 + 62 * (i - 1), 25) = IIf(Len(データセット(0)("公費分本人負担11").ToString) = 6, Left(データセット(0)("公費分本人負担11").ToString, 1), "")
+                    .Cells(55 + 62 * (i - 1), 29) = IIf(Len(データセット(0)("公費分本人負担11").ToString) = 6, Mid(データセット(0)("公費分本人負担11").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担11").ToString) = 5, Left(データセット(0)("公費分本人負担11").ToString, 1), ""))
+                    .Cells(55 + 62 * (i - 1), 33) = IIf(Len(データセット(0)("公費分本人負担11").ToString) = 6, Mid(データセット(0)("公費分本人負担11").ToString, 3, 1), IIf(Len(データセット(0)("公費分本人負担11").ToString) = 5, Mid(データセット(0)("公費分本人負担11").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担11").ToString) = 4, Left(データセット(0)("公費分本人負担11").ToString, 1), "")))
+                    .Cells(55 + 62 * (i - 1), 37) = IIf(Len(データセット(0)("公費分本人負担11").ToString) = 6, Mid(データセット(0)("公費分本人負担11").ToString, 4, 1), IIf(Len(データセット(0)("公費分本人負担11").ToString) = 5, Mid(データセット(0)("公費分本人負担11").ToString, 3, 1), IIf(Len(データセット(0)("公費分本人負担11").ToString) = 4, Mid(データセット(0)("公費分本人負担11").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担11").ToString) = 3, Left(データセット(0)("公費分本人負担11").ToString, 1), ""))))
+                    .Cells(55 + 62 * (i - 1), 41) = IIf(Len(データセット(0)("公費分本人負担11").ToString) = 6, Mid(データセット(0)("公費分本人負担11").ToString, 5, 1), IIf(Len(データセット(0)("公費分本人負担11").ToString) = 5, Mid(データセット(0)("公費分本人負担11").ToString, 4, 1), IIf(Len(データセット(0)("公費分本人負担11").ToString) = 4, Mid(データセット(0)("公費分本人負担11").ToString, 3, 1), IIf(Len(データセット(0)("公費分本人負担11").ToString) = 3, Mid(データセット(0)("公費分本人負担11").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担11").ToString) = 2, Left(データセット(0)("公費分本人負担11").ToString, 1), "")))))
                     ' The last box is always filled here, so a zero amount prints a single 0,
-                    ' whereas 公費分本人負担2 to 4 blank it instead.
-                    .Cells(55 + 62 * (i - 1), 45) = Right(データセット(0)("公費分本人負担1").ToString, 1)
+                    ' whereas 公費分本人負担12 to 14 blank it instead.
+                    .Cells(55 + 62 * (i - 1), 45) = Right(データセット(0)("公費分本人負担11").ToString, 1)
                 End If
             Next i
             For i As Integer = 1 To 2
-                If IsDBNull(データセット(0)("公費分本人負担2").ToString) = False Then
-                    .Cells(55 + 62 * (i - 1), 49) = IIf(Len(データセット(0)("公費分本人負担2").ToString) = 6, Left(データセット(0)("公費分本人負担2").ToString, 1), "")
-                    .Cells(55 + 62 * (i - 1), 53) = IIf(Len(データセット(0)("公費分本人負担2").ToString) = 6, Mid(データセット(0)("公費分本人負担2").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担2").ToString) = 5, Left(データセット(0)("公費分本人負担2").ToString, 1), ""))
-                    .Cells(55 + 62 * (i - 1), 57) = IIf(Len(データセット(0)("公費分本人負担2").ToString) = 6, Mid(データセット(0)("公費分本人負担2").ToString, 3, 1), IIf(Len(データセット(0)("公費分本人負担2").ToString) = 5, Mid(データセット(0)("公費分本人負担2").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担2").ToString) = 4, Left(データセット(0)("公費分本人負担2").ToString, 1), "")))
-                    .Cells(55 + 62 * (i - 1), 61) = IIf(Len(データセット(0)("公費分本人負担2").ToString) = 6, Mid(データセット(0)("公費分本人負担2").ToString, 4, 1), IIf(Len(データセット(0)("公費分本人負担2").ToString) = 5, Mid(データセット(0)("公費分本人負担2").ToString, 3, 1), IIf(Len(データセット(0)("公費分本人負担2").ToString) = 4, Mid(データセット(0)("公費分本人負担2").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担2").ToString) = 3, Left(データセット(0)("公費分本人負担2").ToString, 1), ""))))
-                    .Cells(55 + 62 * (i - 1), 65) = IIf(Len(データセット(0)("公費分本人負担2").ToString) = 6, Mid(データセット(0)("公費分本人負担2").ToString, 5, 1), IIf(Len(データセット(0)("公費分本人負担2").ToString) = 5, Mid(データセット(0)("公費分本人負担2").ToString, 4, 1), IIf(Len(データセット(0)("公費分本人負担2").ToString) = 4, Mid(データセット(0)("公費分本人負担2").ToString, 3, 1), IIf(Len(データセット(0)("公費分本人負担2").ToString) = 3, Mid(データセット(0)("公費分本人負担2").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担2").ToString) = 2, Left(データセット(0)("公費分本人負担2").ToString, 1), "")))))
-                    .Cells(55 + 62 * (i - 1), 69) = IIf(データセット(0)("公費分本人負担2").ToString = 0, "", Right(データセット(0)("公費分本人負担2").ToString, 1))
+                If IsDBNull(データセット(0)("公費分本人負担12").ToString) = False Then
+                    .Cells(55 + 62 * (i - 1), 49) = IIf(Len(データセット(0)("公費分本人負担12").ToString) = 6, Left(データセット(0)("公費分本人負担12").ToString, 1), "")
+                    .Cells(55 + 62 * (i - 1), 53) = IIf(Len(データセット(0)("公費分本人負担12").ToString) = 6, Mid(データセット(0)("公費分本人負担12").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担12").ToString) = 5, Left(データセット(0)("公費分本人負担12").ToString, 1), ""))
+                    .Cells(55 + 62 * (i - 1), 57) = IIf(Len(データセット(0)("公費分本人負担12").ToString) = 6, Mid(データセット(0)("公費分本人負担12").ToString, 3, 1), IIf(Len(データセット(0)("公費分本人負担12").ToString) = 5, Mid(データセット(0)("公費分本人負担12").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担12").ToString) = 4, Left(データセット(0)("公費分本人負担12").ToString, 1), "")))
+                    .Cells(55 + 62 * (i - 1), 61) = IIf(Len(データセット(0)("公費分本人負担12").ToString) = 6, Mid(データセット(0)("公費分本人負担12").ToString, 4, 1), IIf(Len(データセット(0)("公費分本人負担12").ToString) = 5, Mid(データセット(0)("公費分本人負担12").ToString, 3, 1), IIf(Len(データセット(0)("公費分本人負担12").ToString) = 4, Mid(データセット(0)("公費分本人負担12").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担12").ToString) = 3, Left(データセット(0)("公費分本人負担12").ToString, 1), ""))))
+                    .Cells(55 + 62 * (i - 1), 65) = IIf(Len(データセット(0)("公費分本人負担12").ToString) = 6, Mid(データセット(0)("公費分本人負担12").ToString, 5, 1), IIf(Len(データセット(0)("公費分本人負担12").ToString) = 5, Mid(データセット(0)("公費分本人負担12").ToString, 4, 1), IIf(Len(データセット(0)("公費分本人負担12").ToString) = 4, Mid(データセット(0)("公費分本人負担12").ToString, 3, 1), IIf(Len(データセット(0)("公費分本人負担12").ToString) = 3, Mid(データセット(0)("公費分本人負担12").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担12").ToString) = 2, Left(データセット(0)("公費分本人負担12").ToString, 1), "")))))
+                    .Cells(55 + 62 * (i - 1), 69) = IIf(データセット(0)("公費分本人負担12").ToString = 0, "", Right(データセット(0)("公費分本人負担12").ToString, 1))
                 End If
             Next i
             For i As Integer = 1 To 2
-                If IsDBNull(データセット(0)("公費分本人負担3").ToString) = False Then
-                    .Cells(55 + 62 * (i - 1), 73) = IIf(Len(データセット(0)("公費分本人負担3").ToString) = 6, Left(データセット(0)("公費分本人負担3").ToString, 1), "")
-                    .Cells(55 + 62 * (i - 1), 77) = IIf(Len(データセット(0)("公費分本人負担3").ToString) = 6, Mid(データセット(0)("公費分本人負担3").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担3").ToString) = 5, Left(データセット(0)("公費分本人負担3").ToString, 1), ""))
-                    .Cells(55 + 62 * (i - 1), 81) = IIf(Len(データセット(0)("公費分本人負担3").ToString) = 6, Mid(データセット(0)("公費分本人負担3").ToString, 3, 1), IIf(Len(データセット(0)("公費分本人負担3").ToString) = 5, Mid(データセット(0)("公費分本人負担3").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担3").ToString) = 4, Left(データセット(0)("公費分本人負担3").ToString, 1), "")))
-                    .Cells(55 + 62 * (i - 1), 85) = IIf(Len(データセット(0)("公費分本人負担3").ToString) = 6, Mid(データセット(0)("公費分本人負担3").ToString, 4, 1), IIf(Len(データセット(0)("公費分本人負担3").ToString) = 5, Mid(データセット(0)("公費分本人負担3").ToString, 3, 1), IIf(Len(データセット(0)("公費分本人負担3").ToString) = 4, Mid(データセット(0)("公費分本人負担3").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担3").ToString) = 3, Left(データセット(0)("公費分本人負担3").ToString, 1), ""))))
-                    .Cells(55 + 62 * (i - 1), 89) = IIf(Len(データセット(0)("公費分本人負担3").ToString) = 6, Mid(データセット(0)("公費分本人負担3").ToString, 5, 1), IIf(Len(データセット(0)("公費分本人負担3").ToString) = 5, Mid(データセット(0)("公費分本人負担3").ToString, 4, 1), IIf(Len(データセット(0)("公費分本人負担3").ToString) = 4, Mid(データセット(0)("公費分本人負担3").ToString, 3, 1), IIf(Len(データセット(0)("公費分本人負担3").ToString) = 3, Mid(データセット(0)("公費分本人負担3").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担3").ToString) = 2, Left(データセット(0)("公費分本人負担3").ToString, 1), "")))))
-                    .Cells(55 + 62 * (i - 1), 93) = IIf(データセット(0)("公費分本人負担3").ToString = 0, "", Right(データセット(0)("公費分本人負担3").ToString, 1))
+                If IsDBNull(データセット(0)("公費分本人負担13").ToString) = False Then
+                    .Cells(55 + 62 * (i - 1), 73) = IIf(Len(データセット(0)("公費分本人負担13").ToString) = 6, Left(データセット(0)("公費分本人負担13").ToString, 1), "")
+                    .Cells(55 + 62 * (i - 1), 77) = IIf(Len(データセット(0)("公費分本人負担13").ToString) = 6, Mid(データセット(0)("公費分本人負担13").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担13").ToString) = 5, Left(データセット(0)("公費分本人負担13").ToString, 1), ""))
+                    .Cells(55 + 62 * (i - 1), 81) = IIf(Len(データセット(0)("公費分本人負担13").ToString) = 6, Mid(データセット(0)("公費分本人負担13").ToString, 3, 1), IIf(Len(データセット(0)("公費分本人負担13").ToString) = 5, Mid(データセット(0)("公費分本人負担13").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担13").ToString) = 4, Left(データセット(0)("公費分本人負担13").ToString, 1), "")))
+                    .Cells(55 + 62 * (i - 1), 85) = IIf(Len(データセット(0)("公費分本人負担13").ToString) = 6, Mid(データセット(0)("公費分本人負担13").ToString, 4, 1), IIf(Len(データセット(0)("公費分本人負担13").ToString) = 5, Mid(データセット(0)("公費分本人負担13").ToString, 3, 1), IIf(Len(データセット(0)("公費分本人負担13").ToString) = 4, Mid(データセット(0)("公費分本人負担13").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担13").ToString) = 3, Left(データセット(0)("公費分本人負担13").ToString, 1), ""))))
+                    .Cells(55 + 62 * (i - 1), 89) = IIf(Len(データセット(0)("公費分本人負担13").ToString) = 6, Mid(データセット(0)("公費分本人負担13").ToString, 5, 1), IIf(Len(データセット(0)("公費分本人負担13").ToString) = 5, Mid(データセット(0)("公費分本人負担13").ToString, 4, 1), IIf(Len(データセット(0)("公費分本人負担13").ToString) = 4, Mid(データセット(0)("公費分本人負担13").ToString, 3, 1), IIf(Len(データセット(0)("公費分本人負担13").ToString) = 3, Mid(データセット(0)("公費分本人負担13").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担13").ToString) = 2, Left(データセット(0)("公費分本人負担13").ToString, 1), "")))))
+                    .Cells(55 + 62 * (i - 1), 93) = IIf(データセット(0)("公費分本人負担13").ToString = 0, "", Right(データセット(0)("公費分本人負担13").ToString, 1))
                 End If
             Next i
             For i As Integer = 1 To 2
-                If IsDBNull(データセット(0)("公費分本人負担4").ToString) = False Then
-                    .Cells(55 + 62 * (i - 1), 97) = IIf(Len(データセット(0)("公費分本人負担4").ToString) = 6, Left(データセット(0)("公費分本人負担4").ToString, 1), "")
-                    .Cells(55 + 62 * (i - 1), 101) = IIf(Len(データセット(0)("公費分本人負担4").ToString) = 6, Mid(データセット(0)("公費分本人負担4").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担4").ToString) = 5, Left(データセット(0)("公費分本人負担4").ToString, 1), ""))
-                    .Cells(55 + 62 * (i - 1), 105) = IIf(Len(データセット(0)("公費分本人負担4").ToString) = 6, Mid(データセット(0)("公費分本人負担4").ToString, 3, 1), IIf(Len(データセット(0)("公費分本人負担4").ToString) = 5, Mid(データセット(0)("公費分本人負担4").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担4").ToString) = 4, Left(データセット(0)("公費分本人負担4").ToString, 1), "")))
-                    .Cells(55 + 62 * (i - 1), 109) = IIf(Len(データセット(0)("公費分本人負担4").ToString) = 6, Mid(データセット(0)("公費分本人負担4").ToString, 4, 1), IIf(Len(データセット(0)("公費分本人負担4").ToString) = 5, Mid(データセット(0)("公費分本人負担4").ToString, 3, 1), IIf(Len(データセット(0)("公費分本人負担4").ToString) = 4, Mid(データセット(0)("公費分本人負担4").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担4").ToString) = 3, Left(データセット(0)("公費分本人負担4").ToString, 1), ""))))
-                    .Cells(55 + 62 * (i - 1), 113) = IIf(Len(データセット(0)("公費分本人負担4").ToString) = 6, Mid(データセット(0)("公費分本人負担4").ToString, 5, 1), IIf(Len(データセット(0)("公費分本人負担4").ToString) = 5, Mid(データセット(0)("公費分本人負担4").ToString, 4, 1), IIf(Len(データセット(0)("公費分本人負担4").ToString) = 4, Mid(データセット(0)("公費分本人負担4").ToString, 3, 1), IIf(Len(データセット(0)("公費分本人負担4").ToString) = 3, Mid(データセット(0)("公費分本人負担4").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担4").ToString) = 2, Left(データセット(0)("公費分本人負担4").ToString, 1), "")))))
-                    .Cells(55 + 62 * (i - 1), 117) = IIf(データセット(0)("公費分本人負担4").ToString = 0, "", Right(データセット(0)("公費分本人負担4").ToString, 1))
+                If IsDBNull(データセット(0)("公費分本人負担14").ToString) = False Then
+                    .Cells(55 + 62 * (i - 1), 97) = IIf(Len(データセット(0)("公費分本人負担14").ToString) = 6, Left(データセット(0)("公費分本人負担14").ToString, 1), "")
+                    .Cells(55 + 62 * (i - 1), 101) = IIf(Len(データセット(0)("公費分本人負担14").ToString) = 6, Mid(データセット(0)("公費分本人負担14").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担14").ToString) = 5, Left(データセット(0)("公費分本人負担14").ToString, 1), ""))
+                    .Cells(55 + 62 * (i - 1), 105) = IIf(Len(データセット(0)("公費分本人負担14").ToString) = 6, Mid(データセット(0)("公費分本人負担14").ToString, 3, 1), IIf(Len(データセット(0)("公費分本人負担14").ToString) = 5, Mid(データセット(0)("公費分本人負担14").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担14").ToString) = 4, Left(データセット(0)("公費分本人負担14").ToString, 1), "")))
+                    .Cells(55 + 62 * (i - 1), 109) = IIf(Len(データセット(0)("公費分本人負担14").ToString) = 6, Mid(データセット(0)("公費分本人負担14").ToString, 4, 1), IIf(Len(データセット(0)("公費分本人負担14").ToString) = 5, Mid(データセット(0)("公費分本人負担14").ToString, 3, 1), IIf(Len(データセット(0)("公費分本人負担14").ToString) = 4, Mid(データセット(0)("公費分本人負担14").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担14").ToString) = 3, Left(データセット(0)("公費分本人負担14").ToString, 1), ""))))
+                    .Cells(55 + 62 * (i - 1), 113) = IIf(Len(データセット(0)("公費分本人負担14").ToString) = 6, Mid(データセット(0)("公費分本人負担14").ToString, 5, 1), IIf(Len(データセット(0)("公費分本人負担14").ToString) = 5, Mid(データセット(0)("公費分本人負担14").ToString, 4, 1), IIf(Len(データセット(0)("公費分本人負担14").ToString) = 4, Mid(データセット(0)("公費分本人負担14").ToString, 3, 1), IIf(Len(データセット(0)("公費分本人負担14").ToString) = 3, Mid(データセット(0)("公費分本人負担14").ToString, 2, 1), IIf(Len(データセット(0)("公費分本人負担14").ToString) = 2, Left(データセット(0)("公費分本人負担14").ToString, 1), "")))))
+                    .Cells(55 + 62 * (i - 1), 117) = IIf(データセット(0)("公費分本人負担14").ToString = 0, "", Right(データセット(0)("公費分本人負担14").ToString, 1))
                 End If
             Next i
             For i As Integer = 1 To 2
@@ -212,7 +211,7 @@ Partial Module 帳票様式第二の二複数公費2作成
                         If IsDBNull(データセット(0)("公費請求額13").ToString) = True Then
                             SHKS公費請求額13 = 0
                         Else
-                            ' This reads back the last digit box of 公費請求額3, written at row 54,
+                            ' This reads back the last digit box of 公費請求額13, written at row 54,
                             ' column 93 by the first loop, so that loop must run before this
                             ' block. The box is blank when that amount is 0, and then 公費請求額13 is
                             ' left out of the total.
@@ -225,7 +224,7 @@ Partial Module 帳票様式第二の二複数公費2作成
                         If IsDBNull(データセット(0)("公費請求額14").ToString) = True Then
                             SHKS公費請求額14 = 0
                         Else
-                            ' Same read-back for 公費請求額4 at row 54, column 117. Moving the loops
+                            ' Same read-back for 公費請求額14 at row 54, column 117. Moving the loops
                             ' above to below this block would change the total.
                             If .Cells(54, 117) = "" Then
                                 SHKS公費請求額14 = 0

@@ -68,21 +68,21 @@ Partial Module 帳票様式第二の二複数公費3作成
                 '公費請求額
 
                 If i = 1 Then
-                    If Not IsDBNull(subDS(0)("公費請求額3").ToString) = True Then
+                    If Not IsDBNull(subDS(0)("公費請求額13").ToString) = True Then
                         ' Each amount is printed right-aligned, one character per cell, across six
                         ' cells four columns apart (73, 77, 81, 85, 89, 93). For "12345" (length
                         ' 5), cell 73 stays blank and cells 77 to 93 get 1, 2, 3, 4, 5. A value
                         ' longer than six characters leaves every cell blank except the last,
                         ' which still gets the final digit. A minus sign counts as a character and
                         ' takes a cell.
-                        .Cells(54 + 62 * (i - 1), 73) = IIf(Len(subDS(0)("公費請求額3").ToString) = 6, Left(subDS(0)("公費請求額3").ToString, 1), "")
-                        .Cells(54 + 62 * (i - 1), 77) = IIf(Len(subDS(0)("公費請求額3").ToString) = 6, Mid(subDS(0)("公費請求額3").ToString, 2, 1), IIf(Len(subDS(0)("公費請求額3").ToString) = 5, Left(subDS(0)("公費請求額3").ToString, 1), ""))
-                        .Cells(54 + 62 * (i - 1), 81) = IIf(Len(subDS(0)("公費請求額3").ToString) = 6, Mid(subDS(0)("公費請求額3").ToString, 3, 1), IIf(Len(subDS(0)("公費請求額3").ToString) = 5, Mid(subDS(0)("公費請求額3").ToString, 2, 1), IIf(Len(subDS(0)("公費請求額3").ToString) = 4, Left(subDS(0)("公費請求額3").ToString, 1), "")))
-                        .Cells(54 + 62 * (i - 1), 85) = IIf(Len(subDS(0)("公費請求額3").ToString) = 6, Mid(subDS(0)("公費請求額3").ToString, 4, 1), IIf(Len(subDS(0)("公費請求額3").ToString) = 5, Mid(subDS(0)("公費請求額3").ToString, 3, 1), IIf(Len(subDS(0)("公費請求額3").ToString) = 4, Mid(subDS(0)("公費請求額3").ToString, 2, 1), IIf(Len(subDS(0)("公費請求額3").ToString) = 3, Left(subDS(0)("公費請求額3").ToString, 1), ""))))
-                        .Cells(54 + 62 * (i - 1), 89) = IIf(Len(subDS(0)("公費請求額3").ToString) = 6, Mid(subDS(0)("公費請求額3").ToString, 5, 1), IIf(Len(subDS(0)("公費請求額3").ToString) = 5, Mid(subDS(0)("公費請求額3").ToString, 4, 1), IIf(Len(subDS(0)("公費請求額3").ToString) = 4, Mid(subDS(0)("公費請求額3").ToString, 3, 1), IIf(Len(subDS(0)("公費請求額3").ToString) = 3, Mid(subDS(0)("公費請求額3").ToString, 2, 1), IIf(Len(subDS(0)("公費請求額3").ToString) = 2, Left(subDS(0)("公費請求額3").ToString, 1), "")))))
+                        .Cells(54 + 62 * (i - 1), 73) = IIf(Len(subDS(0)("公費請求額13").ToString) = 6, Left(subDS(0)("公費請求額13").ToString, 1), "")
+                        .Cells(54 + 62 * (i - 1), 77) = IIf(Len(subDS(0)("公費請求額13").ToString) = 6, Mid(subDS(0)("公費請求額13").ToString, 2, 1), IIf(Len(subDS(0)("公費請求額13").ToString) = 5, Left(subDS(0)("公費請求額13").ToString, 1), ""))
+                        .Cells(54 + 62 * (i - 1), 81) = IIf(Len(subDS(0)("公費請求額13").ToString) = 6, Mid(subDS(0)("公費請求額13").ToString, 3, 1), IIf(Len(subDS(0)("公費請求額13").ToString) = 5, Mid(subDS(0)("公費請求額13").ToString, 2, 1), IIf(Len(subDS(0)("公費請求額13").ToString) = 4, Left(subDS(0)("公費請求額13").ToString, 1), "")))
+                        .Cells(54 + 62 * (i - 1), 85) = IIf(Len(subDS(0)("公費請求額13").ToString) = 6, Mid(subDS(0)("公費請求額13").ToString, 4, 1), IIf(Len(subDS(0)("公費請求額13").ToString) = 5, Mid(subDS(0)("公費請求額13").ToString, 3, 1), IIf(Len(subDS(0)("公費請求額13").ToString) = 4, Mid(subDS(0)("公費請求額13").ToString, 2, 1), IIf(Len(subDS(0)("公費請求額13").ToString) = 3, Left(subDS(0)("公費請求額13").ToString, 1), ""))))
+                        .Cells(54 + 62 * (i - 1), 89) = IIf(Len(subDS(0)("公費請求額13").ToString) = 6, Mid(subDS(0)("公費請求額13").ToString, 5, 1), IIf(Len(subDS(0)("公費請求額13").ToString) = 5, Mid(subDS(0)("公費請求額13").ToString, 4, 1), IIf(Len(subDS(0)("公費請求額13").ToString) = 4, Mid(subDS(0)("公費請求額13").ToString, 3, 1), IIf(Len(subDS(0)("公費請求額13").ToString) = 3, Mid(subDS(0)("公費請求額13").ToString, 2, 1), IIf(Len(subDS(0)("公費請求額13").ToString) = 2, Left(subDS(0)("公費請求額13").ToString, 1), "")))))
                         ' The ones cell is left blank when the amount is zero, so a zero amount
                         ' prints as an entirely blank field.
-                        .Cells(54 + 62 * (i - 1), 93) = IIf(subDS(0)("公費請求額3").ToString = 0, "", Right(subDS(0)("公費請求額3").ToString, 1))
+                        .Cells(54 + 62 * (i - 1), 93) = IIf(subDS(0)("公費請求額13").ToString = 0, "", Right(subDS(0)("公費請求額13").ToString, 1))
                     End If
                 End If
 
@@ -95,9 +95,8 @@ Partial Module 帳票様式第二の二複数公費3作成
                     ' Units × unit price × (public rate − insurance rate) / 100, truncated by Int,
                     ' then minus the user burden. Example: 1234 units at price 10.72 with rates
                     ' 100 and 90 gives 1234 × 10.72 × 10 / 100 = 1322.848, truncated to 1322. With
-                    ' a burden of 300 the result is 1022. The fields are converted from strings
-                    ' implicitly, so a blank field throws here.
-                    intH31 = Int(subDS(0)("公費分単位数3").ToString * subDS(0)("単位数単価3").ToString * (Val(subDS(0)("公費2給付率").ToString) - Val(subDS(0)("保険給付率").ToString)) / 100) - subDS(0)("利用者負担額3").ToString       '公費負担額の小数点以下を切捨する
+                    ' a burden of 300 the result is 1022. A blank field counts as 0.
+                    intH31 = Int(Val(subDS(0)("公費分単位数13").ToString) * Val(subDS(0)("単位数単価3").ToString) * (Val(subDS(0)("公費2給付率").ToString) - Val(subDS(0)("保険給付率").ToString)) / 100) - Val(subDS(0)("利用者負担額3").ToString)       '公費負担額の小数点以下を切捨する
                     ' Written to row 116 (54 + 62), the second block, in the same right-aligned
                     ' six-cell layout across columns 25 to 45.
                     .Cells(54 + 62 * (i - 1), 25) = IIf(Len(CStr(intH31)) = 6, Left(intH31, 1), "")
@@ -114,13 +113,13 @@ Partial Module 帳票様式第二の二複数公費3作成
             ' first block.
             For i As Integer = 1 To 3 Step 1
                 If i = 1 Then
-                    If Not IsDBNull(subDS(0)("公費請求額4").ToString) = True Then
-                        .Cells(54 + 62 * (i - 1), 97) = IIf(Len(subDS(0)("公費請求額4").ToString) = 6, Left(subDS(0)("公費請求額4").ToString, 1), "")
-                        .Cells(54 + 62 * (i - 1), 101) = IIf(Len(subDS(0)("公費請求額4").ToString) = 6, Mid(subDS(0)("公費請求額4").ToString, 2, 1), IIf(Len(subDS(0)("公費請求額4").ToString) = 5, Left(subDS(0)("公費請求額4").ToString, 1), ""))
-                        .Cells(54 + 62 * (i - 1), 105) = IIf(Len(subDS(0)("公費請求額4").ToString) = 6, Mid(subDS(0)("公費請求額4").ToString, 3, 1), IIf(Len(subDS(0)("公費請求額4").ToString) = 5, Mid(subDS(0)("公費請求額4").ToString, 2, 1), IIf(Len(subDS(0)("公費請求額4").ToString) = 4, Left(subDS(0)("公費請求額4").ToString, 1), "")))
-                        .Cells(54 + 62 * (i - 1), 109) = IIf(Len(subDS(0)("公費請求額4").ToString) = 6, Mid(subDS(0)("公費請求額4").ToString, 4, 1), IIf(Len(subDS(0)("公費請求額4").ToString) = 5, Mid(subDS(0)("公費請求額4").ToString, 3, 1), IIf(Len(subDS(0)("公費請求額4").ToString) = 4, Mid(subDS(0)("公費請求額4").ToString, 2, 1), IIf(Len(subDS(0)("公費請求額4").ToString) = 3, Left(subDS(0)("公費請求額4").ToString, 1), ""))))
-                        .Cells(54 + 62 * (i - 1), 113) = IIf(Len(subDS(0)("公費請求額4").ToString) = 6, Mid(subDS(0)("公費請求額4").ToString, 5, 1), IIf(Len(subDS(0)("公費請求額4").ToString) = 5, Mid(subDS(0)("公費請求額4").ToString, 4, 1), IIf(Len(subDS(0)("公費請求額4").ToString) = 4, Mid(subDS(0)("公費請求額4").ToString, 3, 1), IIf(Len(subDS(0)("公費請求額4").ToString) = 3, Mid(subDS(0)("公費請求額4").ToString, 2, 1), IIf(Len(subDS(0)("公費請求額4").ToString) = 2, Left(subDS(0)("公費請求額4").ToString, 1), "")))))
-                        .Cells(54 + 62 * (i - 1), 117) = IIf(subDS(0)("公費請求額4").ToString = 0, "", Right(subDS(0)("公費請求額4").ToString, 1))
+                    If Not IsDBNull(subDS(0)("公費請求額14").ToString) = True Then
+                        .Cells(54 + 62 * (i - 1), 97) = IIf(Len(subDS(0)("公費請求額14").ToString) = 6, Left(subDS(0)("公費請求額14").ToString, 1), "")
+                        .Cells(54 + 62 * (i - 1), 101) = IIf(Len(subDS(0)("公費請求額14").ToString) = 6, Mid(subDS(0)("公費請求額14").ToString, 2, 1), IIf(Len(subDS(0)("公費請求額14").ToString) = 5, Left(subDS(0)("公費請求額14").ToString, 1), ""))
+                        .Cells(54 + 62 * (i - 1), 105) = IIf(Len(subDS(0)("公費請求額14").ToString) = 6, Mid(subDS(0)("公費請求額14").ToString, 3, 1), IIf(Len(subDS(0)("公費請求額14").ToString) = 5, Mid(subDS(0)("公費請求額14").ToString, 2, 1), IIf(Len(subDS(0)("公費請求額14").ToString) = 4, Left(subDS(0)("公費請求額14").ToString, 1), "")))
+                        .Cells(54 + 62 * (i - 1), 109) = IIf(Len(subDS(0)("公費請求額14").ToString) = 6, Mid(subDS(0)("公費請求額14").ToString, 4, 1), IIf(Len(subDS(0)("公費請求額14").ToString) = 5, Mid(subDS(0)("公費請求額14").ToString, 3, 1), IIf(Len(subDS(0)("公費請求額14").ToString) = 4, Mid(subDS(0)("公費請求額14").ToString, 2, 1), IIf(Len(subDS(0)("公費請求額14").ToString) = 3, Left(subDS(0)("公費請求額14").ToString, 1), ""))))
+                        .Cells(54 + 62 * (i - 1), 113) = IIf(Len(subDS(0)("公費請求額14").ToString) = 6, Mid(subDS(0)("公費請求額14").ToString, 5, 1), IIf(Len(subDS(0)("公費請求額14").ToString) = 5, Mid(subDS(0)("公費請求額14").ToString, 4, 1), IIf(Len(subDS(0)("公費請求額14").ToString) = 4, Mid(subDS(0)("公費請求額14").ToString, 3, 1), IIf(Len(subDS(0)("公費請求額14").ToString) = 3, Mid(subDS(0)("公費請求額14").ToString, 2, 1), IIf(Len(subDS(0)("公費請求額14").ToString) = 2, Left(subDS(0)("公費請求額14").ToString, 1), "")))))
+                        .Cells(54 + 62 * (i - 1), 117) = IIf(subDS(0)("公費請求額14").ToString = 0, "", Right(subDS(0)("公費請求額14").ToString, 1))
                     End If
                 End If
 
@@ -132,7 +131,7 @@ Partial Module 帳票様式第二の二複数公費3作成
                     Dim intH32 As Integer
                     ' Same formula as the third-column calculation, with the fourth-column fields
                     ' and the same truncation by Int.
-                    intH32 = Int(subDS(0)("公費分単位数4").ToString * subDS(0)("単位数単価4").ToString * (Val(subDS(0)("公費2給付率").ToString) - Val(subDS(0)("保険給付率").ToString)) / 100) - subDS(0)("利用者負担額4").ToString       '公費負担額の小数点以下を切捨する
+                    intH32 = Int(Val(subDS(0)("公費分単位数14").ToString) * Val(subDS(0)("単位数単価4").ToString) * (Val(subDS(0)("公費2給付率").ToString) - Val(subDS(0)("保険給付率").ToString)) / 100) - Val(subDS(0)("利用者負担額4").ToString)       '公費負担額の小数点以下を切捨する
                     .Cells(54 + 62 * (i - 1), 25) = IIf(Len(CStr(intH32)) = 6, Left(intH32, 1), "")
                     .Cells(54 + 62 * (i - 1), 29) = IIf(Len(CStr(intH32)) = 6, Mid(intH32, 2, 1), IIf(Len(CStr(intH32)) = 5, Left(intH32, 1), ""))
                     .Cells(54 + 62 * (i - 1), 33) = IIf(Len(CStr(intH32)) = 6, Mid(intH32, 3, 1), IIf(Len(CStr(intH32)) = 5, Mid(intH32, 2, 1), IIf(Len(CStr(intH32)) = 4, Left(intH32, 1), "")))
@@ -148,50 +147,50 @@ Partial Module 帳票様式第二の二複数公費3作成
                 ' Copies the same burden amount into all three blocks on row 55, columns 25 to 45.
                 ' The ones cell is written without a zero check, so zero prints as "0" here. The
                 ' other burden columns below leave it blank instead.
-                If Not IsDBNull(subDS(0)("公費分本人負担1").ToString) = True Then
-                    .Cells(55 + 62 * (i - 1), 25) = IIf(Len(subDS(0)("公費分本人負担1").ToString) = 6, Left(subDS(0)("公費分本人負担1").ToString, 1), "")
-                    .Cells(55 + 62 * (i - 1), 29) = IIf(Len(subDS(0)("公費分本人負担1").ToString) = 6, Mid(subDS(0)("公費分本人負担1").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担1").ToString) = 5, Left(subDS(0)("公費分本人負担1").ToString, 1), ""))
-                    .Cells(55 + 62 * (i - 1), 33) = IIf(Len(subDS(0)("公費分本人負担1").ToString) = 6, Mid(subDS(0)("公費分本人負担1").ToString, 3, 1), IIf(Len(subDS(0)("公費分本人負担1").ToString) = 5, Mid(subDS(0)("公費分本人負担1").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担1").ToString) = 4, Left(subDS(0)("公費分本人負担1").ToString, 1), "")))
-                    .Cells(55 + 62 * (i - 1), 37) = IIf(Len(subDS(0)("公費分本人負担1").ToString) = 6, Mid(subDS(0)("公費分本人負担1").ToString, 4, 1), IIf(Len(subDS(0)("公費分本人負担1").ToString) = 5, Mid(subDS(0)("公費分本人負担1").ToString, 3, 1), IIf(Len(subDS(0)("公費分本人負担1").ToString) = 4, Mid(subDS(0)("公費分本人負担1").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担1").ToString) = 3, Left(subDS(0)("公費分本人負担1").ToString, 1), ""))))
-                    .Cells(55 + 62 * (i - 1), 41) = IIf(Len(subDS(0)("公費分本人負担1").ToString) = 6, Mid(subDS(0)("公費分本人負担1").ToString, 5, 1), IIf(Len(subDS(0)("公費分本人負担1").ToString) = 5, Mid(subDS(0)("公費分本人負担1").ToString, 4, 1), IIf(Len(subDS(0)("公費分本人負担1").ToString) = 4, Mid(subDS(0)("公費分本人負担1").ToString, 3, 1), IIf(Len(subDS(0)("公費分本人負担1").ToString) = 3, Mid(subDS(0)("公費分本人負担1").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担1").ToString) = 2, Left(subDS(0)("公費分本人負担1").ToString, 1), "")))))
-                    .Cells(55 + 62 * (i - 1), 45) = Right(subDS(0)("公費分本人負担1").ToString, 1)
+                If Not IsDBNull(subDS(0)("公費分本人負担11").ToString) = True Then
+                    .Cells(55 + 62 * (i - 1), 25) = IIf(Len(subDS(0)("公費分本人負担11").ToString) = 6, Left(subDS(0)("公費分本人負担11").ToString, 1), "")
+                    .Cells(55 + 62 * (i - 1), 29) = IIf(Len(subDS(0)("公費分本人負担11").ToString) = 6, Mid(subDS(0)("公費分本人負担11").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担11").ToString) = 5, Left(subDS(0)("公費分本人負担11").ToString, 1), ""))
+                    .Cells(55 + 62 * (i - 1), 33) = IIf(Len(subDS(0)("公費分本人負担11").ToString) = 6, Mid(subDS(0)("公費分本人負担11").ToString, 3, 1), IIf(Len(subDS(0)("公費分本人負担11").ToString) = 5, Mid(subDS(0)("公費分本人負担11").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担11").ToString) = 4, Left(subDS(0)("公費分本人負担11").ToString, 1), "")))
+                    .Cells(55 + 62 * (i - 1), 37) = IIf(Len(subDS(0)("公費分本人負担11").ToString) = 6, Mid(subDS(0)("公費分本人負担11").ToString, 4, 1), IIf(Len(subDS(0)("公費分本人負担11").ToString) = 5, Mid(subDS(0)("公費分本人負担11").ToString, 3, 1), IIf(Len(subDS(0)("公費分本人負担11").ToString) = 4, Mid(subDS(0)("公費分本人負担11").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担11").ToString) = 3, Left(subDS(0)("公費分本人負担11").ToString, 1), ""))))
+                    .Cells(55 + 62 * (i - 1), 41) = IIf(Len(subDS(0)("公費分本人負担11").ToString) = 6, Mid(subDS(0)("公費分本人負担11").ToString, 5, 1), IIf(Len(subDS(0)("公費分本人負担11").ToString) = 5, Mid(subDS(0)("公費分本人負担11").ToString, 4, 1), IIf(Len(subDS(0)("公費分本人負担11").ToString) = 4, Mid(subDS(0)("公費分本人負担11").ToString, 3, 1), IIf(Len(subDS(0)("公費分本人負担11").ToString) = 3, Mid(subDS(0)("公費分本人負担11").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担11").ToString) = 2, Left(subDS(0)("公費分本人負担11").ToString, 1), "")))))
+                    .Cells(55 + 62 * (i - 1), 45) = Right(subDS(0)("公費分本人負担11").ToString, 1)
                 End If
             Next
 
             For i As Integer = 1 To 3 Step 1
                 ' Second burden column, columns 49 to 69 of row 55 in each block, with the ones
                 ' cell blank on zero.
-                If Not IsDBNull(subDS(0)("公費分本人負担2").ToString) = True Then
-                    .Cells(55 + 62 * (i - 1), 49) = IIf(Len(subDS(0)("公費分本人負担2").ToString) = 6, Left(subDS(0)("公費分本人負担2").ToString, 1), "")
-                    .Cells(55 + 62 * (i - 1), 53) = IIf(Len(subDS(0)("公費分本人負担2").ToString) = 6, Mid(subDS(0)("公費分本人負担2").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担2").ToString) = 5, Left(subDS(0)("公費分本人負担2").ToString, 1), ""))
-                    .Cells(55 + 62 * (i - 1), 57) = IIf(Len(subDS(0)("公費分本人負担2").ToString) = 6, Mid(subDS(0)("公費分本人負担2").ToString, 3, 1), IIf(Len(subDS(0)("公費分本人負担2").ToString) = 5, Mid(subDS(0)("公費分本人負担2").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担2").ToString) = 4, Left(subDS(0)("公費分本人負担2").ToString, 1), "")))
-                    .Cells(55 + 62 * (i - 1), 61) = IIf(Len(subDS(0)("公費分本人負担2").ToString) = 6, Mid(subDS(0)("公費分本人負担2").ToString, 4, 1), IIf(Len(subDS(0)("公費分本人負担2").ToString) = 5, Mid(subDS(0)("公費分本人負担2").ToString, 3, 1), IIf(Len(subDS(0)("公費分本人負担2").ToString) = 4, Mid(subDS(0)("公費分本人負担2").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担2").ToString) = 3, Left(subDS(0)("公費分本人負担2").ToString, 1), ""))))
-                    .Cells(55 + 62 * (i - 1), 65) = IIf(Len(subDS(0)("公費分本人負担2").ToString) = 6, Mid(subDS(0)("公費分本人負担2").ToString, 5, 1), IIf(Len(subDS(0)("公費分本人負担2").ToString) = 5, Mid(subDS(0)("公費分本人負担2").ToString, 4, 1), IIf(Len(subDS(0)("公費分本人負担2").ToString) = 4, Mid(subDS(0)("公費分本人負担2").ToString, 3, 1), IIf(Len(subDS(0)("公費分本人負担2").ToString) = 3, Mid(subDS(0)("公費分本人負担2").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担2").ToString) = 2, Left(subDS(0)("公費分本人負担2").ToString, 1), "")))))
-                    .Cells(55 + 62 * (i - 1), 69) = IIf(subDS(0)("公費分本人負担2").ToString = 0, "", Right(subDS(0)("公費分本人負担2").ToString, 1))
+                If Not IsDBNull(subDS(0)("公費分本人負担12").ToString) = True Then
+                    .Cells(55 + 62 * (i - 1), 49) = IIf(Len(subDS(0)("公費分本人負担12").ToString) = 6, Left(subDS(0)("公費分本人負担12").ToString, 1), "")
+                    .Cells(55 + 62 * (i - 1), 53) = IIf(Len(subDS(0)("公費分本人負担12").ToString) = 6, Mid(subDS(0)("公費分本人負担12").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担12").ToString) = 5, Left(subDS(0)("公費分本人負担12").ToString, 1), ""))
+                    .Cells(55 + 62 * (i - 1), 57) = IIf(Len(subDS(0)("公費分本人負担12").ToString) = 6, Mid(subDS(0)("公費分本人負担12").ToString, 3, 1), IIf(Len(subDS(0)("公費分本人負担12").ToString) = 5, Mid(subDS(0)("公費分本人負担12").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担12").ToString) = 4, Left(subDS(0)("公費分本人負担12").ToString, 1), "")))
+                    .Cells(55 + 62 * (i - 1), 61) = IIf(Len(subDS(0)("公費分本人負担12").ToString) = 6, Mid(subDS(0)("公費分本人負担12").ToString, 4, 1), IIf(Len(subDS(0)("公費分本人負担12").ToString) = 5, Mid(subDS(0)("公費分本人負担12").ToString, 3, 1), IIf(Len(subDS(0)("公費分本人負担12").ToString) = 4, Mid(subDS(0)("公費分本人負担12").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担12").ToString) = 3, Left(subDS(0)("公費分本人負担12").ToString, 1), ""))))
+                    .Cells(55 + 62 * (i - 1), 65) = IIf(Len(subDS(0)("公費分本人負担12").ToString) = 6, Mid(subDS(0)("公費分本人負担12").ToString, 5, 1), IIf(Len(subDS(0)("公費分本人負担12").ToString) = 5, Mid(subDS(0)("公費分本人負担12").ToString, 4, 1), IIf(Len(subDS(0)("公費分本人負担12").ToString) = 4, Mid(subDS(0)("公費分本人負担12").ToString, 3, 1), IIf(Len(subDS(0)("公費分本人負担12").ToString) = 3, Mid(subDS(0)("公費分本人負担12").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担12").ToString) = 2, Left(subDS(0)("公費分本人負担12").ToString, 1), "")))))
+                    .Cells(55 + 62 * (i - 1), 69) = IIf(subDS(0)("公費分本人負担12").ToString = 0, "", Right(subDS(0)("公費分本人負担12").ToString, 1))
                 End If
             Next
 
             For i As Integer = 1 To 3 Step 1
                 ' Third burden column, columns 73 to 93 of row 55 in each block.
-                If Not IsDBNull(subDS(0)("公費分本人負担3").ToString) = True Then
-                    .Cells(55 + 62 * (i - 1), 73) = IIf(Len(subDS(0)("公費分本人負担3").ToString) = 6, Left(subDS(0)("公費分本人負担3").ToString, 1), "")
-                    .Cells(55 + 62 * (i - 1), 77) = IIf(Len(subDS(0)("公費分本人負担3").ToString) = 6, Mid(subDS(0)("公費分本人負担3").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担3").ToString) = 5, Left(subDS(0)("公費分本人負担3").ToString, 1), ""))
-                    .Cells(55 + 62 * (i - 1), 81) = IIf(Len(subDS(0)("公費分本人負担3").ToString) = 6, Mid(subDS(0)("公費分本人負担3").ToString, 3, 1), IIf(Len(subDS(0)("公費分本人負担3").ToString) = 5, Mid(subDS(0)("公費分本人負担3").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担3").ToString) = 4, Left(subDS(0)("公費分本人負担3").ToString, 1), "")))
-                    .Cells(55 + 62 * (i - 1), 85) = IIf(Len(subDS(0)("公費分本人負担3").ToString) = 6, Mid(subDS(0)("公費分本人負担3").ToString, 4, 1), IIf(Len(subDS(0)("公費分本人負担3").ToString) = 5, Mid(subDS(0)("公費分本人負担3").ToString, 3, 1), IIf(Len(subDS(0)("公費分本人負担3").ToString) = 4, Mid(subDS(0)("公費分本人負担3").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担3").ToString) = 3, Left(subDS(0)("公費分本人負担3").ToString, 1), ""))))
-                    .Cells(55 + 62 * (i - 1), 89) = IIf(Len(subDS(0)("公費分本人負担3").ToString) = 6, Mid(subDS(0)("公費分本人負担3").ToString, 5, 1), IIf(Len(subDS(0)("公費分本人負担3").ToString) = 5, Mid(subDS(0)("公費分本人負担3").ToString, 4, 1), IIf(Len(subDS(0)("公費分本人負担3").ToString) = 4, Mid(subDS(0)("公費分本人負担3").ToString, 3, 1), IIf(Len(subDS(0)("公費分本人負担3").ToString) = 3, Mid(subDS(0)("公費分本人負担3").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担3").ToString) = 2, Left(subDS(0)("公費分本人負担3").ToString, 1), "")))))
-                    .Cells(55 + 62 * (i - 1), 93) = IIf(subDS(0)("公費分本人負担3").ToString = 0, "", Right(subDS(0)("公費分本人負担3").ToString, 1))
+                If Not IsDBNull(subDS(0)("公費分本人負担13").ToString) = True Then
+                    .Cells(55 + 62 * (i - 1), 73) = IIf(Len(subDS(0)("公費分本人負担13").ToString) = 6, Left(subDS(0)("公費分本人負担13").ToString, 1), "")
+                    .Cells(55 + 62 * (i - 1), 77) = IIf(Len(subDS(0)("公費分本人負担13").ToString) = 6, Mid(subDS(0)("公費分本人負担13").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担13").ToString) = 5, Left(subDS(0)("公費分本人負担13").ToString, 1), ""))
+                    .Cells(55 + 62 * (i - 1), 81) = IIf(Len(subDS(0)("公費分本人負担13").ToString) = 6, Mid(subDS(0)("公費分本人負担13").ToString, 3, 1), IIf(Len(subDS(0)("公費分本人負担13").ToString) = 5, Mid(subDS(0)("公費分本人負担13").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担13").ToString) = 4, Left(subDS(0)("公費分本人負担13").ToString, 1), "")))
+                    .Cells(55 + 62 * (i - 1), 85) = IIf(Len(subDS(0)("公費分本人負担13").ToString) = 6, Mid(subDS(0)("公費分本人負担13").ToString, 4, 1), IIf(Len(subDS(0)("公費分本人負担13").ToString) = 5, Mid(subDS(0)("公費分本人負担13").ToString, 3, 1), IIf(Len(subDS(0)("公費分本人負担13").ToString) = 4, Mid(subDS(0)("公費分本人負担13").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担13").ToString) = 3, Left(subDS(0)("公費分本人負担13").ToString, 1), ""))))
+                    .Cells(55 + 62 * (i - 1), 89) = IIf(Len(subDS(0)("公費分本人負担13").ToString) = 6, Mid(subDS(0)("公費分本人負担13").ToString, 5, 1), IIf(Len(subDS(0)("公費分本人負担13").ToString) = 5, Mid(subDS(0)("公費分本人負担13").ToString, 4, 1), IIf(Len(subDS(0)("公費分本人負担13").ToString) = 4, Mid(subDS(0)("公費分本人負担13").ToString, 3, 1), IIf(Len(subDS(0)("公費分本人負担13").ToString) = 3, Mid(subDS(0)("公費分本人負担13").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担13").ToString) = 2, Left(subDS(0)("公費分本人負担13").ToString, 1), "")))))
+                    .Cells(55 + 62 * (i - 1), 93) = IIf(subDS(0)("公費分本人負担13").ToString = 0, "", Right(subDS(0)("公費分本人負担13").ToString, 1))
                 End If
             Next
 
             For i As Integer = 1 To 3 Step 1
                 ' Fourth burden column, columns 97 to 117 of row 55 in each block.
-                If Not IsDBNull(subDS(0)("公費分本人負担4").ToString) = True Then
-                    .Cells(55 + 62 * (i - 1), 97) = IIf(Len(subDS(0)("公費分本人負担4").ToString) = 6, Left(subDS(0)("公費分本人負担4").ToString, 1), "")
-                    .Cells(55 + 62 * (i - 1), 101) = IIf(Len(subDS(0)("公費分本人負担4").ToString) = 6, Mid(subDS(0)("公費分本人負担4").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担4").ToString) = 5, Left(subDS(0)("公費分本人負担4").ToString, 1), ""))
-                    .Cells(55 + 62 * (i - 1), 105) = IIf(Len(subDS(0)("公費分本人負担4").ToString) = 6, Mid(subDS(0)("公費分本人負担4").ToString, 3, 1), IIf(Len(subDS(0)("公費分本人負担4").ToString) = 5, Mid(subDS(0)("公費分本人負担4").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担4").ToString) = 4, Left(subDS(0)("公費分本人負担4").ToString, 1), "")))
-                    .Cells(55 + 62 * (i - 1), 109) = IIf(Len(subDS(0)("公費分本人負担4").ToString) = 6, Mid(subDS(0)("公費分本人負担4").ToString, 4, 1), IIf(Len(subDS(0)("公費分本人負担4").ToString) = 5, Mid(subDS(0)("公費分本人負担4").ToString, 3, 1), IIf(Len(subDS(0)("公費分本人負担4").ToString) = 4, Mid(subDS(0)("公費分本人負担4").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担4").ToString) = 3, Left(subDS(0)("公費分本人負担4").ToString, 1), ""))))
-                    .Cells(55 + 62 * (i - 1), 113) = IIf(Len(subDS(0)("公費分本人負担4").ToString) = 6, Mid(subDS(0)("公費分本人負担4").ToString, 5, 1), IIf(Len(subDS(0)("公費分本人負担4").ToString) = 5, Mid(subDS(0)("公費分本人負担4").ToString, 4, 1), IIf(Len(subDS(0)("公費分本人負担4").ToString) = 4, Mid(subDS(0)("公費分本人負担4").ToString, 3, 1), IIf(Len(subDS(0)("公費分本人負担4").ToString) = 3, Mid(subDS(0)("公費分本人負担4").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担4").ToString) = 2, Left(subDS(0)("公費分本人負担4").ToString, 1), "")))))
-                    .Cells(55 + 62 * (i - 1), 117) = IIf(subDS(0)("公費分本人負担4").ToString = 0, "", Right(subDS(0)("公費分本人負担4").ToString, 1))
+                If Not IsDBNull(subDS(0)("公費分本人負担14").ToString) = True Then
+                    .Cells(55 + 62 * (i - 1), 97) = IIf(Len(subDS(0)("公費分本人負担14").ToString) = 6, Left(subDS(0)("公費分本人負担14").ToString, 1), "")
+                    .Cells(55 + 62 * (i - 1), 101) = IIf(Len(subDS(0)("公費分本人負担14").ToString) = 6, Mid(subDS(0)("公費分本人負担14").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担14").ToString) = 5, Left(subDS(0)("公費分本人負担14").ToString, 1), ""))
+                    .Cells(55 + 62 * (i - 1), 105) = IIf(Len(subDS(0)("公費分本人負担14").ToString) = 6, Mid(subDS(0)("公費分本人負担14").ToString, 3, 1), IIf(Len(subDS(0)("公費分本人負担14").ToString) = 5, Mid(subDS(0)("公費分本人負担14").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担14").ToString) = 4, Left(subDS(0)("公費分本人負担14").ToString, 1), "")))
+                    .Cells(55 + 62 * (i - 1), 109) = IIf(Len(subDS(0)("公費分本人負担14").ToString) = 6, Mid(subDS(0)("公費分本人負担14").ToString, 4, 1), IIf(Len(subDS(0)("公費分本人負担14").ToString) = 5, Mid(subDS(0)("公費分本人負担14").ToString, 3, 1), IIf(Len(subDS(0)("公費分本人負担14").ToString) = 4, Mid(subDS(0)("公費分本人負担14").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担14").ToString) = 3, Left(subDS(0)("公費分本人負担14").ToString, 1), ""))))
+                    .Cells(55 + 62 * (i - 1), 113) = IIf(Len(subDS(0)("公費分本人負担14").ToString) = 6, Mid(subDS(0)("公費分本人負担14").ToString, 5, 1), IIf(Len(subDS(0)("公費分本人負担14").ToString) = 5, Mid(subDS(0)("公費分本人負担14").ToString, 4, 1), IIf(Len(subDS(0)("公費分本人負担14").ToString) = 4, Mid(subDS(0)("公費分本人負担14").ToString, 3, 1), IIf(Len(subDS(0)("公費分本人負担14").ToString) = 3, Mid(subDS(0)("公費分本人負担14").ToString, 2, 1), IIf(Len(subDS(0)("公費分本人負担14").ToString) = 2, Left(subDS(0)("公費分本人負担14").ToString, 1), "")))))
+                    .Cells(55 + 62 * (i - 1), 117) = IIf(subDS(0)("公費分本人負担14").ToString = 0, "", Right(subDS(0)("公費分本人負担14").ToString, 1))
                 End If
 
             Next
@@ -251,7 +250,7 @@ Partial Module 帳票様式第二の二複数公費3作成
                         If IsDBNull(subDS(0)("公費請求額13").ToString) = True Then
                             intI3 = 0
                         Else
-                            ' This reads back the cell written by the 公費請求額3 loop above, so that
+                            ' This reads back the cell written by the 公費請求額13 loop above, so that
                             ' loop must run first. A blank there means the amount was zero, so
                             ' counting it as 0 changes nothing in the sum.
                             If .Cells(54, 93) = "" Then
@@ -263,7 +262,7 @@ Partial Module 帳票様式第二の二複数公費3作成
                         If IsDBNull(subDS(0)("公費請求額14").ToString) = True Then
                             intI4 = 0
                         Else
-                            ' Reads back the ones cell written by the 公費請求額4 loop, which must
+                            ' Reads back the ones cell written by the 公費請求額14 loop, which must
                             ' therefore stay ahead of this block.
                             If .Cells(54, 117) = "" Then
                                 intI4 = 0

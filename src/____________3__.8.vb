@@ -354,9 +354,9 @@ Partial Module 帳票様式第二の二複数公費3作成
 
             For uu = 1 To 3
                 If Not IsDBNull(ds2.AsEnumerable.ElementAtOrDefault(0).Item("サービス実日数1").ToString) Then
-                    ' A day count is expected to be two characters, tens then units, so 12 gives 1
-                    ' in column 25 and 2 in column 29.
-                    .Cells(42 + (62 * (uu - 1)), 25) = Microsoft.VisualBasic.Left(ds2.AsEnumerable.ElementAtOrDefault(0).Item("サービス実日数1").ToString, 1)
+                    ' A day count goes tens then units, so 12 gives 1 in column 25 and 2 in column
+                    ' 29, and 5 leaves column 25 blank.
+                    .Cells(42 + (62 * (uu - 1)), 25) = IIf(Len(ds2.AsEnumerable.ElementAtOrDefault(0).Item("サービス実日数1").ToString) = 2, Microsoft.VisualBasic.Left(ds2.AsEnumerable.ElementAtOrDefault(0).Item("サービス実日数1").ToString, 1), "")
                     .Cells(42 + (62 * (uu - 1)), 29) = Microsoft.VisualBasic.Right(ds2.AsEnumerable.ElementAtOrDefault(0).Item("サービス実日数1").ToString, 1)
                 Else
                     .Cells(42 + (62 * (uu - 1)), 25) = ""
@@ -369,7 +369,7 @@ Partial Module 帳票様式第二の二複数公費3作成
                 If Not IsDBNull(ds2.AsEnumerable.ElementAtOrDefault(0).Item("サービス実日数2").ToString) Then
                     ' Unlike the other slots, this branch has no Else. A value that fails the
                     ' check leaves the template's cells as they were.
-                    .Cells(42 + (62 * (vv - 1)), 49) = Microsoft.VisualBasic.Left(ds2.AsEnumerable.ElementAtOrDefault(0).Item("サービス実日数2").ToString, 1)
+                    .Cells(42 + (62 * (vv - 1)), 49) = IIf(Len(ds2.AsEnumerable.ElementAtOrDefault(0).Item("サービス実日数2").ToString) = 2, Microsoft.VisualBasic.Left(ds2.AsEnumerable.ElementAtOrDefault(0).Item("サービス実日数2").ToString, 1), "")
                     .Cells(42 + (62 * (vv - 1)), 53) = Microsoft.VisualBasic.Right(ds2.AsEnumerable.ElementAtOrDefault(0).Item("サービス実日数2").ToString, 1)
                 End If
 
@@ -377,7 +377,7 @@ Partial Module 帳票様式第二の二複数公費3作成
 
             For ww = 1 To 3
                 If Not IsDBNull(ds2.AsEnumerable.ElementAtOrDefault(0).Item("サービス実日数3").ToString) Then
-                    .Cells(42 + (62 * (ww - 1)), 73) = Microsoft.VisualBasic.Left(ds2.AsEnumerable.ElementAtOrDefault(0).Item("サービス実日数3").ToString, 1)
+                    .Cells(42 + (62 * (ww - 1)), 73) = IIf(Len(ds2.AsEnumerable.ElementAtOrDefault(0).Item("サービス実日数3").ToString) = 2, Microsoft.VisualBasic.Left(ds2.AsEnumerable.ElementAtOrDefault(0).Item("サービス実日数3").ToString, 1), "")
                     .Cells(42 + (62 * (ww - 1)), 77) = Microsoft.VisualBasic.Right(ds2.AsEnumerable.ElementAtOrDefault(0).Item("サービス実日数3").ToString, 1)
                 Else
                     .Cells(42 + (62 * (ww - 1)), 73) = ""
@@ -387,7 +387,7 @@ Partial Module 帳票様式第二の二複数公費3作成
 
             For xx = 1 To 3
                 If Not IsDBNull(ds2.AsEnumerable.ElementAtOrDefault(0).Item("サービス実日数4").ToString) Then
-                    .Cells(42 + (62 * (xx - 1)), 97) = Microsoft.VisualBasic.Left(ds2.AsEnumerable.ElementAtOrDefault(0).Item("サービス実日数4").ToString, 1)
+                    .Cells(42 + (62 * (xx - 1)), 97) = IIf(Len(ds2.AsEnumerable.ElementAtOrDefault(0).Item("サービス実日数4").ToString) = 2, Microsoft.VisualBasic.Left(ds2.AsEnumerable.ElementAtOrDefault(0).Item("サービス実日数4").ToString, 1), "")
                     .Cells(42 + (62 * (xx - 1)), 101) = Microsoft.VisualBasic.Right(ds2.AsEnumerable.ElementAtOrDefault(0).Item("サービス実日数4").ToString, 1)
                 Else
                     .Cells(42 + (62 * (xx - 1)), 97) = ""

@@ -22,7 +22,6 @@ Partial Module 帳票様式第二の二複数公費3作成
         Dim theWorkBooks2 As Excel.Workbooks
         Dim Myファイル As String
         Dim theWorkSheets2 As Excel.Sheets
-        Dim i給付率, i給付率_1 As Integer
         Dim i行, i列 As Integer
         Dim i給付単位数_1, i給付単位数_2, i給付単位数_3, i給付単位数_4 As Integer
         Dim i公費請求額_2 As Integer
@@ -72,15 +71,10 @@ Partial Module 帳票様式第二の二複数公費3作成
             ' Three copies of the form sit 62 rows apart. Row 48 + 62 × (i − 1) gives 48, 110 and
             ' 172.
             For i行 = 1 To 3
-                ' The rate is the text before the "%". "90%" gives InStr = 3, so two characters
-                ' are kept; "100%" keeps three. The value must contain "%". Without it InStr
-                ' returns 0, and Left with length −1 throws ArgumentException.
-                i給付率 = InStr(DBTB2(0).Item("保険給付率").ToString, "%")
-                i給付率_1 = i給付率.ToString
-
+                ' The rate is held in percent: 90 has two characters, 100 three.
                 ' Every three-digit rate prints as 1, 0, 0; the digits are not read from the
                 ' value.
-                If Len(Left(DBTB2(0).Item("保険給付率").ToString, i給付率_1 - 1)) = 3 Then
+                If Len(DBTB2(0).Item("保険給付率").ToString) = 3 Then
                     .Cells(48 + 62 * (i行 - 1), 133) = 1
                     .Cells(48 + 62 * (i行 - 1), 137) = "0"
                     .Cells(48 + 62 * (i行 - 1), 141) = "0"
@@ -88,7 +82,7 @@ Partial Module 帳票様式第二の二複数公費3作成
 
                 ' A two-digit rate clears the hundreds cell and writes the first two characters. A
                 ' one-digit rate matches neither branch, so the template cells stay as they were.
-                If Len(Left(DBTB2(0).Item("保険給付率").ToString, i給付率_1 - 1)) = 2 Then
+                If Len(DBTB2(0).Item("保険給付率").ToString) = 2 Then
                     .Cells(48 + 62 * (i行 - 1), 133) = ""
                     .Cells(48 + 62 * (i行 - 1), 137) = Left(DBTB2(0).Item("保険給付率").ToString, 1)
                     .Cells(48 + 62 * (i行 - 1), 141) = Mid(DBTB2(0).Item("保険給付率").ToString, 2, 1)
@@ -122,49 +116,49 @@ Partial Module 帳票様式第二の二複数公費3作成
             ' write the last digit. The four groups start at columns 25, 49, 73 and 97. The same
             ' stored value is copied into all three blocks.
             For i列 = 1 To 3
-                If Not IsDBNull(DBTB2(0).Item("公費分単位数1").ToString) Then
-                    .Cells(50 + 62 * (i列 - 1), 25) = IIf(Len(DBTB2(0).Item("公費分単位数1").ToString) = 6, Left(DBTB2(0).Item("公費分単位数1").ToString, 1), "")
-                    .Cells(50 + 62 * (i列 - 1), 29) = IIf(Len(DBTB2(0).Item("公費分単位数1").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数1").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数1").ToString) = 5, Left(DBTB2(0).Item("公費分単位数1").ToString, 1), ""))
-                    .Cells(50 + 62 * (i列 - 1), 33) = IIf(Len(DBTB2(0).Item("公費分単位数1").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数1").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費分単位数1").ToString) = 5, Mid(DBTB2(0).Item("公費分単位数1").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数1").ToString) = 4, Left(DBTB2(0).Item("公費分単位数1").ToString, 1), "")))
-                    .Cells(50 + 62 * (i列 - 1), 37) = IIf(Len(DBTB2(0).Item("公費分単位数1").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数1").ToString, 4, 1), IIf(Len(DBTB2(0).Item("公費分単位数1").ToString) = 5, Mid(DBTB2(0).Item("公費分単位数1").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費分単位数1").ToString) = 4, Mid(DBTB2(0).Item("公費分単位数1").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数1").ToString) = 3, Left(DBTB2(0).Item("公費分単位数1").ToString, 1), ""))))
-                    .Cells(50 + 62 * (i列 - 1), 41) = IIf(Len(DBTB2(0).Item("公費分単位数1").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数1").ToString, 5, 1), IIf(Len(DBTB2(0).Item("公費分単位数1").ToString) = 5, Mid(DBTB2(0).Item("公費分単位数1").ToString, 4, 1), IIf(Len(DBTB2(0).Item("公費分単位数1").ToString) = 4, Mid(DBTB2(0).Item("公費分単位数1").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費分単位数1").ToString) = 3, Mid(DBTB2(0).Item("公費分単位数1").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数1").ToString) = 2, Left(DBTB2(0).Item("公費分単位数1").ToString, 1), "")))))
+                If Not IsDBNull(DBTB2(0).Item("公費分単位数11").ToString) Then
+                    .Cells(50 + 62 * (i列 - 1), 25) = IIf(Len(DBTB2(0).Item("公費分単位数11").ToString) = 6, Left(DBTB2(0).Item("公費分単位数11").ToString, 1), "")
+                    .Cells(50 + 62 * (i列 - 1), 29) = IIf(Len(DBTB2(0).Item("公費分単位数11").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数11").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数11").ToString) = 5, Left(DBTB2(0).Item("公費分単位数11").ToString, 1), ""))
+                    .Cells(50 + 62 * (i列 - 1), 33) = IIf(Len(DBTB2(0).Item("公費分単位数11").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数11").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費分単位数11").ToString) = 5, Mid(DBTB2(0).Item("公費分単位数11").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数11").ToString) = 4, Left(DBTB2(0).Item("公費分単位数11").ToString, 1), "")))
+                    .Cells(50 + 62 * (i列 - 1), 37) = IIf(Len(DBTB2(0).Item("公費分単位数11").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数11").ToString, 4, 1), IIf(Len(DBTB2(0).Item("公費分単位数11").ToString) = 5, Mid(DBTB2(0).Item("公費分単位数11").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費分単位数11").ToString) = 4, Mid(DBTB2(0).Item("公費分単位数11").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数11").ToString) = 3, Left(DBTB2(0).Item("公費分単位数11").ToString, 1), ""))))
+                    .Cells(50 + 62 * (i列 - 1), 41) = IIf(Len(DBTB2(0).Item("公費分単位数11").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数11").ToString, 5, 1), IIf(Len(DBTB2(0).Item("公費分単位数11").ToString) = 5, Mid(DBTB2(0).Item("公費分単位数11").ToString, 4, 1), IIf(Len(DBTB2(0).Item("公費分単位数11").ToString) = 4, Mid(DBTB2(0).Item("公費分単位数11").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費分単位数11").ToString) = 3, Mid(DBTB2(0).Item("公費分単位数11").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数11").ToString) = 2, Left(DBTB2(0).Item("公費分単位数11").ToString, 1), "")))))
                     ' Comparing the string with 0 converts it to a number, because Option Strict
                     ' is Off. Zero prints as blank. Text that does not convert throws
                     ' InvalidCastException.
-                    .Cells(50 + 62 * (i列 - 1), 45) = IIf(DBTB2(0).Item("公費分単位数1").ToString = 0, "", VB.Right(DBTB2(0).Item("公費分単位数1").ToString, 1))
+                    .Cells(50 + 62 * (i列 - 1), 45) = IIf(DBTB2(0).Item("公費分単位数11").ToString = 0, "", VB.Right(DBTB2(0).Item("公費分単位数11").ToString, 1))
                 End If
             Next i列
 
             For i列 = 1 To 3
-                If Not IsDBNull(DBTB2(0).Item("公費分単位数2").ToString) Then
-                    .Cells(50 + 62 * (i列 - 1), 49) = IIf(Len(DBTB2(0).Item("公費分単位数2").ToString) = 6, Left(DBTB2(0).Item("公費分単位数2").ToString, 1), "")
-                    .Cells(50 + 62 * (i列 - 1), 53) = IIf(Len(DBTB2(0).Item("公費分単位数2").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数2").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数2").ToString) = 5, Left(DBTB2(0).Item("公費分単位数2").ToString, 1), ""))
-                    .Cells(50 + 62 * (i列 - 1), 57) = IIf(Len(DBTB2(0).Item("公費分単位数2").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数2").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費分単位数2").ToString) = 5, Mid(DBTB2(0).Item("公費分単位数2").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数2").ToString) = 4, Left(DBTB2(0).Item("公費分単位数2").ToString, 1), "")))
-                    .Cells(50 + 62 * (i列 - 1), 61) = IIf(Len(DBTB2(0).Item("公費分単位数2").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数2").ToString, 4, 1), IIf(Len(DBTB2(0).Item("公費分単位数2").ToString) = 5, Mid(DBTB2(0).Item("公費分単位数2").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費分単位数2").ToString) = 4, Mid(DBTB2(0).Item("公費分単位数2").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数2").ToString) = 3, Left(DBTB2(0).Item("公費分単位数2").ToString, 1), ""))))
-                    .Cells(50 + 62 * (i列 - 1), 65) = IIf(Len(DBTB2(0).Item("公費分単位数2").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数2").ToString, 5, 1), IIf(Len(DBTB2(0).Item("公費分単位数2").ToString) = 5, Mid(DBTB2(0).Item("公費分単位数2").ToString, 4, 1), IIf(Len(DBTB2(0).Item("公費分単位数2").ToString) = 4, Mid(DBTB2(0).Item("公費分単位数2").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費分単位数2").ToString) = 3, Mid(DBTB2(0).Item("公費分単位数2").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数2").ToString) = 2, Left(DBTB2(0).Item("公費分単位数2").ToString, 1), "")))))
-                    .Cells(50 + 62 * (i列 - 1), 69) = IIf(DBTB2(0).Item("公費分単位数2").ToString = 0, "", VB.Right(DBTB2(0).Item("公費分単位数2").ToString, 1))
+                If Not IsDBNull(DBTB2(0).Item("公費分単位数12").ToString) Then
+                    .Cells(50 + 62 * (i列 - 1), 49) = IIf(Len(DBTB2(0).Item("公費分単位数12").ToString) = 6, Left(DBTB2(0).Item("公費分単位数12").ToString, 1), "")
+                    .Cells(50 + 62 * (i列 - 1), 53) = IIf(Len(DBTB2(0).Item("公費分単位数12").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数12").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数12").ToString) = 5, Left(DBTB2(0).Item("公費分単位数12").ToString, 1), ""))
+                    .Cells(50 + 62 * (i列 - 1), 57) = IIf(Len(DBTB2(0).Item("公費分単位数12").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数12").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費分単位数12").ToString) = 5, Mid(DBTB2(0).Item("公費分単位数12").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数12").ToString) = 4, Left(DBTB2(0).Item("公費分単位数12").ToString, 1), "")))
+                    .Cells(50 + 62 * (i列 - 1), 61) = IIf(Len(DBTB2(0).Item("公費分単位数12").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数12").ToString, 4, 1), IIf(Len(DBTB2(0).Item("公費分単位数12").ToString) = 5, Mid(DBTB2(0).Item("公費分単位数12").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費分単位数12").ToString) = 4, Mid(DBTB2(0).Item("公費分単位数12").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数12").ToString) = 3, Left(DBTB2(0).Item("公費分単位数12").ToString, 1), ""))))
+                    .Cells(50 + 62 * (i列 - 1), 65) = IIf(Len(DBTB2(0).Item("公費分単位数12").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数12").ToString, 5, 1), IIf(Len(DBTB2(0).Item("公費分単位数12").ToString) = 5, Mid(DBTB2(0).Item("公費分単位数12").ToString, 4, 1), IIf(Len(DBTB2(0).Item("公費分単位数12").ToString) = 4, Mid(DBTB2(0).Item("公費分単位数12").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費分単位数12").ToString) = 3, Mid(DBTB2(0).Item("公費分単位数12").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数12").ToString) = 2, Left(DBTB2(0).Item("公費分単位数12").ToString, 1), "")))))
+                    .Cells(50 + 62 * (i列 - 1), 69) = IIf(DBTB2(0).Item("公費分単位数12").ToString = 0, "", VB.Right(DBTB2(0).Item("公費分単位数12").ToString, 1))
                 End If
             Next i列
 
             For i列 = 1 To 3
-                If Not IsDBNull(DBTB2(0).Item("公費分単位数3").ToString) Then
-                    .Cells(50 + 62 * (i列 - 1), 73) = IIf(Len(DBTB2(0).Item("公費分単位数3").ToString) = 6, Left(DBTB2(0).Item("公費分単位数3").ToString, 1), "")
-                    .Cells(50 + 62 * (i列 - 1), 77) = IIf(Len(DBTB2(0).Item("公費分単位数3").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数3").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数3").ToString) = 5, Left(DBTB2(0).Item("公費分単位数3").ToString, 1), ""))
-                    .Cells(50 + 62 * (i列 - 1), 81) = IIf(Len(DBTB2(0).Item("公費分単位数3").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数3").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費分単位数3").ToString) = 5, Mid(DBTB2(0).Item("公費分単位数3").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数3").ToString) = 4, Left(DBTB2(0).Item("公費分単位数3").ToString, 1), "")))
-                    .Cells(50 + 62 * (i列 - 1), 85) = IIf(Len(DBTB2(0).Item("公費分単位数3").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数3").ToString, 4, 1), IIf(Len(DBTB2(0).Item("公費分単位数3").ToString) = 5, Mid(DBTB2(0).Item("公費分単位数3").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費分単位数3").ToString) = 4, Mid(DBTB2(0).Item("公費分単位数3").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数3").ToString) = 3, Left(DBTB2(0).Item("公費分単位数3").ToString, 1), ""))))
-                    .Cells(50 + 62 * (i列 - 1), 89) = IIf(Len(DBTB2(0).Item("公費分単位数3").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数3").ToString, 5, 1), IIf(Len(DBTB2(0).Item("公費分単位数3").ToString) = 5, Mid(DBTB2(0).Item("公費分単位数3").ToString, 4, 1), IIf(Len(DBTB2(0).Item("公費分単位数3").ToString) = 4, Mid(DBTB2(0).Item("公費分単位数3").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費分単位数3").ToString) = 3, Mid(DBTB2(0).Item("公費分単位数3").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数3").ToString) = 2, Left(DBTB2(0).Item("公費分単位数3").ToString, 1), "")))))
-                    .Cells(50 + 62 * (i列 - 1), 93) = IIf(DBTB2(0).Item("公費分単位数3").ToString = 0, "", VB.Right(DBTB2(0).Item("公費分単位数3").ToString, 1))
+                If Not IsDBNull(DBTB2(0).Item("公費分単位数13").ToString) Then
+                    .Cells(50 + 62 * (i列 - 1), 73) = IIf(Len(DBTB2(0).Item("公費分単位数13").ToString) = 6, Left(DBTB2(0).Item("公費分単位数13").ToString, 1), "")
+                    .Cells(50 + 62 * (i列 - 1), 77) = IIf(Len(DBTB2(0).Item("公費分単位数13").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数13").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数13").ToString) = 5, Left(DBTB2(0).Item("公費分単位数13").ToString, 1), ""))
+                    .Cells(50 + 62 * (i列 - 1), 81) = IIf(Len(DBTB2(0).Item("公費分単位数13").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数13").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費分単位数13").ToString) = 5, Mid(DBTB2(0).Item("公費分単位数13").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数13").ToString) = 4, Left(DBTB2(0).Item("公費分単位数13").ToString, 1), "")))
+                    .Cells(50 + 62 * (i列 - 1), 85) = IIf(Len(DBTB2(0).Item("公費分単位数13").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数13").ToString, 4, 1), IIf(Len(DBTB2(0).Item("公費分単位数13").ToString) = 5, Mid(DBTB2(0).Item("公費分単位数13").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費分単位数13").ToString) = 4, Mid(DBTB2(0).Item("公費分単位数13").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数13").ToString) = 3, Left(DBTB2(0).Item("公費分単位数13").ToString, 1), ""))))
+                    .Cells(50 + 62 * (i列 - 1), 89) = IIf(Len(DBTB2(0).Item("公費分単位数13").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数13").ToString, 5, 1), IIf(Len(DBTB2(0).Item("公費分単位数13").ToString) = 5, Mid(DBTB2(0).Item("公費分単位数13").ToString, 4, 1), IIf(Len(DBTB2(0).Item("公費分単位数13").ToString) = 4, Mid(DBTB2(0).Item("公費分単位数13").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費分単位数13").ToString) = 3, Mid(DBTB2(0).Item("公費分単位数13").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数13").ToString) = 2, Left(DBTB2(0).Item("公費分単位数13").ToString, 1), "")))))
+                    .Cells(50 + 62 * (i列 - 1), 93) = IIf(DBTB2(0).Item("公費分単位数13").ToString = 0, "", VB.Right(DBTB2(0).Item("公費分単位数13").ToString, 1))
                 End If
             Next i列
 
             For i列 = 1 To 3
-                If Not IsDBNull(DBTB2(0).Item("公費分単位数4").ToString) Then
-                    .Cells(50 + 62 * (i列 - 1), 97) = IIf(Len(DBTB2(0).Item("公費分単位数4").ToString) = 6, Left(DBTB2(0).Item("公費分単位数4").ToString, 1), "")
-                    .Cells(50 + 62 * (i列 - 1), 101) = IIf(Len(DBTB2(0).Item("公費分単位数4").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数4").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数4").ToString) = 5, Left(DBTB2(0).Item("公費分単位数4").ToString, 1), ""))
-                    .Cells(50 + 62 * (i列 - 1), 105) = IIf(Len(DBTB2(0).Item("公費分単位数4").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数4").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費分単位数4").ToString) = 5, Mid(DBTB2(0).Item("公費分単位数4").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数4").ToString) = 4, Left(DBTB2(0).Item("公費分単位数4").ToString, 1), "")))
-                    .Cells(50 + 62 * (i列 - 1), 109) = IIf(Len(DBTB2(0).Item("公費分単位数4").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数4").ToString, 4, 1), IIf(Len(DBTB2(0).Item("公費分単位数4").ToString) = 5, Mid(DBTB2(0).Item("公費分単位数4").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費分単位数4").ToString) = 4, Mid(DBTB2(0).Item("公費分単位数4").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数4").ToString) = 3, Left(DBTB2(0).Item("公費分単位数4").ToString, 1), ""))))
-                    .Cells(50 + 62 * (i列 - 1), 113) = IIf(Len(DBTB2(0).Item("公費分単位数4").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数4").ToString, 5, 1), IIf(Len(DBTB2(0).Item("公費分単位数4").ToString) = 5, Mid(DBTB2(0).Item("公費分単位数4").ToString, 4, 1), IIf(Len(DBTB2(0).Item("公費分単位数4").ToString) = 4, Mid(DBTB2(0).Item("公費分単位数4").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費分単位数4").ToString) = 3, Mid(DBTB2(0).Item("公費分単位数4").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数4").ToString) = 2, Left(DBTB2(0).Item("公費分単位数4").ToString, 1), "")))))
-                    .Cells(50 + 62 * (i列 - 1), 117) = IIf(DBTB2(0).Item("公費分単位数4").ToString = 0, "", VB.Right(DBTB2(0).Item("公費分単位数4").ToString, 1))
+                If Not IsDBNull(DBTB2(0).Item("公費分単位数14").ToString) Then
+                    .Cells(50 + 62 * (i列 - 1), 97) = IIf(Len(DBTB2(0).Item("公費分単位数14").ToString) = 6, Left(DBTB2(0).Item("公費分単位数14").ToString, 1), "")
+                    .Cells(50 + 62 * (i列 - 1), 101) = IIf(Len(DBTB2(0).Item("公費分単位数14").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数14").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数14").ToString) = 5, Left(DBTB2(0).Item("公費分単位数14").ToString, 1), ""))
+                    .Cells(50 + 62 * (i列 - 1), 105) = IIf(Len(DBTB2(0).Item("公費分単位数14").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数14").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費分単位数14").ToString) = 5, Mid(DBTB2(0).Item("公費分単位数14").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数14").ToString) = 4, Left(DBTB2(0).Item("公費分単位数14").ToString, 1), "")))
+                    .Cells(50 + 62 * (i列 - 1), 109) = IIf(Len(DBTB2(0).Item("公費分単位数14").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数14").ToString, 4, 1), IIf(Len(DBTB2(0).Item("公費分単位数14").ToString) = 5, Mid(DBTB2(0).Item("公費分単位数14").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費分単位数14").ToString) = 4, Mid(DBTB2(0).Item("公費分単位数14").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数14").ToString) = 3, Left(DBTB2(0).Item("公費分単位数14").ToString, 1), ""))))
+                    .Cells(50 + 62 * (i列 - 1), 113) = IIf(Len(DBTB2(0).Item("公費分単位数14").ToString) = 6, Mid(DBTB2(0).Item("公費分単位数14").ToString, 5, 1), IIf(Len(DBTB2(0).Item("公費分単位数14").ToString) = 5, Mid(DBTB2(0).Item("公費分単位数14").ToString, 4, 1), IIf(Len(DBTB2(0).Item("公費分単位数14").ToString) = 4, Mid(DBTB2(0).Item("公費分単位数14").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費分単位数14").ToString) = 3, Mid(DBTB2(0).Item("公費分単位数14").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費分単位数14").ToString) = 2, Left(DBTB2(0).Item("公費分単位数14").ToString, 1), "")))))
+                    .Cells(50 + 62 * (i列 - 1), 117) = IIf(DBTB2(0).Item("公費分単位数14").ToString = 0, "", VB.Right(DBTB2(0).Item("公費分単位数14").ToString, 1))
                 End If
             Next i列
 
@@ -209,12 +203,10 @@ Partial Module 帳票様式第二の二複数公費3作成
 
             For i列 = 1 To 3
                 If (Not IsDBNull(DBTB2(0).Item("給付単位数1").ToString)) And (Not IsDBNull(DBTB2(0).Item("単位数単価1").ToString)) And (Not IsDBNull(DBTB2(0).Item("保険給付率").ToString)) Then
-                    ' Benefit amount = units × unit price × (first two characters of 保険給付率) / 100.
-                    ' Storing the Double in an Integer rounds to the nearest whole number, with
-                    ' ties going to the even number. Example: 1000 × 11.4 × 90 / 100 = 10260,
-                    ' written as blank, 1, 0, 2, 6, 0. Another: 123 × 11.4 × 0.9 = 1261.98, which
-                    ' becomes 1262. Results above Integer.MaxValue throw OverflowException.
-                    i給付単位数_1 = Val(DBTB2(0).Item("給付単位数1").ToString) * Val(DBTB2(0).Item("単位数単価1").ToString) * Val(Left(DBTB2(0).Item("保険給付率").ToString, 2) / 100)
+                    ' Benefit amount = Int(Int(units × unit price) × 保険給付率 / 100). Example:
+                    ' 1000 × 11.4 × 90 / 100 = 10260, written as blank, 1, 0, 2, 6, 0. Another:
+                    ' Int(Int(123 × 11.4) × 0.9) = 1261.
+                    i給付単位数_1 = Int(Int(Val(DBTB2(0).Item("給付単位数1").ToString) * Val(DBTB2(0).Item("単位数単価1").ToString)) * Val(DBTB2(0).Item("保険給付率").ToString) / 100)
                     .Cells(52 + 62 * (i列 - 1), 25) = IIf(Len(CStr(i給付単位数_1)) = 6, Left(i給付単位数_1, 1), "")
                     .Cells(52 + 62 * (i列 - 1), 29) = IIf(Len(CStr(i給付単位数_1)) = 6, Mid(i給付単位数_1, 2, 1), IIf(Len(CStr(i給付単位数_1)) = 5, Left(i給付単位数_1, 1), ""))
                     .Cells(52 + 62 * (i列 - 1), 33) = IIf(Len(CStr(i給付単位数_1)) = 6, Mid(i給付単位数_1, 3, 1), IIf(Len(CStr(i給付単位数_1)) = 5, Mid(i給付単位数_1, 2, 1), IIf(Len(CStr(i給付単位数_1)) = 4, Left(i給付単位数_1, 1), "")))
@@ -228,7 +220,7 @@ Partial Module 帳票様式第二の二複数公費3作成
 
             For i列 = 1 To 3
                 If (Not IsDBNull(DBTB2(0).Item("給付単位数2").ToString)) And (Not IsDBNull(DBTB2(0).Item("単位数単価2").ToString)) And (Not IsDBNull(DBTB2(0).Item("保険給付率").ToString)) Then
-                    i給付単位数_2 = Val(DBTB2(0).Item("給付単位数2").ToString) * Val(DBTB2(0).Item("単位数単価2").ToString) * Val(Left(DBTB2(0).Item("保険給付率").ToString, 2) / 100)
+                    i給付単位数_2 = Int(Int(Val(DBTB2(0).Item("給付単位数2").ToString) * Val(DBTB2(0).Item("単位数単価2").ToString)) * Val(DBTB2(0).Item("保険給付率").ToString) / 100)
                     .Cells(52 + 62 * (i列 - 1), 49) = IIf(Len(CStr(i給付単位数_2)) = 6, Left(i給付単位数_2, 1), "")
                     .Cells(52 + 62 * (i列 - 1), 53) = IIf(Len(CStr(i給付単位数_2)) = 6, Mid(i給付単位数_2, 2, 1), IIf(Len(CStr(i給付単位数_2)) = 5, Left(i給付単位数_2, 1), ""))
                     .Cells(52 + 62 * (i列 - 1), 57) = IIf(Len(CStr(i給付単位数_2)) = 6, Mid(i給付単位数_2, 3, 1), IIf(Len(CStr(i給付単位数_2)) = 5, Mid(i給付単位数_2, 2, 1), IIf(Len(CStr(i給付単位数_2)) = 4, Left(i給付単位数_2, 1), "")))
@@ -241,7 +233,7 @@ Partial Module 帳票様式第二の二複数公費3作成
 
             For i列 = 1 To 3
                 If (Not IsDBNull(DBTB2(0).Item("給付単位数3").ToString)) And (Not IsDBNull(DBTB2(0).Item("単位数単価3").ToString)) And (Not IsDBNull(DBTB2(0).Item("保険給付率").ToString)) Then
-                    i給付単位数_3 = Val(DBTB2(0).Item("給付単位数3").ToString) * Val(DBTB2(0).Item("単位数単価3").ToString) * Val(Left(DBTB2(0).Item("保険給付率").ToString, 2) / 100)
+                    i給付単位数_3 = Int(Int(Val(DBTB2(0).Item("給付単位数3").ToString) * Val(DBTB2(0).Item("単位数単価3").ToString)) * Val(DBTB2(0).Item("保険給付率").ToString) / 100)
                     .Cells(52 + 62 * (i列 - 1), 73) = IIf(Len(CStr(i給付単位数_3)) = 6, Left(i給付単位数_3, 1), "")
                     .Cells(52 + 62 * (i列 - 1), 77) = IIf(Len(CStr(i給付単位数_3)) = 6, Mid(i給付単位数_3, 2, 1), IIf(Len(CStr(i給付単位数_3)) = 5, Left(i給付単位数_3, 1), ""))
                     .Cells(52 + 62 * (i列 - 1), 81) = IIf(Len(CStr(i給付単位数_3)) = 6, Mid(i給付単位数_3, 3, 1), IIf(Len(CStr(i給付単位数_3)) = 5, Mid(i給付単位数_3, 2, 1), IIf(Len(CStr(i給付単位数_3)) = 4, Left(i給付単位数_3, 1), "")))
@@ -253,7 +245,7 @@ Partial Module 帳票様式第二の二複数公費3作成
 
             For i列 = 1 To 3
                 If (Not IsDBNull(DBTB2(0).Item("給付単位数4").ToString)) And (Not IsDBNull(DBTB2(0).Item("単位数単価4").ToString)) And (Not IsDBNull(DBTB2(0).Item("保険給付率").ToString)) Then
-                    i給付単位数_4 = Val(DBTB2(0).Item("給付単位数4").ToString) * Val(DBTB2(0).Item("単位数単価4").ToString) * Val(Left(DBTB2(0).Item("保険給付率").ToString, 2) / 100)
+                    i給付単位数_4 = Int(Int(Val(DBTB2(0).Item("給付単位数4").ToString) * Val(DBTB2(0).Item("単位数単価4").ToString)) * Val(DBTB2(0).Item("保険給付率").ToString) / 100)
                     .Cells(52 + 62 * (i列 - 1), 97) = IIf(Len(CStr(i給付単位数_4)) = 6, Left(i給付単位数_4, 1), "")
                     .Cells(52 + 62 * (i列 - 1), 101) = IIf(Len(CStr(i給付単位数_4)) = 6, Mid(i給付単位数_4, 2, 1), IIf(Len(CStr(i給付単位数_4)) = 5, Left(i給付単位数_4, 1), ""))
                     .Cells(52 + 62 * (i列 - 1), 105) = IIf(Len(CStr(i給付単位数_4)) = 6, Mid(i給付単位数_4, 3, 1), IIf(Len(CStr(i給付単位数_4)) = 5, Mid(i給付単位数_4, 2, 1), IIf(Len(CStr(i給付単位数_4)) = 4, Left(i給付単位数_4, 1), "")))
@@ -358,22 +350,21 @@ Partial Module 帳票様式第二の二複数公費3作成
             ' Fund 2's stored claim fills block 1's second group, columns 49 to 69.
             For i行 = 1 To 3
                 If i行 = 1 Then
-                    If Not IsDBNull(DBTB2(0).Item("公費請求額2").ToString) Then
-                        .Cells(54 + 62 * (i行 - 1), 49) = IIf(Len(DBTB2(0).Item("公費請求額2").ToString) = 6, Left(DBTB2(0).Item("公費請求額2").ToString, 1), "")
-                        .Cells(54 + 62 * (i行 - 1), 53) = IIf(Len(DBTB2(0).Item("公費請求額2").ToString) = 6, Mid(DBTB2(0).Item("公費請求額2").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費請求額2").ToString) = 5, Left(DBTB2(0).Item("公費請求額2").ToString, 1), ""))
-                        .Cells(54 + 62 * (i行 - 1), 57) = IIf(Len(DBTB2(0).Item("公費請求額2").ToString) = 6, Mid(DBTB2(0).Item("公費請求額2").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費請求額2").ToString) = 5, Mid(DBTB2(0).Item("公費請求額2").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費請求額2").ToString) = 4, Left(DBTB2(0).Item("公費請求額2").ToString, 1), "")))
-                        .Cells(54 + 62 * (i行 - 1), 61) = IIf(Len(DBTB2(0).Item("公費請求額2").ToString) = 6, Mid(DBTB2(0).Item("公費請求額2").ToString, 4, 1), IIf(Len(DBTB2(0).Item("公費請求額2").ToString) = 5, Mid(DBTB2(0).Item("公費請求額2").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費請求額2").ToString) = 4, Mid(DBTB2(0).Item("公費請求額2").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費請求額2").ToString) = 3, Left(DBTB2(0).Item("公費請求額2").ToString, 1), ""))))
-                        .Cells(54 + 62 * (i行 - 1), 65) = IIf(Len(DBTB2(0).Item("公費請求額2").ToString) = 6, Mid(DBTB2(0).Item("公費請求額2").ToString, 5, 1), IIf(Len(DBTB2(0).Item("公費請求額2").ToString) = 5, Mid(DBTB2(0).Item("公費請求額2").ToString, 4, 1), IIf(Len(DBTB2(0).Item("公費請求額2").ToString) = 4, Mid(DBTB2(0).Item("公費請求額2").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費請求額2").ToString) = 3, Mid(DBTB2(0).Item("公費請求額2").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費請求額2").ToString) = 2, Left(DBTB2(0).Item("公費請求額2").ToString, 1), "")))))
-                        .Cells(54 + 62 * (i行 - 1), 69) = IIf(DBTB2(0).Item("公費請求額2").ToString = 0, "", VB.Right(DBTB2(0).Item("公費請求額2").ToString, 1))
+                    If Not IsDBNull(DBTB2(0).Item("公費請求額12").ToString) Then
+                        .Cells(54 + 62 * (i行 - 1), 49) = IIf(Len(DBTB2(0).Item("公費請求額12").ToString) = 6, Left(DBTB2(0).Item("公費請求額12").ToString, 1), "")
+                        .Cells(54 + 62 * (i行 - 1), 53) = IIf(Len(DBTB2(0).Item("公費請求額12").ToString) = 6, Mid(DBTB2(0).Item("公費請求額12").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費請求額12").ToString) = 5, Left(DBTB2(0).Item("公費請求額12").ToString, 1), ""))
+                        .Cells(54 + 62 * (i行 - 1), 57) = IIf(Len(DBTB2(0).Item("公費請求額12").ToString) = 6, Mid(DBTB2(0).Item("公費請求額12").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費請求額12").ToString) = 5, Mid(DBTB2(0).Item("公費請求額12").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費請求額12").ToString) = 4, Left(DBTB2(0).Item("公費請求額12").ToString, 1), "")))
+                        .Cells(54 + 62 * (i行 - 1), 61) = IIf(Len(DBTB2(0).Item("公費請求額12").ToString) = 6, Mid(DBTB2(0).Item("公費請求額12").ToString, 4, 1), IIf(Len(DBTB2(0).Item("公費請求額12").ToString) = 5, Mid(DBTB2(0).Item("公費請求額12").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費請求額12").ToString) = 4, Mid(DBTB2(0).Item("公費請求額12").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費請求額12").ToString) = 3, Left(DBTB2(0).Item("公費請求額12").ToString, 1), ""))))
+                        .Cells(54 + 62 * (i行 - 1), 65) = IIf(Len(DBTB2(0).Item("公費請求額12").ToString) = 6, Mid(DBTB2(0).Item("公費請求額12").ToString, 5, 1), IIf(Len(DBTB2(0).Item("公費請求額12").ToString) = 5, Mid(DBTB2(0).Item("公費請求額12").ToString, 4, 1), IIf(Len(DBTB2(0).Item("公費請求額12").ToString) = 4, Mid(DBTB2(0).Item("公費請求額12").ToString, 3, 1), IIf(Len(DBTB2(0).Item("公費請求額12").ToString) = 3, Mid(DBTB2(0).Item("公費請求額12").ToString, 2, 1), IIf(Len(DBTB2(0).Item("公費請求額12").ToString) = 2, Left(DBTB2(0).Item("公費請求額12").ToString, 1), "")))))
+                        .Cells(54 + 62 * (i行 - 1), 69) = IIf(DBTB2(0).Item("公費請求額12").ToString = 0, "", VB.Right(DBTB2(0).Item("公費請求額12").ToString, 1))
                     End If
                 End If
                 If i行 = 2 Then
                     ' Int(group 2 public units × group 2 unit price × (fund 2 rate − insurance
                     ' rate) / 100) − group 2 copayment. Val stops at the first non-digit, so "90%"
                     ' reads as 90. Example: 1000 × 11.4 × (100 − 90) / 100 = 1140, and a copayment
-                    ' of 0 leaves 1140. This line has no null or empty check, and text that is not
-                    ' numeric throws InvalidCastException.
-                    i公費請求額_2 = Int(DBTB2(0).Item("公費分単位数2").ToString * DBTB2(0).Item("単位数単価2").ToString * (Val(DBTB2(0).Item("公費2給付率").ToString) - Val(DBTB2(0).Item("保険給付率").ToString)) / 100) - DBTB2(0).Item("利用者負担額2").ToString
+                    ' of 0 leaves 1140. A blank column counts as 0.
+                    i公費請求額_2 = Int(Val(DBTB2(0).Item("公費分単位数12").ToString) * Val(DBTB2(0).Item("単位数単価2").ToString) * (Val(DBTB2(0).Item("公費2給付率").ToString) - Val(DBTB2(0).Item("保険給付率").ToString)) / 100) - Val(DBTB2(0).Item("利用者負担額2").ToString)
                     .Cells(54 + 62 * (i行 - 1), 25) = IIf(Len(CStr(i公費請求額_2)) = 6, Left(i公費請求額_2, 1), "")
                     .Cells(54 + 62 * (i行 - 1), 29) = IIf(Len(CStr(i公費請求額_2)) = 6, Mid(i公費請求額_2, 2, 1), IIf(Len(CStr(i公費請求額_2)) = 5, Left(i公費請求額_2, 1), ""))
                     .Cells(54 + 62 * (i行 - 1), 33) = IIf(Len(CStr(i公費請求額_2)) = 6, Mid(i公費請求額_2, 3, 1), IIf(Len(CStr(i公費請求額_2)) = 5, Mid(i公費請求額_2, 2, 1), IIf(Len(CStr(i公費請求額_2)) = 4, Left(i公費請求額_2, 1), "")))

@@ -184,7 +184,7 @@ Public Class 明細書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("明細四郎", "明細公費", "明細居宅", "明細老健", "明細三公", "明細訪介", "明細訪看", "明細短生", "明細短病", "明細病三", "明細療養", "明細療公", "明細特養", "明細特公", "明細老公", "明細GH", "明細特定",
-                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二")
+                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二", "明細予看")
     End Sub
 
     Private Shared Sub 明細書を作る()
@@ -651,6 +651,43 @@ Public Class 明細書Tests
                 Assert.Equal("90", 枠(ws, "Y40", "AD40", "AI40"))
                 Assert.Equal("25244", 枠(ws, "Y41", "AD41", "AI41", "AN41", "AS41", "AX41"))
                 Assert.Equal({28049, 25244, 0, 2805}, 請求書の金額())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 介護予防訪問看護の明細書に明細と請求額が入る()
+        Run(Sub()
+                ' 様式第二の二: the 明細書 ran no amount step (様式第二3 then threw on the rate, read as "90%",
+                ' and on columns 様式第二 doesn't have); a line's count and units went 3 rows up
+                利用者を登録("明細予看", "予防", "介護予防訪問看護", 0)
+                サービスを入力("631111", 6)
+                サービスを入力("638000", 1)
+                明細書を作る()
+                失敗なく作った(1)
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第二の二複数公費）", "明細予看"))
+                Assert.Equal("予防訪問看護1", 枠(ws, "F26"))
+                Assert.Equal("631111", 枠(ws, "AI26", "AL26", "AO26", "AR26", "AU26", "AX26"))
+                Assert.Equal("310", 枠(ws, "BA26", "BD26", "BG26", "BJ26"))
+                Assert.Equal("6", 枠(ws, "BM26", "BP26"))
+                Assert.Equal("1860", 枠(ws, "BS26", "BV26", "BY26", "CB26", "CE26", "CH26"))
+                ' the 加算 has no units of its own in the sample table
+                Assert.Equal("予防特別地域訪問看護加算", 枠(ws, "F27"))
+                Assert.Equal("638000", 枠(ws, "AI27", "AL27", "AO27", "AR27", "AU27", "AX27"))
+                Assert.Equal("", 枠(ws, "BA27", "BD27", "BG27", "BJ27"))
+                ' 請求額集計欄: 種類 63, 6 days (the tens box blank), 310 × 6 = 1860 units at 11.40:
+                ' cost Int(21204.0), 90 %: claim Int(19083.6), user 21204 − 19083
+                Assert.Equal("63", 枠(ws, "Y41", "AC41"))
+                Assert.Equal("", 枠(ws, "Y42"))
+                Assert.Equal("6", 枠(ws, "AC42"))
+                Assert.Equal("1860", 枠(ws, "Y43", "AC43", "AG43", "AK43", "AO43", "AS43"))
+                Assert.Equal("1860", 枠(ws, "Y48", "AC48", "AG48", "AK48", "AO48", "AS48"))
+                Assert.Equal("90", 枠(ws, "EC48", "EG48", "EK48"))
+                Assert.Equal("1140", 枠(ws, "Y51", "AC51", "AG51", "AK51"))
+                Assert.Equal("19083", 枠(ws, "Y52", "AC52", "AG52", "AK52", "AO52", "AS52"))
+                Assert.Equal("19083", 枠(ws, "DQ52", "DU52", "DY52", "EC52", "EG52", "EK52"))
+                Assert.Equal("2121", 枠(ws, "Y53", "AC53", "AG53", "AK53", "AO53", "AS53"))
+                Assert.Equal("2121", 枠(ws, "DQ53", "DU53", "DY53", "EC53", "EG53", "EK53"))
+                Assert.Equal({21204, 19083, 0, 2121}, 請求書の金額())
             End Sub)
     End Sub
 
