@@ -443,11 +443,12 @@ Partial Module 様式第九保存
 
                             XT = Int(0 - IIf(IsDBNull(DT2(0)("利用者負担額公費分").ToString), 0, Val(DT2(0)("利用者負担額公費分").ToString)))
                         Else
-                            ' Public-fund claim = Int(public units × unit price × (public rate −
-                            ' insurance rate) / 100 − resident public co-pay). Example: 12345 × 10
-                            ' × (100 − 90) / 100 − 2000 = 10345. The .txt保険給付率 text must be
-                            ' numeric, or the subtraction throws.
-                            XT = Int((IIf(IsDBNull(DT2(0)("単位数合計公費分").ToString), 0, Val(DT2(0)("単位数合計公費分").ToString)) * IIf(IsDBNull(DT2(0)("単位数単価保険分").ToString), 0, Val(DT2(0)("単位数単価保険分").ToString)) * (IIf(IsDBNull(DT4(0)("公費給付率1").ToString), 0, Val(DT4(0)("公費給付率1").ToString)) - .txt保険給付率.Text) / 100) - IIf(IsDBNull(DT2(0)("利用者負担額公費分").ToString), 0, Val(DT2(0)("利用者負担額公費分").ToString)))
+                            ' Public-fund claim = what the public rate covers of Int(public units ×
+                            ' unit price), less what the insurance rate covers of it (rounded as the
+                            ' insurer claim) and the resident public co-pay. Example: Int(6582 ×
+                            ' 10.90) = 71743, 71743 − Int(71743 × 90 / 100) − 0 = 7175. The
+                            ' .txt保険給付率 text must be numeric, or the product throws.
+                            XT = Int(Int(IIf(IsDBNull(DT2(0)("単位数合計公費分").ToString), 0, Val(DT2(0)("単位数合計公費分").ToString)) * IIf(IsDBNull(DT2(0)("単位数単価保険分").ToString), 0, Val(DT2(0)("単位数単価保険分").ToString))) * IIf(IsDBNull(DT4(0)("公費給付率1").ToString), 0, Val(DT4(0)("公費給付率1").ToString)) / 100) - Int(Int(IIf(IsDBNull(DT2(0)("単位数合計公費分").ToString), 0, Val(DT2(0)("単位数合計公費分").ToString)) * IIf(IsDBNull(DT2(0)("単位数単価保険分").ToString), 0, Val(DT2(0)("単位数単価保険分").ToString))) * .txt保険給付率.Text / 100) - IIf(IsDBNull(DT2(0)("利用者負担額公費分").ToString), 0, Val(DT2(0)("利用者負担額公費分").ToString))
                         End If
                         cmd2.CommandText = "UPDATE 様式第九 SET 請求額公費分 ='" & XT & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cmd2.ExecuteNonQuery()

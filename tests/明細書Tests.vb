@@ -456,18 +456,19 @@ Public Class 明細書Tests
         Run(Sub()
                 ' 公費1 12 (100 %), 公費2 51 (100 %)
                 利用者を登録("明細老公", "介護", "介護老人保健施設", 2, 公費1と2を入れ替える:=True)
-                サービスを入力("521111", 11)
-                サービスを入力("529000", 5)
+                サービスを入力("521111", 8)
+                サービスを入力("529000", 2)
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("施設サービス介護給付費明細書（様式第九複数公費）", "明細老公"))
                 Assert.Equal("明細老公", 枠(ws, "U10"))
-                ' 695 × 11 + 511 × 5 = 10200 units at 10.90 yen: cost 111180, 90 %: claim 100062;
-                ' 公費1 pays the 10 % left (page 1), 公費2 nothing more (page 2), the user nothing
-                Assert.Equal("10200", 枠(ws, "AD48", "AI48", "AN48", "AS48", "AX48"))
-                Assert.Equal("100062", 枠(ws, "Y51", "AD51", "AI51", "AN51", "AS51", "AX51"))
-                Assert.Equal("11118", 枠(ws, "BH51", "BM51", "BR51", "BW51", "CB51"))
+                ' 695 × 8 + 511 × 2 = 6582 units at 10.90 yen: cost Int(71743.8), 90 %: claim Int(64568.7);
+                ' 公費1 pays all the insurance leaves, 71743 − 64568 (page 1), 公費2 nothing more (page 2),
+                ' the user nothing
+                Assert.Equal("6582", 枠(ws, "AD48", "AI48", "AN48", "AS48", "AX48"))
+                Assert.Equal("64568", 枠(ws, "Y51", "AD51", "AI51", "AN51", "AS51", "AX51"))
+                Assert.Equal("7175", 枠(ws, "BH51", "BM51", "BR51", "BW51", "CB51"))
                 Assert.Equal("0", 枠(ws, "BC112", "BH112", "BM112", "BR112", "BW112", "CB112"))
-                Assert.Equal({111180, 100062, 11118, 0}, 請求書の金額())
+                Assert.Equal({71743, 64568, 7175, 0}, 請求書の金額())
                 ' no 特定治療 in the month: its 公費 claim is 0, at the 公費 rate of 100 %
                 Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
                 g.様式第九TableAdapter.Fill(g.介護給付費請求業務_H27FYTrialDataSet.様式第九)
