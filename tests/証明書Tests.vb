@@ -213,6 +213,9 @@ Public Class 証明書Tests
                 Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書2複数公費", "証明予リ"))
                 Assert.Equal("予防通所リハ1", 枠(ws, "F26"))
                 Assert.Equal("予防通所リハ2", 枠(ws, "F27"))
+                ' each line's count and units on its own row (they went three rows up)
+                Assert.Equal("1", 枠(ws, "BP26"))
+                Assert.Equal("3715", 枠(ws, "BY27", "CB27", "CE27", "CH27"))
                 Assert.Equal("東京都千代田区千代田1-1", 枠(ws, "CQ12"))
                 ' 1812 + 3715 = 5527 units at 11.10: cost Int(61349.7), claim Int(61349 × 0.9), user 61349 − 55214
                 Assert.Equal("5527", 枠(ws, "AG48", "AK48", "AO48", "AS48"))
