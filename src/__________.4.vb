@@ -325,14 +325,14 @@ Partial Module 帳票様式第七の三作成
             End If
 
             '15. サービス単位合計(公費分）
-            If Not IsDBNull(dt帳票See(0).Item("単位数合計公費1分").ToString) Then
+            If Not IsDBNull(dt帳票See(0).Item("サービス単位数号家公費分").ToString) Then
                 ' This uses the same right alignment as the 事業分 total, at columns 71 to 101.
-                xlSheet.Cells(39, 71) = IIf(Len(dt帳票See(0).Item("単位数合計公費1分").ToString) = 6, Left(dt帳票See(0).Item("単位数合計公費1分").ToString, 1), "")
-                xlSheet.Cells(39, 77) = IIf(Len(dt帳票See(0).Item("単位数合計公費1分").ToString) = 6, Mid(dt帳票See(0).Item("単位数合計公費1分").ToString, 2, 1), IIf(Len(dt帳票See(0).Item("単位数合計公費1分").ToString) = 5, Left(dt帳票See(0).Item("単位数合計公費1分").ToString, 1), ""))
-                xlSheet.Cells(39, 83) = IIf(Len(dt帳票See(0).Item("単位数合計公費1分").ToString) = 6, Mid(dt帳票See(0).Item("単位数合計公費1分").ToString, 3, 1), IIf(Len(dt帳票See(0).Item("単位数合計公費1分").ToString) = 5, Mid(dt帳票See(0).Item("単位数合計公費1分").ToString, 2, 1), IIf(Len(dt帳票See(0).Item("単位数合計公費1分").ToString) = 4, Left(dt帳票See(0).Item("単位数合計公費1分").ToString, 1), "")))
-                xlSheet.Cells(39, 89) = IIf(Len(dt帳票See(0).Item("単位数合計公費1分").ToString) = 6, Mid(dt帳票See(0).Item("単位数合計公費1分").ToString, 4, 1), IIf(Len(dt帳票See(0).Item("単位数合計公費1分").ToString) = 5, Mid(dt帳票See(0).Item("単位数合計公費1分").ToString, 3, 1), IIf(Len(dt帳票See(0).Item("単位数合計公費1分").ToString) = 4, Mid(dt帳票See(0).Item("単位数合計公費1分").ToString, 2, 1), IIf(Len(dt帳票See(0).Item("単位数合計公費1分").ToString) = 3, Left(dt帳票See(0).Item("単位数合計公費1分").ToString, 1), ""))))
-                xlSheet.Cells(39, 95) = IIf(Len(dt帳票See(0).Item("単位数合計公費1分").ToString) = 6, Mid(dt帳票See(0).Item("単位数合計公費1分").ToString, 5, 1), IIf(Len(dt帳票See(0).Item("単位数合計公費1分").ToString) = 5, Mid(dt帳票See(0).Item("単位数合計公費1分").ToString, 4, 1), IIf(Len(dt帳票See(0).Item("単位数合計公費1分").ToString) = 4, Mid(dt帳票See(0).Item("単位数合計公費1分").ToString, 3, 1), IIf(Len(dt帳票See(0).Item("単位数合計公費1分").ToString) = 3, Mid(dt帳票See(0).Item("単位数合計公費1分").ToString, 2, 1), IIf(Len(dt帳票See(0).Item("単位数合計公費1分").ToString) = 2, Left(dt帳票See(0).Item("単位数合計公費1分").ToString, 1), "")))))
-                xlSheet.Cells(39, 101) = Right(dt帳票See(0).Item("単位数合計公費1分").ToString, 1)
+                xlSheet.Cells(39, 71) = IIf(Len(dt帳票See(0).Item("サービス単位数号家公費分").ToString) = 6, Left(dt帳票See(0).Item("サービス単位数号家公費分").ToString, 1), "")
+                xlSheet.Cells(39, 77) = IIf(Len(dt帳票See(0).Item("サービス単位数号家公費分").ToString) = 6, Mid(dt帳票See(0).Item("サービス単位数号家公費分").ToString, 2, 1), IIf(Len(dt帳票See(0).Item("サービス単位数号家公費分").ToString) = 5, Left(dt帳票See(0).Item("サービス単位数号家公費分").ToString, 1), ""))
+                xlSheet.Cells(39, 83) = IIf(Len(dt帳票See(0).Item("サービス単位数号家公費分").ToString) = 6, Mid(dt帳票See(0).Item("サービス単位数号家公費分").ToString, 3, 1), IIf(Len(dt帳票See(0).Item("サービス単位数号家公費分").ToString) = 5, Mid(dt帳票See(0).Item("サービス単位数号家公費分").ToString, 2, 1), IIf(Len(dt帳票See(0).Item("サービス単位数号家公費分").ToString) = 4, Left(dt帳票See(0).Item("サービス単位数号家公費分").ToString, 1), "")))
+                xlSheet.Cells(39, 89) = IIf(Len(dt帳票See(0).Item("サービス単位数号家公費分").ToString) = 6, Mid(dt帳票See(0).Item("サービス単位数号家公費分").ToString, 4, 1), IIf(Len(dt帳票See(0).Item("サービス単位数号家公費分").ToString) = 5, Mid(dt帳票See(0).Item("サービス単位数号家公費分").ToString, 3, 1), IIf(Len(dt帳票See(0).Item("サービス単位数号家公費分").ToString) = 4, Mid(dt帳票See(0).Item("サービス単位数号家公費分").ToString, 2, 1), IIf(Len(dt帳票See(0).Item("サービス単位数号家公費分").ToString) = 3, Left(dt帳票See(0).Item("サービス単位数号家公費分").ToString, 1), ""))))
+                xlSheet.Cells(39, 95) = IIf(Len(dt帳票See(0).Item("サービス単位数号家公費分").ToString) = 6, Mid(dt帳票See(0).Item("サービス単位数号家公費分").ToString, 5, 1), IIf(Len(dt帳票See(0).Item("サービス単位数号家公費分").ToString) = 5, Mid(dt帳票See(0).Item("サービス単位数号家公費分").ToString, 4, 1), IIf(Len(dt帳票See(0).Item("サービス単位数号家公費分").ToString) = 4, Mid(dt帳票See(0).Item("サービス単位数号家公費分").ToString, 3, 1), IIf(Len(dt帳票See(0).Item("サービス単位数号家公費分").ToString) = 3, Mid(dt帳票See(0).Item("サービス単位数号家公費分").ToString, 2, 1), IIf(Len(dt帳票See(0).Item("サービス単位数号家公費分").ToString) = 2, Left(dt帳票See(0).Item("サービス単位数号家公費分").ToString, 1), "")))))
+                xlSheet.Cells(39, 101) = Right(dt帳票See(0).Item("サービス単位数号家公費分").ToString, 1)
             End If
 
             '16. 単位数単価(事業所)
@@ -367,34 +367,34 @@ Partial Module 帳票様式第七の三作成
             If 利用者登録.txt公費3受給者番号.Text <> "" Then
                 If Not IsDBNull(dt帳票See(0).Item("給付率公費分").ToString) Then
                     xlSheet.Cells(41, 71) = IIf(dt帳票See(0).Item("給付率公費分").ToString = 100, 1, "")
-                    xlSheet.Cells(41, 77) = IIf(dt帳票See(0).Item("給付率公費分").ToString < 100, Left(dt帳票See(0).Item("公費3付率").ToString, 1), 0)
+                    xlSheet.Cells(41, 77) = IIf(dt帳票See(0).Item("給付率公費分").ToString < 100, Left(dt帳票See(0).Item("給付率公費分").ToString, 1), 0)
                     xlSheet.Cells(41, 83) = Right(dt帳票See(0).Item("給付率公費分").ToString, 1)
                 End If
             End If
             '17. 事業者請求額
-            If Not IsDBNull(dt帳票See(0).Item("事業者請求額事業分").ToString) Then
+            If Not IsDBNull(dt帳票See(0).Item("事業費請求額事業分").ToString) Then
                 ' This uses the same right alignment, in row 42 at columns 35 to 65.
-                xlSheet.Cells(42, 35) = IIf(Len(dt帳票See(0).Item("事業者請求額事業分").ToString) = 6, Left(dt帳票See(0).Item("事業者請求額事業分").ToString, 1), "")
-                xlSheet.Cells(42, 41) = IIf(Len(dt帳票See(0).Item("事業者請求額事業分").ToString) = 6, Mid(dt帳票See(0).Item("事業者請求額事業分").ToString, 2, 1), IIf(Len(dt帳票See(0).Item("事業者請求額事業分").ToString) = 5, Left(dt帳票See(0).Item("事業者請求額事業分").ToString, 1), ""))
-                xlSheet.Cells(42, 47) = IIf(Len(dt帳票See(0).Item("事業者請求額事業分").ToString) = 6, Mid(dt帳票See(0).Item("事業者請求額事業分").ToString, 3, 1), IIf(Len(dt帳票See(0).Item("事業者請求額事業分").ToString) = 5, Mid(dt帳票See(0).Item("事業者請求額事業分").ToString, 2, 1), IIf(Len(dt帳票See(0).Item("事業者請求額事業分").ToString) = 4, Left(dt帳票See(0).Item("事業者請求額事業分").ToString, 1), "")))
-                xlSheet.Cells(42, 53) = IIf(Len(dt帳票See(0).Item("事業者請求額事業分").ToString) = 6, Mid(dt帳票See(0).Item("事業者請求額事業分").ToString, 4, 1), IIf(Len(dt帳票See(0).Item("事業者請求額事業分").ToString) = 5, Mid(dt帳票See(0).Item("事業者請求額事業分").ToString, 3, 1), IIf(Len(dt帳票See(0).Item("事業者請求額事業分").ToString) = 4, Mid(dt帳票See(0).Item("事業者請求額事業分").ToString, 2, 1), IIf(Len(dt帳票See(0).Item("事業者請求額事業分").ToString) = 3, Left(dt帳票See(0).Item("事業者請求額事業分").ToString, 1), ""))))
-                xlSheet.Cells(42, 59) = IIf(Len(dt帳票See(0).Item("事業者請求額事業分").ToString) = 6, Mid(dt帳票See(0).Item("事業者請求額事業分").ToString, 5, 1), IIf(Len(dt帳票See(0).Item("事業者請求額事業分").ToString) = 5, Mid(dt帳票See(0).Item("事業者請求額事業分").ToString, 4, 1), IIf(Len(dt帳票See(0).Item("事業者請求額事業分").ToString) = 4, Mid(dt帳票See(0).Item("事業者請求額事業分").ToString, 3, 1), IIf(Len(dt帳票See(0).Item("事業者請求額事業分").ToString) = 3, Mid(dt帳票See(0).Item("事業者請求額事業分").ToString, 2, 1), IIf(Len(dt帳票See(0).Item("事業者請求額事業分").ToString) = 2, Left(dt帳票See(0).Item("事業者請求額事業分").ToString, 1), "")))))
-                xlSheet.Cells(42, 65) = Right(dt帳票See(0).Item("事業者請求額事業分").ToString, 1)
+                xlSheet.Cells(42, 35) = IIf(Len(dt帳票See(0).Item("事業費請求額事業分").ToString) = 6, Left(dt帳票See(0).Item("事業費請求額事業分").ToString, 1), "")
+                xlSheet.Cells(42, 41) = IIf(Len(dt帳票See(0).Item("事業費請求額事業分").ToString) = 6, Mid(dt帳票See(0).Item("事業費請求額事業分").ToString, 2, 1), IIf(Len(dt帳票See(0).Item("事業費請求額事業分").ToString) = 5, Left(dt帳票See(0).Item("事業費請求額事業分").ToString, 1), ""))
+                xlSheet.Cells(42, 47) = IIf(Len(dt帳票See(0).Item("事業費請求額事業分").ToString) = 6, Mid(dt帳票See(0).Item("事業費請求額事業分").ToString, 3, 1), IIf(Len(dt帳票See(0).Item("事業費請求額事業分").ToString) = 5, Mid(dt帳票See(0).Item("事業費請求額事業分").ToString, 2, 1), IIf(Len(dt帳票See(0).Item("事業費請求額事業分").ToString) = 4, Left(dt帳票See(0).Item("事業費請求額事業分").ToString, 1), "")))
+                xlSheet.Cells(42, 53) = IIf(Len(dt帳票See(0).Item("事業費請求額事業分").ToString) = 6, Mid(dt帳票See(0).Item("事業費請求額事業分").ToString, 4, 1), IIf(Len(dt帳票See(0).Item("事業費請求額事業分").ToString) = 5, Mid(dt帳票See(0).Item("事業費請求額事業分").ToString, 3, 1), IIf(Len(dt帳票See(0).Item("事業費請求額事業分").ToString) = 4, Mid(dt帳票See(0).Item("事業費請求額事業分").ToString, 2, 1), IIf(Len(dt帳票See(0).Item("事業費請求額事業分").ToString) = 3, Left(dt帳票See(0).Item("事業費請求額事業分").ToString, 1), ""))))
+                xlSheet.Cells(42, 59) = IIf(Len(dt帳票See(0).Item("事業費請求額事業分").ToString) = 6, Mid(dt帳票See(0).Item("事業費請求額事業分").ToString, 5, 1), IIf(Len(dt帳票See(0).Item("事業費請求額事業分").ToString) = 5, Mid(dt帳票See(0).Item("事業費請求額事業分").ToString, 4, 1), IIf(Len(dt帳票See(0).Item("事業費請求額事業分").ToString) = 4, Mid(dt帳票See(0).Item("事業費請求額事業分").ToString, 3, 1), IIf(Len(dt帳票See(0).Item("事業費請求額事業分").ToString) = 3, Mid(dt帳票See(0).Item("事業費請求額事業分").ToString, 2, 1), IIf(Len(dt帳票See(0).Item("事業費請求額事業分").ToString) = 2, Left(dt帳票See(0).Item("事業費請求額事業分").ToString, 1), "")))))
+                xlSheet.Cells(42, 65) = Right(dt帳票See(0).Item("事業費請求額事業分").ToString, 1)
             End If
             '18. 事業者請求額
-            If Not IsDBNull(dt帳票See(0).Item("事業者請求額公費分").ToString) Then
+            If Not IsDBNull(dt帳票See(0).Item("事業費請求額公費分").ToString) Then
                 ' This uses the same right alignment, in row 42 at columns 71 to 101.
-                xlSheet.Cells(42, 71) = IIf(Len(dt帳票See(0).Item("事業者請求額公費分").ToString) = 6, Left(dt帳票See(0).Item("事業者請求額公費分").ToString, 1), "")
-                xlSheet.Cells(42, 77) = IIf(Len(dt帳票See(0).Item("事業者請求額公費分").ToString) = 6, Mid(dt帳票See(0).Item("事業者請求額公費分").ToString, 2, 1), IIf(Len(dt帳票See(0).Item("事業者請求額公費分").ToString) = 5, Left(dt帳票See(0).Item("事業者請求額公費分").ToString, 1), ""))
-                xlSheet.Cells(42, 83) = IIf(Len(dt帳票See(0).Item("事業者請求額公費分").ToString) = 6, Mid(dt帳票See(0).Item("事業者請求額公費分").ToString, 3, 1), IIf(Len(dt帳票See(0).Item("事業者請求額公費分").ToString) = 5, Mid(dt帳票See(0).Item("事業者請求額公費分").ToString, 2, 1), IIf(Len(dt帳票See(0).Item("事業者請求額公費分").ToString) = 4, Left(dt帳票See(0).Item("事業者請求額公費分").ToString, 1), "")))
-                xlSheet.Cells(42, 89) = IIf(Len(dt帳票See(0).Item("事業者請求額公費分").ToString) = 6, Mid(dt帳票See(0).Item("事業者請求額公費分").ToString, 4, 1), IIf(Len(dt帳票See(0).Item("事業者請求額公費分").ToString) = 5, Mid(dt帳票See(0).Item("事業者請求額公費分").ToString, 3, 1), IIf(Len(dt帳票See(0).Item("事業者請求額公費分").ToString) = 4, Mid(dt帳票See(0).Item("事業者請求額公費分").ToString, 2, 1), IIf(Len(dt帳票See(0).Item("事業者請求額公費分").ToString) = 3, Left(dt帳票See(0).Item("事業者請求額公費分").ToString, 1), ""))))
-                xlSheet.Cells(42, 95) = IIf(Len(dt帳票See(0).Item("事業者請求額公費分").ToString) = 6, Mid(dt帳票See(0).Item("事業者請求額公費分").ToString, 5, 1), IIf(Len(dt帳票See(0).Item("事業者請求額公費分").ToString) = 5, Mid(dt帳票See(0).Item("事業者請求額公費分").ToString, 4, 1), IIf(Len(dt帳票See(0).Item("事業者請求額公費分").ToString) = 4, Mid(dt帳票See(0).Item("事業者請求額公費分").ToString, 3, 1), IIf(Len(dt帳票See(0).Item("事業者請求額公費分").ToString) = 3, Mid(dt帳票See(0).Item("事業者請求額公費分").ToString, 2, 1), IIf(Len(dt帳票See(0).Item("事業者請求額公費分").ToString) = 2, Left(dt帳票See(0).Item("事業者請求額公費分").ToString, 1), "")))))
-                xlSheet.Cells(42, 101) = Right(dt帳票See(0).Item("事業者請求額公費分").ToString, 1)
+                xlSheet.Cells(42, 71) = IIf(Len(dt帳票See(0).Item("事業費請求額公費分").ToString) = 6, Left(dt帳票See(0).Item("事業費請求額公費分").ToString, 1), "")
+                xlSheet.Cells(42, 77) = IIf(Len(dt帳票See(0).Item("事業費請求額公費分").ToString) = 6, Mid(dt帳票See(0).Item("事業費請求額公費分").ToString, 2, 1), IIf(Len(dt帳票See(0).Item("事業費請求額公費分").ToString) = 5, Left(dt帳票See(0).Item("事業費請求額公費分").ToString, 1), ""))
+                xlSheet.Cells(42, 83) = IIf(Len(dt帳票See(0).Item("事業費請求額公費分").ToString) = 6, Mid(dt帳票See(0).Item("事業費請求額公費分").ToString, 3, 1), IIf(Len(dt帳票See(0).Item("事業費請求額公費分").ToString) = 5, Mid(dt帳票See(0).Item("事業費請求額公費分").ToString, 2, 1), IIf(Len(dt帳票See(0).Item("事業費請求額公費分").ToString) = 4, Left(dt帳票See(0).Item("事業費請求額公費分").ToString, 1), "")))
+                xlSheet.Cells(42, 89) = IIf(Len(dt帳票See(0).Item("事業費請求額公費分").ToString) = 6, Mid(dt帳票See(0).Item("事業費請求額公費分").ToString, 4, 1), IIf(Len(dt帳票See(0).Item("事業費請求額公費分").ToString) = 5, Mid(dt帳票See(0).Item("事業費請求額公費分").ToString, 3, 1), IIf(Len(dt帳票See(0).Item("事業費請求額公費分").ToString) = 4, Mid(dt帳票See(0).Item("事業費請求額公費分").ToString, 2, 1), IIf(Len(dt帳票See(0).Item("事業費請求額公費分").ToString) = 3, Left(dt帳票See(0).Item("事業費請求額公費分").ToString, 1), ""))))
+                xlSheet.Cells(42, 95) = IIf(Len(dt帳票See(0).Item("事業費請求額公費分").ToString) = 6, Mid(dt帳票See(0).Item("事業費請求額公費分").ToString, 5, 1), IIf(Len(dt帳票See(0).Item("事業費請求額公費分").ToString) = 5, Mid(dt帳票See(0).Item("事業費請求額公費分").ToString, 4, 1), IIf(Len(dt帳票See(0).Item("事業費請求額公費分").ToString) = 4, Mid(dt帳票See(0).Item("事業費請求額公費分").ToString, 3, 1), IIf(Len(dt帳票See(0).Item("事業費請求額公費分").ToString) = 3, Mid(dt帳票See(0).Item("事業費請求額公費分").ToString, 2, 1), IIf(Len(dt帳票See(0).Item("事業費請求額公費分").ToString) = 2, Left(dt帳票See(0).Item("事業費請求額公費分").ToString, 1), "")))))
+                xlSheet.Cells(42, 101) = Right(dt帳票See(0).Item("事業費請求額公費分").ToString, 1)
             End If
 
             '----------------------------------------------------------------------'
             '入所されてない場合
-            If 利用者登録.opt住所地特例非対象者.Checked Then
+            If Not 利用者登録.opt住所地特例対象者.Checked Then
                 '19-1 短期入所サービス種類
                 For n As Integer = 0 To 提供サービス_実績フォロー.DataGridView2.RowCount - 1
                     ' Detail lines start at row 20, while the totals were already written to rows
@@ -467,7 +467,7 @@ Partial Module 帳票様式第七の三作成
                             xlSheet.Cells(20 + n, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(5).Value, 3, 1)
                             xlSheet.Cells(20 + n, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(5).Value, 4, 1)
                             xlSheet.Cells(20 + n, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(5).Value, 5, 1)
-                            xlSheet.Cells(20 + n, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(5).Value, 1))
+                            xlSheet.Cells(20 + n, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(5).Value, 1)
 
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(5).Value)) = 5 Then
@@ -494,7 +494,7 @@ Partial Module 帳票様式第七の三作成
                             xlSheet.Cells(20 + n, 77) = ""
                             xlSheet.Cells(20 + n, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(5).Value, 1))
                             xlSheet.Cells(20 + n, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(5).Value, 2, 1)
-                            xlSheet.Cells(20 + n, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(5).Value, 1))
+                            xlSheet.Cells(20 + n, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(5).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(5).Value)) = 2 Then
@@ -586,8 +586,7 @@ Partial Module 帳票様式第七の三作成
                     xlSheet.Cells(20 + n, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(10).Value)
 
                 Next
-                ' Both 住所地特例 branches write these two cells. If neither option is checked, no
-                ' detail lines and no row 49 values are written.
+                ' Both 住所地特例 branches write these two cells.
                 xlSheet.Cells(49, 119) = 1
                 xlSheet.Cells(49, 132) = 1
             End If
@@ -652,7 +651,7 @@ Partial Module 帳票様式第七の三作成
                             xlSheet.Cells(31 + n, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(5).Value, 3, 1)
                             xlSheet.Cells(31 + n, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(5).Value, 4, 1)
                             xlSheet.Cells(31 + n, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(5).Value, 5, 1)
-                            xlSheet.Cells(31 + n, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(5).Value, 1))
+                            xlSheet.Cells(31 + n, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(5).Value, 1)
 
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(5).Value)) = 5 Then
@@ -679,7 +678,7 @@ Partial Module 帳票様式第七の三作成
                             xlSheet.Cells(31 + n, 77) = ""
                             xlSheet.Cells(31 + n, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(5).Value, 1))
                             xlSheet.Cells(31 + n, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(5).Value, 2, 1)
-                            xlSheet.Cells(31 + n, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(5).Value, 1))
+                            xlSheet.Cells(31 + n, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(5).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(5).Value)) = 2 Then

@@ -24,6 +24,7 @@ Friend Module 帳票テスト
         Select Case 給付
             Case "地域" : f.rdb地域密着型.PerformClick()
             Case "予防" : f.rdb予防給付.PerformClick()
+            Case "総合" : f.opt日常生活支援総合事業.PerformClick()
             Case Else : f.rdb介護給付.PerformClick()
         End Select
         Pump()
@@ -184,7 +185,7 @@ Public Class 明細書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("明細四郎", "明細公費", "明細居宅", "明細老健", "明細三公", "明細訪介", "明細訪看", "明細短生", "明細短病", "明細病三", "明細療養", "明細療公", "明細特養", "明細特公", "明細老公", "明細GH", "明細特定",
-                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二")
+                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二", "明細七三")
     End Sub
 
     Private Shared Sub 明細書を作る()
@@ -617,6 +618,28 @@ Public Class 明細書Tests
                 Assert.Equal("4025", 枠(ws, "Y49", "AD49", "AI49", "AN49", "AS49", "AX49"))
                 Assert.Equal("1090", 枠(ws, "Y50", "AD50", "AI50", "AN50"))
                 Assert.Equal("39485", 枠(ws, "Y52", "AD52", "AI52", "AN52", "AS52", "AX52"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 介護予防ケアマネジメントの明細書と請求書の行ができる()
+        Run(Sub()
+                利用者を登録("明細七三", "総合", "介護予防ケアマネジメント", 0)
+                サービスを入力("AF1111", 1)
+                明細書を作る()
+                失敗なく作った(1)
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第七の三）", "明細七三"))
+                Assert.Equal("介護予防ケアマネジメントA", 枠(ws, "F24"))
+                Assert.Equal("AF1111", 枠(ws, "AI20", "AL20", "AO20", "AR20", "AU20", "AX20"))
+                Assert.Equal("430", 枠(ws, "BV20", "BY20", "CB20", "CE20", "CH20"))
+                ' 430 units once at the 1級地 price 11.40, 90 %: cost Int(4902.0), claim Int(4411.8), user 491
+                Assert.Equal("430", 枠(ws, "AI39", "AO39", "AU39", "BA39", "BG39", "BM39"))
+                Assert.Equal("1140", 枠(ws, "Y40", "AD40", "AI40", "AN40"))
+                Assert.Equal("4411", 枠(ws, "AI42", "AO42", "AU42", "BA42", "BG42", "BM42"))
+                Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+                g.請求書TableAdapter.Fill(g.介護給付費請求業務_H27FYTrialDataSet.請求書)
+                Dim r = g.介護給付費請求業務_H27FYTrialDataSet.請求書.Single()
+                Assert.Equal({430, 4902, 4411, 0, 491}, {r._単位数_点数, r.費用合計, r.保険請求額, r.公費請求額, r.利用者負担額})
             End Sub)
     End Sub
 End Class
