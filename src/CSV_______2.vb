@@ -35,7 +35,7 @@ Partial Public Class CSV形式データ保存2
                     ' continues to the message that follows.
                     If 提供サービス_実績フォロー.txtサービスコード.Text Like "1*" Or 提供サービス_実績フォロー.txtサービスコード.Text Like "31*" Or 提供サービス_実績フォロー.txtサービスコード.Text Like "71*" Or _
                         提供サービス_実績フォロー.txtサービスコード.Text Like "72*" Or 提供サービス_実績フォロー.txtサービスコード.Text Like "73*" Or 提供サービス_実績フォロー.txtサービスコード.Text Like "6*" Or _
-                    提供サービス_実績フォロー.txtサービスコード.Text Like "34*" Or 提供サービス_実績フォロー.txtサービスコード.Text Like "74*" Or 提供サービス_実績フォロー.txtサービスコード.Text Like "75*" Then
+                    提供サービス_実績フォロー.txtサービスコード.Text Like "34*" Or 提供サービス_実績フォロー.txtサービスコード.Text Like "74*" Or 提供サービス_実績フォロー.txtサービスコード.Text Like "75*" Or 提供サービス_実績フォロー.txtサービスコード.Text Like "A*" Then
                     ' With append set to False, each run replaces the whole file rather than
                     ' adding to it. Every line is written in Shift_JIS.
                     Dim sr As New System.IO.StreamWriter(Save, False, System.Text.Encoding.GetEncoding("Shift_JIS"))    ''#ファイル保存ステリーム設定
@@ -153,7 +153,7 @@ Partial Public Class CSV形式データ保存2
                                 tmpstr &= dr総合事業_介護予防ケアマネジメント_基本情報("居宅サービス計画事業所番号_居宅介護支援事業所") & ","
                                 tmpstr &= dr総合事業_介護予防ケアマネジメント_基本情報("開始年月日") & ","
                                 tmpstr &= dr総合事業_介護予防ケアマネジメント_基本情報("中止年月日") & ","
-                                tmpstr &= dr総合事業_介護予防ケアマネジメント_基本情報("_中止理由_入所前の状況コード") & ","
+                                tmpstr &= dr総合事業_介護予防ケアマネジメント_基本情報("中止理由・入所前の状況コード") & ","
                                 tmpstr &= dr総合事業_介護予防ケアマネジメント_基本情報("入所_院年月日") & ","
                                 tmpstr &= dr総合事業_介護予防ケアマネジメント_基本情報("退所_院年月日") & ","
                                 tmpstr &= dr総合事業_介護予防ケアマネジメント_基本情報("入所_院実日数") & ","

@@ -57,9 +57,8 @@ Module 介護給付費請求書情報保存
                             Else
                                 Record.請求情報区分コード = "01"
                             End If
-                        End If
                         ' 明細別請求情報区分
-                        If dset2(0)("法別").ToString = "12" Then
+                        ElseIf dset2(0)("法別").ToString = "12" Then
                             Dim stFile As String = dset2(0)("ファイル名").ToString
                             ' 明細別請求情報区分
                             If stFile Like "様式第七*" Then
@@ -189,9 +188,8 @@ Module 介護給付費請求書情報保存
                                 cmd.CommandText = "UPDATE 介護給付費請求書情報 SET 請求情報区分コード ='01' "
                                 cmd.ExecuteNonQuery()
                             End If
-                        End If
                         ' 明細別請求情報区分
-                        If dset2(0)("法別").ToString = "12" Then
+                        ElseIf dset2(0)("法別").ToString = "12" Then
                             Dim stFile As String = dset2(0)("ファイル名").ToString
                             If stFile Like "様式第七*" Then
                                 cmd.CommandText = "UPDATE 介護給付費請求書情報 SET 請求情報区分コード ='02' "

@@ -3,7 +3,8 @@ Imports System.Data.OleDb
 Partial Module 明細情報保存
 
     ''' <summary>
-    ''' Adds at most one 明細情報 row for the client and month chosen on the forms. The service-code
+    ''' Adds 明細情報 rows for the client and month chosen on the forms (the first block one per service
+    ''' code of the month, the others at most one). The service-code
     ''' prefix picks one of the If blocks below. No prefix is tested in two blocks, so only one
     ''' block runs per call, and a code matching no prefix writes nothing. Exceptions from the
     ''' queries or from the month conversion happen outside the Try blocks and reach the caller.
@@ -63,7 +64,8 @@ Partial Module 明細情報保存
             Dim dt介護記録サブ As DataTable
 
             da介護記録サブ = New OleDbDataAdapter(
-                "SELECT * FROM 介護記録サブ WHERE (介護記録サブ.サービスコード Like '1%' Or 介護記録サブ.サービスコード Like '31%' Or 介護記録サブ.サービスコード Like '71%' Or 介護記録サブ.サービスコード Like '72%' Or 介護記録サブ.サービスコード Like '73%' Or 介護記録サブ.サービスコード Like '6%' Or 介護記録サブ.サービスコード Like '34%' Or 介護記録サブ.サービスコード Like '74%' Or 介護記録サブ.サービスコード Like '75%') And 介護記録サブ.整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text), cn)
+                "SELECT * FROM 介護記録サブ WHERE (介護記録サブ.サービスコード Like '1%' Or 介護記録サブ.サービスコード Like '31%' Or 介護記録サブ.サービスコード Like '71%' Or 介護記録サブ.サービスコード Like '72%' Or 介護記録サブ.サービスコード Like '73%' Or 介護記録サブ.サービスコード Like '6%' Or 介護記録サブ.サービスコード Like '34%' Or 介護記録サブ.サービスコード Like '74%' Or 介護記録サブ.サービスコード Like '75%') And 介護記録サブ.実施年月=? And 介護記録サブ.整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text), cn)
+            da介護記録サブ.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
             dt介護記録サブ = New DataTable()
             '　実績をデータテーブルにセット
             da介護記録サブ.Fill(dt介護記録サブ)
@@ -72,9 +74,7 @@ Partial Module 明細情報保存
             ' whatever its service type. This keeps a repeated save from creating a second detail
             ' row.
             If dtMEISAI.Rows.Count = 0 Then
-                ' Every value below comes from row 0 of 介護記録サブ only, and any further matching rows
-                ' are ignored. This query has no ORDER BY, so the SQL does not fix which row comes
-                ' first.
+                ' Each service code of the month gets its own row.
                 If dt介護記録サブ.Rows.Count > 0 Then
                     Dim DataNew As 利用者登録
 
@@ -85,6 +85,7 @@ Partial Module 明細情報保存
                     With DataNew
                         ' The new row stays detached until Add at 93. An exception before that
                         ' point discards it, and nothing reaches the table.
+                        For i = 0 To dt介護記録サブ.Rows.Count - 1
                         Dim row1 As 介護給付費請求業務_H27FYTrialDataSet.明細情報Row =
                                 .介護給付費請求業務_H27FYTrialDataSet.明細情報.New明細情報Row
 
@@ -103,8 +104,8 @@ Partial Module 明細情報保存
                             ' characters, so "112345" gives "11" and "2345". Only a six-character
                             ' code is split exactly. With a shorter one the two parts overlap, and
                             ' with a longer one the middle characters are dropped.
-                            row1.サービス種類コード = Microsoft.VisualBasic.Left(dt介護記録サブ(0)("サービスコード").ToString(), 2)
-                            row1.サービス項目コード = Microsoft.VisualBasic.Right(dt介護記録サブ(0)("サービスコード").ToString(), 4)
+                            row1.サービス種類コード = Microsoft.VisualBasic.Left(dt介護記録サブ(i)("サービスコード").ToString(), 2)
+                            row1.サービス項目コード = Microsoft.VisualBasic.Right(dt介護記録サブ(i)("サービスコード").ToString(), 4)
                             ' For these three care types, 単位数 receives the four-letter text
                             ' "NULL", not DBNull. サービス単位数 at 87 is still computed from 合成単位数.
                             If .cbo介護の種類.Text = "福祉用具貸与" Or .cbo介護の種類.Text = "夜間対応型訪問介護" Or .cbo介護の種類.Text = "小規模多機能型居宅介護" Then
@@ -112,29 +113,29 @@ Partial Module 明細情報保存
                             Else
                                 ' Here 単位数 takes 合成単位数, while the other blocks take the 単位数 column
                                 ' instead.
-                                row1.単位数 = dt介護記録サブ(0)("合成単位数").ToString()
+                                row1.単位数 = dt介護記録サブ(i)("合成単位数").ToString()
                             End If
-                            row1.日数_回数 = dt介護記録サブ(0)("実績計").ToString()
+                            row1.日数_回数 = dt介護記録サブ(i)("実績計").ToString()
                             ' The share is written only when the recipient number is filled;
                             ' otherwise the column is left unset. For example, 実績計 8 and a ratio
                             ' of 0.5 give 4. Val always reads "." as the decimal point whatever
                             ' the culture, stops at the first character it cannot read, and gives
                             ' 0 for an empty ratio.
-                            If .txt公費1受給者番号.Text <> "" Then row1.公費1対象日数_回数 = Val(dt介護記録サブ(0)("実績計").ToString()) * Val(.txt公費日数の割合1.Text)
-                            If .txt公費2受給者番号.Text <> "" Then row1.公費2対象日数_回数 = Val(dt介護記録サブ(0)("実績計").ToString()) * Val(.txt公費日数の割合2.Text)
-                            If .txt公費3受給者番号.Text <> "" Then row1.公費3対象日数_回数 = Val(dt介護記録サブ(0)("実績計").ToString()) * Val(.txt公費日数の割合3.Text)
+                            If .txt公費1受給者番号.Text <> "" Then row1.公費1対象日数_回数 = Val(dt介護記録サブ(i)("実績計").ToString()) * Val(.txt公費日数の割合1.Text)
+                            If .txt公費2受給者番号.Text <> "" Then row1.公費2対象日数_回数 = Val(dt介護記録サブ(i)("実績計").ToString()) * Val(.txt公費日数の割合2.Text)
+                            If .txt公費3受給者番号.Text <> "" Then row1.公費3対象日数_回数 = Val(dt介護記録サブ(i)("実績計").ToString()) * Val(.txt公費日数の割合3.Text)
                             ' Total units are 実績計 times 合成単位数, for example 8 × 250 = 2000. A null
                             ' or empty field reads as 0 through Val, which makes the total 0.
-                            row1.サービス単位数 = Val(dt介護記録サブ(0)("実績計").ToString()) * Val(dt介護記録サブ(0)("合成単位数").ToString())
+                            row1.サービス単位数 = Val(dt介護記録サブ(i)("実績計").ToString()) * Val(dt介護記録サブ(i)("合成単位数").ToString())
                             ' Subsidy units are the total units times the subsidy day ratio, for
                             ' example 8 × 250 × 0.5 = 1000. The product is a Double and is
                             ' assigned without rounding.
-                            If .txt公費1受給者番号.Text <> "" Then row1.公費1対象サービス単位数 = Val(dt介護記録サブ(0)("実績計").ToString()) * Val(dt介護記録サブ(0)("合成単位数").ToString()) * Val(.txt公費日数の割合1.Text)
-                            If .txt公費2受給者番号.Text <> "" Then row1.公費2対象サービス単位数 = Val(dt介護記録サブ(0)("実績計").ToString()) * Val(dt介護記録サブ(0)("合成単位数").ToString()) * Val(.txt公費日数の割合2.Text)
-                            If .txt公費3受給者番号.Text <> "" Then row1.公費3対象サービス単位数 = Val(dt介護記録サブ(0)("実績計").ToString()) * Val(dt介護記録サブ(0)("合成単位数").ToString()) * Val(.txt公費日数の割合3.Text)
+                            If .txt公費1受給者番号.Text <> "" Then row1.公費1対象サービス単位数 = Val(dt介護記録サブ(i)("実績計").ToString()) * Val(dt介護記録サブ(i)("合成単位数").ToString()) * Val(.txt公費日数の割合1.Text)
+                            If .txt公費2受給者番号.Text <> "" Then row1.公費2対象サービス単位数 = Val(dt介護記録サブ(i)("実績計").ToString()) * Val(dt介護記録サブ(i)("合成単位数").ToString()) * Val(.txt公費日数の割合2.Text)
+                            If .txt公費3受給者番号.Text <> "" Then row1.公費3対象サービス単位数 = Val(dt介護記録サブ(i)("実績計").ToString()) * Val(dt介護記録サブ(i)("合成単位数").ToString()) * Val(.txt公費日数の割合3.Text)
                             ' DBNull.ToString() returns an empty string, so a null 摘要 is stored as
                             ' "".
-                            row1.摘要 = IIf(IsDBNull(dt介護記録サブ(0)("摘要").ToString()), "", dt介護記録サブ(0)("摘要").ToString())
+                            row1.摘要 = IIf(IsDBNull(dt介護記録サブ(i)("摘要").ToString()), "", dt介護記録サブ(i)("摘要").ToString())
 
                             ' Update sends every added, changed or deleted row of this 明細情報 table,
                             ' not only row1. It uses the adapter of 提供サービス_実績フォロー with the DataSet
@@ -149,6 +150,7 @@ Partial Module 明細情報保存
                             MsgBox(ex.Message, MsgBoxStyle.OkOnly, .Text)
                             Exit Sub
                         End Try
+                        Next
                     End With
                 Else
                 End If

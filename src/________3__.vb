@@ -285,32 +285,31 @@ Partial Module 帳票様式第二複数公費3作成
                 End If
                 If Not IsDBNull(ds(0)("名称1").ToString) Then .Cells(41 + 64 * (h - 1), 33) = ds(0)("名称1").ToString Else .Cells(41 + 64 * (h - 1), 33) = ""
 
-                ' サービス種類2 is a String and 12 is an Integer, so with Option Strict Off the text is
-                ' converted to Double before comparing. That means "13" and "013" both match 13,
-                ' and an empty or non-numeric code throws InvalidCastException. A code not in this
+                ' Val reads サービス種類2 as a number, so "13" and "013" both match 13, and an empty
+                ' (unused) kind matches none. A code not in this
                 ' list leaves column 57 with whatever the template held. Columns 81 and 105 below
                 ' follow the same rule. Column 33 gets its name from 名称1 instead of a code.
-                If ds(0)("サービス種類2").ToString = 12 Then .Cells(41 + 64 * (h - 1), 57) = "訪問入浴介護"
-                If ds(0)("サービス種類2").ToString = 13 Then .Cells(41 + 64 * (h - 1), 57) = "訪問看護"
-                If ds(0)("サービス種類2").ToString = 14 Then .Cells(41 + 64 * (h - 1), 57) = "訪問リハビリ"
-                If ds(0)("サービス種類2").ToString = 15 Then .Cells(41 + 64 * (h - 1), 57) = "通所介護"
-                If ds(0)("サービス種類2").ToString = 16 Then .Cells(41 + 64 * (h - 1), 57) = "通所リハビリ"
-                If ds(0)("サービス種類2").ToString = 17 Then .Cells(41 + 64 * (h - 1), 57) = "福祉用具貸与"
-                If ds(0)("サービス種類2").ToString = 31 Then .Cells(41 + 64 * (h - 1), 57) = "居宅療養管理指導"
-                If ds(0)("サービス種類3").ToString = 12 Then .Cells(41 + 64 * (h - 1), 81) = "訪問入浴介護"
-                If ds(0)("サービス種類3").ToString = 13 Then .Cells(41 + 64 * (h - 1), 81) = "訪問看護"
-                If ds(0)("サービス種類3").ToString = 14 Then .Cells(41 + 64 * (h - 1), 81) = "訪問リハビリ"
-                If ds(0)("サービス種類3").ToString = 15 Then .Cells(41 + 64 * (h - 1), 81) = "通所介護"
-                If ds(0)("サービス種類3").ToString = 16 Then .Cells(41 + 64 * (h - 1), 81) = "通所リハビリ"
-                If ds(0)("サービス種類3").ToString = 17 Then .Cells(41 + 64 * (h - 1), 81) = "福祉用具貸与"
-                If ds(0)("サービス種類3").ToString = 31 Then .Cells(41 + 64 * (h - 1), 81) = "居宅療養管理指導"
-                If ds(0)("サービス種類4").ToString = 12 Then .Cells(41 + 64 * (h - 1), 105) = "訪問入浴介護"
-                If ds(0)("サービス種類4").ToString = 13 Then .Cells(41 + 64 * (h - 1), 105) = "訪問看護"
-                If ds(0)("サービス種類4").ToString = 14 Then .Cells(41 + 64 * (h - 1), 105) = "訪問リハビリ"
-                If ds(0)("サービス種類4").ToString = 15 Then .Cells(41 + 64 * (h - 1), 105) = "通所介護"
-                If ds(0)("サービス種類4").ToString = 16 Then .Cells(41 + 64 * (h - 1), 105) = "通所リハビリ"
-                If ds(0)("サービス種類4").ToString = 17 Then .Cells(41 + 64 * (h - 1), 105) = "福祉用具貸与"
-                If ds(0)("サービス種類4").ToString = 31 Then .Cells(41 + 64 * (h - 1), 105) = "居宅療養管理指導"
+                If Val(ds(0)("サービス種類2").ToString) = 12 Then .Cells(41 + 64 * (h - 1), 57) = "訪問入浴介護"
+                If Val(ds(0)("サービス種類2").ToString) = 13 Then .Cells(41 + 64 * (h - 1), 57) = "訪問看護"
+                If Val(ds(0)("サービス種類2").ToString) = 14 Then .Cells(41 + 64 * (h - 1), 57) = "訪問リハビリ"
+                If Val(ds(0)("サービス種類2").ToString) = 15 Then .Cells(41 + 64 * (h - 1), 57) = "通所介護"
+                If Val(ds(0)("サービス種類2").ToString) = 16 Then .Cells(41 + 64 * (h - 1), 57) = "通所リハビリ"
+                If Val(ds(0)("サービス種類2").ToString) = 17 Then .Cells(41 + 64 * (h - 1), 57) = "福祉用具貸与"
+                If Val(ds(0)("サービス種類2").ToString) = 31 Then .Cells(41 + 64 * (h - 1), 57) = "居宅療養管理指導"
+                If Val(ds(0)("サービス種類3").ToString) = 12 Then .Cells(41 + 64 * (h - 1), 81) = "訪問入浴介護"
+                If Val(ds(0)("サービス種類3").ToString) = 13 Then .Cells(41 + 64 * (h - 1), 81) = "訪問看護"
+                If Val(ds(0)("サービス種類3").ToString) = 14 Then .Cells(41 + 64 * (h - 1), 81) = "訪問リハビリ"
+                If Val(ds(0)("サービス種類3").ToString) = 15 Then .Cells(41 + 64 * (h - 1), 81) = "通所介護"
+                If Val(ds(0)("サービス種類3").ToString) = 16 Then .Cells(41 + 64 * (h - 1), 81) = "通所リハビリ"
+                If Val(ds(0)("サービス種類3").ToString) = 17 Then .Cells(41 + 64 * (h - 1), 81) = "福祉用具貸与"
+                If Val(ds(0)("サービス種類3").ToString) = 31 Then .Cells(41 + 64 * (h - 1), 81) = "居宅療養管理指導"
+                If Val(ds(0)("サービス種類4").ToString) = 12 Then .Cells(41 + 64 * (h - 1), 105) = "訪問入浴介護"
+                If Val(ds(0)("サービス種類4").ToString) = 13 Then .Cells(41 + 64 * (h - 1), 105) = "訪問看護"
+                If Val(ds(0)("サービス種類4").ToString) = 14 Then .Cells(41 + 64 * (h - 1), 105) = "訪問リハビリ"
+                If Val(ds(0)("サービス種類4").ToString) = 15 Then .Cells(41 + 64 * (h - 1), 105) = "通所介護"
+                If Val(ds(0)("サービス種類4").ToString) = 16 Then .Cells(41 + 64 * (h - 1), 105) = "通所リハビリ"
+                If Val(ds(0)("サービス種類4").ToString) = 17 Then .Cells(41 + 64 * (h - 1), 105) = "福祉用具貸与"
+                If Val(ds(0)("サービス種類4").ToString) = 31 Then .Cells(41 + 64 * (h - 1), 105) = "居宅療養管理指導"
 
             Next h
             'サービス

@@ -108,32 +108,19 @@ Module 新規保存_更新保存
                             hhm_1.公費1給付率 = IIf(.txt公費1給付率.Text = "", "", .txt保険給付率.Text)
 
                             ' A null column turns into "" through ToString, and Val("") is 0, so
-                            ' empty figures add nothing. Only the first 様式第七の三 row is read. This
-                            ' total uses 計画単位数1 alone.
-                            hhm_1.合計情報事業サービス単位数 = IIf(IsDBNull(d14dst2(0)("計画単位数1").ToString), 0, Val(d14dst2(0)("計画単位数1").ToString))
+                            ' empty figures add nothing. Only the first 様式第七の三 row is read.
+                            hhm_1.合計情報事業サービス単位数 = IIf(IsDBNull(d14dst2(0)("サービス単位数合計事業分").ToString), 0, Val(d14dst2(0)("サービス単位数合計事業分").ToString))
                             hhm_1.合計情報事業請求額 = _
-                            IIf(IsDBNull(d14dst2(0)("保険請求額1").ToString), 0, Val(d14dst2(0)("保険請求額1").ToString)) + _
-                            IIf(IsDBNull(d14dst2(0)("保険請求額2").ToString), 0, Val(d14dst2(0)("保険請求額2").ToString)) + _
-                            IIf(IsDBNull(d14dst2(0)("保険請求額3").ToString), 0, Val(d14dst2(0)("保険請求額3").ToString)) + _
-                            IIf(IsDBNull(d14dst2(0)("保険請求額4").ToString), 0, Val(d14dst2(0)("保険請求額4").ToString))
+                            IIf(IsDBNull(d14dst2(0)("事業費請求額事業分").ToString), 0, Val(d14dst2(0)("事業費請求額事業分").ToString))
 
                             ' Public-funding 1 totals are written only when a recipient number is
                             ' entered. Otherwise those columns keep their default.
                             If .txt公費1受給者番号.Text <> "" Then
-                                ' Sums planned units 1-4 and multiplies by the public-funding day
-                                ' ratio. For example (100+200+0+0) × 0.5 = 150. A missing ratio
-                                ' makes the result 0.
                                 hhm_1.合計情報公費1サービス単位数 = _
-                              (IIf(IsDBNull(d14dst2(0)("計画単位数1").ToString), 0, Val(d14dst2(0)("計画単位数1").ToString)) + _
-                              IIf(IsDBNull(d14dst2(0)("計画単位数2").ToString), 0, Val(d14dst2(0)("計画単位数2").ToString)) + _
-                              IIf(IsDBNull(d14dst2(0)("計画単位数3").ToString), 0, Val(d14dst2(0)("計画単位数3").ToString)) + _
-                              IIf(IsDBNull(d14dst2(0)("計画単位数4").ToString), 0, Val(d14dst2(0)("計画単位数4").ToString))) * IIf(IsDBNull(d14dst2(0)("公費1日数の割合").ToString), 0, Val(d14dst2(0)("公費1日数の割合").ToString))
+                              IIf(IsDBNull(d14dst2(0)("サービス単位数号家公費分").ToString), 0, Val(d14dst2(0)("サービス単位数号家公費分").ToString))
 
                                 hhm_1.合計情報公費1請求額 = _
-                                IIf(IsDBNull(d14dst2(0)("公費請求額11").ToString), 0, Val(d14dst2(0)("公費請求額11").ToString)) + _
-                                IIf(IsDBNull(d14dst2(0)("公費請求額12").ToString), 0, Val(d14dst2(0)("公費請求額12").ToString)) + _
-                                IIf(IsDBNull(d14dst2(0)("公費請求額13").ToString), 0, Val(d14dst2(0)("公費請求額13").ToString)) + _
-                                IIf(IsDBNull(d14dst2(0)("公費請求額14").ToString), 0, Val(d14dst2(0)("公費請求額14").ToString))
+                                IIf(IsDBNull(d14dst2(0)("事業費請求額公費分").ToString), 0, Val(d14dst2(0)("事業費請求額公費分").ToString))
 
                             End If
 
@@ -353,11 +340,8 @@ Module 新規保存_更新保存
                                                Mid(.txt認定有効期間終了.Text, 5, 2) &
                                                Microsoft.VisualBasic.Right(.txt認定有効期間終了.Text, 2),
                                                IIf(.txt公費1給付率.Text = "", "", .txt保険給付率.Text),
-                                               IIf(IsDBNull(d14dst2(0)("計画単位数1").ToString), 0, Val(d14dst2(0)("計画単位数1").ToString)),
-                                               (IIf(IsDBNull(d14dst2(0)("保険請求額1").ToString), 0, Val(d14dst2(0)("保険請求額1").ToString)) +
-                                                IIf(IsDBNull(d14dst2(0)("保険請求額2").ToString), 0, Val(d14dst2(0)("保険請求額2").ToString)) +
-                                                IIf(IsDBNull(d14dst2(0)("保険請求額3").ToString), 0, Val(d14dst2(0)("保険請求額3").ToString)) +
-                                                IIf(IsDBNull(d14dst2(0)("保険請求額4").ToString), 0, Val(d14dst2(0)("保険請求額4").ToString))),
+                                               IIf(IsDBNull(d14dst2(0)("サービス単位数合計事業分").ToString), 0, Val(d14dst2(0)("サービス単位数合計事業分").ToString)),
+                                               IIf(IsDBNull(d14dst2(0)("事業費請求額事業分").ToString), 0, Val(d14dst2(0)("事業費請求額事業分").ToString)),
                                                .txt被保険者番号.Text)
                                 cmd.ExecuteNonQuery()
 
@@ -367,15 +351,8 @@ Module 新規保存_更新保存
                                     cmd.CommandText = "UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_基本情報 SET 合計情報公費1サービス単位数 = ?, " &
                                                       "合計情報公費1請求額 = ? " &
                                                       "WHERE 被保険者番号 = ?"
-                                    パラメータ設定(cmd, ((IIf(IsDBNull(d14dst2(0)("計画単位数1").ToString), 0, Val(d14dst2(0)("計画単位数1").ToString)) +
-                                                         IIf(IsDBNull(d14dst2(0)("計画単位数2").ToString), 0, Val(d14dst2(0)("計画単位数2").ToString)) +
-                                                         IIf(IsDBNull(d14dst2(0)("計画単位数3").ToString), 0, Val(d14dst2(0)("計画単位数3").ToString)) +
-                                                         IIf(IsDBNull(d14dst2(0)("計画単位数4").ToString), 0, Val(d14dst2(0)("計画単位数4").ToString))) *
-                                                        IIf(IsDBNull(d14dst2(0)("公費1日数の割合").ToString), 0, Val(d14dst2(0)("公費1日数の割合").ToString))),
-                                                   (IIf(IsDBNull(d14dst2(0)("公費請求額11").ToString), 0, Val(d14dst2(0)("公費請求額11").ToString)) +
-                                                    IIf(IsDBNull(d14dst2(0)("公費請求額12").ToString), 0, Val(d14dst2(0)("公費請求額12").ToString)) +
-                                                    IIf(IsDBNull(d14dst2(0)("公費請求額13").ToString), 0, Val(d14dst2(0)("公費請求額13").ToString)) +
-                                                    IIf(IsDBNull(d14dst2(0)("公費請求額14").ToString), 0, Val(d14dst2(0)("公費請求額14").ToString))),
+                                    パラメータ設定(cmd, IIf(IsDBNull(d14dst2(0)("サービス単位数号家公費分").ToString), 0, Val(d14dst2(0)("サービス単位数号家公費分").ToString)),
+                                                   IIf(IsDBNull(d14dst2(0)("事業費請求額公費分").ToString), 0, Val(d14dst2(0)("事業費請求額公費分").ToString)),
                                                    .txt被保険者番号.Text)
                                     cmd.ExecuteNonQuery()
                                 End If

@@ -297,30 +297,30 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
             Else
                 ExcelSheet1.Cells(41 + (64 * (i - 1)), 33) = ""
             End If
-            ' The column text is compared with a number, so it is converted to a number first.
+            ' Val reads the column text as a number (an empty, unused type matches none).
             ' Only codes 12 to 17 and 31 have a name. Any other code leaves column 57 (81 and 105
             ' for types 3 and 4) as it is in the workbook.
-            If ds1(0)("サービス種類2").ToString = 12 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 57) = "訪問入浴介護"
-            If ds1(0)("サービス種類2").ToString = 13 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 57) = "訪問看護"
-            If ds1(0)("サービス種類2").ToString = 14 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 57) = "訪問リハビリ"
-            If ds1(0)("サービス種類2").ToString = 15 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 57) = "通所介護"
-            If ds1(0)("サービス種類2").ToString = 16 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 57) = "通所リハビリ"
-            If ds1(0)("サービス種類2").ToString = 17 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 57) = "福祉用具貸与"
-            If ds1(0)("サービス種類2").ToString = 31 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 57) = "居宅療養管理指導"
-            If ds1(0)("サービス種類3").ToString = 12 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 81) = "訪問入浴介護"
-            If ds1(0)("サービス種類3").ToString = 13 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 81) = "訪問看護"
-            If ds1(0)("サービス種類3").ToString = 14 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 81) = "訪問リハビリ"
-            If ds1(0)("サービス種類3").ToString = 15 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 81) = "通所介護"
-            If ds1(0)("サービス種類3").ToString = 16 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 81) = "通所リハビリ"
-            If ds1(0)("サービス種類3").ToString = 17 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 81) = "福祉用具貸与"
-            If ds1(0)("サービス種類3").ToString = 31 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 81) = "居宅療養管理指導"
-            If ds1(0)("サービス種類4").ToString = 12 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 105) = "訪問入浴介護"
-            If ds1(0)("サービス種類4").ToString = 13 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 105) = "訪問看護"
-            If ds1(0)("サービス種類4").ToString = 14 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 105) = "訪問リハビリ"
-            If ds1(0)("サービス種類4").ToString = 15 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 105) = "通所介護"
-            If ds1(0)("サービス種類4").ToString = 16 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 105) = "通所リハビリ"
-            If ds1(0)("サービス種類4").ToString = 17 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 105) = "福祉用具貸与"
-            If ds1(0)("サービス種類4").ToString = 31 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 105) = "居宅療養管理指導"
+            If Val(ds1(0)("サービス種類2").ToString) = 12 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 57) = "訪問入浴介護"
+            If Val(ds1(0)("サービス種類2").ToString) = 13 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 57) = "訪問看護"
+            If Val(ds1(0)("サービス種類2").ToString) = 14 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 57) = "訪問リハビリ"
+            If Val(ds1(0)("サービス種類2").ToString) = 15 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 57) = "通所介護"
+            If Val(ds1(0)("サービス種類2").ToString) = 16 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 57) = "通所リハビリ"
+            If Val(ds1(0)("サービス種類2").ToString) = 17 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 57) = "福祉用具貸与"
+            If Val(ds1(0)("サービス種類2").ToString) = 31 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 57) = "居宅療養管理指導"
+            If Val(ds1(0)("サービス種類3").ToString) = 12 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 81) = "訪問入浴介護"
+            If Val(ds1(0)("サービス種類3").ToString) = 13 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 81) = "訪問看護"
+            If Val(ds1(0)("サービス種類3").ToString) = 14 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 81) = "訪問リハビリ"
+            If Val(ds1(0)("サービス種類3").ToString) = 15 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 81) = "通所介護"
+            If Val(ds1(0)("サービス種類3").ToString) = 16 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 81) = "通所リハビリ"
+            If Val(ds1(0)("サービス種類3").ToString) = 17 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 81) = "福祉用具貸与"
+            If Val(ds1(0)("サービス種類3").ToString) = 31 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 81) = "居宅療養管理指導"
+            If Val(ds1(0)("サービス種類4").ToString) = 12 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 105) = "訪問入浴介護"
+            If Val(ds1(0)("サービス種類4").ToString) = 13 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 105) = "訪問看護"
+            If Val(ds1(0)("サービス種類4").ToString) = 14 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 105) = "訪問リハビリ"
+            If Val(ds1(0)("サービス種類4").ToString) = 15 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 105) = "通所介護"
+            If Val(ds1(0)("サービス種類4").ToString) = 16 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 105) = "通所リハビリ"
+            If Val(ds1(0)("サービス種類4").ToString) = 17 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 105) = "福祉用具貸与"
+            If Val(ds1(0)("サービス種類4").ToString) = 31 Then ExcelSheet1.Cells(41 + (64 * (i - 1)), 105) = "居宅療養管理指導"
         Next
 
         For i = 1 To 3

@@ -61,11 +61,10 @@ Module 介護予防_日常生活総合事業費請求書情報保存
                                 Case Else
                                     dr.請求情報区分コード = "01"   '通常  請求のレコードを入力
                             End Select
-                        End If
 
                         'クエリの法別の内容が 12 の場合、ファイル名から介護予防か日常生活総合事業のいずれかを判断して、
                         '02　または 01 とする
-                        If dt1(0).Item("法別").ToString = "12" Then
+                        ElseIf dt1(0).Item("法別").ToString = "12" Then
                             Select Case dt1(0).Item("ファイル名").ToString
                                 Case "様式第七*"
                                     dr.請求情報区分コード = "02" '訪問看護療養費レコードを入力
@@ -73,8 +72,6 @@ Module 介護予防_日常生活総合事業費請求書情報保存
                                     dr.請求情報区分コード = "01"   '通常  請求のレコードを入力
                             End Select
                         Else
-                            ' This check runs after the "0*" branch, so for any 法別 other than "12"
-                            ' the code set there is replaced by "0".
                             dr.請求情報区分コード = "0"   '通常  請求のレコードを入力
                         End If
 

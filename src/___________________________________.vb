@@ -63,45 +63,15 @@ Module 介護予防_日常生活支援総合事業_介護予防ケアマネジ�
                             NEW集計予祢.証記載保険者番号 = IIf(.保険者番号.Text = "", "", .保険者番号.Text)
                             NEW集計予祢.被保険者番号 = IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text)
 
-                            ' DBNull.ToString gives "", so a null service type counts as empty.
-                            ' The four slots are checked in order and each filled slot overwrites
-                            ' the same fields, so the last filled slot wins. If all four are
-                            ' empty, only the header fields are saved.
-                            If dt予防実績情報.Rows(0).Item("サービス種類1").ToString <> "" Then
+                            ' DBNull.ToString gives "", so a 様式第七の三 row without units saves only
+                            ' the header fields.
+                            If dt予防実績情報.Rows(0).Item("サービス単位数合計事業分").ToString <> "" Then
                                 NEW集計予祢.サービス種類コード = "AF"
-                                NEW集計予祢.保険単位数合計 = dt予防実績情報.Rows(0).Item("給付単位数1").ToString
-                                NEW集計予祢.保険単位数単価 = dt予防実績情報.Rows(0).Item("単位数単価1").ToString
-                                NEW集計予祢.保険請求額 = dt予防実績情報.Rows(0).Item("保険請求額1").ToString
-                                NEW集計予祢.公費1単位数合計 = dt予防実績情報.Rows(0).Item("公費分単位数11").ToString
-                                NEW集計予祢.公費1請求額 = dt予防実績情報.Rows(0).Item("公費請求額11").ToString
-                            End If
-
-                            If dt予防実績情報.Rows(0).Item("サービス種類2").ToString <> "" Then
-                                NEW集計予祢.サービス種類コード = "AF"
-                                NEW集計予祢.保険単位数合計 = dt予防実績情報.Rows(0).Item("給付単位数2").ToString
-                                NEW集計予祢.保険単位数単価 = dt予防実績情報.Rows(0).Item("単位数単価2").ToString
-                                NEW集計予祢.保険請求額 = dt予防実績情報.Rows(0).Item("保険請求額2").ToString
-                                NEW集計予祢.公費1単位数合計 = dt予防実績情報.Rows(0).Item("公費分単位数12").ToString
-                                NEW集計予祢.公費1請求額 = dt予防実績情報.Rows(0).Item("公費請求額12").ToString
-                            End If
-
-
-                            If dt予防実績情報.Rows(0).Item("サービス種類3").ToString <> "" Then
-                                NEW集計予祢.サービス種類コード = "AF"
-                                NEW集計予祢.保険単位数合計 = dt予防実績情報.Rows(0).Item("給付単位数3").ToString
-                                NEW集計予祢.保険単位数単価 = dt予防実績情報.Rows(0).Item("単位数単価3").ToString
-                                NEW集計予祢.保険請求額 = dt予防実績情報.Rows(0).Item("保険請求額3").ToString
-                                NEW集計予祢.公費1単位数合計 = dt予防実績情報.Rows(0).Item("公費分単位数13").ToString
-                                NEW集計予祢.公費1請求額 = dt予防実績情報.Rows(0).Item("公費請求額13").ToString
-                            End If
-
-                            If dt予防実績情報.Rows(0).Item("サービス種類4").ToString <> "" Then
-                                NEW集計予祢.サービス種類コード = "AF"
-                                NEW集計予祢.保険単位数合計 = dt予防実績情報.Rows(0).Item("給付単位数4").ToString
-                                NEW集計予祢.保険単位数単価 = dt予防実績情報.Rows(0).Item("単位数単価4").ToString
-                                NEW集計予祢.保険請求額 = dt予防実績情報.Rows(0).Item("保険請求額4").ToString
-                                NEW集計予祢.公費1単位数合計 = dt予防実績情報.Rows(0).Item("公費分単位数14").ToString
-                                NEW集計予祢.公費1請求額 = dt予防実績情報.Rows(0).Item("公費請求額14").ToString
+                                NEW集計予祢.保険単位数合計 = dt予防実績情報.Rows(0).Item("サービス単位数合計事業分").ToString
+                                NEW集計予祢.保険単位数単価 = dt予防実績情報.Rows(0).Item("単位数単価事業分").ToString
+                                NEW集計予祢.保険請求額 = dt予防実績情報.Rows(0).Item("事業費請求額事業分").ToString
+                                NEW集計予祢.公費1単位数合計 = dt予防実績情報.Rows(0).Item("サービス単位数号家公費分").ToString
+                                NEW集計予祢.公費1請求額 = dt予防実績情報.Rows(0).Item("事業費請求額公費分").ToString
                             End If
 
                             ' The row must be added to the table before Update, or Update has
@@ -173,12 +143,10 @@ Module 介護予防_日常生活支援総合事業_介護予防ケアマネジ�
                                 ' above used the other form's combo, so both must match.
                                 Dim 提供年月 As String = (CDbl(Mid(.cbo実施年月.Text, 2, 2)) + 1988) & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2)
 
-                                ' Also rewrites 交換情報識別番号 as the text '7131', which is not the 8171
-                                ' that 新規保存 stores.
                                 cmd2.CommandText = "UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_集計情報" &
                                                                 " SET" &
                                                                 " " & "被保険者番号" & " = ?, " &
-                                                                "交換情報識別番号 ='7131', " &
+                                                                "交換情報識別番号 ='8171', " &
                                                                 "レコード種別コード = '10', " &
                                                                 "サービス提供年月 = ?, " &
                                                                 "事業所番号 = ?, " &
@@ -200,10 +168,9 @@ Module 介護予防_日常生活支援総合事業_介護予防ケアマネジ�
                                 ' written.
                                 cmd2.ExecuteNonQuery()
 
-                                ' As in 新規保存, each filled slot overwrites the amounts in turn, so
-                                ' the last filled slot's figures remain. Unlike slots 2–4, slot 1
-                                ' leaves 保険利用者負担額 unchanged.
-                                If dt予防実績情報.Rows(0).Item("サービス種類1").ToString <> "" Then
+                                ' As in 新規保存, the amounts are written when the 様式第七の三 row has units;
+                                ' 保険利用者負担額 is left unchanged.
+                                If dt予防実績情報.Rows(0).Item("サービス単位数合計事業分").ToString <> "" Then
                                     cmd2.CommandText = "UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_集計情報" &
                                                                     " SET" &
                                                                     " " & "被保険者番号" & " = ?, " &
@@ -216,91 +183,11 @@ Module 介護予防_日常生活支援総合事業_介護予防ケアマネジ�
                                                                     "WHERE 被保険者番号 = ? AND サービス提供年月 = ?"
                                     cmd2.Parameters.Clear()
                                     cmd2.Parameters.AddWithValue("被保険者番号", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
-                                    cmd2.Parameters.AddWithValue("保険単位数合計", IIf(dt予防実績情報.Rows(0).Item("給付単位数1").ToString = "", "", dt予防実績情報.Rows(0).Item("給付単位数1").ToString))
-                                    cmd2.Parameters.AddWithValue("保険単位数単価", IIf(dt予防実績情報.Rows(0).Item("単位数単価1").ToString = "", "", dt予防実績情報.Rows(0).Item("単位数単価1").ToString))
-                                    cmd2.Parameters.AddWithValue("保険請求額", IIf(dt予防実績情報.Rows(0).Item("保険請求額1").ToString = "", "", dt予防実績情報.Rows(0).Item("保険請求額1").ToString))
-                                    cmd2.Parameters.AddWithValue("公費1単位数合計", IIf(dt予防実績情報.Rows(0).Item("公費分単位数11").ToString = "", "", dt予防実績情報.Rows(0).Item("公費分単位数11").ToString))
-                                    cmd2.Parameters.AddWithValue("公費1請求額", IIf(dt予防実績情報.Rows(0).Item("公費請求額11").ToString = "", "", dt予防実績情報.Rows(0).Item("公費請求額11").ToString))
-                                    cmd2.Parameters.AddWithValue("条件被保険者番号", .txt被保険者番号.Text)
-                                    cmd2.Parameters.AddWithValue("条件サービス提供年月", 提供年月)
-                                    cmd2.ExecuteNonQuery()
-
-                                End If
-
-
-                                ' Sets 保険利用者負担額 from 利用者負担額2, a field 新規保存 never writes.
-                                If dt予防実績情報.Rows(0).Item("サービス種類2").ToString <> "" Then
-                                    cmd2.CommandText = "UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_集計情報" &
-                                                                    " SET" &
-                                                                    " " & "被保険者番号" & " = ?, " &
-                                                                    "サービス種類コード ='" & "AF" & "', " &
-                                                                    "保険単位数合計 =?, " &
-                                                                    "保険単位数単価 =?, " &
-                                                                    "保険請求額 =?, " &
-                                                                    "保険利用者負担額 =?, " &
-                                                                    "公費1単位数合計 =?, " &
-                                                                    "公費1請求額 =? " &
-                                                                    "WHERE 被保険者番号 = ? AND サービス提供年月 = ?"
-                                    cmd2.Parameters.Clear()
-                                    cmd2.Parameters.AddWithValue("被保険者番号", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
-                                    cmd2.Parameters.AddWithValue("保険単位数合計", IIf(dt予防実績情報.Rows(0).Item("給付単位数2").ToString = "", "", dt予防実績情報.Rows(0).Item("給付単位数2").ToString))
-                                    cmd2.Parameters.AddWithValue("保険単位数単価", IIf(dt予防実績情報.Rows(0).Item("単位数単価2").ToString = "", "", dt予防実績情報.Rows(0).Item("単位数単価2").ToString))
-                                    cmd2.Parameters.AddWithValue("保険請求額", IIf(dt予防実績情報.Rows(0).Item("保険請求額2").ToString = "", "", dt予防実績情報.Rows(0).Item("保険請求額2").ToString))
-                                    cmd2.Parameters.AddWithValue("保険利用者負担額", IIf(dt予防実績情報.Rows(0).Item("利用者負担額2").ToString = "", "", dt予防実績情報.Rows(0).Item("利用者負担額2").ToString))
-                                    cmd2.Parameters.AddWithValue("公費1単位数合計", IIf(dt予防実績情報.Rows(0).Item("公費分単位数12").ToString = "", "", dt予防実績情報.Rows(0).Item("公費分単位数12").ToString))
-                                    cmd2.Parameters.AddWithValue("公費1請求額", IIf(dt予防実績情報.Rows(0).Item("公費請求額12").ToString = "", "", dt予防実績情報.Rows(0).Item("公費請求額12").ToString))
-                                    cmd2.Parameters.AddWithValue("条件被保険者番号", .txt被保険者番号.Text)
-                                    cmd2.Parameters.AddWithValue("条件サービス提供年月", 提供年月)
-                                    cmd2.ExecuteNonQuery()
-
-                                End If
-
-                                If dt予防実績情報.Rows(0).Item("サービス種類3").ToString <> "" Then
-                                    cmd2.CommandText = "UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_集計情報" &
-                                                                    " SET" &
-                                                                    " " & "被保険者番号" & " = ?, " &
-                                                                    "サービス種類コード ='" & "AF" & "', " &
-                                                                    "保険単位数合計 =?, " &
-                                                                    "保険単位数単価 =?, " &
-                                                                    "保険請求額 =?, " &
-                                                                    "保険利用者負担額 =?, " &
-                                                                    "公費1単位数合計 =?, " &
-                                                                    "公費1請求額 =? " &
-                                                                    "WHERE 被保険者番号 = ? AND サービス提供年月 = ?"
-                                    cmd2.Parameters.Clear()
-                                    cmd2.Parameters.AddWithValue("被保険者番号", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
-                                    cmd2.Parameters.AddWithValue("保険単位数合計", IIf(dt予防実績情報.Rows(0).Item("給付単位数3").ToString = "", "", dt予防実績情報.Rows(0).Item("給付単位数3").ToString))
-                                    cmd2.Parameters.AddWithValue("保険単位数単価", IIf(dt予防実績情報.Rows(0).Item("単位数単価3").ToString = "", "", dt予防実績情報.Rows(0).Item("単位数単価3").ToString))
-                                    cmd2.Parameters.AddWithValue("保険請求額", IIf(dt予防実績情報.Rows(0).Item("保険請求額3").ToString = "", "", dt予防実績情報.Rows(0).Item("保険請求額3").ToString))
-                                    cmd2.Parameters.AddWithValue("保険利用者負担額", IIf(dt予防実績情報.Rows(0).Item("利用者負担額3").ToString = "", "", dt予防実績情報.Rows(0).Item("利用者負担額3").ToString))
-                                    cmd2.Parameters.AddWithValue("公費1単位数合計", IIf(dt予防実績情報.Rows(0).Item("公費分単位数13").ToString = "", "", dt予防実績情報.Rows(0).Item("公費分単位数13").ToString))
-                                    cmd2.Parameters.AddWithValue("公費1請求額", IIf(dt予防実績情報.Rows(0).Item("公費請求額13").ToString = "", "", dt予防実績情報.Rows(0).Item("公費請求額13").ToString))
-                                    cmd2.Parameters.AddWithValue("条件被保険者番号", .txt被保険者番号.Text)
-                                    cmd2.Parameters.AddWithValue("条件サービス提供年月", 提供年月)
-                                    cmd2.ExecuteNonQuery()
-
-                                End If
-
-                                If dt予防実績情報.Rows(0).Item("サービス種類4").ToString <> "" Then
-                                    cmd2.CommandText = "UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_集計情報" &
-                                                                    " SET" &
-                                                                    " " & "被保険者番号" & " = ?, " &
-                                                                    "サービス種類コード ='" & "AF" & "', " &
-                                                                    "保険単位数合計 =?, " &
-                                                                    "保険単位数単価 =?, " &
-                                                                    "保険請求額 =?, " &
-                                                                    "保険利用者負担額 =?, " &
-                                                                    "公費1単位数合計 =?, " &
-                                                                    "公費1請求額 =? " &
-                                                                    "WHERE 被保険者番号 = ? AND サービス提供年月 = ?"
-                                    cmd2.Parameters.Clear()
-                                    cmd2.Parameters.AddWithValue("被保険者番号", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
-                                    cmd2.Parameters.AddWithValue("保険単位数合計", IIf(dt予防実績情報.Rows(0).Item("給付単位数4").ToString = "", "", dt予防実績情報.Rows(0).Item("給付単位数4").ToString))
-                                    cmd2.Parameters.AddWithValue("保険単位数単価", IIf(dt予防実績情報.Rows(0).Item("単位数単価4").ToString = "", "", dt予防実績情報.Rows(0).Item("単位数単価4").ToString))
-                                    cmd2.Parameters.AddWithValue("保険請求額", IIf(dt予防実績情報.Rows(0).Item("保険請求額4").ToString = "", "", dt予防実績情報.Rows(0).Item("保険請求額4").ToString))
-                                    cmd2.Parameters.AddWithValue("保険利用者負担額", IIf(dt予防実績情報.Rows(0).Item("利用者負担額4").ToString = "", "", dt予防実績情報.Rows(0).Item("利用者負担額4").ToString))
-                                    cmd2.Parameters.AddWithValue("公費1単位数合計", IIf(dt予防実績情報.Rows(0).Item("公費分単位数14").ToString = "", "", dt予防実績情報.Rows(0).Item("公費分単位数14").ToString))
-                                    cmd2.Parameters.AddWithValue("公費1請求額", IIf(dt予防実績情報.Rows(0).Item("公費請求額14").ToString = "", "", dt予防実績情報.Rows(0).Item("公費請求額14").ToString))
+                                    cmd2.Parameters.AddWithValue("保険単位数合計", IIf(dt予防実績情報.Rows(0).Item("サービス単位数合計事業分").ToString = "", "", dt予防実績情報.Rows(0).Item("サービス単位数合計事業分").ToString))
+                                    cmd2.Parameters.AddWithValue("保険単位数単価", IIf(dt予防実績情報.Rows(0).Item("単位数単価事業分").ToString = "", "", dt予防実績情報.Rows(0).Item("単位数単価事業分").ToString))
+                                    cmd2.Parameters.AddWithValue("保険請求額", IIf(dt予防実績情報.Rows(0).Item("事業費請求額事業分").ToString = "", "", dt予防実績情報.Rows(0).Item("事業費請求額事業分").ToString))
+                                    cmd2.Parameters.AddWithValue("公費1単位数合計", IIf(dt予防実績情報.Rows(0).Item("サービス単位数号家公費分").ToString = "", "", dt予防実績情報.Rows(0).Item("サービス単位数号家公費分").ToString))
+                                    cmd2.Parameters.AddWithValue("公費1請求額", IIf(dt予防実績情報.Rows(0).Item("事業費請求額公費分").ToString = "", "", dt予防実績情報.Rows(0).Item("事業費請求額公費分").ToString))
                                     cmd2.Parameters.AddWithValue("条件被保険者番号", .txt被保険者番号.Text)
                                     cmd2.Parameters.AddWithValue("条件サービス提供年月", 提供年月)
                                     cmd2.ExecuteNonQuery()

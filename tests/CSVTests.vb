@@ -34,6 +34,7 @@ Public Class CSVTests
         CloseAll()
         RemoveHandler Application.ThreadException, 続ける
         消す()
+        帳票を消す("CSV訪介", "山田花子")
     End Sub
 
     Private Shared Sub 消す()
@@ -236,7 +237,7 @@ Public Class CSVTests
                     Dim 明細行 = "8171,02,201504,1310000001,131016," & p(1) & ",AF,1111,430,4,,,,1720,,,," & p(0) & "の摘要"
                     Assert.Equal({明細行}, 行(Path.Combine(明細書CSV, "介護予防・日常生活支援総合事業(介護予防ケアマネジメント)明細情報.csv")))
                     Dim 結合 = 行(Path.Combine(明細書CSV, "介護予防日常生活支援総合事業請求書情報(" & p(1) & ").csv"))
-                    Assert.Contains(明細行 & ",", 結合)
+                    Assert.Contains(明細行, 結合)
                     Assert.True(結合.All(Function(l) l.Contains("," & p(1) & ",")))
                     c.cmd閉じる.PerformClick()
                 Next
@@ -296,6 +297,70 @@ Public Class CSVTests
                 Finally
                     Threading.Thread.CurrentThread.CurrentCulture = culture
                 End Try
+            End Sub)
+    End Sub
+
+    ''' <summary>The 明細書 button of 提供サービス_実績フォロー, as the user presses it before the CSV.</summary>
+    Private Shared Sub 明細書を作る()
+        Dim f = 実績フォロー()
+        帳票ボタンを押す(f.cmd介護給付費明細書, f.Timer2)
+    End Sub
+
+    <Fact>
+    Public Sub 二つのサービスの介護給付の明細書情報は基本と明細二つと集計を書く()
+        Run(Sub()
+                利用者を登録("CSV訪介", "介護", "訪問介護", 0)
+                サービスを入力("111111", 6)
+                サービスを入力("111211", 3)
+                明細書を作る()
+                CSVファイル保存()
+                Dim c = Global.VALLATO.My.MyProject.Forms.CSV形式データ保存1
+                保存(c.TabControl1, c.cmd保存, 1)
+                Dim 結合 = 行(Path.Combine(明細書CSV, "介護給付費明細書情報(1234567890).csv"))
+                ' 基本: the recipient's numbers, S10.05.20, 男, 要介護3, the certification period, the plan
+                ' made by 1370000001, 90 %, and the 明細書's totals
+                Assert.StartsWith("7131,01,201510,1310000001,131011,1234567890,,,,,,,19350520,1,23,20150401,20160331,1,1370000001,,,,,,,,,90,,,,2634,27024,3003", 結合(0))
+                ' 明細: 245 units × 6 and 388 units × 3
+                Assert.StartsWith("7131,02,201510,1310000001,131011,1234567890,11,1111,245,6,,,,1470,", 結合(1))
+                Assert.StartsWith("7131,02,201510,1310000001,131011,1234567890,11,1211,388,3,,,,1164,", 結合(2))
+                ' 集計: kind 11, 2634 units at 11.40, claim Int(2634 × 11.4 × 0.9) = 27024, user 30027 − 27024
+                Assert.StartsWith("7131,10,201510,1310000001,131011,1234567890,11,6,2634,2634,,,,2634,11.4,27024,3003,", 結合(3))
+                c.cmd閉じる.PerformClick()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費のない介護給付の請求書情報は請求情報区分コード01()
+        Run(Sub()
+                利用者を登録("CSV訪介", "介護", "訪問介護", 0)
+                サービスを入力("111111", 6)
+                明細書を作る()
+                CSVファイル保存()
+                Dim c = Global.VALLATO.My.MyProject.Forms.CSV形式データ保存1
+                保存(c.TabControl1, c.cmd保存, 0)
+                Assert.Equal({"7111,201510,1310000001,1,0,01,1,1470,16758,15082,0,1676,,,,,,"}, 行(Path.Combine(請求書CSV, "介護給付費請求書情報.csv")))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 明細書を作った総合事業の記録は請求書情報と基本と明細と集計を書き住所地特例を書かない()
+        Run(Sub()
+                登録("山田花子", "0000000011", True)
+                入力("山田花子の摘要")
+                明細書を作る()
+                CSVファイル保存()
+                Dim c = Global.VALLATO.My.MyProject.Forms.CSV形式データ保存2
+                保存(c.TabControl1, c.cmd保存, 0)
+                Assert.Equal({"7112,201504,1310000001,1,0,01,1,1720,19608,17647,1961,0,1961"}, 行(Path.Combine(請求書CSV, "介護予防・日常生活支援総合事業請求書情報.csv")))
+                保存(c.TabControl1, c.cmd保存, 1)
+                Dim 結合 = 行(Path.Combine(明細書CSV, "介護予防日常生活支援総合事業請求書情報(0000000011).csv"))
+                Assert.Equal(3, 結合.Length)
+                Assert.StartsWith("8171,01,201504,1310000001,131016,0000000011,,,,,,,19450101,1,12,", 結合(0))
+                Assert.Contains(",1720,17647", 結合(0))
+                Assert.StartsWith("8171,02,201504,1310000001,131016,0000000011,AF,1111,430,4,,,,1720,,,,山田花子の摘要", 結合(1))
+                ' 集計: AF, 1720 units at 11.40, claim Int(1720 × 11.4 × 0.9)
+                Assert.StartsWith("8171,10,201504,1310000001,131016,0000000011,AF,,,,,,,1720,11.4,17647,", 結合(2))
+                Assert.Empty(行(Path.Combine(明細書CSV, "介護予防・日常生活支援総合事業(介護予防ケアマネジメント)明細情報(住所地特例).csv")))
             End Sub)
     End Sub
 End Class
