@@ -142,7 +142,7 @@ Friend Module 帳票テスト
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         Loop
-        Assert.False(紙芝居.Enabled, "the report timer never reached the last tab")
+        Assert.False(紙芝居.Enabled, "the report timer never reached the last tab (" & (Now - 期限.AddSeconds(-20)).TotalSeconds & " s): " & String.Join(" | ", Messages))
         Pump()
     End Sub
 
