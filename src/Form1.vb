@@ -271,6 +271,7 @@ Partial Public Class 利用者登録
         提供サービス_実績フォロー.lbl円.Visible = True
         ' The application category form opens only once a first payer number has been entered.
         If txt公費1負担者番号.Text <> "" Then
+            登録.登録2()
             公費給付適用区分.Show()
             '負担者番号が記載されていた時
         End If

@@ -104,11 +104,9 @@ Partial Module 提供サービス表示
             dt4 = New DataTable
             da.Fill(dt4)
 
-            If dt4.Rows.Count > 0 Then
-
-                ' The branch depends on the recipient's 公費負担者番号1 in 共通項目. An empty number takes
-                ' the "none" branch, which clears and disables all three funding slots.
-                If dt.Rows(0).Item("公費負担者番号1").ToString <> "" Then
+                ' The branch depends on the 公費給付 row and the recipient's 公費負担者番号1 in 共通項目. No row
+                ' or an empty number takes the "none" branch, which clears and disables all three funding slots.
+                If dt4.Rows.Count > 0 AndAlso dt.Rows(0).Item("公費負担者番号1").ToString <> "" Then
                     With 利用者登録
 
                         .opt公費給付有.Checked = True
@@ -203,8 +201,6 @@ Partial Module 提供サービス表示
                     End With
 
                 End If
-
-            End If
 
             da1 = New OleDbDataAdapter("SELECT * FROM サービス提供事業者 WHERE 整理番号=" & Val(利用者登録.txt整理番号.Text), con)
             dt1 = New DataTable

@@ -167,6 +167,10 @@ Partial Module 保存
                             cmd11.Parameters.AddWithValue("@整理番号", CInt(利用者登録.txt整理番号.Text))
                             cmd11.ExecuteNonQuery()
 
+                            ' With 公費 the two numbers are written and the 介護券 service flags are left as they are.
+                            If 利用者登録.opt公費給付有.Checked Then
+                                cmd11.CommandText = "UPDATE 公費給付 SET 認定証公費負担者番号 =?, 公費受給者番号 =? WHERE 整理番号 =?"
+                            Else
                             cmd11.CommandText = "UPDATE 公費給付 SET 認定証公費負担者番号 =?" & _
                                                            ", 公費受給者番号 =?" & _
                                                            ", 訪問介護 ='" & False & _
@@ -187,6 +191,7 @@ Partial Module 保存
                                                            "', 居宅介護支援 ='" & False & _
                                                            "' " & _
                                                            "WHERE 整理番号 =?"
+                            End If
                             cmd11.Parameters.Clear()
                             ' These three parameters fill the three "?" placeholders in the order
                             ' they appear: payer number, recipient number, 整理番号.

@@ -84,8 +84,8 @@ Partial Module 帳票様式第五複数公費2作成
                     If Dt(0)("公費分単位数11").ToString = 0 Then WS分1.Cells(35 + 61 * (i - 1), 86) = ""
                     If Dt(0)("公費分単位数12").ToString = 0 Then WS分1.Cells(36 + 61 * (i - 1), 86) = ""
                     If Dt(0)("公費分単位数13").ToString = 0 Then WS分1.Cells(37 + 61 * (i - 1), 86) = ""
-                    If Dt(0)("公費分単位数4").ToString = 0 Then WS分1.Cells(38 + 61 * (i - 1), 86) = ""
-                    If Dt(0)("公費分単位数5").ToString = 0 Then WS分1.Cells(39 + 61 * (i - 1), 86) = ""
+                    If Dt(0)("公費分単位数14").ToString = 0 Then WS分1.Cells(38 + 61 * (i - 1), 86) = ""
+                    If Dt(0)("公費分単位数15").ToString = 0 Then WS分1.Cells(39 + 61 * (i - 1), 86) = ""
                 End If
             End If
             If 利用者登録.txt公費2負担者番号.Text <> "" Then

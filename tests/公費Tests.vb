@@ -163,14 +163,14 @@ Public Class 公費Tests
             End Sub)
     End Sub
 
-    ''' <summary>利用者登録 → 公費 numbers → Enter on 公費日数の割合1 (登録2 saves 共通項目) → 適用区分 → 保険優先公費一覧 → 戻る.</summary>
-    Private Shared Function 公費を適用区分から保存する() As 利用者登録
+    ''' <summary>利用者登録 → 公費 numbers → Enter on 公費日数の割合1, or a click on 公費給付有 (登録2 saves 共通項目) → 適用区分 → 保険優先公費一覧 → 戻る.</summary>
+    Private Shared Function 公費を適用区分から保存する(Optional ByVal 有を押す As Boolean = False) As 利用者登録
         利用者がいる(2, "短期入所療養介護(介護老人保健施設)", "221111")
         Dim r = 利用者登録を開く("短期入所療養介護(介護老人保健施設)")
         r.txt公費1負担者番号.Text = "10131015"
         r.txt公費1受給者番号.Text = "1234567"
         r.txt公費日数の割合1.Text = "1"
-        Enterを押す(r.txt公費日数の割合1)
+        If 有を押す Then r.opt公費給付有.PerformClick() : Pump() Else Enterを押す(r.txt公費日数の割合1)
         Global.VALLATO.My.MyProject.Forms.公費給付適用区分.btn保険優先公費一覧.PerformClick()
         Pump()
         Global.VALLATO.My.MyProject.Forms.保険優先公費一覧.btn戻る.PerformClick()
@@ -178,9 +178,9 @@ Public Class 公費Tests
         Return r
     End Function
 
-    <Fact>
-    Public Sub 適用区分から保存した公費は開き直しても利用者登録と明細書に出る()
-        Run(Sub() 公費を適用区分から保存する())
+    <Theory, InlineData(False), InlineData(True)>
+    Public Sub 適用区分から保存した公費は開き直しても利用者登録と明細書に出る(ByVal 有を押す As Boolean)
+        Run(Sub() 公費を適用区分から保存する(有を押す))
         CloseAll()
         Run(Sub()
                 Dim r = 利用者登録を開く("短期入所療養介護(介護老人保健施設)")
@@ -231,12 +231,14 @@ Public Class 公費Tests
     Public Sub 生活保護対象者の介護券を保存すると開き直しても同じに見える()
         Run(Sub()
                 利用者がいる(2, "介護老人保健施設", "521111")
-                Dim v = 介護券を開く(利用者登録を開く("介護老人保健施設"))
+                Dim r = 利用者登録を開く("介護老人保健施設")
+                Dim v = 介護券を開く(r)
                 ' saved under the recipient 利用者登録 shows (提供サービス_実績フォロー still holds its default 1)
                 Assert.Equal(100.0, 公費給付(2).公費給付率1)
                 Assert.Null(公費給付(1))
                 Assert.Equal("2", v.整理番号.Text)
                 Assert.Equal("12136019", v.txt公費負担者番号.Text)
+                v.CheckBox1.Checked = True
                 v.CheckBox6.Checked = True
                 v.通所介護その他有.Checked = True
                 v.CheckBox14.Checked = True
@@ -251,10 +253,17 @@ Public Class 公費Tests
                 Assert.Equal("無", row.訪問看護その他)
                 Assert.Equal("有", row.介護老人保険施設その他)
                 Assert.Equal(1500.0, CDbl(row("訪問介護本人負担額")))
+                ' the 実績フォロー button (保存1) writes the 認定証 numbers and leaves the flags
+                r.btn提供サービス実績フォロー.PerformClick()
+                Pump()
+                row = 公費給付(2)
+                Assert.Equal({12136019, 7654321}, {row.認定証公費負担者番号, row.公費受給者番号})
+                Assert.True(row.訪問介護 AndAlso row.通所介護)
             End Sub)
         CloseAll()
         Run(Sub()
                 Dim v = 介護券を開く(利用者登録を開く("介護老人保健施設"))
+                Assert.True(v.CheckBox1.Checked AndAlso v.CheckBox6.Checked)
                 Assert.True(v.通所介護その他有.Checked)
                 Assert.True(v.訪問看護その他無.Checked)
                 Assert.True(v.介護老人保健施設その他有.Checked)
@@ -276,23 +285,45 @@ Public Class 公費Tests
             End Sub)
     End Sub
 
+    ''' <summary>特定診療有 on 利用者登録, then each line (識別番号, 回数) picked in the list and 入力 pressed.</summary>
+    Private Shared Function 特定診療費を入れる(ByVal ParamArray 行() As Tuple(Of String, Integer)) As 特定診療費
+        Global.VALLATO.My.MyProject.Forms.利用者登録.opt特定診療有.Checked = True
+        Pump()
+        Dim s = Global.VALLATO.My.MyProject.Forms.特定診療費
+        Assert.True(s.Visible)
+        Dim g = s.特定診療費DataGridView
+        For Each l In 行
+            g.CurrentCell = g.Item(0, Enumerable.Range(0, g.RowCount).First(Function(n) Convert.ToString(g.Item(0, n).Value) = l.Item1))
+            s.NumericUpDown1.Value = l.Item2
+            s.btn入力.PerformClick()
+            Pump()
+        Next
+        Return s
+    End Function
+
+    <Fact>
+    Public Sub 公費と特定診療費のある様式第五の明細書ができて公費の単位数が入る()
+        Run(Sub()
+                利用者を登録("公費特定", "介護", "短期入所療養介護(医療施設等)", 1, 公費1と2を入れ替える:=True)
+                サービスを入力("231111", 7)
+                特定診療費を入れる(Tuple.Create("04", 5), Tuple.Create("01", 12)).cmd戻る.PerformClick()
+                Pump()
+                帳票ボタンを押す(Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー.cmd介護給付費明細書, Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー.Timer2)
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第五複数公費）", "公費特定"))
+                ' the lines 04 × 5 and 01 × 12, and 公費 12's units: 691 × 7 = 4837 on the line and in 給付単位数公費分
+                Assert.Equal({"04", "600", "01", "72"}, {枠(ws, "F35"), 枠(ws, "BJ35"), 枠(ws, "F36"), 枠(ws, "BJ36")})
+                Assert.Equal("4837", 枠(ws, "CT23", "CW23", "CZ23", "DC23"))
+                Assert.Equal("4837", 枠(ws, "BM46", "BR46", "BW46", "CB46"))
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub 明細書の前に入れた特定診療費の行が開き直しても出てその月の様式第五に載る()
         Run(Sub()
                 利用者を登録("公費特定", "介護", "短期入所療養介護(医療施設等)", 0)
                 サービスを入力("231111", 7)
                 Dim r = Global.VALLATO.My.MyProject.Forms.利用者登録
-                r.opt特定診療有.Checked = True
-                Pump()
-                Dim s = Global.VALLATO.My.MyProject.Forms.特定診療費
-                Assert.True(s.Visible)
-                For Each 行 In {Tuple.Create("05", 4), Tuple.Create("02", 10)}
-                    Dim g = s.特定診療費DataGridView
-                    g.CurrentCell = g.Item(0, Enumerable.Range(0, g.RowCount).First(Function(n) Convert.ToString(g.Item(0, n).Value) = 行.Item1))
-                    s.NumericUpDown1.Value = 行.Item2
-                    s.btn入力.PerformClick()
-                    Pump()
-                Next
+                Dim s = 特定診療費を入れる(Tuple.Create("05", 4), Tuple.Create("02", 10))
                 Assert.Equal("552", s.保険分単位数合計.Text)
                 s.cmd戻る.PerformClick()
                 Pump()

@@ -366,6 +366,35 @@ Public Class 利用者登録Tests
     End Sub
 
     <Fact>
+    Public Sub 公費のある人から公費給付のない人へ移ると無で空欄になり閉じても公費給付を書かない()
+        Run(Sub() 二人登録する(利用者登録を開く()))
+        Dim g = 閉じて開き直す()
+        Run(Sub()
+                g.cmdFirst.PerformClick()
+                Pump()
+                g.txt公費1負担者番号.Text = "12131018"
+                g.txt公費1受給者番号.Text = "8765432"
+                g.opt公費給付有.PerformClick()
+                Pump()
+                Global.VALLATO.My.MyProject.Forms.公費給付適用区分.btn保険優先公費一覧.PerformClick()
+                Pump()
+                Global.VALLATO.My.MyProject.Forms.保険優先公費一覧.btn戻る.PerformClick()
+                Pump()
+                g.cmdNext.PerformClick()
+                Pump()
+                Assert.Equal("佐藤花子", g.氏名.Text)
+                Assert.True(g.opt公費給付無.Checked)
+                Assert.Equal("", g.txt公費1負担者番号.Text & g.txt公費1受給者番号.Text)
+                Assert.False(g.txt公費1負担者番号.Enabled)
+                g.btn閉じる.PerformClick()
+                Pump()
+                Dim t As New 介護給付費請求業務_H27FYTrialDataSet.公費給付DataTable
+                Call New 介護給付費請求業務_H27FYTrialDataSetTableAdapters.公費給付TableAdapter().Fill(t)
+                Assert.Equal({1}, t.Select(Function(x) x.整理番号).ToArray())
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 登録抹消は体験版の案内だけで記録は消えない()
         Run(Sub()
                 Dim f = 利用者登録を開く()
