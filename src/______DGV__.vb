@@ -83,6 +83,7 @@ Module 介護の種類別DGV表示
                     Dim crsr8 As New OleDbDataAdapter("SELECT * FROM 通所介護", OleDbCon2) ' 1-1  バインド２
                     Dim dt8 As New DataTable
                     crsr8.Fill(dt8)
+                    .DataGridView1.DataSource = dt8
 
                     .DataGridView1.SelectionMode = DataGridViewSelectionMode.FullRowSelect
 

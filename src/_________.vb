@@ -841,10 +841,10 @@ Partial Module サービス提供票保存
 
                         Dt0.Clear()
                         da0.Fill(Dt0)
-                        ' 区分超過合計 and 種類限度内合計 are the values the UPDATEs just above wrote.
+                        ' 種類限度超過合計 and 区分超過合計 are the values the UPDATEs just above wrote.
                         cmd.CommandText = "UPDATE サービス提供票 SET 区分限度内合計  ='" & _
                                             IIf(IsDBNull(Dt0(0)("種類支給限度基準超過合計").ToString), 0, Val(Dt0(0)("サービス単位合計").ToString)) - _
-                                                IIf(IsDBNull(Dt0(0)("区分超過合計").ToString), Val(Dt0(0)("区分超過合計").ToString), Val(Dt0(0)("種類限度内合計").ToString)) - _
+                                                IIf(IsDBNull(Dt0(0)("種類限度超過合計").ToString), 0, Val(Dt0(0)("種類限度超過合計").ToString)) - _
                                                 IIf(IsDBNull(Dt0(0)("区分超過合計").ToString), 0, Val(Dt0(0)("区分超過合計").ToString)) & "' " & _
                                             "WHERE 実施年月=? AND 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cmd.ExecuteNonQuery()

@@ -115,8 +115,42 @@ Public Class 帳票Tests
                 Assert.Contains(票.Shapes.Cast(Of Excel.Shape)(), Function(s) s.Left = 325.5 AndAlso s.Top = 101.25)   ' ３ circled
                 Dim 別表 = 開く("サービス提供票別表(帳票一郎_H27.10).xlsx")
                 ' 2328 + 732 units × 11.4円 (1級地): 90 % insurance, 10 % copay, nothing over the limit.
-                Assert.Equal({3060.0, 34883.0, 31394.0, 3489.0, 0.0}, {別表.Cells(25, 7).Value, 別表.Cells(25, 13).Value, 別表.Cells(25, 15).Value,
-                                                                   別表.Cells(25, 16).Value, 別表.Cells(25, 17).Value})
+                Assert.Equal({3060.0, 34883.0, 31394.0, 3489.0, 0.0, 3060.0}, {別表.Cells(25, 7).Value, 別表.Cells(25, 13).Value, 別表.Cells(25, 15).Value,
+                                                                   別表.Cells(25, 16).Value, 別表.Cells(25, 17).Value, 別表.Cells(25, 11).Value})
+                ' 111211 ×70: 27892 units, 26931 of them within the limit (K25).
+                f.TabControl1.SelectedIndex = 0
+                サービスを入力("111211", 70)
+                f.TabControl1.SelectedIndex = 1
+                Answer(DialogResult.OK, DialogResult.OK, DialogResult.No)
+                f.cmdサービス提供票.PerformClick()
+                Pump()
+                Assert.Equal(26931.0, 開く("サービス提供票別表(帳票一郎_H27.10).xlsx").Cells(25, 11).Value)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 他の種類の行の後に打ち込んだ通所介護の行は通所介護の単位数で票と請求書に入る()
+        Run(Sub()
+                利用者を登録("帳票一郎", "介護", "通所介護", 0, 一覧から:=True)
+                Dim f = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+                f.tgl訪問看護.PerformClick()
+                サービスを入力("131211", 2)
+                f.txtサービスコード.Text = "151121"
+                起こす(f.txtサービスコード, "OnLeave", EventArgs.Empty)
+                f.回数.Text = "8"
+                f.cmd入力.PerformClick()
+                Pump()
+                Assert.Equal("151121 488", f.DataGridView2.Rows(1).Cells(2).Value & " " & f.DataGridView2.Rows(1).Cells(3).Value)
+                f.TabControl1.SelectedIndex = 1
+                Answer(DialogResult.OK, DialogResult.OK, DialogResult.No, DialogResult.No)
+                f.cmdサービス提供票.PerformClick()
+                Pump()
+                Assert.Equal(4830.0, 開く("サービス提供票別表(帳票一郎_H27.10).xlsx").Cells(25, 7).Value)
+                f.TabControl1.SelectedIndex = 1
+                f.cmdcmd介護給付費請求書.PerformClick()
+                Pump()
+                Dim 請求書 = 開く("介護給付費請求書(様式第一）(帳票一郎).xlsx")
+                Assert.Equal({4830.0, 53109.0}, {請求書.Cells(17, 11).Value, 請求書.Cells(17, 12).Value})
             End Sub)
     End Sub
 
