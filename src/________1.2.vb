@@ -11,7 +11,7 @@ Module 様式第二の三保存1
             提供サービス_実績フォロー.txtサービスコード.Text Like "A9*" Or 提供サービス_実績フォロー.txtサービスコード.Text Like "A5*" Or
             提供サービス_実績フォロー.txtサービスコード.Text Like "AA*" Or 提供サービス_実績フォロー.txtサービスコード.Text Like "AB*" Or
             提供サービス_実績フォロー.txtサービスコード.Text Like "AC*" Or 提供サービス_実績フォロー.txtサービスコード.Text Like "AD*" Then
-            Dim da1 = New OleDbDataAdapter("SELECT * FROM 様式第二 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text), Accessを使う)
+            Dim da1 = New OleDbDataAdapter("SELECT * FROM 様式第二の三 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text), Accessを使う)
             Dim dt1 = New DataTable()
             da1.Fill(dt1)
             ' OLE DB ignores parameter names and binds by position, so the two AddWithValue calls
@@ -21,7 +21,7 @@ Module 様式第二の三保存1
             da2.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
             Dim dt2 = New DataTable()
             da2.Fill(dt2)
-            ' A new form row is built only when the query on 様式第二 finds no row for this 整理番号. An
+            ' A new form row is built only when the query on 様式第二の三 finds no row for this 整理番号. An
             ' existing record is never changed here.
             If dt1.Rows.Count = 0 Then
                 Dim f As 利用者登録 = 利用者登録

@@ -150,7 +150,7 @@ Module 様式第六保存
                             If dt1(0)("公費2負担者番号").ToString = "" Then dr.法別 = 0 Else dr.法別 = IIf(IsDBNull(dt1(0)("公費2負担者番号").ToString), "", Val(Left(dt1(0)("公費2負担者番号").ToString, 2)))
                             If dt1(0)("公費3負担者番号").ToString = "" Then dr.法別 = 0 Else dr.法別 = IIf(IsDBNull(dt1(0)("公費3負担者番号").ToString), "", Val(Left(dt1(0)("公費3負担者番号").ToString, 2)))
                             dr.件数 = 1
-                            dr._単位数_点数 = Val(dt1(0)("計画単位数").ToString)
+                            dr._単位数_点数 = Val(dt1(0)("単位数合計保険分").ToString)
 
                             If IsDBNull(dt1(0)("請求額保険分").ToString) Then
                                 i = 0
@@ -661,7 +661,7 @@ Module 様式第六保存
                     End If
                     comm.CommandText = "UPDATE 請求書 SET 件数 ='1' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     comm.ExecuteNonQuery()
-                    comm.CommandText = "UPDATE 請求書 SET 単位数・点数 ='" & Val(dt1(0)("計画単位数").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    comm.CommandText = "UPDATE 請求書 SET 単位数・点数 ='" & Val(dt1(0)("単位数合計保険分").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     comm.ExecuteNonQuery()
                     If IsDBNull(dt1(0)("請求額保険分").ToString) Then
                         j = 0

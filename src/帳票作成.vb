@@ -645,7 +645,7 @@ Partial Module 帳票作成
     ''' </summary>
     ''' <param name="帳票名">テンプレートと保存するファイルの名前</param>
     ''' <param name="様式">読み込む様式のテーブル</param>
-    ''' <param name="計画事業所名称">計画作成事業所名称の列</param>
+    ''' <param name="計画事業所名称">計画作成事業所名称の列（その「名称」を「番号」とした列が計画作成事業所番号）</param>
     ''' <param name="請求額">サービス種類ごとの請求額の列（番号の前まで）</param>
     ''' ----------------------------------------------------------------------------------------
     Friend Sub 単独様式作成(ByVal 帳票名 As String, ByVal 様式 As String, ByVal 計画事業所名称 As String, ByVal 請求額 As String)
@@ -698,7 +698,7 @@ Partial Module 帳票作成
             .Cells(15, 108) = r("請求事業者連絡先").ToString
 
             '計画作成事業所・開始日・中止日
-            枠書込(xlSheet, 19, 37, 4, r("請求事業者事業所番号").ToString)
+            枠書込(xlSheet, 19, 37, 4, r(Replace(計画事業所名称, "名称", "番号")).ToString)
             .Cells(19, 96) = r(計画事業所名称).ToString
             文字書込(xlSheet, 22, r("受給開始日").ToString, 日付位置, New Integer() {19, 25, 37, 43, 55, 61})
             文字書込(xlSheet, 22, r("受給中止日").ToString, 日付位置, New Integer() {91, 97, 109, 115, 127, 133})

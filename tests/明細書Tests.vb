@@ -494,6 +494,8 @@ Public Class 明細書Tests
                 ' without 公費 the user pays what the insurance leaves: 252117 − 226905
                 Assert.Equal("25212", 枠(ws, "AD43", "AI43", "AN43", "AS43", "AX43"))
                 Assert.Equal({252117, 226905, 0, 25212}, 請求書の金額())
+                ' and the month's units, which 様式第六保存 writes as 単位数合計保険分
+                Assert.Equal(23130, Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.請求書(0)._単位数_点数)
             End Sub)
     End Sub
 

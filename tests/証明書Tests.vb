@@ -110,6 +110,8 @@ Public Class 証明書Tests
                 ' 1715 units at 11.40: claim Int(17595.9) = 17595, user 19551 − 17595
                 Assert.Equal("17595", 枠(ws, "AC52", "AG52", "AK52", "AO52", "AS52"))
                 Assert.Equal("1956", 枠(ws, "AG53", "AK53", "AO53", "AS53"))
+                ' 計画作成事業所番号: the plan office's (利用者登録's 介護支援事業所番号), not the provider's
+                Assert.Equal("1370000001", 枠(ws, "AK19", "AO19", "AS19", "AW19", "BA19", "BE19", "BI19", "BM19", "BQ19", "BU19"))
             End Sub)
     End Sub
 
@@ -285,7 +287,12 @@ Public Class 証明書Tests
                 g.tgl訪問型.PerformClick()
                 Pump()
                 サービスを入力("A11111", 1)
+                帳票ボタンを押す(g.cmd介護給付費明細書, g.Timer2)
                 証明書を作る()
+                ' the 明細書 and the 証明書 share the month's one 様式第二の三 row
+                Dim t As New 介護給付費請求業務_H27FYTrialDataSet.様式第二の三DataTable
+                Call New 介護給付費請求業務_H27FYTrialDataSetTableAdapters.様式第二の三TableAdapter().Fill(t)
+                Assert.Equal(1, t.Count)
                 Assert.DoesNotContain(Messages, Function(m) m.Contains("失敗"))
                 Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書21", "証明総合"))
                 Assert.Equal("訪問型サービス1", 枠(ws, "F26"))
