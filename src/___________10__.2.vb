@@ -256,14 +256,14 @@ Partial Module 帳票サービス提供証明書10作成
         excelsheet.Cells(7, 140) = IIf(IsDBNull(dtA(0).Item("請求事業者事業所番号").ToString) = True, "", Right(dtA(0).Item("請求事業者事業所番号").ToString, 1))
 
         excelsheet.Cells(9, 95) = IIf(IsDBNull(dtA(0).Item("請求事業者事業所名称").ToString) = True, "", dtA(0).Item("請求事業者事業所名称").ToString)
-        ' There is a wider column gap between the third and fourth boxes. Seven characters are
-        ' expected, with none between the two parts.
+        ' There is a wider column gap between the third and fourth boxes. The stored "123-4567"
+        ' gives characters 1–3 and 5–8; the hyphen takes no box.
         excelsheet.Cells(11, 99) = IIf(IsDBNull(dtA(0).Item("請求事業者郵便番号").ToString) = True, "", Left(dtA(0).Item("請求事業者郵便番号").ToString, 1))
         excelsheet.Cells(11, 103) = IIf(IsDBNull(dtA(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dtA(0).Item("請求事業者郵便番号").ToString, 2, 1))
         excelsheet.Cells(11, 107) = IIf(IsDBNull(dtA(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dtA(0).Item("請求事業者郵便番号").ToString, 3, 1))
-        excelsheet.Cells(11, 115) = IIf(IsDBNull(dtA(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dtA(0).Item("請求事業者郵便番号").ToString, 4, 1))
-        excelsheet.Cells(11, 119) = IIf(IsDBNull(dtA(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dtA(0).Item("請求事業者郵便番号").ToString, 5, 1))
-        excelsheet.Cells(11, 123) = IIf(IsDBNull(dtA(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dtA(0).Item("請求事業者郵便番号").ToString, 6, 1))
+        excelsheet.Cells(11, 115) = IIf(IsDBNull(dtA(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dtA(0).Item("請求事業者郵便番号").ToString, 5, 1))
+        excelsheet.Cells(11, 119) = IIf(IsDBNull(dtA(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dtA(0).Item("請求事業者郵便番号").ToString, 6, 1))
+        excelsheet.Cells(11, 123) = IIf(IsDBNull(dtA(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dtA(0).Item("請求事業者郵便番号").ToString, 7, 1))
         excelsheet.Cells(11, 127) = IIf(IsDBNull(dtA(0).Item("請求事業者郵便番号").ToString) = True, "", Right(dtA(0).Item("請求事業者郵便番号").ToString, 1))
 
         excelsheet.Cells(12, 95) = IIf(IsDBNull(dtA(0).Item("請求事業者所在地").ToString) = True, "", dtA(0).Item("請求事業者所在地").ToString)
@@ -650,7 +650,7 @@ Partial Module 帳票サービス提供証明書10作成
                     excelsheet.Cells(24 + srno, 77) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(srno).Cells(5).Value, 3, 1)
                     excelsheet.Cells(24 + srno, 80) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(srno).Cells(5).Value, 4, 1)
                     excelsheet.Cells(24 + srno, 83) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(srno).Cells(5).Value, 5, 1)
-                    excelsheet.Cells(24 + srno, 86) = IIf(Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(srno).Cells(5).Value, 1) = 0, "", Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(srno).Cells(5).Value, 1))
+                    excelsheet.Cells(24 + srno, 86) = Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(srno).Cells(5).Value, 1)
 
                 End If
 
@@ -678,7 +678,7 @@ Partial Module 帳票サービス提供証明書10作成
                     excelsheet.Cells(24 + srno, 77) = ""
                     excelsheet.Cells(24 + srno, 80) = IIf(Left(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(srno).Cells(5).Value, 1) = 0, "", Left(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(srno).Cells(5).Value, 1))
                     excelsheet.Cells(24 + srno, 83) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(srno).Cells(5).Value, 2, 1)
-                    excelsheet.Cells(24 + srno, 86) = IIf(Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(srno).Cells(5).Value, 1) = 0, "", Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(srno).Cells(5).Value, 1))
+                    excelsheet.Cells(24 + srno, 86) = Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(srno).Cells(5).Value, 1)
                 End If
 
                 If Len(CStr(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(srno).Cells(5).Value)) = 2 Then

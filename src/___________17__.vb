@@ -326,9 +326,9 @@ Partial Module 帳票サービス提供証明書17作成
             .Cells(11, 99) = IIf(IsDBNull(ds1(0).Item("請求事業者郵便番号").ToString) = True, "", Microsoft.VisualBasic.Left(ds1(0).Item("請求事業者郵便番号").ToString, 1))
             .Cells(11, 103) = IIf(IsDBNull(ds1(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(ds1(0).Item("請求事業者郵便番号").ToString, 2, 1))
             .Cells(11, 107) = IIf(IsDBNull(ds1(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(ds1(0).Item("請求事業者郵便番号").ToString, 3, 1))
-            .Cells(11, 115) = IIf(IsDBNull(ds1(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(ds1(0).Item("請求事業者郵便番号").ToString, 4, 1))
-            .Cells(11, 119) = IIf(IsDBNull(ds1(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(ds1(0).Item("請求事業者郵便番号").ToString, 5, 1))
-            .Cells(11, 123) = IIf(IsDBNull(ds1(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(ds1(0).Item("請求事業者郵便番号").ToString, 6, 1))
+            .Cells(11, 115) = IIf(IsDBNull(ds1(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(ds1(0).Item("請求事業者郵便番号").ToString, 5, 1))
+            .Cells(11, 119) = IIf(IsDBNull(ds1(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(ds1(0).Item("請求事業者郵便番号").ToString, 6, 1))
+            .Cells(11, 123) = IIf(IsDBNull(ds1(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(ds1(0).Item("請求事業者郵便番号").ToString, 7, 1))
             .Cells(11, 127) = IIf(IsDBNull(ds1(0).Item("請求事業者郵便番号").ToString) = True, "", Microsoft.VisualBasic.Right(ds1(0).Item("請求事業者郵便番号").ToString, 1))
 
             .Cells(12, 95) = IIf(IsDBNull(ds1(0).Item("請求事業者所在地").ToString) = True, "", ds1(0).Item("請求事業者所在地").ToString)

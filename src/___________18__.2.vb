@@ -344,14 +344,13 @@ Partial Module 帳票サービス提供証明書18作成
 
                     ' 請求事業所郵便番号
                     .Cells(11, 99) = IIf(IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString), "", Left(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString, 1))
-                    ' Seven boxes take characters 1–6 plus the last character. The wider jump from
-                    ' column 107 to 115 separates the first three boxes from the last four. A
-                    ' separator stored inside the value would take a box of its own.
+                    ' Seven boxes take characters 1–3 and 5–8 of the stored "123-4567". The wider jump
+                    ' from column 107 to 115 separates the first three boxes from the last four.
                     .Cells(11, 103) = IIf(IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString), "", Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString, 2, 1))
                     .Cells(11, 107) = IIf(IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString), "", Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString, 3, 1))
-                    .Cells(11, 115) = IIf(IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString), "", Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString, 4, 1))
-                    .Cells(11, 119) = IIf(IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString), "", Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString, 5, 1))
-                    .Cells(11, 123) = IIf(IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString), "", Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString, 6, 1))
+                    .Cells(11, 115) = IIf(IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString), "", Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString, 5, 1))
+                    .Cells(11, 119) = IIf(IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString), "", Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString, 6, 1))
+                    .Cells(11, 123) = IIf(IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString), "", Mid(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString, 7, 1))
                     .Cells(11, 127) = IIf(IsDBNull(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString), "", Right(DbDt1.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString, 1))
 
                     ' 請求事業所所在地

@@ -105,13 +105,13 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
 
             '請求事業者郵便番号
             For 明細行 As Integer = 1 To 2
-                ' Positions 1, 2 and 3 go to columns 99, 103 and 111. Position 4 is skipped, and
+                ' Positions 1, 2 and 3 go to columns 99, 103 and 107. Position 4 is skipped, and
                 ' positions 5, 6 and 7 and the last character go to 115, 119, 123 and 127.
                 ' Changing the stored format of this field shifts every digit after the first
                 ' three.
                 .Cells(11 + 62 * (明細行 - 1), 99).Value = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Left(dt(0)("請求事業者郵便番号").ToString, 1))
                 .Cells(11 + 62 * (明細行 - 1), 103).Value = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 2, 1))
-                .Cells(11 + 62 * (明細行 - 1), 111).Value = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 3, 1))
+                .Cells(11 + 62 * (明細行 - 1), 107).Value = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 3, 1))
                 .Cells(11 + 62 * (明細行 - 1), 115).Value = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 5, 1))
                 .Cells(11 + 62 * (明細行 - 1), 119).Value = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 6, 1))
                 .Cells(11 + 62 * (明細行 - 1), 123).Value = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 7, 1))

@@ -29,8 +29,8 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
         Dim oXlSheet As Excel.Worksheet
         Dim oXlSheets As Excel.Sheets
         oXlSheets = oBook.Worksheets
-        ' Both duplex pages are on this first worksheet. The second page starts 64 rows below the
-        ' first for grid data and 56 rows below for the service table.
+        ' Both duplex pages are on this first worksheet. The second page starts 56 rows below the
+        ' first, for grid data and the service table alike.
         oXlSheet = CType(oXlSheets.Item(1), Excel.Worksheet)
 
         ExcelApp.Visible = False
@@ -59,19 +59,19 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
                 ' twice.
                 For j As Integer = 1 To 2
 
-                    ' Row 26 + i + 64 * (j - 1) puts grid row i on both duplex pages. For example,
-                    ' grid row 2 goes to sheet row 28 on the first page and row 92 on the second.
-                    .Cells(26 + i + 64 * (j - 1), 6) = 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(1).Value
+                    ' Row 26 + i + 56 * (j - 1) puts grid row i on both duplex pages. For example,
+                    ' grid row 2 goes to sheet row 28 on the first page and row 84 on the second.
+                    .Cells(26 + i + 56 * (j - 1), 6) = 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(1).Value
 
                     'Extraction from the left on word  
-                    .Cells(26 + i + 64 * (j - 1), 35) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 1)
+                    .Cells(26 + i + 56 * (j - 1), 35) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 1)
                     ' 単位数 fills six boxes, three columns apart (columns 35 to 50). Each box takes
                     ' one character, read left to right.
-                    .Cells(26 + i + 64 * (j - 1), 38) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 2, 1)
-                    .Cells(26 + i + 64 * (j - 1), 41) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 3, 1)
-                    .Cells(26 + i + 64 * (j - 1), 44) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 4, 1)
-                    .Cells(26 + i + 64 * (j - 1), 47) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 5, 1)
-                    .Cells(26 + i + 64 * (j - 1), 50) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 1)
+                    .Cells(26 + i + 56 * (j - 1), 38) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 2, 1)
+                    .Cells(26 + i + 56 * (j - 1), 41) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 3, 1)
+                    .Cells(26 + i + 56 * (j - 1), 44) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 4, 1)
+                    .Cells(26 + i + 56 * (j - 1), 47) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 5, 1)
+                    .Cells(26 + i + 56 * (j - 1), 50) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 1)
 
                     '**********************
                     '負担額
@@ -81,22 +81,22 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
                         ' 負担額 is right-aligned in four boxes, three columns apart. For example,
                         ' "850" leaves column 53 blank and puts 8, 5, 0 in columns 56, 59, 62.
                         ' Lengths other than 2 to 4 leave the boxes as they are in the template.
-                        .Cells(26 + i + 64 * (j - 1), 53) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
-                        .Cells(26 + i + 64 * (j - 1), 56) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 2, 1)
-                        .Cells(26 + i + 64 * (j - 1), 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 3, 1)
-                        .Cells(26 + i + 64 * (j - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(26 + i + 56 * (j - 1), 53) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(26 + i + 56 * (j - 1), 56) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 2, 1)
+                        .Cells(26 + i + 56 * (j - 1), 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 3, 1)
+                        .Cells(26 + i + 56 * (j - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value)) = 3 Then
-                        .Cells(26 + i + 64 * (j - 1), 53) = ""
-                        .Cells(26 + i + 64 * (j - 1), 56) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
-                        .Cells(26 + i + 64 * (j - 1), 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 2, 1)
-                        .Cells(26 + i + 64 * (j - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(26 + i + 56 * (j - 1), 53) = ""
+                        .Cells(26 + i + 56 * (j - 1), 56) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(26 + i + 56 * (j - 1), 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 2, 1)
+                        .Cells(26 + i + 56 * (j - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value)) = 2 Then
-                        .Cells(26 + i + 64 * (j - 1), 53) = ""
-                        .Cells(26 + i + 64 * (j - 1), 56) = ""
-                        .Cells(26 + i + 64 * (j - 1), 59) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
-                        .Cells(26 + i + 64 * (j - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(26 + i + 56 * (j - 1), 53) = ""
+                        .Cells(26 + i + 56 * (j - 1), 56) = ""
+                        .Cells(26 + i + 56 * (j - 1), 59) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(26 + i + 56 * (j - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
                     End If
 
                     '**********************
@@ -188,16 +188,16 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
                         ' A one-digit value goes into the right box (column 92) and the left box
                         ' is blanked.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value)) = 2 Then
-                            .Cells(26 + i + 64 * (j - 1), 89) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
-                            .Cells(26 + i + 64 * (j - 1), 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 89) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value)) = 1 Then
-                            .Cells(26 + i + 64 * (j - 1), 89) = ""
-                            .Cells(26 + i + 64 * (j - 1), 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 89) = ""
+                            .Cells(26 + i + 56 * (j - 1), 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
                         End If
                     Else
-                        .Cells(26 + i + 64 * (j - 1), 89) = ""
-                        .Cells(26 + i + 64 * (j - 1), 92) = ""
+                        .Cells(26 + i + 56 * (j - 1), 89) = ""
+                        .Cells(26 + i + 56 * (j - 1), 92) = ""
 
                     End If
 
@@ -208,52 +208,52 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
                         ' Up to five digits are right-aligned in columns 95 to 107, one per box.
                         ' Lengths outside 1 to 5 leave these boxes unchanged.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)) = 5 Then
-                            .Cells(26 + i + 64 * (j - 1), 95) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
-                            .Cells(26 + i + 64 * (j - 1), 98) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
-                            .Cells(26 + i + 64 * (j - 1), 101) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 3, 1)
-                            .Cells(26 + i + 64 * (j - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 4, 1)
-                            .Cells(26 + i + 64 * (j - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 95) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 98) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
+                            .Cells(26 + i + 56 * (j - 1), 101) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 3, 1)
+                            .Cells(26 + i + 56 * (j - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 4, 1)
+                            .Cells(26 + i + 56 * (j - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)) = 4 Then
-                            .Cells(26 + i + 64 * (j - 1), 95) = ""
-                            .Cells(26 + i + 64 * (j - 1), 98) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
-                            .Cells(26 + i + 64 * (j - 1), 101) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
-                            .Cells(26 + i + 64 * (j - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 3, 1)
-                            .Cells(26 + i + 64 * (j - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 95) = ""
+                            .Cells(26 + i + 56 * (j - 1), 98) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 101) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
+                            .Cells(26 + i + 56 * (j - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 3, 1)
+                            .Cells(26 + i + 56 * (j - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)) = 3 Then
-                            .Cells(26 + i + 64 * (j - 1), 95) = ""
-                            .Cells(26 + i + 64 * (j - 1), 98) = ""
-                            .Cells(26 + i + 64 * (j - 1), 101) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
-                            .Cells(26 + i + 64 * (j - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
-                            .Cells(26 + i + 64 * (j - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 95) = ""
+                            .Cells(26 + i + 56 * (j - 1), 98) = ""
+                            .Cells(26 + i + 56 * (j - 1), 101) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
+                            .Cells(26 + i + 56 * (j - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)) = 2 Then
-                            .Cells(26 + i + 64 * (j - 1), 95) = ""
-                            .Cells(26 + i + 64 * (j - 1), 98) = ""
-                            .Cells(26 + i + 64 * (j - 1), 101) = ""
-                            .Cells(26 + i + 64 * (j - 1), 104) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
-                            .Cells(26 + i + 64 * (j - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 95) = ""
+                            .Cells(26 + i + 56 * (j - 1), 98) = ""
+                            .Cells(26 + i + 56 * (j - 1), 101) = ""
+                            .Cells(26 + i + 56 * (j - 1), 104) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)) = 1 Then
-                            .Cells(26 + i + 64 * (j - 1), 95) = ""
-                            .Cells(26 + i + 64 * (j - 1), 98) = ""
-                            .Cells(26 + i + 64 * (j - 1), 101) = ""
-                            .Cells(26 + i + 64 * (j - 1), 104) = ""
+                            .Cells(26 + i + 56 * (j - 1), 95) = ""
+                            .Cells(26 + i + 56 * (j - 1), 98) = ""
+                            .Cells(26 + i + 56 * (j - 1), 101) = ""
+                            .Cells(26 + i + 56 * (j - 1), 104) = ""
                             ' A single "0" prints as an empty box, not as 0.
-                            .Cells(26 + i + 64 * (j - 1), 107).Value = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1))
+                            .Cells(26 + i + 56 * (j - 1), 107).Value = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1))
                         End If
                     Else
-                        .Cells(26 + i + 64 * (j - 1), 95) = ""
-                        .Cells(26 + i + 64 * (j - 1), 98) = ""
-                        .Cells(26 + i + 64 * (j - 1), 101) = ""
-                        .Cells(26 + i + 64 * (j - 1), 104) = ""
-                        .Cells(26 + i + 64 * (j - 1), 107) = ""
+                        .Cells(26 + i + 56 * (j - 1), 95) = ""
+                        .Cells(26 + i + 56 * (j - 1), 98) = ""
+                        .Cells(26 + i + 56 * (j - 1), 101) = ""
+                        .Cells(26 + i + 56 * (j - 1), 104) = ""
+                        .Cells(26 + i + 56 * (j - 1), 107) = ""
                     End If
 
                     ' A null in the last grid column prints as an empty cell. Any other value is
                     ' written as it is.
-                    .Cells(26 + i + 64 * (j - 1), 110).Value = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+                    .Cells(26 + i + 56 * (j - 1), 110).Value = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
 
                 Next j
             Next

@@ -5,7 +5,7 @@ Partial Module 帳票様式第二の二複数公費2作成
     ''' one 様式第二 row, writing one digit per cell. Payer and recipient numbers come from 利用者登録. The
     ''' filled book is then saved under the same name in Documents.
     ''' </summary>
-    Public Sub 様式第二3()
+    Public Sub 様式第二3(Optional ByVal 帳票名 As String = "居宅サービス介護給付費明細書（様式第二の二複数公費）")
 
         Dim cn As System.Data.OleDb.OleDbConnection
         Dim da As System.Data.OleDb.OleDbDataAdapter
@@ -44,7 +44,7 @@ Partial Module 帳票様式第二の二複数公費2作成
         xlWorks = xlApp.Workbooks
         ' The workbook must already exist at this path, named with the client name and month
         ' exactly as they appear on the form. Open throws if it is missing.
-        strブック名 = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第二の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+        strブック名 = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\" & 帳票名 & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         xlBook = xlWorks.Open(strブック名)
         xlSheets = xlBook.Worksheets
         ' Only the first worksheet is filled.
@@ -395,7 +395,7 @@ Partial Module 帳票様式第二の二複数公費2作成
         ' Version comes back as text and is compared here as a number. Below 12, nothing is saved
         ' or closed, so the filled workbook stays open in the hidden Excel instance.
         If xlApp.Version >= 12 Then
-            strおとりよせ = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\居宅サービス介護給付費明細書（様式第二の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
+            strおとりよせ = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & 帳票名 & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             xlApp.ActiveWorkbook.SaveAs(strおとりよせ)
             提供サービス_実績フォロー.Cursor = System.Windows.Forms.Cursors.Default
             ' SaveAs has already pointed the workbook at the Documents file, so this save goes to

@@ -18,6 +18,8 @@ Public Class 証明書Tests
                  "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二")
     End Sub
 
+    Private Shared ReadOnly 郵便番号 As String() = {"CU11", "CY11", "DC11", "DK11", "DO11", "DS11", "DW11"}
+
     Private Shared Sub 証明書を作る()
         Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
         帳票ボタンを押す(g.cmdサービス提供証明書, g.Timer3)
@@ -65,6 +67,7 @@ Public Class 証明書Tests
                 Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書18", "証明老健"))
                 Assert.Equal("271005", 枠(ws, "P18", "S18", "Y18", "AB18", "AH18", "AK18"))
                 Assert.Equal("271012", 枠(ws, "AZ18", "BC18", "BI18", "BL18", "BR18", "BU18"))
+                Assert.Equal("1000001", 枠(ws, 郵便番号))
                 Assert.Equal("4865", 枠(ws, "AI48", "AN48", "AS48", "AX48"))
                 Assert.Equal("47725", 枠(ws, "AD51", "AI51", "AN51", "AS51", "AX51"))
                 Assert.Equal("5303", 枠(ws, "AI52", "AN52", "AS52", "AX52"))
@@ -80,6 +83,7 @@ Public Class 証明書Tests
                 Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書17", "証明特養"))
                 Assert.Equal("271005", 枠(ws, "P18", "S18", "Y18", "AB18", "AH18", "AK18"))
                 Assert.Equal("福祉施設1", 枠(ws, "F23"))
+                Assert.Equal("1000001", 枠(ws, 郵便番号))
                 Assert.Equal("511111", 枠(ws, "AI23", "AL23", "AO23", "AR23", "AU23", "AX23"))
                 ' 547 units × 7 = 3829 at 10.90 yen, 90 %: claim 37562, user 4174
                 Assert.Equal("3829", 枠(ws, "BY23", "CB23", "CE23", "CH23"))
@@ -205,7 +209,7 @@ Public Class 証明書Tests
         Run(Sub()
                 ' 様式第二の二保存1 saved its 様式第二 row into the other form's DataSet (no row, so
                 ' 様式第二1 threw), and nothing wrote the amounts of the 予防 lines
-                利用者を登録("証明予リ", "予防", "介護予防通所リハビリテーション", 0)
+                利用者を登録("証明予リ", "予防", "介護予防通所リハビリテーション", 1)
                 サービスを入力("661121", 1)
                 サービスを入力("661111", 1)
                 証明書を作る()
@@ -217,10 +221,15 @@ Public Class 証明書Tests
                 Assert.Equal("1", 枠(ws, "BP26"))
                 Assert.Equal("3715", 枠(ws, "BY27", "CB27", "CE27", "CH27"))
                 Assert.Equal("東京都千代田区千代田1-1", 枠(ws, "CQ12"))
+                Assert.Equal("1000001", 枠(ws, 郵便番号))
                 ' 1812 + 3715 = 5527 units at 11.10: cost Int(61349.7), claim Int(61349 × 0.9), user 61349 − 55214
                 Assert.Equal("5527", 枠(ws, "AG48", "AK48", "AO48", "AS48"))
                 Assert.Equal("55214", 枠(ws, "DU52", "DY52", "EC52", "EG52", "EK52"))
                 Assert.Equal("6135", 枠(ws, "DY53", "EC53", "EG53", "EK53"))
+                ' rows 50–54 as on the 明細書 (様式第二3): 単位数単価, 請求額, 利用者負担額
+                Assert.Equal("1110", 枠(ws, "Y51", "AC51", "AG51", "AK51"))
+                Assert.Equal("55214", 枠(ws, "AC52", "AG52", "AK52", "AO52", "AS52"))
+                Assert.Equal("6135", 枠(ws, "AG53", "AK53", "AO53", "AS53"))
             End Sub)
     End Sub
 
@@ -235,6 +244,8 @@ Public Class 証明書Tests
                 Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書10", "証明予GH"))
                 Assert.Equal("予防認知症共同生活介護", 枠(ws, "F24"))
                 Assert.Equal("予防認知症共同生活退居時相談援助加算", 枠(ws, "F25"))
+                Assert.Equal("400", 枠(ws, "BS25", "BV25", "BY25", "CB25", "CE25", "CH25"))
+                Assert.Equal("1000001", 枠(ws, 郵便番号))
                 ' 755 × 20 + 400 = 15500 units at 10.90: cost 168950, claim Int(168950 × 0.9), user 16895
                 Assert.Equal("15500", 枠(ws, "AD39", "AI39", "AN39", "AS39", "AX39"))
                 Assert.Equal("152055", 枠(ws, "Y42", "AD42", "AI42", "AN42", "AS42", "AX42"))
@@ -316,6 +327,9 @@ Public Class 証明書Tests
                 Assert.Equal("4541", 枠(ws, "AI38", "AN38", "AS38", "AX38"))
                 Assert.Equal("45364", 枠(ws, "AD41", "AI41", "AN41", "AS41", "AX41"))
                 Assert.Equal("5041", 枠(ws, "AI42", "AN42", "AS42", "AX42"))
+                ' copy 2 is 56 rows down: its lines on rows 82–83, its units total (row 91) intact
+                Assert.Equal("短期生活2", 枠(ws, "F83"))
+                Assert.Equal("4541", 枠(ws, "AI91", "AN91", "AS91", "AX91"))
             End Sub)
     End Sub
 End Class
