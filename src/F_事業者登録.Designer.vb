@@ -5389,7 +5389,7 @@ Partial Class F_事業者登録
         '
         'txt訪問介護割引率
         '
-        Me.txt訪問介護割引率.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.事業者登録BindingSource, "訪問介護割引率", True))
+        Me.txt訪問介護割引率.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.事業者登録BindingSource, "訪問介護割引率", True, System.Windows.Forms.DataSourceUpdateMode.Never))
         Me.txt訪問介護割引率.Location = New System.Drawing.Point(200, 20)
         Me.txt訪問介護割引率.Name = "txt訪問介護割引率"
         Me.txt訪問介護割引率.Size = New System.Drawing.Size(60, 19)
@@ -5414,7 +5414,7 @@ Partial Class F_事業者登録
         '
         'txt訪問入浴割引率
         '
-        Me.txt訪問入浴割引率.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.事業者登録BindingSource, "訪問入浴割引率", True))
+        Me.txt訪問入浴割引率.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.事業者登録BindingSource, "訪問入浴割引率", True, System.Windows.Forms.DataSourceUpdateMode.Never))
         Me.txt訪問入浴割引率.Location = New System.Drawing.Point(200, 50)
         Me.txt訪問入浴割引率.Name = "txt訪問入浴割引率"
         Me.txt訪問入浴割引率.Size = New System.Drawing.Size(60, 19)
@@ -5439,7 +5439,7 @@ Partial Class F_事業者登録
         '
         'txt通所介護割引率
         '
-        Me.txt通所介護割引率.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.事業者登録BindingSource, "通所介護割引率", True))
+        Me.txt通所介護割引率.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.事業者登録BindingSource, "通所介護割引率", True, System.Windows.Forms.DataSourceUpdateMode.Never))
         Me.txt通所介護割引率.Location = New System.Drawing.Point(200, 80)
         Me.txt通所介護割引率.Name = "txt通所介護割引率"
         Me.txt通所介護割引率.Size = New System.Drawing.Size(60, 19)
@@ -5464,7 +5464,7 @@ Partial Class F_事業者登録
         '
         'txt短期入所生活割引率
         '
-        Me.txt短期入所生活割引率.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.事業者登録BindingSource, "短期入所生活割引率", True))
+        Me.txt短期入所生活割引率.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.事業者登録BindingSource, "短期入所生活割引率", True, System.Windows.Forms.DataSourceUpdateMode.Never))
         Me.txt短期入所生活割引率.Location = New System.Drawing.Point(200, 110)
         Me.txt短期入所生活割引率.Name = "txt短期入所生活割引率"
         Me.txt短期入所生活割引率.Size = New System.Drawing.Size(60, 19)
@@ -5489,7 +5489,7 @@ Partial Class F_事業者登録
         '
         'txt痴呆対応型割引率
         '
-        Me.txt痴呆対応型割引率.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.事業者登録BindingSource, "痴呆対応型割引率", True))
+        Me.txt痴呆対応型割引率.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.事業者登録BindingSource, "痴呆対応型割引率", True, System.Windows.Forms.DataSourceUpdateMode.Never))
         Me.txt痴呆対応型割引率.Location = New System.Drawing.Point(200, 140)
         Me.txt痴呆対応型割引率.Name = "txt痴呆対応型割引率"
         Me.txt痴呆対応型割引率.Size = New System.Drawing.Size(60, 19)
@@ -5514,7 +5514,7 @@ Partial Class F_事業者登録
         '
         'txt特定施設割引率
         '
-        Me.txt特定施設割引率.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.事業者登録BindingSource, "特定施設割引率", True))
+        Me.txt特定施設割引率.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.事業者登録BindingSource, "特定施設割引率", True, System.Windows.Forms.DataSourceUpdateMode.Never))
         Me.txt特定施設割引率.Location = New System.Drawing.Point(200, 170)
         Me.txt特定施設割引率.Name = "txt特定施設割引率"
         Me.txt特定施設割引率.Size = New System.Drawing.Size(60, 19)
@@ -5539,7 +5539,7 @@ Partial Class F_事業者登録
         '
         'txt介護老人福祉施設割引率
         '
-        Me.txt介護老人福祉施設割引率.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.事業者登録BindingSource, "介護老人福祉施設割引率", True))
+        Me.txt介護老人福祉施設割引率.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.事業者登録BindingSource, "介護老人福祉施設割引率", True, System.Windows.Forms.DataSourceUpdateMode.Never))
         Me.txt介護老人福祉施設割引率.Location = New System.Drawing.Point(200, 200)
         Me.txt介護老人福祉施設割引率.Name = "txt介護老人福祉施設割引率"
         Me.txt介護老人福祉施設割引率.Size = New System.Drawing.Size(60, 19)

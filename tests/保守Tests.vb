@@ -23,20 +23,33 @@ Public Class 保守Tests
         Return Global.VALLATO.My.MyProject.Forms.介護保険制度改訂に伴う保守
     End Function
 
+    ''' <summary>Presses 閉じる: the screen closes (disposed, not just hidden) and the menu is left showing.</summary>
+    Private Shared Sub 閉じる(ByVal f As F_事業者登録)
+        f.cmd閉じる.PerformClick()
+        Pump()
+        Assert.True(f.IsDisposed)
+        Assert.True(Global.VALLATO.My.MyProject.Forms.介護保険制度改訂に伴う保守.Visible)
+    End Sub
+
     <Fact>
     Public Sub 事業者登録を保存すると開き直しても残る()
         Run(Sub()
                 保守メニュー().cmdサービス提供事業者.PerformClick()
                 Pump()
+                閉じる(Global.VALLATO.My.MyProject.Forms.F_事業者登録)
+                保守メニュー().cmdサービス提供事業者.PerformClick()
+                Pump()
                 Dim f = Global.VALLATO.My.MyProject.Forms.F_事業者登録
                 f.txt事業所名.Text = "保守テスト介護センター"
                 f.txt事業所番号.Text = "1312345678"
+                f.txt訪問介護割引率.Text = "3"
                 f.TabControl1.SelectedIndex = 1
                 f.chk13.Checked = True
                 f.TabControl1.SelectedIndex = 2
                 f.opt訪問看護施設等の区分2.Checked = True
                 f.cmdデータベース登録.PerformClick()
                 Pump()
+                閉じる(f)
             End Sub)
         Assert.Empty(Messages)
         CloseAll()
@@ -46,6 +59,7 @@ Public Class 保守Tests
                 Dim f = Global.VALLATO.My.MyProject.Forms.F_事業者登録
                 Assert.Equal("保守テスト介護センター", f.txt事業所名.Text)
                 Assert.Equal("1312345678", f.txt事業所番号.Text)
+                Assert.Equal({"3", ""}, {f.txt訪問介護割引率.Text, f.txt訪問入浴割引率.Text})
                 Assert.True(f.chk13.Checked)
                 Assert.True(f.opt訪問看護施設等の区分2.Checked)
                 Assert.Equal("   03-0000-0000", f.txt連絡先.Text)
