@@ -106,6 +106,7 @@ Module 介護の種類別DGV表示
                     Dim crsr10 As New OleDbDataAdapter("SELECT * FROM 介福祉用具貸与", OleDbCon2) ' 1-1  バインド２
                     Dim dt10 As New DataTable
                     crsr10.Fill(dt10)
+                    .DataGridView1.DataSource = dt10
                     .DataGridView1.SelectionMode = DataGridViewSelectionMode.FullRowSelect
 
 
