@@ -21,6 +21,7 @@ Public Module 画面操作
 
     Public Sub Run(ByVal body As Action)
         EnsureStarted()
+        HoldFinalizers()
         Dim failure As Exception = Nothing
         host.Invoke(New MethodInvoker(Sub()
                                           Try
@@ -74,9 +75,48 @@ Public Module 画面操作
                     If f IsNot Nothing Then f.Dispose() : field.SetValue(forms, Nothing)
                 Next
             End Sub)
-        ' libgdiplus frees a finalized Font through fontconfig, which is not thread-safe (a finalizer
-        ' beside the UI thread's text work can corrupt the heap): the closed forms' fonts are
-        ' finalized here, while the UI thread is idle.
+        RunFinalizers()
+    End Sub
+
+    ' libgdiplus frees a finalized Font through pango and fontconfig, which are not thread-safe: a
+    ' finalizer run beside the UI thread's text work corrupts the heap or hangs the UI thread. So
+    ' while a test runs, the finalizer thread is held in a 終了子の止め's finalizer; CloseAll lets it
+    ' go once the forms are closed. Mono's finalizer thread also reaps child processes, so it is let
+    ' go, too, when the UI thread has hung in a wait for a second (the next Run holds it again).
+    Private Class 終了子の止め
+        Public Shared ReadOnly Holding As New ManualResetEvent(False)
+        Public Shared ReadOnly Release As New ManualResetEvent(False)
+
+        Protected Overrides Sub Finalize()
+            Holding.Set()
+            Dim waited = 0
+            Do Until Release.WaitOne(50) OrElse waited = 20
+                Dim hung = (uiThread.ThreadState And ThreadState.WaitSleepJoin) <> 0 AndAlso Environment.TickCount - lastTick > 500
+                waited = If(hung, waited + 1, 0)
+            Loop
+            Holding.Reset()
+        End Sub
+    End Class
+
+    Private Sub HoldFinalizers()
+        If 終了子の止め.Holding.WaitOne(0) Then Return
+        終了子の止め.Release.Reset()
+        NewStop()
+        Do
+            GC.Collect()
+        Loop Until 終了子の止め.Holding.WaitOne(100)
+    End Sub
+
+    <Runtime.CompilerServices.MethodImpl(Runtime.CompilerServices.MethodImplOptions.NoInlining)>
+    Private Sub NewStop()
+        Dim unused As New 終了子の止め()
+    End Sub
+
+    Private Sub RunFinalizers()
+        終了子の止め.Release.Set()
+        Do While 終了子の止め.Holding.WaitOne(0)
+            Thread.Sleep(10)
+        Loop
         GC.Collect()
         GC.WaitForPendingFinalizers()
     End Sub
@@ -122,7 +162,10 @@ Public Module 画面操作
         End If
     End Sub
 
+    Private lastTick As Integer
+
     Private Sub Watch(ByVal sender As Object, ByVal e As EventArgs)
+        lastTick = Environment.TickCount
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             If f.GetType().Name = "MessageBoxForm" Then
                 If handled.Add(f) Then

@@ -65,8 +65,9 @@ Namespace Microsoft.Office.Interop.Excel
                 Dim input As New System.IO.StreamWriter(p.StandardInput.BaseStream, New System.Text.UTF8Encoding(False))
                 input.Write(CStr(Text))
                 input.Close()
+                ' Its output ends when kakasi exits; no WaitForExit, which on Mono waits for the finalizer
+                ' thread to reap the child (the tests hold that thread while a screen is open).
                 Dim reading As String = p.StandardOutput.ReadToEnd()
-                p.WaitForExit()
                 Return reading.TrimEnd(ChrW(13), ChrW(10))
             End Using
         End Function
