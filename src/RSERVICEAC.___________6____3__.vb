@@ -445,14 +445,13 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
 
             For 事業者番号11 = 1 To 3 Step 1
                 ' Seven boxes with a wider gap after the third (107 to 115) for the printed
-                ' hyphen. The value is expected as seven digits with no hyphen, or every later box
-                ' shifts by one.
+                ' hyphen. The stored "123-4567" gives characters 1–3 and 5–8; the hyphen takes no box.
                 .Cells(11 + ((事業者番号11 - 1) * 64), 99) = IIf(IsDBNull(dt(0).Item("請求事業者郵便番号").ToString) = True, "", Left(dt(0).Item("請求事業者郵便番号").ToString, 1))
                 .Cells(11 + ((事業者番号11 - 1) * 64), 103) = IIf(IsDBNull(dt(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 2, 1))
                 .Cells(11 + ((事業者番号11 - 1) * 64), 107) = IIf(IsDBNull(dt(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 3, 1))
-                .Cells(11 + ((事業者番号11 - 1) * 64), 115) = IIf(IsDBNull(dt(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 4, 1))
-                .Cells(11 + ((事業者番号11 - 1) * 64), 119) = IIf(IsDBNull(dt(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 5, 1))
-                .Cells(11 + ((事業者番号11 - 1) * 64), 123) = IIf(IsDBNull(dt(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + ((事業者番号11 - 1) * 64), 115) = IIf(IsDBNull(dt(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 5, 1))
+                .Cells(11 + ((事業者番号11 - 1) * 64), 119) = IIf(IsDBNull(dt(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + ((事業者番号11 - 1) * 64), 123) = IIf(IsDBNull(dt(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 7, 1))
                 .Cells(11 + ((事業者番号11 - 1) * 64), 127) = IIf(IsDBNull(dt(0).Item("請求事業者郵便番号").ToString) = True, "", Right(dt(0).Item("請求事業者郵便番号").ToString, 1))
             Next
 

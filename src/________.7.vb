@@ -348,14 +348,14 @@ Partial Module 帳票様式第九作成
 
             .Cells(9, 95) = IIf(IsDBNull(Dt1(0).Item("請求事業者事業所名称").ToString) = True, "", Dt1(0).Item("請求事業者事業所名称").ToString)
 
-            ' The postal code is read as seven characters with no hyphen. Column 111 is skipped
-            ' between the third and fourth digits.
+            ' The stored "123-4567" gives characters 1–3 and 5–8; the hyphen takes no box. Column 111
+            ' is skipped between the third and fourth digits.
             .Cells(11, 99) = IIf(IsDBNull(Dt1(0).Item("請求事業者郵便番号").ToString) = True, "", Left(Dt1(0).Item("請求事業者郵便番号").ToString, 1))
             .Cells(11, 103) = IIf(IsDBNull(Dt1(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(Dt1(0).Item("請求事業者郵便番号").ToString, 2, 1))
             .Cells(11, 107) = IIf(IsDBNull(Dt1(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(Dt1(0).Item("請求事業者郵便番号").ToString, 3, 1))
-            .Cells(11, 115) = IIf(IsDBNull(Dt1(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(Dt1(0).Item("請求事業者郵便番号").ToString, 4, 1))
-            .Cells(11, 119) = IIf(IsDBNull(Dt1(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(Dt1(0).Item("請求事業者郵便番号").ToString, 5, 1))
-            .Cells(11, 123) = IIf(IsDBNull(Dt1(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(Dt1(0).Item("請求事業者郵便番号").ToString, 6, 1))
+            .Cells(11, 115) = IIf(IsDBNull(Dt1(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(Dt1(0).Item("請求事業者郵便番号").ToString, 5, 1))
+            .Cells(11, 119) = IIf(IsDBNull(Dt1(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(Dt1(0).Item("請求事業者郵便番号").ToString, 6, 1))
+            .Cells(11, 123) = IIf(IsDBNull(Dt1(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(Dt1(0).Item("請求事業者郵便番号").ToString, 7, 1))
             .Cells(11, 127) = IIf(IsDBNull(Dt1(0).Item("請求事業者郵便番号").ToString) = True, "", Right(Dt1(0).Item("請求事業者郵便番号").ToString, 1))
 
 

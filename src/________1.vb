@@ -370,14 +370,14 @@ Partial Module 帳票様式第九複数公費3作成
             Next 印字位置
 
             For 印字位置 = 1 To 3
-                ' Characters 1 to 6 and the last fill seven boxes, so the postcode is expected as
-                ' seven digits without a hyphen. A stored hyphen would land in the fourth box.
+                ' Characters 1 to 3 and 5 to 8 of the stored "123-4567" fill seven boxes; the hyphen
+                ' takes no box.
                 xlsSheet.Cells(11 + (61 * (印字位置 - 1)), 99) = IIf(IsDBNull(MyDataTable(0).Item("請求事業者郵便番号").ToString) = True, "", Microsoft.VisualBasic.Left(MyDataTable(0).Item("請求事業者郵便番号").ToString, 1))
                 xlsSheet.Cells(11 + (61 * (印字位置 - 1)), 103) = IIf(IsDBNull(MyDataTable(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(MyDataTable(0).Item("請求事業者郵便番号").ToString, 2, 1))
                 xlsSheet.Cells(11 + (61 * (印字位置 - 1)), 107) = IIf(IsDBNull(MyDataTable(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(MyDataTable(0).Item("請求事業者郵便番号").ToString, 3, 1))
-                xlsSheet.Cells(11 + (61 * (印字位置 - 1)), 115) = IIf(IsDBNull(MyDataTable(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(MyDataTable(0).Item("請求事業者郵便番号").ToString, 4, 1))
-                xlsSheet.Cells(11 + (61 * (印字位置 - 1)), 119) = IIf(IsDBNull(MyDataTable(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(MyDataTable(0).Item("請求事業者郵便番号").ToString, 5, 1))
-                xlsSheet.Cells(11 + (61 * (印字位置 - 1)), 123) = IIf(IsDBNull(MyDataTable(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(MyDataTable(0).Item("請求事業者郵便番号").ToString, 6, 1))
+                xlsSheet.Cells(11 + (61 * (印字位置 - 1)), 115) = IIf(IsDBNull(MyDataTable(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(MyDataTable(0).Item("請求事業者郵便番号").ToString, 5, 1))
+                xlsSheet.Cells(11 + (61 * (印字位置 - 1)), 119) = IIf(IsDBNull(MyDataTable(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(MyDataTable(0).Item("請求事業者郵便番号").ToString, 6, 1))
+                xlsSheet.Cells(11 + (61 * (印字位置 - 1)), 123) = IIf(IsDBNull(MyDataTable(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(MyDataTable(0).Item("請求事業者郵便番号").ToString, 7, 1))
                 xlsSheet.Cells(11 + (61 * (印字位置 - 1)), 127) = IIf(IsDBNull(MyDataTable(0).Item("請求事業者郵便番号").ToString) = True, "", Microsoft.VisualBasic.Right(MyDataTable(0).Item("請求事業者郵便番号").ToString, 1))
             Next 印字位置
 

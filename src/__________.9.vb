@@ -238,15 +238,14 @@ Partial Module 帳票様式第六の三作成
 
             .Cells(9, 95) = IIf(利用者登録.居宅サービス業者事業所名.Text = "", "", 利用者登録.居宅サービス業者事業所名.Text)
 
-            ' The postal code must be seven digits with no hyphen. The template leaves a gap
-            ' between columns 107 and 115 where the hyphen is printed. A hyphen in the text would
-            ' be copied into the fourth box.
+            ' The text is "123-4567": characters 1–3 and 5–8 fill the boxes. The template leaves
+            ' a gap between columns 107 and 115 where the hyphen is printed.
             .Cells(11, 99) = IIf(利用者登録.郵便番号.Text = "", "", Left(利用者登録.郵便番号.Text, 1))
             .Cells(11, 103) = IIf(利用者登録.郵便番号.Text = "", "", Mid(利用者登録.郵便番号.Text, 2, 1))
             .Cells(11, 107) = IIf(利用者登録.郵便番号.Text = "", "", Mid(利用者登録.郵便番号.Text, 3, 1))
-            .Cells(11, 115) = IIf(利用者登録.郵便番号.Text = "", "", Mid(利用者登録.郵便番号.Text, 4, 1))
-            .Cells(11, 119) = IIf(利用者登録.郵便番号.Text = "", "", Mid(利用者登録.郵便番号.Text, 5, 1))
-            .Cells(11, 123) = IIf(利用者登録.郵便番号.Text = "", "", Mid(利用者登録.郵便番号.Text, 6, 1))
+            .Cells(11, 115) = IIf(利用者登録.郵便番号.Text = "", "", Mid(利用者登録.郵便番号.Text, 5, 1))
+            .Cells(11, 119) = IIf(利用者登録.郵便番号.Text = "", "", Mid(利用者登録.郵便番号.Text, 6, 1))
+            .Cells(11, 123) = IIf(利用者登録.郵便番号.Text = "", "", Mid(利用者登録.郵便番号.Text, 7, 1))
             .Cells(11, 127) = IIf(利用者登録.郵便番号.Text = "", "", Microsoft.VisualBasic.Right(利用者登録.郵便番号.Text, 1))
 
             .Cells(12, 95) = IIf(利用者登録.居宅サービス業者事業所所在地.Text = "", "", 利用者登録.居宅サービス業者事業所所在地.Text)

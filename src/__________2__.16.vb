@@ -397,11 +397,11 @@ Partial Module 帳票様式第五複数公費2作成
                 .Cells(11 + 61 * (X - 1), 103) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 2, 1))
                 .Cells(11 + 61 * (X - 1), 107) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 3, 1))
                 ' After the third digit the columns jump from 107 to 115 to leave the gap between
-                ' the two groups in the printed box. The stored value must be the seven digits
-                ' alone, or a separator lands in a box.
-                .Cells(11 + 61 * (X - 1), 115) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 4, 1))
-                .Cells(11 + 61 * (X - 1), 119) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 5, 1))
-                .Cells(11 + 61 * (X - 1), 123) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 6, 1))
+                ' the two groups in the printed box. The stored "123-4567" gives characters 1–3 and
+                ' 5–8; the hyphen takes no box.
+                .Cells(11 + 61 * (X - 1), 115) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 5, 1))
+                .Cells(11 + 61 * (X - 1), 119) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + 61 * (X - 1), 123) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 7, 1))
                 .Cells(11 + 61 * (X - 1), 127) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Right(dt(0)("請求事業者郵便番号").ToString, 1))
 
             Next

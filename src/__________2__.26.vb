@@ -107,14 +107,14 @@ Partial Module 帳票様式第四の二複数公費2作成
 
             Next
             For i As Integer = 1 To 2
-                ' The gap between columns 107 and 115 splits the seven-character postal code into
-                ' 3 + 4 boxes.
+                ' The gap between columns 107 and 115 splits the postal code into 3 + 4 boxes; the
+                ' stored hyphen (character 4) takes no box.
                 .Cells(11 + (64 * (i - 1)), 99) = IIf(IsDBNull(newDataTable1(0)("請求事業者郵便番号").ToString), "", Strings.Left(newDataTable1(0)("請求事業者郵便番号").ToString, 1))
                 .Cells(11 + (64 * (i - 1)), 103) = IIf(IsDBNull(newDataTable1(0)("請求事業者郵便番号").ToString), "", Mid(newDataTable1(0)("請求事業者郵便番号").ToString, 2, 1))
                 .Cells(11 + (64 * (i - 1)), 107) = IIf(IsDBNull(newDataTable1(0)("請求事業者郵便番号").ToString), "", Mid(newDataTable1(0)("請求事業者郵便番号").ToString, 3, 1))
-                .Cells(11 + (64 * (i - 1)), 115) = IIf(IsDBNull(newDataTable1(0)("請求事業者郵便番号").ToString), "", Mid(newDataTable1(0)("請求事業者郵便番号").ToString, 4, 1))
-                .Cells(11 + (64 * (i - 1)), 119) = IIf(IsDBNull(newDataTable1(0)("請求事業者郵便番号").ToString), "", Mid(newDataTable1(0)("請求事業者郵便番号").ToString, 5, 1))
-                .Cells(11 + (64 * (i - 1)), 123) = IIf(IsDBNull(newDataTable1(0)("請求事業者郵便番号").ToString), "", Mid(newDataTable1(0)("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + (64 * (i - 1)), 115) = IIf(IsDBNull(newDataTable1(0)("請求事業者郵便番号").ToString), "", Mid(newDataTable1(0)("請求事業者郵便番号").ToString, 5, 1))
+                .Cells(11 + (64 * (i - 1)), 119) = IIf(IsDBNull(newDataTable1(0)("請求事業者郵便番号").ToString), "", Mid(newDataTable1(0)("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + (64 * (i - 1)), 123) = IIf(IsDBNull(newDataTable1(0)("請求事業者郵便番号").ToString), "", Mid(newDataTable1(0)("請求事業者郵便番号").ToString, 7, 1))
                 .Cells(11 + (64 * (i - 1)), 127) = IIf(IsDBNull(newDataTable1(0)("請求事業者郵便番号").ToString), "", Strings.Right(newDataTable1(0)("請求事業者郵便番号").ToString, 1))
             Next
             For i As Integer = 1 To 2

@@ -147,16 +147,15 @@ Partial Module 帳票様式第四複数公費2作成
 
 
             For v = 1 To 2
-                ' The postal code must be stored as seven characters with no hyphen: boxes 1–3
-                ' take characters 1–3 and boxes 4–7 take the rest. A hyphenated value would put
-                ' the hyphen in the fourth box. The wider column gap between the third and fourth
-                ' boxes comes from the template.
+                ' The postal code is stored as "123-4567": boxes 1–3 take characters 1–3 and boxes
+                ' 4–7 take characters 5–8; the hyphen takes no box. The wider column gap between
+                ' the third and fourth boxes comes from the template.
                 .Cells(11 + 64 * (v - 1), 99) = IIf(IsDBNull(dtbDB(0).Item("請求事業者郵便番号").ToString), "", Left(dtbDB(0).Item("請求事業者郵便番号").ToString, 1))
                 .Cells(11 + 64 * (v - 1), 103) = IIf(IsDBNull(dtbDB(0).Item("請求事業者郵便番号").ToString), "", Mid(dtbDB(0).Item("請求事業者郵便番号").ToString, 2, 1))
                 .Cells(11 + 64 * (v - 1), 107) = IIf(IsDBNull(dtbDB(0).Item("請求事業者郵便番号").ToString), "", Mid(dtbDB(0).Item("請求事業者郵便番号").ToString, 3, 1))
-                .Cells(11 + 64 * (v - 1), 115) = IIf(IsDBNull(dtbDB(0).Item("請求事業者郵便番号").ToString), "", Mid(dtbDB(0).Item("請求事業者郵便番号").ToString, 4, 1))
-                .Cells(11 + 64 * (v - 1), 119) = IIf(IsDBNull(dtbDB(0).Item("請求事業者郵便番号").ToString), "", Mid(dtbDB(0).Item("請求事業者郵便番号").ToString, 5, 1))
-                .Cells(11 + 64 * (v - 1), 123) = IIf(IsDBNull(dtbDB(0).Item("請求事業者郵便番号").ToString), "", Mid(dtbDB(0).Item("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + 64 * (v - 1), 115) = IIf(IsDBNull(dtbDB(0).Item("請求事業者郵便番号").ToString), "", Mid(dtbDB(0).Item("請求事業者郵便番号").ToString, 5, 1))
+                .Cells(11 + 64 * (v - 1), 119) = IIf(IsDBNull(dtbDB(0).Item("請求事業者郵便番号").ToString), "", Mid(dtbDB(0).Item("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + 64 * (v - 1), 123) = IIf(IsDBNull(dtbDB(0).Item("請求事業者郵便番号").ToString), "", Mid(dtbDB(0).Item("請求事業者郵便番号").ToString, 7, 1))
                 .Cells(11 + 64 * (v - 1), 127) = IIf(IsDBNull(dtbDB(0).Item("請求事業者郵便番号").ToString), "", Right(dtbDB(0).Item("請求事業者郵便番号").ToString, 1))
             Next v
 

@@ -302,10 +302,10 @@ Partial Module 帳票様式第二複数公費3作成
             Next
             For t = 1 To 3
                 ' Character 4 is skipped. For "123-4567", the seven boxes get 1, 2, 3, 4, 5, 6, 7.
-                ' Boxes jump from column 103 to 111, leaving room for the printed separator.
+                ' Boxes jump from column 107 to 115, leaving room for the printed separator.
                 .Cells(11 + 64 * (t - 1), 99) = IIf(IsDBNull(dsC(0)("請求事業者郵便番号").ToString), "", Left(dsC(0)("請求事業者郵便番号").ToString, 1)) '請求事業所郵便番号
                 .Cells(11 + 64 * (t - 1), 103) = IIf(IsDBNull(dsC(0)("請求事業者郵便番号").ToString), "", Mid(dsC(0)("請求事業者郵便番号").ToString, 2, 1))
-                .Cells(11 + 64 * (t - 1), 111) = IIf(IsDBNull(dsC(0)("請求事業者郵便番号").ToString), "", Mid(dsC(0)("請求事業者郵便番号").ToString, 3, 1))
+                .Cells(11 + 64 * (t - 1), 107) = IIf(IsDBNull(dsC(0)("請求事業者郵便番号").ToString), "", Mid(dsC(0)("請求事業者郵便番号").ToString, 3, 1))
                 .Cells(11 + 64 * (t - 1), 115) = IIf(IsDBNull(dsC(0)("請求事業者郵便番号").ToString), "", Mid(dsC(0)("請求事業者郵便番号").ToString, 5, 1))
                 .Cells(11 + 64 * (t - 1), 119) = IIf(IsDBNull(dsC(0)("請求事業者郵便番号").ToString), "", Mid(dsC(0)("請求事業者郵便番号").ToString, 6, 1))
                 .Cells(11 + 64 * (t - 1), 123) = IIf(IsDBNull(dsC(0)("請求事業者郵便番号").ToString), "", Mid(dsC(0)("請求事業者郵便番号").ToString, 7, 1))

@@ -373,14 +373,13 @@ Partial Module 帳票様式第五複数公費3作成
 
         For i As Integer = 1 To 3 Step 1
             ' The postal code is split into 3 boxes and 4 boxes. Columns 107 and 115 leave a gap
-            ' between the two groups, and characters are taken by position, so the stored value
-            ' must have the 7 digits in positions 1 to 7.
+            ' between the two groups; of the stored "123-4567", characters 1–3 and 5–8 are taken.
             shtXls.Cells(11 + 61 * (i - 1), 99).value = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString()), "", Left(dt(0)("請求事業者郵便番号").ToString(), 1))
             shtXls.Cells(11 + 61 * (i - 1), 103).value = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString()), "", Mid(dt(0)("請求事業者郵便番号").ToString(), 2, 1))
             shtXls.Cells(11 + 61 * (i - 1), 107).value = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString()), "", Mid(dt(0)("請求事業者郵便番号").ToString(), 3, 1))
-            shtXls.Cells(11 + 61 * (i - 1), 115).value = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString()), "", Mid(dt(0)("請求事業者郵便番号").ToString(), 4, 1))
-            shtXls.Cells(11 + 61 * (i - 1), 119).value = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString()), "", Mid(dt(0)("請求事業者郵便番号").ToString(), 5, 1))
-            shtXls.Cells(11 + 61 * (i - 1), 123).value = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString()), "", Mid(dt(0)("請求事業者郵便番号").ToString(), 6, 1))
+            shtXls.Cells(11 + 61 * (i - 1), 115).value = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString()), "", Mid(dt(0)("請求事業者郵便番号").ToString(), 5, 1))
+            shtXls.Cells(11 + 61 * (i - 1), 119).value = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString()), "", Mid(dt(0)("請求事業者郵便番号").ToString(), 6, 1))
+            shtXls.Cells(11 + 61 * (i - 1), 123).value = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString()), "", Mid(dt(0)("請求事業者郵便番号").ToString(), 7, 1))
             shtXls.Cells(11 + 61 * (i - 1), 127).value = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString()), "", Right(dt(0)("請求事業者郵便番号").ToString(), 1))
         Next
 

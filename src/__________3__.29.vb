@@ -110,15 +110,14 @@ Partial Module 帳票様式第四複数公費3作成
 
             '' 郵便番号
             For iii = 1 To 3
-                ' The postal code is expected as 7 characters with no hyphen. The first three go
-                ' to columns 99–107, and the last four start at 115 after a gap; a hyphen would
-                ' land in column 115.
+                ' The postal code is stored as "123-4567". The first three digits go to columns
+                ' 99–107, and the last four (characters 5–8) start at 115 after a gap.
                 .Cells(11 + (64 * (iii - 1)), 99) = IIf(IsDBNull(dtAccess(0).Item("請求事業者郵便番号").ToString) = True, "", Left(dtAccess(0).Item("請求事業者郵便番号").ToString, 1))
                 .Cells(11 + (64 * (iii - 1)), 103) = IIf(IsDBNull(dtAccess(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dtAccess(0).Item("請求事業者郵便番号").ToString, 2, 1))
                 .Cells(11 + (64 * (iii - 1)), 107) = IIf(IsDBNull(dtAccess(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dtAccess(0).Item("請求事業者郵便番号").ToString, 3, 1))
-                .Cells(11 + (64 * (iii - 1)), 115) = IIf(IsDBNull(dtAccess(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dtAccess(0).Item("請求事業者郵便番号").ToString, 4, 1))
-                .Cells(11 + (64 * (iii - 1)), 119) = IIf(IsDBNull(dtAccess(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dtAccess(0).Item("請求事業者郵便番号").ToString, 5, 1))
-                .Cells(11 + (64 * (iii - 1)), 123) = IIf(IsDBNull(dtAccess(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dtAccess(0).Item("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + (64 * (iii - 1)), 115) = IIf(IsDBNull(dtAccess(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dtAccess(0).Item("請求事業者郵便番号").ToString, 5, 1))
+                .Cells(11 + (64 * (iii - 1)), 119) = IIf(IsDBNull(dtAccess(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dtAccess(0).Item("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + (64 * (iii - 1)), 123) = IIf(IsDBNull(dtAccess(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dtAccess(0).Item("請求事業者郵便番号").ToString, 7, 1))
                 .Cells(11 + (64 * (iii - 1)), 127) = IIf(IsDBNull(dtAccess(0).Item("請求事業者郵便番号").ToString) = True, "", Right(dtAccess(0).Item("請求事業者郵便番号").ToString, 1))
             Next
 

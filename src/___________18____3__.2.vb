@@ -376,14 +376,13 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
 
             For aa = 1 To 3
                 ' A postcode goes in as three digits, then a gap in the form, then four digits.
-                ' The value must be seven characters with no hyphen. For example, "1234567" gives
-                ' 1, 2, 3 | 4, 5, 6, 7, while a stored hyphen would land in column 115.
+                ' For example, the stored "123-4567" gives 1, 2, 3 | 4, 5, 6, 7; the hyphen takes no box.
                 .Cells(11 + 61 * (aa - 1), 99) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString) = True, "", Left(dt(0)("請求事業者郵便番号").ToString, 1))
                 .Cells(11 + 61 * (aa - 1), 103) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString) = True, "", Mid(dt(0)("請求事業者郵便番号").ToString, 2, 1))
                 .Cells(11 + 61 * (aa - 1), 107) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString) = True, "", Mid(dt(0)("請求事業者郵便番号").ToString, 3, 1))
-                .Cells(11 + 61 * (aa - 1), 115) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString) = True, "", Mid(dt(0)("請求事業者郵便番号").ToString, 4, 1))
-                .Cells(11 + 61 * (aa - 1), 119) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString) = True, "", Mid(dt(0)("請求事業者郵便番号").ToString, 5, 1))
-                .Cells(11 + 61 * (aa - 1), 123) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString) = True, "", Mid(dt(0)("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + 61 * (aa - 1), 115) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString) = True, "", Mid(dt(0)("請求事業者郵便番号").ToString, 5, 1))
+                .Cells(11 + 61 * (aa - 1), 119) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString) = True, "", Mid(dt(0)("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + 61 * (aa - 1), 123) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString) = True, "", Mid(dt(0)("請求事業者郵便番号").ToString, 7, 1))
                 .Cells(11 + 61 * (aa - 1), 127) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString) = True, "", Right(dt(0)("請求事業者郵便番号").ToString, 1))
             Next
 

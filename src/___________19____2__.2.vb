@@ -489,14 +489,13 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
 
 
                 ' The postal code fills seven boxes. The wider gap between columns 107 and 115
-                ' splits it into 3 + 4 digits, so the stored value must have no separator, or the
-                ' separator would land in the fourth box.
+                ' splits it into 3 + 4 digits: characters 1–3 and 5–8 of the stored "123-4567".
                 .Cells(11 + 58 * (I - 1), 99) = IIf(IsDBNull(dt1(0)("請求事業者郵便番号").ToString), "", Left(dt1(0)("請求事業者郵便番号").ToString, 1))
                 .Cells(11 + 58 * (I - 1), 103) = IIf(IsDBNull(dt1(0)("請求事業者郵便番号").ToString), "", Mid(dt1(0)("請求事業者郵便番号").ToString, 2, 1))
                 .Cells(11 + 58 * (I - 1), 107) = IIf(IsDBNull(dt1(0)("請求事業者郵便番号").ToString), "", Mid(dt1(0)("請求事業者郵便番号").ToString, 3, 1))
-                .Cells(11 + 58 * (I - 1), 115) = IIf(IsDBNull(dt1(0)("請求事業者郵便番号").ToString), "", Mid(dt1(0)("請求事業者郵便番号").ToString, 4, 1))
-                .Cells(11 + 58 * (I - 1), 119) = IIf(IsDBNull(dt1(0)("請求事業者郵便番号").ToString), "", Mid(dt1(0)("請求事業者郵便番号").ToString, 5, 1))
-                .Cells(11 + 58 * (I - 1), 123) = IIf(IsDBNull(dt1(0)("請求事業者郵便番号").ToString), "", Mid(dt1(0)("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + 58 * (I - 1), 115) = IIf(IsDBNull(dt1(0)("請求事業者郵便番号").ToString), "", Mid(dt1(0)("請求事業者郵便番号").ToString, 5, 1))
+                .Cells(11 + 58 * (I - 1), 119) = IIf(IsDBNull(dt1(0)("請求事業者郵便番号").ToString), "", Mid(dt1(0)("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + 58 * (I - 1), 123) = IIf(IsDBNull(dt1(0)("請求事業者郵便番号").ToString), "", Mid(dt1(0)("請求事業者郵便番号").ToString, 7, 1))
                 .Cells(11 + 58 * (I - 1), 127) = IIf(IsDBNull(dt1(0)("請求事業者郵便番号").ToString), "", Right(dt1(0)("請求事業者郵便番号").ToString, 1))
 
             Next

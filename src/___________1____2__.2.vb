@@ -388,14 +388,13 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
             For H = 1 To 2
 
                 ' Columns jump from 107 to 115, splitting the first three characters from the last
-                ' four. A seven-character value puts one character in each cell in order. With
-                ' eight characters, the seventh is not written.
+                ' four. Of the stored "123-4567", character 4 (the hyphen) is not written.
                 .Cells(11 + 64 * (H - 1), 99).Value = IIf(IsDBNull(請求書データテーブル2(0)("請求事業者郵便番号").ToString), "", Left(請求書データテーブル2(0)("請求事業者郵便番号").ToString, 1))
                 .Cells(11 + 64 * (H - 1), 103).Value = IIf(IsDBNull(請求書データテーブル2(0)("請求事業者郵便番号").ToString), "", Mid(請求書データテーブル2(0)("請求事業者郵便番号").ToString, 2, 1))
                 .Cells(11 + 64 * (H - 1), 107).Value = IIf(IsDBNull(請求書データテーブル2(0)("請求事業者郵便番号").ToString), "", Mid(請求書データテーブル2(0)("請求事業者郵便番号").ToString, 3, 1))
-                .Cells(11 + 64 * (H - 1), 115).Value = IIf(IsDBNull(請求書データテーブル2(0)("請求事業者郵便番号").ToString), "", Mid(請求書データテーブル2(0)("請求事業者郵便番号").ToString, 4, 1))
-                .Cells(11 + 64 * (H - 1), 119).Value = IIf(IsDBNull(請求書データテーブル2(0)("請求事業者郵便番号").ToString), "", Mid(請求書データテーブル2(0)("請求事業者郵便番号").ToString, 5, 1))
-                .Cells(11 + 64 * (H - 1), 123).Value = IIf(IsDBNull(請求書データテーブル2(0)("請求事業者郵便番号").ToString), "", Mid(請求書データテーブル2(0)("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + 64 * (H - 1), 115).Value = IIf(IsDBNull(請求書データテーブル2(0)("請求事業者郵便番号").ToString), "", Mid(請求書データテーブル2(0)("請求事業者郵便番号").ToString, 5, 1))
+                .Cells(11 + 64 * (H - 1), 119).Value = IIf(IsDBNull(請求書データテーブル2(0)("請求事業者郵便番号").ToString), "", Mid(請求書データテーブル2(0)("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + 64 * (H - 1), 123).Value = IIf(IsDBNull(請求書データテーブル2(0)("請求事業者郵便番号").ToString), "", Mid(請求書データテーブル2(0)("請求事業者郵便番号").ToString, 7, 1))
                 .Cells(11 + 64 * (H - 1), 127).Value = IIf(IsDBNull(請求書データテーブル2(0)("請求事業者郵便番号").ToString), "", Right(請求書データテーブル2(0)("請求事業者郵便番号").ToString, 1))
             Next
 

@@ -312,11 +312,11 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
             Next
             For j = 1 To 3 Step +1
                 ' Characters 1 to 3 go in the first group and 5, 6, 7 and the last in the second;
-                ' character 4 is skipped. The column jump from 103 to 111 separates the groups. An
+                ' character 4 is skipped. The column jump from 107 to 115 separates the groups. An
                 ' eight-character value fills all seven boxes.
                 .Cells(11 + 64 * (j - 1), 99).Value = IIf(IsDBNull(DT1(0).Item("請求事業者郵便番号").ToString), "", Left(DT1(0).Item("請求事業者郵便番号").ToString, 1))
                 .Cells(11 + 64 * (j - 1), 103).Value = IIf(IsDBNull(DT1(0).Item("請求事業者郵便番号").ToString), "", Mid(DT1(0).Item("請求事業者郵便番号").ToString, 2, 1))
-                .Cells(11 + 64 * (j - 1), 111).Value = IIf(IsDBNull(DT1(0).Item("請求事業者郵便番号").ToString), "", Mid(DT1(0).Item("請求事業者郵便番号").ToString, 3, 1))
+                .Cells(11 + 64 * (j - 1), 107).Value = IIf(IsDBNull(DT1(0).Item("請求事業者郵便番号").ToString), "", Mid(DT1(0).Item("請求事業者郵便番号").ToString, 3, 1))
                 .Cells(11 + 64 * (j - 1), 115).Value = IIf(IsDBNull(DT1(0).Item("請求事業者郵便番号").ToString), "", Mid(DT1(0).Item("請求事業者郵便番号").ToString, 5, 1))
                 .Cells(11 + 64 * (j - 1), 119).Value = IIf(IsDBNull(DT1(0).Item("請求事業者郵便番号").ToString), "", Mid(DT1(0).Item("請求事業者郵便番号").ToString, 6, 1))
                 .Cells(11 + 64 * (j - 1), 123).Value = IIf(IsDBNull(DT1(0).Item("請求事業者郵便番号").ToString), "", Mid(DT1(0).Item("請求事業者郵便番号").ToString, 7, 1))

@@ -103,7 +103,7 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
                 ' assumed to carry a separator there; e.g. "123-4567" fills 1, 2, 3, 4, 5, 6, 7.
                 .Cells(11 + (icnt - 1) * 62, 99).Value = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Left(dt(0)("請求事業者郵便番号").ToString, 1))
                 .Cells(11 + (icnt - 1) * 62, 103).Value = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 2, 1))
-                .Cells(11 + (icnt - 1) * 62, 111).Value = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 3, 1))
+                .Cells(11 + (icnt - 1) * 62, 107).Value = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 3, 1))
                 .Cells(11 + (icnt - 1) * 62, 115).Value = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 5, 1))
                 .Cells(11 + (icnt - 1) * 62, 119).Value = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 6, 1))
                 .Cells(11 + (icnt - 1) * 62, 123).Value = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 7, 1))

@@ -188,15 +188,14 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
 
             '（様式第三）事業者郵便番号（上段）
             For P = 1 To 3
-                ' Column 111 is skipped between the third and fourth digits. The code expects
-                ' seven digits with no separator; with a hyphen stored, the hyphen would land in
-                ' the fourth box.
+                ' Column 111 is skipped between the third and fourth digits. Of the stored
+                ' "123-4567", characters 1–3 and 5–8 fill the boxes; the hyphen takes no box.
                 .Cells(11 + (62) * (P - 1), 99) = IIf(IsDBNull(objDs(0)("請求事業者郵便番号").ToString), "", Left(objDs(0)("請求事業者郵便番号").ToString, 1))
                 .Cells(11 + (62) * (P - 1), 103) = IIf(IsDBNull(objDs(0)("請求事業者郵便番号").ToString), "", Mid(objDs(0)("請求事業者郵便番号").ToString, 2, 1))
                 .Cells(11 + (62) * (P - 1), 107) = IIf(IsDBNull(objDs(0)("請求事業者郵便番号").ToString), "", Mid(objDs(0)("請求事業者郵便番号").ToString, 3, 1))
-                .Cells(11 + (62) * (P - 1), 115) = IIf(IsDBNull(objDs(0)("請求事業者郵便番号").ToString), "", Mid(objDs(0)("請求事業者郵便番号").ToString, 4, 1))
-                .Cells(11 + (62) * (P - 1), 119) = IIf(IsDBNull(objDs(0)("請求事業者郵便番号").ToString), "", Mid(objDs(0)("請求事業者郵便番号").ToString, 5, 1))
-                .Cells(11 + (62) * (P - 1), 123) = IIf(IsDBNull(objDs(0)("請求事業者郵便番号").ToString), "", Mid(objDs(0)("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + (62) * (P - 1), 115) = IIf(IsDBNull(objDs(0)("請求事業者郵便番号").ToString), "", Mid(objDs(0)("請求事業者郵便番号").ToString, 5, 1))
+                .Cells(11 + (62) * (P - 1), 119) = IIf(IsDBNull(objDs(0)("請求事業者郵便番号").ToString), "", Mid(objDs(0)("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + (62) * (P - 1), 123) = IIf(IsDBNull(objDs(0)("請求事業者郵便番号").ToString), "", Mid(objDs(0)("請求事業者郵便番号").ToString, 7, 1))
                 .Cells(11 + (62) * (P - 1), 127) = IIf(IsDBNull(objDs(0)("請求事業者郵便番号").ToString), "", Right(objDs(0)("請求事業者郵便番号").ToString, 1))
             Next P
 

@@ -160,8 +160,8 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
                        IIf(IsDBNull(dt(0).Item("請求事業者事業所名称").ToString) = True, "", CStr(dt(0).Item("請求事業者事業所名称").ToString))
         Next
 
-        ' The postal code fills seven single-character boxes. A value stored with a hyphen would
-        ' place the hyphen in a box and push the last digit out.
+        ' The postal code fills seven single-character boxes with characters 1–3 and 5–8
+        ' of the stored "123-4567"; the hyphen takes no box.
         For intMONTH_Rnum = 1 To 2 Step +1
             '請求事業者郵便番号
             mySheet.Cells(11 + (64 * (intMONTH_Rnum - 1)), 99) =
@@ -171,11 +171,11 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
             mySheet.Cells(11 + (64 * (intMONTH_Rnum - 1)), 107) =
                        IIf(IsDBNull(dt(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 3, 1))
             mySheet.Cells(11 + (64 * (intMONTH_Rnum - 1)), 115) =
-                       IIf(IsDBNull(dt(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 4, 1))
-            mySheet.Cells(11 + (64 * (intMONTH_Rnum - 1)), 119) =
                        IIf(IsDBNull(dt(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 5, 1))
-            mySheet.Cells(11 + (64 * (intMONTH_Rnum - 1)), 123) =
+            mySheet.Cells(11 + (64 * (intMONTH_Rnum - 1)), 119) =
                        IIf(IsDBNull(dt(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 6, 1))
+            mySheet.Cells(11 + (64 * (intMONTH_Rnum - 1)), 123) =
+                       IIf(IsDBNull(dt(0).Item("請求事業者郵便番号").ToString) = True, "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 7, 1))
             mySheet.Cells(11 + (64 * (intMONTH_Rnum - 1)), 127) =
                        IIf(IsDBNull(dt(0).Item("請求事業者郵便番号").ToString) = True, "", Right(dt(0).Item("請求事業者郵便番号").ToString, 1))
         Next

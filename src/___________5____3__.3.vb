@@ -93,15 +93,15 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
         Next
 
         For 請求事業者郵便番号 As Integer = 1 To 3
-            ' Characters 1 to 7 are read consecutively into columns 99, 103 and 107, then 115 to
-            ' 127. The wider gap after the third cell is the form's layout. A stored hyphen would
-            ' occupy one of the digit cells.
+            ' Characters 1 to 3 go into columns 99, 103 and 107, and 5 to 8 into 115 to 127; the
+            ' stored hyphen (character 4) takes no cell. The wider gap after the third cell is
+            ' the form's layout.
             objSheet.Cells(11 + (64 * (請求事業者郵便番号 - 1)), 99) = IIf(IsDBNull(tbTable(0).Item("請求事業者郵便番号").ToString), "", Left(tbTable(0).Item("請求事業者郵便番号").ToString, 1))
             objSheet.Cells(11 + (64 * (請求事業者郵便番号 - 1)), 103) = IIf(IsDBNull(tbTable(0).Item("請求事業者郵便番号").ToString), "", Mid(tbTable(0).Item("請求事業者郵便番号").ToString, 2, 1))
             objSheet.Cells(11 + (64 * (請求事業者郵便番号 - 1)), 107) = IIf(IsDBNull(tbTable(0).Item("請求事業者郵便番号").ToString), "", Mid(tbTable(0).Item("請求事業者郵便番号").ToString, 3, 1))
-            objSheet.Cells(11 + (64 * (請求事業者郵便番号 - 1)), 115) = IIf(IsDBNull(tbTable(0).Item("請求事業者郵便番号").ToString), "", Mid(tbTable(0).Item("請求事業者郵便番号").ToString, 4, 1))
-            objSheet.Cells(11 + (64 * (請求事業者郵便番号 - 1)), 119) = IIf(IsDBNull(tbTable(0).Item("請求事業者郵便番号").ToString), "", Mid(tbTable(0).Item("請求事業者郵便番号").ToString, 5, 1))
-            objSheet.Cells(11 + (64 * (請求事業者郵便番号 - 1)), 123) = IIf(IsDBNull(tbTable(0).Item("請求事業者郵便番号").ToString), "", Mid(tbTable(0).Item("請求事業者郵便番号").ToString, 6, 1))
+            objSheet.Cells(11 + (64 * (請求事業者郵便番号 - 1)), 115) = IIf(IsDBNull(tbTable(0).Item("請求事業者郵便番号").ToString), "", Mid(tbTable(0).Item("請求事業者郵便番号").ToString, 5, 1))
+            objSheet.Cells(11 + (64 * (請求事業者郵便番号 - 1)), 119) = IIf(IsDBNull(tbTable(0).Item("請求事業者郵便番号").ToString), "", Mid(tbTable(0).Item("請求事業者郵便番号").ToString, 6, 1))
+            objSheet.Cells(11 + (64 * (請求事業者郵便番号 - 1)), 123) = IIf(IsDBNull(tbTable(0).Item("請求事業者郵便番号").ToString), "", Mid(tbTable(0).Item("請求事業者郵便番号").ToString, 7, 1))
             objSheet.Cells(11 + (64 * (請求事業者郵便番号 - 1)), 127) = IIf(IsDBNull(tbTable(0).Item("請求事業者郵便番号").ToString), "", Right(tbTable(0).Item("請求事業者郵便番号").ToString, 1))
         Next
 

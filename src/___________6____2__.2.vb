@@ -137,15 +137,14 @@ Partial Module 帳票サービス提供証明書6複数公費2作成
             '    '123-4567
             For k = 1 To 2
 
-                ' The postal code is taken as seven characters with no hyphen. The jump from
-                ' column 107 to 115 leaves room for the hyphen printed on the form, so a stored
-                ' hyphen would take the fourth box.
+                ' The postal code is stored as "123-4567"; characters 1–3 and 5–8 fill the boxes.
+                ' The jump from column 107 to 115 leaves room for the hyphen printed on the form.
                 .Cells(11 + (64 * (k - 1)), 99) = IIf(IsDBNull(mydatatable(0)("請求事業者郵便番号").ToString), "", Left(mydatatable(0)("請求事業者郵便番号").ToString, 1))
                 .Cells(11 + (64 * (k - 1)), 103) = IIf(IsDBNull(mydatatable(0)("請求事業者郵便番号").ToString), "", Mid(mydatatable(0)("請求事業者郵便番号").ToString, 2, 1))
                 .Cells(11 + (64 * (k - 1)), 107) = IIf(IsDBNull(mydatatable(0)("請求事業者郵便番号").ToString), "", Mid(mydatatable(0)("請求事業者郵便番号").ToString, 3, 1))
-                .Cells(11 + (64 * (k - 1)), 115) = IIf(IsDBNull(mydatatable(0)("請求事業者郵便番号").ToString), "", Mid(mydatatable(0)("請求事業者郵便番号").ToString, 4, 1))
-                .Cells(11 + (64 * (k - 1)), 119) = IIf(IsDBNull(mydatatable(0)("請求事業者郵便番号").ToString), "", Mid(mydatatable(0)("請求事業者郵便番号").ToString, 5, 1))
-                .Cells(11 + (64 * (k - 1)), 123) = IIf(IsDBNull(mydatatable(0)("請求事業者郵便番号").ToString), "", Mid(mydatatable(0)("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + (64 * (k - 1)), 115) = IIf(IsDBNull(mydatatable(0)("請求事業者郵便番号").ToString), "", Mid(mydatatable(0)("請求事業者郵便番号").ToString, 5, 1))
+                .Cells(11 + (64 * (k - 1)), 119) = IIf(IsDBNull(mydatatable(0)("請求事業者郵便番号").ToString), "", Mid(mydatatable(0)("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + (64 * (k - 1)), 123) = IIf(IsDBNull(mydatatable(0)("請求事業者郵便番号").ToString), "", Mid(mydatatable(0)("請求事業者郵便番号").ToString, 7, 1))
                 .Cells(11 + (64 * (k - 1)), 127) = IIf(IsDBNull(mydatatable(0)("請求事業者郵便番号").ToString), "", Right(mydatatable(0)("請求事業者郵便番号").ToString, 1))
             Next
 

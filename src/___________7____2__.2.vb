@@ -297,16 +297,15 @@ Partial Module 帳票サービス提供証明書7複数公費2作成
             For ii = 1 To 2
                 .Cells(9 + (ii - 1) * 61, 95) = IIf(IsDBNull(dt.AsEnumerable(0).Item("請求事業者事業所名称").ToString), "", dt.AsEnumerable(0).Item("請求事業者事業所名称").ToString)
             Next
-            ' The wider gap after the third box follows the form's 3 + 4 split. The value is read
-            ' as seven characters with no hyphen; a hyphenated value would shift the digits by one
-            ' box.
+            ' The wider gap after the third box follows the form's 3 + 4 split. Of the stored
+            ' "123-4567", characters 1–3 and 5–8 are read; the hyphen takes no box.
             For ii = 1 To 2
                 .Cells(11 + (ii - 1) * 61, 99) = IIf(IsDBNull(dt.AsEnumerable(0).Item("請求事業者郵便番号").ToString), "", Left(dt.AsEnumerable(0).Item("請求事業者郵便番号").ToString, 1))
                 .Cells(11 + (ii - 1) * 61, 103) = IIf(IsDBNull(dt.AsEnumerable(0).Item("請求事業者郵便番号").ToString), "", Mid(dt.AsEnumerable(0).Item("請求事業者郵便番号").ToString, 2, 1))
                 .Cells(11 + (ii - 1) * 61, 107) = IIf(IsDBNull(dt.AsEnumerable(0).Item("請求事業者郵便番号").ToString), "", Mid(dt.AsEnumerable(0).Item("請求事業者郵便番号").ToString, 3, 1))
-                .Cells(11 + (ii - 1) * 61, 115) = IIf(IsDBNull(dt.AsEnumerable(0).Item("請求事業者郵便番号").ToString), "", Mid(dt.AsEnumerable(0).Item("請求事業者郵便番号").ToString, 4, 1))
-                .Cells(11 + (ii - 1) * 61, 119) = IIf(IsDBNull(dt.AsEnumerable(0).Item("請求事業者郵便番号").ToString), "", Mid(dt.AsEnumerable(0).Item("請求事業者郵便番号").ToString, 5, 1))
-                .Cells(11 + (ii - 1) * 61, 123) = IIf(IsDBNull(dt.AsEnumerable(0).Item("請求事業者郵便番号").ToString), "", Mid(dt.AsEnumerable(0).Item("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + (ii - 1) * 61, 115) = IIf(IsDBNull(dt.AsEnumerable(0).Item("請求事業者郵便番号").ToString), "", Mid(dt.AsEnumerable(0).Item("請求事業者郵便番号").ToString, 5, 1))
+                .Cells(11 + (ii - 1) * 61, 119) = IIf(IsDBNull(dt.AsEnumerable(0).Item("請求事業者郵便番号").ToString), "", Mid(dt.AsEnumerable(0).Item("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + (ii - 1) * 61, 123) = IIf(IsDBNull(dt.AsEnumerable(0).Item("請求事業者郵便番号").ToString), "", Mid(dt.AsEnumerable(0).Item("請求事業者郵便番号").ToString, 7, 1))
                 .Cells(11 + (ii - 1) * 61, 127) = IIf(IsDBNull(dt.AsEnumerable(0).Item("請求事業者郵便番号").ToString), "", Right(dt.AsEnumerable(0).Item("請求事業者郵便番号").ToString, 1))
             Next
             For ii = 1 To 2

@@ -423,15 +423,14 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
             Next
             '事業所郵便番号
             For i15 = 1 To 3
-                ' Seven boxes with a wider gap after the third (column 107 to 115), so the value
-                ' has to be exactly seven characters. Any separator stored in the field would land
-                ' in a box and shift the digits.
+                ' Seven boxes with a wider gap after the third (column 107 to 115); of the stored
+                ' "123-4567", characters 1–3 and 5–8 fill them and the hyphen takes no box.
                 .Cells(11 + (61 * (i15 - 1)), 99) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Microsoft.VisualBasic.Left(dt(0)("請求事業者郵便番号").ToString, 1))
                 .Cells(11 + (61 * (i15 - 1)), 103) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 2, 1))
                 .Cells(11 + (61 * (i15 - 1)), 107) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 3, 1))
-                .Cells(11 + (61 * (i15 - 1)), 115) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 4, 1))
-                .Cells(11 + (61 * (i15 - 1)), 119) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 5, 1))
-                .Cells(11 + (61 * (i15 - 1)), 123) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + (61 * (i15 - 1)), 115) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 5, 1))
+                .Cells(11 + (61 * (i15 - 1)), 119) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + (61 * (i15 - 1)), 123) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 7, 1))
                 .Cells(11 + (61 * (i15 - 1)), 127) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Microsoft.VisualBasic.Right(dt(0)("請求事業者郵便番号").ToString, 1))
             Next
 

@@ -361,9 +361,9 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                 .Cells(11 + (62 * (w - 1)), 99) = IIf(IsDBNull(myDataTable(0)("請求事業者郵便番号").ToString) = True, "", Left(myDataTable(0)("請求事業者郵便番号").ToString, 1))
                 .Cells(11 + (62 * (w - 1)), 103) = IIf(IsDBNull(myDataTable(0)("請求事業者郵便番号").ToString) = True, "", Mid(myDataTable(0)("請求事業者郵便番号").ToString, 2, 1))
                 .Cells(11 + (62 * (w - 1)), 107) = IIf(IsDBNull(myDataTable(0)("請求事業者郵便番号").ToString) = True, "", Mid(myDataTable(0)("請求事業者郵便番号").ToString, 3, 1))
-                .Cells(11 + (62 * (w - 1)), 115) = IIf(IsDBNull(myDataTable(0)("請求事業者郵便番号").ToString) = True, "", Mid(myDataTable(0)("請求事業者郵便番号").ToString, 4, 1))
-                .Cells(11 + (62 * (w - 1)), 119) = IIf(IsDBNull(myDataTable(0)("請求事業者郵便番号").ToString) = True, "", Mid(myDataTable(0)("請求事業者郵便番号").ToString, 5, 1))
-                .Cells(11 + (62 * (w - 1)), 123) = IIf(IsDBNull(myDataTable(0)("請求事業者郵便番号").ToString) = True, "", Mid(myDataTable(0)("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + (62 * (w - 1)), 115) = IIf(IsDBNull(myDataTable(0)("請求事業者郵便番号").ToString) = True, "", Mid(myDataTable(0)("請求事業者郵便番号").ToString, 5, 1))
+                .Cells(11 + (62 * (w - 1)), 119) = IIf(IsDBNull(myDataTable(0)("請求事業者郵便番号").ToString) = True, "", Mid(myDataTable(0)("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + (62 * (w - 1)), 123) = IIf(IsDBNull(myDataTable(0)("請求事業者郵便番号").ToString) = True, "", Mid(myDataTable(0)("請求事業者郵便番号").ToString, 7, 1))
                 .Cells(11 + (62 * (w - 1)), 127) = IIf(IsDBNull(myDataTable(0)("請求事業者郵便番号").ToString) = True, "", Right(myDataTable(0)("請求事業者郵便番号").ToString, 1))
             Next w
 

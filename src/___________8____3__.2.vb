@@ -442,14 +442,14 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
             For ji = 1 To 3
 
                 ' The first three boxes are followed by a wider gap (column 107 to 115) before the
-                ' last four. Characters 1–6 and the last are taken, so the value is expected to be
-                ' seven characters with no separator.
+                ' last four. Characters 1–3 and 5–8 of the stored "123-4567" are taken; the hyphen
+                ' takes no box.
                 .Cells(11 + 62 * (ji - 1), 99) = IIf(IsDBNull(dt(0).Item("請求事業者郵便番号").ToString), "", Left(dt(0).Item("請求事業者郵便番号").ToString, 1))
                 .Cells(11 + 62 * (ji - 1), 103) = IIf(IsDBNull(dt(0).Item("請求事業者郵便番号").ToString), "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 2, 1))
                 .Cells(11 + 62 * (ji - 1), 107) = IIf(IsDBNull(dt(0).Item("請求事業者郵便番号").ToString), "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 3, 1))
-                .Cells(11 + 62 * (ji - 1), 115) = IIf(IsDBNull(dt(0).Item("請求事業者郵便番号").ToString), "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 4, 1))
-                .Cells(11 + 62 * (ji - 1), 119) = IIf(IsDBNull(dt(0).Item("請求事業者郵便番号").ToString), "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 5, 1))
-                .Cells(11 + 62 * (ji - 1), 123) = IIf(IsDBNull(dt(0).Item("請求事業者郵便番号").ToString), "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + 62 * (ji - 1), 115) = IIf(IsDBNull(dt(0).Item("請求事業者郵便番号").ToString), "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 5, 1))
+                .Cells(11 + 62 * (ji - 1), 119) = IIf(IsDBNull(dt(0).Item("請求事業者郵便番号").ToString), "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + 62 * (ji - 1), 123) = IIf(IsDBNull(dt(0).Item("請求事業者郵便番号").ToString), "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 7, 1))
                 .Cells(11 + 62 * (ji - 1), 127) = IIf(IsDBNull(dt(0).Item("請求事業者郵便番号").ToString), "", Right(dt(0).Item("請求事業者郵便番号").ToString, 1))
 
             Next ji

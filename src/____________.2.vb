@@ -340,15 +340,15 @@ Partial Module 帳票様式第十複数公費2作成
             Next
 
             For JIGYOUSHOYUUBIN = 1 To 2
-                ' Characters 1 to 3 go in the first group of cells and characters 4 to 6 plus
-                ' the last character in the second group. A seven-character value fills them
-                ' in order.
+                ' Characters 1 to 3 go in the first group of cells and characters 5 to 7 plus
+                ' the last character in the second group, so the stored "123-4567" fills them
+                ' without its hyphen.
                 .Cells(11 + (58 * (JIGYOUSHOYUUBIN - 1)), 99) = IIf((IsDBNull(dt(0).Item("請求事業者郵便番号").ToString)), "", Microsoft.VisualBasic.Left(dt(0).Item("請求事業者郵便番号").ToString, 1))
                 .Cells(11 + (58 * (JIGYOUSHOYUUBIN - 1)), 103) = IIf((IsDBNull(dt(0).Item("請求事業者郵便番号").ToString)), "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 2, 1))
                 .Cells(11 + (58 * (JIGYOUSHOYUUBIN - 1)), 107) = IIf((IsDBNull(dt(0).Item("請求事業者郵便番号").ToString)), "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 3, 1))
-                .Cells(11 + (58 * (JIGYOUSHOYUUBIN - 1)), 115) = IIf((IsDBNull(dt(0).Item("請求事業者郵便番号").ToString)), "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 4, 1))
-                .Cells(11 + (58 * (JIGYOUSHOYUUBIN - 1)), 119) = IIf((IsDBNull(dt(0).Item("請求事業者郵便番号").ToString)), "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 5, 1))
-                .Cells(11 + (58 * (JIGYOUSHOYUUBIN - 1)), 123) = IIf((IsDBNull(dt(0).Item("請求事業者郵便番号").ToString)), "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + (58 * (JIGYOUSHOYUUBIN - 1)), 115) = IIf((IsDBNull(dt(0).Item("請求事業者郵便番号").ToString)), "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 5, 1))
+                .Cells(11 + (58 * (JIGYOUSHOYUUBIN - 1)), 119) = IIf((IsDBNull(dt(0).Item("請求事業者郵便番号").ToString)), "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + (58 * (JIGYOUSHOYUUBIN - 1)), 123) = IIf((IsDBNull(dt(0).Item("請求事業者郵便番号").ToString)), "", Mid(dt(0).Item("請求事業者郵便番号").ToString, 7, 1))
                 .Cells(11 + (58 * (JIGYOUSHOYUUBIN - 1)), 127) = IIf((IsDBNull(dt(0).Item("請求事業者郵便番号").ToString)), "", Microsoft.VisualBasic.Right(dt(0).Item("請求事業者郵便番号").ToString, 1))
             Next
 

@@ -387,16 +387,15 @@ Partial Module 帳票様式第五の二複数公費2作成
         Next
 
         For t = 1 To 2
-            ' 郵便番号 is split into seven cells by position, so it must be stored as seven digits
-            ' with no separator. Columns 99 to 107 take the first three digits and columns 115 to
-            ' 127 the last four. A stored hyphen would land in column 115 and push out the sixth
-            ' digit.
+            ' 郵便番号 (stored as "123-4567") is split into seven cells by position. Columns 99
+            ' to 107 take the first three digits and columns 115 to 127 the last four
+            ' (characters 5 to 8); the hyphen takes no cell.
             Sheet1.Cells(11 + 62 * (t - 1), 99) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString) = True, "", Left(dt(0)("請求事業者郵便番号").ToString, 1))
             Sheet1.Cells(11 + 62 * (t - 1), 103) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString) = True, "", Mid(dt(0)("請求事業者郵便番号").ToString, 2, 1))
             Sheet1.Cells(11 + 62 * (t - 1), 107) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString) = True, "", Mid(dt(0)("請求事業者郵便番号").ToString, 3, 1))
-            Sheet1.Cells(11 + 62 * (t - 1), 115) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString) = True, "", Mid(dt(0)("請求事業者郵便番号").ToString, 4, 1))
-            Sheet1.Cells(11 + 62 * (t - 1), 119) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString) = True, "", Mid(dt(0)("請求事業者郵便番号").ToString, 5, 1))
-            Sheet1.Cells(11 + 62 * (t - 1), 123) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString) = True, "", Mid(dt(0)("請求事業者郵便番号").ToString, 6, 1))
+            Sheet1.Cells(11 + 62 * (t - 1), 115) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString) = True, "", Mid(dt(0)("請求事業者郵便番号").ToString, 5, 1))
+            Sheet1.Cells(11 + 62 * (t - 1), 119) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString) = True, "", Mid(dt(0)("請求事業者郵便番号").ToString, 6, 1))
+            Sheet1.Cells(11 + 62 * (t - 1), 123) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString) = True, "", Mid(dt(0)("請求事業者郵便番号").ToString, 7, 1))
             Sheet1.Cells(11 + 62 * (t - 1), 127) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString) = True, "", Right(dt(0)("請求事業者郵便番号").ToString, 1))
 
         Next

@@ -110,11 +110,11 @@ Partial Module 帳票様式第二の二複数公費2作成
             For i = 1 To 2
                 ' Position 4 is skipped, so the value must be eight characters with a separator
                 ' after the third digit. For example, "123-4567" puts 1, 2 and 3 into columns 99,
-                ' 103 and 111, and 4 to 7 into columns 115 to 127. A value stored as seven bare
+                ' 103 and 107, and 4 to 7 into columns 115 to 127. A value stored as seven bare
                 ' digits loses its fourth digit and repeats its last.
                 .Cells(11 + 62 * (i - 1), 99) = IIf(IsDBNull(dt2(0)("請求事業者郵便番号").ToString), "", Left(dt2(0)("請求事業者郵便番号").ToString, 1))
                 .Cells(11 + 62 * (i - 1), 103) = IIf(IsDBNull(dt2(0)("請求事業者郵便番号").ToString), "", Mid(dt2(0)("請求事業者郵便番号").ToString, 2, 1))
-                .Cells(11 + 62 * (i - 1), 111) = IIf(IsDBNull(dt2(0)("請求事業者郵便番号").ToString), "", Mid(dt2(0)("請求事業者郵便番号").ToString, 3, 1))
+                .Cells(11 + 62 * (i - 1), 107) = IIf(IsDBNull(dt2(0)("請求事業者郵便番号").ToString), "", Mid(dt2(0)("請求事業者郵便番号").ToString, 3, 1))
                 .Cells(11 + 62 * (i - 1), 115) = IIf(IsDBNull(dt2(0)("請求事業者郵便番号").ToString), "", Mid(dt2(0)("請求事業者郵便番号").ToString, 5, 1))
                 .Cells(11 + 62 * (i - 1), 119) = IIf(IsDBNull(dt2(0)("請求事業者郵便番号").ToString), "", Mid(dt2(0)("請求事業者郵便番号").ToString, 6, 1))
                 .Cells(11 + 62 * (i - 1), 123) = IIf(IsDBNull(dt2(0)("請求事業者郵便番号").ToString), "", Mid(dt2(0)("請求事業者郵便番号").ToString, 7, 1))

@@ -332,14 +332,14 @@ Partial Module 帳票様式第五の二複数公費3作成
             Next
             '郵便番号
             For i = 1 To 3
-                ' The postal code is read as seven characters with no separator. Three digits go
-                ' before the column gap (107 to 115) and four after.
+                ' The postal code is read as stored, "123-4567", without its hyphen (character 4).
+                ' Three digits go before the column gap (107 to 115) and four after.
                 .Cells(11 + (62 * (i - 1)), 99) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Microsoft.VisualBasic.Left(dt(0)("請求事業者郵便番号").ToString, 1))
                 .Cells(11 + (62 * (i - 1)), 103) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 2, 1))
                 .Cells(11 + (62 * (i - 1)), 107) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 3, 1))
-                .Cells(11 + (62 * (i - 1)), 115) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 4, 1))
-                .Cells(11 + (62 * (i - 1)), 119) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 5, 1))
-                .Cells(11 + (62 * (i - 1)), 123) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + (62 * (i - 1)), 115) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 5, 1))
+                .Cells(11 + (62 * (i - 1)), 119) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 6, 1))
+                .Cells(11 + (62 * (i - 1)), 123) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Mid(dt(0)("請求事業者郵便番号").ToString, 7, 1))
                 .Cells(11 + (62 * (i - 1)), 127) = IIf(IsDBNull(dt(0)("請求事業者郵便番号").ToString), "", Microsoft.VisualBasic.Right(dt(0)("請求事業者郵便番号").ToString, 1))
             Next
             '所在地

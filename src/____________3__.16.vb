@@ -369,15 +369,14 @@ Partial Module 帳票様式第四の二複数公費3作成
 
         Next
         For i As Integer = 1 To 3
-            ' The postal code is expected as seven characters without a separator. The column gap
-            ' after the third box (107 to 115) is the printed hyphen, so a stored hyphen would
-            ' appear in the fourth box.
+            ' The postal code is stored as "123-4567"; characters 1–3 and 5–8 fill the boxes.
+            ' The column gap after the third box (107 to 115) is the printed hyphen.
             objXlBook.Worksheets(1).Cells(((i)) * 64 - 53, 99) = IIf(IsDBNull(帳票パターン帳票パターンDataTable(0)("請求事業者郵便番号").ToString) = True, "", Left(帳票パターン帳票パターンDataTable(0)("請求事業者郵便番号").ToString, 1))
             objXlBook.Worksheets(1).Cells(((i)) * 64 - 53, 103) = IIf(IsDBNull(帳票パターン帳票パターンDataTable(0)("請求事業者郵便番号").ToString) = True, "", Mid(帳票パターン帳票パターンDataTable(0)("請求事業者郵便番号").ToString, 2, 1))
             objXlBook.Worksheets(1).Cells(((i)) * 64 - 53, 107) = IIf(IsDBNull(帳票パターン帳票パターンDataTable(0)("請求事業者郵便番号").ToString) = True, "", Mid(帳票パターン帳票パターンDataTable(0)("請求事業者郵便番号").ToString, 3, 1))
-            objXlBook.Worksheets(1).Cells(((i)) * 64 - 53, 115) = IIf(IsDBNull(帳票パターン帳票パターンDataTable(0)("請求事業者郵便番号").ToString) = True, "", Mid(帳票パターン帳票パターンDataTable(0)("請求事業者郵便番号").ToString, 4, 1))
-            objXlBook.Worksheets(1).Cells(((i)) * 64 - 53, 119) = IIf(IsDBNull(帳票パターン帳票パターンDataTable(0)("請求事業者郵便番号").ToString) = True, "", Mid(帳票パターン帳票パターンDataTable(0)("請求事業者郵便番号").ToString, 5, 1))
-            objXlBook.Worksheets(1).Cells(((i)) * 64 - 53, 123) = IIf(IsDBNull(帳票パターン帳票パターンDataTable(0)("請求事業者郵便番号").ToString) = True, "", Mid(帳票パターン帳票パターンDataTable(0)("請求事業者郵便番号").ToString, 6, 1))
+            objXlBook.Worksheets(1).Cells(((i)) * 64 - 53, 115) = IIf(IsDBNull(帳票パターン帳票パターンDataTable(0)("請求事業者郵便番号").ToString) = True, "", Mid(帳票パターン帳票パターンDataTable(0)("請求事業者郵便番号").ToString, 5, 1))
+            objXlBook.Worksheets(1).Cells(((i)) * 64 - 53, 119) = IIf(IsDBNull(帳票パターン帳票パターンDataTable(0)("請求事業者郵便番号").ToString) = True, "", Mid(帳票パターン帳票パターンDataTable(0)("請求事業者郵便番号").ToString, 6, 1))
+            objXlBook.Worksheets(1).Cells(((i)) * 64 - 53, 123) = IIf(IsDBNull(帳票パターン帳票パターンDataTable(0)("請求事業者郵便番号").ToString) = True, "", Mid(帳票パターン帳票パターンDataTable(0)("請求事業者郵便番号").ToString, 7, 1))
             objXlBook.Worksheets(1).Cells(((i)) * 64 - 53, 127) = IIf(IsDBNull(帳票パターン帳票パターンDataTable(0)("請求事業者郵便番号").ToString) = True, "", Right(帳票パターン帳票パターンDataTable(0)("請求事業者郵便番号").ToString, 1))
         Next
         For i As Integer = 1 To 3

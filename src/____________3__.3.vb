@@ -151,15 +151,15 @@ Partial Module 帳票様式第三の二複数公費3作成
                 .Cells(9 + 62 * (i1 - 1), 95) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所名称").ToString) = True, "", CStr(dtOrders1(0)("請求事業者事業所名称").ToString)))
             Next
             ' The postal code has 7 boxes. The step from column 107 to 115 skips one box between
-            ' the third and fourth digit. The last box takes Right(…,1), so an 8-character value
-            ' such as one with a hyphen would not line up.
+            ' the third and fourth digit. Of the stored "123-4567", characters 1–3 and 5–8 fill
+            ' them; the hyphen takes no box.
             For i1 = 1 To 3 Step 1
                 .Cells(11 + 62 * (i1 - 1), 99) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者郵便番号").ToString) = True, "", Left(CStr(dtOrders1(0)("請求事業者郵便番号").ToString), 1)))
                 .Cells(11 + 62 * (i1 - 1), 103) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者郵便番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者郵便番号").ToString), 2, 1)))
                 .Cells(11 + 62 * (i1 - 1), 107) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者郵便番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者郵便番号").ToString), 3, 1)))
-                .Cells(11 + 62 * (i1 - 1), 115) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者郵便番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者郵便番号").ToString), 4, 1)))
-                .Cells(11 + 62 * (i1 - 1), 119) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者郵便番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者郵便番号").ToString), 5, 1)))
-                .Cells(11 + 62 * (i1 - 1), 123) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者郵便番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者郵便番号").ToString), 6, 1)))
+                .Cells(11 + 62 * (i1 - 1), 115) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者郵便番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者郵便番号").ToString), 5, 1)))
+                .Cells(11 + 62 * (i1 - 1), 119) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者郵便番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者郵便番号").ToString), 6, 1)))
+                .Cells(11 + 62 * (i1 - 1), 123) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者郵便番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者郵便番号").ToString), 7, 1)))
                 .Cells(11 + 62 * (i1 - 1), 127) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者郵便番号").ToString) = True, "", Right(CStr(dtOrders1(0)("請求事業者郵便番号").ToString), 1)))
             Next
             For i1 = 1 To 3 Step 1

@@ -138,7 +138,7 @@ Partial Module 帳票様式第二の二複数公費3作成
                 ' the first three boxes and 4, 5, 6 and 7 in the last four.
                 .Cells(11 + (62 * (dd - 1)), 99) = IIf(IsDBNull(ds2.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString), "", Microsoft.VisualBasic.Left(ds2.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString, 1))
                 .Cells(11 + (62 * (dd - 1)), 103) = IIf(IsDBNull(ds2.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString), "", Mid(ds2.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString, 2, 1))
-                .Cells(11 + (62 * (dd - 1)), 111) = IIf(IsDBNull(ds2.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString), "", Mid(ds2.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString, 3, 1))
+                .Cells(11 + (62 * (dd - 1)), 107) = IIf(IsDBNull(ds2.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString), "", Mid(ds2.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString, 3, 1))
                 .Cells(11 + (62 * (dd - 1)), 115) = IIf(IsDBNull(ds2.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString), "", Mid(ds2.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString, 5, 1))
                 .Cells(11 + (62 * (dd - 1)), 119) = IIf(IsDBNull(ds2.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString), "", Mid(ds2.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString, 6, 1))
                 .Cells(11 + (62 * (dd - 1)), 123) = IIf(IsDBNull(ds2.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString), "", Mid(ds2.AsEnumerable.ElementAtOrDefault(0).Item("請求事業者郵便番号").ToString, 7, 1))

@@ -9,6 +9,7 @@ Imports Excel = Microsoft.Office.Interop.Excel
 Friend Module 帳票テスト
 
     Friend Const 実施年月 As String = "H27.10"
+    Friend ReadOnly 郵便番号 As String() = {"CU11", "CY11", "DC11", "DK11", "DO11", "DS11", "DW11"}
 
     Friend Sub 利用者を登録(ByVal 氏名 As String, ByVal 給付 As String, ByVal 種類 As String, ByVal 公費数 As Integer,
                              Optional ByVal 公費日数の割合 As String = "1", Optional ByVal 公費1と2を入れ替える As Boolean = False,
@@ -201,6 +202,7 @@ Public Class 明細書Tests
                 サービスを入力("221111", 7)
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第四複数公費）", "明細四郎"))
+                Assert.Equal("1000001", 枠(ws, 郵便番号))
                 Assert.Equal("明細四郎", 枠(ws, "U10"))
                 ' 給付費明細欄: 短期療養老健1, 221111, 750 units × 7 days = 5250
                 Assert.Equal("短期療養老健1", 枠(ws, "F23"))
@@ -283,6 +285,7 @@ Public Class 明細書Tests
                 サービスを入力("521111", 7)
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("施設サービス介護給付費明細書（様式第九）", "明細老健"))
+                Assert.Equal("1000001", 枠(ws, 郵便番号))
                 Assert.Equal("明細老健", 枠(ws, "U10"))
                 ' 入所 H27.10.05, 退所 H27.10.12
                 Assert.Equal("271005", 枠(ws, "P18", "S18", "Y18", "AB18", "AH18", "AK18"))
@@ -301,6 +304,7 @@ Public Class 明細書Tests
                 サービスを入力("221111", 7)
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第四複数公費1）", "明細三公"))
+                Assert.Equal("1000001", 枠(ws, 郵便番号))
                 Assert.Equal("51502", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
                 Assert.False(File.Exists(帳票ファイル("居宅サービス介護給付費明細書（様式第四複数公費）", "明細三公")))
             End Sub)
@@ -336,6 +340,7 @@ Public Class 明細書Tests
                 サービスを入力("131111", 7)
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第二複数公費1）", "明細訪看"))
+                Assert.Equal("1000001", 枠(ws, 郵便番号))
                 ' 310 units × 7 = 2170; the 公費 pays what the insurance leaves: Int(2170 × 11.40) − Int(2170 × 11.40 × 0.9)
                 Assert.Equal("2170", 枠(ws, "AG48", "AK48", "AO48", "AS48"))
                 Assert.Equal("2474", 枠(ws, "AG54", "AK54", "AO54", "AS54"))
@@ -374,6 +379,7 @@ Public Class 明細書Tests
                 サービスを入力("231111", 7)
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第五複数公費）", "明細短病"))
+                Assert.Equal("1000001", 枠(ws, 郵便番号))
                 Assert.Equal("短期療養病院1", 枠(ws, "F23"))
                 ' 691 units × 7 = 4837 at 10.90 yen, 90 %: claim Int(47450.97), user 52723 − 47450
                 Assert.Equal("4837", 枠(ws, "AI46", "AN46", "AS46", "AX46"))
@@ -390,6 +396,7 @@ Public Class 明細書Tests
                 サービスを入力("231111", 7)
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第五複数公費1）", "明細病三"))
+                Assert.Equal("1000001", 枠(ws, 郵便番号))
                 Assert.Equal("47450", 枠(ws, "AD49", "AI49", "AN49", "AS49", "AX49"))
             End Sub)
     End Sub
@@ -400,6 +407,7 @@ Public Class 明細書Tests
                 サービスを入力("531111", 7)
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("施設サービス介護給付費明細書（様式第十）", "明細療養"))
+                Assert.Equal("1000001", 枠(ws, 郵便番号))
                 Assert.Equal("明細療養", 枠(ws, "U10"))
                 Assert.Equal("療養施設1", 枠(ws, "F23"))
                 ' 641 units × 7 = 4487 at 10.90 yen, 90 %: claim Int(44017.47)
@@ -462,6 +470,7 @@ Public Class 明細書Tests
                 サービスを入力("529000", 2)
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("施設サービス介護給付費明細書（様式第九複数公費）", "明細老公"))
+                Assert.Equal("1000001", 枠(ws, 郵便番号))
                 Assert.Equal("明細老公", 枠(ws, "U10"))
                 ' 695 × 8 + 511 × 2 = 6582 units at 10.90 yen: cost Int(71743.8), 90 %: claim Int(64568.7);
                 ' 公費1 pays all the insurance leaves, 71743 − 64568 (page 1), 公費2 nothing more (page 2),
@@ -486,6 +495,7 @@ Public Class 明細書Tests
                 サービスを入力("321121", 10)
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第六の三）", "明細GH"))
+                Assert.Equal("1000001", 枠(ws, 郵便番号))
                 Assert.Equal("認知症共同生活介護1", 枠(ws, "F23"))
                 ' 759 × 20 + 795 × 10 = 23130 units at the provider's 1級地 price 10.90: cost 252117, 90 %: Int(226905.3)
                 Assert.Equal("23130", 枠(ws, "AD39", "AI39", "AN39", "AS39", "AX39"))
@@ -670,6 +680,7 @@ Public Class 明細書Tests
                 明細書を作る()
                 失敗なく作った(1)
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第二の二複数公費）", "明細予看"))
+                Assert.Equal("1000001", 枠(ws, 郵便番号))
                 Assert.Equal("予防訪問看護1", 枠(ws, "F26"))
                 Assert.Equal("631111", 枠(ws, "AI26", "AL26", "AO26", "AR26", "AU26", "AX26"))
                 Assert.Equal("310", 枠(ws, "BA26", "BD26", "BG26", "BJ26"))
@@ -704,6 +715,7 @@ Public Class 明細書Tests
                 明細書を作る()
                 Assert.Empty(Messages.Where(Function(m) m.Contains("失敗") OrElse m.Contains("not valid")))
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第四の二複数公費）", "明細四二"))
+                Assert.Equal("1000001", 枠(ws, 郵便番号))
                 ' 575 units × 7 = 4025 at the 1級地 price 10.90, 90 %: 39484.95, the larger rounding kept
                 Assert.Equal("4025", 枠(ws, "Y49", "AD49", "AI49", "AN49", "AS49", "AX49"))
                 Assert.Equal("1090", 枠(ws, "Y50", "AD50", "AI50", "AN50"))

@@ -15,10 +15,8 @@ Public Class 証明書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("証明四郎", "証明公費", "証明老健", "証明特養", "証明居宅", "証明訪介", "証明訪看", "証明三公", "証明短生", "証明短病", "証明療養", "証明特公", "証明老公",
-                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二")
+                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二", "証明予三")
     End Sub
-
-    Private Shared ReadOnly 郵便番号 As String() = {"CU11", "CY11", "DC11", "DK11", "DO11", "DS11", "DW11"}
 
     Private Shared Sub 証明書を作る()
         Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
@@ -32,6 +30,7 @@ Public Class 証明書Tests
                 サービスを入力("221111", 7)
                 証明書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書5複数公費", "証明四郎"))
+                Assert.Equal("1000001", 枠(ws, 郵便番号))
                 Assert.Equal("証明四郎", 枠(ws, "U10"))
                 ' 入所 H27.10.05 – 退所 H27.10.12
                 Assert.Equal("271005", 枠(ws, "DE18", "DI18", "DQ18", "DU18", "EC18", "EG18"))
@@ -126,6 +125,7 @@ Public Class 証明書Tests
                 サービスを入力("131111", 7)
                 証明書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書1複数公費", "証明訪看"))
+                Assert.Equal("1000001", 枠(ws, 郵便番号))
                 Assert.Equal("2170", 枠(ws, "AG48", "AK48", "AO48", "AS48"))
                 Assert.Equal("22264", 枠(ws, "AC52", "AG52", "AK52", "AO52", "AS52"))
                 Assert.Equal("2474", 枠(ws, "DY54", "EC54", "EG54", "EK54"))
@@ -139,6 +139,7 @@ Public Class 証明書Tests
                 サービスを入力("131111", 7)
                 証明書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書1複数公費1", "証明三公"))
+                Assert.Equal("1000001", 枠(ws, 郵便番号))
                 Assert.Equal("13訪問看護", 枠(ws, "Y41", "AC41", "AG41"))
                 Assert.Equal("2170", 枠(ws, "AG48", "AK48", "AO48", "AS48"))
             End Sub)
@@ -164,6 +165,7 @@ Public Class 証明書Tests
                 サービスを入力("231111", 7)
                 証明書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書7複数公費", "証明短病"))
+                Assert.Equal("1000001", 枠(ws, 郵便番号))
                 Assert.Equal("短期療養病院1", 枠(ws, "F23"))
                 Assert.Equal("47450", 枠(ws, "AD49", "AI49", "AN49", "AS49", "AX49"))
                 Assert.Equal("5273", 枠(ws, "AI50", "AN50", "AS50", "AX50"))
@@ -176,6 +178,7 @@ Public Class 証明書Tests
                 サービスを入力("531111", 7)
                 証明書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書19", "証明療養"))
+                Assert.Equal("1000001", 枠(ws, 郵便番号))
                 Assert.Equal("療養施設1", 枠(ws, "F23"))
                 Assert.Equal("4487", 枠(ws, "AI43", "AN43", "AS43", "AX43"))
                 Assert.Equal("44017", 枠(ws, "AD46", "AI46", "AN46", "AS46", "AX46"))
@@ -201,6 +204,7 @@ Public Class 証明書Tests
                 サービスを入力("521111", 7)
                 証明書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書18複数公費", "証明老公"))
+                Assert.Equal("1000001", 枠(ws, 郵便番号))
                 Assert.Equal("4865", 枠(ws, "AI48", "AN48", "AS48", "AX48"))
                 Assert.Equal("47725", 枠(ws, "AD51", "AI51", "AN51", "AS51", "AX51"))
             End Sub)
@@ -232,6 +236,16 @@ Public Class 証明書Tests
                 Assert.Equal("1110", 枠(ws, "Y51", "AC51", "AG51", "AK51"))
                 Assert.Equal("55214", 枠(ws, "AC52", "AG52", "AK52", "AO52", "AS52"))
                 Assert.Equal("6135", 枠(ws, "AG53", "AK53", "AO53", "AS53"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費三つの介護予防通所リハビリテーションの証明書に郵便番号が入る()
+        Run(Sub()
+                利用者を登録("証明予三", "予防", "介護予防通所リハビリテーション", 3)
+                サービスを入力("661111", 1)
+                証明書を作る()
+                Assert.Equal("1000001", 枠(帳票を開く(帳票ファイル("サービス提供証明書2複数公費1", "証明予三")), 郵便番号))
             End Sub)
     End Sub
 
