@@ -513,7 +513,7 @@ Module 様式第六の四保存
                                           "サービス提供年月 ='" & 引用符処理(Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2)) & "/" & 引用符処理(Mid(提供サービス_実績フォロー.cbo実施年月.Text, 5, 2)) & "', " & _
                                           "法別 ='" & IIf(IsDBNull(ADOds0.AsEnumerable()(0).Item("公費1負担者番号").ToString), 0, Left(ADOds0.AsEnumerable()(0).Item("公費1負担者番号").ToString, 2)) & "', " & _
                                           "件数 = '1', " & _
-                                          "単位数_点数 ='" & IIf(IsDBNull(ADOds0.AsEnumerable()(0).Item("計画単位数").ToString), "", ADOds0.AsEnumerable()(0).Item("計画単位数").ToString) & "' " & _
+                                          "単位数_点数 ='" & IIf(IsDBNull(ADOds0.AsEnumerable()(0).Item("単位数合計保険分").ToString), "", ADOds0.AsEnumerable()(0).Item("単位数合計保険分").ToString) & "' " & _
                                               "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cmd.ExecuteNonQuery()
 

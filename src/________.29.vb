@@ -788,13 +788,12 @@ Module 様式第六の七保存
                         con2.Open()
                         '請求書テーブルデータを更新
                         If 利用者登録.txt公費1受給者番号.Text <> "" Then
-                            ' 単位数_点数 comes from 計画単位数 in table1, not from the unit totals written
-                            ' above.
+                            ' 単位数_点数 is the 単位数合計保険分 written above.
                             cmd.CommandText = "UPDATE 請求書 SET ファイル名 =?, " & "作成日付 ='" & Date.Now.ToShortDateString() & "', " & _
                 "サービス提供年月 =?, " & _
                 "法別 ='" & IIf(IsDBNull(table1.Rows(0).Item("公費1負担者番号").ToString), 0, Left(table1.Rows(0).Item("公費1負担者番号").ToString, 2)) & "', " & _
                 "件数 = '1', " & _
-                "単位数_点数 ='" & IIf(IsDBNull(table1.Rows(0).Item("計画単位数").ToString), "", table1.Rows(0).Item("計画単位数").ToString) & "' " & _
+                "単位数_点数 ='" & IIf(IsDBNull(table1.Rows(0).Item("単位数合計保険分").ToString), "", table1.Rows(0).Item("単位数合計保険分").ToString) & "' " & _
                 "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             cmd.Parameters.AddWithValue("?", "様式第六" & "(" & 提供サービス_実績フォロー.氏名.Text & 提供サービス_実績フォロー.cbo実施年月.Text & ")")
                             cmd.Parameters.AddWithValue("?", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Mid(提供サービス_実績フォロー.cbo実施年月.Text, 5, 2))
@@ -829,7 +828,7 @@ Module 様式第六の七保存
                 "サービス提供年月 =?, " & _
                 "法別 ='" & IIf(IsDBNull(table1.Rows(0).Item("公費2負担者番号").ToString), 0, Left(table1.Rows(0).Item("公費2負担者番号").ToString, 2)) & "', " & _
                 "件数 = '1', " & _
-                "単位数_点数 ='" & IIf(IsDBNull(table1.Rows(0).Item("計画単位数").ToString), "", table1.Rows(0).Item("計画単位数").ToString) & "' " & _
+                "単位数_点数 ='" & IIf(IsDBNull(table1.Rows(0).Item("単位数合計保険分").ToString), "", table1.Rows(0).Item("単位数合計保険分").ToString) & "' " & _
                 "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             cmd.Parameters.AddWithValue("?", "様式第六" & "(" & 提供サービス_実績フォロー.氏名.Text & 提供サービス_実績フォロー.cbo実施年月.Text & ")")
                             cmd.Parameters.AddWithValue("?", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Mid(提供サービス_実績フォロー.cbo実施年月.Text, 5, 2))
@@ -863,7 +862,7 @@ Module 様式第六の七保存
                 "サービス提供年月 =?, " & _
                 "法別 ='" & IIf(IsDBNull(table1.Rows(0).Item("公費3負担者番号").ToString), 0, Left(table1.Rows(0).Item("公費3負担者番号").ToString, 2)) & "', " & _
                 "件数 = '1', " & _
-                "単位数_点数 ='" & IIf(IsDBNull(table1.Rows(0).Item("計画単位数").ToString), "", table1.Rows(0).Item("計画単位数").ToString) & "' " & _
+                "単位数_点数 ='" & IIf(IsDBNull(table1.Rows(0).Item("単位数合計保険分").ToString), "", table1.Rows(0).Item("単位数合計保険分").ToString) & "' " & _
                 "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             cmd.Parameters.AddWithValue("?", "様式第六" & "(" & 提供サービス_実績フォロー.氏名.Text & 提供サービス_実績フォロー.cbo実施年月.Text & ")")
                             cmd.Parameters.AddWithValue("?", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Mid(提供サービス_実績フォロー.cbo実施年月.Text, 5, 2))

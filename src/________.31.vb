@@ -545,7 +545,7 @@ Module 様式第六の五保存
                     cn3.Open()
                     ' Only ファイル名 and サービス提供年月 are "?" parameters. They are added below in that
                     ' order, and the other values are built into the text.
-                    cm2.CommandText = ("UPDATE 請求書" & " SET ファイル名 =?, " & "作成日付 ='" & Date.Now.ToShortDateString & "', " & "サービス提供年月 =?, " & "法別 ='" & IIf(IsDBNull(dt2.AsEnumerable(0)("公費1負担者番号").ToString), 0, Left(dt2.AsEnumerable(0)("公費1負担者番号").ToString, 2)) & "', " & "件数 = '1', " & "単位数_点数 ='" & IIf(IsDBNull(dt2.AsEnumerable(0)("計画単位数").ToString), "", dt2.AsEnumerable(0)("計画単位数").ToString) _
+                    cm2.CommandText = ("UPDATE 請求書" & " SET ファイル名 =?, " & "作成日付 ='" & Date.Now.ToShortDateString & "', " & "サービス提供年月 =?, " & "法別 ='" & IIf(IsDBNull(dt2.AsEnumerable(0)("公費1負担者番号").ToString), 0, Left(dt2.AsEnumerable(0)("公費1負担者番号").ToString, 2)) & "', " & "件数 = '1', " & "単位数_点数 ='" & IIf(IsDBNull(dt2.AsEnumerable(0)("単位数合計保険分").ToString), "", dt2.AsEnumerable(0)("単位数合計保険分").ToString) _
                                             & "' " & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text))
                     cm2.Parameters.AddWithValue("@ファイル名", "様式第六(" & 提供サービス_実績フォロー.氏名.Text & 提供サービス_実績フォロー.cbo実施年月.Text & ")")
                     cm2.Parameters.AddWithValue("@サービス提供年月", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Mid(提供サービス_実績フォロー.cbo実施年月.Text, 5, 2))

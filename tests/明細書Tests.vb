@@ -542,6 +542,13 @@ Public Class 明細書Tests
         Return {r.費用合計, r.保険請求額, r.公費請求額, r.利用者負担額}
     End Function
 
+    ''' <summary>The month's 請求書 row's 単位数・点数 (the claim CSV's サービス費用単位数).</summary>
+    Private Shared Function 請求書の単位数() As Integer
+        Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+        g.請求書TableAdapter.Fill(g.介護給付費請求業務_H27FYTrialDataSet.請求書)
+        Return g.介護給付費請求業務_H27FYTrialDataSet.請求書(0)._単位数_点数
+    End Function
+
     ''' <summary>The sheet has no failure message and was made as many times as asked.</summary>
     Private Shared Sub 失敗なく作った(ByVal 回数 As Integer)
         Assert.DoesNotContain(Messages, Function(m) m.Contains("失敗"))
@@ -569,6 +576,7 @@ Public Class 明細書Tests
                 Assert.Equal("537", 枠(ws, "CQ23", "CT23", "CW23", "CZ23", "DC23"))
                 Assert.Equal("1253", 枠(ws, "AI39", "AN39", "AS39", "AX39"))
                 Assert.Equal("1090", 枠(ws, "Y40", "AD40", "AI40", "AN40"))
+                Assert.Equal(1253, 請求書の単位数())
             End Sub)
     End Sub
 
@@ -576,7 +584,7 @@ Public Class 明細書Tests
     Public Sub 介護予防認知症対応型共同生活介護_短期利用_の明細書に単位数が入る()
         Run(Sub()
                 ' 様式第六の七保存 takes the month's last day from DateAdd('d', -1, DateSerial(Year(?), Month(?) + 1, 1))
-                利用者を登録("明細六七", "地域", "介護予防認知症対応型共同生活介護(短期利用)", 0)
+                利用者を登録("明細六七", "地域", "介護予防認知症対応型共同生活介護(短期利用)", 1)
                 サービスを入力("391111", 7)
                 明細書を作る()
                 失敗なく作った(1)
@@ -585,6 +593,8 @@ Public Class 明細書Tests
                 ' 783 units × 7 at the 1級地 price 10.90
                 Assert.Equal("5481", 枠(ws, "AI39", "AN39", "AS39", "AX39"))
                 Assert.Equal("1090", 枠(ws, "Y40", "AD40", "AI40", "AN40"))
+                ' with a 公費 (the 請求書 row's units are written only then), 単位数合計保険分
+                Assert.Equal(5481, 請求書の単位数())
             End Sub)
     End Sub
 
@@ -600,6 +610,7 @@ Public Class 明細書Tests
                 Assert.Equal("短期認知症共同生活1", 枠(ws, "F23"))
                 Assert.Equal("5509", 枠(ws, "AI39", "AN39", "AS39", "AX39"))
                 Assert.Equal("1090", 枠(ws, "Y40", "AD40", "AI40", "AN40"))
+                Assert.Equal(5509, 請求書の単位数())
             End Sub)
     End Sub
 
