@@ -505,7 +505,7 @@ Public Class 明細書Tests
                 Assert.Equal("25212", 枠(ws, "AD43", "AI43", "AN43", "AS43", "AX43"))
                 Assert.Equal({252117, 226905, 0, 25212}, 請求書の金額())
                 ' and the month's units, which 様式第六保存 writes as 単位数合計保険分
-                Assert.Equal(23130, Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.請求書(0)._単位数_点数)
+                Assert.Equal(23130, 請求書の行()._単位数_点数)
             End Sub)
     End Sub
 
@@ -546,17 +546,15 @@ Public Class 明細書Tests
 
     ''' <summary>The month's 請求書 row: 費用合計, 保険請求額, 公費請求額, 利用者負担額.</summary>
     Private Shared Function 請求書の金額() As Integer()
-        Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
-        g.請求書TableAdapter.Fill(g.介護給付費請求業務_H27FYTrialDataSet.請求書)
-        Dim r = g.介護給付費請求業務_H27FYTrialDataSet.請求書(0)
+        Dim r = 請求書の行()
         Return {r.費用合計, r.保険請求額, r.公費請求額, r.利用者負担額}
     End Function
 
-    ''' <summary>The month's 請求書 row's 単位数・点数 (the claim CSV's サービス費用単位数).</summary>
-    Private Shared Function 請求書の単位数() As Integer
+    ''' <summary>The month's 請求書 row, read again (its 単位数・点数 is the claim CSV's サービス費用単位数).</summary>
+    Private Shared Function 請求書の行() As 介護給付費請求業務_H27FYTrialDataSet.請求書Row
         Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
         g.請求書TableAdapter.Fill(g.介護給付費請求業務_H27FYTrialDataSet.請求書)
-        Return g.介護給付費請求業務_H27FYTrialDataSet.請求書(0)._単位数_点数
+        Return g.介護給付費請求業務_H27FYTrialDataSet.請求書(0)
     End Function
 
     ''' <summary>The sheet has no failure message and was made as many times as asked.</summary>
@@ -586,7 +584,7 @@ Public Class 明細書Tests
                 Assert.Equal("537", 枠(ws, "CQ23", "CT23", "CW23", "CZ23", "DC23"))
                 Assert.Equal("1253", 枠(ws, "AI39", "AN39", "AS39", "AX39"))
                 Assert.Equal("1090", 枠(ws, "Y40", "AD40", "AI40", "AN40"))
-                Assert.Equal(1253, 請求書の単位数())
+                Assert.Equal(1253, 請求書の行()._単位数_点数)
             End Sub)
     End Sub
 
@@ -604,7 +602,7 @@ Public Class 明細書Tests
                 Assert.Equal("5481", 枠(ws, "AI39", "AN39", "AS39", "AX39"))
                 Assert.Equal("1090", 枠(ws, "Y40", "AD40", "AI40", "AN40"))
                 ' with a 公費 (the 請求書 row's units are written only then), 単位数合計保険分
-                Assert.Equal(5481, 請求書の単位数())
+                Assert.Equal(5481, 請求書の行()._単位数_点数)
             End Sub)
     End Sub
 
@@ -620,7 +618,7 @@ Public Class 明細書Tests
                 Assert.Equal("短期認知症共同生活1", 枠(ws, "F23"))
                 Assert.Equal("5509", 枠(ws, "AI39", "AN39", "AS39", "AX39"))
                 Assert.Equal("1090", 枠(ws, "Y40", "AD40", "AI40", "AN40"))
-                Assert.Equal(5509, 請求書の単位数())
+                Assert.Equal(5509, 請求書の行()._単位数_点数)
             End Sub)
     End Sub
 
