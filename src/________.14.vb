@@ -243,7 +243,7 @@ Partial Module 帳票様式第八複数公費2作成
                             .Cells(23 + l, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 3, 1)
                             .Cells(23 + l, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 4, 1)
                             .Cells(23 + l, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 5, 1)
-                            .Cells(23 + l, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1))
+                            .Cells(23 + l, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1)
 
                         End If
 
@@ -278,7 +278,7 @@ Partial Module 帳票様式第八複数公費2作成
                             ' amount has no visible leading zero.
                             .Cells(23 + l, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1))
                             .Cells(23 + l, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 2, 1)
-                            .Cells(23 + l, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1))
+                            .Cells(23 + l, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1)
 
                         End If
 

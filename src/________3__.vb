@@ -137,7 +137,7 @@ Partial Module 帳票様式第二複数公費3作成
                         .Cells(90 + i, 77) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
                         .Cells(90 + i, 80) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 4, 1)
                         .Cells(90 + i, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 5, 1)
-                        .Cells(90 + i, 86) = IIf(Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
+                        .Cells(90 + i, 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 5 Then
                         .Cells(90 + i, 71) = ""
@@ -161,7 +161,7 @@ Partial Module 帳票様式第二複数公費3作成
                         .Cells(90 + i, 77) = ""
                         .Cells(90 + i, 80) = IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
                         .Cells(90 + i, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
-                        .Cells(90 + i, 86) = IIf(Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
+                        .Cells(90 + i, 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 2 Then
                         .Cells(90 + i, 71) = ""

@@ -141,7 +141,7 @@ Partial Module 帳票様式第四の二複数公費2作成
                             .Cells(23 + ksbnc1, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 3, 1)
                             .Cells(23 + ksbnc1, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 4, 1)
                             .Cells(23 + ksbnc1, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 5, 1)
-                            .Cells(23 + ksbnc1, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1))
+                            .Cells(23 + ksbnc1, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1)
                         End If
 
                         ' A five-digit claim leaves column 71 blank. For example, 12345 writes 1
@@ -172,7 +172,7 @@ Partial Module 帳票様式第四の二複数公費2作成
                             .Cells(23 + ksbnc1, 77) = ""
                             .Cells(23 + ksbnc1, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1))
                             .Cells(23 + ksbnc1, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 2, 1)
-                            .Cells(23 + ksbnc1, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1))
+                            .Cells(23 + ksbnc1, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value)) = 2 Then

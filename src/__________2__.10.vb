@@ -130,7 +130,7 @@ Partial Module 帳票様式第二複数公費2作成
                             .Cells(26 + r, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 3, 1)
                             .Cells(26 + r, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 4, 1)
                             .Cells(26 + r, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 5, 1)
-                            .Cells(26 + r, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1))
+                            .Cells(26 + r, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value)) = 5 Then
                             .Cells(26 + r, 71) = ""
@@ -154,7 +154,7 @@ Partial Module 帳票様式第二複数公費2作成
                             .Cells(26 + r, 77) = ""
                             .Cells(26 + r, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1))
                             .Cells(26 + r, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 2, 1)
-                            .Cells(26 + r, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1))
+                            .Cells(26 + r, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value)) = 2 Then
                             .Cells(26 + r, 71) = ""

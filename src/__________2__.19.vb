@@ -304,7 +304,7 @@ Partial Module 帳票様式第五複数公費2作成
                         xlWorkSheet.Cells(23 + lj, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 3, 1)
                         xlWorkSheet.Cells(23 + lj, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 4, 1)
                         xlWorkSheet.Cells(23 + lj, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 5, 1)
-                        xlWorkSheet.Cells(23 + lj, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1))
+                        xlWorkSheet.Cells(23 + lj, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1)
                     End If
                     If (Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value)) = 5) Then
                         xlWorkSheet.Cells(23 + lj, 71) = ""
@@ -329,7 +329,7 @@ Partial Module 帳票様式第五複数公費2作成
                         ' At length 3, a 0 in the first or last position also prints as a blank.
                         xlWorkSheet.Cells(23 + lj, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1))
                         xlWorkSheet.Cells(23 + lj, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 2, 1)
-                        xlWorkSheet.Cells(23 + lj, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1))
+                        xlWorkSheet.Cells(23 + lj, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1)
                     End If
                     If (Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value)) = 2) Then
                         xlWorkSheet.Cells(23 + lj, 71) = ""
@@ -404,7 +404,7 @@ Partial Module 帳票様式第五複数公費2作成
                         xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 104) = ""
                         ' A single 0 prints as a blank, so a zero amount leaves the whole field
                         ' empty.
-                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 107) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(7).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(7).Value, 1))
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(7).Value, 1)
                     End If
                 Else
                     xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 95) = ""

@@ -139,7 +139,7 @@ Partial Module 帳票様式第十複数公費2作成
                             .Cells(23 + gyo, 77) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 3, 1)
                             .Cells(23 + gyo, 80) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 4, 1)
                             .Cells(23 + gyo, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 5, 1)
-                            .Cells(23 + gyo, 86) = IIf(Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1))
+                            .Cells(23 + gyo, 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value)) = 5 Then
@@ -172,7 +172,7 @@ Partial Module 帳票様式第十複数公費2作成
                             ' characters.
                             .Cells(23 + gyo, 80) = IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1))
                             .Cells(23 + gyo, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 2, 1)
-                            .Cells(23 + gyo, 86) = IIf(Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1))
+                            .Cells(23 + gyo, 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value)) = 2 Then

@@ -105,7 +105,7 @@ Partial Module 帳票様式第九複数公費2作成
                             .Cells(23 + R, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 3, 1) '　時～分開始　10の位
                             .Cells(23 + R, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 4, 1) '１の位
                             .Cells(23 + R, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 5, 1) '     ～時開始分
-                            .Cells(23 + R, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1)) '～分開始
+                            .Cells(23 + R, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1) '～分開始
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value)) = 5 Then
                             .Cells(23 + R, 71) = ""
@@ -129,7 +129,7 @@ Partial Module 帳票様式第九複数公費2作成
                             .Cells(23 + R, 77) = ""
                             .Cells(23 + R, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1)) '　時～分開始　10の位
                             .Cells(23 + R, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 2, 1) '     ～時開始分
-                            .Cells(23 + R, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1)) '～分開始
+                            .Cells(23 + R, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1) '～分開始
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value)) = 2 Then
                             .Cells(23 + R, 71) = ""

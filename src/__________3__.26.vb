@@ -166,7 +166,7 @@ Partial Module 帳票様式第十複数公費3作成
 
                             .Cells(23 + ba, 80) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 4, 1)
                             .Cells(23 + ba, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 5, 1)
-                            .Cells(23 + ba, 86) = IIf(Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1))
+                            .Cells(23 + ba, 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1)
 
 
                         End If
@@ -205,7 +205,7 @@ Partial Module 帳票様式第十複数公費3作成
                             .Cells(23 + ba, 80) = IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1))
 
                             .Cells(23 + ba, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 2, 1)
-                            .Cells(23 + ba, 86) = IIf(Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1))
+                            .Cells(23 + ba, 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1)
 
 
                         End If

@@ -108,7 +108,7 @@ Partial Module 帳票様式第四複数公費3作成
                         .Cells(23 + GyouCount3, 77) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(GyouCount3).Cells(5).Value, 3, 1)
                         .Cells(23 + GyouCount3, 80) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(GyouCount3).Cells(5).Value, 4, 1)
                         .Cells(23 + GyouCount3, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(GyouCount3).Cells(5).Value, 5, 1)
-                        .Cells(23 + GyouCount3, 86) = IIf(Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(GyouCount3).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(GyouCount3).Cells(5).Value, 1))
+                        .Cells(23 + GyouCount3, 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(GyouCount3).Cells(5).Value, 1)
                     End If
                     ' Five characters shift one box right. "12345" gives blank, then 1 to 5 in
                     ' columns 74 to 86.
@@ -136,7 +136,7 @@ Partial Module 帳票様式第四複数公費3作成
                         .Cells(23 + GyouCount3, 77) = ""
                         .Cells(23 + GyouCount3, 80) = IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(GyouCount3).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(GyouCount3).Cells(5).Value, 1))
                         .Cells(23 + GyouCount3, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(GyouCount3).Cells(5).Value, 2, 1)
-                        .Cells(23 + GyouCount3, 86) = IIf(Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(GyouCount3).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(GyouCount3).Cells(5).Value, 1))
+                        .Cells(23 + GyouCount3, 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(GyouCount3).Cells(5).Value, 1)
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(GyouCount3).Cells(5).Value)) = 2 Then
                         .Cells(23 + GyouCount3, 71) = ""

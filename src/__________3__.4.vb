@@ -141,7 +141,7 @@ Partial Module 帳票様式第三複数公費3作成
                             .Cells(II15 + 26, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(II15).Cells(5).Value, 3, 1)
                             .Cells(II15 + 26, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(II15).Cells(5).Value, 4, 1)
                             .Cells(II15 + 26, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(II15).Cells(5).Value, 5, 1)
-                            .Cells(II15 + 26, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(II15).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(II15).Cells(5).Value, 1))
+                            .Cells(II15 + 26, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(II15).Cells(5).Value, 1)
                         End If
                         If Len(提供サービス_実績フォロー.DataGridView2.Rows(II15).Cells(5).Value) = 5 Then
                             .Cells(II15 + 26, 71) = ""
@@ -165,7 +165,7 @@ Partial Module 帳票様式第三複数公費3作成
                             .Cells(II15 + 26, 77) = ""
                             .Cells(II15 + 26, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(II15).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(II15).Cells(5).Value, 1))
                             .Cells(II15 + 26, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(II15).Cells(5).Value, 2, 1)
-                            .Cells(II15 + 26, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(II15).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(II15).Cells(5).Value, 1))
+                            .Cells(II15 + 26, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(II15).Cells(5).Value, 1)
                         End If
                         If Len(提供サービス_実績フォロー.DataGridView2.Rows(II15).Cells(5).Value) = 2 Then
                             .Cells(II15 + 26, 71) = ""

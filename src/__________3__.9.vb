@@ -115,7 +115,7 @@ Partial Module 帳票様式第九複数公費3作成
                             .Cells(23 + i, 77).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
                             .Cells(23 + i, 80).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 4, 1)
                             .Cells(23 + i, 83).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 5, 1)
-                            .Cells(23 + i, 86).Value = IIf(Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
+                            .Cells(23 + i, 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
                         ' Five characters fill boxes two to six and blank the first, so "12345"
                         ' gives blank, 1, 2, 3, 4, 5.
@@ -143,7 +143,7 @@ Partial Module 帳票様式第九複数公費3作成
                             ' "105" prints 1, 0, 5, while "100" prints 1, 0 and a blank.
                             .Cells(23 + i, 80).Value = IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
                             .Cells(23 + i, 83).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
-                            .Cells(23 + i, 86).Value = IIf(Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
+                            .Cells(23 + i, 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 2 Then
                             .Cells(23 + i, 71).Value = ""

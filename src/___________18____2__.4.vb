@@ -112,7 +112,7 @@ Partial Module 帳票サービス提供証明書18複数公費2作成
                             .Cells(23 + 明細行 , 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 3, 1)
                             .Cells(23 + 明細行 , 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 4, 1)
                             .Cells(23 + 明細行 , 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 5, 1)
-                            .Cells(23 + 明細行 , 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1))
+                            .Cells(23 + 明細行 , 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value)) = 5 Then
                             .Cells(23 + 明細行 , 71) = ""
@@ -139,7 +139,7 @@ Partial Module 帳票サービス提供証明書18複数公費2作成
                             ' in column 86.
                             .Cells(23 + 明細行 , 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1))
                             .Cells(23 + 明細行 , 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 2, 1)
-                            .Cells(23 + 明細行 , 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1))
+                            .Cells(23 + 明細行 , 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value)) = 2 Then
                             .Cells(23 + 明細行 , 71) = ""

@@ -160,7 +160,7 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
                             .Cells(23 + 行, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 3, 1)
                             .Cells(23 + 行, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 4, 1)
                             .Cells(23 + 行, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 5, 1)
-                            .Cells(23 + 行, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1))
+                            .Cells(23 + 行, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
                         End If
 
 
@@ -194,7 +194,7 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
                             .Cells(23 + 行, 77) = ""
                             .Cells(23 + 行, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1))
                             .Cells(23 + 行, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 2, 1)
-                            .Cells(23 + 行, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1))
+                            .Cells(23 + 行, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
                         End If
 
 

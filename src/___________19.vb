@@ -108,7 +108,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                             .Cells(23 + i, 77) = Mid(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 3, 1)
                             .Cells(23 + i, 80) = Mid(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 4, 1)
                             .Cells(23 + i, 83) = Mid(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 5, 1)
-                            .Cells(23 + i, 86) = IIf(Right(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1) = 0, "", Right(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1))
+                            .Cells(23 + i, 86) = Right(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 5 Then
                             .Cells(23 + i, 71) = ""
@@ -132,7 +132,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                             .Cells(23 + i, 77) = ""
                             .Cells(23 + i, 80) = IIf(Left(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1) = 0, "", Left(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1))
                             .Cells(23 + i, 83) = Mid(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 2, 1)
-                            .Cells(23 + i, 86) = IIf(Right(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1) = 0, "", Right(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1))
+                            .Cells(23 + i, 86) = Right(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 2 Then
                             .Cells(23 + i, 71) = ""

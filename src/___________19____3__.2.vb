@@ -131,7 +131,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
                             .Cells(23 + j, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 3, 1)
                             .Cells(23 + j, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 4, 1)
                             .Cells(23 + j, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 5, 1)
-                            .Cells(23 + j, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1))
+                            .Cells(23 + j, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1)
                         End If
 
                         If Len(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value) = 5 Then
@@ -158,7 +158,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
                             .Cells(23 + j, 77) = ""
                             .Cells(23 + j, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1))
                             .Cells(23 + j, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 2, 1)
-                            .Cells(23 + j, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1))
+                            .Cells(23 + j, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1)
                         End If
 
                         If Len(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value) = 2 Then

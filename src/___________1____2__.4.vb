@@ -153,7 +153,7 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
                             .Cells(26 + COUNT1 + 0, 77) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 3, 1)          '３文字目
                             .Cells(26 + COUNT1 + 0, 80) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 4, 1)
                             .Cells(26 + COUNT1 + 0, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 5, 1)
-                            .Cells(26 + COUNT1 + 0, 86).Value = Microsoft.VisualBasic.IIf(Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1))  '６文字目
+                            .Cells(26 + COUNT1 + 0, 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1)  '６文字目
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value)) = 5 Then
@@ -182,7 +182,7 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
                             ' "050" writes only 5, into column 83.
                             .Cells(26 + COUNT1 + 0, 80).Value = Microsoft.VisualBasic.IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1))  '１文字目
                             .Cells(26 + COUNT1 + 0, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 2, 1)     '２文字目
-                            .Cells(26 + COUNT1 + 0, 86).Value = Microsoft.VisualBasic.IIf(Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1))
+                            .Cells(26 + COUNT1 + 0, 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value)) = 2 Then '空

@@ -105,7 +105,7 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
                         .Cells(90 + intRow, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intRow).Cells(5).Value, 5, 1)
                         ' A zero in the last place is also blanked, so 012340 leaves both column
                         ' 71 and column 86 empty.
-                        .Cells(90 + intRow, 86).Value = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(intRow).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(intRow).Cells(5).Value, 1))
+                        .Cells(90 + intRow, 86).Value = Right(提供サービス_実績フォロー.DataGridView2.Rows(intRow).Cells(5).Value, 1)
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(intRow).Cells(5).Value)) = 5 Then
                         .Cells(90 + intRow, 71) = ""
@@ -131,7 +131,7 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
                         ' blank, so 105 gives "", 0, "".
                         .Cells(90 + intRow, 80).Value = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(intRow).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(intRow).Cells(5).Value, 1))
                         .Cells(90 + intRow, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intRow).Cells(5).Value, 2, 1)
-                        .Cells(90 + intRow, 86).Value = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(intRow).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(intRow).Cells(5).Value, 1))
+                        .Cells(90 + intRow, 86).Value = Right(提供サービス_実績フォロー.DataGridView2.Rows(intRow).Cells(5).Value, 1)
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(intRow).Cells(5).Value)) = 2 Then
                         .Cells(90 + intRow, 71) = ""

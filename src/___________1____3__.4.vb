@@ -132,7 +132,7 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
                     ExcelSheet1.Cells(kijun + i, 77) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
                     ExcelSheet1.Cells(kijun + i, 80) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 4, 1)
                     ExcelSheet1.Cells(kijun + i, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 5, 1)
-                    ExcelSheet1.Cells(kijun + i, 86).Value = IIf(Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
+                    ExcelSheet1.Cells(kijun + i, 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                 End If
                 ' For five digits such as "12345", column 71 is blanked and columns 74 to 86 get
                 ' 1, 2, 3, 4 and 5.
@@ -160,7 +160,7 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
                     ExcelSheet1.Cells(kijun + i, 77) = ""
                     ExcelSheet1.Cells(kijun + i, 80).Value = IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
                     ExcelSheet1.Cells(kijun + i, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
-                    ExcelSheet1.Cells(kijun + i, 86).Value = IIf(Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
+                    ExcelSheet1.Cells(kijun + i, 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                 End If
                 ' For two digits such as "60", the first four columns are blanked and columns 83
                 ' and 86 get 6 and 0.

@@ -392,7 +392,7 @@ Partial Module 帳票サービス提供証明書22作成
                             .Cells(20 + 行index, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(5).Value, 3, 1)
                             .Cells(20 + 行index, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(5).Value, 4, 1)
                             .Cells(20 + 行index, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(5).Value, 5, 1)
-                            .Cells(20 + 行index, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(5).Value, 1))
+                            .Cells(20 + 行index, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(5).Value)) = 5 Then
                             .Cells(20 + 行index, 71) = ""
@@ -416,7 +416,7 @@ Partial Module 帳票サービス提供証明書22作成
                             .Cells(20 + 行index, 77) = ""
                             .Cells(20 + 行index, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(5).Value, 1))
                             .Cells(20 + 行index, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(5).Value, 2, 1)
-                            .Cells(20 + 行index, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(5).Value, 1))
+                            .Cells(20 + 行index, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(5).Value)) = 2 Then
                             .Cells(20 + 行index, 71) = ""
@@ -551,7 +551,7 @@ Partial Module 帳票サービス提供証明書22作成
                             .Cells(31 + 行index, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(5).Value, 3, 1)
                             .Cells(31 + 行index, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(5).Value, 4, 1)
                             .Cells(31 + 行index, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(5).Value, 5, 1)
-                            .Cells(31 + 行index, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(5).Value, 1))
+                            .Cells(31 + 行index, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(5).Value)) = 5 Then
                             .Cells(31 + 行index, 71) = ""
@@ -575,7 +575,7 @@ Partial Module 帳票サービス提供証明書22作成
                             .Cells(31 + 行index, 77) = ""
                             .Cells(31 + 行index, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(5).Value, 1))
                             .Cells(31 + 行index, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(5).Value, 2, 1)
-                            .Cells(31 + 行index, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(5).Value, 1))
+                            .Cells(31 + 行index, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(5).Value)) = 2 Then
                             .Cells(31 + 行index, 71) = ""

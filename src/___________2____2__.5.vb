@@ -408,7 +408,7 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
                             .Cells(26 + iRow, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 3, 1)
                             .Cells(26 + iRow, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 4, 1)
                             .Cells(26 + iRow, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 5, 1)
-                            .Cells(26 + iRow, 86).Value = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1))
+                            .Cells(26 + iRow, 86).Value = Right(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1)
 
                         End If
 
@@ -441,7 +441,7 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
                             .Cells(26 + iRow, 77) = ""
                             .Cells(26 + iRow, 80).Value = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1))
                             .Cells(26 + iRow, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 2, 1)
-                            .Cells(26 + iRow, 86).Value = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1))
+                            .Cells(26 + iRow, 86).Value = Right(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value)) = 2 Then

@@ -244,7 +244,7 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
                     shtWrite.Cells(26 + i, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
                     shtWrite.Cells(26 + i, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 4, 1)
                     shtWrite.Cells(26 + i, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 5, 1)
-                    shtWrite.Cells(26 + i, 86).Value = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
+                    shtWrite.Cells(26 + i, 86).Value = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                 End If
                 If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 5 Then
                     shtWrite.Cells(26 + i, 71) = ""
@@ -268,7 +268,7 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
                     shtWrite.Cells(26 + i, 77) = ""
                     shtWrite.Cells(26 + i, 80).Value = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
                     shtWrite.Cells(26 + i, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
-                    shtWrite.Cells(26 + i, 86).Value = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
+                    shtWrite.Cells(26 + i, 86).Value = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                 End If
                 If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 2 Then
                     shtWrite.Cells(26 + i, 71) = ""

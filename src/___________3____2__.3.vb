@@ -131,7 +131,7 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
                             .Cells(26 + i, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
                             .Cells(26 + i, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 4, 1)
                             .Cells(26 + i, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 5, 1)
-                            .Cells(26 + i, 86).Value = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
+                            .Cells(26 + i, 86).Value = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
 
                         ' A five-digit total is right-aligned. The first box (column 71) is
@@ -160,7 +160,7 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
                             .Cells(26 + i, 77) = ""
                             .Cells(26 + i, 80).Value = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
                             .Cells(26 + i, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
-                            .Cells(26 + i, 86).Value = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
+                            .Cells(26 + i, 86).Value = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 2 Then

@@ -109,7 +109,7 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
                     sh.Cells(26 + i, 77) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1) '日常生活援助3
                     sh.Cells(26 + i, 80) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 4, 1) '日常生活援助4
                     sh.Cells(26 + i, 83) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 5, 1) '日常生活援助5
-                    sh.Cells(26 + i, 86).Value = IIf(Microsoft.VisualBasic.Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)) '日常生活援助6
+                    sh.Cells(26 + i, 86).Value = Microsoft.VisualBasic.Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) '日常生活援助6
                 End If
                 ' Shorter values are right-aligned so the last character always lands in column
                 ' 86. A five-character value leaves 71 blank and starts at 74. Only the six- and
@@ -139,7 +139,7 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
                     ' "050" gives "", 5, "".
                     sh.Cells(26 + i, 80).Value = IIf(Microsoft.VisualBasic.Left(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)) '日常生活援助4
                     sh.Cells(26 + i, 83) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1) '日常生活援助5
-                    sh.Cells(26 + i, 86).Value = IIf(Microsoft.VisualBasic.Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)) '日常生活援助6
+                    sh.Cells(26 + i, 86).Value = Microsoft.VisualBasic.Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) '日常生活援助6
                 End If
                 If Len(CStr(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 2 Then
                     sh.Cells(26 + i, 71) = "" '日常生活援助1

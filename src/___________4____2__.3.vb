@@ -295,7 +295,7 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
                             .Cells(26 + J, 77) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 3, 1)
                             .Cells(26 + J, 80) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 4, 1)
                             .Cells(26 + J, 83) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 5, 1)
-                            .Cells(26 + J, 86) = IIf(Microsoft.VisualBasic.Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1))
+                            .Cells(26 + J, 86) = Microsoft.VisualBasic.Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1)
                         End If
                         If Len(CStr(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value)) = 5 Then
                             .Cells(26 + J, 71) = ""
@@ -319,7 +319,7 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
                             .Cells(26 + J, 77) = ""
                             .Cells(26 + J, 80) = IIf(Left(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1) = 0, "", Left(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1))
                             .Cells(26 + J, 83) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 2, 1)
-                            .Cells(26 + J, 86) = IIf(Microsoft.VisualBasic.Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1))
+                            .Cells(26 + J, 86) = Microsoft.VisualBasic.Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1)
                         End If
                         If Len(CStr(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value)) = 2 Then
                             .Cells(26 + J, 71) = ""

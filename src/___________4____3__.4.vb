@@ -469,7 +469,7 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
 
                     sheet.Cells(26 + intFor_DGV2, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(5).Value, 5, 1)
 
-                    sheet.Cells(26 + intFor_DGV2, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(5).Value, 1))
+                    sheet.Cells(26 + intFor_DGV2, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(5).Value, 1)
 
                 End If
 
@@ -518,7 +518,7 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
 
                     sheet.Cells(26 + intFor_DGV2, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(5).Value, 2, 1)
 
-                    sheet.Cells(26 + intFor_DGV2, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(5).Value, 1))
+                    sheet.Cells(26 + intFor_DGV2, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(5).Value, 1)
 
                 End If
 

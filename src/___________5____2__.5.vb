@@ -138,7 +138,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
                         ExcelSht.Cells(23 + I, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 3, 1)
                         ExcelSht.Cells(23 + I, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 4, 1)
                         ExcelSht.Cells(23 + I, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 5, 1)
-                        ExcelSht.Cells(23 + I, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1))
+                        ExcelSht.Cells(23 + I, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1)
                     End If
 
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value)) = 5 Then
@@ -167,7 +167,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
                         ' blank. For example, "105" shows blank, 0, blank.
                         ExcelSht.Cells(23 + I, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1))
                         ExcelSht.Cells(23 + I, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 2, 1)
-                        ExcelSht.Cells(23 + I, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1))
+                        ExcelSht.Cells(23 + I, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1)
                     End If
 
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value)) = 2 Then

@@ -136,7 +136,7 @@ Module 帳票サービス提供証明書5複数公費3作成
                         .Cells(23 + i, 77) = VB.Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
                         .Cells(23 + i, 80) = VB.Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 4, 1)
                         .Cells(23 + i, 83) = VB.Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 5, 1)
-                        .Cells(23 + i, 86) = VB.IIf(VB.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", VB.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
+                        .Cells(23 + i, 86) = VB.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                     End If
 
                     If VB.Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 5 Then
@@ -165,7 +165,7 @@ Module 帳票サービス提供証明書5複数公費3作成
                         .Cells(23 + i, 77) = ""
                         .Cells(23 + i, 80) = VB.IIf(VB.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", VB.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
                         .Cells(23 + i, 83) = VB.Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
-                        .Cells(23 + i, 86) = VB.IIf(VB.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", VB.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
+                        .Cells(23 + i, 86) = VB.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                     End If
 
 

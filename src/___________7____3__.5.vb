@@ -454,7 +454,7 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
                         .Cells(23 + x, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 5, 1)
                         ' For 6-character text, a final "0" is also blanked: "123450" leaves 86
                         ' empty.
-                        .Cells(23 + x, 86) = Microsoft.VisualBasic.IIf(Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1))
+                        .Cells(23 + x, 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1)
                     End If
 
                     ' Five-character text is copied as is, with no zero blanking.
@@ -484,7 +484,7 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
                         .Cells(23 + x, 77) = ""
                         .Cells(23 + x, 80) = Microsoft.VisualBasic.IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1))
                         .Cells(23 + x, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 2, 1)
-                        .Cells(23 + x, 86) = Microsoft.VisualBasic.IIf(Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1))
+                        .Cells(23 + x, 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1)
                     End If
 
                     ' Two-character text is copied into 83 and 86 with no zero blanking.

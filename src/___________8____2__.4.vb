@@ -115,7 +115,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                         oSheet.Cells(23 + x, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 3, 1)
                         oSheet.Cells(23 + x, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 4, 1)
                         oSheet.Cells(23 + x, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 5, 1)
-                        oSheet.Cells(23 + x, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1))
+                        oSheet.Cells(23 + x, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1)
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value)) = 5 Then
                         oSheet.Cells(23 + x, 71) = ""
@@ -139,7 +139,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                         oSheet.Cells(23 + x, 77) = ""
                         oSheet.Cells(23 + x, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1))
                         oSheet.Cells(23 + x, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 2, 1)
-                        oSheet.Cells(23 + x, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1))
+                        oSheet.Cells(23 + x, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1)
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value)) = 2 Then
                         oSheet.Cells(23 + x, 71) = ""

@@ -90,7 +90,7 @@ Partial Module 帳票様式第四複数公費2作成
                             .Cells(23 + counter, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 3, 1)
                             .Cells(23 + counter, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 4, 1)
                             .Cells(23 + counter, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 5, 1)
-                            .Cells(23 + counter, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1))
+                            .Cells(23 + counter, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1)
 
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value)) = 5 Then
@@ -120,7 +120,7 @@ Partial Module 帳票様式第四複数公費2作成
                             .Cells(23 + counter, 77) = ""
                             .Cells(23 + counter, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1))
                             .Cells(23 + counter, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 2, 1)
-                            .Cells(23 + counter, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1))
+                            .Cells(23 + counter, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1)
 
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value)) = 2 Then

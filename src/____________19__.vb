@@ -121,7 +121,7 @@ Partial Module 帳票サービス提供証明書19作成
                         .Cells(23 + int, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(int).Cells(5).Value, 3, 1)
                         .Cells(23 + int, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(int).Cells(5).Value, 4, 1)
                         .Cells(23 + int, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(int).Cells(5).Value, 5, 1)
-                        .Cells(23 + int, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(int).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(int).Cells(5).Value, 1))
+                        .Cells(23 + int, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(int).Cells(5).Value, 1)
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(int).Cells(5).Value)) = 5 Then
                         .Cells(23 + int, 71) = ""
@@ -145,7 +145,7 @@ Partial Module 帳票サービス提供証明書19作成
                         .Cells(23 + int, 77) = ""
                         .Cells(23 + int, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(int).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(int).Cells(5).Value, 1))
                         .Cells(23 + int, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(int).Cells(5).Value, 2, 1)
-                        .Cells(23 + int, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(int).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(int).Cells(5).Value, 1))
+                        .Cells(23 + int, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(int).Cells(5).Value, 1)
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(int).Cells(5).Value)) = 2 Then
                         .Cells(23 + int, 71) = ""

@@ -134,7 +134,7 @@ Partial Module 帳票様式第五の二複数公費2作成
                             .Cells(23 + dgvrow, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 3, 1)
                             .Cells(23 + dgvrow, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 4, 1)
                             .Cells(23 + dgvrow, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 5, 1)
-                            .Cells(23 + dgvrow, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1))
+                            .Cells(23 + dgvrow, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value)) = 5 Then
                             .Cells(23 + dgvrow, 71) = ""
@@ -160,7 +160,7 @@ Partial Module 帳票様式第五の二複数公費2作成
                             .Cells(23 + dgvrow, 77) = ""
                             .Cells(23 + dgvrow, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1))
                             .Cells(23 + dgvrow, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 2, 1)
-                            .Cells(23 + dgvrow, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1))
+                            .Cells(23 + dgvrow, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value)) = 2 Then
                             .Cells(23 + dgvrow, 71) = ""

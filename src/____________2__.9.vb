@@ -253,7 +253,7 @@ Partial Module 帳票様式第二の二複数公費2作成
                             .Cells(26 + q, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 3, 1)
                             .Cells(26 + q, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 4, 1)
                             .Cells(26 + q, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 5, 1)
-                            .Cells(26 + q, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1))
+                            .Cells(26 + q, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1)
                         End If
 
 
@@ -282,7 +282,7 @@ Partial Module 帳票様式第二の二複数公費2作成
                             .Cells(26 + q, 77) = ""
                             .Cells(26 + q, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1))
                             .Cells(26 + q, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 2, 1)
-                            .Cells(26 + q, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1))
+                            .Cells(26 + q, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1)
                         End If
 
 

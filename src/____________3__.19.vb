@@ -131,7 +131,7 @@ Partial Module 帳票様式第四の二複数公費3作成
                         .Cells(23 + rowcnt, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(rowcnt).Cells(5).Value, 3, 1)           '給付費明細欄【保険給付額】3桁目
                         .Cells(23 + rowcnt, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(rowcnt).Cells(5).Value, 4, 1)           '給付費明細欄【保険給付額】4桁目
                         .Cells(23 + rowcnt, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(rowcnt).Cells(5).Value, 5, 1)           '給付費明細欄【保険給付額】5桁目
-                        .Cells(23 + rowcnt, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(rowcnt).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(rowcnt).Cells(5).Value, 1))      '給付費明細欄【保険給付額】6桁目
+                        .Cells(23 + rowcnt, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(rowcnt).Cells(5).Value, 1)      '給付費明細欄【保険給付額】6桁目
                     End If
                     ' Lengths 2 to 6 each have their own branch. A one-digit amount matches none
                     ' of them and writes no box.
@@ -159,7 +159,7 @@ Partial Module 帳票様式第四の二複数公費3作成
                         ' three-digit amount becomes a blank box.
                         .Cells(23 + rowcnt, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(rowcnt).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(rowcnt).Cells(5).Value, 1))            '給付費明細欄【保険給付額】1桁目
                         .Cells(23 + rowcnt, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(rowcnt).Cells(5).Value, 2, 1)           '給付費明細欄【保険給付額】2桁目
-                        .Cells(23 + rowcnt, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(rowcnt).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(rowcnt).Cells(5).Value, 1))          '給付費明細欄【保険給付額】3桁目
+                        .Cells(23 + rowcnt, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(rowcnt).Cells(5).Value, 1)          '給付費明細欄【保険給付額】3桁目
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(rowcnt).Cells(5).Value)) = 2 Then	'給付費明細欄【保険給付額】2桁目
                         .Cells(23 + rowcnt, 71) = ""                         '給付費明細欄【保険給付額】1桁目

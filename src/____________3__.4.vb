@@ -323,7 +323,7 @@ Partial Module 帳票様式第三の二複数公費3作成
                         .Cells(26 + i16, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i16).Cells(5).Value, 3, 1)
                         .Cells(26 + i16, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i16).Cells(5).Value, 4, 1)
                         .Cells(26 + i16, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i16).Cells(5).Value, 5, 1)
-                        .Cells(26 + i16, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(i16).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(i16).Cells(5).Value, 1))
+                        .Cells(26 + i16, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i16).Cells(5).Value, 1)
 
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i16).Cells(5).Value)) = 5 Then
@@ -350,7 +350,7 @@ Partial Module 帳票様式第三の二複数公費3作成
                         .Cells(26 + i16, 77) = ""
                         .Cells(26 + i16, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(i16).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(i16).Cells(5).Value, 1))
                         .Cells(26 + i16, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i16).Cells(5).Value, 2, 1)
-                        .Cells(26 + i16, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(i16).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(i16).Cells(5).Value, 1))
+                        .Cells(26 + i16, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i16).Cells(5).Value, 1)
 
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i16).Cells(5).Value)) = 2 Then

@@ -129,7 +129,7 @@ Partial Module 帳票様式第五の二複数公費3作成
                         .Cells(23 + r, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 3, 1)
                         .Cells(23 + r, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 4, 1)
                         .Cells(23 + r, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 5, 1)
-                        .Cells(23 + r, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1))
+                        .Cells(23 + r, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1)
 
                     End If
 
@@ -156,7 +156,7 @@ Partial Module 帳票様式第五の二複数公費3作成
                         ' In the three-digit case a leading "0" is also printed as blank.
                         .Cells(23 + r, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1))
                         .Cells(23 + r, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 2, 1)
-                        .Cells(23 + r, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1))
+                        .Cells(23 + r, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1)
                     End If
 
                     If Len(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value) = 2 Then
