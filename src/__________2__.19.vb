@@ -404,7 +404,7 @@ Partial Module 帳票様式第五複数公費2作成
                         xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 104) = ""
                         ' A single 0 prints as a blank, so a zero amount leaves the whole field
                         ' empty.
-                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(7).Value, 1)
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 107) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(7).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(7).Value, 1))
                     End If
                 Else
                     xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 95) = ""
