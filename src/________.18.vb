@@ -102,9 +102,8 @@ Partial Module 帳票様式第十作成
                     ' The code is right-aligned into six boxes, columns 71 to 86. Shorter values
                     ' blank the leading boxes. Lengths outside 2 to 6 write nothing.
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 6 Then
-                        ' The first and last characters are compared with 0 numerically, so they
-                        ' must be digits. A 0 in those positions is shown blank only for six- and
-                        ' three-character codes.
+                        ' The first character is compared with 0 numerically, so it must be a
+                        ' digit. A 0 there is shown blank only for six- and three-character codes.
                         .Cells(23 + i, 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
                         .Cells(23 + i, 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
                         .Cells(23 + i, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)

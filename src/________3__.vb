@@ -130,8 +130,8 @@ Partial Module 帳票様式第二複数公費3作成
                         ' Left(...) = 0 compares a one-character string with a number, so the
                         ' character is converted numerically and a non-digit there throws
                         ' InvalidCastException. In the six- and three-character branches a 0 in
-                        ' the first or last position is written as blank. For example, "100250"
-                        ' gives "", 0, 0, 2, 5, "".
+                        ' the first position is written as blank. For example, "010250"
+                        ' gives "", 1, 0, 2, 5, 0.
                         .Cells(90 + i, 71) = IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
                         .Cells(90 + i, 74) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
                         .Cells(90 + i, 77) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)

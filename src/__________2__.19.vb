@@ -297,8 +297,8 @@ Partial Module 帳票様式第五複数公費2作成
                 ' value blanks all six.
                 If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value) Then
                     If (Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value)) = 6) Then
-                        ' At length 6, a 0 in the first or last position prints as a blank. For
-                        ' example, 012340 fills only columns 74 to 83, with 1, 2, 3, 4.
+                        ' At length 6, a 0 in the first position prints as a blank. For
+                        ' example, 012340 fills only columns 74 to 86, with 1, 2, 3, 4, 0.
                         xlWorkSheet.Cells(23 + lj, 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1))
                         xlWorkSheet.Cells(23 + lj, 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 2, 1)
                         xlWorkSheet.Cells(23 + lj, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 3, 1)
@@ -326,7 +326,7 @@ Partial Module 帳票様式第五複数公費2作成
                         xlWorkSheet.Cells(23 + lj, 71) = ""
                         xlWorkSheet.Cells(23 + lj, 74) = ""
                         xlWorkSheet.Cells(23 + lj, 77) = ""
-                        ' At length 3, a 0 in the first or last position also prints as a blank.
+                        ' At length 3, a 0 in the first position also prints as a blank.
                         xlWorkSheet.Cells(23 + lj, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1))
                         xlWorkSheet.Cells(23 + lj, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 2, 1)
                         xlWorkSheet.Cells(23 + lj, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1)

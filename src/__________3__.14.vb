@@ -122,8 +122,8 @@ Partial Module 帳票様式第二複数公費3作成
                 If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value) Then
 
                     ' Right-aligned into columns 71 to 86. In the six- and three-character cases a
-                    ' leading or trailing 0 shows as blank. For example, 012340 writes blank, 1,
-                    ' 2, 3, 4 and blank.
+                    ' leading 0 shows as blank. For example, 012340 writes blank, 1,
+                    ' 2, 3, 4 and 0.
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 6 Then
                         .Cells(90 + i, 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
                         .Cells(90 + i, 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)

@@ -132,7 +132,7 @@ Partial Module 帳票様式第三複数公費3作成
 
                         If Len(提供サービス_実績フォロー.DataGridView2.Rows(II15).Cells(5).Value) = 6 Then
                             ' Up to six characters are right-aligned across columns 71 to 86. For
-                            ' 6- and 3-character values, a "0" in the first or last place prints
+                            ' 6- and 3-character values, a "0" in the first place prints
                             ' as blank, while the other lengths print every digit. The = 0 test
                             ' converts the character to a number, so a non-digit there throws and
                             ' ends in the Catch.

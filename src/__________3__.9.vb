@@ -108,8 +108,8 @@ Partial Module 帳票様式第九複数公費3作成
 
                     If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value) = False Then            'サービス種類_1
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 6 Then
-                            ' Six boxes, right-aligned. A zero in the first or last digit prints
-                            ' as a blank box, so "012340" gives blank, 1, 2, 3, 4, blank.
+                            ' Six boxes, right-aligned. A zero in the first digit prints
+                            ' as a blank box, so "012340" gives blank, 1, 2, 3, 4, 0.
                             .Cells(23 + i, 71).Value = IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
                             .Cells(23 + i, 74).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
                             .Cells(23 + i, 77).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
@@ -139,8 +139,8 @@ Partial Module 帳票様式第九複数公費3作成
                             .Cells(23 + i, 71).Value = ""
                             .Cells(23 + i, 74).Value = ""
                             .Cells(23 + i, 77).Value = ""
-                            ' With three characters a zero at either end is also shown blank.
-                            ' "105" prints 1, 0, 5, while "100" prints 1, 0 and a blank.
+                            ' With three characters a leading zero is also shown blank.
+                            ' "105" prints 1, 0, 5, and "100" prints 1, 0, 0.
                             .Cells(23 + i, 80).Value = IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
                             .Cells(23 + i, 83).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
                             .Cells(23 + i, 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)

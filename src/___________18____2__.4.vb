@@ -104,9 +104,9 @@ Partial Module 帳票サービス提供証明書18複数公費2作成
                     End If
                     If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value) Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value)) = 6 Then
-                            ' A zero in the first or last digit is printed as a blank box. For
-                            ' example, "012340" leaves columns 71 and 86 empty and fills 74 to 83
-                            ' with 1, 2, 3, 4.
+                            ' A zero in the first digit is printed as a blank box. For
+                            ' example, "012340" leaves column 71 empty and fills 74 to 86
+                            ' with 1, 2, 3, 4, 0.
                             .Cells(23 + 明細行 , 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1)) '契約期間終期
                             .Cells(23 + 明細行 , 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 2, 1)
                             .Cells(23 + 明細行 , 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 3, 1)
@@ -134,7 +134,7 @@ Partial Module 帳票サービス提供証明書18複数公費2作成
                             .Cells(23 + 明細行 , 71) = ""
                             .Cells(23 + 明細行 , 74) = ""
                             .Cells(23 + 明細行 , 77) = ""
-                            ' For a three-digit value, a zero in the first or last digit prints as
+                            ' For a three-digit value, a zero in the first digit prints as
                             ' blank. For example, "305" gives 3 in column 80, 0 in column 83 and 5
                             ' in column 86.
                             .Cells(23 + 明細行 , 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1))

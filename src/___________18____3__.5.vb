@@ -150,9 +150,9 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
                     If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value) = False Then
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value)) = 6 Then
-                            ' A six-digit amount fills columns 71 to 86, with the first and last
-                            ' digit shown blank when they are 0, so "120350" gives 1, 2, 0, 3, 5
-                            ' and a blank. IIf evaluates both branches, and comparing the
+                            ' A six-digit amount fills columns 71 to 86, with the first
+                            ' digit shown blank when it is 0, so "120350" gives 1, 2, 0, 3, 5
+                            ' and 0. IIf evaluates both branches, and comparing the
                             ' one-character string with 0 goes through VB's numeric conversion, so
                             ' a non-digit there raises an exception.
                             .Cells(23 + 行, 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1))
@@ -186,8 +186,8 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
                         End If
 
 
-                        ' Three characters fill columns 80 to 86, with the first and last blanked
-                        ' when 0. "205" gives 2, 0, 5, while "250" gives 2, 5 and a blank.
+                        ' Three characters fill columns 80 to 86, with the first blanked
+                        ' when 0. "205" gives 2, 0, 5, and "250" gives 2, 5, 0.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value)) = 3 Then
                             .Cells(23 + 行, 71) = ""
                             .Cells(23 + 行, 74) = ""

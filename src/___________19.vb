@@ -100,7 +100,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
 
                     ' The value is right-aligned into six boxes from column 71 to column 86. For
                     ' example, "12345" gives blank, 1, 2, 3, 4, 5. In the six and three character
-                    ' cases, a 0 in the first or last box is written as blank.
+                    ' cases, a 0 in the first box is written as blank.
                     If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value) Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 6 Then
                             .Cells(23 + i, 71) = IIf(Left(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1) = 0, "", Left(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1))

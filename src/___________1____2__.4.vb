@@ -144,7 +144,7 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
                         ' 86. For example, "1234" blanks 71 and 74 and puts 1, 2, 3, 4 into 77
                         ' through 86. Lengths 0, 1 or over six write nothing.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value)) = 6 Then '空
-                            ' A leading or trailing "0" in a six-character value is written as a
+                            ' A leading "0" in a six-character value is written as a
                             ' blank. The character is compared numerically with 0, so a character
                             ' that is not a number here makes the comparison throw. IIf evaluates
                             ' both branches either way.
@@ -178,8 +178,8 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
                             .Cells(26 + COUNT1 + 0, 71) = ""
                             .Cells(26 + COUNT1 + 0, 74) = ""
                             .Cells(26 + COUNT1 + 0, 77) = ""
-                            ' In a three-character value the same rule blanks a first or last "0";
-                            ' "050" writes only 5, into column 83.
+                            ' In a three-character value the same rule blanks a first "0";
+                            ' "050" writes 5 and 0 into columns 83 and 86.
                             .Cells(26 + COUNT1 + 0, 80).Value = Microsoft.VisualBasic.IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1))  '１文字目
                             .Cells(26 + COUNT1 + 0, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 2, 1)     '２文字目
                             .Cells(26 + COUNT1 + 0, 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1)

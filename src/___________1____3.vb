@@ -103,8 +103,8 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
                         .Cells(90 + intRow, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intRow).Cells(5).Value, 3, 1)
                         .Cells(90 + intRow, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intRow).Cells(5).Value, 4, 1)
                         .Cells(90 + intRow, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intRow).Cells(5).Value, 5, 1)
-                        ' A zero in the last place is also blanked, so 012340 leaves both column
-                        ' 71 and column 86 empty.
+                        ' A zero in the last place is printed, so 012340 leaves only column
+                        ' 71 empty.
                         .Cells(90 + intRow, 86).Value = Right(提供サービス_実績フォロー.DataGridView2.Rows(intRow).Cells(5).Value, 1)
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(intRow).Cells(5).Value)) = 5 Then
@@ -127,8 +127,8 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
                         .Cells(90 + intRow, 71) = ""
                         .Cells(90 + intRow, 74) = ""
                         .Cells(90 + intRow, 77) = ""
-                        ' For a three-digit amount, a zero in the first or last place prints
-                        ' blank, so 105 gives "", 0, "".
+                        ' For a three-digit amount, a zero in the first place prints
+                        ' blank, so 050 gives "", 5, 0.
                         .Cells(90 + intRow, 80).Value = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(intRow).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(intRow).Cells(5).Value, 1))
                         .Cells(90 + intRow, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intRow).Cells(5).Value, 2, 1)
                         .Cells(90 + intRow, 86).Value = Right(提供サービス_実績フォロー.DataGridView2.Rows(intRow).Cells(5).Value, 1)

@@ -101,8 +101,8 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
 
             If Not IsDBNull(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value) Then
                 If Len(CStr(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 6 Then
-                    ' The first and last characters are compared with the number 0, so a "0" in
-                    ' either outer cell is printed blank while inner zeros are kept. "012345"
+                    ' The first character is compared with the number 0, so a "0" in
+                    ' the first cell is printed blank while other zeros are kept. "012345"
                     ' fills columns 71 to 86 with "", 1, 2, 3, 4, 5.
                     sh.Cells(26 + i, 71).Value = IIf(Microsoft.VisualBasic.Left(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)) '日常生活援助1
                     sh.Cells(26 + i, 74) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1) '日常生活援助2
@@ -113,7 +113,7 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
                 End If
                 ' Shorter values are right-aligned so the last character always lands in column
                 ' 86. A five-character value leaves 71 blank and starts at 74. Only the six- and
-                ' three-character cases blank an outer zero. A length of 1 or over 6 writes
+                ' three-character cases blank a leading zero. A length of 1 or over 6 writes
                 ' nothing, and these cells keep what the template holds.
                 If Len(CStr(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 5 Then
                     sh.Cells(26 + i, 71) = "" '日常生活援助1
@@ -135,8 +135,8 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
                     sh.Cells(26 + i, 71) = "" '日常生活援助1
                     sh.Cells(26 + i, 74) = "" '日常生活援助2
                     sh.Cells(26 + i, 77) = "" '日常生活援助3
-                    ' A three-character value fills 80, 83 and 86, with an outer zero blanked:
-                    ' "050" gives "", 5, "".
+                    ' A three-character value fills 80, 83 and 86, with a leading zero blanked:
+                    ' "050" gives "", 5, 0.
                     sh.Cells(26 + i, 80).Value = IIf(Microsoft.VisualBasic.Left(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)) '日常生活援助4
                     sh.Cells(26 + i, 83) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1) '日常生活援助5
                     sh.Cells(26 + i, 86).Value = Microsoft.VisualBasic.Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) '日常生活援助6

@@ -454,8 +454,8 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
             If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(5).Value) = False Then
 
                 ' Cells(5) takes six places, columns 71 to 86, right-aligned by length. For six
-                ' digits, a 0 in the first or last place is blanked; for three digits, the same
-                ' applies to its first and last digit. Lengths 5, 4 and 2 print every digit, and
+                ' digits, a 0 in the first place is blanked; for three digits, the same
+                ' applies to its first digit. Lengths 5, 4 and 2 print every digit, and
                 ' other lengths write nothing.
                 If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(5).Value)) = 6 Then
 

@@ -131,7 +131,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
                 If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value) Then
 
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value)) = 6 Then
-                        ' A leading or trailing "0" is shown as an empty box. The comparison with
+                        ' A leading "0" is shown as an empty box. The comparison with
                         ' 0 converts the character to a number, so it must be a digit.
                         ExcelSht.Cells(23 + I, 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1))
                         ExcelSht.Cells(23 + I, 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 2, 1)
@@ -163,8 +163,8 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
                         ExcelSht.Cells(23 + I, 71) = ""
                         ExcelSht.Cells(23 + I, 74) = ""
                         ExcelSht.Cells(23 + I, 77) = ""
-                        ' In the three-digit case, a zero in the first or last place is also left
-                        ' blank. For example, "105" shows blank, 0, blank.
+                        ' In the three-digit case, a zero in the first place is also left
+                        ' blank. For example, "050" shows blank, 5, 0.
                         ExcelSht.Cells(23 + I, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1))
                         ExcelSht.Cells(23 + I, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 2, 1)
                         ExcelSht.Cells(23 + I, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1)

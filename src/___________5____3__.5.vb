@@ -127,8 +127,8 @@ Module 帳票サービス提供証明書5複数公費3作成
 
                 If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value) Then
 
-                    ' For a six-digit value, a 0 in the first or last box prints as blank, while
-                    ' the middle boxes print 0. For example "012340" gives "", 1, 2, 3, 4, "". The
+                    ' For a six-digit value, a 0 in the first box prints as blank, while
+                    ' the other boxes print 0. For example "012340" gives "", 1, 2, 3, 4, 0. The
                     ' digit is compared as a number because Option Strict is Off.
                     If VB.Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 6 Then
                         .Cells(23 + i, 71) = VB.IIf(VB.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", VB.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
@@ -157,8 +157,8 @@ Module 帳票サービス提供証明書5複数公費3作成
                         .Cells(23 + i, 86) = VB.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                     End If
 
-                    ' For a three-digit value, a 0 in the hundreds or units box prints as blank,
-                    ' so "305" gives "", 0, 5 in boxes 80 to 86.
+                    ' For a three-digit value, a 0 in the hundreds box prints as blank,
+                    ' so "050" gives "", 5, 0 in boxes 80 to 86.
                     If VB.Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 3 Then
                         .Cells(23 + i, 71) = ""
                         .Cells(23 + i, 74) = ""

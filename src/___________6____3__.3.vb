@@ -100,9 +100,9 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
                 If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value) Then
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value)) = 6 Then
                         ' A six-digit value in column 5 fills columns 71 to 86, and a "0" in the
-                        ' first or last position is left blank. For example, "012340" gives 71
-                        ' blank, then "1", "2", "3", "4", and 86 blank. The comparison with 0
-                        ' converts the character to a number, so a non-digit character in either
+                        ' first position is left blank. For example, "012340" gives 71
+                        ' blank, then "1", "2", "3", "4", and 86 "0". The comparison with 0
+                        ' converts the character to a number, so a non-digit character in that
                         ' position throws.
                         .Cells(23 + r, 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1))
                         .Cells(23 + r, 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 2, 1)
@@ -131,9 +131,9 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
                         .Cells(23 + r, 71) = ""
                         .Cells(23 + r, 74) = ""
                         .Cells(23 + r, 77) = ""
-                        ' A three-digit value goes to columns 80, 83 and 86, with a zero first or
-                        ' last digit left blank. For example, "120" gives 80 "1", 83 "2" and 86
-                        ' blank. Lengths 5, 4 and 2 write every digit as it is. Length 1 or more
+                        ' A three-digit value goes to columns 80, 83 and 86, with a zero first
+                        ' digit left blank. For example, "120" gives 80 "1", 83 "2" and 86
+                        ' "0". Lengths 5, 4 and 2 write every digit as it is. Length 1 or more
                         ' than 6 writes none of the six cells, so they keep what the template had.
                         .Cells(23 + r, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1))
                         .Cells(23 + r, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 2, 1)

@@ -452,8 +452,7 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
                         .Cells(23 + x, 77) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 3, 1)
                         .Cells(23 + x, 80) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 4, 1)
                         .Cells(23 + x, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 5, 1)
-                        ' For 6-character text, a final "0" is also blanked: "123450" leaves 86
-                        ' empty.
+                        ' For 6-character text, a final "0" is printed: "123450" puts 0 in 86.
                         .Cells(23 + x, 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1)
                     End If
 
@@ -476,8 +475,8 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
                         .Cells(23 + x, 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1)
                     End If
 
-                    ' For 3-character text, a "0" in the first or last position is blanked. "105"
-                    ' gives 1, 0, 5, and "100" gives 1, 0, "".
+                    ' For 3-character text, a "0" in the first position is blanked. "105"
+                    ' gives 1, 0, 5, and "100" gives 1, 0, 0.
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value)) = 3 Then
                         .Cells(23 + x, 71) = ""
                         .Cells(23 + x, 74) = ""

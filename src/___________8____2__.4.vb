@@ -108,7 +108,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
 
                 If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value) <> True Then
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value)) = 6 Then
-                        ' IIf evaluates both branches before choosing. A leading or trailing
+                        ' IIf evaluates both branches before choosing. A leading
                         ' character that compares equal to 0 is written as blank.
                         oSheet.Cells(23 + x, 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1))
                         oSheet.Cells(23 + x, 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 2, 1)

@@ -135,7 +135,7 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
                 ' example "12345" gives a blank at 71 and 1, 2, 3, 4, 5 in 74 to 86.
                 If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value) = False Then
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 6 Then
-                        ' In the six- and three-digit cases, a 0 in the first or last position is
+                        ' In the six- and three-digit cases, a 0 in the first position is
                         ' written as an empty box. Under Option Strict Off the comparison with 0
                         ' turns the character into a number, so a non-digit character there raises
                         ' a conversion error.

@@ -125,9 +125,9 @@ Partial Module 帳票様式第五の二複数公費2作成
                     End If
 
                     If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value) Then
-                        ' A six-character value whose first or last character is "0" leaves that
+                        ' A six-character value whose first character is "0" leaves that
                         ' cell blank, because "0" compares equal to 0. For example, "012340" fills
-                        ' only columns 74 to 83.
+                        ' only columns 74 to 86.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value)) = 6 Then
                             .Cells(23 + dgvrow, 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1))
                             .Cells(23 + dgvrow, 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 2, 1)
@@ -152,7 +152,7 @@ Partial Module 帳票様式第五の二複数公費2作成
                             .Cells(23 + dgvrow, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 3, 1)
                             .Cells(23 + dgvrow, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1)
                         End If
-                        ' In the three-digit case, a leading or trailing "0" is also shown as
+                        ' In the three-digit case, a leading "0" is also shown as
                         ' blank. Lengths of 1 or of 7 and more write nothing.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value)) = 3 Then
                             .Cells(23 + dgvrow, 71) = ""
