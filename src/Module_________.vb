@@ -730,7 +730,7 @@ Module 様式第六の二保存
                         Command02.Parameters.AddWithValue("?", "様式第六(" & 提供サービス_実績フォロー.氏名.Text & 提供サービス_実績フォロー.cbo実施年月.Text & ")")
                         Command02.Parameters.AddWithValue("?", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Mid(提供サービス_実績フォロー.cbo実施年月.Text, 5, 2))
                         Command02.Parameters.AddWithValue("?", IIf(IsDBNull(tb(0).Item("公費1負担者番号").ToString) = True, 0, Left(tb(0).Item("公費1負担者番号").ToString, 2)))
-                        Command02.Parameters.AddWithValue("?", IIf(IsDBNull(tb(0).Item("計画単位数").ToString) = True, "", tb(0).Item("計画単位数").ToString))
+                        Command02.Parameters.AddWithValue("?", IIf(IsDBNull(tb(0).Item("単位数合計保険分").ToString) = True, "", tb(0).Item("単位数合計保険分").ToString))
                         Command02.ExecuteNonQuery()
                         Command02.Parameters.Clear()
 

@@ -338,7 +338,7 @@ Module 様式第六の四保存
                             Dim S単位 As Integer = 0
 
                             For i As Integer = 1 To ADOds4.Rows.Count
-                                S単位 = S単位 + IIf(IsDBNull(ADOds4.AsEnumerable()(0).Item("実績計").ToString), 0, Val(ADOds4.AsEnumerable()(0).Item("実績計").ToString)) * IIf(IsDBNull(ADOds4.Rows(0).Item("合成単位数").ToString), 0, Val(ADOds4.Rows(0).Item("合成単位数").ToString))
+                                S単位 = S単位 + IIf(IsDBNull(ADOds4.AsEnumerable()(i - 1).Item("実績計").ToString), 0, Val(ADOds4.AsEnumerable()(i - 1).Item("実績計").ToString)) * IIf(IsDBNull(ADOds4.Rows(i - 1).Item("合成単位数").ToString), 0, Val(ADOds4.Rows(i - 1).Item("合成単位数").ToString))
                             Next
 
                             cmd.CommandText = "UPDATE 様式第六 SET サービス単位数合計 ='" & S単位 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
@@ -348,7 +348,7 @@ Module 様式第六の四保存
 
                             For i As Integer = 1 To ADOds4.Rows.Count
                                 If IsDBNull(.txt公費日数の割合1.Text) = False Then
-                                    S単位割 = S単位割 + (IIf(IsDBNull(ADOds4.AsEnumerable()(0).Item("実績計").ToString), 0, Val(ADOds4.AsEnumerable()(0).Item("実績計").ToString)) * IIf(IsDBNull(ADOds4.AsEnumerable()(0).Item("合成単位数").ToString), 0, Val(ADOds4.AsEnumerable()(0).Item("合成単位数").ToString))) * Val(.txt公費日数の割合1.Text)
+                                    S単位割 = S単位割 + (IIf(IsDBNull(ADOds4.AsEnumerable()(i - 1).Item("実績計").ToString), 0, Val(ADOds4.AsEnumerable()(i - 1).Item("実績計").ToString)) * IIf(IsDBNull(ADOds4.AsEnumerable()(i - 1).Item("合成単位数").ToString), 0, Val(ADOds4.AsEnumerable()(i - 1).Item("合成単位数").ToString))) * Val(.txt公費日数の割合1.Text)
                                 End If
                             Next
 
@@ -361,7 +361,7 @@ Module 様式第六の四保存
                             Dim S単位計 As Integer = 0
 
                             For i As Integer = 1 To ADOds4.Rows.Count
-                                S単位計 = S単位計 + Val(ADOds4.AsEnumerable()(0).Item("実績計").ToString) * Val(ADOds4.AsEnumerable()(0).Item("合成単位数").ToString) * CInt(1 - IIf(IsDBNull(ADOds4.AsEnumerable()(0).Item("割引率").ToString), 0, Val(ADOds4.AsEnumerable()(0).Item("割引率").ToString)))
+                                S単位計 = S単位計 + Val(ADOds4.AsEnumerable()(i - 1).Item("実績計").ToString) * Val(ADOds4.AsEnumerable()(i - 1).Item("合成単位数").ToString) * CInt(1 - IIf(IsDBNull(ADOds4.AsEnumerable()(i - 1).Item("割引率").ToString), 0, Val(ADOds4.AsEnumerable()(i - 1).Item("割引率").ToString)))
                             Next
 
                             cmd.CommandText = "UPDATE 様式第六 SET " & _

@@ -568,6 +568,7 @@ Public Class 明細書Tests
         Run(Sub()
                 利用者を登録("明細六四", "予防", "介護予防特定施設入居者生活介護", 1, 公費日数の割合:="0.5")
                 サービスを入力("351111", 7)
+                サービスを入力("351121", 3)
                 明細書を作る()
                 ' The second time, 様式第六の四保存 reads back the 請求書 row whose 作成日付 the first
                 ' wrote as yyyy/MM/dd text (SELECT * FROM 請求書 …).
@@ -582,9 +583,12 @@ Public Class 明細書Tests
                 Assert.Equal("7", 枠(ws, "BM23", "BP23"))
                 Assert.Equal("3", 枠(ws, "CK23", "CN23"))
                 Assert.Equal("537", 枠(ws, "CQ23", "CT23", "CW23", "CZ23", "DC23"))
-                Assert.Equal("1253", 枠(ws, "AI39", "AN39", "AS39", "AX39"))
+                ' every line counts in the total: 179 × 7 + 308 × 3
+                Assert.Equal("2177", 枠(ws, "AI39", "AN39", "AS39", "AX39"))
                 Assert.Equal("1090", 枠(ws, "Y40", "AD40", "AI40", "AN40"))
-                Assert.Equal(1253, 請求書の行()._単位数_点数)
+                ' and in the 請求書 row: the units, the cost Int(2177 × 10.90), 90 % of it Int(21356.37)
+                Dim r = 請求書の行()
+                Assert.Equal({2177, 23729, 21356}, {r._単位数_点数, r.費用合計, r.保険請求額})
             End Sub)
     End Sub
 
@@ -628,12 +632,15 @@ Public Class 明細書Tests
                 ' 様式第六の二保存: Like '37*' sums, Sum(IIf(IsNull(…))) of the '*9000' items, the month end
                 利用者を登録("明細六二", "地域", "介護予防認知症対応型共同生活介護(短期利用以外)", 0)
                 サービスを入力("371111", 7)
+                サービスを入力("379000", 1)
                 明細書を作る()
                 失敗なく作った(1)
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第六の三）", "明細六二"))
                 Assert.Equal("予防認知症共同生活介護", 枠(ws, "F23"))
-                Assert.Equal("5285", 枠(ws, "AI39", "AN39", "AS39", "AX39"))
+                ' 755 × 7 + 400, on the sheet and in the 請求書 row (単位数合計保険分)
+                Assert.Equal("5685", 枠(ws, "AI39", "AN39", "AS39", "AX39"))
                 Assert.Equal("1090", 枠(ws, "Y40", "AD40", "AI40", "AN40"))
+                Assert.Equal(5685, 請求書の行()._単位数_点数)
             End Sub)
     End Sub
 
