@@ -398,10 +398,9 @@ Partial Module 帳票様式第七の三作成
                 '19-1 短期入所サービス種類
                 For n As Integer = 0 To 提供サービス_実績フォロー.DataGridView2.RowCount - 1
                     ' Detail lines start at row 20, while the totals were already written to rows
-                    ' 39 to 42. More than 19 grid rows would write over them. The service name in
-                    ' column 6 is written at row 24+n, a different offset from the other cells on
-                    ' the same line.
-                    xlSheet.Cells(24 + n, 6) = 提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(1).Value
+                    ' 39 to 42. More than 19 grid rows would write over them. The service name goes
+                    ' in column 6 of the line's row.
+                    xlSheet.Cells(20 + n, 6) = 提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(1).Value
                     '19-2 サービスコード
                     xlSheet.Cells(20 + n, 35) = Left(提供サービス_実績フォロー.DataGridView2.Rows(n).Cells(2).Value, 1)
                     ' The service code goes into six boxes from column 35 to column 50 at steps of

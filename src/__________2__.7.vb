@@ -549,34 +549,34 @@ Partial Module 帳票様式第九複数公費2作成
 
             Next
 
-            ' Both copies of the summary row get the same amount, on row 27 for the first copy and
+            ' Both copies of the summary row get the same total, on row 27 for the first copy and
             ' row 88 for the second.
             For j = 1 To 2
 
-                ' The public-share claim amount is written here a second time, into summary row 27
-                ' at columns 71 to 86. Unlike the detail rows, the ones digit is always written,
-                ' so a zero amount prints as 0 here.
-                .Cells(27 + 61 * (j - 1), 71) = IIf(Len(dt(0)("公費分請求額").ToString) = 6, Left(dt(0)("公費分請求額").ToString, 1), "")
+                ' The 小計 of the service units, サービス単位数合計 (the lines' units summed), goes into
+                ' summary row 27 at columns 71 to 86. Unlike the detail rows, the ones digit is
+                ' always written, so a zero total prints as 0 here.
+                .Cells(27 + 61 * (j - 1), 71) = IIf(Len(dt(0)("サービス単位数合計").ToString) = 6, Left(dt(0)("サービス単位数合計").ToString, 1), "")
 
-                .Cells(27 + 61 * (j - 1), 74) = IIf(Len(dt(0)("公費分請求額").ToString) = 6, Mid(dt(0)("公費分請求額").ToString, 2, 1), _
-                                                     IIf(Len(dt(0)("公費分請求額").ToString) = 5, Left(dt(0)("公費分請求額").ToString, 1), ""))
+                .Cells(27 + 61 * (j - 1), 74) = IIf(Len(dt(0)("サービス単位数合計").ToString) = 6, Mid(dt(0)("サービス単位数合計").ToString, 2, 1), _
+                                                     IIf(Len(dt(0)("サービス単位数合計").ToString) = 5, Left(dt(0)("サービス単位数合計").ToString, 1), ""))
 
-                .Cells(27 + 61 * (j - 1), 77) = IIf(Len(dt(0)("公費分請求額").ToString) = 6, Mid(dt(0)("公費分請求額").ToString, 3, 1), _
-                                                    IIf(Len(dt(0)("公費分請求額").ToString) = 5, Mid(dt(0)("公費分請求額").ToString, 2, 1), _
-                                                        IIf(Len(dt(0)("公費分請求額").ToString) = 4, Left(dt(0)("公費分請求額").ToString, 1), "")))
+                .Cells(27 + 61 * (j - 1), 77) = IIf(Len(dt(0)("サービス単位数合計").ToString) = 6, Mid(dt(0)("サービス単位数合計").ToString, 3, 1), _
+                                                    IIf(Len(dt(0)("サービス単位数合計").ToString) = 5, Mid(dt(0)("サービス単位数合計").ToString, 2, 1), _
+                                                        IIf(Len(dt(0)("サービス単位数合計").ToString) = 4, Left(dt(0)("サービス単位数合計").ToString, 1), "")))
 
-                .Cells(27 + 61 * (j - 1), 80) = IIf(Len(dt(0)("公費分請求額").ToString) = 6, Mid(dt(0)("公費分請求額").ToString, 4, 1), _
-                                                        IIf(Len(dt(0)("公費分請求額").ToString) = 5, Mid(dt(0)("公費分請求額").ToString, 3, 1), _
-                                                            IIf(Len(dt(0)("公費分請求額").ToString) = 4, Mid(dt(0)("公費分請求額").ToString, 2, 1), _
-                                                                IIf(Len(dt(0)("公費分請求額").ToString) = 3, Left(dt(0)("公費分請求額").ToString, 1), ""))))
+                .Cells(27 + 61 * (j - 1), 80) = IIf(Len(dt(0)("サービス単位数合計").ToString) = 6, Mid(dt(0)("サービス単位数合計").ToString, 4, 1), _
+                                                        IIf(Len(dt(0)("サービス単位数合計").ToString) = 5, Mid(dt(0)("サービス単位数合計").ToString, 3, 1), _
+                                                            IIf(Len(dt(0)("サービス単位数合計").ToString) = 4, Mid(dt(0)("サービス単位数合計").ToString, 2, 1), _
+                                                                IIf(Len(dt(0)("サービス単位数合計").ToString) = 3, Left(dt(0)("サービス単位数合計").ToString, 1), ""))))
 
-                .Cells(27 + 61 * (j - 1), 83) = IIf(Len(dt(0)("公費分請求額").ToString) = 6, Mid(dt(0)("公費分請求額").ToString, 5, 1), _
-                                                                IIf(Len(dt(0)("公費分請求額").ToString) = 5, Mid(dt(0)("公費分請求額").ToString, 4, 1), _
-                                                                    IIf(Len(dt(0)("公費分請求額").ToString) = 4, Mid(dt(0)("公費分請求額").ToString, 3, 1), _
-                                                                        IIf(Len(dt(0)("公費分請求額").ToString) = 3, Mid(dt(0)("公費分請求額").ToString, 2, 1), _
-                                                                            IIf(Len(dt(0)("公費分請求額").ToString) = 2, Left(dt(0)("公費分請求額").ToString, 1), "")))))
+                .Cells(27 + 61 * (j - 1), 83) = IIf(Len(dt(0)("サービス単位数合計").ToString) = 6, Mid(dt(0)("サービス単位数合計").ToString, 5, 1), _
+                                                                IIf(Len(dt(0)("サービス単位数合計").ToString) = 5, Mid(dt(0)("サービス単位数合計").ToString, 4, 1), _
+                                                                    IIf(Len(dt(0)("サービス単位数合計").ToString) = 4, Mid(dt(0)("サービス単位数合計").ToString, 3, 1), _
+                                                                        IIf(Len(dt(0)("サービス単位数合計").ToString) = 3, Mid(dt(0)("サービス単位数合計").ToString, 2, 1), _
+                                                                            IIf(Len(dt(0)("サービス単位数合計").ToString) = 2, Left(dt(0)("サービス単位数合計").ToString, 1), "")))))
 
-                .Cells(27 + 61 * (j - 1), 86) = Right(dt(0)("公費分請求額").ToString, 1)
+                .Cells(27 + 61 * (j - 1), 86) = Right(dt(0)("サービス単位数合計").ToString, 1)
 
             Next
 

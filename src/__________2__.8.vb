@@ -97,7 +97,7 @@ Partial Module 帳票様式第九複数公費2作成
                     ' null clears all six, and any other length leaves them unchanged.
                     If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value) = False Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value)) = 6 Then
-                            ' The Left/Right result is compared with the number 0. This relies on
+                            ' The Left result is compared with the number 0. This relies on
                             ' late-bound conversion of the character, and IIf evaluates both
                             ' branches.
                             .Cells(23 + R, 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1)) '#　サービス提供時間１　10の位

@@ -479,6 +479,9 @@ Public Class 明細書Tests
                 Assert.Equal("64568", 枠(ws, "Y51", "AD51", "AI51", "AN51", "AS51", "AX51"))
                 Assert.Equal("7175", 枠(ws, "BH51", "BM51", "BR51", "BW51", "CB51"))
                 Assert.Equal("0", 枠(ws, "BC112", "BH112", "BM112", "BR112", "BW112", "CB112"))
+                ' the lines' units, 5560 and 1022, and their 小計 on both pages
+                Assert.Equal({"5560", "1022"}, {枠(ws, "BS23", "BV23", "BY23", "CB23", "CE23", "CH23"), 枠(ws, "BS24", "BV24", "BY24", "CB24", "CE24", "CH24")})
+                Assert.Equal({"6582", "6582"}, {枠(ws, "BS27", "BV27", "BY27", "CB27", "CE27", "CH27"), 枠(ws, "BS88", "BV88", "BY88", "CB88", "CE88", "CH88")})
                 Assert.Equal({71743, 64568, 7175, 0}, 請求書の金額())
                 ' no 特定治療 in the month: its 公費 claim is 0, at the 公費 rate of 100 %
                 Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
@@ -740,7 +743,8 @@ Public Class 明細書Tests
                 明細書を作る()
                 失敗なく作った(1)
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第七の三）", "明細七三"))
-                Assert.Equal("介護予防ケアマネジメントA", 枠(ws, "F24"))
+                ' the service name on its code's row, not four rows down
+                Assert.Equal({"介護予防ケアマネジメントA", ""}, {枠(ws, "F20"), 枠(ws, "F24")})
                 Assert.Equal("AF1111", 枠(ws, "AI20", "AL20", "AO20", "AR20", "AU20", "AX20"))
                 Assert.Equal("430", 枠(ws, "BV20", "BY20", "CB20", "CE20", "CH20"))
                 ' 430 units once at the 1級地 price 11.40, 90 %: cost Int(4902.0), claim Int(4411.8), user 491
