@@ -97,66 +97,66 @@ Partial Module 帳票様式第三複数公費2作成
                     ' InvalidCastException.
                     If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value) Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value)) = 2 Then
-                            .Cells(26 + i, 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
-                            .Cells(26 + i, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value)) = 1 Then
-                            .Cells(26 + i, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
                         End If
                     Else
-                        .Cells(26 + i, 65) = ""
-                        .Cells(26 + i, 68) = ""
+                        .Cells(26 + i + 56 * (j - 1), 65) = ""
+                        .Cells(26 + i + 56 * (j - 1), 68) = ""
                     End If
 
                     If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value) Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 6 Then
-                            .Cells(26 + i, 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
-                            .Cells(26 + i, 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
-                            .Cells(26 + i, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
-                            .Cells(26 + i, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 4, 1)
-                            .Cells(26 + i, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 5, 1)
-                            .Cells(26 + i, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
+                            .Cells(26 + i + 56 * (j - 1), 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
+                            .Cells(26 + i + 56 * (j - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
+                            .Cells(26 + i + 56 * (j - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 4, 1)
+                            .Cells(26 + i + 56 * (j - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 5, 1)
+                            .Cells(26 + i + 56 * (j - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 5 Then
-                            .Cells(26 + i, 71) = ""
-                            .Cells(26 + i, 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
-                            .Cells(26 + i, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
-                            .Cells(26 + i, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
-                            .Cells(26 + i, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 4, 1)
-                            .Cells(26 + i, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 71) = ""
+                            .Cells(26 + i + 56 * (j - 1), 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
+                            .Cells(26 + i + 56 * (j - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
+                            .Cells(26 + i + 56 * (j - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 4, 1)
+                            .Cells(26 + i + 56 * (j - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 4 Then
-                            .Cells(26 + i, 71) = ""
-                            .Cells(26 + i, 74) = ""
-                            .Cells(26 + i, 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
-                            .Cells(26 + i, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
-                            .Cells(26 + i, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
-                            .Cells(26 + i, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 71) = ""
+                            .Cells(26 + i + 56 * (j - 1), 74) = ""
+                            .Cells(26 + i + 56 * (j - 1), 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
+                            .Cells(26 + i + 56 * (j - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
+                            .Cells(26 + i + 56 * (j - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 3 Then
-                            .Cells(26 + i, 71) = ""
-                            .Cells(26 + i, 74) = ""
-                            .Cells(26 + i, 77) = ""
-                            .Cells(26 + i, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
-                            .Cells(26 + i, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
-                            .Cells(26 + i, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 71) = ""
+                            .Cells(26 + i + 56 * (j - 1), 74) = ""
+                            .Cells(26 + i + 56 * (j - 1), 77) = ""
+                            .Cells(26 + i + 56 * (j - 1), 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
+                            .Cells(26 + i + 56 * (j - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
+                            .Cells(26 + i + 56 * (j - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 2 Then
-                            .Cells(26 + i, 71) = ""
-                            .Cells(26 + i, 74) = ""
-                            .Cells(26 + i, 77) = ""
-                            .Cells(26 + i, 80) = ""
-                            .Cells(26 + i, 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
-                            .Cells(26 + i, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 71) = ""
+                            .Cells(26 + i + 56 * (j - 1), 74) = ""
+                            .Cells(26 + i + 56 * (j - 1), 77) = ""
+                            .Cells(26 + i + 56 * (j - 1), 80) = ""
+                            .Cells(26 + i + 56 * (j - 1), 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
                     Else
-                        .Cells(26 + i, 71) = ""
-                        .Cells(26 + i, 74) = ""
-                        .Cells(26 + i, 77) = ""
-                        .Cells(26 + i, 80) = ""
-                        .Cells(26 + i, 83) = ""
-                        .Cells(26 + i, 86) = ""
+                        .Cells(26 + i + 56 * (j - 1), 71) = ""
+                        .Cells(26 + i + 56 * (j - 1), 74) = ""
+                        .Cells(26 + i + 56 * (j - 1), 77) = ""
+                        .Cells(26 + i + 56 * (j - 1), 80) = ""
+                        .Cells(26 + i + 56 * (j - 1), 83) = ""
+                        .Cells(26 + i + 56 * (j - 1), 86) = ""
                     End If
 
                     ' Two-digit field, right-aligned. A single digit goes to column 92 and column

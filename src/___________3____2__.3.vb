@@ -105,17 +105,15 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
                     If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value) Then
                         ' A one-digit 種類 goes into the right box (column 68) only.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value)) = 2 Then
-                            ' 種類 uses row 26 + i with no page offset, so it lands only on the
-                            ' first page. The second pass of j writes the same cells again.
-                            .Cells(26 + i, 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
-                            .Cells(26 + i, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value)) = 1 Then
-                            .Cells(26 + i, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
                         End If
                     Else
-                        .Cells(26 + i, 65) = ""
-                        .Cells(26 + i, 68) = ""
+                        .Cells(26 + i + 56 * (j - 1), 65) = ""
+                        .Cells(26 + i + 56 * (j - 1), 68) = ""
                     End If
 
                     '**********************
@@ -123,61 +121,60 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
                     '**********************
                     If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value) Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 6 Then
-                            ' 合計数 uses row 26 + i with no page offset, so only the first page gets
-                            ' it. A leading "0" is left blank. The comparison with 0 converts the
+                            ' A leading "0" is left blank. The comparison with 0 converts the
                             ' character to a number, so a non-digit here raises an exception.
-                            .Cells(26 + i, 71).Value = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
-                            .Cells(26 + i, 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
-                            .Cells(26 + i, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
-                            .Cells(26 + i, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 4, 1)
-                            .Cells(26 + i, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 5, 1)
-                            .Cells(26 + i, 86).Value = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 71).Value = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
+                            .Cells(26 + i + 56 * (j - 1), 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
+                            .Cells(26 + i + 56 * (j - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
+                            .Cells(26 + i + 56 * (j - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 4, 1)
+                            .Cells(26 + i + 56 * (j - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 5, 1)
+                            .Cells(26 + i + 56 * (j - 1), 86).Value = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
 
                         ' A five-digit total is right-aligned. The first box (column 71) is
                         ' blanked, so 12345 fills columns 74 to 86.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 5 Then
-                            .Cells(26 + i, 71) = ""
-                            .Cells(26 + i, 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
-                            .Cells(26 + i, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
-                            .Cells(26 + i, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
-                            .Cells(26 + i, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 4, 1)
-                            .Cells(26 + i, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 71) = ""
+                            .Cells(26 + i + 56 * (j - 1), 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
+                            .Cells(26 + i + 56 * (j - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
+                            .Cells(26 + i + 56 * (j - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 4, 1)
+                            .Cells(26 + i + 56 * (j - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 4 Then
-                            .Cells(26 + i, 71) = ""
-                            .Cells(26 + i, 74) = ""
-                            .Cells(26 + i, 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
-                            .Cells(26 + i, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
-                            .Cells(26 + i, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
-                            .Cells(26 + i, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 71) = ""
+                            .Cells(26 + i + 56 * (j - 1), 74) = ""
+                            .Cells(26 + i + 56 * (j - 1), 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
+                            .Cells(26 + i + 56 * (j - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
+                            .Cells(26 + i + 56 * (j - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 3 Then
-                            .Cells(26 + i, 71) = ""
-                            .Cells(26 + i, 74) = ""
-                            .Cells(26 + i, 77) = ""
-                            .Cells(26 + i, 80).Value = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
-                            .Cells(26 + i, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
-                            .Cells(26 + i, 86).Value = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 71) = ""
+                            .Cells(26 + i + 56 * (j - 1), 74) = ""
+                            .Cells(26 + i + 56 * (j - 1), 77) = ""
+                            .Cells(26 + i + 56 * (j - 1), 80).Value = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
+                            .Cells(26 + i + 56 * (j - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
+                            .Cells(26 + i + 56 * (j - 1), 86).Value = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 2 Then
-                            .Cells(26 + i, 71) = ""
-                            .Cells(26 + i, 74) = ""
-                            .Cells(26 + i, 77) = ""
-                            .Cells(26 + i, 80) = ""
-                            .Cells(26 + i, 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
-                            .Cells(26 + i, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 71) = ""
+                            .Cells(26 + i + 56 * (j - 1), 74) = ""
+                            .Cells(26 + i + 56 * (j - 1), 77) = ""
+                            .Cells(26 + i + 56 * (j - 1), 80) = ""
+                            .Cells(26 + i + 56 * (j - 1), 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(26 + i + 56 * (j - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
                     Else
-                        .Cells(26 + i, 71) = ""
-                        .Cells(26 + i, 74) = ""
-                        .Cells(26 + i, 77) = ""
-                        .Cells(26 + i, 80) = ""
-                        .Cells(26 + i, 83) = ""
-                        .Cells(26 + i, 86) = ""
+                        .Cells(26 + i + 56 * (j - 1), 71) = ""
+                        .Cells(26 + i + 56 * (j - 1), 74) = ""
+                        .Cells(26 + i + 56 * (j - 1), 77) = ""
+                        .Cells(26 + i + 56 * (j - 1), 80) = ""
+                        .Cells(26 + i + 56 * (j - 1), 83) = ""
+                        .Cells(26 + i + 56 * (j - 1), 86) = ""
                     End If
 
                     '**********************

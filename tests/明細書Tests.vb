@@ -350,8 +350,8 @@ Public Class 明細書Tests
     Public Sub 短期入所生活介護の明細書に単位数と請求額が入る()
         Run(Sub()
                 利用者を登録("明細短生", "介護", "短期入所生活介護", 0)
-                サービスを入力("211111", 3)
-                サービスを入力("211121", 2)
+                サービスを入力("211111", 1)
+                サービスを入力("211121", 3)
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第三複数公費）", "明細短生"))
                 Assert.Equal("271005", 枠(ws, "DE18", "DI18", "DQ18", "DU18", "EC18", "EG18"))
@@ -361,14 +361,22 @@ Public Class 明細書Tests
                 Assert.Equal("短期生活2", 枠(ws, "F83"))
                 Assert.Equal("211121", 枠(ws, "AI83", "AL83", "AO83", "AR83", "AU83", "AX83"))
                 Assert.Equal("", 枠(ws, "F90"))
-                ' 620 × 3 + 687 × 2 = 3234 units at 11.10 yen: cost Int(35897.4), 90 %: claim Int(35897 × 0.9), user 35897 − 32307
-                Assert.Equal("3234", 枠(ws, "AI35", "AN35", "AS35", "AX35"))
-                Assert.Equal("3234", 枠(ws, "AI91", "AN91", "AS91", "AX91"))
-                Assert.Equal("3234", 枠(ws, "AI38", "AN38", "AS38", "AX38"))
+                ' each line's 回数 and サービス単位数 on both copies; 620 keeps its last 0 (column 86)
+                For Each r In {26, 82}
+                    Assert.Equal("1", 枠(ws, "BM" & r, "BP" & r))
+                    Assert.Equal("620", 枠(ws, "BS" & r, "BV" & r, "BY" & r, "CB" & r, "CE" & r, "CH" & r))
+                    Assert.Equal("0", 枠(ws, "CH" & r))
+                    Assert.Equal("3", 枠(ws, "BM" & r + 1, "BP" & r + 1))
+                    Assert.Equal("2061", 枠(ws, "BS" & r + 1, "BV" & r + 1, "BY" & r + 1, "CB" & r + 1, "CE" & r + 1, "CH" & r + 1))
+                Next
+                ' 620 + 687 × 3 = 2681 units at 11.10 yen: cost Int(29759.1), 90 %: claim Int(29759 × 0.9), user 29759 − 26783
+                Assert.Equal("2681", 枠(ws, "AI35", "AN35", "AS35", "AX35"))
+                Assert.Equal("2681", 枠(ws, "AI91", "AN91", "AS91", "AX91"))
+                Assert.Equal("2681", 枠(ws, "AI38", "AN38", "AS38", "AX38"))
                 Assert.Equal("1110", 枠(ws, "Y39", "AD39", "AI39", "AN39"))
-                Assert.Equal("32307", 枠(ws, "AD41", "AI41", "AN41", "AS41", "AX41"))
-                Assert.Equal("3590", 枠(ws, "AI42", "AN42", "AS42", "AX42"))
-                Assert.Equal({35897, 32307, 0, 3590}, 請求書の金額())
+                Assert.Equal("26783", 枠(ws, "AD41", "AI41", "AN41", "AS41", "AX41"))
+                Assert.Equal("2976", 枠(ws, "AI42", "AN42", "AS42", "AX42"))
+                Assert.Equal({29759, 26783, 0, 2976}, 請求書の金額())
             End Sub)
     End Sub
 
@@ -670,6 +678,13 @@ Public Class 明細書Tests
                 Assert.Equal("2527", 枠(ws, "Y35", "AD35", "AI35", "AN35", "AS35", "AX35"))
                 Assert.Equal("2527", 枠(ws, "Y36", "AD36", "AI36", "AN36", "AS36", "AX36"))
                 Assert.Equal("2527", 枠(ws, "Y38", "AD38", "AI38", "AN38", "AS38", "AX38"))
+                ' each line's 回数 and サービス単位数 on both copies (the second is 62 rows down)
+                For Each r In {26, 88}
+                    Assert.Equal("3", 枠(ws, "BM" & r, "BP" & r))
+                    Assert.Equal("1383", 枠(ws, "BS" & r, "BV" & r, "BY" & r, "CB" & r, "CE" & r, "CH" & r))
+                    Assert.Equal("2", 枠(ws, "BM" & r + 1, "BP" & r + 1))
+                    Assert.Equal("1144", 枠(ws, "BS" & r + 1, "BV" & r + 1, "BY" & r + 1, "CB" & r + 1, "CE" & r + 1, "CH" & r + 1))
+                Next
                 ' 共通項目 holds 90 (percent): the boxes read blank, 9, 0;
                 ' at 11.10 the cost is Int(28049.7), the claim Int(28049 × 0.9) and the user pays 28049 − 25244
                 Assert.Equal("90", 枠(ws, "Y40", "AD40", "AI40"))

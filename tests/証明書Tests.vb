@@ -339,18 +339,26 @@ Public Class 証明書Tests
     Public Sub 短期入所生活介護の証明書は実日数を全ての明細から数える()
         Run(Sub()
                 利用者を登録("証明短二", "介護", "短期入所生活介護", 0)
-                サービスを入力("211111", 4)
-                サービスを入力("211121", 3)
+                サービスを入力("211111", 1)
+                サービスを入力("211121", 6)
                 証明書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書3複数公費", "証明短二"))
                 Assert.Equal("7", 枠(ws, "EG20", "EK20"))
-                ' 620 × 4 + 687 × 3 = 4541 units at 11.10: cost 50405, claim Int(45364.5), user 5041
-                Assert.Equal("4541", 枠(ws, "AI38", "AN38", "AS38", "AX38"))
-                Assert.Equal("45364", 枠(ws, "AD41", "AI41", "AN41", "AS41", "AX41"))
-                Assert.Equal("5041", 枠(ws, "AI42", "AN42", "AS42", "AX42"))
+                ' 620 + 687 × 6 = 4742 units at 11.10: cost Int(52636.2), claim Int(47372.4), user 5264
+                Assert.Equal("4742", 枠(ws, "AI38", "AN38", "AS38", "AX38"))
+                Assert.Equal("47372", 枠(ws, "AD41", "AI41", "AN41", "AS41", "AX41"))
+                Assert.Equal("5264", 枠(ws, "AI42", "AN42", "AS42", "AX42"))
                 ' copy 2 is 56 rows down: its lines on rows 82–83, its units total (row 91) intact
                 Assert.Equal("短期生活2", 枠(ws, "F83"))
-                Assert.Equal("4541", 枠(ws, "AI91", "AN91", "AS91", "AX91"))
+                Assert.Equal("4742", 枠(ws, "AI91", "AN91", "AS91", "AX91"))
+                ' each line's 種類 and 合計数 on both copies; 620 keeps its last 0 (column 86)
+                For Each r In {26, 82}
+                    Assert.Equal("1", 枠(ws, "BM" & r, "BP" & r))
+                    Assert.Equal("620", 枠(ws, "BS" & r, "BV" & r, "BY" & r, "CB" & r, "CE" & r, "CH" & r))
+                    Assert.Equal("0", 枠(ws, "CH" & r))
+                    Assert.Equal("6", 枠(ws, "BM" & r + 1, "BP" & r + 1))
+                    Assert.Equal("4122", 枠(ws, "BS" & r + 1, "BV" & r + 1, "BY" & r + 1, "CB" & r + 1, "CE" & r + 1, "CH" & r + 1))
+                Next
             End Sub)
     End Sub
 End Class
