@@ -205,26 +205,25 @@ Partial Module 帳票様式第八複数公費2作成
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(4).Value)) = 2 Then
 
-                            ' These cells use row 23 + l with no 54-row offset, so cell 4 of the
-                            ' grid appears only in the first copy and is written twice per grid
-                            ' row, once for each pass of k. A one-character value sets only column
-                            ' 68 and leaves column 65 as it was.
-                            .Cells(23 + l, 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(4).Value, 1)
-                            .Cells(23 + l, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(4).Value, 1)
+                            ' These cells take the 54-row offset like the rest of the line, so
+                            ' cell 4 of the grid appears in both copies. A one-character value sets
+                            ' only column 68 and leaves column 65 as it was.
+                            .Cells(23 + l + (54 * (k - 1)), 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(4).Value, 1)
+                            .Cells(23 + l + (54 * (k - 1)), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(4).Value, 1)
 
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(4).Value)) = 1 Then
 
-                            .Cells(23 + l, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(4).Value, 1)
+                            .Cells(23 + l + (54 * (k - 1)), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(4).Value, 1)
 
                         End If
 
 
                     Else
 
-                        .Cells(23 + l, 65) = ""
-                        .Cells(23 + l, 68) = ""
+                        .Cells(23 + l + (54 * (k - 1)), 65) = ""
+                        .Cells(23 + l + (54 * (k - 1)), 68) = ""
 
                     End If
 
@@ -232,79 +231,79 @@ Partial Module 帳票様式第八複数公費2作成
 
 
 
-                        ' Cell 5 also uses row 23 + l with no offset, so it is filled only in the
-                        ' first copy. A value of six characters whose first digit is 0 gets a
-                        ' blank first cell instead of the 0.
+                        ' Cell 5 also takes the offset, so it is filled in both copies. A value
+                        ' of six characters whose first digit is 0 gets a blank first cell
+                        ' instead of the 0.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value)) = 6 Then
 
-                            .Cells(23 + l, 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1))
+                            .Cells(23 + l + (54 * (k - 1)), 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1))
 
-                            .Cells(23 + l, 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 2, 1)
-                            .Cells(23 + l, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 3, 1)
-                            .Cells(23 + l, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 4, 1)
-                            .Cells(23 + l, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 5, 1)
-                            .Cells(23 + l, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1)
+                            .Cells(23 + l + (54 * (k - 1)), 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 2, 1)
+                            .Cells(23 + l + (54 * (k - 1)), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 3, 1)
+                            .Cells(23 + l + (54 * (k - 1)), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 4, 1)
+                            .Cells(23 + l + (54 * (k - 1)), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 5, 1)
+                            .Cells(23 + l + (54 * (k - 1)), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1)
 
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value)) = 5 Then
 
-                            .Cells(23 + l, 71) = ""
-                            .Cells(23 + l, 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1)
-                            .Cells(23 + l, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 2, 1)
-                            .Cells(23 + l, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 3, 1)
-                            .Cells(23 + l, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 4, 1)
-                            .Cells(23 + l, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1)
+                            .Cells(23 + l + (54 * (k - 1)), 71) = ""
+                            .Cells(23 + l + (54 * (k - 1)), 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1)
+                            .Cells(23 + l + (54 * (k - 1)), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 2, 1)
+                            .Cells(23 + l + (54 * (k - 1)), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 3, 1)
+                            .Cells(23 + l + (54 * (k - 1)), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 4, 1)
+                            .Cells(23 + l + (54 * (k - 1)), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1)
 
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value)) = 4 Then
 
-                            .Cells(23 + l, 71) = ""
-                            .Cells(23 + l, 74) = ""
-                            .Cells(23 + l, 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1)
-                            .Cells(23 + l, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 2, 1)
-                            .Cells(23 + l, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 3, 1)
-                            .Cells(23 + l, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1)
+                            .Cells(23 + l + (54 * (k - 1)), 71) = ""
+                            .Cells(23 + l + (54 * (k - 1)), 74) = ""
+                            .Cells(23 + l + (54 * (k - 1)), 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1)
+                            .Cells(23 + l + (54 * (k - 1)), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 2, 1)
+                            .Cells(23 + l + (54 * (k - 1)), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 3, 1)
+                            .Cells(23 + l + (54 * (k - 1)), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1)
 
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value)) = 3 Then
 
-                            .Cells(23 + l, 71) = ""
-                            .Cells(23 + l, 74) = ""
-                            .Cells(23 + l, 77) = ""
+                            .Cells(23 + l + (54 * (k - 1)), 71) = ""
+                            .Cells(23 + l + (54 * (k - 1)), 74) = ""
+                            .Cells(23 + l + (54 * (k - 1)), 77) = ""
                             ' For a three-character value, a leading 0 is written as blank, so the
                             ' amount has no visible leading zero.
-                            .Cells(23 + l, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1))
-                            .Cells(23 + l, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 2, 1)
-                            .Cells(23 + l, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1)
+                            .Cells(23 + l + (54 * (k - 1)), 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1))
+                            .Cells(23 + l + (54 * (k - 1)), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 2, 1)
+                            .Cells(23 + l + (54 * (k - 1)), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1)
 
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value)) = 2 Then
 
-                            .Cells(23 + l, 71) = ""
-                            .Cells(23 + l, 74) = ""
-                            .Cells(23 + l, 77) = ""
-                            .Cells(23 + l, 80) = ""
-                            .Cells(23 + l, 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1)
-                            .Cells(23 + l, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1)
+                            .Cells(23 + l + (54 * (k - 1)), 71) = ""
+                            .Cells(23 + l + (54 * (k - 1)), 74) = ""
+                            .Cells(23 + l + (54 * (k - 1)), 77) = ""
+                            .Cells(23 + l + (54 * (k - 1)), 80) = ""
+                            .Cells(23 + l + (54 * (k - 1)), 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1)
+                            .Cells(23 + l + (54 * (k - 1)), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(5).Value, 1)
 
                         End If
 
                     Else
 
-                        .Cells(23 + l, 71) = ""
-                        .Cells(23 + l, 74) = ""
-                        .Cells(23 + l, 77) = ""
-                        .Cells(23 + l, 80) = ""
-                        .Cells(23 + l, 83) = ""
-                        .Cells(23 + l, 86) = ""
+                        .Cells(23 + l + (54 * (k - 1)), 71) = ""
+                        .Cells(23 + l + (54 * (k - 1)), 74) = ""
+                        .Cells(23 + l + (54 * (k - 1)), 77) = ""
+                        .Cells(23 + l + (54 * (k - 1)), 80) = ""
+                        .Cells(23 + l + (54 * (k - 1)), 83) = ""
+                        .Cells(23 + l + (54 * (k - 1)), 86) = ""
 
                     End If
 
-                    ' Cell 6 uses the 54-row offset, so unlike cells 4 and 5 it reaches both
+                    ' Cell 6 uses the 54-row offset, so like cells 4 and 5 it reaches both
                     ' copies. A one-digit value blanks column 89.
                     If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(6).Value) = False Then
 

@@ -114,17 +114,17 @@ Partial Module 帳票様式第四の二複数公費2作成
                         ' The amount has two boxes. A two-digit value fills 65 and 68, and a
                         ' single digit goes only into the last box, 68.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(4).Value)) = 2 Then
-                            .Cells(23 + ksbnc1, 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(4).Value, 1)
-                            .Cells(23 + ksbnc1, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(4).Value, 1)
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(4).Value, 1)
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(4).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(4).Value)) = 1 Then
-                            .Cells(23 + ksbnc1, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(4).Value, 1)
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(4).Value, 1)
                         End If
 
                     Else
-                        .Cells(23 + ksbnc1, 65) = ""
-                        .Cells(23 + ksbnc1, 68) = ""
+                        .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 65) = ""
+                        .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 68) = ""
 
                     End If
 
@@ -136,61 +136,61 @@ Partial Module 帳票様式第四の二複数公費2作成
                             ' three columns. The IIf compares the digit string with 0, which
                             ' relies on Option Strict Off to convert it, and both branches are
                             ' evaluated before one is chosen.
-                            .Cells(23 + ksbnc1, 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1))
-                            .Cells(23 + ksbnc1, 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 2, 1)
-                            .Cells(23 + ksbnc1, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 3, 1)
-                            .Cells(23 + ksbnc1, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 4, 1)
-                            .Cells(23 + ksbnc1, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 5, 1)
-                            .Cells(23 + ksbnc1, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1)
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1))
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 2, 1)
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 3, 1)
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 4, 1)
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 5, 1)
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1)
                         End If
 
                         ' A five-digit claim leaves column 71 blank. For example, 12345 writes 1
                         ' in 74 and 5 in 86.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value)) = 5 Then
-                            .Cells(23 + ksbnc1, 71) = ""
-                            .Cells(23 + ksbnc1, 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1)
-                            .Cells(23 + ksbnc1, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 2, 1)
-                            .Cells(23 + ksbnc1, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 3, 1)
-                            .Cells(23 + ksbnc1, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 4, 1)
-                            .Cells(23 + ksbnc1, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1)
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 71) = ""
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1)
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 2, 1)
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 3, 1)
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 4, 1)
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1)
                         End If
 
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value)) = 4 Then
-                            .Cells(23 + ksbnc1, 71) = ""
-                            .Cells(23 + ksbnc1, 74) = ""
-                            .Cells(23 + ksbnc1, 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1)
-                            .Cells(23 + ksbnc1, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 2, 1)
-                            .Cells(23 + ksbnc1, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 3, 1)
-                            .Cells(23 + ksbnc1, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1)
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 71) = ""
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 74) = ""
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1)
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 2, 1)
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 3, 1)
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1)
 
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value)) = 3 Then
-                            .Cells(23 + ksbnc1, 71) = ""
-                            .Cells(23 + ksbnc1, 74) = ""
-                            .Cells(23 + ksbnc1, 77) = ""
-                            .Cells(23 + ksbnc1, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1))
-                            .Cells(23 + ksbnc1, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 2, 1)
-                            .Cells(23 + ksbnc1, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1)
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 71) = ""
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 74) = ""
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 77) = ""
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1))
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 2, 1)
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value)) = 2 Then
-                            .Cells(23 + ksbnc1, 71) = ""
-                            .Cells(23 + ksbnc1, 74) = ""
-                            .Cells(23 + ksbnc1, 77) = ""
-                            .Cells(23 + ksbnc1, 80) = ""
-                            .Cells(23 + ksbnc1, 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1)
-                            .Cells(23 + ksbnc1, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1)
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 71) = ""
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 74) = ""
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 77) = ""
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 80) = ""
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1)
+                            .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(5).Value, 1)
                         End If
 
                     Else
-                        .Cells(23 + ksbnc1, 71) = ""
-                        .Cells(23 + ksbnc1, 74) = ""
-                        .Cells(23 + ksbnc1, 77) = ""
-                        .Cells(23 + ksbnc1, 80) = ""
-                        .Cells(23 + ksbnc1, 83) = ""
-                        .Cells(23 + ksbnc1, 86) = ""
+                        .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 71) = ""
+                        .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 74) = ""
+                        .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 77) = ""
+                        .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 80) = ""
+                        .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 83) = ""
+                        .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 86) = ""
 
                     End If
 

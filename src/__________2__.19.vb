@@ -278,18 +278,18 @@ Partial Module 帳票様式第五複数公費2作成
                 ' DBNull value blanks both cells.
                 If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(4).Value) Then
                     If (Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(4).Value)) = 2) Then
-                        xlWorkSheet.Cells(23 + lj, 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(4).Value, 1)
-                        xlWorkSheet.Cells(23 + lj, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(4).Value, 1)
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(4).Value, 1)
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(4).Value, 1)
                     End If
                     ' A one-digit value does not clear column 65, so that cell keeps whatever was
                     ' there before.
                     If (Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(4).Value)) = 1) Then
-                        xlWorkSheet.Cells(23 + lj, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(4).Value, 1)
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(4).Value, 1)
                     End If
 
                 Else
-                    xlWorkSheet.Cells(23 + lj, 65) = ""
-                    xlWorkSheet.Cells(23 + lj, 68) = ""
+                    xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 65) = ""
+                    xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 68) = ""
                 End If
 
                 ' Grid column 5 is right-aligned over six cells, columns 71 to 86. A length of 1,
@@ -299,53 +299,53 @@ Partial Module 帳票様式第五複数公費2作成
                     If (Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value)) = 6) Then
                         ' At length 6, a 0 in the first position prints as a blank. For
                         ' example, 012340 fills only columns 74 to 86, with 1, 2, 3, 4, 0.
-                        xlWorkSheet.Cells(23 + lj, 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1))
-                        xlWorkSheet.Cells(23 + lj, 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 2, 1)
-                        xlWorkSheet.Cells(23 + lj, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 3, 1)
-                        xlWorkSheet.Cells(23 + lj, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 4, 1)
-                        xlWorkSheet.Cells(23 + lj, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 5, 1)
-                        xlWorkSheet.Cells(23 + lj, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1)
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1))
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 2, 1)
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 3, 1)
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 4, 1)
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 5, 1)
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1)
                     End If
                     If (Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value)) = 5) Then
-                        xlWorkSheet.Cells(23 + lj, 71) = ""
-                        xlWorkSheet.Cells(23 + lj, 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1)
-                        xlWorkSheet.Cells(23 + lj, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 2, 1)
-                        xlWorkSheet.Cells(23 + lj, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 3, 1)
-                        xlWorkSheet.Cells(23 + lj, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 4, 1)
-                        xlWorkSheet.Cells(23 + lj, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1)
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 71) = ""
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1)
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 2, 1)
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 3, 1)
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 4, 1)
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1)
                     End If
                     If (Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value)) = 4) Then
-                        xlWorkSheet.Cells(23 + lj, 71) = ""
-                        xlWorkSheet.Cells(23 + lj, 74) = ""
-                        xlWorkSheet.Cells(23 + lj, 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1)
-                        xlWorkSheet.Cells(23 + lj, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 2, 1)
-                        xlWorkSheet.Cells(23 + lj, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 3, 1)
-                        xlWorkSheet.Cells(23 + lj, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1)
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 71) = ""
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 74) = ""
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1)
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 2, 1)
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 3, 1)
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1)
                     End If
                     If (Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value)) = 3) Then
-                        xlWorkSheet.Cells(23 + lj, 71) = ""
-                        xlWorkSheet.Cells(23 + lj, 74) = ""
-                        xlWorkSheet.Cells(23 + lj, 77) = ""
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 71) = ""
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 74) = ""
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 77) = ""
                         ' At length 3, a 0 in the first position also prints as a blank.
-                        xlWorkSheet.Cells(23 + lj, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1))
-                        xlWorkSheet.Cells(23 + lj, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 2, 1)
-                        xlWorkSheet.Cells(23 + lj, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1)
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1))
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 2, 1)
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1)
                     End If
                     If (Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value)) = 2) Then
-                        xlWorkSheet.Cells(23 + lj, 71) = ""
-                        xlWorkSheet.Cells(23 + lj, 74) = ""
-                        xlWorkSheet.Cells(23 + lj, 77) = ""
-                        xlWorkSheet.Cells(23 + lj, 80) = ""
-                        xlWorkSheet.Cells(23 + lj, 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1)
-                        xlWorkSheet.Cells(23 + lj, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1)
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 71) = ""
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 74) = ""
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 77) = ""
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 80) = ""
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1)
+                        xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(5).Value, 1)
                     End If
                 Else
-                    xlWorkSheet.Cells(23 + lj, 71) = ""
-                    xlWorkSheet.Cells(23 + lj, 74) = ""
-                    xlWorkSheet.Cells(23 + lj, 77) = ""
-                    xlWorkSheet.Cells(23 + lj, 80) = ""
-                    xlWorkSheet.Cells(23 + lj, 83) = ""
-                    xlWorkSheet.Cells(23 + lj, 86) = ""
+                    xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 71) = ""
+                    xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 74) = ""
+                    xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 77) = ""
+                    xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 80) = ""
+                    xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 83) = ""
+                    xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 86) = ""
                 End If
 
 

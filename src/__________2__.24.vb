@@ -113,19 +113,19 @@ Partial Module 帳票様式第十複数公費2作成
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(4).Value)) = 2 Then
                             '認定日付
-                            .Cells(23 + gyo, 65) = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(4).Value, 1)
-                            .Cells(23 + gyo, 68) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(4).Value, 1)
+                            .Cells(23 + gyo + ((i - 1) * 58), 65) = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(4).Value, 1)
+                            .Cells(23 + gyo + ((i - 1) * 58), 68) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(4).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(4).Value)) = 1 Then
                             '認定日付
-                            .Cells(23 + gyo, 68) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(4).Value, 1)
+                            .Cells(23 + gyo + ((i - 1) * 58), 68) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(4).Value, 1)
                         End If
 
                     Else
                         '認定日付
-                        .Cells(23 + gyo, 65) = ""
-                        .Cells(23 + gyo, 68) = ""
+                        .Cells(23 + gyo + ((i - 1) * 58), 65) = ""
+                        .Cells(23 + gyo + ((i - 1) * 58), 68) = ""
                     End If
 
                     ' Lengths from 6 down to 2 are right-aligned so that the last digit always
@@ -134,65 +134,65 @@ Partial Module 帳票様式第十複数公費2作成
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value)) = 6 Then
                             '認定有効開始日から
-                            .Cells(23 + gyo, 71) = IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1))
-                            .Cells(23 + gyo, 74) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 2, 1)
-                            .Cells(23 + gyo, 77) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 3, 1)
-                            .Cells(23 + gyo, 80) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 4, 1)
-                            .Cells(23 + gyo, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 5, 1)
-                            .Cells(23 + gyo, 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1)
+                            .Cells(23 + gyo + ((i - 1) * 58), 71) = IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1))
+                            .Cells(23 + gyo + ((i - 1) * 58), 74) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 2, 1)
+                            .Cells(23 + gyo + ((i - 1) * 58), 77) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 3, 1)
+                            .Cells(23 + gyo + ((i - 1) * 58), 80) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 4, 1)
+                            .Cells(23 + gyo + ((i - 1) * 58), 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 5, 1)
+                            .Cells(23 + gyo + ((i - 1) * 58), 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value)) = 5 Then
                             '認定有効開始日から
-                            .Cells(23 + gyo, 71) = ""
-                            .Cells(23 + gyo, 74) = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1)
-                            .Cells(23 + gyo, 77) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 2, 1)
-                            .Cells(23 + gyo, 80) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 3, 1)
-                            .Cells(23 + gyo, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 4, 1)
-                            .Cells(23 + gyo, 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1)
+                            .Cells(23 + gyo + ((i - 1) * 58), 71) = ""
+                            .Cells(23 + gyo + ((i - 1) * 58), 74) = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1)
+                            .Cells(23 + gyo + ((i - 1) * 58), 77) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 2, 1)
+                            .Cells(23 + gyo + ((i - 1) * 58), 80) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 3, 1)
+                            .Cells(23 + gyo + ((i - 1) * 58), 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 4, 1)
+                            .Cells(23 + gyo + ((i - 1) * 58), 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value)) = 4 Then
                             '認定有効開始日から
-                            .Cells(23 + gyo, 71) = ""
-                            .Cells(23 + gyo, 74) = ""
-                            .Cells(23 + gyo, 77) = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1)
-                            .Cells(23 + gyo, 80) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 2, 1)
-                            .Cells(23 + gyo, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 3, 1)
-                            .Cells(23 + gyo, 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1)
+                            .Cells(23 + gyo + ((i - 1) * 58), 71) = ""
+                            .Cells(23 + gyo + ((i - 1) * 58), 74) = ""
+                            .Cells(23 + gyo + ((i - 1) * 58), 77) = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1)
+                            .Cells(23 + gyo + ((i - 1) * 58), 80) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 2, 1)
+                            .Cells(23 + gyo + ((i - 1) * 58), 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 3, 1)
+                            .Cells(23 + gyo + ((i - 1) * 58), 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value)) = 3 Then
                             '認定有効開始日から
-                            .Cells(23 + gyo, 71) = ""
-                            .Cells(23 + gyo, 74) = ""
-                            .Cells(23 + gyo, 77) = ""
+                            .Cells(23 + gyo + ((i - 1) * 58), 71) = ""
+                            .Cells(23 + gyo + ((i - 1) * 58), 74) = ""
+                            .Cells(23 + gyo + ((i - 1) * 58), 77) = ""
                             ' For a 3-character value, the first digit lands in column 80 and is
                             ' blanked when it is "0", the same way column 71 is blanked for 6
                             ' characters.
-                            .Cells(23 + gyo, 80) = IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1))
-                            .Cells(23 + gyo, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 2, 1)
-                            .Cells(23 + gyo, 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1)
+                            .Cells(23 + gyo + ((i - 1) * 58), 80) = IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1))
+                            .Cells(23 + gyo + ((i - 1) * 58), 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 2, 1)
+                            .Cells(23 + gyo + ((i - 1) * 58), 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value)) = 2 Then
                             '認定有効開始日から
-                            .Cells(23 + gyo, 71) = ""
-                            .Cells(23 + gyo, 74) = ""
-                            .Cells(23 + gyo, 77) = ""
-                            .Cells(23 + gyo, 80) = ""
-                            .Cells(23 + gyo, 83) = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1)
-                            .Cells(23 + gyo, 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1)
+                            .Cells(23 + gyo + ((i - 1) * 58), 71) = ""
+                            .Cells(23 + gyo + ((i - 1) * 58), 74) = ""
+                            .Cells(23 + gyo + ((i - 1) * 58), 77) = ""
+                            .Cells(23 + gyo + ((i - 1) * 58), 80) = ""
+                            .Cells(23 + gyo + ((i - 1) * 58), 83) = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1)
+                            .Cells(23 + gyo + ((i - 1) * 58), 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(5).Value, 1)
                         End If
 
                     Else
                         '認定有効開始日から
-                        .Cells(23 + gyo, 71) = ""
-                        .Cells(23 + gyo, 74) = ""
-                        .Cells(23 + gyo, 77) = ""
-                        .Cells(23 + gyo, 80) = ""
-                        .Cells(23 + gyo, 83) = ""
-                        .Cells(23 + gyo, 86) = ""
+                        .Cells(23 + gyo + ((i - 1) * 58), 71) = ""
+                        .Cells(23 + gyo + ((i - 1) * 58), 74) = ""
+                        .Cells(23 + gyo + ((i - 1) * 58), 77) = ""
+                        .Cells(23 + gyo + ((i - 1) * 58), 80) = ""
+                        .Cells(23 + gyo + ((i - 1) * 58), 83) = ""
+                        .Cells(23 + gyo + ((i - 1) * 58), 86) = ""
                     End If
 
                     If Not (IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(6).Value)) Then

@@ -81,15 +81,15 @@ Partial Module 帳票様式第九複数公費2作成
                     ' blanks both. Any other length leaves the existing cells unchanged.
                     If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(4).Value) = False Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(4).Value)) = 2 Then
-                            .Cells(23 + R, 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(4).Value, 1) '#　営業時間１　１０の位
-                            .Cells(23 + R, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(4).Value, 1) '１の位
+                            .Cells(23 + R + 61 * (I - 1), 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(4).Value, 1) '#　営業時間１　１０の位
+                            .Cells(23 + R + 61 * (I - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(4).Value, 1) '１の位
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(4).Value)) = 1 Then
-                            .Cells(23 + R, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(4).Value, 1) '１の位
+                            .Cells(23 + R + 61 * (I - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(4).Value, 1) '１の位
                         End If
                     Else
-                        .Cells(23 + R, 65) = ""
-                        .Cells(23 + R, 68) = ""
+                        .Cells(23 + R + 61 * (I - 1), 65) = ""
+                        .Cells(23 + R + 61 * (I - 1), 68) = ""
                     End If
 
                     ' Two to six characters are right-aligned across the six cells from 71 to 86,
@@ -100,52 +100,52 @@ Partial Module 帳票様式第九複数公費2作成
                             ' The Left result is compared with the number 0. This relies on
                             ' late-bound conversion of the character, and IIf evaluates both
                             ' branches.
-                            .Cells(23 + R, 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1)) '#　サービス提供時間１　10の位
-                            .Cells(23 + R, 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 2, 1) '１の位
-                            .Cells(23 + R, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 3, 1) '　時～分開始　10の位
-                            .Cells(23 + R, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 4, 1) '１の位
-                            .Cells(23 + R, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 5, 1) '     ～時開始分
-                            .Cells(23 + R, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1) '～分開始
+                            .Cells(23 + R + 61 * (I - 1), 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1)) '#　サービス提供時間１　10の位
+                            .Cells(23 + R + 61 * (I - 1), 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 2, 1) '１の位
+                            .Cells(23 + R + 61 * (I - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 3, 1) '　時～分開始　10の位
+                            .Cells(23 + R + 61 * (I - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 4, 1) '１の位
+                            .Cells(23 + R + 61 * (I - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 5, 1) '     ～時開始分
+                            .Cells(23 + R + 61 * (I - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1) '～分開始
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value)) = 5 Then
-                            .Cells(23 + R, 71) = ""
-                            .Cells(23 + R, 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1) '１の位
-                            .Cells(23 + R, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 2, 1) '　時～分開始　10の位
-                            .Cells(23 + R, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 3, 1) '１の位
-                            .Cells(23 + R, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 4, 1) '     ～時開始分
-                            .Cells(23 + R, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1) '～分開始
+                            .Cells(23 + R + 61 * (I - 1), 71) = ""
+                            .Cells(23 + R + 61 * (I - 1), 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1) '１の位
+                            .Cells(23 + R + 61 * (I - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 2, 1) '　時～分開始　10の位
+                            .Cells(23 + R + 61 * (I - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 3, 1) '１の位
+                            .Cells(23 + R + 61 * (I - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 4, 1) '     ～時開始分
+                            .Cells(23 + R + 61 * (I - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1) '～分開始
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value)) = 4 Then
-                            .Cells(23 + R, 71) = ""
-                            .Cells(23 + R, 74) = ""
-                            .Cells(23 + R, 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1) '１の位
-                            .Cells(23 + R, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 2, 1) '　時～分開始　10の位
-                            .Cells(23 + R, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 3, 1) '     ～時開始分
-                            .Cells(23 + R, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1) '～分開始
+                            .Cells(23 + R + 61 * (I - 1), 71) = ""
+                            .Cells(23 + R + 61 * (I - 1), 74) = ""
+                            .Cells(23 + R + 61 * (I - 1), 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1) '１の位
+                            .Cells(23 + R + 61 * (I - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 2, 1) '　時～分開始　10の位
+                            .Cells(23 + R + 61 * (I - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 3, 1) '     ～時開始分
+                            .Cells(23 + R + 61 * (I - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1) '～分開始
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value)) = 3 Then
-                            .Cells(23 + R, 71) = ""
-                            .Cells(23 + R, 74) = ""
-                            .Cells(23 + R, 77) = ""
-                            .Cells(23 + R, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1)) '　時～分開始　10の位
-                            .Cells(23 + R, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 2, 1) '     ～時開始分
-                            .Cells(23 + R, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1) '～分開始
+                            .Cells(23 + R + 61 * (I - 1), 71) = ""
+                            .Cells(23 + R + 61 * (I - 1), 74) = ""
+                            .Cells(23 + R + 61 * (I - 1), 77) = ""
+                            .Cells(23 + R + 61 * (I - 1), 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1)) '　時～分開始　10の位
+                            .Cells(23 + R + 61 * (I - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 2, 1) '     ～時開始分
+                            .Cells(23 + R + 61 * (I - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1) '～分開始
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value)) = 2 Then
-                            .Cells(23 + R, 71) = ""
-                            .Cells(23 + R, 74) = ""
-                            .Cells(23 + R, 77) = ""
-                            .Cells(23 + R, 80) = ""
-                            .Cells(23 + R, 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1) '     ～時開始分
-                            .Cells(23 + R, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1) '～分開始
+                            .Cells(23 + R + 61 * (I - 1), 71) = ""
+                            .Cells(23 + R + 61 * (I - 1), 74) = ""
+                            .Cells(23 + R + 61 * (I - 1), 77) = ""
+                            .Cells(23 + R + 61 * (I - 1), 80) = ""
+                            .Cells(23 + R + 61 * (I - 1), 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1) '     ～時開始分
+                            .Cells(23 + R + 61 * (I - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value, 1) '～分開始
                         End If
                     Else
-                        .Cells(23 + R, 71) = "" '#　サービス提供時間１　10の位
-                        .Cells(23 + R, 74) = "" '１の位
-                        .Cells(23 + R, 77) = "" '　時～分開始　10の位
-                        .Cells(23 + R, 80) = "" '１の位
-                        .Cells(23 + R, 83) = "" '     ～時開始分
-                        .Cells(23 + R, 86) = "" '～分開始
+                        .Cells(23 + R + 61 * (I - 1), 71) = "" '#　サービス提供時間１　10の位
+                        .Cells(23 + R + 61 * (I - 1), 74) = "" '１の位
+                        .Cells(23 + R + 61 * (I - 1), 77) = "" '　時～分開始　10の位
+                        .Cells(23 + R + 61 * (I - 1), 80) = "" '１の位
+                        .Cells(23 + R + 61 * (I - 1), 83) = "" '     ～時開始分
+                        .Cells(23 + R + 61 * (I - 1), 86) = "" '～分開始
                     End If
 
                     ' One or two characters are right-aligned into columns 89 and 92, and a null

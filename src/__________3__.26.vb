@@ -133,40 +133,39 @@ Partial Module 帳票様式第十複数公費3作成
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(4).Value)) = 2 Then
 
-                            ' Cell 4 is written only to row 23 + ba, without the 58-row offset, so
-                            ' both passes of r land on the first page.
-                            .Cells(23 + ba, 65) = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(4).Value, 1)
+                            ' Cell 4 takes the 58-row offset, so each pass of r lands on its own
+                            ' page.
+                            .Cells(23 + ba + (58 * (r - 1)), 65) = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(4).Value, 1)
 
-                            .Cells(23 + ba, 68) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(4).Value, 1)
+                            .Cells(23 + ba + (58 * (r - 1)), 68) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(4).Value, 1)
 
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(4).Value)) = 1 Then
 
-                            .Cells(23 + ba, 68) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(4).Value, 1)
+                            .Cells(23 + ba + (58 * (r - 1)), 68) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(4).Value, 1)
 
                         End If
                     Else
-                        .Cells(23 + ba, 65) = ""
-                        .Cells(23 + ba, 68) = ""
+                        .Cells(23 + ba + (58 * (r - 1)), 65) = ""
+                        .Cells(23 + ba + (58 * (r - 1)), 68) = ""
 
                     End If
 
-                    ' Cell 5 is also written only to row 23 + ba. Columns 71 to 86 hold it on the
-                    ' first page only.
+                    ' Cell 5 also takes the offset. Columns 71 to 86 hold it on each page.
                     If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value) Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value)) = 6 Then
 
                             ' In the six-character case a leading 0 is shown as an empty box.
-                            .Cells(23 + ba, 71) = IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1))
+                            .Cells(23 + ba + (58 * (r - 1)), 71) = IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1))
 
-                            .Cells(23 + ba, 74) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 2, 1)
+                            .Cells(23 + ba + (58 * (r - 1)), 74) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 2, 1)
 
-                            .Cells(23 + ba, 77) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 3, 1)
+                            .Cells(23 + ba + (58 * (r - 1)), 77) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 3, 1)
 
-                            .Cells(23 + ba, 80) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 4, 1)
-                            .Cells(23 + ba, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 5, 1)
-                            .Cells(23 + ba, 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1)
+                            .Cells(23 + ba + (58 * (r - 1)), 80) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 4, 1)
+                            .Cells(23 + ba + (58 * (r - 1)), 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 5, 1)
+                            .Cells(23 + ba + (58 * (r - 1)), 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1)
 
 
                         End If
@@ -175,61 +174,61 @@ Partial Module 帳票様式第十複数公費3作成
                         ' emptied. "1234" leaves 71 and 74 empty and puts 1 to 4 in 77 to 86.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value)) = 5 Then
 
-                            .Cells(23 + ba, 71) = ""
-                            .Cells(23 + ba, 74) = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1)
-                            .Cells(23 + ba, 77) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 2, 1)
-                            .Cells(23 + ba, 80) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 3, 1)
-                            .Cells(23 + ba, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 4, 1)
-                            .Cells(23 + ba, 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1)
+                            .Cells(23 + ba + (58 * (r - 1)), 71) = ""
+                            .Cells(23 + ba + (58 * (r - 1)), 74) = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1)
+                            .Cells(23 + ba + (58 * (r - 1)), 77) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 2, 1)
+                            .Cells(23 + ba + (58 * (r - 1)), 80) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 3, 1)
+                            .Cells(23 + ba + (58 * (r - 1)), 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 4, 1)
+                            .Cells(23 + ba + (58 * (r - 1)), 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1)
 
 
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value)) = 4 Then
 
-                            .Cells(23 + ba, 71) = ""
-                            .Cells(23 + ba, 74) = ""
-                            .Cells(23 + ba, 77) = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1)
-                            .Cells(23 + ba, 80) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 2, 1)
-                            .Cells(23 + ba, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 3, 1)
-                            .Cells(23 + ba, 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1)
+                            .Cells(23 + ba + (58 * (r - 1)), 71) = ""
+                            .Cells(23 + ba + (58 * (r - 1)), 74) = ""
+                            .Cells(23 + ba + (58 * (r - 1)), 77) = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1)
+                            .Cells(23 + ba + (58 * (r - 1)), 80) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 2, 1)
+                            .Cells(23 + ba + (58 * (r - 1)), 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 3, 1)
+                            .Cells(23 + ba + (58 * (r - 1)), 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1)
 
 
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value)) = 3 Then
 
-                            .Cells(23 + ba, 71) = ""
-                            .Cells(23 + ba, 74) = ""
-                            .Cells(23 + ba, 77) = ""
+                            .Cells(23 + ba + (58 * (r - 1)), 71) = ""
+                            .Cells(23 + ba + (58 * (r - 1)), 74) = ""
+                            .Cells(23 + ba + (58 * (r - 1)), 77) = ""
                             ' In the three-character case a leading 0 is shown as an empty box.
-                            .Cells(23 + ba, 80) = IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1))
+                            .Cells(23 + ba + (58 * (r - 1)), 80) = IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1))
 
-                            .Cells(23 + ba, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 2, 1)
-                            .Cells(23 + ba, 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1)
+                            .Cells(23 + ba + (58 * (r - 1)), 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 2, 1)
+                            .Cells(23 + ba + (58 * (r - 1)), 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1)
 
 
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value)) = 2 Then
 
-                            .Cells(23 + ba, 71) = ""
-                            .Cells(23 + ba, 74) = ""
-                            .Cells(23 + ba, 77) = ""
-                            .Cells(23 + ba, 80) = ""
-                            .Cells(23 + ba, 83) = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1)
+                            .Cells(23 + ba + (58 * (r - 1)), 71) = ""
+                            .Cells(23 + ba + (58 * (r - 1)), 74) = ""
+                            .Cells(23 + ba + (58 * (r - 1)), 77) = ""
+                            .Cells(23 + ba + (58 * (r - 1)), 80) = ""
+                            .Cells(23 + ba + (58 * (r - 1)), 83) = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1)
 
-                            .Cells(23 + ba, 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1)
+                            .Cells(23 + ba + (58 * (r - 1)), 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(5).Value, 1)
 
 
                         End If
 
                     Else
 
-                        .Cells(23 + ba, 71) = ""
-                        .Cells(23 + ba, 74) = ""
-                        .Cells(23 + ba, 77) = ""
-                        .Cells(23 + ba, 80) = ""
-                        .Cells(23 + ba, 83) = ""
-                        .Cells(23 + ba, 86) = ""
+                        .Cells(23 + ba + (58 * (r - 1)), 71) = ""
+                        .Cells(23 + ba + (58 * (r - 1)), 74) = ""
+                        .Cells(23 + ba + (58 * (r - 1)), 77) = ""
+                        .Cells(23 + ba + (58 * (r - 1)), 80) = ""
+                        .Cells(23 + ba + (58 * (r - 1)), 83) = ""
+                        .Cells(23 + ba + (58 * (r - 1)), 86) = ""
 
                     End If
 

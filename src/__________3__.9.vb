@@ -88,21 +88,20 @@ Partial Module 帳票様式第九複数公費3作成
 
                     If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value) = False Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value)) = 2 Then                                                '算定加算_1
-                            ' These fields use row 23 + i without the 58-row offset. Both passes
-                            ' write the same insurance row, so the public-expense rows never
-                            ' receive them.
-                            .Cells(23 + i, 65).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
-                            .Cells(23 + i, 68).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
+                            ' These fields take the 58-row offset, so the public-expense rows
+                            ' receive them too.
+                            .Cells(23 + i + (58 * (j - 1)), 65).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
+                            .Cells(23 + i + (58 * (j - 1)), 68).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
                         End If
                         ' A one-digit value fills only the right box, and column 65 is not
                         ' written.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value)) = 1 Then
-                            .Cells(23 + i, 68).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
+                            .Cells(23 + i + (58 * (j - 1)), 68).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
                         End If
                     Else
-                        ' With no value both boxes are blanked, on the insurance row only.
-                        .Cells(23 + i, 65).Value = ""
-                        .Cells(23 + i, 68).Value = ""
+                        ' With no value both boxes are blanked.
+                        .Cells(23 + i + (58 * (j - 1)), 65).Value = ""
+                        .Cells(23 + i + (58 * (j - 1)), 68).Value = ""
                     End If
 
 
@@ -110,56 +109,56 @@ Partial Module 帳票様式第九複数公費3作成
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 6 Then
                             ' Six boxes, right-aligned. A zero in the first digit prints
                             ' as a blank box, so "012340" gives blank, 1, 2, 3, 4, 0.
-                            .Cells(23 + i, 71).Value = IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
-                            .Cells(23 + i, 74).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
-                            .Cells(23 + i, 77).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
-                            .Cells(23 + i, 80).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 4, 1)
-                            .Cells(23 + i, 83).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 5, 1)
-                            .Cells(23 + i, 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(23 + i + (58 * (j - 1)), 71).Value = IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
+                            .Cells(23 + i + (58 * (j - 1)), 74).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
+                            .Cells(23 + i + (58 * (j - 1)), 77).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
+                            .Cells(23 + i + (58 * (j - 1)), 80).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 4, 1)
+                            .Cells(23 + i + (58 * (j - 1)), 83).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 5, 1)
+                            .Cells(23 + i + (58 * (j - 1)), 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
                         ' Five characters fill boxes two to six and blank the first, so "12345"
                         ' gives blank, 1, 2, 3, 4, 5.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 5 Then
-                            .Cells(23 + i, 71).Value = ""
-                            .Cells(23 + i, 74).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
-                            .Cells(23 + i, 77).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
-                            .Cells(23 + i, 80).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
-                            .Cells(23 + i, 83).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 4, 1)
-                            .Cells(23 + i, 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(23 + i + (58 * (j - 1)), 71).Value = ""
+                            .Cells(23 + i + (58 * (j - 1)), 74).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(23 + i + (58 * (j - 1)), 77).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
+                            .Cells(23 + i + (58 * (j - 1)), 80).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
+                            .Cells(23 + i + (58 * (j - 1)), 83).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 4, 1)
+                            .Cells(23 + i + (58 * (j - 1)), 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 4 Then
-                            .Cells(23 + i, 71).Value = ""
-                            .Cells(23 + i, 74).Value = ""
-                            .Cells(23 + i, 77).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
-                            .Cells(23 + i, 80).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
-                            .Cells(23 + i, 83).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
-                            .Cells(23 + i, 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(23 + i + (58 * (j - 1)), 71).Value = ""
+                            .Cells(23 + i + (58 * (j - 1)), 74).Value = ""
+                            .Cells(23 + i + (58 * (j - 1)), 77).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(23 + i + (58 * (j - 1)), 80).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
+                            .Cells(23 + i + (58 * (j - 1)), 83).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
+                            .Cells(23 + i + (58 * (j - 1)), 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 3 Then
-                            .Cells(23 + i, 71).Value = ""
-                            .Cells(23 + i, 74).Value = ""
-                            .Cells(23 + i, 77).Value = ""
+                            .Cells(23 + i + (58 * (j - 1)), 71).Value = ""
+                            .Cells(23 + i + (58 * (j - 1)), 74).Value = ""
+                            .Cells(23 + i + (58 * (j - 1)), 77).Value = ""
                             ' With three characters a leading zero is also shown blank.
                             ' "105" prints 1, 0, 5, and "100" prints 1, 0, 0.
-                            .Cells(23 + i, 80).Value = IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
-                            .Cells(23 + i, 83).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
-                            .Cells(23 + i, 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(23 + i + (58 * (j - 1)), 80).Value = IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
+                            .Cells(23 + i + (58 * (j - 1)), 83).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
+                            .Cells(23 + i + (58 * (j - 1)), 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 2 Then
-                            .Cells(23 + i, 71).Value = ""
-                            .Cells(23 + i, 74).Value = ""
-                            .Cells(23 + i, 77).Value = ""
-                            .Cells(23 + i, 80).Value = ""
-                            .Cells(23 + i, 83).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
-                            .Cells(23 + i, 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(23 + i + (58 * (j - 1)), 71).Value = ""
+                            .Cells(23 + i + (58 * (j - 1)), 74).Value = ""
+                            .Cells(23 + i + (58 * (j - 1)), 77).Value = ""
+                            .Cells(23 + i + (58 * (j - 1)), 80).Value = ""
+                            .Cells(23 + i + (58 * (j - 1)), 83).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(23 + i + (58 * (j - 1)), 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
                     Else
-                        .Cells(23 + i, 71).Value = ""
-                        .Cells(23 + i, 74).Value = ""
-                        .Cells(23 + i, 77).Value = ""
-                        .Cells(23 + i, 80).Value = ""
-                        .Cells(23 + i, 83).Value = ""
-                        .Cells(23 + i, 86).Value = ""
+                        .Cells(23 + i + (58 * (j - 1)), 71).Value = ""
+                        .Cells(23 + i + (58 * (j - 1)), 74).Value = ""
+                        .Cells(23 + i + (58 * (j - 1)), 77).Value = ""
+                        .Cells(23 + i + (58 * (j - 1)), 80).Value = ""
+                        .Cells(23 + i + (58 * (j - 1)), 83).Value = ""
+                        .Cells(23 + i + (58 * (j - 1)), 86).Value = ""
                     End If
 
 

@@ -174,64 +174,64 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
                     End If
                     If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(4).Value) = True Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(4).Value)) = 2 Then
-                            .Cells(23 + X, 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(4).Value, 1)
-                            .Cells(23 + X, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(4).Value, 1)
+                            .Cells(23 + X + (54 * (y - 1)), 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(4).Value, 1)
+                            .Cells(23 + X + (54 * (y - 1)), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(4).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(4).Value)) = 1 Then
-                            .Cells(23 + X, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(4).Value, 1)
+                            .Cells(23 + X + (54 * (y - 1)), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(4).Value, 1)
                         End If
                     Else
-                        .Cells(23 + X, 65) = ""
-                        .Cells(23 + X, 68) = ""
+                        .Cells(23 + X + (54 * (y - 1)), 65) = ""
+                        .Cells(23 + X + (54 * (y - 1)), 68) = ""
                     End If
                     If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value) = True Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value)) = 6 Then
-                            .Cells(23 + X, 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 1))
-                            .Cells(23 + X, 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 2, 1)
-                            .Cells(23 + X, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 3, 1)
-                            .Cells(23 + X, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 4, 1)
-                            .Cells(23 + X, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 5, 1)
-                            .Cells(23 + X, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 1)
+                            .Cells(23 + X + (54 * (y - 1)), 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 1))
+                            .Cells(23 + X + (54 * (y - 1)), 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 2, 1)
+                            .Cells(23 + X + (54 * (y - 1)), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 3, 1)
+                            .Cells(23 + X + (54 * (y - 1)), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 4, 1)
+                            .Cells(23 + X + (54 * (y - 1)), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 5, 1)
+                            .Cells(23 + X + (54 * (y - 1)), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value)) = 5 Then
-                            .Cells(23 + X, 71) = ""
-                            .Cells(23 + X, 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 1)
-                            .Cells(23 + X, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 2, 1)
-                            .Cells(23 + X, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 3, 1)
-                            .Cells(23 + X, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 4, 1)
-                            .Cells(23 + X, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 1)
+                            .Cells(23 + X + (54 * (y - 1)), 71) = ""
+                            .Cells(23 + X + (54 * (y - 1)), 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 1)
+                            .Cells(23 + X + (54 * (y - 1)), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 2, 1)
+                            .Cells(23 + X + (54 * (y - 1)), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 3, 1)
+                            .Cells(23 + X + (54 * (y - 1)), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 4, 1)
+                            .Cells(23 + X + (54 * (y - 1)), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value)) = 4 Then
-                            .Cells(23 + X, 71) = ""
-                            .Cells(23 + X, 74) = ""
-                            .Cells(23 + X, 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 1)
-                            .Cells(23 + X, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 2, 1)
-                            .Cells(23 + X, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 3, 1)
-                            .Cells(23 + X, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 1)
+                            .Cells(23 + X + (54 * (y - 1)), 71) = ""
+                            .Cells(23 + X + (54 * (y - 1)), 74) = ""
+                            .Cells(23 + X + (54 * (y - 1)), 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 1)
+                            .Cells(23 + X + (54 * (y - 1)), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 2, 1)
+                            .Cells(23 + X + (54 * (y - 1)), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 3, 1)
+                            .Cells(23 + X + (54 * (y - 1)), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value)) = 3 Then
-                            .Cells(23 + X, 71) = ""
-                            .Cells(23 + X, 74) = ""
-                            .Cells(23 + X, 77) = ""
-                            .Cells(23 + X, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 1))
-                            .Cells(23 + X, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 2, 1)
-                            .Cells(23 + X, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 1)
+                            .Cells(23 + X + (54 * (y - 1)), 71) = ""
+                            .Cells(23 + X + (54 * (y - 1)), 74) = ""
+                            .Cells(23 + X + (54 * (y - 1)), 77) = ""
+                            .Cells(23 + X + (54 * (y - 1)), 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 1))
+                            .Cells(23 + X + (54 * (y - 1)), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 2, 1)
+                            .Cells(23 + X + (54 * (y - 1)), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value)) = 2 Then
-                            .Cells(23 + X, 71) = ""
-                            .Cells(23 + X, 74) = ""
-                            .Cells(23 + X, 77) = ""
-                            .Cells(23 + X, 80) = ""
-                            .Cells(23 + X, 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 1)
-                            .Cells(23 + X, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 1)
+                            .Cells(23 + X + (54 * (y - 1)), 71) = ""
+                            .Cells(23 + X + (54 * (y - 1)), 74) = ""
+                            .Cells(23 + X + (54 * (y - 1)), 77) = ""
+                            .Cells(23 + X + (54 * (y - 1)), 80) = ""
+                            .Cells(23 + X + (54 * (y - 1)), 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 1)
+                            .Cells(23 + X + (54 * (y - 1)), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(5).Value, 1)
                         End If
                     Else
-                        .Cells(23 + X, 71) = ""
-                        .Cells(23 + X, 74) = ""
-                        .Cells(23 + X, 77) = ""
-                        .Cells(23 + X, 80) = ""
-                        .Cells(23 + X, 83) = ""
-                        .Cells(23 + X, 86) = ""
+                        .Cells(23 + X + (54 * (y - 1)), 71) = ""
+                        .Cells(23 + X + (54 * (y - 1)), 74) = ""
+                        .Cells(23 + X + (54 * (y - 1)), 77) = ""
+                        .Cells(23 + X + (54 * (y - 1)), 80) = ""
+                        .Cells(23 + X + (54 * (y - 1)), 83) = ""
+                        .Cells(23 + X + (54 * (y - 1)), 86) = ""
                     End If
 
                     If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(6).Value) = True Then

@@ -296,17 +296,16 @@ Partial Module 帳票サービス提供証明書18複数公費2作成
                 .Cells(59 + (61 * (j - 1)), 142) = IIf(dt.Rows(0)("公費分本人負担月額").ToString = 0, "", Right(dt.Rows(0)("公費分本人負担月額").ToString, 1))
             Next j
             For m = 1 To 1
-                ' The public-fund claim is written a second time here, on row 27 and one column to
-                ' the right of the detail grid (71 to 86). Both copies come from 公費分請求額, so a
-                ' change to one layout should be checked against the other.
-                .Cells(27 + (61 * (m - 1)), 71) = IIf(Len(dt.Rows(0)("公費分請求額").ToString) = 6, Left(dt.Rows(0)("公費分請求額").ToString, 1), "")
-                .Cells(27 + (61 * (m - 1)), 74) = IIf(Len(dt.Rows(0)("公費分請求額").ToString) = 6, Mid(dt.Rows(0)("公費分請求額").ToString, 2, 1), IIf(Len(dt.Rows(0)("公費分請求額").ToString) = 5, Left(dt.Rows(0)("公費分請求額").ToString, 1), ""))
-                .Cells(27 + (61 * (m - 1)), 77) = IIf(Len(dt.Rows(0)("公費分請求額").ToString) = 6, Mid(dt.Rows(0)("公費分請求額").ToString, 3, 1), IIf(Len(dt.Rows(0)("公費分請求額").ToString) = 5, Mid(dt.Rows(0)("公費分請求額").ToString, 2, 1), IIf(Len(dt.Rows(0)("公費分請求額").ToString) = 4, Left(dt.Rows(0)("公費分請求額").ToString, 1), "")))
-                .Cells(27 + (61 * (m - 1)), 80) = IIf(Len(dt.Rows(0)("公費分請求額").ToString) = 6, Mid(dt.Rows(0)("公費分請求額").ToString, 4, 1), IIf(Len(dt.Rows(0)("公費分請求額").ToString) = 5, Mid(dt.Rows(0)("公費分請求額").ToString, 3, 1), IIf(Len(dt.Rows(0)("公費分請求額").ToString) = 4, Mid(dt.Rows(0)("公費分請求額").ToString, 2, 1), IIf(Len(dt.Rows(0)("公費分請求額").ToString) = 3, Left(dt.Rows(0)("公費分請求額").ToString, 1), ""))))
-                .Cells(27 + (61 * (m - 1)), 83) = IIf(Len(dt.Rows(0)("公費分請求額").ToString) = 6, Mid(dt.Rows(0)("公費分請求額").ToString, 5, 1), IIf(Len(dt.Rows(0)("公費分請求額").ToString) = 5, Mid(dt.Rows(0)("公費分請求額").ToString, 4, 1), IIf(Len(dt.Rows(0)("公費分請求額").ToString) = 4, Mid(dt.Rows(0)("公費分請求額").ToString, 3, 1), IIf(Len(dt.Rows(0)("公費分請求額").ToString) = 3, Mid(dt.Rows(0)("公費分請求額").ToString, 2, 1), IIf(Len(dt.Rows(0)("公費分請求額").ToString) = 2, Left(dt.Rows(0)("公費分請求額").ToString, 1), "")))))
-                ' Unlike the detail fields, this units box has no zero test, so a zero claim
+                ' The 小計 of the service units, サービス単位数合計 (the lines' units summed), goes on
+                ' row 27, columns 71 to 86.
+                .Cells(27 + (61 * (m - 1)), 71) = IIf(Len(dt.Rows(0)("サービス単位数合計").ToString) = 6, Left(dt.Rows(0)("サービス単位数合計").ToString, 1), "")
+                .Cells(27 + (61 * (m - 1)), 74) = IIf(Len(dt.Rows(0)("サービス単位数合計").ToString) = 6, Mid(dt.Rows(0)("サービス単位数合計").ToString, 2, 1), IIf(Len(dt.Rows(0)("サービス単位数合計").ToString) = 5, Left(dt.Rows(0)("サービス単位数合計").ToString, 1), ""))
+                .Cells(27 + (61 * (m - 1)), 77) = IIf(Len(dt.Rows(0)("サービス単位数合計").ToString) = 6, Mid(dt.Rows(0)("サービス単位数合計").ToString, 3, 1), IIf(Len(dt.Rows(0)("サービス単位数合計").ToString) = 5, Mid(dt.Rows(0)("サービス単位数合計").ToString, 2, 1), IIf(Len(dt.Rows(0)("サービス単位数合計").ToString) = 4, Left(dt.Rows(0)("サービス単位数合計").ToString, 1), "")))
+                .Cells(27 + (61 * (m - 1)), 80) = IIf(Len(dt.Rows(0)("サービス単位数合計").ToString) = 6, Mid(dt.Rows(0)("サービス単位数合計").ToString, 4, 1), IIf(Len(dt.Rows(0)("サービス単位数合計").ToString) = 5, Mid(dt.Rows(0)("サービス単位数合計").ToString, 3, 1), IIf(Len(dt.Rows(0)("サービス単位数合計").ToString) = 4, Mid(dt.Rows(0)("サービス単位数合計").ToString, 2, 1), IIf(Len(dt.Rows(0)("サービス単位数合計").ToString) = 3, Left(dt.Rows(0)("サービス単位数合計").ToString, 1), ""))))
+                .Cells(27 + (61 * (m - 1)), 83) = IIf(Len(dt.Rows(0)("サービス単位数合計").ToString) = 6, Mid(dt.Rows(0)("サービス単位数合計").ToString, 5, 1), IIf(Len(dt.Rows(0)("サービス単位数合計").ToString) = 5, Mid(dt.Rows(0)("サービス単位数合計").ToString, 4, 1), IIf(Len(dt.Rows(0)("サービス単位数合計").ToString) = 4, Mid(dt.Rows(0)("サービス単位数合計").ToString, 3, 1), IIf(Len(dt.Rows(0)("サービス単位数合計").ToString) = 3, Mid(dt.Rows(0)("サービス単位数合計").ToString, 2, 1), IIf(Len(dt.Rows(0)("サービス単位数合計").ToString) = 2, Left(dt.Rows(0)("サービス単位数合計").ToString, 1), "")))))
+                ' Unlike the detail fields, this units box has no zero test, so a zero total
                 ' prints as 0.
-                .Cells(27 + (61 * (m - 1)), 86) = Right(dt.Rows(0)("公費分請求額").ToString, 1)
+                .Cells(27 + (61 * (m - 1)), 86) = Right(dt.Rows(0)("サービス単位数合計").ToString, 1)
             Next m
             For n = 1 To 1
                 ' The total of public-fund units uses five boxes, columns 95 to 107, on the same

@@ -91,71 +91,71 @@ Partial Module 帳票サービス提供証明書18複数公費2作成
                     ' both boxes.
                     If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(4).Value) Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(4).Value)) = 2 Then
-                            .Cells(23 + 明細行 , 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(4).Value, 1) '契約期間始期
-                            .Cells(23 + 明細行 , 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(4).Value, 1)
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(4).Value, 1) '契約期間始期
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(4).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(4).Value)) = 1 Then
 
-                            .Cells(23 + 明細行 , 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(4).Value, 1)
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(4).Value, 1)
                         End If
                     Else
-                        .Cells(23 + 明細行 , 65) = ""
-                        .Cells(23 + 明細行 , 68) = ""
+                        .Cells(23 + 明細行 + 61 * (繰り返し - 1), 65) = ""
+                        .Cells(23 + 明細行 + 61 * (繰り返し - 1), 68) = ""
                     End If
                     If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value) Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value)) = 6 Then
                             ' A zero in the first digit is printed as a blank box. For
                             ' example, "012340" leaves column 71 empty and fills 74 to 86
                             ' with 1, 2, 3, 4, 0.
-                            .Cells(23 + 明細行 , 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1)) '契約期間終期
-                            .Cells(23 + 明細行 , 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 2, 1)
-                            .Cells(23 + 明細行 , 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 3, 1)
-                            .Cells(23 + 明細行 , 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 4, 1)
-                            .Cells(23 + 明細行 , 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 5, 1)
-                            .Cells(23 + 明細行 , 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1)
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1)) '契約期間終期
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 2, 1)
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 3, 1)
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 4, 1)
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 5, 1)
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value)) = 5 Then
-                            .Cells(23 + 明細行 , 71) = ""
-                            .Cells(23 + 明細行 , 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1)
-                            .Cells(23 + 明細行 , 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 2, 1)
-                            .Cells(23 + 明細行 , 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 3, 1)
-                            .Cells(23 + 明細行 , 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 4, 1)
-                            .Cells(23 + 明細行 , 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1)
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 71) = ""
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1)
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 2, 1)
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 3, 1)
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 4, 1)
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value)) = 4 Then
-                            .Cells(23 + 明細行 , 71) = ""
-                            .Cells(23 + 明細行 , 74) = ""
-                            .Cells(23 + 明細行 , 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1)
-                            .Cells(23 + 明細行 , 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 2, 1)
-                            .Cells(23 + 明細行 , 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 3, 1)
-                            .Cells(23 + 明細行 , 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1)
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 71) = ""
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 74) = ""
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1)
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 2, 1)
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 3, 1)
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value)) = 3 Then
-                            .Cells(23 + 明細行 , 71) = ""
-                            .Cells(23 + 明細行 , 74) = ""
-                            .Cells(23 + 明細行 , 77) = ""
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 71) = ""
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 74) = ""
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 77) = ""
                             ' For a three-digit value, a zero in the first digit prints as
                             ' blank. For example, "305" gives 3 in column 80, 0 in column 83 and 5
                             ' in column 86.
-                            .Cells(23 + 明細行 , 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1))
-                            .Cells(23 + 明細行 , 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 2, 1)
-                            .Cells(23 + 明細行 , 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1)
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1))
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 2, 1)
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value)) = 2 Then
-                            .Cells(23 + 明細行 , 71) = ""
-                            .Cells(23 + 明細行 , 74) = ""
-                            .Cells(23 + 明細行 , 77) = ""
-                            .Cells(23 + 明細行 , 80) = ""
-                            .Cells(23 + 明細行 , 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1)
-                            .Cells(23 + 明細行 , 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1)
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 71) = ""
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 74) = ""
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 77) = ""
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 80) = ""
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1)
+                            .Cells(23 + 明細行 + 61 * (繰り返し - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(5).Value, 1)
                         End If
                     Else
-                        .Cells(23 + 明細行 , 71) = ""
-                        .Cells(23 + 明細行 , 74) = ""
-                        .Cells(23 + 明細行 , 77) = ""
-                        .Cells(23 + 明細行 , 80) = ""
-                        .Cells(23 + 明細行 , 83) = ""
-                        .Cells(23 + 明細行 , 86) = ""
+                        .Cells(23 + 明細行 + 61 * (繰り返し - 1), 71) = ""
+                        .Cells(23 + 明細行 + 61 * (繰り返し - 1), 74) = ""
+                        .Cells(23 + 明細行 + 61 * (繰り返し - 1), 77) = ""
+                        .Cells(23 + 明細行 + 61 * (繰り返し - 1), 80) = ""
+                        .Cells(23 + 明細行 + 61 * (繰り返し - 1), 83) = ""
+                        .Cells(23 + 明細行 + 61 * (繰り返し - 1), 86) = ""
                     End If
                     ' For example, a one-digit value "7" blanks column 89 and puts 7 in column 92.
                     ' Any other length writes nothing.

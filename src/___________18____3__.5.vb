@@ -126,26 +126,26 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
                     End If
 
 
-                    ' Grid cell 4 goes to columns 65 and 68 on row 23 + r only, without the 58-row
-                    ' offset, so both passes write the same cell. DBNull blanks both, and a
-                    ' one-character value leaves column 65 untouched.
+                    ' Grid cell 4 goes to columns 65 and 68 with the 58-row offset, so each pass
+                    ' writes its own row. DBNull blanks both, and a one-character value leaves
+                    ' column 65 untouched.
                     If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(4).Value) = False Then
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(4).Value)) = 2 Then
-                            .Cells(23 + 行, 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(4).Value, 1)
-                            .Cells(23 + 行, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(4).Value, 1)
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(4).Value, 1)
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(4).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(4).Value)) = 1 Then
-                            .Cells(23 + 行, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(4).Value, 1)
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(4).Value, 1)
                         End If
 
                     Else
-                        .Cells(23 + 行, 65) = ""
-                        .Cells(23 + 行, 68) = ""
+                        .Cells(23 + 行 + 58 * (行数2 - 1), 65) = ""
+                        .Cells(23 + 行 + 58 * (行数2 - 1), 68) = ""
                     End If
 
-                    ' Grid cell 5 also goes only to row 23 + r. DBNull clears all six columns, and
+                    ' Grid cell 5 also takes the offset. DBNull clears all six columns, and
                     ' a length of 1 or above 6 writes nothing.
                     If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value) = False Then
 
@@ -155,64 +155,64 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
                             ' and 0. IIf evaluates both branches, and comparing the
                             ' one-character string with 0 goes through VB's numeric conversion, so
                             ' a non-digit there raises an exception.
-                            .Cells(23 + 行, 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1))
-                            .Cells(23 + 行, 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 2, 1)
-                            .Cells(23 + 行, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 3, 1)
-                            .Cells(23 + 行, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 4, 1)
-                            .Cells(23 + 行, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 5, 1)
-                            .Cells(23 + 行, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1))
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 2, 1)
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 3, 1)
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 4, 1)
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 5, 1)
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
                         End If
 
 
                         ' Five characters leave column 71 blank and fill 74 to 86, and no digit is
                         ' blanked for being 0.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value)) = 5 Then
-                            .Cells(23 + 行, 71) = ""
-                            .Cells(23 + 行, 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
-                            .Cells(23 + 行, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 2, 1)
-                            .Cells(23 + 行, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 3, 1)
-                            .Cells(23 + 行, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 4, 1)
-                            .Cells(23 + 行, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 71) = ""
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 2, 1)
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 3, 1)
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 4, 1)
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
                         End If
 
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value)) = 4 Then
-                            .Cells(23 + 行, 71) = ""
-                            .Cells(23 + 行, 74) = ""
-                            .Cells(23 + 行, 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
-                            .Cells(23 + 行, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 2, 1)
-                            .Cells(23 + 行, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 3, 1)
-                            .Cells(23 + 行, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 71) = ""
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 74) = ""
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 2, 1)
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 3, 1)
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
                         End If
 
 
                         ' Three characters fill columns 80 to 86, with the first blanked
                         ' when 0. "205" gives 2, 0, 5, and "250" gives 2, 5, 0.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value)) = 3 Then
-                            .Cells(23 + 行, 71) = ""
-                            .Cells(23 + 行, 74) = ""
-                            .Cells(23 + 行, 77) = ""
-                            .Cells(23 + 行, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1))
-                            .Cells(23 + 行, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 2, 1)
-                            .Cells(23 + 行, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 71) = ""
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 74) = ""
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 77) = ""
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1))
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 2, 1)
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
                         End If
 
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value)) = 2 Then
-                            .Cells(23 + 行, 71) = ""
-                            .Cells(23 + 行, 74) = ""
-                            .Cells(23 + 行, 77) = ""
-                            .Cells(23 + 行, 80) = ""
-                            .Cells(23 + 行, 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
-                            .Cells(23 + 行, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 71) = ""
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 74) = ""
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 77) = ""
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 80) = ""
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
+                            .Cells(23 + 行 + 58 * (行数2 - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
                         End If
                     Else
-                        .Cells(23 + 行, 71) = ""
-                        .Cells(23 + 行, 74) = ""
-                        .Cells(23 + 行, 77) = ""
-                        .Cells(23 + 行, 80) = ""
-                        .Cells(23 + 行, 83) = ""
-                        .Cells(23 + 行, 86) = ""
+                        .Cells(23 + 行 + 58 * (行数2 - 1), 71) = ""
+                        .Cells(23 + 行 + 58 * (行数2 - 1), 74) = ""
+                        .Cells(23 + 行 + 58 * (行数2 - 1), 77) = ""
+                        .Cells(23 + 行 + 58 * (行数2 - 1), 80) = ""
+                        .Cells(23 + 行 + 58 * (行数2 - 1), 83) = ""
+                        .Cells(23 + 行 + 58 * (行数2 - 1), 86) = ""
                     End If
 
                     ' Grid cell 6 fills columns 89 and 92, right-aligned, and a one-character

@@ -50,8 +50,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
             ' Each grid row goes to sheet row 23 + i, and the same values go 58 rows lower for the
             ' second page. For example, grid row 0 lands on rows 23 and 81.
             For i = 0 To 提供サービス_実績フォロー.DataGridView2.RowCount - 1
-                ' j = 1 fills the first page and j = 2 fills the second. Only cells whose row
-                ' includes 58 * (j - 1) move down to the second page.
+                ' j = 1 fills the first page and j = 2 fills the second.
                 For j = 1 To 2
                     .Cells(23 + i + 58 * (j - 1), 6) = 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(1).Value
                     ' Columns 35 to 50 take one character each, at three-column spacing, so a
@@ -89,13 +88,13 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                     ' right-hand box at column 68.
                     If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value) Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value)) = 2 Then
-                            .Cells(23 + i, 65) = Left(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value), 1)
-                            .Cells(23 + i, 68) = Right(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value), 1)
+                            .Cells(23 + i + 58 * (j - 1), 65) = Left(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value), 1)
+                            .Cells(23 + i + 58 * (j - 1), 68) = Right(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value), 1)
                         End If
-                        If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value)) = 1 Then .Cells(23 + i, 68) = Right(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value), 1)
+                        If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value)) = 1 Then .Cells(23 + i + 58 * (j - 1), 68) = Right(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value), 1)
                     Else
-                        .Cells(23 + i, 65) = ""
-                        .Cells(23 + i, 68) = ""
+                        .Cells(23 + i + 58 * (j - 1), 65) = ""
+                        .Cells(23 + i + 58 * (j - 1), 68) = ""
                     End If
 
                     ' The value is right-aligned into six boxes from column 71 to column 86. For
@@ -103,52 +102,52 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                     ' cases, a 0 in the first box is written as blank.
                     If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value) Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 6 Then
-                            .Cells(23 + i, 71) = IIf(Left(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1) = 0, "", Left(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1))
-                            .Cells(23 + i, 74) = Mid(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 2, 1)
-                            .Cells(23 + i, 77) = Mid(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 3, 1)
-                            .Cells(23 + i, 80) = Mid(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 4, 1)
-                            .Cells(23 + i, 83) = Mid(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 5, 1)
-                            .Cells(23 + i, 86) = Right(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1)
+                            .Cells(23 + i + 58 * (j - 1), 71) = IIf(Left(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1) = 0, "", Left(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1))
+                            .Cells(23 + i + 58 * (j - 1), 74) = Mid(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 2, 1)
+                            .Cells(23 + i + 58 * (j - 1), 77) = Mid(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 3, 1)
+                            .Cells(23 + i + 58 * (j - 1), 80) = Mid(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 4, 1)
+                            .Cells(23 + i + 58 * (j - 1), 83) = Mid(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 5, 1)
+                            .Cells(23 + i + 58 * (j - 1), 86) = Right(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 5 Then
-                            .Cells(23 + i, 71) = ""
-                            .Cells(23 + i, 74) = Left(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1)
-                            .Cells(23 + i, 77) = Mid(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 2, 1)
-                            .Cells(23 + i, 80) = Mid(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 3, 1)
-                            .Cells(23 + i, 83) = Mid(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 4, 1)
-                            .Cells(23 + i, 86) = Right(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1)
+                            .Cells(23 + i + 58 * (j - 1), 71) = ""
+                            .Cells(23 + i + 58 * (j - 1), 74) = Left(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1)
+                            .Cells(23 + i + 58 * (j - 1), 77) = Mid(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 2, 1)
+                            .Cells(23 + i + 58 * (j - 1), 80) = Mid(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 3, 1)
+                            .Cells(23 + i + 58 * (j - 1), 83) = Mid(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 4, 1)
+                            .Cells(23 + i + 58 * (j - 1), 86) = Right(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 4 Then
-                            .Cells(23 + i, 71) = ""
-                            .Cells(23 + i, 74) = ""
-                            .Cells(23 + i, 77) = Left(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1)
-                            .Cells(23 + i, 80) = Mid(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 2, 1)
-                            .Cells(23 + i, 83) = Mid(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 3, 1)
-                            .Cells(23 + i, 86) = Right(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1)
+                            .Cells(23 + i + 58 * (j - 1), 71) = ""
+                            .Cells(23 + i + 58 * (j - 1), 74) = ""
+                            .Cells(23 + i + 58 * (j - 1), 77) = Left(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1)
+                            .Cells(23 + i + 58 * (j - 1), 80) = Mid(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 2, 1)
+                            .Cells(23 + i + 58 * (j - 1), 83) = Mid(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 3, 1)
+                            .Cells(23 + i + 58 * (j - 1), 86) = Right(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 3 Then
-                            .Cells(23 + i, 71) = ""
-                            .Cells(23 + i, 74) = ""
-                            .Cells(23 + i, 77) = ""
-                            .Cells(23 + i, 80) = IIf(Left(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1) = 0, "", Left(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1))
-                            .Cells(23 + i, 83) = Mid(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 2, 1)
-                            .Cells(23 + i, 86) = Right(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1)
+                            .Cells(23 + i + 58 * (j - 1), 71) = ""
+                            .Cells(23 + i + 58 * (j - 1), 74) = ""
+                            .Cells(23 + i + 58 * (j - 1), 77) = ""
+                            .Cells(23 + i + 58 * (j - 1), 80) = IIf(Left(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1) = 0, "", Left(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1))
+                            .Cells(23 + i + 58 * (j - 1), 83) = Mid(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 2, 1)
+                            .Cells(23 + i + 58 * (j - 1), 86) = Right(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 2 Then
-                            .Cells(23 + i, 71) = ""
-                            .Cells(23 + i, 74) = ""
-                            .Cells(23 + i, 77) = ""
-                            .Cells(23 + i, 80) = ""
-                            .Cells(23 + i, 83) = Left(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1)
-                            .Cells(23 + i, 86) = Right(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1)
+                            .Cells(23 + i + 58 * (j - 1), 71) = ""
+                            .Cells(23 + i + 58 * (j - 1), 74) = ""
+                            .Cells(23 + i + 58 * (j - 1), 77) = ""
+                            .Cells(23 + i + 58 * (j - 1), 80) = ""
+                            .Cells(23 + i + 58 * (j - 1), 83) = Left(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1)
+                            .Cells(23 + i + 58 * (j - 1), 86) = Right(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value), 1)
                         End If
                     Else
-                        .Cells(23 + i, 71) = ""
-                        .Cells(23 + i, 74) = ""
-                        .Cells(23 + i, 77) = ""
-                        .Cells(23 + i, 80) = ""
-                        .Cells(23 + i, 83) = ""
-                        .Cells(23 + i, 86) = ""
+                        .Cells(23 + i + 58 * (j - 1), 71) = ""
+                        .Cells(23 + i + 58 * (j - 1), 74) = ""
+                        .Cells(23 + i + 58 * (j - 1), 77) = ""
+                        .Cells(23 + i + 58 * (j - 1), 80) = ""
+                        .Cells(23 + i + 58 * (j - 1), 83) = ""
+                        .Cells(23 + i + 58 * (j - 1), 86) = ""
                     End If
 
                     ' The value goes into two boxes at columns 89 and 92, right-aligned. A null or

@@ -102,21 +102,21 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
                         .Cells(23 + j + (行position) * (k - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(3).Value, 1)
                     End If
 
-                    ' Columns 65–86 use row 23 + j with no page offset, so they are filled on page
-                    ' one only. The later passes blank these same columns on pages two and three.
+                    ' Columns 65–86 take the page offset, like the rest of the line. The later
+                    ' passes blank these same columns on pages two and three.
                     If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(4).Value) = False Then
 
                         ' Holds up to two characters, right-aligned in columns 65 and 68.
                         If Len(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(4).Value) = 2 Then
-                            .Cells(23 + j, 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(4).Value, 1)
-                            .Cells(23 + j, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(4).Value, 1)
+                            .Cells(23 + j + (行position) * (k - 1), 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(4).Value, 1)
+                            .Cells(23 + j + (行position) * (k - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(4).Value, 1)
                         End If
                         If Len(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(4).Value) = 1 Then
-                            .Cells(23 + j, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(4).Value, 1)
+                            .Cells(23 + j + (行position) * (k - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(4).Value, 1)
                         End If
                     Else
-                        .Cells(23 + j, 65) = ""
-                        .Cells(23 + j, 68) = ""
+                        .Cells(23 + j + (行position) * (k - 1), 65) = ""
+                        .Cells(23 + j + (行position) * (k - 1), 68) = ""
                     End If
 
                     If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value) = False Then
@@ -126,57 +126,57 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
                         If Len(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value) = 6 Then
                             ' Comparing the character with 0 converts it to a number, so the value
                             ' must be digits only. IIf evaluates both arms before choosing.
-                            .Cells(23 + j, 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1))
-                            .Cells(23 + j, 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 2, 1)
-                            .Cells(23 + j, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 3, 1)
-                            .Cells(23 + j, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 4, 1)
-                            .Cells(23 + j, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 5, 1)
-                            .Cells(23 + j, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1)
+                            .Cells(23 + j + (行position) * (k - 1), 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1))
+                            .Cells(23 + j + (行position) * (k - 1), 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 2, 1)
+                            .Cells(23 + j + (行position) * (k - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 3, 1)
+                            .Cells(23 + j + (行position) * (k - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 4, 1)
+                            .Cells(23 + j + (行position) * (k - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 5, 1)
+                            .Cells(23 + j + (行position) * (k - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1)
                         End If
 
                         If Len(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value) = 5 Then
-                            .Cells(23 + j, 71) = ""
-                            .Cells(23 + j, 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1)
-                            .Cells(23 + j, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 2, 1)
-                            .Cells(23 + j, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 3, 1)
-                            .Cells(23 + j, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 4, 1)
-                            .Cells(23 + j, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1)
+                            .Cells(23 + j + (行position) * (k - 1), 71) = ""
+                            .Cells(23 + j + (行position) * (k - 1), 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1)
+                            .Cells(23 + j + (行position) * (k - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 2, 1)
+                            .Cells(23 + j + (行position) * (k - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 3, 1)
+                            .Cells(23 + j + (行position) * (k - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 4, 1)
+                            .Cells(23 + j + (行position) * (k - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1)
                         End If
 
                         If Len(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value) = 4 Then
-                            .Cells(23 + j, 71) = ""
-                            .Cells(23 + j, 74) = ""
-                            .Cells(23 + j, 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1)
-                            .Cells(23 + j, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 2, 1)
-                            .Cells(23 + j, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 3, 1)
-                            .Cells(23 + j, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1)
+                            .Cells(23 + j + (行position) * (k - 1), 71) = ""
+                            .Cells(23 + j + (行position) * (k - 1), 74) = ""
+                            .Cells(23 + j + (行position) * (k - 1), 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1)
+                            .Cells(23 + j + (行position) * (k - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 2, 1)
+                            .Cells(23 + j + (行position) * (k - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 3, 1)
+                            .Cells(23 + j + (行position) * (k - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1)
                         End If
 
                         If Len(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value) = 3 Then
-                            .Cells(23 + j, 71) = ""
-                            .Cells(23 + j, 74) = ""
-                            .Cells(23 + j, 77) = ""
-                            .Cells(23 + j, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1))
-                            .Cells(23 + j, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 2, 1)
-                            .Cells(23 + j, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1)
+                            .Cells(23 + j + (行position) * (k - 1), 71) = ""
+                            .Cells(23 + j + (行position) * (k - 1), 74) = ""
+                            .Cells(23 + j + (行position) * (k - 1), 77) = ""
+                            .Cells(23 + j + (行position) * (k - 1), 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1))
+                            .Cells(23 + j + (行position) * (k - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 2, 1)
+                            .Cells(23 + j + (行position) * (k - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1)
                         End If
 
                         If Len(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value) = 2 Then
-                            .Cells(23 + j, 71) = ""
-                            .Cells(23 + j, 74) = ""
-                            .Cells(23 + j, 77) = ""
-                            .Cells(23 + j, 80) = ""
-                            .Cells(23 + j, 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1)
-                            .Cells(23 + j, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1)
+                            .Cells(23 + j + (行position) * (k - 1), 71) = ""
+                            .Cells(23 + j + (行position) * (k - 1), 74) = ""
+                            .Cells(23 + j + (行position) * (k - 1), 77) = ""
+                            .Cells(23 + j + (行position) * (k - 1), 80) = ""
+                            .Cells(23 + j + (行position) * (k - 1), 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1)
+                            .Cells(23 + j + (行position) * (k - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(5).Value, 1)
                         End If
 
                     Else
-                        .Cells(23 + j, 71) = ""
-                        .Cells(23 + j, 74) = ""
-                        .Cells(23 + j, 77) = ""
-                        .Cells(23 + j, 80) = ""
-                        .Cells(23 + j, 83) = ""
-                        .Cells(23 + j, 86) = ""
+                        .Cells(23 + j + (行position) * (k - 1), 71) = ""
+                        .Cells(23 + j + (行position) * (k - 1), 74) = ""
+                        .Cells(23 + j + (行position) * (k - 1), 77) = ""
+                        .Cells(23 + j + (行position) * (k - 1), 80) = ""
+                        .Cells(23 + j + (行position) * (k - 1), 83) = ""
+                        .Cells(23 + j + (行position) * (k - 1), 86) = ""
                     End If
 
                     If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value) = False Then

@@ -117,25 +117,24 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
 
                     '自立度判定
                     If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(4).Value) = False Then  'Dbnullじゃない時
-                        ' Columns 65 and 68, and the service-content columns 71 to 86 below, use
-                        ' the first block's row only, so the second pass writes the same cells
-                        ' again. A one-character value fills 68 alone and leaves 65 untouched,
-                        ' while DBNull clears both.
+                        ' Columns 65 and 68, and the service-content columns 71 to 86 below, take
+                        ' the 64-row offset, so each pass writes its own block. A one-character
+                        ' value fills 68 alone and leaves 65 untouched, while DBNull clears both.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1 + 0).Cells(4).Value)) = 2 Then
-                            .Cells(26 + COUNT1 + 0, 65) = _
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 65) = _
                              Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(4).Value, 1)          '１文字目
-                            .Cells(26 + COUNT1 + 0, 68) = _
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 68) = _
                              Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(4).Value, 1)                      '２文字目
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(4).Value)) = 1 Then
-                            .Cells(26 + COUNT1 + 0, 68) = _
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 68) = _
                             Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(4).Value, 1)                      '２文字目
                         End If
 
                     Else
-                        .Cells(26 + COUNT1 + 0, 65) = ""                           '１文字目
-                        .Cells(26 + COUNT1 + 0, 68) = ""                           '２文字目
+                        .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 65) = ""                           '１文字目
+                        .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 68) = ""                           '２文字目
                     End If
 
                     'サービス内容
@@ -148,59 +147,59 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
                             ' blank. The character is compared numerically with 0, so a character
                             ' that is not a number here makes the comparison throw. IIf evaluates
                             ' both branches either way.
-                            .Cells(26 + COUNT1 + 0, 71).Value = Microsoft.VisualBasic.IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1))  '１文字目
-                            .Cells(26 + COUNT1 + 0, 74) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 2, 1)     '２文字目
-                            .Cells(26 + COUNT1 + 0, 77) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 3, 1)          '３文字目
-                            .Cells(26 + COUNT1 + 0, 80) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 4, 1)
-                            .Cells(26 + COUNT1 + 0, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 5, 1)
-                            .Cells(26 + COUNT1 + 0, 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1)  '６文字目
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 71).Value = Microsoft.VisualBasic.IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1))  '１文字目
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 74) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 2, 1)     '２文字目
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 77) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 3, 1)          '３文字目
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 80) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 4, 1)
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 5, 1)
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1)  '６文字目
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value)) = 5 Then
-                            .Cells(26 + COUNT1 + 0, 71) = ""
-                            .Cells(26 + COUNT1 + 0, 74) = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1)     '１文字目
-                            .Cells(26 + COUNT1 + 0, 77) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 2, 1)     '２文字目
-                            .Cells(26 + COUNT1 + 0, 80) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 3, 1)          '３文字目
-                            .Cells(26 + COUNT1 + 0, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 4, 1)
-                            .Cells(26 + COUNT1 + 0, 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1)
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 71) = ""
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 74) = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1)     '１文字目
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 77) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 2, 1)     '２文字目
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 80) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 3, 1)          '３文字目
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 4, 1)
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value)) = 4 Then
-                            .Cells(26 + COUNT1 + 0, 71) = ""
-                            .Cells(26 + COUNT1 + 0, 74) = ""
-                            .Cells(26 + COUNT1 + 0, 77) = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1)     '１文字目
-                            .Cells(26 + COUNT1 + 0, 80) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 2, 1)
-                            .Cells(26 + COUNT1 + 0, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 3, 1)
-                            .Cells(26 + COUNT1 + 0, 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1)
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 71) = ""
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 74) = ""
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 77) = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1)     '１文字目
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 80) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 2, 1)
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 3, 1)
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value)) = 3 Then
-                            .Cells(26 + COUNT1 + 0, 71) = ""
-                            .Cells(26 + COUNT1 + 0, 74) = ""
-                            .Cells(26 + COUNT1 + 0, 77) = ""
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 71) = ""
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 74) = ""
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 77) = ""
                             ' In a three-character value the same rule blanks a first "0";
                             ' "050" writes 5 and 0 into columns 83 and 86.
-                            .Cells(26 + COUNT1 + 0, 80).Value = Microsoft.VisualBasic.IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1))  '１文字目
-                            .Cells(26 + COUNT1 + 0, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 2, 1)     '２文字目
-                            .Cells(26 + COUNT1 + 0, 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1)
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 80).Value = Microsoft.VisualBasic.IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1))  '１文字目
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 2, 1)     '２文字目
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value)) = 2 Then '空
-                            .Cells(26 + COUNT1 + 0, 71) = ""
-                            .Cells(26 + COUNT1 + 0, 74) = ""
-                            .Cells(26 + COUNT1 + 0, 77) = ""
-                            .Cells(26 + COUNT1 + 0, 80) = ""
-                            .Cells(26 + COUNT1 + 0, 83) = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1)     '１文字目
-                            .Cells(26 + COUNT1 + 0, 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1)
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 71) = ""
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 74) = ""
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 77) = ""
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 80) = ""
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 83) = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1)     '１文字目
+                            .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(COUNT1).Cells(5).Value, 1)
                         End If
 
                     Else
-                        .Cells(26 + COUNT1 + 0, 71) = ""
-                        .Cells(26 + COUNT1 + 0, 74) = ""
-                        .Cells(26 + COUNT1 + 0, 77) = ""
-                        .Cells(26 + COUNT1 + 0, 80) = ""
-                        .Cells(26 + COUNT1 + 0, 83) = ""
-                        .Cells(26 + COUNT1 + 0, 86) = ""
+                        .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 71) = ""
+                        .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 74) = ""
+                        .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 77) = ""
+                        .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 80) = ""
+                        .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 83) = ""
+                        .Cells(26 + COUNT1 + (64 * (tmp_COUNT2 - 1)), 86) = ""
                     End If
 
 

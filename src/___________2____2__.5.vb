@@ -385,82 +385,82 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(4).Value)) = 2 Then
 
-                            .Cells(26 + iRow, 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(4).Value, 1)
-                            .Cells(26 + iRow, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(4).Value, 1)
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(4).Value, 1)
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(4).Value, 1)
 
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(4).Value)) = 1 Then
-                            .Cells(26 + iRow, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(4).Value, 1)
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(4).Value, 1)
                         End If
 
                     Else
-                        .Cells(26 + iRow, 65) = ""
-                        .Cells(26 + iRow, 68) = ""
+                        .Cells(26 + iRow + 62 * (nIndex - 1), 65) = ""
+                        .Cells(26 + iRow + 62 * (nIndex - 1), 68) = ""
                     End If
 
                     If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value) Then
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value)) = 6 Then
-                            .Cells(26 + iRow, 71).Value = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1))
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 71).Value = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1))
 
-                            .Cells(26 + iRow, 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 2, 1)
-                            .Cells(26 + iRow, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 3, 1)
-                            .Cells(26 + iRow, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 4, 1)
-                            .Cells(26 + iRow, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 5, 1)
-                            .Cells(26 + iRow, 86).Value = Right(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1)
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 2, 1)
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 3, 1)
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 4, 1)
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 5, 1)
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 86).Value = Right(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1)
 
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value)) = 5 Then
 
-                            .Cells(26 + iRow, 71) = ""
-                            .Cells(26 + iRow, 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1)
-                            .Cells(26 + iRow, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 2, 1)
-                            .Cells(26 + iRow, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 3, 1)
-                            .Cells(26 + iRow, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 4, 1)
-                            .Cells(26 + iRow, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1)
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 71) = ""
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1)
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 2, 1)
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 3, 1)
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 4, 1)
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1)
 
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value)) = 4 Then
 
-                            .Cells(26 + iRow, 71) = ""
-                            .Cells(26 + iRow, 74) = ""
-                            .Cells(26 + iRow, 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1)
-                            .Cells(26 + iRow, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 2, 1)
-                            .Cells(26 + iRow, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 3, 1)
-                            .Cells(26 + iRow, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1)
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 71) = ""
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 74) = ""
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1)
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 2, 1)
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 3, 1)
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1)
 
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value)) = 3 Then
 
-                            .Cells(26 + iRow, 71) = ""
-                            .Cells(26 + iRow, 74) = ""
-                            .Cells(26 + iRow, 77) = ""
-                            .Cells(26 + iRow, 80).Value = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1))
-                            .Cells(26 + iRow, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 2, 1)
-                            .Cells(26 + iRow, 86).Value = Right(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1)
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 71) = ""
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 74) = ""
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 77) = ""
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 80).Value = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1))
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 2, 1)
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 86).Value = Right(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value)) = 2 Then
 
-                            .Cells(26 + iRow, 71) = ""
-                            .Cells(26 + iRow, 74) = ""
-                            .Cells(26 + iRow, 77) = ""
-                            .Cells(26 + iRow, 80) = ""
-                            .Cells(26 + iRow, 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1)
-                            .Cells(26 + iRow, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1)
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 71) = ""
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 74) = ""
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 77) = ""
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 80) = ""
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1)
+                            .Cells(26 + iRow + 62 * (nIndex - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(5).Value, 1)
                         End If
 
                     Else
-                        .Cells(26 + iRow, 71) = ""
-                        .Cells(26 + iRow, 74) = ""
-                        .Cells(26 + iRow, 77) = ""
-                        .Cells(26 + iRow, 80) = ""
-                        .Cells(26 + iRow, 83) = ""
-                        .Cells(26 + iRow, 86) = ""
+                        .Cells(26 + iRow + 62 * (nIndex - 1), 71) = ""
+                        .Cells(26 + iRow + 62 * (nIndex - 1), 74) = ""
+                        .Cells(26 + iRow + 62 * (nIndex - 1), 77) = ""
+                        .Cells(26 + iRow + 62 * (nIndex - 1), 80) = ""
+                        .Cells(26 + iRow + 62 * (nIndex - 1), 83) = ""
+                        .Cells(26 + iRow + 62 * (nIndex - 1), 86) = ""
 
                     End If
 

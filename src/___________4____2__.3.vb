@@ -278,64 +278,64 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
                     End If
                     If IsDBNull(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(4).Value) = False Then
                         If Len(CStr(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(4).Value)) = 2 Then
-                            .Cells(26 + J, 65) = Left(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(4).Value, 1)
-                            .Cells(26 + J, 68) = Microsoft.VisualBasic.Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(4).Value, 1)
+                            .Cells(26 + J + (62 * (M - 1)), 65) = Left(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(4).Value, 1)
+                            .Cells(26 + J + (62 * (M - 1)), 68) = Microsoft.VisualBasic.Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(4).Value, 1)
                         End If
                         If Len(CStr(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(4).Value)) = 1 Then
-                            .Cells(26 + J, 68) = Microsoft.VisualBasic.Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(4).Value, 1)
+                            .Cells(26 + J + (62 * (M - 1)), 68) = Microsoft.VisualBasic.Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(4).Value, 1)
                         End If
                     Else
-                        .Cells(26 + J, 65) = ""
-                        .Cells(26 + J, 68) = ""
+                        .Cells(26 + J + (62 * (M - 1)), 65) = ""
+                        .Cells(26 + J + (62 * (M - 1)), 68) = ""
                     End If
                     If IsDBNull(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value) = False Then
                         If Len(CStr(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value)) = 6 Then
-                            .Cells(26 + J, 71) = IIf(Left(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1) = 0, "", Left(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1))
-                            .Cells(26 + J, 74) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 2, 1)
-                            .Cells(26 + J, 77) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 3, 1)
-                            .Cells(26 + J, 80) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 4, 1)
-                            .Cells(26 + J, 83) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 5, 1)
-                            .Cells(26 + J, 86) = Microsoft.VisualBasic.Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1)
+                            .Cells(26 + J + (62 * (M - 1)), 71) = IIf(Left(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1) = 0, "", Left(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1))
+                            .Cells(26 + J + (62 * (M - 1)), 74) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 2, 1)
+                            .Cells(26 + J + (62 * (M - 1)), 77) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 3, 1)
+                            .Cells(26 + J + (62 * (M - 1)), 80) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 4, 1)
+                            .Cells(26 + J + (62 * (M - 1)), 83) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 5, 1)
+                            .Cells(26 + J + (62 * (M - 1)), 86) = Microsoft.VisualBasic.Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1)
                         End If
                         If Len(CStr(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value)) = 5 Then
-                            .Cells(26 + J, 71) = ""
-                            .Cells(26 + J, 74) = Left(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1)
-                            .Cells(26 + J, 77) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 2, 1)
-                            .Cells(26 + J, 80) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 3, 1)
-                            .Cells(26 + J, 83) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 4, 1)
-                            .Cells(26 + J, 86) = Microsoft.VisualBasic.Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1)
+                            .Cells(26 + J + (62 * (M - 1)), 71) = ""
+                            .Cells(26 + J + (62 * (M - 1)), 74) = Left(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1)
+                            .Cells(26 + J + (62 * (M - 1)), 77) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 2, 1)
+                            .Cells(26 + J + (62 * (M - 1)), 80) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 3, 1)
+                            .Cells(26 + J + (62 * (M - 1)), 83) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 4, 1)
+                            .Cells(26 + J + (62 * (M - 1)), 86) = Microsoft.VisualBasic.Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1)
                         End If
                         If Len(CStr(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value)) = 4 Then
-                            .Cells(26 + J, 71) = ""
-                            .Cells(26 + J, 74) = ""
-                            .Cells(26 + J, 77) = Left(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1)
-                            .Cells(26 + J, 80) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 2, 1)
-                            .Cells(26 + J, 83) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 3, 1)
-                            .Cells(26 + J, 86) = Microsoft.VisualBasic.Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1)
+                            .Cells(26 + J + (62 * (M - 1)), 71) = ""
+                            .Cells(26 + J + (62 * (M - 1)), 74) = ""
+                            .Cells(26 + J + (62 * (M - 1)), 77) = Left(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1)
+                            .Cells(26 + J + (62 * (M - 1)), 80) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 2, 1)
+                            .Cells(26 + J + (62 * (M - 1)), 83) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 3, 1)
+                            .Cells(26 + J + (62 * (M - 1)), 86) = Microsoft.VisualBasic.Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1)
                         End If
                         If Len(CStr(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value)) = 3 Then
-                            .Cells(26 + J, 71) = ""
-                            .Cells(26 + J, 74) = ""
-                            .Cells(26 + J, 77) = ""
-                            .Cells(26 + J, 80) = IIf(Left(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1) = 0, "", Left(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1))
-                            .Cells(26 + J, 83) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 2, 1)
-                            .Cells(26 + J, 86) = Microsoft.VisualBasic.Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1)
+                            .Cells(26 + J + (62 * (M - 1)), 71) = ""
+                            .Cells(26 + J + (62 * (M - 1)), 74) = ""
+                            .Cells(26 + J + (62 * (M - 1)), 77) = ""
+                            .Cells(26 + J + (62 * (M - 1)), 80) = IIf(Left(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1) = 0, "", Left(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1))
+                            .Cells(26 + J + (62 * (M - 1)), 83) = Mid(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 2, 1)
+                            .Cells(26 + J + (62 * (M - 1)), 86) = Microsoft.VisualBasic.Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1)
                         End If
                         If Len(CStr(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value)) = 2 Then
-                            .Cells(26 + J, 71) = ""
-                            .Cells(26 + J, 74) = ""
-                            .Cells(26 + J, 77) = ""
-                            .Cells(26 + J, 80) = ""
-                            .Cells(26 + J, 83) = Left(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1)
-                            .Cells(26 + J, 86) = Microsoft.VisualBasic.Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1)
+                            .Cells(26 + J + (62 * (M - 1)), 71) = ""
+                            .Cells(26 + J + (62 * (M - 1)), 74) = ""
+                            .Cells(26 + J + (62 * (M - 1)), 77) = ""
+                            .Cells(26 + J + (62 * (M - 1)), 80) = ""
+                            .Cells(26 + J + (62 * (M - 1)), 83) = Left(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1)
+                            .Cells(26 + J + (62 * (M - 1)), 86) = Microsoft.VisualBasic.Right(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(5).Value, 1)
                         End If
                     Else
-                        .Cells(26 + J, 71) = ""
-                        .Cells(26 + J, 74) = ""
-                        .Cells(26 + J, 77) = ""
-                        .Cells(26 + J, 80) = ""
-                        .Cells(26 + J, 83) = ""
-                        .Cells(26 + J, 86) = ""
+                        .Cells(26 + J + (62 * (M - 1)), 71) = ""
+                        .Cells(26 + J + (62 * (M - 1)), 74) = ""
+                        .Cells(26 + J + (62 * (M - 1)), 77) = ""
+                        .Cells(26 + J + (62 * (M - 1)), 80) = ""
+                        .Cells(26 + J + (62 * (M - 1)), 83) = ""
+                        .Cells(26 + J + (62 * (M - 1)), 86) = ""
                     End If
 
                     If IsDBNull(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(6).Value) = False Then

@@ -114,16 +114,16 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
                 If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(4).Value) Then
 
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(4).Value)) = 2 Then
-                        ExcelSht.Cells(23 + I, 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(4).Value, 1)
-                        ExcelSht.Cells(23 + I, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(4).Value, 1)
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(4).Value, 1)
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(4).Value, 1)
                     End If
 
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(4).Value)) = 1 Then
-                        ExcelSht.Cells(23 + I, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(4).Value, 1)
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(4).Value, 1)
                     End If
                 Else
-                    ExcelSht.Cells(23 + I, 65) = ""
-                    ExcelSht.Cells(23 + I, 68) = ""
+                    ExcelSht.Cells(23 + I + 64 * (l - 1), 65) = ""
+                    ExcelSht.Cells(23 + I + 64 * (l - 1), 68) = ""
                 End If
 
                 ' These boxes are right-aligned like the ones above. A length of 6, 5, 4, 3 or 2
@@ -133,58 +133,58 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value)) = 6 Then
                         ' A leading "0" is shown as an empty box. The comparison with
                         ' 0 converts the character to a number, so it must be a digit.
-                        ExcelSht.Cells(23 + I, 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1))
-                        ExcelSht.Cells(23 + I, 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 2, 1)
-                        ExcelSht.Cells(23 + I, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 3, 1)
-                        ExcelSht.Cells(23 + I, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 4, 1)
-                        ExcelSht.Cells(23 + I, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 5, 1)
-                        ExcelSht.Cells(23 + I, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1)
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1))
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 2, 1)
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 3, 1)
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 4, 1)
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 5, 1)
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1)
                     End If
 
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value)) = 5 Then
-                        ExcelSht.Cells(23 + I, 71) = ""
-                        ExcelSht.Cells(23 + I, 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1)
-                        ExcelSht.Cells(23 + I, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 2, 1)
-                        ExcelSht.Cells(23 + I, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 3, 1)
-                        ExcelSht.Cells(23 + I, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 4, 1)
-                        ExcelSht.Cells(23 + I, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1)
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 71) = ""
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1)
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 2, 1)
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 3, 1)
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 4, 1)
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1)
                     End If
 
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value)) = 4 Then
-                        ExcelSht.Cells(23 + I, 71) = ""
-                        ExcelSht.Cells(23 + I, 74) = ""
-                        ExcelSht.Cells(23 + I, 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1)
-                        ExcelSht.Cells(23 + I, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 2, 1)
-                        ExcelSht.Cells(23 + I, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 3, 1)
-                        ExcelSht.Cells(23 + I, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1)
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 71) = ""
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 74) = ""
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1)
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 2, 1)
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 3, 1)
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1)
                     End If
 
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value)) = 3 Then
-                        ExcelSht.Cells(23 + I, 71) = ""
-                        ExcelSht.Cells(23 + I, 74) = ""
-                        ExcelSht.Cells(23 + I, 77) = ""
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 71) = ""
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 74) = ""
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 77) = ""
                         ' In the three-digit case, a zero in the first place is also left
                         ' blank. For example, "050" shows blank, 5, 0.
-                        ExcelSht.Cells(23 + I, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1))
-                        ExcelSht.Cells(23 + I, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 2, 1)
-                        ExcelSht.Cells(23 + I, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1)
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1))
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 2, 1)
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1)
                     End If
 
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value)) = 2 Then
-                        ExcelSht.Cells(23 + I, 71) = ""
-                        ExcelSht.Cells(23 + I, 74) = ""
-                        ExcelSht.Cells(23 + I, 77) = ""
-                        ExcelSht.Cells(23 + I, 80) = ""
-                        ExcelSht.Cells(23 + I, 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1)
-                        ExcelSht.Cells(23 + I, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1)
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 71) = ""
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 74) = ""
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 77) = ""
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 80) = ""
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1)
+                        ExcelSht.Cells(23 + I + 64 * (l - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(5).Value, 1)
                     End If
                 Else
-                    ExcelSht.Cells(23 + I, 71) = ""
-                    ExcelSht.Cells(23 + I, 74) = ""
-                    ExcelSht.Cells(23 + I, 77) = ""
-                    ExcelSht.Cells(23 + I, 80) = ""
-                    ExcelSht.Cells(23 + I, 83) = ""
-                    ExcelSht.Cells(23 + I, 86) = ""
+                    ExcelSht.Cells(23 + I + 64 * (l - 1), 71) = ""
+                    ExcelSht.Cells(23 + I + 64 * (l - 1), 74) = ""
+                    ExcelSht.Cells(23 + I + 64 * (l - 1), 77) = ""
+                    ExcelSht.Cells(23 + I + 64 * (l - 1), 80) = ""
+                    ExcelSht.Cells(23 + I + 64 * (l - 1), 83) = ""
+                    ExcelSht.Cells(23 + I + 64 * (l - 1), 86) = ""
                 End If
                 ' DBNull blanks both boxes. A one-digit value goes in the right box only.
                 If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(6).Value) Then

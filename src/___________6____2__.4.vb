@@ -90,65 +90,65 @@ Partial Module 帳票サービス提供証明書6複数公費2作成
 
                     If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value) = False Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value)) = 2 Then
-                            .Cells(23 + i, 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
-                            .Cells(23 + i, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
+                            .Cells(23 + i + 64 * (a - 1), 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
+                            .Cells(23 + i + 64 * (a - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value)) = 1 Then
-                            .Cells(23 + i, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
+                            .Cells(23 + i + 64 * (a - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
                         End If
                     Else
-                        .Cells(23 + i, 65) = ""
-                        .Cells(23 + i, 68) = ""
+                        .Cells(23 + i + 64 * (a - 1), 65) = ""
+                        .Cells(23 + i + 64 * (a - 1), 68) = ""
                     End If
 
                     If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value) = False Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 6 Then
-                            .Cells(23 + i, 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
-                            .Cells(23 + i, 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
-                            .Cells(23 + i, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
-                            .Cells(23 + i, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 4, 1)
-                            .Cells(23 + i, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 5, 1)
-                            .Cells(23 + i, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(23 + i + 64 * (a - 1), 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
+                            .Cells(23 + i + 64 * (a - 1), 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
+                            .Cells(23 + i + 64 * (a - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
+                            .Cells(23 + i + 64 * (a - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 4, 1)
+                            .Cells(23 + i + 64 * (a - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 5, 1)
+                            .Cells(23 + i + 64 * (a - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 5 Then
-                            .Cells(23 + i, 71) = ""
-                            .Cells(23 + i, 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
-                            .Cells(23 + i, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
-                            .Cells(23 + i, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
-                            .Cells(23 + i, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 4, 1)
-                            .Cells(23 + i, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(23 + i + 64 * (a - 1), 71) = ""
+                            .Cells(23 + i + 64 * (a - 1), 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(23 + i + 64 * (a - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
+                            .Cells(23 + i + 64 * (a - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
+                            .Cells(23 + i + 64 * (a - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 4, 1)
+                            .Cells(23 + i + 64 * (a - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 4 Then
-                            .Cells(23 + i, 71) = ""
-                            .Cells(23 + i, 74) = ""
-                            .Cells(23 + i, 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
-                            .Cells(23 + i, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
-                            .Cells(23 + i, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
-                            .Cells(23 + i, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(23 + i + 64 * (a - 1), 71) = ""
+                            .Cells(23 + i + 64 * (a - 1), 74) = ""
+                            .Cells(23 + i + 64 * (a - 1), 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(23 + i + 64 * (a - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
+                            .Cells(23 + i + 64 * (a - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
+                            .Cells(23 + i + 64 * (a - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 3 Then
-                            .Cells(23 + i, 71) = ""
-                            .Cells(23 + i, 74) = ""
-                            .Cells(23 + i, 77) = ""
-                            .Cells(23 + i, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
-                            .Cells(23 + i, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
-                            .Cells(23 + i, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(23 + i + 64 * (a - 1), 71) = ""
+                            .Cells(23 + i + 64 * (a - 1), 74) = ""
+                            .Cells(23 + i + 64 * (a - 1), 77) = ""
+                            .Cells(23 + i + 64 * (a - 1), 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
+                            .Cells(23 + i + 64 * (a - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
+                            .Cells(23 + i + 64 * (a - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 2 Then
-                            .Cells(23 + i, 71) = ""
-                            .Cells(23 + i, 74) = ""
-                            .Cells(23 + i, 77) = ""
-                            .Cells(23 + i, 80) = ""
-                            .Cells(23 + i, 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
-                            .Cells(23 + i, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(23 + i + 64 * (a - 1), 71) = ""
+                            .Cells(23 + i + 64 * (a - 1), 74) = ""
+                            .Cells(23 + i + 64 * (a - 1), 77) = ""
+                            .Cells(23 + i + 64 * (a - 1), 80) = ""
+                            .Cells(23 + i + 64 * (a - 1), 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(23 + i + 64 * (a - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
                     Else
-                        .Cells(23 + i, 71) = ""
-                        .Cells(23 + i, 74) = ""
-                        .Cells(23 + i, 77) = ""
-                        .Cells(23 + i, 80) = ""
-                        .Cells(23 + i, 83) = ""
-                        .Cells(23 + i, 86) = ""
+                        .Cells(23 + i + 64 * (a - 1), 71) = ""
+                        .Cells(23 + i + 64 * (a - 1), 74) = ""
+                        .Cells(23 + i + 64 * (a - 1), 77) = ""
+                        .Cells(23 + i + 64 * (a - 1), 80) = ""
+                        .Cells(23 + i + 64 * (a - 1), 83) = ""
+                        .Cells(23 + i + 64 * (a - 1), 86) = ""
                     End If
 
                     ' The value in Cells(6) is right-aligned into two boxes, so "7" is written as

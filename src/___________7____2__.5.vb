@@ -323,16 +323,16 @@ Partial Module 帳票サービス提供証明書7複数公費2作成
                     If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(4).Value) Then
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(4).Value)) = 2 Then
-                            .Cells(23 + 行数, 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(4).Value, 1)
-                            .Cells(23 + 行数, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(4).Value, 1)
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(4).Value, 1)
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(4).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(4).Value)) = 1 Then
-                            .Cells(23 + 行数, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(4).Value, 1)
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(4).Value, 1)
                         End If
 
                     Else
-                        .Cells(23 + 行数, 65) = ""
-                        .Cells(23 + 行数, 68) = ""
+                        .Cells(23 + 行数 + (64 * (ページ - 1)), 65) = ""
+                        .Cells(23 + 行数 + (64 * (ページ - 1)), 68) = ""
                     End If
 
 
@@ -342,52 +342,52 @@ Partial Module 帳票サービス提供証明書7複数公費2作成
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value)) = 6 Then
                             ' In a six-character value, a leading "0" is shown as a blank box
                             ' rather than a printed zero.
-                            .Cells(23 + 行数, 71) = IIf(CDbl(Left(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1)) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1))
-                            .Cells(23 + 行数, 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 2, 1)
-                            .Cells(23 + 行数, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 3, 1)
-                            .Cells(23 + 行数, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 4, 1)
-                            .Cells(23 + 行数, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 5, 1)
-                            .Cells(23 + 行数, 86) = IIf(CDbl(Right(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1)) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1))
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 71) = IIf(CDbl(Left(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1)) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1))
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 2, 1)
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 3, 1)
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 4, 1)
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 5, 1)
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 86) = IIf(CDbl(Right(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1)) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1))
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value)) = 5 Then
-                            .Cells(23 + 行数, 71) = ""
-                            .Cells(23 + 行数, 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1)
-                            .Cells(23 + 行数, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 2, 1)
-                            .Cells(23 + 行数, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 3, 1)
-                            .Cells(23 + 行数, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 4, 1)
-                            .Cells(23 + 行数, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1)
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 71) = ""
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1)
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 2, 1)
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 3, 1)
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 4, 1)
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value)) = 4 Then
-                            .Cells(23 + 行数, 71) = ""
-                            .Cells(23 + 行数, 74) = ""
-                            .Cells(23 + 行数, 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1)
-                            .Cells(23 + 行数, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 2, 1)
-                            .Cells(23 + 行数, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 3, 1)
-                            .Cells(23 + 行数, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1)
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 71) = ""
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 74) = ""
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1)
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 2, 1)
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 3, 1)
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value)) = 3 Then
-                            .Cells(23 + 行数, 71) = ""
-                            .Cells(23 + 行数, 74) = ""
-                            .Cells(23 + 行数, 77) = ""
-                            .Cells(23 + 行数, 80) = IIf(CDbl(Left(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1)) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1))
-                            .Cells(23 + 行数, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 2, 1)
-                            .Cells(23 + 行数, 86) = IIf(CDbl(Right(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1)) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1))
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 71) = ""
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 74) = ""
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 77) = ""
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 80) = IIf(CDbl(Left(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1)) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1))
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 2, 1)
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 86) = IIf(CDbl(Right(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1)) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1))
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value)) = 2 Then
-                            .Cells(23 + 行数, 71) = ""
-                            .Cells(23 + 行数, 74) = ""
-                            .Cells(23 + 行数, 77) = ""
-                            .Cells(23 + 行数, 80) = ""
-                            .Cells(23 + 行数, 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1)
-                            .Cells(23 + 行数, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1)
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 71) = ""
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 74) = ""
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 77) = ""
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 80) = ""
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1)
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1)
                         End If
                     Else
-                        .Cells(23 + 行数, 71) = ""
-                        .Cells(23 + 行数, 74) = ""
-                        .Cells(23 + 行数, 77) = ""
-                        .Cells(23 + 行数, 80) = ""
-                        .Cells(23 + 行数, 83) = ""
-                        .Cells(23 + 行数, 86) = ""
+                        .Cells(23 + 行数 + (64 * (ページ - 1)), 71) = ""
+                        .Cells(23 + 行数 + (64 * (ページ - 1)), 74) = ""
+                        .Cells(23 + 行数 + (64 * (ページ - 1)), 77) = ""
+                        .Cells(23 + 行数 + (64 * (ページ - 1)), 80) = ""
+                        .Cells(23 + 行数 + (64 * (ページ - 1)), 83) = ""
+                        .Cells(23 + 行数 + (64 * (ページ - 1)), 86) = ""
                     End If
 
 

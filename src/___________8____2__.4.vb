@@ -93,70 +93,70 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                 ' show through.
                 If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(4).Value) <> True Then
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(4).Value)) = 2 Then
-                        ' These cells and columns 71 to 86 use row 23+x with no copy offset, so
-                        ' both passes of y write the same rows.
-                        oSheet.Cells(23 + x, 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(4).Value, 1)
-                        oSheet.Cells(23 + x, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(4).Value, 1)
+                        ' These cells and columns 71 to 86 take the copy offset, so each pass
+                        ' of y writes its own copy.
+                        oSheet.Cells(23 + x + 62 * (y - 1), 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(4).Value, 1)
+                        oSheet.Cells(23 + x + 62 * (y - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(4).Value, 1)
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(4).Value)) = 1 Then
-                        oSheet.Cells(23 + x, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(4).Value, 1)
+                        oSheet.Cells(23 + x + 62 * (y - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(4).Value, 1)
                     End If
                 Else
-                    oSheet.Cells(23 + x, 65) = ""
-                    oSheet.Cells(23 + x, 68) = ""
+                    oSheet.Cells(23 + x + 62 * (y - 1), 65) = ""
+                    oSheet.Cells(23 + x + 62 * (y - 1), 68) = ""
                 End If
 
                 If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value) <> True Then
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value)) = 6 Then
                         ' IIf evaluates both branches before choosing. A leading
                         ' character that compares equal to 0 is written as blank.
-                        oSheet.Cells(23 + x, 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1))
-                        oSheet.Cells(23 + x, 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 2, 1)
-                        oSheet.Cells(23 + x, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 3, 1)
-                        oSheet.Cells(23 + x, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 4, 1)
-                        oSheet.Cells(23 + x, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 5, 1)
-                        oSheet.Cells(23 + x, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1)
+                        oSheet.Cells(23 + x + 62 * (y - 1), 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1))
+                        oSheet.Cells(23 + x + 62 * (y - 1), 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 2, 1)
+                        oSheet.Cells(23 + x + 62 * (y - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 3, 1)
+                        oSheet.Cells(23 + x + 62 * (y - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 4, 1)
+                        oSheet.Cells(23 + x + 62 * (y - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 5, 1)
+                        oSheet.Cells(23 + x + 62 * (y - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1)
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value)) = 5 Then
-                        oSheet.Cells(23 + x, 71) = ""
-                        oSheet.Cells(23 + x, 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1)
-                        oSheet.Cells(23 + x, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 2, 1)
-                        oSheet.Cells(23 + x, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 3, 1)
-                        oSheet.Cells(23 + x, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 4, 1)
-                        oSheet.Cells(23 + x, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1)
+                        oSheet.Cells(23 + x + 62 * (y - 1), 71) = ""
+                        oSheet.Cells(23 + x + 62 * (y - 1), 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1)
+                        oSheet.Cells(23 + x + 62 * (y - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 2, 1)
+                        oSheet.Cells(23 + x + 62 * (y - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 3, 1)
+                        oSheet.Cells(23 + x + 62 * (y - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 4, 1)
+                        oSheet.Cells(23 + x + 62 * (y - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1)
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value)) = 4 Then
-                        oSheet.Cells(23 + x, 71) = ""
-                        oSheet.Cells(23 + x, 74) = ""
-                        oSheet.Cells(23 + x, 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1)
-                        oSheet.Cells(23 + x, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 2, 1)
-                        oSheet.Cells(23 + x, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 3, 1)
-                        oSheet.Cells(23 + x, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1)
+                        oSheet.Cells(23 + x + 62 * (y - 1), 71) = ""
+                        oSheet.Cells(23 + x + 62 * (y - 1), 74) = ""
+                        oSheet.Cells(23 + x + 62 * (y - 1), 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1)
+                        oSheet.Cells(23 + x + 62 * (y - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 2, 1)
+                        oSheet.Cells(23 + x + 62 * (y - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 3, 1)
+                        oSheet.Cells(23 + x + 62 * (y - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1)
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value)) = 3 Then
-                        oSheet.Cells(23 + x, 71) = ""
-                        oSheet.Cells(23 + x, 74) = ""
-                        oSheet.Cells(23 + x, 77) = ""
-                        oSheet.Cells(23 + x, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1))
-                        oSheet.Cells(23 + x, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 2, 1)
-                        oSheet.Cells(23 + x, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1)
+                        oSheet.Cells(23 + x + 62 * (y - 1), 71) = ""
+                        oSheet.Cells(23 + x + 62 * (y - 1), 74) = ""
+                        oSheet.Cells(23 + x + 62 * (y - 1), 77) = ""
+                        oSheet.Cells(23 + x + 62 * (y - 1), 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1))
+                        oSheet.Cells(23 + x + 62 * (y - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 2, 1)
+                        oSheet.Cells(23 + x + 62 * (y - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1)
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value)) = 2 Then
-                        oSheet.Cells(23 + x, 71) = ""
-                        oSheet.Cells(23 + x, 74) = ""
-                        oSheet.Cells(23 + x, 77) = ""
-                        oSheet.Cells(23 + x, 80) = ""
-                        oSheet.Cells(23 + x, 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1)
-                        oSheet.Cells(23 + x, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1)
+                        oSheet.Cells(23 + x + 62 * (y - 1), 71) = ""
+                        oSheet.Cells(23 + x + 62 * (y - 1), 74) = ""
+                        oSheet.Cells(23 + x + 62 * (y - 1), 77) = ""
+                        oSheet.Cells(23 + x + 62 * (y - 1), 80) = ""
+                        oSheet.Cells(23 + x + 62 * (y - 1), 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1)
+                        oSheet.Cells(23 + x + 62 * (y - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(5).Value, 1)
                     End If
 
                 Else
-                    oSheet.Cells(23 + x, 71) = ""
-                    oSheet.Cells(23 + x, 74) = ""
-                    oSheet.Cells(23 + x, 77) = ""
-                    oSheet.Cells(23 + x, 80) = ""
-                    oSheet.Cells(23 + x, 83) = ""
-                    oSheet.Cells(23 + x, 86) = ""
+                    oSheet.Cells(23 + x + 62 * (y - 1), 71) = ""
+                    oSheet.Cells(23 + x + 62 * (y - 1), 74) = ""
+                    oSheet.Cells(23 + x + 62 * (y - 1), 77) = ""
+                    oSheet.Cells(23 + x + 62 * (y - 1), 80) = ""
+                    oSheet.Cells(23 + x + 62 * (y - 1), 83) = ""
+                    oSheet.Cells(23 + x + 62 * (y - 1), 86) = ""
                 End If
 
                 If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(6).Value) <> True Then

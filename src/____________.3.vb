@@ -66,17 +66,17 @@ Partial Module 帳票様式第四複数公費2作成
 
                     If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(4).Value) Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(4).Value)) = 2 Then
-                            .Cells(23 + counter, 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(4).Value, 1)
-                            .Cells(23 + counter, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(4).Value, 1)
+                            .Cells(23 + counter + (counter2 - 1) * 64, 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(4).Value, 1)
+                            .Cells(23 + counter + (counter2 - 1) * 64, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(4).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(4).Value)) = 1 Then
-                            .Cells(23 + counter, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(4).Value, 1)
+                            .Cells(23 + counter + (counter2 - 1) * 64, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(4).Value, 1)
                         End If
 
                     Else '空白
 
-                        .Cells(23 + counter, 65) = ""
-                        .Cells(23 + counter, 68) = ""
+                        .Cells(23 + counter + (counter2 - 1) * 64, 65) = ""
+                        .Cells(23 + counter + (counter2 - 1) * 64, 68) = ""
                     End If
                     '回数に２段目
                     If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value) Then '削除データは空白
@@ -85,61 +85,61 @@ Partial Module 帳票様式第四複数公費2作成
                         ' blanks the boxes to the left of the first digit.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value)) = 6 Then
 
-                            .Cells(23 + counter, 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1))
-                            .Cells(23 + counter, 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 2, 1)
-                            .Cells(23 + counter, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 3, 1)
-                            .Cells(23 + counter, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 4, 1)
-                            .Cells(23 + counter, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 5, 1)
-                            .Cells(23 + counter, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1)
+                            .Cells(23 + counter + (counter2 - 1) * 64, 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1))
+                            .Cells(23 + counter + (counter2 - 1) * 64, 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 2, 1)
+                            .Cells(23 + counter + (counter2 - 1) * 64, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 3, 1)
+                            .Cells(23 + counter + (counter2 - 1) * 64, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 4, 1)
+                            .Cells(23 + counter + (counter2 - 1) * 64, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 5, 1)
+                            .Cells(23 + counter + (counter2 - 1) * 64, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1)
 
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value)) = 5 Then
 
-                            .Cells(23 + counter, 71) = ""
-                            .Cells(23 + counter, 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1)
-                            .Cells(23 + counter, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 2, 1)
-                            .Cells(23 + counter, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 3, 1)
-                            .Cells(23 + counter, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 4, 1)
-                            .Cells(23 + counter, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1)
+                            .Cells(23 + counter + (counter2 - 1) * 64, 71) = ""
+                            .Cells(23 + counter + (counter2 - 1) * 64, 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1)
+                            .Cells(23 + counter + (counter2 - 1) * 64, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 2, 1)
+                            .Cells(23 + counter + (counter2 - 1) * 64, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 3, 1)
+                            .Cells(23 + counter + (counter2 - 1) * 64, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 4, 1)
+                            .Cells(23 + counter + (counter2 - 1) * 64, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1)
 
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value)) = 4 Then
 
-                            .Cells(23 + counter, 71) = ""
-                            .Cells(23 + counter, 74) = ""
-                            .Cells(23 + counter, 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1)
-                            .Cells(23 + counter, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 2, 1)
-                            .Cells(23 + counter, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 3, 1)
-                            .Cells(23 + counter, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1)
+                            .Cells(23 + counter + (counter2 - 1) * 64, 71) = ""
+                            .Cells(23 + counter + (counter2 - 1) * 64, 74) = ""
+                            .Cells(23 + counter + (counter2 - 1) * 64, 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1)
+                            .Cells(23 + counter + (counter2 - 1) * 64, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 2, 1)
+                            .Cells(23 + counter + (counter2 - 1) * 64, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 3, 1)
+                            .Cells(23 + counter + (counter2 - 1) * 64, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1)
 
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value)) = 3 Then
 
-                            .Cells(23 + counter, 71) = ""
-                            .Cells(23 + counter, 74) = ""
-                            .Cells(23 + counter, 77) = ""
-                            .Cells(23 + counter, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1))
-                            .Cells(23 + counter, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 2, 1)
-                            .Cells(23 + counter, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1)
+                            .Cells(23 + counter + (counter2 - 1) * 64, 71) = ""
+                            .Cells(23 + counter + (counter2 - 1) * 64, 74) = ""
+                            .Cells(23 + counter + (counter2 - 1) * 64, 77) = ""
+                            .Cells(23 + counter + (counter2 - 1) * 64, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1))
+                            .Cells(23 + counter + (counter2 - 1) * 64, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 2, 1)
+                            .Cells(23 + counter + (counter2 - 1) * 64, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1)
 
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value)) = 2 Then
-                            .Cells(23 + counter, 71) = ""
-                            .Cells(23 + counter, 74) = ""
-                            .Cells(23 + counter, 77) = ""
-                            .Cells(23 + counter, 80) = ""
-                            .Cells(23 + counter, 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1)
-                            .Cells(23 + counter, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1)
+                            .Cells(23 + counter + (counter2 - 1) * 64, 71) = ""
+                            .Cells(23 + counter + (counter2 - 1) * 64, 74) = ""
+                            .Cells(23 + counter + (counter2 - 1) * 64, 77) = ""
+                            .Cells(23 + counter + (counter2 - 1) * 64, 80) = ""
+                            .Cells(23 + counter + (counter2 - 1) * 64, 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1)
+                            .Cells(23 + counter + (counter2 - 1) * 64, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(5).Value, 1)
 
                         End If
 
                     Else '空白
-                        .Cells(23 + counter, 71) = ""
-                        .Cells(23 + counter, 74) = ""
-                        .Cells(23 + counter, 77) = ""
-                        .Cells(23 + counter, 80) = ""
-                        .Cells(23 + counter, 83) = ""
-                        .Cells(23 + counter, 86) = ""
+                        .Cells(23 + counter + (counter2 - 1) * 64, 71) = ""
+                        .Cells(23 + counter + (counter2 - 1) * 64, 74) = ""
+                        .Cells(23 + counter + (counter2 - 1) * 64, 77) = ""
+                        .Cells(23 + counter + (counter2 - 1) * 64, 80) = ""
+                        .Cells(23 + counter + (counter2 - 1) * 64, 83) = ""
+                        .Cells(23 + counter + (counter2 - 1) * 64, 86) = ""
 
                     End If
 

@@ -107,21 +107,20 @@ Partial Module 帳票様式第五の二複数公費2作成
                         .Cells(23 + dgvrow + 62 * (k - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(3).Value, 1)
                     End If
 
-                    ' Columns 65 to 86 use row 23 + dgvrow with no 62-row offset, so both passes
-                    ' write the same row of the first block.
+                    ' Columns 65 to 86 take the 62-row offset, so each pass writes its own block.
                     If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(4).Value) Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(4).Value)) = 2 Then
-                            .Cells(23 + dgvrow, 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(4).Value, 1)
-                            .Cells(23 + dgvrow, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(4).Value, 1)
+                            .Cells(23 + dgvrow + 62 * (k - 1), 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(4).Value, 1)
+                            .Cells(23 + dgvrow + 62 * (k - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(4).Value, 1)
                         End If
                         ' A one-digit value writes only column 68 and leaves column 65 as it was.
                         ' Grid column 6 below clears its first cell instead.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(4).Value)) = 1 Then
-                            .Cells(23 + dgvrow, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(4).Value, 1)
+                            .Cells(23 + dgvrow + 62 * (k - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(4).Value, 1)
                         End If
                     Else
-                        .Cells(23 + dgvrow, 65) = ""
-                        .Cells(23 + dgvrow, 68) = ""
+                        .Cells(23 + dgvrow + 62 * (k - 1), 65) = ""
+                        .Cells(23 + dgvrow + 62 * (k - 1), 68) = ""
                     End If
 
                     If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value) Then
@@ -129,54 +128,54 @@ Partial Module 帳票様式第五の二複数公費2作成
                         ' cell blank, because "0" compares equal to 0. For example, "012340" fills
                         ' only columns 74 to 86.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value)) = 6 Then
-                            .Cells(23 + dgvrow, 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1))
-                            .Cells(23 + dgvrow, 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 2, 1)
-                            .Cells(23 + dgvrow, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 3, 1)
-                            .Cells(23 + dgvrow, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 4, 1)
-                            .Cells(23 + dgvrow, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 5, 1)
-                            .Cells(23 + dgvrow, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1)
+                            .Cells(23 + dgvrow + 62 * (k - 1), 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1))
+                            .Cells(23 + dgvrow + 62 * (k - 1), 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 2, 1)
+                            .Cells(23 + dgvrow + 62 * (k - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 3, 1)
+                            .Cells(23 + dgvrow + 62 * (k - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 4, 1)
+                            .Cells(23 + dgvrow + 62 * (k - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 5, 1)
+                            .Cells(23 + dgvrow + 62 * (k - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value)) = 5 Then
-                            .Cells(23 + dgvrow, 71) = ""
-                            .Cells(23 + dgvrow, 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1)
-                            .Cells(23 + dgvrow, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 2, 1)
-                            .Cells(23 + dgvrow, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 3, 1)
-                            .Cells(23 + dgvrow, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 4, 1)
-                            .Cells(23 + dgvrow, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1)
+                            .Cells(23 + dgvrow + 62 * (k - 1), 71) = ""
+                            .Cells(23 + dgvrow + 62 * (k - 1), 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1)
+                            .Cells(23 + dgvrow + 62 * (k - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 2, 1)
+                            .Cells(23 + dgvrow + 62 * (k - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 3, 1)
+                            .Cells(23 + dgvrow + 62 * (k - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 4, 1)
+                            .Cells(23 + dgvrow + 62 * (k - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value)) = 4 Then
-                            .Cells(23 + dgvrow, 71) = ""
-                            .Cells(23 + dgvrow, 74) = ""
-                            .Cells(23 + dgvrow, 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1)
-                            .Cells(23 + dgvrow, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 2, 1)
-                            .Cells(23 + dgvrow, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 3, 1)
-                            .Cells(23 + dgvrow, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1)
+                            .Cells(23 + dgvrow + 62 * (k - 1), 71) = ""
+                            .Cells(23 + dgvrow + 62 * (k - 1), 74) = ""
+                            .Cells(23 + dgvrow + 62 * (k - 1), 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1)
+                            .Cells(23 + dgvrow + 62 * (k - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 2, 1)
+                            .Cells(23 + dgvrow + 62 * (k - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 3, 1)
+                            .Cells(23 + dgvrow + 62 * (k - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1)
                         End If
                         ' In the three-digit case, a leading "0" is also shown as
                         ' blank. Lengths of 1 or of 7 and more write nothing.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value)) = 3 Then
-                            .Cells(23 + dgvrow, 71) = ""
-                            .Cells(23 + dgvrow, 74) = ""
-                            .Cells(23 + dgvrow, 77) = ""
-                            .Cells(23 + dgvrow, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1))
-                            .Cells(23 + dgvrow, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 2, 1)
-                            .Cells(23 + dgvrow, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1)
+                            .Cells(23 + dgvrow + 62 * (k - 1), 71) = ""
+                            .Cells(23 + dgvrow + 62 * (k - 1), 74) = ""
+                            .Cells(23 + dgvrow + 62 * (k - 1), 77) = ""
+                            .Cells(23 + dgvrow + 62 * (k - 1), 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1))
+                            .Cells(23 + dgvrow + 62 * (k - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 2, 1)
+                            .Cells(23 + dgvrow + 62 * (k - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value)) = 2 Then
-                            .Cells(23 + dgvrow, 71) = ""
-                            .Cells(23 + dgvrow, 74) = ""
-                            .Cells(23 + dgvrow, 77) = ""
-                            .Cells(23 + dgvrow, 80) = ""
-                            .Cells(23 + dgvrow, 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1)
-                            .Cells(23 + dgvrow, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1)
+                            .Cells(23 + dgvrow + 62 * (k - 1), 71) = ""
+                            .Cells(23 + dgvrow + 62 * (k - 1), 74) = ""
+                            .Cells(23 + dgvrow + 62 * (k - 1), 77) = ""
+                            .Cells(23 + dgvrow + 62 * (k - 1), 80) = ""
+                            .Cells(23 + dgvrow + 62 * (k - 1), 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1)
+                            .Cells(23 + dgvrow + 62 * (k - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(5).Value, 1)
                         End If
                     Else
-                        .Cells(23 + dgvrow, 71) = ""
-                        .Cells(23 + dgvrow, 74) = ""
-                        .Cells(23 + dgvrow, 77) = ""
-                        .Cells(23 + dgvrow, 80) = ""
-                        .Cells(23 + dgvrow, 83) = ""
-                        .Cells(23 + dgvrow, 86) = ""
+                        .Cells(23 + dgvrow + 62 * (k - 1), 71) = ""
+                        .Cells(23 + dgvrow + 62 * (k - 1), 74) = ""
+                        .Cells(23 + dgvrow + 62 * (k - 1), 77) = ""
+                        .Cells(23 + dgvrow + 62 * (k - 1), 80) = ""
+                        .Cells(23 + dgvrow + 62 * (k - 1), 83) = ""
+                        .Cells(23 + dgvrow + 62 * (k - 1), 86) = ""
                     End If
 
                     If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(6).Value) Then

@@ -209,6 +209,7 @@ Public Class 明細書Tests
                 Assert.Equal("221111", 枠(ws, "AI23", "AL23", "AO23", "AR23", "AU23", "AX23"))
                 Assert.Equal("7507", 枠(ws, "BD23", "BG23", "BJ23", "BP23"))
                 Assert.Equal("5250", 枠(ws, "BY23", "CB23", "CE23", "CH23"))
+                Assert.Equal("5250", 枠(ws, "BY87", "CB87", "CE87", "CH87")) ' and so does the second copy, 64 rows down
                 ' 請求額集計欄: 5250 units at the provider's 1級地 price 10.90, 90 %: claim Int(5250 × 10.90 × 0.9) = 51502, user 5722
                 Assert.Equal("5250", 枠(ws, "AI46", "AN46", "AS46", "AX46"))
                 Assert.Equal("5250", 枠(ws, "AI49", "AN49", "AS49", "AX49"))
@@ -381,6 +382,7 @@ Public Class 明細書Tests
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第五複数公費）", "明細短病"))
                 Assert.Equal("1000001", 枠(ws, 郵便番号))
                 Assert.Equal("短期療養病院1", 枠(ws, "F23"))
+                Assert.Equal({"4837", "4837"}, {枠(ws, "BY23", "CB23", "CE23", "CH23"), 枠(ws, "BY87", "CB87", "CE87", "CH87")}) ' the line's units on both copies
                 ' 691 units × 7 = 4837 at 10.90 yen, 90 %: claim Int(47450.97), user 52723 − 47450
                 Assert.Equal("4837", 枠(ws, "AI46", "AN46", "AS46", "AX46"))
                 Assert.Equal("1090", 枠(ws, "Y47", "AD47", "AI47", "AN47"))
@@ -425,6 +427,7 @@ Public Class 明細書Tests
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("施設サービス介護給付費明細書（様式第十複数公費）", "明細療公"))
                 Assert.Equal("44017", 枠(ws, "AD46", "AI46", "AN46", "AS46", "AX46"))
+                Assert.Equal({"4487", "4487"}, {枠(ws, "BY23", "CB23", "CE23", "CH23"), 枠(ws, "BY81", "CB81", "CE81", "CH81")}) ' the line's units on both copies
                 ' 公費 51 covers 療養施設: Int(4487 × 10.90 × 10 / 100)
                 Assert.Equal("4890", 枠(ws, "BM46", "BR46", "BW46", "CB46"))
             End Sub)
@@ -457,6 +460,7 @@ Public Class 明細書Tests
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("施設サービス介護給付費明細書（様式第八複数公費）", "明細特公"))
                 Assert.Equal("福祉施設1", 枠(ws, "F23"))
+                Assert.Equal({"3829", "3829"}, {枠(ws, "BY23", "CB23", "CE23", "CH23"), 枠(ws, "BY77", "CB77", "CE77", "CH77")}) ' the line's units on both copies
                 Assert.Equal("37562", 枠(ws, "AD38", "AI38", "AN38", "AS38", "AX38"))
             End Sub)
     End Sub
@@ -481,6 +485,7 @@ Public Class 明細書Tests
                 Assert.Equal("0", 枠(ws, "BC112", "BH112", "BM112", "BR112", "BW112", "CB112"))
                 ' the lines' units, 5560 and 1022, and their 小計 on both pages
                 Assert.Equal({"5560", "1022"}, {枠(ws, "BS23", "BV23", "BY23", "CB23", "CE23", "CH23"), 枠(ws, "BS24", "BV24", "BY24", "CB24", "CE24", "CH24")})
+                Assert.Equal({"5560", "1022"}, {枠(ws, "BS84", "BV84", "BY84", "CB84", "CE84", "CH84"), 枠(ws, "BS85", "BV85", "BY85", "CB85", "CE85", "CH85")})
                 Assert.Equal({"6582", "6582"}, {枠(ws, "BS27", "BV27", "BY27", "CB27", "CE27", "CH27"), 枠(ws, "BS88", "BV88", "BY88", "CB88", "CE88", "CH88")})
                 Assert.Equal({71743, 64568, 7175, 0}, 請求書の金額())
                 ' no 特定治療 in the month: its 公費 claim is 0, at the 公費 rate of 100 %
@@ -735,6 +740,7 @@ Public Class 明細書Tests
                 Assert.Empty(Messages.Where(Function(m) m.Contains("失敗") OrElse m.Contains("not valid")))
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第四の二複数公費）", "明細四二"))
                 Assert.Equal("1000001", 枠(ws, 郵便番号))
+                Assert.Equal({"4025", "4025"}, {枠(ws, "BY23", "CB23", "CE23", "CH23"), 枠(ws, "BY87", "CB87", "CE87", "CH87")}) ' the line's units on both copies
                 ' 575 units × 7 = 4025 at the 1級地 price 10.90, 90 %: 39484.95, the larger rounding kept
                 Assert.Equal("4025", 枠(ws, "Y49", "AD49", "AI49", "AN49", "AS49", "AX49"))
                 Assert.Equal("1090", 枠(ws, "Y50", "AD50", "AI50", "AN50"))

@@ -38,6 +38,7 @@ Public Class 証明書Tests
                 Assert.Equal("短期療養老健1", 枠(ws, "F23"))
                 Assert.Equal("221111", 枠(ws, "AI23", "AL23", "AO23", "AR23", "AU23", "AX23"))
                 Assert.Equal("5250", 枠(ws, "BY23", "CB23", "CE23", "CH23"))
+                Assert.Equal("5250", 枠(ws, "BY87", "CB87", "CE87", "CH87")) ' and so does the second copy, 64 rows down
                 Assert.Equal("51502", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
                 Assert.Equal("5722", 枠(ws, "AI53", "AN53", "AS53", "AX53"))
                 Assert.Contains(Messages, Function(m) m.Contains("「サービス提供証明書」を作成しました。"))
@@ -127,6 +128,7 @@ Public Class 証明書Tests
                 Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書1複数公費", "証明訪看"))
                 Assert.Equal("1000001", 枠(ws, 郵便番号))
                 Assert.Equal("2170", 枠(ws, "AG48", "AK48", "AO48", "AS48"))
+                Assert.Equal({"2170", "2170"}, {枠(ws, "BY26", "CB26", "CE26", "CH26"), 枠(ws, "BY90", "CB90", "CE90", "CH90")}) ' the line's units on both copies
                 Assert.Equal("22264", 枠(ws, "AC52", "AG52", "AK52", "AO52", "AS52"))
                 Assert.Equal("2474", 枠(ws, "DY54", "EC54", "EG54", "EK54"))
             End Sub)
@@ -167,6 +169,7 @@ Public Class 証明書Tests
                 Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書7複数公費", "証明短病"))
                 Assert.Equal("1000001", 枠(ws, 郵便番号))
                 Assert.Equal("短期療養病院1", 枠(ws, "F23"))
+                Assert.Equal({"4837", "4837"}, {枠(ws, "BY23", "CB23", "CE23", "CH23"), 枠(ws, "BY87", "CB87", "CE87", "CH87")}) ' the line's units on both copies
                 Assert.Equal("47450", 枠(ws, "AD49", "AI49", "AN49", "AS49", "AX49"))
                 Assert.Equal("5273", 枠(ws, "AI50", "AN50", "AS50", "AX50"))
             End Sub)
@@ -193,6 +196,7 @@ Public Class 証明書Tests
                 証明書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書17複数公費", "証明特公"))
                 Assert.Equal("福祉施設1", 枠(ws, "F23"))
+                Assert.Equal({"3829", "3829"}, {枠(ws, "BY23", "CB23", "CE23", "CH23"), 枠(ws, "BY77", "CB77", "CE77", "CH77")}) ' the line's units on both copies
                 Assert.Equal("37562", 枠(ws, "AD38", "AI38", "AN38", "AS38", "AX38"))
             End Sub)
     End Sub
@@ -206,6 +210,8 @@ Public Class 証明書Tests
                 Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書18複数公費", "証明老公"))
                 Assert.Equal("1000001", 枠(ws, 郵便番号))
                 Assert.Equal("4865", 枠(ws, "AI48", "AN48", "AS48", "AX48"))
+                ' the line's units on both copies, and their 小計 on row 27
+                Assert.Equal({"4865", "4865", "4865"}, {枠(ws, "BY23", "CB23", "CE23", "CH23"), 枠(ws, "BY84", "CB84", "CE84", "CH84"), 枠(ws, "BS27", "BV27", "BY27", "CB27", "CE27", "CH27")})
                 Assert.Equal("47725", 枠(ws, "AD51", "AI51", "AN51", "AS51", "AX51"))
             End Sub)
     End Sub
@@ -226,6 +232,7 @@ Public Class 証明書Tests
                 ' each line's count and units on its own row (they went three rows up)
                 Assert.Equal("1", 枠(ws, "BP26"))
                 Assert.Equal("3715", 枠(ws, "BY27", "CB27", "CE27", "CH27"))
+                Assert.Equal("3715", 枠(ws, "BY89", "CB89", "CE89", "CH89")) ' and on the second copy, 62 rows down
                 Assert.Equal("東京都千代田区千代田1-1", 枠(ws, "CQ12"))
                 Assert.Equal("1000001", 枠(ws, 郵便番号))
                 ' 1812 + 3715 = 5527 units at 11.10: cost Int(61349.7), claim Int(61349 × 0.9), user 61349 − 55214
