@@ -65,8 +65,7 @@ Partial Module 帳票様式第二複数公費2作成
             For r = 0 To 提供サービス_実績フォロー.DataGridView2.RowCount - 1
 
                 ' rtn = 1 writes the upper block at row 26 + r and rtn = 2 writes the same values
-                ' 64 rows lower, at 90 + r. Cells addressed with 26 + r alone are written to the
-                ' upper block only, twice.
+                ' 64 rows lower, at 90 + r.
                 For rtn = 1 To 2
 
                     .Cells(26 + r + (64 * (rtn - 1)), 6) = 提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(1).Value
@@ -109,68 +108,67 @@ Partial Module 帳票様式第二複数公費2作成
                     ' writes only column 68.
                     If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(4).Value) = True Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(4).Value)) = 2 Then
-                            .Cells(26 + r, 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(4).Value, 1)
-                            .Cells(26 + r, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(4).Value, 1)
+                            .Cells(26 + r + (64 * (rtn - 1)), 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(4).Value, 1)
+                            .Cells(26 + r + (64 * (rtn - 1)), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(4).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(4).Value)) = 1 Then
-                            .Cells(26 + r, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(4).Value, 1)
+                            .Cells(26 + r + (64 * (rtn - 1)), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(4).Value, 1)
                         End If
                     Else
-                        .Cells(26 + r, 65) = ""
-                        .Cells(26 + r, 68) = ""
+                        .Cells(26 + r + (64 * (rtn - 1)), 65) = ""
+                        .Cells(26 + r + (64 * (rtn - 1)), 68) = ""
                     End If
 
                     ' Grid cell 5 is right-aligned over six cells, columns 71 to 86. For example,
-                    ' "1234" gives blank, blank, 1, 2, 3, 4. These columns use 26 + r, so they go
-                    ' into the upper block only.
+                    ' "1234" gives blank, blank, 1, 2, 3, 4.
                     If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value) = True Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value)) = 6 Then
-                            .Cells(26 + r, 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1))
-                            .Cells(26 + r, 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 2, 1)
-                            .Cells(26 + r, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 3, 1)
-                            .Cells(26 + r, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 4, 1)
-                            .Cells(26 + r, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 5, 1)
-                            .Cells(26 + r, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1)
+                            .Cells(26 + r + (64 * (rtn - 1)), 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1))
+                            .Cells(26 + r + (64 * (rtn - 1)), 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 2, 1)
+                            .Cells(26 + r + (64 * (rtn - 1)), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 3, 1)
+                            .Cells(26 + r + (64 * (rtn - 1)), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 4, 1)
+                            .Cells(26 + r + (64 * (rtn - 1)), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 5, 1)
+                            .Cells(26 + r + (64 * (rtn - 1)), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value)) = 5 Then
-                            .Cells(26 + r, 71) = ""
-                            .Cells(26 + r, 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1)
-                            .Cells(26 + r, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 2, 1)
-                            .Cells(26 + r, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 3, 1)
-                            .Cells(26 + r, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 4, 1)
-                            .Cells(26 + r, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1)
+                            .Cells(26 + r + (64 * (rtn - 1)), 71) = ""
+                            .Cells(26 + r + (64 * (rtn - 1)), 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1)
+                            .Cells(26 + r + (64 * (rtn - 1)), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 2, 1)
+                            .Cells(26 + r + (64 * (rtn - 1)), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 3, 1)
+                            .Cells(26 + r + (64 * (rtn - 1)), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 4, 1)
+                            .Cells(26 + r + (64 * (rtn - 1)), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value)) = 4 Then
-                            .Cells(26 + r, 71) = ""
-                            .Cells(26 + r, 74) = ""
-                            .Cells(26 + r, 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1)
-                            .Cells(26 + r, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 2, 1)
-                            .Cells(26 + r, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 3, 1)
-                            .Cells(26 + r, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1)
+                            .Cells(26 + r + (64 * (rtn - 1)), 71) = ""
+                            .Cells(26 + r + (64 * (rtn - 1)), 74) = ""
+                            .Cells(26 + r + (64 * (rtn - 1)), 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1)
+                            .Cells(26 + r + (64 * (rtn - 1)), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 2, 1)
+                            .Cells(26 + r + (64 * (rtn - 1)), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 3, 1)
+                            .Cells(26 + r + (64 * (rtn - 1)), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value)) = 3 Then
-                            .Cells(26 + r, 71) = ""
-                            .Cells(26 + r, 74) = ""
-                            .Cells(26 + r, 77) = ""
-                            .Cells(26 + r, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1))
-                            .Cells(26 + r, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 2, 1)
-                            .Cells(26 + r, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1)
+                            .Cells(26 + r + (64 * (rtn - 1)), 71) = ""
+                            .Cells(26 + r + (64 * (rtn - 1)), 74) = ""
+                            .Cells(26 + r + (64 * (rtn - 1)), 77) = ""
+                            .Cells(26 + r + (64 * (rtn - 1)), 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1))
+                            .Cells(26 + r + (64 * (rtn - 1)), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 2, 1)
+                            .Cells(26 + r + (64 * (rtn - 1)), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value)) = 2 Then
-                            .Cells(26 + r, 71) = ""
-                            .Cells(26 + r, 74) = ""
-                            .Cells(26 + r, 77) = ""
-                            .Cells(26 + r, 80) = ""
-                            .Cells(26 + r, 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1)
-                            .Cells(26 + r, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1)
+                            .Cells(26 + r + (64 * (rtn - 1)), 71) = ""
+                            .Cells(26 + r + (64 * (rtn - 1)), 74) = ""
+                            .Cells(26 + r + (64 * (rtn - 1)), 77) = ""
+                            .Cells(26 + r + (64 * (rtn - 1)), 80) = ""
+                            .Cells(26 + r + (64 * (rtn - 1)), 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1)
+                            .Cells(26 + r + (64 * (rtn - 1)), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(5).Value, 1)
                         End If
                     Else
-                        .Cells(26 + r, 71) = ""
-                        .Cells(26 + r, 74) = ""
-                        .Cells(26 + r, 77) = ""
-                        .Cells(26 + r, 80) = ""
-                        .Cells(26 + r, 83) = ""
-                        .Cells(26 + r, 86) = ""
+                        .Cells(26 + r + (64 * (rtn - 1)), 71) = ""
+                        .Cells(26 + r + (64 * (rtn - 1)), 74) = ""
+                        .Cells(26 + r + (64 * (rtn - 1)), 77) = ""
+                        .Cells(26 + r + (64 * (rtn - 1)), 80) = ""
+                        .Cells(26 + r + (64 * (rtn - 1)), 83) = ""
+                        .Cells(26 + r + (64 * (rtn - 1)), 86) = ""
                     End If
 
                     ' Grid cell 6 is right-aligned into columns 89 and 92, and a one-character

@@ -318,12 +318,12 @@ Partial Module 帳票様式第二の二複数公費2作成
                         ' it must be numeric text.
                         If Left(利用者登録.txt公費1負担者番号.Text, 2) = 21 Or Left(利用者登録.txt公費1負担者番号.Text, 2) = 15 Or Left(利用者登録.txt公費1負担者番号.Text, 2) = 86 Or Left(利用者登録.txt公費1負担者番号.Text, 2) = 51 Or Left(利用者登録.txt公費1負担者番号.Text, 2) = 58 Or Left(利用者登録.txt公費1負担者番号.Text, 2) = 81 Or Left(利用者登録.txt公費1負担者番号.Text, 2) = 25 Or Left(利用者登録.txt公費1負担者番号.Text, 2) = 12 Then
                             If IsDBNull(dt(0).Item("公費請求額11").ToString) = False Then
-                                .Cells(54 + 64 * (X112 - 1), 25) = IIf(Len(dt(0).Item("公費請求額11").ToString) = 6, Left(dt(0).Item("公費請求額11").ToString, 1), "")
-                                .Cells(54 + 64 * (X112 - 1), 29) = IIf(Len(dt(0).Item("公費請求額11").ToString) = 6, Mid(dt(0).Item("公費請求額11").ToString, 2, 1), IIf(Len(dt(0).Item("公費請求額11").ToString) = 5, Left(dt(0).Item("公費請求額11").ToString, 1), ""))
-                                .Cells(54 + 64 * (X112 - 1), 33) = IIf(Len(dt(0).Item("公費請求額11").ToString) = 6, Mid(dt(0).Item("公費請求額11").ToString, 3, 1), IIf(Len(dt(0).Item("公費請求額11").ToString) = 5, Mid(dt(0).Item("公費請求額11").ToString, 2, 1), IIf(Len(dt(0).Item("公費請求額11").ToString) = 4, Left(dt(0).Item("公費請求額11").ToString, 1), "")))
-                                .Cells(54 + 64 * (X112 - 1), 37) = IIf(Len(dt(0).Item("公費請求額11").ToString) = 6, Mid(dt(0).Item("公費請求額11").ToString, 4, 1), IIf(Len(dt(0).Item("公費請求額11").ToString) = 5, Mid(dt(0).Item("公費請求額11").ToString, 3, 1), IIf(Len(dt(0).Item("公費請求額11").ToString) = 4, Mid(dt(0).Item("公費請求額11").ToString, 2, 1), IIf(Len(dt(0).Item("公費請求額11").ToString) = 3, Left(dt(0).Item("公費請求額11").ToString, 1), ""))))
-                                .Cells(54 + 64 * (X112 - 1), 41) = IIf(Len(dt(0).Item("公費請求額11").ToString) = 6, Mid(dt(0).Item("公費請求額11").ToString, 5, 1), IIf(Len(dt(0).Item("公費請求額11").ToString) = 5, Mid(dt(0).Item("公費請求額11").ToString, 4, 1), IIf(Len(dt(0).Item("公費請求額11").ToString) = 4, Mid(dt(0).Item("公費請求額11").ToString, 3, 1), IIf(Len(dt(0).Item("公費請求額11").ToString) = 3, Mid(dt(0).Item("公費請求額11").ToString, 2, 1), IIf(Len(dt(0).Item("公費請求額11").ToString) = 2, Left(dt(0).Item("公費請求額11").ToString, 1), "")))))
-                                .Cells(54 + 64 * (X112 - 1), 45) = IIf(dt(0).Item("公費請求額11").ToString = 0, "", Right(dt(0).Item("公費請求額11").ToString, 1))
+                                .Cells(54 + 62 * (X112 - 1), 25) = IIf(Len(dt(0).Item("公費請求額11").ToString) = 6, Left(dt(0).Item("公費請求額11").ToString, 1), "")
+                                .Cells(54 + 62 * (X112 - 1), 29) = IIf(Len(dt(0).Item("公費請求額11").ToString) = 6, Mid(dt(0).Item("公費請求額11").ToString, 2, 1), IIf(Len(dt(0).Item("公費請求額11").ToString) = 5, Left(dt(0).Item("公費請求額11").ToString, 1), ""))
+                                .Cells(54 + 62 * (X112 - 1), 33) = IIf(Len(dt(0).Item("公費請求額11").ToString) = 6, Mid(dt(0).Item("公費請求額11").ToString, 3, 1), IIf(Len(dt(0).Item("公費請求額11").ToString) = 5, Mid(dt(0).Item("公費請求額11").ToString, 2, 1), IIf(Len(dt(0).Item("公費請求額11").ToString) = 4, Left(dt(0).Item("公費請求額11").ToString, 1), "")))
+                                .Cells(54 + 62 * (X112 - 1), 37) = IIf(Len(dt(0).Item("公費請求額11").ToString) = 6, Mid(dt(0).Item("公費請求額11").ToString, 4, 1), IIf(Len(dt(0).Item("公費請求額11").ToString) = 5, Mid(dt(0).Item("公費請求額11").ToString, 3, 1), IIf(Len(dt(0).Item("公費請求額11").ToString) = 4, Mid(dt(0).Item("公費請求額11").ToString, 2, 1), IIf(Len(dt(0).Item("公費請求額11").ToString) = 3, Left(dt(0).Item("公費請求額11").ToString, 1), ""))))
+                                .Cells(54 + 62 * (X112 - 1), 41) = IIf(Len(dt(0).Item("公費請求額11").ToString) = 6, Mid(dt(0).Item("公費請求額11").ToString, 5, 1), IIf(Len(dt(0).Item("公費請求額11").ToString) = 5, Mid(dt(0).Item("公費請求額11").ToString, 4, 1), IIf(Len(dt(0).Item("公費請求額11").ToString) = 4, Mid(dt(0).Item("公費請求額11").ToString, 3, 1), IIf(Len(dt(0).Item("公費請求額11").ToString) = 3, Mid(dt(0).Item("公費請求額11").ToString, 2, 1), IIf(Len(dt(0).Item("公費請求額11").ToString) = 2, Left(dt(0).Item("公費請求額11").ToString, 1), "")))))
+                                .Cells(54 + 62 * (X112 - 1), 45) = IIf(dt(0).Item("公費請求額11").ToString = 0, "", Right(dt(0).Item("公費請求額11").ToString, 1))
                             End If
                         End If
                     End If
@@ -334,12 +334,12 @@ Partial Module 帳票様式第二の二複数公費2作成
                     If 利用者登録.txt公費2受給者番号.Text <> "" Then
                         If IsDBNull(dt(0).Item("公費請求額21").ToString) = False Then
                             X1234 = Int(dt(0).Item("給付単位数1").ToString * dt(0).Item("単位数単価1").ToString - dt(0).Item("給付単位数1").ToString * dt(0).Item("保険給付率").ToString / 100 - dt(0).Item("給付単位数1").ToString * dt(0).Item("単位数単価1").ToString * (Val(dt(0).Item("公費2給付率").ToString) - Val(dt(0).Item("保険給付率").ToString)) / 100)
-                            .Cells(54 + 64 * (X112 - 1), 25) = IIf(Len(X1234) = 6, Left(dt(0).Item("公費請求額21").ToString, 1), "")
-                            .Cells(54 + 64 * (X112 - 1), 29) = IIf(Len(X1234) = 6, Mid(X1234, 2, 1), IIf(Len(X1234) = 5, Left(X1234, 1), ""))
-                            .Cells(54 + 64 * (X112 - 1), 33) = IIf(Len(X1234) = 6, Mid(X1234, 3, 1), IIf(Len(X1234) = 5, Mid(X1234, 2, 1), IIf(Len(X1234) = 4, Left(X1234, 1), "")))
-                            .Cells(54 + 64 * (X112 - 1), 37) = IIf(Len(X1234) = 6, Mid(X1234, 4, 1), IIf(Len(X1234) = 5, Mid(X1234, 3, 1), IIf(Len(X1234) = 4, Mid(X1234, 2, 1), IIf(Len(X1234) = 3, Left(X1234, 1), ""))))
-                            .Cells(54 + 64 * (X112 - 1), 41) = IIf(Len(X1234) = 6, Mid(X1234, 5, 1), IIf(Len(X1234) = 5, Mid(X1234, 4, 1), IIf(Len(X1234) = 4, Mid(X1234, 3, 1), IIf(Len(X1234) = 3, Mid(X1234, 2, 1), IIf(Len(X1234) = 2, Left(X1234, 1), "")))))
-                            .Cells(54 + 64 * (X112 - 1), 45) = IIf(X1234 = 0, "", Right(X1234, 1))
+                            .Cells(54 + 62 * (X112 - 1), 25) = IIf(Len(X1234) = 6, Left(dt(0).Item("公費請求額21").ToString, 1), "")
+                            .Cells(54 + 62 * (X112 - 1), 29) = IIf(Len(X1234) = 6, Mid(X1234, 2, 1), IIf(Len(X1234) = 5, Left(X1234, 1), ""))
+                            .Cells(54 + 62 * (X112 - 1), 33) = IIf(Len(X1234) = 6, Mid(X1234, 3, 1), IIf(Len(X1234) = 5, Mid(X1234, 2, 1), IIf(Len(X1234) = 4, Left(X1234, 1), "")))
+                            .Cells(54 + 62 * (X112 - 1), 37) = IIf(Len(X1234) = 6, Mid(X1234, 4, 1), IIf(Len(X1234) = 5, Mid(X1234, 3, 1), IIf(Len(X1234) = 4, Mid(X1234, 2, 1), IIf(Len(X1234) = 3, Left(X1234, 1), ""))))
+                            .Cells(54 + 62 * (X112 - 1), 41) = IIf(Len(X1234) = 6, Mid(X1234, 5, 1), IIf(Len(X1234) = 5, Mid(X1234, 4, 1), IIf(Len(X1234) = 4, Mid(X1234, 3, 1), IIf(Len(X1234) = 3, Mid(X1234, 2, 1), IIf(Len(X1234) = 2, Left(X1234, 1), "")))))
+                            .Cells(54 + 62 * (X112 - 1), 45) = IIf(X1234 = 0, "", Right(X1234, 1))
                         End If
                     End If
                 End If

@@ -236,15 +236,15 @@ Partial Module 帳票様式第二の二複数公費2作成
                         ' = 4200 fills columns 129 to 141 with 4,2,0,0 and leaves 121 and 125
                         ' blank.
                         SHKS公費請求額計 = SHKS公費請求額11 + SHKS公費請求額12 + SHKS公費請求額13 + SHKS公費請求額14
-                        ' The step here is 64 rows, so subsidy 1's total lands in row 54 and
-                        ' subsidy 2's in row 118. Columns 121 to 141 hold the six digits.
-                        .Cells(54 + 64 * (i - 1), 121) = IIf(Len(CStr(SHKS公費請求額計)) = 6, Left(SHKS公費請求額計, 1), "")
-                        .Cells(54 + 64 * (i - 1), 125) = IIf(Len(CStr(SHKS公費請求額計)) = 6, Mid(SHKS公費請求額計, 2, 1), IIf(Len(CStr(SHKS公費請求額計)) = 5, Left(SHKS公費請求額計, 1), ""))
-                        .Cells(54 + 64 * (i - 1), 129) = IIf(Len(CStr(SHKS公費請求額計)) = 6, Mid(SHKS公費請求額計, 3, 1), IIf(Len(CStr(SHKS公費請求額計)) = 5, Mid(SHKS公費請求額計, 2, 1), IIf(Len(CStr(SHKS公費請求額計)) = 4, Left(SHKS公費請求額計, 1), "")))
-                        .Cells(54 + 64 * (i - 1), 133) = IIf(Len(CStr(SHKS公費請求額計)) = 6, Mid(SHKS公費請求額計, 4, 1), IIf(Len(CStr(SHKS公費請求額計)) = 5, Mid(SHKS公費請求額計, 3, 1), IIf(Len(CStr(SHKS公費請求額計)) = 4, Mid(SHKS公費請求額計, 2, 1), IIf(Len(CStr(SHKS公費請求額計)) = 3, Left(SHKS公費請求額計, 1), ""))))
-                        .Cells(54 + 64 * (i - 1), 137) = IIf(Len(CStr(SHKS公費請求額計)) = 6, Mid(SHKS公費請求額計, 5, 1), IIf(Len(CStr(SHKS公費請求額計)) = 5, Mid(SHKS公費請求額計, 4, 1), IIf(Len(CStr(SHKS公費請求額計)) = 4, Mid(SHKS公費請求額計, 3, 1), IIf(Len(CStr(SHKS公費請求額計)) = 3, Mid(SHKS公費請求額計, 2, 1), IIf(Len(CStr(SHKS公費請求額計)) = 2, Left(SHKS公費請求額計, 1), "")))))
+                        ' Subsidy 1's total lands in row 54 and subsidy 2's in row 116. Columns
+                        ' 121 to 141 hold the six digits.
+                        .Cells(54 + 62 * (i - 1), 121) = IIf(Len(CStr(SHKS公費請求額計)) = 6, Left(SHKS公費請求額計, 1), "")
+                        .Cells(54 + 62 * (i - 1), 125) = IIf(Len(CStr(SHKS公費請求額計)) = 6, Mid(SHKS公費請求額計, 2, 1), IIf(Len(CStr(SHKS公費請求額計)) = 5, Left(SHKS公費請求額計, 1), ""))
+                        .Cells(54 + 62 * (i - 1), 129) = IIf(Len(CStr(SHKS公費請求額計)) = 6, Mid(SHKS公費請求額計, 3, 1), IIf(Len(CStr(SHKS公費請求額計)) = 5, Mid(SHKS公費請求額計, 2, 1), IIf(Len(CStr(SHKS公費請求額計)) = 4, Left(SHKS公費請求額計, 1), "")))
+                        .Cells(54 + 62 * (i - 1), 133) = IIf(Len(CStr(SHKS公費請求額計)) = 6, Mid(SHKS公費請求額計, 4, 1), IIf(Len(CStr(SHKS公費請求額計)) = 5, Mid(SHKS公費請求額計, 3, 1), IIf(Len(CStr(SHKS公費請求額計)) = 4, Mid(SHKS公費請求額計, 2, 1), IIf(Len(CStr(SHKS公費請求額計)) = 3, Left(SHKS公費請求額計, 1), ""))))
+                        .Cells(54 + 62 * (i - 1), 137) = IIf(Len(CStr(SHKS公費請求額計)) = 6, Mid(SHKS公費請求額計, 5, 1), IIf(Len(CStr(SHKS公費請求額計)) = 5, Mid(SHKS公費請求額計, 4, 1), IIf(Len(CStr(SHKS公費請求額計)) = 4, Mid(SHKS公費請求額計, 3, 1), IIf(Len(CStr(SHKS公費請求額計)) = 3, Mid(SHKS公費請求額計, 2, 1), IIf(Len(CStr(SHKS公費請求額計)) = 2, Left(SHKS公費請求額計, 1), "")))))
                         ' The last box is always filled here, so a zero total prints a single 0.
-                        .Cells(54 + 64 * (i - 1), 141) = Right(SHKS公費請求額計, 1)
+                        .Cells(54 + 62 * (i - 1), 141) = Right(SHKS公費請求額計, 1)
                     End If
                 End If
                 If i = 2 Then
@@ -260,9 +260,8 @@ Partial Module 帳票様式第二の二複数公費2作成
                         If IsDBNull(データセット(0)("公費請求額22").ToString) = True Then
                             SHKS公費請求額12 = 0
                         Else
-                            ' Subsidy 2's checks read row 118, which matches the 64-row step used
-                            ' for its total below rather than the 62-row step of the other copies.
-                            If .Cells(118, 69) = "" Then
+                            ' Subsidy 2's checks read its own copy's row, 116.
+                            If .Cells(116, 69) = "" Then
                                 SHKS公費請求額12 = 0
                             Else
                                 SHKS公費請求額12 = データセット(0)("公費請求額22").ToString
@@ -271,7 +270,7 @@ Partial Module 帳票様式第二の二複数公費2作成
                         If IsDBNull(データセット(0)("公費請求額23").ToString) = True Then
                             SHKS公費請求額13 = 0
                         Else
-                            If .Cells(118, 93) = "" Then
+                            If .Cells(116, 93) = "" Then
                                 SHKS公費請求額13 = 0
                             Else
                                 SHKS公費請求額13 = データセット(0)("公費請求額23").ToString
@@ -280,19 +279,19 @@ Partial Module 帳票様式第二の二複数公費2作成
                         If IsDBNull(データセット(0)("公費請求額24").ToString) = True Then
                             SHKS公費請求額14 = 0
                         Else
-                            If .Cells(118, 117) = "" Then
+                            If .Cells(116, 117) = "" Then
                                 SHKS公費請求額14 = 0
                             Else
                                 SHKS公費請求額14 = データセット(0)("公費請求額24").ToString
                             End If
                         End If
                         SHKS公費請求額計 = SHKS公費請求額11 + SHKS公費請求額12 + SHKS公費請求額13 + SHKS公費請求額14
-                        .Cells(54 + 64 * (i - 1), 121) = IIf(Len(CStr(SHKS公費請求額計)) = 6, Left(SHKS公費請求額計, 1), "")
-                        .Cells(54 + 64 * (i - 1), 125) = IIf(Len(CStr(SHKS公費請求額計)) = 6, Mid(SHKS公費請求額計, 2, 1), IIf(Len(CStr(SHKS公費請求額計)) = 5, Left(SHKS公費請求額計, 1), ""))
-                        .Cells(54 + 64 * (i - 1), 129) = IIf(Len(CStr(SHKS公費請求額計)) = 6, Mid(SHKS公費請求額計, 3, 1), IIf(Len(CStr(SHKS公費請求額計)) = 5, Mid(SHKS公費請求額計, 2, 1), IIf(Len(CStr(SHKS公費請求額計)) = 4, Left(SHKS公費請求額計, 1), "")))
-                        .Cells(54 + 64 * (i - 1), 133) = IIf(Len(CStr(SHKS公費請求額計)) = 6, Mid(SHKS公費請求額計, 4, 1), IIf(Len(CStr(SHKS公費請求額計)) = 5, Mid(SHKS公費請求額計, 3, 1), IIf(Len(CStr(SHKS公費請求額計)) = 4, Mid(SHKS公費請求額計, 2, 1), IIf(Len(CStr(SHKS公費請求額計)) = 3, Left(SHKS公費請求額計, 1), ""))))
-                        .Cells(54 + 64 * (i - 1), 137) = IIf(Len(CStr(SHKS公費請求額計)) = 6, Mid(SHKS公費請求額計, 5, 1), IIf(Len(CStr(SHKS公費請求額計)) = 5, Mid(SHKS公費請求額計, 4, 1), IIf(Len(CStr(SHKS公費請求額計)) = 4, Mid(SHKS公費請求額計, 3, 1), IIf(Len(CStr(SHKS公費請求額計)) = 3, Mid(SHKS公費請求額計, 2, 1), IIf(Len(CStr(SHKS公費請求額計)) = 2, Left(SHKS公費請求額計, 1), "")))))
-                        .Cells(54 + 64 * (i - 1), 141) = Right(SHKS公費請求額計, 1)
+                        .Cells(54 + 62 * (i - 1), 121) = IIf(Len(CStr(SHKS公費請求額計)) = 6, Left(SHKS公費請求額計, 1), "")
+                        .Cells(54 + 62 * (i - 1), 125) = IIf(Len(CStr(SHKS公費請求額計)) = 6, Mid(SHKS公費請求額計, 2, 1), IIf(Len(CStr(SHKS公費請求額計)) = 5, Left(SHKS公費請求額計, 1), ""))
+                        .Cells(54 + 62 * (i - 1), 129) = IIf(Len(CStr(SHKS公費請求額計)) = 6, Mid(SHKS公費請求額計, 3, 1), IIf(Len(CStr(SHKS公費請求額計)) = 5, Mid(SHKS公費請求額計, 2, 1), IIf(Len(CStr(SHKS公費請求額計)) = 4, Left(SHKS公費請求額計, 1), "")))
+                        .Cells(54 + 62 * (i - 1), 133) = IIf(Len(CStr(SHKS公費請求額計)) = 6, Mid(SHKS公費請求額計, 4, 1), IIf(Len(CStr(SHKS公費請求額計)) = 5, Mid(SHKS公費請求額計, 3, 1), IIf(Len(CStr(SHKS公費請求額計)) = 4, Mid(SHKS公費請求額計, 2, 1), IIf(Len(CStr(SHKS公費請求額計)) = 3, Left(SHKS公費請求額計, 1), ""))))
+                        .Cells(54 + 62 * (i - 1), 137) = IIf(Len(CStr(SHKS公費請求額計)) = 6, Mid(SHKS公費請求額計, 5, 1), IIf(Len(CStr(SHKS公費請求額計)) = 5, Mid(SHKS公費請求額計, 4, 1), IIf(Len(CStr(SHKS公費請求額計)) = 4, Mid(SHKS公費請求額計, 3, 1), IIf(Len(CStr(SHKS公費請求額計)) = 3, Mid(SHKS公費請求額計, 2, 1), IIf(Len(CStr(SHKS公費請求額計)) = 2, Left(SHKS公費請求額計, 1), "")))))
+                        .Cells(54 + 62 * (i - 1), 141) = Right(SHKS公費請求額計, 1)
                     End If
                 End If
             Next i

@@ -224,22 +224,22 @@ Partial Module 帳票様式第二の二複数公費2作成
                         ' one-digit value leaves column 65 untouched.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(4).Value)) = 2 Then
 
-                            .Cells(26 + q, 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(4).Value, 1)
-                            .Cells(26 + q, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(4).Value, 1)
+                            .Cells(26 + q + 62 * (r - 1), 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(4).Value, 1)
+                            .Cells(26 + q + 62 * (r - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(4).Value, 1)
 
 
                         End If
 
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(4).Value)) = 1 Then
-                            .Cells(26 + q, 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(4).Value, 1)
+                            .Cells(26 + q + 62 * (r - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(4).Value, 1)
                         End If
 
 
                     Else
 
-                        .Cells(26 + q, 65) = ""
-                        .Cells(26 + q, 68) = ""
+                        .Cells(26 + q + 62 * (r - 1), 65) = ""
+                        .Cells(26 + q + 62 * (r - 1), 68) = ""
 
                     End If
 
@@ -248,61 +248,61 @@ Partial Module 帳票様式第二の二複数公費2作成
                         ' The value in Cells(5) is right-aligned into six boxes in columns 71 to
                         ' 86. For example, "1500" clears 71 and 74 and puts 1,5,0,0 in 77 to 86.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value)) = 6 Then
-                            .Cells(26 + q, 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1))
-                            .Cells(26 + q, 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 2, 1)
-                            .Cells(26 + q, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 3, 1)
-                            .Cells(26 + q, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 4, 1)
-                            .Cells(26 + q, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 5, 1)
-                            .Cells(26 + q, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1)
+                            .Cells(26 + q + 62 * (r - 1), 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1))
+                            .Cells(26 + q + 62 * (r - 1), 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 2, 1)
+                            .Cells(26 + q + 62 * (r - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 3, 1)
+                            .Cells(26 + q + 62 * (r - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 4, 1)
+                            .Cells(26 + q + 62 * (r - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 5, 1)
+                            .Cells(26 + q + 62 * (r - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1)
                         End If
 
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value)) = 5 Then
-                            .Cells(26 + q, 71) = ""
-                            .Cells(26 + q, 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1)
-                            .Cells(26 + q, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 2, 1)
-                            .Cells(26 + q, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 3, 1)
-                            .Cells(26 + q, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 4, 1)
-                            .Cells(26 + q, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1)
+                            .Cells(26 + q + 62 * (r - 1), 71) = ""
+                            .Cells(26 + q + 62 * (r - 1), 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1)
+                            .Cells(26 + q + 62 * (r - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 2, 1)
+                            .Cells(26 + q + 62 * (r - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 3, 1)
+                            .Cells(26 + q + 62 * (r - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 4, 1)
+                            .Cells(26 + q + 62 * (r - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value)) = 4 Then
-                            .Cells(26 + q, 71) = ""
-                            .Cells(26 + q, 74) = ""
-                            .Cells(26 + q, 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1)
-                            .Cells(26 + q, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 2, 1)
-                            .Cells(26 + q, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 3, 1)
-                            .Cells(26 + q, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1)
+                            .Cells(26 + q + 62 * (r - 1), 71) = ""
+                            .Cells(26 + q + 62 * (r - 1), 74) = ""
+                            .Cells(26 + q + 62 * (r - 1), 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1)
+                            .Cells(26 + q + 62 * (r - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 2, 1)
+                            .Cells(26 + q + 62 * (r - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 3, 1)
+                            .Cells(26 + q + 62 * (r - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1)
                         End If
 
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value)) = 3 Then
-                            .Cells(26 + q, 71) = ""
-                            .Cells(26 + q, 74) = ""
-                            .Cells(26 + q, 77) = ""
-                            .Cells(26 + q, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1))
-                            .Cells(26 + q, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 2, 1)
-                            .Cells(26 + q, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1)
+                            .Cells(26 + q + 62 * (r - 1), 71) = ""
+                            .Cells(26 + q + 62 * (r - 1), 74) = ""
+                            .Cells(26 + q + 62 * (r - 1), 77) = ""
+                            .Cells(26 + q + 62 * (r - 1), 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1))
+                            .Cells(26 + q + 62 * (r - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 2, 1)
+                            .Cells(26 + q + 62 * (r - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1)
                         End If
 
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value)) = 2 Then
-                            .Cells(26 + q, 71) = ""
-                            .Cells(26 + q, 74) = ""
-                            .Cells(26 + q, 77) = ""
-                            .Cells(26 + q, 80) = ""
-                            .Cells(26 + q, 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1)
-                            .Cells(26 + q, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1)
+                            .Cells(26 + q + 62 * (r - 1), 71) = ""
+                            .Cells(26 + q + 62 * (r - 1), 74) = ""
+                            .Cells(26 + q + 62 * (r - 1), 77) = ""
+                            .Cells(26 + q + 62 * (r - 1), 80) = ""
+                            .Cells(26 + q + 62 * (r - 1), 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1)
+                            .Cells(26 + q + 62 * (r - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(5).Value, 1)
                         End If
 
                     Else
 
-                        .Cells(26 + q, 71) = ""
-                        .Cells(26 + q, 74) = ""
-                        .Cells(26 + q, 77) = ""
-                        .Cells(26 + q, 80) = ""
-                        .Cells(26 + q, 83) = ""
-                        .Cells(26 + q, 86) = ""
+                        .Cells(26 + q + 62 * (r - 1), 71) = ""
+                        .Cells(26 + q + 62 * (r - 1), 74) = ""
+                        .Cells(26 + q + 62 * (r - 1), 77) = ""
+                        .Cells(26 + q + 62 * (r - 1), 80) = ""
+                        .Cells(26 + q + 62 * (r - 1), 83) = ""
+                        .Cells(26 + q + 62 * (r - 1), 86) = ""
 
                     End If
 

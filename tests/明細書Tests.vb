@@ -187,7 +187,7 @@ Public Class 明細書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("明細四郎", "明細公費", "明細居宅", "明細老健", "明細三公", "明細訪介", "明細訪看", "明細短生", "明細短病", "明細病三", "明細療養", "明細療公", "明細特養", "明細特公", "明細老公", "明細GH", "明細特定",
-                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二", "明細予看", "明細七三")
+                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二", "明細予看", "明細七三", "明細予二")
     End Sub
 
     Private Shared Sub 明細書を作る()
@@ -314,22 +314,29 @@ Public Class 明細書Tests
         Run(Sub()
                 利用者を登録("明細訪介", "介護", "訪問介護", 0)
                 サービスを入力("111111", 7)
+                サービスを入力("111211", 3)
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第二複数公費）", "明細訪介"))
                 Assert.Equal("身体介護1", 枠(ws, "F26"))
                 Assert.Equal("111111", 枠(ws, "AI26", "AL26", "AO26", "AR26", "AU26", "AX26"))
                 Assert.Equal("1715", 枠(ws, "BY26", "CB26", "CE26", "CH26"))
-                ' 請求額集計欄: 種類 11 訪問介護, 245 units × 7 = 1715 at the 1級地 price 11.40, 90 %: Int(17595.9)
+                Assert.Equal("1164", 枠(ws, "BY27", "CB27", "CE27", "CH27"))
+                ' the second copy, 64 rows down, has each line's 回数 and units too
+                Assert.Equal("7", 枠(ws, "BM90", "BP90"))
+                Assert.Equal("1715", 枠(ws, "BS90", "BV90", "BY90", "CB90", "CE90", "CH90"))
+                Assert.Equal("3", 枠(ws, "BM91", "BP91"))
+                Assert.Equal("1164", 枠(ws, "BS91", "BV91", "BY91", "CB91", "CE91", "CH91"))
+                ' 請求額集計欄: 種類 11 訪問介護, 245 × 7 + 388 × 3 = 2879 units at the 1級地 price 11.40, 90 %: Int(29538.54)
                 Assert.Equal("11訪問介護", 枠(ws, "Y41", "AC41", "AG41"))
-                Assert.Equal("1715", 枠(ws, "AG48", "AK48", "AO48", "AS48"))
+                Assert.Equal("2879", 枠(ws, "AG48", "AK48", "AO48", "AS48"))
                 Assert.Equal("1140", 枠(ws, "Y51", "AC51", "AG51", "AK51"))
-                Assert.Equal("17595", 枠(ws, "AC52", "AG52", "AK52", "AO52", "AS52"))
+                Assert.Equal("29538", 枠(ws, "AC52", "AG52", "AK52", "AO52", "AS52"))
                 ' サービス実日数 7 in its two boxes: the tens box stays blank
                 Assert.Equal("", 枠(ws, "Y42"))
                 Assert.Equal("7", 枠(ws, "AC42"))
-                ' 利用者負担額: what the insurance leaves of Int(1715 × 11.40) = 19551; the 請求書 row says so
-                Assert.Equal("1956", 枠(ws, "Y53", "AC53", "AG53", "AK53", "AO53", "AS53"))
-                Assert.Equal({19551, 17595, 0, 1956}, 請求書の金額())
+                ' 利用者負担額: what the insurance leaves of Int(2879 × 11.40) = 32820; the 請求書 row says so
+                Assert.Equal("3282", 枠(ws, "Y53", "AC53", "AG53", "AK53", "AO53", "AS53"))
+                Assert.Equal({32820, 29538, 0, 3282}, 請求書の金額())
             End Sub)
     End Sub
 
@@ -695,6 +702,10 @@ Public Class 明細書Tests
                 Assert.Equal("310", 枠(ws, "BA26", "BD26", "BG26", "BJ26"))
                 Assert.Equal("6", 枠(ws, "BM26", "BP26"))
                 Assert.Equal("1860", 枠(ws, "BS26", "BV26", "BY26", "CB26", "CE26", "CH26"))
+                ' the second copy, 62 rows down, has each line's 回数 and units too
+                Assert.Equal("6", 枠(ws, "BM88", "BP88"))
+                Assert.Equal("1860", 枠(ws, "BS88", "BV88", "BY88", "CB88", "CE88", "CH88"))
+                Assert.Equal(枠(ws, "BM27", "BP27"), 枠(ws, "BM89", "BP89"))
                 ' the 加算 has no units of its own in the sample table
                 Assert.Equal("予防特別地域訪問看護加算", 枠(ws, "F27"))
                 Assert.Equal("638000", 枠(ws, "AI27", "AL27", "AO27", "AR27", "AU27", "AX27"))
@@ -713,6 +724,21 @@ Public Class 明細書Tests
                 Assert.Equal("2121", 枠(ws, "Y53", "AC53", "AG53", "AK53", "AO53", "AS53"))
                 Assert.Equal("2121", 枠(ws, "DQ53", "DU53", "DY53", "EC53", "EG53", "EK53"))
                 Assert.Equal({21204, 19083, 0, 2121}, 請求書の金額())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費二つの介護予防訪問看護の明細書は二枚目の行に二つ目の公費の請求額を書く()
+        Run(Sub()
+                ' 公費1 (51) pays the 10 % the insurance leaves, 公費2 (生保) nothing: each on row 54 of its
+                ' own copy, 62 rows apart (公費2's went to row 118)
+                利用者を登録("明細予二", "予防", "介護予防訪問看護", 2)
+                サービスを入力("631111", 6)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第二の二複数公費）", "明細予二"))
+                Assert.Equal("2121", 枠(ws, "DQ54", "DU54", "DY54", "EC54", "EG54", "EK54"))
+                Assert.Equal("0", 枠(ws, "DQ116", "DU116", "DY116", "EC116", "EG116", "EK116"))
+                Assert.Equal("", 枠(ws, "Y118", "AC118", "AG118", "AK118", "AO118", "AS118", "EK118"))
             End Sub)
     End Sub
 
