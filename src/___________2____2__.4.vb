@@ -253,15 +253,15 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
                             End If
                         End If
                         公費請求額合計 = a1 + a2 + a3 + a4
-                        ' The offset here is 64 rather than 62, so copy 2's total lands on row
-                        ' 118. For example, a1 = 5000, a2 skipped, a3 = 1200 and a4 = 0 give 6200,
+                        ' Copy 2's total lands on row 116, as its other cells. For
+                        ' example, a1 = 5000, a2 skipped, a3 = 1200 and a4 = 0 give 6200,
                         ' which fills the boxes as blank, blank, 6, 2, 0, 0.
-                        .Cells(54 + (64 * (myA - 1)), 121).Value = IIf(Len(CStr(公費請求額合計)) = 6, Left(公費請求額合計, 1), "")
-                        .Cells(54 + (64 * (myA - 1)), 125).Value = IIf(Len(CStr(公費請求額合計)) = 6, Mid(公費請求額合計, 2, 1), IIf(Len(CStr(公費請求額合計)) = 5, Left(公費請求額合計, 1), ""))
-                        .Cells(54 + (64 * (myA - 1)), 129).Value = IIf(Len(CStr(公費請求額合計)) = 6, Mid(公費請求額合計, 3, 1), IIf(Len(CStr(公費請求額合計)) = 5, Mid(公費請求額合計, 2, 1), IIf(Len(CStr(公費請求額合計)) = 4, Left(公費請求額合計, 1), "")))
-                        .Cells(54 + (64 * (myA - 1)), 133).Value = IIf(Len(CStr(公費請求額合計)) = 6, Mid(公費請求額合計, 4, 1), IIf(Len(CStr(公費請求額合計)) = 5, Mid(公費請求額合計, 3, 1), IIf(Len(CStr(公費請求額合計)) = 4, Mid(公費請求額合計, 2, 1), IIf(Len(CStr(公費請求額合計)) = 3, Left(公費請求額合計, 1), ""))))
-                        .Cells(54 + (64 * (myA - 1)), 137).Value = IIf(Len(CStr(公費請求額合計)) = 6, Mid(公費請求額合計, 5, 1), IIf(Len(CStr(公費請求額合計)) = 5, Mid(公費請求額合計, 4, 1), IIf(Len(CStr(公費請求額合計)) = 4, Mid(公費請求額合計, 3, 1), IIf(Len(CStr(公費請求額合計)) = 3, Mid(公費請求額合計, 2, 1), IIf(Len(CStr(公費請求額合計)) = 2, Left(公費請求額合計, 1), "")))))
-                        .Cells(54 + (64 * (myA - 1)), 141) = Microsoft.VisualBasic.Right(公費請求額合計, 1)
+                        .Cells(54 + (62 * (myA - 1)), 121).Value = IIf(Len(CStr(公費請求額合計)) = 6, Left(公費請求額合計, 1), "")
+                        .Cells(54 + (62 * (myA - 1)), 125).Value = IIf(Len(CStr(公費請求額合計)) = 6, Mid(公費請求額合計, 2, 1), IIf(Len(CStr(公費請求額合計)) = 5, Left(公費請求額合計, 1), ""))
+                        .Cells(54 + (62 * (myA - 1)), 129).Value = IIf(Len(CStr(公費請求額合計)) = 6, Mid(公費請求額合計, 3, 1), IIf(Len(CStr(公費請求額合計)) = 5, Mid(公費請求額合計, 2, 1), IIf(Len(CStr(公費請求額合計)) = 4, Left(公費請求額合計, 1), "")))
+                        .Cells(54 + (62 * (myA - 1)), 133).Value = IIf(Len(CStr(公費請求額合計)) = 6, Mid(公費請求額合計, 4, 1), IIf(Len(CStr(公費請求額合計)) = 5, Mid(公費請求額合計, 3, 1), IIf(Len(CStr(公費請求額合計)) = 4, Mid(公費請求額合計, 2, 1), IIf(Len(CStr(公費請求額合計)) = 3, Left(公費請求額合計, 1), ""))))
+                        .Cells(54 + (62 * (myA - 1)), 137).Value = IIf(Len(CStr(公費請求額合計)) = 6, Mid(公費請求額合計, 5, 1), IIf(Len(CStr(公費請求額合計)) = 5, Mid(公費請求額合計, 4, 1), IIf(Len(CStr(公費請求額合計)) = 4, Mid(公費請求額合計, 3, 1), IIf(Len(CStr(公費請求額合計)) = 3, Mid(公費請求額合計, 2, 1), IIf(Len(CStr(公費請求額合計)) = 2, Left(公費請求額合計, 1), "")))))
+                        .Cells(54 + (62 * (myA - 1)), 141) = Microsoft.VisualBasic.Right(公費請求額合計, 1)
                     End If
                 End If
                 If myA = 2 Then
@@ -275,10 +275,10 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
                         If IsDBNull(objTable.Rows(0)("公費請求額22").ToString) Then
                             a2 = 0
                         Else
-                            ' Row 118, columns 69, 93 and 117 are not filled by this method.
+                            ' Row 116, columns 69, 93 and 117 are not filled by this method.
                             ' Whatever the opened workbook holds there decides whether a2 to a4
                             ' count for fund 2.
-                            If .Cells(118, 69) = "" Then
+                            If .Cells(116, 69) = "" Then
                                 a2 = 0
                             Else
                                 a2 = objTable.Rows(0)("公費請求額22").ToString
@@ -287,7 +287,7 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
                         If IsDBNull(objTable.Rows(0)("公費請求額23").ToString) Then
                             a3 = 0
                         Else
-                            If .Cells(118, 93) = "" Then
+                            If .Cells(116, 93) = "" Then
                                 a3 = 0
                             Else
                                 a3 = objTable.Rows(0)("公費請求額23").ToString
@@ -296,19 +296,19 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
                         If IsDBNull(objTable.Rows(0)("公費請求額24").ToString) Then
                             a4 = 0
                         Else
-                            If .Cells(118, 117) = "" Then
+                            If .Cells(116, 117) = "" Then
                                 a4 = 0
                             Else
                                 a4 = objTable.Rows(0)("公費請求額24").ToString
                             End If
                         End If
                         公費請求額合計 = a1 + a2 + a3 + a4
-                        .Cells(54 + (64 * (myA - 1)), 121).Value = IIf(Len(CStr(公費請求額合計)) = 6, Left(公費請求額合計, 1), "")
-                        .Cells(54 + (64 * (myA - 1)), 125).Value = IIf(Len(CStr(公費請求額合計)) = 6, Mid(公費請求額合計, 2, 1), IIf(Len(CStr(公費請求額合計)) = 5, Left(公費請求額合計, 1), ""))
-                        .Cells(54 + (64 * (myA - 1)), 129).Value = IIf(Len(CStr(公費請求額合計)) = 6, Mid(公費請求額合計, 3, 1), IIf(Len(CStr(公費請求額合計)) = 5, Mid(公費請求額合計, 2, 1), IIf(Len(CStr(公費請求額合計)) = 4, Left(公費請求額合計, 1), "")))
-                        .Cells(54 + (64 * (myA - 1)), 133).Value = IIf(Len(CStr(公費請求額合計)) = 6, Mid(公費請求額合計, 4, 1), IIf(Len(CStr(公費請求額合計)) = 5, Mid(公費請求額合計, 3, 1), IIf(Len(CStr(公費請求額合計)) = 4, Mid(公費請求額合計, 2, 1), IIf(Len(CStr(公費請求額合計)) = 3, Left(公費請求額合計, 1), ""))))
-                        .Cells(54 + (64 * (myA - 1)), 137).Value = IIf(Len(CStr(公費請求額合計)) = 6, Mid(公費請求額合計, 5, 1), IIf(Len(CStr(公費請求額合計)) = 5, Mid(公費請求額合計, 4, 1), IIf(Len(CStr(公費請求額合計)) = 4, Mid(公費請求額合計, 3, 1), IIf(Len(CStr(公費請求額合計)) = 3, Mid(公費請求額合計, 2, 1), IIf(Len(CStr(公費請求額合計)) = 2, Left(公費請求額合計, 1), "")))))
-                        .Cells(54 + (64 * (myA - 1)), 141) = Microsoft.VisualBasic.Right(公費請求額合計, 1)
+                        .Cells(54 + (62 * (myA - 1)), 121).Value = IIf(Len(CStr(公費請求額合計)) = 6, Left(公費請求額合計, 1), "")
+                        .Cells(54 + (62 * (myA - 1)), 125).Value = IIf(Len(CStr(公費請求額合計)) = 6, Mid(公費請求額合計, 2, 1), IIf(Len(CStr(公費請求額合計)) = 5, Left(公費請求額合計, 1), ""))
+                        .Cells(54 + (62 * (myA - 1)), 129).Value = IIf(Len(CStr(公費請求額合計)) = 6, Mid(公費請求額合計, 3, 1), IIf(Len(CStr(公費請求額合計)) = 5, Mid(公費請求額合計, 2, 1), IIf(Len(CStr(公費請求額合計)) = 4, Left(公費請求額合計, 1), "")))
+                        .Cells(54 + (62 * (myA - 1)), 133).Value = IIf(Len(CStr(公費請求額合計)) = 6, Mid(公費請求額合計, 4, 1), IIf(Len(CStr(公費請求額合計)) = 5, Mid(公費請求額合計, 3, 1), IIf(Len(CStr(公費請求額合計)) = 4, Mid(公費請求額合計, 2, 1), IIf(Len(CStr(公費請求額合計)) = 3, Left(公費請求額合計, 1), ""))))
+                        .Cells(54 + (62 * (myA - 1)), 137).Value = IIf(Len(CStr(公費請求額合計)) = 6, Mid(公費請求額合計, 5, 1), IIf(Len(CStr(公費請求額合計)) = 5, Mid(公費請求額合計, 4, 1), IIf(Len(CStr(公費請求額合計)) = 4, Mid(公費請求額合計, 3, 1), IIf(Len(CStr(公費請求額合計)) = 3, Mid(公費請求額合計, 2, 1), IIf(Len(CStr(公費請求額合計)) = 2, Left(公費請求額合計, 1), "")))))
+                        .Cells(54 + (62 * (myA - 1)), 141) = Microsoft.VisualBasic.Right(公費請求額合計, 1)
                     End If
                 End If
             Next

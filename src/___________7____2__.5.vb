@@ -347,7 +347,7 @@ Partial Module 帳票サービス提供証明書7複数公費2作成
                             .Cells(23 + 行数 + (64 * (ページ - 1)), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 3, 1)
                             .Cells(23 + 行数 + (64 * (ページ - 1)), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 4, 1)
                             .Cells(23 + 行数 + (64 * (ページ - 1)), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 5, 1)
-                            .Cells(23 + 行数 + (64 * (ページ - 1)), 86) = IIf(CDbl(Right(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1)) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1))
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value)) = 5 Then
                             .Cells(23 + 行数 + (64 * (ページ - 1)), 71) = ""
@@ -371,7 +371,7 @@ Partial Module 帳票サービス提供証明書7複数公費2作成
                             .Cells(23 + 行数 + (64 * (ページ - 1)), 77) = ""
                             .Cells(23 + 行数 + (64 * (ページ - 1)), 80) = IIf(CDbl(Left(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1)) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1))
                             .Cells(23 + 行数 + (64 * (ページ - 1)), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 2, 1)
-                            .Cells(23 + 行数 + (64 * (ページ - 1)), 86) = IIf(CDbl(Right(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1)) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1))
+                            .Cells(23 + 行数 + (64 * (ページ - 1)), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(5).Value)) = 2 Then
                             .Cells(23 + 行数 + (64 * (ページ - 1)), 71) = ""

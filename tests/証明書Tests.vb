@@ -247,6 +247,19 @@ Public Class 証明書Tests
     End Sub
 
     <Fact>
+    Public Sub 公費二つの介護予防通所リハビリテーションの証明書は二枚目に二つ目の公費の請求額を書く()
+        Run(Sub()
+                ' 公費2's total is on row 54 of the second copy, 62 rows down like its other cells (it went to row 118)
+                利用者を登録("証明予二", "予防", "介護予防通所リハビリテーション", 2)
+                サービスを入力("661111", 1)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書2複数公費", "証明予二"))
+                Assert.Equal("0", 枠(ws, "DQ116", "DU116", "DY116", "EC116", "EG116", "EK116"))
+                Assert.Equal("", 枠(ws, "EK118"))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 公費三つの介護予防通所リハビリテーションの証明書に郵便番号が入る()
         Run(Sub()
                 利用者を登録("証明予三", "予防", "介護予防通所リハビリテーション", 3)
