@@ -162,6 +162,13 @@ Friend Module 帳票テスト
         Return String.Join("", 番地.Select(Function(a) Convert.ToString(シート.Range(a).Value).Trim()))
     End Function
 
+    ''' <summary>The month's 請求書 row, read again (its 単位数・点数 is the claim CSV's サービス費用単位数).</summary>
+    Friend Function 請求書の行() As 介護給付費請求業務_H27FYTrialDataSet.請求書Row
+        Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+        g.請求書TableAdapter.Fill(g.介護給付費請求業務_H27FYTrialDataSet.請求書)
+        Return g.介護給付費請求業務_H27FYTrialDataSet.請求書(0)
+    End Function
+
     Friend Sub 帳票を消す(ByVal ParamArray 氏名() As String)
         For Each n In 氏名
             For Each f In Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "*(" & n & "_*).xlsx")
@@ -571,13 +578,6 @@ Public Class 明細書Tests
     Private Shared Function 請求書の金額() As Integer()
         Dim r = 請求書の行()
         Return {r.費用合計, r.保険請求額, r.公費請求額, r.利用者負担額}
-    End Function
-
-    ''' <summary>The month's 請求書 row, read again (its 単位数・点数 is the claim CSV's サービス費用単位数).</summary>
-    Private Shared Function 請求書の行() As 介護給付費請求業務_H27FYTrialDataSet.請求書Row
-        Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
-        g.請求書TableAdapter.Fill(g.介護給付費請求業務_H27FYTrialDataSet.請求書)
-        Return g.介護給付費請求業務_H27FYTrialDataSet.請求書(0)
     End Function
 
     ''' <summary>The sheet has no failure message and was made as many times as asked.</summary>

@@ -286,6 +286,7 @@ Public Class 証明書Tests
                 Assert.Equal("15500", 枠(ws, "AD39", "AI39", "AN39", "AS39", "AX39"))
                 Assert.Equal("152055", 枠(ws, "Y42", "AD42", "AI42", "AN42", "AS42", "AX42"))
                 Assert.Equal("16895", 枠(ws, "AD43", "AI43", "AN43", "AS43", "AX43"))
+                Assert.Equal(15500, 請求書の行()._単位数_点数) ' the month's 請求書 row holds the units
             End Sub)
     End Sub
 
