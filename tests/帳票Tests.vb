@@ -221,6 +221,28 @@ Public Class 帳票Tests
     End Sub
 
     <Fact>
+    Public Sub 総合事業の介護給付費請求書は明細書の額を書く()
+        Run(Sub()
+                ' as the 明細書 price them: A2 at 10.00 (no 地域区分 row), AF at the 介護予防ケアマネジメント row's 1級地 11.40
+                For Each c In {New Object() {"帳票花子", "訪問型サービス(独自)", "A21111", 11680.0, 10512.0, 1168.0},
+                               New Object() {"帳票三郎", "介護予防ケアマネジメント", "AF1111", 4902.0, 4411.0, 491.0}}
+                    利用者を登録(CStr(c(0)), "総合", CStr(c(1)), 0)
+                    サービスを入力(CStr(c(2)), 1)
+                    Dim f = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+                    f.TabControl1.SelectedIndex = 1
+                    Pump()
+                    Answer(DialogResult.No)
+                    f.cmdcmd介護給付費請求書.PerformClick()
+                    Pump()
+                    Dim 請求書 = 開く("介護給付費請求書(様式第一）(" & CStr(c(0)) & ").xlsx")
+                    Assert.Equal(c.Skip(3), {請求書.Cells(17, 12).Value, 請求書.Cells(17, 17).Value, 請求書.Cells(17, 21).Value})
+                    Assert.Equal(c(4), 請求書.Cells(21, 17).Value)
+                    f.Close()
+                Next
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub サービス提供票の種類別合計単位数はその月の分だけ()
         Run(Sub()
                 Dim f = 月を開く("帳票一郎", "チョウヒョウイチロウ", False, "訪問介護", "要介護1", "111111", 245, 4)
