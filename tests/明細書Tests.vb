@@ -290,18 +290,22 @@ Public Class 明細書Tests
     Public Sub 介護老人保健施設の明細書に単位数と請求額が入る()
         Run(Sub()
                 利用者を登録("明細老健", "介護", "介護老人保健施設", 0)
-                サービスを入力("521111", 7)
+                サービスを入力("521111", 10)
+                サービスを入力("529000", 2)
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("施設サービス介護給付費明細書（様式第九）", "明細老健"))
                 Assert.Equal("1000001", 枠(ws, 郵便番号))
                 Assert.Equal("明細老健", 枠(ws, "U10"))
                 ' 入所 H27.10.05, 退所 H27.10.12
                 Assert.Equal("271005", 枠(ws, "P18", "S18", "Y18", "AB18", "AH18", "AK18"))
-                ' 695 units × 7 = 4865 at 10.90 yen, 90 %: claim 47725, user 5303
-                Assert.Equal("4865", 枠(ws, "AI48", "AN48", "AS48", "AX48"))
+                ' the lines from row 23: name, code, units, 回数 and サービス単位数, as 証明書18 has them
+                Assert.Equal({"保健施設1", "521111", "695", "10", "6950"}, {枠(ws, "F23"), 枠(ws, "AI23", "AL23", "AO23", "AR23", "AU23", "AX23"), 枠(ws, "BA23", "BD23", "BG23", "BJ23"), 枠(ws, "BM23", "BP23"), 枠(ws, "BS23", "BV23", "BY23", "CB23", "CE23", "CH23")})
+                Assert.Equal({"緊急時治療管理", "529000", "511", "2", "1022"}, {枠(ws, "F24"), 枠(ws, "AI24", "AL24", "AO24", "AR24", "AU24", "AX24"), 枠(ws, "BA24", "BD24", "BG24", "BJ24"), 枠(ws, "BM24", "BP24"), 枠(ws, "BS24", "BV24", "BY24", "CB24", "CE24", "CH24")})
+                ' 695 × 10 + 511 × 2 = 7972 units at 10.90 yen: cost Int(86894.8), 90 %: claim Int(78204.6), user 8690
+                Assert.Equal("7972", 枠(ws, "AI48", "AN48", "AS48", "AX48"))
                 Assert.Equal("1090", 枠(ws, "Y49", "AD49", "AI49", "AN49"))
-                Assert.Equal("47725", 枠(ws, "AD51", "AI51", "AN51", "AS51", "AX51"))
-                Assert.Equal("5303", 枠(ws, "AI52", "AN52", "AS52", "AX52"))
+                Assert.Equal("78204", 枠(ws, "AD51", "AI51", "AN51", "AS51", "AX51"))
+                Assert.Equal("8690", 枠(ws, "AI52", "AN52", "AS52", "AX52"))
             End Sub)
     End Sub
 
