@@ -730,19 +730,7 @@ Partial Module 帳票様式第九作成
 
             End If
 
-            '明細欄（DataGridView2の行）：サービス内容、サービスコード、単位数、日数、サービス単位数、公費分日数、公費対象単位数、摘要
-            For 行 As Integer = 0 To 提供サービス_実績フォロー.DataGridView2.RowCount - 1
-                With 提供サービス_実績フォロー.DataGridView2.Rows(行)
-                    EXWS1.Cells(23 + 行, 6) = Convert.ToString(.Cells(1).Value)
-                    帳票作成.枠書込(EXWS1, 23 + 行, 35, 3, Convert.ToString(.Cells(2).Value))
-                    帳票作成.右詰め書込(EXWS1, 23 + 行, 53, 3, 4, Convert.ToString(.Cells(3).Value))
-                    帳票作成.右詰め書込(EXWS1, 23 + 行, 65, 3, 2, Convert.ToString(.Cells(4).Value))
-                    帳票作成.右詰め書込(EXWS1, 23 + 行, 71, 3, 6, Convert.ToString(.Cells(5).Value))
-                    帳票作成.右詰め書込(EXWS1, 23 + 行, 89, 3, 2, Convert.ToString(.Cells(6).Value))
-                    帳票作成.右詰め書込(EXWS1, 23 + 行, 95, 3, 5, Convert.ToString(.Cells(7).Value))
-                    EXWS1.Cells(23 + 行, 110) = Convert.ToString(.Cells(10).Value)
-                End With
-            Next
+            帳票作成.様式第九明細書込(EXWS1)
         End With
 
         ' Alerts are turned off so SaveAs does not wait on a prompt the hidden Excel window cannot

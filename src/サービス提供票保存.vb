@@ -204,16 +204,19 @@ Partial Module サービス提供票保存
     ''' <summary>
     ''' The price of one unit for a service type (the first two digits of a service code): the
     ''' 地域区分 row of that サービス種類コード, in the column named by the office's 級地区分 on 利用者登録
-    ''' (1級地 … 7級地, その他; an empty or unknown grade reads その他). 0 when 地域区分 has no row for it; a kind
-    ''' that is not a number (総合事業, as its 明細書 price it) reads 10 without a row, and AF the row named by the
-    ''' recipient's 介護の種類.
+    ''' (1級地 … 7級地, その他; an empty or unknown grade reads その他). 0 when 地域区分 has no row for it. As their
+    ''' 明細書 price them, AF (介護予防ケアマネジメント) reads the row named by the recipient's 介護の種類, and the
+    ''' other 総合事業 kinds (not a number) read 10 without a row.
     ''' </summary>
     Friend Function 単位数単価(ByVal サービス種類コード As String) As Double
 
         Dim cn0 As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         Dim da As New OleDbDataAdapter("SELECT 地域区分.* FROM 地域区分 WHERE Val(地域区分.サービス種類コード)=?", cn0)
         da.SelectCommand.Parameters.AddWithValue("@サービス種類コード", Val(サービス種類コード))
-        If サービス種類コード = "AF" Then da.SelectCommand.CommandText = "SELECT 地域区分.* FROM 地域区分 WHERE サービス種類=?" : da.SelectCommand.Parameters(0).Value = 利用者登録.cbo介護の種類.Text
+        If サービス種類コード = "AF" Then
+            da.SelectCommand.CommandText = "SELECT 地域区分.* FROM 地域区分 WHERE サービス種類=?"
+            da.SelectCommand.Parameters(0).Value = 利用者登録.cbo介護の種類.Text
+        End If
         Dim Dt As New DataTable
         da.Fill(Dt)
 

@@ -811,6 +811,25 @@ Partial Module 帳票作成
     End Sub
 
     ''' <summary>
+    ''' 様式第九（一枚）の明細欄：DataGridView2の行ごとに、23行目からサービス内容、サービスコード、単位数、日数、
+    ''' サービス単位数、公費分日数、公費対象単位数、摘要を書き込みます。
+    ''' </summary>
+    Friend Sub 様式第九明細書込(ByVal シート As Excel.Worksheet)
+        For 行 As Integer = 0 To 提供サービス_実績フォロー.DataGridView2.RowCount - 1
+            With 提供サービス_実績フォロー.DataGridView2.Rows(行)
+                シート.Cells(23 + 行, 6) = Convert.ToString(.Cells(1).Value)
+                枠書込(シート, 23 + 行, 35, 3, Convert.ToString(.Cells(2).Value))
+                右詰め書込(シート, 23 + 行, 53, 3, 4, Convert.ToString(.Cells(3).Value))
+                右詰め書込(シート, 23 + 行, 65, 3, 2, Convert.ToString(.Cells(4).Value))
+                右詰め書込(シート, 23 + 行, 71, 3, 6, Convert.ToString(.Cells(5).Value))
+                右詰め書込(シート, 23 + 行, 89, 3, 2, Convert.ToString(.Cells(6).Value))
+                右詰め書込(シート, 23 + 行, 95, 3, 5, Convert.ToString(.Cells(7).Value))
+                シート.Cells(23 + 行, 110) = Convert.ToString(.Cells(10).Value)
+            End With
+        Next
+    End Sub
+
+    ''' <summary>
     ''' 選択肢を丸で囲みます（塗りつぶしなし、黒の線）。
     ''' </summary>
     Private Sub 丸(ByVal シート As Excel.Worksheet, ByVal 左 As Single, ByVal 上 As Single)
