@@ -66,7 +66,7 @@ Partial Module 帳票様式第二複数公費3作成
 
             'FOR3回繰り返し
             For l = 1 To 3
-                .Cells(19 + 63 * (l - 1), 96) = IIf(IsDBNull(dt(0).Item("居宅サービス計画事業所名称").ToString), "", dt(0).Item("居宅サービス計画事業所名称").ToString)
+                .Cells(19 + 64 * (l - 1), 96) = IIf(IsDBNull(dt(0).Item("居宅サービス計画事業所名称").ToString), "", dt(0).Item("居宅サービス計画事業所名称").ToString)
             Next
 
             'FOR3回繰り返し

@@ -54,9 +54,9 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
                 .Cells(19 + (64 * (i_cel1 - 1)), 69).Value = IIf(IsDBNull(datable(0).Item("請求事業者事業所番号").ToString), "", Mid(datable(0).Item("請求事業者事業所番号").ToString, 9, 1))
                 .Cells(19 + (64 * (i_cel1 - 1)), 73).Value = IIf(IsDBNull(datable(0).Item("請求事業者事業所番号").ToString), "", Right(datable(0).Item("請求事業者事業所番号").ToString, 1))
             Next
-            ' The office name goes to column 96 on rows 19 and 82.
+            ' The office name goes to column 96 on rows 19 and 83.
             For i_cel2 = 1 To 2
-                .Cells(19 + (63 * (i_cel2 - 1)), 96).Value = IIf(IsDBNull(datable(0).Item("居宅サービス計画事業所名称").ToString), "", datable(0).Item("居宅サービス計画事業所名称").ToString)
+                .Cells(19 + (64 * (i_cel2 - 1)), 96).Value = IIf(IsDBNull(datable(0).Item("居宅サービス計画事業所名称").ToString), "", datable(0).Item("居宅サービス計画事業所名称").ToString)
             Next
             '受給開始日
             For i_cel3 = 1 To 2

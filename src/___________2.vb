@@ -76,8 +76,7 @@ Partial Module 帳票様式第二複数公費2作成
 
             '居宅サービス計画作成事業所名
             For i = 1 To 2
-                ' This field's copy offset is 63, so the second name lands on row 82.
-                .Cells(19 + (63 * (i - 1)), 96) = IIf(IsDBNull(dt(0).Item("居宅サービス計画事業所名称").ToString), "", dt(0).Item("居宅サービス計画事業所名称").ToString)
+                .Cells(19 + (64 * (i - 1)), 96) = IIf(IsDBNull(dt(0).Item("居宅サービス計画事業所名称").ToString), "", dt(0).Item("居宅サービス計画事業所名称").ToString)
             Next
 
             '受給開始日

@@ -334,6 +334,10 @@ Public Class 明細書Tests
                 Assert.Equal("1715", 枠(ws, "BS90", "BV90", "BY90", "CB90", "CE90", "CH90"))
                 Assert.Equal("3", 枠(ws, "BM91", "BP91"))
                 Assert.Equal("1164", 枠(ws, "BS91", "BV91", "BY91", "CB91", "CE91", "CH91"))
+                ' the plan office's name sits on its number's row in both copies: 19 and 83
+                Assert.Equal("ケアプランさくら", 枠(ws, "CR19"))
+                Assert.Equal("ケアプランさくら", 枠(ws, "CR83"))
+                Assert.Equal("", 枠(ws, "CR82"))
                 ' 請求額集計欄: 種類 11 訪問介護, 245 × 7 + 388 × 3 = 2879 units at the 1級地 price 11.40, 90 %: Int(29538.54)
                 Assert.Equal("11訪問介護", 枠(ws, "Y41", "AC41", "AG41"))
                 Assert.Equal("2879", 枠(ws, "AG48", "AK48", "AO48", "AS48"))
@@ -359,6 +363,7 @@ Public Class 明細書Tests
                 ' 310 units × 7 = 2170; the 公費 pays what the insurance leaves: Int(2170 × 11.40) − Int(2170 × 11.40 × 0.9)
                 Assert.Equal("2170", 枠(ws, "AG48", "AK48", "AO48", "AS48"))
                 Assert.Equal("2474", 枠(ws, "AG54", "AK54", "AO54", "AS54"))
+                Assert.Equal("ケアプランさくら", 枠(ws, "CR83")) ' the plan office's name on copy 2's office-number row
             End Sub)
     End Sub
     <Fact>

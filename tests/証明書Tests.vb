@@ -131,6 +131,7 @@ Public Class 証明書Tests
                 Assert.Equal({"2170", "2170"}, {枠(ws, "BY26", "CB26", "CE26", "CH26"), 枠(ws, "BY90", "CB90", "CE90", "CH90")}) ' the line's units on both copies
                 Assert.Equal("22264", 枠(ws, "AC52", "AG52", "AK52", "AO52", "AS52"))
                 Assert.Equal("2474", 枠(ws, "DY54", "EC54", "EG54", "EK54"))
+                Assert.Equal("ケアプランさくら", 枠(ws, "CR83")) ' the plan office's name on copy 2's office-number row
             End Sub)
     End Sub
 
