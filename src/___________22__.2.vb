@@ -271,13 +271,13 @@ Partial Module 帳票サービス提供証明書22作成
                 .Cells(39, 65) = Right(dst1(0)("サービス単位数合計事業分").ToString, 1)
             End If
 
-            If Not IsDBNull(dst1(0)("単位数合計公費1分").ToString) Then
-                .Cells(39, 71) = IIf(Len(dst1(0)("単位数合計公費1分").ToString) = 6, Left(dst1(0)("単位数合計公費1分").ToString, 1), "")
-                .Cells(39, 77) = IIf(Len(dst1(0)("単位数合計公費1分").ToString) = 6, Mid(dst1(0)("単位数合計公費1分").ToString, 2, 1), IIf(Len(dst1(0)("単位数合計公費1分").ToString) = 5, Left(dst1(0)("単位数合計公費1分").ToString, 1), ""))
-                .Cells(39, 83) = IIf(Len(dst1(0)("単位数合計公費1分").ToString) = 6, Mid(dst1(0)("単位数合計公費1分").ToString, 3, 1), IIf(Len(dst1(0)("単位数合計公費1分").ToString) = 5, Mid(dst1(0)("単位数合計公費1分").ToString, 2, 1), IIf(Len(dst1(0)("単位数合計公費1分").ToString) = 4, Left(dst1(0)("単位数合計公費1分").ToString, 1), "")))
-                .Cells(39, 89) = IIf(Len(dst1(0)("単位数合計公費1分").ToString) = 6, Mid(dst1(0)("単位数合計公費1分").ToString, 4, 1), IIf(Len(dst1(0)("単位数合計公費1分").ToString) = 5, Mid(dst1(0)("単位数合計公費1分").ToString, 3, 1), IIf(Len(dst1(0)("単位数合計公費1分").ToString) = 4, Mid(dst1(0)("単位数合計公費1分").ToString, 2, 1), IIf(Len(dst1(0)("単位数合計公費1分").ToString) = 3, Left(dst1(0)("単位数合計公費1分").ToString, 1), ""))))
-                .Cells(39, 95) = IIf(Len(dst1(0)("単位数合計公費1分").ToString) = 6, Mid(dst1(0)("単位数合計公費1分").ToString, 5, 1), IIf(Len(dst1(0)("単位数合計公費1分").ToString) = 5, Mid(dst1(0)("単位数合計公費1分").ToString, 4, 1), IIf(Len(dst1(0)("単位数合計公費1分").ToString) = 4, Mid(dst1(0)("単位数合計公費1分").ToString, 3, 1), IIf(Len(dst1(0)("単位数合計公費1分").ToString) = 3, Mid(dst1(0)("単位数合計公費1分").ToString, 2, 1), IIf(Len(dst1(0)("単位数合計公費1分").ToString) = 2, Left(dst1(0)("単位数合計公費1分").ToString, 1), "")))))
-                .Cells(39, 101) = Right(dst1(0)("単位数合計公費1分").ToString, 1)
+            If Not IsDBNull(dst1(0)("サービス単位数号家公費分").ToString) Then
+                .Cells(39, 71) = IIf(Len(dst1(0)("サービス単位数号家公費分").ToString) = 6, Left(dst1(0)("サービス単位数号家公費分").ToString, 1), "")
+                .Cells(39, 77) = IIf(Len(dst1(0)("サービス単位数号家公費分").ToString) = 6, Mid(dst1(0)("サービス単位数号家公費分").ToString, 2, 1), IIf(Len(dst1(0)("サービス単位数号家公費分").ToString) = 5, Left(dst1(0)("サービス単位数号家公費分").ToString, 1), ""))
+                .Cells(39, 83) = IIf(Len(dst1(0)("サービス単位数号家公費分").ToString) = 6, Mid(dst1(0)("サービス単位数号家公費分").ToString, 3, 1), IIf(Len(dst1(0)("サービス単位数号家公費分").ToString) = 5, Mid(dst1(0)("サービス単位数号家公費分").ToString, 2, 1), IIf(Len(dst1(0)("サービス単位数号家公費分").ToString) = 4, Left(dst1(0)("サービス単位数号家公費分").ToString, 1), "")))
+                .Cells(39, 89) = IIf(Len(dst1(0)("サービス単位数号家公費分").ToString) = 6, Mid(dst1(0)("サービス単位数号家公費分").ToString, 4, 1), IIf(Len(dst1(0)("サービス単位数号家公費分").ToString) = 5, Mid(dst1(0)("サービス単位数号家公費分").ToString, 3, 1), IIf(Len(dst1(0)("サービス単位数号家公費分").ToString) = 4, Mid(dst1(0)("サービス単位数号家公費分").ToString, 2, 1), IIf(Len(dst1(0)("サービス単位数号家公費分").ToString) = 3, Left(dst1(0)("サービス単位数号家公費分").ToString, 1), ""))))
+                .Cells(39, 95) = IIf(Len(dst1(0)("サービス単位数号家公費分").ToString) = 6, Mid(dst1(0)("サービス単位数号家公費分").ToString, 5, 1), IIf(Len(dst1(0)("サービス単位数号家公費分").ToString) = 5, Mid(dst1(0)("サービス単位数号家公費分").ToString, 4, 1), IIf(Len(dst1(0)("サービス単位数号家公費分").ToString) = 4, Mid(dst1(0)("サービス単位数号家公費分").ToString, 3, 1), IIf(Len(dst1(0)("サービス単位数号家公費分").ToString) = 3, Mid(dst1(0)("サービス単位数号家公費分").ToString, 2, 1), IIf(Len(dst1(0)("サービス単位数号家公費分").ToString) = 2, Left(dst1(0)("サービス単位数号家公費分").ToString, 1), "")))))
+                .Cells(39, 101) = Right(dst1(0)("サービス単位数号家公費分").ToString, 1)
             End If
 
             ' The unit price is read as text with a separator in position 3, which is skipped.
@@ -316,22 +316,22 @@ Partial Module 帳票サービス提供証明書22作成
                 End If
             End If
 
-            If Not IsDBNull(dst1(0)("事業者請求額事業分").ToString) Then
-                .Cells(42, 35) = IIf(Len(dst1(0)("事業者請求額事業分").ToString) = 6, Left(dst1(0)("事業者請求額事業分").ToString, 1), "")
-                .Cells(42, 41) = IIf(Len(dst1(0)("事業者請求額事業分").ToString) = 6, Mid(dst1(0)("事業者請求額事業分").ToString, 2, 1), IIf(Len(dst1(0)("事業者請求額事業分").ToString) = 5, Left(dst1(0)("事業者請求額事業分").ToString, 1), ""))
-                .Cells(42, 47) = IIf(Len(dst1(0)("事業者請求額事業分").ToString) = 6, Mid(dst1(0)("事業者請求額事業分").ToString, 3, 1), IIf(Len(dst1(0)("事業者請求額事業分").ToString) = 5, Mid(dst1(0)("事業者請求額事業分").ToString, 2, 1), IIf(Len(dst1(0)("事業者請求額事業分").ToString) = 4, Left(dst1(0)("事業者請求額事業分").ToString, 1), "")))
-                .Cells(42, 53) = IIf(Len(dst1(0)("事業者請求額事業分").ToString) = 6, Mid(dst1(0)("事業者請求額事業分").ToString, 4, 1), IIf(Len(dst1(0)("事業者請求額事業分").ToString) = 5, Mid(dst1(0)("事業者請求額事業分").ToString, 3, 1), IIf(Len(dst1(0)("事業者請求額事業分").ToString) = 4, Mid(dst1(0)("事業者請求額事業分").ToString, 2, 1), IIf(Len(dst1(0)("事業者請求額事業分").ToString) = 3, Left(dst1(0)("事業者請求額事業分").ToString, 1), ""))))
-                .Cells(42, 59) = IIf(Len(dst1(0)("事業者請求額事業分").ToString) = 6, Mid(dst1(0)("事業者請求額事業分").ToString, 5, 1), IIf(Len(dst1(0)("事業者請求額事業分").ToString) = 5, Mid(dst1(0)("事業者請求額事業分").ToString, 4, 1), IIf(Len(dst1(0)("事業者請求額事業分").ToString) = 4, Mid(dst1(0)("事業者請求額事業分").ToString, 3, 1), IIf(Len(dst1(0)("事業者請求額事業分").ToString) = 3, Mid(dst1(0)("事業者請求額事業分").ToString, 2, 1), IIf(Len(dst1(0)("事業者請求額事業分").ToString) = 2, Left(dst1(0)("事業者請求額事業分").ToString, 1), "")))))
-                .Cells(42, 65) = Right(dst1(0)("事業者請求額事業分").ToString, 1)
+            If Not IsDBNull(dst1(0)("事業費請求額事業分").ToString) Then
+                .Cells(42, 35) = IIf(Len(dst1(0)("事業費請求額事業分").ToString) = 6, Left(dst1(0)("事業費請求額事業分").ToString, 1), "")
+                .Cells(42, 41) = IIf(Len(dst1(0)("事業費請求額事業分").ToString) = 6, Mid(dst1(0)("事業費請求額事業分").ToString, 2, 1), IIf(Len(dst1(0)("事業費請求額事業分").ToString) = 5, Left(dst1(0)("事業費請求額事業分").ToString, 1), ""))
+                .Cells(42, 47) = IIf(Len(dst1(0)("事業費請求額事業分").ToString) = 6, Mid(dst1(0)("事業費請求額事業分").ToString, 3, 1), IIf(Len(dst1(0)("事業費請求額事業分").ToString) = 5, Mid(dst1(0)("事業費請求額事業分").ToString, 2, 1), IIf(Len(dst1(0)("事業費請求額事業分").ToString) = 4, Left(dst1(0)("事業費請求額事業分").ToString, 1), "")))
+                .Cells(42, 53) = IIf(Len(dst1(0)("事業費請求額事業分").ToString) = 6, Mid(dst1(0)("事業費請求額事業分").ToString, 4, 1), IIf(Len(dst1(0)("事業費請求額事業分").ToString) = 5, Mid(dst1(0)("事業費請求額事業分").ToString, 3, 1), IIf(Len(dst1(0)("事業費請求額事業分").ToString) = 4, Mid(dst1(0)("事業費請求額事業分").ToString, 2, 1), IIf(Len(dst1(0)("事業費請求額事業分").ToString) = 3, Left(dst1(0)("事業費請求額事業分").ToString, 1), ""))))
+                .Cells(42, 59) = IIf(Len(dst1(0)("事業費請求額事業分").ToString) = 6, Mid(dst1(0)("事業費請求額事業分").ToString, 5, 1), IIf(Len(dst1(0)("事業費請求額事業分").ToString) = 5, Mid(dst1(0)("事業費請求額事業分").ToString, 4, 1), IIf(Len(dst1(0)("事業費請求額事業分").ToString) = 4, Mid(dst1(0)("事業費請求額事業分").ToString, 3, 1), IIf(Len(dst1(0)("事業費請求額事業分").ToString) = 3, Mid(dst1(0)("事業費請求額事業分").ToString, 2, 1), IIf(Len(dst1(0)("事業費請求額事業分").ToString) = 2, Left(dst1(0)("事業費請求額事業分").ToString, 1), "")))))
+                .Cells(42, 65) = Right(dst1(0)("事業費請求額事業分").ToString, 1)
             End If
 
-            If Not IsDBNull(dst1(0)("事業者請求額公費分").ToString) Then
-                .Cells(42, 71) = IIf(Len(dst1(0)("事業者請求額公費分").ToString) = 6, Left(dst1(0)("事業者請求額公費分").ToString, 1), "")
-                .Cells(42, 77) = IIf(Len(dst1(0)("事業者請求額公費分").ToString) = 6, Mid(dst1(0)("事業者請求額公費分").ToString, 2, 1), IIf(Len(dst1(0)("事業者請求額公費分").ToString) = 5, Left(dst1(0)("事業者請求額公費分").ToString, 1), ""))
-                .Cells(42, 83) = IIf(Len(dst1(0)("事業者請求額公費分").ToString) = 6, Mid(dst1(0)("事業者請求額公費分").ToString, 3, 1), IIf(Len(dst1(0)("事業者請求額公費分").ToString) = 5, Mid(dst1(0)("事業者請求額公費分").ToString, 2, 1), IIf(Len(dst1(0)("事業者請求額公費分").ToString) = 4, Left(dst1(0)("事業者請求額公費分").ToString, 1), "")))
-                .Cells(42, 89) = IIf(Len(dst1(0)("事業者請求額公費分").ToString) = 6, Mid(dst1(0)("事業者請求額公費分").ToString, 4, 1), IIf(Len(dst1(0)("事業者請求額公費分").ToString) = 5, Mid(dst1(0)("事業者請求額公費分").ToString, 3, 1), IIf(Len(dst1(0)("事業者請求額公費分").ToString) = 4, Mid(dst1(0)("事業者請求額公費分").ToString, 2, 1), IIf(Len(dst1(0)("事業者請求額公費分").ToString) = 3, Left(dst1(0)("事業者請求額公費分").ToString, 1), ""))))
-                .Cells(42, 95) = IIf(Len(dst1(0)("事業者請求額公費分").ToString) = 6, Mid(dst1(0)("事業者請求額公費分").ToString, 5, 1), IIf(Len(dst1(0)("事業者請求額公費分").ToString) = 5, Mid(dst1(0)("事業者請求額公費分").ToString, 4, 1), IIf(Len(dst1(0)("事業者請求額公費分").ToString) = 4, Mid(dst1(0)("事業者請求額公費分").ToString, 3, 1), IIf(Len(dst1(0)("事業者請求額公費分").ToString) = 3, Mid(dst1(0)("事業者請求額公費分").ToString, 2, 1), IIf(Len(dst1(0)("事業者請求額公費分").ToString) = 2, Left(dst1(0)("事業者請求額公費分").ToString, 1), "")))))
-                .Cells(42, 101) = Right(dst1(0)("事業者請求額公費分").ToString, 1)
+            If Not IsDBNull(dst1(0)("事業費請求額公費分").ToString) Then
+                .Cells(42, 71) = IIf(Len(dst1(0)("事業費請求額公費分").ToString) = 6, Left(dst1(0)("事業費請求額公費分").ToString, 1), "")
+                .Cells(42, 77) = IIf(Len(dst1(0)("事業費請求額公費分").ToString) = 6, Mid(dst1(0)("事業費請求額公費分").ToString, 2, 1), IIf(Len(dst1(0)("事業費請求額公費分").ToString) = 5, Left(dst1(0)("事業費請求額公費分").ToString, 1), ""))
+                .Cells(42, 83) = IIf(Len(dst1(0)("事業費請求額公費分").ToString) = 6, Mid(dst1(0)("事業費請求額公費分").ToString, 3, 1), IIf(Len(dst1(0)("事業費請求額公費分").ToString) = 5, Mid(dst1(0)("事業費請求額公費分").ToString, 2, 1), IIf(Len(dst1(0)("事業費請求額公費分").ToString) = 4, Left(dst1(0)("事業費請求額公費分").ToString, 1), "")))
+                .Cells(42, 89) = IIf(Len(dst1(0)("事業費請求額公費分").ToString) = 6, Mid(dst1(0)("事業費請求額公費分").ToString, 4, 1), IIf(Len(dst1(0)("事業費請求額公費分").ToString) = 5, Mid(dst1(0)("事業費請求額公費分").ToString, 3, 1), IIf(Len(dst1(0)("事業費請求額公費分").ToString) = 4, Mid(dst1(0)("事業費請求額公費分").ToString, 2, 1), IIf(Len(dst1(0)("事業費請求額公費分").ToString) = 3, Left(dst1(0)("事業費請求額公費分").ToString, 1), ""))))
+                .Cells(42, 95) = IIf(Len(dst1(0)("事業費請求額公費分").ToString) = 6, Mid(dst1(0)("事業費請求額公費分").ToString, 5, 1), IIf(Len(dst1(0)("事業費請求額公費分").ToString) = 5, Mid(dst1(0)("事業費請求額公費分").ToString, 4, 1), IIf(Len(dst1(0)("事業費請求額公費分").ToString) = 4, Mid(dst1(0)("事業費請求額公費分").ToString, 3, 1), IIf(Len(dst1(0)("事業費請求額公費分").ToString) = 3, Mid(dst1(0)("事業費請求額公費分").ToString, 2, 1), IIf(Len(dst1(0)("事業費請求額公費分").ToString) = 2, Left(dst1(0)("事業費請求額公費分").ToString, 1), "")))))
+                .Cells(42, 101) = Right(dst1(0)("事業費請求額公費分").ToString, 1)
             End If
 
             ' The first grid row maps to sheet row 20, and each further row goes one sheet row

@@ -382,4 +382,18 @@ Public Class 証明書Tests
                 Next
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub 介護予防ケアマネジメントの証明書は明細書を作らなくても単位数と単価が入る()
+        Run(Sub()
+                利用者を登録("証明七三", "総合", "介護予防ケアマネジメント", 0)
+                サービスを入力("AF1111", 1)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書22", "証明七三"))
+                ' 430 units at the 1級地 price 11.40, 90 %: claim Int(4411.8)
+                Assert.Equal("430", 枠(ws, "AI39", "AO39", "AU39", "BA39", "BG39", "BM39"))
+                Assert.Equal("1140", 枠(ws, "Y40", "AD40", "AI40", "AN40"))
+                Assert.Equal("4411", 枠(ws, "AI42", "AO42", "AU42", "BA42", "BG42", "BM42"))
+            End Sub)
+    End Sub
 End Class
