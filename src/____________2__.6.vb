@@ -184,24 +184,24 @@ Partial Module 帳票様式第二の二複数公費2作成
                 ' This uses the same nine-character layout as the certification end date:
                 ' positions 2-3, 5-6, 8 and the last character. The digit cells here are six
                 ' columns apart.
-                .Cells(22, 19) = IIf(IsDBNull(dt2(0)("受給開始日").ToString), "", Mid(dt2(0)("受給開始日").ToString, 2, 1))
-                .Cells(22, 25) = IIf(IsDBNull(dt2(0)("受給開始日").ToString), "", Mid(dt2(0)("受給開始日").ToString, 3, 1))
+                .Cells(22 + 62 * (i - 1), 19) = IIf(IsDBNull(dt2(0)("受給開始日").ToString), "", Mid(dt2(0)("受給開始日").ToString, 2, 1))
+                .Cells(22 + 62 * (i - 1), 25) = IIf(IsDBNull(dt2(0)("受給開始日").ToString), "", Mid(dt2(0)("受給開始日").ToString, 3, 1))
 
-                .Cells(22, 37) = IIf(IsDBNull(dt2(0)("受給開始日").ToString), "", Mid(dt2(0)("受給開始日").ToString, 5, 1))
-                .Cells(22, 43) = IIf(IsDBNull(dt2(0)("受給開始日").ToString), "", Mid(dt2(0)("受給開始日").ToString, 6, 1))
-                .Cells(22, 55) = IIf(IsDBNull(dt2(0)("受給開始日").ToString), "", Mid(dt2(0)("受給開始日").ToString, 8, 1))
-                .Cells(22, 61) = IIf(IsDBNull(dt2(0)("受給開始日").ToString), "", Right(dt2(0)("受給開始日").ToString, 1))
+                .Cells(22 + 62 * (i - 1), 37) = IIf(IsDBNull(dt2(0)("受給開始日").ToString), "", Mid(dt2(0)("受給開始日").ToString, 5, 1))
+                .Cells(22 + 62 * (i - 1), 43) = IIf(IsDBNull(dt2(0)("受給開始日").ToString), "", Mid(dt2(0)("受給開始日").ToString, 6, 1))
+                .Cells(22 + 62 * (i - 1), 55) = IIf(IsDBNull(dt2(0)("受給開始日").ToString), "", Mid(dt2(0)("受給開始日").ToString, 8, 1))
+                .Cells(22 + 62 * (i - 1), 61) = IIf(IsDBNull(dt2(0)("受給開始日").ToString), "", Right(dt2(0)("受給開始日").ToString, 1))
             Next
 
             ' 受給中止日
             For i = 1 To 2
                 ' The layout rule is the same as for 受給開始日.
-                .Cells(22, 91) = IIf(IsDBNull(dt2(0)("受給中止日").ToString), "", Mid(dt2(0)("受給中止日").ToString, 2, 1))
-                .Cells(22, 97) = IIf(IsDBNull(dt2(0)("受給中止日").ToString), "", Mid(dt2(0)("受給中止日").ToString, 3, 1))
-                .Cells(22, 109) = IIf(IsDBNull(dt2(0)("受給中止日").ToString), "", Mid(dt2(0)("受給中止日").ToString, 5, 1))
-                .Cells(22, 115) = IIf(IsDBNull(dt2(0)("受給中止日").ToString), "", Mid(dt2(0)("受給中止日").ToString, 6, 1))
-                .Cells(22, 127) = IIf(IsDBNull(dt2(0)("受給中止日").ToString), "", Mid(dt2(0)("受給中止日").ToString, 8, 1))
-                .Cells(22, 133) = IIf(IsDBNull(dt2(0)("受給中止日").ToString), "", Right(dt2(0)("受給中止日").ToString, 1))
+                .Cells(22 + 62 * (i - 1), 91) = IIf(IsDBNull(dt2(0)("受給中止日").ToString), "", Mid(dt2(0)("受給中止日").ToString, 2, 1))
+                .Cells(22 + 62 * (i - 1), 97) = IIf(IsDBNull(dt2(0)("受給中止日").ToString), "", Mid(dt2(0)("受給中止日").ToString, 3, 1))
+                .Cells(22 + 62 * (i - 1), 109) = IIf(IsDBNull(dt2(0)("受給中止日").ToString), "", Mid(dt2(0)("受給中止日").ToString, 5, 1))
+                .Cells(22 + 62 * (i - 1), 115) = IIf(IsDBNull(dt2(0)("受給中止日").ToString), "", Mid(dt2(0)("受給中止日").ToString, 6, 1))
+                .Cells(22 + 62 * (i - 1), 127) = IIf(IsDBNull(dt2(0)("受給中止日").ToString), "", Mid(dt2(0)("受給中止日").ToString, 8, 1))
+                .Cells(22 + 62 * (i - 1), 133) = IIf(IsDBNull(dt2(0)("受給中止日").ToString), "", Right(dt2(0)("受給中止日").ToString, 1))
             Next
 
             ' 中止理由

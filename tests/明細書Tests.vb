@@ -732,9 +732,14 @@ Public Class 明細書Tests
                 利用者を登録("明細予看", "予防", "介護予防訪問看護", 0)
                 サービスを入力("631111", 6)
                 サービスを入力("638000", 1)
+                Global.VALLATO.My.MyProject.Forms.利用者登録.txt受給開始日.Text = "H27.10.01"
                 明細書を作る()
                 失敗なく作った(1)
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第二の二複数公費）", "明細予看"))
+                ' 受給開始日 on both copies (row 22, 62 rows down on the second)
+                For Each r In {22, 84}
+                    Assert.Equal("271001", 枠(ws, "S" & r, "Y" & r, "AK" & r, "AQ" & r, "BC" & r, "BI" & r))
+                Next
                 Assert.Equal("1000001", 枠(ws, 郵便番号))
                 Assert.Equal("予防訪問看護1", 枠(ws, "F26"))
                 Assert.Equal("631111", 枠(ws, "AI26", "AL26", "AO26", "AR26", "AU26", "AX26"))
