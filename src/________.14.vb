@@ -400,7 +400,7 @@ Partial Module 帳票様式第八複数公費2作成
 
                     ' DBNull is turned into an empty cell, and any other value is written as it
                     ' comes from the grid.
-                    .Cells(23 + l + (54 * (k - 1)), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(8).Value)
+                    .Cells(23 + l + (54 * (k - 1)), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(10).Value)
 
 
                 Next k

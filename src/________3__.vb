@@ -245,7 +245,7 @@ Partial Module 帳票様式第二複数公費3作成
                 ' A null value becomes an empty cell, and any other value is written as-is. IIf
                 ' evaluates both branches, which is harmless here because reading Value does not
                 ' throw.
-                .Cells(90 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+                .Cells(90 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
             Next i
 
 

@@ -275,7 +275,7 @@ Partial Module 帳票様式第四の二複数公費2作成
 
 
                     '利用者負担額
-                    .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(8).Value)
+                    .Cells(23 + ksbnc1 + 64 * (ksbnc3 - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(ksbnc1).Cells(10).Value)
 
 
                 Next

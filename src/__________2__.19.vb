@@ -414,9 +414,9 @@ Partial Module 帳票様式第五複数公費2作成
                     xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 107) = ""
                 End If
 
-                ' Grid column 8 is copied to column 110 as it is. DBNull becomes an empty string,
+                ' Grid column 10 is copied to column 110 as it is. DBNull becomes an empty string,
                 ' because Excel cannot take a DBNull value.
-                xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(8).Value)
+                xlWorkSheet.Cells(23 + lj + (64 * (La1 - 1)), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(lj).Cells(10).Value)
             Next
         Next
 

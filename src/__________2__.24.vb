@@ -276,7 +276,7 @@ Partial Module 帳票様式第十複数公費2作成
                     End If
 
                     '支給限度１単位数(日数）
-                    .Cells(23 + gyo + ((i - 1) * 58), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(8).Value)
+                    .Cells(23 + gyo + ((i - 1) * 58), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(gyo).Cells(10).Value)
 
                 Next
 

@@ -225,7 +225,7 @@ Partial Module 帳票様式第三複数公費2作成
 
                     ' The cell is written whole instead of digit by digit, and DBNull becomes an
                     ' empty cell.
-                    .Cells(26 + i + 56 * (j - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+                    .Cells(26 + i + 56 * (j - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
                 Next
             Next
 

@@ -213,7 +213,7 @@ Partial Module 帳票様式第九複数公費2作成
 
                     ' The value is copied whole rather than split into digits. A null becomes an
                     ' empty cell.
-                    .Cells(23 + R + 61 * (I - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(8).Value) ' #　所用時間
+                    .Cells(23 + R + 61 * (I - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(10).Value) ' #　所用時間
                 Next
             Next
 

@@ -249,7 +249,7 @@ Partial Module 帳票様式第二複数公費3作成
                 End If
 
                 ' Copied unsplit into a single cell, with null written as an empty string.
-                .Cells(90 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+                .Cells(90 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
             Next
         End With

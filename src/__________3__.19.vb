@@ -211,9 +211,9 @@ Partial Module 帳票様式第五複数公費3作成
 
                 End If
 
-                ' Column 110 takes the whole Cells(8) value in a single cell, not split into
+                ' Column 110 takes the whole Cells(10) value in a single cell, not split into
                 ' digits. A DBNull is written as an empty string.
-                .Cells(87 + r, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(8).Value)
+                .Cells(87 + r, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(10).Value)
 
             Next r
 
@@ -352,7 +352,7 @@ Partial Module 帳票様式第五複数公費3作成
 
                 End If
 
-                .Cells(84 + m, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(m).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(m).Cells(8).Value)
+                .Cells(84 + m, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(m).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(m).Cells(10).Value)
 
             Next m
 
@@ -490,7 +490,7 @@ Partial Module 帳票様式第五複数公費3作成
 
                 End If
 
-                .Cells(87 + c, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(c).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(c).Cells(8).Value)
+                .Cells(87 + c, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(c).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(c).Cells(10).Value)
 
             Next c
 
@@ -625,7 +625,7 @@ Partial Module 帳票様式第五複数公費3作成
                 End If
 
 
-                .Cells(145 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+                .Cells(145 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
             Next i
 

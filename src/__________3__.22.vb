@@ -310,9 +310,9 @@ Partial Module 帳票様式第八複数公費3作成
                     .Cells(23 + i, 104) = ""
                     .Cells(23 + i, 107) = ""
                 End If
-                ' DBNull in cell 8 is written as an empty string rather than passed to Excel as a
+                ' DBNull in cell 10 is written as an empty string rather than passed to Excel as a
                 ' DBNull object.
-                .Cells(23 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+                .Cells(23 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
             Next
             ' This is the second page, rows 77 onward (23 + 54). It uses the same layout as the
             ' first, except that grid cells 4 and 5 are not carried: columns 65 to 86 are always
@@ -409,7 +409,7 @@ Partial Module 帳票様式第八複数公費3作成
                     .Cells(77 + i, 104) = ""
                     .Cells(77 + i, 107) = ""
                 End If
-                .Cells(77 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+                .Cells(77 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
             Next
             ' This is the third page, rows 131 onward (77 + 54), built the same way as the second.
             For i As Integer = 0 To 提供サービス_実績フォロー.DataGridView2.RowCount - 1
@@ -502,7 +502,7 @@ Partial Module 帳票様式第八複数公費3作成
                     .Cells(131 + i, 104) = ""
                     .Cells(131 + i, 107) = ""
                 End If
-                .Cells(131 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+                .Cells(131 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
             Next
             ' Row 54 of each 54-row block gets 3 in column 127 and the block's own index, 1 to 3,
             ' in column 136.

@@ -323,9 +323,9 @@ Partial Module 帳票様式第十複数公費3作成
                         .Cells(23 + ba + (58 * (r - 1)), 107) = ""
 
                     End If
-                    ' A DBNull in cell 8 writes an empty string, so column 110 is always
+                    ' A DBNull in cell 10 writes an empty string, so column 110 is always
                     ' overwritten.
-                    .Cells(23 + ba + (58 * (r - 1)), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(8).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(8).Value)
+                    .Cells(23 + ba + (58 * (r - 1)), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(ba).Cells(10).Value)
 
                 Next
 
@@ -485,7 +485,7 @@ Partial Module 帳票様式第十複数公費3作成
                         .Cells(81 + m + (58 * (z - 1)), 107) = ""
 
                     End If
-                    .Cells(81 + m + (58 * (z - 1)), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(m).Cells(8).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(m).Cells(8).Value)
+                    .Cells(81 + m + (58 * (z - 1)), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(m).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(m).Cells(10).Value)
                 Next
 
             Next
@@ -643,7 +643,7 @@ Partial Module 帳票様式第十複数公費3作成
                         .Cells(139 + ct + (58 * (cd - 1)), 107) = ""
 
                     End If
-                    .Cells(139 + ct + (58 * (cd - 1)), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(ct).Cells(8).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(ct).Cells(8).Value)
+                    .Cells(139 + ct + (58 * (cd - 1)), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(ct).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(ct).Cells(10).Value)
                 Next
 
                 ' Totals row per page is 31 + 58 × (ct − 1): ct = 1 gives row 31, ct = 2 gives row

@@ -216,7 +216,7 @@ Partial Module 帳票様式第四複数公費3作成
                 End If
                 ' Cell 8 is written whole into one cell rather than split into digits. DBNull
                 ' becomes an empty string.
-                .Cells(23 + GyouCount3, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(GyouCount3).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(GyouCount3).Cells(8).Value)
+                .Cells(23 + GyouCount3, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(GyouCount3).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(GyouCount3).Cells(10).Value)
 
             Next
 

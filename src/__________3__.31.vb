@@ -401,8 +401,8 @@ Partial Module 帳票様式第四複数公費3作成
                     .Cells(87 + X, 107) = ""
                 End If
 
-                ' Grid cell 8 goes to column 110, and DBNull becomes an empty string.
-                .Cells(87 + X, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(8).Value)
+                ' Grid cell 10 goes to column 110, and DBNull becomes an empty string.
+                .Cells(87 + X, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(10).Value)
             Next
 
             For z = 0 To 提供サービス_実績フォロー.DataGridView2.RowCount - 1
@@ -499,7 +499,7 @@ Partial Module 帳票様式第四複数公費3作成
                     .Cells(87 + z, 104) = ""
                     .Cells(87 + z, 107) = ""
                 End If
-                .Cells(87 + z, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(z).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(z).Cells(8).Value)
+                .Cells(87 + z, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(z).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(z).Cells(10).Value)
             Next
 
             ' Each page block is 64 rows high, with its footer at rows 64, 128 and 192. Column 115

@@ -253,7 +253,7 @@ Partial Module 帳票様式第三複数公費3作成
 
                     ' DBNull becomes an empty cell; any other value is copied as is into column
                     ' 110.
-                    .Cells(II15 + 26, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(II15).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(II15).Cells(8).Value)
+                    .Cells(II15 + 26, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(II15).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(II15).Cells(10).Value)
 
 
                 Next
@@ -261,7 +261,7 @@ Partial Module 帳票様式第三複数公費3作成
 
                 ' Second section: grid index i goes to row 88 + i. It uses the same column layout
                 ' as the first section for the name, code, From time, Cells(6), Cells(7) and
-                ' Cells(8).
+                ' Cells(10).
                 For II16 = 0 To 提供サービス_実績フォロー.DataGridView2.RowCount - 1
                     .Cells(II16 + 88, 6) = 提供サービス_実績フォロー.DataGridView2.Rows(II16).Cells(1).Value
 
@@ -366,7 +366,7 @@ Partial Module 帳票様式第三複数公費3作成
                         .Cells(II16 + 88, 104) = ""
                         .Cells(II16 + 88, 107) = ""
                     End If
-                    .Cells(II16 + 88, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(II16).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(II16).Cells(8).Value)
+                    .Cells(II16 + 88, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(II16).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(II16).Cells(10).Value)
                 Next
 
                 ' Third section: grid index i goes to row 135 + i, with the same layout and blanks
@@ -470,7 +470,7 @@ Partial Module 帳票様式第三複数公費3作成
                         .Cells(II17 + 135, 104) = ""
                         .Cells(II17 + 135, 107) = ""
                     End If
-                    .Cells(II17 + 135, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(II17).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(II17).Cells(8).Value)
+                    .Cells(II17 + 135, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(II17).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(II17).Cells(10).Value)
 
                 Next
 

@@ -232,7 +232,7 @@ Partial Module 帳票様式第九複数公費3作成
 
                     '公費給付対象単位数
 
-                    .Cells(23 + i + 58 * (j - 1), 110).Value = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+                    .Cells(23 + i + 58 * (j - 1), 110).Value = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
 
                 Next
@@ -351,7 +351,7 @@ Partial Module 帳票様式第九複数公費3作成
 
                     '公費給付対象単位数
 
-                    .Cells(84 + i + 58 * (j - 1), 110).Value = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+                    .Cells(84 + i + 58 * (j - 1), 110).Value = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
                 Next
             Next
@@ -465,7 +465,7 @@ Partial Module 帳票様式第九複数公費3作成
 
                     '公費給付対象単位数
 
-                    .Cells(145 + i + 58 * (j - 1), 110).Value = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+                    .Cells(145 + i + 58 * (j - 1), 110).Value = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
                 Next
             Next

@@ -302,7 +302,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
                     End If
                     ' A DBNull value is written as an empty cell; any other value is written as it
                     ' is.
-                    .Cells(23 + X + (54 * (y - 1)), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(8).Value)
+                    .Cells(23 + X + (54 * (y - 1)), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(X).Cells(10).Value)
 
                     y = y + 1
                 Loop

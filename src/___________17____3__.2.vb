@@ -335,8 +335,8 @@ Partial Module 帳票サービス提供証明書17複数公費3作成
                     .Cells(23 + i, 107) = ""
                 End If
 
-                ' Grid column 8 goes whole into column 110, and DBNull becomes blank.
-                .Cells(23 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+                ' Grid column 10 goes whole into column 110, and DBNull becomes blank.
+                .Cells(23 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
             Next
 
@@ -451,7 +451,7 @@ Partial Module 帳票サービス提供証明書17複数公費3作成
                     .Cells(77 + i, 107) = ""
                 End If
 
-                .Cells(77 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+                .Cells(77 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
             Next
 
@@ -564,7 +564,7 @@ Partial Module 帳票サービス提供証明書17複数公費3作成
                     .Cells(131 + i, 107) = ""
                 End If
 
-                .Cells(131 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+                .Cells(131 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
             Next
 

@@ -222,7 +222,7 @@ Partial Module 帳票サービス提供証明書18複数公費2作成
                     End If
                     ' A DBNull cell is written as an empty string, so the template cell is cleared
                     ' rather than left unchanged.
-                    .Cells(23 + 明細行 + 61 * (繰り返し - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(8).Value) '契約サービス分類
+                    .Cells(23 + 明細行 + 61 * (繰り返し - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(明細行).Cells(10).Value) '契約サービス分類
                 Next 繰り返し
             Next 明細行
 

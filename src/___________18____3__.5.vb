@@ -292,9 +292,9 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
                         .Cells(23 + 行 + 58 * (行数2 - 1), 107) = ""
                     End If
 
-                    ' Grid cell 8 is copied whole into column 110, and DBNull becomes an empty
+                    ' Grid cell 10 is copied whole into column 110, and DBNull becomes an empty
                     ' cell.
-                    .Cells(23 + 行 + 58 * (行数2 - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(8).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(8).Value)
+                    .Cells(23 + 行 + 58 * (行数2 - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(10).Value)
 
                 Next
             Next
@@ -420,7 +420,7 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
                         .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 107) = ""
                     End If
 
-                    .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(8).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(8).Value)
+                    .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(10).Value)
                 Next
             Next
 
@@ -539,7 +539,7 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
                         .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 107) = ""
                     End If
 
-                    .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(8).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(8).Value)
+                    .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(10).Value)
                 Next
             Next
 

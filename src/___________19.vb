@@ -213,7 +213,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                     End If
 
                     ' A null value is written as an empty string, so the template cell is cleared.
-                    .Cells(23 + i + 58 * (j - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+                    .Cells(23 + i + 58 * (j - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
                 Next
             Next
 

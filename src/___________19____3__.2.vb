@@ -252,7 +252,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
                     End If
 
                     ' Column 110 takes the grid value as it is, or a blank for DBNull.
-                    .Cells(23 + j + (行position) * (k - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(8).Value)
+                    .Cells(23 + j + (行position) * (k - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(10).Value)
 
                 Next
             Next
@@ -369,7 +369,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
                         .Cells(81 + j + (行position) * (k - 1), 107) = ""
                     End If
 
-                    .Cells(81 + j + (行position) * (k - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(8).Value)
+                    .Cells(81 + j + (行position) * (k - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(10).Value)
 
                 Next
             Next
@@ -484,7 +484,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
                         .Cells(139 + j + (行position) * (k - 1), 107) = ""
                     End If
 
-                    .Cells(139 + j + (行position) * (k - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(8).Value)
+                    .Cells(139 + j + (行position) * (k - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(10).Value)
 
                 Next
             Next

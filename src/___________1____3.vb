@@ -210,7 +210,7 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
                 End If
 
                 ' A null count is written as an empty cell so the template shows nothing there.
-                .Cells(90 + intRow, 110).Value = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(intRow).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(intRow).Cells(8).Value)   '(公)回数
+                .Cells(90 + intRow, 110).Value = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(intRow).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(intRow).Cells(10).Value)   '(公)回数
 
             Next
         End With

@@ -242,7 +242,7 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
                 ExcelSheet1.Cells(kijun + i, 107) = ""
             End If
             ' Cell 8 is copied whole into column 110, and a null becomes an empty cell.
-            ExcelSheet1.Cells(kijun + i, 110).Value = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+            ExcelSheet1.Cells(kijun + i, 110).Value = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
             '******************************************************************************************
 

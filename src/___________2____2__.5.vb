@@ -560,7 +560,7 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
 
                     '公費差額
 
-                    .Cells(26 + iRow + 62 * (nIndex - 1), 110).Value = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(8).Value)
+                    .Cells(26 + iRow + 62 * (nIndex - 1), 110).Value = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(iRow).Cells(10).Value)
 
                 Next
             Next

@@ -350,7 +350,7 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
                 shtWrite.Cells(26 + i, 107) = ""
             End If
             ' DBNull becomes "", and any other value goes into the cell as it is.
-            shtWrite.Cells(26 + i, 110).Value = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+            shtWrite.Cells(26 + i, 110).Value = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
         Next
 
@@ -455,7 +455,7 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
                 shtWrite.Cells(88 + i, 107) = ""
 
             End If
-            shtWrite.Cells(88 + i, 110).Value = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+            shtWrite.Cells(88 + i, 110).Value = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
             '５軽減額65
         Next
 
@@ -556,7 +556,7 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
                 shtWrite.Cells(150 + i, 104) = ""
                 shtWrite.Cells(150 + i, 107) = ""
             End If
-            shtWrite.Cells(150 + i, 110).Value = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+            shtWrite.Cells(150 + i, 110).Value = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
             '５軽減額65
         Next
         ' Each page gets a fixed 3 in column 119 and its own number 1, 2 or 3 in column 132.

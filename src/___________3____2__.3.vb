@@ -250,7 +250,7 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
 
                     ' A null in the last grid column prints as an empty cell. Any other value is
                     ' written as it is.
-                    .Cells(26 + i + 56 * (j - 1), 110).Value = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+                    .Cells(26 + i + 56 * (j - 1), 110).Value = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
                 Next j
             Next

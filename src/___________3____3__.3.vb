@@ -220,7 +220,7 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
             End If
 
             ' 合計時間 is written whole into one cell, and a null becomes an empty cell.
-            sh.Cells(26 + i, 110).Value = IIf(IsDBNull(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value), "", My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value) '合計時間
+            sh.Cells(26 + i, 110).Value = IIf(IsDBNull(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value) '合計時間
         Next
 
         ' The second block, from row 88, repeats the same grid rows. Here 介護時間 and 日常生活援助 are
@@ -322,7 +322,7 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
                 sh.Cells(88 + i, 107) = "" '中断時間5
             End If
 
-            sh.Cells(88 + i, 110).Value = IIf(IsDBNull(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value), "", My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value) '合計時間
+            sh.Cells(88 + i, 110).Value = IIf(IsDBNull(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value) '合計時間
         Next
 
         ' The third block, from row 135, follows the same rules as the block from row 88.
@@ -423,7 +423,7 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
                 sh.Cells(135 + i, 107) = "" '中断時間5
             End If
 
-            sh.Cells(135 + i, 110).Value = IIf(IsDBNull(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value), "", My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value) '合計時間
+            sh.Cells(135 + i, 110).Value = IIf(IsDBNull(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value) '合計時間
         Next
 
         ' The same four service rows are written into each of the three copies of the form: rows

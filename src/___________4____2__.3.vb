@@ -401,9 +401,9 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
                         .Cells(26 + J + (62 * (M - 1)), 107) = ""
                     End If
 
-                    ' A DBNull in Cells(8) becomes an empty string. Any other value is written as
+                    ' A DBNull in Cells(10) becomes an empty string. Any other value is written as
                     ' it is.
-                    .Cells(26 + J + (62 * (M - 1)), 110) = IIf(IsDBNull(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(8).Value) = True, "", My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(8).Value)
+                    .Cells(26 + J + (62 * (M - 1)), 110) = IIf(IsDBNull(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(10).Value) = True, "", My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(J).Cells(10).Value)
                 Next
             Next
             .Cells(52 + 10, 119) = 2 '事業者番号の最初の所

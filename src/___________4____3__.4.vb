@@ -625,8 +625,8 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
                 sheet.Cells(26 + intFor_DGV2, 107) = ""
             End If
 
-            ' Cells(8) is text placed in column 110; a null becomes empty text.
-            sheet.Cells(26 + intFor_DGV2, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(8).Value)
+            ' Cells(10) is text placed in column 110; a null becomes empty text.
+            sheet.Cells(26 + intFor_DGV2, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(10).Value)
 
         Next
 
@@ -671,7 +671,7 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
             End If
 
             ' Pages 2 and 3 always clear columns 65 to 86, so the Cells(4) and Cells(5) amounts
-            ' print on page 1 only. Cells(6), Cells(7) and Cells(8) repeat on every page.
+            ' print on page 1 only. Cells(6), Cells(7) and Cells(10) repeat on every page.
             sheet.Cells(88 + intFor_DGV2, 65) = ""
             sheet.Cells(88 + intFor_DGV2, 68) = ""
             sheet.Cells(88 + intFor_DGV2, 71) = ""
@@ -742,7 +742,7 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
                 sheet.Cells(88 + intFor_DGV2, 107) = ""
             End If
 
-            sheet.Cells(88 + intFor_DGV2, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(8).Value)
+            sheet.Cells(88 + intFor_DGV2, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(10).Value)
         Next
 
 
@@ -858,7 +858,7 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
                 sheet.Cells(135 + intFor_DGV2, 107) = ""
             End If
 
-            sheet.Cells(135 + intFor_DGV2, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(8).Value)
+            sheet.Cells(135 + intFor_DGV2, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(10).Value)
         Next
 
 

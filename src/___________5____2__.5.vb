@@ -251,7 +251,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
                 End If
 
                 ' A DBNull value becomes an empty cell. Any other value is written as it is.
-                ExcelSht.Cells(23 + I + 64 * (l - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(8).Value)
+                ExcelSht.Cells(23 + I + 64 * (l - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(I).Cells(10).Value)
 
 
             Next

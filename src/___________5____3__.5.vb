@@ -262,7 +262,7 @@ Module 帳票サービス提供証明書5複数公費3作成
 
                 ' DBNull prints as an empty cell. Any other value is written as it is into one
                 ' cell.
-                .Cells(23 + i, 110) = VB.IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+                .Cells(23 + i, 110) = VB.IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
             Next
 

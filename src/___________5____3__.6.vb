@@ -429,8 +429,8 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
                     .Cells(87 + i, 107) = ""
                 End If
 
-                ' The note box (110) in this block takes grid column 8; DBNull becomes empty.
-                .Cells(87 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+                ' The note box (110) in this block takes grid column 10; DBNull becomes empty.
+                .Cells(87 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
             Next
 
@@ -540,7 +540,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
                     .Cells(87 + i, 107) = ""
                 End If
 
-                .Cells(87 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+                .Cells(87 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
             Next
 

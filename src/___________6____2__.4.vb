@@ -213,9 +213,9 @@ Partial Module 帳票サービス提供証明書6複数公費2作成
                         .Cells(23 + i + 64 * (a - 1), 107) = ""
                     End If
 
-                    ' A DBNull in Cells(8) is written as an empty string, so the cell is blank and
+                    ' A DBNull in Cells(10) is written as an empty string, so the cell is blank and
                     ' not left with a prior value.
-                    .Cells(23 + i + 64 * (a - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+                    .Cells(23 + i + 64 * (a - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
                 Next a
 

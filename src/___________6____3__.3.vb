@@ -217,7 +217,7 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
                     .Cells(23 + r, 107) = ""
                 End If
                 ' DBNull is written as empty text, and any other value is written as it is.
-                .Cells(23 + r, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(8).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(8).Value)
+                .Cells(23 + r, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(10).Value)
             Next r
             ' Page 2 repeats page 1 from row 87, without grid columns 4 and 5.
             For r2 = 0 To 提供サービス_実績フォロー.DataGridView2.RowCount - 1
@@ -313,7 +313,7 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
                     .Cells(87 + r2, 107) = ""
                 End If
 
-                .Cells(87 + r2, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(r2).Cells(8).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(r2).Cells(8).Value)
+                .Cells(87 + r2, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(r2).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(r2).Cells(10).Value)
             Next r2
             ' Page 3 repeats page 2 from row 151.
             For r3 = 0 To 提供サービス_実績フォロー.DataGridView2.RowCount - 1
@@ -407,7 +407,7 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
                     .Cells(151 + r3, 107) = ""
                 End If
 
-                .Cells(151 + r3, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(r3).Cells(8).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(r3).Cells(8).Value)
+                .Cells(151 + r3, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(r3).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(r3).Cells(10).Value)
             Next r3
             ' The pages are 64 rows apart. Data starts at rows 23, 87 and 151, and the page
             ' numbers are at rows 64, 128 and 192. Column 115 gets the page count 3 and column 130

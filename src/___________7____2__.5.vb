@@ -457,8 +457,8 @@ Partial Module 帳票サービス提供証明書7複数公費2作成
 
                     End If
 
-                    ' Grid column 8 is copied as is, and a DB null becomes an empty cell.
-                    .Cells(23 + 行数 + (64 * (ページ - 1)), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(8).Value)
+                    ' Grid column 10 is copied as is, and a DB null becomes an empty cell.
+                    .Cells(23 + 行数 + (64 * (ページ - 1)), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(行数).Cells(10).Value)
 
                 Next
             Next

@@ -577,7 +577,7 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
 
                 ' The unit count is written whole into column 110, not split into digits. DBNull
                 ' becomes "".
-                .Cells(23 + x, 110) = Microsoft.VisualBasic.IIf(Microsoft.VisualBasic.IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(8).Value) 'サービス単位数の抽出
+                .Cells(23 + x, 110) = Microsoft.VisualBasic.IIf(Microsoft.VisualBasic.IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(10).Value) 'サービス単位数の抽出
             Next x
 
         End With

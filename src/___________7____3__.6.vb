@@ -183,7 +183,7 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
 
             End If
             ' Column 110 takes the grid value as it is. DBNull becomes an empty cell.
-            xlSheet1.Cells(87 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+            xlSheet1.Cells(87 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
         Next
 
@@ -300,7 +300,7 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
                 xlSheet1.Cells(84 + i, 107) = ""
 
             End If
-            xlSheet1.Cells(84 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+            xlSheet1.Cells(84 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
         Next
 
@@ -416,7 +416,7 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
                 xlSheet1.Cells(87 + i, 107) = ""
 
             End If
-            xlSheet1.Cells(87 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+            xlSheet1.Cells(87 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
         Next
         For i As Integer = 0 To 提供サービス_実績フォロー.DataGridView2.RowCount - 1
@@ -529,7 +529,7 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
                 xlSheet1.Cells(145 + i, 107) = ""
 
             End If
-            xlSheet1.Cells(145 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+            xlSheet1.Cells(145 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
         Next
 

@@ -220,7 +220,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                 End If
 
                 ' DBNull is replaced with an empty string before the value is written to the cell.
-                oSheet.Cells(23 + x + 62 * (y - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(8).Value)
+                oSheet.Cells(23 + x + 62 * (y - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(x).Cells(10).Value)
 
             Next
 

@@ -267,7 +267,7 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
                 End If
 
                 ' Cell 8 is copied whole into column 110, and DBNull becomes an empty cell.
-                .Cells(23 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+                .Cells(23 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
 
             Next i
@@ -386,7 +386,7 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
                     .Cells(85 + k, 107) = ""
                 End If
 
-                .Cells(85 + k, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(k).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(k).Cells(8).Value)
+                .Cells(85 + k, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(k).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(k).Cells(10).Value)
             Next k
 
             ' Section 3 follows section 2 exactly, starting at row 147.
@@ -502,7 +502,7 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
 
                 End If
 
-                .Cells(147 + l, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(8).Value)
+                .Cells(147 + l, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(l).Cells(10).Value)
             Next l
 
             ' Column 127 gets 3 on each page and column 136 gets that page's own number, 1 to 3,

@@ -216,7 +216,7 @@ Partial Module 帳票様式第四複数公費2作成
                     End If
                     ' A DBNull value is written as an empty string. Any other value is written as
                     ' it stands, without being split into digits.
-                    .Cells(23 + counter + (counter2 - 1) * 64, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(8).Value)
+                    .Cells(23 + counter + (counter2 - 1) * 64, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(counter).Cells(10).Value)
 
                 End With
 

@@ -237,9 +237,9 @@ Partial Module 帳票様式第五の二複数公費2作成
                         .Cells(23 + dgvrow + 62 * (k - 1), 104) = ""
                         .Cells(23 + dgvrow + 62 * (k - 1), 107) = ""
                     End If
-                    ' Grid column 8 is written whole, with no digit split. DBNull becomes an empty
+                    ' Grid column 10 is written whole, with no digit split. DBNull becomes an empty
                     ' cell.
-                    .Cells(23 + dgvrow + 62 * (k - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(8).Value)
+                    .Cells(23 + dgvrow + 62 * (k - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(dgvrow).Cells(10).Value)
 
                 Next
             Next

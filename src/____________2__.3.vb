@@ -392,8 +392,8 @@ Partial Module 帳票様式第三の二複数公費2作成
             .Cells(26 + 様式第三の二_公費負担者用3_開始番号 + 62 * (繰り返し2 - 1), 104) = ""
             .Cells(26 + 様式第三の二_公費負担者用3_開始番号 + 62 * (繰り返し2 - 1), 107) = ""
           End If
-          ' Grid cell 8 is copied as text, and DBNull becomes an empty string.
-          .Cells(26 + 様式第三の二_公費負担者用3_開始番号 + 62 * (繰り返し2 - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(様式第三の二_公費負担者用3_開始番号).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(様式第三の二_公費負担者用3_開始番号).Cells(8).Value)
+          ' Grid cell 10 is copied as text, and DBNull becomes an empty string.
+          .Cells(26 + 様式第三の二_公費負担者用3_開始番号 + 62 * (繰り返し2 - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(様式第三の二_公費負担者用3_開始番号).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(様式第三の二_公費負担者用3_開始番号).Cells(10).Value)
 
         Next
       Next

@@ -380,8 +380,8 @@ Partial Module 帳票様式第二の二複数公費2作成
 
                     End If
 
-                    ' Cells(8) is copied as it stands, and DBNull becomes blank.
-                    .Cells(26 + q + 62 * (r - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(8).Value)
+                    ' Cells(10) is copied as it stands, and DBNull becomes blank.
+                    .Cells(26 + q + 62 * (r - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(q).Cells(10).Value)
 
                 Next
 

@@ -363,9 +363,9 @@ Partial Module 帳票様式第二の二複数公費3作成
 
                 End If
 
-                ' Grid cell 8 goes unchanged into column 110. A null cell is written as an empty
+                ' Grid cell 10 goes unchanged into column 110. A null cell is written as an empty
                 ' string.
-                .Cells(26 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+                .Cells(26 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
             Next
 
@@ -483,7 +483,7 @@ Partial Module 帳票様式第二の二複数公費3作成
 
                 End If
 
-                .Cells(88 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+                .Cells(88 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
             Next
 
@@ -597,7 +597,7 @@ Partial Module 帳票様式第二の二複数公費3作成
 
                 End If
 
-                .Cells(150 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+                .Cells(150 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
             Next
 

@@ -245,7 +245,7 @@ Partial Module 帳票様式第四の二複数公費3作成
                     .Cells(23 + rowcnt, 107) = ""                                  '給付費明細欄【公費保険給付額】5桁目
                 End If
                 ' The household total goes unsplit into one cell. A null becomes an empty cell.
-                .Cells(23 + rowcnt, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(rowcnt).Cells(8).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(rowcnt).Cells(8).Value) '世帯合計負担額
+                .Cells(23 + rowcnt, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(rowcnt).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(rowcnt).Cells(10).Value) '世帯合計負担額
             Next rowcnt
 
             '■明細（２枚目）
@@ -346,7 +346,7 @@ Partial Module 帳票様式第四の二複数公費3作成
                     .Cells(87 + rowcnt, 104) = ""                                  '給付費明細欄【公費保険給付額】4桁目
                     .Cells(87 + rowcnt, 107) = ""                                  '給付費明細欄【公費保険給付額】5桁目
                 End If
-                .Cells(87 + rowcnt, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(rowcnt).Cells(8).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(rowcnt).Cells(8).Value) '世帯合計負担額
+                .Cells(87 + rowcnt, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(rowcnt).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(rowcnt).Cells(10).Value) '世帯合計負担額
             Next rowcnt
 
             '■明細（3枚目）
@@ -443,7 +443,7 @@ Partial Module 帳票様式第四の二複数公費3作成
                     .Cells(151 + rowcnt, 104) = ""                                  '給付費明細欄【公費保険給付額】4桁目
                     .Cells(151 + rowcnt, 107) = ""                                  '給付費明細欄【公費保険給付額】5桁目
                 End If
-                .Cells(151 + rowcnt, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(rowcnt).Cells(8).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(rowcnt).Cells(8).Value) '世帯合計負担額
+                .Cells(151 + rowcnt, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(rowcnt).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(rowcnt).Cells(10).Value) '世帯合計負担額
             Next rowcnt
 
             ' Footer of each page: the total page count 3 goes in column 115 and the sheet number

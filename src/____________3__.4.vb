@@ -442,7 +442,7 @@ Partial Module 帳票様式第三の二複数公費3作成
 
 
                 ' Cell 8 goes into column 110 as it is; DBNull becomes an empty string.
-                .Cells(26 + i16, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i16).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i16).Cells(8).Value)
+                .Cells(26 + i16, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i16).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i16).Cells(10).Value)
 
             Next i16
 
@@ -552,7 +552,7 @@ Partial Module 帳票様式第三の二複数公費3作成
                 End If
 
 
-                .Cells(88 + i17, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i17).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i17).Cells(8).Value)
+                .Cells(88 + i17, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i17).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i17).Cells(10).Value)
 
             Next i17
 
@@ -660,7 +660,7 @@ Partial Module 帳票様式第三の二複数公費3作成
                 End If
 
 
-                .Cells(135 + i18, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(8).Value)
+                .Cells(135 + i18, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(10).Value)
 
             Next i18
 

@@ -242,8 +242,8 @@ Partial Module 帳票様式第五の二複数公費3作成
                 End If
 
 
-                ' Grid cell 8 is copied whole into column 110, with null written as an empty cell.
-                .Cells(23 + r, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(8).Value)
+                ' Grid cell 10 is copied whole into column 110, with null written as an empty cell.
+                .Cells(23 + r, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(r).Cells(10).Value)
             Next
             '''''''''''''''''''''''''''''''''''''''''''''''''''''２公費目'''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
             For v = 0 To 提供サービス_実績フォロー.DataGridView2.RowCount - 1
@@ -351,7 +351,7 @@ Partial Module 帳票様式第五の二複数公費3作成
                 End If
 
 
-                .Cells(85 + v, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(v).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(v).Cells(8).Value)
+                .Cells(85 + v, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(v).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(v).Cells(10).Value)
             Next
 
             '''''''''''''''''''''''''''''''''''''''''''''''''''''３公費目'''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
@@ -459,7 +459,7 @@ Partial Module 帳票様式第五の二複数公費3作成
                 End If
 
 
-                .Cells(147 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(8).Value)
+                .Cells(147 + i, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
             Next
             ' Page markers: each of the three sections gets 3 in column 127 and its own number, 1,
             ' 2 or 3, in column 136, at rows 56, 112 and 168.

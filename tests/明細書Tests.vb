@@ -502,9 +502,12 @@ Public Class 明細書Tests
                 ' 公費1 12 (100 %), 公費2 51 (100 %)
                 利用者を登録("明細老公", "介護", "介護老人保健施設", 2, 公費1と2を入れ替える:=True)
                 サービスを入力("521111", 8)
+                Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー.摘要.Text = "緊急"
                 サービスを入力("529000", 2)
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("施設サービス介護給付費明細書（様式第九複数公費）", "明細老公"))
+                ' each line's 摘要 (column 110) on both pages, not the 整理番号
+                Assert.Equal({"", "緊急", "", "緊急"}, {枠(ws, "DF23"), 枠(ws, "DF24"), 枠(ws, "DF84"), 枠(ws, "DF85")})
                 Assert.Equal("1000001", 枠(ws, 郵便番号))
                 Assert.Equal("明細老公", 枠(ws, "U10"))
                 ' 695 × 8 + 511 × 2 = 6582 units at 10.90 yen: cost Int(71743.8), 90 %: claim Int(64568.7);
