@@ -308,29 +308,26 @@ Partial Module 帳票様式第十複数公費2作成
                 End If
 
                 If Not IsDBNull(dt1(0)("保険分請求額").ToString) Then
-                    ' These rows are fixed at 55 and not offset by i. Both passes write the same
-                    ' cells in the first copy, and the second copy's matching row is never filled
-                    ' here.
-                    .Cells(55, 88) = IIf(Len(dt1(0)("保険分請求額").ToString) = 6, Left(dt1(0)("保険分請求額").ToString, 1), "")
-                    .Cells(55, 91) = IIf(Len(dt1(0)("保険分請求額").ToString) = 6, Mid(dt1(0)("保険分請求額").ToString, 2, 1), IIf(Len(dt1(0)("保険分請求額").ToString) = 5, Left(dt1(0)("保険分請求額").ToString, 1), ""))
-                    .Cells(55, 94) = IIf(Len(dt1(0)("保険分請求額").ToString) = 6, Mid(dt1(0)("保険分請求額").ToString, 3, 1), IIf(Len(dt1(0)("保険分請求額").ToString) = 5, Mid(dt1(0)("保険分請求額").ToString, 2, 1), IIf(Len(dt1(0)("保険分請求額").ToString) = 4, Left(dt1(0)("保険分請求額").ToString, 1), "")))
-                    .Cells(55, 97) = IIf(Len(dt1(0)("保険分請求額").ToString) = 6, Mid(dt1(0)("保険分請求額").ToString, 4, 1), IIf(Len(dt1(0)("保険分請求額").ToString) = 5, Mid(dt1(0)("保険分請求額").ToString, 3, 1), IIf(Len(dt1(0)("保険分請求額").ToString) = 4, Mid(dt1(0)("保険分請求額").ToString, 2, 1), IIf(Len(dt1(0)("保険分請求額").ToString) = 3, Left(dt1(0)("保険分請求額").ToString, 1), ""))))
-                    .Cells(55, 100) = IIf(Len(dt1(0)("保険分請求額").ToString) = 6, Mid(dt1(0)("保険分請求額").ToString, 5, 1), IIf(Len(dt1(0)("保険分請求額").ToString) = 5, Mid(dt1(0)("保険分請求額").ToString, 4, 1), IIf(Len(dt1(0)("保険分請求額").ToString) = 4, Mid(dt1(0)("保険分請求額").ToString, 3, 1), IIf(Len(dt1(0)("保険分請求額").ToString) = 3, Mid(dt1(0)("保険分請求額").ToString, 2, 1), IIf(Len(dt1(0)("保険分請求額").ToString) = 2, Left(dt1(0)("保険分請求額").ToString, 1), "")))))
-                    .Cells(55, 103) = IIf(dt1(0)("保険分請求額").ToString = 0, "", Right(dt1(0)("保険分請求額").ToString, 1))
+                    .Cells(55 + 58 * (i - 1), 88) = IIf(Len(dt1(0)("保険分請求額").ToString) = 6, Left(dt1(0)("保険分請求額").ToString, 1), "")
+                    .Cells(55 + 58 * (i - 1), 91) = IIf(Len(dt1(0)("保険分請求額").ToString) = 6, Mid(dt1(0)("保険分請求額").ToString, 2, 1), IIf(Len(dt1(0)("保険分請求額").ToString) = 5, Left(dt1(0)("保険分請求額").ToString, 1), ""))
+                    .Cells(55 + 58 * (i - 1), 94) = IIf(Len(dt1(0)("保険分請求額").ToString) = 6, Mid(dt1(0)("保険分請求額").ToString, 3, 1), IIf(Len(dt1(0)("保険分請求額").ToString) = 5, Mid(dt1(0)("保険分請求額").ToString, 2, 1), IIf(Len(dt1(0)("保険分請求額").ToString) = 4, Left(dt1(0)("保険分請求額").ToString, 1), "")))
+                    .Cells(55 + 58 * (i - 1), 97) = IIf(Len(dt1(0)("保険分請求額").ToString) = 6, Mid(dt1(0)("保険分請求額").ToString, 4, 1), IIf(Len(dt1(0)("保険分請求額").ToString) = 5, Mid(dt1(0)("保険分請求額").ToString, 3, 1), IIf(Len(dt1(0)("保険分請求額").ToString) = 4, Mid(dt1(0)("保険分請求額").ToString, 2, 1), IIf(Len(dt1(0)("保険分請求額").ToString) = 3, Left(dt1(0)("保険分請求額").ToString, 1), ""))))
+                    .Cells(55 + 58 * (i - 1), 100) = IIf(Len(dt1(0)("保険分請求額").ToString) = 6, Mid(dt1(0)("保険分請求額").ToString, 5, 1), IIf(Len(dt1(0)("保険分請求額").ToString) = 5, Mid(dt1(0)("保険分請求額").ToString, 4, 1), IIf(Len(dt1(0)("保険分請求額").ToString) = 4, Mid(dt1(0)("保険分請求額").ToString, 3, 1), IIf(Len(dt1(0)("保険分請求額").ToString) = 3, Mid(dt1(0)("保険分請求額").ToString, 2, 1), IIf(Len(dt1(0)("保険分請求額").ToString) = 2, Left(dt1(0)("保険分請求額").ToString, 1), "")))))
+                    .Cells(55 + 58 * (i - 1), 103) = IIf(dt1(0)("保険分請求額").ToString = 0, "", Right(dt1(0)("保険分請求額").ToString, 1))
 
                 End If
                 '公費の部
 
 
                 If Not IsDBNull(dt1(0)("公費分請求額").ToString) Then
-                    ' This uses the same fixed row 55 as the insurance claim amount, in the public
+                    ' This uses the same row 55 as the insurance claim amount, in the public
                     ' funding columns 112 to 127.
-                    .Cells(55, 112) = IIf(Len(dt1(0)("公費分請求額").ToString) = 6, Left(dt1(0)("公費分請求額").ToString, 1), "")
-                    .Cells(55, 115) = IIf(Len(dt1(0)("公費分請求額").ToString) = 6, Mid(dt1(0)("公費分請求額").ToString, 2, 1), IIf(Len(dt1(0)("公費分請求額").ToString) = 5, Left(dt1(0)("公費分請求額").ToString, 1), ""))
-                    .Cells(55, 118) = IIf(Len(dt1(0)("公費分請求額").ToString) = 6, Mid(dt1(0)("公費分請求額").ToString, 3, 1), IIf(Len(dt1(0)("公費分請求額").ToString) = 5, Mid(dt1(0)("公費分請求額").ToString, 2, 1), IIf(Len(dt1(0)("公費分請求額").ToString) = 4, Left(dt1(0)("公費分請求額").ToString, 1), "")))
-                    .Cells(55, 121) = IIf(Len(dt1(0)("公費分請求額").ToString) = 6, Mid(dt1(0)("公費分請求額").ToString, 4, 1), IIf(Len(dt1(0)("公費分請求額").ToString) = 5, Mid(dt1(0)("公費分請求額").ToString, 3, 1), IIf(Len(dt1(0)("公費分請求額").ToString) = 4, Mid(dt1(0)("公費分請求額").ToString, 2, 1), IIf(Len(dt1(0)("公費分請求額").ToString) = 3, Left(dt1(0)("公費分請求額").ToString, 1), ""))))
-                    .Cells(55, 124) = IIf(Len(dt1(0)("公費分請求額").ToString) = 6, Mid(dt1(0)("公費分請求額").ToString, 5, 1), IIf(Len(dt1(0)("公費分請求額").ToString) = 5, Mid(dt1(0)("公費分請求額").ToString, 4, 1), IIf(Len(dt1(0)("公費分請求額").ToString) = 4, Mid(dt1(0)("公費分請求額").ToString, 3, 1), IIf(Len(dt1(0)("公費分請求額").ToString) = 3, Mid(dt1(0)("公費分請求額").ToString, 2, 1), IIf(Len(dt1(0)("公費分請求額").ToString) = 2, Left(dt1(0)("公費分請求額").ToString, 1), "")))))
-                    .Cells(55, 127) = IIf(dt1(0)("公費分請求額").ToString = 0, "", Right(dt1(0)("公費分請求額").ToString, 1))
+                    .Cells(55 + 58 * (i - 1), 112) = IIf(Len(dt1(0)("公費分請求額").ToString) = 6, Left(dt1(0)("公費分請求額").ToString, 1), "")
+                    .Cells(55 + 58 * (i - 1), 115) = IIf(Len(dt1(0)("公費分請求額").ToString) = 6, Mid(dt1(0)("公費分請求額").ToString, 2, 1), IIf(Len(dt1(0)("公費分請求額").ToString) = 5, Left(dt1(0)("公費分請求額").ToString, 1), ""))
+                    .Cells(55 + 58 * (i - 1), 118) = IIf(Len(dt1(0)("公費分請求額").ToString) = 6, Mid(dt1(0)("公費分請求額").ToString, 3, 1), IIf(Len(dt1(0)("公費分請求額").ToString) = 5, Mid(dt1(0)("公費分請求額").ToString, 2, 1), IIf(Len(dt1(0)("公費分請求額").ToString) = 4, Left(dt1(0)("公費分請求額").ToString, 1), "")))
+                    .Cells(55 + 58 * (i - 1), 121) = IIf(Len(dt1(0)("公費分請求額").ToString) = 6, Mid(dt1(0)("公費分請求額").ToString, 4, 1), IIf(Len(dt1(0)("公費分請求額").ToString) = 5, Mid(dt1(0)("公費分請求額").ToString, 3, 1), IIf(Len(dt1(0)("公費分請求額").ToString) = 4, Mid(dt1(0)("公費分請求額").ToString, 2, 1), IIf(Len(dt1(0)("公費分請求額").ToString) = 3, Left(dt1(0)("公費分請求額").ToString, 1), ""))))
+                    .Cells(55 + 58 * (i - 1), 124) = IIf(Len(dt1(0)("公費分請求額").ToString) = 6, Mid(dt1(0)("公費分請求額").ToString, 5, 1), IIf(Len(dt1(0)("公費分請求額").ToString) = 5, Mid(dt1(0)("公費分請求額").ToString, 4, 1), IIf(Len(dt1(0)("公費分請求額").ToString) = 4, Mid(dt1(0)("公費分請求額").ToString, 3, 1), IIf(Len(dt1(0)("公費分請求額").ToString) = 3, Mid(dt1(0)("公費分請求額").ToString, 2, 1), IIf(Len(dt1(0)("公費分請求額").ToString) = 2, Left(dt1(0)("公費分請求額").ToString, 1), "")))))
+                    .Cells(55 + 58 * (i - 1), 127) = IIf(dt1(0)("公費分請求額").ToString = 0, "", Right(dt1(0)("公費分請求額").ToString, 1))
 
 
                 End If
@@ -339,13 +336,12 @@ Partial Module 帳票様式第十複数公費2作成
 
 
                 If Not IsDBNull(dt1(0)("公費分本人負担月額").ToString) Then
-                    ' The monthly personal share sits on row 56 in the five co-payment boxes, and
-                    ' is also written only into the first copy.
-                    .Cells(56, 130) = IIf(Len(dt1(0)("公費分本人負担月額").ToString) = 5, Left(dt1(0)("公費分本人負担月額").ToString, 1), "")
-                    .Cells(56, 133) = IIf(Len(dt1(0)("公費分本人負担月額").ToString) = 5, Mid(dt1(0)("公費分本人負担月額").ToString, 2, 1), IIf(Len(dt1(0)("公費分本人負担月額").ToString) = 4, Left(dt1(0)("公費分本人負担月額").ToString, 1), ""))
-                    .Cells(56, 136) = IIf(Len(dt1(0)("公費分本人負担月額").ToString) = 5, Mid(dt1(0)("公費分本人負担月額").ToString, 3, 1), IIf(Len(dt1(0)("公費分本人負担月額").ToString) = 4, Mid(dt1(0)("公費分本人負担月額").ToString, 2, 1), IIf(Len(dt1(0)("公費分本人負担月額").ToString) = 3, Left(dt1(0)("公費分本人負担月額").ToString, 1), "")))
-                    .Cells(56, 139) = IIf(Len(dt1(0)("公費分本人負担月額").ToString) = 5, Mid(dt1(0)("公費分本人負担月額").ToString, 4, 1), IIf(Len(dt1(0)("公費分本人負担月額").ToString) = 4, Mid(dt1(0)("公費分本人負担月額").ToString, 3, 1), IIf(Len(dt1(0)("公費分本人負担月額").ToString) = 3, Mid(dt1(0)("公費分本人負担月額").ToString, 2, 1), IIf(Len(dt1(0)("公費分本人負担月額").ToString) = 2, Left(dt1(0)("公費分本人負担月額").ToString, 1), ""))))
-                    .Cells(56, 142) = IIf(dt1(0)("公費分本人負担月額").ToString = 0, "", Right(dt1(0)("公費分本人負担月額").ToString, 1))
+                    ' The monthly personal share sits on row 56 in the five co-payment boxes.
+                    .Cells(56 + 58 * (i - 1), 130) = IIf(Len(dt1(0)("公費分本人負担月額").ToString) = 5, Left(dt1(0)("公費分本人負担月額").ToString, 1), "")
+                    .Cells(56 + 58 * (i - 1), 133) = IIf(Len(dt1(0)("公費分本人負担月額").ToString) = 5, Mid(dt1(0)("公費分本人負担月額").ToString, 2, 1), IIf(Len(dt1(0)("公費分本人負担月額").ToString) = 4, Left(dt1(0)("公費分本人負担月額").ToString, 1), ""))
+                    .Cells(56 + 58 * (i - 1), 136) = IIf(Len(dt1(0)("公費分本人負担月額").ToString) = 5, Mid(dt1(0)("公費分本人負担月額").ToString, 3, 1), IIf(Len(dt1(0)("公費分本人負担月額").ToString) = 4, Mid(dt1(0)("公費分本人負担月額").ToString, 2, 1), IIf(Len(dt1(0)("公費分本人負担月額").ToString) = 3, Left(dt1(0)("公費分本人負担月額").ToString, 1), "")))
+                    .Cells(56 + 58 * (i - 1), 139) = IIf(Len(dt1(0)("公費分本人負担月額").ToString) = 5, Mid(dt1(0)("公費分本人負担月額").ToString, 4, 1), IIf(Len(dt1(0)("公費分本人負担月額").ToString) = 4, Mid(dt1(0)("公費分本人負担月額").ToString, 3, 1), IIf(Len(dt1(0)("公費分本人負担月額").ToString) = 3, Mid(dt1(0)("公費分本人負担月額").ToString, 2, 1), IIf(Len(dt1(0)("公費分本人負担月額").ToString) = 2, Left(dt1(0)("公費分本人負担月額").ToString, 1), ""))))
+                    .Cells(56 + 58 * (i - 1), 142) = IIf(dt1(0)("公費分本人負担月額").ToString = 0, "", Right(dt1(0)("公費分本人負担月額").ToString, 1))
 
                 End If
             Next i

@@ -455,8 +455,25 @@ Public Class 明細書Tests
         Run(Sub()
                 利用者を登録("明細療公", "介護", "介護老人療養施設", 2)
                 サービスを入力("531111", 7)
+                ' back on 利用者登録's first tab, its 負担限度 screen
+                Dim r = Global.VALLATO.My.MyProject.Forms.利用者登録
+                r.Show()
+                r.TabControl1.SelectedIndex = 0
+                Pump()
+                r.cmd負担限度表示.PerformClick()
+                Pump()
+                Dim t = Global.VALLATO.My.MyProject.Forms.特定入所者介護サービス費
+                t.Controls("txt費用単価1").Text = "1380"
+                t.Controls("txt負担限度額1").Text = "390"
+                t.Controls("txt日数1").Text = "10"
+                t.btn戻る.PerformClick()
+                Pump()
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("施設サービス介護給付費明細書（様式第十複数公費）", "明細療公"))
+                ' the 特定入所者介護サービス費 保険分請求額, (1380 − 390) × 10, on both copies (row 55, 58 rows down on the second)
+                For Each 行 In {55, 113}
+                    Assert.Equal("9900", 枠(ws, "CJ" & 行, "CM" & 行, "CP" & 行, "CS" & 行, "CV" & 行, "CY" & 行))
+                Next
                 Assert.Equal("44017", 枠(ws, "AD46", "AI46", "AN46", "AS46", "AX46"))
                 Assert.Equal({"4487", "4487"}, {枠(ws, "BY23", "CB23", "CE23", "CH23"), 枠(ws, "BY81", "CB81", "CE81", "CH81")}) ' the line's units on both copies
                 ' 公費 51 covers 療養施設: Int(4487 × 10.90 × 10 / 100)
