@@ -15,7 +15,7 @@ Public Class 証明書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("証明四郎", "証明公費", "証明老健", "証明特養", "証明居宅", "証明訪介", "証明訪看", "証明三公", "証明短生", "証明短病", "証明療養", "証明特公", "証明老公",
-                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二", "証明予三")
+                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二", "証明予三", "証明五二")
     End Sub
 
     Private Shared Sub 証明書を作る()
@@ -173,6 +173,20 @@ Public Class 証明書Tests
                 Assert.Equal({"4837", "4837"}, {枠(ws, "BY23", "CB23", "CE23", "CH23"), 枠(ws, "BY87", "CB87", "CE87", "CH87")}) ' the line's units on both copies
                 Assert.Equal("47450", 枠(ws, "AD49", "AI49", "AN49", "AS49", "AX49"))
                 Assert.Equal("5273", 枠(ws, "AI50", "AN50", "AS50", "AX50"))
+            End Sub)
+    End Sub
+    <Fact>
+    Public Sub 介護予防短期入所療養介護_医療施設等_の証明書に請求額が入る()
+        Run(Sub()
+                利用者を登録("証明五二", "予防", "介護予防短期入所療養介護(医療施設等)", 0)
+                サービスを入力("261111", 6)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書8複数公費", "証明五二"))
+                Assert.Equal("1000001", 枠(ws, 郵便番号))
+                ' 520 units × 6 = 3120 at 10.90, 90 %: claim Int(30607.2)
+                Assert.Equal("3120", 枠(ws, "Y46", "AD46", "AI46", "AN46", "AS46", "AX46"))
+                Assert.Equal("1090", 枠(ws, "Y47", "AD47", "AI47", "AN47"))
+                Assert.Equal("30607", 枠(ws, "Y49", "AD49", "AI49", "AN49", "AS49", "AX49"))
             End Sub)
     End Sub
     <Fact>
