@@ -338,9 +338,9 @@ Partial Module 帳票サービス提供証明書22作成
             ' lower. This loop runs after the totals on rows 39–42 are written. A grid with 20 or
             ' more rows therefore reaches row 39 and overwrites those totals in the shared
             ' columns.
-            If 利用者登録.opt住所地特例非対象者.Checked = True Then
+            If Not 利用者登録.opt住所地特例対象者.Checked Then
                 For 行index As Integer = 0 To 提供サービス_実績フォロー.DataGridView2.RowCount - 1
-                    .Cells(24 + 行index, 6) = 提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(1).Value
+                    .Cells(20 + 行index, 6) = 提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(1).Value
                     ' The six-character service code is split across six boxes, three columns
                     ' apart.
                     .Cells(20 + 行index, 35) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(2).Value, 1)
@@ -503,8 +503,7 @@ Partial Module 帳票サービス提供証明書22作成
                 .Cells(49, 132) = 1
             End If
             ' This layout starts at sheet row 31, so a grid row 8 or higher reaches row 39 and
-            ' overwrites the totals written above. If neither option is checked, no grid rows are
-            ' written and cells (49,119) and (49,132) keep their template values.
+            ' overwrites the totals written above.
             If 利用者登録.opt住所地特例対象者.Checked = True Then
                 For 行index As Integer = 0 To 提供サービス_実績フォロー.DataGridView2.RowCount - 1
                     .Cells(31 + 行index, 12) = 提供サービス_実績フォロー.DataGridView2.Rows(行index).Cells(1).Value

@@ -102,8 +102,8 @@ Partial Module 帳票サービス提供証明書7複数公費2作成
                     If ds9(0)("公費分単位数11").ToString = 0 Then xlSht5.Cells(35 + ((iA - 1) * 61), 86) = ""
                     If ds9(0)("公費分単位数12").ToString = 0 Then xlSht5.Cells(36 + ((iA - 1) * 61), 86) = ""
                     If ds9(0)("公費分単位数13").ToString = 0 Then xlSht5.Cells(37 + ((iA - 1) * 61), 86) = ""
-                    If ds9(0)("公費分単位数4").ToString = 0 Then xlSht5.Cells(38 + ((iA - 1) * 61), 86) = ""
-                    If ds9(0)("公費分単位数5").ToString = 0 Then xlSht5.Cells(39 + ((iA - 1) * 61), 86) = ""
+                    If ds9(0)("公費分単位数14").ToString = 0 Then xlSht5.Cells(38 + ((iA - 1) * 61), 86) = ""
+                    If ds9(0)("公費分単位数15").ToString = 0 Then xlSht5.Cells(39 + ((iA - 1) * 61), 86) = ""
                 End If
             End If
 

@@ -175,6 +175,18 @@ Public Class 証明書Tests
                 Assert.Equal("5273", 枠(ws, "AI50", "AN50", "AS50", "AX50"))
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub 公費二つの短期入所療養介護_医療施設等_の証明書は公費の単位数と請求額も入る()
+        Run(Sub()
+                利用者を登録("証明短公", "介護", "短期入所療養介護(医療施設等)", 2, 公費1と2を入れ替える:=True)
+                サービスを入力("231111", 5)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書7複数公費", "証明短公"))
+                ' 公費 12's units: 691 × 5 = 3455 on the line and in 給付単位数公費分; its claim 37659 − 33893
+                Assert.Equal({"3455", "3455", "3766"}, {枠(ws, "CT23", "CW23", "CZ23", "DC23"), 枠(ws, "BM46", "BR46", "BW46", "CB46"), 枠(ws, "BM49", "BR49", "BW49", "CB49")})
+            End Sub)
+    End Sub
     <Fact>
     Public Sub 介護老人療養施設の証明書に単位数と請求額が入る()
         Run(Sub()
@@ -395,6 +407,10 @@ Public Class 証明書Tests
                 Assert.Equal("430", 枠(ws, "AI39", "AO39", "AU39", "BA39", "BG39", "BM39"))
                 Assert.Equal("1140", 枠(ws, "Y40", "AD40", "AI40", "AN40"))
                 Assert.Equal("4411", 枠(ws, "AI42", "AO42", "AU42", "BA42", "BG42", "BM42"))
+                ' the AF1111 line on row 20: name, code, 単位数, 回数, サービス単位数
+                Assert.Equal({"介護予防ケアマネジメントA", ""}, {枠(ws, "F20"), 枠(ws, "F24")})
+                Assert.Equal("AF1111", 枠(ws, "AI20", "AL20", "AO20", "AR20", "AU20", "AX20"))
+                Assert.Equal({"430", "1", "430"}, {枠(ws, "BA20", "BD20", "BG20", "BJ20"), 枠(ws, "BM20", "BP20"), 枠(ws, "BS20", "BV20", "BY20", "CB20", "CE20", "CH20")})
             End Sub)
     End Sub
 End Class
