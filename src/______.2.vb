@@ -96,7 +96,7 @@ Module 様式第七保存
                                 ' is reported by the handler below.
                                 newrowS請求書._単位数_点数 = 提供サービス_実績フォロー.DataGridView2.Rows(0).Cells.Item(3).Value
                                 .介護給付費請求業務_H27FYTrialDataSet.請求書.Add請求書Row(newrowS請求書)
-                                提供サービス_実績フォロー.請求書TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.請求書)
+                                提供サービス_実績フォロー.請求書TableAdapter.Update(.介護給付費請求業務_H27FYTrialDataSet.請求書)
                             Catch ex As Exception
                                 MsgBox("更新が失敗しました" & vbNewLine & vbNewLine & ex.Message)
                             End Try

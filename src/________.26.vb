@@ -100,7 +100,7 @@ Module 様式第七の二保存
                                 DRow1._単位数_点数 = 提供サービス_実績フォロー.DataGridView2.Rows(0).Cells(3).Value
 
                                 利用者登録.介護給付費請求業務_H27FYTrialDataSet.請求書.Add請求書Row(DRow1)
-                                提供サービス_実績フォロー.請求書TableAdapter.Update(提供サービス_実績フォロー.介護給付費請求業務_H27FYTrialDataSet.請求書)
+                                提供サービス_実績フォロー.請求書TableAdapter.Update(利用者登録.介護給付費請求業務_H27FYTrialDataSet.請求書)
 
                             Catch ex
                                 MsgBox("更新が失敗しました" & vbCrLf & vbCrLf & ex.Message)

@@ -463,20 +463,20 @@ Module 様式第六の三保存
                     Dim サ単数 As Integer = 0
                     Dim 請求額 As Integer = 0
                     For cn As Integer = 1 To Table主.Rows.Count
-                        サ単 += IIf(IsDBNull(Table主(0)("実績計").ToString), 0, Val(Table主(0)("実績計").ToString)) * IIf(IsDBNull(Table主.Rows(0)("合成単位数").ToString), 0, Val(Table主.Rows(0)("合成単位数").ToString))
+                        サ単 += IIf(IsDBNull(Table主(cn - 1)("実績計").ToString), 0, Val(Table主(cn - 1)("実績計").ToString)) * IIf(IsDBNull(Table主.Rows(cn - 1)("合成単位数").ToString), 0, Val(Table主.Rows(cn - 1)("合成単位数").ToString))
                     Next
                     cm.CommandText = "UPDATE 様式第六 SET サービス単位数合計 ='" & サ単 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     cm.ExecuteNonQuery()
                     For cn As Integer = 1 To Table主.Rows.Count
                         If IsDBNull(str.txt公費日数の割合1.Text) = False Then
-                            公単 += IIf(IsDBNull(Table主(0)("実績計").ToString), 0, Val(Table主(0)("実績計").ToString)) * IIf(IsDBNull(Table主(0)("合成単位数").ToString), 0, Val(Table主(0)("合成単位数").ToString)) * Val(str.txt公費日数の割合1.Text)
+                            公単 += IIf(IsDBNull(Table主(cn - 1)("実績計").ToString), 0, Val(Table主(cn - 1)("実績計").ToString)) * IIf(IsDBNull(Table主(cn - 1)("合成単位数").ToString), 0, Val(Table主(cn - 1)("合成単位数").ToString)) * Val(str.txt公費日数の割合1.Text)
                         End If
                     Next
                     cm.CommandText = "UPDATE 様式第六 SET 公費対象単位数合計 ='" & 公単 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     cm.ExecuteNonQuery()
                     サ単数 = 0
                     For cn As Integer = 1 To Table主.Rows.Count
-                        サ単数 += Val(Table主(0)("実績計").ToString) * Val(Table主(0)("合成単位数").ToString) * CInt(1 - IIf(IsDBNull(Table主(0)("割引率").ToString), 0, Val(Table主(0)("割引率").ToString)))
+                        サ単数 += Val(Table主(cn - 1)("実績計").ToString) * Val(Table主(cn - 1)("合成単位数").ToString) * CInt(1 - IIf(IsDBNull(Table主(cn - 1)("割引率").ToString), 0, Val(Table主(cn - 1)("割引率").ToString)))
                     Next
                     ' This write replaces the サービス単位数合計 written at the earlier step, and it puts
                     ' the same figure into 単位数合計保険分.

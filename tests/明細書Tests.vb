@@ -283,6 +283,10 @@ Public Class 明細書Tests
                 Assert.Equal("1042", 枠(ws, "BM29", "BQ29", "BU29", "BY29"))
                 Assert.Equal("1042", 枠(ws, "DY29", "EC29", "EG29", "EK29"))
                 Assert.Equal("11878", 枠(ws, "DU31", "DY31", "EC31", "EG31", "EK31"))
+                ' and one 請求書 row with the units
+                Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+                g.請求書TableAdapter.Fill(g.介護給付費請求業務_H27FYTrialDataSet.請求書)
+                Assert.Equal(1042, g.介護給付費請求業務_H27FYTrialDataSet.請求書.Single()._単位数_点数)
             End Sub)
     End Sub
 
@@ -572,12 +576,17 @@ Public Class 明細書Tests
     Public Sub 特定施設入居者生活介護の明細書に単位数が入る()
         Run(Sub()
                 利用者を登録("明細特定", "介護", "特定施設入居者生活介護", 0)
-                サービスを入力("331111", 7)
+                サービスを入力("331111", 10)
+                サービスを入力("331121", 4)
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第六の三）", "明細特定"))
                 Assert.Equal("明細特定", 枠(ws, "U10"))
-                Assert.Equal("3731", 枠(ws, "AI39", "AN39", "AS39", "AX39"))
+                ' every line counts: 533 × 10 + 597 × 4 = 7718 units at 10.90, 90 %: Int(84126 × 0.9)
+                Assert.Equal("7718", 枠(ws, "BS36", "BV36", "BY36", "CB36", "CE36", "CH36"))
+                Assert.Equal("7718", 枠(ws, "AD39", "AI39", "AN39", "AS39", "AX39"))
                 Assert.Equal("1090", 枠(ws, "Y40", "AD40", "AI40", "AN40"))
+                Assert.Equal("75713", 枠(ws, "AD42", "AI42", "AN42", "AS42", "AX42"))
+                Assert.Equal(7718, 請求書の行()._単位数_点数)
             End Sub)
     End Sub
 
