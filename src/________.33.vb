@@ -62,10 +62,9 @@ Partial Module 様式第四の二保存
             da10.SelectCommand.Parameters.AddWithValue("サービス提供年月", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
             Dim ds10 As New DataTable()
             da10.Fill(ds10)
-            ' ds1 is filled once, before any UPDATE below, and is never refilled. Every ds1(0)
-            ' read in this block therefore sees the row as it stood when 保存2 started, not the
-            ' values written earlier in the same call. Reading back a column written here needs a
-            ' fresh Fill.
+            ' ds1 is filled here, before any UPDATE below, and filled again only for the 請求書 step.
+            ' Every ds1(0) read in this block therefore sees the row as it stood when 保存2 started,
+            ' not the values written earlier in the same call.
             If ds1.Rows.Count <> 0 Then
                 ' Unqualified names with a leading dot inside this block refer to controls on
                 ' 利用者登録. The key and month used in the WHERE clauses come from 提供サービス_実績フォロー.
@@ -221,10 +220,11 @@ Partial Module 様式第四の二保存
 
                         cmd.CommandText = "UPDATE 様式第四 SET 計画単位数 ='" & num & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cmd.ExecuteNonQuery()
-                        ' Limit-managed units are the first ds9 total minus the first ds6 total,
-                        ' e.g. 4240 − 240 = 4000; with no 9000 code ds6 has no row and 0 is taken.
-                        Dim 限度額管理対象外 As String = If(ds6.Rows.Count = 0, "", ds6(0)("限度額管理対象外単位数").ToString)
-                        cmd.CommandText = "UPDATE 様式第四 SET 限度額管理対象単位数 ='" & ds9(0)("サービス単位数").ToString - Val(限度額管理対象外) & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        ' Limit-managed units are the plan units less the 9000 code's units, which
+                        ' ds9 holds under that code (ds6's sum reads 単位数, which no line holds), e.g.
+                        ' 4240 − 240 = 4000; with no 9000 code ds6 has no row and 0 is taken.
+                        Dim 限度額管理対象外 As String = If(ds6.Rows.Count = 0, "", ds9.Select("サービスコード = '" & ds6(0)("サービスコード").ToString & "'")(0)("サービス単位数").ToString)
+                        cmd.CommandText = "UPDATE 様式第四 SET 限度額管理対象単位数 ='" & num - Val(限度額管理対象外) & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cmd.ExecuteNonQuery()
 
                         If IsDBNull(限度額管理対象外) = False Then
@@ -623,8 +623,9 @@ Partial Module 様式第四の二保存
                     End Try
                 End With
             End If
-            ' This runs only when an invoice row for this 整理番号 and month was found. It also reads
-            ' ds1(0), so an empty ds1 throws into the Catch.
+            ' This runs only when an invoice row for this 整理番号 and month was found. It reads
+            ' ds1(0) again, as the UPDATEs above left it, so an empty ds1 throws into the Catch.
+            ds1.Clear() : da1.Fill(ds1)
             If ds10.Rows.Count > 0 Then
                 Dim cn1 As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
                 Try
@@ -648,7 +649,7 @@ Partial Module 様式第四の二保存
                     cmd.Parameters.AddWithValue("単位数_点数", IIf(IsDBNull(ds1(0)("計画単位数").ToString), "", ds1(0)("計画単位数").ToString))
                     cmd.ExecuteNonQuery()
                     cmd.Parameters.Clear()
-                    ' Like every ds1 read, these come from the row as it was before this save.
+                    ' These are the amounts the 明細書 prints, as this save left them.
                     Dim num8 As Integer = Val(ds1(0)("保険請求額保険分").ToString)
                     Dim num1 As Integer
                     If IsDBNull(ds1(0)("保険請求額公費分").ToString) = False Then
@@ -658,8 +659,7 @@ Partial Module 様式第四の二保存
                     End If
                     Dim num2 As Integer = Val(ds1(0)("利用者負担額保険分").ToString)
                     ' 費用合計 is the insurance claim plus the public claim plus the user share, e.g.
-                    ' 36000 + 2000 + 4288 = 42288. All three come from the ds1 snapshot, so they
-                    ' are the 様式第四 figures as they stood before this save recalculated them.
+                    ' 36000 + 2000 + 4288 = 42288.
                     cmd.CommandText = "UPDATE 請求書 SET 保険請求額='" & num8 & "', " & "費用合計 ='" & Int(num8 + num1 + num2) & "' " & "WHERE 整理番号 =" & Val(利用者登録.txt整理番号.Text)
                     cmd.ExecuteNonQuery()
                     If IsDBNull(ds1(0)("公費負担者番号").ToString) = False Then

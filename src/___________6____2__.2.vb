@@ -446,9 +446,9 @@ Partial Module 帳票サービス提供証明書6複数公費2作成
                     ' floor(public units × unit price × (payer-2 rate − insurance rate) /
                     ' 100) − public user burden. For example, 1000 units at 10.84 with payer-2
                     ' rate 100 and insurance rate 90 gives 10840 × 10 / 100 = 1084, minus a
-                    ' burden of 0, so 1084. Int rounds toward negative infinity before CInt, and
-                    ' an empty field in this formula throws on conversion.
-                    strbox = CInt(Int(mydatatable(0)("給付単位数公費分").ToString * mydatatable(0)("単位数単価").ToString * (Val(mydatatable(0)("公費2給付率").ToString) - Val(mydatatable(0)("保険給付率").ToString)) / 100) - mydatatable(0)("利用者負担額公費分").ToString)
+                    ' burden of 0, so 1084. Int rounds toward negative infinity before CInt. Val
+                    ' turns blank public units or burden (no 公費) into 0; a blank unit price throws.
+                    strbox = CInt(Int(Val(mydatatable(0)("給付単位数公費分").ToString) * mydatatable(0)("単位数単価").ToString * (Val(mydatatable(0)("公費2給付率").ToString) - Val(mydatatable(0)("保険給付率").ToString)) / 100) - Val(mydatatable(0)("利用者負担額公費分").ToString))
 
 
                     If Not IsDBNull(strbox) Then

@@ -194,7 +194,7 @@ Public Class 明細書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("明細四郎", "明細公費", "明細居宅", "明細老健", "明細三公", "明細訪介", "明細訪看", "明細短生", "明細短病", "明細病三", "明細療養", "明細療公", "明細特養", "明細特公", "明細老公", "明細GH", "明細特定",
-                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二", "明細予看", "明細七三", "明細予二")
+                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二", "明細四公", "明細予看", "明細七三", "明細予二")
     End Sub
 
     Private Shared Sub 明細書を作る()
@@ -811,15 +811,42 @@ Public Class 明細書Tests
         Run(Sub()
                 利用者を登録("明細四二", "予防", "介護予防短期入所療養介護(介護老人保健施設)", 0)
                 サービスを入力("251111", 7)
+                サービスを入力("259000", 1)
                 明細書を作る()
                 Assert.Empty(Messages.Where(Function(m) m.Contains("失敗") OrElse m.Contains("not valid")))
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第四の二複数公費）", "明細四二"))
                 Assert.Equal("1000001", 枠(ws, 郵便番号))
                 Assert.Equal({"4025", "4025"}, {枠(ws, "BY23", "CB23", "CE23", "CH23"), 枠(ws, "BY87", "CB87", "CE87", "CH87")}) ' the line's units on both copies
+                ' 計画 4025 + the 259000 line's 511 = 4536; the 511 is outside the limit, the 4025 within it
+                Assert.Equal("4536", 枠(ws, "Y46", "AD46", "AI46", "AN46", "AS46", "AX46"))
+                Assert.Equal("4025", 枠(ws, "Y47", "AD47", "AI47", "AN47", "AS47", "AX47"))
+                Assert.Equal("511", 枠(ws, "Y48", "AD48", "AI48", "AN48", "AS48", "AX48"))
                 ' 575 units × 7 = 4025 at the 1級地 price 10.90, 90 %: 39484.95, the larger rounding kept
                 Assert.Equal("4025", 枠(ws, "Y49", "AD49", "AI49", "AN49", "AS49", "AX49"))
                 Assert.Equal("1090", 枠(ws, "Y50", "AD50", "AI50", "AN50"))
                 Assert.Equal("39485", 枠(ws, "Y52", "AD52", "AI52", "AN52", "AS52", "AX52"))
+                Assert.Equal("4387", 枠(ws, "Y53", "AD53", "AI53", "AN53", "AS53", "AX53"))
+                ' the 請求書 row holds the 明細書's units and amounts: Int(4025 × 10.90) = 43872 = 39485 + 4387
+                Dim r = 請求書の行()
+                Assert.Equal({4536, 43872, 39485, 0, 4387}, {r._単位数_点数, r.費用合計, r.保険請求額, r.公費請求額, r.利用者負担額})
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費のある介護予防短期入所療養介護_老健_の明細書ができる()
+        Run(Sub()
+                ' 保存 put the 公費給付 row's blank 短期入所療養介護本人負担額 into the Integer 利用者負担額公費分 and
+                ' stopped, so 様式第四1 read a 様式第四 row that was never added
+                利用者を登録("明細四公", "予防", "介護予防短期入所療養介護(介護老人保健施設)", 1, 公費1と2を入れ替える:=True)
+                サービスを入力("251111", 5)
+                明細書を作る()
+                失敗なく作った(1)
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第四の二複数公費）", "明細四公"))
+                Assert.Equal("12131010", 枠(ws, "X3", "AC3", "AH3", "AM3", "AR3", "AW3", "BB3", "BG3"))
+                ' 575 × 5 = 2875 units, 公費 too; the 公費 claims the 10 % the insurance leaves: Int(31337 × 0.1)
+                Assert.Equal("2875", 枠(ws, "Y49", "AD49", "AI49", "AN49", "AS49", "AX49"))
+                Assert.Equal("2875", 枠(ws, "BM49", "BR49", "BW49", "CB49"))
+                Assert.Equal("3133", 枠(ws, "BM52", "BR52", "BW52", "CB52"))
             End Sub)
     End Sub
 

@@ -15,7 +15,7 @@ Public Class 証明書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("証明四郎", "証明公費", "証明老健", "証明特養", "証明居宅", "証明訪介", "証明訪看", "証明三公", "証明短生", "証明短病", "証明療養", "証明特公", "証明老公",
-                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二", "証明予三")
+                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二", "証明予三", "証明予老")
     End Sub
 
     Private Shared Sub 証明書を作る()
@@ -173,6 +173,22 @@ Public Class 証明書Tests
                 Assert.Equal({"4837", "4837"}, {枠(ws, "BY23", "CB23", "CE23", "CH23"), 枠(ws, "BY87", "CB87", "CE87", "CH87")}) ' the line's units on both copies
                 Assert.Equal("47450", 枠(ws, "AD49", "AI49", "AN49", "AS49", "AX49"))
                 Assert.Equal("5273", 枠(ws, "AI50", "AN50", "AS50", "AX50"))
+            End Sub)
+    End Sub
+    <Fact>
+    Public Sub 介護予防短期入所療養介護_老健_の証明書に請求額が入る()
+        Run(Sub()
+                利用者を登録("証明予老", "予防", "介護予防短期入所療養介護(介護老人保健施設)", 0)
+                サービスを入力("251111", 3)
+                サービスを入力("259000", 1)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書6複数公費", "証明予老"))
+                Assert.Equal("1000001", 枠(ws, 郵便番号))
+                Assert.Equal("予防短期療養老健1", 枠(ws, "F23"))
+                Assert.Equal({"1725", "1725"}, {枠(ws, "BY23", "CB23", "CE23", "CH23"), 枠(ws, "BY87", "CB87", "CE87", "CH87")}) ' the line's units on both copies
+                ' 575 × 3 = 1725 units at 10.90, 90 %: claim 16922 (the larger rounding), user Int(18802.5 − 16922)
+                Assert.Equal("16922", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
+                Assert.Equal("1880", 枠(ws, "AI53", "AN53", "AS53", "AX53"))
             End Sub)
     End Sub
     <Fact>
