@@ -6,7 +6,7 @@ Imports System.Data.OleDb
 ''' </summary>
 Module 様式第七保存
     ''' <summary>
-    ''' Does nothing unless the service code starts with 43. With no Form 7 row for the 整理番号 it
+    ''' Does nothing unless the service code starts with 43 or 46. With no Form 7 row for the 整理番号 it
     ''' inserts one and may add a billing row; then it fills the row with this month's services.
     ''' </summary>
     Sub 保存1()
@@ -22,15 +22,16 @@ Module 様式第七保存
         Dim dt3 As DataTable
         Dim dt4 As DataTable
 
-        If 提供サービス_実績フォロー.txtサービスコード.Text Like "43*" Then
+        If 提供サービス_実績フォロー.txtサービスコード.Text Like "4[36]*" Then
             ' Val turns a non-numeric 整理番号 into 0, so the query then looks for record 0 rather
             ' than failing.
             da1 = New OleDbDataAdapter("SELECT * FROM 様式第七 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text), cn)
             dt1 = New DataTable
             da1.Fill(dt1)
-            ' OleDb binds parameters by position, so the single ? is 実施年月; the 整理番号 is
-            ' concatenated into the text.
-            da2 = New OleDbDataAdapter("SELECT 共通項目.整理番号, 共通項目.保険者番号, 共通項目.介護支援事業所番号, 共通項目.介護支援事業所, 共通項目.介護支援事業所郵便番号, 共通項目.介護支援事業所所在地, 共通項目.介護支援事業所連絡先, 共通項目.被保険者番号, 共通項目.公費受給者番号1, 共通項目.介護区分, 共通項目.氏名, 共通項目.よみ, 共通項目.生年月日, 共通項目.性別, 共通項目.認定有効期間開始, 共通項目.認定有効期間終了, 共通項目.居宅サービス計画作成依頼届出月日, 共通項目.給付, 介護記録サブ.サービスコード, 介護記録サブ.合成単位数, 介護給付費単位数サービスコード.サービス内容略称, 介護記録サブ.実績計, 介護記録サブ.実施年月 FROM (共通項目 INNER JOIN 介護記録サブ ON 共通項目.整理番号 = 介護記録サブ.整理番号) INNER JOIN 介護給付費単位数サービスコード ON 介護記録サブ.サービスコード = 介護給付費単位数サービスコード.サービスコード GROUP BY 共通項目.整理番号, 共通項目.保険者番号, 共通項目.介護支援事業所番号, 共通項目.介護支援事業所, 共通項目.介護支援事業所郵便番号, 共通項目.介護支援事業所所在地, 共通項目.介護支援事業所連絡先, 共通項目.被保険者番号, 共通項目.公費受給者番号1, 共通項目.介護区分, 共通項目.氏名, 共通項目.よみ, 共通項目.生年月日, 共通項目.性別, 共通項目.認定有効期間開始, 共通項目.認定有効期間終了, 共通項目.居宅サービス計画作成依頼届出月日, 共通項目.給付, 介護記録サブ.サービスコード, 介護記録サブ.合成単位数, 介護給付費単位数サービスコード.サービス内容略称, 介護記録サブ.実績計, 介護記録サブ.実施年月 HAVING 介護記録サブ.サービスコード Like '43%' AND 介護記録サブ.実施年月=? AND 共通項目.整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text), cn)
+            ' OleDb binds parameters by position, so the first ? is the code's kind (43 or 46) and the
+            ' second is 実施年月; the 整理番号 is concatenated into the text.
+            da2 = New OleDbDataAdapter("SELECT 共通項目.整理番号, 共通項目.保険者番号, 共通項目.介護支援事業所番号, 共通項目.介護支援事業所, 共通項目.介護支援事業所郵便番号, 共通項目.介護支援事業所所在地, 共通項目.介護支援事業所連絡先, 共通項目.被保険者番号, 共通項目.公費受給者番号1, 共通項目.介護区分, 共通項目.氏名, 共通項目.よみ, 共通項目.生年月日, 共通項目.性別, 共通項目.認定有効期間開始, 共通項目.認定有効期間終了, 共通項目.居宅サービス計画作成依頼届出月日, 共通項目.給付, 介護記録サブ.サービスコード, 介護記録サブ.合成単位数, 介護給付費単位数サービスコード.サービス内容略称, 介護記録サブ.実績計, 介護記録サブ.実施年月 FROM (共通項目 INNER JOIN 介護記録サブ ON 共通項目.整理番号 = 介護記録サブ.整理番号) INNER JOIN 介護給付費単位数サービスコード ON 介護記録サブ.サービスコード = 介護給付費単位数サービスコード.サービスコード GROUP BY 共通項目.整理番号, 共通項目.保険者番号, 共通項目.介護支援事業所番号, 共通項目.介護支援事業所, 共通項目.介護支援事業所郵便番号, 共通項目.介護支援事業所所在地, 共通項目.介護支援事業所連絡先, 共通項目.被保険者番号, 共通項目.公費受給者番号1, 共通項目.介護区分, 共通項目.氏名, 共通項目.よみ, 共通項目.生年月日, 共通項目.性別, 共通項目.認定有効期間開始, 共通項目.認定有効期間終了, 共通項目.居宅サービス計画作成依頼届出月日, 共通項目.給付, 介護記録サブ.サービスコード, 介護記録サブ.合成単位数, 介護給付費単位数サービスコード.サービス内容略称, 介護記録サブ.実績計, 介護記録サブ.実施年月 HAVING 介護記録サブ.サービスコード Like ? AND 介護記録サブ.実施年月=? AND 共通項目.整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text), cn)
+            da2.SelectCommand.Parameters.AddWithValue("?", Left(提供サービス_実績フォロー.txtサービスコード.Text, 2) & "%")
             da2.SelectCommand.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
             dt2 = New DataTable
             da2.Fill(dt2)
@@ -153,7 +154,8 @@ Module 様式第七保存
 
                             ' The row is read as dt5(0). txt級地区分 must name one of its columns,
                             ' otherwise the lookup throws.
-                            da5 = New OleDbDataAdapter("SELECT 地域区分.* From 地域区分 WHERE (((地域区分.サービス種類コード)=43));", cn)
+                            da5 = New OleDbDataAdapter("SELECT 地域区分.* From 地域区分 WHERE (((地域区分.サービス種類コード)=?));", cn)
+                            da5.SelectCommand.Parameters.AddWithValue("?", Val(Left(提供サービス_実績フォロー.txtサービスコード.Text, 2)))
                             dt5 = New DataTable
                             da5.Fill(dt5)
                             ' Each pass updates the same record, keyed only by 整理番号, so after the

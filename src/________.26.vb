@@ -11,21 +11,22 @@ Module 様式第七の二保存
     End Function
 
     ''' <summary>
-    ''' Does nothing unless the service code starts with 43. A client with no row in 様式第七 gets a new
+    ''' Does nothing unless the service code starts with 43 or 46. A client with no row in 様式第七 gets a new
     ''' statement row; otherwise the existing rows are updated.
     ''' </summary>
     Public Sub 保存1()
         Dim DbConnection As New System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
-        If 提供サービス_実績フォロー.txtサービスコード.Text Like "43*" Then
+        If 提供サービス_実績フォロー.txtサービスコード.Text Like "4[36]*" Then
 
             ' Val makes the number numeric, so text that is not a number looks up 0.
             Dim DbDataAdapter1 As New System.Data.OleDb.OleDbDataAdapter("SELECT * FROM 様式第七 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text), DbConnection)
             Dim RirekiTable1 As New System.Data.DataTable
             DbDataAdapter1.Fill(RirekiTable1)
 
-            ' Only records with a 43 code for the selected month are returned. Each returned row
-            ' drives one pass of the update loop below.
-            Dim DbDataAdapter2 As New System.Data.OleDb.OleDbDataAdapter("SELECT 共通項目.整理番号, 共通項目.保険者番号, 共通項目.介護支援事業所番号, 共通項目.介護支援事業所, 共通項目.介護支援事業所郵便番号, 共通項目.介護支援事業所所在地, 共通項目.介護支援事業所連絡先, 共通項目.被保険者番号, 共通項目.公費受給者番号1, 共通項目.介護区分, 共通項目.氏名, 共通項目.よみ, 共通項目.生年月日, 共通項目.性別, 共通項目.認定有効期間開始, 共通項目.認定有効期間終了, 共通項目.居宅サービス計画作成依頼届出月日, 共通項目.給付, 介護記録サブ.サービスコード, 介護記録サブ.合成単位数, 介護給付費単位数サービスコード.サービス内容略称, 介護記録サブ.実績計, 介護記録サブ.実施年月 FROM (共通項目 INNER JOIN 介護記録サブ ON 共通項目.整理番号 = 介護記録サブ.整理番号) INNER JOIN 介護給付費単位数サービスコード ON 介護記録サブ.サービスコード = 介護給付費単位数サービスコード.サービスコード GROUP BY 共通項目.整理番号, 共通項目.保険者番号, 共通項目.介護支援事業所番号, 共通項目.介護支援事業所, 共通項目.介護支援事業所郵便番号, 共通項目.介護支援事業所所在地, 共通項目.介護支援事業所連絡先, 共通項目.被保険者番号, 共通項目.公費受給者番号1, 共通項目.介護区分, 共通項目.氏名, 共通項目.よみ, 共通項目.生年月日, 共通項目.性別, 共通項目.認定有効期間開始, 共通項目.認定有効期間終了, 共通項目.居宅サービス計画作成依頼届出月日, 共通項目.給付, 介護記録サブ.サービスコード, 介護記録サブ.合成単位数, 介護給付費単位数サービスコード.サービス内容略称, 介護記録サブ.実績計, 介護記録サブ.実施年月 HAVING 介護記録サブ.サービスコード Like '43%' AND 介護記録サブ.実施年月='" & SqlText(提供サービス_実績フォロー.cbo実施年月.Text) & "' AND 共通項目.整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text), DbConnection)
+            ' Only records with a code of the same kind (43 or 46) for the selected month are
+            ' returned. Each returned row drives one pass of the update loop below.
+            Dim DbDataAdapter2 As New System.Data.OleDb.OleDbDataAdapter("SELECT 共通項目.整理番号, 共通項目.保険者番号, 共通項目.介護支援事業所番号, 共通項目.介護支援事業所, 共通項目.介護支援事業所郵便番号, 共通項目.介護支援事業所所在地, 共通項目.介護支援事業所連絡先, 共通項目.被保険者番号, 共通項目.公費受給者番号1, 共通項目.介護区分, 共通項目.氏名, 共通項目.よみ, 共通項目.生年月日, 共通項目.性別, 共通項目.認定有効期間開始, 共通項目.認定有効期間終了, 共通項目.居宅サービス計画作成依頼届出月日, 共通項目.給付, 介護記録サブ.サービスコード, 介護記録サブ.合成単位数, 介護給付費単位数サービスコード.サービス内容略称, 介護記録サブ.実績計, 介護記録サブ.実施年月 FROM (共通項目 INNER JOIN 介護記録サブ ON 共通項目.整理番号 = 介護記録サブ.整理番号) INNER JOIN 介護給付費単位数サービスコード ON 介護記録サブ.サービスコード = 介護給付費単位数サービスコード.サービスコード GROUP BY 共通項目.整理番号, 共通項目.保険者番号, 共通項目.介護支援事業所番号, 共通項目.介護支援事業所, 共通項目.介護支援事業所郵便番号, 共通項目.介護支援事業所所在地, 共通項目.介護支援事業所連絡先, 共通項目.被保険者番号, 共通項目.公費受給者番号1, 共通項目.介護区分, 共通項目.氏名, 共通項目.よみ, 共通項目.生年月日, 共通項目.性別, 共通項目.認定有効期間開始, 共通項目.認定有効期間終了, 共通項目.居宅サービス計画作成依頼届出月日, 共通項目.給付, 介護記録サブ.サービスコード, 介護記録サブ.合成単位数, 介護給付費単位数サービスコード.サービス内容略称, 介護記録サブ.実績計, 介護記録サブ.実施年月 HAVING 介護記録サブ.サービスコード Like ? AND 介護記録サブ.実施年月='" & SqlText(提供サービス_実績フォロー.cbo実施年月.Text) & "' AND 共通項目.整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text), DbConnection)
+            DbDataAdapter2.SelectCommand.Parameters.AddWithValue("?", Left(提供サービス_実績フォロー.txtサービスコード.Text, 2) & "%")
             Dim RirekiTable2 As New System.Data.DataTable
             DbDataAdapter2.Fill(RirekiTable2)
 
@@ -155,14 +156,15 @@ Module 様式第七の二保存
                         cmd1.ExecuteNonQuery()
 
                         '地域区分テーブル取得
-                        Dim DbDataAdapter9 As New System.Data.OleDb.OleDbDataAdapter("SELECT 地域区分.* From 地域区分 WHERE (((地域区分.サービス種類コード)=43));", DbConnection)
+                        Dim DbDataAdapter9 As New System.Data.OleDb.OleDbDataAdapter("SELECT 地域区分.* From 地域区分 WHERE (((地域区分.サービス種類コード)=?));", DbConnection)
+                        DbDataAdapter9.SelectCommand.Parameters.AddWithValue("?", Val(Left(提供サービス_実績フォロー.txtサービスコード.Text, 2)))
                         Dim RirekiTable9 As New System.Data.DataTable
                         DbDataAdapter9.Fill(RirekiTable9)
 
                         '介護給付費単位サービスコード
                         For r = 0 To RirekiTable2.Rows.Count - 1
 
-                            ' Each pass overwrites the same rows, so when several 43 codes exist
+                            ' Each pass overwrites the same rows, so when several codes exist
                             ' the last one's values remain. For example, 1000 units × 1 time =
                             ' 1000 service units. Multiplied by a region factor of 10.84, that
                             ' gives 10840. DataGridView2 needs at least as many rows as

@@ -194,7 +194,7 @@ Public Class 明細書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("明細四郎", "明細公費", "明細居宅", "明細老健", "明細三公", "明細訪介", "明細訪看", "明細短生", "明細短病", "明細病三", "明細療養", "明細療公", "明細特養", "明細特公", "明細老公", "明細GH", "明細特定",
-                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二", "明細予看", "明細七三", "明細予二")
+                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二", "明細予看", "明細七三", "明細予二", "明細予支")
     End Sub
 
     Private Shared Sub 明細書を作る()
@@ -287,6 +287,24 @@ Public Class 明細書Tests
                 Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
                 g.請求書TableAdapter.Fill(g.介護給付費請求業務_H27FYTrialDataSet.請求書)
                 Assert.Equal(1042, g.介護給付費請求業務_H27FYTrialDataSet.請求書.Single()._単位数_点数)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 介護予防支援の明細書にサービスと請求額が入る()
+        Run(Sub()
+                利用者を登録("明細予支", "予防", "介護予防支援", 0)
+                サービスを入力("461111", 1)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第七の二）", "明細予支"))
+                Assert.Equal("461111", 枠(ws, "AO29", "AS29", "AW29", "BA29", "BE29", "BI29"))
+                ' 430 units once, at the 介護予防支援 (46) 1級地 price 11.40: 4902 yen
+                Assert.Equal("430", 枠(ws, "BM29", "BQ29", "BU29", "BY29"))
+                Assert.Equal("430", 枠(ws, "DY29", "EC29", "EG29", "EK29"))
+                Assert.Equal("4902", 枠(ws, "DU31", "DY31", "EC31", "EG31", "EK31"))
+                Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+                g.請求書TableAdapter.Fill(g.介護給付費請求業務_H27FYTrialDataSet.請求書)
+                Assert.Equal(430, g.介護給付費請求業務_H27FYTrialDataSet.請求書.Single()._単位数_点数)
             End Sub)
     End Sub
 
