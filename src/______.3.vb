@@ -185,31 +185,9 @@ Partial Module 様式第三保存
                         Dim cm As OleDbCommand = cn1.CreateCommand()
                         cn1.Open()
 
-                        ' このページの単位数（DataGridView2 の単位数計）と公費対象単位数、限度額管理対象外（コード末尾9000）
-                        X = 0 : X1 = 0 : X2 = 0
-                        For i = 0 To 提供サービス_実績フォロー.DataGridView2.Rows.Count - 1
-                            X = X + Val(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)
-                            X1 = X1 + Val(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)
-                            If Convert.ToString(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value) Like "*9000" Then X2 = X2 + Val(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)
-                        Next
-
                         ' 単位数単価は地域区分の、事業者の級地区分（1級地～7級地・その他）の列。
                         単価 = IIf(ds008.Rows.Count = 0, 10, Val(ds008(0).Item(利用者登録.txt級地区分.Text).ToString))
-                        ' 保険・公費1～3の給付率（%）。公費は保険と先の公費が給付した残りを給付する。様式の保険給付率は割合（0.9）。
-                        給付率(0) = Val(利用者登録.txt保険給付率.Text)
-                        給付率(1) = IIf(利用者登録.txt公費1負担者番号.Text = "", 0, Val(利用者登録.txt公費1給付率.Text) * 100)
-                        給付率(2) = IIf(利用者登録.txt公費2負担者番号.Text = "", 0, Val(利用者登録.txt公費2給付率.Text) * 100)
-                        給付率(3) = IIf(利用者登録.txt公費3負担者番号.Text = "", 0, Val(利用者登録.txt公費3給付率.Text) * 100)
-                        XT = Int(X * 単価 * 給付率(0) / 100)
-                        XT1 = 0 : X4 = 給付率(0)
-                        For i = 1 To 3
-                            If 給付率(i) > X4 Then
-                                XT1 = XT1 + Int(X1 * 単価 * 給付率(i) / 100) - Int(X1 * 単価 * X4 / 100)
-                                X4 = 給付率(i)
-                            End If
-                        Next
-                        X3 = Int(X * 単価) - XT - XT1
-                        If X3 < 0 Then X3 = 0
+                        明細の額(単価, 給付率, X, X1, X2, XT, XT1, X3)
 
                         cm.CommandText = "UPDATE 様式第三 SET 居宅サービス計画 =?, 居宅サービス計画事業所番号 =?, 居宅サービス計画事業所名称 =?, 短期入所実日数 =?, " &
                             "サービス単位数合計 =?, 公費対象単位数合計 =?, 計画単位数 =?, 限度額管理対象単位数 =?, 限度額管理対象外単位数 =?, 給付単位数保険分 =?, 給付単位数公費分 =?, " &
@@ -264,6 +242,36 @@ Partial Module 様式第三保存
             End If
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' その月の行（DataGridView2 の単位数計）の単位数と公費対象単位数、限度額管理対象外（コード末尾9000）、
+    ''' 保険・公費1～3の給付率（%）と、保険請求額・公費請求額・利用者負担額。公費は保険と先の公費が給付した残りを給付する。
+    ''' 様式の保険給付率は割合（0.9）。様式第三2、様式第五保存2.保存2、様式第五の二保存1.保存 が呼びます。
+    ''' </summary>
+    Friend Sub 明細の額(ByVal 単価 As Double, ByVal 給付率() As Double, ByRef 単位数 As Long, ByRef 公費単位数 As Long, ByRef 対象外単位数 As Long, ByRef 保険請求額 As Long, ByRef 公費請求額 As Long, ByRef 利用者負担額 As Long)
+        Dim i As Integer
+        Dim 率 As Double
+        単位数 = 0 : 公費単位数 = 0 : 対象外単位数 = 0
+        For i = 0 To 提供サービス_実績フォロー.DataGridView2.Rows.Count - 1
+            単位数 = 単位数 + Val(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)
+            公費単位数 = 公費単位数 + Val(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)
+            If Convert.ToString(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value) Like "*9000" Then 対象外単位数 = 対象外単位数 + Val(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)
+        Next
+        給付率(0) = Val(利用者登録.txt保険給付率.Text)
+        給付率(1) = IIf(利用者登録.txt公費1負担者番号.Text = "", 0, Val(利用者登録.txt公費1給付率.Text) * 100)
+        給付率(2) = IIf(利用者登録.txt公費2負担者番号.Text = "", 0, Val(利用者登録.txt公費2給付率.Text) * 100)
+        給付率(3) = IIf(利用者登録.txt公費3負担者番号.Text = "", 0, Val(利用者登録.txt公費3給付率.Text) * 100)
+        保険請求額 = Int(単位数 * 単価 * 給付率(0) / 100)
+        公費請求額 = 0 : 率 = 給付率(0)
+        For i = 1 To 3
+            If 給付率(i) > 率 Then
+                公費請求額 = 公費請求額 + Int(公費単位数 * 単価 * 給付率(i) / 100) - Int(公費単位数 * 単価 * 率 / 100)
+                率 = 給付率(i)
+            End If
+        Next
+        利用者負担額 = Int(単位数 * 単価) - 保険請求額 - 公費請求額
+        If 利用者負担額 < 0 Then 利用者負担額 = 0
     End Sub
 
     ''' <summary>

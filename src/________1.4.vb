@@ -22,7 +22,6 @@ Partial Module 様式第五の二保存1
     ''' of 介護記録マスタ, as 様式第五保存1.保存 and 様式第五保存2.保存2 do for the 23 codes), and the 請求書 row.
     ''' </summary>
     Public Sub 保存()
-        Dim i As Integer
         Dim 単価 As Double
         Dim 給付率(3) As Double
         Dim 番号 As Double = Val(提供サービス_実績フォロー.txt整理番号.Text)
@@ -38,28 +37,8 @@ Partial Module 様式第五の二保存1
                 da.SelectCommand.Parameters.AddWithValue("整理番号", 番号)
                 da.Fill(記録)
 
-                ' 単位数 of the month's lines, 公費対象単位数 and the codes ending 9000 (限度額管理対象外)
-                X = 0 : X1 = 0 : X2 = 0
-                For i = 0 To 提供サービス_実績フォロー.DataGridView2.Rows.Count - 1
-                    X = X + Val(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)
-                    X1 = X1 + Val(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)
-                    If Convert.ToString(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value) Like "*9000" Then X2 = X2 + Val(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)
-                Next
                 単価 = If(地域.Rows.Count = 0, 10, Val(地域(0).Item(利用者登録.txt級地区分.Text).ToString))
-                給付率(0) = Val(利用者登録.txt保険給付率.Text)
-                給付率(1) = IIf(利用者登録.txt公費1負担者番号.Text = "", 0, Val(利用者登録.txt公費1給付率.Text) * 100)
-                給付率(2) = IIf(利用者登録.txt公費2負担者番号.Text = "", 0, Val(利用者登録.txt公費2給付率.Text) * 100)
-                給付率(3) = IIf(利用者登録.txt公費3負担者番号.Text = "", 0, Val(利用者登録.txt公費3給付率.Text) * 100)
-                XT = Int(X * 単価 * 給付率(0) / 100)
-                XT1 = 0 : X4 = 給付率(0)
-                For i = 1 To 3
-                    If 給付率(i) > X4 Then
-                        XT1 = XT1 + Int(X1 * 単価 * 給付率(i) / 100) - Int(X1 * 単価 * X4 / 100)
-                        X4 = 給付率(i)
-                    End If
-                Next
-                X3 = Int(X * 単価) - XT - XT1
-                If X3 < 0 Then X3 = 0
+                様式第三保存.明細の額(単価, 給付率, X, X1, X2, XT, XT1, X3)
                 ' 特定治療: リハビリテーション～放射線治療 of 介護記録マスタ, 1点10円
                 X5 = 0
                 If 記録.Rows.Count > 0 Then X5 = Val(記録(0).Item("リハビリテーション").ToString) + Val(記録(0).Item("処置").ToString) + Val(記録(0).Item("手術").ToString) + Val(記録(0).Item("麻酔").ToString) + Val(記録(0).Item("放射線治療").ToString)
