@@ -62,9 +62,7 @@ Partial Module 様式第四の二保存
             da10.SelectCommand.Parameters.AddWithValue("サービス提供年月", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
             Dim ds10 As New DataTable()
             da10.Fill(ds10)
-            ' ds1 is filled here, before any UPDATE below, and filled again only for the 請求書 step.
-            ' Every ds1(0) read in this block therefore sees the row as it stood when 保存2 started,
-            ' not the values written earlier in the same call.
+            ' ds1 is filled here and filled again after the UPDATEs whose values a later figure reads.
             If ds1.Rows.Count <> 0 Then
                 ' Unqualified names with a leading dot inside this block refer to controls on
                 ' 利用者登録. The key and month used in the WHERE clauses come from 提供サービス_実績フォロー.
@@ -235,9 +233,9 @@ Partial Module 様式第四の二保存
                             cmd.Parameters.Clear()
 
                         End If
-                        ' These read the previous save's 計画単位数 and 限度額管理対象単位数, not the values just
-                        ' written above. An empty field makes the Integer conversion throw, which
-                        ' ends the block at the Catch.
+                        ' These read the 計画単位数 and 限度額管理対象単位数 written above. An empty field makes
+                        ' the Integer conversion throw, which ends the block at the Catch.
+                        ds1.Clear() : da1.Fill(ds1)
                         Dim num1 As Integer = ds1(0)("計画単位数").ToString
                         Dim num2 As Integer = ds1(0)("限度額管理対象単位数").ToString
                         Dim num3 As Integer
@@ -250,15 +248,15 @@ Partial Module 様式第四の二保存
                             num3 = 0
                         End If
 
-                        ' Insurance units are the smaller of plan units and limit units: plan 4500
-                        ' with limit 4000 gives 4000.
+                        ' Insurance units are the smaller of plan units and limit units, plus the units
+                        ' outside the limit: plan 2236 with limit 1725 and 511 outside gives 2236.
                         If num1 <= num2 Then
                             cmd.CommandText = "UPDATE 様式第四 SET 給付単位数保険分 ='" & num1 & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             cmd.ExecuteNonQuery()
                         End If
 
                         If num1 > num2 Then
-                            cmd.CommandText = "UPDATE 様式第四 SET 給付単位数保険分 ='" & num2 & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd.CommandText = "UPDATE 様式第四 SET 給付単位数保険分 ='" & num2 + num3 & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             cmd.ExecuteNonQuery()
                         End If
 
@@ -301,14 +299,13 @@ Partial Module 様式第四の二保存
 
                         Dim num6 As Integer
                         Dim num7 As Integer
+                        ds1.Clear() : da1.Fill(ds1)
                         If IsDBNull(ds1(0)("単位数単価").ToString) = True Then
                             num6 = 0
                             num7 = 0
                         Else
                             ' num6 gets the product rounded by the Integer assignment, and num7
                             ' the same product truncated by Int; the larger of the two is stored.
-                            ' The inputs come from the ds1 snapshot, so a unit price written above
-                            ' is not seen until the next save.
                             num6 = IIf(IsDBNull(ds1(0)("給付単位数保険分").ToString), 0, Val(ds1(0)("給付単位数保険分").ToString)) * IIf(IsDBNull(ds1(0)("単位数単価").ToString), 0, Val(ds1(0)("単位数単価"))) * IIf(IsDBNull(ds1(0)("保険給付率").ToString * 100), 0, Val(ds1(0)("保険給付率").ToString)) / 100
                             num7 = Int(IIf(IsDBNull(ds1(0)("給付単位数保険分").ToString), 0, Val(ds1(0)("給付単位数保険分").ToString)) * IIf(IsDBNull(ds1(0)("単位数単価").ToString), 0, Val(ds1(0)("単位数単価"))) * IIf(IsDBNull(ds1(0)("保険給付率").ToString * 100), 0, Val(ds1(0)("保険給付率").ToString)) / 100)
 
@@ -351,6 +348,7 @@ Partial Module 様式第四の二保存
                                 cmd.Parameters.AddWithValue("利用者負担額公費分", IIf(IsDBNull(ds3(0)("短期入所生活介護本人負担額").ToString), "", ds3(0)("短期入所生活介護本人負担額").ToString))
                                 cmd.ExecuteNonQuery()
                                 cmd.Parameters.Clear()
+                                ds1.Clear() : da1.Fill(ds1)
 
                                 If IsDBNull(ds1(0)("単位数単価").ToString) = True Then
 
@@ -362,10 +360,9 @@ Partial Module 様式第四の二保存
 
                                 End If
                                 num6 = Int(IIf(IsDBNull(ds1(0)("給付単位数公費分").ToString), 0, Val(ds1(0)("給付単位数公費分").ToString)) * (.txt公費1給付率.Text * 100 - .txt保険給付率.Text) / 100 - IIf(IsDBNull(ds1(0)("利用者負担額公費分").ToString), 0, Val(ds1(0)("利用者負担額公費分").ToString)))
-                                ' num1 still holds the snapshot's 計画単位数 here. The amount is
+                                ' num1 still holds the 計画単位数 read above. The amount is
                                 ' Int(Int(units × price) × (公費1給付率 − 保険給付率) / 100) −
-                                ' 利用者負担額公費分, and every input is the stored value from before this
-                                ' save.
+                                ' 利用者負担額公費分.
                                 cmd.CommandText = "UPDATE 様式第四 SET 保険請求額公費分 ='" & Int(Int(num1 * Val(ds1(0)("単位数単価").ToString)) * Val((ds1(0)("公費1給付率").ToString - Val(ds1(0)("保険給付率").ToString)) / 100)) - Val(ds1(0)("利用者負担額公費分").ToString) & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             End If
@@ -379,8 +376,9 @@ Partial Module 様式第四の二保存
 
                                 cmd.CommandText = "UPDATE 様式第四 SET 給付単位数公費分 ='" & num4 & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
-                                ' From here num1 holds the snapshot's 給付単位数公費分, so every later use
+                                ' From here num1 holds the 給付単位数公費分 just written, so every later use
                                 ' of num1 in this block sees that instead of the plan units.
+                                ds1.Clear() : da1.Fill(ds1)
                                 num1 = ds1(0)("給付単位数公費分").ToString
                                 num2 = ds1(0)("単位数単価").ToString
                                 Dim num8 As Integer = Int(num1 * Val(ds1(0)("単位数単価").ToString))
@@ -391,10 +389,10 @@ Partial Module 様式第四の二保存
                                 cmd.ExecuteNonQuery()
                                 cmd.Parameters.Clear()
                                 Dim num11 As Integer = ds1(0)("利用者負担額公費分").ToString
-                                num6 = Int(Int(num1 * Val(ds1(0)("単位数単価").ToString)) * (Val(ds1(0)("公費2給付率").ToString) - Val((ds1(0)("保険給付率").ToString)) / 100) - Val(ds1(0)("利用者負担額公費分").ToString))
+                                num6 = Int(Int(num1 * Val(ds1(0)("単位数単価").ToString)) * ((Val(ds1(0)("公費2給付率").ToString) - Val(ds1(0)("保険給付率").ToString)) / 100) - Val(ds1(0)("利用者負担額公費分").ToString))
                                 ' This has the same structure as the 公費1 amount, but uses 公費2給付率,
                                 ' with num1 now holding the stored 給付単位数公費分.
-                                cmd.CommandText = "UPDATE 様式第四 SET 保険請求額公費分 ='" & Int(Int(num1 * Val(ds1(0)("単位数単価").ToString)) * (Val(ds1(0)("公費2給付率").ToString) - Val((ds1(0)("保険給付率").ToString)) / 100) - Val(ds1(0)("利用者負担額公費分").ToString)) & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第四 SET 保険請求額公費分 ='" & num6 & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             End If
                             If .txt公費3受給者番号.Text <> "" Then
@@ -408,6 +406,7 @@ Partial Module 様式第四の二保存
 
                                 cmd.CommandText = "UPDATE 様式第四 SET 給付単位数公費分 ='" & num4 & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
+                                ds1.Clear() : da1.Fill(ds1)
                                 num1 = ds1(0)("給付単位数公費分").ToString
                                 num2 = ds1(0)("単位数単価").ToString
                                 Dim num8 As Integer = Int(num1 * Val(ds1(0)("単位数単価").ToString))
@@ -420,13 +419,14 @@ Partial Module 様式第四の二保存
 
                                 Dim num11 As Integer = ds1(0)("利用者負担額公費分").ToString
 
-                                num6 = Int(Int(num1 * Val(ds1(0)("単位数単価").ToString)) * (Val(ds1(0)("公費3給付率").ToString) - Val((ds1(0)("保険給付率").ToString)) / 100) - Val(ds1(0)("利用者負担額公費分").ToString))
+                                num6 = Int(Int(num1 * Val(ds1(0)("単位数単価").ToString)) * ((Val(ds1(0)("公費3給付率").ToString) - Val(ds1(0)("保険給付率").ToString)) / 100) - Val(ds1(0)("利用者負担額公費分").ToString))
                                 ' This matches the 公費2 amount, using 公費3給付率.
-                                cmd.CommandText = "UPDATE 様式第四 SET 保険請求額公費分 ='" & Int(Int(num1 * Val(ds1(0)("単位数単価").ToString)) * (Val(ds1(0)("公費3給付率").ToString) - Val((ds1(0)("保険給付率").ToString)) / 100) - Val(ds1(0)("利用者負担額公費分").ToString)) & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第四 SET 保険請求額公費分 ='" & num6 & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             End If
                         End If
 
+                        ds1.Clear() : da1.Fill(ds1)
                         num4 = Val(ds1(0)("給付単位数保険分").ToString)
                         num6 = Val(ds1(0)("単位数単価").ToString)
                         num7 = Int(Int(num4 * Val(ds1(0)("単位数単価").ToString)) * Val(ds1(0)("保険給付率").ToString) / 100)

@@ -194,7 +194,7 @@ Public Class 明細書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("明細四郎", "明細公費", "明細居宅", "明細老健", "明細三公", "明細訪介", "明細訪看", "明細短生", "明細短病", "明細病三", "明細療養", "明細療公", "明細特養", "明細特公", "明細老公", "明細GH", "明細特定",
-                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二", "明細四公", "明細予看", "明細七三", "明細予二", "明細五二", "明細予支")
+                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二", "明細四公", "明細四二公", "明細予看", "明細七三", "明細予二", "明細五二", "明細予支")
     End Sub
 
     Private Shared Sub 明細書を作る()
@@ -848,14 +848,15 @@ Public Class 明細書Tests
                 Assert.Equal("4536", 枠(ws, "Y46", "AD46", "AI46", "AN46", "AS46", "AX46"))
                 Assert.Equal("4025", 枠(ws, "Y47", "AD47", "AI47", "AN47", "AS47", "AX47"))
                 Assert.Equal("511", 枠(ws, "Y48", "AD48", "AI48", "AN48", "AS48", "AX48"))
-                ' 575 units × 7 = 4025 at the 1級地 price 10.90, 90 %: 39484.95, the larger rounding kept
-                Assert.Equal("4025", 枠(ws, "Y49", "AD49", "AI49", "AN49", "AS49", "AX49"))
+                ' the 4025 within the limit and the 511 outside it are both claimed: 4536 at the 1級地 price
+                ' 10.90, 90 %: 44498.16
+                Assert.Equal("4536", 枠(ws, "Y49", "AD49", "AI49", "AN49", "AS49", "AX49"))
                 Assert.Equal("1090", 枠(ws, "Y50", "AD50", "AI50", "AN50"))
-                Assert.Equal("39485", 枠(ws, "Y52", "AD52", "AI52", "AN52", "AS52", "AX52"))
-                Assert.Equal("4387", 枠(ws, "Y53", "AD53", "AI53", "AN53", "AS53", "AX53"))
-                ' the 請求書 row holds the 明細書's units and amounts: Int(4025 × 10.90) = 43872 = 39485 + 4387
+                Assert.Equal("44498", 枠(ws, "Y52", "AD52", "AI52", "AN52", "AS52", "AX52"))
+                Assert.Equal("4944", 枠(ws, "Y53", "AD53", "AI53", "AN53", "AS53", "AX53"))
+                ' the 請求書 row holds the 明細書's units and amounts: Int(4536 × 10.90) = 49442 = 44498 + 4944
                 Dim r = 請求書の行()
-                Assert.Equal({4536, 43872, 39485, 0, 4387}, {r._単位数_点数, r.費用合計, r.保険請求額, r.公費請求額, r.利用者負担額})
+                Assert.Equal({4536, 49442, 44498, 0, 4944}, {r._単位数_点数, r.費用合計, r.保険請求額, r.公費請求額, r.利用者負担額})
             End Sub)
     End Sub
 
@@ -874,6 +875,26 @@ Public Class 明細書Tests
                 Assert.Equal("2875", 枠(ws, "Y49", "AD49", "AI49", "AN49", "AS49", "AX49"))
                 Assert.Equal("2875", 枠(ws, "BM49", "BR49", "BW49", "CB49"))
                 Assert.Equal("3133", 枠(ws, "BM52", "BR52", "BW52", "CB52"))
+                ' the first press already leaves the user nothing to pay (保存2 read the row as it was
+                ' before its own updates), and the second gives the same
+                Assert.Equal("0", 枠(ws, "Y53", "AD53", "AI53", "AN53", "AS53", "AX53"))
+                Assert.Equal({31337, 28204, 3133, 0}, 請求書の金額())
+                明細書を作る()
+                Assert.Equal({31337, 28204, 3133, 0}, 請求書の金額())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費二つの介護予防短期入所療養介護_老健_の公費請求額は公費一つと同じ()
+        Run(Sub()
+                ' the 公費2 and 公費3 steps took 公費給付率 − 保険給付率 / 100, i.e. 100 − 0.9
+                利用者を登録("明細四二公", "予防", "介護予防短期入所療養介護(介護老人保健施設)", 2, 公費1と2を入れ替える:=True)
+                サービスを入力("251111", 5)
+                明細書を作る()
+                失敗なく作った(1)
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第四の二複数公費）", "明細四二公"))
+                Assert.Equal("3133", 枠(ws, "BM52", "BR52", "BW52", "CB52"))
+                Assert.Equal({31337, 28204, 3133, 0}, 請求書の金額())
             End Sub)
     End Sub
 

@@ -212,9 +212,10 @@ Public Class 証明書Tests
                 Assert.Equal("1000001", 枠(ws, 郵便番号))
                 Assert.Equal("予防短期療養老健1", 枠(ws, "F23"))
                 Assert.Equal({"1725", "1725"}, {枠(ws, "BY23", "CB23", "CE23", "CH23"), 枠(ws, "BY87", "CB87", "CE87", "CH87")}) ' the line's units on both copies
-                ' 575 × 3 = 1725 units at 10.90, 90 %: claim 16922 (the larger rounding), user Int(18802.5 − 16922)
-                Assert.Equal("16922", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
-                Assert.Equal("1880", 枠(ws, "AI53", "AN53", "AS53", "AX53"))
+                ' 575 × 3 = 1725 units and the 259000 line's 511 at 10.90, 90 %: claim 21935 (the larger rounding of
+                ' 21935.16), user Int(24372.4 − 21935)
+                Assert.Equal("21935", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
+                Assert.Equal("2437", 枠(ws, "AI53", "AN53", "AS53", "AX53"))
             End Sub)
     End Sub
     <Fact>
