@@ -233,8 +233,7 @@ Partial Module 様式第四の二保存
                             cmd.Parameters.Clear()
 
                         End If
-                        ' These read the 計画単位数 and 限度額管理対象単位数 written above. An empty field makes
-                        ' the Integer conversion throw, which ends the block at the Catch.
+                        ' These read the 計画単位数 and 限度額管理対象単位数 written above.
                         ds1.Clear() : da1.Fill(ds1)
                         Dim num1 As Integer = ds1(0)("計画単位数").ToString
                         Dim num2 As Integer = ds1(0)("限度額管理対象単位数").ToString
@@ -388,6 +387,7 @@ Partial Module 様式第四の二保存
                                 cmd.Parameters.AddWithValue("利用者負担額公費分", IIf(IsDBNull(ds3(0)("短期入所生活介護本人負担額").ToString), "", ds3(0)("短期入所生活介護本人負担額").ToString))
                                 cmd.ExecuteNonQuery()
                                 cmd.Parameters.Clear()
+                                ds1.Clear() : da1.Fill(ds1)
                                 Dim num11 As Integer = ds1(0)("利用者負担額公費分").ToString
                                 num6 = Int(Int(num1 * Val(ds1(0)("単位数単価").ToString)) * ((Val(ds1(0)("公費2給付率").ToString) - Val(ds1(0)("保険給付率").ToString)) / 100) - Val(ds1(0)("利用者負担額公費分").ToString))
                                 ' This has the same structure as the 公費1 amount, but uses 公費2給付率,
@@ -417,6 +417,7 @@ Partial Module 様式第四の二保存
                                 cmd.ExecuteNonQuery()
                                 cmd.Parameters.Clear()
 
+                                ds1.Clear() : da1.Fill(ds1)
                                 Dim num11 As Integer = ds1(0)("利用者負担額公費分").ToString
 
                                 num6 = Int(Int(num1 * Val(ds1(0)("単位数単価").ToString)) * ((Val(ds1(0)("公費3給付率").ToString) - Val(ds1(0)("保険給付率").ToString)) / 100) - Val(ds1(0)("利用者負担額公費分").ToString))

@@ -875,8 +875,7 @@ Public Class 明細書Tests
                 Assert.Equal("2875", 枠(ws, "Y49", "AD49", "AI49", "AN49", "AS49", "AX49"))
                 Assert.Equal("2875", 枠(ws, "BM49", "BR49", "BW49", "CB49"))
                 Assert.Equal("3133", 枠(ws, "BM52", "BR52", "BW52", "CB52"))
-                ' the first press already leaves the user nothing to pay (保存2 read the row as it was
-                ' before its own updates), and the second gives the same
+                ' the first press already leaves the user nothing to pay, and the second gives the same
                 Assert.Equal("0", 枠(ws, "Y53", "AD53", "AI53", "AN53", "AS53", "AX53"))
                 Assert.Equal({31337, 28204, 3133, 0}, 請求書の金額())
                 明細書を作る()
