@@ -511,6 +511,14 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
                     .Cells(41 + (i保険請求額保険分1 - 1) * 62, 50) = Microsoft.VisualBasic.Right(dt(0)("保険請求額保険分").ToString, 1)
 
                 End If
+                If IsDBNull(dt(0)("保険請求額公費分").ToString) = False Then
+                    .Cells(41 + (i保険請求額保険分1 - 1) * 62, 55) = IIf(Len(dt(0)("保険請求額公費分").ToString) = 6, Microsoft.VisualBasic.Left(dt(0)("保険請求額公費分").ToString, 1), "")
+                    .Cells(41 + (i保険請求額保険分1 - 1) * 62, 60) = IIf(Len(dt(0)("保険請求額公費分").ToString) = 6, Mid(dt(0)("保険請求額公費分").ToString, 2, 1), IIf(Len(dt(0)("保険請求額公費分").ToString) = 5, Left(dt(0)("保険請求額公費分").ToString, 1), ""))
+                    .Cells(41 + (i保険請求額保険分1 - 1) * 62, 65) = IIf(Len(dt(0)("保険請求額公費分").ToString) = 6, Mid(dt(0)("保険請求額公費分").ToString, 3, 1), IIf(Len(dt(0)("保険請求額公費分").ToString) = 5, Mid(dt(0)("保険請求額公費分").ToString, 2, 1), IIf(Len(dt(0)("保険請求額公費分").ToString) = 4, Left(dt(0)("保険請求額公費分").ToString, 1), "")))
+                    .Cells(41 + (i保険請求額保険分1 - 1) * 62, 70) = IIf(Len(dt(0)("保険請求額公費分").ToString) = 6, Mid(dt(0)("保険請求額公費分").ToString, 4, 1), IIf(Len(dt(0)("保険請求額公費分").ToString) = 5, Mid(dt(0)("保険請求額公費分").ToString, 3, 1), IIf(Len(dt(0)("保険請求額公費分").ToString) = 4, Mid(dt(0)("保険請求額公費分").ToString, 2, 1), IIf(Len(dt(0)("保険請求額公費分").ToString) = 3, Left(dt(0)("保険請求額公費分").ToString, 1), ""))))
+                    .Cells(41 + (i保険請求額保険分1 - 1) * 62, 75) = IIf(Len(dt(0)("保険請求額公費分").ToString) = 6, Mid(dt(0)("保険請求額公費分").ToString, 5, 1), IIf(Len(dt(0)("保険請求額公費分").ToString) = 5, Mid(dt(0)("保険請求額公費分").ToString, 4, 1), IIf(Len(dt(0)("保険請求額公費分").ToString) = 4, Mid(dt(0)("保険請求額公費分").ToString, 3, 1), IIf(Len(dt(0)("保険請求額公費分").ToString) = 3, Mid(dt(0)("保険請求額公費分").ToString, 2, 1), IIf(Len(dt(0)("保険請求額公費分").ToString) = 2, Left(dt(0)("保険請求額公費分").ToString, 1), "")))))
+                    .Cells(41 + (i保険請求額保険分1 - 1) * 62, 80) = Microsoft.VisualBasic.Right(dt(0)("保険請求額公費分").ToString, 1)
+                End If
             Next
         End With
 

@@ -265,7 +265,7 @@ Partial Module 様式第三の二保存
                         If 公費給付DataTable.Rows.Count <> 0 Then
                             totalunit = 0
                             For 月間サービス単位 = 1 To SubDataTable.Rows.Count
-                                totalunit = totalunit + (IIf(IsDBNull(SubDataTable(月間サービス単位 - 1)("実績計").ToString), 0, Val(SubDataTable(月間サービス単位 - 1)("実績計").ToString)) * IIf(利用者登録.txt公費日数の割合1.Text = "", 0, Val(利用者登録.txt公費日数の割合1.Text = "")) * IIf(IsDBNull(SubDataTable(月間サービス単位 - 1)("合成単位数").ToString), 0, Val(SubDataTable(月間サービス単位 - 1)("合成単位数").ToString)))
+                                totalunit = totalunit + (IIf(IsDBNull(SubDataTable(月間サービス単位 - 1)("実績計").ToString), 0, Val(SubDataTable(月間サービス単位 - 1)("実績計").ToString)) * IIf(利用者登録.txt公費日数の割合1.Text = "", 0, Val(利用者登録.txt公費日数の割合1.Text)) * IIf(IsDBNull(SubDataTable(月間サービス単位 - 1)("合成単位数").ToString), 0, Val(SubDataTable(月間サービス単位 - 1)("合成単位数").ToString)))
                             Next
                             R.給付単位数公費分 = totalunit
 
@@ -279,8 +279,8 @@ Partial Module 様式第三の二保存
                             R.利用者負担額公費分 = Val(公費給付DataTable(0)("短期入所生活介護本人負担額").ToString())
                             riyouTan = Val(R.利用者負担額公費分)
 
-                            HokenAnbun = Int(Int(totalHoken * Val(R.単位数単価)) * (Val(R.公費1給付率) - (Val(R.保険給付率) / 100))) - Val(R.利用者負担額公費分)
-                            R.保険請求額公費分 = Int(Int(totalHoken * Val(R.単位数単価)) * (Val(R.公費1給付率) - (Val(R.保険給付率) / 100))) - Val(R.利用者負担額公費分)
+                            HokenAnbun = Int(Int(totalHoken * Val(R.単位数単価)) * ((Val(R.公費1給付率) - Val(R.保険給付率)) / 100)) - Val(R.利用者負担額公費分)
+                            R.保険請求額公費分 = Int(Int(totalHoken * Val(R.単位数単価)) * ((Val(R.公費1給付率) - Val(R.保険給付率)) / 100)) - Val(R.利用者負担額公費分)
                         End If
 
                         totalHoken = Val(R.給付単位数保険分)

@@ -437,6 +437,16 @@ Module 帳票様式第三の二複数公費2作成
                     .Cells(41 + 62 * (j - 1), 50) = Right(dt(0)("保険請求額保険分").ToString, 1)
                 End With
             End If
+            If IsDBNull(dt(0)("保険請求額公費分").ToString) = False Then
+                With oSheet
+                    .Cells(41 + 62 * (j - 1), 55) = IIf(Len(dt(0)("保険請求額公費分").ToString) = 6, Left(dt(0)("保険請求額公費分").ToString, 1), "")
+                    .Cells(41 + 62 * (j - 1), 60) = IIf(Len(dt(0)("保険請求額公費分").ToString) = 6, Mid(dt(0)("保険請求額公費分").ToString, 2, 1), IIf(Len(dt(0)("保険請求額公費分").ToString) = 5, Left(dt(0)("保険請求額公費分").ToString, 1), ""))
+                    .Cells(41 + 62 * (j - 1), 65) = IIf(Len(dt(0)("保険請求額公費分").ToString) = 6, Mid(dt(0)("保険請求額公費分").ToString, 3, 1), IIf(Len(dt(0)("保険請求額公費分").ToString) = 5, Mid(dt(0)("保険請求額公費分").ToString, 2, 1), IIf(Len(dt(0)("保険請求額公費分").ToString) = 4, Left(dt(0)("保険請求額公費分").ToString, 1), "")))
+                    .Cells(41 + 62 * (j - 1), 70) = IIf(Len(dt(0)("保険請求額公費分").ToString) = 6, Mid(dt(0)("保険請求額公費分").ToString, 4, 1), IIf(Len(dt(0)("保険請求額公費分").ToString) = 5, Mid(dt(0)("保険請求額公費分").ToString, 3, 1), IIf(Len(dt(0)("保険請求額公費分").ToString) = 4, Mid(dt(0)("保険請求額公費分").ToString, 2, 1), IIf(Len(dt(0)("保険請求額公費分").ToString) = 3, Left(dt(0)("保険請求額公費分").ToString, 1), ""))))
+                    .Cells(41 + 62 * (j - 1), 75) = IIf(Len(dt(0)("保険請求額公費分").ToString) = 6, Mid(dt(0)("保険請求額公費分").ToString, 5, 1), IIf(Len(dt(0)("保険請求額公費分").ToString) = 5, Mid(dt(0)("保険請求額公費分").ToString, 4, 1), IIf(Len(dt(0)("保険請求額公費分").ToString) = 4, Mid(dt(0)("保険請求額公費分").ToString, 3, 1), IIf(Len(dt(0)("保険請求額公費分").ToString) = 3, Mid(dt(0)("保険請求額公費分").ToString, 2, 1), IIf(Len(dt(0)("保険請求額公費分").ToString) = 2, Left(dt(0)("保険請求額公費分").ToString, 1), "")))))
+                    .Cells(41 + 62 * (j - 1), 80) = Right(dt(0)("保険請求額公費分").ToString, 1)
+                End With
+            End If
         Next
 
         oSheet = Nothing
