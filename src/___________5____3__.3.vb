@@ -331,9 +331,9 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
                 ' formula is Int(給付単位数公費分 × 単位数単価 × (公費2給付率 − 保険給付率) / 100) − 利用者負担額公費分. For
                 ' example, 1000 units × 10 × (100 − 90) / 100 = 1000, and 1000 − 200 = 800. Int
                 ' rounds toward negative infinity before the subtraction. A negative result keeps
-                ' its minus sign, and that sign takes one of the digit cells. An empty column
-                ' cannot convert to a number, so the arithmetic throws.
-                Dim 利用者負担額公費分1 As String = CStr(CInt(Int((tbTable(0).Item("給付単位数公費分").ToString * tbTable(0).Item("単位数単価").ToString * (Val(tbTable(0).Item("公費2給付率").ToString) - Val(tbTable(0).Item("保険給付率").ToString))) / 100) - tbTable(0).Item("利用者負担額公費分").ToString))
+                ' its minus sign, and that sign takes one of the digit cells. An empty
+                ' 利用者負担額公費分 counts as 0.
+                Dim 利用者負担額公費分1 As String = CStr(CInt(Int((tbTable(0).Item("給付単位数公費分").ToString * tbTable(0).Item("単位数単価").ToString * (Val(tbTable(0).Item("公費2給付率").ToString) - Val(tbTable(0).Item("保険給付率").ToString))) / 100) - Val(tbTable(0).Item("利用者負担額公費分").ToString)))
                 If Not IsDBNull(利用者負担額公費分1) Then
                     objSheet.Cells(52 + (64 * (保険請求額公費分 - 1)), 55) = IIf(Len(利用者負担額公費分1) = 6, Left(利用者負担額公費分1, 1), "")
                     objSheet.Cells(52 + (64 * (保険請求額公費分 - 1)), 60) = IIf(Len(利用者負担額公費分1) = 6, Mid(利用者負担額公費分1, 2, 1), IIf(Len(利用者負担額公費分1) = 5, Left(利用者負担額公費分1, 1), ""))
