@@ -1,4 +1,4 @@
-Imports VALLATO
+﻿Imports VALLATO
 Imports Excel = Microsoft.Office.Interop.Excel
 
 ''' <summary>
@@ -194,7 +194,7 @@ Public Class 明細書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("明細四郎", "明細公費", "明細居宅", "明細老健", "明細三公", "明細訪介", "明細訪看", "明細短生", "明細短病", "明細病三", "明細療養", "明細療公", "明細特養", "明細特公", "明細老公", "明細GH", "明細特定",
-                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二", "明細四公", "明細四二公", "明細予看", "明細三二公", "明細七三", "明細予二", "明細五二", "明細予支")
+                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二", "明細四公", "明細四二公", "明細予看", "明細三二公", "明細七三", "明細予二", "明細五二", "明細予支", "明細四三公")
     End Sub
 
     Private Shared Sub 明細書を作る()
@@ -341,6 +341,28 @@ Public Class 明細書Tests
                 Assert.Equal("1000001", 枠(ws, 郵便番号))
                 Assert.Equal("51502", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
                 Assert.False(File.Exists(帳票ファイル("居宅サービス介護給付費明細書（様式第四複数公費）", "明細三公")))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費三つの短期入所療養介護も公費二つと同じ額で明細書と証明書を作る()
+        Run(Sub()
+                ' 公費1 12131010: the 3-公費 writers' "12" branch, which reads 様式第四's 公費分回数
+                利用者を登録("明細四三公", "介護", "短期入所療養介護(介護老人保健施設)", 3, 公費1と2を入れ替える:=True)
+                サービスを入力("221111", 3)
+                サービスを入力("229000", 2)
+                明細書を作る()
+                Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+                帳票ボタンを押す(g.cmdサービス提供証明書, g.Timer3)
+                ' 750 × 3 + 511 × 2 = 3272 units at 10.90: cost 35664, 90 %: 32098, 公費 3566, user 0, as with two 公費
+                Assert.Equal({35664, 32098, 3566, 0}, 請求書の金額())
+                Assert.Equal(3272, 請求書の行()._単位数_点数)
+                For Each ファイル In {帳票ファイル("居宅サービス介護給付費明細書（様式第四複数公費1）", "明細四三公"), 帳票ファイル("サービス提供証明書5複数公費1", "明細四三公")}
+                    Dim ws = 帳票を開く(ファイル)
+                    Assert.Equal("32098", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
+                    Assert.Equal("3272", 枠(ws, "BM49", "BR49", "BW49", "CB49"))
+                    Assert.Equal("3566", 枠(ws, "BM52", "BR52", "BW52", "CB52"))
+                Next
             End Sub)
     End Sub
     <Fact>
