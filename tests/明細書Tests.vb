@@ -1,4 +1,4 @@
-﻿Imports VALLATO
+Imports VALLATO
 Imports Excel = Microsoft.Office.Interop.Excel
 
 ''' <summary>
@@ -194,7 +194,7 @@ Public Class 明細書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("明細四郎", "明細公費", "明細居宅", "明細老健", "明細三公", "明細訪介", "明細訪看", "明細短生", "明細短病", "明細病三", "明細療養", "明細療公", "明細特養", "明細特公", "明細老公", "明細GH", "明細特定",
-                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二", "明細四公", "明細四二公", "明細予看", "明細三二公", "明細七三", "明細予二", "明細五二", "明細予支", "明細四三公")
+                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二", "明細四公", "明細四二公", "明細予看", "明細三二公", "明細七三", "明細予二", "明細五二", "明細予支", "明細四三公", "明細四二三公")
     End Sub
 
     Private Shared Sub 明細書を作る()
@@ -934,6 +934,24 @@ Public Class 明細書Tests
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第四の二複数公費）", "明細四二公"))
                 Assert.Equal("3133", 枠(ws, "BM52", "BR52", "BW52", "CB52"))
                 Assert.Equal({31337, 28204, 3133, 0}, 請求書の金額())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費三つの介護予防短期入所療養介護_老健_の明細書と証明書は公費二つと同じ額でできる()
+        Run(Sub()
+                ' 様式第四の二保存 wrote no 特定治療 column, so 様式第四の二3 compared a blank 保険分特定治療給付率 with 100
+                利用者を登録("明細四二三公", "予防", "介護予防短期入所療養介護(介護老人保健施設)", 3, 公費1と2を入れ替える:=True)
+                サービスを入力("251111", 5)
+                明細書を作る()
+                失敗なく作った(1)
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第四の二複数公費1）", "明細四二三公"))
+                Assert.Equal("3133", 枠(ws, "BM52", "BR52", "BW52", "CB52"))
+                Assert.Equal({31337, 28204, 3133, 0}, 請求書の金額())
+                Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+                帳票ボタンを押す(g.cmdサービス提供証明書, g.Timer3)
+                Assert.DoesNotContain(Messages, Function(m) m.Contains("失敗"))
+                Assert.Equal("3133", 枠(帳票を開く(帳票ファイル("サービス提供証明書6複数公費1", "明細四二三公")), "BM52", "BR52", "BW52", "CB52"))
             End Sub)
     End Sub
 
