@@ -311,7 +311,7 @@ Partial Module 帳票サービス提供証明書22作成
             If 利用者登録.txt公費3受給者番号.Text <> "" Then
                 If Not IsDBNull(dst1(0)("給付率公費分").ToString) Then
                     .Cells(41, 71) = IIf(dst1(0)("給付率公費分").ToString = 100, 1, "")
-                    .Cells(41, 77) = IIf(dst1(0)("給付率公費分").ToString < 100, Left(dst1(0)("公費3付率").ToString, 1), 0)
+                    .Cells(41, 77) = IIf(dst1(0)("給付率公費分").ToString < 100, Left(dst1(0)("給付率公費分").ToString, 1), 0)
                     .Cells(41, 83) = Right(dst1(0)("給付率公費分").ToString, 1)
                 End If
             End If

@@ -15,7 +15,7 @@ Public Class 証明書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("証明四郎", "証明公費", "証明老健", "証明特養", "証明居宅", "証明訪介", "証明訪看", "証明三公", "証明短生", "証明短病", "証明療養", "証明特公", "証明老公",
-                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二", "証明予三", "証明五二", "証明予老", "証明短公")
+                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二", "証明予三", "証明五二", "証明予老", "証明短公", "証明七公")
     End Sub
 
     Private Shared Sub 証明書を作る()
@@ -442,6 +442,23 @@ Public Class 証明書Tests
                 Assert.Equal({"介護予防ケアマネジメントA", ""}, {枠(ws, "F20"), 枠(ws, "F24")})
                 Assert.Equal("AF1111", 枠(ws, "AI20", "AL20", "AO20", "AR20", "AU20", "AX20"))
                 Assert.Equal({"430", "1", "430"}, {枠(ws, "BA20", "BD20", "BG20", "BJ20"), 枠(ws, "BM20", "BP20"), 枠(ws, "BS20", "BV20", "BY20", "CB20", "CE20", "CH20")})
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費三つの介護予防ケアマネジメントの証明書も公費二つと同じ金額で作られる()
+        Run(Sub()
+                利用者を登録("証明七公", "総合", "介護予防ケアマネジメント", 3)
+                サービスを入力("AF1111", 1)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書22", "証明七公"))
+                ' 公費3's numbers, its 給付率 100, and 430 units at 11.40, 90 %: claim 4411, as with two 公費
+                Assert.Equal("81136015", 枠(ws, "X4", "AC4", "AH4", "AM4", "AR4", "AW4", "BB4", "BG4"))
+                Assert.Equal("100", 枠(ws, "BS41", "BY41", "CE41"))
+                Assert.Equal("430", 枠(ws, "AI39", "AO39", "AU39", "BA39", "BG39", "BM39"))
+                Assert.Equal("4411", 枠(ws, "AI42", "AO42", "AU42", "BA42", "BG42", "BM42"))
+                Dim r = 請求書の行()
+                Assert.Equal({430, 4902, 4411, 0, 491}, {r._単位数_点数, r.費用合計, r.保険請求額, r.公費請求額, r.利用者負担額})
             End Sub)
     End Sub
 End Class
