@@ -77,8 +77,8 @@ Partial Module 帳票様式第四複数公費3作成
                         ' The count takes two boxes. A two-character count puts its tens digit in
                         ' column 89 and its ones digit in 92. A one-character count blanks 89 and
                         ' puts the digit in 92. So 12 gives '1' and '2', and 7 gives '' and '7'.
-                        .Cells(23 + M, 89) = IIf(Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(5).Value)) = 2, Left(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(5).Value, 1), "")
-                        .Cells(23 + M, 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(5).Value, 1)
+                        .Cells(23 + M, 89) = IIf(Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(6).Value)) = 2, Left(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(6).Value, 1), "")
+                        .Cells(23 + M, 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(6).Value, 1)
 
                     Else
                         .Cells(23 + M, 89) = ""
@@ -86,12 +86,12 @@ Partial Module 帳票様式第四複数公費3作成
                     End If
                     ' This runs after the digits are written, so a zero count always leaves both
                     ' count boxes empty, whatever was written just above.
-                    If 提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(5).Value = 0 Then
+                    If 提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(6).Value = 0 Then
                         .Cells(23 + M, 89) = ""
                         .Cells(23 + M, 92) = ""
                     End If
                     '金額　千
-                    U = Int(Val(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(2).Value) * Val(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(5).Value))
+                    U = Int(Val(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(3).Value) * Val(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(6).Value))
                     ' The amount is split into one digit per cell, three columns apart,
                     ' right-aligned so the last digit always lands in column 107. For example, a
                     ' unit value of 1234 and a count of 3 give 3702, four digits: column 95 is
@@ -129,25 +129,25 @@ Partial Module 帳票様式第四複数公費3作成
                         .Cells(23 + M, 107) = ""
                     End If
 
-                    .Cells(23 + M, 110) = IIf(IsDBNull(dt(0).Item("摘要").ToString) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(7).Value)
+                    .Cells(23 + M, 110) = IIf(IsDBNull(dt(0).Item("摘要").ToString) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(10).Value)
 
 
                 ElseIf Microsoft.VisualBasic.Left(利用者登録.txt公費1負担者番号.Text, 2) = "86" Then
 
                     If IsDBNull(dt(0).Item("公費分回数").ToString) = False Then
-                        .Cells(23 + M, 89) = IIf(Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(5).Value)) = 2, Left(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(5).Value, 1), "")
-                        .Cells(23 + M, 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(5).Value, 1)
+                        .Cells(23 + M, 89) = IIf(Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(6).Value)) = 2, Left(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(6).Value, 1), "")
+                        .Cells(23 + M, 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(6).Value, 1)
 
                     Else
                         .Cells(23 + M, 89) = ""
                         .Cells(23 + M, 92) = ""
                     End If
-                    If 提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(5).Value = 0 Then
+                    If 提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(6).Value = 0 Then
                         .Cells(23 + M, 89) = ""
                         .Cells(23 + M, 92) = ""
                     End If
                     '金額　千
-                    K = Int(Val(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(2).Value) * Val(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(5).Value))
+                    K = Int(Val(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(3).Value) * Val(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(6).Value))
                     If IsDBNull(K) = False Then
                         If Len(CStr(K)) = 5 Then
                             .Cells(23 + M, 95) = Left(K, 1)
@@ -179,24 +179,24 @@ Partial Module 帳票様式第四複数公費3作成
                         .Cells(23 + M, 107) = ""
                     End If
 
-                    .Cells(23 + M, 110) = IIf(IsDBNull(dt(0).Item("摘要").ToString) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(7).Value)
+                    .Cells(23 + M, 110) = IIf(IsDBNull(dt(0).Item("摘要").ToString) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(10).Value)
 
                 ElseIf Microsoft.VisualBasic.Left(利用者登録.txt公費1負担者番号.Text, 2) = "25" Then
 
                     If IsDBNull(dt(0).Item("公費分回数").ToString) = False Then
-                        .Cells(23 + M, 89) = IIf(Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(5).Value)) = 2, Left(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(5).Value, 1), "")
-                        .Cells(23 + M, 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(5).Value, 1)
+                        .Cells(23 + M, 89) = IIf(Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(6).Value)) = 2, Left(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(6).Value, 1), "")
+                        .Cells(23 + M, 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(6).Value, 1)
 
                     Else
                         .Cells(23 + M, 89) = ""
                         .Cells(23 + M, 92) = ""
                     End If
-                    If 提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(5).Value = 0 Then
+                    If 提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(6).Value = 0 Then
                         .Cells(23 + M, 89) = ""
                         .Cells(23 + M, 92) = ""
                     End If
                     '金額　千
-                    J = Int(Val(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(2).Value) * Val(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(5).Value))
+                    J = Int(Val(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(3).Value) * Val(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(6).Value))
                     If IsDBNull(J) = False Then
                         If Len(CStr(J)) = 5 Then
                             .Cells(23 + M, 95) = Left(J, 1)
@@ -228,22 +228,22 @@ Partial Module 帳票様式第四複数公費3作成
                         .Cells(23 + M, 107) = ""
                     End If
 
-                    .Cells(23 + M, 110) = IIf(IsDBNull(dt(0).Item("摘要").ToString) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(7).Value)
+                    .Cells(23 + M, 110) = IIf(IsDBNull(dt(0).Item("摘要").ToString) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(10).Value)
                 ElseIf Microsoft.VisualBasic.Left(利用者登録.txt公費1負担者番号.Text, 2) = "12" Then
                     If IsDBNull(dt(0).Item("公費分回数").ToString) = False Then
-                        .Cells(23 + M, 89) = IIf(Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(5).Value)) = 2, Left(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(5).Value, 1), "")
-                        .Cells(23 + M, 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(5).Value, 1)
+                        .Cells(23 + M, 89) = IIf(Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(6).Value)) = 2, Left(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(6).Value, 1), "")
+                        .Cells(23 + M, 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(6).Value, 1)
 
                     Else
                         .Cells(23 + M, 89) = ""
                         .Cells(23 + M, 92) = ""
                     End If
-                    If 提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(5).Value = 0 Then
+                    If 提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(6).Value = 0 Then
                         .Cells(23 + M, 89) = ""
                         .Cells(23 + M, 92) = ""
                     End If
                     '金額　千
-                    L = Int(Val(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(2).Value) * Val(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(5).Value))
+                    L = Int(Val(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(3).Value) * Val(提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(6).Value))
                     If IsDBNull(L) = False Then
                         If Len(CStr(L)) = 5 Then
                             .Cells(23 + M, 95) = Left(L, 1)
@@ -275,7 +275,7 @@ Partial Module 帳票様式第四複数公費3作成
                         .Cells(23 + M, 107) = ""
                     End If
 
-                    .Cells(23 + M, 110) = IIf(IsDBNull(dt(0).Item("摘要").ToString) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(7).Value)
+                    .Cells(23 + M, 110) = IIf(IsDBNull(dt(0).Item("摘要").ToString) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(M).Cells(10).Value)
                 Else
                     .Cells(23 + M, 89) = ""
                     .Cells(23 + M, 92) = ""

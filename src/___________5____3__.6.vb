@@ -83,11 +83,11 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
                     Case 10
 
                         If Not IsDBNull(dtS26(0)("公費分回数").ToString()) Then
-                            ' The count in grid column 5 is split into a tens box (89) and a ones
+                            ' The count in grid column 6 is split into a tens box (89) and a ones
                             ' box (92), e.g. 12 → "1","2" and 7 → "","7". IIf evaluates both
                             ' arguments, so Left runs even when the length is not 2.
-                            .Cells(23 + i, 89) = IIf(Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 2, Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1), "")
-                            .Cells(23 + i, 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(23 + i, 89) = IIf(Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value)) = 2, Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1), "")
+                            .Cells(23 + i, 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
                         Else
                             .Cells(23 + i, 89) = ""
                             .Cells(23 + i, 92) = ""
@@ -95,14 +95,14 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
 
                         ' This check must stay after the writes above: a count of 0 overrides them
                         ' so the form shows blank boxes rather than "0".
-                        If 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value = 0 Then
+                        If 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value = 0 Then
                             .Cells(23 + i, 89) = ""
                             .Cells(23 + i, 92) = ""
                         End If
 
                         ' Int truncates before CInt because CInt alone rounds halves to even: 2.5
                         ' × 3 = 7.5 gives 7 here, but CInt(7.5) would give 8.
-                        Dim kokubun As Integer = CInt(Int(Val(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value) * Val(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)))
+                        Dim kokubun As Integer = CInt(Int(Val(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value) * Val(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value)))
 
                         If Not IsDBNull(kokubun) Then
 
@@ -139,25 +139,25 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
                             .Cells(23 + i, 107) = ""
                         End If
 
-                        ' The note box (110) in this block takes grid column 7.
-                        .Cells(23 + i, 110) = IIf(IsDBNull(dtS26(0)("摘要").ToString()), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)
+                        ' The note box (110) in this block takes grid column 10 (摘要).
+                        .Cells(23 + i, 110) = IIf(IsDBNull(dtS26(0)("摘要").ToString()), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
                     Case 86
 
                         If Not IsDBNull(dtS26(0)("公費分回数").ToString()) Then
-                            .Cells(23 + i, 89) = IIf(Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 2, Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1), "")
-                            .Cells(23 + i, 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(23 + i, 89) = IIf(Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value)) = 2, Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1), "")
+                            .Cells(23 + i, 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
                         Else
                             .Cells(23 + i, 89) = ""
                             .Cells(23 + i, 92) = ""
                         End If
 
-                        If 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value = 0 Then
+                        If 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value = 0 Then
                             .Cells(23 + i, 89) = ""
                             .Cells(23 + i, 92) = ""
                         End If
 
-                        Dim kokubun As Integer = CInt(Int(Val(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value) * Val(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)))
+                        Dim kokubun As Integer = CInt(Int(Val(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value) * Val(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value)))
 
                         If Not IsDBNull(kokubun) Then
 
@@ -190,24 +190,24 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
                             .Cells(23 + i, 107) = ""
                         End If
 
-                        .Cells(23 + i, 110) = IIf(IsDBNull(dtS26(0)("摘要").ToString()), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)
+                        .Cells(23 + i, 110) = IIf(IsDBNull(dtS26(0)("摘要").ToString()), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
                     Case 25
 
                         If Not IsDBNull(dtS26(0)("公費分回数").ToString()) Then
-                            .Cells(23 + i, 89) = IIf(Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 2, Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1), "")
-                            .Cells(23 + i, 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(23 + i, 89) = IIf(Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value)) = 2, Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1), "")
+                            .Cells(23 + i, 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
                         Else
                             .Cells(23 + i, 89) = ""
                             .Cells(23 + i, 92) = ""
                         End If
 
-                        If 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value = 0 Then
+                        If 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value = 0 Then
                             .Cells(23 + i, 89) = ""
                             .Cells(23 + i, 92) = ""
                         End If
 
-                        Dim kokubun As Integer = CInt(Int(Val(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value) * Val(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)))
+                        Dim kokubun As Integer = CInt(Int(Val(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value) * Val(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value)))
 
                         If Not IsDBNull(kokubun) Then
 
@@ -240,25 +240,25 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
                             .Cells(23 + i, 107) = ""
                         End If
 
-                        .Cells(23 + i, 110) = IIf(IsDBNull(dtS26(0)("摘要").ToString()), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)
+                        .Cells(23 + i, 110) = IIf(IsDBNull(dtS26(0)("摘要").ToString()), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
 
                     Case 12
 
                         If Not IsDBNull(dtS26(0)("公費分回数").ToString()) Then
-                            .Cells(23 + i, 89) = IIf(Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 2, Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1), "")
-                            .Cells(23 + i, 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(23 + i, 89) = IIf(Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value)) = 2, Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1), "")
+                            .Cells(23 + i, 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
                         Else
                             .Cells(23 + i, 89) = ""
                             .Cells(23 + i, 92) = ""
                         End If
 
-                        If 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value = 0 Then
+                        If 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value = 0 Then
                             .Cells(23 + i, 89) = ""
                             .Cells(23 + i, 92) = ""
                         End If
 
-                        Dim kokubun As Integer = CInt(Int(Val(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value) * Val(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)))
+                        Dim kokubun As Integer = CInt(Int(Val(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value) * Val(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value)))
 
                         If Not IsDBNull(kokubun) Then
 
@@ -291,7 +291,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
                             .Cells(23 + i, 107) = ""
                         End If
 
-                        .Cells(23 + i, 110) = IIf(IsDBNull(dtS26(0)("摘要").ToString()), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)
+                        .Cells(23 + i, 110) = IIf(IsDBNull(dtS26(0)("摘要").ToString()), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
                     ' Unknown funder prefix: clear the count, amount and note boxes so no
                     ' public-funded figures print for the row.

@@ -362,6 +362,8 @@ Public Class 明細書Tests
                     Assert.Equal("32098", 枠(ws, "AD52", "AI52", "AN52", "AS52", "AX52"))
                     Assert.Equal("3272", 枠(ws, "BM49", "BR49", "BW49", "CB49"))
                     Assert.Equal("3566", 枠(ws, "BM52", "BR52", "BW52", "CB52"))
+                    ' row 23, the first line: its 公費分回数 and 公費対象単位数 (grid columns 6 and 7), 摘要 blank
+                    Assert.Equal({"3", "2250", ""}, {枠(ws, "CK23", "CN23"), 枠(ws, "CQ23", "CT23", "CW23", "CZ23", "DC23"), 枠(ws, "DF23")})
                 Next
             End Sub)
     End Sub
