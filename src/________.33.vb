@@ -454,8 +454,8 @@ Partial Module 様式第四の二保存
                         cmd.ExecuteNonQuery()
                         ' 特定治療: 合計 of the treatment points (1点10円), with the figures 様式第四保存.保存2 writes for 様式第四.
                         cmd.CommandText = "UPDATE 様式第四 SET 保険分特定治療給付単位数 =?, 保険分特定治療給付率 =?, 保険分特定治療請求額 =?, 保険分特定治療利用者負担額 =?, 公費分特定治療給付単位数 =?, 公費分特定治療給付率 =?, 公費分特定治療請求額 =?, 公費分特定治療利用者負担額 =? WHERE 整理番号 =?"
-                        Dim 点 As Long = Val(ds1(0)("合計").ToString), 公費分 As Double = 点 * 10 * (Val(.txt公費1給付率.Text) * 100 - Val(.txt保険給付率.Text)) / 100
-                        For Each 値 As Object In New Object() {点, Val(.txt保険給付率.Text), 点 * 10 * Val(.txt保険給付率.Text) / 100, 点 * 10 - 点 * 10 * Val(.txt保険給付率.Text) / 100 - 点, 点, Val(.txt公費1給付率.Text) * 100, 公費分, 点 - 公費分, Val(提供サービス_実績フォロー.txt整理番号.Text)}
+                        Dim 点 As Long = Val(ds1(0)("合計").ToString), 保険分 As Double = 点 * 10 * Val(.txt保険給付率.Text) / 100, 公費分 As Double = 点 * 10 * (Val(.txt公費1給付率.Text) * 100 - Val(.txt保険給付率.Text)) / 100
+                        For Each 値 As Object In New Object() {点, Val(.txt保険給付率.Text), 保険分, 点 * 10 - 保険分 - 点, 点, Val(.txt公費1給付率.Text) * 100, 公費分, 点 - 公費分, Val(提供サービス_実績フォロー.txt整理番号.Text)}
                             cmd.Parameters.AddWithValue("?", 値)
                         Next
                         cmd.ExecuteNonQuery()
