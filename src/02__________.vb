@@ -16,6 +16,9 @@ Partial Public Class 種類支給限度基準額
         ' Draw the gray shadow first so the purple text, 4 pixels up and left, paints over it.
         e.Graphics.DrawString(Str, drawFont, bBrush, 60, 40)
         e.Graphics.DrawString(Str, drawFont, aBrush, 56, 36)
+        aBrush.Dispose()
+        bBrush.Dispose()
+        drawFont.Dispose()
 
     End Sub
 #End Region
