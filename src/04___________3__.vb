@@ -69,6 +69,7 @@ Partial Module 帳票様式第二複数公費3作成
         ' Every later step reads row 0 without checking the row count, so the query must return at
         ' least one row. If several rows match, only the first is used.
         SQLファイル.Fill(SQLデータセット)
+        接続.Close()
 
         With oSheet
             ' Each pass h fills one public-fund block of the form at row 54 + 64 * (h - 1): row 54
@@ -83,7 +84,7 @@ Partial Module 帳票様式第二複数公費3作成
                         ' contribution amount from 公費請求額11; any other payer number leaves those
                         ' six cells as they are in the workbook.
                         If Left(利用者登録.txt公費1負担者番号.Text, 2) = 21 Or Left(利用者登録.txt公費1負担者番号.Text, 2) = 15 Or Left(利用者登録.txt公費1負担者番号.Text, 2) = 86 Or Left(利用者登録.txt公費1負担者番号.Text, 2) = 51 Or Left(利用者登録.txt公費1負担者番号.Text, 2) = 58 Or Left(利用者登録.txt公費1負担者番号.Text, 2) = 81 Or Left(利用者登録.txt公費1負担者番号.Text, 2) = 25 Or Left(利用者登録.txt公費1負担者番号.Text, 2) = 12 Then
-                            If Not IsDBNull(SQLデータセット(0)("公費請求額11").ToString) = True Then
+                            If Not IsDBNull(SQLデータセット(0)("公費請求額11")) = True Then
                                 ' Every amount on this sheet uses this digit layout. The number is
                                 ' right-aligned across six cells four columns apart (25, 29, 33,
                                 ' 37, 41, 45), and the leading places stay blank. For 4500 the
@@ -113,14 +114,11 @@ Partial Module 帳票様式第二複数公費3作成
                     ' number is entered.
                     If 利用者登録.txt公費2受給者番号.Text <> "" Then
                         If Not IsDBNull(SQLデータセット(0)("公費請求額21").ToString) = True Then
-                            ' Worked example with 給付単位数1 = 1000, 単位数単価1 = 10, 保険給付率 = 90 and
-                            ' 公費2給付率 = 100: 10000 - 1000 * 90 / 100 - 10000 * (100 - 90) / 100 =
-                            ' 10000 - 900 - 1000 = 8100. Int rounds down, so 8100.6 would become
-                            ' 8100. The arithmetic itself converts the text columns to numbers, so
-                            ' each one must hold numeric text. The length of k sets the digit
+                            ' k is the fund-2 claim for the first service type, as the 保存 step stored
+                            ' it in 公費請求額21 (Val reads a null as 0). The length of k sets the digit
                             ' layout of row 118.
-                            k = Int(SQLデータセット(0)("給付単位数1").ToString * SQLデータセット(0)("単位数単価1").ToString - SQLデータセット(0)("給付単位数1").ToString * SQLデータセット(0)("保険給付率").ToString / 100 - SQLデータセット(0)("給付単位数1").ToString * SQLデータセット(0)("単位数単価1").ToString * (Val(SQLデータセット(0)("公費2給付率").ToString) - Val(SQLデータセット(0)("保険給付率").ToString)) / 100)
-                            .Cells(54 + 64 * (h - 1), 25) = IIf(Len(CStr(k)) = 6, Left(SQLデータセット(0)("公費請求額21").ToString, 1), "") '基金拠出金額第１位
+                            k = Val(SQLデータセット(0)("公費請求額21").ToString)
+                            .Cells(54 + 64 * (h - 1), 25) = IIf(Len(CStr(k)) = 6, Left(k, 1), "") '基金拠出金額第１位
 
                             .Cells(54 + 64 * (h - 1), 29) = IIf(Len(CStr(k)) = 6, Mid(k, 2, 1), IIf(Len(CStr(k)) = 5, Left(k, 1), "")) '基金拠出金額第２位
 
@@ -139,13 +137,13 @@ Partial Module 帳票様式第二複数公費3作成
                     ' number is entered.
                     If 利用者登録.txt公費3受給者番号.Text <> "" Then
                         If Not IsDBNull(SQLデータセット(0)("公費請求額21").ToString) = True Then
-                            ' This uses the same formula as k, with 公費3給付率 in place of 公費2給付率. The
-                            ' length of l sets the digit layout of the row 182 contribution cells.
-                            ' l is reassigned in the burden part of this pass, so this value is
-                            ' gone after these cells are written.
-                            l = Int(SQLデータセット(0)("給付単位数1").ToString * SQLデータセット(0)("単位数単価1").ToString - SQLデータセット(0)("給付単位数1").ToString * SQLデータセット(0)("保険給付率").ToString / 100 - SQLデータセット(0)("給付単位数1").ToString * SQLデータセット(0)("単位数単価1").ToString * (Val(SQLデータセット(0)("公費3給付率").ToString) - Val(SQLデータセット(0)("保険給付率").ToString)) / 100)
+                            ' l is the fund-3 claim for the first service type, stored in 公費請求額31,
+                            ' as k is for fund 2. The length of l sets the digit layout of the row 182
+                            ' contribution cells. l is reassigned in the burden part of this pass, so
+                            ' this value is gone after these cells are written.
+                            l = Val(SQLデータセット(0)("公費請求額31").ToString)
 
-                            .Cells(54 + 64 * (h - 1), 25) = IIf(Len(CStr(l)) = 6, Left(SQLデータセット(0)("公費請求額31").ToString, 1), "") '基金拠出金額第１位
+                            .Cells(54 + 64 * (h - 1), 25) = IIf(Len(CStr(l)) = 6, Left(l, 1), "") '基金拠出金額第１位
 
                             .Cells(54 + 64 * (h - 1), 29) = IIf(Len(CStr(l)) = 6, Mid(l, 2, 1), IIf(Len(CStr(l)) = 5, Left(l, 1), "")) '基金拠出金額第２位
 
@@ -177,12 +175,11 @@ Partial Module 帳票様式第二複数公費3作成
                 ' The row 118 burden cells are filled whether or not a fund-2 recipient number is
                 ' entered, unlike the contribution cells above.
                 If h = 2 Then
-                    ' Worked example with 公費分単位数22 = 500, 単位数単価2 = 10, 公費2給付率 = 1, 保険給付率 = 90 and
-                    ' 公費分本人負担22 = 100: 500 * 10 * (1 * 100 - 90) / 100 - 100 = 500 - 100 = 400.
-                    ' Here 公費2給付率 is multiplied by 100 before 保険給付率 is subtracted, which is not
-                    ' how k combines the two rates. The stored scale of the rate columns therefore
-                    ' matters to each formula separately.
-                    m = Int(SQLデータセット(0)("公費分単位数22").ToString * SQLデータセット(0)("単位数単価2").ToString * (SQLデータセット(0)("公費2給付率").ToString * 100 - SQLデータセット(0)("保険給付率").ToString) / 100 - SQLデータセット(0)("公費分本人負担22").ToString)
+                    ' Worked example with 公費分単位数22 = 500, 単位数単価2 = 10, 公費2給付率 = 100, 保険給付率 = 90 and
+                    ' 公費分本人負担22 = 100: 500 * 10 * (100 - 90) / 100 - 100 = 500 - 100 = 400.
+                    ' Here 保険給付率 is subtracted from 公費2給付率 directly, which is how k combines
+                    ' the two rates. Both formulas read the rate columns as percentages.
+                    m = Int(SQLデータセット(0)("公費分単位数22").ToString * SQLデータセット(0)("単位数単価2").ToString * (SQLデータセット(0)("公費2給付率").ToString - SQLデータセット(0)("保険給付率").ToString) / 100 - SQLデータセット(0)("公費分本人負担22").ToString)
                     .Cells(54 + 64 * (h - 1), 49) = IIf(Len(CStr(m)) = 6, Left(m, 1), "") '負担額①第１位
 
                     .Cells(54 + 64 * (h - 1), 53) = IIf(Len(CStr(m)) = 6, Mid(m, 2, 1), IIf(Len(CStr(m)) = 5, Left(m, 1), "")) '負担額①第２位
@@ -195,7 +192,7 @@ Partial Module 帳票様式第二複数公費3作成
 
                     .Cells(54 + 64 * (h - 1), 69) = IIf(m = 0, "", Right(m, 1)) '負担額①第６位
 
-                    m = Int(SQLデータセット(0)("公費分単位数23").ToString * SQLデータセット(0)("単位数単価3").ToString * (SQLデータセット(0)("公費2給付率").ToString * 100 - SQLデータセット(0)("保険給付率").ToString) / 100 - SQLデータセット(0)("公費分本人負担23").ToString)
+                    m = Int(SQLデータセット(0)("公費分単位数23").ToString * SQLデータセット(0)("単位数単価3").ToString * (SQLデータセット(0)("公費2給付率").ToString - SQLデータセット(0)("保険給付率").ToString) / 100 - SQLデータセット(0)("公費分本人負担23").ToString)
                     ' The ② burden of row 118 is laid out from the stored 公費請求額13, not from m.
                     .Cells(54 + 64 * (h - 1), 73) = IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 6, Left(SQLデータセット(0)("公費請求額13").ToString, 1), "") '負担額②第１位
 
@@ -209,7 +206,7 @@ Partial Module 帳票様式第二複数公費3作成
 
                     .Cells(54 + 64 * (h - 1), 93) = IIf(SQLデータセット(0)("公費請求額13").ToString = 0, "", Right(SQLデータセット(0)("公費請求額13").ToString, 1)) '負担額②第６位
 
-                    m = Int(SQLデータセット(0)("公費分単位数24").ToString * SQLデータセット(0)("単位数単価4").ToString * (SQLデータセット(0)("公費2給付率").ToString * 100 - SQLデータセット(0)("保険給付率").ToString) / 100 - SQLデータセット(0)("公費分本人負担24").ToString)
+                    m = Int(SQLデータセット(0)("公費分単位数24").ToString * SQLデータセット(0)("単位数単価4").ToString * (SQLデータセット(0)("公費2給付率").ToString - SQLデータセット(0)("保険給付率").ToString) / 100 - SQLデータセット(0)("公費分本人負担24").ToString)
                     ' The ③ burden of row 118 is laid out from the stored 公費請求額14, not from m.
                     .Cells(54 + 64 * (h - 1), 97) = IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 6, Left(SQLデータセット(0)("公費請求額14").ToString, 1), "") '負担額③第１位
 
@@ -226,9 +223,9 @@ Partial Module 帳票様式第二複数公費3作成
                 ' Row 182 repeats the row 118 burden layout for fund 3, again without checking for
                 ' a fund-3 recipient number.
                 If h = 3 Then
-                    ' This is the fund-2 burden formula with 公費3給付率 in its place. With the numbers
-                    ' from the example above and 公費3給付率 = 1, the result is again 400.
-                    l = Int(SQLデータセット(0)("公費分単位数22").ToString * SQLデータセット(0)("単位数単価2").ToString * (SQLデータセット(0)("公費3給付率").ToString * 100 - SQLデータセット(0)("保険給付率").ToString) / 100 - SQLデータセット(0)("公費分本人負担22").ToString)
+                    ' The ④ burden of row 182 is the fund-3 claim for the second service type,
+                    ' stored in 公費請求額32.
+                    l = Val(SQLデータセット(0)("公費請求額32").ToString)
                     .Cells(54 + 64 * (h - 1), 49) = IIf(Len(CStr(l)) = 6, Left(l, 1), "") '負担額④第１位
 
                     .Cells(54 + 64 * (h - 1), 53) = IIf(Len(CStr(l)) = 6, Mid(l, 2, 1), IIf(Len(CStr(l)) = 5, Left(l, 1), "")) '負担額④第２位
@@ -241,34 +238,33 @@ Partial Module 帳票様式第二複数公費3作成
 
                     .Cells(54 + 64 * (h - 1), 69) = IIf(l = 0, "", Right(l, 1)) '負担額④第６位
 
-                    l = Int(SQLデータセット(0)("公費分単位数23").ToString * SQLデータセット(0)("単位数単価3").ToString * (SQLデータセット(0)("公費3給付率").ToString * 100 - SQLデータセット(0)("保険給付率").ToString) / 100 - SQLデータセット(0)("公費分本人負担23").ToString)
-                    ' The ⑤ and ⑥ burdens of row 182 come from the same stored 公費請求額13 and 14 that
-                    ' fill row 118.
-                    .Cells(54 + 64 * (h - 1), 73) = IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 6, Left(SQLデータセット(0)("公費請求額13").ToString, 1), "") '負担額⑤第１位
+                    l = Int(SQLデータセット(0)("公費分単位数23").ToString * SQLデータセット(0)("単位数単価3").ToString * (SQLデータセット(0)("公費3給付率").ToString - SQLデータセット(0)("保険給付率").ToString) / 100 - SQLデータセット(0)("公費分本人負担23").ToString)
+                    ' The ⑤ and ⑥ burdens of row 182 come from the stored 公費請求額33 and 34.
+                    .Cells(54 + 64 * (h - 1), 73) = IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 6, Left(SQLデータセット(0)("公費請求額33").ToString, 1), "") '負担額⑤第１位
 
-                    .Cells(54 + 64 * (h - 1), 77) = IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 6, Mid(SQLデータセット(0)("公費請求額13").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 5, Left(SQLデータセット(0)("公費請求額13").ToString, 1), "")) '負担額⑤第２位
+                    .Cells(54 + 64 * (h - 1), 77) = IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 6, Mid(SQLデータセット(0)("公費請求額33").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 5, Left(SQLデータセット(0)("公費請求額33").ToString, 1), "")) '負担額⑤第２位
 
-                    .Cells(54 + 64 * (h - 1), 81) = IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 6, Mid(SQLデータセット(0)("公費請求額13").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 5, Mid(SQLデータセット(0)("公費請求額13").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 4, Left(SQLデータセット(0)("公費請求額13").ToString, 1), ""))) '負担額⑤第３位
+                    .Cells(54 + 64 * (h - 1), 81) = IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 6, Mid(SQLデータセット(0)("公費請求額33").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 5, Mid(SQLデータセット(0)("公費請求額33").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 4, Left(SQLデータセット(0)("公費請求額33").ToString, 1), ""))) '負担額⑤第３位
 
-                    .Cells(54 + 64 * (h - 1), 85) = IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 6, Mid(SQLデータセット(0)("公費請求額13").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 5, Mid(SQLデータセット(0)("公費請求額13").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 4, Mid(SQLデータセット(0)("公費請求額13").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 3, Left(SQLデータセット(0)("公費請求額13").ToString, 1), "")))) '負担額⑤第４位
+                    .Cells(54 + 64 * (h - 1), 85) = IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 6, Mid(SQLデータセット(0)("公費請求額33").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 5, Mid(SQLデータセット(0)("公費請求額33").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 4, Mid(SQLデータセット(0)("公費請求額33").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 3, Left(SQLデータセット(0)("公費請求額33").ToString, 1), "")))) '負担額⑤第４位
 
-                    .Cells(54 + 64 * (h - 1), 89) = IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 6, Mid(SQLデータセット(0)("公費請求額13").ToString, 5, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 5, Mid(SQLデータセット(0)("公費請求額13").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 4, Mid(SQLデータセット(0)("公費請求額13").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 3, Mid(SQLデータセット(0)("公費請求額13").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 2, Left(SQLデータセット(0)("公費請求額13").ToString, 1), ""))))) '負担額⑤第５位
+                    .Cells(54 + 64 * (h - 1), 89) = IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 6, Mid(SQLデータセット(0)("公費請求額33").ToString, 5, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 5, Mid(SQLデータセット(0)("公費請求額33").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 4, Mid(SQLデータセット(0)("公費請求額33").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 3, Mid(SQLデータセット(0)("公費請求額33").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 2, Left(SQLデータセット(0)("公費請求額33").ToString, 1), ""))))) '負担額⑤第５位
 
-                    .Cells(54 + 64 * (h - 1), 93) = IIf(SQLデータセット(0)("公費請求額13").ToString = 0, "", Right(SQLデータセット(0)("公費請求額13").ToString, 1)) '負担額⑤第６位
+                    .Cells(54 + 64 * (h - 1), 93) = IIf(SQLデータセット(0)("公費請求額33").ToString = 0, "", Right(SQLデータセット(0)("公費請求額33").ToString, 1)) '負担額⑤第６位
 
 
-                    l = Int(SQLデータセット(0)("公費分単位数24").ToString * SQLデータセット(0)("単位数単価4").ToString * (SQLデータセット(0)("公費3給付率").ToString * 100 - SQLデータセット(0)("保険給付率").ToString) / 100 - SQLデータセット(0)("公費分本人負担24").ToString)
-                    .Cells(54 + 64 * (h - 1), 97) = IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 6, Left(SQLデータセット(0)("公費請求額14").ToString, 1), "") '負担額⑥第１位
+                    l = Int(SQLデータセット(0)("公費分単位数24").ToString * SQLデータセット(0)("単位数単価4").ToString * (SQLデータセット(0)("公費3給付率").ToString - SQLデータセット(0)("保険給付率").ToString) / 100 - SQLデータセット(0)("公費分本人負担24").ToString)
+                    .Cells(54 + 64 * (h - 1), 97) = IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 6, Left(SQLデータセット(0)("公費請求額34").ToString, 1), "") '負担額⑥第１位
 
-                    .Cells(54 + 64 * (h - 1), 101) = IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 6, Mid(SQLデータセット(0)("公費請求額14").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 5, Left(SQLデータセット(0)("公費請求額14").ToString, 1), "")) '負担額⑥第２位
+                    .Cells(54 + 64 * (h - 1), 101) = IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 6, Mid(SQLデータセット(0)("公費請求額34").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 5, Left(SQLデータセット(0)("公費請求額34").ToString, 1), "")) '負担額⑥第２位
 
-                    .Cells(54 + 64 * (h - 1), 105) = IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 6, Mid(SQLデータセット(0)("公費請求額14").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 5, Mid(SQLデータセット(0)("公費請求額14").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 4, Left(SQLデータセット(0)("公費請求額14").ToString, 1), ""))) '負担額⑥第３位
+                    .Cells(54 + 64 * (h - 1), 105) = IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 6, Mid(SQLデータセット(0)("公費請求額34").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 5, Mid(SQLデータセット(0)("公費請求額34").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 4, Left(SQLデータセット(0)("公費請求額34").ToString, 1), ""))) '負担額⑥第３位
 
-                    .Cells(54 + 64 * (h - 1), 109) = IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 6, Mid(SQLデータセット(0)("公費請求額14").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 5, Mid(SQLデータセット(0)("公費請求額14").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 4, Mid(SQLデータセット(0)("公費請求額14").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 3, Left(SQLデータセット(0)("公費請求額14").ToString, 1), "")))) '負担額⑥第４位
+                    .Cells(54 + 64 * (h - 1), 109) = IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 6, Mid(SQLデータセット(0)("公費請求額34").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 5, Mid(SQLデータセット(0)("公費請求額34").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 4, Mid(SQLデータセット(0)("公費請求額34").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 3, Left(SQLデータセット(0)("公費請求額34").ToString, 1), "")))) '負担額⑥第４位
 
-                    .Cells(54 + 64 * (h - 1), 113) = IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 6, Mid(SQLデータセット(0)("公費請求額14").ToString, 5, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 5, Mid(SQLデータセット(0)("公費請求額14").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 4, Mid(SQLデータセット(0)("公費請求額14").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 3, Mid(SQLデータセット(0)("公費請求額14").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 2, Left(SQLデータセット(0)("公費請求額14").ToString, 1), ""))))) '負担額⑥第５位
+                    .Cells(54 + 64 * (h - 1), 113) = IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 6, Mid(SQLデータセット(0)("公費請求額34").ToString, 5, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 5, Mid(SQLデータセット(0)("公費請求額34").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 4, Mid(SQLデータセット(0)("公費請求額34").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 3, Mid(SQLデータセット(0)("公費請求額34").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 2, Left(SQLデータセット(0)("公費請求額34").ToString, 1), ""))))) '負担額⑥第５位
 
-                    .Cells(54 + 64 * (h - 1), 117) = IIf(SQLデータセット(0)("公費請求額14").ToString = 0, "", Right(SQLデータセット(0)("公費請求額14").ToString, 1)) '負担額⑥第６位
+                    .Cells(54 + 64 * (h - 1), 117) = IIf(SQLデータセット(0)("公費請求額34").ToString = 0, "", Right(SQLデータセット(0)("公費請求額34").ToString, 1)) '負担額⑥第６位
                 End If
 
 
@@ -276,8 +272,8 @@ Partial Module 帳票様式第二複数公費3作成
 
             ' This second loop runs only after the first has finished, so each block it runs
             ' replaces what the first loop wrote into the same cells. Row 118, columns 49 to 117,
-            ' ends up holding the stored claim amounts from here, not the values written at h = 2.
-            ' Row 182 is never touched by this loop, so its first-loop values stay.
+            ' ends up holding the stored fund-2 claim amounts from here, not the values written at
+            ' h = 2. The fund-3 blocks write row 182, 64 rows lower, the same stored amounts as h = 3.
             For v = 1 To 3
                 If v = 1 Then
                     ' The same zeros as in the first loop are written into row 54 again.
@@ -293,10 +289,9 @@ Partial Module 帳票様式第二複数公費3作成
                 End If
 
                 If v = 2 Then
-                    ' The blocks for 公費請求額12, 22 and 32 all write the same cells, row 118 columns
-                    ' 49 to 69. Each block that runs overwrites the one before it, and the last
-                    ' one to run decides what is left on the form. Keep this order if the blocks
-                    ' are changed.
+                    ' The blocks for 公費請求額12 and 22 write the same cells, row 118 columns 49 to
+                    ' 69, and 22, the fund-2 amount, is written last and stays on the form. The
+                    ' block for 公費請求額32, the fund-3 amount, writes row 182.
                     If Not IsDBNull(SQLデータセット(0)("公費請求額12").ToString) = True Then
                         .Cells(54 + 64 * (v - 1), 49) = IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 6, Left(SQLデータセット(0)("公費請求額12").ToString, 1), "") '負担額①第１位
 
@@ -324,20 +319,20 @@ Partial Module 帳票様式第二複数公費3作成
                         .Cells(54 + 64 * (v - 1), 69) = IIf(SQLデータセット(0)("公費請求額22").ToString = 0, "", Right(SQLデータセット(0)("公費請求額22").ToString, 1)) '負担額④第６位
                     End If
                     If Not IsDBNull(SQLデータセット(0)("公費請求額32").ToString) = True Then
-                        .Cells(54 + 64 * (v - 1), 49) = IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 6, Left(SQLデータセット(0)("公費請求額32").ToString, 1), "") '負担額⑦第１位
+                        .Cells(54 + 64 * v, 49) = IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 6, Left(SQLデータセット(0)("公費請求額32").ToString, 1), "") '負担額⑦第１位
 
-                        .Cells(54 + 64 * (v - 1), 53) = IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 6, Mid(SQLデータセット(0)("公費請求額32").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 5, Left(SQLデータセット(0)("公費請求額32").ToString, 1), "")) '負担額⑦第２位
+                        .Cells(54 + 64 * v, 53) = IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 6, Mid(SQLデータセット(0)("公費請求額32").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 5, Left(SQLデータセット(0)("公費請求額32").ToString, 1), "")) '負担額⑦第２位
 
-                        .Cells(54 + 64 * (v - 1), 57) = IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 6, Mid(SQLデータセット(0)("公費請求額32").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 5, Mid(SQLデータセット(0)("公費請求額32").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 4, Left(SQLデータセット(0)("公費請求額32").ToString, 1), ""))) '負担額⑦第３位
+                        .Cells(54 + 64 * v, 57) = IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 6, Mid(SQLデータセット(0)("公費請求額32").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 5, Mid(SQLデータセット(0)("公費請求額32").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 4, Left(SQLデータセット(0)("公費請求額32").ToString, 1), ""))) '負担額⑦第３位
 
-                        .Cells(54 + 64 * (v - 1), 61) = IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 6, Mid(SQLデータセット(0)("公費請求額32").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 5, Mid(SQLデータセット(0)("公費請求額32").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 4, Mid(SQLデータセット(0)("公費請求額32").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 3, Left(SQLデータセット(0)("公費請求額32").ToString, 1), "")))) '負担額⑦第４位
+                        .Cells(54 + 64 * v, 61) = IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 6, Mid(SQLデータセット(0)("公費請求額32").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 5, Mid(SQLデータセット(0)("公費請求額32").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 4, Mid(SQLデータセット(0)("公費請求額32").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 3, Left(SQLデータセット(0)("公費請求額32").ToString, 1), "")))) '負担額⑦第４位
 
-                        .Cells(54 + 64 * (v - 1), 65) = IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 6, Mid(SQLデータセット(0)("公費請求額32").ToString, 5, 1), IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 5, Mid(SQLデータセット(0)("公費請求額32").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 4, Mid(SQLデータセット(0)("公費請求額32").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 3, Mid(SQLデータセット(0)("公費請求額32").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 2, Left(SQLデータセット(0)("公費請求額32").ToString, 1), ""))))) '負担額⑦第５位
+                        .Cells(54 + 64 * v, 65) = IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 6, Mid(SQLデータセット(0)("公費請求額32").ToString, 5, 1), IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 5, Mid(SQLデータセット(0)("公費請求額32").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 4, Mid(SQLデータセット(0)("公費請求額32").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 3, Mid(SQLデータセット(0)("公費請求額32").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額32").ToString) = 2, Left(SQLデータセット(0)("公費請求額32").ToString, 1), ""))))) '負担額⑦第５位
 
-                        .Cells(54 + 64 * (v - 1), 69) = IIf(SQLデータセット(0)("公費請求額32").ToString = 0, "", Right(SQLデータセット(0)("公費請求額32").ToString, 1)) '負担額⑦第６位
+                        .Cells(54 + 64 * v, 69) = IIf(SQLデータセット(0)("公費請求額32").ToString = 0, "", Right(SQLデータセット(0)("公費請求額32").ToString, 1)) '負担額⑦第６位
                     End If
-                    ' The same overwrite order applies to columns 73 to 93: 公費請求額13, then 23, then
-                    ' 33.
+                    ' The same overwrite order applies to columns 73 to 93: 公費請求額13, then 23; 33
+                    ' goes to row 182.
                     If Not IsDBNull(SQLデータセット(0)("公費請求額13").ToString) = True Then
                         .Cells(54 + 64 * (v - 1), 73) = IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 6, Left(SQLデータセット(0)("公費請求額13").ToString, 1), "") '負担額②第１位
 
@@ -365,20 +360,20 @@ Partial Module 帳票様式第二複数公費3作成
                         .Cells(54 + 64 * (v - 1), 93) = IIf(SQLデータセット(0)("公費請求額23").ToString = 0, "", Right(SQLデータセット(0)("公費請求額23").ToString, 1)) '負担額⑤第６位
                     End If
                     If Not IsDBNull(SQLデータセット(0)("公費請求額33").ToString) = True Then
-                        .Cells(54 + 64 * (v - 1), 73) = IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 6, Left(SQLデータセット(0)("公費請求額33").ToString, 1), "") '負担額⑧第１位
+                        .Cells(54 + 64 * v, 73) = IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 6, Left(SQLデータセット(0)("公費請求額33").ToString, 1), "") '負担額⑧第１位
 
-                        .Cells(54 + 64 * (v - 1), 77) = IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 6, Mid(SQLデータセット(0)("公費請求額33").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 5, Left(SQLデータセット(0)("公費請求額33").ToString, 1), "")) '負担額⑧第２位
+                        .Cells(54 + 64 * v, 77) = IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 6, Mid(SQLデータセット(0)("公費請求額33").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 5, Left(SQLデータセット(0)("公費請求額33").ToString, 1), "")) '負担額⑧第２位
 
-                        .Cells(54 + 64 * (v - 1), 81) = IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 6, Mid(SQLデータセット(0)("公費請求額33").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 5, Mid(SQLデータセット(0)("公費請求額33").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 4, Left(SQLデータセット(0)("公費請求額33").ToString, 1), ""))) '負担額⑧第３位
+                        .Cells(54 + 64 * v, 81) = IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 6, Mid(SQLデータセット(0)("公費請求額33").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 5, Mid(SQLデータセット(0)("公費請求額33").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 4, Left(SQLデータセット(0)("公費請求額33").ToString, 1), ""))) '負担額⑧第３位
 
-                        .Cells(54 + 64 * (v - 1), 85) = IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 6, Mid(SQLデータセット(0)("公費請求額33").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 5, Mid(SQLデータセット(0)("公費請求額33").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 4, Mid(SQLデータセット(0)("公費請求額33").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 3, Left(SQLデータセット(0)("公費請求額33").ToString, 1), "")))) '負担額⑧第４位
+                        .Cells(54 + 64 * v, 85) = IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 6, Mid(SQLデータセット(0)("公費請求額33").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 5, Mid(SQLデータセット(0)("公費請求額33").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 4, Mid(SQLデータセット(0)("公費請求額33").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 3, Left(SQLデータセット(0)("公費請求額33").ToString, 1), "")))) '負担額⑧第４位
 
-                        .Cells(54 + 64 * (v - 1), 89) = IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 6, Mid(SQLデータセット(0)("公費請求額33").ToString, 5, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 5, Mid(SQLデータセット(0)("公費請求額33").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 4, Mid(SQLデータセット(0)("公費請求額33").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 3, Mid(SQLデータセット(0)("公費請求額33").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 2, Left(SQLデータセット(0)("公費請求額33").ToString, 1), ""))))) '負担額⑧第５位
+                        .Cells(54 + 64 * v, 89) = IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 6, Mid(SQLデータセット(0)("公費請求額33").ToString, 5, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 5, Mid(SQLデータセット(0)("公費請求額33").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 4, Mid(SQLデータセット(0)("公費請求額33").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 3, Mid(SQLデータセット(0)("公費請求額33").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額33").ToString) = 2, Left(SQLデータセット(0)("公費請求額33").ToString, 1), ""))))) '負担額⑧第５位
 
-                        .Cells(54 + 64 * (v - 1), 93) = IIf(SQLデータセット(0)("公費請求額33").ToString = 0, "", Right(SQLデータセット(0)("公費請求額33").ToString, 1)) '負担額⑧第６位
+                        .Cells(54 + 64 * v, 93) = IIf(SQLデータセット(0)("公費請求額33").ToString = 0, "", Right(SQLデータセット(0)("公費請求額33").ToString, 1)) '負担額⑧第６位
                     End If
-                    ' The same overwrite order applies to columns 97 to 117: 公費請求額14, then 24,
-                    ' then 34.
+                    ' The same overwrite order applies to columns 97 to 117: 公費請求額14, then 24; 34
+                    ' goes to row 182.
                     If Not IsDBNull(SQLデータセット(0)("公費請求額14").ToString) = True Then
                         .Cells(54 + 64 * (v - 1), 97) = IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 6, Left(SQLデータセット(0)("公費請求額14").ToString, 1), "") '負担額③第１位
 
@@ -407,17 +402,17 @@ Partial Module 帳票様式第二複数公費3作成
                     End If
 
                     If Not IsDBNull(SQLデータセット(0)("公費請求額34").ToString) = True Then
-                        .Cells(54 + 64 * (v - 1), 97) = IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 6, Left(SQLデータセット(0)("公費請求額34").ToString, 1), "") '負担額⑨第１位
+                        .Cells(54 + 64 * v, 97) = IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 6, Left(SQLデータセット(0)("公費請求額34").ToString, 1), "") '負担額⑨第１位
 
-                        .Cells(54 + 64 * (v - 1), 101) = IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 6, Mid(SQLデータセット(0)("公費請求額34").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 5, Left(SQLデータセット(0)("公費請求額34").ToString, 1), "")) '負担額⑨第２位
+                        .Cells(54 + 64 * v, 101) = IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 6, Mid(SQLデータセット(0)("公費請求額34").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 5, Left(SQLデータセット(0)("公費請求額34").ToString, 1), "")) '負担額⑨第２位
 
-                        .Cells(54 + 64 * (v - 1), 105) = IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 6, Mid(SQLデータセット(0)("公費請求額34").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 5, Mid(SQLデータセット(0)("公費請求額34").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 4, Left(SQLデータセット(0)("公費請求額34").ToString, 1), ""))) '負担額⑨第３位
+                        .Cells(54 + 64 * v, 105) = IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 6, Mid(SQLデータセット(0)("公費請求額34").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 5, Mid(SQLデータセット(0)("公費請求額34").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 4, Left(SQLデータセット(0)("公費請求額34").ToString, 1), ""))) '負担額⑨第３位
 
-                        .Cells(54 + 64 * (v - 1), 109) = IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 6, Mid(SQLデータセット(0)("公費請求額34").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 5, Mid(SQLデータセット(0)("公費請求額34").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 4, Mid(SQLデータセット(0)("公費請求額34").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 3, Left(SQLデータセット(0)("公費請求額34").ToString, 1), "")))) '負担額⑨第４位
+                        .Cells(54 + 64 * v, 109) = IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 6, Mid(SQLデータセット(0)("公費請求額34").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 5, Mid(SQLデータセット(0)("公費請求額34").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 4, Mid(SQLデータセット(0)("公費請求額34").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 3, Left(SQLデータセット(0)("公費請求額34").ToString, 1), "")))) '負担額⑨第４位
 
-                        .Cells(54 + 64 * (v - 1), 113) = IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 6, Mid(SQLデータセット(0)("公費請求額34").ToString, 5, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 5, Mid(SQLデータセット(0)("公費請求額34").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 4, Mid(SQLデータセット(0)("公費請求額34").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 3, Mid(SQLデータセット(0)("公費請求額34").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 2, Left(SQLデータセット(0)("公費請求額34").ToString, 1), ""))))) '負担額⑨第５位
+                        .Cells(54 + 64 * v, 113) = IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 6, Mid(SQLデータセット(0)("公費請求額34").ToString, 5, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 5, Mid(SQLデータセット(0)("公費請求額34").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 4, Mid(SQLデータセット(0)("公費請求額34").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 3, Mid(SQLデータセット(0)("公費請求額34").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額34").ToString) = 2, Left(SQLデータセット(0)("公費請求額34").ToString, 1), ""))))) '負担額⑨第５位
 
-                        .Cells(54 + 64 * (v - 1), 117) = IIf(SQLデータセット(0)("公費請求額34").ToString = 0, "", Right(SQLデータセット(0)("公費請求額34").ToString, 1)) '負担額⑨第６位
+                        .Cells(54 + 64 * v, 117) = IIf(SQLデータセット(0)("公費請求額34").ToString = 0, "", Right(SQLデータセット(0)("公費請求額34").ToString, 1)) '負担額⑨第６位
                     End If
 
                 End If
