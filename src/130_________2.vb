@@ -93,6 +93,13 @@ Partial Module 帳票様式第三複数公費2作成
         ds = New System.Data.DataTable
         ' Only the first returned row is read from here on.
         da.Fill(ds)
+        con.Close()
+        If ds.Rows.Count = 0 Then
+            oBook.Close(False)
+            xlApp.Quit()
+            提供サービス_実績フォロー.Cursor = System.Windows.Forms.Cursors.Default
+            Exit Sub
+        End If
 
         With SK
             For i0 = 1 To 2
@@ -315,12 +322,12 @@ Partial Module 帳票様式第三複数公費2作成
             Next
 
             For a = 1 To 2
-                ' The insurance rate is stored as a fraction and scaled to a percent, which relies
-                ' on implicit string-to-number conversion. 1 becomes 100 and prints 1, 0, 0. 0.9
+                ' The insurance rate is stored as a fraction and scaled to a percent after Val
+                ' converts the string to a number. 1 becomes 100 and prints 1, 0, 0. 0.9
                 ' becomes 90 and prints a blank, 9, 0.
-                .Cells(40 + 56 * (a - 1), 25) = IIf(ds(0).Item("保険給付率").ToString * 100 = 100, 1, "")
-                .Cells(40 + 56 * (a - 1), 30) = IIf(ds(0).Item("保険給付率").ToString * 100 < 100, Left(ds(0).Item("保険給付率").ToString * 100, 1), 0)
-                .Cells(40 + 56 * (a - 1), 35) = Right(ds(0).Item("保険給付率").ToString * 100, 1)
+                .Cells(40 + 56 * (a - 1), 25) = IIf(Val(ds(0).Item("保険給付率").ToString) * 100 = 100, 1, "")
+                .Cells(40 + 56 * (a - 1), 30) = IIf(Val(ds(0).Item("保険給付率").ToString) * 100 < 100, Left(Val(ds(0).Item("保険給付率").ToString) * 100, 1), 0)
+                .Cells(40 + 56 * (a - 1), 35) = Right(Val(ds(0).Item("保険給付率").ToString) * 100, 1)
 
                 ' Page 1 shows the first public programme's rate and page 2 the second's, so the
                 ' two pages are not identical copies. These rates are compared with 100 directly,
@@ -370,7 +377,7 @@ Partial Module 帳票様式第三複数公費2作成
 
                 If e = 2 Then
 
-                    f = Int(ds(0).Item("給付単位数保険分").ToString * ds(0).Item("単位数単価").ToString * (100 - ds(0).Item("保険給付率").ToString * 100) / 100) - ds(0).Item("利用者負担額公費分").ToString
+                    f = Int(Val(ds(0).Item("給付単位数保険分").ToString) * Val(ds(0).Item("単位数単価").ToString) * (100 - Val(ds(0).Item("保険給付率").ToString) * 100) / 100) - Val(ds(0).Item("利用者負担額公費分").ToString)
                     .Cells(41 + 56 * (e - 1), 55) = IIf(Len(CStr(f)) = 6, Left(f, 1), "")
                     .Cells(41 + 56 * (e - 1), 60) = IIf(Len(CStr(f)) = 6, Mid(f, 2, 1), IIf(Len(CStr(f)) = 5, Left(f, 1), ""))
                     .Cells(41 + 56 * (e - 1), 65) = IIf(Len(CStr(f)) = 6, Mid(f, 3, 1), IIf(Len(CStr(f)) = 5, Mid(f, 2, 1), IIf(Len(CStr(f)) = 4, Left(f, 1), "")))
@@ -428,14 +435,14 @@ Partial Module 帳票様式第三複数公費2作成
             For k = 1 To 2
                 ' The public-expense unit total uses only five boxes, three columns apart, so
                 ' lengths up to 5 are placed.
-                .Cells(32 + 56 * (k - 1), 95) = IIf(Len(ds(0).Item("公費対象単位数合計").ToString) = 6, Left(ds(0).Item("公費対象単位数合計").ToString, 1), "")
-                .Cells(32 + 56 * (k - 1), 98) = IIf(Len(ds(0).Item("公費対象単位数合計").ToString) = 6, Mid(ds(0).Item("公費対象単位数合計").ToString, 2, 1), IIf(Len(ds(0).Item("公費対象単位数合計").ToString) = 5, Left(ds(0).Item("公費対象単位数合計").ToString, 1), ""))
-                .Cells(32 + 56 * (k - 1), 101) = IIf(Len(ds(0).Item("公費対象単位数合計").ToString) = 6, Mid(ds(0).Item("公費対象単位数合計").ToString, 3, 1), IIf(Len(ds(0).Item("公費対象単位数合計").ToString) = 5, Mid(ds(0).Item("公費対象単位数合計").ToString, 2, 1), IIf(Len(ds(0).Item("公費対象単位数合計").ToString) = 4, Left(ds(0).Item("公費対象単位数合計").ToString, 1), "")))
-                .Cells(32 + 56 * (k - 1), 104) = IIf(Len(ds(0).Item("公費対象単位数合計").ToString) = 6, Mid(ds(0).Item("公費対象単位数合計").ToString, 4, 1), IIf(Len(ds(0).Item("公費対象単位数合計").ToString) = 5, Mid(ds(0).Item("公費対象単位数合計").ToString, 3, 1), IIf(Len(ds(0).Item("公費対象単位数合計").ToString) = 4, Mid(ds(0).Item("公費対象単位数合計").ToString, 2, 1), IIf(Len(ds(0).Item("公費対象単位数合計").ToString) = 3, Left(ds(0).Item("公費対象単位数合計").ToString, 1), ""))))
+                .Cells(32 + 56 * (k - 1), 95) = IIf(Len(ds(0).Item("公費対象単位数合計").ToString) = 5, Left(ds(0).Item("公費対象単位数合計").ToString, 1), "")
+                .Cells(32 + 56 * (k - 1), 98) = IIf(Len(ds(0).Item("公費対象単位数合計").ToString) = 5, Mid(ds(0).Item("公費対象単位数合計").ToString, 2, 1), IIf(Len(ds(0).Item("公費対象単位数合計").ToString) = 4, Left(ds(0).Item("公費対象単位数合計").ToString, 1), ""))
+                .Cells(32 + 56 * (k - 1), 101) = IIf(Len(ds(0).Item("公費対象単位数合計").ToString) = 5, Mid(ds(0).Item("公費対象単位数合計").ToString, 3, 1), IIf(Len(ds(0).Item("公費対象単位数合計").ToString) = 4, Mid(ds(0).Item("公費対象単位数合計").ToString, 2, 1), IIf(Len(ds(0).Item("公費対象単位数合計").ToString) = 3, Left(ds(0).Item("公費対象単位数合計").ToString, 1), "")))
+                .Cells(32 + 56 * (k - 1), 104) = IIf(Len(ds(0).Item("公費対象単位数合計").ToString) = 5, Mid(ds(0).Item("公費対象単位数合計").ToString, 4, 1), IIf(Len(ds(0).Item("公費対象単位数合計").ToString) = 4, Mid(ds(0).Item("公費対象単位数合計").ToString, 3, 1), IIf(Len(ds(0).Item("公費対象単位数合計").ToString) = 3, Mid(ds(0).Item("公費対象単位数合計").ToString, 2, 1), IIf(Len(ds(0).Item("公費対象単位数合計").ToString) = 2, Left(ds(0).Item("公費対象単位数合計").ToString, 1), ""))))
                 .Cells(32 + 56 * (k - 1), 107) = Right(ds(0).Item("公費対象単位数合計").ToString, 1)
                 ' A zero total is shown as empty boxes rather than a printed 0. This clears the 0
                 ' that was just written to column 107.
-                If ds(0).Item("公費対象単位数合計").ToString = 0 Then
+                If Val(ds(0).Item("公費対象単位数合計").ToString) = 0 Then
                     .Cells(32 + 56 * (k - 1), 95) = ""
                     .Cells(32 + 56 * (k - 1), 98) = ""
                     .Cells(32 + 56 * (k - 1), 101) = ""
