@@ -8,7 +8,7 @@ Imports System.Data.OleDb
 ''' </summary>
 Public Class CSVファイル送信
     Dim SW As Boolean
-    Dim helpFileName As String = "C:\介護給付費請求業務体験版\介「介護給付費請求業務」ヘルプ.chm"
+    Dim helpFileName As String = "C:\介護給付費請求業務体験版\「介護給付費請求業務」ヘルプ.chm"
     Private Sub CSVファイル送信_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Dim cnn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         Dim Adp As New OleDbDataAdapter("SELECT * FROM メールアドレス", cnn)
@@ -144,6 +144,9 @@ Public Class CSVファイル送信
         ' The gray copy is drawn first at (128,30) and the blue copy on top at (124,26), giving a
         ' 4-pixel drop shadow; swapping the two calls would hide the blue text.
         e.Graphics.DrawString(str, fnt, bsh2, 124, 26)
+        fnt.Dispose()
+        bsh.Dispose()
+        bsh2.Dispose()
 
     End Sub
 
