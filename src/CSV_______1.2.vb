@@ -27,6 +27,9 @@ Partial Public Class CSV形式データ保存1
         ' The purple text sits 4 pixels left of and above the shadow (316,46 against 320,50),
         ' which gives the drop-shadow offset.
         e.Graphics.DrawString(W_TEXT, gp_font, gp_brush, 316, 46)
+        gp_brush.Dispose()
+        g_Brush1.Dispose()
+        gp_font.Dispose()
     End Sub
 
 End Class
