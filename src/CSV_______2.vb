@@ -38,7 +38,7 @@ Partial Public Class CSV形式データ保存2
                     提供サービス_実績フォロー.txtサービスコード.Text Like "34*" Or 提供サービス_実績フォロー.txtサービスコード.Text Like "74*" Or 提供サービス_実績フォロー.txtサービスコード.Text Like "75*" Or 提供サービス_実績フォロー.txtサービスコード.Text Like "A*" Then
                     ' With append set to False, each run replaces the whole file rather than
                     ' adding to it. Every line is written in Shift_JIS.
-                    Dim sr As New System.IO.StreamWriter(Save, False, System.Text.Encoding.GetEncoding("Shift_JIS"))    ''#ファイル保存ステリーム設定
+                    Using sr As New System.IO.StreamWriter(Save, False, System.Text.Encoding.GetEncoding("Shift_JIS"))    ''#ファイル保存ステリーム設定
                     ' Jet.OLEDB.4.0 is a 32-bit provider only, so the process must run as 32-bit
                     ' for this connection to open.
                     Using cn介護予防総合事業請求書情報 As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;" & "Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
@@ -70,6 +70,7 @@ Partial Public Class CSV形式データ保存2
                         cn介護予防総合事業請求書情報.Close()
                     End Using
                     sr.Close()              ''#ファイル閉じる
+                    End Using
                     End If              ''#(個別のサービスは作成ポリシーにより存在しない)
                 ' The cursor is reset here because Exit Sub skips the reset at the end of the
                 ' handler.
@@ -120,7 +121,7 @@ Partial Public Class CSV形式データ保存2
                     ' no file is written and Excel is never started.
                     If 提供サービス_実績フォロー.txtサービスコード.Text Like "AF*" Then
                         '#「介護予防・日常生活支援総合事業(介護予防ケアマネジメント)_基本情報」
-                        Dim sr As New System.IO.StreamWriter(Save1, False, System.Text.Encoding.GetEncoding("Shift_JIS"))      ''#ファイル保存ステリーム設定
+                        Using sr As New System.IO.StreamWriter(Save1, False, System.Text.Encoding.GetEncoding("Shift_JIS"))      ''#ファイル保存ステリーム設定
                         Using cn総合事業_介護予防ケアマネジメント_基本情報 As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;" & "Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
                             Dim cm総合事業_介護予防ケアマネジメント_基本情報 As New OleDb.OleDbCommand("SELECT * FROM 介護予防日常生活支援総合事業_介護予防ケアマネジメント_基本情報 WHERE 被保険者番号=?", cn総合事業_介護予防ケアマネジメント_基本情報) ''##テーブル介護予防日常生活支援総合事業_介護予防ケアマネジメント_基本情報
                             ' OleDb binds parameters by the position of each ? and ignores the
@@ -193,9 +194,10 @@ Partial Public Class CSV形式データ保存2
                             cn総合事業_介護予防ケアマネジメント_基本情報.Close()
                         End Using
                         sr.Close()
+                        End Using
 
                         '#「介護予防・日常生活支援総合事業(介護予防ケアマネジメント)_明細情報」
-                        Dim sr2 As New System.IO.StreamWriter(Save2, False, System.Text.Encoding.GetEncoding("Shift_JIS"))      ''#ファイル保存ステリーム設定
+                        Using sr2 As New System.IO.StreamWriter(Save2, False, System.Text.Encoding.GetEncoding("Shift_JIS"))      ''#ファイル保存ステリーム設定
                         Using cn総合事業_介護予防ケアマネジメント_明細情報 As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;" & "Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
                             Dim cm総合事業_介護予防ケアマネジメント_明細情報 As New OleDb.OleDbCommand("SELECT * FROM 介護予防日常生活支援事業拡大_介護予防ケアマネジメント_明細情報 WHERE 被保険者番号=?", cn総合事業_介護予防ケアマネジメント_明細情報) ''##テーブル介護予防日常生活支援事業拡大_介護予防ケアマネジメント_明細情報
                             cm総合事業_介護予防ケアマネジメント_明細情報.Parameters.AddWithValue("@被保険者番号", 利用者登録.txt被保険者番号.Text)
@@ -227,9 +229,10 @@ Partial Public Class CSV形式データ保存2
                             cn総合事業_介護予防ケアマネジメント_明細情報.Close()
                         End Using
                         sr2.Close()
+                        End Using
 
                         '#「介護予防・日常生活支援総合事業(介護予防ケアマネジメント)_明細情報(住所地特例)」
-                        Dim sr2At As New System.IO.StreamWriter(Save2At, False, System.Text.Encoding.GetEncoding("Shift_JIS"))      ''#ファイル保存ステリーム設定
+                        Using sr2At As New System.IO.StreamWriter(Save2At, False, System.Text.Encoding.GetEncoding("Shift_JIS"))      ''#ファイル保存ステリーム設定
                         ' This file differs from the detail file by one extra column, 施設所在保険者番号,
                         ' placed before 摘要. Its rows are therefore one column wider than the
                         ' detail rows.
@@ -267,9 +270,10 @@ Partial Public Class CSV形式データ保存2
                             cn総合事業_介護予防ケアマネジメント_明細情報At.Close()
                         End Using
                         sr2At.Close()
+                        End Using
 
                         '#「介護予防・日常生活支援総合事業(介護予防ケアマネジメント)_集計情報」
-                        Dim sr3 As New System.IO.StreamWriter(Save3, False, System.Text.Encoding.GetEncoding("Shift_JIS"))      ''#ファイル保存ステリーム設定
+                        Using sr3 As New System.IO.StreamWriter(Save3, False, System.Text.Encoding.GetEncoding("Shift_JIS"))      ''#ファイル保存ステリーム設定
                         Using cn総合事業_介護予防ケアマネジメント_集計情報 As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;" & "Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
                             Dim cm総合事業_介護予防ケアマネジメント_集計情報 As New OleDb.OleDbCommand("SELECT * FROM 介護予防日常生活支援総合事業_介護予防ケアマネジメント_集計情報 WHERE 被保険者番号=?", cn総合事業_介護予防ケアマネジメント_集計情報) ''##テーブル介護予防日常生活支援総合事業_介護予防ケアマネジメント_集計情報
                             cm総合事業_介護予防ケアマネジメント_集計情報.Parameters.AddWithValue("@被保険者番号", 利用者登録.txt被保険者番号.Text)
@@ -321,6 +325,7 @@ Partial Public Class CSV形式データ保存2
                             cn総合事業_介護予防ケアマネジメント_集計情報.Close()
                         End Using
                         sr3.Close()                 ''#保存ファイル書込みストリームを閉じる
+                        End Using
 
                         '#CSVデータをExcelワークブックに置き換えて保存する
                         Dim clsid As New Guid("00024500-0000-0000-C000-000000000046")              ''#Excelアプリケーション起動用のCLSID
