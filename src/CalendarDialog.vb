@@ -311,6 +311,7 @@ Public Class CalendarDialog
                     If accessDataTable.Rows.Count = 0 Then 'データがない場合は行を追加
                         dr = 利用者登録.介護給付費請求業務_H27FYTrialDataSet.共通項目.New共通項目Row
                         Try
+                            dr.整理番号 = Val(利用者登録.txt整理番号.Text)
                             dr.退所年月日 = 利用者登録.txt退所日.Text
                             利用者登録.介護給付費請求業務_H27FYTrialDataSet.共通項目.Add共通項目Row(dr)
                             '明細データに更新
@@ -348,6 +349,7 @@ Public Class CalendarDialog
                     If accessDataTable.Rows.Count = 0 Then 'データがない場合は行を追加
                         dr = 利用者登録.介護給付費請求業務_H27FYTrialDataSet.共通項目.New共通項目Row
                         Try
+                            dr.整理番号 = Val(利用者登録.txt整理番号.Text)
                             dr.受給開始日 = 利用者登録.txt受給開始日.Text
                             利用者登録.介護給付費請求業務_H27FYTrialDataSet.共通項目.Add共通項目Row(dr)
                             '明細データに更新
@@ -458,9 +460,9 @@ Public Class CalendarDialog
 
     Private Sub cbo月_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbo月.SelectedIndexChanged
         Dim d As Date = New Date(currentYear, currentMonth, currentDay)
-        ' DateSerial rolls an overlong day into the next month. With currentDay 31, choosing 2 in
-        ' 2015 gives 2015.03.03, so March is shown.
-        d = DateSerial(cbo年.Text, cbo月.Text, currentDay)
+        ' DateSerial rolls an overlong day into the next month, so the day is first limited to the
+        ' last day of the chosen month. With currentDay 31, choosing 2 in 2015 gives 2015.02.28.
+        d = DateSerial(cbo年.Text, cbo月.Text, Math.Min(currentDay, Date.DaysInMonth(CInt(cbo年.Text), CInt(cbo月.Text))))
         currentYear = d.Year
         currentMonth = d.Month
         currentDay = d.Day
