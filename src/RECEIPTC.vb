@@ -86,6 +86,7 @@ Partial Module 様式第九保存
 
                     利用者登録.介護給付費請求業務_H27FYTrialDataSet.様式第九.Add様式第九Row(dr新規)
                     利用者登録.様式第九TableAdapter.Update(利用者登録.介護給付費請求業務_H27FYTrialDataSet.様式第九)
+                    ds公費給付.ImportRow(dr新規)
                     da1.Fill(ds公費給付)
                 Catch ex As Exception
                     ' Exiting here means no invoice is attempted when the form row failed to save.
