@@ -70,6 +70,7 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
                  提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx")
         End If
         EXCELAPP = New Microsoft.Office.Interop.Excel.Application()
+        Try
         EXCELブック一覧 = EXCELAPP.Workbooks
         SFILE = "C:\介護給付費請求業務体験版\サービス提供証明書6複数公費1.xltx"
 
@@ -241,8 +242,8 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
             ' Every oval uses the same style: no fill, scheme color 0 for a black line, and weight
             ' 0.75, at 12 by 12 points.
             MyShapes = EXCELシート.Shapes
-            ' This loop runs for two copies, so the third copy gets no era oval.
-            For 生年月日2 = 1 To 2 Step 1
+            ' This loop runs once for each of the three copies.
+            For 生年月日2 = 1 To 3 Step 1
 
                 ' Only the first character of the birth date picks the era oval. M, T and S sit at
                 ' x 75, 108 and 141; any other letter draws no oval.
@@ -320,14 +321,14 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
             Next
 
             MyShapes = EXCELシート.Shapes
-            ' This loop runs for two copies, so the third copy gets no care-level oval.
-            For 認定区分3 = 1 To 2 Step 1
+            ' This loop runs once for each of the three copies.
+            For 認定区分3 = 1 To 3 Step 1
 
                 If dt(0).Item("要介護状態区分").ToString = "要支援1" Then
                     ' The label in this cell switches between 要支援 and 要介護, so both groups share
-                    ' the same oval positions: level 1 at x 135.75, level 2 at x 156. Only the
-                    ' first copy's cell is written here.
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    ' the same oval positions: level 1 at x 135.75, level 2 at x 156. Each
+                    ' copy's own label cell is written here.
+                    .Cells(14 + ((認定区分3 - 1) * 64), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     MyShape = MyShapes.AddShape(MsoAutoShapeType.msoShapeOval, 135.75, 158.25 + (801.75 * (認定区分3 - 1)), 12, 12)
                     ' *** 四角内の色を消す
                     MyShape.Fill.Visible = False
@@ -338,8 +339,8 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
                 End If
 
                 If dt(0).Item("要介護状態区分").ToString = "要支援2" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + ((認定区分3 - 1) * 64), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + ((認定区分3 - 1) * 64), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     MyShape = MyShapes.AddShape(MsoAutoShapeType.msoShapeOval, 156, 158.25 + (801.75 * (認定区分3 - 1)), 12, 12)
                     ' *** 四角内の色を消す
                     MyShape.Fill.Visible = False
@@ -352,7 +353,7 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
                 ' 要介護3, 4 and 5 continue the row at x 177.75, 198.75 and 219.75, about 21 points
                 ' per step, lining up with the numbers in the label text.
                 If dt(0).Item("要介護状態区分").ToString = "要介護1" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + ((認定区分3 - 1) * 64), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     MyShape = MyShapes.AddShape(MsoAutoShapeType.msoShapeOval, 135.75, 158.25 + (801.75 * (認定区分3 - 1)), 12, 12)
                     ' *** 四角内の色を消す
                     MyShape.Fill.Visible = False
@@ -363,7 +364,7 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
                 End If
 
                 If dt(0).Item("要介護状態区分").ToString = "要介護2" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + ((認定区分3 - 1) * 64), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     MyShape = MyShapes.AddShape(MsoAutoShapeType.msoShapeOval, 156, 158.25 + (801.75 * (認定区分3 - 1)), 12, 12)
                     ' *** 四角内の色を消す
                     MyShape.Fill.Visible = False
@@ -373,7 +374,7 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
                     MyShape.Line.Weight = 0.75
                 End If
                 If dt(0).Item("要介護状態区分").ToString = "要介護3" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + ((認定区分3 - 1) * 64), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     MyShape = MyShapes.AddShape(MsoAutoShapeType.msoShapeOval, 177.75, 158.25 + (801.75 * (認定区分3 - 1)), 12, 12)
                     ' *** 四角内の色を消す
                     MyShape.Fill.Visible = False
@@ -383,7 +384,7 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
                     MyShape.Line.Weight = 0.75
                 End If
                 If dt(0).Item("要介護状態区分").ToString = "要介護4" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + ((認定区分3 - 1) * 64), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     MyShape = MyShapes.AddShape(MsoAutoShapeType.msoShapeOval, 198.75, 158.25 + (801.75 * (認定区分3 - 1)), 12, 12)
                     ' *** 四角内の色を消す
                     MyShape.Fill.Visible = False
@@ -393,7 +394,7 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
                     MyShape.Line.Weight = 0.75
                 End If
                 If dt(0).Item("要介護状態区分").ToString = "要介護5" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + ((認定区分3 - 1) * 64), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     MyShape = MyShapes.AddShape(MsoAutoShapeType.msoShapeOval, 219.75, 158.25 + (801.75 * (認定区分3 - 1)), 12, 12)
                     ' *** 四角内の色を消す
                     MyShape.Fill.Visible = False
@@ -665,9 +666,9 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
             ' fetched row.
             For 公費給付率 = 1 To 3 Step 1
 
-                If 利用者登録.txt公費1受給者番号.Text <> "" Then
+                If 公費給付率 = 1 AndAlso 利用者登録.txt公費1受給者番号.Text <> "" Then
 
-                    If (IsDBNull(dt(0).Item("公費1給付率").ToString) = False) Then
+                    If (IsDBNull(dt(0).Item("公費1給付率")) = False) Then
 
                         ' Public rates are compared with 100 directly, so they are stored as whole
                         ' percentages, like the insurance rate. "100" gives 1,0,0 and "90" gives
@@ -680,9 +681,9 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
 
                 End If
 
-                If 利用者登録.txt公費2受給者番号.Text <> "" Then
+                If 公費給付率 = 2 AndAlso 利用者登録.txt公費2受給者番号.Text <> "" Then
 
-                    If (IsDBNull(dt(0).Item("公費2給付率").ToString) = False) Then
+                    If (IsDBNull(dt(0).Item("公費2給付率")) = False) Then
 
                         .Cells(51 + ((公費給付率 - 1) * 64), 55) = IIf(((dt(0).Item("公費2給付率").ToString) = 100), 1, "")
                         .Cells(51 + ((公費給付率 - 1) * 64), 60) = IIf(((dt(0).Item("公費2給付率").ToString) < 100), Left(dt(0).Item("公費2給付率").ToString, 1), 0)
@@ -692,9 +693,9 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
 
                 End If
 
-                If 利用者登録.txt公費3受給者番号.Text <> "" Then
+                If 公費給付率 = 3 AndAlso 利用者登録.txt公費3受給者番号.Text <> "" Then
 
-                    If (IsDBNull(dt(0).Item("公費3給付率").ToString) = False) Then
+                    If (IsDBNull(dt(0).Item("公費3給付率")) = False) Then
 
                         .Cells(51 + ((公費給付率 - 1) * 64), 55) = IIf(((dt(0).Item("公費3給付率").ToString) = 100), 1, "")
                         .Cells(51 + ((公費給付率 - 1) * 64), 60) = IIf(((dt(0).Item("公費3給付率").ToString) < 100), Left(dt(0).Item("公費3給付率").ToString, 1), 0)
@@ -746,6 +747,13 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
         End If
 
         EXCELAPP.DisplayAlerts = True
+
+        Finally
+            If cn IsNot Nothing Then cn.Close()
+            EXCELAPP.DisplayAlerts = False
+            EXCELAPP.Quit()
+            MRComObject(EXCELAPP)
+        End Try
 
     End Sub
 
