@@ -84,29 +84,29 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
                         ' ToString turns a null column into an empty string, so this check passes
                         ' for every row read.
                         If Not IsDBNull(dt(0)("公費請求額21").ToString) Then
-                            sngA = Int(CDbl(dt(0)("給付単位数1").ToString) * CDbl(dt(0)("単位数単価1").ToString) - CDbl(dt(0)("給付単位数1").ToString) * CDbl(dt(0)("保険給付率").ToString) / 100 - CDbl(dt(0)("給付単位数1").ToString) * CDbl(dt(0)("単位数単価1").ToString) * (Val(dt(0)("公費2給付率").ToString) - Val(dt(0)("保険給付率").ToString)) / 100)
-                            .Cells(54 + ((i - 1) * 64), 25).Value = IIf(Len(CStr(sngA)) = 6, Left(dt(0)("公費請求額21").ToString, 1), "")
-                            .Cells(54 + ((i - 1) * 64), 29).Value = IIf(Len(CStr(sngA)) = 6, Mid(sngA, 2, 1), IIf(Len(CStr(sngA)) = 5, Left(sngA, 1), ""))
-                            .Cells(54 + ((i - 1) * 64), 33).Value = IIf(Len(CStr(sngA)) = 6, Mid(sngA, 3, 1), IIf(Len(CStr(sngA)) = 5, Mid(sngA, 2, 1), IIf(Len(CStr(sngA)) = 4, Left(sngA, 1), "")))
-                            .Cells(54 + ((i - 1) * 64), 37).Value = IIf(Len(CStr(sngA)) = 6, Mid(sngA, 4, 1), IIf(Len(CStr(sngA)) = 5, Mid(sngA, 3, 1), IIf(Len(CStr(sngA)) = 4, Mid(sngA, 2, 1), IIf(Len(CStr(sngA)) = 3, Left(sngA, 1), ""))))
-                            .Cells(54 + ((i - 1) * 64), 41).Value = IIf(Len(CStr(sngA)) = 6, Mid(sngA, 5, 1), IIf(Len(CStr(sngA)) = 5, Mid(sngA, 4, 1), IIf(Len(CStr(sngA)) = 4, Mid(sngA, 3, 1), IIf(Len(CStr(sngA)) = 3, Mid(sngA, 2, 1), IIf(Len(CStr(sngA)) = 2, Left(sngA, 1), "")))))
-                            .Cells(54 + ((i - 1) * 64), 45).Value = IIf(sngA = 0, "", Right(sngA, 1))
+                            sngA = Val(dt(0)("公費請求額21").ToString)
+                            .Cells(54 + ((i - 1) * 64), 121).Value = IIf(Len(CStr(sngA)) = 6, Left(dt(0)("公費請求額21").ToString, 1), "")
+                            .Cells(54 + ((i - 1) * 64), 125).Value = IIf(Len(CStr(sngA)) = 6, Mid(sngA, 2, 1), IIf(Len(CStr(sngA)) = 5, Left(sngA, 1), ""))
+                            .Cells(54 + ((i - 1) * 64), 129).Value = IIf(Len(CStr(sngA)) = 6, Mid(sngA, 3, 1), IIf(Len(CStr(sngA)) = 5, Mid(sngA, 2, 1), IIf(Len(CStr(sngA)) = 4, Left(sngA, 1), "")))
+                            .Cells(54 + ((i - 1) * 64), 133).Value = IIf(Len(CStr(sngA)) = 6, Mid(sngA, 4, 1), IIf(Len(CStr(sngA)) = 5, Mid(sngA, 3, 1), IIf(Len(CStr(sngA)) = 4, Mid(sngA, 2, 1), IIf(Len(CStr(sngA)) = 3, Left(sngA, 1), ""))))
+                            .Cells(54 + ((i - 1) * 64), 137).Value = IIf(Len(CStr(sngA)) = 6, Mid(sngA, 5, 1), IIf(Len(CStr(sngA)) = 5, Mid(sngA, 4, 1), IIf(Len(CStr(sngA)) = 4, Mid(sngA, 3, 1), IIf(Len(CStr(sngA)) = 3, Mid(sngA, 2, 1), IIf(Len(CStr(sngA)) = 2, Left(sngA, 1), "")))))
+                            .Cells(54 + ((i - 1) * 64), 141).Value = IIf(sngA = 0, "", Right(sngA, 1))
                         End If
                     End If
                 End If
 
                 If i = 1 Then
                     'サービス種類2があった場合分離証
-                    If Not IsDBNull(dt(0)("サービス種類2").ToString) Then
+                    If Not IsDBNull(dt(0)("サービス種類2")) Then
                         .Cells(54 + ((i - 1) * 64), 69) = 0
                     End If
 
                     'サービス種類3があった場合分離証
-                    If Not IsDBNull(dt(0)("サービス種類3").ToString) Then
+                    If Not IsDBNull(dt(0)("サービス種類3")) Then
                         .Cells(54 + ((i - 1) * 64), 93) = 0
                     End If
                     'サービス種類4があった場合分離証
-                    If Not IsDBNull(dt(0)("サービス種類4").ToString) Then
+                    If Not IsDBNull(dt(0)("サービス種類4")) Then
                         .Cells(54 + ((i - 1) * 64), 117) = 0
                     End If
 
