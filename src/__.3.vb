@@ -63,8 +63,8 @@ Partial Module 保存
             End Try
         Else
 
-            ' The WHERE clause matches on 整理番号 alone, so every record with that number gets these
-            ' values, whatever its month or service code.
+            ' The WHERE clause matches on 整理番号, service code and month, so only the matched
+            ' record gets these values.
             Using cn2 = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
                 Try
                     Dim cm2 = cn2.CreateCommand()
@@ -82,12 +82,14 @@ Partial Module 保存
                                                               "認定要否2 ='" & IIf(利用者登録.cbo認定1.Text = "申請中", "申請中", "") & "', " &
                                                               "特定診療有 ='" & IIf(利用者登録.opt特定診療有.Checked = True, True, False) & "', " &
                                                               "特定診療無 ='" & IIf(利用者登録.opt特定診療無.Checked = True, True, False) & "' " &
-                                                    "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                    ' OleDb binds ? placeholders by position, not by name. These two values fill
-                    ' the only two placeholders, in this order. Every other value is written into
+                                                    "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " AND サービスコード = ? AND 実施年月 = ?"
+                    ' OleDb binds ? placeholders by position, not by name. These four values fill
+                    ' the four placeholders, in this order. Every other value is written into
                     ' the SQL text.
                     cm2.Parameters.AddWithValue("@サービスコード", 提供サービス_実績フォロー.cboサービスコード.Text)
                     cm2.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
+                    cm2.Parameters.AddWithValue("@条件サービスコード", 提供サービス_実績フォロー.cboサービスコード.Text)
+                    cm2.Parameters.AddWithValue("@条件実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                     cm2.ExecuteNonQuery()
 
                 Catch ex As Exception
@@ -158,7 +160,8 @@ Partial Module 保存
                                                                         "限度額適用期間終了 ='" & DateSerial(CInt(Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " & _
                                                                         "限度額管理期間開始='" & DateSerial(CInt(Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " & _
                                                                         "指定居宅特定施設入居者生活介護費 ='" & IIf(利用者登録.cbo介護区分.Text = "要支援1", dt区分支給限度基準額要支援1.AsEnumerable()(0)("外部サービス利用型の限度額"), IIf(利用者登録.cbo介護区分.Text = "要支援2", dt区分支給限度基準額要支援2.AsEnumerable()(0)("外部サービス利用型の限度額"), "")) & "' " & _
-                                            "WHERE 整理番号 = " & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                            "WHERE 整理番号 = " & Val(提供サービス_実績フォロー.txt整理番号.Text) & " AND 実施年月 = ?"
+                            cm2.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cm2.ExecuteNonQuery()
                         Catch ex As Exception
                             MsgBox("更新が失敗しました" & vbCrLf & vbCrLf & ex.Message)
@@ -175,7 +178,8 @@ Partial Module 保存
                                                                         "限度額適用期間終了 ='" & DateSerial(CInt(Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " & _
                                                                         "限度額管理期間開始='" & DateSerial(CInt(Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " & _
                                                                         "指定居宅特定施設入居者生活介護費 ='" & IIf(利用者登録.cbo介護区分.Text = "要介護1", dt区分支給限度基準額要介護1.AsEnumerable()(0)("外部サービス利用型の限度額"), IIf(利用者登録.cbo介護区分.Text = "要介護2", dt区分支給限度基準額要介護2.AsEnumerable()(0)("外部サービス利用型の限度額"), IIf(利用者登録.cbo介護区分.Text = "要介護3", dt区分支給限度基準額要介護3.AsEnumerable()(0)("外部サービス利用型の限度額"), IIf(利用者登録.cbo介護区分.Text = "要介護4", dt区分支給限度基準額要介護4.AsEnumerable()(0)("外部サービス利用型の限度額"), IIf(利用者登録.cbo介護区分.Text = "要介護5", dt区分支給限度基準額要介護5.AsEnumerable()(0)("外部サービス利用型の限度額"), ""))))) & "' " & _
-                                            "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                            "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " AND 実施年月 = ?"
+                            cm2.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cm2.ExecuteNonQuery()
                         Catch ex As Exception
                             MsgBox("更新が失敗しました" & vbCrLf & vbCrLf & ex.Message)
@@ -195,7 +199,8 @@ Partial Module 保存
                                                                         "限度額適用期間終了 ='" & DateSerial(CInt(Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " & _
                                                                         "限度額管理期間開始='" & DateSerial(CInt(Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " & _
                                                                         "指定居宅特定施設入居者生活介護費 ='" & IIf(利用者登録.cbo介護区分.Text = "要支援1", dt区分支給限度基準額要支援1.AsEnumerable()(0)("区分支給限度基準額"), IIf(利用者登録.cbo介護区分.Text = "要支援2", dt区分支給限度基準額要支援2.AsEnumerable()(0)("区分支給限度基準額"), "")) & "' " & _
-                                            "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                            "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " AND 実施年月 = ?"
+                            cm2.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cm2.ExecuteNonQuery()
                         Catch ex As Exception
                             MsgBox("更新が失敗しました" & vbCrLf & vbCrLf & ex.Message)
@@ -212,7 +217,8 @@ Partial Module 保存
                                                                         "限度額適用期間終了 ='" & DateSerial(CInt(Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " & _
                                                                         "限度額管理期間開始='" & DateSerial(CInt(Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " & _
                                                                         "指定居宅特定施設入居者生活介護費 ='" & IIf(利用者登録.cbo介護区分.Text = "要介護1", dt区分支給限度基準額要介護1.AsEnumerable()(0)("区分支給限度基準額"), IIf(利用者登録.cbo介護区分.Text = "要介護2", dt区分支給限度基準額要介護2.AsEnumerable()(0)("区分支給限度基準額"), IIf(利用者登録.cbo介護区分.Text = "要介護3", dt区分支給限度基準額要介護3.AsEnumerable()(0)("区分支給限度基準額"), IIf(利用者登録.cbo介護区分.Text = "要介護4", dt区分支給限度基準額要介護4.AsEnumerable()(0)("区分支給限度基準額"), IIf(利用者登録.cbo介護区分.Text = "要介護5", dt区分支給限度基準額要介護5.AsEnumerable()(0)("区分支給限度基準額"), ""))))) & "' " & _
-                                            "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                            "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " AND 実施年月 = ?"
+                            cm2.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cm2.ExecuteNonQuery()
                         Catch ex As Exception
                             MsgBox("更新が失敗しました" & vbCrLf & vbCrLf & ex.Message)
