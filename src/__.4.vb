@@ -313,9 +313,9 @@ Module 確認
 
     Public Sub 確認4()
         ' The plan checks run only when the kind of care is none of the listed residential or
-        ' group-home types and 居宅介護支援事業所作成 is checked. In every other case, including 自己作成, the
+        ' group-home types and 居宅介護支援事業所作成 or no creator option is checked. In every other case, including 自己作成, the
         ' service-record view opens at once without these checks.
-        If 利用者登録.cbo介護の種類.Text <> "認知症対応型共同生活介護(短期利用以外)" And 利用者登録.cbo介護の種類.Text <> "特定施設入居者生活介護" And 利用者登録.cbo介護の種類.Text <> "地域密着型特定施設入居者生活介護" And 利用者登録.cbo介護の種類.Text <> "認知症対応型共同生活介護(短期利用)" And 利用者登録.cbo介護の種類.Text <> "介護老人福祉施設" And 利用者登録.cbo介護の種類.Text <> "地域密着型介護老人福祉施設" And 利用者登録.cbo介護の種類.Text <> "介護老人保健施設" And 利用者登録.cbo介護の種類.Text <> "介護老人療養施設" And 利用者登録.opt居宅介護支援事業所作成.Checked = True And 利用者登録.cbo介護の種類.Text <> "介護予防認知症対応型共同生活介護(短期利用以外)" And 利用者登録.cbo介護の種類.Text <> "介護予防特定施設入居者生活介護" And 利用者登録.cbo介護の種類.Text <> "介護予防認知症対応型共同生活介護(短期利用)" Then
+        If 利用者登録.cbo介護の種類.Text <> "認知症対応型共同生活介護(短期利用以外)" And 利用者登録.cbo介護の種類.Text <> "特定施設入居者生活介護" And 利用者登録.cbo介護の種類.Text <> "地域密着型特定施設入居者生活介護" And 利用者登録.cbo介護の種類.Text <> "認知症対応型共同生活介護(短期利用)" And 利用者登録.cbo介護の種類.Text <> "介護老人福祉施設" And 利用者登録.cbo介護の種類.Text <> "地域密着型介護老人福祉施設" And 利用者登録.cbo介護の種類.Text <> "介護老人保健施設" And 利用者登録.cbo介護の種類.Text <> "介護老人療養施設" And (利用者登録.opt居宅介護支援事業所作成.Checked = True Or (利用者登録.opt自己作成.Checked = False And 利用者登録.opt介護予防支援事業所作成.Checked = False)) And 利用者登録.cbo介護の種類.Text <> "介護予防認知症対応型共同生活介護(短期利用以外)" And 利用者登録.cbo介護の種類.Text <> "介護予防特定施設入居者生活介護" And 利用者登録.cbo介護の種類.Text <> "介護予防認知症対応型共同生活介護(短期利用)" Then
             If 利用者登録.opt居宅介護支援事業所作成.Checked = False And 利用者登録.opt自己作成.Checked = False And 利用者登録.opt介護予防支援事業所作成.Checked = False Then
                 MsgBox("「居宅介護支援事業者作成」、「自己作成」の区別を入力してください", , "入力漏れ")
                 利用者登録.TabControl1.SelectedIndex = 4
