@@ -261,52 +261,52 @@ Partial Module 帳票サービス提供証明書6複数公費2作成
                 ' label in the cell tells them apart. A value that matches none of these strings
                 ' draws no circle.
                 If 様式第四Tbl(0).Item("要介護状態区分").ToString = "要支援1" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (65 - 1) * (iRow1 - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     図形 = 図形s.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 158.25 + (801.75 * (iRow1 - 1)), 12, 12)
                     図形.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse '透過
                     図形.Line.ForeColor.SchemeColor = 0 '外枠:黒
                     図形.Line.Weight = 0.75 '太さ
                 End If
                 If 様式第四Tbl(0).Item("要介護状態区分").ToString = "要支援2" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (65 - 1) * (iRow1 - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (65 - 1) * (iRow1 - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     図形 = 図形s.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156, 158.25 + (801.75 * (iRow1 - 1)), 12, 12)
                     図形.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse '透過
                     図形.Line.ForeColor.SchemeColor = 0 '外枠:黒
                     図形.Line.Weight = 0.75 '太さ
                 End If
                 If 様式第四Tbl(0).Item("要介護状態区分").ToString = "要介護1" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (65 - 1) * (iRow1 - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     図形 = 図形s.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 158.25 + (801.75 * (iRow1 - 1)), 12, 12)
                     図形.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse '透過
                     図形.Line.ForeColor.SchemeColor = 0 '外枠:黒
                     図形.Line.Weight = 0.75 '太さ
                 End If
                 If 様式第四Tbl(0).Item("要介護状態区分").ToString = "要介護2" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (65 - 1) * (iRow1 - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (65 - 1) * (iRow1 - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (65 - 1) * (iRow1 - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     図形 = 図形s.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156, 158.25 + (801.75 * (iRow1 - 1)), 12, 12)
                     図形.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse '透過
                     図形.Line.ForeColor.SchemeColor = 0 '外枠:黒
                     図形.Line.Weight = 0.75 '太さ
                 End If
                 If 様式第四Tbl(0).Item("要介護状態区分").ToString = "要介護3" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (65 - 1) * (iRow1 - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     図形 = 図形s.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 177.75, 158.25 + (801.75 * (iRow1 - 1)), 12, 12)
                     図形.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse '透過
                     図形.Line.ForeColor.SchemeColor = 0 '外枠:黒
                     図形.Line.Weight = 0.75 '太さ
                 End If
                 If 様式第四Tbl(0).Item("要介護状態区分").ToString = "要介護4" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (65 - 1) * (iRow1 - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     図形 = 図形s.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 198.75, 158.25 + (801.75 * (iRow1 - 1)), 12, 12)
                     図形.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse '透過
                     図形.Line.ForeColor.SchemeColor = 0 '外枠:黒
                     図形.Line.Weight = 0.75 '太さ
                 End If
                 If 様式第四Tbl(0).Item("要介護状態区分").ToString = "要介護5" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (65 - 1) * (iRow1 - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     図形 = 図形s.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 219.75, 158.25 + (801.75 * (iRow1 - 1)), 12, 12)
                     図形.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse '透過
                     図形.Line.ForeColor.SchemeColor = 0 '外枠:黒
