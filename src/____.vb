@@ -124,14 +124,16 @@ Public Class よみ選択
                         ' 居宅サービス計画 is read from 共通項目, not from the provider row, but only when a
                         ' provider row exists. Values 1, 2 and 3 select the three plan radios. Any
                         ' other value leaves them unchanged.
-                        If DT(num).Item("居宅サービス計画") = 1 Then
-                            利用者登録.opt居宅介護支援事業所作成.Checked = True
-                        End If
-                        If DT(num).Item("居宅サービス計画") = 2 Then
-                            利用者登録.opt自己作成.Checked = True
-                        End If
-                        If DT(num).Item("居宅サービス計画") = 3 Then
-                            利用者登録.opt介護予防支援事業所作成.Checked = True
+                        If IsDBNull(DT(num).Item("居宅サービス計画")) = False Then
+                            If DT(num).Item("居宅サービス計画") = 1 Then
+                                利用者登録.opt居宅介護支援事業所作成.Checked = True
+                            End If
+                            If DT(num).Item("居宅サービス計画") = 2 Then
+                                利用者登録.opt自己作成.Checked = True
+                            End If
+                            If DT(num).Item("居宅サービス計画") = 3 Then
+                                利用者登録.opt介護予防支援事業所作成.Checked = True
+                            End If
                         End If
                     End If
                 End If
@@ -215,7 +217,7 @@ Public Class よみ選択
                             .tgl介護予防短期入所生活介護.Checked = True
 
                         ElseIf IDT = "短期入所療養介護(介護老人保健施設)" Then
-                            .tgl短期入所療養医療.Checked = True
+                            .tgl短期入所療養老健.Checked = True
 
                         ElseIf IDT = "介護予防短期入所療養介護(介護老人保健施設)" Then
                             .tgl介護予防短期入所療養老健.Checked = True
@@ -268,10 +270,10 @@ Public Class よみ選択
                         ElseIf IDT = "介護予防認知症対応型共同生活介護(短期利用)" Then
                             .tgl介護予防認知症対応型共同生活介護短期利用.Checked = True
 
-                        ElseIf IDT = "特定施設入居者生活介護(短期値用以外)" Then
+                        ElseIf IDT = "特定施設入居者生活介護(短期利用以外)" Then
                             .tgl特定施設入居者生活介護短期利用以外.Checked = True
 
-                        ElseIf IDT = "特定施設入居者生活介護(短期値用)" Then
+                        ElseIf IDT = "特定施設入居者生活介護(短期利用)" Then
                             .tgl特定施設入居者生活介護短期利用.Checked = True
 
                         ElseIf IDT = "地域密着型特定施設入居者生活介護(短期利用以外)" Then
@@ -607,7 +609,7 @@ Public Class よみ選択
                             If .cbo実施年月.Text >= "H27.04" And .cbo実施年月.Text <= "H27.07" Then
                                 Dim TDA As OleDb.OleDbDataAdapter
                                 Dim TDT As DataTable
-                                TDA = New OleDb.OleDbDataAdapter("SELECT [介護予防短期入所生活介護(短期利用以外)(1)].* FROM [介護予防短期入所生活介護(1)] ORDER BY [介護予防短期入所生活介護(短期利用以外)(1)].サービスコード", CNs)
+                                TDA = New OleDb.OleDbDataAdapter("SELECT [介護予防短期入所生活介護(1)].* FROM [介護予防短期入所生活介護(1)] ORDER BY [介護予防短期入所生活介護(1)].サービスコード", CNs)
                                 TDT = New DataTable
                                 TDA.Fill(TDT)
                                 .DataGridView1.DataSource = TDT
@@ -616,7 +618,7 @@ Public Class よみ選択
                             If .cbo実施年月.Text >= "H27.08" Then
                                 Dim TDA As OleDb.OleDbDataAdapter
                                 Dim TDT As DataTable
-                                TDA = New OleDb.OleDbDataAdapter("SELECT [介護予防短期入所生活介護(短期利用以外)(2)].* FROM [介護予防短期入所生活介護(2)] ORDER BY [介護予防短期入所生活介護(短期利用以外)(2)].サービスコード", CNs)
+                                TDA = New OleDb.OleDbDataAdapter("SELECT [介護予防短期入所生活介護(2)].* FROM [介護予防短期入所生活介護(2)] ORDER BY [介護予防短期入所生活介護(2)].サービスコード", CNs)
                                 TDT = New DataTable
                                 TDA.Fill(TDT)
                                 .DataGridView1.DataSource = TDT
@@ -775,7 +777,7 @@ Public Class よみ選択
                             .DataGridView1.Columns(0).AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
                             .rdb地域密着型.Checked = True
                         ElseIf タイプ = "地域密着型特定施設入居者生活介護(短期利用)" Then
-                            .tgl地域密着型特定施設入居者生活介護短期利用以外.Checked = True
+                            .tgl地域密着型特定施設入居者生活介護短期利用.Checked = True
                             Dim SSA As OleDb.OleDbDataAdapter
                             Dim SSD As DataTable
                             SSA = New OleDb.OleDbDataAdapter("SELECT [地域密着型特定施設入居者生活介護(短期利用)].* FROM [地域密着型特定施設入居者生活介護(短期利用)] ORDER BY [地域密着型特定施設入居者生活介護(短期利用)].サービスコード", CNs)
@@ -857,7 +859,7 @@ Public Class よみ選択
                             .DataGridView1.Columns(0).AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
                             .rdb地域密着型.Checked = True
                         ElseIf タイプ = "介護予防小規模多機能型居宅介護(短期利用)" Then
-                            .tgl小規模多機能型居宅介護短期利用以外.Checked = True
+                            .tgl介護予防小規模多機能型居宅介護短期利用.Checked = True
                             Dim CQQA As OleDb.OleDbDataAdapter
                             Dim CQQD As DataTable
                             CQQA = New OleDb.OleDbDataAdapter("SELECT [介護予防小規模多機能型居宅介護(短期利用)].* FROM [介護予防小規模多機能型居宅介護(短期利用)] ORDER BY [介護予防小規模多機能型居宅介護(短期利用)].サービスコード", CNs)
@@ -947,7 +949,7 @@ Public Class よみ選択
                 ' Count - 2 is the second-to-last grid row, so with 5 rows this reads index 3.
                 ' When the grid's last row is the blank new-entry row, this is the last filled
                 ' record.
-                cp = 提供サービス_実績フォロー.DataGridView2.Rows.Count - 2
+                cp = Math.Max(提供サービス_実績フォロー.DataGridView2.Rows.Count - 2, 0)
                 提供サービス_実績フォロー.txtサービスコード.Text = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(cp).Cells(2).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(cp).Cells(2).Value)
                 提供サービス_実績フォロー.回数.Text = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(cp).Cells(4).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(cp).Cells(4).Value)
                 ' Times are restored only for codes starting with "1" or "6". Cell 0 holds a start
@@ -982,7 +984,9 @@ Public Class よみ選択
                         IDA.SelectCommand.Parameters.AddWithValue("整理番号", DT(num).Item("整理番号"))
                         IDT = New DataTable
                         IDA.Fill(IDT)
-                        .cbo介護の種類.Text = IDT(0).Item("介護の種類").ToString
+                        If IDT.Rows.Count > 0 Then
+                            .cbo介護の種類.Text = IDT(0).Item("介護の種類").ToString
+                        End If
                         ' Opening the month drop-down leaves the report form waiting for the user
                         ' to choose a billing month.
                         .cbo実施年月.DroppedDown = True
