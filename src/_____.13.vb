@@ -20,6 +20,7 @@ Partial Module 帳票様式第三複数公費3作成
 
 
         appExcel = New Microsoft.Office.Interop.Excel.Application
+        Try
         workbooks = appExcel.Workbooks
         ' The template must already exist at this exact path, built from the client name and the
         ' month as typed on the form, or Open throws.
@@ -52,7 +53,11 @@ Partial Module 帳票様式第三複数公費3作成
         'データ格納場所作成
         Dim dttable As New DataTable
         'データ取得
-        da.Fill(dttable)
+        Try
+            da.Fill(dttable)
+        Finally
+            cn.Close()
+        End Try
 
         '個別指定項目　軽減率/軽減後利用者負担額/備考
         With worksheet
@@ -60,16 +65,18 @@ Partial Module 帳票様式第三複数公費3作成
             'ループさせる項目数を決定
             For i = 1 To 3
                 '1～3ループ１回目   軽減率
-                If Not IsDBNull(dttable(0).Item("軽減率").ToString) Then
+                If Not IsDBNull(dttable(0).Item("軽減率")) Then
                     .Cells(53 + xlExcel8 * (i - 1), 23) = IIf(dttable(0).Item("軽減率").ToString = 1, "1", _
                                                        "")
                     ' The rate is scaled by 100 and split into single characters. For example, 0.5
-                    ' gives "50", so column 27 gets "5" and columns 31 and 35 get "0".
+                    ' gives "050.0", so column 27 gets "5" and columns 31 and 35 get "0"; column 23
+                    ' holds the hundreds digit of a rate of 1.
                     .Cells(53 + xlExcel8 * (i - 1), 27) = IIf(dttable(0).Item("軽減率").ToString = 0, "", _
-                                                       Left(dttable(0).Item("軽減率").ToString * 100, 1))
-                    .Cells(53 + xlExcel8 * (i - 1), 31) = Mid(dttable(0).Item("軽減率").ToString * 100, 2, 1)
+                                                       Mid(Format(dttable(0).Item("軽減率").ToString * 100, "000.0"), 2, 1))
+                    .Cells(53 + xlExcel8 * (i - 1), 31) = IIf(dttable(0).Item("軽減率").ToString = 0, "", _
+                                                       Mid(Format(dttable(0).Item("軽減率").ToString * 100, "000.0"), 3, 1))
                     .Cells(53 + xlExcel8 * (i - 1), 35) = IIf(dttable(0).Item("軽減率").ToString = 0, "", _
-                                                       Right(dttable(0).Item("軽減率").ToString * 100, 1))
+                                                       Right(Format(dttable(0).Item("軽減率").ToString * 100, "00.0"), 1))
 
 
                 End If
@@ -82,21 +89,21 @@ Partial Module 帳票様式第三複数公費3作成
                     ' Amounts are right-aligned into six boxes, four columns apart, from 47 to 67.
                     ' For example, 12345 leaves 47 empty and puts 1, 2, 3, 4, 5 into 51 through
                     ' 67. A rate of 0 blanks every box.
-                    .Cells(54 + xlExcel8 * (j - 1), 47) = IIf(dttable(0).Item("軽減率").ToString = 0, "", _
+                    .Cells(54 + xlExcel8 * (j - 1), 47) = IIf(Val(dttable(0).Item("軽減率").ToString) = 0, "", _
                                             IIf(Len(dttable(0).Item("受領すべき利用者負担の総額21").ToString) = 6, Left(dttable(0).Item("受領すべき利用者負担の総額21").ToString, 1), ""))
-                    .Cells(54 + xlExcel8 * (j - 1), 51) = IIf(dttable(0).Item("軽減率").ToString = 0, "", _
+                    .Cells(54 + xlExcel8 * (j - 1), 51) = IIf(Val(dttable(0).Item("軽減率").ToString) = 0, "", _
                                             IIf(Len(dttable(0).Item("受領すべき利用者負担の総額21").ToString) = 6, Mid(dttable(0).Item("受領すべき利用者負担の総額21").ToString, 2, 1), _
                                             IIf(Len(dttable(0).Item("受領すべき利用者負担の総額21").ToString) = 5, Left(dttable(0).Item("受領すべき利用者負担の総額21").ToString, 1), "")))
-                    .Cells(54 + xlExcel8 * (j - 1), 55) = IIf(dttable(0).Item("軽減率").ToString = 0, "", _
+                    .Cells(54 + xlExcel8 * (j - 1), 55) = IIf(Val(dttable(0).Item("軽減率").ToString) = 0, "", _
                                             IIf(Len(dttable(0).Item("受領すべき利用者負担の総額21").ToString) = 6, Mid(dttable(0).Item("受領すべき利用者負担の総額21").ToString, 3, 1), _
                                             IIf(Len(dttable(0).Item("受領すべき利用者負担の総額21").ToString) = 5, Mid(dttable(0).Item("受領すべき利用者負担の総額21").ToString, 2, 1), _
                                             IIf(Len(dttable(0).Item("受領すべき利用者負担の総額21").ToString) = 4, Left(dttable(0).Item("受領すべき利用者負担の総額21").ToString, 1), ""))))
-                    .Cells(54 + xlExcel8 * (j - 1), 59) = IIf(dttable(0).Item("軽減率").ToString = 0, "", _
+                    .Cells(54 + xlExcel8 * (j - 1), 59) = IIf(Val(dttable(0).Item("軽減率").ToString) = 0, "", _
                                             IIf(Len(dttable(0).Item("受領すべき利用者負担の総額21").ToString) = 6, Mid(dttable(0).Item("受領すべき利用者負担の総額21").ToString, 4, 1), _
                                             IIf(Len(dttable(0).Item("受領すべき利用者負担の総額21").ToString) = 5, Mid(dttable(0).Item("受領すべき利用者負担の総額21").ToString, 3, 1), _
                                             IIf(Len(dttable(0).Item("受領すべき利用者負担の総額21").ToString) = 4, Mid(dttable(0).Item("受領すべき利用者負担の総額21").ToString, 2, 1), _
                                             IIf(Len(dttable(0).Item("受領すべき利用者負担の総額21").ToString) = 3, Left(dttable(0).Item("受領すべき利用者負担の総額21").ToString, 1), "")))))
-                    .Cells(54 + xlExcel8 * (j - 1), 63) = IIf(dttable(0).Item("軽減率").ToString = 0, "", _
+                    .Cells(54 + xlExcel8 * (j - 1), 63) = IIf(Val(dttable(0).Item("軽減率").ToString) = 0, "", _
                                             IIf(Len(dttable(0).Item("受領すべき利用者負担の総額21").ToString) = 6, Mid(dttable(0).Item("受領すべき利用者負担の総額21").ToString, 5, 1), _
                                             IIf(Len(dttable(0).Item("受領すべき利用者負担の総額21").ToString) = 5, Mid(dttable(0).Item("受領すべき利用者負担の総額21").ToString, 4, 1), _
                                             IIf(Len(dttable(0).Item("受領すべき利用者負担の総額21").ToString) = 4, Mid(dttable(0).Item("受領すべき利用者負担の総額21").ToString, 3, 1), _
@@ -104,7 +111,7 @@ Partial Module 帳票様式第三複数公費3作成
                                             IIf(Len(dttable(0).Item("受領すべき利用者負担の総額21").ToString) = 2, Left(dttable(0).Item("受領すべき利用者負担の総額21").ToString, 1), ""))))))
                     ' The last box always takes the final character, whatever the length. Values
                     ' longer than six characters fill only this box.
-                    .Cells(54 + xlExcel8 * (j - 1), 67) = IIf(dttable(0).Item("軽減率").ToString = 0, "", _
+                    .Cells(54 + xlExcel8 * (j - 1), 67) = IIf(Val(dttable(0).Item("軽減率").ToString) = 0, "", _
                                              Right(dttable(0).Item("受領すべき利用者負担の総額21").ToString, 1))
 
                 End If                'ループさせる項目数を決定
@@ -115,27 +122,27 @@ Partial Module 帳票様式第三複数公費3作成
 
                     ' This uses the same six-box layout as the total, in columns 71 to 91, and is
                     ' also blanked when the rate is 0.
-                    .Cells(54 + xlExcel8 * (k - 1), 71) = IIf(dttable(0).Item("軽減率").ToString = 0, "", _
+                    .Cells(54 + xlExcel8 * (k - 1), 71) = IIf(Val(dttable(0).Item("軽減率").ToString) = 0, "", _
                            IIf(Len(dttable(0).Item("軽減額21").ToString) = 6, Left(dttable(0).Item("軽減額21").ToString, 1), ""))
 
 
-                    .Cells(54 + xlExcel8 * (k - 1), 75) = IIf(dttable(0).Item("軽減率").ToString = 0, "", _
+                    .Cells(54 + xlExcel8 * (k - 1), 75) = IIf(Val(dttable(0).Item("軽減率").ToString) = 0, "", _
                                            IIf(Len(dttable(0).Item("軽減額21").ToString) = 6, Mid(dttable(0).Item("軽減額21").ToString, 2, 1), _
                                            IIf(Len(dttable(0).Item("軽減額21").ToString) = 5, Left(dttable(0).Item("軽減額21").ToString, 1), "")))
 
 
-                    .Cells(54 + xlExcel8 * (k - 1), 79) = IIf(dttable(0).Item("軽減率").ToString = 0, "", _
+                    .Cells(54 + xlExcel8 * (k - 1), 79) = IIf(Val(dttable(0).Item("軽減率").ToString) = 0, "", _
                                            IIf(Len(dttable(0).Item("軽減額21").ToString) = 6, Mid(dttable(0).Item("軽減額21").ToString, 3, 1), _
                                            IIf(Len(dttable(0).Item("軽減額21").ToString) = 5, Mid(dttable(0).Item("軽減額21").ToString, 2, 1), _
                                            IIf(Len(dttable(0).Item("軽減額21").ToString) = 4, Left(dttable(0).Item("軽減額21").ToString, 1), ""))))
 
-                    .Cells(54 + xlExcel8 * (k - 1), 83) = IIf(dttable(0).Item("軽減率").ToString = 0, "", _
+                    .Cells(54 + xlExcel8 * (k - 1), 83) = IIf(Val(dttable(0).Item("軽減率").ToString) = 0, "", _
                                            IIf(Len(dttable(0).Item("軽減額21").ToString) = 6, Mid(dttable(0).Item("軽減額21").ToString, 4, 1), _
                                            IIf(Len(dttable(0).Item("軽減額21").ToString) = 5, Mid(dttable(0).Item("軽減額21").ToString, 3, 1), _
                                            IIf(Len(dttable(0).Item("軽減額21").ToString) = 4, Mid(dttable(0).Item("軽減額21").ToString, 2, 1), _
                                            IIf(Len(dttable(0).Item("軽減額21").ToString) = 3, Left(dttable(0).Item("軽減額21").ToString, 1), "")))))
 
-                    .Cells(54 + xlExcel8 * (k - 1), 87) = IIf(dttable(0).Item("軽減率").ToString = 0, "", _
+                    .Cells(54 + xlExcel8 * (k - 1), 87) = IIf(Val(dttable(0).Item("軽減率").ToString) = 0, "", _
                                            IIf(Len(dttable(0).Item("軽減額21").ToString) = 6, Mid(dttable(0).Item("軽減額21").ToString, 5, 1), _
                                            IIf(Len(dttable(0).Item("軽減額21").ToString) = 5, Mid(dttable(0).Item("軽減額21").ToString, 4, 1), _
                                            IIf(Len(dttable(0).Item("軽減額21").ToString) = 4, Mid(dttable(0).Item("軽減額21").ToString, 3, 1), _
@@ -143,7 +150,7 @@ Partial Module 帳票様式第三複数公費3作成
                                            IIf(Len(dttable(0).Item("軽減額21").ToString) = 2, Left(dttable(0).Item("軽減額21").ToString, 1), ""))))))
 
 
-                    .Cells(54 + xlExcel8 * (k - 1), 91) = IIf(dttable(0).Item("軽減率").ToString = 0, "", _
+                    .Cells(54 + xlExcel8 * (k - 1), 91) = IIf(Val(dttable(0).Item("軽減率").ToString) = 0, "", _
                           Right(dttable(0).Item("軽減額21").ToString, 1))
 
                     'ループさせる項目数を決定
@@ -156,32 +163,32 @@ Partial Module 帳票様式第三複数公費3作成
                 If Not IsDBNull(dttable(0).Item("軽減後利用者負担額21").ToString) Then
 
                     ' This uses the same six-box layout in columns 95 to 115.
-                    .Cells(54 + xlExcel8 * (m - 1), 95) = IIf(dttable(0).Item("軽減率").ToString = 0, "", _
+                    .Cells(54 + xlExcel8 * (m - 1), 95) = IIf(Val(dttable(0).Item("軽減率").ToString) = 0, "", _
                                             IIf(Len(dttable(0).Item("軽減後利用者負担額21").ToString) = 6, Left(dttable(0).Item("軽減後利用者負担額21").ToString, 1), ""))
 
-                    .Cells(54 + xlExcel8 * (m - 1), 99) = IIf(dttable(0).Item("軽減率").ToString = 0, "", _
+                    .Cells(54 + xlExcel8 * (m - 1), 99) = IIf(Val(dttable(0).Item("軽減率").ToString) = 0, "", _
                                              IIf(Len(dttable(0).Item("軽減後利用者負担額21").ToString) = 6, Mid(dttable(0).Item("軽減後利用者負担額21").ToString, 2, 1), _
                                              IIf(Len(dttable(0).Item("軽減後利用者負担額21").ToString) = 5, Left(dttable(0).Item("軽減後利用者負担額21").ToString, 1), "")))
 
-                    .Cells(54 + xlExcel8 * (m - 1), 103) = IIf(dttable(0).Item("軽減率").ToString = 0, "", _
+                    .Cells(54 + xlExcel8 * (m - 1), 103) = IIf(Val(dttable(0).Item("軽減率").ToString) = 0, "", _
                                              IIf(Len(dttable(0).Item("軽減後利用者負担額21").ToString) = 6, Mid(dttable(0).Item("軽減後利用者負担額21").ToString, 3, 1), _
                                              IIf(Len(dttable(0).Item("軽減後利用者負担額21").ToString) = 5, Mid(dttable(0).Item("軽減後利用者負担額21").ToString, 2, 1), _
                                              IIf(Len(dttable(0).Item("軽減後利用者負担額21").ToString) = 4, Left(dttable(0).Item("軽減後利用者負担額21").ToString, 1), ""))))
 
-                    .Cells(54 + xlExcel8 * (m - 1), 107) = IIf(dttable(0).Item("軽減率").ToString = 0, "", _
+                    .Cells(54 + xlExcel8 * (m - 1), 107) = IIf(Val(dttable(0).Item("軽減率").ToString) = 0, "", _
                                              IIf(Len(dttable(0).Item("軽減後利用者負担額21").ToString) = 6, Mid(dttable(0).Item("軽減後利用者負担額21").ToString, 4, 1), _
                                              IIf(Len(dttable(0).Item("軽減後利用者負担額21").ToString) = 5, Mid(dttable(0).Item("軽減後利用者負担額21").ToString, 3, 1), _
                                              IIf(Len(dttable(0).Item("軽減後利用者負担額21").ToString) = 4, Mid(dttable(0).Item("軽減後利用者負担額21").ToString, 2, 1), _
                                              IIf(Len(dttable(0).Item("軽減後利用者負担額21").ToString) = 3, Left(dttable(0).Item("軽減後利用者負担額21").ToString, 1), "")))))
 
-                    .Cells(54 + xlExcel8 * (m - 1), 111) = IIf(dttable(0).Item("軽減率").ToString = 0, "", _
+                    .Cells(54 + xlExcel8 * (m - 1), 111) = IIf(Val(dttable(0).Item("軽減率").ToString) = 0, "", _
                                              IIf(Len(dttable(0).Item("軽減後利用者負担額21").ToString) = 6, Mid(dttable(0).Item("軽減後利用者負担額21").ToString, 5, 1), _
                                              IIf(Len(dttable(0).Item("軽減後利用者負担額21").ToString) = 5, Mid(dttable(0).Item("軽減後利用者負担額21").ToString, 4, 1), _
                                              IIf(Len(dttable(0).Item("軽減後利用者負担額21").ToString) = 4, Mid(dttable(0).Item("軽減後利用者負担額21").ToString, 3, 1), _
                                              IIf(Len(dttable(0).Item("軽減後利用者負担額21").ToString) = 3, Mid(dttable(0).Item("軽減後利用者負担額21").ToString, 2, 1), _
                                              IIf(Len(dttable(0).Item("軽減後利用者負担額21").ToString) = 2, Left(dttable(0).Item("軽減後利用者負担額21").ToString, 1), ""))))))
 
-                    .Cells(54 + xlExcel8 * (m - 1), 115) = IIf(dttable(0).Item("軽減率").ToString = 0, "", _
+                    .Cells(54 + xlExcel8 * (m - 1), 115) = IIf(Val(dttable(0).Item("軽減率").ToString) = 0, "", _
                                              Right(dttable(0).Item("軽減後利用者負担額21").ToString, 1))
 
 
@@ -192,7 +199,7 @@ Partial Module 帳票様式第三複数公費3作成
             For n = 1 To 3
                 ' The notes go whole into one cell per page, and are left empty when the rate is
                 ' 0.
-                .Cells(54 + xlExcel8 * (n - 1), 119) = IIf(dttable(0).Item("軽減率").ToString = 0, "", dttable(0).Item("備考21").ToString) '1～3ループ１回目　備考
+                .Cells(54 + xlExcel8 * (n - 1), 119) = IIf(Val(dttable(0).Item("軽減率").ToString) = 0, "", dttable(0).Item("備考21").ToString) '1～3ループ１回目　備考
 
             Next n
 
@@ -227,14 +234,19 @@ Partial Module 帳票様式第三複数公費3作成
 
 
         appExcel.DisplayAlerts = True
+        Catch
+            If workbook IsNot Nothing Then workbook.Close(False)
+            Throw
+        Finally
         ' Objects are handed over in reverse of the order they were obtained, and appExcel is quit
         ' before its own reference goes.
-        MRComObject(worksheet, False)
-        MRComObject(worksheets, False)
-        MRComObject(workbook, False)
-        MRComObject(workbooks, False)
+        If worksheet IsNot Nothing Then MRComObject(worksheet, False)
+        If worksheets IsNot Nothing Then MRComObject(worksheets, False)
+        If workbook IsNot Nothing Then MRComObject(workbook, False)
+        If workbooks IsNot Nothing Then MRComObject(workbooks, False)
         appExcel.Quit()
         MRComObject(appExcel, False)
+        End Try
     End Sub
 
 End Module
