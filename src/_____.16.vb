@@ -222,27 +222,27 @@ Partial Public Class 特定診療費
                         摘要3.Text = DT_R(0)("摘要3").ToString
                         摘要4.Text = DT_R(0)("摘要4").ToString
                         摘要5.Text = DT_R(0)("摘要5").ToString
-                        If IsDBNull(識別番号1) = False And Val(回数1.Text) = 0 Then
+                        If 識別番号1.Text <> "" And Val(回数1.Text) = 0 Then
                             単位数1.Text = ""
                             回数1.Text = ""
                             保険分単位数1.Text = ""
                         End If
-                        If IsDBNull(識別番号2) = False And Val(回数2.Text) = 0 Then
+                        If 識別番号2.Text <> "" And Val(回数2.Text) = 0 Then
                             単位数2.Text = ""
                             回数2.Text = ""
                             保険分単位数2.Text = ""
                         End If
-                        If IsDBNull(識別番号3) = False And Val(回数3.Text) = 0 Then
+                        If 識別番号3.Text <> "" And Val(回数3.Text) = 0 Then
                             単位数3.Text = ""
                             回数3.Text = ""
                             保険分単位数3.Text = ""
                         End If
-                        If IsDBNull(識別番号4) = False And Val(回数4.Text) = 0 Then
+                        If 識別番号4.Text <> "" And Val(回数4.Text) = 0 Then
                             単位数4.Text = ""
                             回数4.Text = ""
                             保険分単位数4.Text = ""
                         End If
-                        If IsDBNull(識別番号5) = False And Val(回数5.Text) = 0 Then
+                        If 識別番号5.Text <> "" And Val(回数5.Text) = 0 Then
                             単位数5.Text = ""
                             回数5.Text = ""
                             保険分単位数4.Text = ""
