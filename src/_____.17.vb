@@ -22,6 +22,9 @@ Partial Public Class 特定診療費
         ' (310,30 vs 306,26).
         e.Graphics.DrawString(stCol1, fname, RCol, 310, 30)
         e.Graphics.DrawString(stCol1, fname, ColorBrush1, 306, 26)
+        ColorBrush1.Dispose()
+        RCol.Dispose()
+        fname.Dispose()
     End Sub
 
     Private Sub 特定診療費BindingNavigatorSaveItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 特定診療費BindingNavigatorSaveItem.Click
