@@ -31,7 +31,7 @@ Partial Public Class 利用者登録
     ''' </summary>
     Private Sub 利用者登録_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' The Jet 4.0 OLE DB provider loads only in a 32-bit process.
-        Dim OleDbConnection1 = New System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
+        Using OleDbConnection1 = New System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         OleDbConnection1.Open()
 
         ' ORDER BY makes row 0 the one with the lowest 整理番号.
@@ -64,5 +64,6 @@ Partial Public Class 利用者登録
             txt保険給付率.Text = dt(0).Item("保険給付率").ToString
             txt前月までの短期入所利用日数.Text = dt(0).Item("前月までの短期入所利用日数").ToString
         End If
+        End Using
     End Sub
 End Class
