@@ -4,8 +4,8 @@ Imports Microsoft.Office.Interop
 Module 登録
 
     ''' <summary>
-    ''' Saves the recipient from 利用者登録 into 共通項目, サービス提供事業者 and 介護記録マスタ. Then it fills blank 整理番号,
-    ''' よみ, 保険給付率 and certification end on the form.
+    ''' Saves the recipient from 利用者登録 into 共通項目, サービス提供事業者 and 介護記録マスタ, a blank 整理番号 first set to the
+    ''' highest stored number plus one. Then it fills blank よみ, 保険給付率 and certification end on the form.
     ''' </summary>
     Public Sub 登録1()
 
@@ -14,8 +14,13 @@ Module 登録
         Dim con1 As OleDbConnection = New _
          OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;" & _
          "Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
-        ' 整理番号 is compared as an unquoted number. Val("") is 0, so a blank number looks up record
-        ' 0.
+        If 利用者登録.txt整理番号.Text = "" Then
+            Dim daNo As OleDbDataAdapter = New OleDbDataAdapter("SELECT MAX(整理番号) FROM 共通項目", con1)
+            Dim dtNo As DataTable = New DataTable
+            daNo.Fill(dtNo)
+            利用者登録.txt整理番号.Text = Val(dtNo.Rows(0)(0).ToString()) + 1
+        End If
+        ' 整理番号 is compared as an unquoted number.
         Dim da1_1 As OleDbDataAdapter = New OleDbDataAdapter("SELECT * FROM 共通項目 " _
                             & "WHERE 整理番号 =" & Val(利用者登録.txt整理番号.Text), con1)
         Dim dt1 As DataTable = New DataTable
@@ -28,8 +33,8 @@ Module 登録
                 Using con1_1 As OleDbConnection = New OleDbConnection _
                     ("Provider=Microsoft.Jet.OLEDB.4.0;" _
                     & "Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
-                    ' Only this insert is wrapped. On failure a message is shown and the method
-                    ' goes on to サービス提供事業者.
+                    ' Only this insert is wrapped. On failure a message is shown and the error
+                    ' is passed on to the caller.
                     Try
                         Dim cmd1_1 As OleDbCommand = con1_1.CreateCommand()
 
@@ -83,6 +88,7 @@ Module 登録
                         cmd1_1.ExecuteNonQuery()
                     Catch ex As Exception
                         MsgBox("登録が失敗しました" & vbCrLf & vbCrLf & ex.Message)
+                        Throw
                     End Try
 
 
@@ -118,8 +124,8 @@ Module 登録
                          & "介護区分 =?, " _
                          & "認定 =?, " _
                          & "変更後介護区分 =?, " _
-                         & "受給開始日 ='" & Val(.txt受給開始日.Text) & "', " _
-                         & "受給中止日 ='" & Val(.txt受給中止日.Text) & "', " _
+                         & "受給開始日 =?, " _
+                         & "受給中止日 =?, " _
                          & "変更後認定 =?, " _
                          & "介護区分変更日 =?, " _
                          & "認定有効期間開始 =?, " _
@@ -127,8 +133,8 @@ Module 登録
                          & "保険給付率 =?, " _
                          & "前月までの短期入所利用日数 =? " _
                          & "WHERE 整理番号=" & Val(.txt整理番号.Text)
-                    ' The 21 values follow the SET order: 氏名 through 変更後介護区分, then 変更後認定 (受給開始日
-                    ' and 受給中止日 are literals), and 前月までの短期入所利用日数 last.
+                    ' The 21 values follow the SET order: 氏名 through 変更後介護区分, then 受給開始日, 受給中止日
+                    ' and 変更後認定, and 前月までの短期入所利用日数 last.
                     cmd1_1.Parameters.AddWithValue("?", .氏名.Text)
                     cmd1_1.Parameters.AddWithValue("?", .よみ.Text)
                     cmd1_1.Parameters.AddWithValue("?", IIf(.cbo介護の種類.Text = "", "", .cbo介護の種類.Text))
@@ -143,6 +149,8 @@ Module 登録
                     cmd1_1.Parameters.AddWithValue("?", IIf(.cbo介護区分.Text = "", "", .cbo介護区分.Text))
                     cmd1_1.Parameters.AddWithValue("?", IIf(.cbo認定1.Text = "", "", .cbo認定1.Text))
                     cmd1_1.Parameters.AddWithValue("?", IIf(.cbo変更後介護区分.Text = "", "", .cbo変更後介護区分.Text))
+                    cmd1_1.Parameters.AddWithValue("?", IIf(.txt受給開始日.Text = "", "", .txt受給開始日.Text))
+                    cmd1_1.Parameters.AddWithValue("?", IIf(.txt受給中止日.Text = "", "", .txt受給中止日.Text))
                     cmd1_1.Parameters.AddWithValue("?", IIf(.cbo認定2.Text = "", "", .cbo認定2.Text))
                     cmd1_1.Parameters.AddWithValue("?", IIf(.txt介護区分変更日.Text = "", "", .txt介護区分変更日.Text))
                     cmd1_1.Parameters.AddWithValue("?", IIf(.txt認定有効期間開始.Text = "", "", .txt認定有効期間開始.Text))
@@ -263,10 +271,6 @@ Module 登録
         ' Defaults are filled only when 共通項目 has at least one row.
         If dt.Rows.Count > 0 Then
 
-            ' A blank 整理番号 is filled with the current row count of 共通項目, for example 5 rows gives
-            ' "5".
-            If 利用者登録.txt整理番号.Text = "" Then 利用者登録.txt整理番号.Text = dt.Rows.Count
-
             If 利用者登録.よみ.Text = "" Then kanjitokana()
 
             ' These defaults only change the form after all writes are done. A blank 保険給付率
@@ -277,9 +281,9 @@ Module 登録
             ' characters 2–3 are the Heisei year, 5–6 the month and the last two the day, and yy +
             ' 1988 gives the Western year (27 → 2015). The end is start plus six months minus one
             ' day, so a start on day 1 of month 4 ends on day 30 of month 9. The result is rebuilt
-            ' as "H" & year − 1988 & "." & month & "." & day. A blank or differently shaped start
-            ' throws here, after all three tables have already been written.
-            If 利用者登録.txt認定有効期間終了.Text = "" Then
+            ' as "H" & year − 1988 & "." & month & "." & day. A differently shaped start
+            ' throws here, after all three tables have already been written; a blank start leaves the end blank.
+            If 利用者登録.txt認定有効期間終了.Text = "" And 利用者登録.txt認定有効期間開始.Text <> "" Then
                 Dim 日付 As Date
                 Dim 期間終了 As Date
                 Dim 有効期間 As Date
@@ -311,6 +315,12 @@ Module 登録
         Dim con1 As OleDbConnection = New _
          OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;" & _
          "Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
+        If 利用者登録.txt整理番号.Text = "" Then
+            Dim daNo As OleDbDataAdapter = New OleDbDataAdapter("SELECT MAX(整理番号) FROM 共通項目", con1)
+            Dim dtNo As DataTable = New DataTable
+            daNo.Fill(dtNo)
+            利用者登録.txt整理番号.Text = Val(dtNo.Rows(0)(0).ToString()) + 1
+        End If
         Dim da1_1 As OleDbDataAdapter = New OleDbDataAdapter("SELECT 共通項目.* FROM 共通項目 " _
                             & "WHERE 共通項目.整理番号 =" & Val(利用者登録.txt整理番号.Text), con1)
         Dim dt1 As DataTable = New DataTable
@@ -328,19 +338,19 @@ Module 登録
                         Dim cmd1_1 As OleDbCommand = con1_1.CreateCommand()
 
                         con1_1.Open()
-                        ' This insert has 18 "?" markers, then ten literals (the nine 公費 fields
+                        ' This insert has 20 "?" markers, then ten literals (the nine 公費 fields
                         ' and 保険給付率), one "?" for 前月までの短期入所利用日数, the five status flags as '0' or
-                        ' '1', and False for 低所得者対策無, 低所得者対策有 and 表示. It does not list 受給開始日 or
-                        ' 受給中止日; the update below does write them.
+                        ' '1', and False for 低所得者対策無, 低所得者対策有 and 表示. It lists 受給開始日 and
+                        ' 受給中止日 after 変更後介護区分, as the update below does.
                         cmd1_1.CommandText = "INSERT INTO 共通項目(整理番号,よみ,氏名,介護の種類" _
                             & ",被保険者番号,生年月日,性別,郵便番号,住所,連絡先TEL," _
-                            & "連絡先FAX,介護区分,認定,変更後介護区分,変更後認定,介護区分変更日," _
+                            & "連絡先FAX,介護区分,認定,変更後介護区分,受給開始日,受給中止日,変更後認定,介護区分変更日," _
                             & "認定有効期間開始,認定有効期間終了,公費負担者番号1,公費負担者番号2," _
                             & "公費負担者番号3,公費受給者番号1,公費受給者番号2,公費受給者番号3," _
                             & "公費日数の割合1,公費日数の割合2,公費日数の割合3,保険給付率," _
                             & "前月までの短期入所利用日数,非該当,介護保険施設,医療機関入院,死亡,その他," _
                             & "低所得者対策無,低所得者対策有,表示) VALUES(" _
-                            & "?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, '" _
+                            & "?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, '" _
                             & IIf(.txt公費1負担者番号.Text = "", 0, Val(.txt公費1負担者番号.Text)) & "', '" _
                             & IIf(.txt公費2負担者番号.Text = "", 0, Val(.txt公費2負担者番号.Text)) & "', '" _
                             & IIf(.txt公費3負担者番号.Text = "", 0, Val(.txt公費3負担者番号.Text)) & "', '" _
@@ -376,6 +386,8 @@ Module 登録
                         cmd1_1.Parameters.AddWithValue("?", IIf(.cbo介護区分.Text = "", "", .cbo介護区分.Text))
                         cmd1_1.Parameters.AddWithValue("?", IIf(.cbo認定1.Text = "", "", .cbo認定1.Text))
                         cmd1_1.Parameters.AddWithValue("?", IIf(.cbo変更後介護区分.Text = "", "", .cbo変更後介護区分.Text))
+                        cmd1_1.Parameters.AddWithValue("?", IIf(.txt受給開始日.Text = "", "", .txt受給開始日.Text))
+                        cmd1_1.Parameters.AddWithValue("?", IIf(.txt受給中止日.Text = "", "", .txt受給中止日.Text))
                         cmd1_1.Parameters.AddWithValue("?", IIf(.cbo認定2.Text = "", "", .cbo認定2.Text))
                         cmd1_1.Parameters.AddWithValue("?", IIf(.txt介護区分変更日.Text = "", "", .txt介護区分変更日.Text))
                         cmd1_1.Parameters.AddWithValue("?", IIf(.txt認定有効期間開始.Text = "", "", .txt認定有効期間開始.Text))
@@ -384,6 +396,7 @@ Module 登録
                         cmd1_1.ExecuteNonQuery()
                     Catch ex As Exception
                         MsgBox("登録が失敗しました" & vbCrLf & vbCrLf & ex.Message)
+                        Throw
                     End Try
 
 
@@ -526,16 +539,14 @@ Module 登録
 
         If dt.Rows.Count > 0 Then
 
-            If 利用者登録.txt整理番号.Text = "" Then 利用者登録.txt整理番号.Text = dt.Rows.Count
-
             If 利用者登録.よみ.Text = "" Then kanjitokana()
 
             If 利用者登録.txt保険給付率.Text = "" Then 利用者登録.txt保険給付率.Text = 90
 
             ' Same rule as in 登録1: the end is start plus six months minus one day, read from and
             ' written back as "Hyy.MM.dd" with a 1988 year offset. A start on day 1 of month 4
-            ' gives an end on day 30 of month 9.
-            If 利用者登録.txt認定有効期間終了.Text = "" Then
+            ' gives an end on day 30 of month 9. A blank start leaves the end blank.
+            If 利用者登録.txt認定有効期間終了.Text = "" And 利用者登録.txt認定有効期間開始.Text <> "" Then
                 Dim 日付 As Date
                 Dim 期間終了 As Date
                 Dim 有効期間 As Date
@@ -563,9 +574,9 @@ Module 登録
         Dim yomi As String
         Dim kanji As String
 
-        kanji = 提供サービス_実績フォロー.氏名.Text
+        kanji = 利用者登録.氏名.Text
 
         yomi = xlApp1.GetPhonetic(kanji)
-        提供サービス_実績フォロー.よみ.Text = yomi
+        利用者登録.よみ.Text = yomi
     End Sub
 End Module
