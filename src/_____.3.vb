@@ -91,6 +91,7 @@ Partial Public Class 利用者登録
             Da.Fill(Dt)
             ' An empty 共通項目 jumps past both copy blocks, including the サービス提供事業者 copy.
             If Dt.Rows.Count = 0 Then
+                Cn.Close()
                 GoTo 続きI
             End If
             ' This connection uses the same connection string as Cn, so Dt2 reads the same table
@@ -199,6 +200,8 @@ Partial Public Class 利用者登録
             Dim Da4 As New OleDbDataAdapter("SELECT * FROM サービス提供事業者", Cn2)
             Dim Dt4 As New DataTable
             Da4.Fill(Dt4)
+            Cn.Close()
+            Cn2.Close()
             If Dt4.Rows.Count = 0 Then
 
                 Using Cn3 As New OleDbConnection(接続文字列)
@@ -356,6 +359,7 @@ Partial Public Class 利用者登録
         Dim Da10 As New OleDbDataAdapter("SELECT 利用者負担段階区分.利用者負担段階, 利用者負担段階区分.対象者 FROM 利用者負担段階区分 GROUP BY 利用者負担段階区分.利用者負担段階, 利用者負担段階区分.対象者;", CnM)
         Dim Dt10 As New DataTable
         Da10.Fill(Dt10)
+        CnM.Close()
         cbo利用者負担段階.DataSource = Dt10
 
         'cbo利用者負担段階など幅設定
@@ -366,8 +370,10 @@ Partial Public Class 利用者登録
         cb.DropDownStyle = ComboBoxStyle.DropDown
         ' The widths of 8 and 65 "#" characters in the current font size the drop-down's two
         ' columns.
-        haba(0) = CreateGraphics().MeasureString(StrDup(8, "#"), Font)
-        haba(1) = CreateGraphics().MeasureString(StrDup(65, "#"), Font)
+        Using g As System.Drawing.Graphics = CreateGraphics()
+            haba(0) = g.MeasureString(StrDup(8, "#"), Font)
+            haba(1) = g.MeasureString(StrDup(65, "#"), Font)
+        End Using
         ' The loop requires haba to have at least 7 elements. Elements with zero width are
         ' skipped, and each non-zero element gets 4 units of padding.
         For L = 0 To 6
@@ -384,8 +390,10 @@ Partial Public Class 利用者登録
         cb.DropDownStyle = ComboBoxStyle.DropDown
         ' This combo box reuses haba with widths of 14 and 75 "#" characters. Elements 0 and 1 are
         ' re-measured first, so padding from the previous combo box does not carry over to them.
-        haba(0) = CreateGraphics().MeasureString(StrDup(14, "#"), Font)
-        haba(1) = CreateGraphics().MeasureString(StrDup(75, "#"), Font)
+        Using g As System.Drawing.Graphics = CreateGraphics()
+            haba(0) = g.MeasureString(StrDup(14, "#"), Font)
+            haba(1) = g.MeasureString(StrDup(75, "#"), Font)
+        End Using
         For M = 0 To 6
             If haba(M).Width <> Nothing Then
                 With haba(M) : .Width += 4 : End With
