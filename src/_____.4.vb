@@ -5,7 +5,7 @@ Partial Public Class 利用者登録
 
     Private Sub txt生年月日_Leave(sender As System.Object, e As System.EventArgs) Handles txt生年月日.Leave
 
-        Dim accessCon As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;" _
+        Using accessCon As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;" _
                                              & "Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         accessCon.Open()
 
@@ -91,6 +91,7 @@ Partial Public Class 利用者登録
             End If
 
         End If
+        End Using
     End Sub
 
     '*****************************************************************************************
@@ -125,7 +126,12 @@ Partial Public Class 利用者登録
         Dim moji As String             'よみ
         Dim wkname As String = 氏名.Text
 
-        moji = obj2.GetPhonetic(wkname)
+        Try
+            moji = obj2.GetPhonetic(wkname)
+        Finally
+            obj2.Quit()
+            If System.Runtime.InteropServices.Marshal.IsComObject(obj2) Then System.Runtime.InteropServices.Marshal.FinalReleaseComObject(obj2)
+        End Try
 
         よみ.Text = moji
 
