@@ -168,7 +168,7 @@ Partial Public Class 利用者登録
                 da.Fill(dt)
                 提供サービス_実績フォロー.DataGridView1.DataSource = dt
             Case "小規模多機能型居宅介護(短期利用)"
-                提供サービス_実績フォロー.tgl小規模多機能型居宅介護短期利用以外.Checked = True
+                提供サービス_実績フォロー.tgl小規模多機能型居宅介護短期利用.Checked = True
 
                 Dim da As New OleDb.OleDbDataAdapter("SELECT [小規模多機能型居宅介護(短期利用)].* FROM [小規模多機能型居宅介護(短期利用)] ORDER BY [小規模多機能型居宅介護(短期利用)].サービスコード", cn)
                 Dim dt As New DataTable
@@ -196,7 +196,7 @@ Partial Public Class 利用者登録
                 da.Fill(dt)
                 提供サービス_実績フォロー.DataGridView1.DataSource = dt
             Case "地域密着型特定施設入居者生活介護(短期利用)"
-                提供サービス_実績フォロー.tgl地域密着型特定施設入居者生活介護短期利用以外.Checked = True
+                提供サービス_実績フォロー.tgl地域密着型特定施設入居者生活介護短期利用.Checked = True
 
                 Dim da As New OleDb.OleDbDataAdapter("SELECT [地域密着型特定施設入居者生活介護(短期利用)].* FROM [地域密着型特定施設入居者生活介護(短期利用)] ORDER BY [地域密着型特定施設入居者生活介護(短期利用)].サービスコード", cn)
                 Dim dt As New DataTable
@@ -390,7 +390,7 @@ Partial Public Class 利用者登録
                 da.Fill(dt)
                 提供サービス_実績フォロー.DataGridView1.DataSource = dt
             Case "介護予防小規模多機能型居宅介護(短期利用)"
-                提供サービス_実績フォロー.tgl介護予防認知症対応型共同生活介護短期利用.Checked = True
+                提供サービス_実績フォロー.tgl介護予防小規模多機能型居宅介護短期利用.Checked = True
 
                 Dim da As New OleDb.OleDbDataAdapter("SELECT [介護予防小規模多機能型居宅介護(短期利用)].* FROM [介護予防小規模多機能型居宅介護(短期利用)] ORDER BY [介護予防小規模多機能型居宅介護(短期利用)].サービスコード", cn)
                 Dim dt As New DataTable
