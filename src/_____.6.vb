@@ -80,7 +80,7 @@ Partial Public Class 利用者登録
    "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
 
         Dim tbアダプ個々 As New System.Data.OleDb.OleDbDataAdapter(
-        "SELECT  氏名  FROM 共通項目 WHERE よみ LIKE '[ハ-マ]%' ORDER BY 整理番号",
+        "SELECT  氏名  FROM 共通項目 WHERE よみ LIKE '[ハ-ポ]%' ORDER BY 整理番号",
         tbこんつ個々)
 
         Dim tbテーブ個々 As New DataTable
