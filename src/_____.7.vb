@@ -47,10 +47,9 @@ Partial Public Class 利用者登録
         cb.Fill(dtb)
         If dtb.Rows.Count > 0 Then
             If Me.txt整理番号.Text = "" Then
-                ' New numbers come from the row count, not the highest stored number. With 5
-                ' stored rows the box gets 6. On an empty table this block does not run and the
-                ' box stays empty.
-                Me.txt整理番号.Text = dtb.Rows.Count + 1
+                ' New numbers come from the highest stored number plus one. On an empty table
+                ' this block does not run and the box stays empty.
+                Me.txt整理番号.Text = Val(dtb.Rows(dtb.Rows.Count - 1)("整理番号").ToString) + 1
             End If
             If Me.よみ.Text = "" Then Call kanjiTokana()
             ' A blank benefit rate defaults to 90.
@@ -318,7 +317,7 @@ Partial Public Class 利用者登録
             If dj.Rows.Count > 0 Then
                 ' The setting becomes 無 as soon as one of the listed rates is empty in the first
                 ' 事業者登録 row. Only that first row is looked at.
-                If dj(0)("訪問介護割引率").ToString = "" Or dj(0)("訪問入浴割引率").ToString = "" Or dj(0)("通所介護割引率").ToString = "" Or dj(0)("短期入所生活割引率").ToString = "" Or dj(0)("痴呆対応型割引率").ToString = "" Or dj(0)("特定施設割引率").ToString = "" Or IsDBNull(dj(0)("介護老人福祉施設割引率").ToString) Then
+                If dj(0)("訪問介護割引率").ToString = "" Or dj(0)("訪問入浴割引率").ToString = "" Or dj(0)("通所介護割引率").ToString = "" Or dj(0)("短期入所生活割引率").ToString = "" Or dj(0)("痴呆対応型割引率").ToString = "" Or dj(0)("特定施設割引率").ToString = "" Or dj(0)("介護老人福祉施設割引率").ToString = "" Then
                     Me.opt割引率設定無.Checked = True
                 Else
                     Me.opt割引率設定有.Checked = True
@@ -544,13 +543,13 @@ Partial Public Class 利用者登録
                         cmd.Parameters.Clear()
                     End If
 
-                    If Me.txt公費1負担者番号.Text <> "" Or Me.txt公費1負担者番号.Text <> "0" Then
+                    If Me.txt公費1負担者番号.Text <> "" And Me.txt公費1負担者番号.Text <> "0" Then
                         ' The number goes into the SQL as a quoted text literal after Val. "0123"
                         ' is written as '123' and "12A" as '12'.
                         cmd.CommandText = "UPDATE 共通項目 SET 公費負担者番号1 ='" & Val(Me.txt公費1負担者番号.Text) & "' WHERE 整理番号=" & Val(Me.txt整理番号.Text)
                         cmd.ExecuteNonQuery()
                     End If
-                    If Me.txt公費2負担者番号.Text <> "" Or Me.txt公費2負担者番号.Text <> "0" Then
+                    If Me.txt公費2負担者番号.Text <> "" And Me.txt公費2負担者番号.Text <> "0" Then
                         cmd.CommandText = "UPDATE 共通項目 SET 公費負担者番号2 ='" & Val(Me.txt公費2負担者番号.Text) & "' WHERE 整理番号=" & Val(Me.txt整理番号.Text)
                         cmd.ExecuteNonQuery()
                     End If
@@ -559,33 +558,33 @@ Partial Public Class 利用者登録
                         cmd.CommandText = "UPDATE 共通項目 SET 公費負担者番号3 ='" & Val(Me.txt公費3負担者番号.Text) & "' WHERE 整理番号=" & Val(Me.txt整理番号.Text)
                         cmd.ExecuteNonQuery()
                     End If
-                    If Me.txt公費1受給者番号.Text <> "" Or Me.txt公費3負担者番号.Text <> "0" Then
+                    If Me.txt公費1受給者番号.Text <> "" And Me.txt公費1受給者番号.Text <> "0" Then
                         cmd.CommandText = "UPDATE 共通項目 SET 公費受給者番号1 ='" & Val(Me.txt公費1受給者番号.Text) & "' WHERE 整理番号=" & Val(Me.txt整理番号.Text)
                         cmd.ExecuteNonQuery()
                     End If
-                    If Me.txt公費2受給者番号.Text <> "" Or Me.txt公費1受給者番号.Text <> "0" Then
+                    If Me.txt公費2受給者番号.Text <> "" And Me.txt公費2受給者番号.Text <> "0" Then
                         cmd.CommandText = "UPDATE 共通項目 SET 公費受給者番号2 ='" & Val(Me.txt公費2受給者番号.Text) & "' WHERE 整理番号=" & Val(Me.txt整理番号.Text)
                         cmd.ExecuteNonQuery()
                     End If
-                    If Me.txt公費3受給者番号.Text <> "" Or Me.txt公費2受給者番号.Text <> "0" Then
+                    If Me.txt公費3受給者番号.Text <> "" And Me.txt公費3受給者番号.Text <> "0" Then
                         cmd.CommandText = "UPDATE 共通項目 SET 公費受給者番号3 ='" & Val(Me.txt公費3受給者番号.Text) & "' WHERE 整理番号=" & Val(Me.txt整理番号.Text)
                         cmd.ExecuteNonQuery()
                     End If
 
-                    If Me.txt公費日数の割合1.Text <> "" Or Me.txt公費日数の割合1.Text <> "0" Then
+                    If Me.txt公費日数の割合1.Text <> "" And Me.txt公費日数の割合1.Text <> "0" Then
                         cmd.CommandText = "UPDATE 共通項目 SET 公費日数の割合1 ='" & Val(Me.txt公費日数の割合1.Text) & "' WHERE 整理番号=" & Val(Me.txt整理番号.Text)
                         cmd.ExecuteNonQuery()
                     End If
-                    If Me.txt公費日数の割合2.Text <> "" Or Me.txt公費日数の割合2.Text <> "0" Then
+                    If Me.txt公費日数の割合2.Text <> "" And Me.txt公費日数の割合2.Text <> "0" Then
                         cmd.CommandText = "UPDATE 共通項目 SET 公費日数の割合2 ='" & Val(Me.txt公費日数の割合2.Text) & "' WHERE 整理番号=" & Val(Me.txt整理番号.Text)
                         cmd.ExecuteNonQuery()
                     End If
-                    If Me.txt公費日数の割合3.Text <> "" Or Me.txt公費日数の割合3.Text <> "0" Then
+                    If Me.txt公費日数の割合3.Text <> "" And Me.txt公費日数の割合3.Text <> "0" Then
                         cmd.CommandText = "UPDATE 共通項目 SET 公費日数の割合3 ='" & Val(Me.txt公費日数の割合3.Text) & "' WHERE 整理番号=" & Val(Me.txt整理番号.Text)
                         cmd.ExecuteNonQuery()
                     End If
 
-                    If Me.rdb介護給付.Checked = True Then
+                    If Me.rdb介護給付.Checked = True Or Me.rdb予防給付.Checked = True Then
                         ' 1 is written when 予防給付 is checked, otherwise 2.
                         cmd.CommandText = "UPDATE 共通項目 SET 給付 ='" & IIf(Me.rdb予防給付.Checked = True, 1, 2) & "' WHERE 整理番号=" & Val(Me.txt整理番号.Text)
                         cmd.ExecuteNonQuery()
@@ -1044,7 +1043,7 @@ Partial Public Class 利用者登録
 
                 ' After the provider save, the benefit period is written again. A stop date of "0"
                 ' is stored as empty.
-                If Me.pnl受給期間.Enabled = True And Me.txt受給開始日.Text <> "0" Then
+                If Me.pnl受給期間.Enabled = True And Me.txt受給開始日.Text <> "" And Me.txt受給開始日.Text <> "0" Then
                     cmd.CommandText = "UPDATE 共通項目 SET 受給開始日 =?, " & "受給中止日 =? " & "WHERE 整理番号=" & Val(Me.txt整理番号.Text)
                     cmd.Parameters.AddWithValue("?", IIf(Me.txt受給開始日.Text = "0", "", Me.txt受給開始日.Text))
                     cmd.Parameters.AddWithValue("?", IIf(Me.txt受給中止日.Text = "0", "", Me.txt受給中止日.Text))
@@ -1120,7 +1119,9 @@ Partial Public Class 利用者登録
             z0.Fill(dt0)
             If dt0.Rows.Count > 0 Then
 
-                If IsDBNull(dt0.Rows(0)("居宅サービス計画").ToString) Then
+                ' A recipient with no stored plan gets cleared options on entering the plan tab, so
+                ' a choice made there is kept when the user moves on to another tab before saving.
+                If Me.TabControl1.SelectedIndex = 4 And IsDBNull(dt0.Rows(0)("居宅サービス計画")) Then
                     Me.opt居宅介護支援事業所作成.Checked = False
                     Me.opt自己作成.Checked = False
                     Me.opt介護予防支援事業所作成.Checked = False
