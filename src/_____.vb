@@ -120,7 +120,7 @@ Module 事業者登録表示
                 End If
 
                 If DS_事業者登録_表示(0).Item("認知症対応型共同生活介護_短期利用型").ToString = "38" Then
-                    .chk34.Checked = True
+                    .chk38.Checked = True
                 End If
 
                 If DS_事業者登録_表示(0).Item("介護予防認知症対応型共同生活介護_短期利用型").ToString = "39" Then
@@ -150,7 +150,7 @@ Module 事業者登録表示
                 End If
 
                 If DS_事業者登録_表示(0).Item("介護予防支援").ToString = "46" Then
-                    .chk45.Checked = True
+                    .chk46.Checked = True
                 End If
                 'チェックに入ってた
                 If DS_事業者登録_表示(0).Item("介護老人福祉施設サービス").ToString = "51" Then
@@ -1154,23 +1154,23 @@ Module 事業者登録表示
                 End If
 
                 If DS_事業者登録_表示(0).Item("認知症対応型通所介護施設等の区分").ToString = 1 Then
-                    .opt短期入所療養老健施設等の区分1.Checked = True
-                End If
-
-                If DS_事業者登録_表示(0).Item("認知症対応型通所介護施設等の区分").ToString = 2 Then
-                    .opt短期入所療養老健施設等の区分2.Checked = True
-                End If
-
-                If DS_事業者登録_表示(0).Item("認知症対応型通所介護施設等の区分").ToString = 3 Then
-                    .opt短期入所療養老健施設等の区分3.Checked = True
-                End If
-
-                If DS_事業者登録_表示(0).Item("認知症対応型通所介護入浴介助加算").ToString = 1 Then
                     .opt認知症対応型通所介護施設等の区分1.Checked = True
                 End If
 
-                If DS_事業者登録_表示(0).Item("認知症対応型通所介護入浴介助加算").ToString = 2 Then
+                If DS_事業者登録_表示(0).Item("認知症対応型通所介護施設等の区分").ToString = 2 Then
                     .opt認知症対応型通所介護施設等の区分2.Checked = True
+                End If
+
+                If DS_事業者登録_表示(0).Item("認知症対応型通所介護施設等の区分").ToString = 3 Then
+                    .opt認知症対応型通所介護施設等の区分3.Checked = True
+                End If
+
+                If DS_事業者登録_表示(0).Item("認知症対応型通所介護入浴介助加算").ToString = 1 Then
+                    .opt認知症対応型通所介護入浴介助加算1.Checked = True
+                End If
+
+                If DS_事業者登録_表示(0).Item("認知症対応型通所介護入浴介助加算").ToString = 2 Then
+                    .opt認知症対応型通所介護入浴介助加算2.Checked = True
                 End If
 
                 ' Values 1 to 4 each select the button with the same number.
