@@ -123,7 +123,7 @@ Partial Public Class 利用者登録
         If data2DataTable.Rows.Count > 0 Then
             ' Saving needs an existing 共通項目 row for this number; with no row nothing is written
             ' here and no row is inserted.
-            If pnl居宅サービス計画.Enabled = True Then
+            If pnl居宅サービス計画.Enabled = True Or pnl受給期間.Enabled = True Then
                 Using cn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
                     Dim cmd As OleDbCommand = cn.CreateCommand()
                     cn.Open()
@@ -167,8 +167,8 @@ Partial Public Class 利用者登録
                         End If
                     End If
 
-                    ' This block sits inside the enabled-panel check above, so when the care-plan
-                    ' panel is disabled the benefit start and stop dates are not saved either.
+                    ' This block does not depend on the care-plan panel, so the benefit start and
+                    ' stop dates are saved even when that panel is disabled.
                     If pnl受給期間.Enabled = True Then
                         cmd.CommandText = "UPDATE 共通項目 SET 受給開始日= ?, 受給中止日= ? WHERE 整理番号 =" & Val(txt整理番号.Text)
                         cmd.Parameters.AddWithValue("@p1", txt受給開始日.Text)
@@ -243,13 +243,13 @@ Partial Public Class 利用者登録
             If Me.Enabled = True Then
                 '項目の背景の描画 
                 If (e.State And DrawItemState.Selected) <> 0 Then
-                    e.Graphics.FillRectangle(New SolidBrush(SystemColors.Highlight), pr)      '選ばれている項目 
+                    e.Graphics.FillRectangle(SystemBrushes.Highlight, pr)      '選ばれている項目 
                 Else
-                    e.Graphics.FillRectangle(New SolidBrush(SystemColors.Window), pr)         'すべてのItem 
+                    e.Graphics.FillRectangle(SystemBrushes.Window, pr)         'すべてのItem 
                 End If
             Else
                 '背景の描画 
-                e.Graphics.FillRectangle(New SolidBrush(SystemColors.Control), pr)
+                e.Graphics.FillRectangle(SystemBrushes.Control, pr)
             End If
 
             '描画する文字が項目の文字 
@@ -276,17 +276,17 @@ Partial Public Class 利用者登録
 
                         '文字列の描画 
                         If (e.State And DrawItemState.Selected) <> 0 Then
-                            e.Graphics.DrawString(s, e.Font, New SolidBrush(SystemColors.HighlightText), rct)
+                            e.Graphics.DrawString(s, e.Font, SystemBrushes.HighlightText, rct)
                         Else
-                            e.Graphics.DrawString(s, e.Font, New SolidBrush(SystemColors.ControlText), rct)
+                            e.Graphics.DrawString(s, e.Font, SystemBrushes.ControlText, rct)
                         End If
                         '境界線の描画 
-                        e.Graphics.DrawLine(New Pen(SystemColors.ControlDark), ps(i), e.Bounds.Top, ps(i), e.Bounds.Bottom)
+                        e.Graphics.DrawLine(SystemPens.ControlDark, ps(i), e.Bounds.Top, ps(i), e.Bounds.Bottom)
                     End If
                 Next i
             Else
                 '文字が何も入力されていない時は、背景だけ描画する 
-                e.Graphics.DrawString("", e.Font, New SolidBrush(SystemColors.ControlText), pr)
+                e.Graphics.DrawString("", e.Font, SystemBrushes.ControlText, pr)
             End If
         Catch ex As Exception
         End Try
@@ -320,13 +320,13 @@ Partial Public Class 利用者登録
             If Me.Enabled = True Then
                 '項目の背景の描画 
                 If (e.State And DrawItemState.Selected) <> 0 Then
-                    e.Graphics.FillRectangle(New SolidBrush(SystemColors.Highlight), pr)      '選ばれている項目 
+                    e.Graphics.FillRectangle(SystemBrushes.Highlight, pr)      '選ばれている項目 
                 Else
-                    e.Graphics.FillRectangle(New SolidBrush(SystemColors.Window), pr)         'すべてのItem 
+                    e.Graphics.FillRectangle(SystemBrushes.Window, pr)         'すべてのItem 
                 End If
             Else
                 '背景の描画 
-                e.Graphics.FillRectangle(New SolidBrush(SystemColors.Control), pr)
+                e.Graphics.FillRectangle(SystemBrushes.Control, pr)
             End If
 
             '描画する文字が項目の文字 
@@ -348,17 +348,17 @@ Partial Public Class 利用者登録
 
                         '文字列の描画 
                         If (e.State And DrawItemState.Selected) <> 0 Then
-                            e.Graphics.DrawString(s, e.Font, New SolidBrush(SystemColors.HighlightText), rct)
+                            e.Graphics.DrawString(s, e.Font, SystemBrushes.HighlightText, rct)
                         Else
-                            e.Graphics.DrawString(s, e.Font, New SolidBrush(SystemColors.ControlText), rct)
+                            e.Graphics.DrawString(s, e.Font, SystemBrushes.ControlText, rct)
                         End If
                         '境界線の描画 
-                        e.Graphics.DrawLine(New Pen(SystemColors.ControlDark), ps(i), e.Bounds.Top, ps(i), e.Bounds.Bottom)
+                        e.Graphics.DrawLine(SystemPens.ControlDark, ps(i), e.Bounds.Top, ps(i), e.Bounds.Bottom)
                     End If
                 Next i
             Else
                 '文字が何も入力されていない時は、背景だけ描画する 
-                e.Graphics.DrawString("", e.Font, New SolidBrush(SystemColors.ControlText), pr)
+                e.Graphics.DrawString("", e.Font, SystemBrushes.ControlText, pr)
             End If
         Catch ex As Exception
         End Try
