@@ -146,15 +146,19 @@ Partial Module 様式第四保存
                             Else
                                 newRow1.法別 = IIf(IsDBNull(dt1(0).Item("公費1負担者番号").ToString), "", Val(Left(dt1(0).Item("公費1負担者番号").ToString, 2)))
                             End If
+                            If newRow1.法別 = 0 Then
                             If dt1(0).Item("公費2負担者番号").ToString = "" Then
                                 newRow1.法別 = 0
                             Else
                                 newRow1.法別 = IIf(IsDBNull(dt1(0).Item("公費2負担者番号").ToString), "", Val(Left(dt1(0).Item("公費2負担者番号").ToString, 2)))
                             End If
+                            End If
+                            If newRow1.法別 = 0 Then
                             If dt1(0).Item("公費3負担者番号").ToString = "" Then
                                 newRow1.法別 = 0
                             Else
                                 newRow1.法別 = IIf(IsDBNull(dt1(0).Item("公費3負担者番号").ToString), "", Val(Left(dt1(0).Item("公費3負担者番号").ToString, 2)))
+                            End If
                             End If
 
                             ' Always one case per resident per month.
