@@ -47,6 +47,7 @@ Partial Module 集計情報保存
                                 rowNew集計情報.公費1本人負担額 = ds2.Rows(0).Item("公費分本人負担11").ToString
                             End If
                             If ds2.Rows(0).Item("サービス種類2").ToString <> "" Then
+                                If rowNew集計情報("サービス種類コード").ToString <> "" Then rowNew集計情報 = 次の集計行(rowNew集計情報)
                                 rowNew集計情報.サービス種類コード = ds2.Rows(0).Item("サービス種類2").ToString
                                 rowNew集計情報.サービス実日数 = ds2.Rows(0).Item("サービス実日数2").ToString
                                 rowNew集計情報.計画単位数 = ds2.Rows(0).Item("計画単位数2").ToString
@@ -61,6 +62,7 @@ Partial Module 集計情報保存
                                 rowNew集計情報.公費1本人負担額 = ds2.Rows(0).Item("公費分本人負担12").ToString
                             End If
                             If ds2.Rows(0).Item("サービス種類3").ToString <> "" Then
+                                If rowNew集計情報("サービス種類コード").ToString <> "" Then rowNew集計情報 = 次の集計行(rowNew集計情報)
                                 rowNew集計情報.サービス種類コード = ds2.Rows(0).Item("サービス種類3").ToString
                                 rowNew集計情報.サービス実日数 = ds2.Rows(0).Item("サービス実日数3").ToString
                                 rowNew集計情報.計画単位数 = ds2.Rows(0).Item("計画単位数3").ToString
@@ -75,6 +77,7 @@ Partial Module 集計情報保存
                                 rowNew集計情報.公費1本人負担額 = ds2.Rows(0).Item("公費分本人負担13").ToString
                             End If
                             If ds2.Rows(0).Item("サービス種類4").ToString <> "" Then
+                                If rowNew集計情報("サービス種類コード").ToString <> "" Then rowNew集計情報 = 次の集計行(rowNew集計情報)
                                 rowNew集計情報.サービス種類コード = ds2.Rows(0).Item("サービス種類4").ToString
                                 rowNew集計情報.サービス実日数 = ds2.Rows(0).Item("サービス実日数4").ToString
                                 rowNew集計情報.計画単位数 = ds2.Rows(0).Item("計画単位数4").ToString
@@ -132,7 +135,7 @@ Partial Module 集計情報保存
                             rowNew集計情報.事業所番号 = IIf(.居宅サービス業者番号.Text = "", "", .居宅サービス業者番号.Text)
                             rowNew集計情報.証記載保険者番号 = IIf(.保険者番号.Text = "", "", .保険者番号.Text)
                             rowNew集計情報.被保険者番号 = IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text)
-                            rowNew集計情報.サービス種類コード = "21"
+                            rowNew集計情報.サービス種類コード = Left(提供サービス_実績フォロー.txtサービスコード.Text, 2)
                             rowNew集計情報.計画単位数 = IIf(IsDBNull(ds2.Rows(0).Item("計画単位数").ToString) = True, "", ds2.Rows(0).Item("計画単位数").ToString)
                             rowNew集計情報.限度額管理対象単位数 = IIf(IsDBNull(ds2.Rows(0).Item("限度額管理対象単位数").ToString) = True, "", ds2.Rows(0).Item("限度額管理対象単位数").ToString)
                             rowNew集計情報.限度額管理対象外単位数 = IIf(IsDBNull(ds2.Rows(0).Item("限度額管理対象外単位数").ToString) = True, "", ds2.Rows(0).Item("限度額管理対象外単位数").ToString)
@@ -187,7 +190,7 @@ Partial Module 集計情報保存
                             rowNew集計情報.事業所番号 = IIf(.居宅サービス業者番号.Text = "", "", .居宅サービス業者番号.Text)
                             rowNew集計情報.証記載保険者番号 = IIf(.保険者番号.Text = "", "", .保険者番号.Text)
                             rowNew集計情報.被保険者番号 = IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text)
-                            rowNew集計情報.サービス種類コード = "22"
+                            rowNew集計情報.サービス種類コード = Left(提供サービス_実績フォロー.txtサービスコード.Text, 2)
                             rowNew集計情報.サービス実日数 = ds2.Rows(0).Item("短期入所実日数").ToString
                             rowNew集計情報.計画単位数 = ds2.Rows(0).Item("計画単位数").ToString
                             rowNew集計情報.限度額管理対象単位数 = ds2.Rows(0).Item("限度額管理対象単位数").ToString
@@ -254,7 +257,7 @@ Partial Module 集計情報保存
                             rowNew集計情報.事業所番号 = IIf(.居宅サービス業者番号.Text = "", "", .居宅サービス業者番号.Text)
                             rowNew集計情報.証記載保険者番号 = IIf(.保険者番号.Text = "", "", .保険者番号.Text)
                             rowNew集計情報.被保険者番号 = IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text)
-                            rowNew集計情報.サービス種類コード = "23"
+                            rowNew集計情報.サービス種類コード = Left(提供サービス_実績フォロー.txtサービスコード.Text, 2)
                             rowNew集計情報.サービス実日数 = ds2.Rows(0).Item("短期入所実日数").ToString
                             rowNew集計情報.計画単位数 = ds2.Rows(0).Item("計画単位数").ToString
                             rowNew集計情報.限度額管理対象単位数 = ds2.Rows(0).Item("限度額管理対象単位数").ToString
@@ -332,7 +335,7 @@ Partial Module 集計情報保存
                             rowNew集計情報.事業所番号 = IIf(.居宅サービス業者番号.Text = "", "", .居宅サービス業者番号.Text)
                             rowNew集計情報.証記載保険者番号 = IIf(.保険者番号.Text = "", "", .保険者番号.Text)
                             rowNew集計情報.被保険者番号 = IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text)
-                            rowNew集計情報.サービス種類コード = "32"
+                            rowNew集計情報.サービス種類コード = Left(提供サービス_実績フォロー.txtサービスコード.Text, 2)
                             rowNew集計情報.保険単位数合計 = ds2.Rows(0).Item("給付単位数保険分").ToString
                             rowNew集計情報.保険単位数単価 = ds2.Rows(0).Item("単位数単価保険分").ToString
                             rowNew集計情報.保険請求額 = ds2.Rows(0).Item("請求額保険分").ToString
@@ -545,6 +548,7 @@ Partial Module 集計情報保存
                                 rowNew集計情報.公費1本人負担額 = ds2.Rows(0).Item("公費分本人負担11").ToString
                             End If
                             If ds2.Rows(0).Item("サービス種類2").ToString <> "" Then
+                                If rowNew集計情報("サービス種類コード").ToString <> "" Then rowNew集計情報 = 次の集計行(rowNew集計情報)
                                 rowNew集計情報.サービス種類コード = ds2.Rows(0).Item("サービス種類2").ToString
                                 rowNew集計情報.サービス実日数 = ds2.Rows(0).Item("サービス実日数2").ToString
                                 rowNew集計情報.計画単位数 = ds2.Rows(0).Item("計画単位数2").ToString
@@ -559,6 +563,7 @@ Partial Module 集計情報保存
                                 rowNew集計情報.公費1本人負担額 = ds2.Rows(0).Item("公費分本人負担12").ToString
                             End If
                             If ds2.Rows(0).Item("サービス種類3").ToString <> "" Then
+                                If rowNew集計情報("サービス種類コード").ToString <> "" Then rowNew集計情報 = 次の集計行(rowNew集計情報)
                                 rowNew集計情報.サービス種類コード = ds2.Rows(0).Item("サービス種類3").ToString
                                 rowNew集計情報.サービス実日数 = ds2.Rows(0).Item("サービス実日数3").ToString
                                 rowNew集計情報.計画単位数 = ds2.Rows(0).Item("計画単位数3").ToString
@@ -573,6 +578,7 @@ Partial Module 集計情報保存
                                 rowNew集計情報.公費1本人負担額 = ds2.Rows(0).Item("公費分本人負担13").ToString
                             End If
                             If ds2.Rows(0).Item("サービス種類4").ToString <> "" Then
+                                If rowNew集計情報("サービス種類コード").ToString <> "" Then rowNew集計情報 = 次の集計行(rowNew集計情報)
                                 rowNew集計情報.サービス種類コード = ds2.Rows(0).Item("サービス種類4").ToString
                                 rowNew集計情報.サービス実日数 = ds2.Rows(0).Item("サービス実日数4").ToString
                                 rowNew集計情報.計画単位数 = ds2.Rows(0).Item("計画単位数4").ToString
@@ -650,6 +656,7 @@ Partial Module 集計情報保存
                                 rowNew集計情報.公費1本人負担額 = ds2.Rows(0).Item("公費分本人負担11").ToString
                             End If
                             If ds2.Rows(0).Item("サービス種類2").ToString <> "" Then
+                                If rowNew集計情報("サービス種類コード").ToString <> "" Then rowNew集計情報 = 次の集計行(rowNew集計情報)
                                 rowNew集計情報.サービス種類コード = ds2.Rows(0).Item("サービス種類2").ToString
                                 rowNew集計情報.サービス実日数 = ds2.Rows(0).Item("サービス実日数2").ToString
                                 rowNew集計情報.計画単位数 = ds2.Rows(0).Item("計画単位数2").ToString
@@ -664,6 +671,7 @@ Partial Module 集計情報保存
                                 rowNew集計情報.公費1本人負担額 = ds2.Rows(0).Item("公費分本人負担12").ToString
                             End If
                             If ds2.Rows(0).Item("サービス種類3").ToString <> "" Then
+                                If rowNew集計情報("サービス種類コード").ToString <> "" Then rowNew集計情報 = 次の集計行(rowNew集計情報)
                                 rowNew集計情報.サービス種類コード = ds2.Rows(0).Item("サービス種類3").ToString
                                 rowNew集計情報.サービス実日数 = ds2.Rows(0).Item("サービス実日数3").ToString
                                 rowNew集計情報.計画単位数 = ds2.Rows(0).Item("計画単位数3").ToString
@@ -678,6 +686,7 @@ Partial Module 集計情報保存
                                 rowNew集計情報.公費1本人負担額 = ds2.Rows(0).Item("公費分本人負担13").ToString
                             End If
                             If ds2.Rows(0).Item("サービス種類4").ToString <> "" Then
+                                If rowNew集計情報("サービス種類コード").ToString <> "" Then rowNew集計情報 = 次の集計行(rowNew集計情報)
                                 rowNew集計情報.サービス種類コード = ds2.Rows(0).Item("サービス種類4").ToString
                                 rowNew集計情報.サービス実日数 = ds2.Rows(0).Item("サービス実日数4").ToString
                                 rowNew集計情報.計画単位数 = ds2.Rows(0).Item("計画単位数4").ToString
@@ -706,4 +715,14 @@ Partial Module 集計情報保存
         End If
 
     End Sub
+
+    Private Function 次の集計行(Of T As DataRow)(ByVal row As T) As T
+        Dim tbl As DataTable = row.Table
+        tbl.Rows.Add(row)
+        Dim r As T = CType(tbl.NewRow(), T)
+        For Each c As String In {"交換情報識別番号", "レコード種別コード", "サービス提供年月", "事業所番号", "証記載保険者番号", "被保険者番号"}
+            r(c) = row(c)
+        Next
+        Return r
+    End Function
 End Module
