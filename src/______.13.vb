@@ -108,7 +108,7 @@ Module 食事費用情報保存
             cmdHantei2.Fill(dt009Hantei2)
 
             If dtBase.Rows.Count = 0 Then
-                If dt009Hantei2.Rows.Count = 0 Then
+                If dt009Hantei2.Rows.Count > 0 Then
 
                     With 利用者登録
                         Dim dr食事費用情報 As 介護給付費請求業務_H27FYTrialDataSet.食事費用情報Row = .介護給付費請求業務_H27FYTrialDataSet.食事費用情報.New食事費用情報Row
@@ -238,8 +238,8 @@ Module 食事費用情報保存
                                 cn.Open()
                                 ' OLE DB matches "?" placeholders by position only; parameter
                                 ' names are ignored. The AddWithValue calls below must follow the
-                                ' column order of this SET list exactly, with the WHERE value
-                                ' last: 16 placeholders, 16 parameters.
+                                ' column order of this SET list exactly, with the WHERE values
+                                ' last: 17 placeholders, 17 parameters.
                                 cmdA.CommandText =
                                     "UPDATE 食事費用情報 SET 交換情報識別番号 ='7183', レコード種別コード ='05', サービス提供年月 = ?, " _
                                 & "事業所番号 =?, " _
@@ -252,11 +252,11 @@ Module 食事費用情報保存
                                 & "食事提供費合計 =?, " _
                                 & "標準負担額_月額=?, " _
                                 & "食事提供費請求額 =?, " _
-                                & "公費1食事提供請求額 =?, " _
-                                & "公費2食事提供請求額 =?, " _
-                                & "公費3食事提供請求額 =?, " _
+                                & "公費1食事提供費請求額 =?, " _
+                                & "公費2食事提供費請求額 =?, " _
+                                & "公費3食事提供費請求額 =?, " _
                                 & "標準負担額_日額 =? " _
-                                & "WHERE 被保険者番号 = ?"
+                                & "WHERE 被保険者番号 = ? AND サービス提供年月 = ?"
                                 ' The same month conversion as in 新規保存 keeps the stored key format
                                 ' identical, e.g. "201504".
                                 cmdA.Parameters.AddWithValue("@サービス提供年月", CDbl(Mid(.cbo実施年月.Text, 2, 2)) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
@@ -274,9 +274,10 @@ Module 食事費用情報保存
                                 cmdA.Parameters.AddWithValue("@公費2食事提供請求額", IIf(.txt公費2食事提供請求額.Text = "", "", .txt公費2食事提供請求額.Text))
                                 cmdA.Parameters.AddWithValue("@公費3食事提供請求額", IIf(.txt公費3食事提供請求額.Text = "", "", .txt公費3食事提供請求額.Text))
                                 cmdA.Parameters.AddWithValue("@標準負担額_日額", IIf(提供サービス_実績フォロー.txt標準負担額_日額.Text = "", "", 提供サービス_実績フォロー.txt標準負担額_日額.Text))
-                                ' This value fills the WHERE placeholder. It is the raw text with
+                                ' This value fills the first WHERE placeholder. It is the raw text with
                                 ' no empty-string handling.
                                 cmdA.Parameters.AddWithValue("@条件被保険者番号", .txt被保険者番号.Text)
+                                cmdA.Parameters.AddWithValue("@条件サービス提供年月", CDbl(Mid(.cbo実施年月.Text, 2, 2)) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
                                 cmdA.ExecuteNonQuery()
 
                                 '-------------------------------------------------------------------
@@ -323,7 +324,7 @@ Module 食事費用情報保存
                     '更新処理
                     With 利用者登録
                         ' Same parameter-order rule as the 51/54 update: positional "?" in SET
-                        ' order, with the WHERE value last.
+                        ' order, with the WHERE values last.
                         Using cn As New System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
                             Dim cmdA As System.Data.OleDb.OleDbCommand = cn.CreateCommand()
 
@@ -342,11 +343,11 @@ Module 食事費用情報保存
                                 & "食事提供費合計 =?, " _
                                 & "標準負担額_月額=?, " _
                                 & "食事提供費請求額 =?, " _
-                                & "公費1食事提供請求額 =?, " _
-                                & "公費2食事提供請求額 =?, " _
-                                & "公費3食事提供請求額 =?, " _
+                                & "公費1食事提供費請求額 =?, " _
+                                & "公費2食事提供費請求額 =?, " _
+                                & "公費3食事提供費請求額 =?, " _
                                 & "標準負担額_日額 =? " _
-                                & "WHERE 被保険者番号 = ?"
+                                & "WHERE 被保険者番号 = ? AND サービス提供年月 = ?"
                                 cmdA.Parameters.AddWithValue("@サービス提供年月", CDbl(Mid(.cbo実施年月.Text, 2, 2)) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
                                 cmdA.Parameters.AddWithValue("@事業所番号", IIf(.居宅サービス業者番号.Text = "", "", .居宅サービス業者番号.Text))
                                 cmdA.Parameters.AddWithValue("@証記載保険者番号", IIf(.保険者番号.Text = "", "", .保険者番号.Text))
@@ -363,6 +364,7 @@ Module 食事費用情報保存
                                 cmdA.Parameters.AddWithValue("@公費3食事提供請求額", IIf(.txt公費3食事提供請求額.Text = "", "", .txt公費3食事提供請求額.Text))
                                 cmdA.Parameters.AddWithValue("@標準負担額_日額", IIf(提供サービス_実績フォロー.txt標準負担額_日額.Text = "", "", 提供サービス_実績フォロー.txt標準負担額_日額.Text))
                                 cmdA.Parameters.AddWithValue("@条件被保険者番号", .txt被保険者番号.Text)
+                                cmdA.Parameters.AddWithValue("@条件サービス提供年月", CDbl(Mid(.cbo実施年月.Text, 2, 2)) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
                                 cmdA.ExecuteNonQuery()
 
                                 '-------------------------------------------------------------------
@@ -423,11 +425,11 @@ Module 食事費用情報保存
                                 & "食事提供費合計 =?, " _
                                 & "標準負担額_月額=?, " _
                                 & "食事提供費請求額 =?, " _
-                                & "公費1食事提供請求額 =?, " _
-                                & "公費2食事提供請求額 =?, " _
-                                & "公費3食事提供請求額 =?, " _
+                                & "公費1食事提供費請求額 =?, " _
+                                & "公費2食事提供費請求額 =?, " _
+                                & "公費3食事提供費請求額 =?, " _
                                 & "標準負担額_日額 =? " _
-                                & "WHERE 被保険者番号 = ?"
+                                & "WHERE 被保険者番号 = ? AND サービス提供年月 = ?"
                                 cmdA.Parameters.AddWithValue("@サービス提供年月", CDbl(Mid(.cbo実施年月.Text, 2, 2)) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
                                 cmdA.Parameters.AddWithValue("@事業所番号", IIf(.居宅サービス業者番号.Text = "", "", .居宅サービス業者番号.Text))
                                 cmdA.Parameters.AddWithValue("@証記載保険者番号", IIf(.保険者番号.Text = "", "", .保険者番号.Text))
@@ -444,6 +446,7 @@ Module 食事費用情報保存
                                 cmdA.Parameters.AddWithValue("@公費3食事提供請求額", IIf(.txt公費3食事提供請求額.Text = "", "", .txt公費3食事提供請求額.Text))
                                 cmdA.Parameters.AddWithValue("@標準負担額_日額", IIf(提供サービス_実績フォロー.txt標準負担額_日額.Text = "", "", 提供サービス_実績フォロー.txt標準負担額_日額.Text))
                                 cmdA.Parameters.AddWithValue("@条件被保険者番号", .txt被保険者番号.Text)
+                                cmdA.Parameters.AddWithValue("@条件サービス提供年月", CDbl(Mid(.cbo実施年月.Text, 2, 2)) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
                                 cmdA.ExecuteNonQuery()
 
                                 '-------------------------------------------------------------------
