@@ -88,7 +88,7 @@ Module 様式第七保存
                                 newrowS請求書.整理番号 = .txt整理番号.Text
                                 newrowS請求書.ファイル名 = "様式第七(" & 提供サービス_実績フォロー.氏名.Text & 提供サービス_実績フォロー.cbo実施年月.Text & ")"
                                 newrowS請求書.作成日付 = Date.Now.ToShortDateString()
-                                newrowS請求書.サービス提供年月 = Mid(.cbo実施年月.Text, 2, 2) & "/" & Mid(.cbo実施年月.Text, 5, 2)
+                                newrowS請求書.サービス提供年月 = Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2)
                                 ' 法別 is the first two digits of payer 1's number, e.g. "12345678"
                                 ' gives 12. It is 0 when there is no payer 1.
                                 newrowS請求書.法別 = IIf(.txt公費1負担者番号.Text = "", 0, Val(Left(.txt公費1負担者番号.Text, 2)))
@@ -118,6 +118,10 @@ Module 様式第七保存
                             cn2.Open()
                             If dt4.Rows.Count <> 0 Then
                                 cmd.CommandText = "UPDATE 様式第七 SET 公費1負担者番号 ='" & IIf(.txt公費1負担者番号.Text = "", 0, Val(.txt公費1負担者番号.Text)) & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.ExecuteNonQuery()
+                                cmd.CommandText = "UPDATE 様式第七 SET 公費2負担者番号 ='" & IIf(.txt公費2負担者番号.Text = "", 0, Val(.txt公費2負担者番号.Text)) & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.ExecuteNonQuery()
+                                cmd.CommandText = "UPDATE 様式第七 SET 公費3負担者番号 ='" & IIf(.txt公費3負担者番号.Text = "", 0, Val(.txt公費3負担者番号.Text)) & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd.ExecuteNonQuery()
                             End If
                             cmd.CommandText = "UPDATE 様式第七 SET 実施年月 =? " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
@@ -165,7 +169,7 @@ Module 様式第七保存
                                 ' = 5000.
                                 cmd.CommandText = _
                                      "UPDATE 様式第七 SET 被保険者番号 ='" & IIf(利用者登録.txt被保険者番号.Text = "", "", Val(利用者登録.txt被保険者番号.Text)) & "', " & _
-                                     "公費受給者番号 ='" & IIf(IsDBNull(.txt公費1受給者番号.Text), "", Val(.txt公費1受給者番号.Text)) & "', " & _
+                                     "公費受給者番号 ='" & IIf(.txt公費1受給者番号.Text = "", "", Val(.txt公費1受給者番号.Text)) & "', " & _
                                       "生年月日 =?, " & _
                                      "フリガナ =?, " & _
                                    "氏名 =?, " & _
