@@ -45,7 +45,7 @@ Partial Module 様式第三保存
 
             da004 = New OleDbDataAdapter("SELECT 介護記録マスタ.* FROM 共通項目 INNER JOIN 介護記録マスタ ON 共通項目.整理番号 = 介護記録マスタ.整理番号 " _
                & "Where (((共通項目.氏名) = ?" _
-               & ") And ((介護記録マスタ.サービスコード) Like '21*'))" _
+               & ") And ((介護記録マスタ.サービスコード) Like '21%'))" _
                & "ORDER BY 介護記録マスタ.サービスコード;", cn)
             da004.SelectCommand.Parameters.AddWithValue("@氏名", 提供サービス_実績フォロー.氏名.Text)
             ds004 = New DataTable
@@ -54,7 +54,7 @@ Partial Module 様式第三保存
             da005 = New OleDbDataAdapter("SELECT 介護記録サブ.* FROM 共通項目 " _
                  & "INNER JOIN 介護記録サブ ON 共通項目.整理番号 = 介護記録サブ.整理番号 " _
                  & "WHERE (((共通項目.氏名)= ?" _
-                 & ") AND ((介護記録サブ.サービスコード) Like '21*')) " _
+                 & ") AND ((介護記録サブ.サービスコード) Like '21%')) " _
                  & "ORDER BY 介護記録サブ.サービスコード;", cn)
             da005.SelectCommand.Parameters.AddWithValue("@氏名", 提供サービス_実績フォロー.氏名.Text)
             ds005 = New DataTable
