@@ -11,7 +11,7 @@ Partial Module 様式第十保存
     ''' 請求書 entry only when none exists for that month and 整理番号.
     ''' </summary>
     Public Sub 様式第十1()
-        Dim cn As New OleDb.OleDbConnection( _
+        Using cn As New OleDb.OleDbConnection( _
         "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         cn.Open()
 
@@ -168,6 +168,7 @@ Partial Module 様式第十保存
             End If
 
         End If
+        End Using
     End Sub
 
 End Module
