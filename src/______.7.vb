@@ -53,6 +53,7 @@ Partial Module 様式第十保存
         Dim 入所費DT As DataTable = New DataTable
         '実行
         入所費.Fill(入所費DT)
+        接続文字列.Close()
 
         'この月の暦日数を求める
         Dim 月の日数1 As Integer
@@ -135,10 +136,11 @@ Partial Module 様式第十保存
                     DBコマンド2.Parameters.Clear()
 
                     ' With no discharge date ("0" or empty), days in the facility run from the
-                    ' admission day to month end, less nights away. For example, a 30-day month,
+                    ' admission day (or the 1st, if admission was in an earlier month) to month
+                    ' end, less nights away. For example, a 30-day month,
                     ' admission on the 10th and 2 nights away gives 30 - 2 - 10 + 1 = 19.
                     If 利用者f.txt退所日.Text = "0" Or 利用者f.txt退所日.Text = "" Then
-                        入所実日数1 = 月の日数1 - Val(利用者f.txt外泊日数.Text) - Val(Microsoft.VisualBasic.Right(項目DT(0)("入所年月日").ToString, 2)) + 1
+                        入所実日数1 = 月の日数1 - Val(利用者f.txt外泊日数.Text) - If(Val(Mid(項目DT(0)("入所年月日").ToString, 2, 2)) + 1988 = Year(提供サービス_実績フォロー.DateTimePicker1.Value) And Val(Mid(項目DT(0)("入所年月日").ToString, 5, 2)) = Month(提供サービス_実績フォロー.DateTimePicker1.Value), Val(Microsoft.VisualBasic.Right(項目DT(0)("入所年月日").ToString, 2)), 1) + 1
 
                         DBコマンド2.CommandText = "UPDATE 様式第十 SET " & _
                         "入所実日数 ='" & 入所実日数1 & "' " & _
@@ -151,7 +153,7 @@ Partial Module 様式第十保存
                         ' 項目DT was filled before the UPDATE above, so the admission and discharge
                         ' dates used here are the values stored before this run, not the ones just
                         ' written.
-                        If Not IsDBNull(項目DT(0)("入所年月日").ToString) And Not IsDBNull(項目DT(0)("退所年月日").ToString) Then
+                        If Not IsDBNull(項目DT(0)("入所年月日")) And Not IsDBNull(項目DT(0)("退所年月日")) Then
 
                             ' The stored date holds a two-digit year at characters 2-3, the month
                             ' at 5-6 and the day in the last two. The year gets 1988 added, so
@@ -169,7 +171,7 @@ Partial Module 様式第十保存
                             ' 9 days. Otherwise the field keeps whatever it held before.
                             If DateDiff("d", とし月日1, とし月日2) + 1 - Val(利用者f.txt外泊日数.Text) > 9 Then
                                 DBコマンド2.CommandText = "UPDATE 様式第十 SET " & _
-                                "入所実日数 ='" & DateDiff("d", 項目DT(0)("入所年月日").ToString, 項目DT(0)("退所年月日").ToString) + 1 - Val(利用者f.txt外泊日数.Text) & "' " & _
+                                "入所実日数 ='" & DateDiff("d", とし月日1, とし月日2) + 1 - Val(利用者f.txt外泊日数.Text) & "' " & _
                                 "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
 
                                 DBコマンド2.ExecuteNonQuery()
@@ -212,6 +214,8 @@ Partial Module 様式第十保存
                         DBコマンド2.CommandText = "UPDATE 様式第十 SET " & _
                         "傷病名 ='" & IIf(IsDBNull(退所理由DT(0)("特定診療傷病名").ToString), "", 退所理由DT(0)("特定診療傷病名").ToString) & "' " & _
                         "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+
+                        DBコマンド2.ExecuteNonQuery()
                     End If
 
                 Catch ex As Exception
