@@ -166,14 +166,10 @@ Module 様式第五保存1
                         Else
                             r2.法別 = IIf(IsDBNull(KIHON_TBL(0).Item("公費1負担者番号").ToString), "", Val(Left(KIHON_TBL(0).Item("公費1負担者番号").ToString, 2)))
                         End If
-                        If KIHON_TBL(0).Item("公費2負担者番号").ToString = "" Then
-                            r2.法別 = 0
-                        Else
+                        If Val(KIHON_TBL(0).Item("公費2負担者番号").ToString) <> 0 Then
                             r2.法別 = IIf(IsDBNull(KIHON_TBL(0).Item("公費2負担者番号").ToString), "", Val(Left(KIHON_TBL(0).Item("公費2負担者番号").ToString, 2)))
                         End If
-                        If KIHON_TBL(0).Item("公費3負担者番号").ToString = "" Then
-                            r2.法別 = 0
-                        Else
+                        If Val(KIHON_TBL(0).Item("公費3負担者番号").ToString) <> 0 Then
                             r2.法別 = IIf(IsDBNull(KIHON_TBL(0).Item("公費3負担者番号").ToString), "", Val(Left(KIHON_TBL(0).Item("公費3負担者番号").ToString, 2)))
                         End If
                         r2.件数 = 1
