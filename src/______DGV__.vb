@@ -307,7 +307,7 @@ Module 介護の種類別DGV表示
                 Case "介護予防訪問看護"
 
 
-                    .tgl介護予防訪問介護.Checked = True
+                    .tgl介護予防訪問看護.Checked = True
                     Dim crsr25 As New OleDbDataAdapter("SELECT * FROM 介護予防訪問看護", OleDbCon2) ' 1-1  バインド２
                     Dim dt25 As New DataTable
                     crsr25.Fill(dt25)
@@ -492,7 +492,7 @@ Module 介護の種類別DGV表示
                     .DataGridView1.SelectionMode = DataGridViewSelectionMode.FullRowSelect
 
                 Case "小規模多機能型居宅介護(短期利用)"
-                    .tgl小規模多機能型居宅介護短期利用以外.Checked = True
+                    .tgl小規模多機能型居宅介護短期利用.Checked = True
                     Dim crsr41 As New OleDbDataAdapter("SELECT * FROM [小規模多機能型居宅介護(短期利用)]", OleDbCon2) ' 1-1  バインド２
                     Dim dt41 As New DataTable
                     crsr41.Fill(dt41)
@@ -525,7 +525,7 @@ Module 介護の種類別DGV表示
 
                     .DataGridView1.SelectionMode = DataGridViewSelectionMode.FullRowSelect
                 Case "地域密着型特定施設入居者生活介護(短期利用)"
-                    .tgl地域密着型特定施設入居者生活介護短期利用以外.Checked = True
+                    .tgl地域密着型特定施設入居者生活介護短期利用.Checked = True
                     Dim crsr45 As New OleDbDataAdapter("SELECT * FROM [地域密着型特定施設入居者生活介護(短期利用)]", OleDbCon2) ' 1-1  バインド２
                     Dim dt45 As New DataTable
                     crsr45.Fill(dt45)
@@ -582,7 +582,7 @@ Module 介護の種類別DGV表示
 
                     .DataGridView1.SelectionMode = DataGridViewSelectionMode.FullRowSelect
                 Case "介護予防小規模多機能型居宅介護(短期利用以外)"
-                    .tgl小規模多機能型居宅介護短期利用以外.Checked = True
+                    .tgl介護予防小規模多機能型居宅介護短期利用以外.Checked = True
                     Dim crsr51 As New OleDbDataAdapter("SELECT * FROM [介護予防小規模多機能型居宅介護(短期利用以外)]", OleDbCon2) ' 1-1  バインド２
                     Dim dt51 As New DataTable
                     crsr51.Fill(dt51)
@@ -590,7 +590,7 @@ Module 介護の種類別DGV表示
 
                     .DataGridView1.SelectionMode = DataGridViewSelectionMode.FullRowSelect
                 Case "介護予防小規模多機能型居宅介護(短期利用)"
-                    .tgl小規模多機能型居宅介護短期利用以外.Checked = True
+                    .tgl介護予防小規模多機能型居宅介護短期利用.Checked = True
                     Dim crsr52 As New OleDbDataAdapter("SELECT * FROM [介護予防小規模多機能型居宅介護(短期利用)]", OleDbCon2) ' 1-1  バインド２
                     Dim dt52 As New DataTable
                     crsr52.Fill(dt52)
