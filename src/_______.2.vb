@@ -10,7 +10,7 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
     Public Sub 様式第三の二2()
 
         'サービス提供証明書4(複数公費版)を上書き保存で保存
-        Dim conn As OleDbConnection
+        Dim conn As OleDbConnection = Nothing
         Dim da As OleDbDataAdapter
         Dim dt As DataTable '作業用データテーブル
 
@@ -33,6 +33,7 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
         'Excel起動
         myXLS = New Microsoft.Office.Interop.Excel.Application
 
+        Try
         myXLSBooks = myXLS.Workbooks
         ' The workbook must already exist in Documents under this name, built from the client
         ' name and the chosen month. It is opened writable. The copy saved in Documents uses the
@@ -71,13 +72,13 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
 
             ' Each care level maps to a fixed horizontal position for the oval drawn over the
             ' printed digits 1 to 5. Support levels 1 and 2 reuse the positions of care levels 1
-            ' and 2; only the label written to cell (14,21) differs. If the stored value matches
+            ' and 2; only the label in each copy's row 14 differs. If the stored value matches
             ' none of the seven strings, no oval is drawn and the label stays as the template has
             ' it.
             For i要介護状態 = 1 To 2
 
                 If dt(0)("要介護状態区分").ToString = "要支援1" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (i要介護状態 - 1) * 62, 21) = "要支援　１　・　２　・　３　・　４　・　５"
 
                     ' The fill is hidden so the circled digit stays readable through the oval. The
                     ' top is 202.25 points for the upper copy and 1023.5 for the lower one.
@@ -91,8 +92,8 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
                 End If
 
                 If dt(0)("要介護状態区分").ToString = "要支援2" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (i要介護状態 - 1) * 62, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (i要介護状態 - 1) * 62, 21) = "要支援　１　・　２　・　３　・　４　・　５"
 
                     Shp = Shapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156.0, 202.25 + (i要介護状態 - 1) * 821.25, 12.0, 12.0)
                     '図形の塗りつぶしを透明にする
@@ -106,7 +107,7 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
                 End If
                 If dt(0)("要介護状態区分").ToString = "要介護1" Then
 
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (i要介護状態 - 1) * 62, 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     Shp = Shapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 202.25 + (i要介護状態 - 1) * 821.25, 12.0, 12.0)
                     '図形の塗りつぶしを透明にする
                     Shp.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
@@ -119,7 +120,7 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
                 End If
                 If dt(0)("要介護状態区分").ToString = "要介護2" Then
 
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (i要介護状態 - 1) * 62, 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     Shp = Shapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156.0, 202.25 + (i要介護状態 - 1) * 821.25, 12.0, 12.0)
                     '図形の塗りつぶしを透明にする
                     Shp.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
@@ -133,7 +134,7 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
 
                 If dt(0)("要介護状態区分").ToString = "要介護3" Then
 
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (i要介護状態 - 1) * 62, 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     Shp = Shapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 177.75, 202.25 + (i要介護状態 - 1) * 821.25, 12.0, 12.0)
                     '図形の塗りつぶしを透明にする
                     Shp.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
@@ -146,7 +147,7 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
 
                 If dt(0)("要介護状態区分").ToString = "要介護4" Then
 
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (i要介護状態 - 1) * 62, 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     Shp = Shapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 198.75, 202.25 + (i要介護状態 - 1) * 821.25, 12.0, 12.0)
                     '図形の塗りつぶしを透明にする
                     Shp.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
@@ -159,7 +160,7 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
                 End If
                 If dt(0)("要介護状態区分").ToString = "要介護5" Then
 
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (i要介護状態 - 1) * 62, 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     Shp = Shapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 219.75, 202.25 + (i要介護状態 - 1) * 821.25, 12.0, 12.0)
                     '図形の塗りつぶしを透明にする
                     Shp.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
@@ -456,7 +457,7 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
 
                     If VALLATO.利用者登録.txt公費1受給者番号.Text <> "" Then
                         '公費1の受給者番号が空白でなかった
-                        If IsDBNull(dt(0)("公費1給付率").ToString) = False Then
+                        If IsDBNull(dt(0)("公費1給付率")) = False Then
                             ' Public-expense rates are compared with 100 without scaling, so they
                             ' are expected as whole percents. 90 fills blank, 9, 0, and 100 fills
                             ' 1, 0, 0.
@@ -466,7 +467,7 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
 
                         End If
 
-                        If IsDBNull(dt(0)("公費1給付率").ToString) = False Then
+                        If IsDBNull(dt(0)("公費1給付率")) = False Then
                             .Cells(40 + (i給付単位金額1 - 1) * 62, 55) = IIf(dt(0)("公費1給付率").ToString = 100, 1, "")
                             .Cells(40 + (i給付単位金額1 - 1) * 62, 60) = IIf(dt(0)("公費1給付率").ToString < 100, Microsoft.VisualBasic.Left(dt(0)("公費1給付率").ToString, 1), 0)
                             .Cells(40 + (i給付単位金額1 - 1) * 62, 65) = Microsoft.VisualBasic.Right(dt(0)("公費1給付率").ToString, 1)
@@ -480,14 +481,14 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
                 If i給付単位金額1 = 2 Then
                     If VALLATO.利用者登録.txt公費2受給者番号.Text <> "" Then
                         '公費2の受給者番号が空白でなかった
-                        If IsDBNull(dt(0)("公費2給付率").ToString) = False Then
+                        If IsDBNull(dt(0)("公費2給付率")) = False Then
                             .Cells(40 + (i給付単位金額1 - 1) * 62, 55) = IIf(dt(0)("公費2給付率").ToString = 100, 1, "")
                             .Cells(40 + (i給付単位金額1 - 1) * 62, 60) = IIf(dt(0)("公費2給付率").ToString < 100, Microsoft.VisualBasic.Left(dt(0)("公費2給付率").ToString, 1), 0)
                             .Cells(40 + (i給付単位金額1 - 1) * 62, 65) = Microsoft.VisualBasic.Right(dt(0)("公費2給付率").ToString, 1)
 
                         End If
 
-                        If IsDBNull(dt(0)("公費2給付率").ToString) = False Then
+                        If IsDBNull(dt(0)("公費2給付率")) = False Then
                             .Cells(40 + (i給付単位金額1 - 1) * 62, 55) = IIf(dt(0)("公費2給付率").ToString = 100, 1, "")
                             .Cells(40 + (i給付単位金額1 - 1) * 62, 60) = IIf(dt(0)("公費2給付率").ToString < 100, Microsoft.VisualBasic.Left(dt(0)("公費2給付率").ToString, 1), 0)
                             .Cells(40 + (i給付単位金額1 - 1) * 62, 65) = Microsoft.VisualBasic.Right(dt(0)("公費2給付率").ToString, 1)
@@ -538,5 +539,11 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
             myXLS.ActiveWorkbook.Close(True)
         End If
         myXLS.DisplayAlerts = True
+        Finally
+            If conn IsNot Nothing Then conn.Close()
+            myXLS.DisplayAlerts = False
+            myXLS.Quit()
+            MRComObject(myXLS)
+        End Try
     End Sub
 End Module
