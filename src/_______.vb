@@ -183,7 +183,7 @@ Partial Public Class 利用者登録
 
         If txt公費2負担者番号.Text Like "81*" Then
             opt特定疾患21.Text = "原爆・訪問介護"
-            opt特定疾患22.Text = "原爆・訪問介護外"
+            opt特定疾患22.Text = "原爆・訪問介護以外"
             opt特定疾患21.Visible = True
             opt特定疾患22.Visible = True
         End If
@@ -215,7 +215,7 @@ Partial Public Class 利用者登録
 
         If txt公費3負担者番号.Text Like "81*" Then
             opt特定疾患31.Text = "原爆・訪問介護"
-            opt特定疾患32.Text = "原爆・訪問介護"
+            opt特定疾患32.Text = "原爆・訪問介護以外"
             opt特定疾患31.Visible = True
             opt特定疾患32.Visible = True
         End If
