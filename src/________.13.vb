@@ -56,18 +56,20 @@ Partial Module 帳票様式第八作成
 
         'DataSetに格納
         objDt = New DataTable
-        ' At least one row must match the month and number; only the first row returned is written
-        ' to the sheet.
+        ' Only the first row returned is written to the sheet; when no row matches the month and
+        ' number, the sheet is left unfilled.
         objDA.Fill(objDt)
+        objCon.Close()
 
         ' Rows 42 to 45 hold the four detail lines with suffixes 1 to 4, row 46 the totals, row 47
         ' the insurance claim and row 50 the reduction rate. Digits sit in single cells three
         ' columns apart, and each number is right-aligned so its ones digit always lands in the
         ' rightmost cell of its group.
+        If objDt.Rows.Count > 0 Then
         With xlWSheet
             'データセル出力
             '単位数
-            If Not IsDBNull(objDt(0).Item("負担限度額1").ToString) Then
+            If Not IsDBNull(objDt(0).Item("負担限度額1")) Then
                 ' 負担限度額 takes up to four digits in columns 55, 58, 61 and 64, right-aligned on
                 ' column 64. Example: 1380 fills 1, 3, 8, 0; 380 fills "", 3, 8, 0. A value longer
                 ' than four characters leaves the first three cells blank and shows only its last
@@ -77,80 +79,80 @@ Partial Module 帳票様式第八作成
                 .Cells(42, 61) = IIf(Len(objDt(0).Item("負担限度額1").ToString) = 4, Mid(objDt(0).Item("負担限度額1").ToString, 3, 1), IIf(Len(objDt(0).Item("負担限度額1").ToString) = 3, Mid(objDt(0).Item("負担限度額1").ToString, 2, 1), IIf(Len(objDt(0).Item("負担限度額1").ToString) = 2, Left(objDt(0).Item("負担限度額1").ToString, 1), "")))
                 .Cells(42, 64) = IIf(CDbl(objDt(0).Item("負担限度額1").ToString) = 0, "", Right(objDt(0).Item("負担限度額1").ToString, 1))
             End If
-            If Not IsDBNull(objDt(0).Item("負担限度額2").ToString) Then
+            If Not IsDBNull(objDt(0).Item("負担限度額2")) Then
                 .Cells(43, 55) = IIf(Len(objDt(0).Item("負担限度額2").ToString) = 4, Left(objDt(0).Item("負担限度額2").ToString, 1), "")
                 .Cells(43, 58) = IIf(Len(objDt(0).Item("負担限度額2").ToString) = 4, Mid(objDt(0).Item("負担限度額2").ToString, 2, 1), IIf(Len(objDt(0).Item("負担限度額2").ToString) = 3, Left(objDt(0).Item("負担限度額2").ToString, 1), ""))
                 .Cells(43, 61) = IIf(Len(objDt(0).Item("負担限度額2").ToString) = 4, Mid(objDt(0).Item("負担限度額2").ToString, 3, 1), IIf(Len(objDt(0).Item("負担限度額2").ToString) = 3, Mid(objDt(0).Item("負担限度額2").ToString, 2, 1), IIf(Len(objDt(0).Item("負担限度額2").ToString) = 2, Left(objDt(0).Item("負担限度額2").ToString, 1), "")))
                 .Cells(43, 64) = IIf(CDbl(objDt(0).Item("負担限度額2").ToString) = 0, "", Right(objDt(0).Item("負担限度額2").ToString, 1))
             End If
-            If Not IsDBNull(objDt(0).Item("負担限度額3").ToString) Then
+            If Not IsDBNull(objDt(0).Item("負担限度額3")) Then
                 .Cells(44, 55) = IIf(Len(objDt(0).Item("負担限度額3").ToString) = 4, Left(objDt(0).Item("負担限度額3").ToString, 1), "")
                 .Cells(44, 58) = IIf(Len(objDt(0).Item("負担限度額3").ToString) = 4, Mid(objDt(0).Item("負担限度額3").ToString, 2, 1), IIf(Len(objDt(0).Item("負担限度額3").ToString) = 3, Left(objDt(0).Item("負担限度額3").ToString, 1), ""))
                 .Cells(44, 61) = IIf(Len(objDt(0).Item("負担限度額3").ToString) = 4, Mid(objDt(0).Item("負担限度額3").ToString, 3, 1), IIf(Len(objDt(0).Item("負担限度額3").ToString) = 3, Mid(objDt(0).Item("負担限度額3").ToString, 2, 1), IIf(Len(objDt(0).Item("負担限度額3").ToString) = 2, Left(objDt(0).Item("負担限度額3").ToString, 1), "")))
                 .Cells(44, 64) = IIf(CDbl(objDt(0).Item("負担限度額3").ToString) = 0, "", Right(objDt(0).Item("負担限度額3").ToString, 1))
             End If
-            If Not IsDBNull(objDt(0).Item("負担限度額4").ToString) Then
+            If Not IsDBNull(objDt(0).Item("負担限度額4")) Then
                 .Cells(45, 55) = IIf(Len(objDt(0).Item("負担限度額4").ToString) = 4, Left(objDt(0).Item("負担限度額4").ToString, 1), "")
                 .Cells(45, 58) = IIf(Len(objDt(0).Item("負担限度額4").ToString) = 4, Mid(objDt(0).Item("負担限度額4").ToString, 2, 1), IIf(Len(objDt(0).Item("負担限度額4").ToString) = 3, Left(objDt(0).Item("負担限度額4").ToString, 1), ""))
                 .Cells(45, 61) = IIf(Len(objDt(0).Item("負担限度額4").ToString) = 4, Mid(objDt(0).Item("負担限度額4").ToString, 3, 1), IIf(Len(objDt(0).Item("負担限度額4").ToString) = 3, Mid(objDt(0).Item("負担限度額4").ToString, 2, 1), IIf(Len(objDt(0).Item("負担限度額4").ToString) = 2, Left(objDt(0).Item("負担限度額4").ToString, 1), "")))
                 .Cells(45, 64) = IIf(CDbl(objDt(0).Item("負担限度額4").ToString) = 0, "", Right(objDt(0).Item("負担限度額4").ToString, 1))
             End If
 
-            If Not IsDBNull(objDt(0).Item("日数1").ToString) Then
+            If Not IsDBNull(objDt(0).Item("日数1")) Then
                 ' 日数 takes two digits in columns 67 and 70. Example: 31 fills 3, 1; 5 fills "", 5;
                 ' 0 leaves both cells blank.
                 .Cells(42, 67) = IIf(Len(objDt(0).Item("日数1").ToString) = 2, Left(objDt(0).Item("日数1").ToString, 1), "")
                 .Cells(42, 70) = IIf(CDbl(objDt(0).Item("日数1").ToString) = 0, "", Right(objDt(0).Item("日数1").ToString, 1))
             End If
-            If Not IsDBNull(objDt(0).Item("日数2").ToString) Then
+            If Not IsDBNull(objDt(0).Item("日数2")) Then
                 .Cells(43, 67) = IIf(Len(objDt(0).Item("日数2").ToString) = 2, Left(objDt(0).Item("日数2").ToString, 1), "")
                 .Cells(43, 70) = IIf(CDbl(objDt(0).Item("日数2").ToString) = 0, "", Right(objDt(0).Item("日数2").ToString, 1))
             End If
-            If Not IsDBNull(objDt(0).Item("日数3").ToString) Then
+            If Not IsDBNull(objDt(0).Item("日数3")) Then
                 .Cells(44, 67) = IIf(Len(objDt(0).Item("日数3").ToString) = 2, Left(objDt(0).Item("日数3").ToString, 1), "")
                 .Cells(44, 70) = IIf(CDbl(objDt(0).Item("日数3").ToString) = 0, "", Right(objDt(0).Item("日数3").ToString, 1))
             End If
-            If Not IsDBNull(objDt(0).Item("日数4").ToString) Then
+            If Not IsDBNull(objDt(0).Item("日数4")) Then
                 .Cells(45, 67) = IIf(Len(objDt(0).Item("日数4").ToString) = 2, Left(objDt(0).Item("日数4").ToString, 1), "")
                 .Cells(45, 70) = IIf(CDbl(objDt(0).Item("日数4").ToString) = 0, "", Right(objDt(0).Item("日数4").ToString, 1))
             End If
 
             '費用額
-            If Not IsDBNull(objDt(0).Item("費用額1").ToString) Then
+            If Not IsDBNull(objDt(0).Item("費用額1")) Then
                 ' 費用額 takes up to six digits in columns 73 to 88, right-aligned with the ones
                 ' digit in column 88. Example: 123456 fills 1, 2, 3, 4, 5, 6 across the six cells.
                 .Cells(42, 73) = IIf(Len(objDt(0).Item("費用額1").ToString) = 6, Left(objDt(0).Item("費用額1").ToString, 1), "")
                 .Cells(42, 76) = IIf(Len(objDt(0).Item("費用額1").ToString) = 6, Mid(objDt(0).Item("費用額1").ToString, 2, 1), IIf(Len(objDt(0).Item("費用額1").ToString) = 5, Left(objDt(0).Item("費用額1").ToString, 1), ""))
                 .Cells(42, 79) = IIf(Len(objDt(0).Item("費用額1").ToString) = 6, Mid(objDt(0).Item("費用額1").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額1").ToString) = 5, Mid(objDt(0).Item("費用額1").ToString, 2, 1), IIf(Len(objDt(0).Item("費用額1").ToString) = 4, Left(objDt(0).Item("費用額1").ToString, 1), "")))
-                .Cells(42, 82) = IIf(Len(objDt(0).Item("費用額1").ToString) = 6, Mid(objDt(0).Item("費用額1").ToString, 4, 1), IIf(Len(objDt(0).Item("費用額1").ToString) = 5, Mid(objDt(0).Item("費用額1").ToString, 4, 1), IIf(Len(objDt(0).Item("費用額1").ToString) = 4, Mid(objDt(0).Item("費用額1").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額1").ToString) = 3, Left(objDt(0).Item("費用額1").ToString, 1), ""))))
-                .Cells(42, 85) = IIf(Len(objDt(0).Item("費用額1").ToString) = 6, Mid(objDt(0).Item("費用額1").ToString, 5, 1), IIf(Len(objDt(0).Item("費用額1").ToString) = 5, Mid(objDt(0).Item("費用額1").ToString, 4, 1), IIf(Len(objDt(0).Item("費用額1").ToString) = 4, Mid(objDt(0).Item("費用額1").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額1").ToString) = 3, Mid(objDt(0).Item("費用額1").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額1").ToString) = 2, Left(objDt(0).Item("費用額1").ToString, 1), "")))))
+                .Cells(42, 82) = IIf(Len(objDt(0).Item("費用額1").ToString) = 6, Mid(objDt(0).Item("費用額1").ToString, 4, 1), IIf(Len(objDt(0).Item("費用額1").ToString) = 5, Mid(objDt(0).Item("費用額1").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額1").ToString) = 4, Mid(objDt(0).Item("費用額1").ToString, 2, 1), IIf(Len(objDt(0).Item("費用額1").ToString) = 3, Left(objDt(0).Item("費用額1").ToString, 1), ""))))
+                .Cells(42, 85) = IIf(Len(objDt(0).Item("費用額1").ToString) = 6, Mid(objDt(0).Item("費用額1").ToString, 5, 1), IIf(Len(objDt(0).Item("費用額1").ToString) = 5, Mid(objDt(0).Item("費用額1").ToString, 4, 1), IIf(Len(objDt(0).Item("費用額1").ToString) = 4, Mid(objDt(0).Item("費用額1").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額1").ToString) = 3, Mid(objDt(0).Item("費用額1").ToString, 2, 1), IIf(Len(objDt(0).Item("費用額1").ToString) = 2, Left(objDt(0).Item("費用額1").ToString, 1), "")))))
                 ' Comparing with CDbl rather than the text means "0" and "0.0" both leave the ones
                 ' cell blank, so a zero amount prints as an empty box instead of a lone 0.
                 .Cells(42, 88) = IIf(CDbl(objDt(0).Item("費用額1").ToString) = 0, "", Right(objDt(0).Item("費用額1").ToString, 1))
             End If
 
-            If Not IsDBNull(objDt(0).Item("費用額2").ToString) Then
+            If Not IsDBNull(objDt(0).Item("費用額2")) Then
                 .Cells(43, 73) = IIf(Len(objDt(0).Item("費用額2").ToString) = 6, Left(objDt(0).Item("費用額2").ToString, 1), "")
                 .Cells(43, 76) = IIf(Len(objDt(0).Item("費用額2").ToString) = 6, Mid(objDt(0).Item("費用額2").ToString, 2, 1), IIf(Len(objDt(0).Item("費用額2").ToString) = 5, Left(objDt(0).Item("費用額2").ToString, 1), ""))
                 .Cells(43, 79) = IIf(Len(objDt(0).Item("費用額2").ToString) = 6, Mid(objDt(0).Item("費用額2").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額2").ToString) = 5, Mid(objDt(0).Item("費用額2").ToString, 2, 1), IIf(Len(objDt(0).Item("費用額2").ToString) = 4, Left(objDt(0).Item("費用額2").ToString, 1), "")))
-                .Cells(43, 82) = IIf(Len(objDt(0).Item("費用額2").ToString) = 6, Mid(objDt(0).Item("費用額2").ToString, 4, 1), IIf(Len(objDt(0).Item("費用額2").ToString) = 5, Mid(objDt(0).Item("費用額2").ToString, 4, 1), IIf(Len(objDt(0).Item("費用額2").ToString) = 4, Mid(objDt(0).Item("費用額2").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額2").ToString) = 3, Left(objDt(0).Item("費用額2").ToString, 1), ""))))
-                .Cells(43, 85) = IIf(Len(objDt(0).Item("費用額2").ToString) = 6, Mid(objDt(0).Item("費用額2").ToString, 5, 1), IIf(Len(objDt(0).Item("費用額2").ToString) = 5, Mid(objDt(0).Item("費用額2").ToString, 4, 1), IIf(Len(objDt(0).Item("費用額2").ToString) = 4, Mid(objDt(0).Item("費用額2").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額2").ToString) = 3, Mid(objDt(0).Item("費用額2").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額2").ToString) = 2, Left(objDt(0).Item("費用額2").ToString, 1), "")))))
+                .Cells(43, 82) = IIf(Len(objDt(0).Item("費用額2").ToString) = 6, Mid(objDt(0).Item("費用額2").ToString, 4, 1), IIf(Len(objDt(0).Item("費用額2").ToString) = 5, Mid(objDt(0).Item("費用額2").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額2").ToString) = 4, Mid(objDt(0).Item("費用額2").ToString, 2, 1), IIf(Len(objDt(0).Item("費用額2").ToString) = 3, Left(objDt(0).Item("費用額2").ToString, 1), ""))))
+                .Cells(43, 85) = IIf(Len(objDt(0).Item("費用額2").ToString) = 6, Mid(objDt(0).Item("費用額2").ToString, 5, 1), IIf(Len(objDt(0).Item("費用額2").ToString) = 5, Mid(objDt(0).Item("費用額2").ToString, 4, 1), IIf(Len(objDt(0).Item("費用額2").ToString) = 4, Mid(objDt(0).Item("費用額2").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額2").ToString) = 3, Mid(objDt(0).Item("費用額2").ToString, 2, 1), IIf(Len(objDt(0).Item("費用額2").ToString) = 2, Left(objDt(0).Item("費用額2").ToString, 1), "")))))
                 .Cells(43, 88) = IIf(CDbl(objDt(0).Item("費用額2").ToString) = 0, "", Right(objDt(0).Item("費用額2").ToString, 1))
             End If
-            If Not IsDBNull(objDt(0).Item("費用額3").ToString) Then
+            If Not IsDBNull(objDt(0).Item("費用額3")) Then
                 .Cells(44, 73) = IIf(Len(objDt(0).Item("費用額3").ToString) = 6, Left(objDt(0).Item("費用額3").ToString, 1), "")
                 .Cells(44, 76) = IIf(Len(objDt(0).Item("費用額3").ToString) = 6, Mid(objDt(0).Item("費用額3").ToString, 2, 1), IIf(Len(objDt(0).Item("費用額3").ToString) = 5, Left(objDt(0).Item("費用額3").ToString, 1), ""))
                 .Cells(44, 79) = IIf(Len(objDt(0).Item("費用額3").ToString) = 6, Mid(objDt(0).Item("費用額3").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額3").ToString) = 5, Mid(objDt(0).Item("費用額3").ToString, 2, 1), IIf(Len(objDt(0).Item("費用額3").ToString) = 4, Left(objDt(0).Item("費用額3").ToString, 1), "")))
-                .Cells(44, 82) = IIf(Len(objDt(0).Item("費用額3").ToString) = 6, Mid(objDt(0).Item("費用額3").ToString, 4, 1), IIf(Len(objDt(0).Item("費用額3").ToString) = 5, Mid(objDt(0).Item("費用額3").ToString, 4, 1), IIf(Len(objDt(0).Item("費用額3").ToString) = 4, Mid(objDt(0).Item("費用額3").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額3").ToString) = 3, Left(objDt(0).Item("費用額3").ToString, 1), ""))))
-                .Cells(44, 85) = IIf(Len(objDt(0).Item("費用額3").ToString) = 6, Mid(objDt(0).Item("費用額3").ToString, 5, 1), IIf(Len(objDt(0).Item("費用額3").ToString) = 5, Mid(objDt(0).Item("費用額3").ToString, 4, 1), IIf(Len(objDt(0).Item("費用額3").ToString) = 4, Mid(objDt(0).Item("費用額3").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額3").ToString) = 3, Mid(objDt(0).Item("費用額3").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額3").ToString) = 2, Left(objDt(0).Item("費用額3").ToString, 1), "")))))
+                .Cells(44, 82) = IIf(Len(objDt(0).Item("費用額3").ToString) = 6, Mid(objDt(0).Item("費用額3").ToString, 4, 1), IIf(Len(objDt(0).Item("費用額3").ToString) = 5, Mid(objDt(0).Item("費用額3").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額3").ToString) = 4, Mid(objDt(0).Item("費用額3").ToString, 2, 1), IIf(Len(objDt(0).Item("費用額3").ToString) = 3, Left(objDt(0).Item("費用額3").ToString, 1), ""))))
+                .Cells(44, 85) = IIf(Len(objDt(0).Item("費用額3").ToString) = 6, Mid(objDt(0).Item("費用額3").ToString, 5, 1), IIf(Len(objDt(0).Item("費用額3").ToString) = 5, Mid(objDt(0).Item("費用額3").ToString, 4, 1), IIf(Len(objDt(0).Item("費用額3").ToString) = 4, Mid(objDt(0).Item("費用額3").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額3").ToString) = 3, Mid(objDt(0).Item("費用額3").ToString, 2, 1), IIf(Len(objDt(0).Item("費用額3").ToString) = 2, Left(objDt(0).Item("費用額3").ToString, 1), "")))))
                 .Cells(44, 88) = IIf(CDbl(objDt(0).Item("費用額3").ToString) = 0, "", Right(objDt(0).Item("費用額3").ToString, 1))
             End If
-            If Not IsDBNull(objDt(0).Item("費用額4").ToString) Then
+            If Not IsDBNull(objDt(0).Item("費用額4")) Then
                 .Cells(45, 73) = IIf(Len(objDt(0).Item("費用額4").ToString) = 6, Left(objDt(0).Item("費用額4").ToString, 1), "")
                 .Cells(45, 76) = IIf(Len(objDt(0).Item("費用額4").ToString) = 6, Mid(objDt(0).Item("費用額4").ToString, 2, 1), IIf(Len(objDt(0).Item("費用額4").ToString) = 5, Left(objDt(0).Item("費用額4").ToString, 1), ""))
                 .Cells(45, 79) = IIf(Len(objDt(0).Item("費用額4").ToString) = 6, Mid(objDt(0).Item("費用額4").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額4").ToString) = 5, Mid(objDt(0).Item("費用額4").ToString, 2, 1), IIf(Len(objDt(0).Item("費用額4").ToString) = 4, Left(objDt(0).Item("費用額4").ToString, 1), "")))
-                .Cells(45, 82) = IIf(Len(objDt(0).Item("費用額4").ToString) = 6, Mid(objDt(0).Item("費用額4").ToString, 4, 1), IIf(Len(objDt(0).Item("費用額4").ToString) = 5, Mid(objDt(0).Item("費用額4").ToString, 4, 1), IIf(Len(objDt(0).Item("費用額4").ToString) = 4, Mid(objDt(0).Item("費用額4").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額4").ToString) = 3, Left(objDt(0).Item("費用額4").ToString, 1), ""))))
-                .Cells(45, 85) = IIf(Len(objDt(0).Item("費用額4").ToString) = 6, Mid(objDt(0).Item("費用額4").ToString, 5, 1), IIf(Len(objDt(0).Item("費用額4").ToString) = 5, Mid(objDt(0).Item("費用額4").ToString, 4, 1), IIf(Len(objDt(0).Item("費用額4").ToString) = 4, Mid(objDt(0).Item("費用額4").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額4").ToString) = 3, Mid(objDt(0).Item("費用額4").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額4").ToString) = 2, Left(objDt(0).Item("費用額4").ToString, 1), "")))))
+                .Cells(45, 82) = IIf(Len(objDt(0).Item("費用額4").ToString) = 6, Mid(objDt(0).Item("費用額4").ToString, 4, 1), IIf(Len(objDt(0).Item("費用額4").ToString) = 5, Mid(objDt(0).Item("費用額4").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額4").ToString) = 4, Mid(objDt(0).Item("費用額4").ToString, 2, 1), IIf(Len(objDt(0).Item("費用額4").ToString) = 3, Left(objDt(0).Item("費用額4").ToString, 1), ""))))
+                .Cells(45, 85) = IIf(Len(objDt(0).Item("費用額4").ToString) = 6, Mid(objDt(0).Item("費用額4").ToString, 5, 1), IIf(Len(objDt(0).Item("費用額4").ToString) = 5, Mid(objDt(0).Item("費用額4").ToString, 4, 1), IIf(Len(objDt(0).Item("費用額4").ToString) = 4, Mid(objDt(0).Item("費用額4").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額4").ToString) = 3, Mid(objDt(0).Item("費用額4").ToString, 2, 1), IIf(Len(objDt(0).Item("費用額4").ToString) = 2, Left(objDt(0).Item("費用額4").ToString, 1), "")))))
                 .Cells(45, 88) = IIf(CDbl(objDt(0).Item("費用額4").ToString) = 0, "", Right(objDt(0).Item("費用額4").ToString, 1))
             End If
 
@@ -188,39 +190,39 @@ Partial Module 帳票様式第八作成
             End If
 
             '保険分単位数
-            If Not IsDBNull(objDt(0).Item("保険分1").ToString) Then
+            If Not IsDBNull(objDt(0).Item("保険分1")) Then
                 ' 保険分 uses the same six-cell layout as 費用額, shifted to columns 91 to 106 with the
                 ' ones digit in column 106. Example: 123456 fills 1, 2, 3, 4, 5, 6.
                 .Cells(42, 91) = IIf(Len(objDt(0).Item("保険分1").ToString) = 6, Left(objDt(0).Item("保険分1").ToString, 1), "")
                 .Cells(42, 94) = IIf(Len(objDt(0).Item("保険分1").ToString) = 6, Mid(objDt(0).Item("保険分1").ToString, 2, 1), IIf(Len(objDt(0).Item("保険分1").ToString) = 5, Left(objDt(0).Item("保険分1").ToString, 1), ""))
                 .Cells(42, 97) = IIf(Len(objDt(0).Item("保険分1").ToString) = 6, Mid(objDt(0).Item("保険分1").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分1").ToString) = 5, Mid(objDt(0).Item("保険分1").ToString, 2, 1), IIf(Len(objDt(0).Item("保険分1").ToString) = 4, Left(objDt(0).Item("保険分1").ToString, 1), "")))
-                .Cells(42, 100) = IIf(Len(objDt(0).Item("保険分1").ToString) = 6, Mid(objDt(0).Item("保険分1").ToString, 4, 1), IIf(Len(objDt(0).Item("保険分1").ToString) = 5, Mid(objDt(0).Item("保険分1").ToString, 4, 1), IIf(Len(objDt(0).Item("保険分1").ToString) = 4, Mid(objDt(0).Item("保険分1").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分1").ToString) = 3, Left(objDt(0).Item("保険分1").ToString, 1), ""))))
-                .Cells(42, 103) = IIf(Len(objDt(0).Item("保険分1").ToString) = 6, Mid(objDt(0).Item("保険分1").ToString, 5, 1), IIf(Len(objDt(0).Item("保険分1").ToString) = 5, Mid(objDt(0).Item("保険分1").ToString, 4, 1), IIf(Len(objDt(0).Item("保険分1").ToString) = 4, Mid(objDt(0).Item("保険分1").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分1").ToString) = 3, Mid(objDt(0).Item("保険分1").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分1").ToString) = 2, Left(objDt(0).Item("保険分1").ToString, 1), "")))))
+                .Cells(42, 100) = IIf(Len(objDt(0).Item("保険分1").ToString) = 6, Mid(objDt(0).Item("保険分1").ToString, 4, 1), IIf(Len(objDt(0).Item("保険分1").ToString) = 5, Mid(objDt(0).Item("保険分1").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分1").ToString) = 4, Mid(objDt(0).Item("保険分1").ToString, 2, 1), IIf(Len(objDt(0).Item("保険分1").ToString) = 3, Left(objDt(0).Item("保険分1").ToString, 1), ""))))
+                .Cells(42, 103) = IIf(Len(objDt(0).Item("保険分1").ToString) = 6, Mid(objDt(0).Item("保険分1").ToString, 5, 1), IIf(Len(objDt(0).Item("保険分1").ToString) = 5, Mid(objDt(0).Item("保険分1").ToString, 4, 1), IIf(Len(objDt(0).Item("保険分1").ToString) = 4, Mid(objDt(0).Item("保険分1").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分1").ToString) = 3, Mid(objDt(0).Item("保険分1").ToString, 2, 1), IIf(Len(objDt(0).Item("保険分1").ToString) = 2, Left(objDt(0).Item("保険分1").ToString, 1), "")))))
                 .Cells(42, 106) = IIf(CDbl(objDt(0).Item("保険分1").ToString) = 0, "", Right(objDt(0).Item("保険分1").ToString, 1))
             End If
 
-            If Not IsDBNull(objDt(0).Item("保険分2").ToString) Then
+            If Not IsDBNull(objDt(0).Item("保険分2")) Then
                 .Cells(43, 91) = IIf(Len(objDt(0).Item("保険分2").ToString) = 6, Left(objDt(0).Item("保険分2").ToString, 1), "")
                 .Cells(43, 94) = IIf(Len(objDt(0).Item("保険分2").ToString) = 6, Mid(objDt(0).Item("保険分2").ToString, 2, 1), IIf(Len(objDt(0).Item("保険分2").ToString) = 5, Left(objDt(0).Item("保険分2").ToString, 1), ""))
                 .Cells(43, 97) = IIf(Len(objDt(0).Item("保険分2").ToString) = 6, Mid(objDt(0).Item("保険分2").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分2").ToString) = 5, Mid(objDt(0).Item("保険分2").ToString, 2, 1), IIf(Len(objDt(0).Item("保険分2").ToString) = 4, Left(objDt(0).Item("保険分2").ToString, 1), "")))
-                .Cells(43, 100) = IIf(Len(objDt(0).Item("保険分2").ToString) = 6, Mid(objDt(0).Item("保険分2").ToString, 4, 1), IIf(Len(objDt(0).Item("保険分2").ToString) = 5, Mid(objDt(0).Item("保険分2").ToString, 4, 1), IIf(Len(objDt(0).Item("保険分2").ToString) = 4, Mid(objDt(0).Item("保険分2").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分2").ToString) = 3, Left(objDt(0).Item("保険分2").ToString, 1), ""))))
-                .Cells(43, 103) = IIf(Len(objDt(0).Item("保険分2").ToString) = 6, Mid(objDt(0).Item("保険分2").ToString, 5, 1), IIf(Len(objDt(0).Item("保険分2").ToString) = 5, Mid(objDt(0).Item("保険分2").ToString, 4, 1), IIf(Len(objDt(0).Item("保険分2").ToString) = 4, Mid(objDt(0).Item("保険分2").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分2").ToString) = 3, Mid(objDt(0).Item("保険分2").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分2").ToString) = 2, Left(objDt(0).Item("保険分2").ToString, 1), "")))))
+                .Cells(43, 100) = IIf(Len(objDt(0).Item("保険分2").ToString) = 6, Mid(objDt(0).Item("保険分2").ToString, 4, 1), IIf(Len(objDt(0).Item("保険分2").ToString) = 5, Mid(objDt(0).Item("保険分2").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分2").ToString) = 4, Mid(objDt(0).Item("保険分2").ToString, 2, 1), IIf(Len(objDt(0).Item("保険分2").ToString) = 3, Left(objDt(0).Item("保険分2").ToString, 1), ""))))
+                .Cells(43, 103) = IIf(Len(objDt(0).Item("保険分2").ToString) = 6, Mid(objDt(0).Item("保険分2").ToString, 5, 1), IIf(Len(objDt(0).Item("保険分2").ToString) = 5, Mid(objDt(0).Item("保険分2").ToString, 4, 1), IIf(Len(objDt(0).Item("保険分2").ToString) = 4, Mid(objDt(0).Item("保険分2").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分2").ToString) = 3, Mid(objDt(0).Item("保険分2").ToString, 2, 1), IIf(Len(objDt(0).Item("保険分2").ToString) = 2, Left(objDt(0).Item("保険分2").ToString, 1), "")))))
                 .Cells(43, 106) = IIf(CDbl(objDt(0).Item("保険分2").ToString) = 0, "", Right(objDt(0).Item("保険分2").ToString, 1))
             End If
-            If Not IsDBNull(objDt(0).Item("保険分3").ToString) Then
+            If Not IsDBNull(objDt(0).Item("保険分3")) Then
                 .Cells(44, 91) = IIf(Len(objDt(0).Item("保険分3").ToString) = 6, Left(objDt(0).Item("保険分3").ToString, 1), "")
                 .Cells(44, 94) = IIf(Len(objDt(0).Item("保険分3").ToString) = 6, Mid(objDt(0).Item("保険分3").ToString, 2, 1), IIf(Len(objDt(0).Item("保険分3").ToString) = 5, Left(objDt(0).Item("保険分3").ToString, 1), ""))
                 .Cells(44, 97) = IIf(Len(objDt(0).Item("保険分3").ToString) = 6, Mid(objDt(0).Item("保険分3").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分3").ToString) = 5, Mid(objDt(0).Item("保険分3").ToString, 2, 1), IIf(Len(objDt(0).Item("保険分3").ToString) = 4, Left(objDt(0).Item("保険分3").ToString, 1), "")))
-                .Cells(44, 100) = IIf(Len(objDt(0).Item("保険分3").ToString) = 6, Mid(objDt(0).Item("保険分3").ToString, 4, 1), IIf(Len(objDt(0).Item("保険分3").ToString) = 5, Mid(objDt(0).Item("保険分3").ToString, 4, 1), IIf(Len(objDt(0).Item("保険分3").ToString) = 4, Mid(objDt(0).Item("保険分3").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分3").ToString) = 3, Left(objDt(0).Item("保険分3").ToString, 1), ""))))
-                .Cells(44, 103) = IIf(Len(objDt(0).Item("保険分3").ToString) = 6, Mid(objDt(0).Item("保険分3").ToString, 5, 1), IIf(Len(objDt(0).Item("保険分3").ToString) = 5, Mid(objDt(0).Item("保険分3").ToString, 4, 1), IIf(Len(objDt(0).Item("保険分3").ToString) = 4, Mid(objDt(0).Item("保険分3").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分3").ToString) = 3, Mid(objDt(0).Item("保険分3").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分3").ToString) = 2, Left(objDt(0).Item("保険分3").ToString, 1), "")))))
+                .Cells(44, 100) = IIf(Len(objDt(0).Item("保険分3").ToString) = 6, Mid(objDt(0).Item("保険分3").ToString, 4, 1), IIf(Len(objDt(0).Item("保険分3").ToString) = 5, Mid(objDt(0).Item("保険分3").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分3").ToString) = 4, Mid(objDt(0).Item("保険分3").ToString, 2, 1), IIf(Len(objDt(0).Item("保険分3").ToString) = 3, Left(objDt(0).Item("保険分3").ToString, 1), ""))))
+                .Cells(44, 103) = IIf(Len(objDt(0).Item("保険分3").ToString) = 6, Mid(objDt(0).Item("保険分3").ToString, 5, 1), IIf(Len(objDt(0).Item("保険分3").ToString) = 5, Mid(objDt(0).Item("保険分3").ToString, 4, 1), IIf(Len(objDt(0).Item("保険分3").ToString) = 4, Mid(objDt(0).Item("保険分3").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分3").ToString) = 3, Mid(objDt(0).Item("保険分3").ToString, 2, 1), IIf(Len(objDt(0).Item("保険分3").ToString) = 2, Left(objDt(0).Item("保険分3").ToString, 1), "")))))
                 .Cells(44, 106) = IIf(CDbl(objDt(0).Item("保険分3").ToString) = 0, "", Right(objDt(0).Item("保険分3").ToString, 1))
             End If
-            If Not IsDBNull(objDt(0).Item("保険分4").ToString) Then
+            If Not IsDBNull(objDt(0).Item("保険分4")) Then
                 .Cells(45, 91) = IIf(Len(objDt(0).Item("保険分4").ToString) = 6, Left(objDt(0).Item("保険分4").ToString, 1), "")
                 .Cells(45, 94) = IIf(Len(objDt(0).Item("保険分4").ToString) = 6, Mid(objDt(0).Item("保険分4").ToString, 2, 1), IIf(Len(objDt(0).Item("保険分4").ToString) = 5, Left(objDt(0).Item("保険分4").ToString, 1), ""))
                 .Cells(45, 97) = IIf(Len(objDt(0).Item("保険分4").ToString) = 6, Mid(objDt(0).Item("保険分4").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分4").ToString) = 5, Mid(objDt(0).Item("保険分4").ToString, 2, 1), IIf(Len(objDt(0).Item("保険分4").ToString) = 4, Left(objDt(0).Item("保険分4").ToString, 1), "")))
-                .Cells(45, 100) = IIf(Len(objDt(0).Item("保険分4").ToString) = 6, Mid(objDt(0).Item("保険分4").ToString, 4, 1), IIf(Len(objDt(0).Item("保険分4").ToString) = 5, Mid(objDt(0).Item("保険分4").ToString, 4, 1), IIf(Len(objDt(0).Item("保険分4").ToString) = 4, Mid(objDt(0).Item("保険分4").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分4").ToString) = 3, Left(objDt(0).Item("保険分4").ToString, 1), ""))))
-                .Cells(45, 103) = IIf(Len(objDt(0).Item("保険分4").ToString) = 6, Mid(objDt(0).Item("保険分4").ToString, 5, 1), IIf(Len(objDt(0).Item("保険分4").ToString) = 5, Mid(objDt(0).Item("保険分4").ToString, 4, 1), IIf(Len(objDt(0).Item("保険分4").ToString) = 4, Mid(objDt(0).Item("保険分4").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分4").ToString) = 3, Mid(objDt(0).Item("保険分4").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分4").ToString) = 2, Left(objDt(0).Item("保険分4").ToString, 1), "")))))
+                .Cells(45, 100) = IIf(Len(objDt(0).Item("保険分4").ToString) = 6, Mid(objDt(0).Item("保険分4").ToString, 4, 1), IIf(Len(objDt(0).Item("保険分4").ToString) = 5, Mid(objDt(0).Item("保険分4").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分4").ToString) = 4, Mid(objDt(0).Item("保険分4").ToString, 2, 1), IIf(Len(objDt(0).Item("保険分4").ToString) = 3, Left(objDt(0).Item("保険分4").ToString, 1), ""))))
+                .Cells(45, 103) = IIf(Len(objDt(0).Item("保険分4").ToString) = 6, Mid(objDt(0).Item("保険分4").ToString, 5, 1), IIf(Len(objDt(0).Item("保険分4").ToString) = 5, Mid(objDt(0).Item("保険分4").ToString, 4, 1), IIf(Len(objDt(0).Item("保険分4").ToString) = 4, Mid(objDt(0).Item("保険分4").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分4").ToString) = 3, Mid(objDt(0).Item("保険分4").ToString, 2, 1), IIf(Len(objDt(0).Item("保険分4").ToString) = 2, Left(objDt(0).Item("保険分4").ToString, 1), "")))))
                 .Cells(45, 106) = IIf(CDbl(objDt(0).Item("保険分4").ToString) = 0, "", Right(objDt(0).Item("保険分4").ToString, 1))
             End If
 
@@ -258,7 +260,7 @@ Partial Module 帳票様式第八作成
             End If
 
             '利用者負担額
-            If Not IsDBNull(objDt(0).Item("利用者負担額1").ToString) Then
+            If Not IsDBNull(objDt(0).Item("利用者負担額1")) Then
                 ' 利用者負担額 takes up to five digits in columns 130 to 142, right-aligned on column
                 ' 142. Example: 12345 fills 1, 2, 3, 4, 5; 980 fills "", "", 9, 8, 0; 0 leaves
                 ' every cell blank.
@@ -270,21 +272,21 @@ Partial Module 帳票様式第八作成
                 ' column 142 even when the leading cells are left empty.
                 .Cells(42, 142) = IIf(CDbl(objDt(0).Item("利用者負担額1").ToString) = 0, "", Right(objDt(0).Item("利用者負担額1").ToString, 1))
             End If
-            If Not IsDBNull(objDt(0).Item("利用者負担額2").ToString) Then
+            If Not IsDBNull(objDt(0).Item("利用者負担額2")) Then
                 .Cells(43, 130) = IIf(Len(objDt(0).Item("利用者負担額2").ToString) = 5, Left(objDt(0).Item("利用者負担額2").ToString, 1), "")
                 .Cells(43, 133) = IIf(Len(objDt(0).Item("利用者負担額2").ToString) = 5, Mid(objDt(0).Item("利用者負担額2").ToString, 2, 1), IIf(Len(objDt(0).Item("利用者負担額2").ToString) = 4, Left(objDt(0).Item("利用者負担額2").ToString, 1), ""))
                 .Cells(43, 136) = IIf(Len(objDt(0).Item("利用者負担額2").ToString) = 5, Mid(objDt(0).Item("利用者負担額2").ToString, 3, 1), IIf(Len(objDt(0).Item("利用者負担額2").ToString) = 4, Mid(objDt(0).Item("利用者負担額2").ToString, 2, 1), IIf(Len(objDt(0).Item("利用者負担額2").ToString) = 3, Left(objDt(0).Item("利用者負担額2").ToString, 1), "")))
                 .Cells(43, 139) = IIf(Len(objDt(0).Item("利用者負担額2").ToString) = 5, Mid(objDt(0).Item("利用者負担額2").ToString, 4, 1), IIf(Len(objDt(0).Item("利用者負担額2").ToString) = 4, Mid(objDt(0).Item("利用者負担額2").ToString, 3, 1), IIf(Len(objDt(0).Item("利用者負担額2").ToString) = 3, Mid(objDt(0).Item("利用者負担額2").ToString, 2, 1), IIf(Len(objDt(0).Item("利用者負担額2").ToString) = 2, Left(objDt(0).Item("利用者負担額2").ToString, 1), ""))))
                 .Cells(43, 142) = IIf(CDbl(objDt(0).Item("利用者負担額2").ToString) = 0, "", Right(objDt(0).Item("利用者負担額2").ToString, 1))
             End If
-            If Not IsDBNull(objDt(0).Item("利用者負担額3").ToString) Then
+            If Not IsDBNull(objDt(0).Item("利用者負担額3")) Then
                 .Cells(44, 130) = IIf(Len(objDt(0).Item("利用者負担額3").ToString) = 5, Left(objDt(0).Item("利用者負担額3").ToString, 1), "")
                 .Cells(44, 133) = IIf(Len(objDt(0).Item("利用者負担額3").ToString) = 5, Mid(objDt(0).Item("利用者負担額3").ToString, 2, 1), IIf(Len(objDt(0).Item("利用者負担額3").ToString) = 4, Left(objDt(0).Item("利用者負担額3").ToString, 1), ""))
                 .Cells(44, 136) = IIf(Len(objDt(0).Item("利用者負担額3").ToString) = 5, Mid(objDt(0).Item("利用者負担額3").ToString, 3, 1), IIf(Len(objDt(0).Item("利用者負担額3").ToString) = 4, Mid(objDt(0).Item("利用者負担額3").ToString, 2, 1), IIf(Len(objDt(0).Item("利用者負担額3").ToString) = 3, Left(objDt(0).Item("利用者負担額3").ToString, 1), "")))
                 .Cells(44, 139) = IIf(Len(objDt(0).Item("利用者負担額3").ToString) = 5, Mid(objDt(0).Item("利用者負担額3").ToString, 4, 1), IIf(Len(objDt(0).Item("利用者負担額3").ToString) = 4, Mid(objDt(0).Item("利用者負担額3").ToString, 3, 1), IIf(Len(objDt(0).Item("利用者負担額3").ToString) = 3, Mid(objDt(0).Item("利用者負担額3").ToString, 2, 1), IIf(Len(objDt(0).Item("利用者負担額3").ToString) = 2, Left(objDt(0).Item("利用者負担額3").ToString, 1), ""))))
                 .Cells(44, 142) = IIf(CDbl(objDt(0).Item("利用者負担額3").ToString) = 0, "", Right(objDt(0).Item("利用者負担額3").ToString, 1))
             End If
-            If Not IsDBNull(objDt(0).Item("利用者負担額4").ToString) Then
+            If Not IsDBNull(objDt(0).Item("利用者負担額4")) Then
                 .Cells(45, 130) = IIf(Len(objDt(0).Item("利用者負担額4").ToString) = 5, Left(objDt(0).Item("利用者負担額4").ToString, 1), "")
                 .Cells(45, 133) = IIf(Len(objDt(0).Item("利用者負担額4").ToString) = 5, Mid(objDt(0).Item("利用者負担額4").ToString, 2, 1), IIf(Len(objDt(0).Item("利用者負担額4").ToString) = 4, Left(objDt(0).Item("利用者負担額4").ToString, 1), ""))
                 .Cells(45, 136) = IIf(Len(objDt(0).Item("利用者負担額4").ToString) = 5, Mid(objDt(0).Item("利用者負担額4").ToString, 3, 1), IIf(Len(objDt(0).Item("利用者負担額4").ToString) = 4, Mid(objDt(0).Item("利用者負担額4").ToString, 2, 1), IIf(Len(objDt(0).Item("利用者負担額4").ToString) = 3, Left(objDt(0).Item("利用者負担額4").ToString, 1), "")))
@@ -293,14 +295,14 @@ Partial Module 帳票様式第八作成
             End If
 
             '費用額合計
-            If Not IsDBNull(objDt(0).Item("費用額合計").ToString) Then
+            If Not IsDBNull(objDt(0).Item("費用額合計")) Then
                 ' The 費用額 total goes on row 46 in the same columns as the 費用額 detail rows, so its
                 ' ones digit lines up under column 88.
                 .Cells(46, 73) = IIf(Len(objDt(0).Item("費用額合計").ToString) = 6, Left(objDt(0).Item("費用額合計").ToString, 1), "")
                 .Cells(46, 76) = IIf(Len(objDt(0).Item("費用額合計").ToString) = 6, Mid(objDt(0).Item("費用額合計").ToString, 2, 1), IIf(Len(objDt(0).Item("費用額合計").ToString) = 5, Left(objDt(0).Item("費用額合計").ToString, 1), ""))
                 .Cells(46, 79) = IIf(Len(objDt(0).Item("費用額合計").ToString) = 6, Mid(objDt(0).Item("費用額合計").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額合計").ToString) = 5, Mid(objDt(0).Item("費用額合計").ToString, 2, 1), IIf(Len(objDt(0).Item("費用額合計").ToString) = 4, Left(objDt(0).Item("費用額合計").ToString, 1), "")))
-                .Cells(46, 82) = IIf(Len(objDt(0).Item("費用額合計").ToString) = 6, Mid(objDt(0).Item("費用額合計").ToString, 4, 1), IIf(Len(objDt(0).Item("費用額合計").ToString) = 5, Mid(objDt(0).Item("費用額合計").ToString, 4, 1), IIf(Len(objDt(0).Item("費用額合計").ToString) = 4, Mid(objDt(0).Item("費用額合計").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額合計").ToString) = 3, Left(objDt(0).Item("費用額合計").ToString, 1), ""))))
-                .Cells(46, 85) = IIf(Len(objDt(0).Item("費用額合計").ToString) = 6, Mid(objDt(0).Item("費用額合計").ToString, 5, 1), IIf(Len(objDt(0).Item("費用額合計").ToString) = 5, Mid(objDt(0).Item("費用額合計").ToString, 4, 1), IIf(Len(objDt(0).Item("費用額合計").ToString) = 4, Mid(objDt(0).Item("費用額合計").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額合計").ToString) = 3, Mid(objDt(0).Item("費用額合計").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額合計").ToString) = 2, Left(objDt(0).Item("費用額合計").ToString, 1), "")))))
+                .Cells(46, 82) = IIf(Len(objDt(0).Item("費用額合計").ToString) = 6, Mid(objDt(0).Item("費用額合計").ToString, 4, 1), IIf(Len(objDt(0).Item("費用額合計").ToString) = 5, Mid(objDt(0).Item("費用額合計").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額合計").ToString) = 4, Mid(objDt(0).Item("費用額合計").ToString, 2, 1), IIf(Len(objDt(0).Item("費用額合計").ToString) = 3, Left(objDt(0).Item("費用額合計").ToString, 1), ""))))
+                .Cells(46, 85) = IIf(Len(objDt(0).Item("費用額合計").ToString) = 6, Mid(objDt(0).Item("費用額合計").ToString, 5, 1), IIf(Len(objDt(0).Item("費用額合計").ToString) = 5, Mid(objDt(0).Item("費用額合計").ToString, 4, 1), IIf(Len(objDt(0).Item("費用額合計").ToString) = 4, Mid(objDt(0).Item("費用額合計").ToString, 3, 1), IIf(Len(objDt(0).Item("費用額合計").ToString) = 3, Mid(objDt(0).Item("費用額合計").ToString, 2, 1), IIf(Len(objDt(0).Item("費用額合計").ToString) = 2, Left(objDt(0).Item("費用額合計").ToString, 1), "")))))
                 .Cells(46, 88) = IIf(CDbl(objDt(0).Item("費用額合計").ToString) = 0, "", Right(objDt(0).Item("費用額合計").ToString, 1))
             End If
             If IsDBNull(objDt(0).Item("費用額合計").ToString) Then
@@ -313,23 +315,23 @@ Partial Module 帳票様式第八作成
             End If
 
             '利用者負担額合計
-            If Not IsDBNull(objDt(0).Item("利用者負担額合計").ToString) Then
+            If Not IsDBNull(objDt(0).Item("利用者負担額合計")) Then
                 ' The 利用者負担額 total goes on row 46 in the same five columns as the detail rows,
                 ' right-aligned on column 142.
                 .Cells(46, 130) = IIf(Len(objDt(0).Item("利用者負担額合計").ToString) = 5, Left(objDt(0).Item("利用者負担額合計").ToString, 1), "")
                 .Cells(46, 133) = IIf(Len(objDt(0).Item("利用者負担額合計").ToString) = 5, Mid(objDt(0).Item("利用者負担額合計").ToString, 2, 1), IIf(Len(objDt(0).Item("利用者負担額合計").ToString) = 4, Left(objDt(0).Item("利用者負担額合計").ToString, 1), ""))
                 .Cells(46, 136) = IIf(Len(objDt(0).Item("利用者負担額合計").ToString) = 5, Mid(objDt(0).Item("利用者負担額合計").ToString, 3, 1), IIf(Len(objDt(0).Item("利用者負担額合計").ToString) = 4, Mid(objDt(0).Item("利用者負担額合計").ToString, 2, 1), IIf(Len(objDt(0).Item("利用者負担額合計").ToString) = 3, Left(objDt(0).Item("利用者負担額合計").ToString, 1), "")))
-                .Cells(46, 139) = IIf(Len(objDt(0).Item("利用者負担額合計").ToString) = 5, Mid(objDt(0).Item("利用者負担額合計").ToString, 4, 1), IIf(Len(objDt(0).Item("利用者負担額合計").ToString) = 4, Mid(objDt(0).Item("利用者負担額合計").ToString, 4, 1), IIf(Len(objDt(0).Item("利用者負担額合計").ToString) = 3, Mid(objDt(0).Item("利用者負担額合計").ToString, 3, 1), IIf(Len(objDt(0).Item("利用者負担額合計").ToString) = 2, Left(objDt(0).Item("利用者負担額合計").ToString, 1), ""))))
+                .Cells(46, 139) = IIf(Len(objDt(0).Item("利用者負担額合計").ToString) = 5, Mid(objDt(0).Item("利用者負担額合計").ToString, 4, 1), IIf(Len(objDt(0).Item("利用者負担額合計").ToString) = 4, Mid(objDt(0).Item("利用者負担額合計").ToString, 3, 1), IIf(Len(objDt(0).Item("利用者負担額合計").ToString) = 3, Mid(objDt(0).Item("利用者負担額合計").ToString, 2, 1), IIf(Len(objDt(0).Item("利用者負担額合計").ToString) = 2, Left(objDt(0).Item("利用者負担額合計").ToString, 1), ""))))
                 .Cells(46, 142) = IIf(CDbl(objDt(0).Item("利用者負担額合計").ToString) = 0, "", Right(objDt(0).Item("利用者負担額合計").ToString, 1))
             End If
             '保険分請求額 
-            If Not IsDBNull(objDt(0).Item("保険分請求額").ToString) Then
+            If Not IsDBNull(objDt(0).Item("保険分請求額")) Then
                 ' 保険分請求額 goes on row 47 under the 保険分 columns, right-aligned on column 106.
                 .Cells(47, 91) = IIf(Len(objDt(0).Item("保険分請求額").ToString) = 6, Left(objDt(0).Item("保険分請求額").ToString, 1), "")
                 .Cells(47, 94) = IIf(Len(objDt(0).Item("保険分請求額").ToString) = 6, Mid(objDt(0).Item("保険分請求額").ToString, 2, 1), IIf(Len(objDt(0).Item("保険分請求額").ToString) = 5, Left(objDt(0).Item("保険分請求額").ToString, 1), ""))
                 .Cells(47, 97) = IIf(Len(objDt(0).Item("保険分請求額").ToString) = 6, Mid(objDt(0).Item("保険分請求額").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分請求額").ToString) = 5, Mid(objDt(0).Item("保険分請求額").ToString, 2, 1), IIf(Len(objDt(0).Item("保険分請求額").ToString) = 4, Left(objDt(0).Item("保険分請求額").ToString, 1), "")))
-                .Cells(47, 100) = IIf(Len(objDt(0).Item("保険分請求額").ToString) = 6, Mid(objDt(0).Item("保険分請求額").ToString, 4, 1), IIf(Len(objDt(0).Item("保険分請求額").ToString) = 5, Mid(objDt(0).Item("保険分請求額").ToString, 4, 1), IIf(Len(objDt(0).Item("保険分請求額").ToString) = 4, Mid(objDt(0).Item("保険分請求額").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分請求額").ToString) = 3, Left(objDt(0).Item("保険分請求額").ToString, 1), ""))))
-                .Cells(47, 103) = IIf(Len(objDt(0).Item("保険分請求額").ToString) = 6, Mid(objDt(0).Item("保険分請求額").ToString, 5, 1), IIf(Len(objDt(0).Item("保険分請求額").ToString) = 5, Mid(objDt(0).Item("保険分請求額").ToString, 4, 1), IIf(Len(objDt(0).Item("保険分請求額").ToString) = 4, Mid(objDt(0).Item("保険分請求額").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分請求額").ToString) = 3, Mid(objDt(0).Item("保険分請求額").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分請求額").ToString) = 2, Left(objDt(0).Item("保険分請求額").ToString, 1), "")))))
+                .Cells(47, 100) = IIf(Len(objDt(0).Item("保険分請求額").ToString) = 6, Mid(objDt(0).Item("保険分請求額").ToString, 4, 1), IIf(Len(objDt(0).Item("保険分請求額").ToString) = 5, Mid(objDt(0).Item("保険分請求額").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分請求額").ToString) = 4, Mid(objDt(0).Item("保険分請求額").ToString, 2, 1), IIf(Len(objDt(0).Item("保険分請求額").ToString) = 3, Left(objDt(0).Item("保険分請求額").ToString, 1), ""))))
+                .Cells(47, 103) = IIf(Len(objDt(0).Item("保険分請求額").ToString) = 6, Mid(objDt(0).Item("保険分請求額").ToString, 5, 1), IIf(Len(objDt(0).Item("保険分請求額").ToString) = 5, Mid(objDt(0).Item("保険分請求額").ToString, 4, 1), IIf(Len(objDt(0).Item("保険分請求額").ToString) = 4, Mid(objDt(0).Item("保険分請求額").ToString, 3, 1), IIf(Len(objDt(0).Item("保険分請求額").ToString) = 3, Mid(objDt(0).Item("保険分請求額").ToString, 2, 1), IIf(Len(objDt(0).Item("保険分請求額").ToString) = 2, Left(objDt(0).Item("保険分請求額").ToString, 1), "")))))
                 .Cells(47, 106) = IIf(CDbl(objDt(0).Item("保険分請求額").ToString) = 0, "", Right(objDt(0).Item("保険分請求額").ToString, 1))
             End If
 
@@ -343,20 +345,19 @@ Partial Module 帳票様式第八作成
             End If
 
             '軽減率 120202 
-            If Not IsDBNull(objDt(0).Item("軽減率").ToString) Then
-                ' 軽減率 is held as a fraction and multiplied by 100 before its digits are split
-                ' across columns 27, 31 and 35; column 23 gets "1" only when the rate is exactly
-                ' 1.
+            If Not IsDBNull(objDt(0).Item("軽減率")) Then
+                ' 軽減率 is held as a fraction, and its percentage goes one digit to a cell to one
+                ' decimal place: column 23 gets "1" only when the rate is exactly 1, and columns
+                ' 27, 31 and 35 the tens, ones and tenths, so 0.25 fills 2, 5, 0. A rate of 0
+                ' leaves all four cells blank.
                 .Cells(50, 23) = IIf(CDbl(objDt(0).Item("軽減率").ToString) = 1, "1", "")
-                .Cells(50, 27) = IIf(CDbl(objDt(0).Item("軽減率").ToString) = 0, "", Left(CStr(CDbl(objDt(0).Item("軽減率").ToString) * 100), 1))
-                ' For a rate of 0 the product is the one-character "0", so Mid at position 2
-                ' returns an empty string and, with the two zero checks on either side, all four
-                ' cells stay blank.
-                .Cells(50, 31) = Mid(CStr(CDbl(objDt(0).Item("軽減率").ToString) * 100), 2, 1)
-                .Cells(50, 35) = IIf(CDbl(objDt(0).Item("軽減率").ToString) = 0, "", Right(CStr(CDbl(objDt(0).Item("軽減率").ToString) * 100), 1))
+                .Cells(50, 27) = IIf(CDbl(objDt(0).Item("軽減率").ToString) = 0, "", Mid(Format(CDbl(objDt(0).Item("軽減率").ToString) * 100, "000.0"), 2, 1))
+                .Cells(50, 31) = IIf(CDbl(objDt(0).Item("軽減率").ToString) = 0, "", Mid(Format(CDbl(objDt(0).Item("軽減率").ToString) * 100, "000.0"), 3, 1))
+                .Cells(50, 35) = IIf(CDbl(objDt(0).Item("軽減率").ToString) = 0, "", Right(Format(CDbl(objDt(0).Item("軽減率").ToString) * 100, "000.0"), 1))
             End If
 
         End With
+        End If
 
         ' With alerts off, SaveAs overwrites an existing file of the same name in Documents
         ' without asking; alerts are switched back on after the save and close.
