@@ -13,6 +13,7 @@ Partial Module 帳票様式第十作成
 
         'EXCELオブジェクトの生成
         Dim xlApp As New Excel.Application
+        Try
         Dim xlBooks As Excel.Workbooks = xlApp.Workbooks
         Dim xlBook As Excel.Workbook
         Dim xlSheet As Excel.Worksheet
@@ -45,6 +46,7 @@ Partial Module 帳票様式第十作成
         ("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
 
         mycon1.Open()
+        Try
         ' Only 実施年月 goes through a parameter. 整理番号 is passed through Val and placed in the text as
         ' a number. Text with a number followed by other characters keeps only the leading number,
         ' and text with no leading digits becomes 0.
@@ -57,9 +59,12 @@ Partial Module 帳票様式第十作成
         'Fill メソッドを使用して DataReader オブジェクトの値を セットする
         myDs1 = New DataTable
         ' Every read below uses row 0 only, so the query must return at least one row. With no
-        ' rows, the first cell read raises an error and the workbook stays open. With several
+        ' rows, the first cell read raises an error. With several
         ' rows, only the first is printed.
         myda1.Fill(myDs1)
+        Finally
+            mycon1.Close()
+        End Try
 
 
         ' The upper block holds the diagnosis on row 33 and up to five detail lines on rows 35 to
@@ -155,7 +160,7 @@ Partial Module 帳票様式第十作成
             .Cells(39, 102) = IIf(IsDBNull(myDs1(0)("摘要5").ToString), "", myDs1(0)("摘要5").ToString)
             '計欄の単位数
             If Val(myDs1(0)("保険分特定治療単位数合計").ToString.ToString) = 0 Then .Cells(40, 62) = IIf(myDs1(0)("保険分単位数合計").ToString = 0, "", myDs1(0)("保険分単位数合計").ToString)
-            If Not IsDBNull(myDs1(0)("公費分単位数合計").ToString) Then .Cells(40, 86) = IIf(myDs1(0)("公費分単位数合計").ToString = 0, "", myDs1(0)("公費分単位数合計").ToString)
+            If Not IsDBNull(myDs1(0)("公費分単位数合計")) Then .Cells(40, 86) = IIf(myDs1(0)("公費分単位数合計").ToString = 0, "", myDs1(0)("公費分単位数合計").ToString)
             '各サービスの内容
             If Not IsDBNull(myDs1(0)("サービス内容1").ToString) Then .Cells(51, 6) = IIf(Len(myDs1(0)("サービス内容1").ToString) >= 5 And myDs1(0)("サービス内容1").ToString Like "*食費", "食費", IIf(myDs1(0)("サービス内容1").ToString Like "*室", "居住費", myDs1(0)("サービス内容1").ToString))
             ' Service lines are relabelled by their ending. Text of five or more characters ending
@@ -206,7 +211,7 @@ Partial Module 帳票様式第十作成
                 .Cells(53, 37) = Right(myDs1(0)("サービスコード4").ToString, 1)
             End If
             '費用単価
-            If Not IsDBNull(myDs1(0)("費用単価1").ToString) Then
+            If Not IsDBNull(myDs1(0)("費用単価1")) Then
                 ' The unit price is right-aligned by its length into four digit cells: columns 40,
                 ' 43, 46 and 49. For "850", column 40 is blank, 43 gets 8, 46 gets 5 and 49 gets
                 ' 0. Only prices of one to four digits fit this layout; a longer value prints only
@@ -219,28 +224,28 @@ Partial Module 帳票様式第十作成
                 .Cells(50, 49) = IIf(myDs1(0)("費用単価1").ToString = 0, "", Right(myDs1(0)("費用単価1").ToString, 1))
             End If
 
-            If Not IsDBNull(myDs1(0)("費用単価2").ToString) Then
+            If Not IsDBNull(myDs1(0)("費用単価2")) Then
                 .Cells(51, 40) = IIf(Len(myDs1(0)("費用単価2").ToString) = 4, Left(myDs1(0)("費用単価2").ToString, 1), "")
                 .Cells(51, 43) = IIf(Len(myDs1(0)("費用単価2").ToString) = 4, Mid(myDs1(0)("費用単価2").ToString, 2, 1), IIf(Len(myDs1(0)("費用単価2").ToString) = 3, Left(myDs1(0)("費用単価2").ToString, 1), ""))
                 .Cells(51, 46) = IIf(Len(myDs1(0)("費用単価2").ToString) = 4, Mid(myDs1(0)("費用単価2").ToString, 3, 1), IIf(Len(myDs1(0)("費用単価2").ToString) = 3, Mid(myDs1(0)("費用単価2").ToString, 2, 1), IIf(Len(myDs1(0)("費用単価2").ToString) = 2, Left(myDs1(0)("費用単価2").ToString, 1), "")))
                 .Cells(51, 49) = IIf(myDs1(0)("費用単価2").ToString = 0, "", Right(myDs1(0)("費用単価2").ToString, 1))
             End If
 
-            If Not IsDBNull(myDs1(0)("費用単価3").ToString) Then
+            If Not IsDBNull(myDs1(0)("費用単価3")) Then
                 .Cells(52, 40) = IIf(Len(myDs1(0)("費用単価3").ToString) = 4, Left(myDs1(0)("費用単価3").ToString, 1), "")
                 .Cells(52, 43) = IIf(Len(myDs1(0)("費用単価3").ToString) = 4, Mid(myDs1(0)("費用単価3").ToString, 2, 1), IIf(Len(myDs1(0)("費用単価3").ToString) = 3, Left(myDs1(0)("費用単価3").ToString, 1), ""))
                 .Cells(52, 46) = IIf(Len(myDs1(0)("費用単価3").ToString) = 4, Mid(myDs1(0)("費用単価3").ToString, 3, 1), IIf(Len(myDs1(0)("費用単価3").ToString) = 3, Mid(myDs1(0)("費用単価3").ToString, 2, 1), IIf(Len(myDs1(0)("費用単価3").ToString) = 2, Left(myDs1(0)("費用単価3").ToString, 1), "")))
                 .Cells(52, 49) = IIf(myDs1(0)("費用単価3").ToString = 0, "", Right(myDs1(0)("費用単価3").ToString, 1))
             End If
 
-            If Not IsDBNull(myDs1(0)("費用単価4").ToString) Then
+            If Not IsDBNull(myDs1(0)("費用単価4")) Then
                 .Cells(53, 40) = IIf(Len(myDs1(0)("費用単価4").ToString) = 4, Left(myDs1(0)("費用単価4").ToString, 1), "")
                 .Cells(53, 43) = IIf(Len(myDs1(0)("費用単価4").ToString) = 4, Mid(myDs1(0)("費用単価4").ToString, 2, 1), IIf(Len(myDs1(0)("費用単価4").ToString) = 3, Left(myDs1(0)("費用単価4").ToString, 1), ""))
                 .Cells(53, 46) = IIf(Len(myDs1(0)("費用単価4").ToString) = 4, Mid(myDs1(0)("費用単価4").ToString, 3, 1), IIf(Len(myDs1(0)("費用単価4").ToString) = 3, Mid(myDs1(0)("費用単価4").ToString, 2, 1), IIf(Len(myDs1(0)("費用単価4").ToString) = 2, Left(myDs1(0)("費用単価4").ToString, 1), "")))
                 .Cells(53, 49) = IIf(myDs1(0)("費用単価4").ToString = 0, "", Right(myDs1(0)("費用単価4").ToString, 1))
             End If
             '負担限度額
-            If Not IsDBNull(myDs1(0)("負担限度額1").ToString) Then
+            If Not IsDBNull(myDs1(0)("負担限度額1")) Then
                 ' The cost ceiling uses the same right-aligned four-cell layout in columns 52, 55,
                 ' 58 and 61. "1392" fills all four cells, and "300" leaves column 52 blank and
                 ' prints 3, 0, 0.
@@ -250,28 +255,28 @@ Partial Module 帳票様式第十作成
                 .Cells(50, 61) = IIf(myDs1(0)("負担限度額1").ToString = 0, "", Right(myDs1(0)("負担限度額1").ToString, 1))
             End If
 
-            If Not IsDBNull(myDs1(0)("負担限度額2").ToString) Then
+            If Not IsDBNull(myDs1(0)("負担限度額2")) Then
                 .Cells(51, 52) = IIf(Len(myDs1(0)("負担限度額2").ToString) = 4, Left(myDs1(0)("負担限度額2").ToString, 1), "")
                 .Cells(51, 55) = IIf(Len(myDs1(0)("負担限度額2").ToString) = 4, Mid(myDs1(0)("負担限度額2").ToString, 2, 1), IIf(Len(myDs1(0)("負担限度額2").ToString) = 3, Left(myDs1(0)("負担限度額2").ToString, 1), ""))
                 .Cells(51, 58) = IIf(Len(myDs1(0)("負担限度額2").ToString) = 4, Mid(myDs1(0)("負担限度額2").ToString, 3, 1), IIf(Len(myDs1(0)("負担限度額2").ToString) = 3, Mid(myDs1(0)("負担限度額2").ToString, 2, 1), IIf(Len(myDs1(0)("負担限度額2").ToString) = 2, Left(myDs1(0)("負担限度額2").ToString, 1), "")))
                 .Cells(51, 61) = IIf(myDs1(0)("負担限度額2").ToString = 0, "", Right(myDs1(0)("負担限度額2").ToString, 1))
             End If
 
-            If Not IsDBNull(myDs1(0)("負担限度額3").ToString) Then
+            If Not IsDBNull(myDs1(0)("負担限度額3")) Then
                 .Cells(52, 52) = IIf(Len(myDs1(0)("負担限度額3").ToString) = 4, Left(myDs1(0)("負担限度額3").ToString, 1), "")
                 .Cells(52, 55) = IIf(Len(myDs1(0)("負担限度額3").ToString) = 4, Mid(myDs1(0)("負担限度額3").ToString, 2, 1), IIf(Len(myDs1(0)("負担限度額3").ToString) = 3, Left(myDs1(0)("負担限度額3").ToString, 1), ""))
                 .Cells(52, 58) = IIf(Len(myDs1(0)("負担限度額3").ToString) = 4, Mid(myDs1(0)("負担限度額3").ToString, 3, 1), IIf(Len(myDs1(0)("負担限度額3").ToString) = 3, Mid(myDs1(0)("負担限度額3").ToString, 2, 1), IIf(Len(myDs1(0)("負担限度額3").ToString) = 2, Left(myDs1(0)("負担限度額3").ToString, 1), "")))
                 .Cells(52, 61) = IIf(myDs1(0)("負担限度額3").ToString = 0, "", Right(myDs1(0)("負担限度額3").ToString, 1))
             End If
 
-            If Not IsDBNull(myDs1(0)("負担限度額4").ToString) Then
+            If Not IsDBNull(myDs1(0)("負担限度額4")) Then
                 .Cells(53, 52) = IIf(Len(myDs1(0)("負担限度額4").ToString) = 4, Left(myDs1(0)("負担限度額4").ToString, 1), "")
                 .Cells(53, 55) = IIf(Len(myDs1(0)("負担限度額4").ToString) = 4, Mid(myDs1(0)("負担限度額4").ToString, 2, 1), IIf(Len(myDs1(0)("負担限度額4").ToString) = 3, Left(myDs1(0)("負担限度額4").ToString, 1), ""))
                 .Cells(53, 58) = IIf(Len(myDs1(0)("負担限度額4").ToString) = 4, Mid(myDs1(0)("負担限度額4").ToString, 3, 1), IIf(Len(myDs1(0)("負担限度額4").ToString) = 3, Mid(myDs1(0)("負担限度額4").ToString, 2, 1), IIf(Len(myDs1(0)("負担限度額4").ToString) = 2, Left(myDs1(0)("負担限度額4").ToString, 1), "")))
                 .Cells(53, 61) = IIf(myDs1(0)("負担限度額4").ToString = 0, "", Right(myDs1(0)("負担限度額4").ToString, 1))
             End If
             '日数
-            If Not IsDBNull(myDs1(0)("日数1").ToString) Then
+            If Not IsDBNull(myDs1(0)("日数1")) Then
                 ' The day count uses two cells, columns 64 and 67. "9" prints blank and 9, and
                 ' "15" prints 1 and 5. A count of zero leaves both cells blank. Counts above 99 do
                 ' not fit.
@@ -279,17 +284,17 @@ Partial Module 帳票様式第十作成
                 .Cells(50, 67) = IIf(myDs1(0)("日数1").ToString = 0, "", Right(myDs1(0)("日数1").ToString, 1))
             End If
 
-            If Not IsDBNull(myDs1(0)("日数2").ToString) Then
+            If Not IsDBNull(myDs1(0)("日数2")) Then
                 .Cells(51, 64) = IIf(Len(myDs1(0)("日数2").ToString) = 2, Left(myDs1(0)("日数2").ToString, 1), "")
                 .Cells(51, 67) = IIf(myDs1(0)("日数2").ToString = 0, "", Right(myDs1(0)("日数2").ToString, 1))
             End If
 
-            If Not IsDBNull(myDs1(0)("日数3").ToString) Then
+            If Not IsDBNull(myDs1(0)("日数3")) Then
                 .Cells(52, 64) = IIf(Len(myDs1(0)("日数3").ToString) = 2, Left(myDs1(0)("日数3").ToString, 1), "")
                 .Cells(52, 67) = IIf(myDs1(0)("日数3").ToString = 0, "", Right(myDs1(0)("日数3").ToString, 1))
             End If
 
-            If Not IsDBNull(myDs1(0)("日数4").ToString) Then
+            If Not IsDBNull(myDs1(0)("日数4")) Then
                 .Cells(53, 64) = IIf(Len(myDs1(0)("日数4").ToString) = 2, Left(myDs1(0)("日数4").ToString, 1), "")
                 .Cells(53, 67) = IIf(myDs1(0)("日数4").ToString = 0, "", Right(myDs1(0)("日数4").ToString, 1))
             End If
@@ -474,5 +479,10 @@ Partial Module 帳票様式第十作成
         '後処理
         '警告メッセージをもとに戻す
         xlApp.DisplayAlerts = True
+        Finally
+            xlApp.DisplayAlerts = False
+            xlApp.Quit()
+            If System.Runtime.InteropServices.Marshal.IsComObject(xlApp) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlApp)
+        End Try
     End Sub
 End Module
