@@ -59,14 +59,43 @@ Partial Module 帳票様式第十作成
         ' which keeps only leading digits: "12a" gives 12, and text with no leading digit gives 0.
         ad.SelectCommand.Parameters.AddWithValue("@実施年月", CStr(提供サービス_実績フォロー.cbo実施年月.Text))
         dt = New DataTable
-        ' Only the first returned row, dt(0), is read below. Every block assumes the query found
-        ' at least one row for this month and 整理番号.
+        ' Only the first returned row, dt(0), is read below. When the query finds no row for this
+        ' month and 整理番号, the workbook is closed unsaved and nothing is written.
         ad.Fill(dt)
+        con.Close()
+        If dt.Rows.Count = 0 Then
+            wb.Close(False)
+            Excel_APP.Quit()
+            Exit Sub
+        End If
 
         With xlSheet1
+            ' Each pass reaches row 50 + zz and column 112 + 3 * zzz. The loop therefore covers
+            ' rows 50 to 55 across columns 112, 115, ... 127, the public-expense digit boxes; zz =
+            ' 5, zzz = 5 lands on (55, 127).
+            For zz = 0 To 5
+                For zzz = 0 To 5
+                    If CStr(.Cells(50 + zz, 112 + 3 * zzz).Value) <> "" Then
+                        .Cells(50 + zz, 112 + 3 * zzz) = ""
+                    End If
+                Next zzz
+            Next zz
+
+            ' 70 + 3 * zzzz for zzzz 0 to 5 gives columns 70 to 85, the same six boxes the 費用額合計
+            ' block fills. Moving that box on the sheet means changing both places.
+            For zzzz = 0 To 5
+                If CStr(.Cells(54, (70 + (3 * zzzz))).Value) <> "" Then .Cells(54, (70 + (3 * zzzz))) = ""
+            Next zzzz
+
+            ' 88 + 3 * zzzz for zzzz 0 to 5 gives columns 88 to 103, the boxes of 保険分請求額; they
+            ' move together with that block.
+            For zzzz = 0 To 5
+                If CStr(.Cells(55, (88 + (3 * zzzz))).Value) <> "" Then .Cells(55, (88 + (3 * zzzz))) = ""
+            Next zzzz
+
             ' Rows 50 to 53 are the four detail lines. The field suffixes 11 to 14 here, and 1 to
             ' 4 for 利用者負担額, map to those rows in order.
-            If Not IsDBNull(dt(0)("公費日数11").ToString()) Then
+            If Not IsDBNull(dt(0)("公費日数11")) Then
                 ' The day box has two digits, tens at column 106 and units at 109. 15 gives "1"
                 ' and "5"; 7 gives an empty tens box and "7".
                 .Cells(50, 106) = IIf(Len(dt(0)("公費日数11").ToString()) = 2, Left(dt(0)("公費日数11").ToString(), 1), "")
@@ -76,19 +105,19 @@ Partial Module 帳票様式第十作成
 
             End If
 
-            If Not IsDBNull(dt(0)("公費日数12").ToString()) Then
+            If Not IsDBNull(dt(0)("公費日数12")) Then
                 .Cells(51, 106) = IIf(Len(dt(0)("公費日数12").ToString()) = 2, Left(dt(0)("公費日数12").ToString(), 1), "")
                 .Cells(51, 109) = IIf(dt(0)("公費日数12").ToString() = 0, "", Right(dt(0)("公費日数12").ToString(), 1))
 
             End If
 
-            If Not IsDBNull(dt(0)("公費日数13").ToString()) Then
+            If Not IsDBNull(dt(0)("公費日数13")) Then
                 .Cells(52, 106) = IIf(Len(dt(0)("公費日数13").ToString()) = 2, Left(dt(0)("公費日数13").ToString(), 1), "")
                 .Cells(52, 109) = IIf(dt(0)("公費日数13").ToString() = 0, "", Right(dt(0)("公費日数13").ToString(), 1))
 
             End If
 
-            If Not IsDBNull(dt(0)("公費日数14").ToString()) Then
+            If Not IsDBNull(dt(0)("公費日数14")) Then
                 .Cells(53, 106) = IIf(Len(dt(0)("公費日数14").ToString()) = 2, Left(dt(0)("公費日数14").ToString(), 1), "")
                 .Cells(53, 109) = IIf(dt(0)("公費日数14").ToString() = 0, "", Right(dt(0)("公費日数14").ToString(), 1))
 
@@ -97,7 +126,7 @@ Partial Module 帳票様式第十作成
             ' Amount boxes are right-aligned. A value of n characters fills the last n of the six
             ' boxes at columns 112 to 127, three columns apart, and the leading boxes stay empty.
             ' For 12345, column 112 is empty, 115 gets "1", 118 "2", 121 "3", 124 "4" and 127 "5".
-            If Not IsDBNull(dt(0)("公費分11").ToString()) Then
+            If Not IsDBNull(dt(0)("公費分11")) Then
                 ' A value longer than six characters matches none of the length tests, so columns
                 ' 112 to 124 stay empty and only its last digit is written.
                 .Cells(50, 112) = IIf(Len(dt(0)("公費分11").ToString()) = 6, Left(dt(0)("公費分11").ToString(), 1), "")
@@ -111,7 +140,7 @@ Partial Module 帳票様式第十作成
 
             End If
 
-            If Not IsDBNull(dt(0)("公費分12").ToString()) Then
+            If Not IsDBNull(dt(0)("公費分12")) Then
                 .Cells(51, 112) = IIf(Len(dt(0)("公費分12").ToString()) = 6, Left(dt(0)("公費分12").ToString(), 1), "")
                 .Cells(51, 115) = IIf(Len(dt(0)("公費分12").ToString()) = 6, Mid(dt(0)("公費分12").ToString(), 2, 1), IIf(Len(dt(0)("公費分12").ToString()) = 5, Left(dt(0)("公費分12").ToString(), 1), ""))
                 .Cells(51, 118) = IIf(Len(dt(0)("公費分12").ToString()) = 6, Mid(dt(0)("公費分12").ToString(), 3, 1), IIf(Len(dt(0)("公費分12").ToString()) = 5, Mid(dt(0)("公費分12").ToString(), 2, 1), IIf(Len(dt(0)("公費分12").ToString()) = 4, Left(dt(0)("公費分12").ToString(), 1), "")))
@@ -121,7 +150,7 @@ Partial Module 帳票様式第十作成
 
             End If
 
-            If Not IsDBNull(dt(0)("公費分13").ToString()) Then
+            If Not IsDBNull(dt(0)("公費分13")) Then
                 .Cells(52, 112) = IIf(Len(dt(0)("公費分13").ToString()) = 6, Left(dt(0)("公費分13").ToString(), 1), "")
                 .Cells(52, 115) = IIf(Len(dt(0)("公費分13").ToString()) = 6, Mid(dt(0)("公費分13").ToString(), 2, 1), IIf(Len(dt(0)("公費分13").ToString()) = 5, Left(dt(0)("公費分13").ToString(), 1), ""))
                 .Cells(52, 118) = IIf(Len(dt(0)("公費分13").ToString()) = 6, Mid(dt(0)("公費分13").ToString(), 3, 1), IIf(Len(dt(0)("公費分13").ToString()) = 5, Mid(dt(0)("公費分13").ToString(), 2, 1), IIf(Len(dt(0)("公費分13").ToString()) = 4, Left(dt(0)("公費分13").ToString(), 1), "")))
@@ -131,7 +160,7 @@ Partial Module 帳票様式第十作成
 
             End If
 
-            If Not IsDBNull(dt(0)("公費分14").ToString()) Then
+            If Not IsDBNull(dt(0)("公費分14")) Then
                 .Cells(53, 112) = IIf(Len(dt(0)("公費分14").ToString()) = 6, Left(dt(0)("公費分14").ToString(), 1), "")
                 .Cells(53, 115) = IIf(Len(dt(0)("公費分14").ToString()) = 6, Mid(dt(0)("公費分14").ToString(), 2, 1), IIf(Len(dt(0)("公費分14").ToString()) = 5, Left(dt(0)("公費分14").ToString(), 1), ""))
                 .Cells(53, 118) = IIf(Len(dt(0)("公費分14").ToString()) = 6, Mid(dt(0)("公費分14").ToString(), 3, 1), IIf(Len(dt(0)("公費分14").ToString()) = 5, Mid(dt(0)("公費分14").ToString(), 2, 1), IIf(Len(dt(0)("公費分14").ToString()) = 4, Left(dt(0)("公費分14").ToString(), 1), "")))
@@ -144,7 +173,7 @@ Partial Module 帳票様式第十作成
             ' Co-payment boxes hold five digits at columns 130 to 142 and are filled right-aligned
             ' the same way. 3000 leaves column 130 empty and writes "3", "0", "0", "0" into
             ' columns 133 to 142.
-            If Not IsDBNull(dt(0)("利用者負担額1").ToString()) Then
+            If Not IsDBNull(dt(0)("利用者負担額1")) Then
                 .Cells(50, 130) = IIf(Len(dt(0)("利用者負担額1").ToString()) = 5, Left(dt(0)("利用者負担額1").ToString(), 1), "")
                 .Cells(50, 133) = IIf(Len(dt(0)("利用者負担額1").ToString()) = 5, Mid(dt(0)("利用者負担額1").ToString(), 2, 1), IIf(Len(dt(0)("利用者負担額1").ToString()) = 4, Left(dt(0)("利用者負担額1").ToString(), 1), ""))
                 .Cells(50, 136) = IIf(Len(dt(0)("利用者負担額1").ToString()) = 5, Mid(dt(0)("利用者負担額1").ToString(), 3, 1), IIf(Len(dt(0)("利用者負担額1").ToString()) = 4, Mid(dt(0)("利用者負担額1").ToString(), 2, 1), IIf(Len(dt(0)("利用者負担額1").ToString()) = 3, Left(dt(0)("利用者負担額1").ToString(), 1), "")))
@@ -153,7 +182,7 @@ Partial Module 帳票様式第十作成
 
             End If
 
-            If Not IsDBNull(dt(0)("利用者負担額2").ToString()) Then
+            If Not IsDBNull(dt(0)("利用者負担額2")) Then
                 .Cells(51, 130) = IIf(Len(dt(0)("利用者負担額2").ToString()) = 5, Left(dt(0)("利用者負担額2").ToString(), 1), "")
                 .Cells(51, 133) = IIf(Len(dt(0)("利用者負担額2").ToString()) = 5, Mid(dt(0)("利用者負担額2").ToString(), 2, 1), IIf(Len(dt(0)("利用者負担額2").ToString()) = 4, Left(dt(0)("利用者負担額2").ToString(), 1), ""))
                 .Cells(51, 136) = IIf(Len(dt(0)("利用者負担額2").ToString()) = 5, Mid(dt(0)("利用者負担額2").ToString(), 3, 1), IIf(Len(dt(0)("利用者負担額2").ToString()) = 4, Mid(dt(0)("利用者負担額2").ToString(), 2, 1), IIf(Len(dt(0)("利用者負担額2").ToString()) = 3, Left(dt(0)("利用者負担額2").ToString(), 1), "")))
@@ -162,7 +191,7 @@ Partial Module 帳票様式第十作成
 
             End If
 
-            If Not IsDBNull(dt(0)("利用者負担額3").ToString()) Then
+            If Not IsDBNull(dt(0)("利用者負担額3")) Then
                 .Cells(52, 130) = IIf(Len(dt(0)("利用者負担額3").ToString()) = 5, Left(dt(0)("利用者負担額3").ToString(), 1), "")
                 .Cells(52, 133) = IIf(Len(dt(0)("利用者負担額3").ToString()) = 5, Mid(dt(0)("利用者負担額3").ToString(), 2, 1), IIf(Len(dt(0)("利用者負担額3").ToString()) = 4, Left(dt(0)("利用者負担額3").ToString(), 1), ""))
                 .Cells(52, 136) = IIf(Len(dt(0)("利用者負担額3").ToString()) = 5, Mid(dt(0)("利用者負担額3").ToString(), 3, 1), IIf(Len(dt(0)("利用者負担額3").ToString()) = 4, Mid(dt(0)("利用者負担額3").ToString(), 2, 1), IIf(Len(dt(0)("利用者負担額3").ToString()) = 3, Left(dt(0)("利用者負担額3").ToString(), 1), "")))
@@ -171,7 +200,7 @@ Partial Module 帳票様式第十作成
 
             End If
 
-            If Not IsDBNull(dt(0)("利用者負担額4").ToString()) Then
+            If Not IsDBNull(dt(0)("利用者負担額4")) Then
                 .Cells(53, 130) = IIf(Len(dt(0)("利用者負担額4").ToString()) = 5, Left(dt(0)("利用者負担額4").ToString(), 1), "")
                 .Cells(53, 133) = IIf(Len(dt(0)("利用者負担額4").ToString()) = 5, Mid(dt(0)("利用者負担額4").ToString(), 2, 1), IIf(Len(dt(0)("利用者負担額4").ToString()) = 4, Left(dt(0)("利用者負担額4").ToString(), 1), ""))
                 .Cells(53, 136) = IIf(Len(dt(0)("利用者負担額4").ToString()) = 5, Mid(dt(0)("利用者負担額4").ToString(), 3, 1), IIf(Len(dt(0)("利用者負担額4").ToString()) = 4, Mid(dt(0)("利用者負担額4").ToString(), 2, 1), IIf(Len(dt(0)("利用者負担額4").ToString()) = 3, Left(dt(0)("利用者負担額4").ToString(), 1), "")))
@@ -182,7 +211,7 @@ Partial Module 帳票様式第十作成
 
             ' Row 54 carries the totals. 費用額合計 has its own six boxes at columns 70 to 85, while
             ' the public-expense and co-payment totals below reuse the detail-row columns.
-            If Not IsDBNull(dt(0)("費用額合計").ToString()) Then
+            If Not IsDBNull(dt(0)("費用額合計")) Then
                 .Cells(54, 70) = IIf(Len(dt(0)("費用額合計").ToString()) = 6, Left(dt(0)("費用額合計").ToString(), 1), "")
                 .Cells(54, 73) = IIf(Len(dt(0)("費用額合計").ToString()) = 6, Mid(dt(0)("費用額合計").ToString(), 2, 1), IIf(Len(dt(0)("費用額合計").ToString()) = 5, Left(dt(0)("費用額合計").ToString(), 1), ""))
                 .Cells(54, 76) = IIf(Len(dt(0)("費用額合計").ToString()) = 6, Mid(dt(0)("費用額合計").ToString(), 3, 1), IIf(Len(dt(0)("費用額合計").ToString()) = 5, Mid(dt(0)("費用額合計").ToString(), 2, 1), IIf(Len(dt(0)("費用額合計").ToString()) = 4, Left(dt(0)("費用額合計").ToString(), 1), "")))
@@ -192,7 +221,7 @@ Partial Module 帳票様式第十作成
 
             End If
 
-            If Not IsDBNull(dt(0)("公費分合計").ToString()) Then
+            If Not IsDBNull(dt(0)("公費分合計")) Then
                 .Cells(54, 112) = IIf(Len(dt(0)("公費分合計").ToString()) = 6, Left(dt(0)("公費分合計").ToString(), 1), "")
                 .Cells(54, 115) = IIf(Len(dt(0)("公費分合計").ToString()) = 6, Mid(dt(0)("公費分合計").ToString(), 2, 1), IIf(Len(dt(0)("公費分合計").ToString()) = 5, Left(dt(0)("公費分合計").ToString(), 1), ""))
                 .Cells(54, 118) = IIf(Len(dt(0)("公費分合計").ToString()) = 6, Mid(dt(0)("公費分合計").ToString(), 3, 1), IIf(Len(dt(0)("公費分合計").ToString()) = 5, Mid(dt(0)("公費分合計").ToString(), 2, 1), IIf(Len(dt(0)("公費分合計").ToString()) = 4, Left(dt(0)("公費分合計").ToString(), 1), "")))
@@ -202,7 +231,7 @@ Partial Module 帳票様式第十作成
 
             End If
 
-            If Not IsDBNull(dt(0)("利用者負担額合計").ToString()) Then
+            If Not IsDBNull(dt(0)("利用者負担額合計")) Then
                 .Cells(54, 130) = IIf(Len(dt(0)("利用者負担額合計").ToString()) = 5, Left(dt(0)("利用者負担額合計").ToString(), 1), "")
                 .Cells(54, 133) = IIf(Len(dt(0)("利用者負担額合計").ToString()) = 5, Mid(dt(0)("利用者負担額合計").ToString(), 2, 1), IIf(Len(dt(0)("利用者負担額合計").ToString()) = 4, Left(dt(0)("利用者負担額合計").ToString(), 1), ""))
                 .Cells(54, 136) = IIf(Len(dt(0)("利用者負担額合計").ToString()) = 5, Mid(dt(0)("利用者負担額合計").ToString(), 3, 1), IIf(Len(dt(0)("利用者負担額合計").ToString()) = 4, Mid(dt(0)("利用者負担額合計").ToString(), 2, 1), IIf(Len(dt(0)("利用者負担額合計").ToString()) = 3, Left(dt(0)("利用者負担額合計").ToString(), 1), "")))
@@ -212,7 +241,7 @@ Partial Module 帳票様式第十作成
             End If
 
             ' Row 55 carries the claim amounts; 保険分請求額 uses six boxes at columns 88 to 103.
-            If Not IsDBNull(dt(0)("保険分請求額").ToString()) Then
+            If Not IsDBNull(dt(0)("保険分請求額")) Then
                 .Cells(55, 88) = IIf(Len(dt(0)("保険分請求額").ToString()) = 6, Left(dt(0)("保険分請求額").ToString(), 1), "")
                 .Cells(55, 91) = IIf(Len(dt(0)("保険分請求額").ToString()) = 6, Mid(dt(0)("保険分請求額").ToString(), 2, 1), IIf(Len(dt(0)("保険分請求額").ToString()) = 5, Left(dt(0)("保険分請求額").ToString(), 1), ""))
                 .Cells(55, 94) = IIf(Len(dt(0)("保険分請求額").ToString()) = 6, Mid(dt(0)("保険分請求額").ToString(), 3, 1), IIf(Len(dt(0)("保険分請求額").ToString()) = 5, Mid(dt(0)("保険分請求額").ToString(), 2, 1), IIf(Len(dt(0)("保険分請求額").ToString()) = 4, Left(dt(0)("保険分請求額").ToString(), 1), "")))
@@ -222,7 +251,7 @@ Partial Module 帳票様式第十作成
 
             End If
 
-            If Not IsDBNull(dt(0)("公費分請求額").ToString()) Then
+            If Not IsDBNull(dt(0)("公費分請求額")) Then
                 .Cells(55, 112) = IIf(Len(dt(0)("公費分請求額").ToString()) = 6, Left(dt(0)("公費分請求額").ToString(), 1), "")
                 .Cells(55, 115) = IIf(Len(dt(0)("公費分請求額").ToString()) = 6, Mid(dt(0)("公費分請求額").ToString(), 2, 1), IIf(Len(dt(0)("公費分請求額").ToString()) = 5, Left(dt(0)("公費分請求額").ToString(), 1), ""))
                 .Cells(55, 118) = IIf(Len(dt(0)("公費分請求額").ToString()) = 6, Mid(dt(0)("公費分請求額").ToString(), 3, 1), IIf(Len(dt(0)("公費分請求額").ToString()) = 5, Mid(dt(0)("公費分請求額").ToString(), 2, 1), IIf(Len(dt(0)("公費分請求額").ToString()) = 4, Left(dt(0)("公費分請求額").ToString(), 1), "")))
@@ -241,29 +270,6 @@ Partial Module 帳票様式第十作成
                 .Cells(xlExcel8, 142) = IIf(dt(0)("公費分本人負担月額").ToString() = 0, "", Right(dt(0)("公費分本人負担月額").ToString(), 1))
 
             End If
-
-            ' Each pass reaches row 50 + zz and column 112 + 3 * zzz. The loop therefore covers
-            ' rows 50 to 55 across columns 112, 115, ... 127, the public-expense digit boxes; zz =
-            ' 5, zzz = 5 lands on (55, 127).
-            For zz = 0 To 5
-                For zzz = 0 To 5
-                    If .Cells(50 + zz, 112 + zzz).ToString() <> "" Then
-                        .Cells(50 + zz, 112 + 3 * zzz) = ""
-                    End If
-                Next zzz
-            Next zz
-
-            ' 70 + 3 * zzzz for zzzz 0 to 5 gives columns 70 to 85, the same six boxes the 費用額合計
-            ' block fills. Moving that box on the sheet means changing both places.
-            For zzzz = 0 To 5
-                If .Cells(54, (70 + (3 * zzzz))).ToString() <> "" Then .Cells(54, (70 + (3 * zzzz))) = ""
-            Next zzzz
-
-            ' 88 + 3 * zzzz for zzzz 0 to 5 gives columns 88 to 103, the boxes of 保険分請求額; they
-            ' move together with that block.
-            For zzzz = 0 To 5
-                If .Cells(55, (88 + (3 * zzzz))).ToString() <> "" Then .Cells(55, (88 + (3 * zzzz))) = ""
-            Next zzzz
 
         End With
 
