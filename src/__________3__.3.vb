@@ -403,10 +403,10 @@ Partial Module 帳票様式第三複数公費3作成
             Next
             For x = 1 To 3
                 ' The 公費 unit total has five cells three columns apart, from column 95.
-                .Cells(32 + xlExcel8 * (x - 1), 95) = IIf(Len(tbl.Rows(0)("公費対象単位数合計").ToString) = 6, Left(tbl.Rows(0)("公費対象単位数合計").ToString, 1), "")
-                .Cells(32 + xlExcel8 * (x - 1), 98) = IIf(Len(tbl.Rows(0)("公費対象単位数合計").ToString) = 6, Mid(tbl.Rows(0)("公費対象単位数合計").ToString, 2, 1), IIf(Len(tbl.Rows(0)("公費対象単位数合計").ToString) = 5, Left(tbl.Rows(0)("公費対象単位数合計").ToString, 1), ""))
-                .Cells(32 + xlExcel8 * (x - 1), 101) = IIf(Len(tbl.Rows(0)("公費対象単位数合計").ToString) = 6, Mid(tbl.Rows(0)("公費対象単位数合計").ToString, 3, 1), IIf(Len(tbl.Rows(0)("公費対象単位数合計").ToString) = 5, Mid(tbl.Rows(0)("公費対象単位数合計").ToString, 2, 1), IIf(Len(tbl.Rows(0)("公費対象単位数合計").ToString) = 4, Left(tbl.Rows(0)("公費対象単位数合計").ToString, 1), "")))
-                .Cells(32 + xlExcel8 * (x - 1), 104) = IIf(Len(tbl.Rows(0)("公費対象単位数合計").ToString) = 6, Mid(tbl.Rows(0)("公費対象単位数合計").ToString, 4, 1), IIf(Len(tbl.Rows(0)("公費対象単位数合計").ToString) = 5, Mid(tbl.Rows(0)("公費対象単位数合計").ToString, 3, 1), IIf(Len(tbl.Rows(0)("公費対象単位数合計").ToString) = 4, Mid(tbl.Rows(0)("公費対象単位数合計").ToString, 2, 1), IIf(Len(tbl.Rows(0)("公費対象単位数合計").ToString) = 3, Left(tbl.Rows(0)("公費対象単位数合計").ToString, 1), ""))))
+                .Cells(32 + xlExcel8 * (x - 1), 95) = IIf(Len(tbl.Rows(0)("公費対象単位数合計").ToString) = 5, Left(tbl.Rows(0)("公費対象単位数合計").ToString, 1), "")
+                .Cells(32 + xlExcel8 * (x - 1), 98) = IIf(Len(tbl.Rows(0)("公費対象単位数合計").ToString) = 5, Mid(tbl.Rows(0)("公費対象単位数合計").ToString, 2, 1), IIf(Len(tbl.Rows(0)("公費対象単位数合計").ToString) = 4, Left(tbl.Rows(0)("公費対象単位数合計").ToString, 1), ""))
+                .Cells(32 + xlExcel8 * (x - 1), 101) = IIf(Len(tbl.Rows(0)("公費対象単位数合計").ToString) = 5, Mid(tbl.Rows(0)("公費対象単位数合計").ToString, 3, 1), IIf(Len(tbl.Rows(0)("公費対象単位数合計").ToString) = 4, Mid(tbl.Rows(0)("公費対象単位数合計").ToString, 2, 1), IIf(Len(tbl.Rows(0)("公費対象単位数合計").ToString) = 3, Left(tbl.Rows(0)("公費対象単位数合計").ToString, 1), "")))
+                .Cells(32 + xlExcel8 * (x - 1), 104) = IIf(Len(tbl.Rows(0)("公費対象単位数合計").ToString) = 5, Mid(tbl.Rows(0)("公費対象単位数合計").ToString, 4, 1), IIf(Len(tbl.Rows(0)("公費対象単位数合計").ToString) = 4, Mid(tbl.Rows(0)("公費対象単位数合計").ToString, 3, 1), IIf(Len(tbl.Rows(0)("公費対象単位数合計").ToString) = 3, Mid(tbl.Rows(0)("公費対象単位数合計").ToString, 2, 1), IIf(Len(tbl.Rows(0)("公費対象単位数合計").ToString) = 2, Left(tbl.Rows(0)("公費対象単位数合計").ToString, 1), ""))))
                 .Cells(32 + xlExcel8 * (x - 1), 107) = Right(tbl.Rows(0)("公費対象単位数合計").ToString, 1)
                 ' A total of 0 blanks the five cells instead of showing a lone 0. This step must
                 ' stay after the digit writes, because it overwrites them. The comparison converts
