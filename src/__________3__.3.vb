@@ -284,13 +284,12 @@ Partial Module 帳票様式第三複数公費3作成
 
 
             For x = 1 To 3
-                ' 保険給付率 is held as a fraction and scaled by 100 here. The multiplication converts
-                ' the text to a number, so the field must hold a number; an empty value fails that
-                ' conversion. 0.9 gives 90, written as empty, 9, 0. 1 gives 100, written as 1, 0,
-                ' 0.
-                .Cells(40 + xlExcel8 * (x - 1), 25) = IIf(tbl.Rows(0)("保険給付率").ToString * 100 = 100, 1, "")
-                .Cells(40 + xlExcel8 * (x - 1), 30) = IIf(tbl.Rows(0)("保険給付率").ToString * 100 < 100, Left(tbl.Rows(0)("保険給付率").ToString * 100, 1), 0)
-                .Cells(40 + xlExcel8 * (x - 1), 35) = Right(tbl.Rows(0)("保険給付率").ToString * 100, 1)
+                ' 保険給付率 is held as a fraction and scaled by 100 here, after Val converts the text
+                ' to a number (an empty value gives 0). 0.9 gives 90, written as empty, 9, 0. 1
+                ' gives 100, written as 1, 0, 0.
+                .Cells(40 + xlExcel8 * (x - 1), 25) = IIf(Val(tbl.Rows(0)("保険給付率").ToString) * 100 = 100, 1, "")
+                .Cells(40 + xlExcel8 * (x - 1), 30) = IIf(Val(tbl.Rows(0)("保険給付率").ToString) * 100 < 100, Left(Val(tbl.Rows(0)("保険給付率").ToString) * 100, 1), 0)
+                .Cells(40 + xlExcel8 * (x - 1), 35) = Right(Val(tbl.Rows(0)("保険給付率").ToString) * 100, 1)
 
                 ' Each block carries its own 公費 rate: block 1 takes 公費1給付率, block 2 公費2給付率 and
                 ' block 3 公費3給付率, while the insurance rate is the same in all three. These rates
@@ -347,9 +346,9 @@ Partial Module 帳票様式第三複数公費3作成
                     ' units, price 10.9 and rate 0.9: 1000 × 10.9 × (100 − 90) / 100 = 1090, minus
                     ' a charge of 0 gives 1090. A product such as 1090.7 is cut to 1090 before the
                     ' subtraction. A negative result keeps its minus sign, which then takes one of
-                    ' the six cells. All four fields must hold numbers, and the result must fit an
+                    ' the six cells. Val reads an empty field as 0, and the result must fit an
                     ' Integer.
-                    seikyuu = Int(tbl.Rows(0)("給付単位数保険分").ToString * tbl.Rows(0)("単位数単価").ToString * (100 - tbl.Rows(0)("保険給付率").ToString * 100) / 100) - tbl.Rows(0)("利用者負担額公費分").ToString
+                    seikyuu = Int(Val(tbl.Rows(0)("給付単位数保険分").ToString) * Val(tbl.Rows(0)("単位数単価").ToString) * (100 - Val(tbl.Rows(0)("保険給付率").ToString) * 100) / 100) - Val(tbl.Rows(0)("利用者負担額公費分").ToString)
 
                     .Cells(41 + xlExcel8 * (x - 1), 55) = IIf(Len(CStr(seikyuu)) = 6, Left(seikyuu, 1), "")
                     .Cells(41 + xlExcel8 * (x - 1), 60) = IIf(Len(CStr(seikyuu)) = 6, Mid(seikyuu, 2, 1), IIf(Len(CStr(seikyuu)) = 5, Left(seikyuu, 1), ""))
@@ -409,9 +408,9 @@ Partial Module 帳票様式第三複数公費3作成
                 .Cells(32 + xlExcel8 * (x - 1), 104) = IIf(Len(tbl.Rows(0)("公費対象単位数合計").ToString) = 5, Mid(tbl.Rows(0)("公費対象単位数合計").ToString, 4, 1), IIf(Len(tbl.Rows(0)("公費対象単位数合計").ToString) = 4, Mid(tbl.Rows(0)("公費対象単位数合計").ToString, 3, 1), IIf(Len(tbl.Rows(0)("公費対象単位数合計").ToString) = 3, Mid(tbl.Rows(0)("公費対象単位数合計").ToString, 2, 1), IIf(Len(tbl.Rows(0)("公費対象単位数合計").ToString) = 2, Left(tbl.Rows(0)("公費対象単位数合計").ToString, 1), ""))))
                 .Cells(32 + xlExcel8 * (x - 1), 107) = Right(tbl.Rows(0)("公費対象単位数合計").ToString, 1)
                 ' A total of 0 blanks the five cells instead of showing a lone 0. This step must
-                ' stay after the digit writes, because it overwrites them. The comparison converts
-                ' the text to a number, so an empty field raises an error here.
-                If tbl.Rows(0)("公費対象単位数合計").ToString = 0 Then
+                ' stay after the digit writes, because it overwrites them. Val reads an empty field
+                ' as 0, so it is blanked too.
+                If Val(tbl.Rows(0)("公費対象単位数合計").ToString) = 0 Then
                     .Cells(32 + xlExcel8 * (x - 1), 95) = ""
                     .Cells(32 + xlExcel8 * (x - 1), 98) = ""
                     .Cells(32 + xlExcel8 * (x - 1), 101) = ""
