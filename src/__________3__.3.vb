@@ -60,10 +60,17 @@ Partial Module 帳票様式第三複数公費3作成
         ' searches for 整理番号 0 instead of failing.
         da.SelectCommand.Parameters.AddWithValue("@整理番号", Val(提供サービス_実績フォロー.txt整理番号.Text))
         tbl = New DataTable
-        ' Everything below reads Rows(0). If no row matches, the first access raises an error
-        ' before any cell is written. If several rows match, only the first one the database
-        ' returns is used.
+        ' Everything below reads Rows(0). If no row matches, the workbook is closed unsaved and
+        ' Excel quits before any cell is written. If several rows match, only the first one the
+        ' database returns is used.
         da.Fill(tbl)
+        cn.Close()
+        If tbl.Rows.Count = 0 Then
+            objExcelBook.Close(False)
+            objExcel.Quit()
+            提供サービス_実績フォロー.Cursor = Cursors.Default
+            Exit Sub
+        End If
 
         With objExcelSheet
 
