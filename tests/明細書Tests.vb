@@ -194,7 +194,7 @@ Public Class 明細書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("明細四郎", "明細公費", "明細居宅", "明細老健", "明細三公", "明細訪介", "明細訪看", "明細短生", "明細短病", "明細病三", "明細療養", "明細療公", "明細特養", "明細特公", "明細老公", "明細GH", "明細特定",
-                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二", "明細四公", "明細四二公", "明細予看", "明細三二公", "明細七三", "明細予二", "明細五二", "明細予支", "明細四三公", "明細四二三公")
+                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二", "明細四公", "明細四二公", "明細予看", "明細三二公", "明細七三", "明細予二", "明細五二", "明細予支", "明細四三公", "明細四二三公", "a明細訪三", "a明細短公")
     End Sub
 
     Private Shared Sub 明細書を作る()
@@ -416,6 +416,22 @@ Public Class 明細書Tests
                 Assert.Equal("ケアプランさくら", 枠(ws, "CR83")) ' the plan office's name on copy 2's office-number row
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub 公費三つの訪問看護の明細書は二枚目と三枚目に公費2と公費3の請求額を書く()
+        Run(Sub()
+                利用者を登録("a明細訪三", "介護", "訪問看護", 3)
+                サービスを入力("131111", 7)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第二複数公費1）", "a明細訪三"))
+                Assert.Equal("2474", 枠(ws, "AG54", "AK54", "AO54", "AS54"))
+                ' 公費1 pays all the insurance leaves, so 保存 stores 公費2's and 公費3's claims (公費請求額21, 31) as 0:
+                ' pages 2 and 3, 64 and 128 rows down, leave them blank (they printed 20311, from the units without their price)
+                For Each r In {118, 182}
+                    Assert.Equal("", 枠(ws, "Y" & r, "AC" & r, "AG" & r, "AK" & r, "AO" & r, "AS" & r))
+                Next
+            End Sub)
+    End Sub
     <Fact>
     Public Sub 短期入所生活介護の明細書に単位数と請求額が入る()
         Run(Sub()
@@ -447,6 +463,21 @@ Public Class 明細書Tests
                 Assert.Equal("26783", 枠(ws, "AD41", "AI41", "AN41", "AS41", "AX41"))
                 Assert.Equal("2976", 枠(ws, "AI42", "AN42", "AS42", "AX42"))
                 Assert.Equal({29759, 26783, 0, 2976}, 請求書の金額())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費のある短期入所生活介護の明細書は公費対象単位数合計を五つの枠に書く()
+        Run(Sub()
+                利用者を登録("a明細短公", "介護", "短期入所生活介護", 1, 公費1と2を入れ替える:=True) ' 生活保護 (12), which covers 21*
+                サービスを入力("211111", 1)
+                サービスを入力("211121", 3)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第三複数公費）", "a明細短公"))
+                ' 620 + 687 × 3 = 2681 units, 公費 too, in the five boxes of row 32 on both copies (it printed 261)
+                For Each r In {32, 88}
+                    Assert.Equal("2681", 枠(ws, "CQ" & r, "CT" & r, "CW" & r, "CZ" & r, "DC" & r))
+                Next
             End Sub)
     End Sub
 
