@@ -211,7 +211,7 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
                 End If
             Next
 
-            ' In the first copy, row 53 gets a 0 in each source's ones cell. In the second copy,
+            ' In the first copy, row 53 gets a 0 in each used source's ones cell. In the second copy,
             ' row 117 is emptied.
             For i = 1 To 2
 
@@ -226,19 +226,19 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
 
                     End If
 
-                    If (IsDBNull(ds(0).Item("サービス種類2").ToString())) = False Then
+                    If (IsDBNull(ds(0).Item("サービス種類2"))) = False Then
 
                         .Cells(行数 + 3 - 0 + 64 * (i - 1), 69) = 0
 
                     End If
 
-                    If (IsDBNull(ds(0).Item("サービス種類3").ToString())) = False Then
+                    If (IsDBNull(ds(0).Item("サービス種類3"))) = False Then
 
                         .Cells(行数 + 3 - 0 + 64 * (i - 1), 93) = 0
 
                     End If
 
-                    If (IsDBNull(ds(0).Item("サービス種類4").ToString())) = False Then
+                    If (IsDBNull(ds(0).Item("サービス種類4"))) = False Then
 
                         .Cells(行数 + 3 - 0 + 64 * (i - 1), 117) = 0
 
