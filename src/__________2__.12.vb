@@ -262,21 +262,16 @@ Partial Module 帳票様式第二複数公費2作成
 
                         If Not IsDBNull(tab様式一(0)("公費請求額21").ToString) Then
 
-                            ' Each field here is a string that VB converts to a number when it is
-                            ' used, so all four fields must hold numeric text. Example: 給付単位数1
-                            ' 1000, 単位数単価1 10, 保険給付率 90 and 公費2給付率 100 give Int(10000 - 900 -
-                            ' 1000) = 8100.
-                            i公費2請求額 = Int(tab様式一(0)("給付単位数1").ToString * tab様式一(0)("単位数単価1").ToString - tab様式一(0)("給付単位数1").ToString * tab様式一(0)("保険給付率").ToString / 100 - tab様式一(0)("給付単位数1").ToString * tab様式一(0)("単位数単価1").ToString * (Val(tab様式一(0)("公費2給付率").ToString) - Val(tab様式一(0)("保険給付率").ToString)) / 100)
+                            ' 公費2's claim as the 保存 stored it, in the total columns 121 to 141 of row 118,
+                            ' as 公費請求額11 is in row 54.
+                            i公費2請求額 = Val(tab様式一(0)("公費請求額21").ToString)
 
-                            ' The units block below runs later in this same pass and writes row
-                            ' 118 columns 25 to 45 again. Its digits are the ones that end up in
-                            ' the saved file.
-                            .Cells(118, 25) = IIf(Len(CStr(i公費2請求額)) = 6, Left(i公費2請求額, 1), "")
-                            .Cells(118, 29) = IIf(Len(CStr(i公費2請求額)) = 6, Mid(i公費2請求額, 2, 1), IIf(Len(CStr(i公費2請求額)) = 5, Left(i公費2請求額, 1), ""))
-                            .Cells(118, 33) = IIf(Len(CStr(i公費2請求額)) = 6, Mid(i公費2請求額, 3, 1), IIf(Len(CStr(i公費2請求額)) = 5, Mid(i公費2請求額, 2, 1), IIf(Len(CStr(i公費2請求額)) = 4, Left(i公費2請求額, 1), "")))
-                            .Cells(118, 37) = IIf(Len(CStr(i公費2請求額)) = 6, Mid(i公費2請求額, 4, 1), IIf(Len(CStr(i公費2請求額)) = 5, Mid(i公費2請求額, 3, 1), IIf(Len(CStr(i公費2請求額)) = 4, Mid(i公費2請求額, 2, 1), IIf(Len(CStr(i公費2請求額)) = 3, Left(i公費2請求額, 1), ""))))
-                            .Cells(118, 41) = IIf(Len(CStr(i公費2請求額)) = 6, Mid(i公費2請求額, 5, 1), IIf(Len(CStr(i公費2請求額)) = 5, Mid(i公費2請求額, 4, 1), IIf(Len(CStr(i公費2請求額)) = 4, Mid(i公費2請求額, 3, 1), IIf(Len(CStr(i公費2請求額)) = 3, Mid(i公費2請求額, 2, 1), IIf(Len(CStr(i公費2請求額)) = 2, Left(i公費2請求額, 1), "")))))
-                            .Cells(118, 45) = IIf(i公費2請求額 = 0, "", Right(i公費2請求額, 1))
+                            .Cells(118, 121) = IIf(Len(CStr(i公費2請求額)) = 6, Left(i公費2請求額, 1), "")
+                            .Cells(118, 125) = IIf(Len(CStr(i公費2請求額)) = 6, Mid(i公費2請求額, 2, 1), IIf(Len(CStr(i公費2請求額)) = 5, Left(i公費2請求額, 1), ""))
+                            .Cells(118, 129) = IIf(Len(CStr(i公費2請求額)) = 6, Mid(i公費2請求額, 3, 1), IIf(Len(CStr(i公費2請求額)) = 5, Mid(i公費2請求額, 2, 1), IIf(Len(CStr(i公費2請求額)) = 4, Left(i公費2請求額, 1), "")))
+                            .Cells(118, 133) = IIf(Len(CStr(i公費2請求額)) = 6, Mid(i公費2請求額, 4, 1), IIf(Len(CStr(i公費2請求額)) = 5, Mid(i公費2請求額, 3, 1), IIf(Len(CStr(i公費2請求額)) = 4, Mid(i公費2請求額, 2, 1), IIf(Len(CStr(i公費2請求額)) = 3, Left(i公費2請求額, 1), ""))))
+                            .Cells(118, 137) = IIf(Len(CStr(i公費2請求額)) = 6, Mid(i公費2請求額, 5, 1), IIf(Len(CStr(i公費2請求額)) = 5, Mid(i公費2請求額, 4, 1), IIf(Len(CStr(i公費2請求額)) = 4, Mid(i公費2請求額, 3, 1), IIf(Len(CStr(i公費2請求額)) = 3, Mid(i公費2請求額, 2, 1), IIf(Len(CStr(i公費2請求額)) = 2, Left(i公費2請求額, 1), "")))))
+                            .Cells(118, 141) = IIf(i公費2請求額 = 0, "", Right(i公費2請求額, 1))
 
                         End If
                     End If
@@ -284,9 +279,9 @@ Partial Module 帳票様式第二複数公費2作成
 
                 If iiiii = 1 Then
 
-                    If Not IsDBNull(tab様式一(0)("サービス種類2").ToString) Then .Cells(54 + 64 * (iiiii - 1), 69) = 0
-                    If Not IsDBNull(tab様式一(0)("サービス種類3").ToString) Then .Cells(54 + 64 * (iiiii - 1), 93) = 0
-                    If Not IsDBNull(tab様式一(0)("サービス種類4").ToString) Then .Cells(54 + 64 * (iiiii - 1), 117) = 0
+                    If Not IsDBNull(tab様式一(0)("サービス種類2")) Then .Cells(54 + 64 * (iiiii - 1), 69) = 0
+                    If Not IsDBNull(tab様式一(0)("サービス種類3")) Then .Cells(54 + 64 * (iiiii - 1), 93) = 0
+                    If Not IsDBNull(tab様式一(0)("サービス種類4")) Then .Cells(54 + 64 * (iiiii - 1), 117) = 0
 
                     ' The fund-1 claim goes right-aligned into columns 121 to 141 of row 54. A
                     ' stored 0 leaves the last cell blank.
