@@ -387,7 +387,7 @@ Partial Module 帳票サービス提供証明書6複数公費2作成
                 ' so that form's text boxes are read here.
                 If jjj = 1 Then
                     If 利用者登録.txt公費1受給者番号.Text <> "" Then
-                        If Not IsDBNull(mydatatable(0)("公費1給付率").ToString) Then
+                        If Not IsDBNull(mydatatable(0)("公費1給付率")) Then
                             ' Like the insurance rate, the public rates are stored as
                             ' percentages and are not multiplied by 100. For example, 100 fills 1,
                             ' 0, 0 and 90 fills blank, 9, 0.
@@ -401,7 +401,7 @@ Partial Module 帳票サービス提供証明書6複数公費2作成
 
                 If jjj = 2 Then
                     If 利用者登録.txt公費2受給者番号.Text <> "" Then
-                        If Not IsDBNull(mydatatable(0)("公費2給付率").ToString) Then
+                        If Not IsDBNull(mydatatable(0)("公費2給付率")) Then
                             .Cells(51 + (64 * (jjj - 1)), 55) = IIf(mydatatable(0)("公費2給付率").ToString = 100, 1, "")
                             .Cells(51 + (64 * (jjj - 1)), 60) = IIf(mydatatable(0)("公費2給付率").ToString < 100, Left(mydatatable(0)("公費2給付率").ToString, 1), 0)
                             .Cells(51 + (64 * (jjj - 1)), 65) = Right(mydatatable(0)("公費2給付率").ToString, 1)
