@@ -194,7 +194,7 @@ Public Class 明細書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("明細四郎", "明細公費", "明細居宅", "明細老健", "明細三公", "明細訪介", "明細訪看", "明細短生", "明細短病", "明細病三", "明細療養", "明細療公", "明細特養", "明細特公", "明細老公", "明細GH", "明細特定",
-                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二", "明細四公", "明細四二公", "明細予看", "明細三二公", "明細七三", "明細予二", "明細五二", "明細予支", "明細四三公", "明細四二三公", "a明細訪三", "a明細短公")
+                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二", "明細四公", "明細四二公", "明細予看", "明細三二公", "明細七三", "明細予二", "明細五二", "明細予支", "明細四三公", "明細四二三公", "a明細訪三", "a明細短公", "c療養特定", "c福祉特定")
     End Sub
 
     Private Shared Sub 明細書を作る()
@@ -555,6 +555,51 @@ Public Class 明細書Tests
                 Assert.Equal({"4487", "4487"}, {枠(ws, "BY23", "CB23", "CE23", "CH23"), 枠(ws, "BY81", "CB81", "CE81", "CH81")}) ' the line's units on both copies
                 ' 公費 51 covers 療養施設: Int(4487 × 10.90 × 10 / 100)
                 Assert.Equal("4890", 枠(ws, "BM46", "BR46", "BW46", "CB46"))
+            End Sub)
+    End Sub
+
+    ''' <summary>利用者登録's 負担限度 screen: one 特定入所者 line at 1380 yen a day, 390 the limit, 10 days.</summary>
+    Private Shared Sub 特定入所者を入力()
+        Dim r = Global.VALLATO.My.MyProject.Forms.利用者登録
+        r.Show()
+        r.TabControl1.SelectedIndex = 0
+        Pump()
+        r.cmd負担限度表示.PerformClick()
+        Pump()
+        Dim t = Global.VALLATO.My.MyProject.Forms.特定入所者介護サービス費
+        t.Controls("txt費用単価1").Text = "1380"
+        t.Controls("txt負担限度額1").Text = "390"
+        t.Controls("txt日数1").Text = "10"
+        t.btn戻る.PerformClick()
+        Pump()
+    End Sub
+
+    <Fact>
+    Public Sub 介護老人療養施設の明細書は特定入所者の費用額合計と保険分請求額を消さない()
+        Run(Sub()
+                利用者を登録("c療養特定", "介護", "介護老人療養施設", 0)
+                サービスを入力("531111", 7)
+                特定入所者を入力()
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("施設サービス介護給付費明細書（様式第十）", "c療養特定"))
+                ' 特定入所者介護サービス費: cost 1380 × 10, insurance (1380 − 390) × 10
+                Assert.Equal("13800", 枠(ws, "BR54", "BU54", "BX54", "CA54", "CD54", "CG54"))
+                Assert.Equal("9900", 枠(ws, "CJ55", "CM55", "CP55", "CS55", "CV55", "CY55"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 介護老人福祉施設の明細書は特定入所者の五桁の費用額を一桁ずつ書く()
+        Run(Sub()
+                利用者を登録("c福祉特定", "介護", "介護老人福祉施設", 0)
+                サービスを入力("511111", 10)
+                特定入所者を入力()
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("施設サービス介護給付費明細書（様式第八）", "c福祉特定"))
+                ' 特定入所者介護サービス費, line and total: cost 1380 × 10, insurance (1380 − 390) × 10
+                Assert.Equal("13800", 枠(ws, "BU42", "BX42", "CA42", "CD42", "CG42", "CJ42"))
+                Assert.Equal("9900", 枠(ws, "CM42", "CP42", "CS42", "CV42", "CY42", "DB42"))
+                Assert.Equal("13800", 枠(ws, "BU46", "BX46", "CA46", "CD46", "CG46", "CJ46"))
             End Sub)
     End Sub
 
