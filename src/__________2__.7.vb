@@ -200,14 +200,14 @@ Partial Module 帳票様式第九複数公費2作成
                                                             IIf(Len(dt(0)("費用額1").ToString) = 4, Left(dt(0)("費用額1").ToString, 1), "")))
 
                     .Cells(55 + 61 * (k - 1), 79) = IIf(Len(dt(0)("費用額1").ToString) = 6, Mid(dt(0)("費用額1").ToString, 4, 1), _
-                                                               IIf(Len(dt(0)("費用額1").ToString) = 5, Mid(dt(0)("費用額1").ToString, 4, 1), _
-                                                                   IIf(Len(dt(0)("費用額1").ToString) = 4, Mid(dt(0)("費用額1").ToString, 3, 1), _
+                                                               IIf(Len(dt(0)("費用額1").ToString) = 5, Mid(dt(0)("費用額1").ToString, 3, 1), _
+                                                                   IIf(Len(dt(0)("費用額1").ToString) = 4, Mid(dt(0)("費用額1").ToString, 2, 1), _
                                                                        IIf(Len(dt(0)("費用額1").ToString) = 3, Left(dt(0)("費用額1").ToString, 1), ""))))
 
                     .Cells(55 + 61 * (k - 1), 82) = IIf(Len(dt(0)("費用額1").ToString) = 6, Mid(dt(0)("費用額1").ToString, 5, 1), _
                                                                IIf(Len(dt(0)("費用額1").ToString) = 5, Mid(dt(0)("費用額1").ToString, 4, 1), _
                                                                    IIf(Len(dt(0)("費用額1").ToString) = 4, Mid(dt(0)("費用額1").ToString, 3, 1), _
-                                                                       IIf(Len(dt(0)("費用額1").ToString) = 3, Mid(dt(0)("費用額1").ToString, 3, 1), _
+                                                                       IIf(Len(dt(0)("費用額1").ToString) = 3, Mid(dt(0)("費用額1").ToString, 2, 1), _
                                                                            IIf(Len(dt(0)("費用額1").ToString) = 2, Left(dt(0)("費用額1").ToString, 1), "")))))
 
                     .Cells(55 + 61 * (k - 1), 85) = IIf(dt(0)("費用額1").ToString = 0, "", Right(dt(0)("費用額1").ToString, 1))
@@ -226,14 +226,14 @@ Partial Module 帳票様式第九複数公費2作成
                                                             IIf(Len(dt(0)("費用額2").ToString) = 4, Left(dt(0)("費用額2").ToString, 1), "")))
 
                     .Cells(56 + 61 * (k - 1), 79) = IIf(Len(dt(0)("費用額2").ToString) = 6, Mid(dt(0)("費用額2").ToString, 4, 1), _
-                                                               IIf(Len(dt(0)("費用額2").ToString) = 5, Mid(dt(0)("費用額2").ToString, 4, 1), _
-                                                                   IIf(Len(dt(0)("費用額2").ToString) = 4, Mid(dt(0)("費用額2").ToString, 3, 1), _
+                                                               IIf(Len(dt(0)("費用額2").ToString) = 5, Mid(dt(0)("費用額2").ToString, 3, 1), _
+                                                                   IIf(Len(dt(0)("費用額2").ToString) = 4, Mid(dt(0)("費用額2").ToString, 2, 1), _
                                                                        IIf(Len(dt(0)("費用額2").ToString) = 3, Left(dt(0)("費用額2").ToString, 1), ""))))
 
                     .Cells(56 + 61 * (k - 1), 82) = IIf(Len(dt(0)("費用額2").ToString) = 6, Mid(dt(0)("費用額2").ToString, 5, 1), _
                                                                IIf(Len(dt(0)("費用額2").ToString) = 5, Mid(dt(0)("費用額2").ToString, 4, 1), _
                                                                    IIf(Len(dt(0)("費用額2").ToString) = 4, Mid(dt(0)("費用額2").ToString, 3, 1), _
-                                                                       IIf(Len(dt(0)("費用額2").ToString) = 3, Mid(dt(0)("費用額2").ToString, 3, 1), _
+                                                                       IIf(Len(dt(0)("費用額2").ToString) = 3, Mid(dt(0)("費用額2").ToString, 2, 1), _
                                                                            IIf(Len(dt(0)("費用額2").ToString) = 2, Left(dt(0)("費用額2").ToString, 1), "")))))
 
                     .Cells(56 + 61 * (k - 1), 85) = IIf(dt(0)("費用額2").ToString = 0, "", Right(dt(0)("費用額2").ToString, 1))
@@ -280,14 +280,14 @@ Partial Module 帳票様式第九複数公費2作成
                                                             IIf(Len(dt(0)("保険分1").ToString) = 4, Left(dt(0)("保険分1").ToString, 1), "")))
 
                     .Cells(55 + 61 * (k - 1), 97) = IIf(Len(dt(0)("保険分1").ToString) = 6, Mid(dt(0)("保険分1").ToString, 4, 1), _
-                                                               IIf(Len(dt(0)("保険分1").ToString) = 5, Mid(dt(0)("保険分1").ToString, 4, 1), _
-                                                                   IIf(Len(dt(0)("保険分1").ToString) = 4, Mid(dt(0)("保険分1").ToString, 3, 1), _
+                                                               IIf(Len(dt(0)("保険分1").ToString) = 5, Mid(dt(0)("保険分1").ToString, 3, 1), _
+                                                                   IIf(Len(dt(0)("保険分1").ToString) = 4, Mid(dt(0)("保険分1").ToString, 2, 1), _
                                                                        IIf(Len(dt(0)("保険分1").ToString) = 3, Left(dt(0)("保険分1").ToString, 1), ""))))
 
                     .Cells(55 + 61 * (k - 1), 100) = IIf(Len(dt(0)("保険分1").ToString) = 6, Mid(dt(0)("保険分1").ToString, 5, 1), _
                                                                IIf(Len(dt(0)("保険分1").ToString) = 5, Mid(dt(0)("保険分1").ToString, 4, 1), _
                                                                    IIf(Len(dt(0)("保険分1").ToString) = 4, Mid(dt(0)("保険分1").ToString, 3, 1), _
-                                                                       IIf(Len(dt(0)("保険分1").ToString) = 3, Mid(dt(0)("保険分1").ToString, 3, 1), _
+                                                                       IIf(Len(dt(0)("保険分1").ToString) = 3, Mid(dt(0)("保険分1").ToString, 2, 1), _
                                                                            IIf(Len(dt(0)("保険分1").ToString) = 2, Left(dt(0)("保険分1").ToString, 1), "")))))
 
                     .Cells(55 + 61 * (k - 1), 103) = IIf(dt(0)("保険分1").ToString = 0, "", Right(dt(0)("保険分1").ToString, 1))
@@ -302,14 +302,14 @@ Partial Module 帳票様式第九複数公費2作成
                                                             IIf(Len(dt(0)("保険分2").ToString) = 4, Left(dt(0)("保険分2").ToString, 1), "")))
 
                     .Cells(56 + 61 * (k - 1), 97) = IIf(Len(dt(0)("保険分2").ToString) = 6, Mid(dt(0)("保険分2").ToString, 4, 1), _
-                                                               IIf(Len(dt(0)("保険分2").ToString) = 5, Mid(dt(0)("保険分2").ToString, 4, 1), _
-                                                                   IIf(Len(dt(0)("保険分2").ToString) = 4, Mid(dt(0)("保険分2").ToString, 3, 1), _
+                                                               IIf(Len(dt(0)("保険分2").ToString) = 5, Mid(dt(0)("保険分2").ToString, 3, 1), _
+                                                                   IIf(Len(dt(0)("保険分2").ToString) = 4, Mid(dt(0)("保険分2").ToString, 2, 1), _
                                                                        IIf(Len(dt(0)("保険分2").ToString) = 3, Left(dt(0)("保険分2").ToString, 1), ""))))
 
                     .Cells(56 + 61 * (k - 1), 100) = IIf(Len(dt(0)("保険分2").ToString) = 6, Mid(dt(0)("保険分2").ToString, 5, 1), _
                                                                IIf(Len(dt(0)("保険分2").ToString) = 5, Mid(dt(0)("保険分2").ToString, 4, 1), _
                                                                    IIf(Len(dt(0)("保険分2").ToString) = 4, Mid(dt(0)("保険分2").ToString, 3, 1), _
-                                                                       IIf(Len(dt(0)("保険分2").ToString) = 3, Mid(dt(0)("保険分2").ToString, 3, 1), _
+                                                                       IIf(Len(dt(0)("保険分2").ToString) = 3, Mid(dt(0)("保険分2").ToString, 2, 1), _
                                                                            IIf(Len(dt(0)("保険分2").ToString) = 2, Left(dt(0)("保険分2").ToString, 1), "")))))
 
                     .Cells(56 + 61 * (k - 1), 103) = IIf(dt(0)("保険分2").ToString = 0, "", Right(dt(0)("保険分2").ToString, 1))
