@@ -365,18 +365,16 @@ Partial Module 帳票様式第八複数公費2作成
                     .Cells(47 + 54 * (p - 1), 106) = ""
                 End If
             Next
-            ' The rate is printed on row 50 (row 104 on the second copy). Its text is multiplied
-            ' by 100 to give a percentage, so 0.5 becomes 50 and columns 27, 31 and 35 get 5, 0
-            ' and 0.
+            ' The rate is printed on row 50 (row 104 on the second copy) as a percentage to one
+            ' decimal place, tens, ones and tenths in columns 27, 31 and 35, so 0.5 gives 5, 0
+            ' and 0, and 0.25 gives 2, 5 and 0.
             For s = 1 To 2
                 If IsDBNull(ObjDT12(0).Item("軽減率").ToString) = False Then
                     ' Column 23 gets "1" only when the rate is exactly 1.
                     .Cells(50 + 54 * (s - 1), 23) = IIf(ObjDT12(0).Item("軽減率").ToString = 1, "1", "")
-                    .Cells(50 + 54 * (s - 1), 27) = IIf(ObjDT12(0).Item("軽減率").ToString = 0, "", Left(ObjDT12(0).Item("軽減率").ToString * 100, 1))
-                    ' No zero check is needed here: for a rate of 0 the product is "0", and Mid
-                    ' from position 2 is already empty.
-                    .Cells(50 + 54 * (s - 1), 31) = Mid(ObjDT12(0).Item("軽減率").ToString * 100, 2, 1)
-                    .Cells(50 + 54 * (s - 1), 35) = IIf(ObjDT12(0).Item("軽減率").ToString = 0, "", Right(ObjDT12(0).Item("軽減率").ToString * 100, 1))
+                    .Cells(50 + 54 * (s - 1), 27) = IIf(ObjDT12(0).Item("軽減率").ToString = 0, "", Mid(Format(ObjDT12(0).Item("軽減率").ToString * 100, "000.0"), 2, 1))
+                    .Cells(50 + 54 * (s - 1), 31) = IIf(ObjDT12(0).Item("軽減率").ToString = 0, "", Mid(Format(ObjDT12(0).Item("軽減率").ToString * 100, "000.0"), 3, 1))
+                    .Cells(50 + 54 * (s - 1), 35) = IIf(ObjDT12(0).Item("軽減率").ToString = 0, "", Right(Format(ObjDT12(0).Item("軽減率").ToString * 100, "000.0"), 1))
                 End If
             Next
         End With
