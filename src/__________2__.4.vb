@@ -65,15 +65,15 @@ Partial Module 帳票様式第三複数公費2作成
             ' Each of the five loops writes the same values twice: first at row 53 or 54, then
             ' again xlExcel8 rows lower. A layout change must move both blocks.
             For i As Integer = 1 To 2 Step 1
-                ' The rate is written as its value times 100, one character per cell. For 0.5 the
-                ' text "50" gives 5 in column 27, 0 in column 31 and 0 in column 35. A rate of 0
-                ' leaves all three cells empty.
+                ' The rate is written as a percentage to one decimal place, one digit per cell:
+                ' tens, ones and tenths. For 0.5, 50.0 gives 5 in column 27, 0 in column 31 and 0
+                ' in column 35. A rate of 0 leaves all three cells empty.
                 If IsDBNull(dtData(0)("軽減率").ToString()) = False Then
                     ' Column 23 gets "1" only when the rate is exactly 1.
                     .Cells(53 + xlExcel8 * (i - 1), 23) = IIf(CDbl(dtData(0)("軽減率").ToString()) = 1, "1", "")
-                    .Cells(53 + xlExcel8 * (i - 1), 27) = IIf(CDbl(dtData(0)("軽減率").ToString()) = 0, "", Left(CDbl(dtData(0)("軽減率").ToString()) * 100, 1))
-                    .Cells(53 + xlExcel8 * (i - 1), 31) = Mid(CDbl(dtData(0)("軽減率").ToString()) * 100, 2, 1)
-                    .Cells(53 + xlExcel8 * (i - 1), 35) = IIf(CDbl(dtData(0)("軽減率").ToString()) = 0, "", Right(CDbl(dtData(0)("軽減率").ToString()) * 100, 1))
+                    .Cells(53 + xlExcel8 * (i - 1), 27) = IIf(CDbl(dtData(0)("軽減率").ToString()) = 0, "", Mid(Format(CDbl(dtData(0)("軽減率").ToString()) * 100, "000.0"), 2, 1))
+                    .Cells(53 + xlExcel8 * (i - 1), 31) = IIf(CDbl(dtData(0)("軽減率").ToString()) = 0, "", Mid(Format(CDbl(dtData(0)("軽減率").ToString()) * 100, "000.0"), 3, 1))
+                    .Cells(53 + xlExcel8 * (i - 1), 35) = IIf(CDbl(dtData(0)("軽減率").ToString()) = 0, "", Right(Format(CDbl(dtData(0)("軽減率").ToString()) * 100, "000.0"), 1))
                 End If
             Next
 
