@@ -412,15 +412,13 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
             For intO = 1 To 2
                 If Not IsDBNull(ds(0)("軽減率").ToString) Then
                     ' 軽減率 is read as a fraction. Column 23 gets '1' only when the rate equals 1,
-                    ' and the text of the rate times 100 is then cut into columns 27, 31 and 35.
-                    ' Example: rate 1 gives 23='1', and 100 gives 27='1', 31='0', 35='0'. Rate 0
-                    ' leaves all four cells blank.
+                    ' and the rate times 100, to one decimal place, goes into columns 27, 31 and 35
+                    ' (tens, ones, tenths). Example: rate 1 gives 23='1', 27='0', 31='0', 35='0';
+                    ' 0.25 gives 27='2', 31='5', 35='0'. Rate 0 leaves all four cells blank.
                     .Cells(50 + (54 * (intO - 1)), 23) = IIf(ds(0)("軽減率").ToString = 1, "1", "")            '1
-                    .Cells(50 + (54 * (intO - 1)), 27) = IIf(ds(0)("軽減率").ToString = 0, "", Left(ds(0)("軽減率").ToString * 100, 1))    '◎
-                    ' This cell has no zero check. For a one-character product such as 0, Mid
-                    ' returns empty text, so the cell is blank anyway.
-                    .Cells(50 + (54 * (intO - 1)), 31) = Mid(ds(0)("軽減率").ToString * 100, 2, 1)      '5
-                    .Cells(50 + (54 * (intO - 1)), 35) = IIf(ds(0)("軽減率").ToString = 0, "", Right(ds(0)("軽減率").ToString * 100, 1))   '◎
+                    .Cells(50 + (54 * (intO - 1)), 27) = IIf(ds(0)("軽減率").ToString = 0, "", Mid(Format(ds(0)("軽減率").ToString * 100, "000.0"), 2, 1))    '◎
+                    .Cells(50 + (54 * (intO - 1)), 31) = IIf(ds(0)("軽減率").ToString = 0, "", Mid(Format(ds(0)("軽減率").ToString * 100, "000.0"), 3, 1))      '5
+                    .Cells(50 + (54 * (intO - 1)), 35) = IIf(ds(0)("軽減率").ToString = 0, "", Right(Format(ds(0)("軽減率").ToString * 100, "000.0"), 1))   '◎
                 End If
             Next intO
         End With
