@@ -330,12 +330,12 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
                     ' The rate is stored as a fraction and shown as a percentage. A rate of 1 puts
                     ' "1" in column 23, and any other rate leaves column 23 blank.
                     .Cells(57 + (62 * (myA - 1)), 23).Value = IIf(CDbl(objTable.Rows(0)("軽減率").ToString) = 1, "1", "")
-                    ' The value times 100 is split as a string. For 0.25, columns 27, 31 and 35
-                    ' get 2, 5 and 5. For 1, they get 1, 0 and 0. For 0, columns 27 and 35 are
-                    ' blank, and column 31 is blank because Mid finds no second character.
-                    .Cells(57 + (62 * (myA - 1)), 27).Value = IIf(CDbl(objTable.Rows(0)("軽減率").ToString) = 0, "", Microsoft.VisualBasic.Left(CDbl(objTable.Rows(0)("軽減率").ToString) * 100, 1))
-                    .Cells(57 + (62 * (myA - 1)), 31) = Microsoft.VisualBasic.Mid(CDbl(objTable.Rows(0)("軽減率").ToString) * 100, 2, 1)
-                    .Cells(57 + (62 * (myA - 1)), 35).Value = IIf(CDbl(objTable.Rows(0)("軽減率").ToString) = 0, "", Microsoft.VisualBasic.Right(CDbl(objTable.Rows(0)("軽減率").ToString) * 100, 1))
+                    ' The value times 100, to one decimal place, is split as a string: tens, ones
+                    ' and tenths. For 0.25, columns 27, 31 and 35 get 2, 5 and 0. For 1, they get
+                    ' 0, 0 and 0. For 0, all three are blank.
+                    .Cells(57 + (62 * (myA - 1)), 27).Value = IIf(CDbl(objTable.Rows(0)("軽減率").ToString) = 0, "", Microsoft.VisualBasic.Mid(Format(CDbl(objTable.Rows(0)("軽減率").ToString) * 100, "000.0"), 2, 1))
+                    .Cells(57 + (62 * (myA - 1)), 31) = IIf(CDbl(objTable.Rows(0)("軽減率").ToString) = 0, "", Microsoft.VisualBasic.Mid(Format(CDbl(objTable.Rows(0)("軽減率").ToString) * 100, "000.0"), 3, 1))
+                    .Cells(57 + (62 * (myA - 1)), 35).Value = IIf(CDbl(objTable.Rows(0)("軽減率").ToString) = 0, "", Microsoft.VisualBasic.Right(Format(CDbl(objTable.Rows(0)("軽減率").ToString) * 100, "000.0"), 1))
                 End If
             Next
 
