@@ -37,11 +37,11 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
                 If IsDBNull(データセット(0)("軽減率").ToString) = False Then
                     .Cells(53 + xlExcel8 * (u - 1), 23).Value = IIf(データセット(0)("軽減率").ToString = 1, "1", "")
                     ' The rate string is multiplied by 100 through implicit numeric conversion
-                    ' before its digits are taken. For "0.25" this gives 25, so column 27 gets "2"
-                    ' and column 35 gets "5".
-                    .Cells(53 + xlExcel8 * (u - 1), 27).Value = IIf(データセット(0)("軽減率").ToString = 0, "", Left(データセット(0)("軽減率").ToString * 100, 1))
-                    .Cells(53 + xlExcel8 * (u - 1), 31) = Mid(データセット(0)("軽減率").ToString * 100, 2, 1)
-                    .Cells(53 + xlExcel8 * (u - 1), 35).Value = IIf(データセット(0)("軽減率").ToString = 0, "", Right(データセット(0)("軽減率").ToString * 100, 1))
+                    ' before its digits, to one decimal place, are taken. For "0.25" this gives
+                    ' 25.0, so columns 27, 31 and 35 get "2", "5" and "0".
+                    .Cells(53 + xlExcel8 * (u - 1), 27).Value = IIf(データセット(0)("軽減率").ToString = 0, "", Mid(Format(データセット(0)("軽減率").ToString * 100, "000.0"), 2, 1))
+                    .Cells(53 + xlExcel8 * (u - 1), 31) = IIf(データセット(0)("軽減率").ToString = 0, "", Mid(Format(データセット(0)("軽減率").ToString * 100, "000.0"), 3, 1))
+                    .Cells(53 + xlExcel8 * (u - 1), 35).Value = IIf(データセット(0)("軽減率").ToString = 0, "", Right(Format(データセット(0)("軽減率").ToString * 100, "000.0"), 1))
 
                 End If
             Next
