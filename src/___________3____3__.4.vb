@@ -64,11 +64,11 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
             For i As Integer = 1 To 3 Step 1
                 If Not IsDBNull(MyDS.Rows(0).Item("軽減率").ToString) Then
                     .Cells(53 + 56 * (i - 1), 23).Value = IIf(MyDS.Rows(0).Item("軽減率").ToString = 1, "1", "")
-                    ' The rate is multiplied by 100 and its digits are split over columns 27, 31
-                    ' and 35. A zero rate blanks columns 27 and 35.
-                    .Cells(53 + 56 * (i - 1), 27).Value = IIf(MyDS.Rows(0).Item("軽減率").ToString = 0, "", Left(MyDS.Rows(0).Item("軽減率").ToString * 100, 1))
-                    .Cells(53 + 56 * (i - 1), 31) = Mid(MyDS.Rows(0).Item("軽減率").ToString * 100, 2, 1)
-                    .Cells(53 + 56 * (i - 1), 35).Value = IIf(MyDS.Rows(0).Item("軽減率").ToString = 0, "", Right(MyDS.Rows(0).Item("軽減率").ToString * 100, 1))
+                    ' The rate is multiplied by 100 and its digits, to one decimal place, are split
+                    ' over columns 27, 31 and 35. A zero rate blanks all three.
+                    .Cells(53 + 56 * (i - 1), 27).Value = IIf(MyDS.Rows(0).Item("軽減率").ToString = 0, "", Mid(Format(MyDS.Rows(0).Item("軽減率").ToString * 100, "000.0"), 2, 1))
+                    .Cells(53 + 56 * (i - 1), 31) = IIf(MyDS.Rows(0).Item("軽減率").ToString = 0, "", Mid(Format(MyDS.Rows(0).Item("軽減率").ToString * 100, "000.0"), 3, 1))
+                    .Cells(53 + 56 * (i - 1), 35).Value = IIf(MyDS.Rows(0).Item("軽減率").ToString = 0, "", Right(Format(MyDS.Rows(0).Item("軽減率").ToString * 100, "000.0"), 1))
                 End If
             Next
 
