@@ -173,13 +173,13 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
             For I = 1 To 2
                 If IsDBNull(dtbPasori.Rows(0)("軽減率").ToString) = False Then
                     ' 軽減率 is held as a fraction and is multiplied by 100 before its digits are
-                    ' taken, which relies on the text converting back to a number. Column 23 gets
-                    ' "1" only when the rate equals 1. A rate of 0 leaves columns 27, 31 and 35
-                    ' blank.
+                    ' taken, to one decimal place (tens, ones and tenths in columns 27, 31 and 35),
+                    ' which relies on the text converting back to a number. Column 23 gets "1" only
+                    ' when the rate equals 1. A rate of 0 leaves columns 27, 31 and 35 blank.
                     .Cells(53 + (I - 1) * 62, 23) = IIf(dtbPasori.Rows(0)("軽減率").ToString = 1, "1", "")
-                    .Cells(53 + (I - 1) * 62, 27) = IIf(dtbPasori.Rows(0)("軽減率").ToString = 0, "", Left(dtbPasori.Rows(0)("軽減率").ToString * 100, 1))
-                    .Cells(53 + (I - 1) * 62, 31) = Mid(dtbPasori.Rows(0)("軽減率").ToString * 100, 2, 1)
-                    .Cells(53 + (I - 1) * 62, 35) = IIf(dtbPasori.Rows(0)("軽減率").ToString = 0, "", Microsoft.VisualBasic.Right(dtbPasori.Rows(0)("軽減率").ToString * 100, 1))
+                    .Cells(53 + (I - 1) * 62, 27) = IIf(dtbPasori.Rows(0)("軽減率").ToString = 0, "", Mid(Format(dtbPasori.Rows(0)("軽減率").ToString * 100, "000.0"), 2, 1))
+                    .Cells(53 + (I - 1) * 62, 31) = IIf(dtbPasori.Rows(0)("軽減率").ToString = 0, "", Mid(Format(dtbPasori.Rows(0)("軽減率").ToString * 100, "000.0"), 3, 1))
+                    .Cells(53 + (I - 1) * 62, 35) = IIf(dtbPasori.Rows(0)("軽減率").ToString = 0, "", Microsoft.VisualBasic.Right(Format(dtbPasori.Rows(0)("軽減率").ToString * 100, "000.0"), 1))
                 End If
             Next
 
