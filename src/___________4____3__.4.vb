@@ -281,13 +281,13 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
 
                 '軽減率
                 sheet.Cells(53 + (62 * (intFor_軽減率 - 1)), 23) = IIf(ds.Rows(0)("軽減率").ToString = 1, "1", "") '一位
-                ' The rate is multiplied by 100 as a number, then split as text. Example: 0.125
-                ' becomes "12.5", so column 27 gets "1", 31 gets "2" and 35 gets "5". A rate of 1
-                ' becomes "100", giving "1" in 23, "1" in 27, "0" in 31 and "0" in 35. A rate of 0
-                ' leaves all four cells blank.
-                sheet.Cells(53 + (62 * (intFor_軽減率 - 1)), 27) = IIf(ds.Rows(0)("軽減率").ToString = 0, "", Left((ds.Rows(0)("軽減率").ToString * 100), 1)) '‘.’の前の数字
-                sheet.Cells(53 + (62 * (intFor_軽減率 - 1)), 31) = Mid((ds.Rows(0)("軽減率").ToString * 100), 2, 1) '第一小数点以下
-                sheet.Cells(53 + (62 * (intFor_軽減率 - 1)), 35) = IIf(ds.Rows(0)("軽減率").ToString = 0, "", Right((ds.Rows(0)("軽減率").ToString * 100), 1)) '第二小数点以下
+                ' The rate is multiplied by 100 as a number, then split as text to one decimal
+                ' place. Example: 0.125 becomes "012.5", so column 27 gets "1", 31 gets "2" and 35
+                ' gets "5". A rate of 1 becomes "100.0", giving "1" in 23 and "0" in 27, 31 and 35.
+                ' A rate of 0 leaves all four cells blank.
+                sheet.Cells(53 + (62 * (intFor_軽減率 - 1)), 27) = IIf(ds.Rows(0)("軽減率").ToString = 0, "", Mid(Format((ds.Rows(0)("軽減率").ToString * 100), "000.0"), 2, 1)) '十の位
+                sheet.Cells(53 + (62 * (intFor_軽減率 - 1)), 31) = IIf(ds.Rows(0)("軽減率").ToString = 0, "", Mid(Format((ds.Rows(0)("軽減率").ToString * 100), "000.0"), 3, 1)) '‘.’の前の数字
+                sheet.Cells(53 + (62 * (intFor_軽減率 - 1)), 35) = IIf(ds.Rows(0)("軽減率").ToString = 0, "", Right(Format((ds.Rows(0)("軽減率").ToString * 100), "000.0"), 1)) '第一小数点以下
 
             End If
 
