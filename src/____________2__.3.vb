@@ -156,15 +156,14 @@ Partial Module 帳票様式第三の二複数公費2作成
 
       For 減額割合 As Integer = 1 To 2
         If IsDBNull(dt(0)("軽減率").ToString) = False Then
-          ' The rate is stored as a fraction and printed as its value times 100, split into
-          ' characters. A rate of 1 becomes "100", giving "1", "0", "0" in columns 27, 31 and 35,
-          ' and column 23 also gets "1".
+          ' The rate is stored as a fraction and printed as its value times 100 to one decimal
+          ' place, split into characters. A rate of 1 becomes "100.0", giving "1" in column 23 and
+          ' "0", "0", "0" in columns 27, 31 and 35.
           .Cells(53 + 62 * (減額割合 - 1), 23) = IIf(CDbl(dt(0)("軽減率").ToString) = 1, "1", "")
-          ' With a zero rate, columns 27 and 35 are blank. Column 31 gets Mid("0", 2, 1), which is
-          ' also empty.
-          .Cells(53 + 62 * (減額割合 - 1), 27) = IIf(CDbl(dt(0)("軽減率").ToString) = 0, "", Left((CDbl(dt(0)("軽減率").ToString) * 100), 1))
-          .Cells(53 + 62 * (減額割合 - 1), 31) = Mid((CDbl(dt(0)("軽減率").ToString) * 100), 2, 1)
-          .Cells(53 + 62 * (減額割合 - 1), 35) = IIf(CDbl(dt(0)("軽減率").ToString) = 0, "", Right((CDbl(dt(0)("軽減率").ToString) * 100), 1))
+          ' With a zero rate, columns 27, 31 and 35 are blank.
+          .Cells(53 + 62 * (減額割合 - 1), 27) = IIf(CDbl(dt(0)("軽減率").ToString) = 0, "", Mid(Format((CDbl(dt(0)("軽減率").ToString) * 100), "000.0"), 2, 1))
+          .Cells(53 + 62 * (減額割合 - 1), 31) = IIf(CDbl(dt(0)("軽減率").ToString) = 0, "", Mid(Format((CDbl(dt(0)("軽減率").ToString) * 100), "000.0"), 3, 1))
+          .Cells(53 + 62 * (減額割合 - 1), 35) = IIf(CDbl(dt(0)("軽減率").ToString) = 0, "", Right(Format((CDbl(dt(0)("軽減率").ToString) * 100), "000.0"), 1))
         End If
       Next
 
