@@ -309,13 +309,13 @@ Partial Module 帳票様式第二の二複数公費2作成
             Next i
             For i As Integer = 1 To 2
                 If IsDBNull(データセット(0)("軽減率").ToString) = False Then
-                    ' The rate is stored as a fraction and scaled by 100 before its digits are
-                    ' taken. Column 23 gets 1 only when the rate equals 1. A rate of 0 leaves the
-                    ' three later boxes blank, because Mid of "0" from position 2 is empty.
+                    ' The rate is stored as a fraction and scaled by 100 before its digits, to one
+                    ' decimal place, are taken. Column 23 gets 1 only when the rate equals 1. A
+                    ' rate of 0 leaves the three later boxes blank.
                     .Cells(57 + 62 * (i - 1), 23) = IIf(データセット(0)("軽減率").ToString = 1, "1", "")
-                    .Cells(57 + 62 * (i - 1), 27) = IIf(データセット(0)("軽減率").ToString = 0, "", Left(データセット(0)("軽減率").ToString * 100, 1))
-                    .Cells(57 + 62 * (i - 1), 31) = Mid(データセット(0)("軽減率").ToString * 100, 2, 1)
-                    .Cells(57 + 62 * (i - 1), 35) = IIf(データセット(0)("軽減率").ToString = 0, "", Right(データセット(0)("軽減率").ToString * 100, 1))
+                    .Cells(57 + 62 * (i - 1), 27) = IIf(データセット(0)("軽減率").ToString = 0, "", Mid(Format(データセット(0)("軽減率").ToString * 100, "000.0"), 2, 1))
+                    .Cells(57 + 62 * (i - 1), 31) = IIf(データセット(0)("軽減率").ToString = 0, "", Mid(Format(データセット(0)("軽減率").ToString * 100, "000.0"), 3, 1))
+                    .Cells(57 + 62 * (i - 1), 35) = IIf(データセット(0)("軽減率").ToString = 0, "", Right(Format(データセット(0)("軽減率").ToString * 100, "000.0"), 1))
                 End If
             Next i
             For i As Integer = 1 To 2
