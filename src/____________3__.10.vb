@@ -403,12 +403,12 @@ Partial Module 帳票様式第二の二複数公費3作成
                 If Not IsDBNull(subDS(0)("軽減率").ToString) = True Then
                     .Cells(57 + 62 * (i - 1), 23) = IIf(subDS(0)("軽減率").ToString = 1, "1", "")
                     ' The rate is multiplied by 100 before its characters are split, so a stored
-                    ' fraction is shown as a percentage. When the rate is 0, all four cells end up
-                    ' blank: cell 23 fails the "= 1" test, cells 27 and 35 are blanked, and Mid of
-                    ' "0" from position 2 is empty.
-                    .Cells(57 + 62 * (i - 1), 27) = IIf(subDS(0)("軽減率").ToString = 0, "", Left(subDS(0)("軽減率").ToString * 100, 1))
-                    .Cells(57 + 62 * (i - 1), 31) = Mid(subDS(0)("軽減率").ToString * 100, 2, 1)
-                    .Cells(57 + 62 * (i - 1), 35) = IIf(subDS(0)("軽減率").ToString = 0, "", Right(subDS(0)("軽減率").ToString * 100, 1))
+                    ' fraction is shown as a percentage to one decimal place. When the rate is 0,
+                    ' all four cells end up blank: cell 23 fails the "= 1" test, and cells 27, 31
+                    ' and 35 are blanked.
+                    .Cells(57 + 62 * (i - 1), 27) = IIf(subDS(0)("軽減率").ToString = 0, "", Mid(Format(subDS(0)("軽減率").ToString * 100, "000.0"), 2, 1))
+                    .Cells(57 + 62 * (i - 1), 31) = IIf(subDS(0)("軽減率").ToString = 0, "", Mid(Format(subDS(0)("軽減率").ToString * 100, "000.0"), 3, 1))
+                    .Cells(57 + 62 * (i - 1), 35) = IIf(subDS(0)("軽減率").ToString = 0, "", Right(Format(subDS(0)("軽減率").ToString * 100, "000.0"), 1))
                 End If
             Next
 
