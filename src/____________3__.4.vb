@@ -195,13 +195,12 @@ Partial Module 帳票様式第三の二複数公費3作成
                 If Not IsDBNull(DtSet(0)("軽減率").ToString) = True Then
 
                     ' Column 23 holds 1 only when the rate is exactly 1. The other three boxes
-                    ' take characters of rate × 100 turned into text; for example, 0.5 gives "50".
-                    ' A rate of 0 leaves all four boxes empty, since Mid of "0" from position 2 is
-                    ' also empty.
+                    ' take the tens, ones and tenths of rate × 100; for example, 0.5 gives "050.0".
+                    ' A rate of 0 leaves all four boxes empty.
                     .Cells(53 + 62 * (i11 - 1), 23).Value = IIf(CDbl(DtSet(0)("軽減率").ToString()) = 1, "1", "")
-                    .Cells(53 + 62 * (i11 - 1), 27).Value = IIf(CDbl(DtSet(0)("軽減率").ToString()) = 0, "", (Left(CDbl(DtSet(0)("軽減率").ToString()) * 100, 1)))
-                    .Cells(53 + 62 * (i11 - 1), 31).Value = Mid(CDbl(DtSet(0)("軽減率").ToString()) * 100, 2, 1)
-                    .Cells(53 + 62 * (i11 - 1), 35).Value = IIf(CDbl(DtSet(0)("軽減率").ToString()) = 0, "", (Right(CDbl(DtSet(0)("軽減率").ToString()) * 100, 1)))
+                    .Cells(53 + 62 * (i11 - 1), 27).Value = IIf(CDbl(DtSet(0)("軽減率").ToString()) = 0, "", (Mid(Format(CDbl(DtSet(0)("軽減率").ToString()) * 100, "000.0"), 2, 1)))
+                    .Cells(53 + 62 * (i11 - 1), 31).Value = IIf(CDbl(DtSet(0)("軽減率").ToString()) = 0, "", Mid(Format(CDbl(DtSet(0)("軽減率").ToString()) * 100, "000.0"), 3, 1))
+                    .Cells(53 + 62 * (i11 - 1), 35).Value = IIf(CDbl(DtSet(0)("軽減率").ToString()) = 0, "", (Right(Format(CDbl(DtSet(0)("軽減率").ToString()) * 100, "000.0"), 1)))
                 End If
             Next
 
