@@ -250,16 +250,17 @@ Module 様式第八保存
                         COM文.Parameters.Clear()
                         '請求日数４・６の入所実日数、外泊日数
                         If Table(0)("退所年月日").ToString = "" Then
-                            ' Days from the admission day to month end, inclusive, less nights
-                            ' away. The day is the last two characters of the stored admission
-                            ' date. Example: 30-day month, admitted on the 10th, 2 nights out: 30
-                            ' − 2 − 10 + 1 = 19.
-                            Dim 入所日数 As Integer = DayCount - Val(.txt外泊日数.Text) - Val(Right(Table(0)("入所年月日").ToString, 2)) + 1
+                            ' Days from the admission day (the 1st, if admission was in an
+                            ' earlier month) to month end, inclusive, less nights away. The day is
+                            ' the last two characters of the stored admission date. Example:
+                            ' 30-day month, admitted on the 10th, 2 nights out: 30 − 2 − 10 + 1 =
+                            ' 19.
+                            Dim 入所日数 As Integer = DayCount - Val(.txt外泊日数.Text) - If(Val(Mid(Table(0)("入所年月日").ToString, 2, 2)) + 1988 = Year(My.Forms.提供サービス_実績フォロー.DateTimePicker1.Value) And Val(Mid(Table(0)("入所年月日").ToString, 5, 2)) = Month(My.Forms.提供サービス_実績フォロー.DateTimePicker1.Value), Val(Right(Table(0)("入所年月日").ToString, 2)), 1) + 1
                             SQL文 = "UPDATE 様式第八 SET 入所実日数 ='" & 入所日数 & "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
                             COM文.ExecuteNonQuery()
                         Else
-                            If Not IsDBNull(Table(0)("入所年月日").ToString) And Table(0)("退所年月日").ToString <> "0" Then
+                            If Not IsDBNull(Table(0)("入所年月日")) And Table(0)("退所年月日").ToString <> "0" Then
                                 ' Characters 2–3 of the stored date are read as a two-digit year
                                 ' and 1988 is added, e.g. "27" gives 2015. Characters 5–6 are the
                                 ' month and the last two the day. The stored text must keep that
@@ -270,7 +271,7 @@ Module 様式第八保存
                                 ' days. Otherwise the previously stored value stays, e.g. the 1st
                                 ' to the 15th with 3 nights out gives 12 and is written.
                                 If (DateDiff("d", Date3, Date4) + 1) - Val(.txt外泊日数.Text) > 9 Then
-                                    SQL文 = "UPDATE 様式第八 SET 入所実日数 ='" & DateDiff("d", Table(0)("入所年月日").ToString, Table(0)("退所年月日").ToString) + 1 - Val(.txt外泊日数.Text) &
+                                    SQL文 = "UPDATE 様式第八 SET 入所実日数 ='" & DateDiff("d", Date3, Date4) + 1 - Val(.txt外泊日数.Text) &
                                                 "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                                     COM文.CommandText = SQL文
                                     COM文.ExecuteNonQuery()
