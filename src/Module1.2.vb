@@ -130,13 +130,13 @@ Partial Module 様式第九保存
                     If .txt退所日.Text = "" Then
                         ' Countable stay days with no discharge = days in month − outing days −
                         ' admission day + 1. The admission day is the last two characters of the
-                        ' stored 入所年月日. Example: 30-day month, admitted on day 11, 3 outing days:
-                        ' 30 − 3 − 11 + 1 = 17. Admitted on day 1 with no outings gives the full
-                        ' 30.
-                        Dim XY As Integer = i - Val(.txt外泊日数.Text) - Val(Right(DT2(0)("入所年月日").ToString, 2)) + 1
+                        ' stored 入所年月日, or 1 when admission was in an earlier month. Example:
+                        ' 30-day month, admitted on day 11, 3 outing days: 30 − 3 − 11 + 1 = 17.
+                        ' Admitted on day 1 with no outings gives the full 30.
+                        Dim XY As Integer = i - Val(.txt外泊日数.Text) - If(Val(Mid(DT2(0)("入所年月日").ToString, 2, 2)) + 1988 = Year(提供サービス_実績フォロー.DateTimePicker1.Value) And Val(Mid(DT2(0)("入所年月日").ToString, 5, 2)) = Month(提供サービス_実績フォロー.DateTimePicker1.Value), Val(Right(DT2(0)("入所年月日").ToString, 2)), 1) + 1
                         cmd2.CommandText = "UPDATE 様式第九 SET 入所実日数 ='" & XY & "' WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cmd2.ExecuteNonQuery()
-                    ElseIf Not IsDBNull(DT2(0)("入所年月日").ToString) And DT2(0)("退所年月日").ToString <> "0" Then
+                    ElseIf Not IsDBNull(DT2(0)("入所年月日")) And DT2(0)("退所年月日").ToString <> "0" Then
 
                         ' The stored date is split by position: characters 2–3 plus 1988 give the
                         ' year, characters 5–6 the month, and the last two the day. Example: "27"
@@ -149,7 +149,7 @@ Partial Module 様式第九保存
                         ' outings, exceeds 9 days. Example: the 3rd to the 20th is 18 days; with 4
                         ' outing days that leaves 14, so the count is updated.
                         If DateDiff("d", AAA, BBB) + 1 - Val(.txt外泊日数.Text) > 9 Then
-                            XT = DateDiff("d", DT2(0)("入所年月日").ToString, DT2(0)("退所年月日").ToString) + 1 - Val(.txt外泊日数.Text)
+                            XT = DateDiff("d", AAA, BBB) + 1 - Val(.txt外泊日数.Text)
                             cmd2.CommandText = "UPDATE 様式第九 SET 入所実日数 ='" & XT & "' WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             cmd2.ExecuteNonQuery()
                         End If
