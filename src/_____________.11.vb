@@ -145,10 +145,15 @@ Module 様式第六保存
                             ' 請求書 rows are looked up by. Example: 27 and 04 give "27/04".
                             dr.サービス提供年月 = Mid(.cbo実施年月.Text, 2, 2) & "/" & Mid(.cbo実施年月.Text, 5, 2)
                             ' 法別 is the first two digits of the payer number as a number, so
-                            ' "12345678" gives 12. An empty payer number gives 0.
+                            ' "12345678" gives 12. An empty payer number gives 0. 公費2 and 公費3 are read only
+                            ' while 法別 is still 0, so the first 公費 with a number gives it.
                             If dt1(0)("公費1負担者番号").ToString = "" Then dr.法別 = 0 Else dr.法別 = IIf(IsDBNull(dt1(0)("公費1負担者番号").ToString), "", Val(Left(dt1(0)("公費1負担者番号").ToString, 2)))
+                            If dr.法別 = 0 Then
                             If dt1(0)("公費2負担者番号").ToString = "" Then dr.法別 = 0 Else dr.法別 = IIf(IsDBNull(dt1(0)("公費2負担者番号").ToString), "", Val(Left(dt1(0)("公費2負担者番号").ToString, 2)))
+                            End If
+                            If dr.法別 = 0 Then
                             If dt1(0)("公費3負担者番号").ToString = "" Then dr.法別 = 0 Else dr.法別 = IIf(IsDBNull(dt1(0)("公費3負担者番号").ToString), "", Val(Left(dt1(0)("公費3負担者番号").ToString, 2)))
+                            End If
                             dr.件数 = 1
                             dr._単位数_点数 = Val(dt1(0)("単位数合計保険分").ToString)
 
@@ -343,15 +348,15 @@ Module 様式第六保存
                         If 利用者登録.opt自己作成.Checked Then comm.CommandText = "UPDATE 様式第六 SET 居宅サービス計画 ='被保険者自己作成' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text) : comm.ExecuteNonQuery()
                         If 利用者登録.opt介護予防支援事業所作成.Checked Then comm.CommandText = "UPDATE 様式第六 SET 居宅サービス計画 ='介護予防支援事業所作成' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text) : comm.ExecuteNonQuery()
                         If dt1(0)("退所年月日").ToString = "" Then
-                            ' With no discharge date, days run from the admission day to the end
-                            ' of the month, less the days away. Only the last two characters of
-                            ' the admission date are read, as the day of the month. Example: a
-                            ' 30-day month, admitted on the 11th, 2 days away: 30 − 2 − 11 + 1 =
-                            ' 18.
-                            i = intDTen - Val(.txt外泊日数.Text) - Val(Right(dt1(0)("入所年月日").ToString, 2)) + 1
+                            ' With no discharge date, days run from the admission day (the 1st,
+                            ' if admission was in an earlier month) to the end of the month, less
+                            ' the days away. Only the last two characters of the admission date
+                            ' are read, as the day of the month. Example: a 30-day month, admitted
+                            ' on the 11th, 2 days away: 30 − 2 − 11 + 1 = 18.
+                            i = intDTen - Val(.txt外泊日数.Text) - If(Val(Mid(dt1(0)("入所年月日").ToString, 2, 2)) + 1988 = Year(提供サービス_実績フォロー.DateTimePicker1.Value) And Val(Mid(dt1(0)("入所年月日").ToString, 5, 2)) = Month(提供サービス_実績フォロー.DateTimePicker1.Value), Val(Right(dt1(0)("入所年月日").ToString, 2)), 1) + 1
                             comm.CommandText = "UPDATE 様式第六 SET 入所実日数 ='" & i & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             comm.ExecuteNonQuery()
-                        ElseIf Not IsDBNull(dt1(0)("入所年月日").ToString) And Not IsDBNull(dt1(0)("退所年月日").ToString) Then
+                        ElseIf Not IsDBNull(dt1(0)("入所年月日")) And Not IsDBNull(dt1(0)("退所年月日")) Then
                             ' The date text has a two-digit year in characters 2–3, the month in
                             ' 5–6 and the day in the last two, and 1988 is added to the year.
                             ' Example: year 27, month 04, day 01 gives 2015/04/01.
@@ -363,7 +368,7 @@ Module 様式第六保存
                             ' keeps its stored value. Example: 2015/04/01 to 2015/04/10 with no
                             ' days away gives 9 + 1 − 0 = 10, which is written.
                             If DateDiff("d", D1, D2) + 1 - Val(.txt外泊日数.Text) > 9 Then
-                                comm.CommandText = "UPDATE 様式第六 SET 入所実日数 ='" & DateDiff("d", dt1(0)("入所年月日").ToString, dt1(0)("退所年月日").ToString) + 1 - Val(.txt外泊日数.Text) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                comm.CommandText = "UPDATE 様式第六 SET 入所実日数 ='" & DateDiff("d", D1, D2) + 1 - Val(.txt外泊日数.Text) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 comm.ExecuteNonQuery()
                             End If
                         End If
