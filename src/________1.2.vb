@@ -105,22 +105,26 @@ Module 様式第二の三保存1
                         dr1.作成日付 = Date.Now.ToShortDateString
                         dr1.サービス提供年月 = Mid(f.cbo実施年月.Text, 2, 2) & "/" & Mid(f.cbo実施年月.Text, 5, 2)
 
-                        ' 法別 is the first two characters of the 負担者番号. Each of the three blocks
-                        ' assigns it, so the 公費3 block decides the stored value.
+                        ' 法別 is the first two characters of the 負担者番号 of the first 公費 that has one;
+                        ' 公費2 and 公費3 are read only while it is still 0.
                         If f.txt公費1負担者番号.Text <> "" Then
                             dr1.法別 = Left(f.txt公費1負担者番号.Text, 2)
                         Else
                             dr1.法別 = 0
                         End If
+                        If dr1.法別 = 0 Then
                         If f.txt公費2負担者番号.Text <> "" Then
                             dr1.法別 = Left(f.txt公費2負担者番号.Text, 2)
                         Else
                             dr1.法別 = 0
                         End If
+                        End If
+                        If dr1.法別 = 0 Then
                         If f.txt公費3負担者番号.Text <> "" Then
                             dr1.法別 = Left(f.txt公費3負担者番号.Text, 2)
                         Else
                             dr1.法別 = 0
+                        End If
                         End If
                         f.介護給付費請求業務_H27FYTrialDataSet.請求書.Add請求書Row(dr1)
                         提供サービス_実績フォロー.請求書TableAdapter.Update(f.介護給付費請求業務_H27FYTrialDataSet.請求書)
