@@ -98,9 +98,8 @@ Partial Module 様式第九保存
             ' Name and month are joined with no separator, e.g. "様式第九(山田H27/04)".
             Dim ファイル名 As String = "様式第九(" & 提供サービス_実績フォロー.氏名.Text & 提供サービス_実績フォロー.cbo実施年月.Text & ")"
             Dim da5 As New OleDb.OleDbDataAdapter("SELECT * FROM 請求書 WHERE サービス提供年月=? AND 整理番号 =" & (Val(提供サービス_実績フォロー.txt整理番号.Text)), cnn)
-            ' The month used in this lookup and the one stored at 107 come from different forms
-            ' and use Right(…,2) against Mid(…,5,2). They agree only when both forms show the same
-            ' six-character month, e.g. "H27/04" gives "27/04".
+            ' The month in this lookup and the one stored in the new row both come from
+            ' 提供サービス_実績フォロー, e.g. "H27.04" gives "27/04".
             da5.SelectCommand.Parameters.AddWithValue("@サービス提供年月", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
             Dim ds請求書5 As New DataTable
             da5.Fill(ds請求書5)
@@ -116,7 +115,7 @@ Partial Module 様式第九保存
                         If 利用者登録.txt整理番号.Text <> "" Then dr新規1.整理番号 = 利用者登録.txt整理番号.Text
                         dr新規1.ファイル名 = ファイル名
                         dr新規1.作成日付 = Date.Now
-                        dr新規1.サービス提供年月 = Mid(利用者登録.cbo実施年月.Text, 2, 2) & "/" & Mid(利用者登録.cbo実施年月.Text, 5, 2)
+                        dr新規1.サービス提供年月 = Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2)
                         If 利用者登録.txt公費1負担者番号.Text = "" Then
                             dr新規1.法別 = 0
                         Else
