@@ -764,9 +764,8 @@ Partial Module 様式第九保存
                         "単位数・点数 ='" & IIf(IsDBNull(DT2(0)("単位数合計保険分").ToString), 0, DT2(0)("単位数合計保険分").ToString) & "' " & _
                         "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     cmd2.Parameters.AddWithValue("?", ファイル名)
-                    ' This uses characters 5–6, which match the key built above only when the
-                    ' month sits at positions 5–6 at the end of the text.
-                    cmd2.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) & "/" & Mid(.cbo実施年月.Text, 5, 2))
+                    ' The same key as the lookup above.
+                    cmd2.Parameters.AddWithValue("?", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
                     ' 法別 is the first two characters of the public payer number, or 0 when it is
                     ' blank.
                     cmd2.Parameters.AddWithValue("?", IIf(.txt公費1負担者番号.Text = "", 0, Left(.txt公費1負担者番号.Text, 2)))
