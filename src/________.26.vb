@@ -91,7 +91,7 @@ Module 様式第七の二保存
                                 DRow1.整理番号 = 利用者登録.txt整理番号.Text
                                 DRow1.ファイル名 = "様式第七(" & 提供サービス_実績フォロー.氏名.Text & 提供サービス_実績フォロー.cbo実施年月.Text & ")"
                                 DRow1.作成日付 = System.DateTime.Now.ToShortDateString
-                                DRow1.サービス提供年月 = Mid(利用者登録.cbo実施年月.Text, 2, 2) & "/" & Mid(利用者登録.cbo実施年月.Text, 5, 2)
+                                DRow1.サービス提供年月 = Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2)
                                 ' The first two digits of payer number 1, e.g. "12345678" gives
                                 ' 12. A blank payer number gives 0.
                                 DRow1.法別 = IIf(利用者登録.txt公費1負担者番号.Text = "", 0, Val(Left(利用者登録.txt公費1負担者番号.Text, 2)))
