@@ -208,7 +208,7 @@ Module 様式第六の七保存
                             dr1.ファイル名 = "様式第六" & "(" & 提供サービス_実績フォロー.氏名.Text & 提供サービス_実績フォロー.cbo実施年月.Text & ")"
                             ' Today's date as short-date text in the current culture.
                             dr1.作成日付 = Date.Now.ToShortDateString()
-                            dr1.サービス提供年月 = Mid(.cbo実施年月.Text, 2, 2) & "/" & Mid(.cbo実施年月.Text, 5, 2)
+                            dr1.サービス提供年月 = Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Microsoft.VisualBasic.Right(提供サービス_実績フォロー.cbo実施年月.Text, 2)
                             ' The three 公費 blocks fill the same dr1 fields, so when more than one
                             ' 受給者番号 is entered the 公費3 block over 2 over 1 decides the row. With
                             ' none entered, the row is added with only 整理番号, ファイル名, 作成日付 and
