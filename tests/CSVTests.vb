@@ -34,7 +34,7 @@ Public Class CSVTests
         CloseAll()
         RemoveHandler Application.ThreadException, 続ける
         消す()
-        帳票を消す("CSV訪介", "山田花子")
+        帳票を消す("CSV訪介", "山田花子", "d集計二種")
     End Sub
 
     Private Shared Sub 消す()
@@ -325,6 +325,28 @@ Public Class CSVTests
                 Assert.StartsWith("7131,02,201510,1310000001,131011,1234567890,11,1211,388,3,,,,1164,", 結合(2))
                 ' 集計: kind 11, 2634 units at 11.40, claim Int(2634 × 11.4 × 0.9) = 27024, user 30027 − 27024
                 Assert.StartsWith("7131,10,201510,1310000001,131011,1234567890,11,6,2634,2634,,,,2634,11.4,27024,3003,", 結合(3))
+                c.cmd閉じる.PerformClick()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 二つの種類の介護給付の明細書情報は種類ごとに集計を書く()
+        Run(Sub()
+                利用者を登録("d集計二種", "介護", "訪問介護", 0)
+                サービスを入力("111111", 6)
+                実績フォロー().tgl訪問看護.PerformClick()
+                Pump()
+                サービスを入力("131111", 2)
+                明細書を作る()
+                CSVファイル保存()
+                Dim c = Global.VALLATO.My.MyProject.Forms.CSV形式データ保存1
+                保存(c.TabControl1, c.cmd保存, 1)
+                Dim 集計 = 行(Path.Combine(明細書CSV, "介護給付費明細書情報(1234567890).csv")).Where(Function(l) l.StartsWith("7131,10,")).ToArray()
+                ' one 集計 per kind: 11, 245 units × 6 = 1470 at 11.40, claim Int(1470 × 11.4 × 0.9) = 15082, user 1676;
+                ' 13, 310 units × 2 = 620 at 11.40, claim Int(620 × 11.4 × 0.9) = 6361, user 707
+                Assert.Equal(2, 集計.Length)
+                Assert.StartsWith("7131,10,201510,1310000001,131011,1234567890,11,6,1470,1470,,,,1470,11.4,15082,1676,", 集計(0))
+                Assert.StartsWith("7131,10,201510,1310000001,131011,1234567890,13,2,620,620,,,,620,11.4,6361,707,", 集計(1))
                 c.cmd閉じる.PerformClick()
             End Sub)
     End Sub
