@@ -187,7 +187,7 @@ Partial Public Class CSV形式データ保存1
 	''' <param name="Save">保存ファイル名</param>
 	Private Sub CSVファイル保存(ByVal Sql As String, ByVal 被保険者番号 As String, ByVal Save As String)
 		Dim tmpstr As String
-		Dim sr As New System.IO.StreamWriter(Save, False, System.Text.Encoding.GetEncoding("Shift_JIS"))    ''#ファイル保存ステリーム設定
+		Using sr As New System.IO.StreamWriter(Save, False, System.Text.Encoding.GetEncoding("Shift_JIS"))    ''#ファイル保存ステリーム設定
 		Using cn As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;" & "Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
 			Dim cm As New OleDb.OleDbCommand(Sql, cn)
 			If 被保険者番号 IsNot Nothing Then
@@ -207,6 +207,7 @@ Partial Public Class CSV形式データ保存1
 			cn.Close()
 		End Using
 		sr.Close()              ''#ファイル閉じる
+		End Using
 	End Sub
 
 	''' <summary>
