@@ -238,6 +238,9 @@ Partial Public Class 保険優先公費一覧
         Dim disp As String = Me.Label1.Text
         e.Graphics.DrawString(disp, fnt, gBrush1, 390, 40)  'Label1
         e.Graphics.DrawString(disp, fnt, gBrush2, 386, 36)
+        fnt.Dispose()
+        gBrush1.Dispose()
+        gBrush2.Dispose()
     End Sub
 
     Private Sub VScrollBar1_Scroll(sender As Object, e As System.Windows.Forms.ScrollEventArgs) Handles VScrollBar1.Scroll
