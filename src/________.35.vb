@@ -21,6 +21,9 @@ Partial Public Class 生活保護法介護券
         ' 文字列を描画する
         e.Graphics.DrawString(TextLine, WFont, BBrush, 330, 40)
         e.Graphics.DrawString(TextLine, WFont, WBrush, 326, 36)
+        WBrush.Dispose()
+        BBrush.Dispose()
+        WFont.Dispose()
     End Sub
 
 
