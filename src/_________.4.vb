@@ -28,6 +28,9 @@ Partial Public Class 介護報酬単価の保守
         ' left, so the title covers most of the shadow. Swapping the order would put the gray
         ' shadow on top.
         e.Graphics.DrawString(s, f, brush, 16, 21)
+        f.Dispose()
+        shadowBrush.Dispose()
+        brush.Dispose()
     End Sub
 
     Private Sub cmd戻る_Click(sender As Object, e As EventArgs) Handles cmd戻る.Click
