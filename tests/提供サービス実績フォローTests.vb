@@ -298,6 +298,35 @@ Public Class 提供サービス実績フォローTests
     End Sub
 
     <Fact>
+    Public Sub よみで選んだ介護予防短期入所生活介護の人のコードが並ぶ()
+        Run(Sub()
+                Dim f = 実績フォローを開く()
+                Dim r = Global.VALLATO.My.MyProject.Forms.利用者登録
+                f.btn閉じる.PerformClick()
+                r.cmdAddNew.PerformClick()
+                利用者を登録(r, "佐藤次郎E", "サトウジロウ", "0000000003")
+                r.rdb予防給付.PerformClick()
+                r.cbo介護の種類.Text = "介護予防短期入所生活介護"
+                r.TabControl1.SelectedIndex = 2
+                r.TabControl1.SelectedIndex = 3
+                r.TabControl1.SelectedIndex = 0
+                r.btn提供サービス実績フォロー.PerformClick()
+                Pump()
+                f = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+                f.cmdFirst.PerformClick()
+                Assert.Equal("山田太郎", f.氏名.Text)
+
+                f.tglサ.PerformClick()
+                Dim y = Global.VALLATO.My.MyProject.Forms.よみ選択
+                y.ListBox1.SelectedItem = "佐藤次郎E"
+                GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(y.ListBox1, {EventArgs.Empty})
+                Assert.Equal("佐藤次郎E", f.氏名.Text)
+                Assert.True(f.tgl介護予防短期入所生活介護.Checked)
+                Assert.Equal("241111", f.DataGridView1.Rows(0).Cells(0).Value.ToString())
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 空のコード一覧でコード欄をクリックするとコード表が並ぶ()
         Run(Sub()
                 Dim f = 実績フォローを開く()
