@@ -302,7 +302,7 @@ Partial Public Class 利用者登録
         Dim cmd As OleDb.OleDbDataAdapter
         Dim dt As DataTable
 
-        ' The whole table is loaded only to count its rows for the new 整理番号.
+        ' The whole table is loaded only to find the highest 整理番号 for the new one.
         cmd = New System.Data.OleDb.OleDbDataAdapter("SELECT * FROM 共通項目", con_)
         dt = New DataTable
         cmd.Fill(dt)
@@ -358,9 +358,9 @@ Partial Public Class 利用者登録
 
         Me.TabControl1.SelectedIndex = 0
 
-        ' The new number is the row count plus one; for example, 5 rows give 6. This stays unique
-        ' only while the existing numbers run from 1 to n without gaps.
-        Me.txt整理番号.Text = dt.Rows.Count + 1
+        ' The new number is the highest stored number plus one, so it is never one already in use,
+        ' even after a row was deleted; an empty table gives 1.
+        Me.txt整理番号.Text = Val(dt.Compute("Max(整理番号)", "").ToString) + 1
         Me.txt保険給付率.Text = 90 '初期値は90
 
         '画面の初期フォーカスの位置はここ
