@@ -435,7 +435,7 @@ Partial Public Class 利用者登録
                 提供サービス_実績フォロー.DataGridView1.Columns(0).AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
 
             Case "小規模多機能型居宅介護(短期利用)"
-                提供サービス_実績フォロー.tgl小規模多機能型居宅介護短期利用以外.Checked = True
+                提供サービス_実績フォロー.tgl小規模多機能型居宅介護短期利用.Checked = True
                 adp小規模多機能短期利用 = New OleDbDataAdapter("SELECT [小規模多機能型居宅介護(短期利用)].* FROM [小規模多機能型居宅介護(短期利用)] ORDER BY [小規模多機能型居宅介護(短期利用)].サービスコード", cn)
                 tbl小規模多機能短期利用 = New DataTable()
                 adp小規模多機能短期利用.Fill(tbl小規模多機能短期利用)
@@ -467,7 +467,7 @@ Partial Public Class 利用者登録
                 提供サービス_実績フォロー.DataGridView1.Columns(0).AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
 
             Case "地域密着型特定施設入居者生活介護(短期利用)"
-                提供サービス_実績フォロー.tgl地域密着型特定施設入居者生活介護短期利用以外.Checked = True
+                提供サービス_実績フォロー.tgl地域密着型特定施設入居者生活介護短期利用.Checked = True
                 adp地域密着型特定施設短期利用 = New OleDbDataAdapter("SELECT [地域密着型特定施設入居者生活介護(短期利用)].* FROM [地域密着型特定施設入居者生活介護(短期利用)] ORDER BY [地域密着型特定施設入居者生活介護(短期利用)].サービスコード", cn)
                 tbl地域密着型特定施設短期利用 = New DataTable()
                 adp地域密着型特定施設短期利用.Fill(tbl地域密着型特定施設短期利用)
@@ -539,7 +539,7 @@ Partial Public Class 利用者登録
                 提供サービス_実績フォロー.DataGridView1.Columns(0).AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
 
             Case "介護予防小規模多機能型居宅介護(短期利用)"
-                提供サービス_実績フォロー.tgl小規模多機能型居宅介護短期利用.Checked = True
+                提供サービス_実績フォロー.tgl介護予防小規模多機能型居宅介護短期利用.Checked = True
                 adp介護予防小規模多機能短期利用 = New OleDbDataAdapter("SELECT [介護予防小規模多機能型居宅介護(短期利用)].* FROM [介護予防小規模多機能型居宅介護(短期利用)] ORDER BY [介護予防小規模多機能型居宅介護(短期利用)].サービスコード", cn)
                 tbl介護予防小規模多機能短期利用 = New DataTable()
                 adp介護予防小規模多機能短期利用.Fill(tbl介護予防小規模多機能短期利用)
