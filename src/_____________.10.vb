@@ -439,7 +439,7 @@ Partial Public Class 提供サービス_実績フォロー
             Dim MODT As OleDbDataAdapter 'MDBファイル内のテーブル「データアダプタ」
             Dim MODS As DataTable        'データアダプタの「テーブル」
             MODB = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
-            MODT = New OleDbDataAdapter("SELECT  氏名  FROM 共通項目 WHERE よみ LIKE '[ハ-マ]%'", MODB)
+            MODT = New OleDbDataAdapter("SELECT  氏名  FROM 共通項目 WHERE よみ LIKE '[ハ-ポ]%'", MODB)
             MODS = New DataTable
             MODT.Fill(MODS)
             よみ選択.ListBox1.Items.Clear()
