@@ -395,6 +395,29 @@ Public Class 利用者登録Tests
     End Sub
 
     <Fact>
+    Public Sub 消された番号の後に新規で登録しても残る人の整理番号を使わない()
+        Run(Sub()
+                ' 整理番号 1 was deleted: only 2 is stored.
+                Dim t As New 介護給付費請求業務_H27FYTrialDataSet.共通項目DataTable
+                Dim k = t.New共通項目Row
+                For Each c As DataColumn In t.Columns
+                    If c.DataType Is GetType(Boolean) Then k(c) = False
+                Next
+                k.整理番号 = 2 : k.氏名 = "f鈴木次郎" : k.よみ = "ｽｽﾞｷｼﾞﾛｳ" : k.介護の種類 = "訪問介護" : k.性別 = "男"
+                t.Add共通項目Row(k)
+                Call New 介護給付費請求業務_H27FYTrialDataSetTableAdapters.共通項目TableAdapter().Update(t)
+                Dim f = 利用者登録を開く()
+                f.cmdAddNew.PerformClick()
+                Pump()
+                Assert.Equal("3", f.txt整理番号.Text)
+                一人登録する(f, "f山田花子", "訪問介護", "女", "0000000003", 25, 5)
+                t = New 介護給付費請求業務_H27FYTrialDataSet.共通項目DataTable
+                Call New 介護給付費請求業務_H27FYTrialDataSetTableAdapters.共通項目TableAdapter().Fill(t)
+                Assert.Equal({"2 f鈴木次郎", "3 f山田花子"}, t.OrderBy(Function(x) x.整理番号).Select(Function(x) x.整理番号 & " " & x.氏名).ToArray())
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 登録抹消は体験版の案内だけで記録は消えない()
         Run(Sub()
                 Dim f = 利用者登録を開く()
