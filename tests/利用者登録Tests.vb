@@ -227,6 +227,31 @@ Public Class 利用者登録Tests
     End Sub
 
     <Fact>
+    Public Sub 受給開始日は保険者の一覧で保存した後も再起動の後も選んだ日のまま()
+        Run(Sub()
+                Dim f = 利用者登録を開く()
+                一人登録する(f, "G山田太郎", "訪問介護", "男", "0000000001", 25, 5)
+                f.TabControl1.SelectedIndex = 1
+                Pump()
+                OnDialog(Sub(d) 日を選ぶ(CType(d, CalendarDialog), 10))
+                日付欄に入る(f.txt受給開始日)
+                Pump()
+                Assert.Equal(今月の日(10), f.txt受給開始日.Text)
+                f.TabControl1.SelectedIndex = 3
+                Pump()
+                起こす(f.ComboBox1, "OnClick", EventArgs.Empty)
+                Pump()
+                Assert.Empty(Messages)
+            End Sub)
+        Dim g = 閉じて開き直す()
+        Run(Sub()
+                g.TabControl1.SelectedIndex = 1
+                Pump()
+                Assert.Equal(今月の日(10), g.txt受給開始日.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 読みの頭文字で探すとその行の人だけが並び選ぶとその人が出る()
         Run(Sub() 二人登録する(利用者登録を開く()))
         Dim f = 閉じて開き直す()
