@@ -278,50 +278,50 @@ Partial Module 帳票様式第九複数公費3作成
                 ' The 要支援 and 要介護 scales share circle positions: level 1 is at 135.75 and level 2
                 ' at 156. A value other than the seven listed draws no circle.
                 If MyDataTable(0).Item("要介護状態区分").ToString = "要支援1" Then
-                    xlsSheet.Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    xlsSheet.Cells(14 + (61 * (印字位置 - 1)), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     xlsShape = xlsShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 158.25 + (758.25 * (印字位置 - 1)), 12, 12)
                     xlsShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     xlsShape.Line.ForeColor.SchemeColor = 0
                     xlsShape.Line.Weight = 0.75
                 End If
                 If MyDataTable(0).Item("要介護状態区分").ToString = "要支援2" Then
-                    xlsSheet.Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    xlsSheet.Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    xlsSheet.Cells(14 + (61 * (印字位置 - 1)), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    xlsSheet.Cells(14 + (61 * (印字位置 - 1)), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     xlsShape = xlsShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156, 158.25 + (758.25 * (印字位置 - 1)), 12, 12)
                     xlsShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     xlsShape.Line.ForeColor.SchemeColor = 0
                     xlsShape.Line.Weight = 0.75
                 End If
                 If MyDataTable(0).Item("要介護状態区分").ToString = "要介護1" Then
-                    xlsSheet.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    xlsSheet.Cells(14 + (61 * (印字位置 - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     xlsShape = xlsShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 158.25 + (758.25 * (印字位置 - 1)), 12, 12)
                     xlsShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     xlsShape.Line.ForeColor.SchemeColor = 0
                     xlsShape.Line.Weight = 0.75
                 End If
                 If MyDataTable(0).Item("要介護状態区分").ToString = "要介護2" Then
-                    xlsSheet.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    xlsSheet.Cells(14 + (61 * (印字位置 - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     xlsShape = xlsShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156, 158.25 + (758.25 * (印字位置 - 1)), 12, 12)
                     xlsShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     xlsShape.Line.ForeColor.SchemeColor = 0
                     xlsShape.Line.Weight = 0.75
                 End If
                 If MyDataTable(0).Item("要介護状態区分").ToString = "要介護3" Then
-                    xlsSheet.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    xlsSheet.Cells(14 + (61 * (印字位置 - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     xlsShape = xlsShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 177.75, 158.25 + (758.25 * (印字位置 - 1)), 12, 12)
                     xlsShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     xlsShape.Line.ForeColor.SchemeColor = 0
                     xlsShape.Line.Weight = 0.75
                 End If
                 If MyDataTable(0).Item("要介護状態区分").ToString = "要介護4" Then
-                    xlsSheet.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    xlsSheet.Cells(14 + (61 * (印字位置 - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     xlsShape = xlsShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 198.75, 158.25 + (758.25 * (印字位置 - 1)), 12, 12)
                     xlsShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     xlsShape.Line.ForeColor.SchemeColor = 0
                     xlsShape.Line.Weight = 0.75
                 End If
                 If MyDataTable(0).Item("要介護状態区分").ToString = "要介護5" Then
-                    xlsSheet.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    xlsSheet.Cells(14 + (61 * (印字位置 - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     xlsShape = xlsShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 219, 158.25 + (758.25 * (印字位置 - 1)), 12, 12)
                     xlsShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     xlsShape.Line.ForeColor.SchemeColor = 0
