@@ -279,7 +279,7 @@ Partial Module 帳票様式第五複数公費2作成
                 ' value matching none of the seven texts draws no circle and leaves the template
                 ' label.
                 If dt(0)("要介護状態区分").ToString = "要支援1" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 61 * (s - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     objShape = objShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, _
                   135.75, 169.5 + (821.25 * (s - 1)), 12, 12)
                     objShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
@@ -288,8 +288,8 @@ Partial Module 帳票様式第五複数公費2作成
                 End If
 
                 If dt(0)("要介護状態区分").ToString = "要支援2" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 61 * (s - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 61 * (s - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     objShape = objShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, _
                   156, 169.5 + (821.25 * (s - 1)), 12, 12)
                     objShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
@@ -298,7 +298,7 @@ Partial Module 帳票様式第五複数公費2作成
                 End If
 
                 If dt(0)("要介護状態区分").ToString = "要介護1" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 61 * (s - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     objShape = objShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, _
                   135.75, 169.5 + (821.25 * (s - 1)), 12, 12)
                     objShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
@@ -307,9 +307,9 @@ Partial Module 帳票様式第五複数公費2作成
                 End If
 
                 If dt(0)("要介護状態区分").ToString = "要介護2" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 61 * (s - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 61 * (s - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 61 * (s - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     objShape = objShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, _
                   156, 169.5 + (821.25 * (s - 1)), 12, 12)
                     objShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
@@ -318,7 +318,7 @@ Partial Module 帳票様式第五複数公費2作成
                 End If
 
                 If dt(0)("要介護状態区分").ToString = "要介護3" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 61 * (s - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     objShape = objShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, _
                   177.75, 169.5 + (821.25 * (s - 1)), 12, 12)
                     objShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
@@ -327,7 +327,7 @@ Partial Module 帳票様式第五複数公費2作成
                 End If
 
                 If dt(0)("要介護状態区分").ToString = "要介護4" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 61 * (s - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     objShape = objShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, _
                   198.75, 169.5 + (821.25 * (s - 1)), 12, 12)
                     objShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
@@ -336,7 +336,7 @@ Partial Module 帳票様式第五複数公費2作成
                 End If
 
                 If dt(0)("要介護状態区分").ToString = "要介護5" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 61 * (s - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     objShape = objShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, _
                   219.75, 169.5 + (821.25 * (s - 1)), 12, 12)
                     objShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
