@@ -299,8 +299,7 @@ Partial Module 帳票様式第三複数公費2作成
                 ' text written to the cell is what makes the same oval mean support or care level.
                 ' Any value not listed here leaves both the label and the oval untouched.
                 If DirectCast(dt1(0)("要介護状態区分").ToString, String) = "要支援1" Then
-                    ' Only row 14 of the first copy gets this label.
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 56 * (L - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     シェイプ = シェイプス.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 202.25 + 821.25 * (L - 1), 12, 12)
                     シェイプ.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     シェイプ.Line.ForeColor.SchemeColor = 0
@@ -308,36 +307,36 @@ Partial Module 帳票様式第三複数公費2作成
 
                 End If
                 If DirectCast(dt1(0)("要介護状態区分").ToString, String) = "要支援2" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 56 * (L - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 56 * (L - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     シェイプ = シェイプス.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156, 202.25 + 821.25 * (L - 1), 12, 12)
                     シェイプ.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     シェイプ.Line.ForeColor.SchemeColor = 0
                     シェイプ.Line.Weight = 0.75
                 End If
                 If DirectCast(dt1(0)("要介護状態区分").ToString, String) = "要介護1" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 56 * (L - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     シェイプ = シェイプス.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 202.25 + 821.25 * (L - 1), 12, 12)
                     シェイプ.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     シェイプ.Line.ForeColor.SchemeColor = 0
                     シェイプ.Line.Weight = 0.75
                 End If
                 If DirectCast(dt1(0)("要介護状態区分").ToString, String) = "要介護2" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 56 * (L - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     シェイプ = シェイプス.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156, 202.25 + 821.25 * (L - 1), 12, 12)
                     シェイプ.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     シェイプ.Line.ForeColor.SchemeColor = 0
                     シェイプ.Line.Weight = 0.75
                 End If
                 If DirectCast(dt1(0)("要介護状態区分").ToString, String) = "要介護3" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 56 * (L - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     シェイプ = シェイプス.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 177.75, 202.25 + 821.25 * (L - 1), 12, 12)
                     シェイプ.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     シェイプ.Line.ForeColor.SchemeColor = 0
                     シェイプ.Line.Weight = 0.75
                 End If
                 If DirectCast(dt1(0)("要介護状態区分").ToString, String) = "要介護4" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 56 * (L - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     シェイプ = シェイプス.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 198.75, 202.25 + 821.25 * (L - 1), 12, 12)
                     シェイプ.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     シェイプ.Line.ForeColor.SchemeColor = 0
@@ -345,7 +344,7 @@ Partial Module 帳票様式第三複数公費2作成
                 End If
 
                 If DirectCast(dt1(0)("要介護状態区分").ToString, String) = "要介護5" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 56 * (L - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     シェイプ = シェイプス.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 219.75, 202.25 + 821.25 * (L - 1), 12, 12)
                     シェイプ.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     シェイプ.Line.ForeColor.SchemeColor = 0
