@@ -242,50 +242,50 @@ Partial Module 帳票様式第四の二複数公費2作成
                 ' 14, column 21 label is rewritten to put the matching word before the digits the
                 ' oval lands on. Any other value keeps the template label and draws no oval.
                 If dt(0)("要介護状態区分").ToString() = "要支援1" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (n - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     shp = shps.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 158.25 + 801.75 * (n - 1), 12, 12)
                     shp.Fill.Visible = False
                     shp.Line.ForeColor.SchemeColor = 0
                     shp.Line.Weight = 0.75
                 End If
                 If dt(0)("要介護状態区分").ToString() = "要支援2" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (n - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (n - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     shp = shps.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156, 158.25 + 801.75 * (n - 1), 12, 12)
                     shp.Fill.Visible = False
                     shp.Line.ForeColor.SchemeColor = 0
                     shp.Line.Weight = 0.75
                 End If
                 If dt(0)("要介護状態区分").ToString() = "要介護1" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (n - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     shp = shps.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 158.25 + 801.75 * (n - 1), 12, 12)
                     shp.Fill.Visible = False
                     shp.Line.ForeColor.SchemeColor = 0
                     shp.Line.Weight = 0.75
                 End If
                 If dt(0)("要介護状態区分").ToString() = "要介護2" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (n - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     shp = shps.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156, 158.25 + 801.75 * (n - 1), 12, 12)
                     shp.Fill.Visible = False
                     shp.Line.ForeColor.SchemeColor = 0
                     shp.Line.Weight = 0.75
                 End If
                 If dt(0)("要介護状態区分").ToString() = "要介護3" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (n - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     shp = shps.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 177.75, 158.25 + 801.75 * (n - 1), 12, 12)
                     shp.Fill.Visible = False
                     shp.Line.ForeColor.SchemeColor = 0
                     shp.Line.Weight = 0.75
                 End If
                 If dt(0)("要介護状態区分").ToString() = "要介護4" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (n - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     shp = shps.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 198.75, 158.25 + 801.75 * (n - 1), 12, 12)
                     shp.Fill.Visible = False
                     shp.Line.ForeColor.SchemeColor = 0
                     shp.Line.Weight = 0.75
                 End If
                 If dt(0)("要介護状態区分").ToString() = "要介護5" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (n - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     shp = shps.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 219.75, 158.25 + 801.75 * (n - 1), 12, 12)
                     shp.Fill.Visible = False
                     shp.Line.ForeColor.SchemeColor = 0
