@@ -205,41 +205,41 @@ Partial Module 帳票様式第二複数公費3作成
             Next
             For i = 1 To 3
                 ' 要支援 and 要介護 share circle positions: level 1 at 135.75 and level 2 at 156.75. Row
-                ' 14 of the first copy is relabelled with the matching prefix, so the same numeral
+                ' 14 of each copy is relabelled with the matching prefix, so the same numeral
                 ' positions serve both scales. Levels 3 to 5 exist only for 要介護.
                 If dsC(0)("要介護状態区分").ToString = "要支援1" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５" '割愛
+                    .Cells(14 + 64 * (i - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５" '割愛
                     xlShape = xlShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 182.25 + (821.25 * (i - 1)), 12, 12)
                     xlShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     xlShape.Line.ForeColor.SchemeColor = 0
                     xlShape.Line.Weight = 0.75
                 End If
                 If dsC(0)("要介護状態区分").ToString = "要支援2" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５" '割愛
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５" '割愛
+                    .Cells(14 + 64 * (i - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５" '割愛
+                    .Cells(14 + 64 * (i - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５" '割愛
                     xlShape = xlShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156.75, 182.25 + (821.25 * (i - 1)), 12, 12)
                     xlShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     xlShape.Line.ForeColor.SchemeColor = 0
                     xlShape.Line.Weight = 0.75
                 End If
                 If dsC(0)("要介護状態区分").ToString = "要介護1" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５" '割愛
+                    .Cells(14 + 64 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５" '割愛
                     xlShape = xlShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 182.25 + (821.25 * (i - 1)), 12, 12)
                     xlShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     xlShape.Line.ForeColor.SchemeColor = 0
                     xlShape.Line.Weight = 0.75
                 End If
                 If dsC(0)("要介護状態区分").ToString = "要介護2" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５" '割愛
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５" '割愛
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５" '割愛
+                    .Cells(14 + 64 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５" '割愛
+                    .Cells(14 + 64 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５" '割愛
+                    .Cells(14 + 64 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５" '割愛
                     xlShape = xlShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156.75, 182.25 + (821.25 * (i - 1)), 12, 12)
                     xlShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     xlShape.Line.ForeColor.SchemeColor = 0
                     xlShape.Line.Weight = 0.75
                 End If
                 If dsC(0)("要介護状態区分").ToString = "要介護3" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５" '割愛
+                    .Cells(14 + 64 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５" '割愛
                     xlShape = xlShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 177.75, 182.25 + (821.25 * (i - 1)), 12, 12)
                     xlShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     xlShape.Line.ForeColor.SchemeColor = 0
@@ -247,14 +247,14 @@ Partial Module 帳票様式第二複数公費3作成
                     MRComObject(xlShape, False)
                 End If
                 If dsC(0)("要介護状態区分").ToString = "要介護4" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５" '割愛
+                    .Cells(14 + 64 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５" '割愛
                     xlShape = xlShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 198.75, 182.25 + (821.25 * (i - 1)), 12, 12)
                     xlShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     xlShape.Line.ForeColor.SchemeColor = 0
                     xlShape.Line.Weight = 0.75
                 End If
                 If dsC(0)("要介護状態区分").ToString = "要介護5" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５" '割愛
+                    .Cells(14 + 64 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５" '割愛
                     xlShape = xlShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 219, 182.25 + (821.25 * (i - 1)), 12, 12)
                     xlShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     xlShape.Line.ForeColor.SchemeColor = 0
