@@ -272,53 +272,52 @@ Partial Module 帳票様式第五複数公費3作成
 
             ' Support level 1 and care level 1 share x 135.75, and level 2 of each shares 156.0.
             ' The label written to cell (14,21) switches between 要支援 and 要介護, so the same oval
-            ' positions serve both scales. That label cell carries no page offset, so only the
-            ' first page's label is rewritten, while the oval is drawn on every page.
+            ' positions serve both scales. The label and the oval are written on every page.
             If dt(0)("要介護状態区分").ToString() = "要支援1" Then '要支援1に〇
-                shtXls.Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                shtXls.Cells(14 + 61 * (i - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                 objShape = objShapes.AddShape(MsoAutoShapeType.msoShapeOval, 135.75, 169.5 + 821.25 * (i - 1), 12, 12)
                 objShape.Fill.Visible = MsoTriState.msoFalse
                 objShape.Line.ForeColor.SchemeColor = 0
                 objShape.Line.Weight = 0.75
             End If
             If dt(0)("要介護状態区分").ToString() = "要支援2" Then '要支援2に〇
-                shtXls.Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                shtXls.Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                shtXls.Cells(14 + 61 * (i - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                shtXls.Cells(14 + 61 * (i - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                 objShape = objShapes.AddShape(MsoAutoShapeType.msoShapeOval, 156.0, 169.5 + 821.25 * (i - 1), 12, 12)
                 objShape.Fill.Visible = MsoTriState.msoFalse
                 objShape.Line.ForeColor.SchemeColor = 0
                 objShape.Line.Weight = 0.75
             End If
             If dt(0)("要介護状態区分").ToString() = "要介護1" Then '要介護1に〇
-                shtXls.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                shtXls.Cells(14 + 61 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                 objShape = objShapes.AddShape(MsoAutoShapeType.msoShapeOval, 135.75, 169.5 + 821.25 * (i - 1), 12, 12)
                 objShape.Fill.Visible = MsoTriState.msoFalse
                 objShape.Line.ForeColor.SchemeColor = 0
                 objShape.Line.Weight = 0.75
             End If
             If dt(0)("要介護状態区分").ToString() = "要介護2" Then '要介護2に〇
-                shtXls.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                shtXls.Cells(14 + 61 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                 objShape = objShapes.AddShape(MsoAutoShapeType.msoShapeOval, 156.0, 169.5 + 821.25 * (i - 1), 12, 12)
                 objShape.Fill.Visible = MsoTriState.msoFalse
                 objShape.Line.ForeColor.SchemeColor = 0
                 objShape.Line.Weight = 0.75
             End If
             If dt(0)("要介護状態区分").ToString() = "要介護3" Then '要介護3に〇
-                shtXls.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                shtXls.Cells(14 + 61 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                 objShape = objShapes.AddShape(MsoAutoShapeType.msoShapeOval, 177.75, 169.5 + 821.25 * (i - 1), 12, 12)
                 objShape.Fill.Visible = MsoTriState.msoFalse
                 objShape.Line.ForeColor.SchemeColor = 0
                 objShape.Line.Weight = 0.75
             End If
             If dt(0)("要介護状態区分").ToString() = "要介護4" Then '要介護4に〇
-                shtXls.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                shtXls.Cells(14 + 61 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                 objShape = objShapes.AddShape(MsoAutoShapeType.msoShapeOval, 198.75, 169.5 + 821.25 * (i - 1), 12, 12)
                 objShape.Fill.Visible = MsoTriState.msoFalse
                 objShape.Line.ForeColor.SchemeColor = 0
                 objShape.Line.Weight = 0.75
             End If
             If dt(0)("要介護状態区分").ToString() = "要介護5" Then '要介護5に〇
-                shtXls.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                shtXls.Cells(14 + 61 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                 objShape = objShapes.AddShape(MsoAutoShapeType.msoShapeOval, 219.75, 169.5 + 821.25 * (i - 1), 12, 12)
                 objShape.Fill.Visible = MsoTriState.msoFalse
                 objShape.Line.ForeColor.SchemeColor = 0
