@@ -269,9 +269,7 @@ Partial Module 帳票様式第三複数公費3作成
             For icount3 = 1 To 3
 
                 If MyDataTable3(0).Item("要介護状態区分").ToString = "要支援1" Then
-                    ' The label is written only to row 14 of page one, while the circle is drawn
-                    ' on all three pages.
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 56 * (icount3 - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     objShape = objShapes.AddShape(MsoAutoShapeType.msoShapeOval, 135.75, 202.25 + 792.75 * (icount3 - 1), 12, 12)
                     objShape.Fill.Visible = MsoTriState.msoFalse '塗つぶし（白）
                     objShape.Line.ForeColor.SchemeColor = vbBlack
@@ -279,8 +277,8 @@ Partial Module 帳票様式第三複数公費3作成
                 End If
 
                 If MyDataTable3(0).Item("要介護状態区分").ToString = "要支援2" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 56 * (icount3 - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 56 * (icount3 - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     objShape = objShapes.AddShape(MsoAutoShapeType.msoShapeOval, 156, 202.25 + 792.75 * (icount3 - 1), 12, 12)
                     objShape.Fill.Visible = MsoTriState.msoFalse '塗つぶし（白）
                     objShape.Line.ForeColor.SchemeColor = vbBlack
@@ -289,7 +287,7 @@ Partial Module 帳票様式第三複数公費3作成
                 End If
 
                 If MyDataTable3(0).Item("要介護状態区分").ToString = "要介護1" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 56 * (icount3 - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     objShape = objShapes.AddShape(MsoAutoShapeType.msoShapeOval, 135.75, 202.25 + 792.75 * (icount3 - 1), 12, 12)
                     objShape.Fill.Visible = MsoTriState.msoFalse '塗つぶし（白）
                     objShape.Line.ForeColor.SchemeColor = vbBlack
@@ -298,7 +296,7 @@ Partial Module 帳票様式第三複数公費3作成
 
 
                 If MyDataTable3(0).Item("要介護状態区分").ToString = "要介護2" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 56 * (icount3 - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     objShape = objShapes.AddShape(MsoAutoShapeType.msoShapeOval, 156, 202.25 + 792.75 * (icount3 - 1), 12, 12)
                     objShape.Fill.Visible = MsoTriState.msoFalse '塗つぶし（白）
                     objShape.Line.ForeColor.SchemeColor = vbBlack
@@ -306,7 +304,7 @@ Partial Module 帳票様式第三複数公費3作成
                 End If
 
                 If MyDataTable3(0).Item("要介護状態区分").ToString = "要介護3" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 56 * (icount3 - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     objShape = objShapes.AddShape(MsoAutoShapeType.msoShapeOval, 177.75, 202.25 + 792.75 * (icount3 - 1), 12, 12)
                     objShape.Fill.Visible = MsoTriState.msoFalse '塗つぶし（白）
                     objShape.Line.ForeColor.SchemeColor = vbBlack
@@ -314,7 +312,7 @@ Partial Module 帳票様式第三複数公費3作成
                 End If
 
                 If MyDataTable3(0).Item("要介護状態区分").ToString = "要介護4" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 56 * (icount3 - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     objShape = objShapes.AddShape(MsoAutoShapeType.msoShapeOval, 198.75, 202.25 + 792.75 * (icount3 - 1), 12, 12)
                     objShape.Fill.Visible = MsoTriState.msoFalse '塗つぶし（白）
                     objShape.Line.ForeColor.SchemeColor = vbBlack
@@ -322,7 +320,7 @@ Partial Module 帳票様式第三複数公費3作成
                 End If
 
                 If MyDataTable3(0).Item("要介護状態区分").ToString = "要介護5" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 56 * (icount3 - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     objShape = objShapes.AddShape(MsoAutoShapeType.msoShapeOval, 219.75, 202.25 + 792.75 * (icount3 - 1), 12, 12)
                     objShape.Fill.Visible = MsoTriState.msoFalse '塗つぶし（白）
                     objShape.Line.ForeColor.SchemeColor = vbBlack
