@@ -324,7 +324,7 @@ Partial Module 帳票様式第四複数公費3作成
                 ' 219.75, and 要支援1 and 2 reuse the first two positions. A value matching none of
                 ' the seven keeps the template text and gets no oval.
                 If adoDt(0).Item("要介護状態区分").ToString() = "要支援1" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (64 * (i - 1)), 21) = "要支援　１　・　２　・　３　・　４　・　５"
 
                     oxlCommentShape = oShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 158.25 + (801.75 * (i - 1)), 12, 12)
 
@@ -341,8 +341,8 @@ Partial Module 帳票様式第四複数公費3作成
                 End If
 
                 If adoDt(0).Item("要介護状態区分").ToString() = "要支援2" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (64 * (i - 1)), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (64 * (i - 1)), 21) = "要支援　１　・　２　・　３　・　４　・　５"
 
                     oxlCommentShape = oShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156, 158.25 + (801.75 * (i - 1)), 12, 12)
 
@@ -359,7 +359,7 @@ Partial Module 帳票様式第四複数公費3作成
                 End If
 
                 If adoDt(0).Item("要介護状態区分").ToString() = "要介護1" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (64 * (i - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
 
                     oxlCommentShape = oShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 158.25 + (801.75 * (i - 1)), 12, 12)
 
@@ -376,9 +376,9 @@ Partial Module 帳票様式第四複数公費3作成
                 End If
 
                 If adoDt(0).Item("要介護状態区分").ToString() = "要介護2" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (64 * (i - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (64 * (i - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (64 * (i - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
 
 
                     oxlCommentShape = oShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156, 158.25 + (801.75 * (i - 1)), 12, 12)
@@ -396,7 +396,7 @@ Partial Module 帳票様式第四複数公費3作成
                 End If
 
                 If adoDt(0).Item("要介護状態区分").ToString() = "要介護3" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (64 * (i - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     oxlCommentShape = oShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 177.75, 158.25 + (801.75 * (i - 1)), 12, 12)
 
                     With oxlCommentShape
@@ -412,7 +412,7 @@ Partial Module 帳票様式第四複数公費3作成
                 End If
 
                 If adoDt(0).Item("要介護状態区分").ToString() = "要介護4" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (64 * (i - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
 
                     oxlCommentShape = oShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 198.75, 158.25 + (801.75 * (i - 1)), 12, 12)
 
@@ -429,7 +429,7 @@ Partial Module 帳票様式第四複数公費3作成
                 End If
 
                 If adoDt(0).Item("要介護状態区分").ToString() = "要介護5" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (64 * (i - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
 
                     oxlCommentShape = oShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 219.75, 158.25 + (801.75 * (i - 1)), 12, 12)
 
