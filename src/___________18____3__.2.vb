@@ -278,52 +278,52 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
                 ' 要支援 and 要介護 share circle positions: grade 1 sits at 135.75 and grade 2 at 156.
                 ' The label written into the cell decides which word the ringed digit belongs to.
                 If dt(0)("要介護状態区分").ToString = "要支援1" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 61 * (aa - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     refShape = d1.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 158.25 + 758.25 * (aa - 1), 12, 12)
                     refShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     refShape.Line.ForeColor.SchemeColor = 0
                     refShape.Line.Weight = 0.75
                 End If
                 If dt(0)("要介護状態区分").ToString = "要支援2" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 61 * (aa - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 61 * (aa - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     refShape = d1.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156, 158.25 + 758.25 * (aa - 1), 12, 12)
                     refShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     refShape.Line.ForeColor.SchemeColor = 0
                     refShape.Line.Weight = 0.75
                 End If
                 If dt(0)("要介護状態区分").ToString = "要介護1" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 61 * (aa - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     refShape = d1.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 158.25 + 758.25 * (aa - 1), 12, 12)
                     refShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     refShape.Line.ForeColor.SchemeColor = 0
                     refShape.Line.Weight = 0.75
                 End If
                 If dt(0)("要介護状態区分").ToString = "要介護2" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 61 * (aa - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 61 * (aa - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 61 * (aa - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     refShape = d1.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156, 158.25 + 758.25 * (aa - 1), 12, 12)
                     refShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     refShape.Line.ForeColor.SchemeColor = 0
                     refShape.Line.Weight = 0.75
                 End If
                 If dt(0)("要介護状態区分").ToString = "要介護3" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 61 * (aa - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     refShape = d1.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 177.75, 158.25 + 758.25 * (aa - 1), 12, 12)
                     refShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     refShape.Line.ForeColor.SchemeColor = 0
                     refShape.Line.Weight = 0.75
                 End If
                 If dt(0)("要介護状態区分").ToString = "要介護4" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 61 * (aa - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     refShape = d1.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 198.75, 158.25 + 758.25 * (aa - 1), 12, 12)
                     refShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     refShape.Line.ForeColor.SchemeColor = 0
                     refShape.Line.Weight = 0.75
                 End If
                 If dt(0)("要介護状態区分").ToString = "要介護5" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 61 * (aa - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     refShape = d1.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 219, 158.25 + 758.25 * (aa - 1), 12, 12)
                     refShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     refShape.Line.ForeColor.SchemeColor = 0
