@@ -322,7 +322,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                     ' The label cell is rewritten to 要支援 or 要介護 so that the circled number lines
                     ' up with the right word. Levels 1 and 2 share the same oval x positions in
                     ' both wordings.
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 58 * (I - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
 
                     ' Level ovals sit 21 points apart starting at x 135.75, one for each level: 1
                     ' at 135.75, 2 at 156.75, 3 at 177.75, 4 at 198.75 and 5 at 219.
@@ -337,8 +337,8 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
 
                 If dt1(0)("要介護状態区分").ToString = "要支援2" Then
 
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 58 * (I - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 58 * (I - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
 
                     myshape = myshapes.AddShape(Office.MsoAutoShapeType.msoShapeOval, 156.75, 169.5 + (771) * (I - 1), 12, 12)
 
@@ -353,7 +353,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                 If dt1(0)("要介護状態区分").ToString = "要介護1" Then
 
 
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 58 * (I - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
 
                     myshape = myshapes.AddShape(Office.MsoAutoShapeType.msoShapeOval, 135.75, 169.5 + (771) * (I - 1), 12, 12)
 
@@ -366,7 +366,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
 
                 If dt1(0)("要介護状態区分").ToString = "要介護2" Then
 
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 58 * (I - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
 
                     myshape = myshapes.AddShape(Office.MsoAutoShapeType.msoShapeOval, 156.75, 169.5 + (771) * (I - 1), 12, 12)
 
@@ -381,7 +381,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                 If dt1(0)("要介護状態区分").ToString = "要介護3" Then
 
 
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 58 * (I - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
 
 
                     myshape = myshapes.AddShape(Office.MsoAutoShapeType.msoShapeOval, 177.75, 169.5 + (771) * (I - 1), 12, 12)
@@ -397,7 +397,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                 If dt1(0)("要介護状態区分").ToString = "要介護4" Then
 
 
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 58 * (I - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
 
                     myshape = myshapes.AddShape(Office.MsoAutoShapeType.msoShapeOval, 198.75, 169.5 + (771) * (I - 1), 12, 12)
 
@@ -412,7 +412,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                 If dt1(0)("要介護状態区分").ToString = "要介護5" Then
 
 
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 58 * (I - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
 
                     myshape = myshapes.AddShape(Office.MsoAutoShapeType.msoShapeOval, 219, 169.5 + (771) * (I - 1), 12, 12)
 
