@@ -262,10 +262,9 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
                 ' mO_shaps to MRComObject.
                 mO_shaps = oSheet1.Shapes
                 If 利用者登録.cbo介護区分.Text = "要支援1" Then
-                    ' Row 14 has no copy offset, so only the first copy's label is written, once
-                    ' per pass with the same text. It switches the printed scale between 要支援 and
+                    ' Row 14 of each copy gets the label. It switches the printed scale between 要支援 and
                     ' 要介護 to match the level being circled.
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (b - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     ' The circle's x position steps 21 points per level: 1 at 135.75, 2 at 156.75,
                     ' 3 at 177.75, 4 at 198.75 and 5 at 219. 要支援1 and 要介護1 share a position. A
                     ' value matching no branch draws nothing and leaves row 14 as the template has
@@ -279,7 +278,7 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
                 End If
 
                 If 利用者登録.cbo介護区分.Text = "要支援2" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (b - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     mO_shape = mO_shaps.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156.75, 182.25 + 821.25 * (b - 1), 12, 12)
                     mO_shape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     mO_shape.Line.ForeColor.SchemeColor = 0
@@ -289,7 +288,7 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
                 End If
 
                 If 利用者登録.cbo介護区分.Text = "要介護1" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (b - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     mO_shape = mO_shaps.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 182.25 + 821.25 * (b - 1), 12, 12)
                     mO_shape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     mO_shape.Line.ForeColor.SchemeColor = 0
@@ -299,7 +298,7 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
                 End If
 
                 If 利用者登録.cbo介護区分.Text = "要介護2" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (b - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     mO_shape = mO_shaps.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156.75, 182.25 + 821.25 * (b - 1), 12, 12)
                     mO_shape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     mO_shape.Line.ForeColor.SchemeColor = 0
@@ -309,7 +308,7 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
                 End If
 
                 If 利用者登録.cbo介護区分.Text = "要介護3" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (b - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     mO_shape = mO_shaps.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 177.75, 182.25 + 821.25 * (b - 1), 12, 12)
                     mO_shape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     mO_shape.Line.ForeColor.SchemeColor = 0
@@ -319,7 +318,7 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
                 End If
 
                 If 利用者登録.cbo介護区分.Text = "要介護4" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (b - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     mO_shape = mO_shaps.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 198.75, 182.25 + 821.25 * (b - 1), 12, 12)
                     mO_shape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     mO_shape.Line.ForeColor.SchemeColor = 0
@@ -329,7 +328,7 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
                 End If
 
                 If 利用者登録.cbo介護区分.Text = "要介護5" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (b - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     mO_shape = mO_shaps.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 219, 182.25 + 821.25 * (b - 1), 12, 12)
                     mO_shape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     mO_shape.Line.ForeColor.SchemeColor = 0
