@@ -223,38 +223,38 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
             ' oval.
             For j = 1 To 3 Step +1
                 If DT1(0).Item("要介護状態区分").ToString = "要支援1" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (j - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     objShape = objShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 182.25 + (821.25 * (j - 1)), 12, 12)
                     objShape.Fill.Visible = 0 ' False
                     objShape.Line.ForeColor.SchemeColor = 0 'msoBlack
                     objShape.Line.Weight = 0.75 'ポイント
                 End If
                 If DT1(0).Item("要介護状態区分").ToString = "要支援2" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (j - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (j - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     objShape = objShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156.75, 182.25 + (821.25 * (j - 1)), 12, 12)
                     objShape.Fill.Visible = 0 ' False
                     objShape.Line.ForeColor.SchemeColor = 0 'msoBlack
                     objShape.Line.Weight = 0.75 'ポイント
                 End If
                 If DT1(0).Item("要介護状態区分").ToString = "要介護1" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (j - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     objShape = objShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 182.25 + (821.25 * (j - 1)), 12, 12)
                     objShape.Fill.Visible = 0 ' False
                     objShape.Line.ForeColor.SchemeColor = 0 'msoBlack
                     objShape.Line.Weight = 0.75 'ポイント
                 End If
                 If DT1(0).Item("要介護状態区分").ToString = "要介護2" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (j - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (j - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (j - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     objShape = objShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156.75, 182.25 + (821.25 * (j - 1)), 12, 12)
                     objShape.Fill.Visible = 0 ' False
                     objShape.Line.ForeColor.SchemeColor = 0 'msoBlack
                     objShape.Line.Weight = 0.75 'ポイント
                 End If
                 If DT1(0).Item("要介護状態区分").ToString = "要介護3" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (j - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     objShape = objShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 177.75, 182.25 + (821.25 * (j - 1)), 12, 12)
                     objShape.Fill.Visible = 0 ' False
                     objShape.Line.ForeColor.SchemeColor = 0 'msoBlack
@@ -262,14 +262,14 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
                     MRComObject(objShape, False)
                 End If
                 If DT1(0).Item("要介護状態区分").ToString = "要介護4" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (j - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     objShape = objShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 198.75, 182.25 + (821.25 * (j - 1)), 12, 12)
                     objShape.Fill.Visible = 0 ' False
                     objShape.Line.ForeColor.SchemeColor = 0 'msoBlack
                     objShape.Line.Weight = 0.75 'ポイント
                 End If
                 If DT1(0).Item("要介護状態区分").ToString = "要介護5" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (j - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     objShape = objShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 219, 182.25 + (821.25 * (j - 1)), 12, 12)
                     objShape.Fill.Visible = 0 ' False
                     objShape.Line.ForeColor.SchemeColor = 0 'msoBlack
