@@ -256,9 +256,7 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
             For Num_Y = 1 To 2
 
                 If mydata(0)("要介護状態区分").ToString = "要支援1" Then
-                    ' Row 14 here has no 62-row offset, so only the first copy's label is
-                    ' replaced. The second copy keeps the template's text.
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (Num_Y - 1)), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     '楕円オートシェイプの追加
                     oShape = oShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 183 + (821.25 * (Num_Y - 1)), 12, 12)
                     oShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
@@ -267,8 +265,8 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
                 End If
 
                 If mydata(0)("要介護状態区分").ToString = "要支援2" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (Num_Y - 1)), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (Num_Y - 1)), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     '楕円オートシェイプの追加
                     oShape = oShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156.75, 183 + (821.25 * (Num_Y - 1)), 12, 12)
                     oShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
@@ -277,7 +275,7 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
                 End If
 
                 If mydata(0)("要介護状態区分").ToString = "要介護1" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (Num_Y - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     '楕円オートシェイプの追加
                     oShape = oShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 183 + (821.25 * (Num_Y - 1)), 12, 12)
                     oShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
@@ -286,9 +284,9 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
                 End If
 
                 If mydata(0)("要介護状態区分").ToString = "要介護2" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (Num_Y - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (Num_Y - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (Num_Y - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     '楕円オートシェイプの追加
                     oShape = oShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156.75, 183 + (821.25 * (Num_Y - 1)), 12, 12)
                     oShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
@@ -297,7 +295,7 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
                 End If
 
                 If mydata(0)("要介護状態区分").ToString = "要介護3" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (Num_Y - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     '楕円オートシェイプの追加
                     oShape = oShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 177.75, 183 + (821.25 * (Num_Y - 1)), 12, 12)
                     oShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
@@ -306,7 +304,7 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
                 End If
 
                 If mydata(0)("要介護状態区分").ToString = "要介護4" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (Num_Y - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     '楕円オートシェイプの追加
                     oShape = oShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 198.75, 183 + (821.25 * (Num_Y - 1)), 12, 12)
                     oShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
@@ -315,7 +313,7 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
                 End If
 
                 If mydata(0)("要介護状態区分").ToString = "要介護5" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (Num_Y - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     '楕円オートシェイプの追加
                     oShape = oShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 219, 183 + (821.25 * (Num_Y - 1)), 12, 12)
                     oShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
