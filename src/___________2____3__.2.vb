@@ -450,7 +450,7 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
             For I = 1 To 3
 
                 If dt2(0)!要介護状態区分.ToString() = "要支援1" Then
-                    XLSST2.Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    XLSST2.Cells(14 + 62 * (I - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     ' Level circles step about 21 points along the label: level 1 at 135.75, 2 at
                     ' 156.75, 3 at 177.75, 4 at 198.75 and 5 at 219. 要支援 and 要介護 share these
                     ' positions; only the label text differs. A value matching none of the six
@@ -462,8 +462,8 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
                 End If
 
                 If dt2(0)!要介護状態区分.ToString() = "要支援2" Then
-                    XLSST2.Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    XLSST2.Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    XLSST2.Cells(14 + 62 * (I - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    XLSST2.Cells(14 + 62 * (I - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     shp = shps.AddShape(MsoAutoShapeType.msoShapeOval, 156.75, 183 + 821.25 * (I - 1), 12, 12)
                     shp.Fill.Visible = MsoTriState.msoFalse
                     shp.Line.ForeColor.SchemeColor = 0
@@ -471,7 +471,7 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
                 End If
 
                 If dt2(0)!要介護状態区分.ToString() = "要介護1" Then
-                    XLSST2.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    XLSST2.Cells(14 + 62 * (I - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     shp = shps.AddShape(MsoAutoShapeType.msoShapeOval, 135.75, 183 + 821.25 * (I - 1), 12, 12)
                     shp.Fill.Visible = MsoTriState.msoFalse
                     shp.Line.ForeColor.SchemeColor = 0
@@ -479,7 +479,7 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
                 End If
 
                 If dt2(0)!要介護状態区分.ToString() = "要介護2" Then
-                    XLSST2.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    XLSST2.Cells(14 + 62 * (I - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     shp = shps.AddShape(MsoAutoShapeType.msoShapeOval, 156.75, 183 + 821.25 * (I - 1), 12, 12)
                     shp.Fill.Visible = MsoTriState.msoFalse
                     shp.Line.ForeColor.SchemeColor = 0
@@ -487,7 +487,7 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
                 End If
 
                 If dt2(0)!要介護状態区分.ToString() = "要介護3" Then
-                    XLSST2.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    XLSST2.Cells(14 + 62 * (I - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     shp = shps.AddShape(MsoAutoShapeType.msoShapeOval, 177.75, 183 + 821.25 * (I - 1), 12, 12)
                     shp.Fill.Visible = MsoTriState.msoFalse
                     shp.Line.ForeColor.SchemeColor = 0
@@ -495,7 +495,7 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
                 End If
 
                 If dt2(0)!要介護状態区分.ToString() = "要介護4" Then
-                    XLSST2.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    XLSST2.Cells(14 + 62 * (I - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     shp = shps.AddShape(MsoAutoShapeType.msoShapeOval, 198.75, 183 + 821.25 * (I - 1), 12, 12)
                     shp.Fill.Visible = MsoTriState.msoFalse
                     shp.Line.ForeColor.SchemeColor = 0
@@ -503,7 +503,7 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
                 End If
 
                 If dt2(0)!要介護状態区分.ToString() = "要介護5" Then
-                    XLSST2.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    XLSST2.Cells(14 + 62 * (I - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     shp = shps.AddShape(MsoAutoShapeType.msoShapeOval, 219, 183 + 821.25 * (I - 1), 12, 12)
                     shp.Fill.Visible = MsoTriState.msoFalse
                     shp.Line.ForeColor.SchemeColor = 0
