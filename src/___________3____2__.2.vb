@@ -234,7 +234,7 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
             ' only the level number. Both level 1 values circle at 135.75, and both level 2 values
             ' circle at 156.
             If dt(0)("要介護状態区分").ToString = "要支援1" Then
-                xlSheet(1).Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                xlSheet(1).Cells(14 + 56 * (i - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                 AutoShape = AutoShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 202.25 + 821.25 * (i - 1), 12, 12)
                 AutoShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                 AutoShape.Line.ForeColor.SchemeColor = 0
@@ -242,8 +242,8 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
             End If
 
             If dt(0)("要介護状態区分").ToString = "要支援2" Then
-                xlSheet(1).Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                xlSheet(1).Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                xlSheet(1).Cells(14 + 56 * (i - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                xlSheet(1).Cells(14 + 56 * (i - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
 
                 AutoShape = AutoShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156, 202.25 + 821.25 * (i - 1), 12, 12)
                 AutoShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
@@ -252,7 +252,7 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
             End If
 
             If dt(0)("要介護状態区分").ToString = "要介護1" Then
-                xlSheet(1).Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                xlSheet(1).Cells(14 + 56 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                 AutoShape = AutoShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 202.25 + 821.25 * (i - 1), 12, 12)
                 AutoShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                 AutoShape.Line.ForeColor.SchemeColor = 0
@@ -260,7 +260,7 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
             End If
 
             If dt(0)("要介護状態区分").ToString = "要介護2" Then
-                xlSheet(1).Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                xlSheet(1).Cells(14 + 56 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                 AutoShape = AutoShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156, 202.25 + 821.25 * (i - 1), 12, 12)
                 AutoShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                 AutoShape.Line.ForeColor.SchemeColor = 0
@@ -268,7 +268,7 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
             End If
 
             If dt(0)("要介護状態区分").ToString = "要介護3" Then
-                xlSheet(1).Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                xlSheet(1).Cells(14 + 56 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                 AutoShape = AutoShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 177.75, 202.25 + 821.25 * (i - 1), 12, 12)
                 AutoShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                 AutoShape.Line.ForeColor.SchemeColor = 0
@@ -276,7 +276,7 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
             End If
 
             If dt(0)("要介護状態区分").ToString = "要介護4" Then
-                xlSheet(1).Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                xlSheet(1).Cells(14 + 56 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                 AutoShape = AutoShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 198.75, 202.25 + 821.25 * (i - 1), 12, 12)
                 AutoShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                 AutoShape.Line.ForeColor.SchemeColor = 0
@@ -284,7 +284,7 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
             End If
 
             If dt(0)("要介護状態区分").ToString = "要介護5" Then
-                xlSheet(1).Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                xlSheet(1).Cells(14 + 56 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                 AutoShape = AutoShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 219.75, 202.25 + 821.25 * (i - 1), 12, 12)
                 AutoShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                 AutoShape.Line.ForeColor.SchemeColor = 0
