@@ -267,8 +267,7 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
         For i = 1 To 3 Step 1
             '要介護度
             If ds1(0)("要介護状態区分").ToString = "要支援1" Then
-                ' This cell has no row offset, so only the first copy's label is rewritten.
-                Fsheet1.Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                Fsheet1.Cells(14 + xlExcel8 * (i - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                 ' Each oval is a 12 × 12 point circle with no fill and a 0.75 point line, so the
                 ' printed text under it stays visible.
                 With Fsheet1.Shapes.AddShape(MsoAutoShapeType.msoShapeOval, 135.75, 202.25 + 792.75 * (i - 1), 12, 12)
@@ -278,8 +277,8 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
                 End With
             End If
             If ds1(0)("要介護状態区分").ToString = "要支援2" Then
-                Fsheet1.Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                Fsheet1.Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                Fsheet1.Cells(14 + xlExcel8 * (i - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                Fsheet1.Cells(14 + xlExcel8 * (i - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                 With Fsheet1.Shapes.AddShape(MsoAutoShapeType.msoShapeOval, 156, 202.25 + 792.75 * (i - 1), 12, 12)
                     .Fill.Visible = MsoTriState.msoFalse
                     .Line.ForeColor.SchemeColor = 0
@@ -287,7 +286,7 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
                 End With
             End If
             If ds1(0)("要介護状態区分").ToString = "要介護1" Then
-                Fsheet1.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                Fsheet1.Cells(14 + xlExcel8 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                 With Fsheet1.Shapes.AddShape(MsoAutoShapeType.msoShapeOval, 135.75, 202.25 + 792.75 * (i - 1), 12, 12)
                     .Fill.Visible = MsoTriState.msoFalse
                     .Line.ForeColor.SchemeColor = 0
@@ -295,9 +294,9 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
                 End With
             End If
             If ds1(0)("要介護状態区分").ToString = "要介護2" Then
-                Fsheet1.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
-                Fsheet1.Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                Fsheet1.Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                Fsheet1.Cells(14 + xlExcel8 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                Fsheet1.Cells(14 + xlExcel8 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                Fsheet1.Cells(14 + xlExcel8 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                 With Fsheet1.Shapes.AddShape(MsoAutoShapeType.msoShapeOval, 156, 202.25 + 792.75 * (i - 1), 12, 12)
                     .Fill.Visible = MsoTriState.msoFalse
                     .Line.ForeColor.SchemeColor = 0
@@ -305,7 +304,7 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
                 End With
             End If
             If ds1(0)("要介護状態区分").ToString = "要介護3" Then
-                Fsheet1.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                Fsheet1.Cells(14 + xlExcel8 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                 With Fsheet1.Shapes.AddShape(MsoAutoShapeType.msoShapeOval, 177.75, 202.25 + 792.75 * (i - 1), 12, 12)
                     .Fill.Visible = MsoTriState.msoFalse
                     .Line.ForeColor.SchemeColor = 0
@@ -313,7 +312,7 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
                 End With
             End If
             If ds1(0)("要介護状態区分").ToString = "要介護4" Then
-                Fsheet1.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                Fsheet1.Cells(14 + xlExcel8 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                 With Fsheet1.Shapes.AddShape(MsoAutoShapeType.msoShapeOval, 198.75, 202.25 + 792.75 * (i - 1), 12, 12)
                     .Fill.Visible = MsoTriState.msoFalse
                     .Line.ForeColor.SchemeColor = 0
@@ -321,7 +320,7 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
                 End With
             End If
             If ds1(0)("要介護状態区分").ToString = "要介護5" Then
-                Fsheet1.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                Fsheet1.Cells(14 + xlExcel8 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                 With Fsheet1.Shapes.AddShape(MsoAutoShapeType.msoShapeOval, 219.75, 202.25 + 792.75 * (i - 1), 12, 12)
                     .Fill.Visible = MsoTriState.msoFalse
                     .Line.ForeColor.SchemeColor = 0
