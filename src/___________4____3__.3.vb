@@ -83,7 +83,7 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
                 ' Every field below is read from the first returned row only, so at least one row
                 ' must match the month and number.
                 If objDs(0)("要介護状態区分").ToString = "要支援1" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62) * (k - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     ' Each copy of the form is 1095 * 0.75 = 821.25 points tall, so k = 2 puts the
                     ' oval at 202.25 + 821.25 = 1023.5. Only the first two copies get a care-level
                     ' oval.
@@ -94,45 +94,45 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
                     ctlX.Line.Weight = 0.75
                 End If
                 If objDs(0)("要介護状態区分").ToString = "要支援2" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62) * (k - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62) * (k - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     ctlX = ctlXs.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156, (202.25) + (1095) * 0.75 * (k - 1), 12, 12)
                     ctlX.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     ctlX.Line.ForeColor.SchemeColor = 0
                     ctlX.Line.Weight = 0.75
                 End If
                 If objDs(0)("要介護状態区分").ToString = "要介護1" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62) * (k - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     ctlX = ctlXs.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, (202.25) + (1095) * 0.75 * (k - 1), 12, 12)
                     ctlX.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     ctlX.Line.ForeColor.SchemeColor = 0
                     ctlX.Line.Weight = 0.75
                 End If
                 If objDs(0)("要介護状態区分").ToString = "要介護2" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62) * (k - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62) * (k - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62) * (k - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     ctlX = ctlXs.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156, (202.25) + (1095) * 0.75 * (k - 1), 12, 12)
                     ctlX.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     ctlX.Line.ForeColor.SchemeColor = 0
                     ctlX.Line.Weight = 0.75
                 End If
                 If objDs(0)("要介護状態区分").ToString = "要介護3" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62) * (k - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     ctlX = ctlXs.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 177.75, (202.25) + (1095) * 0.75 * (k - 1), 12, 12)
                     ctlX.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     ctlX.Line.ForeColor.SchemeColor = 0
                     ctlX.Line.Weight = 0.75
                 End If
                 If objDs(0)("要介護状態区分").ToString = "要介護4" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62) * (k - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     ctlX = ctlXs.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 198.75, (202.25) + (1095) * 0.75 * (k - 1), 12, 12)
                     ctlX.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     ctlX.Line.ForeColor.SchemeColor = 0
                     ctlX.Line.Weight = 0.75
                 End If
                 If objDs(0)("要介護状態区分").ToString = "要介護5" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62) * (k - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     ctlX = ctlXs.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 219.75, (202.25) + (1095) * 0.75 * (k - 1), 12, 12)
                     ctlX.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     ctlX.Line.ForeColor.SchemeColor = 0
