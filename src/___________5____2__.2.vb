@@ -312,7 +312,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
                 ' the same circle lands on the right word. An unlisted value writes neither the
                 ' label nor a circle.
                 If dt(0)("要介護状態区分").ToString = "要支援1" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (intAQ - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     objRect = objRls.AddShape(MsoAutoShapeType.msoShapeOval, 135.75F, 202.25 + 801.75 * (intAQ - 1), 12.0F, 12.0F)
                     With objRect
                         .Fill.Visible = MsoTriState.msoFalse
@@ -324,8 +324,8 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
                 End If
 
                 If dt(0)("要介護状態区分").ToString = "要支援2" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (intAQ - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (intAQ - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
 
                     objRect = objRls.AddShape(MsoAutoShapeType.msoShapeOval, 156.0F, 202.25 + 801.75 * (intAQ - 1), 12.0F, 12.0F)
                     With objRect
@@ -339,7 +339,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
                 End If
 
                 If dt(0)("要介護状態区分").ToString = "要介護1" Then '介護
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (intAQ - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     objRect = objRls.AddShape(MsoAutoShapeType.msoShapeOval, 135.75F, 202.25 + 801.75 * (intAQ - 1), 12.0F, 12.0F)
                     With objRect
                         .Fill.Visible = MsoTriState.msoFalse
@@ -351,7 +351,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
                 End If
 
                 If dt(0)("要介護状態区分").ToString = "要介護2" Then '介護
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (intAQ - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
 
                     objRect = objRls.AddShape(MsoAutoShapeType.msoShapeOval, 156.0F, 202.25 + 801.75 * (intAQ - 1), 12.0F, 12.0F)
                     With objRect
@@ -366,7 +366,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
 
                 If dt(0)("要介護状態区分").ToString = "要介護3" Then '介護
 
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (intAQ - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
 
                     objRect = objRls.AddShape(MsoAutoShapeType.msoShapeOval, 177.75F, 202.25 + 801.75 * (intAQ - 1), 12.0F, 12.0F)
                     With objRect
@@ -381,7 +381,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
 
                 If dt(0)("要介護状態区分").ToString = "要介護4" Then '介護
 
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (intAQ - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
 
                     objRect = objRls.AddShape(MsoAutoShapeType.msoShapeOval, 198.75F, 202.25 + 801.75 * (intAQ - 1), 12.0F, 12.0F)
                     With objRect
@@ -395,7 +395,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
                 End If
 
                 If dt(0)("要介護状態区分").ToString = "要介護5" Then '介護
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 64 * (intAQ - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     objRect = objRls.AddShape(MsoAutoShapeType.msoShapeOval, 219.75F, 202.25 + 801.75 * (intAQ - 1), 12.0F, 12.0F)
                     With objRect
                         .Fill.Visible = MsoTriState.msoFalse
