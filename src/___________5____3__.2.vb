@@ -271,12 +271,12 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
 
             For i As Integer = 1 To 3 Step 1
 
-                ' Cell (14, 21) has no section offset, so the label text is set only in the first
-                ' section, while the ovals go into all three. The label decides whether the first
+                ' The label text goes to cell (14, 21) of each section, as the ovals go into all
+                ' three. The label decides whether the first
                 ' two ovals read as support or care level: 要支援1 and 要介護1 share x 135.75, and 要支援2
                 ' and 要介護2 share x 156. An unmatched value writes no label and draws no oval.
                 If dataset(0).Item("要介護状態区分").ToString = "要支援1" Then
-                    EX_WorkSheet.Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    EX_WorkSheet.Cells(14 + 64 * (i - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
 
                     With .AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 158.25 + 801.75 * (i - 1), 12, 12)
                         .Fill.Visible = False
@@ -286,8 +286,8 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
                 End If
 
                 If dataset(0).Item("要介護状態区分").ToString = "要支援2" Then
-                    EX_WorkSheet.Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    EX_WorkSheet.Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    EX_WorkSheet.Cells(14 + 64 * (i - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    EX_WorkSheet.Cells(14 + 64 * (i - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
 
                     With .AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156, 158.25 + 801.75 * (i - 1), 12, 12)
                         .Fill.Visible = False
@@ -298,7 +298,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
                 End If
 
                 If dataset(0).Item("要介護状態区分").ToString = "要介護1" Then
-                    EX_WorkSheet.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    EX_WorkSheet.Cells(14 + 64 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
 
                     With .AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 158.25 + 801.75 * (i - 1), 12, 12)
                         .Fill.Visible = False
@@ -309,7 +309,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
                 End If
 
                 If dataset(0).Item("要介護状態区分").ToString = "要介護2" Then
-                    EX_WorkSheet.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    EX_WorkSheet.Cells(14 + 64 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
 
                     With .AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156, 158.25 + 801.75 * (i - 1), 12, 12)
                         .Fill.Visible = False
@@ -319,7 +319,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
                 End If
 
                 If dataset(0).Item("要介護状態区分").ToString = "要介護3" Then
-                    EX_WorkSheet.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    EX_WorkSheet.Cells(14 + 64 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
 
                     With .AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 177.75, 158.25 + 801.75 * (i - 1), 12, 12)
                         .Fill.Visible = False
@@ -329,7 +329,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
                 End If
 
                 If dataset(0).Item("要介護状態区分").ToString = "要介護4" Then
-                    EX_WorkSheet.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    EX_WorkSheet.Cells(14 + 64 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
 
                     With .AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 198.75, 158.25 + 801.75 * (i - 1), 12, 12)
                         .Fill.Visible = False
@@ -339,7 +339,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
                 End If
 
                 If dataset(0).Item("要介護状態区分").ToString = "要介護5" Then
-                    EX_WorkSheet.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    EX_WorkSheet.Cells(14 + 64 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
 
                     With .AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 219.75, 158.25 + 801.75 * (i - 1), 12, 12)
                         .Fill.Visible = False
