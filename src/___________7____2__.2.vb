@@ -213,50 +213,50 @@ Partial Module 帳票サービス提供証明書7複数公費2作成
                 ' the same five circle positions. Level 1 is at x 135.75 and each step moves about
                 ' 21 points right. A level not listed here gets no circle and no label change.
                 If dt.AsEnumerable(0).Item("要介護状態区分").ToString = "要支援1" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (ii - 1) * 61, 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     o = m.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 169.5 + (821.25 * (ii - 1)), 12, 12)
                     o.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     o.Line.ForeColor.SchemeColor = 0
                     o.Line.Weight = 0.75
                 End If
                 If dt.AsEnumerable(0).Item("要介護状態区分").ToString = "要支援2" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (ii - 1) * 61, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (ii - 1) * 61, 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     o = m.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156, 169.5 + (821.25 * (ii - 1)), 12, 12)
                     o.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     o.Line.ForeColor.SchemeColor = 0
                     o.Line.Weight = 0.75
                 End If
                 If dt.AsEnumerable(0).Item("要介護状態区分").ToString = "要介護1" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (ii - 1) * 61, 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     o = m.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 169.5 + (821.25 * (ii - 1)), 12, 12)
                     o.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     o.Line.ForeColor.SchemeColor = 0
                     o.Line.Weight = 0.75
                 End If
                 If dt.AsEnumerable(0).Item("要介護状態区分").ToString = "要介護2" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (ii - 1) * 61, 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     o = m.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156, 169.5 + (821.25 * (ii - 1)), 12, 12)
                     o.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     o.Line.ForeColor.SchemeColor = 0
                     o.Line.Weight = 0.75
                 End If
                 If dt.AsEnumerable(0).Item("要介護状態区分").ToString = "要介護3" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (ii - 1) * 61, 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     o = m.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 177.75, 169.5 + (821.25 * (ii - 1)), 12, 12)
                     o.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     o.Line.ForeColor.SchemeColor = 0
                     o.Line.Weight = 0.75
                 End If
                 If dt.AsEnumerable(0).Item("要介護状態区分").ToString = "要介護4" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (ii - 1) * 61, 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     o = m.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 198.75, 169.5 + (821.25 * (ii - 1)), 12, 12)
                     o.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     o.Line.ForeColor.SchemeColor = 0
                     o.Line.Weight = 0.75
                 End If
                 If dt.AsEnumerable(0).Item("要介護状態区分").ToString = "要介護5" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (ii - 1) * 61, 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     o = m.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 219.75, 169.5 + (821.25 * (ii - 1)), 12, 12)
                     o.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     o.Line.ForeColor.SchemeColor = 0
