@@ -328,52 +328,52 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
                 ' written into row 14 decides which label it marks. A value matching none of the
                 ' seven levels draws no circle.
                 If (dt(0)("要介護状態区分").ToString) = "要支援1" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (61 * (i10 - 1)), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     xlsShape = xlsShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, CType(135.75, Single), CType(169.5 + (821.25 * (i10 - 1)), Single), CType(12, Single), CType(12, Single))
                     xlsShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     xlsShape.Line.ForeColor.SchemeColor = CType(0, Microsoft.Office.Interop.Excel.XlColorIndex)
                     xlsShape.Line.Weight = CType(0.75, Single)
                 End If
                 If (dt(0)("要介護状態区分").ToString) = "要支援2" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (61 * (i10 - 1)), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (61 * (i10 - 1)), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     xlsShape = xlsShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, CType(156, Single), CType(169.5 + (821.25 * (i10 - 1)), Single), CType(12, Single), CType(12, Single))
                     xlsShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     xlsShape.Line.ForeColor.SchemeColor = CType(0, Microsoft.Office.Interop.Excel.XlColorIndex)
                     xlsShape.Line.Weight = CType(0.75, Single)
                 End If
                 If (dt(0)("要介護状態区分").ToString) = "要介護1" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (61 * (i10 - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     xlsShape = xlsShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, CType(135.75, Single), CType(169.5 + (821.25 * (i10 - 1)), Single), CType(12, Single), CType(12, Single))
                     xlsShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     xlsShape.Line.ForeColor.SchemeColor = CType(0, Microsoft.Office.Interop.Excel.XlColorIndex)
                     xlsShape.Line.Weight = CType(0.75, Single)
                 End If
                 If (dt(0)("要介護状態区分").ToString) = "要介護2" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (61 * (i10 - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (61 * (i10 - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (61 * (i10 - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     xlsShape = xlsShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, CType(156, Single), CType(169.5 + (821.25 * (i10 - 1)), Single), CType(12, Single), CType(12, Single))
                     xlsShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     xlsShape.Line.ForeColor.SchemeColor = CType(0, Microsoft.Office.Interop.Excel.XlColorIndex)
                     xlsShape.Line.Weight = CType(0.75, Single)
                 End If
                 If (dt(0)("要介護状態区分").ToString) = "要介護3" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (61 * (i10 - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     xlsShape = xlsShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, CType(177.75, Single), CType(169.5 + (821.25 * (i10 - 1)), Single), CType(12, Single), CType(12, Single))
                     xlsShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     xlsShape.Line.ForeColor.SchemeColor = CType(0, Microsoft.Office.Interop.Excel.XlColorIndex)
                     xlsShape.Line.Weight = CType(0.75, Single)
                 End If
                 If (dt(0)("要介護状態区分").ToString) = "要介護4" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (61 * (i10 - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     xlsShape = xlsShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, CType(198.75, Single), CType(169.5 + (821.25 * (i10 - 1)), Single), CType(12, Single), CType(12, Single))
                     xlsShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     xlsShape.Line.ForeColor.SchemeColor = CType(0, Microsoft.Office.Interop.Excel.XlColorIndex)
                     xlsShape.Line.Weight = CType(0.75, Single)
                 End If
                 If (dt(0)("要介護状態区分").ToString) = "要介護5" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (61 * (i10 - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     xlsShape = xlsShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, CType(219.75, Single), CType(169.5 + (821.25 * (i10 - 1)), Single), CType(12, Single), CType(12, Single))
                     xlsShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     xlsShape.Line.ForeColor.SchemeColor = CType(0, Microsoft.Office.Interop.Excel.XlColorIndex)
