@@ -258,7 +258,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
             For r = 1 To 2 Step 1
                 '⑧(要介護状態区分)１行目(被保険者)
                 If myDataTable(0)("要介護状態区分").ToString = "要支援1" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (r - 1)), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     ' The x positions step by 21 points, 135.75 to 219.75, for levels 1 to 5. 要支援1
                     ' and 要支援2 reuse the first two positions because the row 14 label is rewritten
                     ' to start with 要支援 or 要介護. A value matching none of the seven strings draws
@@ -273,43 +273,43 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                     myExcelWorkShapes.Line.Weight = 0.75
                 End If
                 If myDataTable(0)("要介護状態区分").ToString = "要支援2" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (r - 1)), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (r - 1)), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     myExcelWorkShapes = myExcelWorkShape.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156.75, 164.255 + (792 * (r - 1)), 12, 12)
                     myExcelWorkShapes.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     myExcelWorkShapes.Line.ForeColor.SchemeColor = 0
                     myExcelWorkShapes.Line.Weight = 0.75
                 End If
                 If myDataTable(0)("要介護状態区分").ToString = "要介護1" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (r - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     myExcelWorkShapes = myExcelWorkShape.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 164.255 + (792 * (r - 1)), 12, 12)
                     myExcelWorkShapes.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     myExcelWorkShapes.Line.ForeColor.SchemeColor = 0
                     myExcelWorkShapes.Line.Weight = 0.75
                 End If
                 If myDataTable(0)("要介護状態区分").ToString = "要介護2" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (r - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     myExcelWorkShapes = myExcelWorkShape.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156.75, 164.255 + (792 * (r - 1)), 12, 12)
                     myExcelWorkShapes.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     myExcelWorkShapes.Line.ForeColor.SchemeColor = 0
                     myExcelWorkShapes.Line.Weight = 0.75
                 End If
                 If myDataTable(0)("要介護状態区分").ToString = "要介護3" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (r - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     myExcelWorkShapes = myExcelWorkShape.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 177.75, 164.255 + (792 * (r - 1)), 12, 12)
                     myExcelWorkShapes.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     myExcelWorkShapes.Line.ForeColor.SchemeColor = 0
                     myExcelWorkShapes.Line.Weight = 0.75
                 End If
                 If myDataTable(0)("要介護状態区分").ToString = "要介護4" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (r - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     myExcelWorkShapes = myExcelWorkShape.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 198.75, 164.255 + (792 * (r - 1)), 12, 12)
                     myExcelWorkShapes.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     myExcelWorkShapes.Line.ForeColor.SchemeColor = 0
                     myExcelWorkShapes.Line.Weight = 0.75
                 End If
                 If myDataTable(0)("要介護状態区分").ToString = "要介護5" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (r - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     myExcelWorkShapes = myExcelWorkShape.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 219.75, 164.255 + (792 * (r - 1)), 12, 12)
                     myExcelWorkShapes.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     myExcelWorkShapes.Line.ForeColor.SchemeColor = 0
