@@ -323,7 +323,7 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
                 ' matches none of these draws no circle and leaves that label as it is in the
                 ' template.
                 If dt(0).Item("要介護状態区分").ToString = "要支援1" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 62 * (ei - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     xlWS_obj = xlWS_objs.AddShape(Office.MsoAutoShapeType.msoShapeOval, 135.75, 164.255 + 792 * (ei - 1), 12, 12)
                     xlWS_obj.Fill.Visible = Office.MsoTriState.msoFalse
                     xlWS_obj.Line.ForeColor.SchemeColor = 0
@@ -332,8 +332,8 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
                 End If
 
                 If dt(0).Item("要介護状態区分").ToString = "要支援2" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 62 * (ei - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 62 * (ei - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     xlWS_obj = xlWS_objs.AddShape(Office.MsoAutoShapeType.msoShapeOval, 156.75, 164.255 + 792 * (ei - 1), 12, 12)
                     xlWS_obj.Fill.Visible = Office.MsoTriState.msoFalse
                     xlWS_obj.Line.ForeColor.SchemeColor = 0
@@ -342,7 +342,7 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
                 End If
 
                 If dt(0).Item("要介護状態区分").ToString = "要介護1" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 62 * (ei - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     xlWS_obj = xlWS_objs.AddShape(Office.MsoAutoShapeType.msoShapeOval, 135.75, 164.255 + 792 * (ei - 1), 12, 12)
                     xlWS_obj.Fill.Visible = Office.MsoTriState.msoFalse
                     xlWS_obj.Line.ForeColor.SchemeColor = 0
@@ -351,7 +351,7 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
                 End If
 
                 If dt(0).Item("要介護状態区分").ToString = "要介護2" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 62 * (ei - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     xlWS_obj = xlWS_objs.AddShape(Office.MsoAutoShapeType.msoShapeOval, 156.75, 164.255 + 792 * (ei - 1), 12, 12)
                     xlWS_obj.Fill.Visible = Office.MsoTriState.msoFalse
                     xlWS_obj.Line.ForeColor.SchemeColor = 0
@@ -360,7 +360,7 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
                 End If
 
                 If dt(0).Item("要介護状態区分").ToString = "要介護3" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 62 * (ei - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     xlWS_obj = xlWS_objs.AddShape(Office.MsoAutoShapeType.msoShapeOval, 177.75, 164.255 + 792 * (ei - 1), 12, 12)
                     xlWS_obj.Fill.Visible = Office.MsoTriState.msoFalse
                     xlWS_obj.Line.ForeColor.SchemeColor = 0
@@ -369,7 +369,7 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
                 End If
 
                 If dt(0).Item("要介護状態区分").ToString = "要介護4" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 62 * (ei - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     xlWS_obj = xlWS_objs.AddShape(Office.MsoAutoShapeType.msoShapeOval, 198.75, 164.255 + 792 * (ei - 1), 12, 12)
                     xlWS_obj.Fill.Visible = Office.MsoTriState.msoFalse
                     xlWS_obj.Line.ForeColor.SchemeColor = 0
@@ -378,7 +378,7 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
                 End If
 
                 If dt(0).Item("要介護状態区分").ToString = "要介護5" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 62 * (ei - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     xlWS_obj = xlWS_objs.AddShape(Office.MsoAutoShapeType.msoShapeOval, 219.75, 164.255 + 792 * (ei - 1), 12, 12)
                     xlWS_obj.Fill.Visible = Office.MsoTriState.msoFalse
                     xlWS_obj.Line.ForeColor.SchemeColor = 0
