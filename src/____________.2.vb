@@ -240,24 +240,22 @@ Partial Module 帳票様式第十複数公費2作成
                 ' apart: 135.75, 156.75, 177.75, 198.75 and 219 (114 + 105). 要支援1 and 要支援2
                 ' reuse the first two positions. A value not listed gets no label and no oval.
                 If dt(0).Item("要介護状態区分").ToString = "要支援1" Then
-                    ' Row 14 carries no copy offset, so only copy 1's label cell is written
-                    ' here.
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (58 * (JYO1Type - 1)), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     shp = shps.AddShape(MsoAutoShapeType.msoShapeOval, 135.75, 169.5 + (771 * (JYO1Type - 1)), 12, 12)
                     shp.Fill.Visible = MsoTriState.msoFalse
                     shp.Line.ForeColor.SchemeColor = 0
                     shp.Line.Weight = 0.75
                 End If
                 If dt(0).Item("要介護状態区分").ToString = "要支援2" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (58 * (JYO1Type - 1)), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (58 * (JYO1Type - 1)), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     shp = shps.AddShape(MsoAutoShapeType.msoShapeOval, 156.75, 169.5 + (771 * (JYO1Type - 1)), 12, 12)
                     shp.Fill.Visible = MsoTriState.msoFalse
                     shp.Line.ForeColor.SchemeColor = 0
                     shp.Line.Weight = 0.75
                 End If
                 If dt(0).Item("要介護状態区分").ToString = "要介護1" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (58 * (JYO1Type - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     shp = shps.AddShape(MsoAutoShapeType.msoShapeOval, 135.75, 169.5 + (771 * (JYO1Type - 1)), 12, 12)
                     shp.Fill.Visible = MsoTriState.msoFalse
                     shp.Line.ForeColor.SchemeColor = 0
@@ -265,9 +263,9 @@ Partial Module 帳票様式第十複数公費2作成
                 End If
 
                 If dt(0).Item("要介護状態区分").ToString = "要介護2" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (58 * (JYO1Type - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (58 * (JYO1Type - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (58 * (JYO1Type - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     shp = shps.AddShape(MsoAutoShapeType.msoShapeOval, 156.75, 169.5 + (771 * (JYO1Type - 1)), 12, 12)
                     shp.Fill.Visible = MsoTriState.msoFalse
                     shp.Line.ForeColor.SchemeColor = 0
@@ -275,21 +273,21 @@ Partial Module 帳票様式第十複数公費2作成
                 End If
 
                 If dt(0).Item("要介護状態区分").ToString = "要介護3" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (58 * (JYO1Type - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     shp = shps.AddShape(MsoAutoShapeType.msoShapeOval, 177.75, 169.5 + (771 * (JYO1Type - 1)), 12, 12)
                     shp.Fill.Visible = MsoTriState.msoFalse
                     shp.Line.ForeColor.SchemeColor = 0
                     shp.Line.Weight = 0.75
                 End If
                 If dt(0).Item("要介護状態区分").ToString = "要介護4" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (58 * (JYO1Type - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     shp = shps.AddShape(MsoAutoShapeType.msoShapeOval, 198.75, 169.5 + (771 * (JYO1Type - 1)), 12, 12)
                     shp.Fill.Visible = MsoTriState.msoFalse
                     shp.Line.ForeColor.SchemeColor = 0
                     shp.Line.Weight = 0.75
                 End If
                 If dt(0).Item("要介護状態区分").ToString = "要介護5" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (58 * (JYO1Type - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     shp = shps.AddShape(MsoAutoShapeType.msoShapeOval, 114 + 105, 169.5 + (771 * (JYO1Type - 1)), 12, 12)
                     shp.Fill.Visible = MsoTriState.msoFalse
                     shp.Line.ForeColor.SchemeColor = 0
