@@ -267,7 +267,7 @@ Partial Module 帳票様式第二複数公費2作成
                 '2.書式設定
                 If System.Linq.Enumerable.ElementAtOrDefault(data_table.AsEnumerable, 0).Item("要介護状態区分").ToString.ToString = "要支援1" Then
 
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + ((要介護状態区分 - 1) * 64), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     MyShape = Shps.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 182.25 + (821.25 * (要介護状態区分 - 1)), 12, 12)
                     MyShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     MyShape.Line.ForeColor.SchemeColor = 0
@@ -275,7 +275,7 @@ Partial Module 帳票様式第二複数公費2作成
                 End If
 
                 If System.Linq.Enumerable.ElementAtOrDefault(data_table.AsEnumerable, 0).Item("要介護状態区分").ToString.ToString = "要支援2" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + ((要介護状態区分 - 1) * 64), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     MyShape = Shps.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156.75, 182.25 + (821.25 * (要介護状態区分 - 1)), 12, 12)
                     MyShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     MyShape.Line.ForeColor.SchemeColor = 0
@@ -283,7 +283,7 @@ Partial Module 帳票様式第二複数公費2作成
                 End If
 
                 If System.Linq.Enumerable.ElementAtOrDefault(data_table.AsEnumerable, 0).Item("要介護状態区分").ToString.ToString = "要介護1" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + ((要介護状態区分 - 1) * 64), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     MyShape = Shps.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 182.25 + (821.25 * (要介護状態区分 - 1)), 12, 12)
                     MyShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     MyShape.Line.ForeColor.SchemeColor = 0
@@ -291,7 +291,7 @@ Partial Module 帳票様式第二複数公費2作成
                 End If
 
                 If System.Linq.Enumerable.ElementAtOrDefault(data_table.AsEnumerable, 0).Item("要介護状態区分").ToString.ToString = "要介護2" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + ((要介護状態区分 - 1) * 64), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     MyShape = Shps.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156.75, 182.25 + (821.25 * (要介護状態区分 - 1)), 12, 12)
                     MyShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     MyShape.Line.ForeColor.SchemeColor = 0
@@ -302,7 +302,7 @@ Partial Module 帳票様式第二複数公費2作成
                     ' Shps is passed to MRComObject a few lines below, so it is fetched again from
                     ' WS.Shapes here instead of reusing the earlier reference.
                     Shps = WS.Shapes
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + ((要介護状態区分 - 1) * 64), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     MyShape = Shps.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 177.75, 182.25 + (821.25 * (要介護状態区分 - 1)), 12, 12)
                     MyShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     MyShape.Line.ForeColor.SchemeColor = 0
@@ -312,7 +312,7 @@ Partial Module 帳票様式第二複数公費2作成
                 End If
 
                 If System.Linq.Enumerable.ElementAtOrDefault(data_table.AsEnumerable, 0).Item("要介護状態区分").ToString.ToString = "要介護4" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + ((要介護状態区分 - 1) * 64), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     MyShape = Shps.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 198.75, 182.25 + (821.25 * (要介護状態区分 - 1)), 12, 12)
                     MyShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     MyShape.Line.ForeColor.SchemeColor = 0
@@ -320,7 +320,7 @@ Partial Module 帳票様式第二複数公費2作成
                 End If
 
                 If System.Linq.Enumerable.ElementAtOrDefault(data_table.AsEnumerable, 0).Item("要介護状態区分").ToString.ToString = "要介護5" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + ((要介護状態区分 - 1) * 64), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     MyShape = Shps.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 219, 182.25 + (821.25 * (要介護状態区分 - 1)), 12, 12)
                     MyShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     MyShape.Line.ForeColor.SchemeColor = 0
