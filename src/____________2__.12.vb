@@ -267,7 +267,7 @@ Partial Module 帳票様式第五の二複数公費2作成
 
             If dt(0)("要介護状態区分").ToString = "要支援1" Then
                 ' 楕円を描く
-                Sheet1.Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                Sheet1.Cells(14 + 62 * (p - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                 xlsShape = xlsShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, _
                                               Left:=135.75, Top:=164.255 + 792 * (p - 1), Width:=12, Height:=12)
                 ' MEMO:値が入っている可能性があるため
@@ -277,8 +277,8 @@ Partial Module 帳票様式第五の二複数公費2作成
             End If
             If dt(0)("要介護状態区分").ToString = "要支援2" Then
                 ' 楕円を描く
-                Sheet1.Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                Sheet1.Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                Sheet1.Cells(14 + 62 * (p - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                Sheet1.Cells(14 + 62 * (p - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                 xlsShape = xlsShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, _
                                               Left:=156.75, Top:=164.255 + 792 * (p - 1), Width:=12, Height:=12)
                 ' MEMO:値が入っている可能性があるため
@@ -289,7 +289,7 @@ Partial Module 帳票様式第五の二複数公費2作成
             End If
             If dt(0)("要介護状態区分").ToString = "要介護1" Then
                 ' 楕円を描く
-                Sheet1.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                Sheet1.Cells(14 + 62 * (p - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                 xlsShape = xlsShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, _
                                               Left:=135.75, Top:=164.255 + 792 * (p - 1), Width:=12, Height:=12)
                 ' MEMO:値が入っている可能性があるため
@@ -300,9 +300,9 @@ Partial Module 帳票様式第五の二複数公費2作成
             End If
             If dt(0)("要介護状態区分").ToString = "要介護2" Then
                 ' 楕円を描く
-                Sheet1.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
-                Sheet1.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
-                Sheet1.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                Sheet1.Cells(14 + 62 * (p - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                Sheet1.Cells(14 + 62 * (p - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                Sheet1.Cells(14 + 62 * (p - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                 xlsShape = xlsShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, _
                                               Left:=156.75, Top:=164.255 + 792 * (p - 1), Width:=12, Height:=12)
                 ' MEMO:値が入っている可能性があるため
@@ -313,7 +313,7 @@ Partial Module 帳票様式第五の二複数公費2作成
             End If
             If dt(0)("要介護状態区分").ToString = "要介護3" Then
                 ' 楕円を描く
-                Sheet1.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                Sheet1.Cells(14 + 62 * (p - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                 xlsShape = xlsShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, _
                                               Left:=177.75, Top:=164.255 + 792 * (p - 1), Width:=12, Height:=12)
                 ' MEMO:値が入っている可能性があるため
@@ -323,7 +323,7 @@ Partial Module 帳票様式第五の二複数公費2作成
             End If
             If dt(0)("要介護状態区分").ToString = "要介護4" Then
                 ' 楕円を描く
-                Sheet1.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                Sheet1.Cells(14 + 62 * (p - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                 xlsShape = xlsShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, _
                                               Left:=198.75, Top:=164.255 + 792 * (p - 1), Width:=12, Height:=12)
                 ' MEMO:値が入っている可能性があるため
@@ -333,7 +333,7 @@ Partial Module 帳票様式第五の二複数公費2作成
             End If
             If dt(0)("要介護状態区分").ToString = "要介護5" Then
                 ' 楕円を描く
-                Sheet1.Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                Sheet1.Cells(14 + 62 * (p - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                 xlsShape = xlsShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, _
                                         Left:=219.75, Top:=164.255 + 792 * (p - 1), Width:=12, Height:=12)
                 ' MEMO:値が入っている可能性があるため
