@@ -59,7 +59,7 @@ Module 帳票様式第三の二複数公費2作成
                 ' The match is on the exact text. Any other value, empty included, draws no oval
                 ' and leaves cell (14, 21) as the template has it.
                 If dt(0)("要介護状態区分").ToString = "要支援1" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 62 * (i - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     ' The oval has no fill, so the printed digit under it stays visible. Its size
                     ' and position are in points, not cells.
                     Dim oval As Microsoft.Office.Interop.Excel.Shape = myControl.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 202.25 + 821.25 * (i - 1), 12, 12)
@@ -68,45 +68,45 @@ Module 帳票様式第三の二複数公費2作成
                     oval.Line.Weight = 0.75
                 End If
                 If dt(0)("要介護状態区分").ToString = "要支援2" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 62 * (i - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 62 * (i - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     Dim oval As Microsoft.Office.Interop.Excel.Shape = myControl.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156, 202.25 + 821.25 * (i - 1), 12, 12)
                     oval.Fill.Visible = False
                     oval.Line.ForeColor.SchemeColor = 0
                     oval.Line.Weight = 0.75
                 End If
                 If dt(0)("要介護状態区分").ToString = "要介護1" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 62 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     Dim oval As Microsoft.Office.Interop.Excel.Shape = myControl.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 202.25 + 821.25 * (i - 1), 12, 12)
                     oval.Fill.Visible = False
                     oval.Line.ForeColor.SchemeColor = 0
                     oval.Line.Weight = 0.75
                 End If
                 If dt(0)("要介護状態区分").ToString = "要介護2" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 62 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 62 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 62 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     Dim oval As Microsoft.Office.Interop.Excel.Shape = myControl.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156, 202.25 + 821.25 * (i - 1), 12, 12)
                     oval.Fill.Visible = False
                     oval.Line.ForeColor.SchemeColor = 0
                     oval.Line.Weight = 0.75
                 End If
                 If dt(0)("要介護状態区分").ToString = "要介護3" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 62 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     Dim oval As Microsoft.Office.Interop.Excel.Shape = myControl.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 177.75, 202.25 + 821.25 * (i - 1), 12, 12)
                     oval.Fill.Visible = False
                     oval.Line.ForeColor.SchemeColor = 0
                     oval.Line.Weight = 0.75
                 End If
                 If dt(0)("要介護状態区分").ToString = "要介護4" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 62 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     Dim oval As Microsoft.Office.Interop.Excel.Shape = myControl.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 198.75, 202.25 + 821.25 * (i - 1), 12, 12)
                     oval.Fill.Visible = False
                     oval.Line.ForeColor.SchemeColor = 0
                     oval.Line.Weight = 0.75
                 End If
                 If dt(0)("要介護状態区分").ToString = "要介護5" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 62 * (i - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     Dim oval As Microsoft.Office.Interop.Excel.Shape = myControl.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 219.75, 202.25 + 821.25 * (i - 1), 12, 12)
                     oval.Fill.Visible = False
                     oval.Line.ForeColor.SchemeColor = 0
