@@ -241,50 +241,50 @@ Partial Module 帳票様式第五の二複数公費3作成
             ' step is 21 points to the right.
             For i = 1 To 3
                 If dt(0)("要介護状態区分").ToString = "要支援1" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (i - 1)), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     sp = shs.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 164.255 + (792 * (i - 1)), 12, 12)
                     sp.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     sp.Line.ForeColor.SchemeColor = 0
                     sp.Line.Weight = 0.75
                 End If
                 If dt(0)("要介護状態区分").ToString = "要支援2" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (i - 1)), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (i - 1)), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     sp = shs.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156.75, 164.255 + (792 * (i - 1)), 12, 12)
                     sp.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     sp.Line.ForeColor.SchemeColor = 0
                     sp.Line.Weight = 0.75
                 End If
                 If dt(0)("要介護状態区分").ToString = "要介護1" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (i - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     sp = shs.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 164.255 + (792 * (i - 1)), 12, 12)
                     sp.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     sp.Line.ForeColor.SchemeColor = 0
                     sp.Line.Weight = 0.75
                 End If
                 If dt(0)("要介護状態区分").ToString = "要介護2" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (i - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     sp = shs.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156.75, 164.255 + (792 * (i - 1)), 12, 12)
                     sp.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     sp.Line.ForeColor.SchemeColor = 0
                     sp.Line.Weight = 0.75
                 End If
                 If dt(0)("要介護状態区分").ToString = "要介護3" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (i - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     sp = shs.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 177.75, 164.255 + (792 * (i - 1)), 12, 12)
                     sp.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     sp.Line.ForeColor.SchemeColor = 0
                     sp.Line.Weight = 0.75
                 End If
                 If dt(0)("要介護状態区分").ToString = "要介護4" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (i - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     sp = shs.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 198.75, 164.255 + (792 * (i - 1)), 12, 12)
                     sp.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     sp.Line.ForeColor.SchemeColor = 0
                     sp.Line.Weight = 0.75
                 End If
                 If dt(0)("要介護状態区分").ToString = "要介護5" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (i - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     sp = shs.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 219.75, 164.255 + (792 * (i - 1)), 12, 12)
                     sp.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     sp.Line.ForeColor.SchemeColor = 0
