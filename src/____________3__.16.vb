@@ -255,13 +255,13 @@ Partial Module 帳票様式第四の二複数公費3作成
             End If
         Next
         objShapes = objShtSheet.Shapes
-        ' Care level circles are drawn only for the first two copies. The label text goes only to
-        ' fixed cell row 14, column 21 of the first copy. The label switches between the support
+        ' Care level circles are drawn only for the first two copies. The label text goes to
+        ' row 14, column 21 of each of those copies. The label switches between the support
         ' and care prefixes, and the circle then marks the digit.
         For i As Integer = 1 To 2
             '要介護状態区分
             If 帳票パターン帳票パターンDataTable(0)("要介護状態区分").ToString = "要支援1" Then
-                objXlBook.Worksheets(1).Cells(14, 21) = "要支援" & "　１　・　２　・　３　・　４　・　５"
+                objXlBook.Worksheets(1).Cells(((i)) * 64 - 50, 21) = "要支援" & "　１　・　２　・　３　・　４　・　５"
                 ' Level 1 of either kind sits at x 135.75. Level 2 adds 20.25, level 3 adds 42,
                 ' level 4 adds 63 and level 5 adds 84. Support level 2 and care level 2 share the
                 ' same position. A value matching none of the seven strings draws no circle and
@@ -275,8 +275,8 @@ Partial Module 帳票様式第四の二複数公費3作成
             End If
             '要介護状態区分
             If 帳票パターン帳票パターンDataTable(0)("要介護状態区分").ToString = "要支援2" Then
-                objXlBook.Worksheets(1).Cells(14, 21) = "要支援" & "　１　・　２　・　３　・　４　・　５"
-                objXlBook.Worksheets(1).Cells(14, 21) = "要支援" & "　１　・　２　・　３　・　４　・　５"
+                objXlBook.Worksheets(1).Cells(((i)) * 64 - 50, 21) = "要支援" & "　１　・　２　・　３　・　４　・　５"
+                objXlBook.Worksheets(1).Cells(((i)) * 64 - 50, 21) = "要支援" & "　１　・　２　・　３　・　４　・　５"
                 objShape = objShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 144 - 8.25 + 20.25, 144 + 14.25 + (i - 1) * 801.75, 12, 12)
                 '線に関する知識
                 objShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse 'True=塗りつぶし
@@ -285,7 +285,7 @@ Partial Module 帳票様式第四の二複数公費3作成
             End If
             '要介護状態区分
             If 帳票パターン帳票パターンDataTable(0)("要介護状態区分").ToString = "要介護1" Then
-                objXlBook.Worksheets(1).Cells(14, 21) = "要介護" & "　１　・　２　・　３　・　４　・　５"
+                objXlBook.Worksheets(1).Cells(((i)) * 64 - 50, 21) = "要介護" & "　１　・　２　・　３　・　４　・　５"
                 objShape = objShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 144 - 8.25, 144 + 14.25 + (i - 1) * 801.75, 12, 12)
                 '線に関する知識
                 objShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse 'True=塗りつぶし
@@ -294,9 +294,9 @@ Partial Module 帳票様式第四の二複数公費3作成
             End If
             '要介護状態区分
             If 帳票パターン帳票パターンDataTable(0)("要介護状態区分").ToString = "要介護2" Then
-                objXlBook.Worksheets(1).Cells(14, 21) = "要介護" & "　１　・　２　・　３　・　４　・　５"
-                objXlBook.Worksheets(1).Cells(14, 21) = "要介護" & "　１　・　２　・　３　・　４　・　５"
-                objXlBook.Worksheets(1).Cells(14, 21) = "要介護" & "　１　・　２　・　３　・　４　・　５"
+                objXlBook.Worksheets(1).Cells(((i)) * 64 - 50, 21) = "要介護" & "　１　・　２　・　３　・　４　・　５"
+                objXlBook.Worksheets(1).Cells(((i)) * 64 - 50, 21) = "要介護" & "　１　・　２　・　３　・　４　・　５"
+                objXlBook.Worksheets(1).Cells(((i)) * 64 - 50, 21) = "要介護" & "　１　・　２　・　３　・　４　・　５"
                 objShape = objShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 144 - 8.25 + 20.25, 144 + 14.25 + (i - 1) * 801.75, 12, 12)
                 '線に関する知識
                 objShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse 'True=塗りつぶし
@@ -305,7 +305,7 @@ Partial Module 帳票様式第四の二複数公費3作成
             End If
             '要介護状態区分
             If 帳票パターン帳票パターンDataTable(0)("要介護状態区分").ToString = "要介護3" Then
-                objXlBook.Worksheets(1).Cells(14, 21) = "要介護" & "　１　・　２　・　３　・　４　・　５"
+                objXlBook.Worksheets(1).Cells(((i)) * 64 - 50, 21) = "要介護" & "　１　・　２　・　３　・　４　・　５"
                 objShape = objShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 144 - 8.25 + 42, 144 + 14.25 + (i - 1) * 801.75, 12, 12)
                 '線に関する知識
                 objShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse 'True=塗りつぶし
@@ -314,7 +314,7 @@ Partial Module 帳票様式第四の二複数公費3作成
             End If
             '要介護状態区分
             If 帳票パターン帳票パターンDataTable(0)("要介護状態区分").ToString = "要介護4" Then
-                objXlBook.Worksheets(1).Cells(14, 21) = "要介護" & "　１　・　２　・　３　・　４　・　５"
+                objXlBook.Worksheets(1).Cells(((i)) * 64 - 50, 21) = "要介護" & "　１　・　２　・　３　・　４　・　５"
 
                 objShape = objShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 144 - 8.25 + 63, 144 + 14.25 + (i - 1) * 801.75, 12, 12)
                 '線に関する知識
@@ -324,7 +324,7 @@ Partial Module 帳票様式第四の二複数公費3作成
             End If
             '要介護状態区分
             If 帳票パターン帳票パターンDataTable(0)("要介護状態区分").ToString = "要介護5" Then
-                objXlBook.Worksheets(1).Cells(14, 21) = "要介護" & "　１　・　２　・　３　・　４　・　５"
+                objXlBook.Worksheets(1).Cells(((i)) * 64 - 50, 21) = "要介護" & "　１　・　２　・　３　・　４　・　５"
 
                 objShape = objShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 144 - 8.25 + 84, 144 + 14.25 + (i - 1) * 801.75, 12, 12)
                 '線に関する知識
