@@ -48,14 +48,14 @@ Partial Module 帳票様式第三の二複数公費3作成
             ' what puts each one on page 1, 2 or 3.
             bShapes1 = sheet1.Shapes
             Dim i1 As Integer
-            ' The care-level oval goes on pages 1 and 2 only. The label text in cell (14,21) has
-            ' no page offset, so it is written on page 1 only.
+            ' The care-level oval goes on pages 1 and 2 only. The label text in cell (14,21) is
+            ' written on the same pages.
             For i1 = 1 To 2 Step 1
                 ' The label in the cell lists 1 to 5, and the oval's left edge picks the digit:
                 ' 135.75 for 1, 156 for 2, 177.75 for 3, 198.75 for 4 and 219.75 for 5. 要支援 and
                 ' 要介護 share the same positions, so only the label text tells them apart.
                 If dtOrders1(0)("要介護状態区分").ToString = "要支援1" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 62 * (i1 - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     bShape1 = bShapes1.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 202.25 + 821.25 * (i1 - 1), 12, 12)
                     ' The oval has no fill, so it circles the printed digit without hiding it. It
                     ' uses a 0.75-point outline and scheme colour 0.
@@ -64,45 +64,45 @@ Partial Module 帳票様式第三の二複数公費3作成
                     bShape1.Line.Weight = 0.75
                 End If
                 If dtOrders1(0)("要介護状態区分").ToString = "要支援2" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 62 * (i1 - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 62 * (i1 - 1), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     bShape1 = bShapes1.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156, 202.25 + 821.25 * (i1 - 1), 12, 12)
                     bShape1.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     bShape1.Line.ForeColor.SchemeColor = 0
                     bShape1.Line.Weight = 0.75
                 End If
                 If dtOrders1(0)("要介護状態区分").ToString = "要介護1" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 62 * (i1 - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     bShape1 = bShapes1.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 202.25 + 821.25 * (i1 - 1), 12, 12)
                     bShape1.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     bShape1.Line.ForeColor.SchemeColor = 0
                     bShape1.Line.Weight = 0.75
                 End If
                 If dtOrders1(0)("要介護状態区分").ToString = "要介護2" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 62 * (i1 - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 62 * (i1 - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 62 * (i1 - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     bShape1 = bShapes1.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156, 202.25 + 821.25 * (i1 - 1), 12, 12)
                     bShape1.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     bShape1.Line.ForeColor.SchemeColor = 0
                     bShape1.Line.Weight = 0.75
                 End If
                 If dtOrders1(0)("要介護状態区分").ToString = "要介護3" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 62 * (i1 - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     bShape1 = bShapes1.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 177.75, 202.25 + 821.25 * (i1 - 1), 12, 12)
                     bShape1.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     bShape1.Line.ForeColor.SchemeColor = 0
                     bShape1.Line.Weight = 0.75
                 End If
                 If dtOrders1(0)("要介護状態区分").ToString = "要介護4" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 62 * (i1 - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     bShape1 = bShapes1.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 198.75, 202.25 + 821.25 * (i1 - 1), 12, 12)
                     bShape1.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     bShape1.Line.ForeColor.SchemeColor = 0
                     bShape1.Line.Weight = 0.75
                 End If
                 If dtOrders1(0)("要介護状態区分").ToString = "要介護5" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + 62 * (i1 - 1), 21) = "要介護　１　・　２　・　３　・　４　・　５"
                     bShape1 = bShapes1.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 219.75, 202.25 + 821.25 * (i1 - 1), 12, 12)
                     bShape1.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     bShape1.Line.ForeColor.SchemeColor = 0
