@@ -250,7 +250,7 @@ Partial Module 帳票様式第二の二複数公費3作成
                 ' A care level that matches none of these seven strings writes no label and draws
                 ' no oval.
                 If ds(0)("要介護状態区分").ToString() = "要支援1" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (i - 1)), 21) = "要支援　１　・　２　・　３　・　４　・　５"
 
                     xlShape = xlShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 183 + (821.25 * (i - 1)), 12, 12)
                     xlShape.Fill.Visible = False '塗り色をなし
@@ -265,8 +265,8 @@ Partial Module 帳票様式第二の二複数公費3作成
                 End If
 
                 If ds(0)("要介護状態区分").ToString() = "要支援2" Then
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
-                    .Cells(14, 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (i - 1)), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (i - 1)), 21) = "要支援　１　・　２　・　３　・　４　・　５"
 
                     xlShape = xlShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156.75, 183 + (821.25 * (i - 1)), 12, 12)
                     xlShape.Fill.Visible = False
@@ -275,7 +275,7 @@ Partial Module 帳票様式第二の二複数公費3作成
                 End If
 
                 If ds(0)("要介護状態区分").ToString() = "要介護1" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (i - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
 
                     xlShape = xlShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 135.75, 183 + (821.25 * (i - 1)), 12, 12)
                     xlShape.Fill.Visible = False '塗り色をなし
@@ -290,7 +290,7 @@ Partial Module 帳票様式第二の二複数公費3作成
                 End If
 
                 If ds(0)("要介護状態区分").ToString() = "要介護2" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (i - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
 
                     xlShape = xlShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156.75, 183 + (821.25 * (i - 1)), 12, 12)
                     xlShape.Fill.Visible = False
@@ -299,7 +299,7 @@ Partial Module 帳票様式第二の二複数公費3作成
                 End If
 
                 If ds(0)("要介護状態区分").ToString() = "要介護3" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (i - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
 
                     xlShape = xlShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 177.75, 183 + (821.25 * (i - 1)), 12, 12)
                     xlShape.Fill.Visible = False
@@ -308,7 +308,7 @@ Partial Module 帳票様式第二の二複数公費3作成
                 End If
 
                 If ds(0)("要介護状態区分").ToString() = "要介護4" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (i - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
 
                     xlShape = xlShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 198.75, 183 + (821.25 * (i - 1)), 12, 12)
                     xlShape.Fill.Visible = False
@@ -317,7 +317,7 @@ Partial Module 帳票様式第二の二複数公費3作成
                 End If
 
                 If ds(0)("要介護状態区分").ToString() = "要介護5" Then
-                    .Cells(14, 21) = "要介護　１　・　２　・　３　・　４　・　５"
+                    .Cells(14 + (62 * (i - 1)), 21) = "要介護　１　・　２　・　３　・　４　・　５"
 
                     xlShape = xlShapes.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 219, 183 + (821.25 * (i - 1)), 12, 12)
                     xlShape.Fill.Visible = False
