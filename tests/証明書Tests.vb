@@ -15,7 +15,7 @@ Public Class 証明書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("証明四郎", "証明公費", "証明老健", "証明特養", "証明居宅", "証明訪介", "証明訪看", "証明三公", "証明短生", "証明短病", "証明療養", "証明特公", "証明老公",
-                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二", "証明予三", "証明五二", "証明予老", "証明短公", "証明予短公", "証明七公", "証明七三", "b予老三", "h訪看三")
+                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二", "証明予三", "証明五二", "証明予老", "証明短公", "証明予短公", "証明七公", "証明七三", "b予老三", "h訪看三", "i短老三")
     End Sub
 
     Private Shared Sub 証明書を作る()
@@ -254,6 +254,18 @@ Public Class 証明書Tests
                 Dim 区分 = "要介護　１　・　２　・　３　・　４　・　５"
                 Assert.Equal({区分, 区分}, {枠(ws, "U78"), 枠(ws, "U142")})
                 Assert.Contains(ws.Shapes.Cast(Of Microsoft.Office.Interop.Excel.Shape)(), Function(x) x.Left = 177.75 AndAlso x.Top = 158.25 + 801.75 * 2)
+            End Sub)
+    End Sub
+    <Fact>
+    Public Sub 公費三つの短期入所療養介護_老健_の証明書は三枚とも要介護状態区分が入る()
+        Run(Sub()
+                利用者を登録("i短老三", "介護", "短期入所療養介護(介護老人保健施設)", 3)
+                サービスを入力("221111", 3)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書5複数公費1", "i短老三"))
+                ' 要介護3: the label on copies 2 and 3, 64 rows down each, as on copy 1
+                Dim 区分 = "要介護　１　・　２　・　３　・　４　・　５"
+                Assert.Equal({区分, 区分, 区分}, {枠(ws, "U14"), 枠(ws, "U78"), 枠(ws, "U142")})
             End Sub)
     End Sub
     <Fact>
