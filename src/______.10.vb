@@ -137,7 +137,7 @@ Partial Module 様式第四保存
                             ' The date text follows the current culture's short date format.
                             newRow1.作成日付 = DateTime.Now.ToShortDateString
                             ' For a value shaped like H27/04, this builds "27/04", the key the row is looked up by.
-                            newRow1.サービス提供年月 = Mid(.cbo実施年月.Text, 2, 2) & "/" & Mid(.cbo実施年月.Text, 5, 2)
+                            newRow1.サービス提供年月 = Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2)
 
                             ' DBNull.ToString gives "", so null and empty both give 0. Otherwise
                             ' the first two characters are used, e.g. "12345678" gives 12.
