@@ -118,7 +118,7 @@ Partial Module 様式第十保存
                         ' + month + ")".
                         r請求書.ファイル名 = "様式第十(" & 提供サービス_実績フォロー.氏名.Text & 提供サービス_実績フォロー.cbo実施年月.Text & ")"
                         r請求書.作成日付 = Date.Now.ToShortDateString
-                        r請求書.サービス提供年月 = Mid(.cbo実施年月.Text, 2, 2) & "/" & Mid(.cbo実施年月.Text, 5, 2)
+                        r請求書.サービス提供年月 = Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2)
                         If .txt公費1負担者番号.Text = "" Then
                             r請求書.法別 = 0
                         Else
