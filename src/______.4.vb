@@ -127,7 +127,7 @@ Module 様式第八保存
                         請求書Row.整理番号 = Val(.txt整理番号.Text)
                         請求書Row.ファイル名 = 共通項目ファイル
                         請求書Row.作成日付 = Date.Now.ToShortDateString()
-                        請求書Row.サービス提供年月 = Mid(.cbo実施年月.Text, 2, 2) & "/" & Mid(.cbo実施年月.Text, 5, 2)
+                        請求書Row.サービス提供年月 = Mid(My.Forms.提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(My.Forms.提供サービス_実績フォロー.cbo実施年月.Text, 2)
                         ' 法別 is the first two characters of 公費1負担者番号, or 0 when the box is blank.
                         If .txt公費1負担者番号.Text = "" Then
                             請求書Row.法別 = 0
