@@ -11,7 +11,7 @@ Partial Module 様式第十保存
     ''' 請求書 entry only when none exists for that month and 整理番号.
     ''' </summary>
     Public Sub 様式第十1()
-        Dim cn As New OleDb.OleDbConnection( _
+        Using cn As New OleDb.OleDbConnection( _
         "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         cn.Open()
 
@@ -118,7 +118,7 @@ Partial Module 様式第十保存
                         ' + month + ")".
                         r請求書.ファイル名 = "様式第十(" & 提供サービス_実績フォロー.氏名.Text & 提供サービス_実績フォロー.cbo実施年月.Text & ")"
                         r請求書.作成日付 = Date.Now.ToShortDateString
-                        r請求書.サービス提供年月 = Mid(.cbo実施年月.Text, 2, 2) & "/" & Mid(.cbo実施年月.Text, 5, 2)
+                        r請求書.サービス提供年月 = Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2)
                         If .txt公費1負担者番号.Text = "" Then
                             r請求書.法別 = 0
                         Else
@@ -168,6 +168,7 @@ Partial Module 様式第十保存
             End If
 
         End If
+        End Using
     End Sub
 
 End Module

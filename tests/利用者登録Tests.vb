@@ -227,6 +227,31 @@ Public Class 利用者登録Tests
     End Sub
 
     <Fact>
+    Public Sub 受給開始日は保険者の一覧で保存した後も再起動の後も選んだ日のまま()
+        Run(Sub()
+                Dim f = 利用者登録を開く()
+                一人登録する(f, "G山田太郎", "訪問介護", "男", "0000000001", 25, 5)
+                f.TabControl1.SelectedIndex = 1
+                Pump()
+                OnDialog(Sub(d) 日を選ぶ(CType(d, CalendarDialog), 10))
+                日付欄に入る(f.txt受給開始日)
+                Pump()
+                Assert.Equal(今月の日(10), f.txt受給開始日.Text)
+                f.TabControl1.SelectedIndex = 3
+                Pump()
+                起こす(f.ComboBox1, "OnClick", EventArgs.Empty)
+                Pump()
+                Assert.Empty(Messages)
+            End Sub)
+        Dim g = 閉じて開き直す()
+        Run(Sub()
+                g.TabControl1.SelectedIndex = 1
+                Pump()
+                Assert.Equal(今月の日(10), g.txt受給開始日.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 読みの頭文字で探すとその行の人だけが並び選ぶとその人が出る()
         Run(Sub() 二人登録する(利用者登録を開く()))
         Dim f = 閉じて開き直す()
@@ -391,6 +416,29 @@ Public Class 利用者登録Tests
                 Dim t As New 介護給付費請求業務_H27FYTrialDataSet.公費給付DataTable
                 Call New 介護給付費請求業務_H27FYTrialDataSetTableAdapters.公費給付TableAdapter().Fill(t)
                 Assert.Equal({1}, t.Select(Function(x) x.整理番号).ToArray())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 消された番号の後に新規で登録しても残る人の整理番号を使わない()
+        Run(Sub()
+                ' 整理番号 1 was deleted: only 2 is stored.
+                Dim t As New 介護給付費請求業務_H27FYTrialDataSet.共通項目DataTable
+                Dim k = t.New共通項目Row
+                For Each c As DataColumn In t.Columns
+                    If c.DataType Is GetType(Boolean) Then k(c) = False
+                Next
+                k.整理番号 = 2 : k.氏名 = "f鈴木次郎" : k.よみ = "ｽｽﾞｷｼﾞﾛｳ" : k.介護の種類 = "訪問介護" : k.性別 = "男"
+                t.Add共通項目Row(k)
+                Call New 介護給付費請求業務_H27FYTrialDataSetTableAdapters.共通項目TableAdapter().Update(t)
+                Dim f = 利用者登録を開く()
+                f.cmdAddNew.PerformClick()
+                Pump()
+                Assert.Equal("3", f.txt整理番号.Text)
+                一人登録する(f, "f山田花子", "訪問介護", "女", "0000000003", 25, 5)
+                t = New 介護給付費請求業務_H27FYTrialDataSet.共通項目DataTable
+                Call New 介護給付費請求業務_H27FYTrialDataSetTableAdapters.共通項目TableAdapter().Fill(t)
+                Assert.Equal({"2 f鈴木次郎", "3 f山田花子"}, t.OrderBy(Function(x) x.整理番号).Select(Function(x) x.整理番号 & " " & x.氏名).ToArray())
             End Sub)
     End Sub
 
