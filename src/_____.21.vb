@@ -14,12 +14,7 @@ Module 登録
         Dim con1 As OleDbConnection = New _
          OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;" & _
          "Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
-        If 利用者登録.txt整理番号.Text = "" Then
-            Dim daNo As OleDbDataAdapter = New OleDbDataAdapter("SELECT MAX(整理番号) FROM 共通項目", con1)
-            Dim dtNo As DataTable = New DataTable
-            daNo.Fill(dtNo)
-            利用者登録.txt整理番号.Text = Val(dtNo.Rows(0)(0).ToString()) + 1
-        End If
+        空の整理番号に次の番号を入れる(con1)
         ' 整理番号 is compared as an unquoted number.
         Dim da1_1 As OleDbDataAdapter = New OleDbDataAdapter("SELECT * FROM 共通項目 " _
                             & "WHERE 整理番号 =" & Val(利用者登録.txt整理番号.Text), con1)
@@ -315,12 +310,7 @@ Module 登録
         Dim con1 As OleDbConnection = New _
          OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;" & _
          "Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
-        If 利用者登録.txt整理番号.Text = "" Then
-            Dim daNo As OleDbDataAdapter = New OleDbDataAdapter("SELECT MAX(整理番号) FROM 共通項目", con1)
-            Dim dtNo As DataTable = New DataTable
-            daNo.Fill(dtNo)
-            利用者登録.txt整理番号.Text = Val(dtNo.Rows(0)(0).ToString()) + 1
-        End If
+        空の整理番号に次の番号を入れる(con1)
         Dim da1_1 As OleDbDataAdapter = New OleDbDataAdapter("SELECT 共通項目.* FROM 共通項目 " _
                             & "WHERE 共通項目.整理番号 =" & Val(利用者登録.txt整理番号.Text), con1)
         Dim dt1 As DataTable = New DataTable
@@ -578,5 +568,15 @@ Module 登録
 
         yomi = xlApp1.GetPhonetic(kanji)
         利用者登録.よみ.Text = yomi
+    End Sub
+
+    ' A blank 整理番号 on 利用者登録 gets the highest stored number plus one.
+    Private Sub 空の整理番号に次の番号を入れる(ByVal con1 As OleDbConnection)
+        If 利用者登録.txt整理番号.Text = "" Then
+            Dim daNo As OleDbDataAdapter = New OleDbDataAdapter("SELECT MAX(整理番号) FROM 共通項目", con1)
+            Dim dtNo As DataTable = New DataTable
+            daNo.Fill(dtNo)
+            利用者登録.txt整理番号.Text = Val(dtNo.Rows(0)(0).ToString()) + 1
+        End If
     End Sub
 End Module
