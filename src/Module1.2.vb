@@ -133,7 +133,7 @@ Partial Module 様式第九保存
                         ' stored 入所年月日, or 1 when admission was in an earlier month. Example:
                         ' 30-day month, admitted on day 11, 3 outing days: 30 − 3 − 11 + 1 = 17.
                         ' Admitted on day 1 with no outings gives the full 30.
-                        Dim XY As Integer = i - Val(.txt外泊日数.Text) - If(Val(Mid(DT2(0)("入所年月日").ToString, 2, 2)) + 1988 = Year(提供サービス_実績フォロー.DateTimePicker1.Value) And Val(Mid(DT2(0)("入所年月日").ToString, 5, 2)) = Month(提供サービス_実績フォロー.DateTimePicker1.Value), Val(Right(DT2(0)("入所年月日").ToString, 2)), 1) + 1
+                        Dim XY As Integer = i - Val(.txt外泊日数.Text) - 入所実日数の初日(DT2(0)("入所年月日").ToString) + 1
                         cmd2.CommandText = "UPDATE 様式第九 SET 入所実日数 ='" & XY & "' WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cmd2.ExecuteNonQuery()
                     ElseIf Not IsDBNull(DT2(0)("入所年月日")) And DT2(0)("退所年月日").ToString <> "0" Then

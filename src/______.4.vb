@@ -255,7 +255,7 @@ Module 様式第八保存
                             ' the last two characters of the stored admission date. Example:
                             ' 30-day month, admitted on the 10th, 2 nights out: 30 − 2 − 10 + 1 =
                             ' 19.
-                            Dim 入所日数 As Integer = DayCount - Val(.txt外泊日数.Text) - If(Val(Mid(Table(0)("入所年月日").ToString, 2, 2)) + 1988 = Year(My.Forms.提供サービス_実績フォロー.DateTimePicker1.Value) And Val(Mid(Table(0)("入所年月日").ToString, 5, 2)) = Month(My.Forms.提供サービス_実績フォロー.DateTimePicker1.Value), Val(Right(Table(0)("入所年月日").ToString, 2)), 1) + 1
+                            Dim 入所日数 As Integer = DayCount - Val(.txt外泊日数.Text) - 入所実日数の初日(Table(0)("入所年月日").ToString) + 1
                             SQL文 = "UPDATE 様式第八 SET 入所実日数 ='" & 入所日数 & "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
                             COM文.ExecuteNonQuery()

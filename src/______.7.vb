@@ -140,7 +140,7 @@ Partial Module 様式第十保存
                     ' end, less nights away. For example, a 30-day month,
                     ' admission on the 10th and 2 nights away gives 30 - 2 - 10 + 1 = 19.
                     If 利用者f.txt退所日.Text = "0" Or 利用者f.txt退所日.Text = "" Then
-                        入所実日数1 = 月の日数1 - Val(利用者f.txt外泊日数.Text) - If(Val(Mid(項目DT(0)("入所年月日").ToString, 2, 2)) + 1988 = Year(提供サービス_実績フォロー.DateTimePicker1.Value) And Val(Mid(項目DT(0)("入所年月日").ToString, 5, 2)) = Month(提供サービス_実績フォロー.DateTimePicker1.Value), Val(Microsoft.VisualBasic.Right(項目DT(0)("入所年月日").ToString, 2)), 1) + 1
+                        入所実日数1 = 月の日数1 - Val(利用者f.txt外泊日数.Text) - 入所実日数の初日(項目DT(0)("入所年月日").ToString) + 1
 
                         DBコマンド2.CommandText = "UPDATE 様式第十 SET " & _
                         "入所実日数 ='" & 入所実日数1 & "' " & _
@@ -306,4 +306,10 @@ Partial Module 様式第十保存
         End If
 
     End Sub
+
+    ' The first day 入所実日数 counts from: the day of the stored 入所年月日 ("H27.10.11" gives 11)
+    ' when admission was in the month on 提供サービス_実績フォロー, else 1.
+    Public Function 入所実日数の初日(ByVal 入所年月日 As String) As Integer
+        Return If(Val(Mid(入所年月日, 2, 2)) + 1988 = Year(提供サービス_実績フォロー.DateTimePicker1.Value) And Val(Mid(入所年月日, 5, 2)) = Month(提供サービス_実績フォロー.DateTimePicker1.Value), Val(Microsoft.VisualBasic.Right(入所年月日, 2)), 1)
+    End Function
 End Module

@@ -353,7 +353,7 @@ Module 様式第六保存
                             ' the days away. Only the last two characters of the admission date
                             ' are read, as the day of the month. Example: a 30-day month, admitted
                             ' on the 11th, 2 days away: 30 − 2 − 11 + 1 = 18.
-                            i = intDTen - Val(.txt外泊日数.Text) - If(Val(Mid(dt1(0)("入所年月日").ToString, 2, 2)) + 1988 = Year(提供サービス_実績フォロー.DateTimePicker1.Value) And Val(Mid(dt1(0)("入所年月日").ToString, 5, 2)) = Month(提供サービス_実績フォロー.DateTimePicker1.Value), Val(Right(dt1(0)("入所年月日").ToString, 2)), 1) + 1
+                            i = intDTen - Val(.txt外泊日数.Text) - 入所実日数の初日(dt1(0)("入所年月日").ToString) + 1
                             comm.CommandText = "UPDATE 様式第六 SET 入所実日数 ='" & i & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             comm.ExecuteNonQuery()
                         ElseIf Not IsDBNull(dt1(0)("入所年月日")) And Not IsDBNull(dt1(0)("退所年月日")) Then
