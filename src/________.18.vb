@@ -47,6 +47,9 @@ Partial Module 帳票様式第十作成
 
         ' At least one row must match. Every later read uses dt(0) with no row-count check.
         da.Fill(dt)
+        da.Dispose()
+        cnt.Close()
+        cnt.Dispose()
 
 
         With XLSHEET1
@@ -232,7 +235,7 @@ Partial Module 帳票様式第十作成
                 .Cells(31, 86) = Right(dt(0).Item("サービス単位数合計").ToString, 1)
             End If
             '総合計*****************************************************************************************************************
-            If Not IsDBNull(dt(0).Item("公費対象単位数合計").ToString) Then
+            If Not IsDBNull(dt(0).Item("公費対象単位数合計")) Then
                 .Cells(31, 95) = IIf(Len(dt(0).Item("公費対象単位数合計").ToString) = 5, Left(dt(0).Item("公費対象単位数合計").ToString, 1), "")
                 .Cells(31, 98) = IIf(Len(dt(0).Item("公費対象単位数合計").ToString) = 5, Mid(dt(0).Item("公費対象単位数合計").ToString, 2, 1), IIf(Len(dt(0).Item("公費対象単位数合計").ToString) = 4, Left(dt(0).Item("公費対象単位数合計").ToString, 1), ""))
                 .Cells(31, 101) = IIf(Len(dt(0).Item("公費対象単位数合計").ToString) = 5, Mid(dt(0).Item("公費対象単位数合計").ToString, 3, 1), IIf(Len(dt(0).Item("公費対象単位数合計").ToString) = 4, Mid(dt(0).Item("公費対象単位数合計").ToString, 2, 1), IIf(Len(dt(0).Item("公費対象単位数合計").ToString) = 3, Left(dt(0).Item("公費対象単位数合計").ToString, 1), "")))
