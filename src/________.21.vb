@@ -185,10 +185,9 @@ Partial Module 提供サービス表示
 
                 End If
 
-                ' Category 4 also passed the block above. This block runs after it, rewrites the
-                ' same labels and always hides txt公費給付2. So for 4 the 生活保護 second label set above
-                ' ends up hidden, while lbl本人負担額, txt本人負担額 and lbl円 stay visible.
-                If Dt3(0)("公費摘要区分").ToString = 1 Or Dt3(0)("公費摘要区分").ToString = 2 Or Dt3(0)("公費摘要区分").ToString = 4 Then
+                ' Categories 1 and 2 use this block. It sets the same labels as the category 4
+                ' block above and always hides txt公費給付2.
+                If Dt3(0)("公費摘要区分").ToString = 1 Or Dt3(0)("公費摘要区分").ToString = 2 Then
 
                     If Val(Left(利用者登録.txt公費1負担者番号.Text, 2)) = 10 Then
                         提供サービス_実績フォロー.txt公費給付1.Text = "感染症(一般)"
