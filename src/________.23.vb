@@ -35,6 +35,8 @@ Partial Module 提供サービス表示
         ' When no provider has this number, Fill adds zero rows and raises no error. The panel
         ' switching below runs either way and does not depend on the query result.
         da.Fill(Table)
+        da.Dispose()
+        Connection.Dispose()
 
         ' From here through the 特定入所者介護 block, every care type belongs to the 介護給付 group. Each
         ' block sets all four panels explicitly, so the visible panel depends only on the matched
@@ -401,7 +403,6 @@ Partial Module 提供サービス表示
             提供サービス_実績フォロー.pnl介護予防.Visible = False
             提供サービス_実績フォロー.pnl介護給付.Visible = False
             提供サービス_実績フォロー.pnl日常生活支援総合事業.Visible = False
-            提供サービス_実績フォロー.tgl介護予防認知症対応型共同生活介護短期利用以外.Checked = True
             提供サービス_実績フォロー.tgl認知症対応型共同生活介護短期利用.Checked = True
             提供サービス_実績フォロー.tgl認知症対応型共同生活介護短期利用.BackColor = Color.LightCyan
         End If
