@@ -74,11 +74,11 @@ Partial Module 提供サービス表示
                         End If
                     End If
                 Else
-                    ' For Meiji and Taisho, a "." in the sixth position marks a one-digit month at
-                    ' position 5. Any other character there, including "/", sends the input to the
+                    ' For Meiji and Taisho, a "." or "/" in the sixth position marks a one-digit month
+                    ' at position 5. Any other character there sends the input to the
                     ' two-digit-month branch, which reads positions 5 and 6. The separator at
                     ' position 4 is not checked.
-                    If Mid(利用者登録.txt生年月日.Text, 6, 1) = "." Then
+                    If Mid(利用者登録.txt生年月日.Text, 6, 1) = "." OrElse Mid(利用者登録.txt生年月日.Text, 6, 1) = "/" Then
                         'M41.11.1
                         strC = Mid(利用者登録.txt生年月日.Text, 2, 2) + 1867 & "/0" & _
                         Mid(利用者登録.txt生年月日.Text, 5, 1) & "/" & Right(利用者登録.txt生年月日.Text, 2)
@@ -161,7 +161,7 @@ Partial Module 提供サービス表示
                         End If
                     End If
                 Else
-                    If Mid(利用者登録.txt生年月日.Text, 6, 1) = "." Then
+                    If Mid(利用者登録.txt生年月日.Text, 6, 1) = "." OrElse Mid(利用者登録.txt生年月日.Text, 6, 1) = "/" Then
 
                         strC = Mid(利用者登録.txt生年月日.Text, 2, 2) + 1911 & "/0" & _
                        Mid(利用者登録.txt生年月日.Text, 5, 1) & "/" & Right(利用者登録.txt生年月日.Text, 2)
@@ -246,7 +246,7 @@ Partial Module 提供サービス表示
                     End If
                 Else
                     ' Unlike the Meiji and Taisho blocks, the one-digit-month test for Showa looks
-                    ' for "/" in the sixth position, so S41/3/25 becomes 1966/03/25.
+                    ' only for "/" in the sixth position, so S41/3/25 becomes 1966/03/25.
                     If Mid(利用者登録.txt生年月日.Text, 6, 1) = "/" Then
 
 
