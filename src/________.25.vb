@@ -46,10 +46,10 @@ Partial Module 提供サービス表示
                 ' サービスコード, 3 単位数, 4 回数, 5 サービス単位数, 6 公費分回数, 7 公費対象単位数, 8 to 12 the remaining
                 ' columns. GROUP BY over every selected column merges identical rows into one.
                 Adapter10 = New System.Data.OleDb.OleDbDataAdapter( _
-    "SELECT [時間帯開始] + '～' + [時間帯終了] AS 時間帯, 介護給付費単位数サービスコード.[サービス内容略称], 介護記録サブ.[サービスコード], 介護記録サブ.[合成単位数] AS 単位数, 介護記録サブ.[実績計] AS 回数, 介護記録サブ.[合成単位数]*介護記録サブ.[実績計] AS サービス単位数, 介護記録サブ.[実績計]*共通項目.[公費日数の割合1] AS 公費分回数, 介護記録サブ.[合成単位数]*介護記録サブ.[実績計]*共通項目.[公費日数の割合1] AS 公費対象単位数, 介護記録サブ.整理番号, 介護記録サブ.実施年月, 介護記録サブ.摘要, 介護記録サブ.算定単位, 介護記録サブ.割引率 FROM 共通項目 INNER JOIN (介護給付費単位数サービスコード INNER JOIN 介護記録サブ ON 介護給付費単位数サービスコード.サービスコード = 介護記録サブ.サービスコード) ON 共通項目.整理番号 = 介護記録サブ.整理番号 GROUP BY [時間帯開始] + '～' + [時間帯終了], 介護給付費単位数サービスコード.[サービス内容略称], 介護記録サブ.[サービスコード], 介護記録サブ.[合成単位数], 介護記録サブ.[実績計], 介護記録サブ.[合成単位数]*介護記録サブ.[実績計], 介護記録サブ.[実績計]*共通項目.[公費日数の割合1], 介護記録サブ.[合成単位数]*介護記録サブ.[実績計]*共通項目.[公費日数の割合1], 介護記録サブ.整理番号, 介護記録サブ.実施年月, 介護記録サブ.摘要, 介護記録サブ.算定単位, 介護記録サブ.割引率, 共通項目.氏名 HAVING 介護記録サブ.実施年月=? AND 共通項目.氏名=? ORDER BY 介護記録サブ.整理番号", DB)
-                ' Order must stay 実施年月 then 氏名 to match the two ? in the HAVING clause.
+    "SELECT [時間帯開始] + '～' + [時間帯終了] AS 時間帯, 介護給付費単位数サービスコード.[サービス内容略称], 介護記録サブ.[サービスコード], 介護記録サブ.[合成単位数] AS 単位数, 介護記録サブ.[実績計] AS 回数, 介護記録サブ.[合成単位数]*介護記録サブ.[実績計] AS サービス単位数, 介護記録サブ.[実績計]*共通項目.[公費日数の割合1] AS 公費分回数, 介護記録サブ.[合成単位数]*介護記録サブ.[実績計]*共通項目.[公費日数の割合1] AS 公費対象単位数, 介護記録サブ.整理番号, 介護記録サブ.実施年月, 介護記録サブ.摘要, 介護記録サブ.算定単位, 介護記録サブ.割引率 FROM 共通項目 INNER JOIN (介護給付費単位数サービスコード INNER JOIN 介護記録サブ ON 介護給付費単位数サービスコード.サービスコード = 介護記録サブ.サービスコード) ON 共通項目.整理番号 = 介護記録サブ.整理番号 GROUP BY [時間帯開始] + '～' + [時間帯終了], 介護給付費単位数サービスコード.[サービス内容略称], 介護記録サブ.[サービスコード], 介護記録サブ.[合成単位数], 介護記録サブ.[実績計], 介護記録サブ.[合成単位数]*介護記録サブ.[実績計], 介護記録サブ.[実績計]*共通項目.[公費日数の割合1], 介護記録サブ.[合成単位数]*介護記録サブ.[実績計]*共通項目.[公費日数の割合1], 介護記録サブ.整理番号, 介護記録サブ.実施年月, 介護記録サブ.摘要, 介護記録サブ.算定単位, 介護記録サブ.割引率, 共通項目.氏名 HAVING 介護記録サブ.実施年月=? AND 介護記録サブ.整理番号=? ORDER BY 介護記録サブ.整理番号", DB)
+                ' Order must stay 実施年月 then 整理番号 to match the two ? in the HAVING clause.
                 Adapter10.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
-                Adapter10.SelectCommand.Parameters.AddWithValue("@氏名", 提供サービス_実績フォロー.氏名.Text)
+                Adapter10.SelectCommand.Parameters.AddWithValue("@整理番号", Val(提供サービス_実績フォロー.txt整理番号.Text))
                 Dim tbl10 As New DataTable
                 Adapter10.Fill(tbl10)
 
@@ -110,7 +110,7 @@ Partial Module 提供サービス表示
                     For j = 0 To tbl3.Rows.Count - 1
                         ' And, unlike AndAlso, evaluates every operand, so CBool runs on every
                         ' row; a value it cannot convert raises an exception.
-                        If 提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value > 0 And tbl1.Rows.Count <= 0 _
+                        If 提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value > 0 And tbl1.Rows.Count > 0 _
                             And Not tbl3(j)("サービスコード").ToString Like "22*" _
                             And Not tbl3(j)("サービスコード").ToString Like "23*" _
                             And Not tbl3(j)("サービスコード").ToString Like "25*" _
@@ -125,9 +125,9 @@ Partial Module 提供サービス表示
 
                 If Left(tbl1(0)("公費負担者番号1").ToString, 2) = "21" Then
                     Dim j As Integer = 0
-                    For j = 0 To tbl3.Rows.Count - 1
-                        If 提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value > 0 And Not tbl3(j)("サービスコード").ToString Like "13*" _
-                            And Not tbl3(j)("サービスコード").ToString Like "63*" Then
+                    For j = 0 To tbl10.Rows.Count - 1
+                        If 提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value > 0 And Not tbl10(j)("サービスコード").ToString Like "13*" _
+                            And Not tbl10(j)("サービスコード").ToString Like "63*" Then
                             提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value = 0
                             提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(7).Value = 0
                         End If
