@@ -16,6 +16,7 @@ Partial Public Class 保険優先公費一覧
         daa1.SelectCommand.Parameters.AddWithValue("?", 公費給付適用区分.整理番号.Text)
         Dim dta1 As New DataTable()
         daa1.Fill(dta1)
+        cnm.Close()
 
         ' Nothing is written unless the registration form is open; either way the form closes at
         ' the end.
@@ -92,27 +93,29 @@ Partial Public Class 保険優先公費一覧
                         Try
                             Dim cmm As OleDbCommand = cnn.CreateCommand
                             cnn.Open()
-                            ' This matches on 整理番号 alone, so every row with that number gets the
-                            ' new period.
-                            cmm.CommandText = "UPDATE 公費給付 SET 実施年月 =? WHERE 整理番号=" & Val(利用者登録.txt整理番号.Text)
+                            ' This matches on 整理番号 and the period that was looked up, so only
+                            ' that row gets the new period.
+                            cmm.CommandText = "UPDATE 公費給付 SET 実施年月 =? WHERE 整理番号=" & Val(利用者登録.txt整理番号.Text) & " AND 実施年月=?"
                             cmm.Parameters.AddWithValue("?", .実施年月.Text)
+                            cmm.Parameters.AddWithValue("?", 公費給付適用区分.実施年月.Text)
                             cmm.ExecuteNonQuery()
-                            ' The rate statements below have no placeholders, so the period
-                            ' parameter must not be carried over.
+                            ' The rate statements below take only the new period, so the
+                            ' parameters are reset to that one value.
                             cmm.Parameters.Clear()
+                            cmm.Parameters.AddWithValue("?", .実施年月.Text)
 
                             If Not 利用者登録.txt公費1負担者番号.Text = "" Then
-                                cmm.CommandText = "UPDATE 公費給付 SET 公費給付率１='" & IIf(.opt保険優先公費1.Checked = True, 95, 100) & "' WHERE 整理番号=" & Val(利用者登録.txt整理番号.Text)
+                                cmm.CommandText = "UPDATE 公費給付 SET 公費給付率1='" & IIf(.opt保険優先公費1.Checked = True, 95, 100) & "' WHERE 整理番号=" & Val(利用者登録.txt整理番号.Text) & " AND 実施年月=?"
                                 cmm.ExecuteNonQuery()
                             End If
 
                             If Not 利用者登録.txt公費2負担者番号.Text = "" Then
-                                cmm.CommandText = "UPDATE 公費給付 SET 公費給付率２='" & IIf(.opt保険優先公費1.Checked = True, 95, 100) & "' WHERE 整理番号=" & Val(利用者登録.txt整理番号.Text)
+                                cmm.CommandText = "UPDATE 公費給付 SET 公費給付率2='" & IIf(.opt保険優先公費1.Checked = True, 95, 100) & "' WHERE 整理番号=" & Val(利用者登録.txt整理番号.Text) & " AND 実施年月=?"
                                 cmm.ExecuteNonQuery()
                             End If
 
                             If Not 利用者登録.txt公費3負担者番号.Text = "" Then
-                                cmm.CommandText = "UPDATE 公費給付 SET 公費給付率3 ='" & IIf(.opt保険優先公費1.Checked = True, 95, 100) & "' WHERE 整理番号=" & Val(利用者登録.txt整理番号.Text)
+                                cmm.CommandText = "UPDATE 公費給付 SET 公費給付率3 ='" & IIf(.opt保険優先公費1.Checked = True, 95, 100) & "' WHERE 整理番号=" & Val(利用者登録.txt整理番号.Text) & " AND 実施年月=?"
                                 cmm.ExecuteNonQuery()
                             End If
 
