@@ -105,7 +105,7 @@ Module 新規保存_更新保存
                             ' service month.
                             hhm_1.認定有効期間_開始 = Mid(.txt認定有効期間開始.Text, 2, 2) + 1988 & Mid(.txt認定有効期間開始.Text, 5, 2) & Microsoft.VisualBasic.Right(.txt認定有効期間開始.Text, 2)
                             hhm_1.認定有効期間_終了 = Mid(.txt認定有効期間終了.Text, 2, 2) + 1988 & Mid(.txt認定有効期間終了.Text, 5, 2) & Microsoft.VisualBasic.Right(.txt認定有効期間終了.Text, 2)
-                            hhm_1.公費1給付率 = IIf(.txt公費1給付率.Text = "", "", .txt保険給付率.Text)
+                            hhm_1.公費1給付率 = IIf(.txt公費1給付率.Text = "", "", .txt公費1給付率.Text)
 
                             ' A null column turns into "" through ToString, and Val("") is 0, so
                             ' empty figures add nothing. Only the first 様式第七の三 row is read.
@@ -197,7 +197,7 @@ Module 新規保存_更新保存
                                                   "公費2受給者番号 = ?, " & _
                                                   "公費3負担者番号 = ?, " & _
                                                   "公費3受給者番号 = ? " & _
-                                                  "WHERE 被保険者番号 = ?"
+                                                  "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
                                 パラメータ設定(cmd, IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text),
                                                Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2),
                                                IIf(.居宅サービス業者番号.Text = "", "", .居宅サービス業者番号.Text),
@@ -208,6 +208,7 @@ Module 新規保存_更新保存
                                                IIf(.txt公費2受給者番号.Text = "", "", .txt公費2受給者番号.Text),
                                                IIf(.txt公費3負担者番号.Text = "", "", .txt公費3負担者番号.Text),
                                                IIf(.txt公費3受給者番号.Text = "", "", .txt公費3受給者番号.Text),
+                                               Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2),
                                                .txt被保険者番号.Text)
                                 ' Each statement commits on its own with no transaction. If a
                                 ' later statement fails, the earlier ones stay applied and the
@@ -339,7 +340,7 @@ Module 新規保存_更新保存
                                                Mid(.txt認定有効期間終了.Text, 2, 2) + 1988 &
                                                Mid(.txt認定有効期間終了.Text, 5, 2) &
                                                Microsoft.VisualBasic.Right(.txt認定有効期間終了.Text, 2),
-                                               IIf(.txt公費1給付率.Text = "", "", .txt保険給付率.Text),
+                                               IIf(.txt公費1給付率.Text = "", "", .txt公費1給付率.Text),
                                                IIf(IsDBNull(d14dst2(0)("サービス単位数合計事業分").ToString), 0, Val(d14dst2(0)("サービス単位数合計事業分").ToString)),
                                                IIf(IsDBNull(d14dst2(0)("事業費請求額事業分").ToString), 0, Val(d14dst2(0)("事業費請求額事業分").ToString)),
                                                .txt被保険者番号.Text)
