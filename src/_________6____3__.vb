@@ -29,6 +29,7 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
         ' This starts a separate Excel process that opens only the one workbook below. That is why
         ' ActiveWorkbook at save time refers to it.
         ExcelApp = New Microsoft.Office.Interop.Excel.Application
+        Try
         ExcelBooks = ExcelApp.Workbooks
         ' The path is built from the name and month fields, and the workbook must already exist
         ' there. The same two fields name the copy saved at the end, so changing either field
@@ -304,7 +305,7 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
             Next r
 
             For s = 1 To 3  'E列 ',1260-1318
-                If Not IsDBNull(ExTable(0).Item("費用単価1").ToString) Then
+                If Not IsDBNull(ExTable(0).Item("費用単価1")) Then
                     .Cells(56 + 64 * (s - 1), 43).Value = IIf(Len(ExTable(0).Item("費用単価1").ToString) = 4, Left(ExTable(0).Item("費用単価1").ToString, 1), "")    '10
                     .Cells(56 + 64 * (s - 1), 46).Value = IIf(Len(ExTable(0).Item("費用単価1").ToString) = 4, Mid(ExTable(0).Item("費用単価1").ToString, 2, 1), IIf(Len(ExTable(0).Item("費用単価1").ToString) = 3, Left(ExTable(0).Item("費用単価1").ToString, 1), "")) '20
                     .Cells(56 + 64 * (s - 1), 49).Value = IIf(Len(ExTable(0).Item("費用単価1").ToString) = 4, Mid(ExTable(0).Item("費用単価1").ToString, 3, 1), IIf(Len(ExTable(0).Item("費用単価1").ToString) = 3, Mid(ExTable(0).Item("費用単価1").ToString, 2, 1), IIf(Len(ExTable(0).Item("費用単価1").ToString) = 2, Left(ExTable(0).Item("費用単価1").ToString, 1), "")))  '30
@@ -314,21 +315,21 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
                     .Cells(56 + 64 * (s - 1), 52).Value = IIf(CDbl(ExTable(0).Item("費用単価1").ToString) = 0, "", Right(ExTable(0).Item("費用単価1").ToString, 1))
                 End If
 
-                If Not IsDBNull(ExTable(0).Item("費用単価2").ToString) Then
+                If Not IsDBNull(ExTable(0).Item("費用単価2")) Then
                     .Cells(57 + 64 * (s - 1), 43).Value = IIf(Len(ExTable(0).Item("費用単価2").ToString) = 4, Left(ExTable(0).Item("費用単価2").ToString, 1), "")    '10
                     .Cells(57 + 64 * (s - 1), 46).Value = IIf(Len(ExTable(0).Item("費用単価2").ToString) = 4, Mid(ExTable(0).Item("費用単価2").ToString, 2, 1), IIf(Len(ExTable(0).Item("費用単価2").ToString) = 3, Left(ExTable(0).Item("費用単価2").ToString, 1), "")) '20
                     .Cells(57 + 64 * (s - 1), 49).Value = IIf(Len(ExTable(0).Item("費用単価2").ToString) = 4, Mid(ExTable(0).Item("費用単価2").ToString, 3, 1), IIf(Len(ExTable(0).Item("費用単価2").ToString) = 3, Mid(ExTable(0).Item("費用単価2").ToString, 2, 1), IIf(Len(ExTable(0).Item("費用単価2").ToString) = 2, Left(ExTable(0).Item("費用単価2").ToString, 1), "")))  '30
                     .Cells(57 + 64 * (s - 1), 52).Value = IIf(CDbl(ExTable(0).Item("費用単価2").ToString) = 0, "", Right(ExTable(0).Item("費用単価2").ToString, 1))
                 End If
 
-                If Not IsDBNull(ExTable(0).Item("費用単価3").ToString) Then
+                If Not IsDBNull(ExTable(0).Item("費用単価3")) Then
                     .Cells(58 + 64 * (s - 1), 43).Value = IIf(Len(ExTable(0).Item("費用単価3").ToString) = 4, Left(ExTable(0).Item("費用単価3").ToString, 1), "")    '10
                     .Cells(58 + 64 * (s - 1), 46).Value = IIf(Len(ExTable(0).Item("費用単価3").ToString) = 4, Mid(ExTable(0).Item("費用単価3").ToString, 2, 1), IIf(Len(ExTable(0).Item("費用単価3").ToString) = 3, Left(ExTable(0).Item("費用単価3").ToString, 1), "")) '20
                     .Cells(58 + 64 * (s - 1), 49).Value = IIf(Len(ExTable(0).Item("費用単価3").ToString) = 4, Mid(ExTable(0).Item("費用単価3").ToString, 3, 1), IIf(Len(ExTable(0).Item("費用単価3").ToString) = 3, Mid(ExTable(0).Item("費用単価3").ToString, 2, 1), IIf(Len(ExTable(0).Item("費用単価3").ToString) = 2, Left(ExTable(0).Item("費用単価3").ToString, 1), "")))  '30
                     .Cells(58 + 64 * (s - 1), 52).Value = IIf(CDbl(ExTable(0).Item("費用単価3").ToString) = 0, "", Right(ExTable(0).Item("費用単価3").ToString, 1))
                 End If
 
-                If Not IsDBNull(ExTable(0).Item("費用単価4").ToString) Then
+                If Not IsDBNull(ExTable(0).Item("費用単価4")) Then
                     .Cells(59 + 64 * (s - 1), 43).Value = IIf(Len(ExTable(0).Item("費用単価4").ToString) = 4, Left(ExTable(0).Item("費用単価4").ToString, 1), "") '151
                     .Cells(59 + 64 * (s - 1), 46).Value = IIf(Len(ExTable(0).Item("費用単価4").ToString) = 4, Mid(ExTable(0).Item("費用単価4").ToString, 2, 1), IIf(Len(ExTable(0).Item("費用単価4").ToString) = 3, Left(ExTable(0).Item("費用単価4").ToString, 1), ""))  '156
                     .Cells(59 + 64 * (s - 1), 49).Value = IIf(Len(ExTable(0).Item("費用単価4").ToString) = 4, Mid(ExTable(0).Item("費用単価4").ToString, 3, 1), IIf(Len(ExTable(0).Item("費用単価4").ToString) = 3, Mid(ExTable(0).Item("費用単価4").ToString, 2, 1), IIf(Len(ExTable(0).Item("費用単価4").ToString) = 2, Left(ExTable(0).Item("費用単価4").ToString, 1), "")))  '159
@@ -337,54 +338,54 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
 
                 ' Same four-box layout as 費用単価, shifted to columns 55 to 64. A zero blanks the
                 ' last box.
-                If Not IsDBNull(ExTable(0).Item("負担限度額1").ToString) Then
+                If Not IsDBNull(ExTable(0).Item("負担限度額1")) Then
                     .Cells(56 + 64 * (s - 1), 55).Value = IIf(Len(ExTable(0).Item("負担限度額1").ToString) = 4, Left(ExTable(0).Item("負担限度額1").ToString, 1), "")    '10
                     .Cells(56 + 64 * (s - 1), 58).Value = IIf(Len(ExTable(0).Item("負担限度額1").ToString) = 4, Mid(ExTable(0).Item("負担限度額1").ToString, 2, 1), IIf(Len(ExTable(0).Item("負担限度額1").ToString) = 3, Left(ExTable(0).Item("負担限度額1").ToString, 1), "")) '20
                     .Cells(56 + 64 * (s - 1), 61).Value = IIf(Len(ExTable(0).Item("負担限度額1").ToString) = 4, Mid(ExTable(0).Item("負担限度額1").ToString, 3, 1), IIf(Len(ExTable(0).Item("負担限度額1").ToString) = 3, Mid(ExTable(0).Item("負担限度額1").ToString, 2, 1), IIf(Len(ExTable(0).Item("負担限度額1").ToString) = 2, Left(ExTable(0).Item("負担限度額1").ToString, 1), "")))  '30
                     .Cells(56 + 64 * (s - 1), 64).Value = IIf(CDbl(ExTable(0).Item("負担限度額1").ToString) = 0, "", Right(ExTable(0).Item("負担限度額1").ToString, 1))
                 End If
 
-                If Not IsDBNull(ExTable(0).Item("負担限度額2").ToString) Then
+                If Not IsDBNull(ExTable(0).Item("負担限度額2")) Then
                     .Cells(57 + 64 * (s - 1), 55).Value = IIf(Len(ExTable(0).Item("負担限度額2").ToString) = 4, Left(ExTable(0).Item("負担限度額2").ToString, 1), "")    '10
                     .Cells(57 + 64 * (s - 1), 58).Value = IIf(Len(ExTable(0).Item("負担限度額2").ToString) = 4, Mid(ExTable(0).Item("負担限度額2").ToString, 2, 1), IIf(Len(ExTable(0).Item("負担限度額2").ToString) = 3, Left(ExTable(0).Item("負担限度額2").ToString, 1), "")) '20
                     .Cells(57 + 64 * (s - 1), 61).Value = IIf(Len(ExTable(0).Item("負担限度額2").ToString) = 4, Mid(ExTable(0).Item("負担限度額2").ToString, 3, 1), IIf(Len(ExTable(0).Item("負担限度額2").ToString) = 3, Mid(ExTable(0).Item("負担限度額2").ToString, 2, 1), IIf(Len(ExTable(0).Item("負担限度額2").ToString) = 2, Left(ExTable(0).Item("負担限度額2").ToString, 1), "")))  '30
                     .Cells(57 + 64 * (s - 1), 64).Value = IIf(CDbl(ExTable(0).Item("負担限度額2").ToString) = 0, "", Right(ExTable(0).Item("負担限度額2").ToString, 1))
                 End If
 
-                If Not IsDBNull(ExTable(0).Item("負担限度額3").ToString) Then
+                If Not IsDBNull(ExTable(0).Item("負担限度額3")) Then
                     .Cells(58 + 64 * (s - 1), 55).Value = IIf(Len(ExTable(0).Item("負担限度額3").ToString) = 4, Left(ExTable(0).Item("負担限度額3").ToString, 1), "")    '10
                     .Cells(58 + 64 * (s - 1), 58).Value = IIf(Len(ExTable(0).Item("負担限度額3").ToString) = 4, Mid(ExTable(0).Item("負担限度額3").ToString, 2, 1), IIf(Len(ExTable(0).Item("負担限度額3").ToString) = 3, Left(ExTable(0).Item("負担限度額3").ToString, 1), "")) '20
                     .Cells(58 + 64 * (s - 1), 61).Value = IIf(Len(ExTable(0).Item("負担限度額3").ToString) = 4, Mid(ExTable(0).Item("負担限度額3").ToString, 3, 1), IIf(Len(ExTable(0).Item("負担限度額3").ToString) = 3, Mid(ExTable(0).Item("負担限度額3").ToString, 2, 1), IIf(Len(ExTable(0).Item("負担限度額3").ToString) = 2, Left(ExTable(0).Item("負担限度額3").ToString, 1), "")))  '30
                     .Cells(58 + 64 * (s - 1), 64).Value = IIf(CDbl(ExTable(0).Item("負担限度額3").ToString) = 0, "", Right(ExTable(0).Item("負担限度額3").ToString, 1))
                 End If
 
-                If Not IsDBNull(ExTable(0).Item("負担限度額4").ToString) Then
+                If Not IsDBNull(ExTable(0).Item("負担限度額4")) Then
                     .Cells(59 + 64 * (s - 1), 55).Value = IIf(Len(ExTable(0).Item("負担限度額4").ToString) = 4, Left(ExTable(0).Item("負担限度額4").ToString, 1), "") '151
                     .Cells(59 + 64 * (s - 1), 58).Value = IIf(Len(ExTable(0).Item("負担限度額4").ToString) = 4, Mid(ExTable(0).Item("負担限度額4").ToString, 2, 1), IIf(Len(ExTable(0).Item("負担限度額4").ToString) = 3, Left(ExTable(0).Item("負担限度額4").ToString, 1), ""))  '156
                     .Cells(59 + 64 * (s - 1), 61).Value = IIf(Len(ExTable(0).Item("負担限度額4").ToString) = 4, Mid(ExTable(0).Item("負担限度額4").ToString, 3, 1), IIf(Len(ExTable(0).Item("負担限度額4").ToString) = 3, Mid(ExTable(0).Item("負担限度額4").ToString, 2, 1), IIf(Len(ExTable(0).Item("負担限度額4").ToString) = 2, Left(ExTable(0).Item("負担限度額4").ToString, 1), "")))  '159
                     .Cells(59 + 64 * (s - 1), 64).Value = IIf(CDbl(ExTable(0).Item("負担限度額4").ToString) = 0, "", Right(ExTable(0).Item("負担限度額4").ToString, 1))
                 End If
 
-                If Not IsDBNull(ExTable(0).Item("日数1").ToString) Then
+                If Not IsDBNull(ExTable(0).Item("日数1")) Then
                     .Cells(56 + 64 * (s - 1), 67).Value = IIf(Len(ExTable(0).Item("日数1").ToString) = 2, Left(ExTable(0).Item("日数1").ToString, 1), "")    '10
                     ' A zero day count blanks both boxes, since "0" has length 1 and the tens box
                     ' is already blank.
                     .Cells(56 + 64 * (s - 1), 70).Value = IIf(CDbl(ExTable(0).Item("日数1").ToString) = 0, "", Right(ExTable(0).Item("日数1").ToString, 1))    '10
                 End If
-                If Not IsDBNull(ExTable(0).Item("日数2").ToString) Then
+                If Not IsDBNull(ExTable(0).Item("日数2")) Then
                     .Cells(57 + 64 * (s - 1), 67).Value = IIf(Len(ExTable(0).Item("日数2").ToString) = 2, Left(ExTable(0).Item("日数2").ToString, 1), "")    '10
                     .Cells(57 + 64 * (s - 1), 70).Value = IIf(CDbl(ExTable(0).Item("日数2").ToString) = 0, "", Right(ExTable(0).Item("日数2").ToString, 1))
                 End If
-                If Not IsDBNull(ExTable(0).Item("日数3").ToString) Then
+                If Not IsDBNull(ExTable(0).Item("日数3")) Then
                     .Cells(58 + 64 * (s - 1), 67).Value = IIf(Len(ExTable(0).Item("日数3").ToString) = 2, Left(ExTable(0).Item("日数3").ToString, 1), "")    '10
                     .Cells(58 + 64 * (s - 1), 70).Value = IIf(CDbl(ExTable(0).Item("日数3").ToString) = 0, "", Right(ExTable(0).Item("日数3").ToString, 1))
                 End If
-                If Not IsDBNull(ExTable(0).Item("日数4").ToString) Then
+                If Not IsDBNull(ExTable(0).Item("日数4")) Then
                     .Cells(59 + 64 * (s - 1), 67).Value = IIf(Len(ExTable(0).Item("日数4").ToString) = 2, Left(ExTable(0).Item("日数4").ToString, 1), "") '151
                     .Cells(59 + 64 * (s - 1), 70).Value = IIf(CDbl(ExTable(0).Item("日数4").ToString) = 0, "", Right(ExTable(0).Item("日数4").ToString, 1))  '156
                 End If
 
-                If Not IsDBNull(ExTable(0).Item("費用額1").ToString) Then
+                If Not IsDBNull(ExTable(0).Item("費用額1")) Then
                     ' Six right-aligned boxes from column 73 to 88. The same length rules apply as
                     ' for the claim amounts at the top.
                     .Cells(56 + 64 * (s - 1), 73).Value = IIf(Len(ExTable(0).Item("費用額1").ToString) = 6, Left(ExTable(0).Item("費用額1").ToString, 1), "")    '10
@@ -394,7 +395,7 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
                     .Cells(56 + 64 * (s - 1), 85).Value = IIf(Len(ExTable(0).Item("費用額1").ToString) = 6, Mid(ExTable(0).Item("費用額1").ToString, 5, 1), IIf(Len(ExTable(0).Item("費用額1").ToString) = 5, Mid(ExTable(0).Item("費用額1").ToString, 4, 1), IIf(Len(ExTable(0).Item("費用額1").ToString) = 4, Mid(ExTable(0).Item("費用額1").ToString, 3, 1), IIf(Len(ExTable(0).Item("費用額1").ToString) = 3, Mid(ExTable(0).Item("費用額1").ToString, 2, 1), IIf(Len(ExTable(0).Item("費用額1").ToString) = 2, Left(ExTable(0).Item("費用額1").ToString, 1), "")))))  '50
                     .Cells(56 + 64 * (s - 1), 88).Value = IIf(CDbl(ExTable(0).Item("費用額1").ToString) = 0, "", Right(ExTable(0).Item("費用額1").ToString, 1))
                 End If
-                If Not IsDBNull(ExTable(0).Item("費用額2").ToString) Then
+                If Not IsDBNull(ExTable(0).Item("費用額2")) Then
                     .Cells(57 + 64 * (s - 1), 73).Value = IIf(Len(ExTable(0).Item("費用額2").ToString) = 6, Left(ExTable(0).Item("費用額2").ToString, 1), "")    '10
                     .Cells(57 + 64 * (s - 1), 76).Value = IIf(Len(ExTable(0).Item("費用額2").ToString) = 6, Mid(ExTable(0).Item("費用額2").ToString, 2, 1), IIf(Len(ExTable(0).Item("費用額2").ToString) = 5, Left(ExTable(0).Item("費用額2").ToString, 1), "")) '20
                     .Cells(57 + 64 * (s - 1), 79).Value = IIf(Len(ExTable(0).Item("費用額2").ToString) = 6, Mid(ExTable(0).Item("費用額2").ToString, 3, 1), IIf(Len(ExTable(0).Item("費用額2").ToString) = 5, Mid(ExTable(0).Item("費用額2").ToString, 2, 1), IIf(Len(ExTable(0).Item("費用額2").ToString) = 4, Left(ExTable(0).Item("費用額2").ToString, 1), "")))  '30
@@ -402,7 +403,7 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
                     .Cells(57 + 64 * (s - 1), 85).Value = IIf(Len(ExTable(0).Item("費用額2").ToString) = 6, Mid(ExTable(0).Item("費用額2").ToString, 5, 1), IIf(Len(ExTable(0).Item("費用額2").ToString) = 5, Mid(ExTable(0).Item("費用額2").ToString, 4, 1), IIf(Len(ExTable(0).Item("費用額2").ToString) = 4, Mid(ExTable(0).Item("費用額2").ToString, 3, 1), IIf(Len(ExTable(0).Item("費用額2").ToString) = 3, Mid(ExTable(0).Item("費用額2").ToString, 2, 1), IIf(Len(ExTable(0).Item("費用額2").ToString) = 2, Left(ExTable(0).Item("費用額2").ToString, 1), "")))))  '50
                     .Cells(57 + 64 * (s - 1), 88).Value = IIf(CDbl(ExTable(0).Item("費用額2").ToString) = 0, "", Right(ExTable(0).Item("費用額2").ToString, 1))
                 End If
-                If Not IsDBNull(ExTable(0).Item("費用額3").ToString) Then
+                If Not IsDBNull(ExTable(0).Item("費用額3")) Then
                     .Cells(58 + 64 * (s - 1), 73).Value = IIf(Len(ExTable(0).Item("費用額3").ToString) = 6, Left(ExTable(0).Item("費用額3").ToString, 1), "")    '10
                     .Cells(58 + 64 * (s - 1), 76).Value = IIf(Len(ExTable(0).Item("費用額3").ToString) = 6, Mid(ExTable(0).Item("費用額3").ToString, 2, 1), IIf(Len(ExTable(0).Item("費用額3").ToString) = 5, Left(ExTable(0).Item("費用額3").ToString, 1), "")) '20
                     .Cells(58 + 64 * (s - 1), 79).Value = IIf(Len(ExTable(0).Item("費用額3").ToString) = 6, Mid(ExTable(0).Item("費用額3").ToString, 3, 1), IIf(Len(ExTable(0).Item("費用額3").ToString) = 5, Mid(ExTable(0).Item("費用額3").ToString, 2, 1), IIf(Len(ExTable(0).Item("費用額3").ToString) = 4, Left(ExTable(0).Item("費用額3").ToString, 1), "")))  '30
@@ -410,7 +411,7 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
                     .Cells(58 + 64 * (s - 1), 85).Value = IIf(Len(ExTable(0).Item("費用額3").ToString) = 6, Mid(ExTable(0).Item("費用額3").ToString, 5, 1), IIf(Len(ExTable(0).Item("費用額3").ToString) = 5, Mid(ExTable(0).Item("費用額3").ToString, 4, 1), IIf(Len(ExTable(0).Item("費用額3").ToString) = 4, Mid(ExTable(0).Item("費用額3").ToString, 3, 1), IIf(Len(ExTable(0).Item("費用額3").ToString) = 3, Mid(ExTable(0).Item("費用額3").ToString, 2, 1), IIf(Len(ExTable(0).Item("費用額3").ToString) = 2, Left(ExTable(0).Item("費用額3").ToString, 1), "")))))  '50
                     .Cells(58 + 64 * (s - 1), 88).Value = IIf(CDbl(ExTable(0).Item("費用額3").ToString) = 0, "", Right(ExTable(0).Item("費用額3").ToString, 1))
                 End If
-                If Not IsDBNull(ExTable(0).Item("費用額4").ToString) Then
+                If Not IsDBNull(ExTable(0).Item("費用額4")) Then
                     .Cells(59 + 64 * (s - 1), 73).Value = IIf(Len(ExTable(0).Item("費用額4").ToString) = 6, Left(ExTable(0).Item("費用額4").ToString, 1), "") '151
                     .Cells(59 + 64 * (s - 1), 76).Value = IIf(Len(ExTable(0).Item("費用額4").ToString) = 6, Mid(ExTable(0).Item("費用額4").ToString, 2, 1), IIf(Len(ExTable(0).Item("費用額4").ToString) = 5, Left(ExTable(0).Item("費用額4").ToString, 1), ""))  '156
                     .Cells(59 + 64 * (s - 1), 79).Value = IIf(Len(ExTable(0).Item("費用額4").ToString) = 6, Mid(ExTable(0).Item("費用額4").ToString, 3, 1), IIf(Len(ExTable(0).Item("費用額4").ToString) = 5, Mid(ExTable(0).Item("費用額4").ToString, 2, 1), IIf(Len(ExTable(0).Item("費用額4").ToString) = 4, Left(ExTable(0).Item("費用額4").ToString, 1), "")))  '159
@@ -422,7 +423,7 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
                 ' This runs after the 費用額 digit writes and overwrites them. Any 費用額 whose first
                 ' character is 0, including "0" itself, leaves the whole six-box row blank. The
                 ' order matters: moved above the digit writes, it would be undone by them.
-                If Left(ExTable(0).Item("費用額1").ToString, 1) = 0 Then
+                If Left(ExTable(0).Item("費用額1").ToString, 1) = "0" Then
                     .Cells(56 + 64 * (s - 1), 73).Value = ""    '10
                     .Cells(56 + 64 * (s - 1), 76).Value = "" '20
                     .Cells(56 + 64 * (s - 1), 79).Value = ""  '30
@@ -430,7 +431,7 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
                     .Cells(56 + 64 * (s - 1), 85).Value = ""   '51
                     .Cells(56 + 64 * (s - 1), 88).Value = ""
                 End If
-                If Left(ExTable(0).Item("費用額2").ToString, 1) = 0 Then
+                If Left(ExTable(0).Item("費用額2").ToString, 1) = "0" Then
                     .Cells(57 + 64 * (s - 1), 73).Value = ""    '10
                     .Cells(57 + 64 * (s - 1), 76).Value = "" '20
                     .Cells(57 + 64 * (s - 1), 79).Value = ""  '30
@@ -438,7 +439,7 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
                     .Cells(57 + 64 * (s - 1), 85).Value = ""   '51
                     .Cells(57 + 64 * (s - 1), 88).Value = ""
                 End If
-                If Left(ExTable(0).Item("費用額3").ToString, 1) = 0 Then
+                If Left(ExTable(0).Item("費用額3").ToString, 1) = "0" Then
                     .Cells(58 + 64 * (s - 1), 73).Value = ""    '10
                     .Cells(58 + 64 * (s - 1), 76).Value = "" '20
                     .Cells(58 + 64 * (s - 1), 79).Value = ""  '30
@@ -446,7 +447,7 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
                     .Cells(58 + 64 * (s - 1), 85).Value = ""   '51
                     .Cells(58 + 64 * (s - 1), 88).Value = ""
                 End If
-                If Left(ExTable(0).Item("費用額4").ToString, 1) = 0 Then
+                If Left(ExTable(0).Item("費用額4").ToString, 1) = "0" Then
                     .Cells(59 + 64 * (s - 1), 73).Value = "" '151
                     .Cells(59 + 64 * (s - 1), 76).Value = ""  '156
                     .Cells(59 + 64 * (s - 1), 79).Value = ""  '159
@@ -476,5 +477,15 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
         ' Alerts are restored only after the save and close, so the overwrite prompt stays
         ' suppressed for SaveAs.
         ExcelApp.DisplayAlerts = True
+        Finally
+            If ExTBL IsNot Nothing Then ExTBL.Dispose()
+            ExcelApp.DisplayAlerts = False
+            ExcelApp.Quit()
+            MRComObject(ExcelSheet)
+            MRComObject(ExcelSheets)
+            MRComObject(ExcelBook)
+            MRComObject(ExcelBooks)
+            MRComObject(ExcelApp)
+        End Try
     End Sub
 End Module
