@@ -21,20 +21,22 @@ Module 介護給付費請求書作成
          "介護給付費請求書(様式第一）(" & 提供サービス_実績フォロー.氏名.Text & ")" & ".xlsx")
         End If
         Dim ExcelApp As Excel.Application = New Excel.Application
-        Dim ExcelBook As Excel.Workbook
+        Dim ExcelBook As Excel.Workbook = Nothing
         Dim ExcelWorkBooks As Excel.Workbooks = ExcelApp.Workbooks
+        Dim oBooks As Excel.Sheets = Nothing
+        Dim oSheet As Excel.Worksheet = Nothing
+        Try
         Dim strXltxPath As String
         ' The template is opened directly and only ever saved under the new name in My Documents.
         ' The .xltx itself is not written to.
         strXltxPath = "C:\介護給付費請求業務体験版\介護給付費請求書(様式第一）.xltx"
 
         ExcelBook = ExcelWorkBooks.Open(strXltxPath)
-        Dim oBooks As Excel.Sheets
         oBooks = ExcelBook.Worksheets
-        Dim oSheet As Excel.Worksheet = oBooks.Item(1)
+        oSheet = oBooks.Item(1)
         ExcelApp.Visible = False
 
-        Dim OLEDB接続 As New OleDbConnection _
+        Using OLEDB接続 As New OleDbConnection _
         ("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         OLEDB接続.Open()
         With oSheet
@@ -199,6 +201,7 @@ Module 介護給付費請求書作成
             .Cells(17, 79) = IIf(IsDBNull(様式第一_DATATABLE(0)("公費請求公費請求額合計").ToString), "", 様式第一_DATATABLE(0)("公費請求公費請求額合計").ToString)
 
         End With
+        End Using
         提供サービス_実績フォロー.ToolStripProgressBar1.Value = 80
         ' DisplayAlerts is off so that SaveAs and Close run without prompts while Excel is hidden.
         ExcelApp.DisplayAlerts = False
@@ -212,12 +215,15 @@ Module 介護給付費請求書作成
             ' ActiveWorkbook is the template opened above, the only workbook in this new Excel
             ' instance.
             ExcelApp.ActiveWorkbook.SaveAs(saveFileName,
+                FileFormat:=Excel.XlFileFormat.xlOpenXMLWorkbook,
                 AccessMode:=Excel.XlSaveAsAccessMode.xlNoChange)
             提供サービス_実績フォロー.Cursor = Cursors.Default
             ' Close(True) saves again, to the path just given by SaveAs.
             ExcelApp.ActiveWorkbook.Close(True)
         End If
         ExcelApp.DisplayAlerts = True
+        Finally
+        ExcelApp.DisplayAlerts = False
         ' References are released from the innermost object outward: sheet, sheets, book, books.
         ' Quit comes before the Application itself is released, so the Excel process can end.
         MRComObject(oSheet)
@@ -226,6 +232,7 @@ Module 介護給付費請求書作成
         MRComObject(ExcelWorkBooks)
         ExcelApp.Quit()         'Excelの終了
         MRComObject(ExcelApp)
+        End Try
     End Sub
     ''' <summary>
     ''' Releases one reference to a COM object, or all of them when force is True. The caller's
