@@ -17,6 +17,7 @@ Partial Module 帳票様式第八複数公費2作成
         Dim ObjDT12 As DataTable
         '---------------Excelの設定---------------
         varXlApp = New Microsoft.Office.Interop.Excel.Application
+        Try
 
         ' Workbooksオブジェクトを取得
         varXlBooks = varXlApp.Workbooks
@@ -76,7 +77,7 @@ Partial Module 帳票様式第八複数公費2作成
                 ' columns apart, and the ones digit goes in column 54. For 1392, column 55 gets 1,
                 ' 58 gets 3, 61 gets 9 and 54 gets 2. For 850, column 55 stays blank and 58, 61
                 ' and 54 get 8, 5 and 0.
-                If IsDBNull(ObjDT12(0).Item("負担限度額1").ToString) = False Then
+                If IsDBNull(ObjDT12(0).Item("負担限度額1")) = False Then
                     .Cells(42 + 54 * (i - 1), 55) = IIf(Len(ObjDT12(0).Item("負担限度額1").ToString) = 4, Left(ObjDT12(0).Item("負担限度額1").ToString, 1), "")
                     .Cells(42 + 54 * (i - 1), 58) = IIf(Len(ObjDT12(0).Item("負担限度額1").ToString) = 4, Mid(ObjDT12(0).Item("負担限度額1").ToString, 2, 1), IIf(Len(ObjDT12(0).Item("負担限度額1").ToString) = 3, Left(ObjDT12(0).Item("負担限度額1").ToString, 1), ""))
                     .Cells(42 + 54 * (i - 1), 61) = IIf(Len(ObjDT12(0).Item("負担限度額1").ToString) = 4, Mid(ObjDT12(0).Item("負担限度額1").ToString, 3, 1), IIf(Len(ObjDT12(0).Item("負担限度額1").ToString) = 3, Mid(ObjDT12(0).Item("負担限度額1").ToString, 2, 1), IIf(Len(ObjDT12(0).Item("負担限度額1").ToString) = 2, Left(ObjDT12(0).Item("負担限度額1").ToString, 1), "")))
@@ -164,7 +165,7 @@ Partial Module 帳票様式第八複数公費2作成
                     .Cells(45 + 54 * (k - 1), 88) = IIf(ObjDT12(0).Item("費用額4") = 0, "", Right(ObjDT12(0).Item("費用額4").ToString, 1))
                 End If
                 '制御用
-                If Left(ObjDT12(0).Item("費用額1").ToString, 1) = 0 Then
+                If Left(ObjDT12(0).Item("費用額1").ToString, 1) = "0" Then
                     ' When the amount's text starts with 0, as a zero amount does, all six boxes
                     ' of the entry are blanked. This step runs after the digit writes above and
                     ' overrides them, so it has to stay below them.
@@ -397,6 +398,14 @@ Partial Module 帳票様式第八複数公費2作成
             varXlApp.ActiveWorkbook.Close(True)
         End If
         varXlApp.DisplayAlerts = True
+        Finally
+            If ObjFld12 IsNot Nothing Then ObjFld12.Dispose()
+            varXlApp.DisplayAlerts = False
+            varXlApp.Quit()
+            帳票様式第八複数公費3作成.MRComObject(varXlBook)
+            帳票様式第八複数公費3作成.MRComObject(varXlBooks)
+            帳票様式第八複数公費3作成.MRComObject(varXlApp)
+        End Try
 
     End Sub
 
