@@ -14,6 +14,7 @@ Partial Module 帳票様式第二複数公費2作成
         '********************************Excel入力処理開始********************************
         'Excel起動
         Dim xlsApp1 As New Microsoft.Office.Interop.Excel.Application
+        Try
         Dim xlsBooks1 As Microsoft.Office.Interop.Excel.Workbooks = xlsApp1.Workbooks
         Dim xlsBook1 As Microsoft.Office.Interop.Excel.Workbook
         Dim strFldr As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第二複数公費）(" & _
@@ -397,8 +398,8 @@ Partial Module 帳票様式第二複数公費2作成
                             ' + 2 is row 50, the same row as the 公費1 unit figures, but in columns
                             ' to the right of theirs.
                             bt = Val(利用者登録.txt公費1給付率.Text) * 100
-                            .Cells(48 + 64 * (i - 1) + 2, 133) = Left(bt, 1)
-                            .Cells(48 + 64 * (i - 1) + 2, 137) = Mid(bt, 2, 1)
+                            .Cells(48 + 64 * (i - 1) + 2, 133) = IIf(bt >= 100, Left(bt.ToString, 1), "")
+                            .Cells(48 + 64 * (i - 1) + 2, 137) = IIf(bt >= 10, Left(Right(bt.ToString, 2), 1), "")
                             .Cells(48 + 64 * (i - 1) + 2, 141) = Right(bt, 1)
                         End If
                     End If
@@ -445,7 +446,7 @@ Partial Module 帳票様式第二複数公費2作成
                         .Cells(50 + 64 * (i - 1), 57) = IIf(Len(dt(0)("公費分単位数12").ToString) = 6, Mid(dt(0)("公費分単位数12").ToString, 3, 1), IIf(Len(dt(0)("公費分単位数12").ToString) = 5, Mid(dt(0)("公費分単位数12").ToString, 2, 1), IIf(Len(dt(0)("公費分単位数12").ToString) = 4, Left(dt(0)("公費分単位数12").ToString, 1), "")))
                         .Cells(50 + 64 * (i - 1), 61) = IIf(Len(dt(0)("公費分単位数12").ToString) = 6, Mid(dt(0)("公費分単位数12").ToString, 4, 1), IIf(Len(dt(0)("公費分単位数12").ToString) = 5, Mid(dt(0)("公費分単位数12").ToString, 3, 1), IIf(Len(dt(0)("公費分単位数12").ToString) = 4, Mid(dt(0)("公費分単位数12").ToString, 2, 1), IIf(Len(dt(0)("公費分単位数12").ToString) = 3, Left(dt(0)("公費分単位数12").ToString, 1), ""))))
                         .Cells(50 + 64 * (i - 1), 65) = IIf(Len(dt(0)("公費分単位数12").ToString) = 6, Mid(dt(0)("公費分単位数12").ToString, 5, 1), IIf(Len(dt(0)("公費分単位数12").ToString) = 5, Mid(dt(0)("公費分単位数12").ToString, 4, 1), IIf(Len(dt(0)("公費分単位数12").ToString) = 4, Mid(dt(0)("公費分単位数12").ToString, 3, 1), IIf(Len(dt(0)("公費分単位数12").ToString) = 3, Mid(dt(0)("公費分単位数12").ToString, 2, 1), IIf(Len(dt(0)("公費分単位数12").ToString) = 2, Left(dt(0)("公費分単位数12").ToString, 1), "")))))
-                        .Cells(50 + 64 * (i - 1), 69) = IIf(dt(0)("公費分単位数12").ToString = 0, "", Right(dt(0)("公費分単位数12").ToString, 1))
+                        .Cells(50 + 64 * (i - 1), 69) = IIf(Val(dt(0)("公費分単位数12").ToString) = 0, "", Right(dt(0)("公費分単位数12").ToString, 1))
                     End If
                 End If
                 '公費1限度額管理対象単位数3
@@ -488,6 +489,12 @@ Partial Module 帳票様式第二複数公費2作成
             ' file again.
             CType(xlsApp1.ActiveWorkbook, Microsoft.Office.Interop.Excel._Workbook).Close(True)
         End If
+        Finally
+            If con IsNot Nothing Then con.Dispose()
+            xlsApp1.DisplayAlerts = False
+            xlsApp1.Quit()
+            MRComObject(xlsApp1)
+        End Try
 
     End Sub
 
