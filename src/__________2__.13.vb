@@ -18,6 +18,7 @@ Partial Module 帳票様式第二複数公費2作成
         Dim dt As DataTable
 
         objXLAPP = New Microsoft.Office.Interop.Excel.Application
+        Try
 
         'ファイルを開く
         objWorkBooks = objXLAPP.Workbooks
@@ -49,6 +50,7 @@ Partial Module 帳票様式第二複数公費2作成
         ' Everything below reads only dt(0), the first returned row. The query must return at
         ' least one row, and any later rows are ignored.
         da.Fill(dt)
+        If IsDBNull(dt(0).Item("軽減率")) Then dt(0).Item("軽減率") = 0
 
         'その月の実績のみ入力する
         With objWorkSheet
@@ -260,18 +262,24 @@ Partial Module 帳票様式第二複数公費2作成
         End If
         ' Alerts are turned back on before the Excel objects are released.
         objXLAPP.DisplayAlerts = True
+        Catch
+            objXLAPP.DisplayAlerts = False
+            Throw
+        Finally
+        If Cn IsNot Nothing Then Cn.Dispose()
 
         'オブジェクト変数の解放
-        MRComObject(Of Microsoft.Office.Interop.Excel.Worksheet)(objWorkSheet, False)
+        If objWorkSheet IsNot Nothing Then MRComObject(Of Microsoft.Office.Interop.Excel.Worksheet)(objWorkSheet, False)
         ' References are released from the innermost object outward: worksheet, then sheets, then
         ' workbook, then workbooks. Each is let go only after the object that came from it.
-        MRComObject(Of Microsoft.Office.Interop.Excel.Sheets)(objWorkSheets, False)
-        MRComObject(Of Microsoft.Office.Interop.Excel.Workbook)(objWorkBook, False)
-        MRComObject(Of Microsoft.Office.Interop.Excel.Workbooks)(objWorkBooks, False)
+        If objWorkSheets IsNot Nothing Then MRComObject(Of Microsoft.Office.Interop.Excel.Sheets)(objWorkSheets, False)
+        If objWorkBook IsNot Nothing Then MRComObject(Of Microsoft.Office.Interop.Excel.Workbook)(objWorkBook, False)
+        If objWorkBooks IsNot Nothing Then MRComObject(Of Microsoft.Office.Interop.Excel.Workbooks)(objWorkBooks, False)
         ' Quit is called while the Application reference is still held, and that reference is
         ' released last.
         objXLAPP.Quit()
         MRComObject(Of Microsoft.Office.Interop.Excel.Application)(objXLAPP, False)
+        End Try
 
     End Sub
 End Module
