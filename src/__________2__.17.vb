@@ -22,6 +22,7 @@ Partial Module 帳票様式第五複数公費2作成
         Dim xlSheet As Excel.Worksheet
         Dim xlSheets As Excel.Sheets
 
+        Try
         'Excelオブジェクトの作成
         xlApp = New Excel.Application
         xlBooks = xlApp.Workbooks
@@ -321,13 +322,13 @@ Partial Module 帳票様式第五複数公費2作成
                 .Cells(38 + (61 * (i - 1)), 48) = IIf(IsDBNull(dtb(0).Item("単位数4").ToString), "", dtb(0).Item("単位数4").ToString) '単位数4
                 .Cells(39 + (61 * (i - 1)), 48) = IIf(IsDBNull(dtb(0).Item("単位数5").ToString), "", dtb(0).Item("単位数5").ToString) '単位数5
                 ' These zero checks run after the cells are written and replace a printed 0 with a
-                ' blank. Moving them before the writes would undo the blanking. Each 単位数 field
-                ' must hold numeric text for the comparison.
-                If dtb(0).Item("単位数1").ToString = 0 Then .Cells(35 + (61 * (i - 1)), 48) = "" '単位数1がゼロ時白紙作成
-                If dtb(0).Item("単位数2").ToString = 0 Then .Cells(36 + (61 * (i - 1)), 48) = "" '単位数2がゼロ時白紙作成
-                If dtb(0).Item("単位数3").ToString = 0 Then .Cells(37 + (61 * (i - 1)), 48) = "" '単位数3がゼロ時白紙作成
-                If dtb(0).Item("単位数4").ToString = 0 Then .Cells(38 + (61 * (i - 1)), 48) = "" '単位数4がゼロ時白紙作成
-                If dtb(0).Item("単位数5").ToString = 0 Then .Cells(39 + (61 * (i - 1)), 48) = "" '単位数5がゼロ時白紙作成
+                ' blank. Moving them before the writes would undo the blanking. Val makes an
+                ' empty (null) 単位数 field count as 0.
+                If Val(dtb(0).Item("単位数1").ToString) = 0 Then .Cells(35 + (61 * (i - 1)), 48) = "" '単位数1がゼロ時白紙作成
+                If Val(dtb(0).Item("単位数2").ToString) = 0 Then .Cells(36 + (61 * (i - 1)), 48) = "" '単位数2がゼロ時白紙作成
+                If Val(dtb(0).Item("単位数3").ToString) = 0 Then .Cells(37 + (61 * (i - 1)), 48) = "" '単位数3がゼロ時白紙作成
+                If Val(dtb(0).Item("単位数4").ToString) = 0 Then .Cells(38 + (61 * (i - 1)), 48) = "" '単位数4がゼロ時白紙作成
+                If Val(dtb(0).Item("単位数5").ToString) = 0 Then .Cells(39 + (61 * (i - 1)), 48) = "" '単位数5がゼロ時白紙作成
                 .Cells(35 + (61 * (i - 1)), 56) = IIf(IsDBNull(dtb(0).Item("回数1").ToString), "", dtb(0).Item("回数1").ToString) '回数1
                 .Cells(36 + (61 * (i - 1)), 56) = IIf(IsDBNull(dtb(0).Item("回数2").ToString), "", dtb(0).Item("回数2").ToString) '回数2
                 .Cells(37 + (61 * (i - 1)), 56) = IIf(IsDBNull(dtb(0).Item("回数3").ToString), "", dtb(0).Item("回数3").ToString) '回数3
@@ -368,5 +369,17 @@ Partial Module 帳票様式第五複数公費2作成
             xlApp.ActiveWorkbook.Close(True)
         End If
         xlApp.DisplayAlerts = True
+        Finally
+            If cnn IsNot Nothing Then cnn.Dispose()
+            MRComObject(xlSheet)
+            MRComObject(xlSheets)
+            MRComObject(xlBook)
+            MRComObject(xlBooks)
+            If xlApp IsNot Nothing Then
+                xlApp.DisplayAlerts = False
+                xlApp.Quit()
+                MRComObject(xlApp)
+            End If
+        End Try
     End Sub
 End Module
