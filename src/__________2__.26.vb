@@ -11,22 +11,23 @@ Partial Module 帳票様式第四の二複数公費2作成
     Public Sub 様式第四2()
 
         '各初期設定
-        Dim myConnection As OleDbConnection
+        Dim myConnection As OleDbConnection = Nothing
         Dim newDataAdapter1 As OleDbDataAdapter
         Dim newDataTable1 As DataTable
 
         Dim xlApp As Excel.Application
-        Dim xlBooks As Excel.Workbooks
-        Dim xlBook As Excel.Workbook
-        Dim xlSheets As Excel.Sheets
-        Dim xlSheet As Excel.Worksheet
+        Dim xlBooks As Excel.Workbooks = Nothing
+        Dim xlBook As Excel.Workbook = Nothing
+        Dim xlSheets As Excel.Sheets = Nothing
+        Dim xlSheet As Excel.Worksheet = Nothing
         Dim strBookPath1 As String
         Dim strBookPath2 As String
-        Dim xlShape1 As Excel.Shape
-        Dim xlShapes1 As Excel.Shapes
+        Dim xlShape1 As Excel.Shape = Nothing
+        Dim xlShapes1 As Excel.Shapes = Nothing
 
         '帳票であるエクセルファイルを開く
         xlApp = New Excel.Application
+        Try
         xlBooks = xlApp.Workbooks
         ' The file to fill must already exist at this exact name, built from the client name and
         ' the month text. Open throws if it is missing.
@@ -438,7 +439,7 @@ Partial Module 帳票様式第四の二複数公費2作成
 
         ' Alerts are off so that SaveAs overwrites an existing file in Documents without a prompt.
         xlApp.DisplayAlerts = False
-        ' Below Excel version 12 nothing is saved or closed, and the hidden workbook stays open.
+        ' Below Excel version 12 nothing is saved, and the workbook is closed unsaved when Excel quits.
         If xlApp.Version >= 12 Then
             '帳票を上書き保存する（名前を変更する場合はFileNameを指定する。したの。）
             strBookPath2 = System.Environment.GetFolderPath( _
@@ -456,5 +457,17 @@ Partial Module 帳票様式第四の二複数公費2作成
         End If
         ' Alerts are turned back on only after the save and close have finished.
         xlApp.DisplayAlerts = True
+        Finally
+            If myConnection IsNot Nothing Then myConnection.Dispose()
+            MRComObject(xlShape1)
+            MRComObject(xlShapes1)
+            MRComObject(xlSheet)
+            MRComObject(xlSheets)
+            MRComObject(xlBook)
+            MRComObject(xlBooks)
+            xlApp.DisplayAlerts = False
+            xlApp.Quit()
+            MRComObject(xlApp)
+        End Try
     End Sub
 End Module
