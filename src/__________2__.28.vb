@@ -46,6 +46,7 @@ Partial Module 帳票様式第四複数公費2作成
         End If
 
         oExcel = New Excel.Application()
+        Try
 
         oBooks = oExcel.Workbooks
         ' The template is opened from a fixed path. The result is saved under a new name, so the
@@ -253,9 +254,9 @@ Partial Module 帳票様式第四複数公費2作成
                 ' The match is exact. A value outside the seven listed leaves the heading
                 ' unchanged and draws no oval.
                 If dtSam(0).Item("要介護状態区分").ToString() = "要支援1" Then
-                    ' Row 14 is not shifted by 64, so this heading text is written only in the
-                    ' first copy, while the ovals below go on both copies.
-                    .Cells(CInt(14), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    ' Row 14 is shifted by 64 like the ovals below, so this heading text is
+                    ' written in both copies.
+                    .Cells(CInt(14 + 64 * (ff - 1)), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     ' Level 1 of either heading is circled at the same x. The five marks sit at
                     ' 135.75, 156, 177.75, 198.75 and 219.75 points. The second copy's y is 202.25
                     ' + 801.75 = 1004.
@@ -266,7 +267,7 @@ Partial Module 帳票様式第四複数公費2作成
                     shp.Line.Weight = 0.75
                 End If
                 If dtSam(0).Item("要介護状態区分").ToString() = "要支援2" Then
-                    .Cells(CInt(14), 21) = "要支援　１　・　２　・　３　・　４　・　５"
+                    .Cells(CInt(14 + 64 * (ff - 1)), 21) = "要支援　１　・　２　・　３　・　４　・　５"
 
                     .Cells(CInt(14), 21) = "要支援　１　・　２　・　３　・　４　・　５"
                     shp = shps.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 156.0, 202.25 + 801.75 * (ff - 1), 12.0, 12.0)
@@ -337,6 +338,19 @@ Partial Module 帳票様式第四複数公費2作成
 
         ' Alerts are turned back on for this Excel instance.
         oExcel.DisplayAlerts = True
+
+        Finally
+            If cn IsNot Nothing Then cn.Dispose()
+            oExcel.DisplayAlerts = False
+            oExcel.Quit()
+            MRComObject(shp)
+            MRComObject(shps)
+            MRComObject(sh)
+            MRComObject(shs)
+            MRComObject(oBook)
+            MRComObject(oBooks)
+            MRComObject(oExcel)
+        End Try
 
     End Sub
 
