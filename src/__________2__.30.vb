@@ -21,6 +21,7 @@ Partial Module 帳票様式第四複数公費2作成
 
         'バージョンの取得
         xlApp = New Excel.Application
+        Try
         xlBooks = xlApp.Workbooks
 
         '帳票定型の定型式をセットする
@@ -51,6 +52,7 @@ Partial Module 帳票様式第四複数公費2作成
         ' At least one row must match, because every later read takes table(0); an empty result
         ' throws there. If several rows match, only the first is used.
         dataAdapter1.Fill(table)
+        dataSet1.Close()
 
         With Sheet1
             '---緊急時治療管理---
@@ -288,27 +290,27 @@ Partial Module 帳票様式第四複数公費2作成
                     .Cells((56 + (64 * (gyo6 - 1))), 43) = IIf(Len(table(0)("費用単価1").ToString) = 4, Left(table(0)("費用単価1").ToString, 1), "")
                     .Cells((56 + (64 * (gyo6 - 1))), 46) = IIf(Len(table(0)("費用単価1").ToString) = 4, Mid(table(0)("費用単価1").ToString, 2, 1), IIf(Len(table(0)("費用単価1").ToString) = 3, Left(table(0)("費用単価1").ToString, 1), ""))
                     .Cells((56 + (64 * (gyo6 - 1))), 49) = IIf(Len(table(0)("費用単価1").ToString) = 4, Mid(table(0)("費用単価1").ToString, 3, 1), IIf(Len(table(0)("費用単価1").ToString) = 3, Mid(table(0)("費用単価1").ToString, 2, 1), IIf(Len(table(0)("費用単価1").ToString) = 2, Left(table(0)("費用単価1").ToString, 1), "")))
-                    ' Comparing the text with 0 converts it to a number, so the column must hold
-                    ' numeric text. A zero amount leaves the ones box blank instead of printing 0.
-                    .Cells((56 + (64 * (gyo6 - 1))), 52) = IIf(table(0)("費用単価1").ToString = 0, "", Right(table(0)("費用単価1").ToString, 1))
+                    ' Val converts the text to a number, so blank text counts as 0. A zero amount
+                    ' leaves the ones box blank instead of printing 0.
+                    .Cells((56 + (64 * (gyo6 - 1))), 52) = IIf(Val(table(0)("費用単価1").ToString) = 0, "", Right(table(0)("費用単価1").ToString, 1))
                 End If
                 If IsDBNull(table(0)("費用単価2").ToString) = False Then
                     .Cells((57 + (64 * (gyo6 - 1))), 43) = IIf(Len(table(0)("費用単価2").ToString) = 4, Left(table(0)("費用単価2").ToString, 1), "")
                     .Cells((57 + (64 * (gyo6 - 1))), 46) = IIf(Len(table(0)("費用単価2").ToString) = 4, Mid(table(0)("費用単価2").ToString, 2, 1), IIf(Len(table(0)("費用単価2").ToString) = 3, Left(table(0)("費用単価2").ToString, 1), ""))
                     .Cells((57 + (64 * (gyo6 - 1))), 49) = IIf(Len(table(0)("費用単価2").ToString) = 4, Mid(table(0)("費用単価2").ToString, 3, 1), IIf(Len(table(0)("費用単価2").ToString) = 3, Mid(table(0)("費用単価2").ToString, 2, 1), IIf(Len(table(0)("費用単価2").ToString) = 2, Left(table(0)("費用単価2").ToString, 1), "")))
-                    .Cells((57 + (64 * (gyo6 - 1))), 52) = IIf(table(0)("費用単価2").ToString = 0, "", Right(table(0)("費用単価2").ToString, 1))
+                    .Cells((57 + (64 * (gyo6 - 1))), 52) = IIf(Val(table(0)("費用単価2").ToString) = 0, "", Right(table(0)("費用単価2").ToString, 1))
                 End If
                 If IsDBNull(table(0)("費用単価3").ToString) = False Then
                     .Cells((58 + (64 * (gyo6 - 1))), 43) = IIf(Len(table(0)("費用単価3").ToString) = 4, Left(table(0)("費用単価3").ToString, 1), "")
                     .Cells((58 + (64 * (gyo6 - 1))), 46) = IIf(Len(table(0)("費用単価3").ToString) = 4, Mid(table(0)("費用単価3").ToString, 2, 1), IIf(Len(table(0)("費用単価3").ToString) = 3, Left(table(0)("費用単価3").ToString, 1), ""))
                     .Cells((58 + (64 * (gyo6 - 1))), 49) = IIf(Len(table(0)("費用単価3").ToString) = 4, Mid(table(0)("費用単価3").ToString, 3, 1), IIf(Len(table(0)("費用単価3").ToString) = 3, Mid(table(0)("費用単価3").ToString, 2, 1), IIf(Len(table(0)("費用単価3").ToString) = 2, Left(table(0)("費用単価3").ToString, 1), "")))
-                    .Cells((58 + (64 * (gyo6 - 1))), 52) = IIf(table(0)("費用単価3").ToString = 0, "", Right(table(0)("費用単価3").ToString, 1))
+                    .Cells((58 + (64 * (gyo6 - 1))), 52) = IIf(Val(table(0)("費用単価3").ToString) = 0, "", Right(table(0)("費用単価3").ToString, 1))
                 End If
                 If IsDBNull(table(0)("費用単価4").ToString) = False Then
                     .Cells((59 + (64 * (gyo6 - 1))), 43) = IIf(Len(table(0)("費用単価4").ToString) = 4, Left(table(0)("費用単価4").ToString, 1), "")
                     .Cells((59 + (64 * (gyo6 - 1))), 46) = IIf(Len(table(0)("費用単価4").ToString) = 4, Mid(table(0)("費用単価4").ToString, 2, 1), IIf(Len(table(0)("費用単価4").ToString) = 3, Left(table(0)("費用単価4").ToString, 1), ""))
                     .Cells((59 + (64 * (gyo6 - 1))), 49) = IIf(Len(table(0)("費用単価4").ToString) = 4, Mid(table(0)("費用単価4").ToString, 3, 1), IIf(Len(table(0)("費用単価4").ToString) = 3, Mid(table(0)("費用単価4").ToString, 2, 1), IIf(Len(table(0)("費用単価4").ToString) = 2, Left(table(0)("費用単価4").ToString, 1), "")))
-                    .Cells((59 + (64 * (gyo6 - 1))), 52) = IIf(table(0)("費用単価4").ToString = 0, "", Right(table(0)("費用単価4").ToString, 1))
+                    .Cells((59 + (64 * (gyo6 - 1))), 52) = IIf(Val(table(0)("費用単価4").ToString) = 0, "", Right(table(0)("費用単価4").ToString, 1))
                 End If
             Next
 
@@ -320,25 +322,25 @@ Partial Module 帳票様式第四複数公費2作成
                     .Cells((56 + (64 * (gyo7 - 1))), 55) = IIf(Len(table(0)("負担限度額1").ToString) = 4, Left(table(0)("負担限度額1").ToString, 1), "")
                     .Cells((56 + (64 * (gyo7 - 1))), 58) = IIf(Len(table(0)("負担限度額1").ToString) = 4, Mid(table(0)("負担限度額1").ToString, 2, 1), IIf(Len(table(0)("負担限度額1").ToString) = 3, Left(table(0)("負担限度額1").ToString, 1), ""))
                     .Cells((56 + (64 * (gyo7 - 1))), 61) = IIf(Len(table(0)("負担限度額1").ToString) = 4, Mid(table(0)("負担限度額1").ToString, 3, 1), IIf(Len(table(0)("負担限度額1").ToString) = 3, Mid(table(0)("負担限度額1").ToString, 2, 1), IIf(Len(table(0)("負担限度額1").ToString) = 2, Left(table(0)("負担限度額1").ToString, 1), "")))
-                    .Cells((56 + (64 * (gyo7 - 1))), 64) = IIf(table(0)("負担限度額1").ToString = 0, "", Right(table(0)("負担限度額1").ToString, 1))
+                    .Cells((56 + (64 * (gyo7 - 1))), 64) = IIf(Val(table(0)("負担限度額1").ToString) = 0, "", Right(table(0)("負担限度額1").ToString, 1))
                 End If
                 If IsDBNull(table(0)("負担限度額2").ToString) = False Then
                     .Cells((57 + (64 * (gyo7 - 1))), 55) = IIf(Len(table(0)("負担限度額2").ToString) = 4, Left(table(0)("負担限度額2").ToString, 1), "")
                     .Cells((57 + (64 * (gyo7 - 1))), 58) = IIf(Len(table(0)("負担限度額2").ToString) = 4, Mid(table(0)("負担限度額2").ToString, 2, 1), IIf(Len(table(0)("負担限度額2").ToString) = 3, Left(table(0)("負担限度額2").ToString, 1), ""))
                     .Cells((57 + (64 * (gyo7 - 1))), 61) = IIf(Len(table(0)("負担限度額2").ToString) = 4, Mid(table(0)("負担限度額2").ToString, 3, 1), IIf(Len(table(0)("負担限度額2").ToString) = 3, Mid(table(0)("負担限度額2").ToString, 2, 1), IIf(Len(table(0)("負担限度額2").ToString) = 2, Left(table(0)("負担限度額2").ToString, 1), "")))
-                    .Cells((57 + (64 * (gyo7 - 1))), 64) = IIf(table(0)("負担限度額2").ToString = 0, "", Right(table(0)("負担限度額2").ToString, 1))
+                    .Cells((57 + (64 * (gyo7 - 1))), 64) = IIf(Val(table(0)("負担限度額2").ToString) = 0, "", Right(table(0)("負担限度額2").ToString, 1))
                 End If
                 If IsDBNull(table(0)("負担限度額3").ToString) = False Then
                     .Cells((58 + (64 * (gyo7 - 1))), 55) = IIf(Len(table(0)("負担限度額3").ToString) = 4, Left(table(0)("負担限度額3").ToString, 1), "")
                     .Cells((58 + (64 * (gyo7 - 1))), 58) = IIf(Len(table(0)("負担限度額3").ToString) = 4, Mid(table(0)("負担限度額3").ToString, 2, 1), IIf(Len(table(0)("負担限度額3").ToString) = 3, Left(table(0)("負担限度額3").ToString, 1), ""))
                     .Cells((58 + (64 * (gyo7 - 1))), 61) = IIf(Len(table(0)("負担限度額3").ToString) = 4, Mid(table(0)("負担限度額3").ToString, 3, 1), IIf(Len(table(0)("負担限度額3").ToString) = 3, Mid(table(0)("負担限度額3").ToString, 2, 1), IIf(Len(table(0)("負担限度額3").ToString) = 2, Left(table(0)("負担限度額3").ToString, 1), "")))
-                    .Cells((58 + (64 * (gyo7 - 1))), 64) = IIf(table(0)("負担限度額3").ToString = 0, "", Right(table(0)("負担限度額3").ToString, 1))
+                    .Cells((58 + (64 * (gyo7 - 1))), 64) = IIf(Val(table(0)("負担限度額3").ToString) = 0, "", Right(table(0)("負担限度額3").ToString, 1))
                 End If
                 If IsDBNull(table(0)("負担限度額4").ToString) = False Then
                     .Cells((59 + (64 * (gyo7 - 1))), 55) = IIf(Len(table(0)("負担限度額4").ToString) = 4, Left(table(0)("負担限度額4").ToString, 1), "")
                     .Cells((59 + (64 * (gyo7 - 1))), 58) = IIf(Len(table(0)("負担限度額4").ToString) = 4, Mid(table(0)("負担限度額4").ToString, 2, 1), IIf(Len(table(0)("負担限度額4").ToString) = 3, Left(table(0)("負担限度額4").ToString, 1), ""))
                     .Cells((59 + (64 * (gyo7 - 1))), 61) = IIf(Len(table(0)("負担限度額4").ToString) = 4, Mid(table(0)("負担限度額4").ToString, 3, 1), IIf(Len(table(0)("負担限度額4").ToString) = 3, Mid(table(0)("負担限度額4").ToString, 2, 1), IIf(Len(table(0)("負担限度額4").ToString) = 2, Left(table(0)("負担限度額4").ToString, 1), "")))
-                    .Cells((59 + (64 * (gyo7 - 1))), 64) = IIf(table(0)("負担限度額4").ToString = 0, "", Right(table(0)("負担限度額4").ToString, 1))
+                    .Cells((59 + (64 * (gyo7 - 1))), 64) = IIf(Val(table(0)("負担限度額4").ToString) = 0, "", Right(table(0)("負担限度額4").ToString, 1))
                 End If
             Next
             '--日数--
@@ -347,19 +349,19 @@ Partial Module 帳票様式第四複数公費2作成
                     ' Day counts use the tens and ones split in columns 67 and 70. A count of 0
                     ' leaves both boxes blank.
                     .Cells((56 + (64 * (gyo8 - 1))), 67) = IIf(Len(table(0)("日数1").ToString) = 2, Left(table(0)("日数1").ToString, 1), "")
-                    .Cells((56 + (64 * (gyo8 - 1))), 70) = IIf(table(0)("日数1").ToString = 0, "", Right(table(0)("日数1").ToString, 1))
+                    .Cells((56 + (64 * (gyo8 - 1))), 70) = IIf(Val(table(0)("日数1").ToString) = 0, "", Right(table(0)("日数1").ToString, 1))
                 End If
                 If IsDBNull(table(0)("日数2").ToString) = False Then
                     .Cells((57 + (64 * (gyo8 - 1))), 67) = IIf(Len(table(0)("日数2").ToString) = 2, Left(table(0)("日数2").ToString, 1), "")
-                    .Cells((57 + (64 * (gyo8 - 1))), 70) = IIf(table(0)("日数2").ToString = 0, "", Right(table(0)("日数2").ToString, 1))
+                    .Cells((57 + (64 * (gyo8 - 1))), 70) = IIf(Val(table(0)("日数2").ToString) = 0, "", Right(table(0)("日数2").ToString, 1))
                 End If
                 If IsDBNull(table(0)("日数3").ToString) = False Then
                     .Cells((58 + (64 * (gyo8 - 1))), 67) = IIf(Len(table(0)("日数3").ToString) = 2, Left(table(0)("日数3").ToString, 1), "")
-                    .Cells((58 + (64 * (gyo8 - 1))), 70) = IIf(table(0)("日数3").ToString = 0, "", Right(table(0)("日数3").ToString, 1))
+                    .Cells((58 + (64 * (gyo8 - 1))), 70) = IIf(Val(table(0)("日数3").ToString) = 0, "", Right(table(0)("日数3").ToString, 1))
                 End If
                 If IsDBNull(table(0)("日数4").ToString) = False Then
                     .Cells((59 + (64 * (gyo8 - 1))), 67) = IIf(Len(table(0)("日数4").ToString) = 2, Left(table(0)("日数4").ToString, 1), "")
-                    .Cells((59 + (64 * (gyo8 - 1))), 70) = IIf(table(0)("日数4").ToString = 0, "", Right(table(0)("日数4").ToString, 1))
+                    .Cells((59 + (64 * (gyo8 - 1))), 70) = IIf(Val(table(0)("日数4").ToString) = 0, "", Right(table(0)("日数4").ToString, 1))
                 End If
             Next
         End With
@@ -382,5 +384,14 @@ Partial Module 帳票様式第四複数公費2作成
         End If
         'アラート有効
         xlApp.DisplayAlerts = True
+        Finally
+            MRComObject(Sheet1)
+            MRComObject(Sheets)
+            MRComObject(xlBook1)
+            MRComObject(xlBooks)
+            xlApp.DisplayAlerts = False
+            xlApp.Quit()
+            MRComObject(xlApp)
+        End Try
     End Sub
 End Module
