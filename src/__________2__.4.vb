@@ -18,6 +18,7 @@ Partial Module 帳票様式第三複数公費2作成
 
         'オブジェクト変数に代入
         xlApp = New Excel.Application
+        Try
         xlBooks = xlApp.Workbooks
         'エクセルファイル名の指定
         Dim strBookName1 As String
@@ -59,7 +60,11 @@ Partial Module 帳票様式第三複数公費2作成
         dtData = New DataTable()
         ' dtData(0) is read below without checking the row count, so a month and number with no
         ' record throws. A blank 軽減率 also makes CDbl throw.
-        daData.Fill(dtData)
+        Try
+            daData.Fill(dtData)
+        Finally
+            cnData.Close()
+        End Try
         'テーブルのデータをセルに書き出す
         With xlSheet
             ' Each of the five loops writes the same values twice: first at row 53 or 54, then
@@ -151,6 +156,10 @@ Partial Module 帳票様式第三複数公費2作成
 
         '警告を出さない設定を解除
         xlApp.DisplayAlerts = True
+        Catch
+            xlApp.DisplayAlerts = False
+            Throw
+        Finally
         'ワークシートを解放
         MRComObject(xlSheet, False) : MRComObject(xlSheets, False)
         'ワークブックを解放
@@ -159,6 +168,7 @@ Partial Module 帳票様式第三複数公費2作成
         xlApp.Quit()
         'Excelオブジェクト開放
         MRComObject(xlApp, False)
+        End Try
 
     End Sub
 
