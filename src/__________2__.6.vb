@@ -11,9 +11,13 @@ Partial Module 帳票様式第九複数公費2作成
         ' The template is opened by a name built from the client's name and the chosen month. A
         ' separate file must therefore already exist for each client and month, or Open fails.
         Dim strFileName As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\施設サービス介護給付費明細書（様式第九複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
-        Dim xlBook As Microsoft.Office.Interop.Excel.Workbook = xlBooks.Open(strFileName, , False)
-        Dim xlSheets As Microsoft.Office.Interop.Excel.Sheets = xlBook.Worksheets
-        Dim xlSheet As Microsoft.Office.Interop.Excel.Worksheet = xlSheets.Item(1)
+        Dim xlBook As Microsoft.Office.Interop.Excel.Workbook = Nothing
+        Dim xlSheets As Microsoft.Office.Interop.Excel.Sheets = Nothing
+        Dim xlSheet As Microsoft.Office.Interop.Excel.Worksheet = Nothing
+        Try
+        xlBook = xlBooks.Open(strFileName, , False)
+        xlSheets = xlBook.Worksheets
+        xlSheet = xlSheets.Item(1)
         ' The instance stays hidden throughout, so any prompt it raises cannot be seen by the
         ' user.
         xlApp.Visible = False
@@ -45,14 +49,15 @@ Partial Module 帳票様式第九複数公費2作成
 
         ds9 = New DataTable
         ' Every read below uses Rows(0), so exactly one matching record is expected. With no
-        ' match, the first read throws and the workbook stays open in the hidden Excel instance.
+        ' match, the first read throws, and the hidden Excel instance is then quit unsaved.
         da9.Fill(ds9)
+        cnt9.Close()
 
         With xlSheet
 
             '保険分特定治療利用者負担額
             For i = 1 To 2
-                If IsDBNull(ds9.Rows(0)("保険分特定治療利用者負担額").ToString) = False Then
+                If IsDBNull(ds9.Rows(0)("保険分特定治療利用者負担額")) = False Then
                     ' Digits are right-aligned into six boxes five columns apart (85 to 110). For
                     ' example, "1234" has length 4, so columns 95, 100, 105 and 110 get 1, 2, 3
                     ' and 4, and columns 85 and 90 are blank. A value longer than six characters
@@ -71,7 +76,7 @@ Partial Module 帳票様式第九複数公費2作成
 
             '公費分特定治療利用者負担額
             For l = 1 To 2
-                If IsDBNull(ds9.Rows(0)("公費分特定治療利用者負担額").ToString) = False Then
+                If IsDBNull(ds9.Rows(0)("公費分特定治療利用者負担額")) = False Then
                     .Cells(52 + (l - 1) * 61, 115) = IIf(Len(ds9.Rows(0)("公費分特定治療利用者負担額").ToString) = 6, Left(ds9.Rows(0)("公費分特定治療利用者負担額").ToString, 1), "")
                     .Cells(52 + (l - 1) * 61, 120) = IIf(Len(ds9.Rows(0)("公費分特定治療利用者負担額").ToString) = 6, Mid(ds9.Rows(0)("公費分特定治療利用者負担額").ToString, 2, 1), IIf(Len(ds9.Rows(0)("公費分特定治療利用者負担額").ToString) = 5, Left(ds9.Rows(0)("公費分特定治療利用者負担額").ToString, 1), ""))
                     .Cells(52 + (l - 1) * 61, 125) = IIf(Len(ds9.Rows(0)("公費分特定治療利用者負担額").ToString) = 6, Mid(ds9.Rows(0)("公費分特定治療利用者負担額").ToString, 3, 1), IIf(Len(ds9.Rows(0)("公費分特定治療利用者負担額").ToString) = 5, Mid(ds9.Rows(0)("公費分特定治療利用者負担額").ToString, 2, 1), IIf(Len(ds9.Rows(0)("公費分特定治療利用者負担額").ToString) = 4, Left(ds9.Rows(0)("公費分特定治療利用者負担額").ToString, 1), "")))
@@ -323,11 +328,11 @@ Partial Module 帳票様式第九複数公費2作成
             For n = 1 To 2
                 '公費の給付単位数の計
                 If ds9.Rows(0)("公費分単位数合計").ToString <> 0 Then
-                    .Cells(45 + (n - 1) * 61, 96) = ds9.Rows(0)("公費分単位数合計").ToString
-                    .Cells(45 + (n - 1) * 61, 100) = ds9.Rows(0)("公費分単位数合計").ToString
-                    .Cells(45 + (n - 1) * 61, 104) = ds9.Rows(0)("公費分単位数合計").ToString
-                    .Cells(45 + (n - 1) * 61, 108) = ds9.Rows(0)("公費分単位数合計").ToString
-                    .Cells(45 + (n - 1) * 61, 112) = ds9.Rows(0)("公費分単位数合計").ToString
+                    .Cells(45 + (n - 1) * 61, 96) = IIf(Len(ds9.Rows(0)("公費分単位数合計").ToString) = 5, Left(ds9.Rows(0)("公費分単位数合計").ToString, 1), "")
+                    .Cells(45 + (n - 1) * 61, 100) = IIf(Len(ds9.Rows(0)("公費分単位数合計").ToString) = 5, Mid(ds9.Rows(0)("公費分単位数合計").ToString, 2, 1), IIf(Len(ds9.Rows(0)("公費分単位数合計").ToString) = 4, Left(ds9.Rows(0)("公費分単位数合計").ToString, 1), ""))
+                    .Cells(45 + (n - 1) * 61, 104) = IIf(Len(ds9.Rows(0)("公費分単位数合計").ToString) = 5, Mid(ds9.Rows(0)("公費分単位数合計").ToString, 3, 1), IIf(Len(ds9.Rows(0)("公費分単位数合計").ToString) = 4, Mid(ds9.Rows(0)("公費分単位数合計").ToString, 2, 1), IIf(Len(ds9.Rows(0)("公費分単位数合計").ToString) = 3, Left(ds9.Rows(0)("公費分単位数合計").ToString, 1), "")))
+                    .Cells(45 + (n - 1) * 61, 108) = IIf(Len(ds9.Rows(0)("公費分単位数合計").ToString) = 5, Mid(ds9.Rows(0)("公費分単位数合計").ToString, 4, 1), IIf(Len(ds9.Rows(0)("公費分単位数合計").ToString) = 4, Mid(ds9.Rows(0)("公費分単位数合計").ToString, 3, 1), IIf(Len(ds9.Rows(0)("公費分単位数合計").ToString) = 3, Mid(ds9.Rows(0)("公費分単位数合計").ToString, 2, 1), IIf(Len(ds9.Rows(0)("公費分単位数合計").ToString) = 2, Left(ds9.Rows(0)("公費分単位数合計").ToString, 1), ""))))
+                    .Cells(45 + (n - 1) * 61, 112) = Right(ds9.Rows(0)("公費分単位数合計").ToString, 1)
                 Else
                     .Cells(45 + (n - 1) * 61, 96) = ""
                     .Cells(45 + (n - 1) * 61, 100) = ""
@@ -344,7 +349,7 @@ Partial Module 帳票様式第九複数公費2作成
         ' without asking. Alerts are turned back on afterwards.
         xlApp.DisplayAlerts = False
         ' Excel version 12 (Excel 2007) is the first to read and write .xlsx. On an older version
-        ' nothing is saved, and the workbook is left open and hidden.
+        ' nothing is saved, and the workbook is discarded when Excel quits.
         If xlApp.Version >= 12 Then
             ' The output name matches the template name but is placed in the user's Documents
             ' folder, so running again for the same client and month replaces the earlier output.
@@ -356,6 +361,17 @@ Partial Module 帳票様式第九複数公費2作成
             xlApp.ActiveWorkbook.Close(True)
         End If
         xlApp.DisplayAlerts = True
+
+        Finally
+            xlApp.DisplayAlerts = False
+            MRComObject(xlSheet)
+            MRComObject(xlSheets)
+            MRComObject(xlBook)
+            MRComObject(xlBooks)
+            xlApp.Quit()
+            MRComObject(xlApp)
+            GC.Collect()
+        End Try
 
     End Sub
 
