@@ -24,6 +24,7 @@ Partial Module 帳票様式第二複数公費3作成
 
         ' Each call starts its own Excel instance instead of attaching to one already running.
         objExcel = New Microsoft.Office.Interop.Excel.Application
+        Try
 
         'objBooks変数にWorkbooksオブジェクトを代入します
         objBooks = objExcel.Workbooks
@@ -65,7 +66,11 @@ Partial Module 帳票様式第二複数公費3作成
 
         myRecodes = New DataTable()
 
-        dbCommand.Fill(myRecodes)
+        Try
+            dbCommand.Fill(myRecodes)
+        Finally
+            dbConnection.Close()
+        End Try
 
 
         ' Grid row i is written to sheet row 90 + i. Each character of a value gets its own cell,
@@ -256,8 +261,8 @@ Partial Module 帳票様式第二複数公費3作成
 
         '	xlsxファイルに保存
         objExcel.DisplayAlerts = False
-        ' Only Excel 12 and later save and close here. With an older version the workbook is left
-        ' open and unsaved.
+        ' Only Excel 12 and later save and close here. With an older version the workbook is not
+        ' saved.
         If objExcel.Version >= 12 Then
             strSaveFileName = System.Environment.GetFolderPath(System.Environment.SpecialFolder.MyDocuments) _
             & "\居宅サービス介護給付費明細書（様式第二複数公費1）(" _
@@ -274,6 +279,15 @@ Partial Module 帳票様式第二複数公費3作成
         End If
         ' Restores alert prompts for the Excel instance once saving is done.
         objExcel.DisplayAlerts = True
+        Finally
+            MRComObject(objSheet)
+            MRComObject(objSheets)
+            MRComObject(objBook)
+            MRComObject(objBooks)
+            objExcel.DisplayAlerts = False
+            objExcel.Quit()
+            MRComObject(objExcel)
+        End Try
     End Sub
 
 End Module
