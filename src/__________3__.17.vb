@@ -15,6 +15,7 @@ Partial Module 帳票様式第五複数公費3作成
         Dim XLSBookList As Excel.Workbooks '⇒オープンしているすべてのエクセルブック
         Dim strPath As String           'パス
 
+        Try
         XLSBookList = XlsApp.Workbooks
 
         'エクセルブックをオープン
@@ -40,7 +41,11 @@ Partial Module 帳票様式第五複数公費3作成
         Dim dt As New DataTable
         ' Only dt(0) is read below. If several rows match, the rest are ignored. If no row
         ' matches, the first dt(0) access raises an exception before anything is saved.
-        ad.Fill(dt)
+        Try
+            ad.Fill(dt)
+        Finally
+            cn.Close()
+        End Try
 
         With XLSSheet
             '事業所及び所在地
@@ -161,9 +166,9 @@ Partial Module 帳票様式第五複数公費3作成
             For i = 1 To 3
                 ' 保険給付率 is treated as a fraction and scaled by 100 into three boxes. A rate of 1
                 ' gives 1, 0, 0. A rate of 0.9 gives blank, 9, 0.
-                .Cells(48 + (61 * (i - 1)), 25) = IIf(dt(0).Item("保険給付率").ToString * 100 = 100, 1, "")
-                .Cells(48 + (61 * (i - 1)), 30) = IIf(dt(0).Item("保険給付率").ToString * 100 < 100, Left(dt(0).Item("保険給付率").ToString * 100, 1), 0)
-                .Cells(48 + (61 * (i - 1)), 35) = Right(dt(0).Item("保険給付率").ToString * 100, 1)
+                .Cells(48 + (61 * (i - 1)), 25) = IIf(Val(dt(0).Item("保険給付率").ToString) * 100 = 100, 1, "")
+                .Cells(48 + (61 * (i - 1)), 30) = IIf(Val(dt(0).Item("保険給付率").ToString) * 100 < 100, Left(Val(dt(0).Item("保険給付率").ToString) * 100, 1), 0)
+                .Cells(48 + (61 * (i - 1)), 35) = Right(Val(dt(0).Item("保険給付率").ToString) * 100, 1)
             Next
 
             '公費1負担単位
@@ -174,7 +179,7 @@ Partial Module 帳票様式第五複数公費3作成
                 Select Case j
                     Case 1
                         If 利用者登録.txt公費1受給者番号.Text <> "" Then
-                            If Not IsDBNull(dt(0).Item("公費1給付率").ToString) Then
+                            If Not IsDBNull(dt(0).Item("公費1給付率")) Then
                                 ' Unlike 保険給付率, the public-fund rates are compared with 100
                                 ' directly, so they are treated as whole percentages: 100 gives 1,
                                 ' 0, 0 and 90 gives blank, 9, 0.
@@ -185,7 +190,7 @@ Partial Module 帳票様式第五複数公費3作成
                         End If
                     Case 2
                         If 利用者登録.txt公費2受給者番号.Text <> "" Then
-                            If Not IsDBNull(dt(0).Item("公費2給付率").ToString) Then
+                            If Not IsDBNull(dt(0).Item("公費2給付率")) Then
                                 .Cells(48 + (61 * (j - 1)), 55) = IIf((dt(0).Item("公費2給付率").ToString) = 100, 1, "")
                                 .Cells(48 + (61 * (j - 1)), 60) = IIf(dt(0).Item("公費2給付率").ToString < 100, Left(dt(0).Item("公費2給付率").ToString, 1), 0)
                                 .Cells(48 + (61 * (j - 1)), 65) = Right(dt(0).Item("公費2給付率").ToString, 1)
@@ -193,7 +198,7 @@ Partial Module 帳票様式第五複数公費3作成
                         End If
                     Case 3
                         If 利用者登録.txt公費3受給者番号.Text <> "" Then
-                            If Not IsDBNull(dt(0).Item("公費3給付率").ToString) Then
+                            If Not IsDBNull(dt(0).Item("公費3給付率")) Then
                                 .Cells(48 + (61 * (j - 1)), 55) = IIf((dt(0).Item("公費3給付率").ToString) = 100, 1, "")
                                 .Cells(48 + (61 * (j - 1)), 60) = IIf(dt(0).Item("公費3給付率").ToString < 100, Left(dt(0).Item("公費3給付率").ToString, 1), 0)
                                 .Cells(48 + (61 * (j - 1)), 65) = Right(dt(0).Item("公費3給付率").ToString, 1)
@@ -258,7 +263,7 @@ Partial Module 帳票様式第五複数公費3作成
                     ' between the fund 2 rate and the insurance rate, then truncated by Int. For
                     ' example, 1000 units at 10.84 with rates 100 and 0.9 gives 1000 * 10.84 *
                     ' (100 - 90) / 100 = 1084.
-                    c1 = Int(dt(0).Item("給付単位数公費分").ToString * dt(0).Item("単位数単価").ToString * (Val(dt(0).Item("公費2給付率").ToString) - Val(dt(0).Item("保険給付率").ToString * 100)) / 100) - c1
+                    c1 = Int(Val(dt(0).Item("給付単位数公費分").ToString) * Val(dt(0).Item("単位数単価").ToString) * (Val(dt(0).Item("公費2給付率").ToString) - Val(dt(0).Item("保険給付率").ToString) * 100) / 100) - c1
                     If Not IsDBNull(dt(0).Item("保険請求額公費分").ToString) Then
                         ' c1 goes into the same six boxes as copy 1's stored share, right-aligned
                         ' by the length of its digits.
@@ -295,7 +300,7 @@ Partial Module 帳票様式第五複数公費3作成
                 ' A zero total first writes "0" into column 107, and then all five boxes are
                 ' cleared so the line prints empty. The comparison converts the text to a number,
                 ' so non-numeric text raises an exception here.
-                If dt(0).Item("公費対象単位数合計").ToString = 0 Then
+                If Not IsDBNull(dt(0).Item("公費対象単位数合計")) AndAlso dt(0).Item("公費対象単位数合計").ToString = 0 Then
                     .Cells(31 + (61 * (i - 1)), 95) = ""
                     .Cells(31 + (61 * (i - 1)), 98) = ""
                     .Cells(31 + (61 * (i - 1)), 101) = ""
@@ -327,11 +332,11 @@ Partial Module 帳票様式第五複数公費3作成
                 .Cells(39 + (61 * (i - 1)), 48) = IIf(IsDBNull(dt(0).Item("単位数5").ToString), "", dt(0).Item("単位数5").ToString)
                 ' Zero unit counts are cleared after being written, so the line shows an empty box
                 ' instead of 0. The 回数 fields get no such clearing and print 0 as is.
-                If dt(0).Item("単位数1").ToString = 0 Then .Cells(35 + (61 * (i - 1)), 48) = ""
-                If dt(0).Item("単位数2").ToString = 0 Then .Cells(36 + (61 * (i - 1)), 48) = ""
-                If dt(0).Item("単位数3").ToString = 0 Then .Cells(37 + (61 * (i - 1)), 48) = ""
-                If dt(0).Item("単位数4").ToString = 0 Then .Cells(38 + (61 * (i - 1)), 48) = ""
-                If dt(0).Item("単位数5").ToString = 0 Then .Cells(39 + (61 * (i - 1)), 48) = ""
+                If Not IsDBNull(dt(0).Item("単位数1")) AndAlso dt(0).Item("単位数1").ToString = 0 Then .Cells(35 + (61 * (i - 1)), 48) = ""
+                If Not IsDBNull(dt(0).Item("単位数2")) AndAlso dt(0).Item("単位数2").ToString = 0 Then .Cells(36 + (61 * (i - 1)), 48) = ""
+                If Not IsDBNull(dt(0).Item("単位数3")) AndAlso dt(0).Item("単位数3").ToString = 0 Then .Cells(37 + (61 * (i - 1)), 48) = ""
+                If Not IsDBNull(dt(0).Item("単位数4")) AndAlso dt(0).Item("単位数4").ToString = 0 Then .Cells(38 + (61 * (i - 1)), 48) = ""
+                If Not IsDBNull(dt(0).Item("単位数5")) AndAlso dt(0).Item("単位数5").ToString = 0 Then .Cells(39 + (61 * (i - 1)), 48) = ""
 
                 .Cells(35 + (61 * (i - 1)), 56) = IIf(IsDBNull(dt(0).Item("回数1").ToString), "", dt(0).Item("回数1").ToString)
                 .Cells(36 + (61 * (i - 1)), 56) = IIf(IsDBNull(dt(0).Item("回数2").ToString), "", dt(0).Item("回数2").ToString)
@@ -345,11 +350,11 @@ Partial Module 帳票様式第五複数公費3作成
                 .Cells(38 + (61 * (i - 1)), 62) = IIf(IsDBNull(dt(0).Item("保険分単位数4").ToString), "", dt(0).Item("保険分単位数4").ToString)
                 .Cells(39 + (61 * (i - 1)), 62) = IIf(IsDBNull(dt(0).Item("保険分単位数5").ToString), "", dt(0).Item("保険分単位数5").ToString)
                 ' Insurance unit counts follow the same zero-clearing as the unit counts above.
-                If dt(0).Item("保険分単位数1").ToString = 0 Then .Cells(35 + (61 * (i - 1)), 62) = ""
-                If dt(0).Item("保険分単位数2").ToString = 0 Then .Cells(36 + (61 * (i - 1)), 62) = ""
-                If dt(0).Item("保険分単位数3").ToString = 0 Then .Cells(37 + (61 * (i - 1)), 62) = ""
-                If dt(0).Item("保険分単位数4").ToString = 0 Then .Cells(38 + (61 * (i - 1)), 62) = ""
-                If dt(0).Item("保険分単位数5").ToString = 0 Then .Cells(39 + (61 * (i - 1)), 62) = ""
+                If Not IsDBNull(dt(0).Item("保険分単位数1")) AndAlso dt(0).Item("保険分単位数1").ToString = 0 Then .Cells(35 + (61 * (i - 1)), 62) = ""
+                If Not IsDBNull(dt(0).Item("保険分単位数2")) AndAlso dt(0).Item("保険分単位数2").ToString = 0 Then .Cells(36 + (61 * (i - 1)), 62) = ""
+                If Not IsDBNull(dt(0).Item("保険分単位数3")) AndAlso dt(0).Item("保険分単位数3").ToString = 0 Then .Cells(37 + (61 * (i - 1)), 62) = ""
+                If Not IsDBNull(dt(0).Item("保険分単位数4")) AndAlso dt(0).Item("保険分単位数4").ToString = 0 Then .Cells(38 + (61 * (i - 1)), 62) = ""
+                If Not IsDBNull(dt(0).Item("保険分単位数5")) AndAlso dt(0).Item("保険分単位数5").ToString = 0 Then .Cells(39 + (61 * (i - 1)), 62) = ""
             Next
 
         End With
@@ -365,7 +370,7 @@ Partial Module 帳票様式第五複数公費3作成
             strPath = _
                 Environment.GetFolderPath(Environment.SpecialFolder.Personal) _
                  & "\居宅サービス介護給付費明細書（様式第五複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
-            XlsApp.ActiveWorkbook.SaveAs(strPath, Excel.XlFileFormat.xlExcel8, , , , , Excel.XlSaveAsAccessMode.xlNoChange)
+            XlsApp.ActiveWorkbook.SaveAs(strPath, Excel.XlFileFormat.xlOpenXMLWorkbook, , , , , Excel.XlSaveAsAccessMode.xlNoChange)
             提供サービス_実績フォロー.Cursor = Cursors.Default
             ' True saves any pending changes before closing the workbook.
             XlsApp.ActiveWorkbook.Close(True)
@@ -373,6 +378,15 @@ Partial Module 帳票様式第五複数公費3作成
 
         ' DisplayAlerts belongs to the Excel instance, so it is turned back on here.
         XlsApp.DisplayAlerts = True '警告メッセージを再表示する
+
+        Finally
+            XlsApp.DisplayAlerts = False
+            XlsApp.Quit()
+            MRComObject(XLSSheet)
+            MRComObject(XLSBook)
+            MRComObject(XLSBookList)
+            MRComObject(XlsApp)
+        End Try
 
     End Sub
 
