@@ -44,6 +44,7 @@ Partial Module 帳票様式第五複数公費3作成
         ' Every block below reads only the first returned row. With no matching record, the first
         ' read stops the method before anything is written or saved.
         MyDataAdapter.Fill(MyDataTable1)
+        objCn.Close()
 
         With xlSheet
             ' The same figures are written to three copies of the block, at rows 46, 107 and 168
@@ -68,9 +69,9 @@ Partial Module 帳票様式第五複数公費3作成
             '保険分の特定治療加算率の記載
             For i As Integer = 1 To 3
 
-                ' The rate is compared with numbers, so its text must convert to a number. An
-                ' empty value raises an error here.
-                If IsDBNull(MyDataTable1(0)("保険分特定治療給付率").ToString) = False Then
+                ' The rate is compared with numbers, so its text must convert to a number. A
+                ' null value is skipped, but an empty text raises an error here.
+                If IsDBNull(MyDataTable1(0)("保険分特定治療給付率")) = False Then
                     ' For 100 the three boxes get 1, 0, 0. For a two-digit rate such as 90 they
                     ' get "", 9, 0. A rate of 0 leaves all three blank.
                     .Cells(48 + 61 * (i - 1), 85) = IIf(MyDataTable1(0)("保険分特定治療給付率").ToString = 100, 1, "")
@@ -358,7 +359,7 @@ Partial Module 帳票様式第五複数公費3作成
                         .Cells(23 + rowCnt, 77) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows.Item(rowCnt).Cells(5).Value, 3, 1)
                         .Cells(23 + rowCnt, 80) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows.Item(rowCnt).Cells(5).Value, 4, 1)
                         .Cells(23 + rowCnt, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows.Item(rowCnt).Cells(5).Value, 5, 1)
-                        .Cells(23 + rowCnt, 86) = IIf((Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows.Item(rowCnt).Cells(5).Value, 1) = 0), "", Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows.Item(rowCnt).Cells(5).Value, 1))
+                        .Cells(23 + rowCnt, 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows.Item(rowCnt).Cells(5).Value, 1)
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows.Item(rowCnt).Cells(5).Value)) = 5 Then
                         .Cells(23 + rowCnt, 71) = ""
@@ -382,7 +383,7 @@ Partial Module 帳票様式第五複数公費3作成
                         .Cells(23 + rowCnt, 77) = ""
                         .Cells(23 + rowCnt, 80) = IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows.Item(rowCnt).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows.Item(rowCnt).Cells(5).Value, 1))
                         .Cells(23 + rowCnt, 83) = Microsoft.VisualBasic.Mid(提供サービス_実績フォロー.DataGridView2.Rows.Item(rowCnt).Cells(5).Value, 2, 1)
-                        .Cells(23 + rowCnt, 86) = IIf((Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows.Item(rowCnt).Cells(5).Value, 1) = 0), "", Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows.Item(rowCnt).Cells(5).Value, 1))
+                        .Cells(23 + rowCnt, 86) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows.Item(rowCnt).Cells(5).Value, 1)
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows.Item(rowCnt).Cells(5).Value)) = 2 Then
                         .Cells(23 + rowCnt, 71) = ""
