@@ -20,6 +20,7 @@ Partial Module 帳票様式第八複数公費3作成
         ' New starts a separate Excel instance, so the workbook opened below is its only one, and
         ' ActiveWorkbook at save time refers to it.
         Dim xlApp As New Excel.Application
+        Try
         oBooks = xlApp.Workbooks
         ' The workbook must already exist in Documents under this name and month, or Open fails. The
         ' result is saved back to the same file.
@@ -41,6 +42,7 @@ Partial Module 帳票様式第八複数公費3作成
         'データベース接続作成
         gyousyaCN = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         gyousyaCN.Open()
+        Try
         ' Only row 0 of the result is read below, so at least one 様式第八 row must match the month
         ' and number; with none, gyousyaDT(0) throws before any cell is written. 整理番号 goes through
         ' Val, so non-numeric text becomes 0 and "12abc" becomes 12.
@@ -50,6 +52,9 @@ Partial Module 帳票様式第八複数公費3作成
         gyousyaDA.SelectCommand.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
         gyousyaDT = New DataTable
         gyousyaDA.Fill(gyousyaDT)
+        Finally
+            gyousyaCN.Close()
+        End Try
 
         With oWS
 
@@ -86,7 +91,7 @@ Partial Module 帳票様式第八複数公費3作成
                 If Not IsDBNull(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString) = True Then
 
                     .Cells(52 + (54 * (i - 1)), 47) = IIf(gyousyaDT(0).Item("軽減率").ToString = 0, "", IIf(Len(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString) = 6, Strings.Left(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString, 1), ""))
-                    .Cells(52 + (54 * (i - 1)), 54) = IIf(gyousyaDT(0).Item("軽減率").ToString = 0, "", IIf(Len(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString) = 6, Strings.Mid(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString, 2, 1), IIf(Len(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString) = 5, Strings.Left(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString, 1), "")))
+                    .Cells(52 + (54 * (i - 1)), 51) = IIf(gyousyaDT(0).Item("軽減率").ToString = 0, "", IIf(Len(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString) = 6, Strings.Mid(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString, 2, 1), IIf(Len(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString) = 5, Strings.Left(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString, 1), "")))
                     .Cells(52 + (54 * (i - 1)), 55) = IIf(gyousyaDT(0).Item("軽減率").ToString = 0, "", IIf(Len(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString) = 6, Strings.Mid(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString, 3, 1), IIf(Len(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString) = 5, Strings.Mid(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString, 2, 1), IIf(Len(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString) = 4, Strings.Left(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString, 1), ""))))
                     .Cells(52 + (54 * (i - 1)), 59) = IIf(gyousyaDT(0).Item("軽減率").ToString = 0, "", IIf(Len(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString) = 6, Strings.Mid(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString, 4, 1), IIf(Len(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString) = 5, Strings.Mid(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString, 3, 1), IIf(Len(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString) = 4, Strings.Mid(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString, 2, 1), IIf(Len(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString) = 3, Strings.Left(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString, 1), "")))))
                     .Cells(52 + (54 * (i - 1)), 63) = IIf(gyousyaDT(0).Item("軽減率").ToString = 0, "", IIf(Len(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString) = 6, Strings.Mid(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString, 5, 1), IIf(Len(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString) = 5, Strings.Mid(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString, 4, 1), IIf(Len(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString) = 4, Strings.Mid(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString, 3, 1), IIf(Len(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString) = 3, Strings.Mid(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString, 2, 1), IIf(Len(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString) = 2, Strings.Left(gyousyaDT(0).Item("受領すべき利用者負担の総額54").ToString, 1), ""))))))
@@ -534,14 +539,17 @@ Partial Module 帳票様式第八複数公費3作成
         End If
         xlApp.DisplayAlerts = True
 
+        Finally
         ' The worksheet, Sheets, workbook and Workbooks go through MRComObject before Quit, and
         ' the application object goes last.
-        MRComObject(oWS, False)
-        MRComObject(oSheets, False)
-        MRComObject(oWB, False)
-        MRComObject(oBooks, False)
+        If oWS IsNot Nothing Then MRComObject(oWS, False)
+        If oSheets IsNot Nothing Then MRComObject(oSheets, False)
+        If oWB IsNot Nothing Then MRComObject(oWB, False)
+        If oBooks IsNot Nothing Then MRComObject(oBooks, False)
+        xlApp.DisplayAlerts = False
         xlApp.Quit()
         MRComObject(xlApp, False)
+        End Try
 
     End Sub
 
