@@ -50,6 +50,7 @@ Partial Module 帳票様式第四複数公費3作成
         ' The connection is opened here and stays open for the rest of this method.
         Dim Cn As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         Cn.Open()
+        Try
         ' Only 実施年月 is bound as a parameter. Since OLE DB matches "?" placeholders by position,
         ' the name given to AddWithValue does not matter, but the order does. 整理番号 is concatenated
         ' after Val, so only a number reaches the SQL. Text that does not start with digits
@@ -535,6 +536,9 @@ Partial Module 帳票様式第四複数公費3作成
 
         objExcel.DisplayAlerts = True
 
+        Finally
+        Cn.Close()
+
         'Sheets オブジェクトの後始末
         MRComObject(objSheet_F1, False)
         ' The objects are released from the worksheet up to the workbook collection, each child
@@ -547,10 +551,12 @@ Partial Module 帳票様式第四複数公費3作成
         MRComObject(objBooks, False)
 
         'Excel アプリケーション終了
+        objExcel.DisplayAlerts = False
         objExcel.Quit()
 
         'Excel オブジェクトの後始末
         MRComObject(objExcel, False)
+        End Try
 
 
     End Sub
