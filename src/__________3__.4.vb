@@ -7,12 +7,12 @@ Partial Module 帳票様式第三複数公費3作成
     ''' saves it back to the user's Documents folder.
     ''' </summary>
     Public Sub 様式第三3()
-        Dim cn3 As OleDb.OleDbConnection
+        Dim cn3 As OleDb.OleDbConnection = Nothing
         Dim da3 As OleDb.OleDbDataAdapter
         Dim dt3 As DataTable
 
 
-        Dim ExcelApp7 As Microsoft.Office.Interop.Excel.Application  'EXCELオブジェクトpost
+        Dim ExcelApp7 As Microsoft.Office.Interop.Excel.Application = Nothing  'EXCELオブジェクトpost
         Dim objBooks6 As Microsoft.Office.Interop.Excel.Workbooks
         Dim objBook6 As Microsoft.Office.Interop.Excel.Workbook
         Dim FileName7 As String
@@ -64,7 +64,7 @@ Partial Module 帳票様式第三複数公費3作成
             dt3 = New DataTable()
 
             ' Every later dt3(0) assumes the query returned at least one row. With no row, dt3(0)
-            ' throws and the Catch below shows its close-the-file message instead.
+            ' throws and the Catch below shows the exception's message.
             da3.Fill(dt3)
 
             With objSheet6
@@ -558,7 +558,7 @@ Partial Module 帳票様式第三複数公費3作成
             ' Alerts are switched back on only when the save path finishes without an exception.
             ExcelApp7.DisplayAlerts = False
             ' Version is a string such as "12.0" and is compared as a number here. Below 12
-            ' nothing is saved and the workbook is left open.
+            ' nothing is saved.
             If ExcelApp7.Version >= 12 Then
                 ' The saved name repeats the pattern used to open the source file, with the same 氏名
                 ' and 実施年月 parts, in Documents. If either form's text changes between open and save,
@@ -575,10 +575,17 @@ Partial Module 帳票様式第三複数公費3作成
             ExcelApp7.DisplayAlerts = True
         Catch outpuExp1 As Exception
             ' Every exception in the Try lands here, including a missing source file, a database
-            ' error or an empty query result. All of them show the same close-the-file message and
-            ' leave the sub.
-            MsgBox("エクセルファイルを先に閉じてください")
+            ' error or an empty query result. Each shows its own exception message and leaves the
+            ' sub.
+            MsgBox(outpuExp1.Message)
             Exit Sub
+        Finally
+            If cn3 IsNot Nothing Then cn3.Close()
+            If ExcelApp7 IsNot Nothing Then
+                ExcelApp7.DisplayAlerts = False
+                ExcelApp7.Quit()
+                MRComObject(ExcelApp7)
+            End If
         End Try
 
     End Sub
