@@ -42,6 +42,7 @@ Partial Module 帳票様式第九複数公費3作成
     ("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & "C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")  '2015/11/24
 
         cnn.Open()
+        Try
         ' The month is passed as a parameter. 整理番号 goes through Val first, so only a number
         ' reaches the SQL text, and input with no leading digits becomes 0.
         da3 = New OleDb.OleDbDataAdapter("SELECT * FROM 様式第九 " _
@@ -53,6 +54,9 @@ Partial Module 帳票様式第九複数公費3作成
 
         dt3 = New DataTable
         da3.Fill(dt3)
+        Finally
+            cnn.Close()
+        End Try
 
         '項目名をセルに書き込む
         '明細数分ループ
@@ -90,7 +94,7 @@ Partial Module 帳票様式第九複数公費3作成
                     .Cells(56 + 61 * (i1 - 1), 34) = Mid(dt3(0)("サービスコード2").ToString, 5, 1)
                     .Cells(56 + 61 * (i1 - 1), 37) = Right(dt3(0)("サービスコード2").ToString, 1)
                 End If
-                If IsDBNull(dt3(0)("費用単価1").ToString) = False Then
+                If IsDBNull(dt3(0)("費用単価1")) = False Then
                     ' Amounts are right-aligned into fixed digit boxes every third column. This
                     ' field has four boxes, at columns 40, 43, 46 and 49. The string length picks
                     ' the box that takes the first digit, and the boxes to its left stay empty.
@@ -112,7 +116,7 @@ Partial Module 帳票様式第九複数公費3作成
                     ' therefore leaves every box of the field empty instead of printing 0.
                     .Cells(55 + 61 * (i1 - 1), 49) = IIf(dt3(0)("費用単価1").ToString = 0, "", Right(dt3(0)("費用単価1").ToString, 1))
                 End If
-                If IsDBNull(dt3(0)("費用単価2").ToString) = False Then
+                If IsDBNull(dt3(0)("費用単価2")) = False Then
                     .Cells(56 + 61 * (i1 - 1), 40) = _
                     IIf(Len(dt3(0)("費用単価2").ToString) = 4, Left(dt3(0)("費用単価2").ToString, 1), "")
                     .Cells(56 + 61 * (i1 - 1), 43) = _
@@ -124,7 +128,7 @@ Partial Module 帳票様式第九複数公費3作成
                     IIf(Len(dt3(0)("費用単価2").ToString) = 2, Left(dt3(0)("費用単価2").ToString, 1), "")))
                     .Cells(56 + 61 * (i1 - 1), 49) = IIf(dt3(0)("費用単価2").ToString = 0, "", Right(dt3(0)("費用単価2").ToString, 1))
                 End If
-                If IsDBNull(dt3(0)("負担限度額1").ToString) = False Then
+                If IsDBNull(dt3(0)("負担限度額1")) = False Then
                     ' Same four-box layout as 費用単価, in columns 52 to 61.
                     .Cells(55 + 61 * (i1 - 1), 52) = _
                     IIf(Len(dt3(0)("負担限度額1").ToString) = 4, Left(dt3(0)("負担限度額1").ToString, 1), "")
@@ -137,7 +141,7 @@ Partial Module 帳票様式第九複数公費3作成
                         IIf(Len(dt3(0)("負担限度額1").ToString) = 2, Left(dt3(0)("負担限度額1").ToString, 1), "")))
                     .Cells(55 + 61 * (i1 - 1), 61) = IIf(dt3(0)("負担限度額1").ToString = 0, "", Right(dt3(0)("負担限度額1").ToString, 1))
                 End If
-                If IsDBNull(dt3(0)("負担限度額2").ToString) = False Then
+                If IsDBNull(dt3(0)("負担限度額2")) = False Then
                     .Cells(56 + 61 * (i1 - 1), 52) = _
                     IIf(Len(dt3(0)("負担限度額2").ToString) = 4, Left(dt3(0)("負担限度額2").ToString, 1), "")
                     .Cells(56 + 61 * (i1 - 1), 55) = _
@@ -149,17 +153,17 @@ Partial Module 帳票様式第九複数公費3作成
                         IIf(Len(dt3(0)("負担限度額2").ToString) = 2, Left(dt3(0)("負担限度額2").ToString, 1), "")))
                     .Cells(56 + 61 * (i1 - 1), 61) = IIf(dt3(0)("負担限度額2").ToString = 0, "", Right(dt3(0)("負担限度額2").ToString, 1))
                 End If
-                If IsDBNull(dt3(0)("日数1").ToString) = False Then
+                If IsDBNull(dt3(0)("日数1")) = False Then
                     ' Two boxes, columns 64 and 67. A two-digit count fills both, a one-digit
                     ' count fills only the right one, and 0 leaves both empty.
                     .Cells(55 + 61 * (i1 - 1), 64) = IIf(Len(dt3(0)("日数1").ToString) = 2, Left(dt3(0)("日数1").ToString, 1), "")
                     .Cells(55 + 61 * (i1 - 1), 67) = IIf(dt3(0)("日数1").ToString = 0, "", Right(dt3(0)("日数1").ToString, 1))
                 End If
-                If IsDBNull(dt3(0)("日数2").ToString) = False Then
+                If IsDBNull(dt3(0)("日数2")) = False Then
                     .Cells(56 + 61 * (i1 - 1), 64) = IIf(Len(dt3(0)("日数2").ToString) = 2, Left(dt3(0)("日数2").ToString, 1), "")
                     .Cells(56 + 61 * (i1 - 1), 67) = IIf(dt3(0)("日数2").ToString = 0, "", Right(dt3(0)("日数2").ToString, 1))
                 End If
-                If IsDBNull(dt3(0)("費用額1").ToString) = False Then
+                If IsDBNull(dt3(0)("費用額1")) = False Then
                     ' Six boxes, columns 70 to 85. For 12345, column 70 stays empty and 1, 2, 3,
                     ' 4, 5 go into columns 73 to 85.
                     .Cells(55 + 61 * (i1 - 1), 70) = IIf(Len(dt3(0)("費用額1").ToString) = 6, Left(dt3(0)("費用額1").ToString, 1), "")
@@ -179,7 +183,7 @@ Partial Module 帳票様式第九複数公費3作成
                         IIf(Len(dt3(0)("費用額1").ToString) = 2, Left(dt3(0)("費用額1").ToString, 1), "")))))
                     .Cells(55 + 61 * (i1 - 1), 85) = IIf(dt3(0)("費用額1").ToString = 0, "", Right(dt3(0)("費用額1").ToString, 1))
                 End If
-                If IsDBNull(dt3(0)("費用額2").ToString) = False Then
+                If IsDBNull(dt3(0)("費用額2")) = False Then
                     .Cells(56 + 61 * (i1 - 1), 70) = IIf(Len(dt3(0)("費用額2").ToString) = 6, Left(dt3(0)("費用額2").ToString, 1), "")
                     .Cells(56 + 61 * (i1 - 1), 73) = IIf(Len(dt3(0)("費用額2").ToString) = 6, Mid(dt3(0)("費用額2").ToString, 2, 1), _
                         IIf(Len(dt3(0)("費用額2").ToString) = 5, Left(dt3(0)("費用額2").ToString, 1), ""))
@@ -198,7 +202,7 @@ Partial Module 帳票様式第九複数公費3作成
                     .Cells(56 + 61 * (i1 - 1), 85) = IIf(dt3(0)("費用額2").ToString = 0, "", Right(dt3(0)("費用額2").ToString, 1))
                 End If
                 '2015/01/19
-                If Left(dt3(0)("費用額1").ToString, 1) = 0 Then
+                If Not IsDBNull(dt3(0)("費用額1")) AndAlso Left(dt3(0)("費用額1").ToString, 1) = 0 Then
                     ' This runs after the digit writes above and overrides them. When the amount's
                     ' first character is 0, all six boxes of the line are cleared, so it has to
                     ' stay after those writes.
@@ -209,7 +213,7 @@ Partial Module 帳票様式第九複数公費3作成
                     .Cells(55 + 61 * (i1 - 1), 82) = ""
                     .Cells(55 + 61 * (i1 - 1), 85) = ""
                 End If
-                If Left(dt3(0)("費用額2").ToString, 1) = 0 Then
+                If Not IsDBNull(dt3(0)("費用額2")) AndAlso Left(dt3(0)("費用額2").ToString, 1) = 0 Then
                     .Cells(56 + 61 * (i1 - 1), 70) = ""
                     .Cells(56 + 61 * (i1 - 1), 73) = ""
                     .Cells(56 + 61 * (i1 - 1), 76) = ""
