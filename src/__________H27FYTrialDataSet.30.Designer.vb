@@ -232,7 +232,7 @@ Partial Public Class 介護給付費請求業務_H27FYTrialDataSet
             Me.column被保険者番号.MaxLength = 10
             Me.column公費1負担者番号.MaxLength = 8
             Me.column公費1受給者番号.MaxLength = 7
-            Me.column公費2負担者番号.MaxLength = 4
+            Me.column公費2負担者番号.MaxLength = 8
             Me.column公費2受給者番号.MaxLength = 7
             Me.column公費3負担者番号.MaxLength = 8
             Me.column公費3受給者番号.MaxLength = 7

@@ -767,7 +767,7 @@ CREATE TABLE [介護予防日常生活支援総合事業_介護予防ケアマ�
   [被保険者番号] VARCHAR(10),
   [公費1負担者番号] VARCHAR(8),
   [公費1受給者番号] VARCHAR(7),
-  [公費2負担者番号] VARCHAR(4),
+  [公費2負担者番号] VARCHAR(8),
   [公費2受給者番号] VARCHAR(7),
   [公費3負担者番号] VARCHAR(8),
   [公費3受給者番号] VARCHAR(7),
