@@ -13,6 +13,7 @@ Partial Module 帳票サービス提供票作成
         ' This starts its own Excel instance, apart from any Excel the user already has open. Only
         ' the first worksheet of the template is filled.
         Dim xlApp As New excel.Application
+        Try
         Dim xlBooks As excel.Workbooks = xlApp.Workbooks
         Dim fileName As String = "C:\介護給付費請求業務体験版\サービス提供票.xltx"
         Dim xlBook As excel.Workbook = xlBooks.Open(fileName)
@@ -272,10 +273,10 @@ Partial Module 帳票サービス提供票作成
                     wSheet1.Cells(9, 30) = IIf(IsDBNull(ACCESS_DT(0)("区分支給限度基準額").ToString), "", ACCESS_DT(0)("区分支給限度基準額").ToString)
                     ' Subtracting 1988 turns a Western year into a Heisei year, so "2015/04/01"
                     ' gives 27. The month is read from characters 6-7, so "2015/04/01" gives 4.
-                    wSheet1.Cells(8, 43) = IIf(IsDBNull(ACCESS_DT(0)("限度額適用期間開始").ToString), "", Val(Microsoft.VisualBasic.Left(ACCESS_DT(0)("限度額適用期間開始").ToString, 4)) - 1988)
-                    wSheet1.Cells(8, 46) = IIf(IsDBNull(ACCESS_DT(0)("限度額適用期間開始").ToString), "", Val(Mid(ACCESS_DT(0)("限度額適用期間開始").ToString, 6, 2)))
-                    wSheet1.Cells(10, 43) = IIf(IsDBNull(ACCESS_DT(0)("限度額適用期間終了").ToString), "", Val(Microsoft.VisualBasic.Left(ACCESS_DT(0)("限度額適用期間終了").ToString, 4)) - 1988)
-                    wSheet1.Cells(10, 46) = IIf(IsDBNull(ACCESS_DT(0)("限度額適用期間終了").ToString), "", Val(Mid(ACCESS_DT(0)("限度額適用期間終了").ToString, 6, 2)))
+                    wSheet1.Cells(8, 43) = IIf(ACCESS_DT(0)("限度額適用期間開始").ToString = "", "", Val(Microsoft.VisualBasic.Left(ACCESS_DT(0)("限度額適用期間開始").ToString, 4)) - 1988)
+                    wSheet1.Cells(8, 46) = IIf(ACCESS_DT(0)("限度額適用期間開始").ToString = "", "", Val(Mid(ACCESS_DT(0)("限度額適用期間開始").ToString, 6, 2)))
+                    wSheet1.Cells(10, 43) = IIf(ACCESS_DT(0)("限度額適用期間終了").ToString = "", "", Val(Microsoft.VisualBasic.Left(ACCESS_DT(0)("限度額適用期間終了").ToString, 4)) - 1988)
+                    wSheet1.Cells(10, 46) = IIf(ACCESS_DT(0)("限度額適用期間終了").ToString = "", "", Val(Mid(ACCESS_DT(0)("限度額適用期間終了").ToString, 6, 2)))
                     ' Val turns non-numeric text into 0.
                     wSheet1.Cells(9, 55) = IIf(IsDBNull(ACCESS_DT(0)("前月までの短期入所利用日数").ToString), "", Val(ACCESS_DT(0)("前月までの短期入所利用日数").ToString))
                     ' The day headers 29, 30 and 31 appear only when the month has that many days.
@@ -290,6 +291,7 @@ Partial Module 帳票サービス提供票作成
 
             End With
         End If
+        ACCESS_CON.Close()
 
         ' Turning alerts off keeps SaveAs and Close from stopping on prompts while Excel is
         ' hidden.
@@ -310,5 +312,10 @@ Partial Module 帳票サービス提供票作成
 
         xlApp.DisplayAlerts = True
 
+        Finally
+            xlApp.DisplayAlerts = False
+            xlApp.Quit()
+            If System.Runtime.InteropServices.Marshal.IsComObject(xlApp) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlApp)
+        End Try
     End Sub
 End Module
