@@ -11,6 +11,7 @@ Partial Module 帳票サービス提供票作成
         '*------------------------------------------------------------------------------*
         'EXCEL起動
         Dim appobj As New Microsoft.Office.Interop.Excel.Application
+        Try
         Dim objBooks As Microsoft.Office.Interop.Excel.Workbooks = appobj.Workbooks
         ' The file name is built from the recipient name and the month text exactly as shown on
         ' the form. The same expression is rebuilt before saving, so both must change together.
@@ -46,6 +47,7 @@ Partial Module 帳票サービス提供票作成
         End If
 
         cn.Open()
+        Try
 
         ' 整理番号 goes into the SQL through Val, so it is always a number. For example, "12abc"
         ' becomes 12, and text with no leading digits becomes 0.
@@ -366,6 +368,15 @@ Partial Module 帳票サービス提供票作成
 
         'アラート表示のクリア
         appobj.DisplayAlerts = True
+
+        Finally
+            cn.Dispose()
+        End Try
+        Finally
+            appobj.DisplayAlerts = False
+            appobj.Quit()
+            If System.Runtime.InteropServices.Marshal.IsComObject(appobj) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(appobj)
+        End Try
 
     End Sub
 
