@@ -32,6 +32,7 @@ Module 種類支給限度基準額設定
             ' it is added at the end of the Try. Only then can the TableAdapter write it.
             Dim 種類支給限度基準額Row As 介護給付費請求業務_H27FYTrialDataSet.種類支給限度基準額Row
             種類支給限度基準額Row = 利用者登録.介護給付費請求業務_H27FYTrialDataSet.種類支給限度基準額.New種類支給限度基準額Row()
+            Dim 追加行 As New System.Collections.Generic.List(Of 介護給付費請求業務_H27FYTrialDataSet.種類支給限度基準額Row)
             ' Every field is assigned before the row is added to the table. So a failing CInt, for
             ' example on letters or on a value above 2,147,483,647, jumps to the Catch with
             ' nothing added to the dataset and nothing written to the database. CInt rounds
@@ -78,6 +79,7 @@ Module 種類支給限度基準額設定
                     種類支給限度基準額Row.サービス種類 = "訪問介護"
                     種類支給限度基準額Row.要介護5 = CInt(利用者登録.種類支給限度額1.Text)
                 End If
+                行を確定(種類支給限度基準額Row, 追加行)
                 If 利用者登録.種類支給限度額2.Text <> "" And 利用者登録.ComboBox1.Text = "要支援1" Then
                     種類支給限度基準額Row.サービス種類 = "訪問入浴介護"
                     種類支給限度基準額Row.要支援1 = CInt(利用者登録.種類支給限度額2.Text)
@@ -110,6 +112,7 @@ Module 種類支給限度基準額設定
                     種類支給限度基準額Row.サービス種類 = "訪問入浴介護"
                     種類支給限度基準額Row.要介護5 = CInt(利用者登録.種類支給限度額2.Text)
                 End If
+                行を確定(種類支給限度基準額Row, 追加行)
                 If 利用者登録.種類支給限度額3.Text <> "" And 利用者登録.ComboBox1.Text = "要支援1" Then
                     種類支給限度基準額Row.サービス種類 = "訪問看護"
                     種類支給限度基準額Row.要支援1 = CInt(利用者登録.種類支給限度額3.Text)
@@ -142,6 +145,7 @@ Module 種類支給限度基準額設定
                     種類支給限度基準額Row.サービス種類 = "訪問看護"
                     種類支給限度基準額Row.要介護5 = CInt(利用者登録.種類支給限度額3.Text)
                 End If
+                行を確定(種類支給限度基準額Row, 追加行)
                 If 利用者登録.種類支給限度額4.Text <> "" And 利用者登録.ComboBox1.Text = "要支援1" Then
                     種類支給限度基準額Row.サービス種類 = "訪問リハ"
                     種類支給限度基準額Row.要支援1 = CInt(利用者登録.種類支給限度額4.Text)
@@ -174,6 +178,7 @@ Module 種類支給限度基準額設定
                     種類支給限度基準額Row.サービス種類 = "訪問リハ"
                     種類支給限度基準額Row.要介護5 = CInt(利用者登録.種類支給限度額4.Text)
                 End If
+                行を確定(種類支給限度基準額Row, 追加行)
                 If 利用者登録.種類支給限度額5.Text <> "" And 利用者登録.ComboBox1.Text = "要支援1" Then
                     種類支給限度基準額Row.サービス種類 = "通所介護"
                     種類支給限度基準額Row.要支援1 = CInt(利用者登録.種類支給限度額5.Text)
@@ -206,6 +211,7 @@ Module 種類支給限度基準額設定
                     種類支給限度基準額Row.サービス種類 = "通所介護"
                     種類支給限度基準額Row.要介護5 = CInt(利用者登録.種類支給限度額5.Text)
                 End If
+                行を確定(種類支給限度基準額Row, 追加行)
                 If 利用者登録.種類支給限度額6.Text <> "" And 利用者登録.ComboBox1.Text = "要支援1" Then
                     種類支給限度基準額Row.サービス種類 = "通所リハ"
                     種類支給限度基準額Row.要支援1 = CInt(利用者登録.種類支給限度額6.Text)
@@ -238,6 +244,7 @@ Module 種類支給限度基準額設定
                     種類支給限度基準額Row.サービス種類 = "通所リハ"
                     種類支給限度基準額Row.要介護5 = CInt(利用者登録.種類支給限度額6.Text)
                 End If
+                行を確定(種類支給限度基準額Row, 追加行)
                 If 利用者登録.種類支給限度額7.Text <> "" And 利用者登録.ComboBox1.Text = "要支援1" Then
                     種類支給限度基準額Row.サービス種類 = "福祉用具貸与"
                     種類支給限度基準額Row.要支援1 = CInt(利用者登録.種類支給限度額7.Text)
@@ -270,6 +277,7 @@ Module 種類支給限度基準額設定
                     種類支給限度基準額Row.サービス種類 = "福祉用具貸与"
                     種類支給限度基準額Row.要介護5 = CInt(利用者登録.種類支給限度額7.Text)
                 End If
+                行を確定(種類支給限度基準額Row, 追加行)
                 If 利用者登録.種類支給限度額8.Text <> "" And 利用者登録.ComboBox1.Text = "要支援1" Then
                     種類支給限度基準額Row.サービス種類 = "短期入所生活介護"
                     種類支給限度基準額Row.要支援1 = CInt(利用者登録.種類支給限度額8.Text)
@@ -302,6 +310,7 @@ Module 種類支給限度基準額設定
                     種類支給限度基準額Row.サービス種類 = "短期入所生活介護"
                     種類支給限度基準額Row.要介護5 = CInt(利用者登録.種類支給限度額8.Text)
                 End If
+                行を確定(種類支給限度基準額Row, 追加行)
                 If 利用者登録.種類支給限度額9.Text <> "" And 利用者登録.ComboBox1.Text = "要支援1" Then
                     種類支給限度基準額Row.サービス種類 = "短期入所療養介護(老健)"
                     種類支給限度基準額Row.要支援1 = CInt(利用者登録.種類支給限度額9.Text)
@@ -334,6 +343,7 @@ Module 種類支給限度基準額設定
                     種類支給限度基準額Row.サービス種類 = "短期入所療養介護(老健)"
                     種類支給限度基準額Row.要介護5 = CInt(利用者登録.種類支給限度額9.Text)
                 End If
+                行を確定(種類支給限度基準額Row, 追加行)
                 If 利用者登録.種類支給限度額10.Text <> "" And 利用者登録.ComboBox1.Text = "要支援1" Then
                     種類支給限度基準額Row.サービス種類 = "短期入所療養介護(療養)"
                     種類支給限度基準額Row.要支援1 = CInt(利用者登録.種類支給限度額10.Text)
@@ -366,6 +376,7 @@ Module 種類支給限度基準額設定
                     種類支給限度基準額Row.サービス種類 = "短期入所療養介護(療養)"
                     種類支給限度基準額Row.要介護5 = CInt(利用者登録.種類支給限度額10.Text)
                 End If
+                行を確定(種類支給限度基準額Row, 追加行)
                 If 利用者登録.種類支給限度額11.Text <> "" And 利用者登録.ComboBox1.Text = "要支援1" Then
                     種類支給限度基準額Row.サービス種類 = "夜間対応型訪問介護"
                     種類支給限度基準額Row.要支援1 = CInt(利用者登録.種類支給限度額11.Text)
@@ -398,6 +409,7 @@ Module 種類支給限度基準額設定
                     種類支給限度基準額Row.サービス種類 = "夜間対応型訪問介護"
                     種類支給限度基準額Row.要介護5 = CInt(利用者登録.種類支給限度額11.Text)
                 End If
+                行を確定(種類支給限度基準額Row, 追加行)
                 If 利用者登録.種類支給限度額12.Text <> "" And 利用者登録.ComboBox1.Text = "要支援1" Then
                     種類支給限度基準額Row.サービス種類 = "認知症対応型通所介護"
                     種類支給限度基準額Row.要支援1 = CInt(利用者登録.種類支給限度額12.Text)
@@ -430,7 +442,10 @@ Module 種類支給限度基準額設定
                     種類支給限度基準額Row.サービス種類 = "認知症対応型通所介護"
                     種類支給限度基準額Row.要介護5 = CInt(利用者登録.種類支給限度額12.Text)
                 End If
-                利用者登録.介護給付費請求業務_H27FYTrialDataSet.種類支給限度基準額.Add種類支給限度基準額Row(種類支給限度基準額Row)
+                行を確定(種類支給限度基準額Row, 追加行)
+                For Each 行 As 介護給付費請求業務_H27FYTrialDataSet.種類支給限度基準額Row In 追加行
+                    利用者登録.介護給付費請求業務_H27FYTrialDataSet.種類支給限度基準額.Add種類支給限度基準額Row(行)
+                Next
                 利用者登録.種類支給限度基準額TableAdapter.Update(利用者登録.介護給付費請求業務_H27FYTrialDataSet.種類支給限度基準額)
             Catch ex As Exception
                 'データセットのカラムの追加に失敗
@@ -450,6 +465,17 @@ Module 種類支給限度基準額設定
                     ' The connection is opened inside the Try so that a failure to open the
                     ' database file is reported through the same message box as a failed update.
                     con.Open()
+                    ' A filled service type that has no row yet gets one, so its UPDATE below finds it.
+                    Dim 種類名() As String = {"訪問介護", "訪問入浴介護", "訪問看護", "訪問リハ", "通所介護", "通所リハ", "福祉用具貸与", "短期入所生活介護", "短期入所療養介護(老健)", "短期入所療養介護(療養)", "夜間対応型訪問介護", "認知症対応型通所介護"}
+                    Dim 入力() As String = {利用者登録.種類支給限度額1.Text, 利用者登録.種類支給限度額2.Text, 利用者登録.種類支給限度額3.Text, 利用者登録.種類支給限度額4.Text, 利用者登録.種類支給限度額5.Text, 利用者登録.種類支給限度額6.Text, 利用者登録.種類支給限度額7.Text, 利用者登録.種類支給限度額8.Text, 利用者登録.種類支給限度額9.Text, 利用者登録.種類支給限度額10.Text, 利用者登録.種類支給限度額11.Text, 利用者登録.種類支給限度額12.Text}
+                    For i As Integer = 0 To 種類名.Length - 1
+                        If 入力(i) <> "" AndAlso dt.Select("[サービス種類] = '" & 種類名(i) & "'").Length = 0 Then
+                            com.Parameters.Clear()
+                            com.Parameters.AddWithValue("@サービス種類", 種類名(i))
+                            com.CommandText = "INSERT INTO 種類支給限度基準額 (サービス種類) VALUES (?)"
+                            com.ExecuteNonQuery()
+                        End If
+                    Next
                     ' OleDb binds parameters by position, not by name, so the "@限度額" name is never
                     ' matched to the ? placeholder. Each UPDATE below has exactly one ?, and it
                     ' takes the first parameter in the list. Clearing first is what makes this
@@ -468,8 +494,8 @@ Module 種類支給限度基準額設定
                     If 利用者登録.種類支給限度額1.Text <> "" And 利用者登録.ComboBox1.Text = "要支援1" Then
                         ' The WHERE matches the service type name character for character. It must
                         ' stay identical to the name the insert branch writes, including the ASCII
-                        ' parentheses in the two short-stay names. If no row has that name, the
-                        ' UPDATE changes zero rows, raises no error and adds nothing. Setting
+                        ' parentheses in the two short-stay names. A filled type with no row was
+                        ' given one above, so the WHERE finds it. Setting
                         ' サービス種類 to the value it is matched on leaves that column as it was, so
                         ' only the care-level column takes the new amount. Example: with 要支援1
                         ' selected and box 1 holding "5003", the 要支援1 column of the 訪問介護 row
@@ -894,5 +920,15 @@ Module 種類支給限度基準額設定
             End Using
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Queues a row that received a service type and starts a fresh row for the next group.
+    ''' </summary>
+    Private Sub 行を確定(ByRef 行 As 介護給付費請求業務_H27FYTrialDataSet.種類支給限度基準額Row, 追加行 As System.Collections.Generic.List(Of 介護給付費請求業務_H27FYTrialDataSet.種類支給限度基準額Row))
+        If Not 行.IsNull("サービス種類") Then
+            追加行.Add(行)
+            行 = 利用者登録.介護給付費請求業務_H27FYTrialDataSet.種類支給限度基準額.New種類支給限度基準額Row()
+        End If
     End Sub
 End Module
