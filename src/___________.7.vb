@@ -122,7 +122,7 @@ Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2)
                     ' With several form rows, each written row gets a sequence number taken from
                     ' its index in dt様式第四.
                     If dt様式第四.Rows.Count > 1 Then
-                        For intCnt = 1 To dt様式第四.Rows.Count - 1
+                        For intCnt = 0 To dt様式第四.Rows.Count - 1
                             Dim NewRow緊急時入所療養情報 As 介護給付費請求業務_H27FYTrialDataSet.緊急時施設療養情報Row
                             NewRow緊急時入所療養情報 = .介護給付費請求業務_H27FYTrialDataSet.緊急時施設療養情報.New緊急時施設療養情報Row()
                             Try
@@ -133,9 +133,9 @@ Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2)
                                 NewRow緊急時入所療養情報.事業所番号 = IIf(.居宅サービス業者番号.Text = "", "", .居宅サービス業者番号.Text)
                                 NewRow緊急時入所療養情報.証記載保険者番号 = IIf(.保険者番号.Text = "", "", .保険者番号.Text)
                                 NewRow緊急時入所療養情報.被保険者番号 = IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text)
-                                ' Sequence number is "0" followed by the index. Index 1 gives "01"
-                                ' and index 3 gives "03".
-                                NewRow緊急時入所療養情報.緊急時施設療養情報レコード順次番号 = "0" & intCnt
+                                ' Sequence number is the index plus one in two digits. Index 0 gives "01"
+                                ' and index 9 gives "10".
+                                NewRow緊急時入所療養情報.緊急時施設療養情報レコード順次番号 = Format(intCnt + 1, "00")
                                 NewRow緊急時入所療養情報.緊急時傷病名1 = IIf(dt様式第四.Rows(intCnt)("緊急時傷病名1").ToString = "", "", dt様式第四.Rows(intCnt)("緊急時傷病名1").ToString)
                                 NewRow緊急時入所療養情報.緊急時傷病名2 = IIf(dt様式第四.Rows(intCnt)("緊急時傷病名2").ToString = "", "", dt様式第四.Rows(intCnt)("緊急時傷病名2").ToString)
                                 NewRow緊急時入所療養情報.緊急時傷病名3 = IIf(dt様式第四.Rows(intCnt)("緊急時傷病名3").ToString = "", "", dt様式第四.Rows(intCnt)("緊急時傷病名3").ToString)
@@ -282,7 +282,7 @@ Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2)
                     End If
                     ' Several 様式第九 rows are numbered by their index in dt様式第九.
                     If dt様式第九.Rows.Count > 1 Then
-                        For intCnt = 1 To dt様式第九.Rows.Count - 1
+                        For intCnt = 0 To dt様式第九.Rows.Count - 1
                             Dim NewRow緊急時入所療養情報 As 介護給付費請求業務_H27FYTrialDataSet.緊急時施設療養情報Row
                             NewRow緊急時入所療養情報 = .介護給付費請求業務_H27FYTrialDataSet.緊急時施設療養情報.New緊急時施設療養情報Row()
                             Try
@@ -293,8 +293,8 @@ Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2)
                                 NewRow緊急時入所療養情報.事業所番号 = IIf(.居宅サービス業者番号.Text = "", "", .居宅サービス業者番号.Text)
                                 NewRow緊急時入所療養情報.証記載保険者番号 = IIf(.保険者番号.Text = "", "", .保険者番号.Text)
                                 NewRow緊急時入所療養情報.被保険者番号 = IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text)
-                                ' Index 2 gives sequence number "02".
-                                NewRow緊急時入所療養情報.緊急時施設療養情報レコード順次番号 = "0" & intCnt
+                                ' Index 1 gives sequence number "02".
+                                NewRow緊急時入所療養情報.緊急時施設療養情報レコード順次番号 = Format(intCnt + 1, "00")
                                 NewRow緊急時入所療養情報.緊急時傷病名1 = IIf(dt様式第九.Rows(intCnt)("緊急時傷病名1").ToString = "", "", dt様式第九.Rows(intCnt)("緊急時傷病名1").ToString)
                                 NewRow緊急時入所療養情報.緊急時傷病名2 = IIf(dt様式第九.Rows(intCnt)("緊急時傷病名2").ToString = "", "", dt様式第九.Rows(intCnt)("緊急時傷病名2").ToString)
                                 NewRow緊急時入所療養情報.緊急時傷病名3 = IIf(dt様式第九.Rows(intCnt)("緊急時傷病名3").ToString = "", "", dt様式第九.Rows(intCnt)("緊急時傷病名3").ToString)
