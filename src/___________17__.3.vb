@@ -39,6 +39,7 @@ Partial Module 帳票サービス提供証明書17作成
 
         '新しいインスタンスを作成
         oXlApp = New Microsoft.Office.Interop.Excel.Application
+        Try
 
         'エクセルブックを開く
         BOOKS = oXlApp.Workbooks
@@ -97,22 +98,22 @@ Partial Module 帳票サービス提供証明書17作成
                 ' characters matches no length, so only its last character appears, in column 67.
                 ' The 軽減率 text is converted to a number for the comparison. When it is zero, the
                 ' whole group is left blank.
-                .Cells(51, 47) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(51, 47) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("受領すべき利用者負担の総額51").ToString) = 6,
                                Left(DT(0)("受領すべき利用者負担の総額51").ToString, 1), ""))
-                .Cells(51, 51) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(51, 51) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("受領すべき利用者負担の総額51").ToString) = 6,
                                Mid(DT(0)("受領すべき利用者負担の総額51").ToString, 2, 1),
                                IIf(Len(DT(0)("受領すべき利用者負担の総額51").ToString) = 5,
                                Left(DT(0)("受領すべき利用者負担の総額51").ToString, 1), "")))
-                .Cells(51, 55) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(51, 55) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("受領すべき利用者負担の総額51").ToString) = 6,
                                Mid(DT(0)("受領すべき利用者負担の総額51").ToString, 3, 1),
                                IIf(Len(DT(0)("受領すべき利用者負担の総額51").ToString) = 5,
                                Mid(DT(0)("受領すべき利用者負担の総額51").ToString, 2, 1),
                                IIf(Len(DT(0)("受領すべき利用者負担の総額51").ToString) = 4,
                                Left(DT(0)("受領すべき利用者負担の総額51").ToString, 1), ""))))
-                .Cells(51, 59) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(51, 59) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("受領すべき利用者負担の総額51").ToString) = 6,
                                Mid(DT(0)("受領すべき利用者負担の総額51").ToString, 4, 1),
                                IIf(Len(DT(0)("受領すべき利用者負担の総額51").ToString) = 5,
@@ -121,7 +122,7 @@ Partial Module 帳票サービス提供証明書17作成
                                Mid(DT(0)("受領すべき利用者負担の総額51").ToString, 2, 1),
                                IIf(Len(DT(0)("受領すべき利用者負担の総額51").ToString) = 3,
                                Left(DT(0)("受領すべき利用者負担の総額51").ToString, 1), "")))))
-                .Cells(51, 63) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(51, 63) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("受領すべき利用者負担の総額51").ToString) = 6,
                                Mid(DT(0)("受領すべき利用者負担の総額51").ToString, 5, 1),
                                IIf(Len(DT(0)("受領すべき利用者負担の総額51").ToString) = 5,
@@ -134,27 +135,27 @@ Partial Module 帳票サービス提供証明書17作成
                                Left(DT(0)("受領すべき利用者負担の総額51").ToString, 1), ""))))))
                 ' The last cell always takes the final character, so this is the only cell written
                 ' for a one-digit amount.
-                .Cells(51, 67) = IIf(DT(0)("軽減率").ToString = 0, "", Right(DT(0)("受領すべき利用者負担の総額51").ToString, 1))
+                .Cells(51, 67) = IIf(Val(DT(0)("軽減率").ToString) = 0, "", Right(DT(0)("受領すべき利用者負担の総額51").ToString, 1))
             End If
 
             ' This follows the same six-cell layout as row 51, but on row 52 for the 54 amount.
             If IsDBNull(DT(0)("受領すべき利用者負担の総額54").ToString) = False Then
-                .Cells(52, 47) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(52, 47) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("受領すべき利用者負担の総額54").ToString) = 6,
                                Left(DT(0)("受領すべき利用者負担の総額54").ToString, 1), ""))
-                .Cells(52, 51) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(52, 51) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("受領すべき利用者負担の総額54").ToString) = 6,
                                Mid(DT(0)("受領すべき利用者負担の総額54").ToString, 2, 1),
                                IIf(Len(DT(0)("受領すべき利用者負担の総額54").ToString) = 5,
                                Left(DT(0)("受領すべき利用者負担の総額54").ToString, 1), "")))
-                .Cells(52, 55) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(52, 55) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("受領すべき利用者負担の総額54").ToString) = 6,
                                Mid(DT(0)("受領すべき利用者負担の総額54").ToString, 3, 1),
                                IIf(Len(DT(0)("受領すべき利用者負担の総額54").ToString) = 5,
                                Mid(DT(0)("受領すべき利用者負担の総額54").ToString, 2, 1),
                                IIf(Len(DT(0)("受領すべき利用者負担の総額54").ToString) = 4,
                                Left(DT(0)("受領すべき利用者負担の総額54").ToString, 1), ""))))
-                .Cells(52, 59) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(52, 59) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("受領すべき利用者負担の総額54").ToString) = 6,
                                Mid(DT(0)("受領すべき利用者負担の総額54").ToString, 4, 1),
                                IIf(Len(DT(0)("受領すべき利用者負担の総額54").ToString) = 5,
@@ -163,7 +164,7 @@ Partial Module 帳票サービス提供証明書17作成
                                Mid(DT(0)("受領すべき利用者負担の総額54").ToString, 2, 1),
                                IIf(Len(DT(0)("受領すべき利用者負担の総額54").ToString) = 3,
                                Left(DT(0)("受領すべき利用者負担の総額54").ToString, 1), "")))))
-                .Cells(52, 63) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(52, 63) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("受領すべき利用者負担の総額54").ToString) = 6,
                                Mid(DT(0)("受領すべき利用者負担の総額54").ToString, 5, 1),
                                IIf(Len(DT(0)("受領すべき利用者負担の総額54").ToString) = 5,
@@ -174,28 +175,28 @@ Partial Module 帳票サービス提供証明書17作成
                                Mid(DT(0)("受領すべき利用者負担の総額54").ToString, 2, 1),
                                IIf(Len(DT(0)("受領すべき利用者負担の総額54").ToString) = 2,
                                Left(DT(0)("受領すべき利用者負担の総額54").ToString, 1), ""))))))
-                .Cells(52, 67) = IIf(DT(0)("軽減率").ToString = 0, "", Right(DT(0)("受領すべき利用者負担の総額54").ToString, 1))
+                .Cells(52, 67) = IIf(Val(DT(0)("軽減率").ToString) = 0, "", Right(DT(0)("受領すべき利用者負担の総額54").ToString, 1))
             End If
 
             ' The reduction amount uses the same rule in columns 71 to 91: six cells in steps of
             ' 4, right-aligned, blank when 軽減率 is zero.
             If IsDBNull(DT(0)("軽減額51").ToString) = False Then
-                .Cells(51, 71) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(51, 71) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("軽減額51").ToString) = 6,
                                Left(DT(0)("軽減額51").ToString, 1), ""))
-                .Cells(51, 75) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(51, 75) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("軽減額51").ToString) = 6,
                                Mid(DT(0)("軽減額51").ToString, 2, 1),
                                IIf(Len(DT(0)("軽減額51").ToString) = 5,
                                Left(DT(0)("軽減額51").ToString, 1), "")))
-                .Cells(51, 79) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(51, 79) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("軽減額51").ToString) = 6,
                                Mid(DT(0)("軽減額51").ToString, 3, 1),
                                IIf(Len(DT(0)("軽減額51").ToString) = 5,
                                Mid(DT(0)("軽減額51").ToString, 2, 1),
                                IIf(Len(DT(0)("軽減額51").ToString) = 4,
                                Left(DT(0)("軽減額51").ToString, 1), ""))))
-                .Cells(51, 83) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(51, 83) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("軽減額51").ToString) = 6,
                                Mid(DT(0)("軽減額51").ToString, 4, 1),
                                IIf(Len(DT(0)("軽減額51").ToString) = 5,
@@ -204,7 +205,7 @@ Partial Module 帳票サービス提供証明書17作成
                                Mid(DT(0)("軽減額51").ToString, 2, 1),
                                IIf(Len(DT(0)("軽減額51").ToString) = 3,
                                Left(DT(0)("軽減額51").ToString, 1), "")))))
-                .Cells(51, 87) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(51, 87) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("軽減額51").ToString) = 6,
                                Mid(DT(0)("軽減額51").ToString, 5, 1),
                                IIf(Len(DT(0)("軽減額51").ToString) = 5,
@@ -215,27 +216,27 @@ Partial Module 帳票サービス提供証明書17作成
                                Mid(DT(0)("軽減額51").ToString, 2, 1),
                                IIf(Len(DT(0)("軽減額51").ToString) = 2,
                                Left(DT(0)("軽減額51").ToString, 1), ""))))))
-                .Cells(51, 91) = IIf(DT(0)("軽減率").ToString = 0, "", Right(DT(0)("軽減額51").ToString, 1))
+                .Cells(51, 91) = IIf(Val(DT(0)("軽減率").ToString) = 0, "", Right(DT(0)("軽減額51").ToString, 1))
             End If
 
             ' Row 52 takes the 54 reduction amount in the same columns 71 to 91.
             If IsDBNull(DT(0)("軽減額54").ToString) = False Then
-                .Cells(52, 71) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(52, 71) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("軽減額54").ToString) = 6,
                                Left(DT(0)("軽減額54").ToString, 1), ""))
-                .Cells(52, 75) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(52, 75) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("軽減額54").ToString) = 6,
                                Mid(DT(0)("軽減額54").ToString, 2, 1),
                                IIf(Len(DT(0)("軽減額54").ToString) = 5,
                                Left(DT(0)("軽減額54").ToString, 1), "")))
-                .Cells(52, 79) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(52, 79) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("軽減額54").ToString) = 6,
                                Mid(DT(0)("軽減額54").ToString, 3, 1),
                                IIf(Len(DT(0)("軽減額54").ToString) = 5,
                                Mid(DT(0)("軽減額54").ToString, 2, 1),
                                IIf(Len(DT(0)("軽減額54").ToString) = 4,
                                Left(DT(0)("軽減額54").ToString, 1), ""))))
-                .Cells(52, 83) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(52, 83) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("軽減額54").ToString) = 6,
                                Mid(DT(0)("軽減額54").ToString, 4, 1),
                                IIf(Len(DT(0)("軽減額54").ToString) = 5,
@@ -244,7 +245,7 @@ Partial Module 帳票サービス提供証明書17作成
                                Mid(DT(0)("軽減額54").ToString, 2, 1),
                                IIf(Len(DT(0)("軽減額54").ToString) = 3,
                                Left(DT(0)("軽減額54").ToString, 1), "")))))
-                .Cells(52, 87) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(52, 87) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("軽減額54").ToString) = 6,
                                Mid(DT(0)("軽減額54").ToString, 5, 1),
                                IIf(Len(DT(0)("軽減額54").ToString) = 5,
@@ -255,28 +256,28 @@ Partial Module 帳票サービス提供証明書17作成
                                Mid(DT(0)("軽減額54").ToString, 2, 1),
                                IIf(Len(DT(0)("軽減額54").ToString) = 2,
                                Left(DT(0)("軽減額54").ToString, 1), ""))))))
-                .Cells(52, 91) = IIf(DT(0)("軽減率").ToString = 0, "", Right(DT(0)("軽減額54").ToString, 1))
+                .Cells(52, 91) = IIf(Val(DT(0)("軽減率").ToString) = 0, "", Right(DT(0)("軽減額54").ToString, 1))
             End If
 
             ' The amount after reduction goes in columns 95 to 115, six cells in steps of 4. It
             ' follows the same length rules as the amounts to its left.
             If IsDBNull(DT(0)("軽減後利用者負担額51").ToString) = False Then
-                .Cells(51, 95) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(51, 95) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("軽減後利用者負担額51").ToString) = 6,
                                Left(DT(0)("軽減後利用者負担額51").ToString, 1), ""))
-                .Cells(51, 99) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(51, 99) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("軽減後利用者負担額51").ToString) = 6,
                                Mid(DT(0)("軽減後利用者負担額51").ToString, 2, 1),
                                IIf(Len(DT(0)("軽減後利用者負担額51").ToString) = 5,
                                Left(DT(0)("軽減後利用者負担額51").ToString, 1), "")))
-                .Cells(51, 103) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(51, 103) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("軽減後利用者負担額51").ToString) = 6,
                                Mid(DT(0)("軽減後利用者負担額51").ToString, 3, 1),
                                IIf(Len(DT(0)("軽減後利用者負担額51").ToString) = 5,
                                Mid(DT(0)("軽減後利用者負担額51").ToString, 2, 1),
                                IIf(Len(DT(0)("軽減後利用者負担額51").ToString) = 4,
                                Left(DT(0)("軽減後利用者負担額51").ToString, 1), ""))))
-                .Cells(51, 107) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(51, 107) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("軽減後利用者負担額51").ToString) = 6,
                                Mid(DT(0)("軽減後利用者負担額51").ToString, 4, 1),
                                IIf(Len(DT(0)("軽減後利用者負担額51").ToString) = 5,
@@ -285,7 +286,7 @@ Partial Module 帳票サービス提供証明書17作成
                                Mid(DT(0)("軽減後利用者負担額51").ToString, 2, 1),
                                IIf(Len(DT(0)("軽減後利用者負担額51").ToString) = 3,
                                Left(DT(0)("軽減後利用者負担額51").ToString, 1), "")))))
-                .Cells(51, 111) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(51, 111) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("軽減後利用者負担額51").ToString) = 6,
                                Mid(DT(0)("軽減後利用者負担額51").ToString, 5, 1),
                                IIf(Len(DT(0)("軽減後利用者負担額51").ToString) = 5,
@@ -296,27 +297,27 @@ Partial Module 帳票サービス提供証明書17作成
                                Mid(DT(0)("軽減後利用者負担額51").ToString, 2, 1),
                                IIf(Len(DT(0)("軽減後利用者負担額51").ToString) = 2,
                                Left(DT(0)("軽減後利用者負担額51").ToString, 1), ""))))))
-                .Cells(51, 115) = IIf(DT(0)("軽減率").ToString = 0, "", Right(DT(0)("軽減後利用者負担額51").ToString, 1))
+                .Cells(51, 115) = IIf(Val(DT(0)("軽減率").ToString) = 0, "", Right(DT(0)("軽減後利用者負担額51").ToString, 1))
             End If
 
             ' Row 52 takes the 54 amount after reduction in the same columns 95 to 115.
             If IsDBNull(DT(0)("軽減後利用者負担額54").ToString) = False Then
-                .Cells(52, 95) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(52, 95) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("軽減後利用者負担額54").ToString) = 6,
                                Left(DT(0)("軽減後利用者負担額54").ToString, 1), ""))
-                .Cells(52, 99) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(52, 99) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("軽減後利用者負担額54").ToString) = 6,
                                Mid(DT(0)("軽減後利用者負担額54").ToString, 2, 1),
                                IIf(Len(DT(0)("軽減後利用者負担額54").ToString) = 5,
                                Left(DT(0)("軽減後利用者負担額54").ToString, 1), "")))
-                .Cells(52, 103) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(52, 103) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("軽減後利用者負担額54").ToString) = 6,
                                Mid(DT(0)("軽減後利用者負担額54").ToString, 3, 1),
                                IIf(Len(DT(0)("軽減後利用者負担額54").ToString) = 5,
                                Mid(DT(0)("軽減後利用者負担額54").ToString, 2, 1),
                                IIf(Len(DT(0)("軽減後利用者負担額54").ToString) = 4,
                                Left(DT(0)("軽減後利用者負担額54").ToString, 1), ""))))
-                .Cells(52, 107) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(52, 107) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("軽減後利用者負担額54").ToString) = 6,
                                Mid(DT(0)("軽減後利用者負担額54").ToString, 4, 1),
                                IIf(Len(DT(0)("軽減後利用者負担額54").ToString) = 5,
@@ -325,7 +326,7 @@ Partial Module 帳票サービス提供証明書17作成
                                Mid(DT(0)("軽減後利用者負担額54").ToString, 2, 1),
                                IIf(Len(DT(0)("軽減後利用者負担額54").ToString) = 3,
                                Left(DT(0)("軽減後利用者負担額54").ToString, 1), "")))))
-                .Cells(52, 111) = IIf(DT(0)("軽減率").ToString = 0, "",
+                .Cells(52, 111) = IIf(Val(DT(0)("軽減率").ToString) = 0, "",
                                IIf(Len(DT(0)("軽減後利用者負担額54").ToString) = 6,
                                Mid(DT(0)("軽減後利用者負担額54").ToString, 5, 1),
                                IIf(Len(DT(0)("軽減後利用者負担額54").ToString) = 5,
@@ -336,12 +337,12 @@ Partial Module 帳票サービス提供証明書17作成
                                Mid(DT(0)("軽減後利用者負担額54").ToString, 2, 1),
                                IIf(Len(DT(0)("軽減後利用者負担額54").ToString) = 2,
                                Left(DT(0)("軽減後利用者負担額54").ToString, 1), ""))))))
-                .Cells(52, 115) = IIf(DT(0)("軽減率").ToString = 0, "", Right(DT(0)("軽減後利用者負担額54").ToString, 1))
+                .Cells(52, 115) = IIf(Val(DT(0)("軽減率").ToString) = 0, "", Right(DT(0)("軽減後利用者負担額54").ToString, 1))
             End If
 
             ' Remarks go whole into column 119 and are also blanked when 軽減率 is zero.
-            .Cells(51, 119) = IIf(DT(0)("軽減率").ToString = 0, "", DT(0)("備考51").ToString)
-            .Cells(52, 119) = IIf(DT(0)("軽減率").ToString = 0, "", DT(0)("備考54").ToString)
+            .Cells(51, 119) = IIf(Val(DT(0)("軽減率").ToString) = 0, "", DT(0)("備考51").ToString)
+            .Cells(52, 119) = IIf(Val(DT(0)("軽減率").ToString) = 0, "", DT(0)("備考54").ToString)
 
             ' Grid row r is written to sheet row 23 + r. A grid with more than 28 rows would reach
             ' row 51, where the totals above were just written.
@@ -583,17 +584,22 @@ Partial Module 帳票サービス提供証明書17作成
         End If
         oXlApp.DisplayAlerts = True
 
+        Finally
 
         ' The COM objects taken above are handed to MRComObject: worksheet first, then the sheets
         ' collection, workbook and workbooks. The application object comes last, after Quit.
-        MRComObject(mySheet, False)
-        MRComObject(mySheets, False)
-        MRComObject(BOOK, False)
-        MRComObject(BOOKS, False)
+        If mySheet IsNot Nothing Then MRComObject(mySheet, False)
+        If mySheets IsNot Nothing Then MRComObject(mySheets, False)
+        If BOOK IsNot Nothing Then MRComObject(BOOK, False)
+        If BOOKS IsNot Nothing Then MRComObject(BOOKS, False)
+        'データベース閉じる
+        If CN IsNot Nothing Then CN.Close()
         'エクセルを終了
+        oXlApp.DisplayAlerts = False
         oXlApp.Quit()
         '後処理
         MRComObject(oXlApp, False)
+        End Try
 
     End Sub
 
