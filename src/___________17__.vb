@@ -43,6 +43,7 @@ Partial Module 帳票サービス提供証明書17作成
 
         ' Every call starts its own Excel instance, which stays hidden while the form is filled.
         xlApp = New Excel.Application
+        Try
         xlBooks = xlApp.Workbooks
 
         '※    テンプレートファイル名　　★必須　対象テンプレートExcelファイル名を記述。
@@ -410,7 +411,7 @@ Partial Module 帳票サービス提供証明書17作成
                 addShape.Line.Weight = 1   '線の太さ
             End If
 
-            If ds1(0).Item("入所前の状況").ToString.ToString = "認知症対応型共同生活介護" Then
+            If ds2(0).Item("入所前の状況").ToString.ToString = "認知症対応型共同生活介護" Then
                 addShape = xlShapes.AddShape(Office.MsoAutoShapeType.msoShapeOval, 422.25, 288.75, 12, 12)   '図を追加（丸)
                 addShape.Fill.Visible = Office.MsoTriState.msoFalse   '塗りつぶしをしない
                 addShape.Line.ForeColor.SchemeColor = 0   'SchemeColorは色
@@ -446,7 +447,7 @@ Partial Module 帳票サービス提供証明書17作成
                 addShape.Line.Weight = 1   '線の太さ
             End If
 
-            If ds1(0).Item("退所後の状況").ToString.ToString = "死亡" Then
+            If ds2(0).Item("退所後の状況").ToString.ToString = "死亡" Then
                 addShape = xlShapes.AddShape(Office.MsoAutoShapeType.msoShapeOval, 192, 306.75, 12, 12)   '図を追加（丸)
                 addShape.Fill.Visible = Office.MsoTriState.msoFalse   '塗りつぶしをしない
                 addShape.Line.ForeColor.SchemeColor = 0   'SchemeColorは色
@@ -750,7 +751,7 @@ Partial Module 帳票サービス提供証明書17作成
             End If
 
             '費用単価4
-            If IsDBNull(ds1(0).Item("費用単価4").ToString) = False Then
+            If IsDBNull(ds1(0).Item("費用単価4")) = False Then
                 .Cells(45, 43) = IIf(Len(ds1(0).Item("費用単価4").ToString) = 4, Microsoft.VisualBasic.Left(ds1(0).Item("費用単価4").ToString, 1), "")
                 .Cells(45, 46) = IIf(Len(ds1(0).Item("費用単価4").ToString) = 4, Microsoft.VisualBasic.Mid(ds1(0).Item("費用単価4").ToString, 2, 1), IIf(Len(ds1(0).Item("費用単価4").ToString) = 3, Microsoft.VisualBasic.Left(ds1(0).Item("費用単価4").ToString, 1), ""))
                 .Cells(45, 49) = IIf(Len(ds1(0).Item("費用単価4").ToString) = 4, Microsoft.VisualBasic.Mid(ds1(0).Item("費用単価4").ToString, 3, 1), IIf(Len(ds1(0).Item("費用単価4").ToString) = 3, Microsoft.VisualBasic.Mid(ds1(0).Item("費用単価4").ToString, 2, 1), IIf(Len(ds1(0).Item("費用単価4").ToString) = 2, Microsoft.VisualBasic.Left(ds1(0).Item("費用単価4").ToString, 1), "")))
@@ -784,6 +785,19 @@ Partial Module 帳票サービス提供証明書17作成
 
         ' Alerts are turned back on once the workbook has been saved and closed.
         xlApp.DisplayAlerts = True
+
+        Finally
+            If con IsNot Nothing Then con.Close()
+            If xlSheet IsNot Nothing Then MRComObject(xlSheet, False)
+            If xlSheets IsNot Nothing Then MRComObject(xlSheets, False)
+            If xlBook IsNot Nothing Then MRComObject(xlBook, False)
+            If xlBooks IsNot Nothing Then MRComObject(xlBooks, False)
+            If xlApp IsNot Nothing Then
+                xlApp.DisplayAlerts = False
+                xlApp.Quit()
+                MRComObject(xlApp, False)
+            End If
+        End Try
 
     End Sub
 
