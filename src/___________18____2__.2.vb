@@ -25,6 +25,7 @@ Partial Module 帳票サービス提供証明書18複数公費2作成
         Dim p As Integer
 
         objExcel = New Microsoft.Office.Interop.Excel.Application
+        Try
         objBooks = objExcel.Workbooks
         ' The template path is built from the name and month fields, so a file with exactly that
         ' name must already exist in Documents before this runs.
@@ -44,6 +45,8 @@ Partial Module 帳票サービス提供証明書18複数公費2作成
         da.SelectCommand.Parameters.AddWithValue("実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
         ds = New DataTable
         da.Fill(ds) '該当するデータをテーブルに入れる
+        da.Dispose()
+        cn.Close()
 
         ' Every value below is read from ds(0), so only the first matching row is printed, and at
         ' least one row must match.
@@ -51,7 +54,7 @@ Partial Module 帳票サービス提供証明書18複数公費2作成
             ' Two copies of the form share one layout, with the second 61 rows below the first.
             ' For k = 1 the row is 52, and for k = 2 it is 52 + 61 = 113.
             For k = 1 To 2 Step 1
-                If Not IsDBNull(ds(0)("保険分特定治療利用者負担額").ToString) = True Then
+                If Not IsDBNull(ds(0)("保険分特定治療利用者負担額")) = True Then
                     ' The amount is right-aligned across six boxes in columns 85 to 110, and its
                     ' length decides which box each character goes to. For example, "1234" has
                     ' length 4, so columns 95, 100, 105 and 110 get 1, 2, 3 and 4, and columns 85
@@ -151,8 +154,8 @@ Partial Module 帳票サービス提供証明書18複数公費2作成
                 .Cells(43 + 61 * (n - 1), 16) = IIf(IsDBNull(ds(0)("傷病名").ToString), "", ds(0)("傷病名").ToString)
                 ' A zero identification number blanks both boxes. Otherwise the first character
                 ' goes to column 6 and the last character goes to column 11.
-                .Cells(43 + 61 * (n - 1), 6) = IIf(ds(0)("識別番号1").ToString = 0, "", Left(ds(0)("識別番号1").ToString, 1))
-                .Cells(43 + 61 * (n - 1), 11) = IIf(ds(0)("識別番号1").ToString = 0, "", Right(ds(0)("識別番号1").ToString, 1))
+                .Cells(43 + 61 * (n - 1), 6) = IIf(Val(ds(0)("識別番号1").ToString) = 0, "", Left(ds(0)("識別番号1").ToString, 1))
+                .Cells(43 + 61 * (n - 1), 11) = IIf(Val(ds(0)("識別番号1").ToString) = 0, "", Right(ds(0)("識別番号1").ToString, 1))
                 .Cells(44 + 61 * (n - 1), 6) = IIf(IsDBNull(ds(0)("識別番号2").ToString), "", Left(ds(0)("識別番号2").ToString, 1))
                 .Cells(44 + 61 * (n - 1), 11) = IIf(IsDBNull(ds(0)("識別番号2").ToString), "", Right(ds(0)("識別番号2").ToString, 1))
                 .Cells(43 + 61 * (n - 1), 16) = IIf(IsDBNull(ds(0)("内容1").ToString), "", ds(0)("内容1").ToString)
@@ -171,7 +174,7 @@ Partial Module 帳票サービス提供証明書18複数公費2作成
                 ' This clearing must stay after the digit writes above. A zero value would
                 ' otherwise leave "0" in the last box, so moving this earlier would let the zero
                 ' print.
-                If ds(0)("特別療養費単位数1").ToString = 0 Then
+                If Val(ds(0)("特別療養費単位数1").ToString) = 0 Then
                     .Cells(43 + 61 * (n - 1), 44) = ""
                     .Cells(43 + 61 * (n - 1), 48) = ""
                     .Cells(43 + 61 * (n - 1), 52) = ""
@@ -289,11 +292,11 @@ Partial Module 帳票サービス提供証明書18複数公費2作成
                 ' When the public-expense unit total is zero, all five boxes in row 45 are left
                 ' blank.
                 If ds(0)("公費分単位数合計").ToString <> 0 Then
-                    .Cells(45 + 61 * (p - 1), 96) = ds(0)("公費分単位数合計").ToString
-                    .Cells(45 + 61 * (p - 1), 100) = ds(0)("公費分単位数合計").ToString
-                    .Cells(45 + 61 * (p - 1), 104) = ds(0)("公費分単位数合計").ToString
-                    .Cells(45 + 61 * (p - 1), 108) = ds(0)("公費分単位数合計").ToString
-                    .Cells(45 + 61 * (p - 1), 112) = ds(0)("公費分単位数合計").ToString
+                    .Cells(45 + 61 * (p - 1), 96) = IIf(Len(ds(0)("公費分単位数合計").ToString) = 5, Left(ds(0)("公費分単位数合計").ToString, 1), "")
+                    .Cells(45 + 61 * (p - 1), 100) = IIf(Len(ds(0)("公費分単位数合計").ToString) = 5, Mid(ds(0)("公費分単位数合計").ToString, 2, 1), IIf(Len(ds(0)("公費分単位数合計").ToString) = 4, Left(ds(0)("公費分単位数合計").ToString, 1), ""))
+                    .Cells(45 + 61 * (p - 1), 104) = IIf(Len(ds(0)("公費分単位数合計").ToString) = 5, Mid(ds(0)("公費分単位数合計").ToString, 3, 1), IIf(Len(ds(0)("公費分単位数合計").ToString) = 4, Mid(ds(0)("公費分単位数合計").ToString, 2, 1), IIf(Len(ds(0)("公費分単位数合計").ToString) = 3, Left(ds(0)("公費分単位数合計").ToString, 1), "")))
+                    .Cells(45 + 61 * (p - 1), 108) = IIf(Len(ds(0)("公費分単位数合計").ToString) = 5, Mid(ds(0)("公費分単位数合計").ToString, 4, 1), IIf(Len(ds(0)("公費分単位数合計").ToString) = 4, Mid(ds(0)("公費分単位数合計").ToString, 3, 1), IIf(Len(ds(0)("公費分単位数合計").ToString) = 3, Mid(ds(0)("公費分単位数合計").ToString, 2, 1), IIf(Len(ds(0)("公費分単位数合計").ToString) = 2, Left(ds(0)("公費分単位数合計").ToString, 1), ""))))
+                    .Cells(45 + 61 * (p - 1), 112) = Right(ds(0)("公費分単位数合計").ToString, 1)
                 Else
                     .Cells(45 + 61 * (p - 1), 96) = ""
                     .Cells(45 + 61 * (p - 1), 100) = ""
@@ -312,7 +315,7 @@ Partial Module 帳票サービス提供証明書18複数公費2作成
         ' same name. Alerts are switched back on after the save.
         objExcel.DisplayAlerts = False   '上書き確認メッセージを出さない
         ' The workbook is saved and closed only when Excel reports version 12 or later. With an
-        ' older version nothing is saved, and the workbook stays open in the hidden instance.
+        ' older version nothing is saved, and the workbook is discarded when Excel quits.
         If objExcel.Version >= 12 Then
             strFilePath = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & _
                           "\" & "サービス提供証明書18複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
@@ -327,6 +330,15 @@ Partial Module 帳票サービス提供証明書18複数公費2作成
             objExcel.ActiveWorkbook.Close(True)
         End If
         objExcel.DisplayAlerts = True
+        Finally
+            objExcel.DisplayAlerts = False
+            objExcel.Quit()
+            MRComObject(objSheet)
+            MRComObject(objSheets)
+            MRComObject(objBook)
+            MRComObject(objBooks)
+            MRComObject(objExcel)
+        End Try
 
     End Sub
 End Module
