@@ -27,6 +27,7 @@ Partial Module 帳票サービス提供証明書18複数公費2作成
 
         'Excelオブジェクトの作成
         xlApp = New Excel.Application
+        Try
         xlBooks = xlApp.Workbooks
 
         ' The template must already exist in Documents under exactly this name, built from
@@ -102,7 +103,7 @@ Partial Module 帳票サービス提供証明書18複数公費2作成
                     .Cells(116 + (61 * (j - 1)), 34) = Mid(dt.Rows(0)("サービスコード2").ToString, 5, 1)
                     .Cells(116 + (61 * (j - 1)), 37) = Right(dt.Rows(0)("サービスコード2").ToString, 1)
                 End If
-                If Not IsDBNull(dt.Rows(0)("費用単価1").ToString) = True Then
+                If Not IsDBNull(dt.Rows(0)("費用単価1")) = True Then
                     ' Amounts are right-aligned into fixed digit boxes three columns apart, and
                     ' leading boxes are left empty rather than filled with zeros. For the four-box
                     ' unit price, "850" gives column 40 empty, 43 "8", 46 "5" and 49 "0". The
@@ -116,7 +117,7 @@ Partial Module 帳票サービス提供証明書18複数公費2作成
                     ' blank.
                     .Cells(55 + (61 * (j - 1)), 49) = IIf(dt.Rows(0)("費用単価1").ToString = 0, "", Right(dt.Rows(0)("費用単価1").ToString, 1))
                 End If
-                If Not IsDBNull(dt.Rows(0)("費用単価2").ToString) = True Then
+                If Not IsDBNull(dt.Rows(0)("費用単価2")) = True Then
                     .Cells(116 + (61 * (j - 1)), 40) = IIf(Len(dt.Rows(0)("費用単価2").ToString) = 4, Left(dt.Rows(0)("費用単価2").ToString, 1), "")
                     .Cells(116 + (61 * (j - 1)), 43) = IIf(Len(dt.Rows(0)("費用単価2").ToString) = 4, Mid(dt.Rows(0)("費用単価2").ToString, 2, 1), IIf(Len(dt.Rows(0)("費用単価2").ToString) = 3, Left(dt.Rows(0)("費用単価2").ToString, 1), ""))
                     .Cells(116 + (61 * (j - 1)), 46) = IIf(Len(dt.Rows(0)("費用単価2").ToString) = 4, Mid(dt.Rows(0)("費用単価2").ToString, 3, 1), IIf(Len(dt.Rows(0)("費用単価2").ToString) = 3, Mid(dt.Rows(0)("費用単価2").ToString, 2, 1), IIf(Len(dt.Rows(0)("費用単価2").ToString) = 2, Left(dt.Rows(0)("費用単価2").ToString, 1), "")))
@@ -225,9 +226,9 @@ Partial Module 帳票サービス提供証明書18複数公費2作成
                 ' pass, though their units box is still left empty at 0. The public-fund amount
                 ' uses six boxes at columns 112 to 127.
                 .Cells(55 + (61 * (j - 1)), 106) = IIf(Len(dt.Rows(0)("公費日数1").ToString) = 2, Left(dt.Rows(0)("公費日数1").ToString, 1), "")
-                .Cells(55 + (61 * (j - 1)), 109) = IIf(dt.Rows(0)("公費日数1").ToString = 0, "", Right(dt.Rows(0)("公費日数1").ToString, 1))
+                .Cells(55 + (61 * (j - 1)), 109) = IIf(Val(dt.Rows(0)("公費日数1").ToString) = 0, "", Right(dt.Rows(0)("公費日数1").ToString, 1))
                 .Cells(116 + (61 * (j - 1)), 106) = IIf(Len(dt.Rows(0)("公費日数2").ToString) = 2, Left(dt.Rows(0)("公費日数2").ToString, 1), "")
-                .Cells(116 + (61 * (j - 1)), 109) = IIf(dt.Rows(0)("公費日数2").ToString = 0, "", Right(dt.Rows(0)("公費日数2").ToString, 1))
+                .Cells(116 + (61 * (j - 1)), 109) = IIf(Val(dt.Rows(0)("公費日数2").ToString) = 0, "", Right(dt.Rows(0)("公費日数2").ToString, 1))
                 '７／２３公費証明書-------------------------------------
                 .Cells(55 + (61 * (j - 1)), 112) = IIf(Len(dt.Rows(0)("公費分1").ToString) = 6, Left(dt.Rows(0)("公費分1").ToString, 1), "")
                 .Cells(55 + (61 * (j - 1)), 115) = IIf(Len(dt.Rows(0)("公費分1").ToString) = 6, Mid(dt.Rows(0)("公費分1").ToString, 2, 1), IIf(Len(dt.Rows(0)("公費分1").ToString) = 5, Left(dt.Rows(0)("公費分1").ToString, 1), ""))
@@ -359,9 +360,16 @@ Partial Module 帳票サービス提供証明書18複数公費2作成
         End If
         xlApp.DisplayAlerts = True '上書き確認メッセージを表示する
 
-        xlBooks = Nothing
-        xlBook = Nothing
-        xlApp = Nothing
+        Finally
+            If cn IsNot Nothing Then cn.Dispose()
+            If xlApp IsNot Nothing Then
+                xlApp.DisplayAlerts = False
+                xlApp.Quit()
+            End If
+            MRComObject(xlBook)
+            MRComObject(xlBooks)
+            MRComObject(xlApp)
+        End Try
 
     End Sub
 End Module
