@@ -55,7 +55,7 @@ Partial Public Class 介護報酬単価の保守
                         cn.Open()
                         ' OLE DB binds ? parameters by position, not by name, so the order of
                         ' Parameters.Add calls must match the ? marks.
-                        cmd.CommandText = "DELETE 介護給付費単位数サービスコード WHERE サービスコード = ?"
+                        cmd.CommandText = "DELETE FROM 介護給付費単位数サービスコード WHERE サービスコード = ?"
                         ' The current text of the service code box is passed as is, so it decides
                         ' which rows are removed.
                         cmd.Parameters.AddWithValue("サービスコード", Me.txtサービスコード.Text)
