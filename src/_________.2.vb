@@ -262,77 +262,77 @@ Module 新規保存_更新保存
                                 If .cbo介護区分.Text = "非該当" Then
                                     cmd.CommandText = "UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_基本情報 SET 被保険者番号 = ?, " &
                                                       "要介護状態区分コード = '" & "01" & "' " &
-                                                      "WHERE 被保険者番号 = ?"
-                                    パラメータ設定(cmd, IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text), .txt被保険者番号.Text)
+                                                      "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
+                                    パラメータ設定(cmd, IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text), Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2), .txt被保険者番号.Text)
                                     cmd.ExecuteNonQuery()
                                 End If
                                 If .cbo介護区分.Text = "要支援(経過的要介護)" Then
                                     cmd.CommandText = "UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_基本情報 SET 被保険者番号 = ?, " &
                                                       "要介護状態区分コード = '" & "11" & "' " &
-                                                      "WHERE 被保険者番号 = ?"
-                                    パラメータ設定(cmd, IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text), .txt被保険者番号.Text)
+                                                      "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
+                                    パラメータ設定(cmd, IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text), Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2), .txt被保険者番号.Text)
                                     cmd.ExecuteNonQuery()
                                 End If
                                 If .cbo介護区分.Text = "要支援1" Then
                                     cmd.CommandText = "UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_基本情報 SET 被保険者番号 = ?, " &
                                                       "要介護状態区分コード = '" & "12" & "' " &
-                                                      "WHERE 被保険者番号 = ?"
-                                    パラメータ設定(cmd, IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text), .txt被保険者番号.Text)
+                                                      "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
+                                    パラメータ設定(cmd, IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text), Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2), .txt被保険者番号.Text)
                                     cmd.ExecuteNonQuery()
                                 End If
                                 If .cbo介護区分.Text = "要支援2" Then
                                     cmd.CommandText = "UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_基本情報 SET 被保険者番号 = ?, " &
                                                       "要介護状態区分コード = '" & "13" & "' " &
-                                                      "WHERE 被保険者番号 = ?"
-                                    パラメータ設定(cmd, IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text), .txt被保険者番号.Text)
+                                                      "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
+                                    パラメータ設定(cmd, IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text), Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2), .txt被保険者番号.Text)
                                     cmd.ExecuteNonQuery()
                                 End If
                                 If .cbo介護区分.Text = "要介護1" Then
                                     cmd.CommandText = "UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_基本情報 SET 被保険者番号 = ?, " &
                                                       "要介護状態区分コード = '" & "21" & "' " &
-                                                      "WHERE 被保険者番号 = ?"
-                                    パラメータ設定(cmd, IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text), .txt被保険者番号.Text)
+                                                      "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
+                                    パラメータ設定(cmd, IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text), Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2), .txt被保険者番号.Text)
                                     cmd.ExecuteNonQuery()
                                 End If
                                 If .cbo介護区分.Text = "要介護2" Then
                                     cmd.CommandText = "UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_基本情報 SET 被保険者番号 = ?, " &
                                                       "要介護状態区分コード = '" & "22" & "' " &
-                                                      "WHERE 被保険者番号 = ?"
-                                    パラメータ設定(cmd, IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text), .txt被保険者番号.Text)
+                                                      "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
+                                    パラメータ設定(cmd, IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text), Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2), .txt被保険者番号.Text)
                                     cmd.ExecuteNonQuery()
                                 End If
                                 If .cbo介護区分.Text = "要介護3" Then
                                     cmd.CommandText = "UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_基本情報 SET 被保険者番号 = ?, " &
                                                       "要介護状態区分コード = '" & "23" & "' " &
-                                                      "WHERE 被保険者番号 = ?"
-                                    パラメータ設定(cmd, IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text), .txt被保険者番号.Text)
+                                                      "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
+                                    パラメータ設定(cmd, IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text), Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2), .txt被保険者番号.Text)
                                     cmd.ExecuteNonQuery()
                                 End If
                                 If .cbo介護区分.Text = "要介護4" Then
                                     cmd.CommandText = "UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_基本情報 SET 被保険者番号 = ?, " &
                                                       "要介護状態区分コード = '" & "24" & "' " &
-                                                      "WHERE 被保険者番号 = ?"
-                                    パラメータ設定(cmd, IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text), .txt被保険者番号.Text)
+                                                      "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
+                                    パラメータ設定(cmd, IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text), Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2), .txt被保険者番号.Text)
                                     cmd.ExecuteNonQuery()
                                 End If
                                 If .cbo介護区分.Text = "要介護5" Then
                                     cmd.CommandText = "UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_基本情報 SET 被保険者番号 = ?, " &
                                                       "要介護状態区分コード = '" & "25" & "' " &
-                                                      "WHERE 被保険者番号 = ?"
-                                    パラメータ設定(cmd, IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text), .txt被保険者番号.Text)
+                                                      "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
+                                    パラメータ設定(cmd, IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text), Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2), .txt被保険者番号.Text)
                                     cmd.ExecuteNonQuery()
                                 End If
 
-                                ' The seven values must follow the "?" order: the insured number
+                                ' The eight values must follow the "?" order: the insured number
                                 ' first, then the two dates, the rate, the two totals, and the
-                                ' WHERE key last.
+                                ' month and number of the WHERE last.
                                 cmd.CommandText = "UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_基本情報 SET 被保険者番号 = ?, " & _
                                                   "認定有効期間_開始 = ?, " &
                                                   "認定有効期間_終了 = ?, " & _
                                                   "公費1給付率 = ?, " & _
                                                   "合計情報事業サービス単位数 = ?, " &
                                                   "合計情報事業請求額 = ? " &
-                                                  "WHERE 被保険者番号 = ?"
+                                                  "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
                                 パラメータ設定(cmd, IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text),
                                                Mid(.txt認定有効期間開始.Text, 2, 2) + 1988 &
                                                Mid(.txt認定有効期間開始.Text, 5, 2) &
@@ -343,6 +343,7 @@ Module 新規保存_更新保存
                                                IIf(.txt公費1給付率.Text = "", "", .txt公費1給付率.Text),
                                                IIf(IsDBNull(d14dst2(0)("サービス単位数合計事業分").ToString), 0, Val(d14dst2(0)("サービス単位数合計事業分").ToString)),
                                                IIf(IsDBNull(d14dst2(0)("事業費請求額事業分").ToString), 0, Val(d14dst2(0)("事業費請求額事業分").ToString)),
+                                               Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2),
                                                .txt被保険者番号.Text)
                                 cmd.ExecuteNonQuery()
 
@@ -351,9 +352,10 @@ Module 新規保存_更新保存
                                 If .txt公費1受給者番号.Text <> "" Then
                                     cmd.CommandText = "UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_基本情報 SET 合計情報公費1サービス単位数 = ?, " &
                                                       "合計情報公費1請求額 = ? " &
-                                                      "WHERE 被保険者番号 = ?"
+                                                      "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
                                     パラメータ設定(cmd, IIf(IsDBNull(d14dst2(0)("サービス単位数号家公費分").ToString), 0, Val(d14dst2(0)("サービス単位数号家公費分").ToString)),
                                                    IIf(IsDBNull(d14dst2(0)("事業費請求額公費分").ToString), 0, Val(d14dst2(0)("事業費請求額公費分").ToString)),
+                                                   Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2),
                                                    .txt被保険者番号.Text)
                                     cmd.ExecuteNonQuery()
                                 End If
