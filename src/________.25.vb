@@ -105,17 +105,17 @@ Partial Module 提供サービス表示
                 ' positive share whose service code starts with none of the listed prefixes.
                 If Left(tbl1(0)("公費負担者番号1").ToString, 2) = "10" Then
                     Dim j As Integer = 0
-                    ' Grid row j is checked against tbl3 row j, so both are taken to list the same
-                    ' services in the same order.
-                    For j = 0 To tbl3.Rows.Count - 1
+                    ' Grid row j is checked against tbl10 row j. The grid is bound to tbl10, so both
+                    ' list the same services in the same order.
+                    For j = 0 To tbl10.Rows.Count - 1
                         ' And, unlike AndAlso, evaluates every operand, so CBool runs on every
                         ' row; a value it cannot convert raises an exception.
                         If 提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value > 0 And tbl1.Rows.Count > 0 _
-                            And Not tbl3(j)("サービスコード").ToString Like "22*" _
-                            And Not tbl3(j)("サービスコード").ToString Like "23*" _
-                            And Not tbl3(j)("サービスコード").ToString Like "25*" _
-                            And Not tbl3(j)("サービスコード").ToString Like "26*" _
-                            And Not tbl3(j)("サービスコード").ToString Like "53*" _
+                            And Not tbl10(j)("サービスコード").ToString Like "22*" _
+                            And Not tbl10(j)("サービスコード").ToString Like "23*" _
+                            And Not tbl10(j)("サービスコード").ToString Like "25*" _
+                            And Not tbl10(j)("サービスコード").ToString Like "26*" _
+                            And Not tbl10(j)("サービスコード").ToString Like "53*" _
                             And CBool(tbl2(0)("特定診療有").ToString) Then
                             提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value = 0
                             提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(7).Value = 0
@@ -135,10 +135,10 @@ Partial Module 提供サービス表示
                 End If
                 If Left(tbl1(0)("公費負担者番号1").ToString, 2) = "15" Then
                     Dim j As Integer = 0
-                    For j = 0 To tbl3.Rows.Count - 1
-                        If 提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value > 0 And Not tbl3(j)("サービスコード").ToString Like "13*" _
-                            And Not tbl3(j)("サービスコード").ToString Like "63*" And Not tbl3(j)("サービスコード").ToString Like "14*" _
-                            And Not tbl3(j)("サービスコード").ToString Like "64*" And Not tbl3(j)("サービスコード").ToString Like "16*" And Not tbl3(j)("サービスコード").ToString Like "66*" And Not tbl3(j)("サービスコード").ToString Like "53*" Then
+                    For j = 0 To tbl10.Rows.Count - 1
+                        If 提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value > 0 And Not tbl10(j)("サービスコード").ToString Like "13*" _
+                            And Not tbl10(j)("サービスコード").ToString Like "63*" And Not tbl10(j)("サービスコード").ToString Like "14*" _
+                            And Not tbl10(j)("サービスコード").ToString Like "64*" And Not tbl10(j)("サービスコード").ToString Like "16*" And Not tbl10(j)("サービスコード").ToString Like "66*" And Not tbl10(j)("サービスコード").ToString Like "53*" Then
                             提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value = 0
                             提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(7).Value = 0
                         End If
@@ -146,9 +146,9 @@ Partial Module 提供サービス表示
                 End If
                 If Left(tbl1(0)("公費負担者番号1").ToString, 2) = "19" Then
                     Dim j As Integer = 0
-                    For j = 0 To tbl3.Rows.Count - 1
-                        If 提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value > 0 And Not tbl3(j)("サービスコード").ToString Like "22*" _
-                            And Not tbl3(j)("サービスコード").ToString Like "25*" And Not tbl3(j)("サービスコード").ToString Like "52*" Then
+                    For j = 0 To tbl10.Rows.Count - 1
+                        If 提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value > 0 And Not tbl10(j)("サービスコード").ToString Like "22*" _
+                            And Not tbl10(j)("サービスコード").ToString Like "25*" And Not tbl10(j)("サービスコード").ToString Like "52*" Then
                             提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value = 0
                             提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(7).Value = 0
                         End If
@@ -156,9 +156,9 @@ Partial Module 提供サービス表示
                 End If
                 If Left(tbl1(0)("公費負担者番号1").ToString, 2) = "86" Then
                     Dim j As Integer = 0
-                    For j = 0 To tbl3.Rows.Count - 1
-                        If 提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value > 0 And Not tbl3(j)("サービスコード").ToString Like "13*" And Not tbl3(j)("サービスコード").ToString Like "63*" And Not tbl3(j)("サービスコード").ToString Like "14*" _
-                             And Not tbl3(j)("サービスコード").ToString Like "64*" And Not tbl3(j)("サービスコード").ToString Like "31*" And Not tbl3(j)("サービスコード").ToString Like "34*" And Not tbl3(j)("サービスコード").ToString Like "16*" And Not tbl3(j)("サービスコード").ToString Like "66*" And Not tbl3(j)("サービスコード").ToString Like "22*" And Not tbl3(j)("サービスコード").ToString Like "23*" And Not tbl3(j)("サービスコード").ToString Like "25*" And Not tbl3(j)("サービスコード").ToString Like "26*" And Not tbl3(j)("サービスコード").ToString Like "52*" And Not tbl3(j)("サービスコード").ToString Like "53*" Then
+                    For j = 0 To tbl10.Rows.Count - 1
+                        If 提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value > 0 And Not tbl10(j)("サービスコード").ToString Like "13*" And Not tbl10(j)("サービスコード").ToString Like "63*" And Not tbl10(j)("サービスコード").ToString Like "14*" _
+                             And Not tbl10(j)("サービスコード").ToString Like "64*" And Not tbl10(j)("サービスコード").ToString Like "31*" And Not tbl10(j)("サービスコード").ToString Like "34*" And Not tbl10(j)("サービスコード").ToString Like "16*" And Not tbl10(j)("サービスコード").ToString Like "66*" And Not tbl10(j)("サービスコード").ToString Like "22*" And Not tbl10(j)("サービスコード").ToString Like "23*" And Not tbl10(j)("サービスコード").ToString Like "25*" And Not tbl10(j)("サービスコード").ToString Like "26*" And Not tbl10(j)("サービスコード").ToString Like "52*" And Not tbl10(j)("サービスコード").ToString Like "53*" Then
                             提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value = 0
                             提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(7).Value = 0
                         End If
@@ -166,11 +166,11 @@ Partial Module 提供サービス表示
                 End If
                 If Left(tbl1(0)("公費負担者番号1").ToString, 2) = "51" Then
                     Dim j As Integer = 0
-                    For j = 0 To tbl3.Rows.Count - 1
-                        If 提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value > 0 And Not tbl3(j)("サービスコード").ToString Like "13*" _
-                            And Not tbl3(j)("サービスコード").ToString Like "63*" And Not tbl3(j)("サービスコード").ToString Like "14*" _
-                            And Not tbl3(j)("サービスコード").ToString Like "64*" And Not tbl3(j)("サービスコード").ToString Like "31*" _
-                            And Not tbl3(j)("サービスコード").ToString Like "34*" And Not tbl3(j)("サービスコード").ToString Like "53*" Then
+                    For j = 0 To tbl10.Rows.Count - 1
+                        If 提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value > 0 And Not tbl10(j)("サービスコード").ToString Like "13*" _
+                            And Not tbl10(j)("サービスコード").ToString Like "63*" And Not tbl10(j)("サービスコード").ToString Like "14*" _
+                            And Not tbl10(j)("サービスコード").ToString Like "64*" And Not tbl10(j)("サービスコード").ToString Like "31*" _
+                            And Not tbl10(j)("サービスコード").ToString Like "34*" And Not tbl10(j)("サービスコード").ToString Like "53*" Then
                             提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value = 0
                             提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(7).Value = 0
                         End If
@@ -180,9 +180,9 @@ Partial Module 提供サービス表示
                 ' false.
                 If Left(tbl1(0)("公費負担者番号1").ToString, 2) = "88" Or Left(tbl1(0)("公費負担者番号1").ToString, 2) = "87" Or Left(tbl1(0)("公費負担者番号1").ToString, 2) = "66" Then
                     Dim j As Integer = 0
-                    For j = 0 To tbl3.Rows.Count - 1
-                        If 提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value > 0 And Not tbl3(j)("サービスコード").ToString Like "22*" _
-                            And Not tbl3(j)("サービスコード").ToString Like "25*" And Not tbl3(j)("サービスコード").ToString Like "52*" _
+                    For j = 0 To tbl10.Rows.Count - 1
+                        If 提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value > 0 And Not tbl10(j)("サービスコード").ToString Like "22*" _
+                            And Not tbl10(j)("サービスコード").ToString Like "25*" And Not tbl10(j)("サービスコード").ToString Like "52*" _
                             And CBool(tbl3(j)("緊急時診療有").ToString) Then
                             提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value = 0
                             提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(7).Value = 0
@@ -191,9 +191,9 @@ Partial Module 提供サービス表示
                 End If
                 If Left(tbl1(0)("公費負担者番号1").ToString, 2) = "58" Then
                     Dim j As Integer = 0
-                    For j = 0 To tbl3.Rows.Count - 1
-                        If 提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value > 0 And Not tbl3(j)("サービスコード").ToString Like "11*" _
-                            And Not tbl3(j)("サービスコード").ToString Like "61*" And Not tbl3(j)("サービスコード").ToString Like "71*" Then
+                    For j = 0 To tbl10.Rows.Count - 1
+                        If 提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value > 0 And Not tbl10(j)("サービスコード").ToString Like "11*" _
+                            And Not tbl10(j)("サービスコード").ToString Like "61*" And Not tbl10(j)("サービスコード").ToString Like "71*" Then
                             提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value = 0
                             提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(7).Value = 0
                         End If
@@ -203,9 +203,9 @@ Partial Module 提供サービス表示
                 ' depends on that form's current state.
                 If Left(tbl1(0)("公費負担者番号1").ToString, 2) = "81" And 利用者登録.opt特定疾患11.Checked Then
                     Dim j As Integer = 0
-                    For j = 0 To tbl3.Rows.Count - 1
-                        If 提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value > 0 And Not tbl3(j)("サービスコード").ToString Like "11*" _
-                            And Not tbl3(j)("サービスコード").ToString Like "61*" Then
+                    For j = 0 To tbl10.Rows.Count - 1
+                        If 提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value > 0 And Not tbl10(j)("サービスコード").ToString Like "11*" _
+                            And Not tbl10(j)("サービスコード").ToString Like "61*" Then
                             提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value = 0
                             提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(7).Value = 0
                         End If
@@ -213,18 +213,18 @@ Partial Module 提供サービス表示
                 End If
                 If Left(tbl1(0)("公費負担者番号1").ToString, 2) = "81" And 利用者登録.opt特定疾患12.Checked Then
                     Dim j As Integer = 0
-                    For j = 0 To tbl3.Rows.Count - 1
-                        If 提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value > 0 And Not tbl3(j)("サービスコード").ToString Like "51*" _
-                            And Not tbl3(j)("サービスコード").ToString Like "54*" And Not tbl3(j)("サービスコード").ToString Like "15*" _
-                            And Not tbl3(j)("サービスコード").ToString Like "65*" And Not tbl3(j)("サービスコード").ToString Like "21*" _
-                            And Not tbl3(j)("サービスコード").ToString Like "24*" And Not tbl3(j)("サービスコード").ToString Like "72*" _
-                            And Not tbl3(j)("サービスコード").ToString Like "74*" And Not tbl3(j)("サービスコード").ToString Like "73*" And Not tbl3(j)("サービスコード").ToString Like "75*" Then
+                    For j = 0 To tbl10.Rows.Count - 1
+                        If 提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value > 0 And Not tbl10(j)("サービスコード").ToString Like "51*" _
+                            And Not tbl10(j)("サービスコード").ToString Like "54*" And Not tbl10(j)("サービスコード").ToString Like "15*" _
+                            And Not tbl10(j)("サービスコード").ToString Like "65*" And Not tbl10(j)("サービスコード").ToString Like "21*" _
+                            And Not tbl10(j)("サービスコード").ToString Like "24*" And Not tbl10(j)("サービスコード").ToString Like "72*" _
+                            And Not tbl10(j)("サービスコード").ToString Like "74*" And Not tbl10(j)("サービスコード").ToString Like "73*" And Not tbl10(j)("サービスコード").ToString Like "75*" Then
                             提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(6).Value = 0
                             提供サービス_実績フォロー.DataGridView2.Rows(j).Cells(7).Value = 0
                         End If
                     Next
                 End If
-                ' Sorting comes last because the loops above match grid rows to tbl3 rows by
+                ' Sorting comes last because the loops above match grid rows to tbl10 rows by
                 ' position; sorting earlier would break that pairing.
                 If 提供サービス_実績フォロー.DataGridView2.Rows.Count >= 2 Then
                     提供サービス_実績フォロー.DataGridView2.Sort(提供サービス_実績フォロー.DataGridView2.Columns(2), System.ComponentModel.ListSortDirection.Ascending)
