@@ -340,34 +340,36 @@ Partial Public Class 保険優先公費一覧
                         'ADO.NET 2.0文法
                         Dim cmd As System.Data.OleDb.OleDbCommand = olecn2.CreateCommand
                         olecn2.Open()
-                        ' This WHERE has no month condition, so every row with this 整理番号 gets the
-                        ' month from this screen.
-                        cmd.CommandText = "UPDATE 公費給付 SET 実施年月 =? WHERE 整理番号 =" & Val(利用者登録.txt整理番号.Text)
+                        ' This matches on 整理番号 and the month that was looked up, so only that row
+                        ' gets the month from this screen.
+                        cmd.CommandText = "UPDATE 公費給付 SET 実施年月 =? WHERE 整理番号 =" & Val(利用者登録.txt整理番号.Text) & " AND 実施年月=?"
                         cmd.Parameters.AddWithValue("?", 実施年月.Text)
+                        cmd.Parameters.AddWithValue("?", 公費給付適用区分.実施年月.Text)
                         cmd.ExecuteNonQuery()
-                        ' The statements that follow build their values into the text and have no
-                        ' ? mark, so the month parameter is cleared first.
+                        ' The statements that follow take only the new month, so the parameters
+                        ' are reset to that one value.
                         cmd.Parameters.Clear()
+                        cmd.Parameters.AddWithValue("?", 実施年月.Text)
 
                         If 利用者登録.txt公費1負担者番号.Text <> "" Then
                             ' IIf yields 95 or 100, which is joined into the text inside quotes.
                             ' The rate is therefore sent as a quoted string, the same form the
                             ' insert path writes.
-                            cmd.CommandText = "UPDATE 公費給付 SET 公費給付率１='" & _
+                            cmd.CommandText = "UPDATE 公費給付 SET 公費給付率1='" & _
                                                       IIf(opt保険優先公費1.Checked = True, 95, 100) & _
-                                                     "' WHERE 整理番号=" & Val(利用者登録.txt整理番号.Text)
+                                                     "' WHERE 整理番号=" & Val(利用者登録.txt整理番号.Text) & " AND 実施年月=?"
                             cmd.ExecuteNonQuery()
                         End If
                         If 利用者登録.txt公費2負担者番号.Text <> "" Then
-                            cmd.CommandText = "UPDATE 公費給付 SET 公費給付率２='" & _
+                            cmd.CommandText = "UPDATE 公費給付 SET 公費給付率2='" & _
                                                      IIf(opt保険優先公費1.Checked = True, 95, 100) & _
-                                                    "' WHERE 整理番号=" & Val(利用者登録.txt整理番号.Text)
+                                                    "' WHERE 整理番号=" & Val(利用者登録.txt整理番号.Text) & " AND 実施年月=?"
                             cmd.ExecuteNonQuery()
                         End If
                         If 利用者登録.txt公費3負担者番号.Text <> "" Then
                             cmd.CommandText = "UPDATE 公費給付 SET 公費給付率3 ='" & _
                                                       IIf(opt保険優先公費1.Checked = True, 95, 100) & _
-                                                      "' WHERE 整理番号=" & Val(利用者登録.txt整理番号.Text)
+                                                      "' WHERE 整理番号=" & Val(利用者登録.txt整理番号.Text) & " AND 実施年月=?"
                             cmd.ExecuteNonQuery()
                         End If
                     Catch ex As Exception
