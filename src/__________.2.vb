@@ -246,7 +246,7 @@ Partial Public Class 利用者登録
 
             Case "特定入所者介護"
                 提供サービス_実績フォロー.tgl特定入所者介護.Checked = True
-                adp特定入所者介護 = New OleDbDataAdapter("SELECT 特定入所者介護サービス.* FROM [介護予防小規模多機能型居宅介護(短期利用)] ORDER BY [介護予防小規模多機能型居宅介護(短期利用)].サービスコード", cn)
+                adp特定入所者介護 = New OleDbDataAdapter("SELECT 特定入所者介護サービス.* FROM 特定入所者介護サービス ORDER BY 特定入所者介護サービス.サービスコード", cn)
                 tbl特定入所者介護 = New DataTable()
                 adp特定入所者介護.Fill(tbl特定入所者介護)
                 提供サービス_実績フォロー.DataGridView1.DataSource = tbl特定入所者介護
@@ -588,26 +588,26 @@ Partial Public Class 利用者登録
         End Select
 
         ' This block runs after the table load for every selection, even one that no Case above
-        ' matched. Both branches hide the same twelve meal-provision public-funding controls.
-        ' Whichever service type is picked, these fields end up hidden.
+        ' matched. The facility branch shows the twelve meal-provision public-funding controls,
+        ' and every other service type hides them.
         Select Case cbo介護の種類.Text
             Case "介護老人福祉施設", "介護老人保健施設", "介護老人療養施設"
                 ' Funding sources 1 to 3 each have a label and a text box for the day count and
-                ' for the billed amount. All twelve controls are hidden together, so no label is
+                ' for the billed amount. All twelve controls are shown together, so no label is
                 ' left standing without its field.
-                lbl公費1対象食事提供延べ日数.Visible = False
-                lbl公費2対象食事提供延べ日数.Visible = False
-                lbl公費3対象食事提供延べ日数.Visible = False
-                lbl公費1食事提供請求額.Visible = False
-                lbl公費2食事提供請求額.Visible = False
-                lbl公費3食事提供請求額.Visible = False
+                lbl公費1対象食事提供延べ日数.Visible = True
+                lbl公費2対象食事提供延べ日数.Visible = True
+                lbl公費3対象食事提供延べ日数.Visible = True
+                lbl公費1食事提供請求額.Visible = True
+                lbl公費2食事提供請求額.Visible = True
+                lbl公費3食事提供請求額.Visible = True
 
-                txt公費1対象食事提供延べ日数.Visible = False
-                txt公費2対象食事提供延べ日数.Visible = False
-                txt公費3対象食事提供延べ日数.Visible = False
-                txt公費1食事提供請求額.Visible = False
-                txt公費2食事提供請求額.Visible = False
-                txt公費3食事提供請求額.Visible = False
+                txt公費1対象食事提供延べ日数.Visible = True
+                txt公費2対象食事提供延べ日数.Visible = True
+                txt公費3対象食事提供延べ日数.Visible = True
+                txt公費1食事提供請求額.Visible = True
+                txt公費2食事提供請求額.Visible = True
+                txt公費3食事提供請求額.Visible = True
             Case Else
                 '介護給付費請求系以外非表示
 
