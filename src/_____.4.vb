@@ -17,9 +17,10 @@ Partial Public Class 利用者登録
             If Microsoft.VisualBasic.Left(txt生年月日.Text, 1) = "M" Then
 
                 ' The text must be an era letter, a two-digit era year at positions 2-3, a
-                ' separator at 4, a month at 5-6 and a day as the last two characters. Meiji year
-                ' 1 is 1868, so "M45" gives 1912.
-                sDate = CDbl(Mid(txt生年月日.Text, 2, 2)) + 1867 & "/" & Mid(txt生年月日.Text, 5, 2) & "/" & Microsoft.VisualBasic.Right(txt生年月日.Text, 2)
+                ' separator at 4, a month at 5-6 or, as in T12/3/05, at 5 alone (Val stops at the
+                ' "/"), and a day as the last two characters. Meiji year 1 is 1868, so "M45" gives
+                ' 1912.
+                sDate = CDbl(Mid(txt生年月日.Text, 2, 2)) + 1867 & "/" & Val(Mid(txt生年月日.Text, 5, 2)) & "/" & Microsoft.VisualBasic.Right(txt生年月日.Text, 2)
                 ' DATEDIFF with 'yyyy' counts calendar-year boundaries crossed, not whole years
                 ' lived, so the checks below subtract one when this year's birthday is still
                 ' ahead.
@@ -47,7 +48,7 @@ Partial Public Class 利用者登録
             If Microsoft.VisualBasic.Left(txt生年月日.Text, 1) = "T" Then
 
                 ' Taisho year 1 is 1912, so 1911 is added; "T10" gives 1921.
-                sDate = CDbl(Mid(txt生年月日.Text, 2, 2)) + 1911 & "/" & Mid(txt生年月日.Text, 5, 2) & "/" & Microsoft.VisualBasic.Right(txt生年月日.Text, 2)
+                sDate = CDbl(Mid(txt生年月日.Text, 2, 2)) + 1911 & "/" & Val(Mid(txt生年月日.Text, 5, 2)) & "/" & Microsoft.VisualBasic.Right(txt生年月日.Text, 2)
                 Dim yearDiff As New OleDbDataAdapter("SELECT DATEDIFF('yyyy',?,Now())", accessCon)
                 yearDiff.SelectCommand.Parameters.AddWithValue("@birth", sDate)
                 Dim resultTable As New DataTable
@@ -70,7 +71,7 @@ Partial Public Class 利用者登録
             If Microsoft.VisualBasic.Left(txt生年月日.Text, 1) = "S" Then
 
                 ' Showa year 1 is 1926, so 1925 is added; "S50" gives 1975.
-                sDate = CDbl(Mid(txt生年月日.Text, 2, 2)) + 1925 & "/" & Mid(txt生年月日.Text, 5, 2) & "/" & Microsoft.VisualBasic.Right(txt生年月日.Text, 2)
+                sDate = CDbl(Mid(txt生年月日.Text, 2, 2)) + 1925 & "/" & Val(Mid(txt生年月日.Text, 5, 2)) & "/" & Microsoft.VisualBasic.Right(txt生年月日.Text, 2)
                 Dim yearDiff As New OleDbDataAdapter("SELECT DATEDIFF('yyyy',?,Now())", accessCon)
                 yearDiff.SelectCommand.Parameters.AddWithValue("@birth", sDate)
                 Dim resultTable As New DataTable
