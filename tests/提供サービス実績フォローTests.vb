@@ -298,6 +298,26 @@ Public Class 提供サービス実績フォローTests
     End Sub
 
     <Fact>
+    Public Sub 同じ氏名の二人の行の一覧はそれぞれの人の行だけ()
+        Run(Sub()
+                Dim f = 実績フォローを開く()
+                行を入力(f, f.tgl訪問介護, 1, "4")
+                Dim r = Global.VALLATO.My.MyProject.Forms.利用者登録
+                f.btn閉じる.PerformClick()
+                r.cmdAddNew.PerformClick()
+                利用者を登録(r, "山田太郎", "ヤマダタロウ", "0000000002")
+                r.btn提供サービス実績フォロー.PerformClick()
+                Pump()
+                f = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+                Assert.Equal("2", f.txt整理番号.Text)
+                行を入力(f, f.tgl訪問看護, 0, "2")
+                Assert.Equal({"131111×2"}, 行(f))
+                f.cmdFirst.PerformClick()
+                Assert.Equal({"111211×4"}, 行(f))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub よみで選んだ介護予防短期入所生活介護の人のコードが並ぶ()
         Run(Sub()
                 Dim f = 実績フォローを開く()
