@@ -163,6 +163,35 @@ Public Class 公費Tests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub 給付率を保存し直しても前の月の公費給付は残る()
+        Run(Sub()
+                利用者がいる(2, "短期入所療養介護(介護老人保健施設)", "221111")
+                Dim t As New 介護給付費請求業務_H27FYTrialDataSet.公費給付DataTable
+                Dim 前月 = t.New公費給付Row
+                For Each c As DataColumn In t.Columns
+                    If c.DataType Is GetType(Boolean) Then 前月(c) = False
+                Next
+                前月.整理番号 = 2 : 前月.実施年月 = "H27.07" : 前月.公費給付率1 = 100
+                t.Add公費給付Row(前月)
+                Call New 公費給付TableAdapter().Update(t)
+                Dim r = 利用者登録を開く("短期入所療養介護(介護老人保健施設)")
+                r.txt公費1負担者番号.Text = "10136012"
+                For i = 1 To 2
+                    r.opt公費給付有.PerformClick()
+                    Pump()
+                    Global.VALLATO.My.MyProject.Forms.公費給付適用区分.btn保険優先公費一覧.PerformClick()
+                    Global.VALLATO.My.MyProject.Forms.保険優先公費一覧.btn戻る.PerformClick()
+                    Pump()
+                Next
+                Assert.Empty(Messages)
+                Assert.Equal(95.0, 公費給付(2).公費給付率1)
+                t = New 介護給付費請求業務_H27FYTrialDataSet.公費給付DataTable
+                Call New 公費給付TableAdapter().Fill(t)
+                Assert.Equal(100.0, t.Single(Function(x) x.整理番号 = 2 AndAlso x.実施年月 = "H27.07").公費給付率1)
+            End Sub)
+    End Sub
+
     ''' <summary>利用者登録 → 公費 numbers → Enter on 公費日数の割合1, or a click on 公費給付有 (登録2 saves 共通項目) → 適用区分 → 保険優先公費一覧 → 戻る.</summary>
     Private Shared Function 公費を適用区分から保存する(Optional ByVal 有を押す As Boolean = False) As 利用者登録
         利用者がいる(2, "短期入所療養介護(介護老人保健施設)", "221111")
