@@ -443,6 +443,54 @@ Public Class 利用者登録Tests
     End Sub
 
     <Fact>
+    Public Sub 大正の一桁の月をスラッシュで打った生年月日でも年齢が出て開き直しても出る()
+        Run(Sub()
+                Dim f = 利用者登録を開く()
+                一人登録する(f, "山田太郎", "訪問介護", "男", "0000000001", 25, 5)
+                OnDialog(Sub(d) CType(d, BirthdayDialog).Cancel_Button.PerformClick())
+                日付欄に入る(f.txt生年月日)
+                f.txt生年月日.Text = "T12/3/05"
+                起こす(f.txt生年月日, "OnLeave", EventArgs.Empty)
+                Assert.Equal(満年齢(#3/5/1923#), f.lbl年齢.Text)
+                ' saved by a click on the insurer list (登録1)
+                f.TabControl1.SelectedIndex = 3
+                Pump()
+                起こす(f.ComboBox1, "OnClick", EventArgs.Empty)
+                Pump()
+            End Sub)
+        Dim g = 閉じて開き直す()
+        Run(Sub()
+                Assert.Equal("T12/3/05", g.txt生年月日.Text)
+                Assert.Equal(満年齢(#3/5/1923#).Replace(" ", ""), g.lbl年齢.Text.Replace(" ", ""))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 特定入所者介護を選ぶと月の記録にそのコードが並ぶ()
+        Run(Sub()
+                Dim f = 利用者登録を開く()
+                f.rdb介護給付.PerformClick()
+                介護の種類を選ぶ(f, "特定入所者介護")
+                Dim follow = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+                Assert.True(follow.tgl特定入所者介護.Checked)
+                Assert.Equal("591511", follow.DataGridView1.Rows(0).Cells(0).Value.ToString())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 施設の種類を選ぶと公費の食事提供の欄が出る()
+        Run(Sub()
+                Dim f = 利用者登録を開く()
+                f.rdb介護給付.PerformClick()
+                介護の種類を選ぶ(f, "介護老人福祉施設")
+                Assert.True(f.txt公費1対象食事提供延べ日数.Visible)
+                Assert.True(f.txt公費1食事提供請求額.Visible)
+                介護の種類を選ぶ(f, "訪問介護")
+                Assert.False(f.txt公費1対象食事提供延べ日数.Visible)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 登録抹消は体験版の案内だけで記録は消えない()
         Run(Sub()
                 Dim f = 利用者登録を開く()
