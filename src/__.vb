@@ -135,36 +135,40 @@ Partial Module 保存
                             cn1.Open()
 
                             If 利用者登録.txt公費1給付率.Text <> "" Then
-                                cmd11.CommandText = "UPDATE 公費給付 SET 公費給付率１ ='" & Val(利用者登録.txt公費1給付率.Text) * 100 & _
-                                                       "' WHERE 整理番号 =?"
+                                cmd11.CommandText = "UPDATE 公費給付 SET 公費給付率1 ='" & Val(利用者登録.txt公費1給付率.Text) * 100 & _
+                                                       "' WHERE 整理番号 =? AND 実施年月 =?"
                                 cmd11.Parameters.Clear()
                                 ' CInt throws on a blank or non-numeric 整理番号. The Catch below
                                 ' reports it and no further UPDATE runs.
                                 cmd11.Parameters.AddWithValue("@整理番号", CInt(利用者登録.txt整理番号.Text))
+                                cmd11.Parameters.AddWithValue("@実施年月", 利用者登録.cbo実施年月.Text)
                                 cmd11.ExecuteNonQuery()
                             End If
                             If 利用者登録.txt公費2給付率.Text <> "" Then
-                                cmd11.CommandText = "UPDATE 公費給付 SET 公費給付率２ ='" & Val(利用者登録.txt公費2給付率.Text) * 100 & _
-                                                      "' WHERE 整理番号 =?"
+                                cmd11.CommandText = "UPDATE 公費給付 SET 公費給付率2 ='" & Val(利用者登録.txt公費2給付率.Text) * 100 & _
+                                                      "' WHERE 整理番号 =? AND 実施年月 =?"
                                 cmd11.Parameters.Clear()
                                 cmd11.Parameters.AddWithValue("@整理番号", CInt(利用者登録.txt整理番号.Text))
+                                cmd11.Parameters.AddWithValue("@実施年月", 利用者登録.cbo実施年月.Text)
                                 cmd11.ExecuteNonQuery()
                             End If
 
                             If 利用者登録.txt公費3給付率.Text <> "" Then
                                 cmd11.CommandText = "UPDATE 公費給付 SET 公費給付率3 ='" & Val(利用者登録.txt公費3給付率.Text) * 100 & _
-                                                       "' WHERE 整理番号 =?"
+                                                       "' WHERE 整理番号 =? AND 実施年月 =?"
                                 cmd11.Parameters.Clear()
                                 cmd11.Parameters.AddWithValue("@整理番号", CInt(利用者登録.txt整理番号.Text))
+                                cmd11.Parameters.AddWithValue("@実施年月", 利用者登録.cbo実施年月.Text)
                                 cmd11.ExecuteNonQuery()
                             End If
                             ' The parameters are added in placeholder order: 実施年月 first, then
-                            ' 整理番号.
+                            ' 整理番号 and the month's 実施年月, so other months' rows stay.
                             cmd11.CommandText = "UPDATE 公費給付 SET 実施年月 =?" & _
-                                                       " WHERE 整理番号 =?"
+                                                       " WHERE 整理番号 =? AND 実施年月 =?"
                             cmd11.Parameters.Clear()
                             cmd11.Parameters.AddWithValue("@実施年月", 利用者登録.cbo実施年月.Text)
                             cmd11.Parameters.AddWithValue("@整理番号", CInt(利用者登録.txt整理番号.Text))
+                            cmd11.Parameters.AddWithValue("@実施年月", 利用者登録.cbo実施年月.Text)
                             cmd11.ExecuteNonQuery()
 
                             ' With 公費 the two numbers are written and the 介護券 service flags are left as they are.
