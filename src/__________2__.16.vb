@@ -57,6 +57,7 @@ Partial Module 帳票様式第五複数公費2作成
         ' A new hidden Excel instance is started, so the ActiveWorkbook used at save time is the
         ' one opened here.
         xlApp = New Excel.Application
+        Try
         xlBooks = xlApp.Workbooks
         xlFileName = "C:\介護給付費請求業務体験版\居宅サービス介護給付費明細書（様式第五複数公費）.xltx"
         xlBook = xlBooks.Open(xlFileName, , False)
@@ -66,6 +67,7 @@ Partial Module 帳票様式第五複数公費2作成
         xlApp.Visible = False
         cn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         cn.Open()
+        Try
         提供サービス_実績フォロー.ToolStripProgressBar1.Visible = True
         ' OLE DB binds the ? placeholders by position, not by name, so the two AddWithValue calls
         ' must stay in the same order as the placeholders in the WHERE clause.
@@ -76,6 +78,9 @@ Partial Module 帳票様式第五複数公費2作成
         da.SelectCommand.Parameters.AddWithValue("@整理番号", Val(提供サービス_実績フォロー.txt整理番号.Text))
         dt = New DataTable
         da.Fill(dt)
+        Finally
+            cn.Close()
+        End Try
 
         ' Every read below uses dt(0), so at least one row must match the month and number. With
         ' no match, indexing the first row throws before anything is saved. A DBNull field becomes
@@ -476,6 +481,11 @@ Partial Module 帳票様式第五複数公費2作成
             xlApp.ActiveWorkbook.Close(saveChanges:=True)     ' ワークブックを保存して閉じる
         End If
         xlApp.DisplayAlerts = True
+        Finally
+            xlApp.DisplayAlerts = False
+            xlApp.Quit()
+            MRComObject(xlApp)
+        End Try
 
     End Sub
 
