@@ -24,6 +24,7 @@ Partial Module 帳票様式第五複数公費3作成
         End If
 
         appXls = New Microsoft.Office.Interop.Excel.Application()
+        Try
         bookSheets = appXls.Workbooks
         path = "C:\介護給付費請求業務体験版\居宅サービス介護給付費明細書（様式第五複数公費1）.xltx"
         ' The template file itself is opened, not added as a new workbook. It stays unchanged only
@@ -46,6 +47,7 @@ Partial Module 帳票様式第五複数公費3作成
         ' first access throws before anything is written.
         Dim dt As New System.Data.DataTable
         cm.Fill(dt)
+        cn.Close()
 
         ' Each page sits 61 rows below the previous one, so page i starts at row 3 + 61*(i-1). For
         ' example, row 3 maps to 3, 64 and 125 on pages 1 to 3.
@@ -429,7 +431,7 @@ Partial Module 帳票様式第五複数公費3作成
         ' Saving and closing happen only when Excel reports version 12 or later. ActiveWorkbook is
         ' the workbook opened above, since no other workbook is opened in this instance.
         If appXls.Version >= 12 Then
-            appXls.ActiveWorkbook.SaveAs(System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\居宅サービス介護給付費明細書（様式第五複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx", FileFormat:=XlFileFormat.xlExcel8)
+            appXls.ActiveWorkbook.SaveAs(System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\居宅サービス介護給付費明細書（様式第五複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx", FileFormat:=XlFileFormat.xlOpenXMLWorkbook)
             提供サービス_実績フォロー.Cursor = Cursors.Default
             ' After SaveAs the workbook points at the new path, so Close(True) writes to the copy
             ' in My Documents, not to the template.
@@ -437,6 +439,11 @@ Partial Module 帳票様式第五複数公費3作成
 
         End If
         appXls.DisplayAlerts = True
+        Finally
+            appXls.DisplayAlerts = False
+            appXls.Quit()
+            MRComObject(appXls)
+        End Try
 
     End Sub
 
