@@ -52,6 +52,7 @@ Partial Module 帳票様式第五複数公費3作成
         ' Everything below reads dt(0), so at least one matching row is required. An empty result
         ' makes the first dt(0) access throw.
         da.Fill(dt)
+        cn.Close()
 
         With xlSheet
 

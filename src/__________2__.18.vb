@@ -50,6 +50,7 @@ Partial Module 帳票様式第五複数公費2作成
         ' Everything below reads only the first row of dt, so a record for this month and number
         ' must exist.
         da.Fill(Dt)
+        cnDB.Close()
 
 
         WS分1 = xlSheet

@@ -34,6 +34,7 @@ Partial Module 帳票様式第五複数公費2作成
         ' any further rows for the same month and number are ignored.
         Dim DataTable = New DataTable
         DataAdapter.Fill(DataTable)
+        db.Close()
 
         Dim xlWorkSheet As Microsoft.Office.Interop.Excel.Worksheet = xlWorkSheet1
 

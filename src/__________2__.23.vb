@@ -59,6 +59,7 @@ Partial Module 帳票様式第十複数公費2作成
         Dim dt1 As New DataTable
         '       ■■選択したデータベースからデータテーブル dt1にデータを抽出
         sda1.Fill(dt1)
+        scn.Close()
 
         ' ■■             Excelにデータをエクスポート
         With xlSheet

@@ -55,6 +55,7 @@ Partial Module 帳票様式第十複数公費2作成
         ds = New DataTable
 
         da.Fill(ds)
+        cn.Close()
 
         With MySheet
 

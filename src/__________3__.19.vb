@@ -56,6 +56,7 @@ Partial Module 帳票様式第五複数公費3作成
 
         'データをセットしたアダプタをデータテーブルに送る
         My_Adapter.Fill(My_DataTable)
+        My_Conn.Close()
 
         'DataGridViewへの読込み
         With exSheet

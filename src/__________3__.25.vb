@@ -56,6 +56,7 @@ Partial Module 帳票様式第十複数公費3作成
         ' Only the first row of the result is read below; any further rows with the same month and
         ' number are ignored.
         da.Fill(dt)
+        cn.Close()
         ''--帳票出力
         With xlSheet
             ' The sheet holds three copies of the form stacked 58 rows apart, and i selects the

@@ -60,6 +60,7 @@ Partial Module 帳票様式第十複数公費3作成
 
         dt = New DataTable
         da.Fill(dt)
+        cn.Close()
         '他の用紙
         With Sheet
 

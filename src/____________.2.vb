@@ -69,6 +69,7 @@ Partial Module 帳票様式第十複数公費2作成
         db2.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
         dt2 = New DataTable
         db2.Fill(dt2)
+        db.Close()
         ' The sheet holds two copies of the form, one per public fund. Each For loop below
         ' runs 1 To 2 over the copies. Copy 2 sits 58 rows below copy 1, and its ovals sit 771
         ' points lower. Any cell or shape added for copy 1 needs the same offset for copy 2.

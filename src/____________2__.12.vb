@@ -69,6 +69,7 @@ Partial Module 帳票様式第五の二複数公費2作成
         ' The query has no ORDER BY, so when several rows match, dt(0) is whichever row the
         ' provider returns first.
         ad.Fill(dt)
+        cnn.Close()
 
         '請求年月－年
         For r1 = 1 To 2

@@ -40,6 +40,7 @@ Partial Module 帳票様式第五の二複数公費2作成
         Dim 様式データテーブル As New DataTable
         'データセット作成
         da.Fill(様式データテーブル)
+        Con.Close()
 
         Dim mei As Integer
         Dim fNum As Integer

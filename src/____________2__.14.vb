@@ -64,6 +64,7 @@ Partial Module 帳票様式第五の二複数公費2作成
         MSTtable = New DataTable()
 
         dbAdapter.Fill(MSTtable)
+        dBConn.Close()
 
 
         'データテーブルの作成 

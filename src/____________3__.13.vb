@@ -58,6 +58,7 @@ Partial Module 帳票様式第五の二複数公費3作成
         ' Every read below uses dt(0). If no row matches, the first access raises an
         ' IndexOutOfRange error.
         da.Fill(dt)
+        con.Close()
 
         With SHT
 

@@ -52,6 +52,7 @@ Partial Module 帳票様式第五の二複数公費3作成
         ' Every read below goes to ds(0), so the query must return at least one row. When several
         ' rows share the month and number, only the first is used.
         da.Fill(ds)
+        Connect.Close()
         With xlSheet
             ' The sheet holds three copies of the same block, 62 rows apart, and i picks the copy.
             ' 保険分1 goes to rows 53, 115 and 177. The row numbers here and in the loop over c must

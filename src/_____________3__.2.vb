@@ -56,6 +56,7 @@ Partial Module 帳票様式第五の二複数公費3作成
         ' The rows are looked up by month and 整理番号, both read from the same form that supplies the
         ' grid.
         ad.Fill(dt)
+        cn.Close()
         '''''''''''''''''''''''''''''''''''''''''''''''''''''１公費目'''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
 
         With objectSheet1
