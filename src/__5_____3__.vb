@@ -527,6 +527,8 @@ Partial Module 帳票様式第五複数公費3作成
         End If
         ' Alerts are restored after the save so later use of this Excel instance prompts as usual.
         xlApp.DisplayAlerts = True
+        xlApp.Quit()
+        MRComObject(xlApp)
     End Sub
 
 End Module

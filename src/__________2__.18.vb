@@ -447,6 +447,8 @@ Partial Module 帳票様式第五複数公費2作成
         ' Alerts are turned back on only after the save and close are done, so they never prompt
         ' during the overwrite.
         xlApp.DisplayAlerts = True
+        xlApp.Quit()
+        MRComObject(xlApp)
 
     End Sub
 

@@ -371,6 +371,8 @@ Partial Module 帳票様式第十複数公費2作成
         ' Alerts are turned back on in this instance only after the save and close. This keeps the
         ' overwrite prompt suppressed only for this save.
         xlApp.DisplayAlerts = True
+        xlApp.Quit()
+        MRComObject(xlApp)
 
     End Sub
 

@@ -490,6 +490,8 @@ Partial Module 帳票様式第五複数公費3作成
             xlApp.ActiveWorkbook.Close(True)
         End If
         xlApp.DisplayAlerts = True
+        xlApp.Quit()
+        MRComObject(xlApp)
 
     End Sub
 

@@ -312,6 +312,8 @@ Partial Module 帳票様式第十複数公費3作成
         End If
         ' Turns alert prompts back on for this Excel instance.
         xlApp.DisplayAlerts = True
+        xlApp.Quit()
+        MRComObject(xlApp)
 
     End Sub
 

@@ -706,6 +706,8 @@ Partial Module 帳票様式第十複数公費2作成
             appXls.ActiveWorkbook.Close(True)
         End If
         appXls.DisplayAlerts = True
+        appXls.Quit()
+        MRComObject(appXls)
 
     End Sub
 End Module

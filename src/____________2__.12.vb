@@ -775,6 +775,8 @@ Partial Module 帳票様式第五の二複数公費2作成
 
         ' MEMO:実行・更新ステータスを回復（ポップアップ制御）
         App.DisplayAlerts = True
+        App.Quit()
+        MRComObject(App)
     End Sub
 
 End Module

@@ -368,6 +368,8 @@ Partial Module 帳票様式第五の二複数公費2作成
 
         End If
         xlExcel.DisplayAlerts = True
+        xlExcel.Quit()
+        MRComObject(xlExcel)
 
     End Sub
 End Module

@@ -599,6 +599,8 @@ Partial Module 帳票様式第五の二複数公費3作成
             エクセルプログラム.ActiveWorkbook.Close(SaveChanges:=True)
         End If
         エクセルプログラム.DisplayAlerts = True
+        エクセルプログラム.Quit()
+        MRComObject(エクセルプログラム)
 
     End Sub
 

@@ -306,6 +306,8 @@ Partial Module 帳票様式第五の二複数公費3作成
             CType(xlApp.ActiveWorkbook, Microsoft.Office.Interop.Excel._Workbook).Close(True)
         End If
         xlApp.DisplayAlerts = True
+        xlApp.Quit()
+        MRComObject(xlApp)
 
     End Sub
 End Module
