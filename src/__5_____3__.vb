@@ -515,9 +515,9 @@ Partial Module 帳票様式第五複数公費3作成
         If xlApp.Version >= 12 Then
             ' The copy goes to the user's Documents folder under the same name as the source file.
             strFilePass = System.Environment.GetFolderPath(System.Environment.SpecialFolder.MyDocuments) + "\居宅サービス介護給付費明細書（様式第五複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
-            ' The value 56 passed as the file format is the same number as the xlExcel8 constant
-            ' above.
-            xlApp.ActiveWorkbook.SaveAs(strFilePass, 56)    'xlExcel8
+            ' The value 51 passed as the file format is xlOpenXMLWorkbook, the .xlsx format the
+            ' name ends in.
+            xlApp.ActiveWorkbook.SaveAs(strFilePass, 51)    'xlOpenXMLWorkbook
             '名前をつけて保存
 
             提供サービス_実績フォロー.Cursor = Cursors.Default

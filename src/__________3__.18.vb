@@ -480,7 +480,7 @@ Partial Module 帳票様式第五複数公費3作成
         If xlApp.Version >= 12 Then
             ' SaveAs writes the file back to the user's Documents folder under the name it was
             ' opened from.
-            xlApp.ActiveWorkbook.SaveAs(Environment.GetFolderPath(System.Environment.SpecialFolder.MyDocuments) & "\居宅サービス介護給付費明細書（様式第五複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx", Excel.XlFileFormat.xlExcel8)
+            xlApp.ActiveWorkbook.SaveAs(Environment.GetFolderPath(System.Environment.SpecialFolder.MyDocuments) & "\居宅サービス介護給付費明細書（様式第五複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx", Excel.XlFileFormat.xlOpenXMLWorkbook)
 
             'カーソルをビジー状態から元に戻す
             提供サービス_実績フォロー.Cursor = Cursors.Default
