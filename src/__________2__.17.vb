@@ -341,11 +341,11 @@ Partial Module 帳票様式第五複数公費2作成
                 .Cells(39 + (61 * (i - 1)), 62) = IIf(IsDBNull(dtb(0).Item("保険分単位数5").ToString), "", dtb(0).Item("保険分単位数5").ToString) '保険分単位数5
                 ' Same order rule as the 単位数 columns: the insurance-portion units are written
                 ' first, then blanked when zero.
-                If dtb(0).Item("保険分単位数1").ToString = 0 Then .Cells(35 + (61 * (i - 1)), 62) = "" '保険分単位数1がゼロ時白紙作成
-                If dtb(0).Item("保険分単位数2").ToString = 0 Then .Cells(36 + (61 * (i - 1)), 62) = "" '保険分単位数2がゼロ時白紙作成
-                If dtb(0).Item("保険分単位数3").ToString = 0 Then .Cells(37 + (61 * (i - 1)), 62) = "" '保険分単位数3がゼロ時白紙作成
-                If dtb(0).Item("保険分単位数4").ToString = 0 Then .Cells(38 + (61 * (i - 1)), 62) = "" '保険分単位数4がゼロ時白紙作成
-                If dtb(0).Item("保険分単位数5").ToString = 0 Then .Cells(39 + (61 * (i - 1)), 62) = "" '保険分単位数5がゼロ時白紙作成
+                If Val(dtb(0).Item("保険分単位数1").ToString) = 0 Then .Cells(35 + (61 * (i - 1)), 62) = "" '保険分単位数1がゼロ時白紙作成
+                If Val(dtb(0).Item("保険分単位数2").ToString) = 0 Then .Cells(36 + (61 * (i - 1)), 62) = "" '保険分単位数2がゼロ時白紙作成
+                If Val(dtb(0).Item("保険分単位数3").ToString) = 0 Then .Cells(37 + (61 * (i - 1)), 62) = "" '保険分単位数3がゼロ時白紙作成
+                If Val(dtb(0).Item("保険分単位数4").ToString) = 0 Then .Cells(38 + (61 * (i - 1)), 62) = "" '保険分単位数4がゼロ時白紙作成
+                If Val(dtb(0).Item("保険分単位数5").ToString) = 0 Then .Cells(39 + (61 * (i - 1)), 62) = "" '保険分単位数5がゼロ時白紙作成
             Next i
 
         End With
