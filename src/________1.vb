@@ -30,6 +30,7 @@ Partial Module 帳票様式第九複数公費3作成
         ' This starts a separate Excel instance, which stays hidden. A dialog raised there would
         ' wait unseen, which is why alerts are turned off before saving.
         Dim xlsApp As New Microsoft.Office.Interop.Excel.Application
+        Try
         Dim xlsBooks As Microsoft.Office.Interop.Excel.Workbooks
         Dim xlsBook As Microsoft.Office.Interop.Excel.Workbook
         Dim strfullPath As String
@@ -80,6 +81,7 @@ Partial Module 帳票様式第九複数公費3作成
         MyDataTable2 = New DataTable()
 
         MySelectCommand2.Fill(MyDataTable2)
+        datBase.Close()
 
         ' Every read below uses MyDataTable(0). With no 様式第九 row for this month and number, the
         ' first access raises an error.
@@ -157,7 +159,7 @@ Partial Module 帳票様式第九複数公費3作成
                     End If
                 End If
                 If 印字位置 = 2 Then
-                    If 利用者登録.txt公費1受給者番号.Text <> "" Then
+                    If 利用者登録.txt公費2受給者番号.Text <> "" Then
                         xlsSheet.Cells(4 + (61 * (印字位置 - 1)), 24) = IIf(IsDBNull(MyDataTable(0).Item("公費2受給者番号").ToString) = True, "", Microsoft.VisualBasic.Left(MyDataTable(0).Item("公費2受給者番号").ToString, 1))
                         xlsSheet.Cells(4 + (61 * (印字位置 - 1)), 29) = IIf(IsDBNull(MyDataTable(0).Item("公費2受給者番号").ToString) = True, "", Mid(MyDataTable(0).Item("公費2受給者番号").ToString, 2, 1))
                         xlsSheet.Cells(4 + (61 * (印字位置 - 1)), 34) = IIf(IsDBNull(MyDataTable(0).Item("公費2受給者番号").ToString) = True, "", Mid(MyDataTable(0).Item("公費2受給者番号").ToString, 3, 1))
@@ -168,7 +170,7 @@ Partial Module 帳票様式第九複数公費3作成
                     End If
                 End If
                 If 印字位置 = 3 Then
-                    If 利用者登録.txt公費1受給者番号.Text <> "" Then
+                    If 利用者登録.txt公費3受給者番号.Text <> "" Then
                         xlsSheet.Cells(4 + (61 * (印字位置 - 1)), 24) = IIf(IsDBNull(MyDataTable(0).Item("公費3受給者番号").ToString) = True, "", Microsoft.VisualBasic.Left(MyDataTable(0).Item("公費3受給者番号").ToString, 1))
                         xlsSheet.Cells(4 + (61 * (印字位置 - 1)), 29) = IIf(IsDBNull(MyDataTable(0).Item("公費3受給者番号").ToString) = True, "", Mid(MyDataTable(0).Item("公費3受給者番号").ToString, 2, 1))
                         xlsSheet.Cells(4 + (61 * (印字位置 - 1)), 34) = IIf(IsDBNull(MyDataTable(0).Item("公費3受給者番号").ToString) = True, "", Mid(MyDataTable(0).Item("公費3受給者番号").ToString, 3, 1))
@@ -549,7 +551,7 @@ Partial Module 帳票様式第九複数公費3作成
             Next 印字位置
 
             For 印字位置 = 1 To 3
-                If Not IsDBNull(MyDataTable(0).Item("単位数合計公費分").ToString) Then
+                If Not IsDBNull(MyDataTable(0).Item("単位数合計公費分")) Then
                     ' The public-fund unit total uses the same six-box right alignment, at columns
                     ' 55 to 80.
                     xlsSheet.Cells(48 + (61 * (印字位置 - 1)), 55) = IIf(Microsoft.VisualBasic.Len(MyDataTable(0).Item("単位数合計公費分").ToString) = 6, Microsoft.VisualBasic.Left(MyDataTable(0).Item("単位数合計公費分").ToString, 1), "")
@@ -688,10 +690,10 @@ Partial Module 帳票様式第九複数公費3作成
                     ' rate − the larger of the insurance and fund 1 rates) / 100, truncated by Int,
                     ' minus 利用者負担額公費分. For example, 10000 units at 10.9 with rates 100 and 90
                     ' (fund 1 without a rate) gives Int(10000 × 10.9 × 10 / 100) = 10900, and with a
-                    ' charge of 0 the boxes read 1,0,9,0,0; after a fund 1 of 100 it is 0. The
-                    ' string columns are converted to numbers at run time, so an empty or
-                    ' non-numeric value in any of them raises an error here.
-                    wk請求額保険外公費1 = Int(MyDataTable(0).Item("単位数合計公費分").ToString * MyDataTable(0).Item("単位数単価保険分").ToString * (Val(MyDataTable(0).Item("公費2給付率").ToString) - Math.Max(Val(MyDataTable(0).Item("保険給付率").ToString), Val(MyDataTable(0).Item("公費1給付率").ToString))) / 100) - MyDataTable(0).Item("利用者負担額公費分").ToString
+                    ' charge of 0 the boxes read 1,0,9,0,0; after a fund 1 of 100 it is 0. A
+                    ' blank unit total counts as 0; the other string columns are converted to
+                    ' numbers at run time, so an empty or non-numeric value in them raises an error.
+                    wk請求額保険外公費1 = Int(Val(MyDataTable(0).Item("単位数合計公費分").ToString) * MyDataTable(0).Item("単位数単価保険分").ToString * (Val(MyDataTable(0).Item("公費2給付率").ToString) - Math.Max(Val(MyDataTable(0).Item("保険給付率").ToString), Val(MyDataTable(0).Item("公費1給付率").ToString))) / 100) - MyDataTable(0).Item("利用者負担額公費分").ToString
                     ' This uses the same right-aligned six-box layout as the stored amounts, with
                     ' the length taken from CStr of the result. A negative result keeps its minus
                     ' sign as the first character, and that sign occupies a box.
@@ -725,6 +727,13 @@ Partial Module 帳票様式第九複数公費3作成
         End If
 
         xlsApp.DisplayAlerts = True
+
+        Finally
+            xlsApp.DisplayAlerts = False
+            xlsApp.Quit()
+            MRComObject(xlsApp)
+            GC.Collect()
+        End Try
 
     End Sub
 
