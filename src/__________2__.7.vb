@@ -65,6 +65,7 @@ Partial Module 帳票様式第九複数公費2作成
         ' Only the first returned row is used, and any further rows are ignored. With no matching
         ' row, the first read below fails before any cell is written.
         da.Fill(dt)
+        cnn.Close()
 
         With Sheet1
             ' Each pass writes one full copy of the statement block. The second copy sits 61 rows
@@ -111,7 +112,7 @@ Partial Module 帳票様式第九複数公費2作成
                     .Cells(56 + 61 * (k - 1), 37) = Right(dt(0)("サービスコード2").ToString, 1)
                 End If
 
-                If Not IsDBNull(dt(0)("費用単価1").ToString) Then
+                If Not IsDBNull(dt(0)("費用単価1")) Then
 
                     ' The four-digit unit price is right-aligned across columns 40, 43, 46 and 49.
                     ' The string length decides where the first digit lands, and unused leading
@@ -132,7 +133,7 @@ Partial Module 帳票様式第九複数公費2作成
                 End If
 
                 ' Row 56 repeats the unit-price layout for the second service line.
-                If Not IsDBNull(dt(0)("費用単価2").ToString) Then
+                If Not IsDBNull(dt(0)("費用単価2")) Then
 
                     .Cells(56 + 61 * (k - 1), 40) = IIf(Len(dt(0)("費用単価2").ToString) = 4, Left(dt(0)("費用単価2").ToString, 1), "")
 
@@ -355,12 +356,12 @@ Partial Module 帳票様式第九複数公費2作成
 
                 .Cells(55 + 61 * (k - 1), 121) = IIf(Len(dt(0)("公費分1").ToString) = 6, Mid(dt(0)("公費分1").ToString, 4, 1), _
                                                            IIf(Len(dt(0)("公費分1").ToString) = 5, Mid(dt(0)("公費分1").ToString, 3, 1), _
-                                                               IIf(Len(dt(0)("公費分1").ToString) = 5, Mid(dt(0)("公費分1").ToString, 2, 1), _
+                                                               IIf(Len(dt(0)("公費分1").ToString) = 4, Mid(dt(0)("公費分1").ToString, 2, 1), _
                                                                    IIf(Len(dt(0)("公費分1").ToString) = 3, Left(dt(0)("公費分1").ToString, 1), ""))))
 
                 .Cells(55 + 61 * (k - 1), 124) = IIf(Len(dt(0)("公費分1").ToString) = 6, Mid(dt(0)("公費分1").ToString, 5, 1), _
                                                            IIf(Len(dt(0)("公費分1").ToString) = 5, Mid(dt(0)("公費分1").ToString, 4, 1), _
-                                                               IIf(Len(dt(0)("公費分1").ToString) = 5, Mid(dt(0)("公費分1").ToString, 3, 1), _
+                                                               IIf(Len(dt(0)("公費分1").ToString) = 4, Mid(dt(0)("公費分1").ToString, 3, 1), _
                                                                    IIf(Len(dt(0)("公費分1").ToString) = 3, Mid(dt(0)("公費分1").ToString, 2, 1), _
                                                                        IIf(Len(dt(0)("公費分1").ToString) = 2, Left(dt(0)("公費分1").ToString, 1), "")))))
 
@@ -376,12 +377,12 @@ Partial Module 帳票様式第九複数公費2作成
 
                 .Cells(56 + 61 * (k - 1), 121) = IIf(Len(dt(0)("公費分2").ToString) = 6, Mid(dt(0)("公費分2").ToString, 4, 1), _
                                                             IIf(Len(dt(0)("公費分2").ToString) = 5, Mid(dt(0)("公費分2").ToString, 3, 1), _
-                                                                IIf(Len(dt(0)("公費分2").ToString) = 5, Mid(dt(0)("公費分2").ToString, 2, 1), _
+                                                                IIf(Len(dt(0)("公費分2").ToString) = 4, Mid(dt(0)("公費分2").ToString, 2, 1), _
                                                                     IIf(Len(dt(0)("公費分2").ToString) = 3, Left(dt(0)("公費分2").ToString, 1), ""))))
 
                 .Cells(56 + 61 * (k - 1), 124) = IIf(Len(dt(0)("公費分2").ToString) = 6, Mid(dt(0)("公費分2").ToString, 5, 1), _
                                                            IIf(Len(dt(0)("公費分2").ToString) = 5, Mid(dt(0)("公費分2").ToString, 4, 1), _
-                                                               IIf(Len(dt(0)("公費分2").ToString) = 5, Mid(dt(0)("公費分2").ToString, 3, 1), _
+                                                               IIf(Len(dt(0)("公費分2").ToString) = 4, Mid(dt(0)("公費分2").ToString, 3, 1), _
                                                                    IIf(Len(dt(0)("公費分2").ToString) = 3, Mid(dt(0)("公費分2").ToString, 2, 1), _
                                                                        IIf(Len(dt(0)("公費分2").ToString) = 2, Left(dt(0)("公費分2").ToString, 1), "")))))
 
@@ -394,11 +395,11 @@ Partial Module 帳票様式第九複数公費2作成
                                                     IIf(Len(dt(0)("利用者負担額1").ToString) = 4, Left(dt(0)("利用者負担額1").ToString, 1), ""))
 
                 .Cells(55 + 61 * (k - 1), 136) = IIf(Len(dt(0)("利用者負担額1").ToString) = 5, Mid(dt(0)("利用者負担額1").ToString, 3, 1), _
-                                                         IIf(Len(dt(0)("利用者負担額1").ToString) = 5, Mid(dt(0)("利用者負担額1").ToString, 2, 1), _
+                                                         IIf(Len(dt(0)("利用者負担額1").ToString) = 4, Mid(dt(0)("利用者負担額1").ToString, 2, 1), _
                                                              IIf(Len(dt(0)("利用者負担額1").ToString) = 3, Left(dt(0)("利用者負担額1").ToString, 1), "")))
 
                 .Cells(55 + 61 * (k - 1), 139) = IIf(Len(dt(0)("利用者負担額1").ToString) = 5, Mid(dt(0)("利用者負担額1").ToString, 4, 1), _
-                                                           IIf(Len(dt(0)("利用者負担額1").ToString) = 5, Mid(dt(0)("利用者負担額1").ToString, 3, 1), _
+                                                           IIf(Len(dt(0)("利用者負担額1").ToString) = 4, Mid(dt(0)("利用者負担額1").ToString, 3, 1), _
                                                                IIf(Len(dt(0)("利用者負担額1").ToString) = 3, Mid(dt(0)("利用者負担額1").ToString, 2, 1), _
                                                                    IIf(Len(dt(0)("利用者負担額1").ToString) = 2, Left(dt(0)("利用者負担額1").ToString, 1), ""))))
 
@@ -409,11 +410,11 @@ Partial Module 帳票様式第九複数公費2作成
                                                         IIf(Len(dt(0)("利用者負担額2").ToString) = 4, Left(dt(0)("利用者負担額2").ToString, 1), ""))
 
                 .Cells(56 + 61 * (k - 1), 136) = IIf(Len(dt(0)("利用者負担額2").ToString) = 5, Mid(dt(0)("利用者負担額2").ToString, 3, 1), _
-                                                         IIf(Len(dt(0)("利用者負担額2").ToString) = 5, Mid(dt(0)("利用者負担額2").ToString, 2, 1), _
+                                                         IIf(Len(dt(0)("利用者負担額2").ToString) = 4, Mid(dt(0)("利用者負担額2").ToString, 2, 1), _
                                                              IIf(Len(dt(0)("利用者負担額2").ToString) = 3, Left(dt(0)("利用者負担額2").ToString, 1), "")))
 
                 .Cells(56 + 61 * (k - 1), 139) = IIf(Len(dt(0)("利用者負担額2").ToString) = 5, Mid(dt(0)("利用者負担額2").ToString, 4, 1), _
-                                                            IIf(Len(dt(0)("利用者負担額2").ToString) = 5, Mid(dt(0)("利用者負担額2").ToString, 3, 1), _
+                                                            IIf(Len(dt(0)("利用者負担額2").ToString) = 4, Mid(dt(0)("利用者負担額2").ToString, 3, 1), _
                                                                 IIf(Len(dt(0)("利用者負担額2").ToString) = 3, Mid(dt(0)("利用者負担額2").ToString, 2, 1), _
                                                                     IIf(Len(dt(0)("利用者負担額2").ToString) = 2, Left(dt(0)("利用者負担額2").ToString, 1), ""))))
 
@@ -433,12 +434,12 @@ Partial Module 帳票様式第九複数公費2作成
 
                 .Cells(57 + 61 * (k - 1), 79) = IIf(Len(dt(0)("費用額合計").ToString) = 6, Mid(dt(0)("費用額合計").ToString, 4, 1), _
                                                            IIf(Len(dt(0)("費用額合計").ToString) = 5, Mid(dt(0)("費用額合計").ToString, 3, 1), _
-                                                               IIf(Len(dt(0)("費用額合計").ToString) = 5, Mid(dt(0)("費用額合計").ToString, 2, 1), _
+                                                               IIf(Len(dt(0)("費用額合計").ToString) = 4, Mid(dt(0)("費用額合計").ToString, 2, 1), _
                                                                    IIf(Len(dt(0)("費用額合計").ToString) = 3, Left(dt(0)("費用額合計").ToString, 1), ""))))
 
                 .Cells(57 + 61 * (k - 1), 82) = IIf(Len(dt(0)("費用額合計").ToString) = 6, Mid(dt(0)("費用額合計").ToString, 5, 1), _
                                                            IIf(Len(dt(0)("費用額合計").ToString) = 5, Mid(dt(0)("費用額合計").ToString, 4, 1), _
-                                                               IIf(Len(dt(0)("費用額合計").ToString) = 5, Mid(dt(0)("費用額合計").ToString, 3, 1), _
+                                                               IIf(Len(dt(0)("費用額合計").ToString) = 4, Mid(dt(0)("費用額合計").ToString, 3, 1), _
                                                                    IIf(Len(dt(0)("費用額合計").ToString) = 3, Mid(dt(0)("費用額合計").ToString, 2, 1), _
                                                                        IIf(Len(dt(0)("費用額合計").ToString) = 2, Left(dt(0)("費用額合計").ToString, 1), "")))))
 
@@ -455,12 +456,12 @@ Partial Module 帳票様式第九複数公費2作成
 
                 .Cells(57 + 61 * (k - 1), 121) = IIf(Len(dt(0)("公費分合計").ToString) = 6, Mid(dt(0)("公費分合計").ToString, 4, 1), _
                                                               IIf(Len(dt(0)("公費分合計").ToString) = 5, Mid(dt(0)("公費分合計").ToString, 3, 1), _
-                                                                  IIf(Len(dt(0)("公費分合計").ToString) = 5, Mid(dt(0)("公費分合計").ToString, 2, 1), _
+                                                                  IIf(Len(dt(0)("公費分合計").ToString) = 4, Mid(dt(0)("公費分合計").ToString, 2, 1), _
                                                                       IIf(Len(dt(0)("公費分合計").ToString) = 3, Left(dt(0)("公費分合計").ToString, 1), ""))))
 
                 .Cells(57 + 61 * (k - 1), 124) = IIf(Len(dt(0)("公費分合計").ToString) = 6, Mid(dt(0)("公費分合計").ToString, 5, 1), _
                                                                 IIf(Len(dt(0)("公費分合計").ToString) = 5, Mid(dt(0)("公費分合計").ToString, 4, 1), _
-                                                                    IIf(Len(dt(0)("公費分合計").ToString) = 5, Mid(dt(0)("公費分合計").ToString, 3, 1), _
+                                                                    IIf(Len(dt(0)("公費分合計").ToString) = 4, Mid(dt(0)("公費分合計").ToString, 3, 1), _
                                                                         IIf(Len(dt(0)("公費分合計").ToString) = 3, Mid(dt(0)("公費分合計").ToString, 2, 1), _
                                                                             IIf(Len(dt(0)("公費分合計").ToString) = 2, Left(dt(0)("公費分合計").ToString, 1), "")))))
 
@@ -496,12 +497,12 @@ Partial Module 帳票様式第九複数公費2作成
 
                 .Cells(58 + 61 * (k - 1), 97) = IIf(Len(dt(0)("保険分請求額").ToString) = 6, Mid(dt(0)("保険分請求額").ToString, 4, 1), _
                                                                IIf(Len(dt(0)("保険分請求額").ToString) = 5, Mid(dt(0)("保険分請求額").ToString, 3, 1), _
-                                                                   IIf(Len(dt(0)("保険分請求額").ToString) = 5, Mid(dt(0)("保険分請求額").ToString, 2, 1), _
+                                                                   IIf(Len(dt(0)("保険分請求額").ToString) = 4, Mid(dt(0)("保険分請求額").ToString, 2, 1), _
                                                                        IIf(Len(dt(0)("保険分請求額").ToString) = 3, Left(dt(0)("保険分請求額").ToString, 1), ""))))
 
                 .Cells(58 + 61 * (k - 1), 100) = IIf(Len(dt(0)("保険分請求額").ToString) = 6, Mid(dt(0)("保険分請求額").ToString, 5, 1), _
                                                                IIf(Len(dt(0)("保険分請求額").ToString) = 5, Mid(dt(0)("保険分請求額").ToString, 4, 1), _
-                                                                   IIf(Len(dt(0)("保険分請求額").ToString) = 5, Mid(dt(0)("保険分請求額").ToString, 3, 1), _
+                                                                   IIf(Len(dt(0)("保険分請求額").ToString) = 4, Mid(dt(0)("保険分請求額").ToString, 3, 1), _
                                                                        IIf(Len(dt(0)("保険分請求額").ToString) = 3, Mid(dt(0)("保険分請求額").ToString, 2, 1), _
                                                                            IIf(Len(dt(0)("保険分請求額").ToString) = 2, Left(dt(0)("保険分請求額").ToString, 1), "")))))
 
@@ -518,12 +519,12 @@ Partial Module 帳票様式第九複数公費2作成
 
                 .Cells(58 + 61 * (k - 1), 121) = IIf(Len(dt(0)("公費分請求額").ToString) = 6, Mid(dt(0)("公費分請求額").ToString, 4, 1), _
                                                               IIf(Len(dt(0)("公費分請求額").ToString) = 5, Mid(dt(0)("公費分請求額").ToString, 3, 1), _
-                                                                  IIf(Len(dt(0)("公費分請求額").ToString) = 5, Mid(dt(0)("公費分請求額").ToString, 2, 1), _
+                                                                  IIf(Len(dt(0)("公費分請求額").ToString) = 4, Mid(dt(0)("公費分請求額").ToString, 2, 1), _
                                                                       IIf(Len(dt(0)("公費分請求額").ToString) = 3, Left(dt(0)("公費分請求額").ToString, 1), ""))))
 
                 .Cells(58 + 61 * (k - 1), 124) = IIf(Len(dt(0)("公費分請求額").ToString) = 6, Mid(dt(0)("公費分請求額").ToString, 5, 1), _
                                                                 IIf(Len(dt(0)("公費分請求額").ToString) = 5, Mid(dt(0)("公費分請求額").ToString, 4, 1), _
-                                                                    IIf(Len(dt(0)("公費分請求額").ToString) = 5, Mid(dt(0)("公費分請求額").ToString, 3, 1), _
+                                                                    IIf(Len(dt(0)("公費分請求額").ToString) = 4, Mid(dt(0)("公費分請求額").ToString, 3, 1), _
                                                                         IIf(Len(dt(0)("公費分請求額").ToString) = 3, Mid(dt(0)("公費分請求額").ToString, 2, 1), _
                                                                             IIf(Len(dt(0)("公費分請求額").ToString) = 2, Left(dt(0)("公費分請求額").ToString, 1), "")))))
 
