@@ -29,6 +29,7 @@ Partial Module 帳票様式第九複数公費2作成
         ' excelを開く
 
         ExcelApp = New excel.Application
+        Try
         wbs = ExcelApp.Workbooks
 
         ' The workbook must already exist in Documents, under a name built from the
@@ -654,6 +655,15 @@ Partial Module 帳票様式第九複数公費2作成
 
         ExcelApp.DisplayAlerts = True
 
+        Finally
+            ExcelApp.DisplayAlerts = False
+            MRComObject(Sheet1)
+            MRComObject(Sheet2)
+            MRComObject(BOOK)
+            MRComObject(wbs)
+            ExcelApp.Quit()
+            MRComObject(ExcelApp)
+        End Try
 
     End Sub
 

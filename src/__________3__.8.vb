@@ -21,6 +21,7 @@ Partial Module 帳票様式第九複数公費3作成
         Dim i, i1, i2, i3, i4 As Integer
         Dim strSavePath9 As String
 
+        Try
         books9 = excel9.Workbooks
 
         ' The template must already exist in Documents, under a name built from the
@@ -511,6 +512,16 @@ Partial Module 帳票様式第九複数公費3作成
             excel9.ActiveWorkbook.Close(True)
         End If
         excel9.DisplayAlerts = True
+
+        Finally
+            excel9.DisplayAlerts = False
+            MRComObject(ws9)
+            MRComObject(wss9)
+            MRComObject(book9)
+            MRComObject(books9)
+            excel9.Quit()
+            MRComObject(excel9)
+        End Try
 
     End Sub
 End Module
