@@ -474,11 +474,11 @@ Partial Module 帳票様式第九複数公費2作成
                                                                      IIf(Len(dt(0)("利用者負担額合計").ToString) = 4, Left(dt(0)("利用者負担額合計").ToString, 1), ""))
 
                 .Cells(57 + 61 * (k - 1), 136) = IIf(Len(dt(0)("利用者負担額合計").ToString) = 5, Mid(dt(0)("利用者負担額合計").ToString, 3, 1), _
-                                                                        IIf(Len(dt(0)("利用者負担額合計").ToString) = 5, Mid(dt(0)("利用者負担額合計").ToString, 2, 1), _
+                                                                        IIf(Len(dt(0)("利用者負担額合計").ToString) = 4, Mid(dt(0)("利用者負担額合計").ToString, 2, 1), _
                                                                             IIf(Len(dt(0)("利用者負担額合計").ToString) = 3, Left(dt(0)("利用者負担額合計").ToString, 1), "")))
 
                 .Cells(57 + 61 * (k - 1), 139) = IIf(Len(dt(0)("利用者負担額合計").ToString) = 5, Mid(dt(0)("利用者負担額合計").ToString, 4, 1), _
-                                                                       IIf(Len(dt(0)("利用者負担額合計").ToString) = 5, Mid(dt(0)("利用者負担額合計").ToString, 3, 1), _
+                                                                       IIf(Len(dt(0)("利用者負担額合計").ToString) = 4, Mid(dt(0)("利用者負担額合計").ToString, 3, 1), _
                                                                            IIf(Len(dt(0)("利用者負担額合計").ToString) = 3, Mid(dt(0)("利用者負担額合計").ToString, 2, 1), _
                                                                                IIf(Len(dt(0)("利用者負担額合計").ToString) = 2, Left(dt(0)("利用者負担額合計").ToString, 1), ""))))
 
@@ -539,11 +539,11 @@ Partial Module 帳票様式第九複数公費2作成
                                                                      IIf(Len(dt(0)("公費分本人負担月額").ToString) = 4, Left(dt(0)("公費分本人負担月額").ToString, 1), ""))
 
                 .Cells(59 + 61 * (k - 1), 136) = IIf(Len(dt(0)("公費分本人負担月額").ToString) = 5, Mid(dt(0)("公費分本人負担月額").ToString, 3, 1), _
-                                                                        IIf(Len(dt(0)("公費分本人負担月額").ToString) = 5, Mid(dt(0)("公費分本人負担月額").ToString, 2, 1), _
+                                                                        IIf(Len(dt(0)("公費分本人負担月額").ToString) = 4, Mid(dt(0)("公費分本人負担月額").ToString, 2, 1), _
                                                                             IIf(Len(dt(0)("公費分本人負担月額").ToString) = 3, Left(dt(0)("公費分本人負担月額").ToString, 1), "")))
 
                 .Cells(59 + 61 * (k - 1), 139) = IIf(Len(dt(0)("公費分本人負担月額").ToString) = 5, Mid(dt(0)("公費分本人負担月額").ToString, 4, 1), _
-                                                                       IIf(Len(dt(0)("公費分本人負担月額").ToString) = 5, Mid(dt(0)("公費分本人負担月額").ToString, 3, 1), _
+                                                                       IIf(Len(dt(0)("公費分本人負担月額").ToString) = 4, Mid(dt(0)("公費分本人負担月額").ToString, 3, 1), _
                                                                            IIf(Len(dt(0)("公費分本人負担月額").ToString) = 3, Mid(dt(0)("公費分本人負担月額").ToString, 2, 1), _
                                                                                IIf(Len(dt(0)("公費分本人負担月額").ToString) = 2, Left(dt(0)("公費分本人負担月額").ToString, 1), ""))))
 
