@@ -148,7 +148,7 @@ Partial Module 帳票様式第九複数公費2作成
                     .Cells(56 + 61 * (k - 1), 49) = IIf(dt(0)("費用単価2").ToString = 0, "", Right(dt(0)("費用単価2").ToString, 1))
                 End If
 
-                If Not IsDBNull(dt(0)("負担限度額1").ToString) Then
+                If Not IsDBNull(dt(0)("負担限度額1")) Then
 
                     ' The burden limit uses the same four-cell layout as the unit price, in
                     ' columns 52 to 61. For example, 392 gives blank, 3, 9, 2.
@@ -164,7 +164,7 @@ Partial Module 帳票様式第九複数公費2作成
                     .Cells(55 + 61 * (k - 1), 61) = IIf(dt(0)("負担限度額1").ToString = 0, "", Right(dt(0)("負担限度額1").ToString, 1))
                 End If
 
-                If Not IsDBNull(dt(0)("負担限度額2").ToString) Then
+                If Not IsDBNull(dt(0)("負担限度額2")) Then
                     .Cells(56 + 61 * (k - 1), 52) = IIf(Len(dt(0)("負担限度額2").ToString) = 4, Left(dt(0)("負担限度額2").ToString, 1), "")
                     .Cells(56 + 61 * (k - 1), 55) = IIf(Len(dt(0)("負担限度額2").ToString) = 4, Mid(dt(0)("負担限度額2").ToString, 2, 1), _
                                                         IIf(Len(dt(0)("負担限度額2").ToString) = 3, Left(dt(0)("負担限度額2").ToString, 1), ""))
@@ -175,7 +175,7 @@ Partial Module 帳票様式第九複数公費2作成
                     .Cells(56 + 61 * (k - 1), 61) = IIf(dt(0)("負担限度額2").ToString = 0, "", Right(dt(0)("負担限度額2").ToString, 1))
                 End If
 
-                If Not IsDBNull(dt(0)("日数1").ToString) Then
+                If Not IsDBNull(dt(0)("日数1")) Then
                     ' The day count takes two cells, columns 64 and 67. For example, 31 gives 3
                     ' and 1, 5 gives blank and 5, and 0 leaves both cells blank.
                     .Cells(55 + 61 * (k - 1), 64) = IIf(Len(dt(0)("日数1").ToString) = 2, Left(dt(0)("日数1").ToString, 1), "")
@@ -183,12 +183,12 @@ Partial Module 帳票様式第九複数公費2作成
                     .Cells(55 + 61 * (k - 1), 67) = IIf(dt(0)("日数1").ToString = 0, "", Right(dt(0)("日数1").ToString, 1))
                 End If
 
-                If Not IsDBNull(dt(0)("日数2").ToString) Then
+                If Not IsDBNull(dt(0)("日数2")) Then
                     .Cells(56 + 61 * (k - 1), 64) = IIf(Len(dt(0)("日数2").ToString) = 2, Left(dt(0)("日数2").ToString, 1), "")
                     .Cells(56 + 61 * (k - 1), 67) = IIf(dt(0)("日数2").ToString = 0, "", Right(dt(0)("日数2").ToString, 1))
                 End If
 
-                If Not IsDBNull(dt(0)("費用額1").ToString) Then
+                If Not IsDBNull(dt(0)("費用額1")) Then
                     ' The six-digit cost amount is spread over columns 70 to 85, three columns
                     ' apart, right-aligned by string length. For example, 123456 gives 1, 2, 3, 4,
                     ' 5, 6, and 45 gives four blanks followed by 4 and 5.
@@ -217,7 +217,7 @@ Partial Module 帳票様式第九複数公費2作成
 
                 ' Row 56 repeats the cost layout for the second service line. The clearing check
                 ' below treats it separately from row 55.
-                If Not IsDBNull(dt(0)("費用額2").ToString) Then
+                If Not IsDBNull(dt(0)("費用額2")) Then
                     .Cells(56 + 61 * (k - 1), 70) = IIf(Len(dt(0)("費用額2").ToString) = 6, Left(dt(0)("費用額2").ToString, 1), "")
 
                     .Cells(56 + 61 * (k - 1), 73) = IIf(Len(dt(0)("費用額2").ToString) = 6, Mid(dt(0)("費用額2").ToString, 2, 1), _
@@ -246,7 +246,7 @@ Partial Module 帳票様式第九複数公費2作成
                 ' cleared, so a zero amount prints as an empty row instead of a lone 0. Only the
                 ' first character is tested, so this relies on stored amounts carrying no leading
                 ' zeros.
-                If Left(dt(0)("費用額1").ToString, 1) = 0 Then
+                If Not IsDBNull(dt(0)("費用額1")) AndAlso Left(dt(0)("費用額1").ToString, 1) = 0 Then
                     .Cells(55 + 61 * (k - 1), 70) = ""
                     .Cells(55 + 61 * (k - 1), 73) = ""
                     .Cells(55 + 61 * (k - 1), 76) = ""
@@ -257,7 +257,7 @@ Partial Module 帳票様式第九複数公費2作成
 
                 ' The same clearing rule applies to the second service line on row 56. It is
                 ' checked on its own, so one line can be blank while the other is printed.
-                If Left(dt(0)("費用額2").ToString, 1) = 0 Then
+                If Not IsDBNull(dt(0)("費用額2")) AndAlso Left(dt(0)("費用額2").ToString, 1) = 0 Then
                     .Cells(56 + 61 * (k - 1), 70) = ""
                     .Cells(56 + 61 * (k - 1), 73) = ""
                     .Cells(56 + 61 * (k - 1), 76) = ""
@@ -269,7 +269,7 @@ Partial Module 帳票様式第九複数公費2作成
 
                 提供サービス_実績フォロー.ToolStripProgressBar1.Value = 70
 
-                If Not IsDBNull(dt(0)("保険分1").ToString) Then
+                If Not IsDBNull(dt(0)("保険分1")) Then
                     ' The insurance share uses the six-cell layout of the cost amount, shifted to
                     ' columns 88 to 103. For example, 123456 fills all six cells in order.
                     .Cells(55 + 61 * (k - 1), 88) = IIf(Len(dt(0)("保険分1").ToString) = 6, Left(dt(0)("保険分1").ToString, 1), "")
@@ -294,7 +294,7 @@ Partial Module 帳票様式第九複数公費2作成
 
                     .Cells(55 + 61 * (k - 1), 103) = IIf(dt(0)("保険分1").ToString = 0, "", Right(dt(0)("保険分1").ToString, 1))
                 End If
-                If Not IsDBNull(dt(0)("保険分2").ToString) Then
+                If Not IsDBNull(dt(0)("保険分2")) Then
                     .Cells(56 + 61 * (k - 1), 88) = IIf(Len(dt(0)("保険分2").ToString) = 6, Left(dt(0)("保険分2").ToString, 1), "")
                     .Cells(56 + 61 * (k - 1), 91) = IIf(Len(dt(0)("保険分2").ToString) = 6, Mid(dt(0)("保険分2").ToString, 2, 1), _
                                                         IIf(Len(dt(0)("保険分2").ToString) = 5, Left(dt(0)("保険分2").ToString, 1), ""))
@@ -319,7 +319,7 @@ Partial Module 帳票様式第九複数公費2作成
 
                 ' The insurance share of row 55 uses the same clearing rule as the cost amount. It
                 ' has to follow the digit writes above, or they would refill the cells.
-                If Left(dt(0)("保険分1").ToString, 1) = 0 Then
+                If Not IsDBNull(dt(0)("保険分1")) AndAlso Left(dt(0)("保険分1").ToString, 1) = 0 Then
                     .Cells(55 + 61 * (k - 1), 88) = ""
                     .Cells(55 + 61 * (k - 1), 91) = ""
                     .Cells(55 + 61 * (k - 1), 94) = ""
@@ -329,7 +329,7 @@ Partial Module 帳票様式第九複数公費2作成
                 End If
 
                 ' The same insurance-share clearing applies to row 56, independently of row 55.
-                If Left(dt(0)("保険分2").ToString, 1) = 0 Then
+                If Not IsDBNull(dt(0)("保険分2")) AndAlso Left(dt(0)("保険分2").ToString, 1) = 0 Then
                     .Cells(56 + 61 * (k - 1), 88) = ""
                     .Cells(56 + 61 * (k - 1), 91) = ""
                     .Cells(56 + 61 * (k - 1), 94) = ""

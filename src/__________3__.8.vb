@@ -223,7 +223,7 @@ Partial Module 帳票様式第九複数公費3作成
                     .Cells(56 + 61 * (i1 - 1), 85) = ""
                 End If
                 提供サービス_実績フォロー.ToolStripProgressBar1.Value = 70
-                If IsDBNull(dt3(0)("保険分1").ToString) = False Then
+                If IsDBNull(dt3(0)("保険分1")) = False Then
                     ' Same six-box layout, in columns 88 to 103.
                     .Cells(55 + 61 * (i1 - 1), 88) = IIf(Len(dt3(0)("保険分1").ToString) = 6, Left(dt3(0)("保険分1").ToString, 1), "")
                     .Cells(55 + 61 * (i1 - 1), 91) = IIf(Len(dt3(0)("保険分1").ToString) = 6, Mid(dt3(0)("保険分1").ToString, 2, 1), _
@@ -242,7 +242,7 @@ Partial Module 帳票様式第九複数公費3作成
                         IIf(Len(dt3(0)("保険分1").ToString) = 2, Left(dt3(0)("保険分1").ToString, 1), "")))))
                     .Cells(55 + 61 * (i1 - 1), 103) = IIf(dt3(0)("保険分1").ToString = 0, "", Right(dt3(0)("保険分1").ToString, 1))
                 End If
-                If IsDBNull(dt3(0)("保険分2").ToString) = False Then
+                If IsDBNull(dt3(0)("保険分2")) = False Then
                     .Cells(56 + 61 * (i1 - 1), 88) = IIf(Len(dt3(0)("保険分2").ToString) = 6, Left(dt3(0)("保険分2").ToString, 1), "")
                     .Cells(56 + 61 * (i1 - 1), 91) = IIf(Len(dt3(0)("保険分2").ToString) = 6, Mid(dt3(0)("保険分2").ToString, 2, 1), _
                         IIf(Len(dt3(0)("保険分2").ToString) = 5, Left(dt3(0)("保険分2").ToString, 1), ""))
@@ -260,7 +260,7 @@ Partial Module 帳票様式第九複数公費3作成
                         IIf(Len(dt3(0)("保険分2").ToString) = 2, Left(dt3(0)("保険分2").ToString, 1), "")))))
                     .Cells(56 + 61 * (i1 - 1), 103) = IIf(dt3(0)("保険分2").ToString = 0, "", Right(dt3(0)("保険分2").ToString, 1))
                 End If
-                If Left(dt3(0)("保険分1").ToString, 1) = 0 Then
+                If Not IsDBNull(dt3(0)("保険分1")) AndAlso Left(dt3(0)("保険分1").ToString, 1) = 0 Then
                     ' Same clearing as for 費用額, applied to the 保険分 boxes of each line. It must
                     ' stay after the 保険分 writes above.
                     .Cells(55 + 61 * (i1 - 1), 88) = ""
@@ -270,7 +270,7 @@ Partial Module 帳票様式第九複数公費3作成
                     .Cells(55 + 61 * (i1 - 1), 100) = ""
                     .Cells(55 + 61 * (i1 - 1), 103) = ""
                 End If
-                If Left(dt3(0)("保険分2").ToString, 1) = 0 Then
+                If Not IsDBNull(dt3(0)("保険分2")) AndAlso Left(dt3(0)("保険分2").ToString, 1) = 0 Then
                     .Cells(56 + 61 * (i1 - 1), 88) = ""
                     .Cells(56 + 61 * (i1 - 1), 91) = ""
                     .Cells(56 + 61 * (i1 - 1), 94) = ""
