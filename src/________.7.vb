@@ -103,6 +103,7 @@ Partial Module 帳票様式第九作成
         Adapter2.SelectCommand.Parameters.AddWithValue("整理番号", Val(提供サービス_実績フォロー.txt整理番号.Text))
         Dt2 = New DataTable
         Adapter2.Fill(Dt2)
+        DbConnection.Close()
 
         With EXWS1
 

@@ -169,6 +169,7 @@ Partial Module 帳票様式第九作成
             cmd2.SelectCommand.Parameters.AddWithValue("@整理番号", Val(提供サービス_実績フォロー.txt整理番号.Text))
             Dim dt2 As New DataTable
             cmd2.Fill(dt2)
+            cn.Close()
 
             ' This cell is written again below with 特定診療の内容, and that later value is what remains.
             .Cells(43, 16) = IIf(IsDBNull(dt2(0)("特定診療傷病名").ToString.ToString) = True, "", dt2(0)("特定診療傷病名").ToString.ToString)

@@ -33,6 +33,7 @@ Partial Module 帳票様式第九複数公費2作成
         oleDbda.SelectCommand.Parameters.AddWithValue("実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
         dtb = New DataTable
         oleDbda.Fill(dtb)
+        oleDbc.Close()
 
         With oSheet
 

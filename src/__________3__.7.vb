@@ -49,6 +49,7 @@ Partial Module 帳票様式第九複数公費3作成
         ' Everything below reads DS(0) only. An empty result makes the first such read throw, and
         ' any further matching rows are ignored.
         MDB.Fill(DS)
+        DB.Close()
         With 明細書原紙
             ' Each amount is printed right-aligned, one digit per box, in six boxes at columns 85
             ' to 110, five columns apart. For 12345, column 85 stays blank and the rest read 1, 2,

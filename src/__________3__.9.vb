@@ -38,6 +38,7 @@ Partial Module 帳票様式第九複数公費3作成
         dadp1.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
         dt1 = New DataTable
         dadp1.Fill(dt1)
+        conn1.Close()
 
         With MySheet
 
