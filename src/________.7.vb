@@ -49,6 +49,7 @@ Partial Module 帳票様式第九作成
         ' Each call starts a new Excel instance through its ProgId, which is kept hidden by
         ' Visible = False below.
         objApp = CType(CreateObject("Excel.Application"), Excel.Application)
+        Try
 
         '「ブック」コレクションを取得
         objBooks = objApp.Workbooks
@@ -749,6 +750,14 @@ Partial Module 帳票様式第九作成
             objApp.ActiveWorkbook.Close(True)
         End If
         objApp.DisplayAlerts = True
+        Finally
+            objApp.DisplayAlerts = False
+            帳票様式第九複数公費3作成.MRComObject(EXWS1)
+            帳票様式第九複数公費3作成.MRComObject(objBook)
+            帳票様式第九複数公費3作成.MRComObject(objBooks)
+            objApp.Quit()
+            帳票様式第九複数公費3作成.MRComObject(objApp)
+        End Try
     End Sub
 
 End Module

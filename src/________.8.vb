@@ -296,6 +296,8 @@ Partial Module 帳票様式第九作成
         End If
         提供サービス_実績フォロー.ToolStripProgressBar1.Value = 90
         EXApp.DisplayAlerts = True
+        EXApp.Quit()
+        帳票様式第九複数公費3作成.MRComObject(EXApp)
         Exit Sub
 ' Any error after On Error reaches this label.
 L0:
@@ -304,6 +306,8 @@ L0:
         ' Closing without saving leaves the template unchanged when an error cut the filling
         ' short.
         EXApp.ActiveWorkbook.Close(SaveChanges:=False)
+        EXApp.Quit()
+        帳票様式第九複数公費3作成.MRComObject(EXApp)
 
     End Sub
 End Module

@@ -26,6 +26,7 @@ Partial Module 帳票様式第九複数公費3作成
         ' Excel is started through its ProgId, and the result is cast to Excel.Application.
         Excel施設サービス = System.Type.GetTypeFromCLSID(New System.Guid("00024500-0000-0000-C000-000000000046"))
         施設サービス = CType(CreateObject("Excel.Application"), Microsoft.Office.Interop.Excel.Application)
+        Try
         明細書s = 施設サービス.Workbooks
 
         ' The workbook is opened, not created, so a file with exactly this name must already exist
@@ -342,5 +343,14 @@ Partial Module 帳票様式第九複数公費3作成
             施設サービス.ActiveWorkbook.Close(SaveChanges:=True)
         End If
         施設サービス.DisplayAlerts = True
+        Finally
+            施設サービス.DisplayAlerts = False
+            MRComObject(明細書原紙)
+            MRComObject(Shts)
+            MRComObject(明細書)
+            MRComObject(明細書s)
+            施設サービス.Quit()
+            MRComObject(施設サービス)
+        End Try
     End Sub
 End Module
