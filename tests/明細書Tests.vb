@@ -194,7 +194,7 @@ Public Class 明細書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("明細四郎", "明細公費", "明細居宅", "明細老健", "明細三公", "明細訪介", "明細訪看", "明細短生", "明細短病", "明細病三", "明細療養", "明細療公", "明細特養", "明細特公", "明細老公", "明細GH", "明細特定",
-                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二", "明細四公", "明細四二公", "明細予看", "明細三二公", "明細七三", "明細予二", "明細五二", "明細予支", "明細四三公", "明細四二三公", "a明細訪三", "a明細短公", "c療養特定", "c福祉特定")
+                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二", "明細四公", "明細四二公", "明細予看", "明細三二公", "明細七三", "明細予二", "明細五二", "明細予支", "明細四三公", "明細四二三公", "a明細訪三", "a明細短公", "c療養特定", "c福祉特定", "c老公特定")
     End Sub
 
     Private Shared Sub 明細書を作る()
@@ -1070,6 +1070,23 @@ Public Class 明細書Tests
                 g.請求書TableAdapter.Fill(g.介護給付費請求業務_H27FYTrialDataSet.請求書)
                 Dim r = g.介護給付費請求業務_H27FYTrialDataSet.請求書.Single()
                 Assert.Equal({430, 4902, 4411, 0, 491}, {r._単位数_点数, r.費用合計, r.保険請求額, r.公費請求額, r.利用者負担額})
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費二つの介護老人保健施設は特定入所者の四桁の額を一桁ずつ書く()
+        Run(Sub()
+                利用者を登録("c老公特定", "介護", "介護老人保健施設", 2)
+                サービスを入力("521111", 10)
+                特定入所者を入力()
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("施設サービス介護給付費明細書（様式第九複数公費）", "c老公特定"))
+                ' 特定入所者, on both copies: the user pays 390 × 10 (line and total), the insurance (1380 − 390) × 10
+                For Each r In {55, 116}
+                    Assert.Equal("3900", 枠(ws, "DZ" & r, "EC" & r, "EF" & r, "EI" & r, "EL" & r))
+                    Assert.Equal("3900", 枠(ws, "DZ" & r + 2, "EC" & r + 2, "EF" & r + 2, "EI" & r + 2, "EL" & r + 2))
+                    Assert.Equal("9900", 枠(ws, "CJ" & r + 3, "CM" & r + 3, "CP" & r + 3, "CS" & r + 3, "CV" & r + 3, "CY" & r + 3))
+                Next
             End Sub)
     End Sub
 End Class
