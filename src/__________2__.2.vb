@@ -73,6 +73,7 @@ Partial Module 帳票様式第三複数公費2作成
         'データテーブル
         dt1 = New DataTable
         da1.Fill(dt1)
+        cn1.Close()
 
         ' Every field below reads row 0 of dt1, so at least one row must match the query, or the
         ' first dt1(0) fails before anything is written.
