@@ -26,6 +26,7 @@ Partial Module 帳票様式第三複数公費3作成
         Dim strTmp As String
 
         objExcel = New Excel.Application
+        Try
         objBooks = objExcel.Workbooks
 
         ' The template and the database below are read from fixed paths on drive C.
@@ -61,6 +62,7 @@ Partial Module 帳票様式第三複数公費3作成
         ' At least one row must match. Every read below uses row 0 only, so with no row the first
         ' read throws, and any extra rows are ignored.
         MyCommand3.Fill(MyDataTable3)
+        MyConnection.Close()
 
 
         With objSheet1
@@ -337,7 +339,7 @@ Partial Module 帳票様式第三複数公費3作成
         objExcel.DisplayAlerts = False
 
         ' Version is a string such as "16.0"; under Option Strict Off it is converted to a number
-        ' for this test. Below 12 nothing is saved, and the workbook and Excel stay open.
+        ' for this test. Below 12 nothing is saved.
         If objExcel.Version >= 12 Then
 
             Dim ファイル名m As String
@@ -357,6 +359,11 @@ Partial Module 帳票様式第三複数公費3作成
 
         ' Restores prompts on the Excel instance.
         objExcel.DisplayAlerts = True
+        Finally
+            objExcel.DisplayAlerts = False
+            objExcel.Quit()
+            MRComObject(objExcel)
+        End Try
 
     End Sub
 
