@@ -31,6 +31,7 @@ Partial Module 帳票様式第二複数公費3作成
 
         'Excelを起動
         oExcel = New Excel.Application
+        Try
         oBooks = oExcel.Workbooks
         書き出しファイル = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第二複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
 
@@ -424,7 +425,7 @@ Partial Module 帳票様式第二複数公費3作成
         'マクロの警告を無効に設定
         oExcel.DisplayAlerts = False
         ' Excel reports its version as text, and it is compared here as a number. The .xlsx format
-        ' needs version 12 or later. On an older version nothing is saved or closed and the cursor
+        ' needs version 12 or later. On an older version nothing is saved and the cursor
         ' is not reset.
         If oExcel.Version >= 12 Then
             書き出しファイル = System.Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第二複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
@@ -439,6 +440,11 @@ Partial Module 帳票様式第二複数公費3作成
 
         'マクロの警告を有効に設定
         oExcel.DisplayAlerts = True
+        Finally
+            oExcel.DisplayAlerts = False
+            oExcel.Quit()
+            MRComObject(oExcel)
+        End Try
 
     End Sub
 End Module

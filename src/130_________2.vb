@@ -61,6 +61,7 @@ Partial Module 帳票様式第三複数公費2作成
         '***ADD-E 2015/03/06
 
         Dim xlApp As New Microsoft.Office.Interop.Excel.Application
+        Try
         oBooks = xlApp.Workbooks
 
         oBook_Name = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\" & 帳票名 & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
@@ -458,7 +459,7 @@ Partial Module 帳票様式第三複数公費2作成
         xlApp.DisplayAlerts = False
 
         ' Saving happens only on Excel version 12 or later, which writes the .xlsx format. On
-        ' older versions the workbook is neither saved nor closed.
+        ' older versions the workbook is not saved.
         If xlApp.Version >= 12 Then
             ' The output name repeats the template name, built from the user's name and the month,
             ' but in the Documents folder.
@@ -471,6 +472,11 @@ Partial Module 帳票様式第三複数公費2作成
         End If
 
         xlApp.DisplayAlerts = True
+        Finally
+            xlApp.DisplayAlerts = False
+            xlApp.Quit()
+            MRComObject(xlApp)
+        End Try
 
     End Sub
 

@@ -35,6 +35,7 @@ Partial Module 帳票様式第二複数公費3作成
         Dim myPath As String
 
         xlApp = New Excel.Application
+        Try
         xlBooks = xlApp.Workbooks
         ' The workbook must already exist at this path, or Open throws. The name is built from 氏名
         ' and cbo実施年月, the same pattern as myPath below, so the file read and the file saved share
@@ -550,6 +551,11 @@ Partial Module 帳票様式第二複数公費3作成
         End If
         ' Alerts are turned back on only after the save and close have finished.
         xlApp.DisplayAlerts = True    '警告を有効にする
+        Finally
+            xlApp.DisplayAlerts = False
+            xlApp.Quit()
+            MRComObject(xlApp)
+        End Try
 
     End Sub
 End Module

@@ -14,6 +14,7 @@ Partial Module 帳票様式第二複数公費2作成
         Dim myDT As DataTable
 
         Dim exobj As New Excel.Application   'Excelオブジェクト
+        Try
         Dim workBook As Excel.Workbook       'Excelワークブック
         Dim book As String   'ブック名
         Dim workBooks As Excel.Workbooks       'Excelワークブック
@@ -284,6 +285,11 @@ Partial Module 帳票様式第二複数公費2作成
             exobj.ActiveWorkbook.Close(SaveChanges:=True)
 
         End If
+        Finally
+            exobj.DisplayAlerts = False
+            exobj.Quit()
+            MRComObject(exobj)
+        End Try
 
     End Sub
 

@@ -40,6 +40,7 @@ Partial Module 帳票様式第二複数公費2作成
         Dim savePass As String
 
         app = New Excel.Application
+        Try
         books = app.Workbooks
 
         ' The workbook must already exist in Documents under this name, which is built from the
@@ -373,6 +374,11 @@ Partial Module 帳票様式第二複数公費2作成
             ' Close(True) saves any remaining changes to the Documents path that SaveAs set.
             app.ActiveWorkbook.Close(True)
         End If
+        Finally
+            app.DisplayAlerts = False
+            app.Quit()
+            MRComObject(app)
+        End Try
 
     End Sub
 

@@ -49,6 +49,7 @@ Partial Module 帳票様式第三複数公費2作成
         ' as Excel.Application below.
         Dim ProcID As System.Guid = New System.Guid("00024500-0000-0000-C000-000000000046")
         エクセル = CreateObject("Excel.Application")
+        Try
         ブックス = エクセル.Workbooks
         ファイル名 = "C:\介護給付費請求業務体験版\居宅サービス介護給付費明細書（様式第三複数公費）.xltx"
         ブック = ブックス.Open(Filename:=ファイル名, ReadOnly:=False)
@@ -356,7 +357,7 @@ Partial Module 帳票様式第三複数公費2作成
         End With
 
         エクセル.DisplayAlerts = False
-        ' With Excel older than version 12 the workbook is neither saved nor closed.
+        ' With Excel older than version 12 the workbook is not saved.
         If エクセル.Version >= 12 Then
 
             ' The same path as the deleted file, so each run replaces the previous output for this
@@ -367,6 +368,11 @@ Partial Module 帳票様式第三複数公費2作成
             エクセル.ActiveWorkbook.Close(True)
         End If
         エクセル.DisplayAlerts = True
+        Finally
+            エクセル.DisplayAlerts = False
+            エクセル.Quit()
+            MRComObject(エクセル)
+        End Try
 
     End Sub
 

@@ -8,6 +8,7 @@ Partial Module 帳票様式第三複数公費2作成
     Sub 様式第三3()
 
         Dim app As Microsoft.Office.Interop.Excel.Application = New Microsoft.Office.Interop.Excel.Application
+        Try
         Dim wb As Microsoft.Office.Interop.Excel.Workbook
         Dim wbs As Microsoft.Office.Interop.Excel.Workbooks
         Dim wss As Microsoft.Office.Interop.Excel.Sheets
@@ -311,5 +312,10 @@ Partial Module 帳票様式第三複数公費2作成
             app.ActiveWorkbook.Close(True)
         End If
         app.DisplayAlerts = True
+        Finally
+            app.DisplayAlerts = False
+            app.Quit()
+            MRComObject(app)
+        End Try
     End Sub
 End Module

@@ -11,6 +11,7 @@ Partial Module 帳票様式第二複数公費3作成
 
         Dim Sheet1 As Microsoft.Office.Interop.Excel.Worksheet 'ワークシートを操作
         Dim xlApp As New Microsoft.Office.Interop.Excel.Application 'エクセルアプリケーション
+        Try
         Dim xlBooks As Microsoft.Office.Interop.Excel.Workbooks = xlApp.Workbooks 'エクセルブック
         Dim pth As String = "C:\介護給付費請求業務体験版\居宅サービス介護給付費明細書（様式第二複数公費1）.xltx"
         ' The template is opened directly rather than added as a new workbook. The third argument,
@@ -392,6 +393,11 @@ Partial Module 帳票様式第二複数公費3作成
             xlApp.ActiveWorkbook.Close(True)
         End If
         xlApp.DisplayAlerts = True
+        Finally
+            xlApp.DisplayAlerts = False
+            xlApp.Quit()
+            MRComObject(xlApp)
+        End Try
     End Sub
 #End Region
 

@@ -9,6 +9,7 @@ Partial Module 帳票様式第二複数公費3作成
 
         'Excel設定
         Dim appExcel As Excel.Application = New Excel.Application
+        Try
         Dim booksExcel As Excel.Workbooks = appExcel.Workbooks
         Dim bookMyBook As Excel.Workbook
         Dim sMyBook As String
@@ -110,6 +111,11 @@ Partial Module 帳票様式第二複数公費3作成
 
         End If
         appExcel.DisplayAlerts = True
+        Finally
+            appExcel.DisplayAlerts = False
+            appExcel.Quit()
+            MRComObject(appExcel)
+        End Try
 
 
     End Sub

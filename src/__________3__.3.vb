@@ -25,6 +25,7 @@ Partial Module 帳票様式第三複数公費3作成
         ' A new Excel instance is started on each call, so the workbook opened below is the only
         ' one in it and ActiveWorkbook at the save step refers to it.
         objExcel = New Microsoft.Office.Interop.Excel.Application()
+        Try
         objExcelBooks = objExcel.Workbooks
 
         ' The workbook must already exist at this path, or Open raises an error. The name is built
@@ -431,7 +432,7 @@ Partial Module 帳票様式第三複数公費3作成
         objExcel.DisplayAlerts = False
         ' Alerts are off, so SaveAs replaces an existing file of the same name in Documents
         ' without asking. Saving needs Excel 12 or later, the first version with the .xlsx format.
-        ' On older Excel this block is skipped, so nothing is saved or closed.
+        ' On older Excel this block is skipped, so nothing is saved.
         If CDbl(objExcel.Version) >= 12 Then
             Dim strFolder As String
             ' Same file name as the opened workbook, in the user's Documents folder, so the opened
@@ -446,6 +447,11 @@ Partial Module 帳票様式第三複数公費3作成
         End If
         ' Restored so that prompts show again in this Excel instance.
         objExcel.DisplayAlerts = True
+        Finally
+            objExcel.DisplayAlerts = False
+            objExcel.Quit()
+            MRComObject(objExcel)
+        End Try
 
     End Sub
 End Module

@@ -17,6 +17,7 @@ Partial Module 帳票様式第二複数公費2作成
         Dim dt As DataTable
 
         Dim エクセル As New Excel.Application
+        Try
         Dim ブック As Excel.Workbook
         Dim ブックコレクション As Excel.Workbooks
         Dim シートコレクション As Excel.Sheets
@@ -107,7 +108,7 @@ Partial Module 帳票様式第二複数公費2作成
         '保存
         エクセル.DisplayAlerts = False
         エクセル.DisplayAlerts = False
-        ' Below Excel 12 the filled workbook is neither saved nor closed.
+        ' Below Excel 12 the filled workbook is not saved.
         If エクセル.Version >= 12 Then
             Dim path As String
             '「ドキュメント」のパス
@@ -118,6 +119,11 @@ Partial Module 帳票様式第二複数公費2作成
         End If
 
         エクセル.DisplayAlerts = True
+        Finally
+            エクセル.DisplayAlerts = False
+            エクセル.Quit()
+            MRComObject(エクセル)
+        End Try
     End Sub
 
 End Module

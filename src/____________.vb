@@ -28,6 +28,7 @@ Partial Module 帳票様式第二複数公費2作成
         Dim WBS As Excel.Workbooks
         Dim FName As String
         Dim MyXls As New Excel.Application
+        Try
 
         '2.Excelブックの表示
         WBS = MyXls.Workbooks
@@ -516,5 +517,10 @@ Partial Module 帳票様式第二複数公費2作成
             MyXls.ActiveWorkbook.Close(True) 'ファイル閉じる
         End If
         MyXls.DisplayAlerts = True
+        Finally
+            MyXls.DisplayAlerts = False
+            MyXls.Quit()
+            MRComObject(MyXls)
+        End Try
     End Sub
 End Module
