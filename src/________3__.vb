@@ -73,6 +73,7 @@ Partial Module 帳票様式第二複数公費3作成
         ' Every read of ds(0) below assumes the query returned at least one row; with none, the
         ' first read throws. If several rows match, only the first is used.
         da.Fill(ds)
+        cn.Close()
 
         'データの書き込み////////////////////////////////////////////////////////////////
         With xlSheet

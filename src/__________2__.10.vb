@@ -57,6 +57,7 @@ Partial Module 帳票様式第二複数公費2作成
         myDT = New DataTable
         'DataTableに返す（データリーダーに該当）
         myDA.Fill(myDT)
+        myCon.Close()
 
         'エクセル操作開始（データベースから格納開始）
         With workSheet

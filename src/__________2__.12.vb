@@ -72,6 +72,7 @@ Partial Module 帳票様式第二複数公費2作成
         tab様式一 = New DataTable
         ' Only the first returned row is read below, so the query must find at least one row.
         oleDa.Fill(tab様式一)
+        oleDb.Close()
 
         '様式データ設定
         With ws

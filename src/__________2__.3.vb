@@ -52,6 +52,7 @@ Partial Module 帳票様式第三複数公費2作成
         da3.SelectCommand.Parameters.AddWithValue("@整理番号", Val(提供サービス_実績フォロー.txt整理番号.Text))
 
         da3.Fill(dtset3)
+        Connection3.Close()
 
         '氏名
         With ws以外用紙

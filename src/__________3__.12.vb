@@ -43,6 +43,7 @@ Partial Module 帳票様式第二複数公費3作成
 
         Dim dsC As New System.Data.DataTable
         cmB.Fill(dsC)
+        cnA.Close()
         ' The template holds three copies of the form, 64 rows apart. Each loop below writes the
         ' same value into copy 1, 2 and 3. For example, row 3 repeats at rows 67 and 131.
         With Sheet1

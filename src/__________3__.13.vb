@@ -42,6 +42,7 @@ Partial Module 帳票様式第二複数公費3作成
 
         dt = New DataTable
         da.Fill(dt)
+        cn.Close()
 
         With targetSheet1
 

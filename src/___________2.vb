@@ -56,6 +56,7 @@ Partial Module 帳票様式第二複数公費2作成
 
         'データセット作成
         da.Fill(dt)
+        ACCESS.Close()
 
         With シート
             '請求事業者事業所番号

@@ -67,6 +67,7 @@ Partial Module 帳票様式第二複数公費2作成
         ' returns Nothing and the first .Item call throws before anything is saved, and the output
         ' file deleted at the top is not recreated.
         Adapter.Fill(data_table)
+        MyCon.Close()
 
         'Excelぶっこみ開始-----------------------------------------------------------
 
