@@ -33,7 +33,9 @@ Partial Module 帳票様式第四の二複数公費2作成
             Kill(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第四の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx")
         End If
 
+        Dim conAccess1 As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         ExcelApp = New Microsoft.Office.Interop.Excel.Application
+        Try
         ExcelBooks = ExcelApp.Workbooks
         TemplateName = "C:\介護給付費請求業務体験版\居宅サービス介護給付費明細書（様式第四の二複数公費）.xltx"
         ' Open, not Add, loads the .xltx itself. SaveAs below gives the book a new path, so the
@@ -45,7 +47,6 @@ Partial Module 帳票様式第四の二複数公費2作成
         ' Excel stays hidden for the whole run.
         ExcelApp.Visible = False
 
-        Dim conAccess1 As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         conAccess1.Open()
 
         提供サービス_実績フォロー.ToolStripProgressBar1.Visible = True
@@ -311,6 +312,19 @@ Partial Module 帳票様式第四の二複数公費2作成
         End If
 
         ExcelApp.DisplayAlerts = True
+
+        Finally
+            conAccess1.Close()
+            MRComObject(shp)
+            MRComObject(shps)
+            MRComObject(ExcelSheet)
+            MRComObject(ExcelSheets)
+            MRComObject(ExcelBook)
+            MRComObject(ExcelBooks)
+            ExcelApp.DisplayAlerts = False
+            ExcelApp.Quit()
+            MRComObject(ExcelApp)
+        End Try
 
     End Sub
 
