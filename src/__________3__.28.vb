@@ -25,6 +25,7 @@ Partial Module 帳票様式第四複数公費3作成
         Dim oSheets_a As Microsoft.Office.Interop.Excel.Sheets
         Dim oSheet As Microsoft.Office.Interop.Excel.Worksheet
         Dim SfilePath As String
+        Try
 
         'テンプレートファイルオープン
         oBooks = oExcel.Workbooks
@@ -42,6 +43,7 @@ Partial Module 帳票様式第四複数公費3作成
         ' 32-bit.
         adoCn = New System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         adoCn.Open()
+        Try
 
         提供サービス_実績フォロー.ToolStripProgressBar1.Visible = True
 
@@ -472,6 +474,19 @@ Partial Module 帳票様式第四複数公費3作成
         ' Alerts are turned back on only after saving, so any later prompt in this instance shows
         ' again.
         oExcel.DisplayAlerts = True
+
+        Finally
+            adoCn.Close()
+        End Try
+        Finally
+            MRComObject(oSheet)
+            MRComObject(oSheets_a)
+            MRComObject(oBook)
+            MRComObject(oBooks)
+            oExcel.DisplayAlerts = False
+            oExcel.Quit()
+            MRComObject(oExcel)
+        End Try
 
     End Sub
 
