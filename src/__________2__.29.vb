@@ -57,6 +57,7 @@ Partial Module 帳票様式第四複数公費2作成
         'Excelを使うための定型文
 
         xlApp = New Microsoft.Office.Interop.Excel.Application
+        Try
 
         xlBooks = xlApp.Workbooks
         'テンプレートを開く
@@ -476,6 +477,18 @@ Partial Module 帳票様式第四複数公費2作成
         ' Restores prompts for any later use of this Excel instance.
         xlApp.DisplayAlerts = True
 
+        Finally
+            If cnnDB IsNot Nothing Then cnnDB.Close()
+            MRComObject(objPic)
+            MRComObject(objPics)
+            MRComObject(xlSheet)
+            MRComObject(xlSheets)
+            MRComObject(xlBook)
+            MRComObject(xlBooks)
+            xlApp.DisplayAlerts = False
+            xlApp.Quit()
+            MRComObject(xlApp)
+        End Try
     End Sub
 
 End Module

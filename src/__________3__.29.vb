@@ -29,6 +29,7 @@ Partial Module 帳票様式第四複数公費3作成
 
 
         oXlApp = New Excel.Application
+        Try
         oXlBooks = oXlApp.Workbooks
         ' The template is opened from Documents under a name built from the client name and
         ' month; that file must already exist.
@@ -487,5 +488,17 @@ Partial Module 帳票様式第四複数公費3作成
         oXlApp.DisplayAlerts = True
 
 
+        Finally
+            If cnAccess IsNot Nothing Then cnAccess.Close()
+            MRComObject(oXlShape)
+            MRComObject(oXlShapes)
+            MRComObject(oXlSheet)
+            MRComObject(oXlSheets)
+            MRComObject(oXlBook)
+            MRComObject(oXlBooks)
+            oXlApp.DisplayAlerts = False
+            oXlApp.Quit()
+            MRComObject(oXlApp)
+        End Try
     End Sub
 End Module

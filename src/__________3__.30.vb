@@ -22,6 +22,7 @@ Partial Module 帳票様式第四複数公費3作成
 
         'ベースとなるエクセルファイルを開く
         ExcelApp = New Excel.Application
+        Try
         ExcelBooks = ExcelApp.Workbooks
         ' The third argument is ReadOnly, so False opens the template for writing.
         ExcelBook = ExcelBooks.Open(CmpFFileName, , False)
@@ -47,6 +48,7 @@ Partial Module 帳票様式第四複数公費3作成
         ' Every value written below comes from DataGridView2, not from this table.
         OrenoDataTable1 = New DataTable
         オレデータアダプター.Fill(OrenoDataTable1)
+        オレデータベース.Close()
 
         Dim GyouCount3 As Integer
 
@@ -244,6 +246,15 @@ Partial Module 帳票様式第四複数公費3作成
         End With
 
 
+        Finally
+            MRComObject(ExcelSheet1)
+            MRComObject(ExcelSheets)
+            MRComObject(ExcelBook)
+            MRComObject(ExcelBooks)
+            ExcelApp.DisplayAlerts = False
+            ExcelApp.Quit()
+            MRComObject(ExcelApp)
+        End Try
     End Sub
 
 

@@ -8,6 +8,7 @@ Partial Module 帳票様式第四複数公費2作成
         Dim xlBook = xlBooks.Open(filePath, , False)
         Dim xlSheets As Excel.Sheets = xlBook.Worksheets
         Dim xlSheet As Excel.Worksheet = xlSheets(1)
+        Try
         ' Excel stays hidden while the cells are filled.
         xlApp.Visible = False
         xlApp.Visible = False
@@ -35,6 +36,7 @@ Partial Module 帳票様式第四複数公費2作成
 
         'データセットを移し替える
         sql.Fill(table)
+        con.Close()
 
 
         ' 印刷処理の開始
@@ -242,13 +244,16 @@ Partial Module 帳票様式第四複数公費2作成
 
         ' Alerts are switched back on before the instance quits.
         xlApp.DisplayAlerts = True
+        Finally
         ' Each reference goes to MRComObject from the innermost object outward: sheet, sheets,
         ' book, books. Quit is called before the application reference itself is passed on.
         MRComObject(xlSheet, False)
         MRComObject(xlSheets, False)
         MRComObject(xlBook, False)
         MRComObject(xlBooks, False)
+        xlApp.DisplayAlerts = False
         xlApp.Quit()
         MRComObject(xlApp, False)
+        End Try
     End Sub
 End Module

@@ -34,6 +34,7 @@ Partial Module 帳票様式第四複数公費3作成
         ' Everything is written to the first worksheet. The three pages are row blocks inside that
         ' one sheet.
         Dim xlSheet1 As Excel.Worksheet = xlSheets.Item(1)
+        Try
 
 
         ''非表示で実行
@@ -426,6 +427,16 @@ Partial Module 帳票様式第四複数公費3作成
         xlApp.DisplayAlerts = True
 
 
+        Finally
+            If cn IsNot Nothing Then cn.Close()
+            MRComObject(xlSheet1)
+            MRComObject(xlSheets)
+            MRComObject(xlBook)
+            MRComObject(xlBooks)
+            xlApp.DisplayAlerts = False
+            xlApp.Quit()
+            MRComObject(xlApp)
+        End Try
     End Sub
 
 End Module
