@@ -21,6 +21,7 @@ Partial Module 帳票様式第四の二複数公費2作成
         Dim xlsShtObj As Microsoft.Office.Interop.Excel.Worksheet
         Dim xlsShts As Microsoft.Office.Interop.Excel.Sheets
         Dim xlsWkBooks As Microsoft.Office.Interop.Excel.Workbooks
+        Try
 
         Dim pass As String
 
@@ -302,14 +303,18 @@ Partial Module 帳票様式第四の二複数公費2作成
         End If
         xlsAppObj.DisplayAlerts = True
 
+        Finally
+        If cn IsNot Nothing Then cn.Close()
         ' COM references are handed to MRComObject in the reverse order they were obtained. The
         ' children go before Quit, and the application itself goes after it.
         MRComObject(xlsShtObj, False)
         MRComObject(xlsShts, False)
         MRComObject(xlsBookObj, False)
         MRComObject(xlsWkBooks, False)
+        xlsAppObj.DisplayAlerts = False
         xlsAppObj.Quit()
         MRComObject(xlsAppObj, False)
+        End Try
 
     End Sub
 End Module

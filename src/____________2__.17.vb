@@ -13,6 +13,7 @@ Partial Module 帳票様式第四の二複数公費2作成
         Dim ExlBook As Excel.Workbook
         Dim ExlSheets As Excel.Sheets
         Dim ExlSheet As Excel.Worksheet
+        Try
         ExlBooks = ExlApp.Workbooks
         ' The workbook must already exist in Documents with a name built from the client name and
         ' month text. The same name is used for the save.
@@ -32,6 +33,7 @@ Partial Module 帳票様式第四の二複数公費2作成
         様式第四1.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
         Dim 様式第四DT1 As New System.Data.DataTable
         様式第四1.Fill(様式第四DT1)
+        OleCnn0_1.Close()
 
         With ExlSheet
 
@@ -415,5 +417,14 @@ Partial Module 帳票様式第四の二複数公費2作成
         End If
         ExlApp.DisplayAlerts = True
 
+        Finally
+            MRComObject(ExlSheet)
+            MRComObject(ExlSheets)
+            MRComObject(ExlBook)
+            MRComObject(ExlBooks)
+            ExlApp.DisplayAlerts = False
+            ExlApp.Quit()
+            MRComObject(ExlApp)
+        End Try
     End Sub
 End Module

@@ -54,6 +54,7 @@ Partial Module 帳票様式第四の二複数公費3作成
         'オブジェクトを設定する
         Dim objShape As Excel.Shape     '図形描画用
         Dim objShapes As Excel.Shapes   '全てのShapes
+        Try
 
         '非表示
         objXlApp.Visible = False
@@ -616,6 +617,18 @@ Partial Module 帳票様式第四の二複数公費3作成
         End If
 
         objXlApp.DisplayAlerts = True
+        Finally
+            If 接続 IsNot Nothing Then 接続.Close()
+            MRComObject(objShape)
+            MRComObject(objShapes)
+            MRComObject(objShtSheet)
+            MRComObject(objShtSheets)
+            MRComObject(objXlBook)
+            MRComObject(objXlBooks)
+            objXlApp.DisplayAlerts = False
+            objXlApp.Quit()
+            MRComObject(objXlApp)
+        End Try
     End Sub
 
 End Module

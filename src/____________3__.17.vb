@@ -9,6 +9,7 @@ Partial Module 帳票様式第四の二複数公費3作成
         Dim objSheets As Microsoft.Office.Interop.Excel.Sheets
 
         objExcel = New Microsoft.Office.Interop.Excel.Application
+        Try
         objWorkBooks = objExcel.Workbooks
         ' The workbook must already exist at this path, built from the client name and service
         ' month on the form. Open fails if it does not.
@@ -37,6 +38,7 @@ Partial Module 帳票様式第四の二複数公費3作成
         ' If no row matches the month and number, j(0) below throws IndexOutOfRangeException. Only
         ' the first row is ever used when several match.
         i.Fill(dataTable:=j)
+        con.Close()
 
         With objSheet
             p = 1
@@ -461,5 +463,14 @@ Partial Module 帳票様式第四の二複数公費3作成
         ' Alerts are turned back on only after both the save and close have run.
         objExcel.DisplayAlerts = True
 
+        Finally
+            MRComObject(objSheet)
+            MRComObject(objSheets)
+            MRComObject(objWorkBook)
+            MRComObject(objWorkBooks)
+            objExcel.DisplayAlerts = False
+            objExcel.Quit()
+            MRComObject(objExcel)
+        End Try
     End Sub
 End Module

@@ -30,6 +30,7 @@ Partial Module 帳票様式第四の二複数公費3作成
         ' A new hidden Excel instance is started for each call, so the workbook opened below is
         ' the only one in it. The later ActiveWorkbook calls rely on that.
         excelApp = New Excel.Application
+        Try
 
 
         excelBooks = excelApp.Workbooks
@@ -345,5 +346,15 @@ Partial Module 帳票様式第四の二複数公費3作成
         ' Alerts are switched back on whether or not the save branch ran.
         excelApp.DisplayAlerts = True       ' 警告表示
 
+        Finally
+            If cn IsNot Nothing Then cn.Close()
+            MRComObject(excelSheet)
+            MRComObject(excelSheets)
+            MRComObject(excelBook)
+            MRComObject(excelBooks)
+            excelApp.DisplayAlerts = False
+            excelApp.Quit()
+            MRComObject(excelApp)
+        End Try
     End Sub
 End Module

@@ -36,6 +36,7 @@ Partial Module 帳票様式第四の二複数公費3作成
         '■基本処理開始　1/5（エクセルの起動）
         'Excelアプリケーションを起動 
         COM_EXCEL = New Excel.Application
+        Try
         '■基本2/5（エクセルブックの設定）
         COM_EXCELBOOKS = COM_EXCEL.Workbooks
         'OPENするファイル名を設定 
@@ -482,6 +483,8 @@ Partial Module 帳票様式第四の二複数公費3作成
         ' appear during SaveAs.
         COM_EXCEL.DisplayAlerts = True      'アラート表示に戻す
 
+        Finally
+        If cn IsNot Nothing Then cn.Close()
         ' References are handed to MRComObject from the sheet outward to the Workbooks collection,
         ' each child before its parent.
         MRComObject(COM_EXCELSHEET, False)
@@ -490,10 +493,12 @@ Partial Module 帳票様式第四の二複数公費3作成
         MRComObject(COM_EXCELBOOKS, False)
 
         'Excel終了
+        COM_EXCEL.DisplayAlerts = False
         COM_EXCEL.Quit()              'エクセルを終了
         ' The application reference is passed on only after Quit, because Quit is called through
         ' it.
         MRComObject(COM_EXCEL, False)                      'Excel終了
+        End Try
         '■終了
 
     End Sub
