@@ -22,6 +22,7 @@ Partial Module 帳票様式第八作成
         ' InvalidCastException if the object created does not implement the Excel Application
         ' interface.
         xlApp = DirectCast(CreateObject("Excel.Application"), Microsoft.Office.Interop.Excel.Application)
+        Try
         xlBooks = xlApp.Workbooks
         ' The file name is built from the resident name and the service-month text on the form, so
         ' a workbook with exactly that name must already exist in Documents; otherwise Open
@@ -379,5 +380,14 @@ Partial Module 帳票様式第八作成
         End If
         xlApp.DisplayAlerts = True
 
+        Finally
+            MRComObject(xlWSheet)
+            MRComObject(xlWSheets)
+            MRComObject(xlBook)
+            MRComObject(xlBooks)
+            xlApp.DisplayAlerts = False
+            xlApp.Quit()
+            MRComObject(xlApp)
+        End Try
     End Sub
 End Module

@@ -21,6 +21,7 @@ Partial Module 帳票様式第八複数公費2作成
         xlsApp_typ = System.Type.GetTypeFromCLSID _
         (New Guid("00024500-0000-0000-C000-000000000046"))
         xlsApp = CreateObject("Excel.Application")
+        Try
 
         xlsBooks = xlsApp.Workbooks
 
@@ -58,6 +59,7 @@ Partial Module 帳票様式第八複数公費2作成
 
         Dim j As New System.Data.DataTable
         da.Fill(j)
+        cn.Close()
 
         Dim i = 1
 
@@ -438,6 +440,7 @@ Partial Module 帳票様式第八複数公費2作成
 
         ' Alerts are turned back on before Quit, so the shared DisplayAlerts setting is restored.
         xlsApp.DisplayAlerts = True
+        Finally
         ' 取得したCOMオブジェクトを開放する
         帳票様式第八複数公費3作成.MRComObject(xlsSheet, False)
         ' References are released from the innermost object outward. The Application is released
@@ -445,8 +448,10 @@ Partial Module 帳票様式第八複数公費2作成
         帳票様式第八複数公費3作成.MRComObject(xlsSheets, False)
         帳票様式第八複数公費3作成.MRComObject(xlsBook, False)
         帳票様式第八複数公費3作成.MRComObject(xlsBooks, False)
+        xlsApp.DisplayAlerts = False
         xlsApp.Quit()
         帳票様式第八複数公費3作成.MRComObject(xlsApp, False)
+        End Try
 
     End Sub
 
