@@ -577,6 +577,7 @@ Partial Module 帳票様式第七の二作成
             End If
 
         End With
+        台帳cn.Close()
 
 
         ' Alerts are off so SaveAs and Close run without prompts, and they are switched back on

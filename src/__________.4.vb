@@ -82,6 +82,7 @@ Partial Module 帳票様式第七の三作成
             Dim dt帳票受給者See As New DataTable
 
             da帳票受給者See.Fill(dt帳票受給者See)
+            DBcon.Close()
 
 
             '-------------------------------------------------------------------

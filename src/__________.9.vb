@@ -463,6 +463,7 @@ Partial Module 帳票様式第六の三作成
             da4.SelectCommand.Parameters.AddWithValue("@整理番号", 提供サービス_実績フォロー.txt整理番号.Text)
             dt4 = New DataTable
             da4.Fill(dt4)
+            cnn.Close()
 
             ' Each service record takes one sheet row, starting at row 23, in code order. The
             ' visit loop writes the visit count, the units and the totals for each row.

@@ -47,6 +47,7 @@ Module 帳票様式第三の二複数公費2作成
         ' Only dt(0) is read from here on, so extra matching rows are ignored. With no matching
         ' row, the first dt(0) access fails.
         da.Fill(dt)
+        con.Close()
 
 
         With oSheet

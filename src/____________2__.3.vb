@@ -49,6 +49,7 @@ Partial Module 帳票様式第三の二複数公費2作成
     ' Every read below uses only the first matching row. If the query returns no row, the first
     ' read fails.
     da.Fill(dt)
+    cn.Close()
 
     With xlSheet1
 

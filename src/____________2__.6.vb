@@ -61,6 +61,7 @@ Partial Module 帳票様式第二の二複数公費2作成
         ' Everything below reads only dt2(0). If no row matches the month and number, the first
         ' access to it fails before any cell is written.
         da2.Fill(dt2)
+        cn.Close()
 
         ' Cells are addressed by the template's fixed row and column numbers. Copy i goes to row +
         ' 62 * (i - 1), so for i = 2 row 16 becomes 78. Inserting or deleting rows or columns in

@@ -67,6 +67,7 @@ Partial Module 帳票様式第二の二複数公費2作成
         ' If no row matches the month and number, every dt(0) below throws. Only the first
         ' matching row is ever used.
         da.Fill(dt)
+        cn.Close()
 
 
         ' Each field row holds four slots of six digit cells, four columns apart: 25–45, 49–69,

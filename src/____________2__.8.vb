@@ -38,6 +38,7 @@ Partial Module 帳票様式第二の二複数公費2作成
         データアダプタ.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
         データセット = New DataTable
         データアダプタ.Fill(データセット)
+        コネクション.Close()
         '予定　2013/04/10
 
 

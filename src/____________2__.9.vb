@@ -72,6 +72,7 @@ Partial Module 帳票様式第二の二複数公費2作成
         da.SelectCommand.Parameters.AddWithValue("整理番号", Val(提供サービス_実績フォロー.txt整理番号.Text))
         ds62 = New DataTable
         da.Fill(ds62)
+        cn.Close()
 
 
         ' Every value on this sheet goes into the first copy of the form and into the second copy

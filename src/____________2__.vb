@@ -51,6 +51,7 @@ Partial Module 帳票様式第三の二複数公費2作成
         ' Every read below uses Table3(0), so at least one row must match; with no row it throws.
         ' Any extra rows are ignored.
         adapter3.Fill(Table3)
+        Cnct3.Close()
         '実施年月
         For intI = 1 To 2
             ' Only characters 2, 3 and 5 and the last one of 実施年月 are written, one per cell. The

@@ -57,6 +57,7 @@ Partial Module 帳票様式第二の二複数公費3作成
         ' Every later read uses subDS(0), so the query must return at least one row. With none,
         ' the first read throws. With duplicates, only the first row is used.
         subDataAdapter.Fill(subDS)
+        subCn.Close()
 
         'Excelシートの書き込み
         With objSheet

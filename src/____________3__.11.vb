@@ -55,6 +55,7 @@ Partial Module 帳票様式第二の二複数公費3作成
         ' At least one row must come back, because everything below reads dt(0) with no row check.
         ' Only the first row is used when the month and 整理番号 match several.
         da.Fill(dt)
+        Cn.Close()
 
         ' Row 59 holds the amounts with suffix 65 and row 60 holds those with suffix 74. Each
         ' amount goes one digit per box, with boxes 4 columns apart. Page j uses row 59 + 62 * (j

@@ -67,6 +67,7 @@ Partial Module 帳票様式第三の二複数公費3作成
         ' Every field below is read from the first row of this result, so the query must return at
         ' least one row.
         adapter.Fill(Datatable)
+        cnDB.Close()
 
         ' All three copies of the form are on one worksheet, each 62 rows below the last. Rows 3,
         ' 4, 5, 7, 9, 10 and 13 in the first copy become 65, 66, ... in the second and 127, 128,

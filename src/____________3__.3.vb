@@ -39,6 +39,7 @@ Partial Module 帳票様式第三の二複数公費3作成
         ' Only row 0 is read from here on, so a duplicate match for the same month and number is
         ' ignored.
         daOleDb1.Fill(dtOrders1)
+        cnOleDb.Close()
 
         With sheet1
             Dim bShape1 As Microsoft.Office.Interop.Excel.Shape

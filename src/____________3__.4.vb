@@ -68,6 +68,7 @@ Partial Module 帳票様式第三の二複数公費3作成
         Cmd.SelectCommand.Parameters.AddWithValue("@整理番号", Val(提供サービス_実績フォロー.txt整理番号.Text))
         DtSet = New System.Data.DataTable()
         Cmd.Fill(DtSet)
+        Cn.Close()
 
 
         ' Every value written below comes from the first row of the query result; any further

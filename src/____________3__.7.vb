@@ -53,6 +53,7 @@ Partial Module 帳票様式第二の二複数公費3作成
         ds = New DataTable
 
         cmd.Fill(ds)
+        cn1.Close()
 
         With xlSheet
 

@@ -91,6 +91,7 @@ Partial Module 帳票様式第二の二複数公費3作成
         da2.SelectCommand.Parameters.AddWithValue("@整理番号", Val(提供サービス_実績フォロー.txt整理番号.Text))
         ds2 = New DataTable()
         da2.Fill(ds2)
+        cn2.Close()
 
         With xlWs
             ' Each of the three page copies sits 62 rows below the previous one on the same sheet.

@@ -65,6 +65,7 @@ Partial Module 帳票様式第二の二複数公費3作成
         ' Every later read uses DBTB2(0), so only the first matching row is used. If no row
         ' matches, the first DBTB2(0) access throws IndexOutOfRangeException.
         DBCmd2.Fill(DBTB2)
+        c二.Close()
 
         With theWorkSheet2
 
