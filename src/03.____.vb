@@ -279,8 +279,9 @@ Public Class 帳票抽出
 
     Private Sub cmd抽出_Click(sender As Object, e As EventArgs) Handles cmd抽出.Click
         ' Excel is started before any check. It is made visible only after a workbook opens, so on
-        ' the early exits, and when nothing matches, the instance is never shown.
+        ' the early exits, and when nothing matches, the instance is never shown and is quit.
         Dim xlApp As New Microsoft.Office.Interop.Excel.Application()
+        Try
         Dim xlBooks As Microsoft.Office.Interop.Excel.Workbooks = xlApp.Workbooks
         Dim xlBook As Microsoft.Office.Interop.Excel.Workbook
         Dim xlWorksheet1 As Microsoft.Office.Interop.Excel.Worksheet
@@ -952,6 +953,12 @@ Public Class 帳票抽出
             End Select
 
         End If
+        Finally
+            If Not xlApp.Visible Then
+                xlApp.Quit()
+                If System.Runtime.InteropServices.Marshal.IsComObject(xlApp) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlApp)
+            End If
+        End Try
     End Sub
 
     Private Sub cmdHelp_Click(sender As Object, e As EventArgs) Handles cmdHelp.Click

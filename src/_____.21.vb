@@ -556,11 +556,12 @@ Module 登録
 
     ''' <summary>
     ''' Gets the reading through Excel's GetPhonetic, so Excel must be installed. A new Excel
-    ''' instance is started on every call.
+    ''' instance is started on every call and quit after it.
     ''' </summary>
     Sub kanjitokana()
         '漢字をカナにする
         Dim xlApp1 As New Excel.Application
+        Try
         Dim yomi As String
         Dim kanji As String
 
@@ -568,6 +569,10 @@ Module 登録
 
         yomi = xlApp1.GetPhonetic(kanji)
         利用者登録.よみ.Text = yomi
+        Finally
+            xlApp1.Quit()
+            If System.Runtime.InteropServices.Marshal.IsComObject(xlApp1) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlApp1)
+        End Try
     End Sub
 
     ' A blank 整理番号 on 利用者登録 gets the highest stored number plus one.

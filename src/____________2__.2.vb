@@ -21,6 +21,7 @@ Module 帳票様式第三の二複数公費2作成
         Dim FileName As String
 
         oExcel = New Microsoft.Office.Interop.Excel.Application
+        Try
 
         oBooks = oExcel.Workbooks
         ' The workbook must already exist at this exact path. The name is built from the client
@@ -465,5 +466,10 @@ Module 帳票様式第三の二複数公費2作成
             oExcel.ActiveWorkbook.Close(True)
         End If
         oExcel.DisplayAlerts = True
+        Finally
+            oExcel.DisplayAlerts = False
+            oExcel.Quit()
+            MRComObject(oExcel)
+        End Try
     End Sub
 End Module

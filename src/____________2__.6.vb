@@ -28,6 +28,7 @@ Partial Module 帳票様式第二の二複数公費2作成
 
 
         app = New Microsoft.Office.Interop.Excel.Application()
+        Try
         wbs = app.Workbooks
 
         ' The name is built from the recipient name and month text exactly as the form shows them.
@@ -661,7 +662,7 @@ Partial Module 帳票様式第二の二複数公費2作成
         ' Documents is replaced without asking.
         app.DisplayAlerts = False
 
-        ' Below version 12 the workbook is neither saved to Documents nor closed.
+        ' Below version 12 the workbook is not saved to Documents.
         If app.Version >= 12.0 Then
             ' Personal is the user's Documents folder. The filled workbook is saved back there.
             Dim name As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) + "\居宅サービス介護給付費明細書（様式第二の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
@@ -675,6 +676,11 @@ Partial Module 帳票様式第二の二複数公費2作成
         End If
 
         app.DisplayAlerts = True
+        Finally
+            app.DisplayAlerts = False
+            app.Quit()
+            MRComObject(app)
+        End Try
 
     End Sub
 End Module

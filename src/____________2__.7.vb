@@ -41,6 +41,7 @@ Partial Module 帳票様式第二の二複数公費2作成
         Dim TK2 As Integer
 
         xlApp = New Microsoft.Office.Interop.Excel.Application
+        Try
         xlWorks = xlApp.Workbooks
         ' The workbook must already exist at this path, named with the client name and month
         ' exactly as they appear on the form. Open throws if it is missing.
@@ -393,8 +394,7 @@ Partial Module 帳票様式第二の二複数公費2作成
         ' asking.
         xlApp.DisplayAlerts = False
 
-        ' Version comes back as text and is compared here as a number. Below 12, nothing is saved
-        ' or closed, so the filled workbook stays open in the hidden Excel instance.
+        ' Version comes back as text and is compared here as a number. Below 12, nothing is saved.
         If xlApp.Version >= 12 Then
             strおとりよせ = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & 帳票名 & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             xlApp.ActiveWorkbook.SaveAs(strおとりよせ)
@@ -404,6 +404,11 @@ Partial Module 帳票様式第二の二複数公費2作成
             xlApp.ActiveWorkbook.Close(SaveChanges:=True)
         End If
         xlApp.DisplayAlerts = True
+        Finally
+            xlApp.DisplayAlerts = False
+            xlApp.Quit()
+            MRComObject(xlApp)
+        End Try
     End Sub
 
 End Module

@@ -16,6 +16,7 @@ Partial Module 帳票様式第二の二複数公費2作成
         'Excel操作
         Dim 対象ファイル As String
         app = New Microsoft.Office.Interop.Excel.Application 'Excel取得
+        Try
         books = app.Workbooks
         対象ファイル = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第二の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The workbook is opened for editing from Documents, named after the user and the month on
@@ -375,6 +376,11 @@ Partial Module 帳票様式第二の二複数公費2作成
         End If
         ' This turns prompts back on for the rest of the Excel session.
         app.DisplayAlerts = True
+        Finally
+            app.DisplayAlerts = False
+            app.Quit()
+            MRComObject(app)
+        End Try
 
 
     End Sub

@@ -15,6 +15,7 @@ Partial Module 帳票様式第三の二複数公費2作成
         Dim BookObj As Excel.Workbook
         Dim BookObj1 As Excel.Workbooks
         ExcelApp = New Excel.Application
+        Try
         BookObj1 = ExcelApp.Workbooks
         'ファイルパス
         Dim fname As String
@@ -207,8 +208,7 @@ Partial Module 帳票様式第三の二複数公費2作成
         Objwst = Nothing
         ' With alerts off, SaveAs replaces an existing file without asking.
         ExcelApp.DisplayAlerts = False
-        ' Only here is the workbook saved and closed. On an older Excel nothing is written and the
-        ' workbook stays open.
+        ' Only here is the workbook saved and closed. On an older Excel nothing is written.
         If ExcelApp.Version >= 12 Then
             Dim filename As String = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\居宅サービス介護給付費明細書（様式第三の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             BookObj.SaveAs(filename)
@@ -217,5 +217,10 @@ Partial Module 帳票様式第三の二複数公費2作成
             BookObj.Close(True)
         End If
         ExcelApp.DisplayAlerts = True
+        Finally
+            ExcelApp.DisplayAlerts = False
+            ExcelApp.Quit()
+            MRComObject(ExcelApp)
+        End Try
     End Sub
 End Module

@@ -11,6 +11,7 @@ Partial Module 帳票様式第二の二複数公費3作成
 
         'Excelアプリケーション
         Dim objEXCEL As New Excel.Application
+        Try
         Dim objXLS As Excel.Workbook
         Dim objXLSS As Excel.Workbooks = objEXCEL.Workbooks
 
@@ -477,6 +478,11 @@ Partial Module 帳票様式第二の二複数公費3作成
 
         '保存の確認メッセージを表示する（true）
         objEXCEL.DisplayAlerts = True
+        Finally
+            objEXCEL.DisplayAlerts = False
+            objEXCEL.Quit()
+            MRComObject(objEXCEL)
+        End Try
 
     End Sub
 

@@ -35,6 +35,7 @@ Partial Module 帳票様式第三の二複数公費3作成
 
         'Excelオープン
         oXls = New Microsoft.Office.Interop.Excel.Application
+        Try
         oWBs = oXls.Workbooks
 
         Form_path = "C:\介護給付費請求業務体験版\居宅サービス介護給付費明細書（様式第三の二複数公費1）.xltx"
@@ -310,6 +311,11 @@ Partial Module 帳票様式第三の二複数公費3作成
 
         ' Alerts are restored after the save and close.
         oXls.DisplayAlerts = True
+        Finally
+            oXls.DisplayAlerts = False
+            oXls.Quit()
+            MRComObject(oXls)
+        End Try
 
     End Sub
 

@@ -6,6 +6,7 @@ Partial Module 帳票様式第三の二複数公費3作成
     ''' </summary>
     Public Sub 様式第三の二2()
         Dim excel1 As New Microsoft.Office.Interop.Excel.Application()              'Excel使用準備
+        Try
         Dim book1 As Microsoft.Office.Interop.Excel.Workbook
 
         Dim fn1 As String
@@ -401,6 +402,11 @@ Partial Module 帳票様式第三の二複数公費3作成
 
         ' Alerts are turned back on so that later use of this Excel instance prompts as usual.
         excel1.DisplayAlerts = True
+        Finally
+            excel1.DisplayAlerts = False
+            excel1.Quit()
+            MRComObject(excel1)
+        End Try
 
     End Sub
 End Module

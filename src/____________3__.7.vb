@@ -28,6 +28,7 @@ Partial Module 帳票様式第二の二複数公費3作成
         End If
 
         xlApp = New Excel.Application
+        Try
         xlBooks = xlApp.Workbooks
         ' The template path is fixed. Every run starts from the template's blank pages, so ovals
         ' added below are never stacked on ovals from an earlier run.
@@ -343,8 +344,7 @@ Partial Module 帳票様式第二の二複数公費3作成
         ' Alerts are turned off so SaveAs and Close run without prompting. They are turned back on
         ' afterwards because the setting belongs to the Excel instance.
         xlApp.DisplayAlerts = False
-        ' Version 12 and later can write the .xlsx format. On an earlier version nothing is saved
-        ' or closed.
+        ' Version 12 and later can write the .xlsx format. On an earlier version nothing is saved.
         If xlApp.Version >= 12 Then
             Dim strFile As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) _
                             & "\居宅サービス介護給付費明細書（様式第二の二複数公費1）" & "(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"
@@ -356,5 +356,10 @@ Partial Module 帳票様式第二の二複数公費3作成
             xlApp.ActiveWorkbook.Close(True)
         End If
         xlApp.DisplayAlerts = True
+        Finally
+            xlApp.DisplayAlerts = False
+            xlApp.Quit()
+            MRComObject(xlApp)
+        End Try
     End Sub
 End Module

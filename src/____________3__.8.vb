@@ -17,6 +17,7 @@ Partial Module 帳票様式第二の二複数公費3作成
         Dim da2 As System.Data.OleDb.OleDbDataAdapter
         Dim ds2 As DataTable
         Dim objXls As New Excel.Application
+        Try
         Dim objBooks As Excel.Workbooks
         Dim objBook As Excel.Workbook
         Dim fname0 As String
@@ -610,7 +611,7 @@ Partial Module 帳票様式第二の二複数公費3作成
         objXls.DisplayAlerts = False
         ' Version is text such as "12.0". With Option Strict Off it is compared as a number.
         ' Version 12 is Excel 2007, the first to write .xlsx natively. On an older Excel nothing
-        ' is saved or closed here.
+        ' is saved here.
         If objXls.Version >= 12 Then
             ' Personal is the user's Documents folder. The file name repeats 氏名 and the month
             ' text, so a character that Windows does not allow in file names makes SaveAs fail.
@@ -624,6 +625,11 @@ Partial Module 帳票様式第二の二複数公費3作成
             objXls.ActiveWorkbook.Close(True)
         End If
         objXls.DisplayAlerts = True
+        Finally
+            objXls.DisplayAlerts = False
+            objXls.Quit()
+            MRComObject(objXls)
+        End Try
 
     End Sub
 End Module

@@ -31,6 +31,7 @@ Partial Module 帳票様式第二の二複数公費3作成
         '''''''''Excel出力**********************************************************
 
         myExcel2 = New Excel.Application()
+        Try
 
         theWorkBooks2 = myExcel2.Workbooks
 
@@ -380,7 +381,7 @@ Partial Module 帳票様式第二の二複数公費3作成
         myExcel2.DisplayAlerts = False
 
         ' Version is a string such as "12.0" and is compared as a number. Below 12 the workbook is
-        ' neither saved nor closed.
+        ' not saved.
         If myExcel2.Version >= 12 Then
             ' SpecialFolder.Personal is the user's Documents folder. The file name matches the
             ' copy that was opened.
@@ -393,6 +394,11 @@ Partial Module 帳票様式第二の二複数公費3作成
         End If
 
         myExcel2.DisplayAlerts = True
+        Finally
+            myExcel2.DisplayAlerts = False
+            myExcel2.Quit()
+            MRComObject(myExcel2)
+        End Try
 
     End Sub
 
