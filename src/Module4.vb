@@ -59,11 +59,9 @@ Partial Module 緊急時施設療養情報保存
                             Dim cmd As OleDb.OleDbCommand = cn1.CreateCommand()
                             'データベースに接続
                             cn1.Open()
-                            ' The WHERE clause filters only on 被保険者番号. This statement therefore
-                            ' overwrites every row of this insured person in 緊急時施設療養情報, whatever
-                            ' the month, and stamps each of them with the month bound below. The
-                            ' quoted values '7131', '03' and '99' are fixed text, not
-                            ' placeholders, so they take no parameter.
+                            ' The WHERE clause matches the month and 被保険者番号, so only this month's
+                            ' row of the insured person is overwritten. The quoted values '7131', '03'
+                            ' and '99' are fixed text, not placeholders, so they take no parameter.
                             cmd.CommandText = "UPDATE 緊急時施設療養情報 SET 被保険者番号 = ?, " &
                                                 "交換情報識別番号 ='" & "7131" & "', " &
                                                 "レコード種別コード ='" & "03" & "', " &
@@ -110,12 +108,12 @@ Partial Module 緊急時施設療養情報保存
                                                 "摘要19 = ?, " &
                                                 "摘要20 = ?, " &
                                                 "緊急時施設療養日合計点数 = ? " &
-                                                "WHERE 被保険者番号 = ?"
+                                                "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
                             ' OLE DB binds each ? by position, not by name, so these calls must
-                            ' follow the SET list exactly, with the WHERE value last. There are 44
+                            ' follow the SET list exactly, with the WHERE values last. There are 45
                             ' parameters: 4 header values, 3 names, 3 dates, 12 counts and points,
-                            ' 20 摘要, the total and the condition. Adding or dropping one shifts
-                            ' every later value into the wrong column.
+                            ' 20 摘要, the total and the condition's month and number. Adding or
+                            ' dropping one shifts every later value into the wrong column.
                             cmd.Parameters.AddWithValue("@被保険者番号", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
                             ' The month written comes from 利用者登録.cbo実施年月, but the lookup above
                             ' used 提供サービス_実績フォロー.cbo実施年月. Both must show the same month, or the
@@ -179,6 +177,7 @@ Partial Module 緊急時施設療養情報保存
                                                IIf(Val(ds1(0)("手術").ToString) = 0, 0, Val(ds1(0)("手術").ToString)) +
                                                IIf(Val(ds1(0)("麻酔").ToString) = 0, 0, Val(ds1(0)("麻酔").ToString)) +
                                                IIf(Val(ds1(0)("放射線治療").ToString) = 0, 0, Val(ds1(0)("放射線治療").ToString)))
+                            cmd.Parameters.AddWithValue("@条件サービス提供年月", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Right(.cbo実施年月.Text, 2))
                             ' This binds the WHERE placeholder with the raw text, so an empty
                             ' 被保険者番号 matches the rows whose number is empty.
                             cmd.Parameters.AddWithValue("@条件被保険者番号", .txt被保険者番号.Text)
@@ -214,7 +213,7 @@ Partial Module 緊急時施設療養情報保存
                             If cn1.State <> ConnectionState.Open Then cn1.Open()
 
                             ' A new command is made each pass, so its parameter list starts empty
-                            ' and holds exactly 44 values. The connection is opened on the first
+                            ' and holds exactly 45 values. The connection is opened on the first
                             ' pass and kept for the rest. There is no transaction: if one pass
                             ' throws, the earlier passes stay written and the later ones are
                             ' skipped.
@@ -264,7 +263,7 @@ Partial Module 緊急時施設療養情報保存
                                                 "摘要19 = ?, " &
                                                 "摘要20 = ?, " &
                                                 "緊急時施設療養日合計点数 = ? " &
-                                                "WHERE 被保険者番号 = ?"
+                                                "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
                             cmd.Parameters.AddWithValue("@被保険者番号", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
                             ' The month again comes from 利用者登録, not from the form used for the
                             ' lookup.
@@ -314,6 +313,7 @@ Partial Module 緊急時施設療養情報保存
                                                IIf(Val(ds1(i)("手術").ToString) = 0, 0, Val(ds1(i)("手術").ToString)) +
                                                IIf(Val(ds1(i)("麻酔").ToString) = 0, 0, Val(ds1(i)("麻酔").ToString)) +
                                                IIf(Val(ds1(i)("放射線治療").ToString) = 0, 0, Val(ds1(i)("放射線治療").ToString)))
+                            cmd.Parameters.AddWithValue("@条件サービス提供年月", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Right(.cbo実施年月.Text, 2))
                             cmd.Parameters.AddWithValue("@条件被保険者番号", .txt被保険者番号.Text)
                             'SQL文の実行
                             cmd.ExecuteNonQuery()
@@ -355,8 +355,6 @@ Partial Module 緊急時施設療養情報保存
                             Dim cmd As OleDb.OleDbCommand = cn1.CreateCommand()
                             'データベースに接続
                             cn1.Open()
-                            ' This WHERE also filters only on 被保険者番号, so all months of this person
-                            ' are overwritten.
                             cmd.CommandText = "UPDATE 緊急時施設療養情報 SET 被保険者番号 = ?, " &
                                                 "交換情報識別番号 ='" & "7131" & "', " &
                                                 "レコード種別コード ='" & "03" & "', " &
@@ -403,8 +401,8 @@ Partial Module 緊急時施設療養情報保存
                                                 "摘要19 = ?, " &
                                                 "摘要20 = ?, " &
                                                 "緊急時施設療養日合計点数 = ? " &
-                                                "WHERE 被保険者番号 = ?"
-                            ' The positional order rule applies here too: 44 values in SET order,
+                                                "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
+                            ' The positional order rule applies here too: 45 values in SET order,
                             ' with the condition last.
                             cmd.Parameters.AddWithValue("@被保険者番号", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
                             cmd.Parameters.AddWithValue("@サービス提供年月", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Right(.cbo実施年月.Text, 2))
@@ -457,6 +455,7 @@ Partial Module 緊急時施設療養情報保存
                                                IIf(Val(ds1(0)("手術").ToString) = 0, 0, Val(ds1(0)("手術").ToString)) +
                                                IIf(Val(ds1(0)("麻酔").ToString) = 0, 0, Val(ds1(0)("麻酔").ToString)) +
                                                IIf(Val(ds1(0)("放射線治療").ToString) = 0, 0, Val(ds1(0)("放射線治療").ToString)))
+                            cmd.Parameters.AddWithValue("@条件サービス提供年月", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Right(.cbo実施年月.Text, 2))
                             cmd.Parameters.AddWithValue("@条件被保険者番号", .txt被保険者番号.Text)
                             'SQL文の実行
                             cmd.ExecuteNonQuery()
@@ -529,7 +528,7 @@ Partial Module 緊急時施設療養情報保存
                                                 "摘要19 = ?, " &
                                                 "摘要20 = ?, " &
                                                 "緊急時施設療養日合計点数 = ? " &
-                                                "WHERE 被保険者番号 = ?"
+                                                "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
                             cmd.Parameters.AddWithValue("@被保険者番号", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
                             ' As in the single-row branch, this month is taken from 利用者登録's combo
                             ' box.
@@ -581,6 +580,7 @@ Partial Module 緊急時施設療養情報保存
                                                IIf(Val(ds1(i)("手術").ToString) = 0, 0, Val(ds1(i)("手術").ToString)) +
                                                IIf(Val(ds1(i)("麻酔").ToString) = 0, 0, Val(ds1(i)("麻酔").ToString)) +
                                                IIf(Val(ds1(i)("放射線治療").ToString) = 0, 0, Val(ds1(i)("放射線治療").ToString)))
+                            cmd.Parameters.AddWithValue("@条件サービス提供年月", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Right(.cbo実施年月.Text, 2))
                             cmd.Parameters.AddWithValue("@条件被保険者番号", .txt被保険者番号.Text)
                             'SQL文の実行
                             cmd.ExecuteNonQuery()
