@@ -314,9 +314,8 @@ Skip2:
                             Try
                                 Dim oleCom2 As OleDbCommand = oleCon2.CreateCommand
                                 oleCon2.Open()
-                                ' The WHERE clause matches on 被保険者番号 alone. These statements
-                                ' therefore change every row for that insured number, whatever its
-                                ' service month.
+                                ' The WHERE clause matches the service month and 被保険者番号, so these
+                                ' statements change only this month's row of that insured number.
                                 oleCom2.CommandText = "UPDATE 社会福祉法人軽減額情報 SET 被保険者番号 = ?, " & _
                                 "交換情報識別番号 ='" & CStr(7131) & "', " & _
                                 "レコード種別コード ='" & CStr(12) & "', " & _
@@ -324,10 +323,10 @@ Skip2:
                                 "事業所番号 = ?, " & _
                                 "証記載保険者番号 = ?, " & _
                                 "軽減率 = ? " & _
-                                "WHERE 被保険者番号 = ?"
+                                "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
                                 ' OleDb binds "?" markers by position, not by name. The values
-                                ' must be added in the same order as the markers in the SQL: four
-                                ' SET values, then the WHERE value.
+                                ' must be added in the same order as the markers in the SQL: five
+                                ' SET values, then the two WHERE values.
                                 oleCom2.Parameters.Clear()
                                 ' This value and the WHERE value come from the same text box, so
                                 ' the row is re-keyed to the number it already has.
@@ -337,6 +336,7 @@ Skip2:
                                 oleCom2.Parameters.AddWithValue("?", IIf(.保険者番号.Text = "", "", .保険者番号.Text))
                                 ' 軽減率 comes from the first claim-form row only.
                                 oleCom2.Parameters.AddWithValue("?", IIf(IsDBNull(DT様式第二(0)("軽減率").ToString), "", DT様式第二(0)("軽減率").ToString))
+                                oleCom2.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
                                 oleCom2.Parameters.AddWithValue("?", .txt被保険者番号.Text)
 
                                 ' The header fields are written first, then each service-type
@@ -353,7 +353,7 @@ Skip2:
                                     "軽減額 = ?, " & _
                                     "軽減後利用者負担額 = ?, " & _
                                     "備考 = ? " & _
-                                    "WHERE 被保険者番号 = ?"
+                                    "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
                                     ' Clearing is required because the command object is reused.
                                     ' Leftover parameters would shift the positional binding.
                                     oleCom2.Parameters.Clear()
@@ -362,6 +362,7 @@ Skip2:
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("軽減額11").ToString)
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("軽減後利用者負担額11").ToString)
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("備考11").ToString)
+                                    oleCom2.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
                                     oleCom2.Parameters.AddWithValue("?", .txt被保険者番号.Text)
                                     oleCom2.ExecuteNonQuery()
                                 End If
@@ -372,13 +373,14 @@ Skip2:
                                     "軽減額 = ?, " & _
                                     "軽減後利用者負担額 = ?, " & _
                                     "備考 = ? " & _
-                                    "WHERE 被保険者番号 = ?"
+                                    "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
                                     oleCom2.Parameters.Clear()
                                     oleCom2.Parameters.AddWithValue("?", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("受領すべき利用者負担の総額15").ToString)
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("軽減額15").ToString)
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("軽減後利用者負担額15").ToString)
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("備考15").ToString)
+                                    oleCom2.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
                                     oleCom2.Parameters.AddWithValue("?", .txt被保険者番号.Text)
                                     oleCom2.ExecuteNonQuery()
                                 End If
@@ -389,13 +391,14 @@ Skip2:
                                     "軽減額 = ?, " & _
                                     "軽減後利用者負担額 = ?, " & _
                                     "備考 = ? " & _
-                                    "WHERE 被保険者番号 = ?"
+                                    "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
                                     oleCom2.Parameters.Clear()
                                     oleCom2.Parameters.AddWithValue("?", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("受領すべき利用者負担の総額71").ToString)
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("軽減額71").ToString)
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("軽減後利用者負担額71").ToString)
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("備考71").ToString)
+                                    oleCom2.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
                                     oleCom2.Parameters.AddWithValue("?", .txt被保険者番号.Text)
                                     oleCom2.ExecuteNonQuery()
                                 End If
@@ -406,13 +409,14 @@ Skip2:
                                     "軽減額 = ?, " & _
                                     "軽減後利用者負担額 = ?, " & _
                                     "備考 = ? " & _
-                                    "WHERE 被保険者番号 = ?"
+                                    "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
                                     oleCom2.Parameters.Clear()
                                     oleCom2.Parameters.AddWithValue("?", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("受領すべき利用者負担の総額72").ToString)
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("軽減額72").ToString)
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("軽減後利用者負担額72").ToString)
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("備考72").ToString)
+                                    oleCom2.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
                                     oleCom2.Parameters.AddWithValue("?", .txt被保険者番号.Text)
                                     oleCom2.ExecuteNonQuery()
                                 End If
@@ -423,13 +427,14 @@ Skip2:
                                     "軽減額 = ?, " & _
                                     "軽減後利用者負担額 = ?, " & _
                                     "備考 = ? " & _
-                                    "WHERE 被保険者番号 = ?"
+                                    "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
                                     oleCom2.Parameters.Clear()
                                     oleCom2.Parameters.AddWithValue("?", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("受領すべき利用者負担の総額73").ToString)
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("軽減額73").ToString)
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("軽減後利用者負担額73").ToString)
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("備考73").ToString)
+                                    oleCom2.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
                                     oleCom2.Parameters.AddWithValue("?", .txt被保険者番号.Text)
                                     oleCom2.ExecuteNonQuery()
                                 End If
@@ -488,7 +493,7 @@ Skip1:
                                 "事業所番号 = ?, " & _
                                 "証記載保険者番号 = ?, " & _
                                 "軽減率 = ? " & _
-                                "WHERE 被保険者番号 = ?"
+                                "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
                                 oleCom2.Parameters.Clear()
                                 oleCom2.Parameters.AddWithValue("?", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
                                 oleCom2.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
@@ -497,9 +502,8 @@ Skip1:
                                 ' Without the IIf used in the first group, the first row's 軽減率
                                 ' text is passed unchanged.
                                 oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("軽減率").ToString)
+                                oleCom2.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
                                 oleCom2.Parameters.AddWithValue("?", .txt被保険者番号.Text)
-                                ' The WHERE clause matches on 被保険者番号 only, so every row for this
-                                ' insured number receives these header values.
                                 oleCom2.ExecuteNonQuery()
 
                                 If Not IsDBNull(DT様式第二(0)("軽減額21").ToString) Then
@@ -509,13 +513,14 @@ Skip1:
                                     "軽減額 = ?, " & _
                                     "軽減後利用者負担額 = ?, " & _
                                     "備考 = ? " & _
-                                    "WHERE 被保険者番号 = ?"
+                                    "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
                                     oleCom2.Parameters.Clear()
                                     oleCom2.Parameters.AddWithValue("?", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("受領すべき利用者負担の総額21").ToString)
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("軽減額21").ToString)
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("軽減後利用者負担額21").ToString)
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("備考21").ToString)
+                                    oleCom2.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
                                     oleCom2.Parameters.AddWithValue("?", .txt被保険者番号.Text)
                                     oleCom2.ExecuteNonQuery()
                                 End If
@@ -571,13 +576,14 @@ Skip2:
                                 "事業所番号 = ?, " & _
                                 "証記載保険者番号 = ?, " & _
                                 "軽減率 = ? " & _
-                                "WHERE 被保険者番号 = ?"
+                                "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
                                 oleCom2.Parameters.Clear()
                                 oleCom2.Parameters.AddWithValue("?", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
                                 oleCom2.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
                                 oleCom2.Parameters.AddWithValue("?", IIf(.居宅サービス業者番号.Text = "", "", .居宅サービス業者番号.Text))
                                 oleCom2.Parameters.AddWithValue("?", IIf(.保険者番号.Text = "", "", .保険者番号.Text))
                                 oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("軽減率").ToString)
+                                oleCom2.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
                                 oleCom2.Parameters.AddWithValue("?", .txt被保険者番号.Text)
                                 oleCom2.ExecuteNonQuery()
 
@@ -592,9 +598,9 @@ Skip2:
                                     "軽減額 = ?, " & _
                                     "軽減後利用者負担額 = ?, " & _
                                     "備考 = ? " & _
-                                    "WHERE 被保険者番号 = ?"
-                                    ' Seven parameters in marker order: insured number, service
-                                    ' type, three amounts, remark, and the WHERE value.
+                                    "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
+                                    ' Eight parameters in marker order: insured number, service
+                                    ' type, three amounts, remark, and the WHERE month and number.
                                     oleCom2.Parameters.Clear()
                                     oleCom2.Parameters.AddWithValue("?", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
                                     ' Takes the first two characters of サービスコード1. The 54 block
@@ -605,6 +611,7 @@ Skip2:
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("軽減額51").ToString)
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("軽減後利用者負担額51").ToString)
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("備考51").ToString)
+                                    oleCom2.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
                                     oleCom2.Parameters.AddWithValue("?", .txt被保険者番号.Text)
                                     oleCom2.ExecuteNonQuery()
                                 End If
@@ -617,7 +624,7 @@ Skip2:
                                     "軽減額 = ?, " & _
                                     "軽減後利用者負担額 = ?, " & _
                                     "備考 = ? " & _
-                                    "WHERE 被保険者番号 = ?"
+                                    "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
                                     oleCom2.Parameters.Clear()
                                     oleCom2.Parameters.AddWithValue("?", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
                                     oleCom2.Parameters.AddWithValue("?", CStr(Microsoft.VisualBasic.Left(DT様式第二(0)("サービスコード1").ToString, 2)))
@@ -625,6 +632,7 @@ Skip2:
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("軽減額54").ToString)
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("軽減後利用者負担額54").ToString)
                                     oleCom2.Parameters.AddWithValue("?", DT様式第二(0)("備考54").ToString)
+                                    oleCom2.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
                                     oleCom2.Parameters.AddWithValue("?", .txt被保険者番号.Text)
                                     oleCom2.ExecuteNonQuery()
                                 End If
