@@ -48,9 +48,8 @@ Partial Module 特定診療_特別療養費情報保存
                             ' Jet matches ? markers by position only, so the AddWithValue calls
                             ' below must stay in the same order as the markers in this text; the
                             ' "?" names are ignored. The quoted codes are written as fixed values
-                            ' into every matched row. The WHERE clause tests only the insured
-                            ' number, so every row for this client gets these values, whatever its
-                            ' month, not only the row found by the lookup above.
+                            ' into the row of this month and insured number that the lookup above
+                            ' found.
                             com.CommandText = "UPDATE 特定診療費･特別療養費情報 SET " & _
                                 "被保険者番号 = ?, " & _
                                 "交換情報識別番号 ='" & "7131" & "', " & _
@@ -59,7 +58,7 @@ Partial Module 特定診療_特別療養費情報保存
                                 "事業所番号 = ?, " & _
                                 "証記載保険者番号 = ?, " & _
                                 "特定診療費情報レコード順次番号 ='" & "99" & "' " & _
-                                "WHERE 被保険者番号 = ?"
+                                "WHERE サービス提供年月日 = ? AND 被保険者番号 = ?"
                             ' An empty box is sent as an empty string, not as a null.
                             com.Parameters.AddWithValue("?", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
                             ' This month is read from 利用者登録.cbo実施年月, not from the 提供サービス_実績フォロー
@@ -68,7 +67,8 @@ Partial Module 特定診療_特別療養費情報保存
                             com.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Right(.cbo実施年月.Text, 2))
                             com.Parameters.AddWithValue("?", IIf(.居宅サービス業者番号.Text = "", "", .居宅サービス業者番号.Text))
                             com.Parameters.AddWithValue("?", IIf(.保険者番号.Text = "", "", .保険者番号.Text))
-                            ' The WHERE value is sent as typed, so an empty box matches only rows
+                            com.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Right(.cbo実施年月.Text, 2))
+                            ' The WHERE number is sent as typed, so an empty box matches only rows
                             ' whose insured number is an empty string.
                             com.Parameters.AddWithValue("?", .txt被保険者番号.Text)
                             com.ExecuteNonQuery()
@@ -105,11 +105,12 @@ Partial Module 特定診療_特別療養費情報保存
                                     "事業所番号 = ?, " & _
                                     "証記載保険者番号 = ?, " & _
                                     "特定診療費情報レコード順次番号 ='" & "99" & "' " & _
-                                    "WHERE 被保険者番号 = ?"
+                                    "WHERE サービス提供年月日 = ? AND 被保険者番号 = ?"
                                 com.Parameters.AddWithValue("?", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
                                 com.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Right(.cbo実施年月.Text, 2))
                                 com.Parameters.AddWithValue("?", IIf(.居宅サービス業者番号.Text = "", "", .居宅サービス業者番号.Text))
                                 com.Parameters.AddWithValue("?", IIf(.保険者番号.Text = "", "", .保険者番号.Text))
+                                com.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Right(.cbo実施年月.Text, 2))
                                 com.Parameters.AddWithValue("?", .txt被保険者番号.Text)
                                 com.ExecuteNonQuery()
                             Catch ex As Exception
@@ -153,7 +154,7 @@ Partial Module 特定診療_特別療養費情報保存
                             com = con.CreateCommand()
                             con.Open()
                             ' The sheet's first row fills the columns after the header fields.
-                            ' There are 21 markers here, 20 in SET and 1 in WHERE. The 21
+                            ' There are 22 markers here, 20 in SET and 2 in WHERE. The 22
                             ' AddWithValue calls below must keep this column order.
                             com.CommandText = "UPDATE 特定診療費･特別療養費情報 SET " & _
                                 "被保険者番号 = ?, " & _
@@ -179,7 +180,7 @@ Partial Module 特定診療_特別療養費情報保存
                                 "公費3サービス単位数 = ?, " & _
                                 "公費3合計単位数 = ?, " & _
                                 "摘要 = ? " & _
-                                "WHERE 被保険者番号 = ?"
+                                "WHERE サービス提供年月日 = ? AND 被保険者番号 = ?"
                             ' The first four values come from 利用者登録; the sheet columns start at
                             ' the fifth marker.
                             com.Parameters.AddWithValue("?", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
@@ -209,7 +210,9 @@ Partial Module 特定診療_特別療養費情報保存
                             com.Parameters.AddWithValue("?", IIf(Val(myDataset2.AsEnumerable.ElementAtOrDefault(0).Item("公費分単位数31").ToString) = 0, 0, Val(myDataset2.AsEnumerable.ElementAtOrDefault(0).Item("公費分単位数31").ToString)))
                             com.Parameters.AddWithValue("?", IIf(myDataset2.AsEnumerable.ElementAtOrDefault(0).Item("公費分単位数合計").ToString = "", "", myDataset2.AsEnumerable.ElementAtOrDefault(0).Item("公費分単位数合計").ToString))
                             com.Parameters.AddWithValue("?", IIf(Val(myDataset2.AsEnumerable.ElementAtOrDefault(0).Item("摘要1").ToString) = 0, 0, Val(myDataset2.AsEnumerable.ElementAtOrDefault(0).Item("摘要1").ToString)))
-                            ' Last marker, the WHERE value. It must stay after all the SET values.
+                            ' Last markers, the WHERE month and number. They must stay after all
+                            ' the SET values.
+                            com.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Right(.cbo実施年月.Text, 2))
                             com.Parameters.AddWithValue("?", .txt被保険者番号.Text)
                             com.ExecuteNonQuery()
                         Catch ex As Exception
@@ -234,7 +237,7 @@ Partial Module 特定診療_特別療養費情報保存
                                 ' Same open-once rule as in the first loop.
                                 If con.State <> ConnectionState.Open Then con.Open()
                                 ' Same column list and marker order as the single-row UPDATE. The
-                                ' WHERE clause again matches every row with this insured number,
+                                ' WHERE clause again matches this month's rows of the insured number,
                                 ' so each pass writes over the same rows.
                                 com.CommandText = "UPDATE 特定診療費･特別療養費情報 SET " & _
                                     "被保険者番号 = ?, " & _
@@ -260,7 +263,7 @@ Partial Module 特定診療_特別療養費情報保存
                                     "公費3サービス単位数 = ?, " & _
                                     "公費3合計単位数 = ?, " & _
                                     "摘要 = ? " & _
-                                    "WHERE 被保険者番号 = ?"
+                                    "WHERE サービス提供年月日 = ? AND 被保険者番号 = ?"
                                 com.Parameters.AddWithValue("?", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
                                 com.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Right(.cbo実施年月.Text, 2))
                                 com.Parameters.AddWithValue("?", IIf(.居宅サービス業者番号.Text = "", "", .居宅サービス業者番号.Text))
@@ -283,6 +286,7 @@ Partial Module 特定診療_特別療養費情報保存
                                 com.Parameters.AddWithValue("?", IIf(Val(myDataset2.AsEnumerable.ElementAtOrDefault(X).Item("公費分単位数31").ToString) = 0, 0, Val(myDataset2.AsEnumerable.ElementAtOrDefault(X).Item("公費分単位数31").ToString)))
                                 com.Parameters.AddWithValue("?", IIf(myDataset2.AsEnumerable.ElementAtOrDefault(X).Item("公費分単位数合計").ToString = "", "", myDataset2.AsEnumerable.ElementAtOrDefault(X).Item("公費分単位数合計").ToString))
                                 com.Parameters.AddWithValue("?", IIf(Val(myDataset2.AsEnumerable.ElementAtOrDefault(X).Item("摘要1").ToString) = 0, 0, Val(myDataset2.AsEnumerable.ElementAtOrDefault(X).Item("摘要1").ToString)))
+                                com.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Right(.cbo実施年月.Text, 2))
                                 com.Parameters.AddWithValue("?", .txt被保険者番号.Text)
                                 com.ExecuteNonQuery()
                             Catch ex As Exception
@@ -321,7 +325,7 @@ Partial Module 特定診療_特別療養費情報保存
                         Try
                             com = con.CreateCommand()
                             con.Open()
-                            ' Same positional-marker rule: five markers, five AddWithValue calls
+                            ' Same positional-marker rule: six markers, six AddWithValue calls
                             ' in the same order.
                             com.CommandText = "UPDATE 特定診療費･特別療養費情報 SET " & _
                                 "被保険者番号 = ?, " & _
@@ -331,11 +335,12 @@ Partial Module 特定診療_特別療養費情報保存
                                 "事業所番号 = ?, " & _
                                 "証記載保険者番号 = ?, " & _
                                 "特定診療費情報レコード順次番号 ='" & "99" & "' " & _
-                                "WHERE 被保険者番号 = ?"
+                                "WHERE サービス提供年月日 = ? AND 被保険者番号 = ?"
                             com.Parameters.AddWithValue("?", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
                             com.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Right(.cbo実施年月.Text, 2))
                             com.Parameters.AddWithValue("?", IIf(.居宅サービス業者番号.Text = "", "", .居宅サービス業者番号.Text))
                             com.Parameters.AddWithValue("?", IIf(.保険者番号.Text = "", "", .保険者番号.Text))
+                            com.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Right(.cbo実施年月.Text, 2))
                             com.Parameters.AddWithValue("?", .txt被保険者番号.Text)
                             com.ExecuteNonQuery()
                         Catch ex As Exception
@@ -365,11 +370,12 @@ Partial Module 特定診療_特別療養費情報保存
                                     "事業所番号 = ?, " & _
                                     "証記載保険者番号 = ?, " & _
                                     "特定診療費情報レコード順次番号 ='" & "99" & "' " & _
-                                    "WHERE 被保険者番号 = ?"
+                                    "WHERE サービス提供年月日 = ? AND 被保険者番号 = ?"
                                 com.Parameters.AddWithValue("?", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
                                 com.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Right(.cbo実施年月.Text, 2))
                                 com.Parameters.AddWithValue("?", IIf(.居宅サービス業者番号.Text = "", "", .居宅サービス業者番号.Text))
                                 com.Parameters.AddWithValue("?", IIf(.保険者番号.Text = "", "", .保険者番号.Text))
+                                com.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Right(.cbo実施年月.Text, 2))
                                 com.Parameters.AddWithValue("?", .txt被保険者番号.Text)
                                 com.ExecuteNonQuery()
                             Catch ex As Exception
@@ -408,7 +414,7 @@ Partial Module 特定診療_特別療養費情報保存
                         Try
                             com = con.CreateCommand()
                             con.Open()
-                            ' 21 markers, 20 in SET and 1 in WHERE, matched by position to the
+                            ' 22 markers, 20 in SET and 2 in WHERE, matched by position to the
                             ' calls below.
                             com.CommandText = "UPDATE 特定診療費･特別療養費情報 SET " & _
                                 "被保険者番号 = ?, " & _
@@ -434,7 +440,7 @@ Partial Module 特定診療_特別療養費情報保存
                                 "公費3サービス単位数 = ?, " & _
                                 "公費3合計単位数 = ?, " & _
                                 "摘要 = ? " & _
-                                "WHERE 被保険者番号 = ?"
+                                "WHERE サービス提供年月日 = ? AND 被保険者番号 = ?"
                             com.Parameters.AddWithValue("?", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
                             com.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Right(.cbo実施年月.Text, 2))
                             com.Parameters.AddWithValue("?", IIf(.居宅サービス業者番号.Text = "", "", .居宅サービス業者番号.Text))
@@ -458,6 +464,7 @@ Partial Module 特定診療_特別療養費情報保存
                             com.Parameters.AddWithValue("?", IIf(Val(myDataset2.AsEnumerable.ElementAtOrDefault(0).Item("公費分単位数31").ToString) = 0, 0, Val(myDataset2.AsEnumerable.ElementAtOrDefault(0).Item("公費分単位数31").ToString)))
                             com.Parameters.AddWithValue("?", IIf(myDataset2.AsEnumerable.ElementAtOrDefault(0).Item("公費分単位数合計").ToString = "", "", myDataset2.AsEnumerable.ElementAtOrDefault(0).Item("公費分単位数合計").ToString))
                             com.Parameters.AddWithValue("?", IIf(Val(myDataset2.AsEnumerable.ElementAtOrDefault(0).Item("摘要1").ToString) = 0, 0, Val(myDataset2.AsEnumerable.ElementAtOrDefault(0).Item("摘要1").ToString)))
+                            com.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Right(.cbo実施年月.Text, 2))
                             com.Parameters.AddWithValue("?", .txt被保険者番号.Text)
                             com.ExecuteNonQuery()
                         Catch ex As Exception
@@ -503,7 +510,7 @@ Partial Module 特定診療_特別療養費情報保存
                                     "公費3サービス単位数 = ?, " & _
                                     "公費3合計単位数 = ?, " & _
                                     "摘要 = ? " & _
-                                    "WHERE 被保険者番号 = ?"
+                                    "WHERE サービス提供年月日 = ? AND 被保険者番号 = ?"
                                 com.Parameters.AddWithValue("?", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
                                 com.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Right(.cbo実施年月.Text, 2))
                                 com.Parameters.AddWithValue("?", IIf(.居宅サービス業者番号.Text = "", "", .居宅サービス業者番号.Text))
@@ -525,6 +532,7 @@ Partial Module 特定診療_特別療養費情報保存
                                 com.Parameters.AddWithValue("?", IIf(Val(myDataset2.AsEnumerable.ElementAtOrDefault(X).Item("公費分単位数31").ToString) = 0, 0, Val(myDataset2.AsEnumerable.ElementAtOrDefault(X).Item("公費分単位数31").ToString)))
                                 com.Parameters.AddWithValue("?", IIf(myDataset2.AsEnumerable.ElementAtOrDefault(X).Item("公費分単位数合計").ToString = "", "", myDataset2.AsEnumerable.ElementAtOrDefault(X).Item("公費分単位数合計").ToString))
                                 com.Parameters.AddWithValue("?", IIf(Val(myDataset2.AsEnumerable.ElementAtOrDefault(X).Item("摘要1").ToString) = 0, 0, Val(myDataset2.AsEnumerable.ElementAtOrDefault(X).Item("摘要1").ToString)))
+                                com.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Right(.cbo実施年月.Text, 2))
                                 com.Parameters.AddWithValue("?", .txt被保険者番号.Text)
                                 com.ExecuteNonQuery()
                             Catch ex As Exception
