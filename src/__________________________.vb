@@ -148,9 +148,8 @@ Module 介護予防_日常生活支援総合事業_住所地特例明細書保�
                             Try
                                 Dim cmd As OleDb.OleDbCommand = cn2.CreateCommand
                                 cn2.Open()
-                                ' Every WHERE clause matches on the insured number alone, so all
-                                ' statement rows of this person are overwritten, whatever their
-                                ' month.
+                                ' Every WHERE clause matches the month and the insured number, so
+                                ' only this month's statement row of this person is overwritten.
                                 cmd.CommandText = "UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_明細情報_住所地特例 SET " & _
                                                   "被保険者番号 = ?, " & _
                                                   "交換情報識別番号 ='" & "8171" & "', " & _
@@ -160,10 +159,10 @@ Module 介護予防_日常生活支援総合事業_住所地特例明細書保�
                                                   "証記載保険者番号 = ?, " & _
                                                   "サービス種類コード = ?, " & _
                                                   "サービス項目コード = ? " & _
-                                                  "WHERE 被保険者番号 = ?"
+                                                  "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
                                 ' OLE DB binds parameters by position, not by name. Values must be
                                 ' added in the same order as the question marks, with the new
-                                ' insured number first and the WHERE key last.
+                                ' insured number first and the WHERE month and number last.
                                 cmd.Parameters.Clear()
                                 cmd.Parameters.AddWithValue("@新被保険者番号", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
                                 cmd.Parameters.AddWithValue("@サービス提供年月", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
@@ -171,28 +170,31 @@ Module 介護予防_日常生活支援総合事業_住所地特例明細書保�
                                 cmd.Parameters.AddWithValue("@証記載保険者番号", IIf(.保険者番号.Text = "", "", .保険者番号.Text))
                                 cmd.Parameters.AddWithValue("@サービス種類コード", Microsoft.VisualBasic.Left(dt記録サブ(0)("サービスコード").ToString, 2))
                                 cmd.Parameters.AddWithValue("@サービス項目コード", Microsoft.VisualBasic.Right(dt記録サブ(0)("サービスコード").ToString, 4))
+                                cmd.Parameters.AddWithValue("@条件サービス提供年月", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
                                 cmd.Parameters.AddWithValue("@被保険者番号", .txt被保険者番号.Text)
                                 cmd.ExecuteNonQuery()
                                 cmd.CommandText = "UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_明細情報_住所地特例 SET " & _
                                                   "被保険者番号 = ?, " & _
                                                   "日数_回数 = ? " & _
-                                                  "WHERE 被保険者番号 = ?"
+                                                  "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
                                 cmd.Parameters.Clear()
                                 cmd.Parameters.AddWithValue("@新被保険者番号", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
                                 cmd.Parameters.AddWithValue("@日数_回数", dt記録サブ(0)("実績計").ToString)
+                                cmd.Parameters.AddWithValue("@条件サービス提供年月", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
                                 cmd.Parameters.AddWithValue("@被保険者番号", .txt被保険者番号.Text)
                                 cmd.ExecuteNonQuery()
                                 cmd.CommandText = "UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_明細情報_住所地特例 SET " & _
                                                   "被保険者番号 = ?, " & _
                                                   "単位数= ?, " & _
                                                   "サービス単位数= ? " & _
-                                                  "WHERE 被保険者番号 = ?"
+                                                  "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
                                 cmd.Parameters.Clear()
                                 cmd.Parameters.AddWithValue("@新被保険者番号", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
                                 cmd.Parameters.AddWithValue("@単位数", dt記録サブ(0)("合成単位数").ToString)
                                 ' The service units are recomputed here as the count times the
                                 ' composite units, just as they are on insert.
                                 cmd.Parameters.AddWithValue("@サービス単位数", CStr(Val(dt記録サブ(0)("実績計").ToString) * Val(dt記録サブ(0)("合成単位数").ToString)))
+                                cmd.Parameters.AddWithValue("@条件サービス提供年月", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
                                 cmd.Parameters.AddWithValue("@被保険者番号", .txt被保険者番号.Text)
                                 cmd.ExecuteNonQuery()
                                 ' Only the first subsidy is rewritten on update. Its shares use
@@ -202,11 +204,12 @@ Module 介護予防_日常生活支援総合事業_住所地特例明細書保�
                                                       "被保険者番号 = ?, " & _
                                                       "公費1対象日数_回数 = ?, " & _
                                                       "公費1対象サービス単位数 = ? " & _
-                                                      "WHERE 被保険者番号 = ?"
+                                                      "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
                                     cmd.Parameters.Clear()
                                     cmd.Parameters.AddWithValue("@新被保険者番号", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
                                     cmd.Parameters.AddWithValue("@公費1対象日数_回数", CStr(Val(dt記録サブ(0)("実績計").ToString) * Val(.txt公費日数の割合1.Text)))
                                     cmd.Parameters.AddWithValue("@公費1対象サービス単位数", CStr(Val(dt記録サブ(0)("合成単位数").ToString) * Val(dt記録サブ(0)("実績計").ToString) * Val(.txt公費日数の割合1.Text)))
+                                    cmd.Parameters.AddWithValue("@条件サービス提供年月", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
                                     cmd.Parameters.AddWithValue("@被保険者番号", .txt被保険者番号.Text)
                                     cmd.ExecuteNonQuery()
                                 End If
@@ -214,11 +217,12 @@ Module 介護予防_日常生活支援総合事業_住所地特例明細書保�
                                                   "被保険者番号 = ?, " & _
                                                   "摘要 = ?, " & _
                                                   "施設所在保険者番号 = ? " & _
-                                                  "WHERE 被保険者番号 = ?"
+                                                  "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
                                 cmd.Parameters.Clear()
                                 cmd.Parameters.AddWithValue("@新被保険者番号", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
                                 cmd.Parameters.AddWithValue("@摘要", dt記録サブ(0)("摘要").ToString())
                                 cmd.Parameters.AddWithValue("@施設所在保険者番号", IIf(.保険者番号.Text = "", "", .保険者番号.Text))
+                                cmd.Parameters.AddWithValue("@条件サービス提供年月", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
                                 cmd.Parameters.AddWithValue("@被保険者番号", .txt被保険者番号.Text)
                                 cmd.ExecuteNonQuery()
                                 ''終了
