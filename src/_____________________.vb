@@ -167,7 +167,7 @@ Module 介護予防_日常生活支援総合事業明細情報保存
 
                                 ' OLE DB binds ? placeholders by position, not by name. The
                                 ' AddWithValue calls must follow the SET order and then the WHERE
-                                ' value.
+                                ' month and number.
                                 cmd.CommandText = ("UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_明細情報 SET " & _
                                                 "被保険者番号 = ?, " & _
                                                 "交換情報識別番号 ='" & "8171" & "', " & _
@@ -178,7 +178,7 @@ Module 介護予防_日常生活支援総合事業明細情報保存
                                                 "サービス種類コード = ?, " & _
                                                 "サービス項目コード = ?, " & _
                                                 "日数_回数 = ? " & _
-                                                "WHERE 被保険者番号 = ?")
+                                                "WHERE サービス提供年月 = ? AND 被保険者番号 = ?")
                                 ' The same command object is reused for every statement. Clearing
                                 ' it stops the previous statement's parameters from shifting into
                                 ' these positions.
@@ -190,6 +190,7 @@ Module 介護予防_日常生活支援総合事業明細情報保存
                                 cmd.Parameters.AddWithValue("?", Left(dt介護記録サブ(0)("サービスコード").ToString, 2))
                                 cmd.Parameters.AddWithValue("?", Strings.Right(dt介護記録サブ(0)("サービスコード").ToString, 4))
                                 cmd.Parameters.AddWithValue("?", dt介護記録サブ(0)("実績計").ToString)
+                                cmd.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Strings.Right(.cbo実施年月.Text, 2))
                                 cmd.Parameters.AddWithValue("?", .txt被保険者番号.Text)
                                 cmd.ExecuteNonQuery()
 
@@ -198,13 +199,14 @@ Module 介護予防_日常生活支援総合事業明細情報保存
                                                 "被保険者番号 = ?, " & _
                                                 "単位数 = ?, " & _
                                                 "サービス単位数 = ? " & _
-                                                "WHERE 被保険者番号 = ?")
+                                                "WHERE サービス提供年月 = ? AND 被保険者番号 = ?")
                                 cmd.Parameters.Clear()
                                 cmd.Parameters.AddWithValue("?", CStr(IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text)))
                                 cmd.Parameters.AddWithValue("?", dt介護記録サブ(0)("合成単位数").ToString)
                                 ' The product is passed as text, just as the composite units above
                                 ' are.
                                 cmd.Parameters.AddWithValue("?", CStr(Val(dt介護記録サブ(0)("実績計").ToString) * Val(dt介護記録サブ(0)("合成単位数").ToString)))
+                                cmd.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Strings.Right(.cbo実施年月.Text, 2))
                                 cmd.Parameters.AddWithValue("?", .txt被保険者番号.Text)
                                 cmd.ExecuteNonQuery()
 
@@ -215,11 +217,12 @@ Module 介護予防_日常生活支援総合事業明細情報保存
                                                 "被保険者番号 = ?, " & _
                                                 "公費1対象日数_回数 = ?, " & _
                                                 "公費1対象サービス単位数 = ? " & _
-                                                "WHERE 被保険者番号 = ?")
+                                                "WHERE サービス提供年月 = ? AND 被保険者番号 = ?")
                                     cmd.Parameters.Clear()
                                     cmd.Parameters.AddWithValue("?", CStr(IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text)))
                                     cmd.Parameters.AddWithValue("?", CStr(Val((dt介護記録サブ(0)("実績計").ToString)) * Val(.txt公費日数の割合1.Text)))
                                     cmd.Parameters.AddWithValue("?", CStr(Val(dt介護記録サブ(0)("合成単位数").ToString) * Val((dt介護記録サブ(0)("実績計").ToString)) * Val(.txt公費日数の割合1.Text)))
+                                    cmd.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Strings.Right(.cbo実施年月.Text, 2))
                                     cmd.Parameters.AddWithValue("?", .txt被保険者番号.Text)
                                     cmd.ExecuteNonQuery()
                                 End If
@@ -227,10 +230,11 @@ Module 介護予防_日常生活支援総合事業明細情報保存
                                 cmd.CommandText = ("UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_明細情報 SET " & _
                                                 "被保険者番号 = ?, " & _
                                                 "摘要 = ? " & _
-                                                "WHERE 被保険者番号 = ?")
+                                                "WHERE サービス提供年月 = ? AND 被保険者番号 = ?")
                                 cmd.Parameters.Clear()
                                 cmd.Parameters.AddWithValue("?", CStr(IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text)))
                                 cmd.Parameters.AddWithValue("?", dt介護記録サブ(0)("摘要").ToString)
+                                cmd.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Strings.Right(.cbo実施年月.Text, 2))
                                 cmd.Parameters.AddWithValue("?", .txt被保険者番号.Text)
                                 cmd.ExecuteNonQuery()
                             Catch ex As Exception
