@@ -265,6 +265,25 @@ Public Class CSVTests
     End Sub
 
     <Fact>
+    Public Sub 住所地特例の明細情報は次の月を保存しても前の月の行を残す()
+        Run(Sub()
+                登録("山田花子", "0000000011", True)
+                Global.VALLATO.My.MyProject.Forms.利用者登録.opt住所地特例対象者.Checked = True
+                入力("山田花子の摘要")
+                明細書を作る()
+                CSVファイル保存()
+                Global.VALLATO.My.MyProject.Forms.CSV形式データ保存2.cmd閉じる.PerformClick()
+                Global.VALLATO.My.MyProject.Forms.利用者登録.cbo実施年月.Text = "H27.05"
+                実績フォロー().cbo実施年月.Text = "H27.05"
+                CSVファイル保存()
+                Global.VALLATO.My.MyProject.Forms.CSV形式データ保存2.cmd閉じる.PerformClick()
+                Dim t As New 介護給付費請求業務_H27FYTrialDataSet.介護予防日常生活支援総合事業_介護予防ケアマネジメント_明細情報_住所地特例DataTable()
+                Call New 介護給付費請求業務_H27FYTrialDataSetTableAdapters.介護予防日常生活支援総合事業_介護予防ケアマネジメント_明細情報_住所地特例TableAdapter().Fill(t)
+                Assert.Equal({"201504", "201505"}, t.Where(Function(r) r.被保険者番号 = "0000000011").Select(Function(r) r.サービス提供年月).OrderBy(Function(m) m))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CSVファイル送信は月の請求書情報を書きあいさつ文を本文に入れる()
         Dim culture = Threading.Thread.CurrentThread.CurrentCulture
         Run(Sub()
