@@ -102,10 +102,18 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Overrides Function GetName(ordinal As Integer) As String
-            Return _reader.GetName(ordinal)
+            ' SQLite names a column of a grouped SELECT "サービスコード:1"; Jet names it by its field,
+            ' as the program reads it, where no other column has that name.
+            Dim name = _reader.GetName(ordinal)
+            Dim bare = Regex.Replace(name, ":\d+$", "")
+            If bare <> name AndAlso Enumerable.Range(0, _reader.FieldCount).All(Function(i) _reader.GetName(i) <> bare) Then Return bare
+            Return name
         End Function
 
         Public Overrides Function GetOrdinal(name As String) As Integer
+            For i = 0 To _reader.FieldCount - 1
+                If String.Equals(GetName(i), name, StringComparison.OrdinalIgnoreCase) Then Return i
+            Next
             Return _reader.GetOrdinal(name)
         End Function
 
