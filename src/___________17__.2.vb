@@ -26,6 +26,7 @@ Partial Module 帳票サービス提供証明書17作成
 
         '  Excelアプリケーションオブジェクトを生成する
         xlApp = New Microsoft.Office.Interop.Excel.Application
+        Try
         'Bookオブジェクトを生成する
         xlBooks = xlApp.Workbooks
 
@@ -72,7 +73,7 @@ Partial Module 帳票サービス提供証明書17作成
 
             ' The 負担限度額 boxes are columns 55, 58, 61 and 64, three columns apart, one digit each.
             ' For example, "1234" gives 1, 2, 3, 4, and "392" gives blank, 3, 9, 2.
-            If IsDBNull(dt1(0).Item("負担限度額1").ToString) = False Then
+            If IsDBNull(dt1(0).Item("負担限度額1")) = False Then
 
                 ' IIf evaluates both arms every time, so each Left and Mid runs even on short
                 ' strings. Mid returns "" when the start is past the end of the string, so a short
@@ -394,8 +395,19 @@ Partial Module 帳票サービス提供証明書17作成
             xlApp.ActiveWorkbook.Close(True)
         End If
 
-        ' Alerts are turned back on so later use of this Excel instance shows its normal prompts.
+        ' Alerts are turned back on here; they are switched off again below only while Excel is quit.
         xlApp.DisplayAlerts = True
+
+        Finally
+            If cnn1 IsNot Nothing Then cnn1.Dispose()
+            MRComObject(xlWs)
+            MRComObject(xlSheets)
+            MRComObject(xlBook)
+            MRComObject(xlBooks)
+            xlApp.DisplayAlerts = False
+            xlApp.Quit()
+            MRComObject(xlApp)
+        End Try
 
     End Sub
 
