@@ -25,6 +25,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
 
         '(1)Microsoft Excel オブジェクトをコピーし、オブジェクト型変数に設定する
         objXls = New Microsoft.Office.Interop.Excel.Application
+        Try
 
         '(2)既存ファイルのフルパス+ファイル名をオブジェクト型変数に設定する。
         台帳詳細 = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書17複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & _
@@ -71,7 +72,11 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
         Dim ds As New DataTable()
 
         'データの取得
-        da.Fill(ds)
+        Try
+            da.Fill(ds)
+        Finally
+            cnn_ADO.Close()
+        End Try
 
         'あらかじめ名前を設定しておく
         With objSheet
@@ -83,7 +88,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
                 'テーブル(2)の記入
                 '負担限度額
 
-                If Not IsDBNull(ds(0)("負担限度額1").ToString) Then
+                If Not IsDBNull(ds(0)("負担限度額1")) Then
                     ' Amounts are written one digit per cell and right-aligned, so the leading
                     ' slots of a shorter number stay blank. For 負担限度額, columns 55, 58 and 61 take
                     ' the leading digits and the ones digit goes to column 54. Example: 1234 gives
@@ -102,21 +107,21 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
                     .Cells(42 + (54 * (intI - 1)), 54) = IIf(ds(0)("負担限度額1").ToString = 0, "", Right(ds(0)("負担限度額1").ToString, 1))      '◎
                 End If
 
-                If Not IsDBNull(ds(0)("負担限度額2").ToString) Then
+                If Not IsDBNull(ds(0)("負担限度額2")) Then
                     .Cells(43 + (54 * (intI - 1)), 55) = IIf(Len(ds(0)("負担限度額2").ToString) = 4, Left(ds(0)("負担限度額2").ToString, 1), "")          '1
                     .Cells(43 + (54 * (intI - 1)), 58) = IIf(Len(ds(0)("負担限度額2").ToString) = 4, Mid(ds(0)("負担限度額2").ToString, 2, 1), IIf(Len(ds(0)("負担限度額2").ToString) = 3, Left(ds(0)("負担限度額2").ToString, 1), ""))         '2
                     .Cells(43 + (54 * (intI - 1)), 61) = IIf(Len(ds(0)("負担限度額2").ToString) = 4, Mid(ds(0)("負担限度額2").ToString, 3, 1), IIf(Len(ds(0)("負担限度額2").ToString) = 3, Mid(ds(0)("負担限度額2").ToString, 2, 1), IIf(Len(ds(0)("負担限度額2").ToString) = 2, Left(ds(0)("負担限度額2").ToString, 1), "")))       '3
                     .Cells(43 + (54 * (intI - 1)), 54) = IIf(ds(0)("負担限度額2").ToString = 0, "", Right(ds(0)("負担限度額2").ToString, 1))      '◎
                 End If
 
-                If Not IsDBNull(ds(0)("負担限度額3").ToString) Then
+                If Not IsDBNull(ds(0)("負担限度額3")) Then
                     .Cells(44 + (54 * (intI - 1)), 55) = IIf(Len(ds(0)("負担限度額3").ToString) = 4, Left(ds(0)("負担限度額3").ToString, 1), "")          '1
                     .Cells(44 + (54 * (intI - 1)), 58) = IIf(Len(ds(0)("負担限度額3").ToString) = 4, Mid(ds(0)("負担限度額3").ToString, 2, 1), IIf(Len(ds(0)("負担限度額3").ToString) = 3, Left(ds(0)("負担限度額3").ToString, 1), ""))         '2
                     .Cells(44 + (54 * (intI - 1)), 61) = IIf(Len(ds(0)("負担限度額3").ToString) = 4, Mid(ds(0)("負担限度額3").ToString, 3, 1), IIf(Len(ds(0)("負担限度額3").ToString) = 3, Mid(ds(0)("負担限度額3").ToString, 2, 1), IIf(Len(ds(0)("負担限度額3").ToString) = 2, Left(ds(0)("負担限度額3").ToString, 1), "")))       '3
                     .Cells(44 + (54 * (intI - 1)), 54) = IIf(ds(0)("負担限度額3").ToString = 0, "", Right(ds(0)("負担限度額3").ToString, 1))      '◎
                 End If
 
-                If Not IsDBNull(ds(0)("負担限度額4").ToString) Then
+                If Not IsDBNull(ds(0)("負担限度額4")) Then
                     .Cells(45 + (54 * (intI - 1)), 55) = IIf(Len(ds(0)("負担限度額4").ToString) = 4, Left(ds(0)("負担限度額4").ToString, 1), "")          '1
                     .Cells(45 + (54 * (intI - 1)), 58) = IIf(Len(ds(0)("負担限度額4").ToString) = 4, Mid(ds(0)("負担限度額4").ToString, 2, 1), IIf(Len(ds(0)("負担限度額4").ToString) = 3, Left(ds(0)("負担限度額4").ToString, 1), ""))         '2
                     .Cells(45 + (54 * (intI - 1)), 61) = IIf(Len(ds(0)("負担限度額4").ToString) = 4, Mid(ds(0)("負担限度額4").ToString, 3, 1), IIf(Len(ds(0)("負担限度額4").ToString) = 3, Mid(ds(0)("負担限度額4").ToString, 2, 1), IIf(Len(ds(0)("負担限度額4").ToString) = 2, Left(ds(0)("負担限度額4").ToString, 1), "")))       '3
@@ -127,7 +132,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
 
             '日数
             For intJ = 1 To 2
-                If Not IsDBNull(ds(0)("日数1").ToString) Then
+                If Not IsDBNull(ds(0)("日数1")) Then
                     ' Days use two slots, tens in column 67 and ones in column 70. Example: 15
                     ' gives 67='1', 70='5', 7 gives 67 blank, 70='7', and 0 leaves both blank.
                     ' Three or more digits fill only column 70.
@@ -135,17 +140,17 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
                     .Cells(42 + (54 * (intJ - 1)), 70) = IIf(ds(0)("日数1").ToString = 0, "", Right(ds(0)("日数1").ToString, 1))        '◎
                 End If
 
-                If Not IsDBNull(ds(0)("日数2").ToString) Then
+                If Not IsDBNull(ds(0)("日数2")) Then
                     .Cells(43 + (54 * (intJ - 1)), 67) = IIf(Len(ds(0)("日数2").ToString) = 2, Left(ds(0)("日数2").ToString, 1), "")         '2
                     .Cells(43 + (54 * (intJ - 1)), 70) = IIf(ds(0)("日数2").ToString = 0, "", Right(ds(0)("日数2").ToString, 1))        '◎
                 End If
 
-                If Not IsDBNull(ds(0)("日数3").ToString) Then
+                If Not IsDBNull(ds(0)("日数3")) Then
                     .Cells(44 + (54 * (intJ - 1)), 67) = IIf(Len(ds(0)("日数3").ToString) = 2, Left(ds(0)("日数3").ToString, 1), "")         '2
                     .Cells(44 + (54 * (intJ - 1)), 70) = IIf(ds(0)("日数3").ToString = 0, "", Right(ds(0)("日数3").ToString, 1))        '◎
                 End If
 
-                If Not IsDBNull(ds(0)("日数4").ToString) Then
+                If Not IsDBNull(ds(0)("日数4")) Then
                     .Cells(45 + (54 * (intJ - 1)), 67) = IIf(Len(ds(0)("日数4").ToString) = 2, Left(ds(0)("日数4").ToString, 1), "")         '2
                     .Cells(45 + (54 * (intJ - 1)), 70) = IIf(ds(0)("日数4").ToString = 0, "", Right(ds(0)("日数4").ToString, 1))        '◎
                 End If
@@ -153,7 +158,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
 
             For intK = 1 To 2
                 '費用額
-                If Not IsDBNull(ds(0)("費用額1").ToString) Then
+                If Not IsDBNull(ds(0)("費用額1")) Then
                     ' Cost amounts use six slots: columns 73 to 85 in steps of 3 for the leading
                     ' digits and 88 for the ones digit. Example: 4521 gives 73 and 76 blank,
                     ' 79='4', 82='5', 85='2', 88='1'. Seven or more digits fill only column 88.
@@ -165,7 +170,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
                     .Cells(42 + (54 * (intK - 1)), 88) = IIf(ds(0)("費用額1").ToString = 0, "", Right(ds(0)("費用額1").ToString, 1))     '◎
                 End If
 
-                If Not IsDBNull(ds(0)("費用額2").ToString) Then
+                If Not IsDBNull(ds(0)("費用額2")) Then
                     .Cells(43 + (54 * (intK - 1)), 73) = IIf(Len(ds(0)("費用額2").ToString) = 6, Left(ds(0)("費用額2").ToString, 1), "")        '1
                     .Cells(43 + (54 * (intK - 1)), 76) = IIf(Len(ds(0)("費用額2").ToString) = 6, Mid(ds(0)("費用額2").ToString, 2, 1), IIf(Len(ds(0)("費用額2").ToString) = 5, Left(ds(0)("費用額2").ToString, 1), ""))           '5
                     .Cells(43 + (54 * (intK - 1)), 79) = IIf(Len(ds(0)("費用額2").ToString) = 6, Mid(ds(0)("費用額2").ToString, 3, 1), IIf(Len(ds(0)("費用額2").ToString) = 5, Mid(ds(0)("費用額2").ToString, 2, 1), IIf(Len(ds(0)("費用額2").ToString) = 4, Left(ds(0)("費用額2").ToString, 1), "")))       '9
@@ -174,7 +179,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
                     .Cells(43 + (54 * (intK - 1)), 88) = IIf(ds(0)("費用額2").ToString = 0, "", Right(ds(0)("費用額2").ToString, 1))     '◎
                 End If
 
-                If Not IsDBNull(ds(0)("費用額3").ToString) Then
+                If Not IsDBNull(ds(0)("費用額3")) Then
                     .Cells(44 + (54 * (intK - 1)), 73) = IIf(Len(ds(0)("費用額3").ToString) = 6, Left(ds(0)("費用額3").ToString, 1), "")        '1
                     .Cells(44 + (54 * (intK - 1)), 76) = IIf(Len(ds(0)("費用額3").ToString) = 6, Mid(ds(0)("費用額3").ToString, 2, 1), IIf(Len(ds(0)("費用額3").ToString) = 5, Left(ds(0)("費用額3").ToString, 1), ""))           '5
                     .Cells(44 + (54 * (intK - 1)), 79) = IIf(Len(ds(0)("費用額3").ToString) = 6, Mid(ds(0)("費用額3").ToString, 3, 1), IIf(Len(ds(0)("費用額3").ToString) = 5, Mid(ds(0)("費用額3").ToString, 2, 1), IIf(Len(ds(0)("費用額3").ToString) = 4, Left(ds(0)("費用額3").ToString, 1), "")))       '9
@@ -183,7 +188,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
                     .Cells(44 + (54 * (intK - 1)), 88) = IIf(ds(0)("費用額3").ToString = 0, "", Right(ds(0)("費用額3").ToString, 1))     '◎
                 End If
 
-                If Not IsDBNull(ds(0)("費用額4").ToString) Then
+                If Not IsDBNull(ds(0)("費用額4")) Then
                     .Cells(45 + (54 * (intK - 1)), 73) = IIf(Len(ds(0)("費用額4").ToString) = 6, Left(ds(0)("費用額4").ToString, 1), "")        '1
                     .Cells(45 + (54 * (intK - 1)), 76) = IIf(Len(ds(0)("費用額4").ToString) = 6, Mid(ds(0)("費用額4").ToString, 2, 1), IIf(Len(ds(0)("費用額4").ToString) = 5, Left(ds(0)("費用額4").ToString, 1), ""))           '5
                     .Cells(45 + (54 * (intK - 1)), 79) = IIf(Len(ds(0)("費用額4").ToString) = 6, Mid(ds(0)("費用額4").ToString, 3, 1), IIf(Len(ds(0)("費用額4").ToString) = 5, Mid(ds(0)("費用額4").ToString, 2, 1), IIf(Len(ds(0)("費用額4").ToString) = 4, Left(ds(0)("費用額4").ToString, 1), "")))       '9
@@ -196,7 +201,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
                 ' starts with '0' blanks all six slots of its row, including text such as a
                 ' fraction below one that the split would otherwise spread over the slots. Keep it
                 ' after the split, or the split would rewrite the cells.
-                If Left(ds(0)("費用額1").ToString, 1) = 0 Then
+                If Left(ds(0)("費用額1").ToString, 1) = "0" Then
                     .Cells(42 + (54 * (intK - 1)), 73) = ""      '1
                     .Cells(42 + (54 * (intK - 1)), 76) = ""           '5
                     .Cells(42 + (54 * (intK - 1)), 79) = ""       '9
@@ -205,7 +210,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
                     .Cells(42 + (54 * (intK - 1)), 88) = ""     '◎
                 End If
 
-                If Left(ds(0)("費用額2").ToString, 1) = 0 Then
+                If Left(ds(0)("費用額2").ToString, 1) = "0" Then
                     .Cells(43 + (54 * (intK - 1)), 73) = ""      '1
                     .Cells(43 + (54 * (intK - 1)), 76) = ""           '5
                     .Cells(43 + (54 * (intK - 1)), 79) = ""       '9
@@ -214,7 +219,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
                     .Cells(43 + (54 * (intK - 1)), 88) = ""     '◎
                 End If
 
-                If Left(ds(0)("費用額3").ToString, 1) = 0 Then
+                If Left(ds(0)("費用額3").ToString, 1) = "0" Then
                     .Cells(44 + (54 * (intK - 1)), 73) = ""      '1
                     .Cells(44 + (54 * (intK - 1)), 76) = ""           '5
                     .Cells(44 + (54 * (intK - 1)), 79) = ""       '9
@@ -223,7 +228,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
                     .Cells(44 + (54 * (intK - 1)), 88) = ""     '◎
                 End If
 
-                If Left(ds(0)("費用額4").ToString, 1) = 0 Then
+                If Left(ds(0)("費用額4").ToString, 1) = "0" Then
                     .Cells(45 + (54 * (intK - 1)), 73) = ""      '1
                     .Cells(45 + (54 * (intK - 1)), 76) = ""           '5
                     .Cells(45 + (54 * (intK - 1)), 79) = ""       '9
@@ -233,7 +238,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
                 End If
 
                 '保険分
-                If Not IsDBNull(ds(0)("保険分1").ToString) Then
+                If Not IsDBNull(ds(0)("保険分1")) Then
                     ' The insurance share uses the same six-slot split as the cost, shifted to
                     ' columns 91 to 103 with the ones digit in 106.
                     .Cells(42 + (54 * (intK - 1)), 91) = IIf(Len(ds(0)("保険分1").ToString) = 6, Left(ds(0)("保険分1").ToString, 1), "")        '1
@@ -244,7 +249,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
                     .Cells(42 + (54 * (intK - 1)), 106) = IIf(ds(0)("保険分1").ToString = 0, "", Right(ds(0)("保険分1").ToString, 1))    '◎
                 End If
 
-                If Not IsDBNull(ds(0)("保険分2").ToString) Then
+                If Not IsDBNull(ds(0)("保険分2")) Then
                     .Cells(43 + (54 * (intK - 1)), 91) = IIf(Len(ds(0)("保険分2").ToString) = 6, Left(ds(0)("保険分2").ToString, 1), "")        '1
                     .Cells(43 + (54 * (intK - 1)), 94) = IIf(Len(ds(0)("保険分2").ToString) = 6, Mid(ds(0)("保険分2").ToString, 2, 1), IIf(Len(ds(0)("保険分2").ToString) = 5, Left(ds(0)("保険分2").ToString, 1), ""))           '5
                     .Cells(43 + (54 * (intK - 1)), 97) = IIf(Len(ds(0)("保険分2").ToString) = 6, Mid(ds(0)("保険分2").ToString, 3, 1), IIf(Len(ds(0)("保険分2").ToString) = 5, Mid(ds(0)("保険分2").ToString, 2, 1), IIf(Len(ds(0)("保険分2").ToString) = 4, Left(ds(0)("保険分2").ToString, 1), "")))       '9
@@ -253,7 +258,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
                     .Cells(43 + (54 * (intK - 1)), 106) = IIf(ds(0)("保険分2").ToString = 0, "", Right(ds(0)("保険分2").ToString, 1))    '◎
                 End If
 
-                If Not IsDBNull(ds(0)("保険分3").ToString) Then
+                If Not IsDBNull(ds(0)("保険分3")) Then
                     .Cells(44 + (54 * (intK - 1)), 91) = IIf(Len(ds(0)("保険分3").ToString) = 6, Left(ds(0)("保険分3").ToString, 1), "")        '1
                     .Cells(44 + (54 * (intK - 1)), 94) = IIf(Len(ds(0)("保険分3").ToString) = 6, Mid(ds(0)("保険分3").ToString, 2, 1), IIf(Len(ds(0)("保険分3").ToString) = 5, Left(ds(0)("保険分3").ToString, 1), ""))           '5
                     .Cells(44 + (54 * (intK - 1)), 97) = IIf(Len(ds(0)("保険分3").ToString) = 6, Mid(ds(0)("保険分3").ToString, 3, 1), IIf(Len(ds(0)("保険分3").ToString) = 5, Mid(ds(0)("保険分3").ToString, 2, 1), IIf(Len(ds(0)("保険分3").ToString) = 4, Left(ds(0)("保険分3").ToString, 1), "")))       '9
@@ -262,7 +267,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
                     .Cells(44 + (54 * (intK - 1)), 106) = IIf(ds(0)("保険分3").ToString = 0, "", Right(ds(0)("保険分3").ToString, 1))    '◎
                 End If
 
-                If Not IsDBNull(ds(0)("保険分4").ToString) Then
+                If Not IsDBNull(ds(0)("保険分4")) Then
                     .Cells(45 + (54 * (intK - 1)), 91) = IIf(Len(ds(0)("保険分4").ToString) = 6, Left(ds(0)("保険分4").ToString, 1), "")        '1
                     .Cells(45 + (54 * (intK - 1)), 94) = IIf(Len(ds(0)("保険分4").ToString) = 6, Mid(ds(0)("保険分4").ToString, 2, 1), IIf(Len(ds(0)("保険分4").ToString) = 5, Left(ds(0)("保険分4").ToString, 1), ""))           '5
                     .Cells(45 + (54 * (intK - 1)), 97) = IIf(Len(ds(0)("保険分4").ToString) = 6, Mid(ds(0)("保険分4").ToString, 3, 1), IIf(Len(ds(0)("保険分4").ToString) = 5, Mid(ds(0)("保険分4").ToString, 2, 1), IIf(Len(ds(0)("保険分4").ToString) = 4, Left(ds(0)("保険分4").ToString, 1), "")))       '9
@@ -273,7 +278,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
 
                 ' This is the same override as for the cost: text starting with '0' blanks columns
                 ' 91 to 106 of the row. Keep it after the split.
-                If Left(ds(0)("保険分1").ToString, 1) = 0 Then
+                If Left(ds(0)("保険分1").ToString, 1) = "0" Then
                     .Cells(42 + (54 * (intK - 1)), 91) = ""      '1
                     .Cells(42 + (54 * (intK - 1)), 94) = ""      '5
                     .Cells(42 + (54 * (intK - 1)), 97) = ""      '9
@@ -282,7 +287,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
                     .Cells(42 + (54 * (intK - 1)), 106) = ""      '◎
                 End If
 
-                If Left(ds(0)("保険分2").ToString, 1) = 0 Then
+                If Left(ds(0)("保険分2").ToString, 1) = "0" Then
                     .Cells(43 + (54 * (intK - 1)), 91) = ""      '1
                     .Cells(43 + (54 * (intK - 1)), 94) = ""      '5
                     .Cells(43 + (54 * (intK - 1)), 97) = ""      '9
@@ -291,7 +296,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
                     .Cells(43 + (54 * (intK - 1)), 106) = ""      '◎
                 End If
 
-                If Left(ds(0)("保険分3").ToString, 1) = 0 Then
+                If Left(ds(0)("保険分3").ToString, 1) = "0" Then
                     .Cells(44 + (54 * (intK - 1)), 91) = ""      '1
                     .Cells(44 + (54 * (intK - 1)), 94) = ""      '5
                     .Cells(44 + (54 * (intK - 1)), 97) = ""      '9
@@ -300,7 +305,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
                     .Cells(44 + (54 * (intK - 1)), 106) = ""      '◎
                 End If
 
-                If Left(ds(0)("保険分4").ToString, 1) = 0 Then
+                If Left(ds(0)("保険分4").ToString, 1) = "0" Then
                     .Cells(45 + (54 * (intK - 1)), 91) = ""      '1
                     .Cells(45 + (54 * (intK - 1)), 94) = ""      '5
                     .Cells(45 + (54 * (intK - 1)), 97) = ""      '9
@@ -313,7 +318,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
             'テーブル(2)の記入
             '利用者負担
             For intL = 1 To 2
-                If Not IsDBNull(ds(0)("利用者負担額1").ToString) Then
+                If Not IsDBNull(ds(0)("利用者負担額1")) Then
                     ' The user charge has five slots: columns 130 to 139 in steps of 3 for the
                     ' leading digits and 142 for the ones digit. Example: 12345 gives 130='1',
                     ' 133='2', 136='3', 139='4', 142='5'. No later step clears these cells on a
@@ -325,7 +330,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
                     .Cells(42 + (54 * (intL - 1)), 142) = IIf(ds(0)("利用者負担額1").ToString = 0, "", Right(ds(0)("利用者負担額1").ToString, 1))   '◎
                 End If
 
-                If Not IsDBNull(ds(0)("利用者負担額2").ToString) Then
+                If Not IsDBNull(ds(0)("利用者負担額2")) Then
                     .Cells(43 + (54 * (intL - 1)), 130) = IIf(Len(ds(0)("利用者負担額2").ToString) = 5, Left(ds(0)("利用者負担額2").ToString, 1), "")        '1
                     .Cells(43 + (54 * (intL - 1)), 133) = IIf(Len(ds(0)("利用者負担額2").ToString) = 5, Mid(ds(0)("利用者負担額2").ToString, 2, 1), IIf(Len(ds(0)("利用者負担額2").ToString) = 4, Left(ds(0)("利用者負担額2").ToString, 1), ""))           '5
                     .Cells(43 + (54 * (intL - 1)), 136) = IIf(Len(ds(0)("利用者負担額2").ToString) = 5, Mid(ds(0)("利用者負担額2").ToString, 3, 1), IIf(Len(ds(0)("利用者負担額2").ToString) = 4, Mid(ds(0)("利用者負担額2").ToString, 2, 1), IIf(Len(ds(0)("利用者負担額2").ToString) = 3, Left(ds(0)("利用者負担額2").ToString, 1), "")))       '9
@@ -333,7 +338,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
                     .Cells(43 + (54 * (intL - 1)), 142) = IIf(ds(0)("利用者負担額2").ToString = 0, "", Right(ds(0)("利用者負担額2").ToString, 1))   '◎
                 End If
 
-                If Not IsDBNull(ds(0)("利用者負担額3").ToString) Then
+                If Not IsDBNull(ds(0)("利用者負担額3")) Then
                     .Cells(44 + (54 * (intL - 1)), 130) = IIf(Len(ds(0)("利用者負担額3").ToString) = 5, Left(ds(0)("利用者負担額3").ToString, 1), "")        '1
                     .Cells(44 + (54 * (intL - 1)), 133) = IIf(Len(ds(0)("利用者負担額3").ToString) = 5, Mid(ds(0)("利用者負担額3").ToString, 2, 1), IIf(Len(ds(0)("利用者負担額3").ToString) = 4, Left(ds(0)("利用者負担額3").ToString, 1), ""))           '5
                     .Cells(44 + (54 * (intL - 1)), 136) = IIf(Len(ds(0)("利用者負担額3").ToString) = 5, Mid(ds(0)("利用者負担額3").ToString, 3, 1), IIf(Len(ds(0)("利用者負担額3").ToString) = 4, Mid(ds(0)("利用者負担額3").ToString, 2, 1), IIf(Len(ds(0)("利用者負担額3").ToString) = 3, Left(ds(0)("利用者負担額3").ToString, 1), "")))       '9
@@ -341,7 +346,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
                     .Cells(44 + (54 * (intL - 1)), 142) = IIf(ds(0)("利用者負担額3").ToString = 0, "", Right(ds(0)("利用者負担額3").ToString, 1))   '◎
                 End If
 
-                If Not IsDBNull(ds(0)("利用者負担額4").ToString) Then
+                If Not IsDBNull(ds(0)("利用者負担額4")) Then
                     .Cells(45 + (54 * (intL - 1)), 130) = IIf(Len(ds(0)("利用者負担額4").ToString) = 5, Left(ds(0)("利用者負担額4").ToString, 1), "")        '1
                     .Cells(45 + (54 * (intL - 1)), 133) = IIf(Len(ds(0)("利用者負担額4").ToString) = 5, Mid(ds(0)("利用者負担額4").ToString, 2, 1), IIf(Len(ds(0)("利用者負担額4").ToString) = 4, Left(ds(0)("利用者負担額4").ToString, 1), ""))           '5
                     .Cells(45 + (54 * (intL - 1)), 136) = IIf(Len(ds(0)("利用者負担額4").ToString) = 5, Mid(ds(0)("利用者負担額4").ToString, 3, 1), IIf(Len(ds(0)("利用者負担額4").ToString) = 4, Mid(ds(0)("利用者負担額4").ToString, 2, 1), IIf(Len(ds(0)("利用者負担額4").ToString) = 3, Left(ds(0)("利用者負担額4").ToString, 1), "")))       '9
@@ -349,7 +354,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
                     .Cells(45 + (54 * (intL - 1)), 142) = IIf(ds(0)("利用者負担額4").ToString = 0, "", Right(ds(0)("利用者負担額4").ToString, 1))   '◎
                 End If
 
-                If Not IsDBNull(ds(0)("費用額合計").ToString) Then
+                If Not IsDBNull(ds(0)("費用額合計")) Then
                     ' The cost total goes in row 46 under the same columns as the detail cost
                     ' amounts.
                     .Cells(46 + (54 * (intL - 1)), 73) = IIf(Len(ds(0)("費用額合計").ToString) = 6, Left(ds(0)("費用額合計").ToString, 1), "")          '1
@@ -362,7 +367,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
 
                 ' This blanks the cost total row when its text starts with '0', as for the detail
                 ' rows.
-                If Left(ds(0)("費用額合計").ToString, 1) = 0 Then
+                If Left(ds(0)("費用額合計").ToString, 1) = "0" Then
                     .Cells(46 + (54 * (intL - 1)), 73) = ""      '1
                     .Cells(46 + (54 * (intL - 1)), 76) = ""      '5
                     .Cells(46 + (54 * (intL - 1)), 79) = ""      '9
@@ -374,7 +379,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
             Next intL
 
             For intM = 1 To 2
-                If Not IsDBNull(ds(0)("利用者負担額合計").ToString) Then
+                If Not IsDBNull(ds(0)("利用者負担額合計")) Then
                     ' The user charge total goes in row 46 under the detail user charge columns,
                     ' with the same five-slot split.
                     .Cells(46 + (54 * (intM - 1)), 130) = IIf(Len(ds(0)("利用者負担額合計").ToString) = 5, Left(ds(0)("利用者負担額合計").ToString, 1), "")          '1
@@ -387,7 +392,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
             Next intM
 
             For intN = 1 To 2
-                If Not IsDBNull(ds(0)("保険分請求額").ToString) Then
+                If Not IsDBNull(ds(0)("保険分請求額")) Then
                     ' The insurance claim amount goes in row 47 under the insurance share columns
                     ' 91 to 106.
                     .Cells(47 + (54 * (intN - 1)), 91) = IIf(Len(ds(0)("保険分請求額").ToString) = 6, Left(ds(0)("保険分請求額").ToString, 1), "")        '1
@@ -399,7 +404,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
                 End If
 
                 ' This blanks the claim row when its text starts with '0'.
-                If Left(ds(0)("保険分請求額").ToString, 1) = 0 Then
+                If Left(ds(0)("保険分請求額").ToString, 1) = "0" Then
                     .Cells(47 + (54 * (intN - 1)), 91) = ""      '1
                     .Cells(47 + (54 * (intN - 1)), 94) = ""      '5
                     .Cells(47 + (54 * (intN - 1)), 97) = ""      '9
@@ -410,7 +415,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
             Next intN
 
             For intO = 1 To 2
-                If Not IsDBNull(ds(0)("軽減率").ToString) Then
+                If Not IsDBNull(ds(0)("軽減率")) Then
                     ' 軽減率 is read as a fraction. Column 23 gets '1' only when the rate equals 1,
                     ' and the rate times 100, to one decimal place, goes into columns 27, 31 and 35
                     ' (tens, ones, tenths). Example: rate 1 gives 23='1', 27='0', 31='0', 35='0';
@@ -430,7 +435,7 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
         'フォルダ及びファイル名を設定する
         If objXls.Version >= 12.0 Then
             ' Saving happens only when the Excel version number is at least 12, the first to write
-            ' .xlsx. On an older version the filled workbook is neither saved nor closed. The file
+            ' .xlsx. On an older version the filled workbook is not saved and is discarded when Excel quits. The file
             ' name repeats the name it was opened under, in My Documents.
             strFileName = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & _
                                                     "\サービス提供証明書17複数公費(" & _
@@ -451,6 +456,16 @@ Partial Module 帳票サービス提供証明書17複数公費2作成
         ' This turns alerts back on for the same Excel instance. An error earlier in the method
         ' skips this line.
         objXls.DisplayAlerts = True             '保存確認を有効にする
+
+        Finally
+            objXls.DisplayAlerts = False
+            objXls.Quit()
+            MRComObject(objSheet)
+            MRComObject(objSheetS)
+            MRComObject(objBook)
+            MRComObject(objBooks)
+            MRComObject(objXls)
+        End Try
 
     End Sub
 #End Region
