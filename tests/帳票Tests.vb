@@ -479,10 +479,25 @@ Public Class 帳票Tests
     End Function
 
     Private Sub 削除()
-        For Each name In {"帳票一郎", "帳票花子", "帳票三郎"}
+        For Each name In {"帳票一郎", "帳票花子", "帳票三郎", "帳票四郎"}
             For Each f In Directory.GetFiles(documents, "*(" & name & "*.xlsx")
                 File.Delete(f)
             Next
         Next
+    End Sub
+
+    <Fact>
+    Public Sub サービスのない月のサービス提供票は限度額適用期間を空けておく()
+        Run(Sub()
+                ' No line entered, so the month has no 介護記録マスタ row and サービス提供票保存 leaves the period empty.
+                利用者を登録("帳票四郎", "介護", "訪問介護", 0)
+                Dim f = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+                f.TabControl1.SelectedIndex = 1
+                Answer(DialogResult.OK, DialogResult.OK, DialogResult.No)
+                f.cmdサービス提供票.PerformClick()
+                Pump()
+                Dim 票 = 開く("サービス提供票(帳票四郎_H27.10).xlsx")
+                Assert.Equal({Nothing, Nothing, Nothing, Nothing}, {票.Cells(8, 43).Value, 票.Cells(8, 46).Value, 票.Cells(10, 43).Value, 票.Cells(10, 46).Value})
+            End Sub)
     End Sub
 End Class
