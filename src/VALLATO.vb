@@ -25,6 +25,7 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
         Dim i As Integer
 
         axApp = New Microsoft.Office.Interop.Excel.Application()
+        Try
         axWorkbooks = axApp.Workbooks
         ' The workbook must already exist under this exact name, built from the user's name and
         ' the chosen month, or Open fails.
@@ -197,6 +198,12 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
             axApp.ActiveWorkbook.Close(True) 'ここは普通に上書き保存
         End If
         axApp.DisplayAlerts = True
+        cn.Close()
+        Finally
+            axApp.DisplayAlerts = False
+            axApp.Quit()
+            MRComObject(axApp)
+        End Try
 
     End Sub
 

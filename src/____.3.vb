@@ -32,6 +32,7 @@ Partial Module 帳票サービス提供証明書6複数公費2作成
 
         'Excelオブジェクト作成
         エクセルアプリケーション = New Microsoft.Office.Interop.Excel.Application
+        Try
         'ブック(Excelファイル)オブジェクト作成
         excelBooks = エクセルアプリケーション.Workbooks
 
@@ -328,6 +329,12 @@ Partial Module 帳票サービス提供証明書6複数公費2作成
             エクセルアプリケーション.ActiveWorkbook.Close(True)
         End If
         エクセルアプリケーション.DisplayAlerts = True
+        oCnn.Close()
+        Finally
+            エクセルアプリケーション.DisplayAlerts = False
+            エクセルアプリケーション.Quit()
+            MRComObject(エクセルアプリケーション)
+        End Try
     End Sub
 
 End Module

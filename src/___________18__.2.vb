@@ -12,6 +12,7 @@ Partial Module 帳票サービス提供証明書18作成
         ' in it is the template copy, and the save at the end relies on that copy being
         ' ActiveWorkbook.
         Dim appExcel As New Microsoft.Office.Interop.Excel.Application
+        Try
         Dim wbook As Microsoft.Office.Interop.Excel.Workbook
         Dim wSheet As Microsoft.Office.Interop.Excel.Worksheet
         Dim strFName As String
@@ -738,7 +739,7 @@ Partial Module 帳票サービス提供証明書18作成
             ' while it saves.
             appExcel.DisplayAlerts = False           'アラート非表示
             ' The save and close run only for Excel 12 or later, the versions that write .xlsx. On
-            ' older versions nothing is written and the workbook stays open.
+            ' older versions nothing is written and the workbook is discarded when Excel quits.
             If appExcel.Version >= 12 Then
                 ' This must build the same string as the path deleted at the top, or the old file
                 ' survives alongside a new one.
@@ -753,7 +754,13 @@ Partial Module 帳票サービス提供証明書18作成
             ' Alerts are switched back on only after the workbook is closed, so no prompt can
             ' appear during the close.
             appExcel.DisplayAlerts = True            'アラート表示
+            Conn.Close()
         End With
+        Finally
+            appExcel.DisplayAlerts = False
+            appExcel.Quit()
+            MRComObject(appExcel)
+        End Try
 
     End Sub
 End Module

@@ -323,6 +323,9 @@ Partial Module 帳票サービス提供証明書18作成
         提供サービス_実績フォロー.ToolStripProgressBar1.Value = 90
 
         xl.DisplayAlerts = True
+        cnn.Close()
+        xl.Quit()
+        MRComObject(xl)
 
 
         Exit Sub
@@ -331,6 +334,9 @@ linePassEx1:
 
         ' Discards any edits not yet saved.
         xl.ActiveWorkbook.Close(SaveChanges:=False)
+        cnn.Close()
+        xl.Quit()
+        MRComObject(xl)
 
     End Sub
 

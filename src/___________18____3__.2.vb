@@ -38,6 +38,7 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
 
         'Excelインスタンスの生成
         appExcel = New Microsoft.Office.Interop.Excel.Application
+        Try
 
         wbBooks = appExcel.Workbooks
         strFile = "C:\介護給付費請求業務体験版\" & 帳票名 & ".xltx"
@@ -735,6 +736,12 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
         End If
         ' アラート表示を有効に戻す
         appExcel.DisplayAlerts = True
+        cnn.Close()
+        Finally
+            appExcel.DisplayAlerts = False
+            appExcel.Quit()
+            MRComObject(appExcel)
+        End Try
     End Sub
 
 End Module

@@ -2,6 +2,7 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
     Public Sub 様式第九2()
         'ExcelのBookを開く
         Dim app As New Microsoft.Office.Interop.Excel.Application
+        Try
         'Excelを閉じるためのオブジェクト
         Dim oWorkBooks As Microsoft.Office.Interop.Excel.Workbooks = app.Workbooks
         'Excel用の変数作成
@@ -400,6 +401,12 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
         End If
         ' This restores prompts for any later use of this Excel instance.
         app.DisplayAlerts = True
+        myconnection.Close()
+        Finally
+            app.DisplayAlerts = False
+            app.Quit()
+            MRComObject(app)
+        End Try
 
     End Sub
 

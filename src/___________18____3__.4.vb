@@ -10,6 +10,7 @@ Module 帳票サービス提供証明書18複数公費3作成
         ' A separate Excel instance is started for this method and kept hidden while the cells are
         ' filled.
         Dim oAppWord As New Microsoft.Office.Interop.Excel.Application 'アプリケーション
+        Try
 
         Dim oDocsWord As Workbooks
         Dim oTempDocWord As Workbook
@@ -387,6 +388,12 @@ Module 帳票サービス提供証明書18複数公費3作成
             oAppWord.ActiveWorkbook.Close(SaveChanges:=True)
         End If
         oAppWord.DisplayAlerts = True
+        cnOLEDB.Close()
+        Finally
+            oAppWord.DisplayAlerts = False
+            oAppWord.Quit()
+            MRComObject(oAppWord)
+        End Try
 
     End Sub
 End Module

@@ -27,6 +27,7 @@ Partial Module 帳票サービス提供証明書19作成
         ' Each call starts its own Excel process through COM activation, apart from any Excel the
         ' user already has open.
         xlApp = CType(CreateObject("Excel.Application"), Microsoft.Office.Interop.Excel.Application)
+        Try
 
         xlBooks = xlApp.Workbooks()
         ' The workbook must already exist at this path in Documents, named after the recipient and
@@ -546,5 +547,11 @@ Partial Module 帳票サービス提供証明書19作成
             xlApp.ActiveWorkbook.Close(True)
         End If
         xlApp.DisplayAlerts = True
+        objCon.Close()
+        Finally
+            xlApp.DisplayAlerts = False
+            xlApp.Quit()
+            MRComObject(xlApp)
+        End Try
     End Sub
 End Module

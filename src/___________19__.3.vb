@@ -9,6 +9,7 @@ Partial Module 帳票サービス提供証明書19作成
 
         'Excelオブジェクトの定義
         Dim xlApp As Microsoft.Office.Interop.Excel.Application = New Microsoft.Office.Interop.Excel.Application()   'Excelアプリケーション
+        Try
         Dim xlBooks As Microsoft.Office.Interop.Excel.Workbooks = Nothing          'ブック群
         Dim xlBook As Microsoft.Office.Interop.Excel.Workbook = Nothing            'ブック
         Dim strBookName As String                                'ブック名
@@ -272,6 +273,12 @@ Partial Module 帳票サービス提供証明書19作成
 
         ' Alerts are turned back on so that later use of this Excel instance prompts as usual.
         xlApp.DisplayAlerts = True
+        cn.Close()
+        Finally
+            xlApp.DisplayAlerts = False
+            xlApp.Quit()
+            MRComObject(xlApp)
+        End Try
 
     End Sub
 #End Region

@@ -32,6 +32,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
         End If
 
         Dim xlApp As New Excel.Application
+        Try
 
         xlToro = xlApp.Workbooks
 
@@ -1051,6 +1052,12 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
 
         ' Alerts are restored even when the Version check skipped the save.
         xlApp.DisplayAlerts = True   '上書き保存時のメッセージ表示をON
+        cn.Close()
+        Finally
+            xlApp.DisplayAlerts = False
+            xlApp.Quit()
+            MRComObject(xlApp)
+        End Try
 
     End Sub
 

@@ -15,6 +15,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
         Dim dt As DataTable
 
         Dim objApp As New Excel.Application
+        Try
         Dim objBook As Excel.Workbook
         Dim objBooks As Excel.Workbooks
         Dim objSheets As Excel.Sheets
@@ -323,6 +324,12 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
         End If
 
         objApp.DisplayAlerts = True
+        cn.Close()
+        Finally
+            objApp.DisplayAlerts = False
+            objApp.Quit()
+            MRComObject(objApp)
+        End Try
 
 
     End Sub

@@ -17,6 +17,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
         ' A separate Excel instance is started for this workbook and kept hidden, so the user does
         ' not see the cells being filled.
         xlsApp = New Microsoft.Office.Interop.Excel.Application()
+        Try
         xlsNewSheets = xlsApp.Workbooks
         ' The workbook must already exist at this path, with the recipient name and month in its
         ' file name. The same two values build the name of the saved copy, so characters not
@@ -52,7 +53,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
         dtable = New DataTable
         ' Every field below is read from the first returned row only. If the query matches no row,
         ' the first read of dtable(0) raises an error before any cell is written, and the workbook
-        ' stays open in the hidden Excel instance. Further matching rows are ignored.
+        ' is discarded when Excel quits. Further matching rows are ignored.
         dadapter.Fill(dtable)
 
         With xlsNewSheet
@@ -322,6 +323,12 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
         End If
         ' Restores alerts for this Excel instance once the save and close are done.
         xlsApp.DisplayAlerts = True
+        cnAccess.Close()
+        Finally
+            xlsApp.DisplayAlerts = False
+            xlsApp.Quit()
+            MRComObject(xlsApp)
+        End Try
     End Sub
 
 

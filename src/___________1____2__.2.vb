@@ -26,6 +26,7 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
 
         'Excelを起動
         Excel = New Microsoft.Office.Interop.Excel.Application
+        Try
 
         oBasebooks = Excel.Workbooks
 
@@ -514,6 +515,12 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
 
         ' Restores prompts for this Excel instance.
         Excel.DisplayAlerts = True
+        cn.Close()
+        Finally
+            Excel.DisplayAlerts = False
+            Excel.Quit()
+            MRComObject(Excel)
+        End Try
 
     End Sub
 

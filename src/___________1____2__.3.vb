@@ -13,6 +13,7 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
         Dim datable As System.Data.DataTable
 
         appExcel = New Microsoft.Office.Interop.Excel.Application()
+        Try
         objWorkbooks = appExcel.Workbooks
         fileName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書1複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The template is opened per client and month from the name and month fields, so that file
@@ -94,5 +95,11 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
 
         ' Alerts are turned back on for this Excel instance.
         appExcel.DisplayAlerts = True
+        cnn.Close()
+        Finally
+            appExcel.DisplayAlerts = False
+            appExcel.Quit()
+            MRComObject(appExcel)
+        End Try
     End Sub
 End Module

@@ -26,6 +26,7 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
 
         'エクセルアプリケーションを起動
         ExcelObj = New Excel.Application
+        Try
         'ブックを操作対象にする
         ExcelBooks = ExcelObj.Workbooks
         'シートを操作対象にする
@@ -342,6 +343,12 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
             ExcelObj.ActiveWorkbook.Close(SaveChanges:=True)
         End If
         ExcelObj.DisplayAlerts = True
+        pasOle.Close()
+        Finally
+            ExcelObj.DisplayAlerts = False
+            ExcelObj.Quit()
+            MRComObject(ExcelObj)
+        End Try
 
     End Sub
 End Module

@@ -26,6 +26,7 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
         Dim CommandText As String
 
         xlApp = New Excel.Application
+        Try
         xlBooks = xlApp.Workbooks
         ' Opens a workbook from Documents whose name is built from the client name and the
         ' service month. That file must already exist. The save step further down reuses the same
@@ -420,6 +421,12 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
 
         ' Turns prompts back on for later use of this Excel instance.
         xlApp.DisplayAlerts = True
+        cnn.Close()
+        Finally
+            xlApp.DisplayAlerts = False
+            xlApp.Quit()
+            MRComObject(xlApp)
+        End Try
 
     End Sub
 

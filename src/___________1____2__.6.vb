@@ -21,6 +21,7 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
         Dim sTargetFileName As String
         ' Starts a new Excel instance instead of attaching to one already running.
         oExcel = New Microsoft.Office.Interop.Excel.Application
+        Try
         oBooks = oExcel.Workbooks
 
         ' The workbook name is built from the client name and month fields. A file with exactly this
@@ -314,6 +315,12 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
 
         ' Prompts are turned back on for this Excel instance once saving is done.
         oExcel.DisplayAlerts = True
+        cn.Close()
+        Finally
+            oExcel.DisplayAlerts = False
+            oExcel.Quit()
+            MRComObject(oExcel)
+        End Try
 
     End Sub
 

@@ -10,6 +10,7 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
     Public Sub 様式第二複数公費3()
         'Excelの起動
         Dim ExcelApp As New Excel.Application
+        Try
         Dim Obook As Excel.Workbook
         Dim Osheet As Excel.Worksheet
         Dim Obooks As Excel.Workbooks = ExcelApp.Workbooks
@@ -220,7 +221,7 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
         ExcelApp.DisplayAlerts = False
 
         ' SaveAs with an .xlsx name relies on the Open XML format that version 12 introduced.
-        ' Below version 12, nothing is saved and the workbook stays open.
+        ' Below version 12, nothing is saved and the workbook is discarded when Excel quits.
         If ExcelApp.Version >= 12 Then
             Dim saveFileName As String = System.Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書1複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             ' The workbook opened above is the active one here. After SaveAs it points to the file
@@ -237,6 +238,12 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
 
         ' Alerts are restored only after the save and close have finished.
         ExcelApp.DisplayAlerts = True
+        cnn1.Close()
+        Finally
+            ExcelApp.DisplayAlerts = False
+            ExcelApp.Quit()
+            MRComObject(ExcelApp)
+        End Try
 
     End Sub
 

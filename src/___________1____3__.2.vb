@@ -25,6 +25,7 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
         ' like the one used for SaveAs below, or the old file is not the one deleted.
         If System.IO.File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書1複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx") Then Kill(Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書1複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx")
         xlApp = New Microsoft.Office.Interop.Excel.Application
+        Try
 
         xlBooks = xlApp.Workbooks
         strFullPath = "C:\介護給付費請求業務体験版\サービス提供証明書1複数公費1.xltx"
@@ -403,6 +404,12 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
             xlApp.ActiveWorkbook.Close(True)
         End If
         xlApp.DisplayAlerts = True
+        CN.Close()
+        Finally
+            xlApp.DisplayAlerts = False
+            xlApp.Quit()
+            MRComObject(xlApp)
+        End Try
 
     End Sub
 

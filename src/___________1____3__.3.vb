@@ -19,6 +19,7 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
         '--------------------------------------------------
         'Excel起動
         oApp = New Microsoft.Office.Interop.Excel.Application
+        Try
         '開かれているすべてのブックコレクションを取得
         oBooks = oApp.Workbooks
         'ブックを開く
@@ -137,6 +138,12 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
         End If
 
         oApp.DisplayAlerts = True
+        dbcn.Close()
+        Finally
+            oApp.DisplayAlerts = False
+            oApp.Quit()
+            MRComObject(oApp)
+        End Try
 
     End Sub
 

@@ -25,6 +25,7 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
 
         ' Each call starts its own Excel instance and keeps it hidden while the cells are filled.
         ExcelApp = New Excel.Application
+        Try
         ExcelBooks = ExcelApp.Workbooks
 
         ' The workbook to fill is found by recipient name and month. The saved copy in Documents
@@ -569,6 +570,12 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
 
         ' This restores the prompt setting that was turned off before saving.
         ExcelApp.DisplayAlerts = True
+        cn.Close()
+        Finally
+            ExcelApp.DisplayAlerts = False
+            ExcelApp.Quit()
+            MRComObject(ExcelApp)
+        End Try
 
     End Sub
 

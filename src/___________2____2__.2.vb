@@ -24,6 +24,7 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
         End If
 
         Dim oExcel As New Excel.Application
+        Try
         Dim oBooks As Excel.Workbooks
         Dim oBook As Excel.Workbook
         ' The template and the database both sit under this fixed folder, so the program only runs
@@ -359,6 +360,12 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
 
         End If
         oExcel.DisplayAlerts = True
+        accessCon.Close()
+        Finally
+            oExcel.DisplayAlerts = False
+            oExcel.Quit()
+            If System.Runtime.InteropServices.Marshal.IsComObject(oExcel) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(oExcel)
+        End Try
 
     End Sub
 

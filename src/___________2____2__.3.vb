@@ -14,6 +14,7 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
         Dim da As System.Data.OleDb.OleDbDataAdapter
         Dim dt As DataTable
         Dim ex As New Excel.Application
+        Try
         Dim wb As Excel.Workbook
         Dim wbc As Excel.Workbooks = ex.Workbooks
         ' The workbook is looked up by recipient name and month as shown on 提供サービス_実績フォロー. The
@@ -585,6 +586,12 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
         ' Alerts are switched back on only after saving, so any prompts during the save stay
         ' suppressed.
         ex.DisplayAlerts = True
+        cn.Close()
+        Finally
+            ex.DisplayAlerts = False
+            ex.Quit()
+            If System.Runtime.InteropServices.Marshal.IsComObject(ex) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(ex)
+        End Try
 
     End Sub
 

@@ -48,6 +48,7 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
         Dim i9 As Integer
 
         xlApp = New Microsoft.Office.Interop.excel.Application
+        Try
         xlBooks = xlApp.Workbooks
         ' The workbook must already exist at this path, named after the selected user and month.
         ' Open raises an error if it does not. It is opened writable because it is edited and then
@@ -397,6 +398,12 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
         End If
         ' Alerts are turned back on for later use of this Excel instance.
         xlApp.DisplayAlerts = True
+        objConnection.Close()
+        Finally
+            xlApp.DisplayAlerts = False
+            xlApp.Quit()
+            If System.Runtime.InteropServices.Marshal.IsComObject(xlApp) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlApp)
+        End Try
     End Sub
 
 End Module

@@ -24,6 +24,7 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
 
         '******************************** テンプレートエクセルファイルを開く ********************************
         Dim EXCELAPP As New Excel.Application
+        Try
         Dim WB As Excel.Workbook
         Dim WBS As Excel.Workbooks
 
@@ -567,6 +568,12 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
 
 
         EXCELAPP.DisplayAlerts = True
+        Conn2.Close()
+        Finally
+            EXCELAPP.DisplayAlerts = False
+            EXCELAPP.Quit()
+            MRComObject(EXCELAPP)
+        End Try
 
     End Sub
 

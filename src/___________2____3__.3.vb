@@ -12,6 +12,7 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
     Public Sub 様式第二2()
         'EXCELファイルを開く
         Dim oApp As New Excel.Application
+        Try
         Dim newbook As Excel.Workbook
         Dim ebkBook As Excel.Workbooks = oApp.Workbooks
         Dim strFullPath As String
@@ -640,5 +641,11 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
             oApp.ActiveWorkbook.Close(True)
         End If
         oApp.DisplayAlerts = True
+        con.Close()
+        Finally
+            oApp.DisplayAlerts = False
+            oApp.Quit()
+            MRComObject(oApp)
+        End Try
     End Sub
 End Module

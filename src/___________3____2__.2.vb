@@ -34,6 +34,7 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
             Kill(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\サービス提供証明書3複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx")
         End If
         appXls = New Excel.Application
+        Try
         Wbs = appXls.Workbooks
         modelBook = "C:\介護給付費請求業務体験版\サービス提供証明書3複数公費.xltx"
         ' The template is opened directly. The workbook is later saved under a new path, so the
@@ -313,6 +314,12 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
         End If
 
         appXls.DisplayAlerts = True
+        cnt.Close()
+        Finally
+            appXls.DisplayAlerts = False
+            appXls.Quit()
+            MRComObject(appXls)
+        End Try
     End Sub
 
 End Module

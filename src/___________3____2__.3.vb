@@ -14,6 +14,7 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
 
         'EXCELアプリケーションオブジェクトの生成  
         Dim ExcelApp As New Excel.Application
+        Try
 
         '使用する計算書を開く　　
         Dim oBook As Excel.Workbook
@@ -351,6 +352,12 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
             '******************************************************************************************
         End If
         ExcelApp.DisplayAlerts = True
+        C.Close()
+        Finally
+            ExcelApp.DisplayAlerts = False
+            ExcelApp.Quit()
+            MRComObject(ExcelApp)
+        End Try
 
 
     End Sub

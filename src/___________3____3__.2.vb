@@ -23,6 +23,7 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
         End If
         Dim xlApp As Excel.Application
         xlApp = New Excel.Application
+        Try
         Dim Fbook As Excel.Workbook
         Dim Fsheet1 As Excel.Worksheet
         Dim objexcel As Excel.Workbooks
@@ -343,5 +344,11 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
             xlApp.ActiveWorkbook.Close(True)
         End If
         xlApp.DisplayAlerts = True
+        cn1.Close()
+        Finally
+            xlApp.DisplayAlerts = False
+            xlApp.Quit()
+            MRComObject(xlApp)
+        End Try
     End Sub
 End Module

@@ -11,6 +11,7 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
     Public Sub 様式第三3()
 
         Dim ap As New Microsoft.Office.Interop.Excel.Application
+        Try
         Dim bb As Workbooks = ap.Workbooks
         ' The workbook must already exist in Documents under a name built from the form's 氏名
         ' and 実施年月, in the form "サービス提供証明書3複数公費1(氏名_実施年月).xlsx". The third argument, ReadOnly, is
@@ -515,5 +516,11 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
             ap.ActiveWorkbook.Close(True)
         End If
         ap.DisplayAlerts = True
+        conn.Close()
+        Finally
+            ap.DisplayAlerts = False
+            ap.Quit()
+            MRComObject(ap)
+        End Try
     End Sub
 End Module

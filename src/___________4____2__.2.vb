@@ -28,6 +28,7 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
         End If
 
         ExcelApl = New Microsoft.Office.Interop.Excel.Application()
+        Try
         ExcelBooks = ExcelApl.Workbooks
         myFilePath = "C:\介護給付費請求業務体験版\サービス提供証明書4複数公費.xltx"
         ' The template is opened with ReadOnly False, and the result is written under a new name
@@ -360,7 +361,7 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
         ' Suppresses Excel's prompts during save and close; they are switched back on afterwards.
         ExcelApl.DisplayAlerts = False
         ' Excel 12 and later can write .xlsx. On older versions nothing is saved and the workbook
-        ' is left open.
+        ' is discarded when Excel quits.
         If ExcelApl.Version >= 12 Then
             xlsFileName = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\" & "サービス提供証明書4複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ")" & ".xlsx"
             ' ActiveWorkbook is the template opened above, because this hidden instance was
@@ -370,6 +371,12 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
             ExcelApl.ActiveWorkbook.Close(True)
         End If
         ExcelApl.DisplayAlerts = True
+        cn.Close()
+        Finally
+            ExcelApl.DisplayAlerts = False
+            ExcelApl.Quit()
+            MRComObject(ExcelApl)
+        End Try
 
     End Sub
 

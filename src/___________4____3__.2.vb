@@ -17,6 +17,7 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
             Dim oExcel As Excel.Application = Nothing
 
             oExcel = New Excel.Application()
+            Try
 
             Dim oBooks As Excel.Workbooks
             Dim oBook As Excel.Workbook
@@ -325,6 +326,12 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
 
             '上書き確認のメッセージを表示する
             oExcel.DisplayAlerts = True
+            cn.Close()
+            Finally
+                oExcel.DisplayAlerts = False
+                oExcel.Quit()
+                If System.Runtime.InteropServices.Marshal.IsComObject(oExcel) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(oExcel)
+            End Try
 
         Catch ex As Exception
 

@@ -49,6 +49,7 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
         Dim AH As Integer
 
         xlApp = New Excel.Application
+        Try
         xlBooks = xlApp.Workbooks
         ' The template name is built from the client name and month shown on the follow-up form,
         ' so both must be valid in a file name. The save path below uses the same pattern.
@@ -436,6 +437,12 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
 
         ' Alerts are turned back on for this Excel instance.
         xlApp.DisplayAlerts = True
+        objCon.Close()
+        Finally
+            xlApp.DisplayAlerts = False
+            xlApp.Quit()
+            If System.Runtime.InteropServices.Marshal.IsComObject(xlApp) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlApp)
+        End Try
 
 
     End Sub

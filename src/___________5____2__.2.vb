@@ -60,6 +60,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
         End If
 
         excelApp = New Excel.Application
+        Try
 
         ''ワークブック（エクセルファイル）を開く
         books = excelApp.Workbooks
@@ -415,7 +416,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
         ' wait on a dialog.
         excelApp.DisplayAlerts = False
         ' Saving as .xlsx needs Excel version 12 or later. On an older version nothing is saved
-        ' and the workbook is left open.
+        ' and the workbook is discarded when Excel quits.
         If excelApp.Version >= 12 Then
             nameS = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\サービス提供証明書5複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             ' ActiveWorkbook is the template opened above, because this new hidden instance holds
@@ -430,6 +431,12 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
         End If
 
         excelApp.DisplayAlerts = True
+        con.Close()
+        Finally
+            excelApp.DisplayAlerts = False
+            excelApp.Quit()
+            MRComObject(excelApp)
+        End Try
 
     End Sub
 

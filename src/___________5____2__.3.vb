@@ -52,6 +52,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
 
 
         app = New Microsoft.Office.Interop.Excel.Application
+        Try
         books = app.Workbooks
         ' The workbook must already exist at this path in Documents, built from the client name and
         ' the month text. Open fails if it is missing. The file is opened writable and the filled
@@ -853,6 +854,12 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
             app.ActiveWorkbook.Close(True)
         End If
         app.DisplayAlerts = True
+        cnn.Close()
+        Finally
+            app.DisplayAlerts = False
+            app.Quit()
+            MRComObject(app)
+        End Try
 
     End Sub
 End Module

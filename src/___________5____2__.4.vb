@@ -22,6 +22,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
 
         ' Starts a new, hidden Excel instance. Each call to this method creates its own instance.
         Excel1 = New Excel.Application
+        Try
         Excel2 = Excel1.Workbooks
         ' The workbook must already exist at this name, built from the name field and the month
         ' combo text. The saved copy uses the same name pattern in the documents folder.
@@ -394,8 +395,8 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
         Excel1.DisplayAlerts = False
 
         ' Saving, resetting the cursor and closing happen only when Excel reports version 12 or
-        ' later, the first version that writes .xlsx. Otherwise the filled workbook stays open in
-        ' the hidden instance.
+        ' later, the first version that writes .xlsx. Otherwise the filled workbook is discarded
+        ' when Excel quits.
         If Excel1.Version >= 12 Then
             保存時ファイル名 = Environment.GetFolderPath(System.Environment.SpecialFolder.Personal) & "\サービス提供証明書5複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
             ' The new instance holds only the workbook opened above, so ActiveWorkbook is that
@@ -407,6 +408,12 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
             Excel1.ActiveWorkbook.Close(True)
         End If
         Excel1.DisplayAlerts = True
+        swData.Close()
+        Finally
+            Excel1.DisplayAlerts = False
+            Excel1.Quit()
+            MRComObject(Excel1)
+        End Try
 
     End Sub
 

@@ -18,6 +18,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
         End If
 
         EX_Sheet = New Excel.Application
+        Try
         EX_Books = EX_Sheet.Workbooks
         EX_pass = "C:\介護給付費請求業務体験版\サービス提供証明書5複数公費1.xltx"
         EX_Book = EX_Books.Open(EX_pass, , False)
@@ -366,6 +367,12 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
             EX_Sheet.ActiveWorkbook.Close(True)
         End If
         EX_Sheet.DisplayAlerts = True
+        CN1.Close()
+        Finally
+            EX_Sheet.DisplayAlerts = False
+            EX_Sheet.Quit()
+            MRComObject(EX_Sheet)
+        End Try
     End Sub
 
     

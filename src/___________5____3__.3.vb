@@ -22,6 +22,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
 
         ' A separate Excel instance is started for this run.
         objXL = New Microsoft.Office.Interop.Excel.Application
+        Try
         objBooks = objXL.Workbooks
         ' The source workbook is read from Documents and named after the client and the month
         ' shown on the follow-up form. It must already exist there, or Open fails.
@@ -421,6 +422,12 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
         End If
         ' Alerts are turned back on, so prompts return for any later use of this Excel instance.
         objXL.DisplayAlerts = True
+        cnCon.Close()
+        Finally
+            objXL.DisplayAlerts = False
+            objXL.Quit()
+            MRComObject(objXL)
+        End Try
     End Sub
 
 End Module

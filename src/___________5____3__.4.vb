@@ -15,6 +15,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
         Dim oSheet As Excel.Worksheet
         Dim oSheets As Excel.Sheets
         oXls = New Excel.Application
+        Try
 
         Dim cn As OleDb.OleDbConnection
         Dim da As OleDb.OleDbDataAdapter
@@ -543,6 +544,12 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
         End If
 
         oXls.DisplayAlerts = True
+        cn.Close()
+        Finally
+            oXls.DisplayAlerts = False
+            oXls.Quit()
+            MRComObject(oXls)
+        End Try
 
     End Sub
 

@@ -29,6 +29,7 @@ Module 帳票サービス提供証明書5複数公費3作成
 
         'エクセルオブジェクトを生成します。'
         sWORLD = New Excel.Application
+        Try
         xlWB2 = sWORLD.Workbooks
 
         'エクセルファイルを開きます.
@@ -296,6 +297,12 @@ Module 帳票サービス提供証明書5複数公費3作成
 
         End If
         sWORLD.DisplayAlerts = True
+        cnn.Close()
+        Finally
+            sWORLD.DisplayAlerts = False
+            sWORLD.Quit()
+            MRComObject(sWORLD)
+        End Try
 
     End Sub
 End Module

@@ -26,6 +26,7 @@ Partial Module 帳票サービス提供証明書6複数公費2作成
         Dim strPSaveName As String
 
         XlsApp = New Microsoft.Office.Interop.Excel.Application
+        Try
         xlBooks = XlsApp.Workbooks
 
         ' The workbook must already exist in Documents under the client name and month. Opening
@@ -557,6 +558,12 @@ Partial Module 帳票サービス提供証明書6複数公費2作成
             XlsApp.ActiveWorkbook.Close(True)
         End If
         XlsApp.DisplayAlerts = True
+        myOleDbConnection.Close()
+        Finally
+            XlsApp.DisplayAlerts = False
+            XlsApp.Quit()
+            MRComObject(XlsApp)
+        End Try
 
     End Sub
 

@@ -52,6 +52,7 @@ Partial Module 帳票サービス提供証明書6複数公費2作成
         Dim xlNewFileName As String
 
         xlApp = New Excel.Application
+        Try
 
         xlBooks = xlApp.Workbooks
         'テンプレートのブックを開く
@@ -407,6 +408,12 @@ Partial Module 帳票サービス提供証明書6複数公費2作成
         ' Alerts are restored only after the save and close, so the overwrite above is never
         ' interrupted by a prompt.
         xlApp.DisplayAlerts = True
+        objCN.Close()
+        Finally
+            xlApp.DisplayAlerts = False
+            xlApp.Quit()
+            MRComObject(xlApp)
+        End Try
     End Sub
 
 End Module

@@ -26,6 +26,7 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
         Dim myFilePath As String
         'エクセルシートを開くコード
         app = New Excel.Application
+        Try
         books = app.Workbooks
 
         ' The workbook must already exist in Documents under this exact name; Open fails if it is
@@ -451,6 +452,12 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
             app.ActiveWorkbook.Close(True)
         End If
         app.DisplayAlerts = True
+        cn.Close()
+        Finally
+            app.DisplayAlerts = False
+            app.Quit()
+            MRComObject(app)
+        End Try
 
     End Sub
 

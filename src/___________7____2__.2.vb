@@ -31,6 +31,7 @@ Partial Module 帳票サービス提供証明書7複数公費2作成
             Kill(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & "サービス提供証明書7複数公費(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx")
         End If
         ExcelApp = New Microsoft.Office.Interop.Excel.Application
+        Try
         ExcelBooks = ExcelApp.Workbooks
 
         起動パス = "C:\介護給付費請求業務体験版\サービス提供証明書7複数公費.xltx"
@@ -360,5 +361,11 @@ Partial Module 帳票サービス提供証明書7複数公費2作成
         End If
         ' Restores prompts for this Excel instance after the save.
         ExcelApp.DisplayAlerts = True
+        cn.Close()
+        Finally
+            ExcelApp.DisplayAlerts = False
+            ExcelApp.Quit()
+            MRComObject(ExcelApp)
+        End Try
     End Sub
 End Module

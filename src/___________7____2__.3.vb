@@ -50,6 +50,7 @@ Module 帳票サービス提供証明書7複数公費2作成
         ' Starts a new, hidden Excel instance through COM from its ProgId. The only workbook
         ' this instance holds is the one opened below, so ActiveWorkbook refers to it when saving.
         Excel = CreateObject("Excel.Application")
+        Try
         wbs = Excel.Workbooks()
 
 
@@ -400,7 +401,7 @@ Module 帳票サービス提供証明書7複数公費2作成
 
 
         ' Version is a string such as "12.0", compared numerically with 12. On older versions
-        ' nothing is saved, and the workbook and the hidden Excel instance stay open.
+        ' nothing is saved, and the workbook is discarded when Excel quits.
         If Excel.Version >= 12 Then
             'バージョンがOffice 2007以降なら
             'Excelファイル名
@@ -417,6 +418,12 @@ Module 帳票サービス提供証明書7複数公費2作成
         End If
         ' Restores prompts for any later use of this Excel instance.
         Excel.DisplayAlerts = True
+        objCon.Close()
+        Finally
+            Excel.DisplayAlerts = False
+            Excel.Quit()
+            MRComObject(Excel)
+        End Try
 
     End Sub
 End Module

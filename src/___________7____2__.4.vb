@@ -28,6 +28,7 @@ Partial Module 帳票サービス提供証明書7複数公費2作成
 
         'Excelの起動
         xlApp5 = New Microsoft.Office.Interop.Excel.Application
+        Try
         '複数のブック操作の準備
         Books5 = xlApp5.Workbooks
         'ブックを開く
@@ -500,6 +501,12 @@ Partial Module 帳票サービス提供証明書7複数公費2作成
         ' Alerts are switched back on once saving is done, so later work in this Excel instance
         ' prompts as usual.
         xlApp5.DisplayAlerts = True
+        CnAccess.Close()
+        Finally
+            xlApp5.DisplayAlerts = False
+            xlApp5.Quit()
+            MRComObject(xlApp5)
+        End Try
 
     End Sub
 End Module

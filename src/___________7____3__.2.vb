@@ -55,6 +55,7 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
 
         ' Each call starts its own Excel instance.
         ObjExcel = New Excel.Application
+        Try
         xlsBooks = ObjExcel.Workbooks
         strFilename = "C:\介護給付費請求業務体験版\サービス提供証明書7複数公費1.xltx"
 
@@ -509,6 +510,12 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
         'Excel の警告メッセージを表示する
 
         ObjExcel.DisplayAlerts = True
+        cn.Close()
+        Finally
+            ObjExcel.DisplayAlerts = False
+            ObjExcel.Quit()
+            MRComObject(ObjExcel)
+        End Try
 
     End Sub
 

@@ -49,6 +49,7 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
         ' A new Excel instance is started, so the template opens in a process of its own and
         ' nothing else is open in it.
         objExcel_Sheet_Test = New Microsoft.Office.Interop.Excel.Application()
+        Try
 
         objBooks = objExcel_Sheet_Test.Workbooks
         ' The workbook must already exist at this path under exactly this name, built from the
@@ -564,6 +565,12 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
         ' Alerts are turned back on for this instance after the save, whether or not the save
         ' branch ran.
         objExcel_Sheet_Test.DisplayAlerts = True
+        cn.Close()
+        Finally
+            objExcel_Sheet_Test.DisplayAlerts = False
+            objExcel_Sheet_Test.Quit()
+            MRComObject(objExcel_Sheet_Test)
+        End Try
 
     End Sub
 

@@ -27,6 +27,7 @@ Module 帳票サービス提供証明書7複数公費3作成
         ' A separate Excel instance is started here, and its window stays hidden for the whole
         ' run.
         APP1 = New Excel.Application
+        Try
         WBCs = APP1.Workbooks
         ' The workbook must already exist at this path. Its name is built from the person's name
         ' and the month shown on the form, and the same name is reused when saving to Documents.
@@ -492,6 +493,12 @@ Module 帳票サービス提供証明書7複数公費3作成
             APP1.ActiveWorkbook.Close(True)
         End If
         APP1.DisplayAlerts = True
+        cnn.Close()
+        Finally
+            APP1.DisplayAlerts = False
+            APP1.Quit()
+            MRComObject(APP1)
+        End Try
 
     End Sub
 

@@ -37,6 +37,7 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
 
         ' This starts a separate Excel instance, and all work below happens in it.
         appEXL = New Microsoft.Office.Interop.Excel.Application
+        Try
         bookEXL_s = appEXL.Workbooks
 
         ' This name must match the workbook the first step saved for this user and month. Open fails
@@ -600,6 +601,12 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
         End If
         ' Alerts are turned back on so later prompts from this Excel instance are shown again.
         appEXL.DisplayAlerts = True
+        oleDbconnection_Excel.Close()
+        Finally
+            appEXL.DisplayAlerts = False
+            appEXL.Quit()
+            MRComObject(appEXL)
+        End Try
 
     End Sub
 

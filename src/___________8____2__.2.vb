@@ -64,6 +64,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
 
         'エクセル関連
         myExcelObj = New Microsoft.Office.Interop.Excel.Application
+        Try
         myExcelWorkBooks = myExcelObj.Workbooks
         myBookName = "C:\介護給付費請求業務体験版\サービス提供証明書8複数公費.xltx"
         ' The third argument of Open is ReadOnly, so the template opens writable. It is only ever
@@ -622,6 +623,12 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
 
         ' Alerts are restored only after the close, so the close itself raises no prompt.
         myExcelObj.DisplayAlerts = True ''BookClose後の最終処理
+        myOleDbConnection.Close()
+        Finally
+            myExcelObj.DisplayAlerts = False
+            myExcelObj.Quit()
+            MRComObject(myExcelObj)
+        End Try
 
     End Sub
 

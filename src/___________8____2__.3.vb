@@ -21,6 +21,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
         ' Each call starts its own separate Excel instance, so any Excel window the user already
         ' has open is not touched.
         objExcel = New Microsoft.Office.Interop.Excel.Application
+        Try
         '---------------------------------------------------------------
         'ブックを開く
         '---------------------------------------------------------------
@@ -416,6 +417,12 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
         End If
         ' Prompts are turned back on so this Excel instance behaves normally again after the save.
         objExcel.DisplayAlerts = True
+        cnSeikyu.Close()
+        Finally
+            objExcel.DisplayAlerts = False
+            objExcel.Quit()
+            MRComObject(objExcel)
+        End Try
     End Sub
 
 

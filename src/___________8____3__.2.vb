@@ -68,6 +68,7 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
         ' A separate hidden Excel instance is started. The ActiveWorkbook calls at the end depend
         ' on this instance having opened only the template.
         xlApp = New Excel.Application
+        Try
 
         xlWBs = xlApp.Workbooks
 
@@ -776,6 +777,12 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
 
         End If
         xlApp.DisplayAlerts = True
+        cn.Close()
+        Finally
+            xlApp.DisplayAlerts = False
+            xlApp.Quit()
+            MRComObject(xlApp)
+        End Try
 
     End Sub
 End Module

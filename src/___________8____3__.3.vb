@@ -16,6 +16,7 @@ Module 帳票サービス提供証明書8複数公費3作成
         Dim ds As DataTable
 
         oExcel = New Excel.Application
+        Try
         oBooks = oExcel.Workbooks
 
         ' The workbook is opened from Documents under a name built from the recipient name
@@ -330,6 +331,12 @@ Module 帳票サービス提供証明書8複数公費3作成
             oExcel.ActiveWorkbook.Close(True)
         End If
         oExcel.DisplayAlerts = True
+        cn.Close()
+        Finally
+            oExcel.DisplayAlerts = False
+            oExcel.Quit()
+            MRComObject(oExcel)
+        End Try
 
     End Sub
 
