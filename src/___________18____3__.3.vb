@@ -365,11 +365,11 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
             For i = 1 To 3 Step 1
                 ' A zero total clears all five boxes, so nothing is printed for it.
                 If mydatatableM(0).Item("公費分単位数合計").ToString <> 0 Then
-                    .Cells(45 + (61 * (i - 1)), 96) = mydatatableM(0).Item("公費分単位数合計").ToString
-                    .Cells(45 + (61 * (i - 1)), 100) = mydatatableM(0).Item("公費分単位数合計").ToString
-                    .Cells(45 + (61 * (i - 1)), 104) = mydatatableM(0).Item("公費分単位数合計").ToString
-                    .Cells(45 + (61 * (i - 1)), 108) = mydatatableM(0).Item("公費分単位数合計").ToString
-                    .Cells(45 + (61 * (i - 1)), 112) = mydatatableM(0).Item("公費分単位数合計").ToString
+                    .Cells(45 + (61 * (i - 1)), 96) = IIf(Len(mydatatableM(0).Item("公費分単位数合計").ToString) = 5, Left(mydatatableM(0).Item("公費分単位数合計").ToString, 1), "")
+                    .Cells(45 + (61 * (i - 1)), 100) = IIf(Len(mydatatableM(0).Item("公費分単位数合計").ToString) = 5, Mid(mydatatableM(0).Item("公費分単位数合計").ToString, 2, 1), IIf(Len(mydatatableM(0).Item("公費分単位数合計").ToString) = 4, Left(mydatatableM(0).Item("公費分単位数合計").ToString, 1), ""))
+                    .Cells(45 + (61 * (i - 1)), 104) = IIf(Len(mydatatableM(0).Item("公費分単位数合計").ToString) = 5, Mid(mydatatableM(0).Item("公費分単位数合計").ToString, 3, 1), IIf(Len(mydatatableM(0).Item("公費分単位数合計").ToString) = 4, Mid(mydatatableM(0).Item("公費分単位数合計").ToString, 2, 1), IIf(Len(mydatatableM(0).Item("公費分単位数合計").ToString) = 3, Left(mydatatableM(0).Item("公費分単位数合計").ToString, 1), "")))
+                    .Cells(45 + (61 * (i - 1)), 108) = IIf(Len(mydatatableM(0).Item("公費分単位数合計").ToString) = 5, Mid(mydatatableM(0).Item("公費分単位数合計").ToString, 4, 1), IIf(Len(mydatatableM(0).Item("公費分単位数合計").ToString) = 4, Mid(mydatatableM(0).Item("公費分単位数合計").ToString, 3, 1), IIf(Len(mydatatableM(0).Item("公費分単位数合計").ToString) = 3, Mid(mydatatableM(0).Item("公費分単位数合計").ToString, 2, 1), IIf(Len(mydatatableM(0).Item("公費分単位数合計").ToString) = 2, Left(mydatatableM(0).Item("公費分単位数合計").ToString, 1), ""))))
+                    .Cells(45 + (61 * (i - 1)), 112) = Right(mydatatableM(0).Item("公費分単位数合計").ToString, 1)
                 Else
                     .Cells(45 + (61 * (i - 1)), 96) = ""
                     .Cells(45 + (61 * (i - 1)), 100) = ""
