@@ -15,7 +15,7 @@ Public Class 証明書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("証明四郎", "証明公費", "証明老健", "証明特養", "証明居宅", "証明訪介", "証明訪看", "証明三公", "証明短生", "証明短病", "証明療養", "証明特公", "証明老公",
-                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二", "証明予三", "証明五二", "証明予老", "証明短公", "証明予短公", "証明七公", "証明七三", "b予老三", "h訪看三", "i短老三")
+                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二", "証明予三", "証明五二", "証明予老", "証明短公", "証明予短公", "証明七公", "証明七三", "b予老三", "h訪看三", "i短老三", "証明老緊")
     End Sub
 
     Private Shared Sub 証明書を作る()
@@ -509,6 +509,28 @@ Public Class 証明書Tests
                 Assert.Equal("4411", 枠(ws, "AI42", "AO42", "AU42", "BA42", "BG42", "BM42"))
                 Dim r = 請求書の行()
                 Assert.Equal({430, 4902, 4411, 0, 491}, {r._単位数_点数, r.費用合計, r.保険請求額, r.公費請求額, r.利用者負担額})
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費と緊急時施設療養のある介護老人保健施設の証明書は公費分の特定治療単位数を一桁ずつ書く()
+        Run(Sub()
+                利用者を登録("証明老緊", "介護", "介護老人保健施設", 1)
+                サービスを入力("521111", 6)
+                Global.VALLATO.My.MyProject.Forms.利用者登録.opt緊急時施設治療有.Checked = True
+                Pump()
+                Dim q = Global.VALLATO.My.MyProject.Forms.緊急時施設診療費
+                q.Controls("txt処置").Text = "120"
+                q.btn戻る.PerformClick()
+                Pump()
+                Global.VALLATO.My.MyProject.Forms.利用者登録.opt特定診療有.Checked = True
+                Pump()
+                Global.VALLATO.My.MyProject.Forms.特定診療費.cmd戻る.PerformClick()
+                Pump()
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書18", "証明老緊"))
+                ' 処置 120 × 公費日数の割合 1 is the 公費分 特定治療 total: one digit per box on row 45 (the whole number went into each box)
+                Assert.Equal("120", 枠(ws, "CR45", "CV45", "CZ45", "DD45", "DH45"))
             End Sub)
     End Sub
 End Class
