@@ -373,13 +373,13 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
                         If Not IsDBNull(利用者登録.txt公費1給付率.Text) Then
                             Dim val給付率 As Integer
                             ' Val reads the form text as a fraction, and multiplying by 100 turns
-                            ' it into a percentage. Example: "1" becomes 100, written as 1, 0, 0.
-                            ' Assigning to an Integer rounds away any fraction. The three boxes
-                            ' assume the product has three digits.
+                            ' it into a percentage. Example: "1" becomes 100, written as 1, 0, 0,
+                            ' and "0.9" becomes 90, written as blank, 9, 0. Assigning to an Integer
+                            ' rounds away any fraction.
                             val給付率 = Val(利用者登録.txt公費1給付率.Text) * 100
                             ' Left, Mid and Right convert the Integer to its decimal text first.
-                            .Cells(50 + (64 * (i7 - 1)), 133) = Left(val給付率, 1)
-                            .Cells(50 + (64 * (i7 - 1)), 137) = Mid(val給付率, 2, 1)
+                            .Cells(50 + (64 * (i7 - 1)), 133) = IIf(val給付率 >= 100, Left(val給付率, 1), "")
+                            .Cells(50 + (64 * (i7 - 1)), 137) = IIf(val給付率 >= 10, Left(Right(val給付率, 2), 1), "")
                             .Cells(50 + (64 * (i7 - 1)), 141) = Right(val給付率, 1)
 
                         End If
