@@ -259,11 +259,11 @@ Partial Module 帳票様式第九作成
                 .Cells(45, 84) = IIf(dt(0)("保険分特定治療単位数合計").ToString = 0, "", Right(dt(0)("保険分特定治療単位数合計").ToString, 1))
             End If
             If dt(0)("公費分特定治療単位数合計").ToString <> 0 Then
-                .Cells(45, 96) = dt(0)("公費分特定治療単位数合計").ToString
-                .Cells(45, 100) = dt(0)("公費分特定治療単位数合計").ToString
-                .Cells(45, 104) = dt(0)("公費分特定治療単位数合計").ToString
-                .Cells(45, 108) = dt(0)("公費分特定治療単位数合計").ToString
-                .Cells(45, 112) = dt(0)("公費分特定治療単位数合計").ToString
+                .Cells(45, 96) = IIf(Len(dt(0)("公費分特定治療単位数合計").ToString) = 5, Left(dt(0)("公費分特定治療単位数合計").ToString, 1), "")
+                .Cells(45, 100) = IIf(Len(dt(0)("公費分特定治療単位数合計").ToString) = 5, Mid(dt(0)("公費分特定治療単位数合計").ToString, 2, 1), IIf(Len(dt(0)("公費分特定治療単位数合計").ToString) = 4, Left(dt(0)("公費分特定治療単位数合計").ToString, 1), ""))
+                .Cells(45, 104) = IIf(Len(dt(0)("公費分特定治療単位数合計").ToString) = 5, Mid(dt(0)("公費分特定治療単位数合計").ToString, 3, 1), IIf(Len(dt(0)("公費分特定治療単位数合計").ToString) = 4, Mid(dt(0)("公費分特定治療単位数合計").ToString, 2, 1), IIf(Len(dt(0)("公費分特定治療単位数合計").ToString) = 3, Left(dt(0)("公費分特定治療単位数合計").ToString, 1), "")))
+                .Cells(45, 108) = IIf(Len(dt(0)("公費分特定治療単位数合計").ToString) = 5, Mid(dt(0)("公費分特定治療単位数合計").ToString, 4, 1), IIf(Len(dt(0)("公費分特定治療単位数合計").ToString) = 4, Mid(dt(0)("公費分特定治療単位数合計").ToString, 3, 1), IIf(Len(dt(0)("公費分特定治療単位数合計").ToString) = 3, Mid(dt(0)("公費分特定治療単位数合計").ToString, 2, 1), IIf(Len(dt(0)("公費分特定治療単位数合計").ToString) = 2, Left(dt(0)("公費分特定治療単位数合計").ToString, 1), ""))))
+                .Cells(45, 112) = Right(dt(0)("公費分特定治療単位数合計").ToString, 1)
             Else
                 .Cells(45, 96) = ""
                 .Cells(45, 100) = ""
