@@ -169,6 +169,7 @@ Partial Module 帳票様式第九作成
             cmd2.SelectCommand.Parameters.AddWithValue("@整理番号", Val(提供サービス_実績フォロー.txt整理番号.Text))
             Dim dt2 As New DataTable
             cmd2.Fill(dt2)
+            cn.Close()
 
             ' This cell is written again below with 特定診療の内容, and that later value is what remains.
             .Cells(43, 16) = IIf(IsDBNull(dt2(0)("特定診療傷病名").ToString.ToString) = True, "", dt2(0)("特定診療傷病名").ToString.ToString)
@@ -258,11 +259,11 @@ Partial Module 帳票様式第九作成
                 .Cells(45, 84) = IIf(dt(0)("保険分特定治療単位数合計").ToString = 0, "", Right(dt(0)("保険分特定治療単位数合計").ToString, 1))
             End If
             If dt(0)("公費分特定治療単位数合計").ToString <> 0 Then
-                .Cells(45, 96) = dt(0)("公費分特定治療単位数合計").ToString
-                .Cells(45, 100) = dt(0)("公費分特定治療単位数合計").ToString
-                .Cells(45, 104) = dt(0)("公費分特定治療単位数合計").ToString
-                .Cells(45, 108) = dt(0)("公費分特定治療単位数合計").ToString
-                .Cells(45, 112) = dt(0)("公費分特定治療単位数合計").ToString
+                .Cells(45, 96) = IIf(Len(dt(0)("公費分特定治療単位数合計").ToString) = 5, Left(dt(0)("公費分特定治療単位数合計").ToString, 1), "")
+                .Cells(45, 100) = IIf(Len(dt(0)("公費分特定治療単位数合計").ToString) = 5, Mid(dt(0)("公費分特定治療単位数合計").ToString, 2, 1), IIf(Len(dt(0)("公費分特定治療単位数合計").ToString) = 4, Left(dt(0)("公費分特定治療単位数合計").ToString, 1), ""))
+                .Cells(45, 104) = IIf(Len(dt(0)("公費分特定治療単位数合計").ToString) = 5, Mid(dt(0)("公費分特定治療単位数合計").ToString, 3, 1), IIf(Len(dt(0)("公費分特定治療単位数合計").ToString) = 4, Mid(dt(0)("公費分特定治療単位数合計").ToString, 2, 1), IIf(Len(dt(0)("公費分特定治療単位数合計").ToString) = 3, Left(dt(0)("公費分特定治療単位数合計").ToString, 1), "")))
+                .Cells(45, 108) = IIf(Len(dt(0)("公費分特定治療単位数合計").ToString) = 5, Mid(dt(0)("公費分特定治療単位数合計").ToString, 4, 1), IIf(Len(dt(0)("公費分特定治療単位数合計").ToString) = 4, Mid(dt(0)("公費分特定治療単位数合計").ToString, 3, 1), IIf(Len(dt(0)("公費分特定治療単位数合計").ToString) = 3, Mid(dt(0)("公費分特定治療単位数合計").ToString, 2, 1), IIf(Len(dt(0)("公費分特定治療単位数合計").ToString) = 2, Left(dt(0)("公費分特定治療単位数合計").ToString, 1), ""))))
+                .Cells(45, 112) = Right(dt(0)("公費分特定治療単位数合計").ToString, 1)
             Else
                 .Cells(45, 96) = ""
                 .Cells(45, 100) = ""
@@ -295,6 +296,8 @@ Partial Module 帳票様式第九作成
         End If
         提供サービス_実績フォロー.ToolStripProgressBar1.Value = 90
         EXApp.DisplayAlerts = True
+        EXApp.Quit()
+        帳票様式第九複数公費3作成.MRComObject(EXApp)
         Exit Sub
 ' Any error after On Error reaches this label.
 L0:
@@ -303,6 +306,8 @@ L0:
         ' Closing without saving leaves the template unchanged when an error cut the filling
         ' short.
         EXApp.ActiveWorkbook.Close(SaveChanges:=False)
+        EXApp.Quit()
+        帳票様式第九複数公費3作成.MRComObject(EXApp)
 
     End Sub
 End Module

@@ -35,6 +35,7 @@ Partial Module 帳票様式第二複数公費3作成
         Dim myPath As String
 
         xlApp = New Excel.Application
+        Try
         xlBooks = xlApp.Workbooks
         ' The workbook must already exist at this path, or Open throws. The name is built from 氏名
         ' and cbo実施年月, the same pattern as myPath below, so the file read and the file saved share
@@ -72,6 +73,7 @@ Partial Module 帳票様式第二複数公費3作成
         ' Every read of ds(0) below assumes the query returned at least one row; with none, the
         ' first read throws. If several rows match, only the first is used.
         da.Fill(ds)
+        cn.Close()
 
         'データの書き込み////////////////////////////////////////////////////////////////
         With xlSheet
@@ -550,6 +552,11 @@ Partial Module 帳票様式第二複数公費3作成
         End If
         ' Alerts are turned back on only after the save and close have finished.
         xlApp.DisplayAlerts = True    '警告を有効にする
+        Finally
+            xlApp.DisplayAlerts = False
+            xlApp.Quit()
+            MRComObject(xlApp)
+        End Try
 
     End Sub
 End Module

@@ -14,6 +14,7 @@ Partial Module 帳票様式第二複数公費2作成
         Dim myDT As DataTable
 
         Dim exobj As New Excel.Application   'Excelオブジェクト
+        Try
         Dim workBook As Excel.Workbook       'Excelワークブック
         Dim book As String   'ブック名
         Dim workBooks As Excel.Workbooks       'Excelワークブック
@@ -56,6 +57,7 @@ Partial Module 帳票様式第二複数公費2作成
         myDT = New DataTable
         'DataTableに返す（データリーダーに該当）
         myDA.Fill(myDT)
+        myCon.Close()
 
         'エクセル操作開始（データベースから格納開始）
         With workSheet
@@ -284,6 +286,11 @@ Partial Module 帳票様式第二複数公費2作成
             exobj.ActiveWorkbook.Close(SaveChanges:=True)
 
         End If
+        Finally
+            exobj.DisplayAlerts = False
+            exobj.Quit()
+            MRComObject(exobj)
+        End Try
 
     End Sub
 

@@ -40,6 +40,7 @@ Partial Module 帳票様式第二複数公費2作成
         Dim savePass As String
 
         app = New Excel.Application
+        Try
         books = app.Workbooks
 
         ' The workbook must already exist in Documents under this name, which is built from the
@@ -71,6 +72,7 @@ Partial Module 帳票様式第二複数公費2作成
         tab様式一 = New DataTable
         ' Only the first returned row is read below, so the query must find at least one row.
         oleDa.Fill(tab様式一)
+        oleDb.Close()
 
         '様式データ設定
         With ws
@@ -373,6 +375,11 @@ Partial Module 帳票様式第二複数公費2作成
             ' Close(True) saves any remaining changes to the Documents path that SaveAs set.
             app.ActiveWorkbook.Close(True)
         End If
+        Finally
+            app.DisplayAlerts = False
+            app.Quit()
+            MRComObject(app)
+        End Try
 
     End Sub
 

@@ -29,6 +29,7 @@ Partial Module 帳票様式第九複数公費2作成
         ' excelを開く
 
         ExcelApp = New excel.Application
+        Try
         wbs = ExcelApp.Workbooks
 
         ' The workbook must already exist in Documents, under a name built from the
@@ -65,6 +66,7 @@ Partial Module 帳票様式第九複数公費2作成
         ' Only the first returned row is used, and any further rows are ignored. With no matching
         ' row, the first read below fails before any cell is written.
         da.Fill(dt)
+        cnn.Close()
 
         With Sheet1
             ' Each pass writes one full copy of the statement block. The second copy sits 61 rows
@@ -111,7 +113,7 @@ Partial Module 帳票様式第九複数公費2作成
                     .Cells(56 + 61 * (k - 1), 37) = Right(dt(0)("サービスコード2").ToString, 1)
                 End If
 
-                If Not IsDBNull(dt(0)("費用単価1").ToString) Then
+                If Not IsDBNull(dt(0)("費用単価1")) Then
 
                     ' The four-digit unit price is right-aligned across columns 40, 43, 46 and 49.
                     ' The string length decides where the first digit lands, and unused leading
@@ -132,7 +134,7 @@ Partial Module 帳票様式第九複数公費2作成
                 End If
 
                 ' Row 56 repeats the unit-price layout for the second service line.
-                If Not IsDBNull(dt(0)("費用単価2").ToString) Then
+                If Not IsDBNull(dt(0)("費用単価2")) Then
 
                     .Cells(56 + 61 * (k - 1), 40) = IIf(Len(dt(0)("費用単価2").ToString) = 4, Left(dt(0)("費用単価2").ToString, 1), "")
 
@@ -146,7 +148,7 @@ Partial Module 帳票様式第九複数公費2作成
                     .Cells(56 + 61 * (k - 1), 49) = IIf(dt(0)("費用単価2").ToString = 0, "", Right(dt(0)("費用単価2").ToString, 1))
                 End If
 
-                If Not IsDBNull(dt(0)("負担限度額1").ToString) Then
+                If Not IsDBNull(dt(0)("負担限度額1")) Then
 
                     ' The burden limit uses the same four-cell layout as the unit price, in
                     ' columns 52 to 61. For example, 392 gives blank, 3, 9, 2.
@@ -162,7 +164,7 @@ Partial Module 帳票様式第九複数公費2作成
                     .Cells(55 + 61 * (k - 1), 61) = IIf(dt(0)("負担限度額1").ToString = 0, "", Right(dt(0)("負担限度額1").ToString, 1))
                 End If
 
-                If Not IsDBNull(dt(0)("負担限度額2").ToString) Then
+                If Not IsDBNull(dt(0)("負担限度額2")) Then
                     .Cells(56 + 61 * (k - 1), 52) = IIf(Len(dt(0)("負担限度額2").ToString) = 4, Left(dt(0)("負担限度額2").ToString, 1), "")
                     .Cells(56 + 61 * (k - 1), 55) = IIf(Len(dt(0)("負担限度額2").ToString) = 4, Mid(dt(0)("負担限度額2").ToString, 2, 1), _
                                                         IIf(Len(dt(0)("負担限度額2").ToString) = 3, Left(dt(0)("負担限度額2").ToString, 1), ""))
@@ -173,7 +175,7 @@ Partial Module 帳票様式第九複数公費2作成
                     .Cells(56 + 61 * (k - 1), 61) = IIf(dt(0)("負担限度額2").ToString = 0, "", Right(dt(0)("負担限度額2").ToString, 1))
                 End If
 
-                If Not IsDBNull(dt(0)("日数1").ToString) Then
+                If Not IsDBNull(dt(0)("日数1")) Then
                     ' The day count takes two cells, columns 64 and 67. For example, 31 gives 3
                     ' and 1, 5 gives blank and 5, and 0 leaves both cells blank.
                     .Cells(55 + 61 * (k - 1), 64) = IIf(Len(dt(0)("日数1").ToString) = 2, Left(dt(0)("日数1").ToString, 1), "")
@@ -181,12 +183,12 @@ Partial Module 帳票様式第九複数公費2作成
                     .Cells(55 + 61 * (k - 1), 67) = IIf(dt(0)("日数1").ToString = 0, "", Right(dt(0)("日数1").ToString, 1))
                 End If
 
-                If Not IsDBNull(dt(0)("日数2").ToString) Then
+                If Not IsDBNull(dt(0)("日数2")) Then
                     .Cells(56 + 61 * (k - 1), 64) = IIf(Len(dt(0)("日数2").ToString) = 2, Left(dt(0)("日数2").ToString, 1), "")
                     .Cells(56 + 61 * (k - 1), 67) = IIf(dt(0)("日数2").ToString = 0, "", Right(dt(0)("日数2").ToString, 1))
                 End If
 
-                If Not IsDBNull(dt(0)("費用額1").ToString) Then
+                If Not IsDBNull(dt(0)("費用額1")) Then
                     ' The six-digit cost amount is spread over columns 70 to 85, three columns
                     ' apart, right-aligned by string length. For example, 123456 gives 1, 2, 3, 4,
                     ' 5, 6, and 45 gives four blanks followed by 4 and 5.
@@ -215,7 +217,7 @@ Partial Module 帳票様式第九複数公費2作成
 
                 ' Row 56 repeats the cost layout for the second service line. The clearing check
                 ' below treats it separately from row 55.
-                If Not IsDBNull(dt(0)("費用額2").ToString) Then
+                If Not IsDBNull(dt(0)("費用額2")) Then
                     .Cells(56 + 61 * (k - 1), 70) = IIf(Len(dt(0)("費用額2").ToString) = 6, Left(dt(0)("費用額2").ToString, 1), "")
 
                     .Cells(56 + 61 * (k - 1), 73) = IIf(Len(dt(0)("費用額2").ToString) = 6, Mid(dt(0)("費用額2").ToString, 2, 1), _
@@ -244,7 +246,7 @@ Partial Module 帳票様式第九複数公費2作成
                 ' cleared, so a zero amount prints as an empty row instead of a lone 0. Only the
                 ' first character is tested, so this relies on stored amounts carrying no leading
                 ' zeros.
-                If Left(dt(0)("費用額1").ToString, 1) = 0 Then
+                If Not IsDBNull(dt(0)("費用額1")) AndAlso Left(dt(0)("費用額1").ToString, 1) = 0 Then
                     .Cells(55 + 61 * (k - 1), 70) = ""
                     .Cells(55 + 61 * (k - 1), 73) = ""
                     .Cells(55 + 61 * (k - 1), 76) = ""
@@ -255,7 +257,7 @@ Partial Module 帳票様式第九複数公費2作成
 
                 ' The same clearing rule applies to the second service line on row 56. It is
                 ' checked on its own, so one line can be blank while the other is printed.
-                If Left(dt(0)("費用額2").ToString, 1) = 0 Then
+                If Not IsDBNull(dt(0)("費用額2")) AndAlso Left(dt(0)("費用額2").ToString, 1) = 0 Then
                     .Cells(56 + 61 * (k - 1), 70) = ""
                     .Cells(56 + 61 * (k - 1), 73) = ""
                     .Cells(56 + 61 * (k - 1), 76) = ""
@@ -267,7 +269,7 @@ Partial Module 帳票様式第九複数公費2作成
 
                 提供サービス_実績フォロー.ToolStripProgressBar1.Value = 70
 
-                If Not IsDBNull(dt(0)("保険分1").ToString) Then
+                If Not IsDBNull(dt(0)("保険分1")) Then
                     ' The insurance share uses the six-cell layout of the cost amount, shifted to
                     ' columns 88 to 103. For example, 123456 fills all six cells in order.
                     .Cells(55 + 61 * (k - 1), 88) = IIf(Len(dt(0)("保険分1").ToString) = 6, Left(dt(0)("保険分1").ToString, 1), "")
@@ -292,7 +294,7 @@ Partial Module 帳票様式第九複数公費2作成
 
                     .Cells(55 + 61 * (k - 1), 103) = IIf(dt(0)("保険分1").ToString = 0, "", Right(dt(0)("保険分1").ToString, 1))
                 End If
-                If Not IsDBNull(dt(0)("保険分2").ToString) Then
+                If Not IsDBNull(dt(0)("保険分2")) Then
                     .Cells(56 + 61 * (k - 1), 88) = IIf(Len(dt(0)("保険分2").ToString) = 6, Left(dt(0)("保険分2").ToString, 1), "")
                     .Cells(56 + 61 * (k - 1), 91) = IIf(Len(dt(0)("保険分2").ToString) = 6, Mid(dt(0)("保険分2").ToString, 2, 1), _
                                                         IIf(Len(dt(0)("保険分2").ToString) = 5, Left(dt(0)("保険分2").ToString, 1), ""))
@@ -317,7 +319,7 @@ Partial Module 帳票様式第九複数公費2作成
 
                 ' The insurance share of row 55 uses the same clearing rule as the cost amount. It
                 ' has to follow the digit writes above, or they would refill the cells.
-                If Left(dt(0)("保険分1").ToString, 1) = 0 Then
+                If Not IsDBNull(dt(0)("保険分1")) AndAlso Left(dt(0)("保険分1").ToString, 1) = 0 Then
                     .Cells(55 + 61 * (k - 1), 88) = ""
                     .Cells(55 + 61 * (k - 1), 91) = ""
                     .Cells(55 + 61 * (k - 1), 94) = ""
@@ -327,7 +329,7 @@ Partial Module 帳票様式第九複数公費2作成
                 End If
 
                 ' The same insurance-share clearing applies to row 56, independently of row 55.
-                If Left(dt(0)("保険分2").ToString, 1) = 0 Then
+                If Not IsDBNull(dt(0)("保険分2")) AndAlso Left(dt(0)("保険分2").ToString, 1) = 0 Then
                     .Cells(56 + 61 * (k - 1), 88) = ""
                     .Cells(56 + 61 * (k - 1), 91) = ""
                     .Cells(56 + 61 * (k - 1), 94) = ""
@@ -355,12 +357,12 @@ Partial Module 帳票様式第九複数公費2作成
 
                 .Cells(55 + 61 * (k - 1), 121) = IIf(Len(dt(0)("公費分1").ToString) = 6, Mid(dt(0)("公費分1").ToString, 4, 1), _
                                                            IIf(Len(dt(0)("公費分1").ToString) = 5, Mid(dt(0)("公費分1").ToString, 3, 1), _
-                                                               IIf(Len(dt(0)("公費分1").ToString) = 5, Mid(dt(0)("公費分1").ToString, 2, 1), _
+                                                               IIf(Len(dt(0)("公費分1").ToString) = 4, Mid(dt(0)("公費分1").ToString, 2, 1), _
                                                                    IIf(Len(dt(0)("公費分1").ToString) = 3, Left(dt(0)("公費分1").ToString, 1), ""))))
 
                 .Cells(55 + 61 * (k - 1), 124) = IIf(Len(dt(0)("公費分1").ToString) = 6, Mid(dt(0)("公費分1").ToString, 5, 1), _
                                                            IIf(Len(dt(0)("公費分1").ToString) = 5, Mid(dt(0)("公費分1").ToString, 4, 1), _
-                                                               IIf(Len(dt(0)("公費分1").ToString) = 5, Mid(dt(0)("公費分1").ToString, 3, 1), _
+                                                               IIf(Len(dt(0)("公費分1").ToString) = 4, Mid(dt(0)("公費分1").ToString, 3, 1), _
                                                                    IIf(Len(dt(0)("公費分1").ToString) = 3, Mid(dt(0)("公費分1").ToString, 2, 1), _
                                                                        IIf(Len(dt(0)("公費分1").ToString) = 2, Left(dt(0)("公費分1").ToString, 1), "")))))
 
@@ -376,12 +378,12 @@ Partial Module 帳票様式第九複数公費2作成
 
                 .Cells(56 + 61 * (k - 1), 121) = IIf(Len(dt(0)("公費分2").ToString) = 6, Mid(dt(0)("公費分2").ToString, 4, 1), _
                                                             IIf(Len(dt(0)("公費分2").ToString) = 5, Mid(dt(0)("公費分2").ToString, 3, 1), _
-                                                                IIf(Len(dt(0)("公費分2").ToString) = 5, Mid(dt(0)("公費分2").ToString, 2, 1), _
+                                                                IIf(Len(dt(0)("公費分2").ToString) = 4, Mid(dt(0)("公費分2").ToString, 2, 1), _
                                                                     IIf(Len(dt(0)("公費分2").ToString) = 3, Left(dt(0)("公費分2").ToString, 1), ""))))
 
                 .Cells(56 + 61 * (k - 1), 124) = IIf(Len(dt(0)("公費分2").ToString) = 6, Mid(dt(0)("公費分2").ToString, 5, 1), _
                                                            IIf(Len(dt(0)("公費分2").ToString) = 5, Mid(dt(0)("公費分2").ToString, 4, 1), _
-                                                               IIf(Len(dt(0)("公費分2").ToString) = 5, Mid(dt(0)("公費分2").ToString, 3, 1), _
+                                                               IIf(Len(dt(0)("公費分2").ToString) = 4, Mid(dt(0)("公費分2").ToString, 3, 1), _
                                                                    IIf(Len(dt(0)("公費分2").ToString) = 3, Mid(dt(0)("公費分2").ToString, 2, 1), _
                                                                        IIf(Len(dt(0)("公費分2").ToString) = 2, Left(dt(0)("公費分2").ToString, 1), "")))))
 
@@ -394,11 +396,11 @@ Partial Module 帳票様式第九複数公費2作成
                                                     IIf(Len(dt(0)("利用者負担額1").ToString) = 4, Left(dt(0)("利用者負担額1").ToString, 1), ""))
 
                 .Cells(55 + 61 * (k - 1), 136) = IIf(Len(dt(0)("利用者負担額1").ToString) = 5, Mid(dt(0)("利用者負担額1").ToString, 3, 1), _
-                                                         IIf(Len(dt(0)("利用者負担額1").ToString) = 5, Mid(dt(0)("利用者負担額1").ToString, 2, 1), _
+                                                         IIf(Len(dt(0)("利用者負担額1").ToString) = 4, Mid(dt(0)("利用者負担額1").ToString, 2, 1), _
                                                              IIf(Len(dt(0)("利用者負担額1").ToString) = 3, Left(dt(0)("利用者負担額1").ToString, 1), "")))
 
                 .Cells(55 + 61 * (k - 1), 139) = IIf(Len(dt(0)("利用者負担額1").ToString) = 5, Mid(dt(0)("利用者負担額1").ToString, 4, 1), _
-                                                           IIf(Len(dt(0)("利用者負担額1").ToString) = 5, Mid(dt(0)("利用者負担額1").ToString, 3, 1), _
+                                                           IIf(Len(dt(0)("利用者負担額1").ToString) = 4, Mid(dt(0)("利用者負担額1").ToString, 3, 1), _
                                                                IIf(Len(dt(0)("利用者負担額1").ToString) = 3, Mid(dt(0)("利用者負担額1").ToString, 2, 1), _
                                                                    IIf(Len(dt(0)("利用者負担額1").ToString) = 2, Left(dt(0)("利用者負担額1").ToString, 1), ""))))
 
@@ -409,11 +411,11 @@ Partial Module 帳票様式第九複数公費2作成
                                                         IIf(Len(dt(0)("利用者負担額2").ToString) = 4, Left(dt(0)("利用者負担額2").ToString, 1), ""))
 
                 .Cells(56 + 61 * (k - 1), 136) = IIf(Len(dt(0)("利用者負担額2").ToString) = 5, Mid(dt(0)("利用者負担額2").ToString, 3, 1), _
-                                                         IIf(Len(dt(0)("利用者負担額2").ToString) = 5, Mid(dt(0)("利用者負担額2").ToString, 2, 1), _
+                                                         IIf(Len(dt(0)("利用者負担額2").ToString) = 4, Mid(dt(0)("利用者負担額2").ToString, 2, 1), _
                                                              IIf(Len(dt(0)("利用者負担額2").ToString) = 3, Left(dt(0)("利用者負担額2").ToString, 1), "")))
 
                 .Cells(56 + 61 * (k - 1), 139) = IIf(Len(dt(0)("利用者負担額2").ToString) = 5, Mid(dt(0)("利用者負担額2").ToString, 4, 1), _
-                                                            IIf(Len(dt(0)("利用者負担額2").ToString) = 5, Mid(dt(0)("利用者負担額2").ToString, 3, 1), _
+                                                            IIf(Len(dt(0)("利用者負担額2").ToString) = 4, Mid(dt(0)("利用者負担額2").ToString, 3, 1), _
                                                                 IIf(Len(dt(0)("利用者負担額2").ToString) = 3, Mid(dt(0)("利用者負担額2").ToString, 2, 1), _
                                                                     IIf(Len(dt(0)("利用者負担額2").ToString) = 2, Left(dt(0)("利用者負担額2").ToString, 1), ""))))
 
@@ -433,12 +435,12 @@ Partial Module 帳票様式第九複数公費2作成
 
                 .Cells(57 + 61 * (k - 1), 79) = IIf(Len(dt(0)("費用額合計").ToString) = 6, Mid(dt(0)("費用額合計").ToString, 4, 1), _
                                                            IIf(Len(dt(0)("費用額合計").ToString) = 5, Mid(dt(0)("費用額合計").ToString, 3, 1), _
-                                                               IIf(Len(dt(0)("費用額合計").ToString) = 5, Mid(dt(0)("費用額合計").ToString, 2, 1), _
+                                                               IIf(Len(dt(0)("費用額合計").ToString) = 4, Mid(dt(0)("費用額合計").ToString, 2, 1), _
                                                                    IIf(Len(dt(0)("費用額合計").ToString) = 3, Left(dt(0)("費用額合計").ToString, 1), ""))))
 
                 .Cells(57 + 61 * (k - 1), 82) = IIf(Len(dt(0)("費用額合計").ToString) = 6, Mid(dt(0)("費用額合計").ToString, 5, 1), _
                                                            IIf(Len(dt(0)("費用額合計").ToString) = 5, Mid(dt(0)("費用額合計").ToString, 4, 1), _
-                                                               IIf(Len(dt(0)("費用額合計").ToString) = 5, Mid(dt(0)("費用額合計").ToString, 3, 1), _
+                                                               IIf(Len(dt(0)("費用額合計").ToString) = 4, Mid(dt(0)("費用額合計").ToString, 3, 1), _
                                                                    IIf(Len(dt(0)("費用額合計").ToString) = 3, Mid(dt(0)("費用額合計").ToString, 2, 1), _
                                                                        IIf(Len(dt(0)("費用額合計").ToString) = 2, Left(dt(0)("費用額合計").ToString, 1), "")))))
 
@@ -455,12 +457,12 @@ Partial Module 帳票様式第九複数公費2作成
 
                 .Cells(57 + 61 * (k - 1), 121) = IIf(Len(dt(0)("公費分合計").ToString) = 6, Mid(dt(0)("公費分合計").ToString, 4, 1), _
                                                               IIf(Len(dt(0)("公費分合計").ToString) = 5, Mid(dt(0)("公費分合計").ToString, 3, 1), _
-                                                                  IIf(Len(dt(0)("公費分合計").ToString) = 5, Mid(dt(0)("公費分合計").ToString, 2, 1), _
+                                                                  IIf(Len(dt(0)("公費分合計").ToString) = 4, Mid(dt(0)("公費分合計").ToString, 2, 1), _
                                                                       IIf(Len(dt(0)("公費分合計").ToString) = 3, Left(dt(0)("公費分合計").ToString, 1), ""))))
 
                 .Cells(57 + 61 * (k - 1), 124) = IIf(Len(dt(0)("公費分合計").ToString) = 6, Mid(dt(0)("公費分合計").ToString, 5, 1), _
                                                                 IIf(Len(dt(0)("公費分合計").ToString) = 5, Mid(dt(0)("公費分合計").ToString, 4, 1), _
-                                                                    IIf(Len(dt(0)("公費分合計").ToString) = 5, Mid(dt(0)("公費分合計").ToString, 3, 1), _
+                                                                    IIf(Len(dt(0)("公費分合計").ToString) = 4, Mid(dt(0)("公費分合計").ToString, 3, 1), _
                                                                         IIf(Len(dt(0)("公費分合計").ToString) = 3, Mid(dt(0)("公費分合計").ToString, 2, 1), _
                                                                             IIf(Len(dt(0)("公費分合計").ToString) = 2, Left(dt(0)("公費分合計").ToString, 1), "")))))
 
@@ -472,11 +474,11 @@ Partial Module 帳票様式第九複数公費2作成
                                                                      IIf(Len(dt(0)("利用者負担額合計").ToString) = 4, Left(dt(0)("利用者負担額合計").ToString, 1), ""))
 
                 .Cells(57 + 61 * (k - 1), 136) = IIf(Len(dt(0)("利用者負担額合計").ToString) = 5, Mid(dt(0)("利用者負担額合計").ToString, 3, 1), _
-                                                                        IIf(Len(dt(0)("利用者負担額合計").ToString) = 5, Mid(dt(0)("利用者負担額合計").ToString, 2, 1), _
+                                                                        IIf(Len(dt(0)("利用者負担額合計").ToString) = 4, Mid(dt(0)("利用者負担額合計").ToString, 2, 1), _
                                                                             IIf(Len(dt(0)("利用者負担額合計").ToString) = 3, Left(dt(0)("利用者負担額合計").ToString, 1), "")))
 
                 .Cells(57 + 61 * (k - 1), 139) = IIf(Len(dt(0)("利用者負担額合計").ToString) = 5, Mid(dt(0)("利用者負担額合計").ToString, 4, 1), _
-                                                                       IIf(Len(dt(0)("利用者負担額合計").ToString) = 5, Mid(dt(0)("利用者負担額合計").ToString, 3, 1), _
+                                                                       IIf(Len(dt(0)("利用者負担額合計").ToString) = 4, Mid(dt(0)("利用者負担額合計").ToString, 3, 1), _
                                                                            IIf(Len(dt(0)("利用者負担額合計").ToString) = 3, Mid(dt(0)("利用者負担額合計").ToString, 2, 1), _
                                                                                IIf(Len(dt(0)("利用者負担額合計").ToString) = 2, Left(dt(0)("利用者負担額合計").ToString, 1), ""))))
 
@@ -496,12 +498,12 @@ Partial Module 帳票様式第九複数公費2作成
 
                 .Cells(58 + 61 * (k - 1), 97) = IIf(Len(dt(0)("保険分請求額").ToString) = 6, Mid(dt(0)("保険分請求額").ToString, 4, 1), _
                                                                IIf(Len(dt(0)("保険分請求額").ToString) = 5, Mid(dt(0)("保険分請求額").ToString, 3, 1), _
-                                                                   IIf(Len(dt(0)("保険分請求額").ToString) = 5, Mid(dt(0)("保険分請求額").ToString, 2, 1), _
+                                                                   IIf(Len(dt(0)("保険分請求額").ToString) = 4, Mid(dt(0)("保険分請求額").ToString, 2, 1), _
                                                                        IIf(Len(dt(0)("保険分請求額").ToString) = 3, Left(dt(0)("保険分請求額").ToString, 1), ""))))
 
                 .Cells(58 + 61 * (k - 1), 100) = IIf(Len(dt(0)("保険分請求額").ToString) = 6, Mid(dt(0)("保険分請求額").ToString, 5, 1), _
                                                                IIf(Len(dt(0)("保険分請求額").ToString) = 5, Mid(dt(0)("保険分請求額").ToString, 4, 1), _
-                                                                   IIf(Len(dt(0)("保険分請求額").ToString) = 5, Mid(dt(0)("保険分請求額").ToString, 3, 1), _
+                                                                   IIf(Len(dt(0)("保険分請求額").ToString) = 4, Mid(dt(0)("保険分請求額").ToString, 3, 1), _
                                                                        IIf(Len(dt(0)("保険分請求額").ToString) = 3, Mid(dt(0)("保険分請求額").ToString, 2, 1), _
                                                                            IIf(Len(dt(0)("保険分請求額").ToString) = 2, Left(dt(0)("保険分請求額").ToString, 1), "")))))
 
@@ -518,12 +520,12 @@ Partial Module 帳票様式第九複数公費2作成
 
                 .Cells(58 + 61 * (k - 1), 121) = IIf(Len(dt(0)("公費分請求額").ToString) = 6, Mid(dt(0)("公費分請求額").ToString, 4, 1), _
                                                               IIf(Len(dt(0)("公費分請求額").ToString) = 5, Mid(dt(0)("公費分請求額").ToString, 3, 1), _
-                                                                  IIf(Len(dt(0)("公費分請求額").ToString) = 5, Mid(dt(0)("公費分請求額").ToString, 2, 1), _
+                                                                  IIf(Len(dt(0)("公費分請求額").ToString) = 4, Mid(dt(0)("公費分請求額").ToString, 2, 1), _
                                                                       IIf(Len(dt(0)("公費分請求額").ToString) = 3, Left(dt(0)("公費分請求額").ToString, 1), ""))))
 
                 .Cells(58 + 61 * (k - 1), 124) = IIf(Len(dt(0)("公費分請求額").ToString) = 6, Mid(dt(0)("公費分請求額").ToString, 5, 1), _
                                                                 IIf(Len(dt(0)("公費分請求額").ToString) = 5, Mid(dt(0)("公費分請求額").ToString, 4, 1), _
-                                                                    IIf(Len(dt(0)("公費分請求額").ToString) = 5, Mid(dt(0)("公費分請求額").ToString, 3, 1), _
+                                                                    IIf(Len(dt(0)("公費分請求額").ToString) = 4, Mid(dt(0)("公費分請求額").ToString, 3, 1), _
                                                                         IIf(Len(dt(0)("公費分請求額").ToString) = 3, Mid(dt(0)("公費分請求額").ToString, 2, 1), _
                                                                             IIf(Len(dt(0)("公費分請求額").ToString) = 2, Left(dt(0)("公費分請求額").ToString, 1), "")))))
 
@@ -537,11 +539,11 @@ Partial Module 帳票様式第九複数公費2作成
                                                                      IIf(Len(dt(0)("公費分本人負担月額").ToString) = 4, Left(dt(0)("公費分本人負担月額").ToString, 1), ""))
 
                 .Cells(59 + 61 * (k - 1), 136) = IIf(Len(dt(0)("公費分本人負担月額").ToString) = 5, Mid(dt(0)("公費分本人負担月額").ToString, 3, 1), _
-                                                                        IIf(Len(dt(0)("公費分本人負担月額").ToString) = 5, Mid(dt(0)("公費分本人負担月額").ToString, 2, 1), _
+                                                                        IIf(Len(dt(0)("公費分本人負担月額").ToString) = 4, Mid(dt(0)("公費分本人負担月額").ToString, 2, 1), _
                                                                             IIf(Len(dt(0)("公費分本人負担月額").ToString) = 3, Left(dt(0)("公費分本人負担月額").ToString, 1), "")))
 
                 .Cells(59 + 61 * (k - 1), 139) = IIf(Len(dt(0)("公費分本人負担月額").ToString) = 5, Mid(dt(0)("公費分本人負担月額").ToString, 4, 1), _
-                                                                       IIf(Len(dt(0)("公費分本人負担月額").ToString) = 5, Mid(dt(0)("公費分本人負担月額").ToString, 3, 1), _
+                                                                       IIf(Len(dt(0)("公費分本人負担月額").ToString) = 4, Mid(dt(0)("公費分本人負担月額").ToString, 3, 1), _
                                                                            IIf(Len(dt(0)("公費分本人負担月額").ToString) = 3, Mid(dt(0)("公費分本人負担月額").ToString, 2, 1), _
                                                                                IIf(Len(dt(0)("公費分本人負担月額").ToString) = 2, Left(dt(0)("公費分本人負担月額").ToString, 1), ""))))
 
@@ -653,6 +655,15 @@ Partial Module 帳票様式第九複数公費2作成
 
         ExcelApp.DisplayAlerts = True
 
+        Finally
+            ExcelApp.DisplayAlerts = False
+            MRComObject(Sheet1)
+            MRComObject(Sheet2)
+            MRComObject(BOOK)
+            MRComObject(wbs)
+            ExcelApp.Quit()
+            MRComObject(ExcelApp)
+        End Try
 
     End Sub
 

@@ -26,6 +26,7 @@ Partial Module 帳票様式第九複数公費3作成
         ' Excel is started through its ProgId, and the result is cast to Excel.Application.
         Excel施設サービス = System.Type.GetTypeFromCLSID(New System.Guid("00024500-0000-0000-C000-000000000046"))
         施設サービス = CType(CreateObject("Excel.Application"), Microsoft.Office.Interop.Excel.Application)
+        Try
         明細書s = 施設サービス.Workbooks
 
         ' The workbook is opened, not created, so a file with exactly this name must already exist
@@ -49,6 +50,7 @@ Partial Module 帳票様式第九複数公費3作成
         ' Everything below reads DS(0) only. An empty result makes the first such read throw, and
         ' any further matching rows are ignored.
         MDB.Fill(DS)
+        DB.Close()
         With 明細書原紙
             ' Each amount is printed right-aligned, one digit per box, in six boxes at columns 85
             ' to 110, five columns apart. For 12345, column 85 stays blank and the rest read 1, 2,
@@ -341,5 +343,14 @@ Partial Module 帳票様式第九複数公費3作成
             施設サービス.ActiveWorkbook.Close(SaveChanges:=True)
         End If
         施設サービス.DisplayAlerts = True
+        Finally
+            施設サービス.DisplayAlerts = False
+            MRComObject(明細書原紙)
+            MRComObject(Shts)
+            MRComObject(明細書)
+            MRComObject(明細書s)
+            施設サービス.Quit()
+            MRComObject(施設サービス)
+        End Try
     End Sub
 End Module

@@ -28,6 +28,7 @@ Partial Module 帳票様式第二複数公費2作成
         Dim WBS As Excel.Workbooks
         Dim FName As String
         Dim MyXls As New Excel.Application
+        Try
 
         '2.Excelブックの表示
         WBS = MyXls.Workbooks
@@ -66,6 +67,7 @@ Partial Module 帳票様式第二複数公費2作成
         ' returns Nothing and the first .Item call throws before anything is saved, and the output
         ' file deleted at the top is not recreated.
         Adapter.Fill(data_table)
+        MyCon.Close()
 
         'Excelぶっこみ開始-----------------------------------------------------------
 
@@ -516,5 +518,10 @@ Partial Module 帳票様式第二複数公費2作成
             MyXls.ActiveWorkbook.Close(True) 'ファイル閉じる
         End If
         MyXls.DisplayAlerts = True
+        Finally
+            MyXls.DisplayAlerts = False
+            MyXls.Quit()
+            MRComObject(MyXls)
+        End Try
     End Sub
 End Module

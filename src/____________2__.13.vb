@@ -40,6 +40,7 @@ Partial Module 帳票様式第五の二複数公費2作成
         Dim 様式データテーブル As New DataTable
         'データセット作成
         da.Fill(様式データテーブル)
+        Con.Close()
 
         Dim mei As Integer
         Dim fNum As Integer
@@ -367,6 +368,8 @@ Partial Module 帳票様式第五の二複数公費2作成
 
         End If
         xlExcel.DisplayAlerts = True
+        xlExcel.Quit()
+        MRComObject(xlExcel)
 
     End Sub
 End Module

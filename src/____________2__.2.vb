@@ -21,6 +21,7 @@ Module 帳票様式第三の二複数公費2作成
         Dim FileName As String
 
         oExcel = New Microsoft.Office.Interop.Excel.Application
+        Try
 
         oBooks = oExcel.Workbooks
         ' The workbook must already exist at this exact path. The name is built from the client
@@ -47,6 +48,7 @@ Module 帳票様式第三の二複数公費2作成
         ' Only dt(0) is read from here on, so extra matching rows are ignored. With no matching
         ' row, the first dt(0) access fails.
         da.Fill(dt)
+        con.Close()
 
 
         With oSheet
@@ -464,5 +466,10 @@ Module 帳票様式第三の二複数公費2作成
             oExcel.ActiveWorkbook.Close(True)
         End If
         oExcel.DisplayAlerts = True
+        Finally
+            oExcel.DisplayAlerts = False
+            oExcel.Quit()
+            MRComObject(oExcel)
+        End Try
     End Sub
 End Module

@@ -35,6 +35,7 @@ Partial Module 帳票様式第三の二複数公費3作成
 
         'Excelオープン
         oXls = New Microsoft.Office.Interop.Excel.Application
+        Try
         oWBs = oXls.Workbooks
 
         Form_path = "C:\介護給付費請求業務体験版\居宅サービス介護給付費明細書（様式第三の二複数公費1）.xltx"
@@ -67,6 +68,7 @@ Partial Module 帳票様式第三の二複数公費3作成
         ' Every field below is read from the first row of this result, so the query must return at
         ' least one row.
         adapter.Fill(Datatable)
+        cnDB.Close()
 
         ' All three copies of the form are on one worksheet, each 62 rows below the last. Rows 3,
         ' 4, 5, 7, 9, 10 and 13 in the first copy become 65, 66, ... in the second and 127, 128,
@@ -309,6 +311,11 @@ Partial Module 帳票様式第三の二複数公費3作成
 
         ' Alerts are restored after the save and close.
         oXls.DisplayAlerts = True
+        Finally
+            oXls.DisplayAlerts = False
+            oXls.Quit()
+            MRComObject(oXls)
+        End Try
 
     End Sub
 
