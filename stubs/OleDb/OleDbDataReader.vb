@@ -20,6 +20,8 @@ Namespace Global.System.Data.OleDb
         Private ReadOnly _reader As SqliteDataReader
         Private ReadOnly _closeConnection As OleDbConnection
         Private _dateColumns As Boolean()
+        ' The result's column names as Jet gives them (see LookAhead).
+        Private _names As String()
         ' A first row read ahead (to see what the expression columns hold) that Read has yet to give.
         Private _pending As Boolean
         Private _closed As Boolean
@@ -34,6 +36,11 @@ Namespace Global.System.Data.OleDb
         Private Sub LookAhead()
             _pending = False
             _dateColumns = New Boolean(Math.Max(_reader.FieldCount, 0)) {}
+            ' SQLite names a column of a grouped SELECT "サービスコード:1"; Jet names it by its field,
+            ' as the program reads it, where no other column has that name.
+            Dim raw = Enumerable.Range(0, Math.Max(_reader.FieldCount, 0)).Select(Function(i) _reader.GetName(i)).ToArray()
+            Dim bare = Function(name As String) Regex.Replace(name, ":\d+$", "")
+            _names = raw.Select(Function(name) If(raw.Contains(bare(name)), name, bare(name))).ToArray()
             Dim untyped As New List(Of Integer)()
             For index As Integer = 0 To _reader.FieldCount - 1
                 If String.IsNullOrEmpty(_reader.GetDataTypeName(index)) Then untyped.Add(index)
@@ -102,19 +109,12 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Overrides Function GetName(ordinal As Integer) As String
-            ' SQLite names a column of a grouped SELECT "サービスコード:1"; Jet names it by its field,
-            ' as the program reads it, where no other column has that name.
-            Dim name = _reader.GetName(ordinal)
-            Dim bare = Regex.Replace(name, ":\d+$", "")
-            If bare <> name AndAlso Enumerable.Range(0, _reader.FieldCount).All(Function(i) _reader.GetName(i) <> bare) Then Return bare
-            Return name
+            Return _names(ordinal)
         End Function
 
         Public Overrides Function GetOrdinal(name As String) As Integer
-            For i = 0 To _reader.FieldCount - 1
-                If String.Equals(GetName(i), name, StringComparison.OrdinalIgnoreCase) Then Return i
-            Next
-            Return _reader.GetOrdinal(name)
+            Dim index = Array.FindIndex(_names, Function(n) String.Equals(n, name, StringComparison.OrdinalIgnoreCase))
+            Return If(index >= 0, index, _reader.GetOrdinal(name))
         End Function
 
         Public Overrides Function GetDataTypeName(ordinal As Integer) As String
