@@ -48,7 +48,11 @@ Module 帳票サービス提供証明書18複数公費3作成
         Dim dt As New System.Data.DataTable()
         ' Only the first row of the result is read below, so at least one matching record must
         ' exist.
-        da.Fill(dt)
+        Try
+            da.Fill(dt)
+        Finally
+            cnOLEDB.Dispose()
+        End Try
 
         Dim X As Integer
         Dim Z As Integer
@@ -93,7 +97,7 @@ Module 帳票サービス提供証明書18複数公費3作成
                 End If
 
                 '単価
-                If Not IsDBNull(dt(0)("費用単価1").ToString) Then
+                If Not IsDBNull(dt(0)("費用単価1")) Then
                     ' Digits are right-aligned into boxes three columns apart. The last digit
                     ' always lands in column 49, and the length decides how far left the number
                     ' reaches. Example: "1234" puts 1, 2, 3, 4 in columns 40, 43, 46, 49, while
@@ -110,7 +114,7 @@ Module 帳票サービス提供証明書18複数公費3作成
                     .Cells(55 + 61 * (X - 1), 49) = IIf(dt(0)("費用単価1").ToString = 0, "", Right(dt(0)("費用単価1").ToString, 1))
                 End If
 
-                If Not IsDBNull(dt(0)("費用単価2").ToString) Then
+                If Not IsDBNull(dt(0)("費用単価2")) Then
                     .Cells(56 + 61 * (X - 1), 40) = IIf(Len(dt(0)("費用単価2").ToString) = 4, Left(dt(0)("費用単価2").ToString, 1), "")
                     .Cells(56 + 61 * (X - 1), 43) = IIf(Len(dt(0)("費用単価2").ToString) = 4, Mid(dt(0)("費用単価2").ToString, 2, 1), IIf(Len(dt(0)("費用単価2").ToString) = 3, Left(dt(0)("費用単価2").ToString, 1), ""))
                     .Cells(56 + 61 * (X - 1), 46) = IIf(Len(dt(0)("費用単価2").ToString) = 4, Mid(dt(0)("費用単価2").ToString, 3, 1), IIf(Len(dt(0)("費用単価2").ToString) = 3, Mid(dt(0)("費用単価2").ToString, 2, 1), IIf(Len(dt(0)("費用単価2").ToString) = 2, Left(dt(0)("費用単価2").ToString, 1), "")))
@@ -118,14 +122,14 @@ Module 帳票サービス提供証明書18複数公費3作成
                 End If
 
                 ' 限度額
-                If Not IsDBNull(dt(0)("負担限度額1").ToString) Then
+                If Not IsDBNull(dt(0)("負担限度額1")) Then
                     .Cells(55 + 61 * (X - 1), 52) = IIf(Len(dt(0)("負担限度額1").ToString) = 4, Left(dt(0)("負担限度額1").ToString, 1), "")
                     .Cells(55 + 61 * (X - 1), 55) = IIf(Len(dt(0)("負担限度額1").ToString) = 4, Mid(dt(0)("負担限度額1").ToString, 2, 1), IIf(Len(dt(0)("負担限度額1").ToString) = 3, Left(dt(0)("負担限度額1").ToString, 1), ""))
                     .Cells(55 + 61 * (X - 1), 58) = IIf(Len(dt(0)("負担限度額1").ToString) = 4, Mid(dt(0)("負担限度額1").ToString, 3, 1), IIf(Len(dt(0)("負担限度額1").ToString) = 3, Mid(dt(0)("負担限度額1").ToString, 2, 1), IIf(Len(dt(0)("負担限度額1").ToString) = 2, Left(dt(0)("負担限度額1").ToString, 1), "")))
                     .Cells(55 + 61 * (X - 1), 61) = IIf(dt(0)("負担限度額1").ToString = 0, "", Right(dt(0)("負担限度額1").ToString, 1))
                 End If
 
-                If Not IsDBNull(dt(0)("負担限度額2").ToString) Then
+                If Not IsDBNull(dt(0)("負担限度額2")) Then
                     .Cells(56 + 61 * (X - 1), 52) = IIf(Len(dt(0)("負担限度額2").ToString) = 4, Left(dt(0)("負担限度額2").ToString, 1), "")
                     .Cells(56 + 61 * (X - 1), 55) = IIf(Len(dt(0)("負担限度額2").ToString) = 4, Mid(dt(0)("負担限度額2").ToString, 2, 1), IIf(Len(dt(0)("負担限度額2").ToString) = 3, Left(dt(0)("負担限度額2").ToString, 1), ""))
                     .Cells(56 + 61 * (X - 1), 58) = IIf(Len(dt(0)("負担限度額2").ToString) = 4, Mid(dt(0)("負担限度額2").ToString, 3, 1), IIf(Len(dt(0)("負担限度額2").ToString) = 3, Mid(dt(0)("負担限度額2").ToString, 2, 1), IIf(Len(dt(0)("負担限度額2").ToString) = 2, Left(dt(0)("負担限度額2").ToString, 1), "")))
@@ -134,19 +138,19 @@ Module 帳票サービス提供証明書18複数公費3作成
 
                 '日数 
 
-                If Not IsDBNull(dt(0)("日数1").ToString) Then
+                If Not IsDBNull(dt(0)("日数1")) Then
                     ' Days use two boxes. A one-digit count leaves column 64 blank, and zero
                     ' leaves both boxes blank.
                     .Cells(55 + 61 * (X - 1), 64) = IIf(Len(dt(0)("日数1").ToString) = 2, Left(dt(0)("日数1").ToString, 1), "")
                     .Cells(55 + 61 * (X - 1), 67) = IIf(dt(0)("日数1").ToString = 0, "", Right(dt(0)("日数1").ToString, 1))
                 End If
 
-                If Not IsDBNull(dt(0)("日数2").ToString) Then
+                If Not IsDBNull(dt(0)("日数2")) Then
                     .Cells(56 + 61 * (X - 1), 64) = IIf(Len(dt(0)("日数2").ToString) = 2, Left(dt(0)("日数2").ToString, 1), "")
                     .Cells(56 + 61 * (X - 1), 67) = IIf(dt(0)("日数2").ToString = 0, "", Right(dt(0)("日数2").ToString, 1))
                 End If
                 '*****************************************************
-                If Not IsDBNull(dt(0)("費用額1").ToString) Then
+                If Not IsDBNull(dt(0)("費用額1")) Then
                     ' Same right-aligned layout, six boxes wide in columns 70 to 85. Example:
                     ' "12345" leaves column 70 blank and puts 1 to 5 in columns 73 to 85.
                     .Cells(55 + 61 * (X - 1), 70) = IIf(Len(dt(0)("費用額1").ToString) = 6, Left(dt(0)("費用額1").ToString, 1), "")
@@ -157,7 +161,7 @@ Module 帳票サービス提供証明書18複数公費3作成
                     .Cells(55 + 61 * (X - 1), 85) = IIf(dt(0)("費用額1").ToString = 0, "", Right(dt(0)("費用額1").ToString, 1))
                 End If
 
-                If Not IsDBNull(dt(0)("費用額2").ToString) Then
+                If Not IsDBNull(dt(0)("費用額2")) Then
                     .Cells(56 + 61 * (X - 1), 70) = IIf(Len(dt(0)("費用額2").ToString) = 6, Left(dt(0)("費用額2").ToString, 1), "")
                     .Cells(56 + 61 * (X - 1), 73) = IIf(Len(dt(0)("費用額2").ToString) = 6, Mid(dt(0)("費用額2").ToString, 2, 1), IIf(Len(dt(0)("費用額2").ToString) = 5, Left(dt(0)("費用額2").ToString, 1), ""))
                     .Cells(56 + 61 * (X - 1), 76) = IIf(Len(dt(0)("費用額2").ToString) = 6, Mid(dt(0)("費用額2").ToString, 3, 1), IIf(Len(dt(0)("費用額2").ToString) = 5, Mid(dt(0)("費用額2").ToString, 2, 1), IIf(Len(dt(0)("費用額2").ToString) = 4, Left(dt(0)("費用額2").ToString, 1), "")))
@@ -169,7 +173,7 @@ Module 帳票サービス提供証明書18複数公費3作成
                 ' whose first character is 0 has all six boxes cleared, which covers more than the
                 ' rightmost-box rule alone. These clears must stay after the digit writes, or the
                 ' digits would overwrite them.
-                If Left(dt(0)("費用額1").ToString, 1) = 0 Then
+                If Left(dt(0)("費用額1").ToString, 1) = "0" Then
                     .Cells(55 + 61 * (X - 1), 70) = ""
                     .Cells(55 + 61 * (X - 1), 73) = ""
                     .Cells(55 + 61 * (X - 1), 76) = ""
@@ -177,7 +181,7 @@ Module 帳票サービス提供証明書18複数公費3作成
                     .Cells(55 + 61 * (X - 1), 82) = ""
                     .Cells(55 + 61 * (X - 1), 85) = ""
                 End If
-                If Left(dt(0)("費用額2").ToString, 1) = 0 Then
+                If Left(dt(0)("費用額2").ToString, 1) = "0" Then
                     .Cells(56 + 61 * (X - 1), 70) = ""
                     .Cells(56 + 61 * (X - 1), 73) = ""
                     .Cells(56 + 61 * (X - 1), 76) = ""
@@ -189,7 +193,7 @@ Module 帳票サービス提供証明書18複数公費3作成
                 提供サービス_実績フォロー.ToolStripProgressBar1.Value = 70
 
                 '******************************************************
-                If Not IsDBNull(dt(0)("保険分1").ToString) Then
+                If Not IsDBNull(dt(0)("保険分1")) Then
                     ' 保険分 uses six boxes in columns 88 to 103, with the same length rules as 費用額.
                     .Cells(55 + 61 * (X - 1), 88) = IIf(Len(dt(0)("保険分1").ToString) = 6, Left(dt(0)("保険分1").ToString, 1), "")
                     .Cells(55 + 61 * (X - 1), 91) = IIf(Len(dt(0)("保険分1").ToString) = 6, Mid(dt(0)("保険分1").ToString, 2, 1), IIf(Len(dt(0)("保険分1").ToString) = 5, Left(dt(0)("保険分1").ToString, 1), ""))
@@ -199,7 +203,7 @@ Module 帳票サービス提供証明書18複数公費3作成
                     .Cells(55 + 61 * (X - 1), 103) = IIf(dt(0)("保険分1").ToString = 0, "", Right(dt(0)("保険分1").ToString, 1))
                 End If
 
-                If Not IsDBNull(dt(0)("保険分2").ToString) Then
+                If Not IsDBNull(dt(0)("保険分2")) Then
                     .Cells(56 + 61 * (X - 1), 88) = IIf(Len(dt(0)("保険分2").ToString) = 6, Left(dt(0)("保険分2").ToString, 1), "")
                     .Cells(56 + 61 * (X - 1), 91) = IIf(Len(dt(0)("保険分2").ToString) = 6, Mid(dt(0)("保険分2").ToString, 2, 1), IIf(Len(dt(0)("保険分2").ToString) = 5, Left(dt(0)("保険分2").ToString, 1), ""))
                     .Cells(56 + 61 * (X - 1), 94) = IIf(Len(dt(0)("保険分2").ToString) = 6, Mid(dt(0)("保険分2").ToString, 3, 1), IIf(Len(dt(0)("保険分2").ToString) = 5, Mid(dt(0)("保険分2").ToString, 2, 1), IIf(Len(dt(0)("保険分2").ToString) = 4, Left(dt(0)("保険分2").ToString, 1), "")))
@@ -209,7 +213,7 @@ Module 帳票サービス提供証明書18複数公費3作成
                 End If
                 ' Same leading-zero clear as for 費用額. It must stay after the 保険分 digit writes so
                 ' it wins.
-                If Left(dt(0)("保険分1").ToString, 1) = 0 Then
+                If Left(dt(0)("保険分1").ToString, 1) = "0" Then
                     .Cells(55 + 61 * (X - 1), 88) = ""
                     .Cells(55 + 61 * (X - 1), 91) = ""
                     .Cells(55 + 61 * (X - 1), 94) = ""
@@ -217,7 +221,7 @@ Module 帳票サービス提供証明書18複数公費3作成
                     .Cells(55 + 61 * (X - 1), 100) = ""
                     .Cells(55 + 61 * (X - 1), 103) = ""
                 End If
-                If Left(dt(0)("保険分2").ToString, 1) = 0 Then
+                If Left(dt(0)("保険分2").ToString, 1) = "0" Then
                     .Cells(56 + 61 * (X - 1), 88) = ""
                     .Cells(56 + 61 * (X - 1), 91) = ""
                     .Cells(56 + 61 * (X - 1), 94) = ""
@@ -227,23 +231,23 @@ Module 帳票サービス提供証明書18複数公費3作成
                 End If
                 '************************************************************
                 .Cells(55 + 61 * (X - 1), 106) = IIf(Len(dt(0)("公費日数1").ToString) = 2, Left(dt(0)("公費日数1").ToString, 1), "") '公費日数1
-                .Cells(55 + 61 * (X - 1), 109) = IIf(dt(0)("公費日数1").ToString = 0, "", Right(dt(0)("公費日数1").ToString, 1))
+                .Cells(55 + 61 * (X - 1), 109) = IIf(dt(0)("公費日数1").ToString = "0", "", Right(dt(0)("公費日数1").ToString, 1))
                 .Cells(56 + 61 * (X - 1), 106) = IIf(Len(dt(0)("公費日数2").ToString) = 2, Left(dt(0)("公費日数2").ToString, 1), "") '公費日数2
-                .Cells(56 + 61 * (X - 1), 109) = IIf(dt(0)("公費日数2").ToString = 0, "", Right(dt(0)("公費日数2").ToString, 1))
+                .Cells(56 + 61 * (X - 1), 109) = IIf(dt(0)("公費日数2").ToString = "0", "", Right(dt(0)("公費日数2").ToString, 1))
                 '**************************************************
                 .Cells(55 + 61 * (X - 1), 112) = IIf(Len(dt(0)("公費分1").ToString) = 6, Left(dt(0)("公費分1").ToString, 1), "") '公費分1
                 .Cells(55 + 61 * (X - 1), 115) = IIf(Len(dt(0)("公費分1").ToString) = 6, Mid(dt(0)("公費分1").ToString, 2, 1), IIf(Len(dt(0)("公費分1").ToString) = 5, Left(dt(0)("公費分1").ToString, 1), ""))
                 .Cells(55 + 61 * (X - 1), 118) = IIf(Len(dt(0)("公費分1").ToString) = 6, Mid(dt(0)("公費分1").ToString, 3, 1), IIf(Len(dt(0)("公費分1").ToString) = 5, Mid(dt(0)("公費分1").ToString, 2, 1), IIf(Len(dt(0)("公費分1").ToString) = 4, Left(dt(0)("公費分1").ToString, 1), "")))
                 .Cells(55 + 61 * (X - 1), 121) = IIf(Len(dt(0)("公費分1").ToString) = 6, Mid(dt(0)("公費分1").ToString, 4, 1), IIf(Len(dt(0)("公費分1").ToString) = 5, Mid(dt(0)("公費分1").ToString, 3, 1), IIf(Len(dt(0)("公費分1").ToString) = 4, Mid(dt(0)("公費分1").ToString, 2, 1), IIf(Len(dt(0)("公費分1").ToString) = 3, Left(dt(0)("公費分1").ToString, 1), ""))))
                 .Cells(55 + 61 * (X - 1), 124) = IIf(Len(dt(0)("公費分1").ToString) = 6, Mid(dt(0)("公費分1").ToString, 5, 1), IIf(Len(dt(0)("公費分1").ToString) = 5, Mid(dt(0)("公費分1").ToString, 4, 1), IIf(Len(dt(0)("公費分1").ToString) = 4, Mid(dt(0)("公費分1").ToString, 3, 1), IIf(Len(dt(0)("公費分1").ToString) = 3, Mid(dt(0)("公費分1").ToString, 2, 1), IIf(Len(dt(0)("公費分1").ToString) = 2, Left(dt(0)("公費分1").ToString, 1), "")))))
-                .Cells(55 + 61 * (X - 1), 127) = IIf(dt(0)("公費分1").ToString = 0, "", Right(dt(0)("公費分1").ToString, 1))
+                .Cells(55 + 61 * (X - 1), 127) = IIf(dt(0)("公費分1").ToString = "0", "", Right(dt(0)("公費分1").ToString, 1))
 
                 .Cells(56 + 61 * (X - 1), 112) = IIf(Len(dt(0)("公費分2").ToString) = 6, Left(dt(0)("公費分2").ToString, 1), "") '公費分2
                 .Cells(56 + 61 * (X - 1), 115) = IIf(Len(dt(0)("公費分2").ToString) = 6, Mid(dt(0)("公費分2").ToString, 2, 1), IIf(Len(dt(0)("公費分2").ToString) = 5, Left(dt(0)("公費分2").ToString, 1), ""))
                 .Cells(56 + 61 * (X - 1), 118) = IIf(Len(dt(0)("公費分2").ToString) = 6, Mid(dt(0)("公費分2").ToString, 3, 1), IIf(Len(dt(0)("公費分2").ToString) = 5, Mid(dt(0)("公費分2").ToString, 2, 1), IIf(Len(dt(0)("公費分2").ToString) = 4, Left(dt(0)("公費分2").ToString, 1), "")))
                 .Cells(56 + 61 * (X - 1), 121) = IIf(Len(dt(0)("公費分2").ToString) = 6, Mid(dt(0)("公費分2").ToString, 4, 1), IIf(Len(dt(0)("公費分2").ToString) = 5, Mid(dt(0)("公費分2").ToString, 3, 1), IIf(Len(dt(0)("公費分2").ToString) = 4, Mid(dt(0)("公費分2").ToString, 2, 1), IIf(Len(dt(0)("公費分2").ToString) = 3, Left(dt(0)("公費分2").ToString, 1), ""))))
                 .Cells(56 + 61 * (X - 1), 124) = IIf(Len(dt(0)("公費分2").ToString) = 6, Mid(dt(0)("公費分2").ToString, 5, 1), IIf(Len(dt(0)("公費分2").ToString) = 5, Mid(dt(0)("公費分2").ToString, 4, 1), IIf(Len(dt(0)("公費分2").ToString) = 4, Mid(dt(0)("公費分2").ToString, 3, 1), IIf(Len(dt(0)("公費分2").ToString) = 3, Mid(dt(0)("公費分2").ToString, 2, 1), IIf(Len(dt(0)("公費分2").ToString) = 2, Left(dt(0)("公費分2").ToString, 1), "")))))
-                .Cells(56 + 61 * (X - 1), 127) = IIf(dt(0)("公費分2").ToString = 0, "", Right(dt(0)("公費分2").ToString, 1))
+                .Cells(56 + 61 * (X - 1), 127) = IIf(dt(0)("公費分2").ToString = "0", "", Right(dt(0)("公費分2").ToString, 1))
 
                 ' 利用者負担額 is five boxes wide, columns 130 to 142. Example: "4500" leaves 130 blank
                 ' and puts 4, 5, 0, 0 in 133 to 142.
