@@ -66,9 +66,10 @@ Partial Module 帳票サービス提供証明書19作成
         ' Every read below uses only the first returned row, so the query must return at least one
         ' row for the selected client and month.
         da.Fill(dtSetDB)
+        cn.Close()
         With xlSheet
 
-            If Not IsDBNull(dtSetDB(0)("公費日数11").ToString) Then
+            If Not IsDBNull(dtSetDB(0)("公費日数11")) Then
                 ' Day counts take two cells: the tens digit in column 106 only when the text is
                 ' two characters long, and the ones digit in column 109. For example, 15 gives "1"
                 ' and "5", 7 gives "" and "7", and 0 leaves both cells blank.
@@ -79,15 +80,15 @@ Partial Module 帳票サービス提供証明書19作成
             End If
             ' Rows 50 to 53 correspond to entries 11 to 14 in the same order. Each pair of column
             ' and row must move together if the form changes.
-            If Not IsDBNull(dtSetDB(0)("公費日数12").ToString) Then
+            If Not IsDBNull(dtSetDB(0)("公費日数12")) Then
                 .Cells(51, 106) = IIf(Len(dtSetDB(0)("公費日数12").ToString) = 2, Left(dtSetDB(0)("公費日数12").ToString, 1), "")
                 .Cells(51, 109) = IIf(dtSetDB(0)("公費日数12").ToString = 0, "", Right(dtSetDB(0)("公費日数12").ToString, 1))
             End If
-            If Not IsDBNull(dtSetDB(0)("公費日数13").ToString) Then
+            If Not IsDBNull(dtSetDB(0)("公費日数13")) Then
                 .Cells(52, 106) = IIf(Len(dtSetDB(0)("公費日数13").ToString) = 2, Left(dtSetDB(0)("公費日数13").ToString, 1), "")
                 .Cells(52, 109) = IIf(dtSetDB(0)("公費日数13").ToString = 0, "", Right(dtSetDB(0)("公費日数13").ToString, 1))
             End If
-            If Not IsDBNull(dtSetDB(0)("公費日数14").ToString) Then
+            If Not IsDBNull(dtSetDB(0)("公費日数14")) Then
                 .Cells(53, 106) = IIf(Len(dtSetDB(0)("公費日数14").ToString) = 2, Left(dtSetDB(0)("公費日数14").ToString, 1), "")
                 .Cells(53, 109) = IIf(dtSetDB(0)("公費日数14").ToString = 0, "", Right(dtSetDB(0)("公費日数14").ToString, 1))
             End If
@@ -98,7 +99,7 @@ Partial Module 帳票サービス提供証明書19作成
             ' five characters, so column 112 stays blank, 115 gets "1", 118 "2", 121 "3", 124 "4"
             ' and 127 "5". A value of seven or more characters fills only column 127, with its
             ' last digit.
-            If Not IsDBNull(dtSetDB(0)("公費分11").ToString) Then
+            If Not IsDBNull(dtSetDB(0)("公費分11")) Then
                 .Cells(50, 112) = IIf(Len(dtSetDB(0)("公費分11").ToString) = 6, Left(dtSetDB(0)("公費分11").ToString, 1), "")
                 .Cells(50, 115) = IIf(Len(dtSetDB(0)("公費分11").ToString) = 6, Mid(dtSetDB(0)("公費分11").ToString, 2, 1), IIf(Len(dtSetDB(0)("公費分11").ToString) = 5, Left(dtSetDB(0)("公費分11").ToString, 1), ""))
                 .Cells(50, 118) = IIf(Len(dtSetDB(0)("公費分11").ToString) = 6, Mid(dtSetDB(0)("公費分11").ToString, 3, 1), IIf(Len(dtSetDB(0)("公費分11").ToString) = 5, Mid(dtSetDB(0)("公費分11").ToString, 2, 1), IIf(Len(dtSetDB(0)("公費分11").ToString) = 4, Left(dtSetDB(0)("公費分11").ToString, 1), "")))
@@ -106,7 +107,7 @@ Partial Module 帳票サービス提供証明書19作成
                 .Cells(50, 124) = IIf(Len(dtSetDB(0)("公費分11").ToString) = 6, Mid(dtSetDB(0)("公費分11").ToString, 5, 1), IIf(Len(dtSetDB(0)("公費分11").ToString) = 5, Mid(dtSetDB(0)("公費分11").ToString, 4, 1), IIf(Len(dtSetDB(0)("公費分11").ToString) = 4, Mid(dtSetDB(0)("公費分11").ToString, 3, 1), IIf(Len(dtSetDB(0)("公費分11").ToString) = 3, Mid(dtSetDB(0)("公費分11").ToString, 2, 1), IIf(Len(dtSetDB(0)("公費分11").ToString) = 2, Left(dtSetDB(0)("公費分11").ToString, 1), "")))))
                 .Cells(50, 127) = IIf(dtSetDB(0)("公費分11").ToString = 0, "", Right(dtSetDB(0)("公費分11").ToString, 1))
             End If
-            If Not IsDBNull(dtSetDB(0)("公費分12").ToString) Then
+            If Not IsDBNull(dtSetDB(0)("公費分12")) Then
                 .Cells(51, 112) = IIf(Len(dtSetDB(0)("公費分12").ToString) = 6, Left(dtSetDB(0)("公費分12").ToString, 1), "")
                 .Cells(51, 115) = IIf(Len(dtSetDB(0)("公費分12").ToString) = 6, Mid(dtSetDB(0)("公費分12").ToString, 2, 1), IIf(Len(dtSetDB(0)("公費分12").ToString) = 5, Left(dtSetDB(0)("公費分12").ToString, 1), ""))
                 .Cells(51, 118) = IIf(Len(dtSetDB(0)("公費分12").ToString) = 6, Mid(dtSetDB(0)("公費分12").ToString, 3, 1), IIf(Len(dtSetDB(0)("公費分12").ToString) = 5, Mid(dtSetDB(0)("公費分12").ToString, 2, 1), IIf(Len(dtSetDB(0)("公費分12").ToString) = 4, Left(dtSetDB(0)("公費分12").ToString, 1), "")))
@@ -114,7 +115,7 @@ Partial Module 帳票サービス提供証明書19作成
                 .Cells(51, 124) = IIf(Len(dtSetDB(0)("公費分12").ToString) = 6, Mid(dtSetDB(0)("公費分12").ToString, 5, 1), IIf(Len(dtSetDB(0)("公費分12").ToString) = 5, Mid(dtSetDB(0)("公費分12").ToString, 4, 1), IIf(Len(dtSetDB(0)("公費分12").ToString) = 4, Mid(dtSetDB(0)("公費分12").ToString, 3, 1), IIf(Len(dtSetDB(0)("公費分12").ToString) = 3, Mid(dtSetDB(0)("公費分12").ToString, 2, 1), IIf(Len(dtSetDB(0)("公費分12").ToString) = 2, Left(dtSetDB(0)("公費分12").ToString, 1), "")))))
                 .Cells(51, 127) = IIf(dtSetDB(0)("公費分12").ToString = 0, "", Right(dtSetDB(0)("公費分12").ToString, 1))
             End If
-            If Not IsDBNull(dtSetDB(0)("公費分13").ToString) Then
+            If Not IsDBNull(dtSetDB(0)("公費分13")) Then
                 .Cells(52, 112) = IIf(Len(dtSetDB(0)("公費分13").ToString) = 6, Left(dtSetDB(0)("公費分13").ToString, 1), "")
                 .Cells(52, 115) = IIf(Len(dtSetDB(0)("公費分13").ToString) = 6, Mid(dtSetDB(0)("公費分13").ToString, 2, 1), IIf(Len(dtSetDB(0)("公費分13").ToString) = 5, Left(dtSetDB(0)("公費分13").ToString, 1), ""))
                 .Cells(52, 118) = IIf(Len(dtSetDB(0)("公費分13").ToString) = 6, Mid(dtSetDB(0)("公費分13").ToString, 3, 1), IIf(Len(dtSetDB(0)("公費分13").ToString) = 5, Mid(dtSetDB(0)("公費分13").ToString, 2, 1), IIf(Len(dtSetDB(0)("公費分13").ToString) = 4, Left(dtSetDB(0)("公費分13").ToString, 1), "")))
@@ -122,7 +123,7 @@ Partial Module 帳票サービス提供証明書19作成
                 .Cells(52, 124) = IIf(Len(dtSetDB(0)("公費分13").ToString) = 6, Mid(dtSetDB(0)("公費分13").ToString, 5, 1), IIf(Len(dtSetDB(0)("公費分13").ToString) = 5, Mid(dtSetDB(0)("公費分13").ToString, 4, 1), IIf(Len(dtSetDB(0)("公費分13").ToString) = 4, Mid(dtSetDB(0)("公費分13").ToString, 3, 1), IIf(Len(dtSetDB(0)("公費分13").ToString) = 3, Mid(dtSetDB(0)("公費分13").ToString, 2, 1), IIf(Len(dtSetDB(0)("公費分13").ToString) = 2, Left(dtSetDB(0)("公費分13").ToString, 1), "")))))
                 .Cells(52, 127) = IIf(dtSetDB(0)("公費分13").ToString = 0, "", Right(dtSetDB(0)("公費分13").ToString, 1))
             End If
-            If Not IsDBNull(dtSetDB(0)("公費分14").ToString) Then
+            If Not IsDBNull(dtSetDB(0)("公費分14")) Then
                 .Cells(53, 112) = IIf(Len(dtSetDB(0)("公費分14").ToString) = 6, Left(dtSetDB(0)("公費分14").ToString, 1), "")
                 .Cells(53, 115) = IIf(Len(dtSetDB(0)("公費分14").ToString) = 6, Mid(dtSetDB(0)("公費分14").ToString, 2, 1), IIf(Len(dtSetDB(0)("公費分14").ToString) = 5, Left(dtSetDB(0)("公費分14").ToString, 1), ""))
                 .Cells(53, 118) = IIf(Len(dtSetDB(0)("公費分14").ToString) = 6, Mid(dtSetDB(0)("公費分14").ToString, 3, 1), IIf(Len(dtSetDB(0)("公費分14").ToString) = 5, Mid(dtSetDB(0)("公費分14").ToString, 2, 1), IIf(Len(dtSetDB(0)("公費分14").ToString) = 4, Left(dtSetDB(0)("公費分14").ToString, 1), "")))
@@ -135,28 +136,28 @@ Partial Module 帳票サービス提供証明書19作成
             ' Co-payment amounts use five cells (columns 130 to 142), so at most five digits are
             ' placed. For example, 980 leaves 130 and 133 blank and puts "9", "8" and "0" in 136,
             ' 139 and 142.
-            If Not IsDBNull(dtSetDB(0)("利用者負担額1").ToString) Then
+            If Not IsDBNull(dtSetDB(0)("利用者負担額1")) Then
                 .Cells(50, 130) = IIf(Len(dtSetDB(0)("利用者負担額1").ToString) = 5, Left(dtSetDB(0)("利用者負担額1").ToString, 1), "")
                 .Cells(50, 133) = IIf(Len(dtSetDB(0)("利用者負担額1").ToString) = 5, Mid(dtSetDB(0)("利用者負担額1").ToString, 2, 1), IIf(Len(dtSetDB(0)("利用者負担額1").ToString) = 4, Left(dtSetDB(0)("利用者負担額1").ToString, 1), ""))
                 .Cells(50, 136) = IIf(Len(dtSetDB(0)("利用者負担額1").ToString) = 5, Mid(dtSetDB(0)("利用者負担額1").ToString, 3, 1), IIf(Len(dtSetDB(0)("利用者負担額1").ToString) = 4, Mid(dtSetDB(0)("利用者負担額1").ToString, 2, 1), IIf(Len(dtSetDB(0)("利用者負担額1").ToString) = 3, Left(dtSetDB(0)("利用者負担額1").ToString, 1), "")))
                 .Cells(50, 139) = IIf(Len(dtSetDB(0)("利用者負担額1").ToString) = 5, Mid(dtSetDB(0)("利用者負担額1").ToString, 4, 1), IIf(Len(dtSetDB(0)("利用者負担額1").ToString) = 4, Mid(dtSetDB(0)("利用者負担額1").ToString, 3, 1), IIf(Len(dtSetDB(0)("利用者負担額1").ToString) = 3, Mid(dtSetDB(0)("利用者負担額1").ToString, 2, 1), IIf(Len(dtSetDB(0)("利用者負担額1").ToString) = 2, Left(dtSetDB(0)("利用者負担額1").ToString, 1), ""))))
                 .Cells(50, 142) = IIf(dtSetDB(0)("利用者負担額1").ToString = 0, "", Right(dtSetDB(0)("利用者負担額1").ToString, 1))
             End If
-            If Not IsDBNull(dtSetDB(0)("利用者負担額2").ToString) Then
+            If Not IsDBNull(dtSetDB(0)("利用者負担額2")) Then
                 .Cells(51, 130) = IIf(Len(dtSetDB(0)("利用者負担額2").ToString) = 5, Left(dtSetDB(0)("利用者負担額2").ToString, 1), "")
                 .Cells(51, 133) = IIf(Len(dtSetDB(0)("利用者負担額2").ToString) = 5, Mid(dtSetDB(0)("利用者負担額2").ToString, 2, 1), IIf(Len(dtSetDB(0)("利用者負担額2").ToString) = 4, Left(dtSetDB(0)("利用者負担額2").ToString, 1), ""))
                 .Cells(51, 136) = IIf(Len(dtSetDB(0)("利用者負担額2").ToString) = 5, Mid(dtSetDB(0)("利用者負担額2").ToString, 3, 1), IIf(Len(dtSetDB(0)("利用者負担額2").ToString) = 4, Mid(dtSetDB(0)("利用者負担額2").ToString, 2, 1), IIf(Len(dtSetDB(0)("利用者負担額2").ToString) = 3, Left(dtSetDB(0)("利用者負担額2").ToString, 1), "")))
                 .Cells(51, 139) = IIf(Len(dtSetDB(0)("利用者負担額2").ToString) = 5, Mid(dtSetDB(0)("利用者負担額2").ToString, 4, 1), IIf(Len(dtSetDB(0)("利用者負担額2").ToString) = 4, Mid(dtSetDB(0)("利用者負担額2").ToString, 3, 1), IIf(Len(dtSetDB(0)("利用者負担額2").ToString) = 3, Mid(dtSetDB(0)("利用者負担額2").ToString, 2, 1), IIf(Len(dtSetDB(0)("利用者負担額2").ToString) = 2, Left(dtSetDB(0)("利用者負担額2").ToString, 1), ""))))
                 .Cells(51, 142) = IIf(dtSetDB(0)("利用者負担額2").ToString = 0, "", Right(dtSetDB(0)("利用者負担額2").ToString, 1))
             End If
-            If Not IsDBNull(dtSetDB(0)("利用者負担額3").ToString) Then
+            If Not IsDBNull(dtSetDB(0)("利用者負担額3")) Then
                 .Cells(52, 130) = IIf(Len(dtSetDB(0)("利用者負担額3").ToString) = 5, Left(dtSetDB(0)("利用者負担額3").ToString, 1), "")
                 .Cells(52, 133) = IIf(Len(dtSetDB(0)("利用者負担額3").ToString) = 5, Mid(dtSetDB(0)("利用者負担額3").ToString, 2, 1), IIf(Len(dtSetDB(0)("利用者負担額3").ToString) = 4, Left(dtSetDB(0)("利用者負担額3").ToString, 1), ""))
                 .Cells(52, 136) = IIf(Len(dtSetDB(0)("利用者負担額3").ToString) = 5, Mid(dtSetDB(0)("利用者負担額3").ToString, 3, 1), IIf(Len(dtSetDB(0)("利用者負担額3").ToString) = 4, Mid(dtSetDB(0)("利用者負担額3").ToString, 2, 1), IIf(Len(dtSetDB(0)("利用者負担額3").ToString) = 3, Left(dtSetDB(0)("利用者負担額3").ToString, 1), "")))
                 .Cells(52, 139) = IIf(Len(dtSetDB(0)("利用者負担額3").ToString) = 5, Mid(dtSetDB(0)("利用者負担額3").ToString, 4, 1), IIf(Len(dtSetDB(0)("利用者負担額3").ToString) = 4, Mid(dtSetDB(0)("利用者負担額3").ToString, 3, 1), IIf(Len(dtSetDB(0)("利用者負担額3").ToString) = 3, Mid(dtSetDB(0)("利用者負担額3").ToString, 2, 1), IIf(Len(dtSetDB(0)("利用者負担額3").ToString) = 2, Left(dtSetDB(0)("利用者負担額3").ToString, 1), ""))))
                 .Cells(52, 142) = IIf(dtSetDB(0)("利用者負担額3").ToString = 0, "", Right(dtSetDB(0)("利用者負担額3").ToString, 1))
             End If
-            If Not IsDBNull(dtSetDB(0)("利用者負担額4").ToString) Then
+            If Not IsDBNull(dtSetDB(0)("利用者負担額4")) Then
                 .Cells(53, 130) = IIf(Len(dtSetDB(0)("利用者負担額4").ToString) = 5, Left(dtSetDB(0)("利用者負担額4").ToString, 1), "")
                 .Cells(53, 133) = IIf(Len(dtSetDB(0)("利用者負担額4").ToString) = 5, Mid(dtSetDB(0)("利用者負担額4").ToString, 2, 1), IIf(Len(dtSetDB(0)("利用者負担額4").ToString) = 4, Left(dtSetDB(0)("利用者負担額4").ToString, 1), ""))
                 .Cells(53, 136) = IIf(Len(dtSetDB(0)("利用者負担額4").ToString) = 5, Mid(dtSetDB(0)("利用者負担額4").ToString, 3, 1), IIf(Len(dtSetDB(0)("利用者負担額4").ToString) = 4, Mid(dtSetDB(0)("利用者負担額4").ToString, 2, 1), IIf(Len(dtSetDB(0)("利用者負担額4").ToString) = 3, Left(dtSetDB(0)("利用者負担額4").ToString, 1), "")))
@@ -165,7 +166,7 @@ Partial Module 帳票サービス提供証明書19作成
             End If
             ' The cost total goes into row 54 as six right-aligned digit cells, columns 70 to 85,
             ' using the same layout as the public-funding amounts.
-            If Not IsDBNull(dtSetDB(0)("費用額合計").ToString) Then
+            If Not IsDBNull(dtSetDB(0)("費用額合計")) Then
                 .Cells(54, 70) = IIf(Len(dtSetDB(0)("費用額合計").ToString) = 6, Left(dtSetDB(0)("費用額合計").ToString, 1), "")
                 .Cells(54, 73) = IIf(Len(dtSetDB(0)("費用額合計").ToString) = 6, Mid(dtSetDB(0)("費用額合計").ToString, 2, 1), IIf(Len(dtSetDB(0)("費用額合計").ToString) = 5, Left(dtSetDB(0)("費用額合計").ToString, 1), ""))
                 .Cells(54, 76) = IIf(Len(dtSetDB(0)("費用額合計").ToString) = 6, Mid(dtSetDB(0)("費用額合計").ToString, 3, 1), IIf(Len(dtSetDB(0)("費用額合計").ToString) = 5, Mid(dtSetDB(0)("費用額合計").ToString, 2, 1), IIf(Len(dtSetDB(0)("費用額合計").ToString) = 4, Left(dtSetDB(0)("費用額合計").ToString, 1), "")))
@@ -175,7 +176,7 @@ Partial Module 帳票サービス提供証明書19作成
             End If
             ' The public-funding total shares columns 112 to 127 with the per-row amounts above
             ' it, on row 54.
-            If Not IsDBNull(dtSetDB(0)("公費分合計").ToString) Then
+            If Not IsDBNull(dtSetDB(0)("公費分合計")) Then
                 .Cells(54, 112) = IIf(Len(dtSetDB(0)("公費分合計").ToString) = 6, Left(dtSetDB(0)("公費分合計").ToString, 1), "")
                 .Cells(54, 115) = IIf(Len(dtSetDB(0)("公費分合計").ToString) = 6, Mid(dtSetDB(0)("公費分合計").ToString, 2, 1), IIf(Len(dtSetDB(0)("公費分合計").ToString) = 5, Left(dtSetDB(0)("公費分合計").ToString, 1), ""))
                 .Cells(54, 118) = IIf(Len(dtSetDB(0)("公費分合計").ToString) = 6, Mid(dtSetDB(0)("公費分合計").ToString, 3, 1), IIf(Len(dtSetDB(0)("公費分合計").ToString) = 5, Mid(dtSetDB(0)("公費分合計").ToString, 2, 1), IIf(Len(dtSetDB(0)("公費分合計").ToString) = 4, Left(dtSetDB(0)("公費分合計").ToString, 1), "")))
@@ -184,7 +185,7 @@ Partial Module 帳票サービス提供証明書19作成
                 .Cells(54, 127) = IIf(dtSetDB(0)("公費分合計").ToString = 0, "", Right(dtSetDB(0)("公費分合計").ToString, 1))
             End If
             ' The co-payment total uses the five-cell layout of rows 50 to 53, on row 54.
-            If Not IsDBNull(dtSetDB(0)("利用者負担額合計").ToString) Then
+            If Not IsDBNull(dtSetDB(0)("利用者負担額合計")) Then
                 .Cells(54, 130) = IIf(Len(dtSetDB(0)("利用者負担額合計").ToString) = 5, Left(dtSetDB(0)("利用者負担額合計").ToString, 1), "")
                 .Cells(54, 133) = IIf(Len(dtSetDB(0)("利用者負担額合計").ToString) = 5, Mid(dtSetDB(0)("利用者負担額合計").ToString, 2, 1), IIf(Len(dtSetDB(0)("利用者負担額合計").ToString) = 4, Left(dtSetDB(0)("利用者負担額合計").ToString, 1), ""))
                 .Cells(54, 136) = IIf(Len(dtSetDB(0)("利用者負担額合計").ToString) = 5, Mid(dtSetDB(0)("利用者負担額合計").ToString, 3, 1), IIf(Len(dtSetDB(0)("利用者負担額合計").ToString) = 4, Mid(dtSetDB(0)("利用者負担額合計").ToString, 2, 1), IIf(Len(dtSetDB(0)("利用者負担額合計").ToString) = 3, Left(dtSetDB(0)("利用者負担額合計").ToString, 1), "")))
@@ -192,7 +193,7 @@ Partial Module 帳票サービス提供証明書19作成
                 .Cells(54, 142) = IIf(dtSetDB(0)("利用者負担額合計").ToString = 0, "", Right(dtSetDB(0)("利用者負担額合計").ToString, 1))
             End If
             ' The insurance claim amount goes into row 55, six digit cells from column 88 to 103.
-            If Not IsDBNull(dtSetDB(0)("保険分請求額").ToString) Then
+            If Not IsDBNull(dtSetDB(0)("保険分請求額")) Then
                 .Cells(55, 88) = IIf(Len(dtSetDB(0)("保険分請求額").ToString) = 6, Left(dtSetDB(0)("保険分請求額").ToString, 1), "")
                 .Cells(55, 91) = IIf(Len(dtSetDB(0)("保険分請求額").ToString) = 6, Mid(dtSetDB(0)("保険分請求額").ToString, 2, 1), IIf(Len(dtSetDB(0)("保険分請求額").ToString) = 5, Left(dtSetDB(0)("保険分請求額").ToString, 1), ""))
                 .Cells(55, 94) = IIf(Len(dtSetDB(0)("保険分請求額").ToString) = 6, Mid(dtSetDB(0)("保険分請求額").ToString, 3, 1), IIf(Len(dtSetDB(0)("保険分請求額").ToString) = 5, Mid(dtSetDB(0)("保険分請求額").ToString, 2, 1), IIf(Len(dtSetDB(0)("保険分請求額").ToString) = 4, Left(dtSetDB(0)("保険分請求額").ToString, 1), "")))
@@ -202,7 +203,7 @@ Partial Module 帳票サービス提供証明書19作成
             End If
             ' The public-funding claim goes into row 55 under the same columns as the
             ' public-funding amounts.
-            If Not IsDBNull(dtSetDB(0)("公費分請求額").ToString) Then
+            If Not IsDBNull(dtSetDB(0)("公費分請求額")) Then
                 .Cells(55, 112) = IIf(Len(dtSetDB(0)("公費分請求額").ToString) = 6, Left(dtSetDB(0)("公費分請求額").ToString, 1), "")
                 .Cells(55, 115) = IIf(Len(dtSetDB(0)("公費分請求額").ToString) = 6, Mid(dtSetDB(0)("公費分請求額").ToString, 2, 1), IIf(Len(dtSetDB(0)("公費分請求額").ToString) = 5, Left(dtSetDB(0)("公費分請求額").ToString, 1), ""))
                 .Cells(55, 118) = IIf(Len(dtSetDB(0)("公費分請求額").ToString) = 6, Mid(dtSetDB(0)("公費分請求額").ToString, 3, 1), IIf(Len(dtSetDB(0)("公費分請求額").ToString) = 5, Mid(dtSetDB(0)("公費分請求額").ToString, 2, 1), IIf(Len(dtSetDB(0)("公費分請求額").ToString) = 4, Left(dtSetDB(0)("公費分請求額").ToString, 1), "")))
