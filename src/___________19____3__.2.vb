@@ -33,6 +33,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
         ' Later steps read only the first returned row, for the month totals, so the totals step
         ' needs at least one row.
         ad1.Fill(dt1)
+        con.Close()
         '---------------------------------
 
         Const 行position As Integer = 58
@@ -43,6 +44,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
         Dim ExcelBook As Excel.Workbook
         Dim ExcelSheets As Excel.Sheets
         Dim ExcelSheet1 As Excel.Worksheet
+        Try
 
         Dim path As String
         ' Opens an existing workbook in Documents, named from the client name and the month.
@@ -549,15 +551,18 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
         ' Alerts are turned back on before Quit.
         ExcelApp.DisplayAlerts = True
 
+        Finally
         ' The sheet, the sheets collection, the book and the books collection go to MRComObject
         ' innermost first, before Quit. The application object goes last, after Quit.
-        MRComObject(ExcelSheet1, False)
-        MRComObject(ExcelSheets, False)
-        MRComObject(ExcelBook, False)
-        MRComObject(ExcelBooks, False)
+        If ExcelSheet1 IsNot Nothing Then MRComObject(ExcelSheet1, False)
+        If ExcelSheets IsNot Nothing Then MRComObject(ExcelSheets, False)
+        If ExcelBook IsNot Nothing Then MRComObject(ExcelBook, False)
+        If ExcelBooks IsNot Nothing Then MRComObject(ExcelBooks, False)
 
+        ExcelApp.DisplayAlerts = False
         ExcelApp.Quit()
         MRComObject(ExcelApp, False)
+        End Try
 
     End Sub
 End Module
