@@ -54,7 +54,11 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
         ' Every field below is read from the first returned row only. If the query matches no row,
         ' the first read of dtable(0) raises an error before any cell is written, and the workbook
         ' is discarded when Excel quits. Further matching rows are ignored.
-        dadapter.Fill(dtable)
+        Try
+            dadapter.Fill(dtable)
+        Finally
+            cnAccess.Close()
+        End Try
 
         With xlsNewSheet
             '3列
@@ -63,7 +67,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
             ' the first service line lands on rows 50, 108 and 166, and every copy gets the same
             ' record.
             For i = 1 To 3
-                If IsDBNull(dtable(0)("保険分1").ToString) = False Then
+                If IsDBNull(dtable(0)("保険分1")) = False Then
                     ' Each amount is written right-aligned, one digit per cell, in columns three
                     ' apart. A six-digit field uses columns 88 to 103. For 12345 (length 5),
                     ' column 88 stays blank, columns 91 to 100 get 1, 2, 3 and 4, and column 103
@@ -80,7 +84,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
                     ' numeric raises an error here instead of being skipped.
                     .Cells(50 + 58 * (i - 1), 103).Value = IIf(dtable(0)("保険分1").ToString = 0, "", Microsoft.VisualBasic.Right(dtable(0)("保険分1").ToString, 1))
                 End If
-                If IsDBNull(dtable(0)("保険分2").ToString) = False Then
+                If IsDBNull(dtable(0)("保険分2")) = False Then
                     ' The second service line, row 51 of each block, uses the same six-digit
                     ' layout as the first line.
                     .Cells(51 + 58 * (i - 1), 88).Value = IIf(Len(dtable(0)("保険分2").ToString) = 6, Microsoft.VisualBasic.Left(dtable(0)("保険分2").ToString, 1), "")
@@ -91,7 +95,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
                     .Cells(51 + 58 * (i - 1), 103).Value = IIf(dtable(0)("保険分2").ToString = 0, "", Microsoft.VisualBasic.Right(dtable(0)("保険分2").ToString, 1))
                 End If
 
-                If IsDBNull(dtable(0)("保険分3").ToString) = False Then
+                If IsDBNull(dtable(0)("保険分3")) = False Then
                     ' The third service line is row 52 of each block.
                     .Cells(52 + 58 * (i - 1), 88).Value = IIf(Len(dtable(0)("保険分3").ToString) = 6, Microsoft.VisualBasic.Left(dtable(0)("保険分3").ToString, 1), "")
                     .Cells(52 + 58 * (i - 1), 91).Value = IIf(Len(dtable(0)("保険分3").ToString) = 6, Microsoft.VisualBasic.Mid(dtable(0)("保険分3").ToString, 2, 1), IIf(Len(dtable(0)("保険分3").ToString) = 5, Microsoft.VisualBasic.Left(dtable(0)("保険分3").ToString, 1), ""))
@@ -100,7 +104,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
                     .Cells(52 + 58 * (i - 1), 100).Value = IIf(Len(dtable(0)("保険分3").ToString) = 6, Microsoft.VisualBasic.Mid(dtable(0)("保険分3").ToString, 5, 1), IIf(Len(dtable(0)("保険分3").ToString) = 5, Microsoft.VisualBasic.Mid(dtable(0)("保険分3").ToString, 4, 1), IIf(Len(dtable(0)("保険分3").ToString) = 4, Microsoft.VisualBasic.Mid(dtable(0)("保険分3").ToString, 3, 1), IIf(Len(dtable(0)("保険分3").ToString) = 3, Microsoft.VisualBasic.Mid(dtable(0)("保険分3").ToString, 2, 1), IIf(Len(dtable(0)("保険分3").ToString) = 2, Microsoft.VisualBasic.Left(dtable(0)("保険分3").ToString, 1), "")))))
                     .Cells(52 + 58 * (i - 1), 103).Value = IIf(dtable(0)("保険分3").ToString = 0, "", Microsoft.VisualBasic.Right(dtable(0)("保険分3").ToString, 1))
                 End If
-                If IsDBNull(dtable(0)("保険分4").ToString) = False Then
+                If IsDBNull(dtable(0)("保険分4")) = False Then
                     ' The fourth service line is row 53 of each block, the last line above the
                     ' totals on row 54.
                     .Cells(53 + 58 * (i - 1), 88).Value = IIf(Len(dtable(0)("保険分4").ToString) = 6, Microsoft.VisualBasic.Left(dtable(0)("保険分4").ToString, 1), "")
@@ -115,7 +119,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
                 ' first character, so any other text starting with "0" also clears the line. This
                 ' block must stay after the writes above, or those writes would put digits back
                 ' into the cleared cells.
-                If Microsoft.VisualBasic.Left(dtable(0)("保険分1").ToString, 1) = 0 Then
+                If Microsoft.VisualBasic.Left(dtable(0)("保険分1").ToString, 1) = "0" Then
                     .Cells(50 + 58 * (i - 1), 88) = ""
                     .Cells(50 + 58 * (i - 1), 91) = ""
                     .Cells(50 + 58 * (i - 1), 94) = ""
@@ -123,7 +127,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
                     .Cells(50 + 58 * (i - 1), 100) = ""
                     .Cells(50 + 58 * (i - 1), 103) = ""
                 End If
-                If Microsoft.VisualBasic.Left(dtable(0)("保険分2").ToString, 1) = 0 Then
+                If Microsoft.VisualBasic.Left(dtable(0)("保険分2").ToString, 1) = "0" Then
                     .Cells(51 + 58 * (i - 1), 88) = ""
                     .Cells(51 + 58 * (i - 1), 91) = ""
                     .Cells(51 + 58 * (i - 1), 94) = ""
@@ -131,7 +135,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
                     .Cells(51 + 58 * (i - 1), 100) = ""
                     .Cells(51 + 58 * (i - 1), 103) = ""
                 End If
-                If Microsoft.VisualBasic.Left(dtable(0)("保険分3").ToString, 1) = 0 Then
+                If Microsoft.VisualBasic.Left(dtable(0)("保険分3").ToString, 1) = "0" Then
                     .Cells(52 + 58 * (i - 1), 88) = ""
                     .Cells(52 + 58 * (i - 1), 91) = ""
                     .Cells(52 + 58 * (i - 1), 94) = ""
@@ -139,7 +143,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
                     .Cells(52 + 58 * (i - 1), 100) = ""
                     .Cells(52 + 58 * (i - 1), 103) = ""
                 End If
-                If Microsoft.VisualBasic.Left(dtable(0)("保険分4").ToString, 1) = 0 Then
+                If Microsoft.VisualBasic.Left(dtable(0)("保険分4").ToString, 1) = "0" Then
                     .Cells(53 + 58 * (i - 1), 88) = ""
                     .Cells(53 + 58 * (i - 1), 91) = ""
                     .Cells(53 + 58 * (i - 1), 94) = ""
@@ -148,7 +152,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
                     .Cells(53 + 58 * (i - 1), 103) = ""
                 End If
 
-                If IsDBNull(dtable(0)("公費日数1").ToString) = False Then
+                If IsDBNull(dtable(0)("公費日数1")) = False Then
                     ' Day counts have two cells: column 106 for tens and column 109 for units. For
                     ' 15 they get 1 and 5. For 7, column 106 stays blank and column 109 gets 7. A
                     ' value of 0 leaves both blank, and a value longer than two characters keeps
@@ -156,20 +160,20 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
                     .Cells(50 + 58 * (i - 1), 106).Value = IIf(Len(dtable(0)("公費日数1").ToString) = 2, Microsoft.VisualBasic.Left(dtable(0)("公費日数1").ToString, 1), "")
                     .Cells(50 + 58 * (i - 1), 109).Value = IIf(dtable(0)("公費日数1").ToString = 0, "", Microsoft.VisualBasic.Right(dtable(0)("公費日数1").ToString, 1))
                 End If
-                If IsDBNull(dtable(0)("公費日数2").ToString) = False Then
+                If IsDBNull(dtable(0)("公費日数2")) = False Then
                     .Cells(51 + 58 * (i - 1), 106).Value = IIf(Len(dtable(0)("公費日数2").ToString) = 2, Microsoft.VisualBasic.Left(dtable(0)("公費日数2").ToString, 1), "")
                     .Cells(51 + 58 * (i - 1), 109).Value = IIf(dtable(0)("公費日数2").ToString = 0, "", Microsoft.VisualBasic.Right(dtable(0)("公費日数2").ToString, 1))
                 End If
-                If IsDBNull(dtable(0)("公費日数3").ToString) = False Then
+                If IsDBNull(dtable(0)("公費日数3")) = False Then
                     .Cells(52 + 58 * (i - 1), 106).Value = IIf(Len(dtable(0)("公費日数3").ToString) = 2, Microsoft.VisualBasic.Left(dtable(0)("公費日数3").ToString, 1), "")
                     .Cells(52 + 58 * (i - 1), 109).Value = IIf(dtable(0)("公費日数3").ToString = 0, "", Microsoft.VisualBasic.Right(dtable(0)("公費日数3").ToString, 1))
                 End If
-                If IsDBNull(dtable(0)("公費日数4").ToString) = False Then
+                If IsDBNull(dtable(0)("公費日数4")) = False Then
                     .Cells(53 + 58 * (i - 1), 106).Value = IIf(Len(dtable(0)("公費日数4").ToString) = 2, Microsoft.VisualBasic.Left(dtable(0)("公費日数4").ToString, 1), "")
                     .Cells(53 + 58 * (i - 1), 109).Value = IIf(dtable(0)("公費日数4").ToString = 0, "", Microsoft.VisualBasic.Right(dtable(0)("公費日数4").ToString, 1))
                 End If
 
-                If IsDBNull(dtable(0)("公費分1").ToString) = False Then
+                If IsDBNull(dtable(0)("公費分1")) = False Then
                     ' Public-funding amounts share rows with the insurance amounts, which sit in
                     ' columns 88 to 103. They take columns 112 to 127 and use the same
                     ' right-aligned digit rule.
@@ -181,7 +185,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
                     .Cells(50 + 58 * (i - 1), 127).Value = IIf(dtable(0)("公費分1").ToString = 0, "", Microsoft.VisualBasic.Right(dtable(0)("公費分1").ToString, 1))
                 End If
 
-                If IsDBNull(dtable(0)("公費分2").ToString) = False Then
+                If IsDBNull(dtable(0)("公費分2")) = False Then
                     .Cells(51 + 58 * (i - 1), 112).Value = IIf(Len(dtable(0)("公費分2").ToString) = 6, Microsoft.VisualBasic.Left(dtable(0)("公費分2").ToString, 1), "")
                     .Cells(51 + 58 * (i - 1), 115).Value = IIf(Len(dtable(0)("公費分2").ToString) = 6, Microsoft.VisualBasic.Mid(dtable(0)("公費分2").ToString, 2, 1), IIf(Len(dtable(0)("公費分2").ToString) = 5, Microsoft.VisualBasic.Left(dtable(0)("公費分2").ToString, 1), ""))
                     .Cells(51 + 58 * (i - 1), 118).Value = IIf(Len(dtable(0)("公費分2").ToString) = 6, Microsoft.VisualBasic.Mid(dtable(0)("公費分2").ToString, 3, 1), IIf(Len(dtable(0)("公費分2").ToString) = 5, Microsoft.VisualBasic.Mid(dtable(0)("公費分2").ToString, 2, 1), IIf(Len(dtable(0)("公費分2").ToString) = 4, Microsoft.VisualBasic.Left(dtable(0)("公費分2").ToString, 1), "")))
@@ -190,7 +194,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
                     .Cells(51 + 58 * (i - 1), 127).Value = IIf(dtable(0)("公費分2").ToString = 0, "", Microsoft.VisualBasic.Right(dtable(0)("公費分2").ToString, 1))
                 End If
 
-                If IsDBNull(dtable(0)("公費分3").ToString) = False Then
+                If IsDBNull(dtable(0)("公費分3")) = False Then
                     .Cells(52 + 58 * (i - 1), 112).Value = IIf(Len(dtable(0)("公費分3").ToString) = 6, Microsoft.VisualBasic.Left(dtable(0)("公費分3").ToString, 1), "")
                     .Cells(52 + 58 * (i - 1), 115).Value = IIf(Len(dtable(0)("公費分3").ToString) = 6, Microsoft.VisualBasic.Mid(dtable(0)("公費分3").ToString, 2, 1), IIf(Len(dtable(0)("公費分3").ToString) = 5, Microsoft.VisualBasic.Left(dtable(0)("公費分3").ToString, 1), ""))
                     .Cells(52 + 58 * (i - 1), 118).Value = IIf(Len(dtable(0)("公費分3").ToString) = 6, Microsoft.VisualBasic.Mid(dtable(0)("公費分3").ToString, 3, 1), IIf(Len(dtable(0)("公費分3").ToString) = 5, Microsoft.VisualBasic.Mid(dtable(0)("公費分3").ToString, 2, 1), IIf(Len(dtable(0)("公費分3").ToString) = 4, Microsoft.VisualBasic.Left(dtable(0)("公費分3").ToString, 1), "")))
@@ -199,7 +203,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
                     .Cells(52 + 58 * (i - 1), 127).Value = IIf(dtable(0)("公費分3").ToString = 0, "", Microsoft.VisualBasic.Right(dtable(0)("公費分3").ToString, 1))
                 End If
 
-                If IsDBNull(dtable(0)("公費分4").ToString) = False Then
+                If IsDBNull(dtable(0)("公費分4")) = False Then
                     .Cells(53 + 58 * (i - 1), 112).Value = IIf(Len(dtable(0)("公費分4").ToString) = 6, Microsoft.VisualBasic.Left(dtable(0)("公費分4").ToString, 1), "")
                     .Cells(53 + 58 * (i - 1), 115).Value = IIf(Len(dtable(0)("公費分4").ToString) = 6, Microsoft.VisualBasic.Mid(dtable(0)("公費分4").ToString, 2, 1), IIf(Len(dtable(0)("公費分4").ToString) = 5, Microsoft.VisualBasic.Left(dtable(0)("公費分4").ToString, 1), ""))
                     .Cells(53 + 58 * (i - 1), 118).Value = IIf(Len(dtable(0)("公費分4").ToString) = 6, Microsoft.VisualBasic.Mid(dtable(0)("公費分4").ToString, 3, 1), IIf(Len(dtable(0)("公費分4").ToString) = 5, Microsoft.VisualBasic.Mid(dtable(0)("公費分4").ToString, 2, 1), IIf(Len(dtable(0)("公費分4").ToString) = 4, Microsoft.VisualBasic.Left(dtable(0)("公費分4").ToString, 1), "")))
@@ -208,7 +212,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
                     .Cells(53 + 58 * (i - 1), 127).Value = IIf(dtable(0)("公費分4").ToString = 0, "", Microsoft.VisualBasic.Right(dtable(0)("公費分4").ToString, 1))
                 End If
 
-                If IsDBNull(dtable(0)("利用者負担額1").ToString) = False Then
+                If IsDBNull(dtable(0)("利用者負担額1")) = False Then
                     ' User-charge fields hold five digits in columns 130 to 142. For 1234, column
                     ' 130 stays blank and columns 133 to 142 get 1, 2, 3 and 4. A value longer
                     ' than five characters keeps only its units digit in column 142.
@@ -218,14 +222,14 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
                     .Cells(50 + 58 * (i - 1), 139).Value = IIf(Len(dtable(0)("利用者負担額1").ToString) = 5, Microsoft.VisualBasic.Mid(dtable(0)("利用者負担額1").ToString, 4, 1), IIf(Len(dtable(0)("利用者負担額1").ToString) = 4, Microsoft.VisualBasic.Mid(dtable(0)("利用者負担額1").ToString, 3, 1), IIf(Len(dtable(0)("利用者負担額1").ToString) = 3, Microsoft.VisualBasic.Mid(dtable(0)("利用者負担額1").ToString, 2, 1), IIf(Len(dtable(0)("利用者負担額1").ToString) = 2, Microsoft.VisualBasic.Left(dtable(0)("利用者負担額1").ToString, 1), ""))))
                     .Cells(50 + 58 * (i - 1), 142).Value = IIf(dtable(0)("利用者負担額1").ToString = 0, "", Microsoft.VisualBasic.Right(dtable(0)("利用者負担額1").ToString, 1))
                 End If
-                If IsDBNull(dtable(0)("利用者負担額2").ToString) = False Then
+                If IsDBNull(dtable(0)("利用者負担額2")) = False Then
                     .Cells(51 + 58 * (i - 1), 130).Value = IIf(Len(dtable(0)("利用者負担額2").ToString) = 5, Microsoft.VisualBasic.Left(dtable(0)("利用者負担額2").ToString, 1), "")
                     .Cells(51 + 58 * (i - 1), 133).Value = IIf(Len(dtable(0)("利用者負担額2").ToString) = 5, Microsoft.VisualBasic.Mid(dtable(0)("利用者負担額2").ToString, 2, 1), IIf(Len(dtable(0)("利用者負担額2").ToString) = 4, Microsoft.VisualBasic.Left(dtable(0)("利用者負担額2").ToString, 1), ""))
                     .Cells(51 + 58 * (i - 1), 136).Value = IIf(Len(dtable(0)("利用者負担額2").ToString) = 5, Microsoft.VisualBasic.Mid(dtable(0)("利用者負担額2").ToString, 3, 1), IIf(Len(dtable(0)("利用者負担額2").ToString) = 4, Microsoft.VisualBasic.Mid(dtable(0)("利用者負担額2").ToString, 2, 1), IIf(Len(dtable(0)("利用者負担額2").ToString) = 3, Microsoft.VisualBasic.Left(dtable(0)("利用者負担額2").ToString, 1), "")))
                     .Cells(51 + 58 * (i - 1), 139).Value = IIf(Len(dtable(0)("利用者負担額2").ToString) = 5, Microsoft.VisualBasic.Mid(dtable(0)("利用者負担額2").ToString, 4, 1), IIf(Len(dtable(0)("利用者負担額2").ToString) = 4, Microsoft.VisualBasic.Mid(dtable(0)("利用者負担額2").ToString, 3, 1), IIf(Len(dtable(0)("利用者負担額2").ToString) = 3, Microsoft.VisualBasic.Mid(dtable(0)("利用者負担額2").ToString, 2, 1), IIf(Len(dtable(0)("利用者負担額2").ToString) = 2, Microsoft.VisualBasic.Left(dtable(0)("利用者負担額2").ToString, 1), ""))))
                     .Cells(51 + 58 * (i - 1), 142).Value = IIf(dtable(0)("利用者負担額2").ToString = 0, "", Microsoft.VisualBasic.Right(dtable(0)("利用者負担額2").ToString, 1))
                 End If
-                If IsDBNull(dtable(0)("利用者負担額3").ToString) = False Then
+                If IsDBNull(dtable(0)("利用者負担額3")) = False Then
                     .Cells(52 + 58 * (i - 1), 130).Value = IIf(Len(dtable(0)("利用者負担額3").ToString) = 5, Microsoft.VisualBasic.Left(dtable(0)("利用者負担額3").ToString, 1), "")
                     .Cells(52 + 58 * (i - 1), 133).Value = IIf(Len(dtable(0)("利用者負担額3").ToString) = 5, Microsoft.VisualBasic.Mid(dtable(0)("利用者負担額3").ToString, 2, 1), IIf(Len(dtable(0)("利用者負担額3").ToString) = 4, Microsoft.VisualBasic.Left(dtable(0)("利用者負担額3").ToString, 1), ""))
                     .Cells(52 + 58 * (i - 1), 136).Value = IIf(Len(dtable(0)("利用者負担額3").ToString) = 5, Microsoft.VisualBasic.Mid(dtable(0)("利用者負担額3").ToString, 3, 1), IIf(Len(dtable(0)("利用者負担額3").ToString) = 4, Microsoft.VisualBasic.Mid(dtable(0)("利用者負担額3").ToString, 2, 1), IIf(Len(dtable(0)("利用者負担額3").ToString) = 3, Microsoft.VisualBasic.Left(dtable(0)("利用者負担額3").ToString, 1), "")))
@@ -233,7 +237,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
                     .Cells(52 + 58 * (i - 1), 142).Value = IIf(dtable(0)("利用者負担額3").ToString = 0, "", Microsoft.VisualBasic.Right(dtable(0)("利用者負担額3").ToString, 1))
                 End If
 
-                If IsDBNull(dtable(0)("利用者負担額4").ToString) = False Then
+                If IsDBNull(dtable(0)("利用者負担額4")) = False Then
                     .Cells(53 + 58 * (i - 1), 130).Value = IIf(Len(dtable(0)("利用者負担額4").ToString) = 5, Microsoft.VisualBasic.Left(dtable(0)("利用者負担額4").ToString, 1), "")
                     .Cells(53 + 58 * (i - 1), 133).Value = IIf(Len(dtable(0)("利用者負担額4").ToString) = 5, Microsoft.VisualBasic.Mid(dtable(0)("利用者負担額4").ToString, 2, 1), IIf(Len(dtable(0)("利用者負担額4").ToString) = 4, Microsoft.VisualBasic.Left(dtable(0)("利用者負担額4").ToString, 1), ""))
                     .Cells(53 + 58 * (i - 1), 136).Value = IIf(Len(dtable(0)("利用者負担額4").ToString) = 5, Microsoft.VisualBasic.Mid(dtable(0)("利用者負担額4").ToString, 3, 1), IIf(Len(dtable(0)("利用者負担額4").ToString) = 4, Microsoft.VisualBasic.Mid(dtable(0)("利用者負担額4").ToString, 2, 1), IIf(Len(dtable(0)("利用者負担額4").ToString) = 3, Microsoft.VisualBasic.Left(dtable(0)("利用者負担額4").ToString, 1), "")))
@@ -241,7 +245,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
                     .Cells(53 + 58 * (i - 1), 142).Value = IIf(dtable(0)("利用者負担額4").ToString = 0, "", Microsoft.VisualBasic.Right(dtable(0)("利用者負担額4").ToString, 1))
                 End If
 
-                If IsDBNull(dtable(0)("費用額合計").ToString) = False Then
+                If IsDBNull(dtable(0)("費用額合計")) = False Then
                     ' The cost total sits one row below the four service lines, on row 54 of each
                     ' block. Its six digits run from column 70 to column 85, to the left of the
                     ' insurance columns used by the lines above.
@@ -252,7 +256,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
                     .Cells(54 + 58 * (i - 1), 82).Value = IIf(Len(dtable(0)("費用額合計").ToString) = 6, Microsoft.VisualBasic.Mid(dtable(0)("費用額合計").ToString, 5, 1), IIf(Len(dtable(0)("費用額合計").ToString) = 5, Microsoft.VisualBasic.Mid(dtable(0)("費用額合計").ToString, 4, 1), IIf(Len(dtable(0)("費用額合計").ToString) = 4, Microsoft.VisualBasic.Mid(dtable(0)("費用額合計").ToString, 3, 1), IIf(Len(dtable(0)("費用額合計").ToString) = 3, Microsoft.VisualBasic.Mid(dtable(0)("費用額合計").ToString, 2, 1), IIf(Len(dtable(0)("費用額合計").ToString) = 2, Microsoft.VisualBasic.Left(dtable(0)("費用額合計").ToString, 1), "")))))
                     .Cells(54 + 58 * (i - 1), 85).Value = IIf(dtable(0)("費用額合計").ToString = 0, "", Microsoft.VisualBasic.Right(dtable(0)("費用額合計").ToString, 1))
                 End If
-                If IsDBNull(dtable(0)("公費分合計").ToString) = False Then
+                If IsDBNull(dtable(0)("公費分合計")) = False Then
                     ' The public-funding total uses the same columns, 112 to 127, as the four
                     ' public-funding lines above it, so line and total digits line up on the form.
                     .Cells(54 + 58 * (i - 1), 112).Value = IIf(Len(dtable(0)("公費分合計").ToString) = 6, Microsoft.VisualBasic.Left(dtable(0)("公費分合計").ToString, 1), "")
@@ -262,7 +266,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
                     .Cells(54 + 58 * (i - 1), 124).Value = IIf(Len(dtable(0)("公費分合計").ToString) = 6, Microsoft.VisualBasic.Mid(dtable(0)("公費分合計").ToString, 5, 1), IIf(Len(dtable(0)("公費分合計").ToString) = 5, Microsoft.VisualBasic.Mid(dtable(0)("公費分合計").ToString, 4, 1), IIf(Len(dtable(0)("公費分合計").ToString) = 4, Microsoft.VisualBasic.Mid(dtable(0)("公費分合計").ToString, 3, 1), IIf(Len(dtable(0)("公費分合計").ToString) = 3, Microsoft.VisualBasic.Mid(dtable(0)("公費分合計").ToString, 2, 1), IIf(Len(dtable(0)("公費分合計").ToString) = 2, Microsoft.VisualBasic.Left(dtable(0)("公費分合計").ToString, 1), "")))))
                     .Cells(54 + 58 * (i - 1), 127).Value = IIf(dtable(0)("公費分合計").ToString = 0, "", Microsoft.VisualBasic.Right(dtable(0)("公費分合計").ToString, 1))
                 End If
-                If IsDBNull(dtable(0)("利用者負担額合計").ToString) = False Then
+                If IsDBNull(dtable(0)("利用者負担額合計")) = False Then
                     ' The user-charge total takes the five columns 130 to 142 on row 54, directly
                     ' below the four per-line user charges.
                     .Cells(54 + 58 * (i - 1), 130).Value = IIf(Len(dtable(0)("利用者負担額合計").ToString) = 5, Microsoft.VisualBasic.Left(dtable(0)("利用者負担額合計").ToString, 1), "")
@@ -274,7 +278,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
 
                 ' Rows 55 and 56 have no 58-row offset. These billed amounts go to the first block
                 ' only, and the same cells are rewritten on each pass of the loop.
-                If IsDBNull(dtable(0)("保険分請求額").ToString) = False Then
+                If IsDBNull(dtable(0)("保険分請求額")) = False Then
                     .Cells(55, 88).Value = IIf(Len(dtable(0)("保険分請求額").ToString) = 6, Microsoft.VisualBasic.Left(dtable(0)("保険分請求額").ToString, 1), "")
                     .Cells(55, 91).Value = IIf(Len(dtable(0)("保険分請求額").ToString) = 6, Microsoft.VisualBasic.Mid(dtable(0)("保険分請求額").ToString, 2, 1), IIf(Len(dtable(0)("保険分請求額").ToString) = 5, Microsoft.VisualBasic.Left(dtable(0)("保険分請求額").ToString, 1), ""))
                     .Cells(55, 94).Value = IIf(Len(dtable(0)("保険分請求額").ToString) = 6, Microsoft.VisualBasic.Mid(dtable(0)("保険分請求額").ToString, 3, 1), IIf(Len(dtable(0)("保険分請求額").ToString) = 5, Microsoft.VisualBasic.Mid(dtable(0)("保険分請求額").ToString, 2, 1), IIf(Len(dtable(0)("保険分請求額").ToString) = 4, Microsoft.VisualBasic.Left(dtable(0)("保険分請求額").ToString, 1), "")))
@@ -282,7 +286,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
                     .Cells(55, 100).Value = IIf(Len(dtable(0)("保険分請求額").ToString) = 6, Microsoft.VisualBasic.Mid(dtable(0)("保険分請求額").ToString, 5, 1), IIf(Len(dtable(0)("保険分請求額").ToString) = 5, Microsoft.VisualBasic.Mid(dtable(0)("保険分請求額").ToString, 4, 1), IIf(Len(dtable(0)("保険分請求額").ToString) = 4, Microsoft.VisualBasic.Mid(dtable(0)("保険分請求額").ToString, 3, 1), IIf(Len(dtable(0)("保険分請求額").ToString) = 3, Microsoft.VisualBasic.Mid(dtable(0)("保険分請求額").ToString, 2, 1), IIf(Len(dtable(0)("保険分請求額").ToString) = 2, Microsoft.VisualBasic.Left(dtable(0)("保険分請求額").ToString, 1), "")))))
                     .Cells(55, 103).Value = IIf(dtable(0)("保険分請求額").ToString = 0, "", Microsoft.VisualBasic.Right(dtable(0)("保険分請求額").ToString, 1))
                 End If
-                If IsDBNull(dtable(0)("公費分請求額").ToString) = False Then
+                If IsDBNull(dtable(0)("公費分請求額")) = False Then
                     ' The billed public-funding amount is written on row 55, in the same columns
                     ' as the public-funding line amounts.
                     .Cells(55, 112).Value = IIf(Len(dtable(0)("公費分請求額").ToString) = 6, Microsoft.VisualBasic.Left(dtable(0)("公費分請求額").ToString, 1), "")
@@ -293,7 +297,7 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
                     .Cells(55, 127).Value = IIf(dtable(0)("公費分請求額").ToString = 0, "", Microsoft.VisualBasic.Right(dtable(0)("公費分請求額").ToString, 1))
                 End If
 
-                If IsDBNull(dtable(0)("公費分本人負担月額").ToString) = False Then
+                If IsDBNull(dtable(0)("公費分本人負担月額")) = False Then
                     ' This monthly amount goes to row 56, in the five user-charge columns 130 to
                     ' 142, so it can hold at most five digits.
                     .Cells(56, 130).Value = IIf(Len(dtable(0)("公費分本人負担月額").ToString) = 5, Microsoft.VisualBasic.Left(dtable(0)("公費分本人負担月額").ToString, 1), "")
