@@ -5,6 +5,8 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
 
     Public Sub 様式第三の二1()
 
+        Dim cn As OleDbConnection = Nothing
+
         Try
 
             '既存ファイルを削除する
@@ -44,7 +46,7 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
 
             '**************************************************************公費３****************************************************
 
-            Dim cn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & _
+            cn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & _
                                   "C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
             cn.Open()
 
@@ -303,8 +305,7 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
             '上書き確認のメッセージを表示しない
             oExcel.DisplayAlerts = False
 
-            ' Version 12 is the first Excel that writes .xlsx. On an older Excel nothing is saved
-            ' and the workbook is not closed.
+            ' Version 12 is the first Excel that writes .xlsx. On an older Excel nothing is saved.
             If oExcel.Version >= 12 Then
 
                 Dim xlsFile As String
@@ -336,6 +337,10 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
         Catch ex As Exception
 
             MsgBox("エラーが発生")
+
+        Finally
+
+            If cn IsNot Nothing Then cn.Dispose()
 
         End Try
 
