@@ -87,6 +87,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
         ' Only the first row, dt(0), is ever read. An empty result throws on the first field
         ' access, and any further rows are ignored.
         da.Fill(dt)
+        cnn.Close()
         mySheet = sht
 
         ' Every loop in this routine writes the same field into both copies of the form on one
