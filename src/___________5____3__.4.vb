@@ -57,7 +57,11 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
         dt = New DataTable
         ' dt(0) is read below with no row-count check, so the query must return at least one row.
         ' If several rows match, only the first is printed.
-        da.Fill(dt)
+        Try
+            da.Fill(dt)
+        Finally
+            cn.Dispose()
+        End Try
 
         'エクセルの特定シートの指定した箇所にデータベースから読み込んだデータ（例Textの中身）を記し込む
 
@@ -339,7 +343,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
             For i As Integer = 1 To 3
 
                 '費用単価1
-                If Not IsDBNull(dt(0)("費用単価1").ToString) Then
+                If Not IsDBNull(dt(0)("費用単価1")) Then
                     .Cells(56 + (i - 1) * 64, 43) = _
                             IIf(Len(dt(0)("費用単価1").ToString) = 4, Left(dt(0)("費用単価1").ToString, 1), "")
                     .Cells(56 + (i - 1) * 64, 46) = IIf(Len(dt(0)("費用単価1").ToString) = 4, _
@@ -358,7 +362,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
                 End If
 
                 '費用単価2
-                If Not IsDBNull(dt(0)("費用単価2").ToString) Then
+                If Not IsDBNull(dt(0)("費用単価2")) Then
                     .Cells(57 + (i - 1) * 64, 43) = _
                             IIf(Len(dt(0)("費用単価2").ToString) = 4, Left(dt(0)("費用単価2").ToString, 1), "")
                     .Cells(57 + (i - 1) * 64, 46) = IIf(Len(dt(0)("費用単価2").ToString) = 4, _
@@ -375,7 +379,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
                 End If
 
                 '費用単価3
-                If Not IsDBNull(dt(0)("費用単価3").ToString) Then
+                If Not IsDBNull(dt(0)("費用単価3")) Then
                     .Cells(58 + (i - 1) * 64, 43) = _
                             IIf(Len(dt(0)("費用単価3").ToString) = 4, Left(dt(0)("費用単価3").ToString, 1), "")
                     .Cells(58 + (i - 1) * 64, 46) = IIf(Len(dt(0)("費用単価3").ToString) = 4, _
@@ -392,7 +396,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
                 End If
 
                 '費用単価4
-                If Not IsDBNull(dt(0)("費用単価4").ToString) Then
+                If Not IsDBNull(dt(0)("費用単価4")) Then
                     .Cells(59 + (i - 1) * 64, 43) = _
                             IIf(Len(dt(0)("費用単価4").ToString) = 4, Left(dt(0)("費用単価4").ToString, 1), "")
                     .Cells(59 + (i - 1) * 64, 46) = IIf(Len(dt(0)("費用単価4").ToString) = 4, _
@@ -415,7 +419,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
             For i As Integer = 1 To 3
 
                 '負担限度額1
-                If Not IsDBNull(dt(0)("負担限度額1").ToString) Then
+                If Not IsDBNull(dt(0)("負担限度額1")) Then
                     .Cells(56 + (i - 1) * 64, 55) = _
                             IIf(Len(dt(0)("負担限度額1").ToString) = 4, Left(dt(0)("負担限度額1").ToString, 1), "")
                     .Cells(56 + (i - 1) * 64, 58) = IIf(Len(dt(0)("負担限度額1").ToString) = 4, _
@@ -432,7 +436,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
                 End If
 
                 '負担限度額2
-                If Not IsDBNull(dt(0)("負担限度額2").ToString) Then
+                If Not IsDBNull(dt(0)("負担限度額2")) Then
                     .Cells(57 + (i - 1) * 64, 55) = _
                             IIf(Len(dt(0)("負担限度額2").ToString) = 4, Left(dt(0)("負担限度額2").ToString, 1), "")
                     .Cells(57 + (i - 1) * 64, 58) = IIf(Len(dt(0)("負担限度額2").ToString) = 4, _
@@ -448,7 +452,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
                         IIf(dt(0)("負担限度額2").ToString = 0, "", Right(dt(0)("負担限度額2").ToString, 1))
                 End If
                 '負担限度額3
-                If Not IsDBNull(dt(0)("負担限度額3").ToString) Then
+                If Not IsDBNull(dt(0)("負担限度額3")) Then
                     .Cells(58 + (i - 1) * 64, 55) = _
                             IIf(Len(dt(0)("負担限度額3").ToString) = 4, Left(dt(0)("負担限度額3").ToString, 1), "")
                     .Cells(58 + (i - 1) * 64, 58) = IIf(Len(dt(0)("負担限度額3").ToString) = 4, _
@@ -464,7 +468,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
                         IIf(dt(0)("負担限度額3").ToString = 0, "", Right(dt(0)("負担限度額3").ToString, 1))
                 End If
                 '負担限度額4
-                If Not IsDBNull(dt(0)("負担限度額4").ToString) Then
+                If Not IsDBNull(dt(0)("負担限度額4")) Then
                     .Cells(59 + (i - 1) * 64, 55) = _
                             IIf(Len(dt(0)("負担限度額4").ToString) = 4, Left(dt(0)("負担限度額4").ToString, 1), "")
                     .Cells(59 + (i - 1) * 64, 58) = IIf(Len(dt(0)("負担限度額4").ToString) = 4, _
@@ -487,7 +491,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
             For i As Integer = 1 To 3
 
                 '日数1
-                If Not IsDBNull(dt(0)("日数1").ToString) Then
+                If Not IsDBNull(dt(0)("日数1")) Then
                     .Cells(56 + (i - 1) * 64, 67) = _
                             IIf(Len(dt(0)("日数1").ToString) = 2, Left(dt(0)("日数1").ToString, 1), "")
                     .Cells(56 + (i - 1) * 64, 70) = _
@@ -495,7 +499,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
                 End If
 
                 '日数2
-                If Not IsDBNull(dt(0)("日数2").ToString) Then
+                If Not IsDBNull(dt(0)("日数2")) Then
                     .Cells(57 + (i - 1) * 64, 67) = _
                             IIf(Len(dt(0)("日数2").ToString) = 2, Left(dt(0)("日数2").ToString, 1), "")
                     .Cells(57 + (i - 1) * 64, 70) = _
@@ -503,7 +507,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
                 End If
 
                 '日数3
-                If Not IsDBNull(dt(0)("日数3").ToString) Then
+                If Not IsDBNull(dt(0)("日数3")) Then
                     .Cells(58 + (i - 1) * 64, 67) = _
                             IIf(Len(dt(0)("日数3").ToString) = 2, Left(dt(0)("日数3").ToString, 1), "")
                     .Cells(58 + (i - 1) * 64, 70) = _
@@ -511,7 +515,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
                 End If
 
                 '日数4
-                If Not IsDBNull(dt(0)("日数4").ToString) Then
+                If Not IsDBNull(dt(0)("日数4")) Then
                     .Cells(59 + (i - 1) * 64, 67) = _
                             IIf(Len(dt(0)("日数4").ToString) = 2, Left(dt(0)("日数4").ToString, 1), "")
                     .Cells(59 + (i - 1) * 64, 70) = _
