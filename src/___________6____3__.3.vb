@@ -24,6 +24,7 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
         Dim FileToOpen As String
 
         xlApp = New Excel.Application
+        Try
         ' Workbooks and Sheets are held in their own variables so that each COM reference can be
         ' handed to MRComObject at the end. A reference that stays alive can keep the Excel
         ' process running after Quit.
@@ -437,16 +438,22 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
         End If
         xlApp.DisplayAlerts = True
 
+        Catch
+            If xlBook IsNot Nothing Then xlBook.Close(False)
+            Throw
+        Finally
+        If DB_介護保険 IsNot Nothing Then DB_介護保険.Close()
         'excelの処理
-        MRComObject(xlSheet01, False)
+        If xlSheet01 IsNot Nothing Then MRComObject(xlSheet01, False)
         ' References are released from the innermost object outward, and the application itself
         ' only after Quit.
-        MRComObject(xlSheets, False)
-        MRComObject(xlBook, False)
-        MRComObject(xlBooks, False)
+        If xlSheets IsNot Nothing Then MRComObject(xlSheets, False)
+        If xlBook IsNot Nothing Then MRComObject(xlBook, False)
+        If xlBooks IsNot Nothing Then MRComObject(xlBooks, False)
 
         xlApp.Quit()
         MRComObject(xlApp, False)
+        End Try
     End Sub
 
 End Module
