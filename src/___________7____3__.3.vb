@@ -85,6 +85,7 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
         ' Everything below reads only the first returned row. The query must return at least one
         ' row, and any extra rows are ignored.
         da.Fill(dtDBtbl)
+        cn.Close()
 
         With objsheet_First
 
@@ -476,9 +477,9 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
                 .Cells(31 + 61 * (iRow17 - 1), 107) = (Right((dtDBtbl(0)("公費対象単位数合計").ToString), 1))
 
                 ' This runs after the digits are written, so a zero total ends up as five blank
-                ' boxes rather than a lone "0". The comparison turns the text into a number, so an
-                ' empty total throws here.
-                If dtDBtbl(0)("公費対象単位数合計").ToString = 0 Then
+                ' boxes rather than a lone "0". The comparison reads the text through Val, so an
+                ' empty total counts as 0 here.
+                If Val(dtDBtbl(0)("公費対象単位数合計").ToString) = 0 Then
                     .Cells(31 + 61 * (iRow17 - 1), 95) = ""
                     .Cells(31 + 61 * (iRow17 - 1), 98) = ""
                     .Cells(31 + 61 * (iRow17 - 1), 101) = ""
@@ -517,12 +518,12 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
                 .Cells(39 + 61 * (iRow18 - 1), 48) = IIf(IsDBNull(dtDBtbl(0)("単位数5").ToString), "", dtDBtbl(0)("単位数5").ToString)
 
                 ' A zero unit count is blanked after being written. As with the total, an empty
-                ' field cannot be compared with 0 and throws.
-                If dtDBtbl(0)("単位数1").ToString = 0 Then .Cells(35 + 61 * (iRow18 - 1), 48) = ""
-                If dtDBtbl(0)("単位数2").ToString = 0 Then .Cells(36 + 61 * (iRow18 - 1), 48) = ""
-                If dtDBtbl(0)("単位数3").ToString = 0 Then .Cells(37 + 61 * (iRow18 - 1), 48) = ""
-                If dtDBtbl(0)("単位数4").ToString = 0 Then .Cells(38 + 61 * (iRow18 - 1), 48) = ""
-                If dtDBtbl(0)("単位数5").ToString = 0 Then .Cells(39 + 61 * (iRow18 - 1), 48) = ""
+                ' field counts as 0.
+                If Val(dtDBtbl(0)("単位数1").ToString) = 0 Then .Cells(35 + 61 * (iRow18 - 1), 48) = ""
+                If Val(dtDBtbl(0)("単位数2").ToString) = 0 Then .Cells(36 + 61 * (iRow18 - 1), 48) = ""
+                If Val(dtDBtbl(0)("単位数3").ToString) = 0 Then .Cells(37 + 61 * (iRow18 - 1), 48) = ""
+                If Val(dtDBtbl(0)("単位数4").ToString) = 0 Then .Cells(38 + 61 * (iRow18 - 1), 48) = ""
+                If Val(dtDBtbl(0)("単位数5").ToString) = 0 Then .Cells(39 + 61 * (iRow18 - 1), 48) = ""
 
                 .Cells(35 + 61 * (iRow18 - 1), 56) = IIf(IsDBNull(dtDBtbl(0)("回数1").ToString), "", dtDBtbl(0)("回数1").ToString)
                 .Cells(36 + 61 * (iRow18 - 1), 56) = IIf(IsDBNull(dtDBtbl(0)("回数2").ToString), "", dtDBtbl(0)("回数2").ToString)
@@ -535,11 +536,11 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
                 .Cells(37 + 61 * (iRow18 - 1), 62) = IIf(IsDBNull(dtDBtbl(0)("保険分単位数3").ToString), "", dtDBtbl(0)("保険分単位数3").ToString)
                 .Cells(38 + 61 * (iRow18 - 1), 62) = IIf(IsDBNull(dtDBtbl(0)("保険分単位数4").ToString), "", dtDBtbl(0)("保険分単位数4").ToString)
                 .Cells(39 + 61 * (iRow18 - 1), 62) = IIf(IsDBNull(dtDBtbl(0)("保険分単位数5").ToString), "", dtDBtbl(0)("保険分単位数5").ToString)
-                If dtDBtbl(0)("保険分単位数1").ToString = 0 Then .Cells(35 + 61 * (iRow18 - 1), 62) = ""
-                If dtDBtbl(0)("保険分単位数2").ToString = 0 Then .Cells(36 + 61 * (iRow18 - 1), 62) = ""
-                If dtDBtbl(0)("保険分単位数3").ToString = 0 Then .Cells(37 + 61 * (iRow18 - 1), 62) = ""
-                If dtDBtbl(0)("保険分単位数4").ToString = 0 Then .Cells(38 + 61 * (iRow18 - 1), 62) = ""
-                If dtDBtbl(0)("保険分単位数5").ToString = 0 Then .Cells(39 + 61 * (iRow18 - 1), 62) = ""
+                If Val(dtDBtbl(0)("保険分単位数1").ToString) = 0 Then .Cells(35 + 61 * (iRow18 - 1), 62) = ""
+                If Val(dtDBtbl(0)("保険分単位数2").ToString) = 0 Then .Cells(36 + 61 * (iRow18 - 1), 62) = ""
+                If Val(dtDBtbl(0)("保険分単位数3").ToString) = 0 Then .Cells(37 + 61 * (iRow18 - 1), 62) = ""
+                If Val(dtDBtbl(0)("保険分単位数4").ToString) = 0 Then .Cells(38 + 61 * (iRow18 - 1), 62) = ""
+                If Val(dtDBtbl(0)("保険分単位数5").ToString) = 0 Then .Cells(39 + 61 * (iRow18 - 1), 62) = ""
 
                 iRow18 = iRow18 + 1
             Loop
@@ -548,8 +549,7 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
         ' With alerts off, SaveAs replaces any file of the same name in Documents without asking.
         objExcel_Sheet_Test.DisplayAlerts = False
         ' Version is returned as text such as "14.0" and compared as a number. Version 12 is the
-        ' first Excel that writes .xlsx. On older versions nothing is saved and the workbook stays
-        ' open.
+        ' first Excel that writes .xlsx. On older versions nothing is saved.
         If objExcel_Sheet_Test.Version >= 12 Then
             Dim M_FILE_PATH As String
             ' The saved workbook keeps its file name in the current user's Documents folder.
@@ -565,7 +565,6 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
         ' Alerts are turned back on for this instance after the save, whether or not the save
         ' branch ran.
         objExcel_Sheet_Test.DisplayAlerts = True
-        cn.Close()
         Finally
             objExcel_Sheet_Test.DisplayAlerts = False
             objExcel_Sheet_Test.Quit()
