@@ -55,7 +55,11 @@ Module 帳票サービス提供証明書7複数公費3作成
 
         ' Everything below reads only dt(0), the first row returned. The query must return at
         ' least one row for the chosen month and number.
-        da.Fill(dt)
+        Try
+            da.Fill(dt)
+        Finally
+            cnn.Dispose()
+        End Try
 
         '公費から　ここから
         With WSC4
@@ -77,7 +81,7 @@ Module 帳票サービス提供証明書7複数公費3作成
                         ' Comparing the text with 0 makes VB convert it to a number, so "0" blanks
                         ' the count cell that was just filled. This must run after the fill above,
                         ' or the zero would stay printed.
-                        If dt(0)("公費回数11").ToString = 0 Then .Cells(35 + 61 * (Bu - 1), 80) = ""
+                        If Val(dt(0)("公費回数11").ToString) = 0 Then .Cells(35 + 61 * (Bu - 1), 80) = ""
                         If dt(0)("公費回数12").ToString = 0 Then .Cells(36 + 61 * (Bu - 1), 80) = ""
                         If dt(0)("公費回数13").ToString = 0 Then .Cells(37 + 61 * (Bu - 1), 80) = ""
                         If dt(0)("公費回数14").ToString = 0 Then .Cells(38 + 61 * (Bu - 1), 80) = ""
@@ -242,7 +246,7 @@ Module 帳票サービス提供証明書7複数公費3作成
                     .Cells(53 + 61 * (intBu - 1), 43) = IIf(Len(dt(0)("費用単価1").ToString) = 4, Left(dt(0)("費用単価1").ToString, 1), "")
                     .Cells(53 + 61 * (intBu - 1), 46) = IIf(Len(dt(0)("費用単価1").ToString) = 4, Mid(dt(0)("費用単価1").ToString, 2, 1), IIf(Len(dt(0)("費用単価1").ToString) = 3, Left(dt(0)("費用単価1").ToString, 1), ""))
                     .Cells(53 + 61 * (intBu - 1), 49) = IIf(Len(dt(0)("費用単価1").ToString) = 4, Mid(dt(0)("費用単価1").ToString, 3, 1), IIf(Len(dt(0)("費用単価1").ToString) = 3, Mid(dt(0)("費用単価1").ToString, 2, 1), IIf(Len(dt(0)("費用単価1").ToString) = 2, Left(dt(0)("費用単価1").ToString, 1), "")))
-                    .Cells(53 + 61 * (intBu - 1), 52) = IIf(dt(0)("費用単価1").ToString = 0, "", Right(dt(0)("費用単価1").ToString, 1))
+                    .Cells(53 + 61 * (intBu - 1), 52) = IIf(Val(dt(0)("費用単価1").ToString) = 0, "", Right(dt(0)("費用単価1").ToString, 1))
                 End If
 
                 If IsDBNull(dt(0)("費用単価2").ToString) = False Then
@@ -361,7 +365,7 @@ Module 帳票サービス提供証明書7複数公費3作成
                 ' This runs after the digit split and overrides it. When the amount text starts
                 ' with "0", all six boxes of that row are blanked again, so a zero amount prints
                 ' nothing.
-                If Left(dt(0)("費用額1").ToString, 1) = 0 Then
+                If Val(Left(dt(0)("費用額1").ToString, 1)) = 0 Then
                     .Cells(53 + 61 * (intBu - 1), 73) = ""
                     .Cells(53 + 61 * (intBu - 1), 76) = ""
                     .Cells(53 + 61 * (intBu - 1), 79) = ""
