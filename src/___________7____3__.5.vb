@@ -76,6 +76,7 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
         ' raises IndexOutOfRangeException before any cell is written. If several records match,
         ' only the first one returned is used.
         oleDbdataAdapter_Excel.Fill(dataTable_Excel)
+        oleDbconnection_Excel.Close()
         '★保険分特定治療給付単位数 
         With sheetEXL
             ' The form has one box per digit, filled from the right. Six boxes sit in columns 85,
@@ -114,7 +115,7 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
             ' with a number converts the text to Double. An empty or non-numeric value therefore
             ' raises InvalidCastException.
             For j = 1 To 3 Step 1
-                If Not IsDBNull(dataTable_Excel.Rows(0).Item("保険分特定治療給付率").ToString) Then
+                If Not IsDBNull(dataTable_Excel.Rows(0).Item("保険分特定治療給付率")) Then
                     .Cells((2 + 46 + 61 * (j - 1)), 85) = Microsoft.VisualBasic.IIf(dataTable_Excel.Rows(0).Item("保険分特定治療給付率").ToString = 100, 1, "")
                     ' A rate of exactly 100 puts 0 in the tens box. Below 100 the first character
                     ' goes there, so "90" gives "9".
@@ -296,7 +297,7 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
             ' The total cost goes to row 57 in six boxes at columns 73 to 88, step 3, filled from
             ' the right. For example, "45000" gives "", 4, 5, 0, 0, 0.
             For u = 1 To 3 Step 1
-                If Not IsDBNull(dataTable_Excel.Rows(0).Item("費用額合計").ToString) Then
+                If dataTable_Excel.Rows(0).Item("費用額合計").ToString <> "" Then
                     .Cells((0 + 57 + 61 * (u - 1)), 73) = Microsoft.VisualBasic.IIf(Microsoft.VisualBasic.Len(dataTable_Excel.Rows(0).Item("費用額合計").ToString) = 6, Microsoft.VisualBasic.Left(dataTable_Excel.Rows(0).Item("費用額合計").ToString, 1), "")
                     .Cells((0 + 57 + 61 * (u - 1)), 76) = Microsoft.VisualBasic.IIf(Microsoft.VisualBasic.Len(dataTable_Excel.Rows(0).Item("費用額合計").ToString) = 6, Microsoft.VisualBasic.Mid(dataTable_Excel.Rows(0).Item("費用額合計").ToString, 2, 1), _
                         Microsoft.VisualBasic.IIf(Microsoft.VisualBasic.Len(dataTable_Excel.Rows(0).Item("費用額合計").ToString) = 5, Microsoft.VisualBasic.Left(dataTable_Excel.Rows(0).Item("費用額合計").ToString, 1), ""))
@@ -316,9 +317,9 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
                 End If
                 ' This check runs outside the guard above and overrides it. Text starting with
                 ' "0", such as "0500", would otherwise print 0, 5, 0, 0 in the boxes, so all six
-                ' boxes of row 57 are cleared instead. Left on an empty value gives "", and "" = 0
-                ' raises InvalidCastException.
-                If Microsoft.VisualBasic.Left(dataTable_Excel.Rows(0).Item("費用額合計").ToString, 1) = 0 Then
+                ' boxes of row 57 are cleared instead. Left on an empty value gives "", which does
+                ' not match "0".
+                If Microsoft.VisualBasic.Left(dataTable_Excel.Rows(0).Item("費用額合計").ToString, 1) = "0" Then
                     .Cells((0 + 57 + 61 * (u - 1)), 73) = ""
                     .Cells((0 + 57 + 61 * (u - 1)), 76) = ""
                     .Cells((0 + 57 + 61 * (u - 1)), 79) = ""
