@@ -13,16 +13,20 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
         Dim myFilePath As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書7複数公費1(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
         ' The third argument is ReadOnly. False opens the workbook writable so it can be filled
         ' and saved.
-        Dim xlBook As Excel.Workbook = xlBooks.Open(myFilePath, , False)
-        Dim xlSheets As Excel.Sheets = xlBook.Worksheets
+        Dim xlBook As Excel.Workbook = Nothing
+        Dim xlSheets As Excel.Sheets = Nothing
+        Dim xlSheet1 As Excel.Worksheet = Nothing
+        Dim cn As System.Data.OleDb.OleDbConnection = Nothing
+        Try
+        xlBook = xlBooks.Open(myFilePath, , False)
+        xlSheets = xlBook.Worksheets
         ' Every page block and page number below is written to this first worksheet.
-        Dim xlSheet1 As Excel.Worksheet = xlSheets.Item(1)
+        xlSheet1 = xlSheets.Item(1)
 
         'Excel表示
         excelapp.Visible = False
         excelapp.Visible = False
 
-        Dim cn As System.Data.OleDb.OleDbConnection
         Dim cm As System.Data.OleDb.OleDbDataAdapter
         Dim dt As System.Data.DataTable
 
@@ -560,18 +564,24 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
             ' Close(True) saves it once more to the path given to SaveAs.
             excelapp.ActiveWorkbook.Close(True)
         End If
-        ' Alerts are switched back on before the instance is quit.
+        ' On the normal path, alerts are switched back on before the instance is quit.
         excelapp.DisplayAlerts = True
+        Catch
+            excelapp.DisplayAlerts = False
+            Throw
+        Finally
+        If cn IsNot Nothing Then cn.Dispose()
         ' References are released in this order: sheet, sheets, book, books. The application is
         ' released last, after Quit.
-        MRComObject(xlSheet1, False)
-        MRComObject(xlSheets, False)
-        MRComObject(xlBook, False)
+        If xlSheet1 IsNot Nothing Then MRComObject(xlSheet1, False)
+        If xlSheets IsNot Nothing Then MRComObject(xlSheets, False)
+        If xlBook IsNot Nothing Then MRComObject(xlBook, False)
         MRComObject(xlBooks, False)
         ' Quit runs before the application reference is released, so no other reference to Excel
         ' is still held when it closes.
         excelapp.Quit()
         MRComObject(excelapp, False)
+        End Try
     End Sub
 
 End Module
