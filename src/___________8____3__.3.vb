@@ -45,6 +45,7 @@ Module 帳票サービス提供証明書8複数公費3作成
         ' Every field below is read from the first returned row only. The query must return at
         ' least one row, or the first ds(0) access fails.
         da.Fill(ds)
+        cn.Close()
 
         With MySheet
 
@@ -53,7 +54,7 @@ Module 帳票サービス提供証明書8複数公費3作成
             ' 115 and 177.
             For lngCNT = 1 To 3
 
-                If Not IsDBNull(ds(0)("保険分1").ToString) Then
+                If Not IsDBNull(ds(0)("保険分1")) Then
                     ' Six boxes at columns 91 to 106, three columns apart, take the value
                     ' right-aligned by its length. For "12345", column 91 stays blank and columns
                     ' 94, 97, 100, 103 and 106 get 1, 2, 3, 4 and 5. For "7", only column 106 gets
@@ -69,7 +70,7 @@ Module 帳票サービス提供証明書8複数公費3作成
 
                 End If
                 ' Same digit layout as 保険分1, one row lower: row 54 in the first copy.
-                If Not IsDBNull(ds(0)("保険分2").ToString) Then
+                If Not IsDBNull(ds(0)("保険分2")) Then
                     .Cells((40 + 14) + (62 * (lngCNT - 1)), 91) = IIf(Len(ds(0)("保険分2").ToString) = 6, Left(ds(0)("保険分2").ToString, 1), "")
                     .Cells((40 + 14) + (62 * (lngCNT - 1)), 94) = IIf(Len(ds(0)("保険分2").ToString) = 6, Mid(ds(0)("保険分2").ToString, 2, 1), IIf(Len(ds(0)("保険分2").ToString) = 5, Left(ds(0)("保険分2").ToString, 1), ""))
                     .Cells((40 + 14) + (62 * (lngCNT - 1)), 97) = IIf(Len(ds(0)("保険分2").ToString) = 6, Mid(ds(0)("保険分2").ToString, 3, 1), IIf(Len(ds(0)("保険分2").ToString) = 5, Mid(ds(0)("保険分2").ToString, 2, 1), IIf(Len(ds(0)("保険分2").ToString) = 4, Left(ds(0)("保険分2").ToString, 1), "")))
@@ -79,7 +80,7 @@ Module 帳票サービス提供証明書8複数公費3作成
 
                 End If
                 ' Same layout on row 55 in the first copy.
-                If Not IsDBNull(ds(0)("保険分3").ToString) Then
+                If Not IsDBNull(ds(0)("保険分3")) Then
                     .Cells((41 + 14) + (62 * (lngCNT - 1)), 91) = IIf(Len(ds(0)("保険分3").ToString) = 6, Left(ds(0)("保険分3").ToString, 1), "")
                     .Cells((41 + 14) + (62 * (lngCNT - 1)), 94) = IIf(Len(ds(0)("保険分3").ToString) = 6, Mid(ds(0)("保険分3").ToString, 2, 1), IIf(Len(ds(0)("保険分3").ToString) = 5, Left(ds(0)("保険分3").ToString, 1), ""))
                     .Cells((41 + 14) + (62 * (lngCNT - 1)), 97) = IIf(Len(ds(0)("保険分3").ToString) = 6, Mid(ds(0)("保険分3").ToString, 3, 1), IIf(Len(ds(0)("保険分3").ToString) = 5, Mid(ds(0)("保険分3").ToString, 2, 1), IIf(Len(ds(0)("保険分3").ToString) = 4, Left(ds(0)("保険分3").ToString, 1), "")))
@@ -89,7 +90,7 @@ Module 帳票サービス提供証明書8複数公費3作成
 
                 End If
                 ' Same layout on row 56 in the first copy.
-                If Not IsDBNull(ds(0)("保険分4").ToString) Then
+                If Not IsDBNull(ds(0)("保険分4")) Then
                     .Cells((42 + 14) + (62 * (lngCNT - 1)), 91) = IIf(Len(ds(0)("保険分4").ToString) = 6, Left(ds(0)("保険分4").ToString, 1), "")
                     .Cells((42 + 14) + (62 * (lngCNT - 1)), 94) = IIf(Len(ds(0)("保険分4").ToString) = 6, Mid(ds(0)("保険分4").ToString, 2, 1), IIf(Len(ds(0)("保険分4").ToString) = 5, Left(ds(0)("保険分4").ToString, 1), ""))
                     .Cells((42 + 14) + (62 * (lngCNT - 1)), 97) = IIf(Len(ds(0)("保険分4").ToString) = 6, Mid(ds(0)("保険分4").ToString, 3, 1), IIf(Len(ds(0)("保険分4").ToString) = 5, Mid(ds(0)("保険分4").ToString, 2, 1), IIf(Len(ds(0)("保険分4").ToString) = 4, Left(ds(0)("保険分4").ToString, 1), "")))
@@ -103,7 +104,7 @@ Module 帳票サービス提供証明書8複数公費3作成
                 ' This clearing has to run after the digit writes above, because it overwrites the
                 ' whole row. A value whose first character is 0 ends up as a fully blank row. If
                 ' it ran first, those writes would fill the boxes again.
-                If Left(ds(0)("保険分1").ToString, 1) = 0 Then
+                If Not IsDBNull(ds(0)("保険分1")) AndAlso Left(ds(0)("保険分1").ToString, 1) = 0 Then
                     .Cells((39 + 14) + (62 * (lngCNT - 1)), 91) = ""
                     .Cells((39 + 14) + (62 * (lngCNT - 1)), 94) = ""
                     .Cells((39 + 14) + (62 * (lngCNT - 1)), 97) = ""
@@ -112,7 +113,7 @@ Module 帳票サービス提供証明書8複数公費3作成
                     .Cells((39 + 14) + (62 * (lngCNT - 1)), 106) = ""
 
                 End If
-                If Left(ds(0)("保険分2").ToString, 1) = 0 Then
+                If Not IsDBNull(ds(0)("保険分2")) AndAlso Left(ds(0)("保険分2").ToString, 1) = 0 Then
                     .Cells((40 + 14) + (62 * (lngCNT - 1)), 91) = ""
                     .Cells((40 + 14) + (62 * (lngCNT - 1)), 94) = ""
                     .Cells((40 + 14) + (62 * (lngCNT - 1)), 97) = ""
@@ -121,7 +122,7 @@ Module 帳票サービス提供証明書8複数公費3作成
                     .Cells((40 + 14) + (62 * (lngCNT - 1)), 106) = ""
 
                 End If
-                If Left(ds(0)("保険分3").ToString, 1) = 0 Then
+                If Not IsDBNull(ds(0)("保険分3")) AndAlso Left(ds(0)("保険分3").ToString, 1) = 0 Then
                     .Cells((41 + 14) + (62 * (lngCNT - 1)), 91) = ""
                     .Cells((41 + 14) + (62 * (lngCNT - 1)), 94) = ""
                     .Cells((41 + 14) + (62 * (lngCNT - 1)), 97) = ""
@@ -130,7 +131,7 @@ Module 帳票サービス提供証明書8複数公費3作成
                     .Cells((41 + 14) + (62 * (lngCNT - 1)), 106) = ""
 
                 End If
-                If Left(ds(0)("保険分4").ToString, 1) = 0 Then
+                If Not IsDBNull(ds(0)("保険分4")) AndAlso Left(ds(0)("保険分4").ToString, 1) = 0 Then
                     .Cells((42 + 14) + (62 * (lngCNT - 1)), 91) = ""
                     .Cells((42 + 14) + (62 * (lngCNT - 1)), 94) = ""
                     .Cells((42 + 14) + (62 * (lngCNT - 1)), 97) = ""
@@ -158,7 +159,7 @@ Module 帳票サービス提供証明書8複数公費3作成
                     ' single 0 here. The rows that blank zero behave differently.
                     .Cells(30 + 16 + (62 * (lngCNT - 1)), 110) = Right(ds(0)("保険分特定治療給付単位数").ToString, 1)
                 End If
-                If Not IsDBNull(ds(0)("保険分特定治療給付率").ToString) Then
+                If Not IsDBNull(ds(0)("保険分特定治療給付率")) Then
                     ' A rate of 100 prints 1, 0 and 0 across columns 85, 90 and 95. A two-digit
                     ' rate such as 90 leaves column 85 blank and prints 9 and 0. A rate of 0
                     ' leaves all three boxes blank.
@@ -196,7 +197,7 @@ Module 帳票サービス提供証明書8複数公費3作成
                     .Cells(30 + 16 + (62 * (lngCNT - 1)), 135) = IIf(Len(ds(0)("公費分特定治療給付単位数").ToString) = 6, Mid(ds(0)("公費分特定治療給付単位数").ToString, 5, 1), IIf(Len(ds(0)("公費分特定治療給付単位数").ToString) = 5, Mid(ds(0)("公費分特定治療給付単位数").ToString, 4, 1), IIf(Len(ds(0)("公費分特定治療給付単位数").ToString) = 4, Mid(ds(0)("公費分特定治療給付単位数").ToString, 3, 1), IIf(Len(ds(0)("公費分特定治療給付単位数").ToString) = 3, Mid(ds(0)("公費分特定治療給付単位数").ToString, 2, 1), IIf(Len(ds(0)("公費分特定治療給付単位数").ToString) = 2, Left(ds(0)("公費分特定治療給付単位数").ToString, 1), "")))))
                     .Cells(30 + 16 + (62 * (lngCNT - 1)), 140) = Right(ds(0)("公費分特定治療給付単位数").ToString, 1)
                 End If
-                If Not IsDBNull(ds(0)("公費分特定治療給付率").ToString) Then
+                If Not IsDBNull(ds(0)("公費分特定治療給付率")) Then
                     ' A rate of 0 is not blanked on this side. Column 115 stays empty and columns
                     ' 120 and 125 each get 0. A rate of 100 gives 1, 0 and 0, as on the insurance
                     ' side.
@@ -225,7 +226,7 @@ Module 帳票サービス提供証明書8複数公費3作成
                 ' five digits. For "850", columns 130 and 133 stay blank and columns 136, 139 and
                 ' 142 get 8, 5 and 0. A zero value already leaves every box blank, so no clearing
                 ' block follows these rows.
-                If Not IsDBNull(ds(0)("利用者負担額1").ToString) Then
+                If Not IsDBNull(ds(0)("利用者負担額1")) Then
                     .Cells(37 + 16 + (62 * (lngCNT - 1)), 130) = IIf(Len(ds(0)("利用者負担額1").ToString) = 5, Left(ds(0)("利用者負担額1").ToString, 1), "")
                     .Cells(37 + 16 + (62 * (lngCNT - 1)), 133) = IIf(Len(ds(0)("利用者負担額1").ToString) = 5, Mid(ds(0)("利用者負担額1").ToString, 2, 1), IIf(Len(ds(0)("利用者負担額1").ToString) = 4, Left(ds(0)("利用者負担額1").ToString, 1), ""))
                     .Cells(37 + 16 + (62 * (lngCNT - 1)), 136) = IIf(Len(ds(0)("利用者負担額1").ToString) = 5, Mid(ds(0)("利用者負担額1").ToString, 3, 1), IIf(Len(ds(0)("利用者負担額1").ToString) = 4, Mid(ds(0)("利用者負担額1").ToString, 2, 1), IIf(Len(ds(0)("利用者負担額1").ToString) = 3, Left(ds(0)("利用者負担額1").ToString, 1), "")))
@@ -235,7 +236,7 @@ Module 帳票サービス提供証明書8複数公費3作成
                     .Cells(53 + (62 * (lngCNT - 1)), 142) = IIf(ds(0)("利用者負担額1").ToString = 0, "", Right(ds(0)("利用者負担額1").ToString, 1))
 
                 End If
-                If Not IsDBNull(ds(0)("利用者負担額2").ToString) Then
+                If Not IsDBNull(ds(0)("利用者負担額2")) Then
                     .Cells(38 + 16 + (62 * (lngCNT - 1)), 130) = IIf(Len(ds(0)("利用者負担額2").ToString) = 5, Left(ds(0)("利用者負担額2").ToString, 1), "")
                     .Cells(38 + 16 + (62 * (lngCNT - 1)), 133) = IIf(Len(ds(0)("利用者負担額2").ToString) = 5, Mid(ds(0)("利用者負担額2").ToString, 2, 1), IIf(Len(ds(0)("利用者負担額2").ToString) = 4, Left(ds(0)("利用者負担額2").ToString, 1), ""))
                     .Cells(38 + 16 + (62 * (lngCNT - 1)), 136) = IIf(Len(ds(0)("利用者負担額2").ToString) = 5, Mid(ds(0)("利用者負担額2").ToString, 3, 1), IIf(Len(ds(0)("利用者負担額2").ToString) = 4, Mid(ds(0)("利用者負担額2").ToString, 2, 1), IIf(Len(ds(0)("利用者負担額2").ToString) = 3, Left(ds(0)("利用者負担額2").ToString, 1), "")))
@@ -243,7 +244,7 @@ Module 帳票サービス提供証明書8複数公費3作成
                     .Cells(54 + (62 * (lngCNT - 1)), 142) = IIf(ds(0)("利用者負担額2").ToString = 0, "", Right(ds(0)("利用者負担額2").ToString, 1))
 
                 End If
-                If Not IsDBNull(ds(0)("利用者負担額3").ToString) Then
+                If Not IsDBNull(ds(0)("利用者負担額3")) Then
                     .Cells(39 + 16 + (62 * (lngCNT - 1)), 130) = IIf(Len(ds(0)("利用者負担額3").ToString) = 5, Left(ds(0)("利用者負担額3").ToString, 1), "")
                     .Cells(39 + 16 + (62 * (lngCNT - 1)), 133) = IIf(Len(ds(0)("利用者負担額3").ToString) = 5, Mid(ds(0)("利用者負担額3").ToString, 2, 1), IIf(Len(ds(0)("利用者負担額3").ToString) = 4, Left(ds(0)("利用者負担額3").ToString, 1), ""))
                     .Cells(39 + 16 + (62 * (lngCNT - 1)), 136) = IIf(Len(ds(0)("利用者負担額3").ToString) = 5, Mid(ds(0)("利用者負担額3").ToString, 3, 1), IIf(Len(ds(0)("利用者負担額3").ToString) = 4, Mid(ds(0)("利用者負担額3").ToString, 2, 1), IIf(Len(ds(0)("利用者負担額3").ToString) = 3, Left(ds(0)("利用者負担額3").ToString, 1), "")))
@@ -251,7 +252,7 @@ Module 帳票サービス提供証明書8複数公費3作成
                     .Cells(55 + (62 * (lngCNT - 1)), 142) = IIf(ds(0)("利用者負担額3").ToString = 0, "", Right(ds(0)("利用者負担額3").ToString, 1))
 
                 End If
-                If Not IsDBNull(ds(0)("利用者負担額4").ToString) Then
+                If Not IsDBNull(ds(0)("利用者負担額4")) Then
                     .Cells(40 + 16 + (62 * (lngCNT - 1)), 130) = IIf(Len(ds(0)("利用者負担額4").ToString) = 5, Left(ds(0)("利用者負担額4").ToString, 1), "")
                     .Cells(40 + 16 + (62 * (lngCNT - 1)), 133) = IIf(Len(ds(0)("利用者負担額4").ToString) = 5, Mid(ds(0)("利用者負担額4").ToString, 2, 1), IIf(Len(ds(0)("利用者負担額4").ToString) = 4, Left(ds(0)("利用者負担額4").ToString, 1), ""))
                     .Cells(40 + 16 + (62 * (lngCNT - 1)), 136) = IIf(Len(ds(0)("利用者負担額4").ToString) = 5, Mid(ds(0)("利用者負担額4").ToString, 3, 1), IIf(Len(ds(0)("利用者負担額4").ToString) = 4, Mid(ds(0)("利用者負担額4").ToString, 2, 1), IIf(Len(ds(0)("利用者負担額4").ToString) = 3, Left(ds(0)("利用者負担額4").ToString, 1), "")))
@@ -260,7 +261,7 @@ Module 帳票サービス提供証明書8複数公費3作成
 
                 End If
 
-                If Not IsDBNull(ds(0)("費用額合計").ToString) Then
+                If Not IsDBNull(ds(0)("費用額合計")) Then
                     ' Cost total on row 57, six boxes at columns 73 to 88, three columns apart,
                     ' right-aligned like the benefit units.
                     .Cells(42 + 15 + (62 * (lngCNT - 1)), 73) = IIf(Len(ds(0)("費用額合計").ToString) = 6, Left(ds(0)("費用額合計").ToString, 1), "")
@@ -274,7 +275,7 @@ Module 帳票サービス提供証明書8複数公費3作成
                 ' This runs after the cost-total digits for the same reason as the clearing blocks
                 ' in the first loop. A total starting with 0 leaves row 57, columns 73 to 88,
                 ' empty.
-                If Left(ds(0)("費用額合計").ToString, 1) = 0 Then
+                If Not IsDBNull(ds(0)("費用額合計")) AndAlso Left(ds(0)("費用額合計").ToString, 1) = 0 Then
                     .Cells(42 + 15 + (62 * (lngCNT - 1)), 73) = ""
                     .Cells(42 + 15 + (62 * (lngCNT - 1)), 76) = ""
                     .Cells(42 + 15 + (62 * (lngCNT - 1)), 79) = ""
@@ -283,7 +284,7 @@ Module 帳票サービス提供証明書8複数公費3作成
                     .Cells(42 + 15 + (62 * (lngCNT - 1)), 88) = ""
 
                 End If
-                If Not IsDBNull(ds(0)("利用者負担額合計").ToString) Then
+                If Not IsDBNull(ds(0)("利用者負担額合計")) Then
                     ' The co-payment total shares row 57 with the cost total but uses the five
                     ' co-payment boxes at columns 130 to 142.
                     .Cells(42 + 15 + (62 * (lngCNT - 1)), 130) = IIf(Len(ds(0)("利用者負担額合計").ToString) = 5, Left(ds(0)("利用者負担額合計").ToString, 1), "")
@@ -293,7 +294,7 @@ Module 帳票サービス提供証明書8複数公費3作成
                     .Cells(42 + 15 + (62 * (lngCNT - 1)), 142) = IIf(ds(0)("利用者負担額合計").ToString = 0, "", Right(ds(0)("利用者負担額合計").ToString, 1))
 
                 End If
-                If Not IsDBNull(ds(0)("保険分請求額").ToString) Then
+                If Not IsDBNull(ds(0)("保険分請求額")) Then
                     ' The insurance claim goes on row 58, in the same six columns as the benefit
                     ' units, 91 to 106.
                     .Cells(43 + 15 + (62 * (lngCNT - 1)), 91) = IIf(Len(ds(0)("保険分請求額").ToString) = 6, Left(ds(0)("保険分請求額").ToString, 1), "")
@@ -306,7 +307,7 @@ Module 帳票サービス提供証明書8複数公費3作成
                 End If
                 ' This comes after the claim digits above so that a claim starting with 0 leaves
                 ' the whole of row 58 blank.
-                If Left(ds(0)("保険分請求額").ToString, 1) = 0 Then
+                If Not IsDBNull(ds(0)("保険分請求額")) AndAlso Left(ds(0)("保険分請求額").ToString, 1) = 0 Then
                     .Cells(43 + 15 + (62 * (lngCNT - 1)), 91) = ""
                     .Cells(43 + 15 + (62 * (lngCNT - 1)), 94) = ""
                     .Cells(43 + 15 + (62 * (lngCNT - 1)), 97) = ""
