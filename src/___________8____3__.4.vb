@@ -33,6 +33,8 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
 
         oApp = New Excel.Application
 
+        Try
+
         ' Kept in its own variable so it can be handed to MRComObject with the other Excel objects
         ' at the end.
         xlWorkBooks = oApp.Workbooks
@@ -537,14 +539,21 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
 
         oApp.DisplayAlerts = True
 
+        Catch
+            oApp.DisplayAlerts = False
+            Throw
+        Finally
+            If cn IsNot Nothing Then cn.Dispose()
+
         ' Objects are handed over from the innermost outward. Quit must come before the
         ' application object is passed, because Quit still needs that reference.
-        MRComObject(xlWorkSheet, False)
-        MRComObject(xlWorkSheets, False)
-        MRComObject(xlWork, False)
-        MRComObject(xlWorkBooks, False)
+        If xlWorkSheet IsNot Nothing Then MRComObject(xlWorkSheet, False)
+        If xlWorkSheets IsNot Nothing Then MRComObject(xlWorkSheets, False)
+        If xlWork IsNot Nothing Then MRComObject(xlWork, False)
+        If xlWorkBooks IsNot Nothing Then MRComObject(xlWorkBooks, False)
         oApp.Quit()
         MRComObject(oApp, False)
+        End Try
 
 
     End Sub
