@@ -7,6 +7,7 @@ Partial Module 帳票様式第五の二複数公費2作成
         Dim xlExcel As New Excel.Application
         Dim xlBooks As Excel.Workbooks = xlExcel.Workbooks
         Dim xlBook As Excel.Workbook
+        Try
 
         ' The template must already exist in Documents under exactly this name, built from
         ' the client name and the month chosen on the form. Open raises an exception if the file
@@ -52,7 +53,7 @@ Partial Module 帳票様式第五の二複数公費2作成
             ' to a field's row or column must keep this 62-row step, or the two copies will
             ' disagree.
             For fNum = 1 To 2
-                If Not IsDBNull(様式データテーブル.Rows(0).Item("保険分1").ToString) Then
+                If Not IsDBNull(様式データテーブル.Rows(0).Item("保険分1")) Then
 
                     ' Each amount is printed right-aligned, one character per box, across six
                     ' boxes three columns apart (91, 94, 97, 100, 103, 106). A value of length n
@@ -76,7 +77,7 @@ Partial Module 帳票様式第五の二複数公費2作成
 
                 ' The second, third and fourth rows repeat the layout of row 53 on rows 54, 55 and
                 ' 56. Each row must keep its six boxes at columns 91 to 106.
-                If Not IsDBNull(様式データテーブル.Rows(0).Item("保険分2").ToString) Then
+                If Not IsDBNull(様式データテーブル.Rows(0).Item("保険分2")) Then
 
                     .Cells(54 + (fNum - 1) * 62, 91) = IIf(Len(様式データテーブル.Rows(0).Item("保険分2").ToString) = 6, Microsoft.VisualBasic.Left(様式データテーブル.Rows(0).Item("保険分2").ToString, 1), "")
                     .Cells(54 + (fNum - 1) * 62, 94) = IIf(Len(様式データテーブル.Rows(0).Item("保険分2").ToString) = 6, Mid(様式データテーブル.Rows(0).Item("保険分2").ToString, 2, 1), IIf(Len(様式データテーブル.Rows(0).Item("保険分2").ToString) = 5, Left(様式データテーブル.Rows(0).Item("保険分2").ToString, 1), ""))
@@ -86,7 +87,7 @@ Partial Module 帳票様式第五の二複数公費2作成
                     .Cells(54 + (fNum - 1) * 62, 106) = IIf(CDbl(様式データテーブル.Rows(0).Item("保険分2").ToString) = 0, "", Microsoft.VisualBasic.Right(様式データテーブル.Rows(0).Item("保険分2").ToString, 1))
 
                 End If
-                If Not IsDBNull(様式データテーブル.Rows(0).Item("保険分3").ToString) Then
+                If Not IsDBNull(様式データテーブル.Rows(0).Item("保険分3")) Then
 
                     .Cells(55 + (fNum - 1) * 62, 91) = IIf(Len(様式データテーブル.Rows(0).Item("保険分3").ToString) = 6, Microsoft.VisualBasic.Left(様式データテーブル.Rows(0).Item("保険分3").ToString, 1), "")
                     .Cells(55 + (fNum - 1) * 62, 94) = IIf(Len(様式データテーブル.Rows(0).Item("保険分3").ToString) = 6, Mid(様式データテーブル.Rows(0).Item("保険分3").ToString, 2, 1), IIf(Len(様式データテーブル.Rows(0).Item("保険分3").ToString) = 5, Left(様式データテーブル.Rows(0).Item("保険分3").ToString, 1), ""))
@@ -96,7 +97,7 @@ Partial Module 帳票様式第五の二複数公費2作成
                     .Cells(55 + (fNum - 1) * 62, 106) = IIf(CDbl(様式データテーブル.Rows(0).Item("保険分3").ToString) = 0, "", Microsoft.VisualBasic.Right(様式データテーブル.Rows(0).Item("保険分3").ToString, 1))
 
                 End If
-                If Not IsDBNull(様式データテーブル.Rows(0).Item("保険分4").ToString) Then
+                If Not IsDBNull(様式データテーブル.Rows(0).Item("保険分4")) Then
 
                     .Cells(56 + (fNum - 1) * 62, 91) = IIf(Len(様式データテーブル.Rows(0).Item("保険分4").ToString) = 6, Microsoft.VisualBasic.Left(様式データテーブル.Rows(0).Item("保険分4").ToString, 1), "")
                     .Cells(56 + (fNum - 1) * 62, 94) = IIf(Len(様式データテーブル.Rows(0).Item("保険分4").ToString) = 6, Mid(様式データテーブル.Rows(0).Item("保険分4").ToString, 2, 1), IIf(Len(様式データテーブル.Rows(0).Item("保険分4").ToString) = 5, Left(様式データテーブル.Rows(0).Item("保険分4").ToString, 1), ""))
@@ -107,10 +108,10 @@ Partial Module 帳票様式第五の二複数公費2作成
 
                 End If
                 ' This block runs after the digit writing above and overrides it. The first
-                ' character is compared with the number 0, so a value starting with 0 clears all
+                ' character is compared with the text "0", so a value starting with 0 clears all
                 ' six boxes of row 53 in that copy. If this block moved before the digit writing,
                 ' the digits would overwrite the blanks.
-                If Microsoft.VisualBasic.Left(様式データテーブル.Rows(0).Item("保険分1").ToString, 1) = 0 Then
+                If Microsoft.VisualBasic.Left(様式データテーブル.Rows(0).Item("保険分1").ToString, 1) = "0" Then
                     .Cells(53 + (fNum - 1) * 62, 91) = ""
                     .Cells(53 + (fNum - 1) * 62, 94) = ""
                     .Cells(53 + (fNum - 1) * 62, 97) = ""
@@ -118,7 +119,7 @@ Partial Module 帳票様式第五の二複数公費2作成
                     .Cells(53 + (fNum - 1) * 62, 103) = ""
                     .Cells(53 + (fNum - 1) * 62, 106) = ""
                 End If
-                If Microsoft.VisualBasic.Left(様式データテーブル.Rows(0).Item("保険分2").ToString, 1) = 0 Then
+                If Microsoft.VisualBasic.Left(様式データテーブル.Rows(0).Item("保険分2").ToString, 1) = "0" Then
                     .Cells(54 + (fNum - 1) * 62, 91) = ""
                     .Cells(54 + (fNum - 1) * 62, 94) = ""
                     .Cells(54 + (fNum - 1) * 62, 97) = ""
@@ -126,7 +127,7 @@ Partial Module 帳票様式第五の二複数公費2作成
                     .Cells(54 + (fNum - 1) * 62, 103) = ""
                     .Cells(54 + (fNum - 1) * 62, 106) = ""
                 End If
-                If Microsoft.VisualBasic.Left(様式データテーブル.Rows(0).Item("保険分3").ToString, 1) = 0 Then
+                If Microsoft.VisualBasic.Left(様式データテーブル.Rows(0).Item("保険分3").ToString, 1) = "0" Then
                     .Cells(55 + (fNum - 1) * 62, 91) = ""
                     .Cells(55 + (fNum - 1) * 62, 94) = ""
                     .Cells(55 + (fNum - 1) * 62, 97) = ""
@@ -134,7 +135,7 @@ Partial Module 帳票様式第五の二複数公費2作成
                     .Cells(55 + (fNum - 1) * 62, 103) = ""
                     .Cells(55 + (fNum - 1) * 62, 106) = ""
                 End If
-                If Microsoft.VisualBasic.Left(様式データテーブル.Rows(0).Item("保険分4").ToString, 1) = 0 Then
+                If Microsoft.VisualBasic.Left(様式データテーブル.Rows(0).Item("保険分4").ToString, 1) = "0" Then
                     .Cells(56 + (fNum - 1) * 62, 91) = ""
                     .Cells(56 + (fNum - 1) * 62, 94) = ""
                     .Cells(56 + (fNum - 1) * 62, 97) = ""
@@ -146,7 +147,7 @@ Partial Module 帳票様式第五の二複数公費2作成
             ' This second loop writes the treatment, charge and total fields to both copies with
             ' the same 62-row step as the loop above. mei plays the same role as fNum.
             For mei = 1 To 2
-                If Not IsDBNull(様式データテーブル.Rows(0).Item("保険分特定治療給付単位数").ToString) Then
+                If Not IsDBNull(様式データテーブル.Rows(0).Item("保険分特定治療給付単位数")) Then
 
                     .Cells(46 + (mei - 1) * 62, 85) = IIf(Len(様式データテーブル.Rows(0).Item("保険分特定治療給付単位数").ToString) = 6, Microsoft.VisualBasic.Left(様式データテーブル.Rows(0).Item("保険分特定治療給付単位数").ToString, 1), "")
                     .Cells(46 + (mei - 1) * 62, 90) = IIf(Len(様式データテーブル.Rows(0).Item("保険分特定治療給付単位数").ToString) = 6, Mid(様式データテーブル.Rows(0).Item("保険分特定治療給付単位数").ToString, 2, 1), IIf(Len(様式データテーブル.Rows(0).Item("保険分特定治療給付単位数").ToString) = 5, Left(様式データテーブル.Rows(0).Item("保険分特定治療給付単位数").ToString, 1), ""))
@@ -160,7 +161,7 @@ Partial Module 帳票様式第五の二複数公費2作成
                     .Cells(46 + (mei - 1) * 62, 110) = Microsoft.VisualBasic.Right(様式データテーブル.Rows(0).Item("保険分特定治療給付単位数").ToString, 1)
 
                 End If
-                If Not IsDBNull(様式データテーブル.Rows(0).Item("保険分特定治療給付率").ToString) Then
+                If Not IsDBNull(様式データテーブル.Rows(0).Item("保険分特定治療給付率")) Then
 
                     ' The insurance rate takes three boxes at columns 85, 90 and 95 on row 48.
                     ' Worked values: 100 gives 1, 0, 0; 90 gives "", 9, 0; 0 leaves all three
@@ -170,7 +171,7 @@ Partial Module 帳票様式第五の二複数公費2作成
                     .Cells(48 + (mei - 1) * 62, 95) = IIf(CDbl(様式データテーブル.Rows(0).Item("保険分特定治療給付率").ToString) = 0, "", Microsoft.VisualBasic.Right(様式データテーブル.Rows(0).Item("保険分特定治療給付率").ToString, 1))
 
                 End If
-                If Not IsDBNull(様式データテーブル.Rows(0).Item("保険分特定治療請求額").ToString) Then
+                If Not IsDBNull(様式データテーブル.Rows(0).Item("保険分特定治療請求額")) Then
 
                     ' The claim amount uses the same six-box layout as the unit count (columns 85
                     ' to 110, five apart, on row 49). Its final box is always printed, so a zero
@@ -183,7 +184,7 @@ Partial Module 帳票様式第五の二複数公費2作成
                     .Cells(49 + (mei - 1) * 62, 110) = Microsoft.VisualBasic.Right(様式データテーブル.Rows(0).Item("保険分特定治療請求額").ToString, 1)
 
                 End If
-                If Not IsDBNull(様式データテーブル.Rows(0).Item("保険分特定治療利用者負担額").ToString) Then
+                If Not IsDBNull(様式データテーブル.Rows(0).Item("保険分特定治療利用者負担額")) Then
 
                     ' The user charge for special treatment sits on row 50 with the same six boxes
                     ' and the same always-printed final digit.
@@ -195,7 +196,7 @@ Partial Module 帳票様式第五の二複数公費2作成
                     .Cells(50 + (mei - 1) * 62, 110) = Microsoft.VisualBasic.Right(様式データテーブル.Rows(0).Item("保険分特定治療利用者負担額").ToString, 1)
 
                 End If
-                If Not IsDBNull(様式データテーブル.Rows(0).Item("公費分特定治療給付単位数").ToString) Then
+                If Not IsDBNull(様式データテーブル.Rows(0).Item("公費分特定治療給付単位数")) Then
 
                     ' The public-fund side mirrors the insurance side on the same rows. It uses
                     ' columns 115 to 140, five apart, and its final box also has no zero test.
@@ -207,7 +208,7 @@ Partial Module 帳票様式第五の二複数公費2作成
                     .Cells(46 + (mei - 1) * 62, 140) = Microsoft.VisualBasic.Right(様式データテーブル.Rows(0).Item("公費分特定治療給付単位数").ToString, 1)
 
                 End If
-                If Not IsDBNull(様式データテーブル.Rows(0).Item("公費分特定治療給付率").ToString) Then
+                If Not IsDBNull(様式データテーブル.Rows(0).Item("公費分特定治療給付率")) Then
 
                     ' The public-fund rate behaves differently from the insurance rate at zero.
                     ' The middle box is blanked only above 100, and the last box always takes the
@@ -218,7 +219,7 @@ Partial Module 帳票様式第五の二複数公費2作成
                     .Cells(48 + (mei - 1) * 62, 125) = Microsoft.VisualBasic.Right(様式データテーブル.Rows(0).Item("公費分特定治療給付率").ToString, 1)
 
                 End If
-                If Not IsDBNull(様式データテーブル.Rows(0).Item("公費分特定治療請求額").ToString) Then
+                If Not IsDBNull(様式データテーブル.Rows(0).Item("公費分特定治療請求額")) Then
 
                     ' The public-fund claim is on row 49, columns 115 to 140. A zero value shows a
                     ' single 0 in column 140.
@@ -230,7 +231,7 @@ Partial Module 帳票様式第五の二複数公費2作成
                     .Cells(49 + (mei - 1) * 62, 140) = Microsoft.VisualBasic.Right(様式データテーブル.Rows(0).Item("公費分特定治療請求額").ToString, 1)
 
                 End If
-                If Not IsDBNull(様式データテーブル.Rows(0).Item("公費分特定治療利用者負担額").ToString) Then
+                If Not IsDBNull(様式データテーブル.Rows(0).Item("公費分特定治療利用者負担額")) Then
 
                     .Cells(50 + (mei - 1) * 62, 115) = IIf(Len(様式データテーブル.Rows(0).Item("公費分特定治療利用者負担額").ToString) = 6, Microsoft.VisualBasic.Left(様式データテーブル.Rows(0).Item("公費分特定治療利用者負担額").ToString, 1), "")
                     .Cells(50 + (mei - 1) * 62, 120) = IIf(Len(様式データテーブル.Rows(0).Item("公費分特定治療利用者負担額").ToString) = 6, Mid(様式データテーブル.Rows(0).Item("公費分特定治療利用者負担額").ToString, 2, 1), IIf(Len(様式データテーブル.Rows(0).Item("公費分特定治療利用者負担額").ToString) = 5, Microsoft.VisualBasic.Left(様式データテーブル.Rows(0).Item("公費分特定治療利用者負担額").ToString, 1), ""))
@@ -240,7 +241,7 @@ Partial Module 帳票様式第五の二複数公費2作成
                     .Cells(50 + (mei - 1) * 62, 140) = Microsoft.VisualBasic.Right(様式データテーブル.Rows(0).Item("公費分特定治療利用者負担額").ToString, 1)
 
                 End If
-                If Not IsDBNull(様式データテーブル.Rows(0).Item("利用者負担額1").ToString) Then
+                If Not IsDBNull(様式データテーブル.Rows(0).Item("利用者負担額1")) Then
 
                     ' The user-charge fields are five boxes wide (columns 130 to 142, three
                     ' apart), one fewer than the insurance amounts. A six-character value
@@ -253,7 +254,7 @@ Partial Module 帳票様式第五の二複数公費2作成
                     .Cells(53 + (mei - 1) * 62, 142) = IIf(CDbl(様式データテーブル.Rows(0).Item("利用者負担額1").ToString) = 0, "", Microsoft.VisualBasic.Right(様式データテーブル.Rows(0).Item("利用者負担額1").ToString, 1))
 
                 End If
-                If Not IsDBNull(様式データテーブル.Rows(0).Item("利用者負担額2").ToString) Then
+                If Not IsDBNull(様式データテーブル.Rows(0).Item("利用者負担額2")) Then
 
                     .Cells(54 + (mei - 1) * 62, 130) = IIf(Len(様式データテーブル.Rows(0).Item("利用者負担額2").ToString) = 5, Microsoft.VisualBasic.Left(様式データテーブル.Rows(0).Item("利用者負担額2").ToString, 1), "")
                     .Cells(54 + (mei - 1) * 62, 133) = IIf(Len(様式データテーブル.Rows(0).Item("利用者負担額2").ToString) = 5, Mid(様式データテーブル.Rows(0).Item("利用者負担額2").ToString, 2, 1), IIf(Len(様式データテーブル.Rows(0).Item("利用者負担額2").ToString) = 4, Microsoft.VisualBasic.Left(様式データテーブル.Rows(0).Item("利用者負担額2").ToString, 1), ""))
@@ -262,7 +263,7 @@ Partial Module 帳票様式第五の二複数公費2作成
                     .Cells(54 + (mei - 1) * 62, 142) = IIf(CDbl(様式データテーブル.Rows(0).Item("利用者負担額2").ToString) = 0, "", Microsoft.VisualBasic.Right(様式データテーブル.Rows(0).Item("利用者負担額2").ToString, 1))
 
                 End If
-                If Not IsDBNull(様式データテーブル.Rows(0).Item("利用者負担額3").ToString) Then
+                If Not IsDBNull(様式データテーブル.Rows(0).Item("利用者負担額3")) Then
 
                     .Cells(55 + (mei - 1) * 62, 130) = IIf(Len(様式データテーブル.Rows(0).Item("利用者負担額3").ToString) = 5, Microsoft.VisualBasic.Left(様式データテーブル.Rows(0).Item("利用者負担額3").ToString, 1), "")
                     .Cells(55 + (mei - 1) * 62, 133) = IIf(Len(様式データテーブル.Rows(0).Item("利用者負担額3").ToString) = 5, Mid(様式データテーブル.Rows(0).Item("利用者負担額3").ToString, 2, 1), IIf(Len(様式データテーブル.Rows(0).Item("利用者負担額3").ToString) = 4, Microsoft.VisualBasic.Left(様式データテーブル.Rows(0).Item("利用者負担額3").ToString, 1), ""))
@@ -271,7 +272,7 @@ Partial Module 帳票様式第五の二複数公費2作成
                     .Cells(55 + (mei - 1) * 62, 142) = IIf(CDbl(様式データテーブル.Rows(0).Item("利用者負担額3").ToString) = 0, "", Microsoft.VisualBasic.Right(様式データテーブル.Rows(0).Item("利用者負担額3").ToString, 1))
 
                 End If
-                If Not IsDBNull(様式データテーブル.Rows(0).Item("利用者負担額4").ToString) Then
+                If Not IsDBNull(様式データテーブル.Rows(0).Item("利用者負担額4")) Then
 
                     .Cells(56 + (mei - 1) * 62, 130) = IIf(Len(様式データテーブル.Rows(0).Item("利用者負担額4").ToString) = 5, Microsoft.VisualBasic.Left(様式データテーブル.Rows(0).Item("利用者負担額4").ToString, 1), "")
                     .Cells(56 + (mei - 1) * 62, 133) = IIf(Len(様式データテーブル.Rows(0).Item("利用者負担額4").ToString) = 5, Mid(様式データテーブル.Rows(0).Item("利用者負担額4").ToString, 2, 1), IIf(Len(様式データテーブル.Rows(0).Item("利用者負担額4").ToString) = 4, Microsoft.VisualBasic.Left(様式データテーブル.Rows(0).Item("利用者負担額4").ToString, 1), ""))
@@ -280,7 +281,7 @@ Partial Module 帳票様式第五の二複数公費2作成
                     .Cells(56 + (mei - 1) * 62, 142) = IIf(CDbl(様式データテーブル.Rows(0).Item("利用者負担額4").ToString) = 0, "", Microsoft.VisualBasic.Right(様式データテーブル.Rows(0).Item("利用者負担額4").ToString, 1))
 
                 End If
-                If Not IsDBNull(様式データテーブル.Rows(0).Item("費用額合計").ToString) Then
+                If Not IsDBNull(様式データテーブル.Rows(0).Item("費用額合計")) Then
 
                     ' The total cost has its own six boxes, columns 73 to 88 three apart, on row
                     ' 57 of each copy. For example, 250000 fills all six boxes, and 980 gives "",
@@ -296,7 +297,7 @@ Partial Module 帳票様式第五の二複数公費2作成
                 ' This is the same zero override as for the insurance rows. A total cost whose
                 ' first character is 0 empties all six boxes on row 57, after they were filled
                 ' above, so it must stay after the digit block.
-                If Microsoft.VisualBasic.Left(様式データテーブル.Rows(0).Item("費用額合計").ToString, 1) = 0 Then
+                If Microsoft.VisualBasic.Left(様式データテーブル.Rows(0).Item("費用額合計").ToString, 1) = "0" Then
                     .Cells(57 + (mei - 1) * 62, 73) = ""
                     .Cells(57 + (mei - 1) * 62, 76) = ""
                     .Cells(57 + (mei - 1) * 62, 79) = ""
@@ -304,7 +305,7 @@ Partial Module 帳票様式第五の二複数公費2作成
                     .Cells(57 + (mei - 1) * 62, 85) = ""
                     .Cells(57 + (mei - 1) * 62, 88) = ""
                 End If
-                If Not IsDBNull(様式データテーブル.Rows(0).Item("利用者負担額合計").ToString) Then
+                If Not IsDBNull(様式データテーブル.Rows(0).Item("利用者負担額合計")) Then
 
                     ' The total user charge uses the same five boxes as rows 53 to 56 (columns 130
                     ' to 142) on row 57. A zero value leaves the units box empty through the CDbl
@@ -316,7 +317,7 @@ Partial Module 帳票様式第五の二複数公費2作成
                     .Cells(57 + (mei - 1) * 62, 142) = IIf(CDbl(様式データテーブル.Rows(0).Item("利用者負担額合計").ToString) = 0, "", Microsoft.VisualBasic.Right(様式データテーブル.Rows(0).Item("利用者負担額合計").ToString, 1))
 
                 End If
-                If Not IsDBNull(様式データテーブル.Rows(0).Item("保険分請求額").ToString) Then
+                If Not IsDBNull(様式データテーブル.Rows(0).Item("保険分請求額")) Then
 
                     ' The insurance claim total uses the six boxes of the rows 53 to 56 amounts
                     ' (columns 91 to 106) on row 58. It is written in both copies by the same
@@ -331,7 +332,7 @@ Partial Module 帳票様式第五の二複数公費2作成
                 End If
                 ' This is the zero override for the insurance claim on row 58. It must follow the
                 ' digit block to take effect.
-                If Microsoft.VisualBasic.Left(様式データテーブル.Rows(0).Item("保険分請求額").ToString, 1) = 0 Then
+                If Microsoft.VisualBasic.Left(様式データテーブル.Rows(0).Item("保険分請求額").ToString, 1) = "0" Then
 
                     .Cells(58 + (mei - 1) * 62, 91) = ""
                     .Cells(58 + (mei - 1) * 62, 94) = ""
@@ -351,8 +352,8 @@ Partial Module 帳票様式第五の二複数公費2作成
         xlExcel.DisplayAlerts = False
 
         ' Version is text such as "12.0" and is compared as a number. 12 is Excel 2007, the first
-        ' release that writes .xlsx. Below that version, nothing is saved and the workbook is left
-        ' open in the hidden instance.
+        ' release that writes .xlsx. Below that version, nothing is saved and the changes are
+        ' discarded when the hidden instance quits.
         If xlExcel.Version >= 12 Then
             Dim folder = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
             Dim filename = folder & "\居宅サービス介護給付費明細書（様式第五の二複数公費）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
@@ -368,8 +369,11 @@ Partial Module 帳票様式第五の二複数公費2作成
 
         End If
         xlExcel.DisplayAlerts = True
-        xlExcel.Quit()
-        MRComObject(xlExcel)
+        Finally
+            xlExcel.DisplayAlerts = False
+            xlExcel.Quit()
+            MRComObject(xlExcel)
+        End Try
 
     End Sub
 End Module
