@@ -275,7 +275,7 @@ Partial Module 帳票様式第四の二複数公費2作成
 
             For gyo = 1 To 2 Step 1
 
-                If IsDBNull(様式第四DT1(0)("費用単価1").ToString) = False Then
+                If IsDBNull(様式第四DT1(0)("費用単価1")) = False Then
                     ' The unit cost is right-aligned into four digit boxes at columns 43, 46, 49
                     ' and 52. Boxes to the left of the number's length stay blank. For example,
                     ' "850" gives "", "8", "5", "0", and "1234" gives "1", "2", "3", "4". A value
@@ -292,7 +292,7 @@ Partial Module 帳票様式第四の二複数公費2作成
                     ' so a zero prints as empty boxes.
                     .Cells(56 + (64 * (gyo - 1)), 52) = IIf(様式第四DT1(0)("費用単価1").ToString = 0, "", Right(様式第四DT1(0)("費用単価1").ToString, 1))
                 End If
-                If IsDBNull(様式第四DT1(0)("費用単価2").ToString) = False Then
+                If IsDBNull(様式第四DT1(0)("費用単価2")) = False Then
                     .Cells(57 + (64 * (gyo - 1)), 43) = IIf(Len(様式第四DT1(0)("費用単価2").ToString) = 4, Left(様式第四DT1(0)("費用単価2").ToString, 1), "")
                     .Cells(57 + (64 * (gyo - 1)), 46) = IIf(Len(様式第四DT1(0)("費用単価2").ToString) = 4, Mid(様式第四DT1(0)("費用単価2").ToString, 2, 1), _
                                                                             IIf(Len(様式第四DT1(0)("費用単価2").ToString) = 3, Left(様式第四DT1(0)("費用単価2").ToString, 1), ""))
@@ -301,7 +301,7 @@ Partial Module 帳票様式第四の二複数公費2作成
                                                     IIf(Len(様式第四DT1(0)("費用単価2").ToString) = 2, Left(様式第四DT1(0)("費用単価2").ToString, 1), "")))
                     .Cells(57 + (64 * (gyo - 1)), 52) = IIf(様式第四DT1(0)("費用単価2").ToString = 0, "", Right(様式第四DT1(0)("費用単価2").ToString, 1))
                 End If
-                If IsDBNull(様式第四DT1(0)("費用単価3").ToString) = False Then
+                If IsDBNull(様式第四DT1(0)("費用単価3")) = False Then
                     .Cells(58 + (64 * (gyo - 1)), 43) = IIf(Len(様式第四DT1(0)("費用単価3").ToString) = 4, Left(様式第四DT1(0)("費用単価3").ToString, 1), "")
                     .Cells(58 + (64 * (gyo - 1)), 46) = IIf(Len(様式第四DT1(0)("費用単価3").ToString) = 4, Mid(様式第四DT1(0)("費用単価3").ToString, 2, 1), _
                                                                             IIf(Len(様式第四DT1(0)("費用単価3").ToString) = 3, Left(様式第四DT1(0)("費用単価3").ToString, 1), ""))
@@ -310,7 +310,7 @@ Partial Module 帳票様式第四の二複数公費2作成
                                                     IIf(Len(様式第四DT1(0)("費用単価3").ToString) = 2, Left(様式第四DT1(0)("費用単価3").ToString, 1), "")))
                     .Cells(58 + (64 * (gyo - 1)), 52) = IIf(様式第四DT1(0)("費用単価3").ToString = 0, "", Right(様式第四DT1(0)("費用単価3").ToString, 1))
                 End If
-                If IsDBNull(様式第四DT1(0)("費用単価4").ToString) = False Then
+                If IsDBNull(様式第四DT1(0)("費用単価4")) = False Then
                     .Cells(59 + (64 * (gyo - 1)), 43) = IIf(Len(様式第四DT1(0)("費用単価4").ToString) = 4, Left(様式第四DT1(0)("費用単価4").ToString, 1), "")
                     .Cells(59 + (64 * (gyo - 1)), 46) = IIf(Len(様式第四DT1(0)("費用単価4").ToString) = 4, Mid(様式第四DT1(0)("費用単価4").ToString, 2, 1), _
                                                                             IIf(Len(様式第四DT1(0)("費用単価4").ToString) = 3, Left(様式第四DT1(0)("費用単価4").ToString, 1), ""))
@@ -324,7 +324,7 @@ Partial Module 帳票様式第四の二複数公費2作成
             '負担限度額
             For gyo = 1 To 2 Step 1
 
-                If IsDBNull(様式第四DT1(0)("負担限度額1").ToString) = False Then
+                If IsDBNull(様式第四DT1(0)("負担限度額1")) = False Then
                     ' Uses the same four-box, right-aligned split as the unit cost, at columns 55
                     ' to 64. For example, "390" gives "", "3", "9", "0".
                     .Cells(56 + (64 * (gyo - 1)), 55) = IIf(Len(様式第四DT1(0)("負担限度額1").ToString) = 4, Left(様式第四DT1(0)("負担限度額1").ToString, 1), "")
@@ -337,7 +337,7 @@ Partial Module 帳票様式第四の二複数公費2作成
                     ' numeric raises an exception in this comparison.
                     .Cells(56 + (64 * (gyo - 1)), 64) = IIf(様式第四DT1(0)("負担限度額1").ToString = 0, "", Right(様式第四DT1(0)("負担限度額1").ToString, 1))
                 End If
-                If IsDBNull(様式第四DT1(0)("負担限度額2").ToString) = False Then
+                If IsDBNull(様式第四DT1(0)("負担限度額2")) = False Then
                     .Cells(57 + (64 * (gyo - 1)), 55) = IIf(Len(様式第四DT1(0)("負担限度額2").ToString) = 4, Left(様式第四DT1(0)("負担限度額2").ToString, 1), "")
                     .Cells(57 + (64 * (gyo - 1)), 58) = IIf(Len(様式第四DT1(0)("負担限度額2").ToString) = 4, Mid(様式第四DT1(0)("負担限度額2").ToString, 2, 1), _
                                                                             IIf(Len(様式第四DT1(0)("負担限度額2").ToString) = 3, Left(様式第四DT1(0)("負担限度額2").ToString, 1), ""))
@@ -346,7 +346,7 @@ Partial Module 帳票様式第四の二複数公費2作成
                                                     IIf(Len(様式第四DT1(0)("負担限度額2").ToString) = 2, Left(様式第四DT1(0)("負担限度額2").ToString, 1), "")))
                     .Cells(57 + (64 * (gyo - 1)), 64) = IIf(様式第四DT1(0)("負担限度額2").ToString = 0, "", Right(様式第四DT1(0)("負担限度額2").ToString, 1))
                 End If
-                If IsDBNull(様式第四DT1(0)("負担限度額3").ToString) = False Then
+                If IsDBNull(様式第四DT1(0)("負担限度額3")) = False Then
                     .Cells(58 + (64 * (gyo - 1)), 55) = IIf(Len(様式第四DT1(0)("負担限度額3").ToString) = 4, Left(様式第四DT1(0)("負担限度額3").ToString, 1), "")
                     .Cells(58 + (64 * (gyo - 1)), 58) = IIf(Len(様式第四DT1(0)("負担限度額3").ToString) = 4, Mid(様式第四DT1(0)("負担限度額3").ToString, 2, 1), _
                                                                             IIf(Len(様式第四DT1(0)("負担限度額3").ToString) = 3, Left(様式第四DT1(0)("負担限度額3").ToString, 1), ""))
@@ -355,7 +355,7 @@ Partial Module 帳票様式第四の二複数公費2作成
                                                     IIf(Len(様式第四DT1(0)("負担限度額3").ToString) = 2, Left(様式第四DT1(0)("負担限度額3").ToString, 1), "")))
                     .Cells(58 + (64 * (gyo - 1)), 64) = IIf(様式第四DT1(0)("負担限度額3").ToString = 0, "", Right(様式第四DT1(0)("負担限度額3").ToString, 1))
                 End If
-                If IsDBNull(様式第四DT1(0)("負担限度額4").ToString) = False Then
+                If IsDBNull(様式第四DT1(0)("負担限度額4")) = False Then
                     .Cells(59 + (64 * (gyo - 1)), 55) = IIf(Len(様式第四DT1(0)("負担限度額4").ToString) = 4, Left(様式第四DT1(0)("負担限度額4").ToString, 1), "")
                     .Cells(59 + (64 * (gyo - 1)), 58) = IIf(Len(様式第四DT1(0)("負担限度額4").ToString) = 4, Mid(様式第四DT1(0)("負担限度額4").ToString, 2, 1), _
                                                                             IIf(Len(様式第四DT1(0)("負担限度額4").ToString) = 3, Left(様式第四DT1(0)("負担限度額4").ToString, 1), ""))
@@ -369,7 +369,7 @@ Partial Module 帳票様式第四の二複数公費2作成
             '日数
             For gyo = 1 To 2 Step 1
 
-                If IsDBNull(様式第四DT1(0)("日数1").ToString) = False Then
+                If IsDBNull(様式第四DT1(0)("日数1")) = False Then
                     ' The day count uses two boxes, at columns 67 and 70. For example, "30" gives
                     ' "3" and "0", while "0" gives two blank boxes, because the ones box is
                     ' cleared for zero.
@@ -379,17 +379,17 @@ Partial Module 帳票様式第四の二複数公費2作成
                     .Cells(56 + (64 * (gyo - 1)), 70) = IIf(様式第四DT1(0)("日数1").ToString = 0, "", _
                                                     Right(様式第四DT1(0)("日数1").ToString, 1))
                 End If
-                If IsDBNull(様式第四DT1(0)("日数2").ToString) = False Then
+                If IsDBNull(様式第四DT1(0)("日数2")) = False Then
                     .Cells(57 + (64 * (gyo - 1)), 67) = IIf(Len(様式第四DT1(0)("日数2").ToString) = 2, Left(様式第四DT1(0)("日数2").ToString, 1), "")
                     .Cells(57 + (64 * (gyo - 1)), 70) = IIf(様式第四DT1(0)("日数2").ToString = 0, "", _
                                                     Right(様式第四DT1(0)("日数2").ToString, 1))
                 End If
-                If IsDBNull(様式第四DT1(0)("日数3").ToString) = False Then
+                If IsDBNull(様式第四DT1(0)("日数3")) = False Then
                     .Cells(58 + (64 * (gyo - 1)), 67) = IIf(Len(様式第四DT1(0)("日数3").ToString) = 2, Left(様式第四DT1(0)("日数3").ToString, 1), "")
                     .Cells(58 + (64 * (gyo - 1)), 70) = IIf(様式第四DT1(0)("日数3").ToString = 0, "", _
                                                     Right(様式第四DT1(0)("日数3").ToString, 1))
                 End If
-                If IsDBNull(様式第四DT1(0)("日数4").ToString) = False Then
+                If IsDBNull(様式第四DT1(0)("日数4")) = False Then
                     .Cells(59 + (64 * (gyo - 1)), 67) = IIf(Len(様式第四DT1(0)("日数4").ToString) = 2, Left(様式第四DT1(0)("日数4").ToString, 1), "")
                     .Cells(59 + (64 * (gyo - 1)), 70) = IIf(様式第四DT1(0)("日数4").ToString = 0, "", _
                                                     Right(様式第四DT1(0)("日数4").ToString, 1))
