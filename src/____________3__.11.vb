@@ -25,6 +25,7 @@ Partial Module 帳票様式第二の二複数公費3作成
 
         xlApp = New Microsoft.Office.Interop.Excel.Application
         xlBooks = xlApp.Workbooks
+        Try
 
 
         ' The workbook must already exist in Documents, named from the person's name and the
@@ -99,9 +100,8 @@ Partial Module 帳票様式第二の二複数公費3作成
                 End If
             Next
 
-            ' Uses the same six-box split for 軽減後利用者負担額65, starting at column 95. The boxes are
-            ' not evenly spaced like the other two amounts: the first four step by 4 from 95 to
-            ' 107, and the last two sit at 151 and 155.
+            ' Uses the same six-box split for 軽減後利用者負担額65, starting at column 95. The boxes
+            ' step by 4 from 95 to 115, like the other two amounts.
             For j As Integer = 1 To 3
 
                 If Not IsDBNull(dt(0).Item("軽減後利用者負担額65").ToString()) Then
@@ -110,8 +110,8 @@ Partial Module 帳票様式第二の二複数公費3作成
                     .Cells(59 + 62 * (j - 1), 99) = IIf(dt(0).Item("軽減率").ToString = 0.0, "", IIf(Len(dt(0).Item("軽減後利用者負担額65").ToString) = 6, Mid(dt(0).Item("軽減後利用者負担額65").ToString, 2, 1), IIf(Len(dt(0).Item("軽減後利用者負担額65").ToString) = 5, Left(dt(0).Item("軽減後利用者負担額65").ToString, 1), "")))
                     .Cells(59 + 62 * (j - 1), 103) = IIf(dt(0).Item("軽減率").ToString = 0.0, "", IIf(Len(dt(0).Item("軽減後利用者負担額65").ToString) = 6, Mid(dt(0).Item("軽減後利用者負担額65").ToString, 3, 1), IIf(Len(dt(0).Item("軽減後利用者負担額65").ToString) = 5, Mid(dt(0).Item("軽減後利用者負担額65").ToString, 2, 1), IIf(Len(dt(0).Item("軽減後利用者負担額65").ToString) = 4, Left(dt(0).Item("軽減後利用者負担額65").ToString, 1), ""))))
                     .Cells(59 + 62 * (j - 1), 107) = IIf(dt(0).Item("軽減率").ToString = 0.0, "", IIf(Len(dt(0).Item("軽減後利用者負担額65").ToString) = 6, Mid(dt(0).Item("軽減後利用者負担額65").ToString, 4, 1), IIf(Len(dt(0).Item("軽減後利用者負担額65").ToString) = 5, Mid(dt(0).Item("軽減後利用者負担額65").ToString, 3, 1), IIf(Len(dt(0).Item("軽減後利用者負担額65").ToString) = 4, Mid(dt(0).Item("軽減後利用者負担額65").ToString, 2, 1), IIf(Len(dt(0).Item("軽減後利用者負担額65").ToString) = 3, Left(dt(0).Item("軽減後利用者負担額65").ToString, 1), "")))))
-                    .Cells(59 + 62 * (j - 1), 151) = IIf(dt(0).Item("軽減率").ToString = 0.0, "", IIf(Len(dt(0).Item("軽減後利用者負担額65").ToString) = 6, Mid(dt(0).Item("軽減後利用者負担額65").ToString, 5, 1), IIf(Len(dt(0).Item("軽減後利用者負担額65").ToString) = 5, Mid(dt(0).Item("軽減後利用者負担額65").ToString, 4, 1), IIf(Len(dt(0).Item("軽減後利用者負担額65").ToString) = 4, Mid(dt(0).Item("軽減後利用者負担額65").ToString, 3, 1), IIf(Len(dt(0).Item("軽減後利用者負担額65").ToString) = 3, Mid(dt(0).Item("軽減後利用者負担額65").ToString, 2, 1), IIf(Len(dt(0).Item("軽減後利用者負担額65").ToString) = 2, Left(dt(0).Item("軽減後利用者負担額65").ToString, 1), ""))))))
-                    .Cells(59 + 62 * (j - 1), 155) = IIf(dt(0).Item("軽減率").ToString = 0.0, "", Right(dt(0).Item("軽減後利用者負担額65").ToString, 1))
+                    .Cells(59 + 62 * (j - 1), 111) = IIf(dt(0).Item("軽減率").ToString = 0.0, "", IIf(Len(dt(0).Item("軽減後利用者負担額65").ToString) = 6, Mid(dt(0).Item("軽減後利用者負担額65").ToString, 5, 1), IIf(Len(dt(0).Item("軽減後利用者負担額65").ToString) = 5, Mid(dt(0).Item("軽減後利用者負担額65").ToString, 4, 1), IIf(Len(dt(0).Item("軽減後利用者負担額65").ToString) = 4, Mid(dt(0).Item("軽減後利用者負担額65").ToString, 3, 1), IIf(Len(dt(0).Item("軽減後利用者負担額65").ToString) = 3, Mid(dt(0).Item("軽減後利用者負担額65").ToString, 2, 1), IIf(Len(dt(0).Item("軽減後利用者負担額65").ToString) = 2, Left(dt(0).Item("軽減後利用者負担額65").ToString, 1), ""))))))
+                    .Cells(59 + 62 * (j - 1), 115) = IIf(dt(0).Item("軽減率").ToString = 0.0, "", Right(dt(0).Item("軽減後利用者負担額65").ToString, 1))
                 End If
             Next
 
@@ -155,8 +155,8 @@ Partial Module 帳票様式第二の二複数公費3作成
                 End If
             Next
 
-            ' Uses the same split for 軽減後利用者負担額74. The first four boxes are at 95 to 107, and the
-            ' last two are at 711 and 715.
+            ' Uses the same split for 軽減後利用者負担額74. The boxes are at 95 to 115, 4 columns
+            ' apart.
             For j As Integer = 1 To 3
 
                 If Not IsDBNull(dt(0).Item("軽減後利用者負担額74").ToString()) Then
@@ -165,8 +165,8 @@ Partial Module 帳票様式第二の二複数公費3作成
                     .Cells(60 + 62 * (j - 1), 99) = IIf(dt(0).Item("軽減率").ToString = 0.0, "", IIf(Len(dt(0).Item("軽減後利用者負担額74").ToString) = 6, Mid(dt(0).Item("軽減後利用者負担額74").ToString, 2, 1), IIf(Len(dt(0).Item("軽減後利用者負担額74").ToString) = 5, Left(dt(0).Item("軽減後利用者負担額74").ToString, 1), "")))
                     .Cells(60 + 62 * (j - 1), 103) = IIf(dt(0).Item("軽減率").ToString = 0.0, "", IIf(Len(dt(0).Item("軽減後利用者負担額74").ToString) = 6, Mid(dt(0).Item("軽減後利用者負担額74").ToString, 3, 1), IIf(Len(dt(0).Item("軽減後利用者負担額74").ToString) = 5, Mid(dt(0).Item("軽減後利用者負担額74").ToString, 2, 1), IIf(Len(dt(0).Item("軽減後利用者負担額74").ToString) = 4, Left(dt(0).Item("軽減後利用者負担額74").ToString, 1), ""))))
                     .Cells(60 + 62 * (j - 1), 107) = IIf(dt(0).Item("軽減率").ToString = 0.0, "", IIf(Len(dt(0).Item("軽減後利用者負担額74").ToString) = 6, Mid(dt(0).Item("軽減後利用者負担額74").ToString, 4, 1), IIf(Len(dt(0).Item("軽減後利用者負担額74").ToString) = 5, Mid(dt(0).Item("軽減後利用者負担額74").ToString, 3, 1), IIf(Len(dt(0).Item("軽減後利用者負担額74").ToString) = 4, Mid(dt(0).Item("軽減後利用者負担額74").ToString, 2, 1), IIf(Len(dt(0).Item("軽減後利用者負担額74").ToString) = 3, Left(dt(0).Item("軽減後利用者負担額74").ToString, 1), "")))))
-                    .Cells(60 + 62 * (j - 1), 711) = IIf(dt(0).Item("軽減率").ToString = 0.0, "", IIf(Len(dt(0).Item("軽減後利用者負担額74").ToString) = 6, Mid(dt(0).Item("軽減後利用者負担額74").ToString, 5, 1), IIf(Len(dt(0).Item("軽減後利用者負担額74").ToString) = 5, Mid(dt(0).Item("軽減後利用者負担額74").ToString, 4, 1), IIf(Len(dt(0).Item("軽減後利用者負担額74").ToString) = 4, Mid(dt(0).Item("軽減後利用者負担額74").ToString, 3, 1), IIf(Len(dt(0).Item("軽減後利用者負担額74").ToString) = 3, Mid(dt(0).Item("軽減後利用者負担額74").ToString, 2, 1), IIf(Len(dt(0).Item("軽減後利用者負担額74").ToString) = 2, Left(dt(0).Item("軽減後利用者負担額74").ToString, 1), ""))))))
-                    .Cells(60 + 62 * (j - 1), 715) = IIf(dt(0).Item("軽減率").ToString = 0.0, "", Right(dt(0).Item("軽減後利用者負担額74").ToString, 1))
+                    .Cells(60 + 62 * (j - 1), 111) = IIf(dt(0).Item("軽減率").ToString = 0.0, "", IIf(Len(dt(0).Item("軽減後利用者負担額74").ToString) = 6, Mid(dt(0).Item("軽減後利用者負担額74").ToString, 5, 1), IIf(Len(dt(0).Item("軽減後利用者負担額74").ToString) = 5, Mid(dt(0).Item("軽減後利用者負担額74").ToString, 4, 1), IIf(Len(dt(0).Item("軽減後利用者負担額74").ToString) = 4, Mid(dt(0).Item("軽減後利用者負担額74").ToString, 3, 1), IIf(Len(dt(0).Item("軽減後利用者負担額74").ToString) = 3, Mid(dt(0).Item("軽減後利用者負担額74").ToString, 2, 1), IIf(Len(dt(0).Item("軽減後利用者負担額74").ToString) = 2, Left(dt(0).Item("軽減後利用者負担額74").ToString, 1), ""))))))
+                    .Cells(60 + 62 * (j - 1), 115) = IIf(dt(0).Item("軽減率").ToString = 0.0, "", Right(dt(0).Item("軽減後利用者負担額74").ToString, 1))
 
 
                 End If
@@ -236,8 +236,8 @@ Partial Module 帳票様式第二の二複数公費3作成
                     .Cells(26 + i, 68) = ""
                 End If
 
-                ' Grid cell 5 is right-aligned into six boxes, in columns 71 to 86. A first or
-                ' last digit of "0" is shown blank at lengths 6 and 3. Lengths outside 2 to 6
+                ' Grid cell 5 is right-aligned into six boxes, in columns 71 to 86. A first
+                ' digit of "0" is shown blank at lengths 6 and 3. Lengths outside 2 to 6
                 ' write nothing.
                 If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value) Then
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 6 Then
@@ -246,7 +246,7 @@ Partial Module 帳票様式第二の二複数公費3作成
                         .Cells(26 + i, 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
                         .Cells(26 + i, 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 4, 1)
                         .Cells(26 + i, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 5, 1)
-                        .Cells(26 + i, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0.0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
+                        .Cells(26 + i, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 5 Then
                         .Cells(26 + i, 71) = ""
@@ -269,10 +269,10 @@ Partial Module 帳票様式第二の二複数公費3作成
                         .Cells(26 + i, 74) = ""
                         .Cells(26 + i, 77) = ""
                         ' At length 3, "105" gives boxes 80 "1", 83 "0", 86 "5". The 0.0
-                        ' comparisons only blank a leading or trailing "0".
+                        ' comparison only blanks a leading "0".
                         .Cells(26 + i, 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0.0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
                         .Cells(26 + i, 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
-                        .Cells(26 + i, 86) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0.0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
+                        .Cells(26 + i, 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 2 Then
                         .Cells(26 + i, 71) = ""
@@ -634,8 +634,9 @@ Partial Module 帳票様式第二の二複数公費3作成
 
         End If
 
-        ' Alerts are turned back on before the shared Excel instance is released.
-        xlApp.DisplayAlerts = True
+        Finally
+        ' Alerts stay off so that Quit, also after an error, discards an unsaved workbook without a prompt.
+        xlApp.DisplayAlerts = False
         ' Excelのクリーンアップ
         MRComObject(Of Microsoft.Office.Interop.Excel.Worksheet)(xlSheet1, False)
         ' The COM references are handed to MRComObject in the order sheet, sheets, workbook,
@@ -648,6 +649,7 @@ Partial Module 帳票様式第二の二複数公費3作成
         ' reference can still reach Excel.
         xlApp.Quit()
         MRComObject(Of Microsoft.Office.Interop.Excel.Application)(xlApp, False)
+        End Try
 
     End Sub
 
