@@ -217,12 +217,12 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
             For n = 1 To 2
                 ' Characters 1, 4 and 7 are skipped, so a nine-character value yields the
                 ' characters at 2, 3, 5, 6, 8 and 9, in that order.
-                .Cells(77 + 64 * (n - 1), 21).Value = IIf(IsDBNull(請求書データテーブル2(0)("生年月日").ToString), "", Mid(請求書データテーブル2(0)("生年月日").ToString, 2, 1))
-                .Cells(77 + 64 * (n - 1), 24).Value = IIf(IsDBNull(請求書データテーブル2(0)("生年月日").ToString), "", Mid(請求書データテーブル2(0)("生年月日").ToString, 3, 1))
-                .Cells(77 + 64 * (n - 1), 30).Value = IIf(IsDBNull(請求書データテーブル2(0)("生年月日").ToString), "", Mid(請求書データテーブル2(0)("生年月日").ToString, 5, 1))
-                .Cells(77 + 64 * (n - 1), 33).Value = IIf(IsDBNull(請求書データテーブル2(0)("生年月日").ToString), "", Mid(請求書データテーブル2(0)("生年月日").ToString, 6, 1))
-                .Cells(77 + 64 * (n - 1), 39).Value = IIf(IsDBNull(請求書データテーブル2(0)("生年月日").ToString), "", Mid(請求書データテーブル2(0)("生年月日").ToString, 8, 1))
-                .Cells(77 + 64 * (n - 1), 42).Value = IIf(IsDBNull(請求書データテーブル2(0)("生年月日").ToString), "", Right(請求書データテーブル2(0)("生年月日").ToString, 1))
+                .Cells(13 + 64 * (n - 1), 21).Value = IIf(IsDBNull(請求書データテーブル2(0)("生年月日").ToString), "", Mid(請求書データテーブル2(0)("生年月日").ToString, 2, 1))
+                .Cells(13 + 64 * (n - 1), 24).Value = IIf(IsDBNull(請求書データテーブル2(0)("生年月日").ToString), "", Mid(請求書データテーブル2(0)("生年月日").ToString, 3, 1))
+                .Cells(13 + 64 * (n - 1), 30).Value = IIf(IsDBNull(請求書データテーブル2(0)("生年月日").ToString), "", Mid(請求書データテーブル2(0)("生年月日").ToString, 5, 1))
+                .Cells(13 + 64 * (n - 1), 33).Value = IIf(IsDBNull(請求書データテーブル2(0)("生年月日").ToString), "", Mid(請求書データテーブル2(0)("生年月日").ToString, 6, 1))
+                .Cells(13 + 64 * (n - 1), 39).Value = IIf(IsDBNull(請求書データテーブル2(0)("生年月日").ToString), "", Mid(請求書データテーブル2(0)("生年月日").ToString, 8, 1))
+                .Cells(13 + 64 * (n - 1), 42).Value = IIf(IsDBNull(請求書データテーブル2(0)("生年月日").ToString), "", Right(請求書データテーブル2(0)("生年月日").ToString, 1))
             Next
 
             Dim a As Integer
