@@ -77,7 +77,7 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
                 ' Each digit goes into its own box, 5 columns apart (24, 29, ..., 59). Mid returns
                 ' "" past the end of the string, so a shorter value leaves the later boxes blank.
                 ' Right still fills box 59 with the last character.
-                If 利用者登録.txt公費1負担者番号.Text <> "" Then
+                If Num_Y = 1 AndAlso 利用者登録.txt公費1負担者番号.Text <> "" Then
 
                     .Cells(3 + (62 * (Num_Y - 1)), 24).Value = IIf(IsDBNull(mydata(0)("公費1負担者番号").ToString), "", Left(mydata(0)("公費1負担者番号").ToString, 1))
                     .Cells(3 + (62 * (Num_Y - 1)), 29).Value = IIf(IsDBNull(mydata(0)("公費1負担者番号").ToString), "", Mid(mydata(0)("公費1負担者番号").ToString, 2, 1))
@@ -88,10 +88,9 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
                     .Cells(3 + (62 * (Num_Y - 1)), 54).Value = IIf(IsDBNull(mydata(0)("公費1負担者番号").ToString), "", Mid(mydata(0)("公費1負担者番号").ToString, 7, 1))
                     .Cells(3 + (62 * (Num_Y - 1)), 59).Value = IIf(IsDBNull(mydata(0)("公費1負担者番号").ToString), "", Right(mydata(0)("公費1負担者番号").ToString, 1))
                 End If
-                ' This block writes to the same cells as the block for fund 1 and runs after it.
-                ' When both payer numbers are entered, the fund 2 digits are the ones left on the
-                ' sheet.
-                If 利用者登録.txt公費2負担者番号.Text <> "" Then
+                ' Copy 1 takes the fund 1 payer and copy 2 the fund 2 payer, as the recipient
+                ' numbers below.
+                If Num_Y = 2 AndAlso 利用者登録.txt公費2負担者番号.Text <> "" Then
 
                     .Cells(3 + (62 * (Num_Y - 1)), 24).Value = IIf(IsDBNull(mydata(0)("公費2負担者番号").ToString), "", Left(mydata(0)("公費2負担者番号").ToString, 1))
                     .Cells(3 + (62 * (Num_Y - 1)), 29).Value = IIf(IsDBNull(mydata(0)("公費2負担者番号").ToString), "", Mid(mydata(0)("公費2負担者番号").ToString, 2, 1))
