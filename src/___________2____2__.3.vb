@@ -364,12 +364,11 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
             '単位数
             For 明細行 As Integer = 1 To 2
                 ' The first slot uses explicit length branches, while slots 2 to 4 use nested IIf.
-                ' For lengths 3 to 6 both forms give the same right-aligned digits in the six
+                ' For lengths 1 to 6 both forms give the same right-aligned digits in the six
                 ' cells.
                 If IsDBNull(dt(0)("計画単位数1").ToString) = False Then
-                    ' The length checks cover only lengths 6, 5, 4 and 3. For any other length
-                    ' none of the branches writes, so the six cells in row 43, columns 25 to 45,
-                    ' keep whatever the template or an earlier run left there.
+                    ' The length checks cover lengths 6, 5 and 4, and the last branch takes 3 or
+                    ' less, right-aligned into row 43, columns 25 to 45, with blanks to its left.
                     If Len(dt(0)("計画単位数1").ToString) = 6 Then
                         .Cells(43 + 62 * (明細行 - 1), 25) = Left(dt(0)("計画単位数1").ToString, 1)
                         .Cells(43 + 62 * (明細行 - 1), 29) = Mid(dt(0)("計画単位数1").ToString, 2, 1)
@@ -394,12 +393,12 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
                         .Cells(43 + 62 * (明細行 - 1), 41) = Mid(dt(0)("計画単位数1").ToString, 3, 1)
                         .Cells(43 + 62 * (明細行 - 1), 45) = Right(dt(0)("計画単位数1").ToString, 1)
                     End If
-                    If Len(dt(0)("計画単位数1").ToString) = 3 Then
+                    If Len(dt(0)("計画単位数1").ToString) <= 3 Then
                         .Cells(43 + 62 * (明細行 - 1), 25) = ""
                         .Cells(43 + 62 * (明細行 - 1), 29) = ""
                         .Cells(43 + 62 * (明細行 - 1), 33) = ""
-                        .Cells(43 + 62 * (明細行 - 1), 37) = Left(dt(0)("計画単位数1").ToString, 1)
-                        .Cells(43 + 62 * (明細行 - 1), 41) = Mid(dt(0)("計画単位数1").ToString, 2, 1)
+                        .Cells(43 + 62 * (明細行 - 1), 37) = IIf(Len(dt(0)("計画単位数1").ToString) = 3, Left(dt(0)("計画単位数1").ToString, 1), "")
+                        .Cells(43 + 62 * (明細行 - 1), 41) = IIf(Len(dt(0)("計画単位数1").ToString) = 3, Mid(dt(0)("計画単位数1").ToString, 2, 1), IIf(Len(dt(0)("計画単位数1").ToString) = 2, Left(dt(0)("計画単位数1").ToString, 1), ""))
                         .Cells(43 + 62 * (明細行 - 1), 45) = Right(dt(0)("計画単位数1").ToString, 1)
                     End If
                 End If
@@ -454,8 +453,8 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
 
             '限度額管理対象単位数
             For 明細行 As Integer = 1 To 2
-                ' This follows the same length rule as 計画単位数1 above. Only lengths 3 to 6 are
-                ' written, and any other length leaves row 44, columns 25 to 45, untouched.
+                ' This follows the same length rule as 計画単位数1 above, into row 44, columns 25
+                ' to 45.
                 If IsDBNull(dt(0)("限度額管理対象単位数1").ToString) = False Then
                     If Len(dt(0)("限度額管理対象単位数1").ToString) = 6 Then
                         .Cells(44 + 62 * (明細行 - 1), 25) = Left(dt(0)("限度額管理対象単位数1").ToString, 1)
@@ -481,12 +480,12 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
                         .Cells(44 + 62 * (明細行 - 1), 41) = Mid(dt(0)("限度額管理対象単位数1").ToString, 3, 1)
                         .Cells(44 + 62 * (明細行 - 1), 45) = Right(dt(0)("限度額管理対象単位数1").ToString, 1)
                     End If
-                    If Len(dt(0)("限度額管理対象単位数1").ToString) = 3 Then
+                    If Len(dt(0)("限度額管理対象単位数1").ToString) <= 3 Then
                         .Cells(44 + 62 * (明細行 - 1), 25) = ""
                         .Cells(44 + 62 * (明細行 - 1), 29) = ""
                         .Cells(44 + 62 * (明細行 - 1), 33) = ""
-                        .Cells(44 + 62 * (明細行 - 1), 37) = Left(dt(0)("限度額管理対象単位数1").ToString, 1)
-                        .Cells(44 + 62 * (明細行 - 1), 41) = Mid(dt(0)("限度額管理対象単位数1").ToString, 2, 1)
+                        .Cells(44 + 62 * (明細行 - 1), 37) = IIf(Len(dt(0)("限度額管理対象単位数1").ToString) = 3, Left(dt(0)("限度額管理対象単位数1").ToString, 1), "")
+                        .Cells(44 + 62 * (明細行 - 1), 41) = IIf(Len(dt(0)("限度額管理対象単位数1").ToString) = 3, Mid(dt(0)("限度額管理対象単位数1").ToString, 2, 1), IIf(Len(dt(0)("限度額管理対象単位数1").ToString) = 2, Left(dt(0)("限度額管理対象単位数1").ToString, 1), ""))
                         .Cells(44 + 62 * (明細行 - 1), 45) = Right(dt(0)("限度額管理対象単位数1").ToString, 1)
                     End If
                 End If
@@ -526,8 +525,7 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
             For 明細行 As Integer = 1 To 2
                 If IsDBNull(dt(0)("給付単位数1").ToString) = False Then
                     ' All four slots of this row use the nested-IIf right-alignment, including
-                    ' slot 1. Every length from 1 to 6 is therefore written, unlike rows 43 and 44
-                    ' for slot 1.
+                    ' slot 1. Every length from 1 to 6 is therefore written.
                     .Cells(48 + 62 * (明細行 - 1), 25).Value = IIf(Len(dt(0)("給付単位数1").ToString) = 6, Left(dt(0)("給付単位数1").ToString, 1), "")
                     .Cells(48 + 62 * (明細行 - 1), 29).Value = IIf(Len(dt(0)("給付単位数1").ToString) = 6, Mid(dt(0)("給付単位数1").ToString, 2, 1), IIf(Len(dt(0)("給付単位数1").ToString) = 5, Left(dt(0)("給付単位数1").ToString, 1), ""))
                     .Cells(48 + 62 * (明細行 - 1), 33).Value = IIf(Len(dt(0)("給付単位数1").ToString) = 6, Mid(dt(0)("給付単位数1").ToString, 3, 1), IIf(Len(dt(0)("給付単位数1").ToString) = 5, Mid(dt(0)("給付単位数1").ToString, 2, 1), IIf(Len(dt(0)("給付単位数1").ToString) = 4, Left(dt(0)("給付単位数1").ToString, 1), "")))
