@@ -93,7 +93,7 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
 
             ' ******************************** 公費負担者番号 データ入力 ********************************
             For I = 1 To 3
-                If 利用者登録.txt公費1負担者番号.Text <> "" Then
+                If I = 1 AndAlso 利用者登録.txt公費1負担者番号.Text <> "" Then
 
                     ' A DBNull field converts to an empty string, so Left, Mid and Right return ""
                     ' and the cell is left blank.
@@ -122,10 +122,10 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
                     .Cells(3 + 62 * (I - 1), 59).Value _
                     = IIf(IsDBNull(dt2(0)!公費1負担者番号.ToString()) = True, "", Microsoft.VisualBasic.Right(dt2(0)!公費1負担者番号.ToString(), 1))
                 End If
-                If 利用者登録.txt公費2負担者番号.Text <> "" Then
+                If I = 2 AndAlso 利用者登録.txt公費2負担者番号.Text <> "" Then
 
-                    ' This block writes the same eight cells as the block above. When both
-                    ' conditions hold, the later number replaces the earlier one.
+                    ' Each copy takes its own payer: copy 1 公費1, copy 2 公費2 and copy 3 公費3,
+                    ' as the recipient numbers below.
                     .Cells(3 + 62 * (I - 1), 24).Value _
                     = IIf(IsDBNull(dt2(0)!公費2負担者番号.ToString()) = True, "", Microsoft.VisualBasic.Left(dt2(0)!公費2負担者番号.ToString(), 1))
 
@@ -151,7 +151,7 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
                     .Cells(3 + 62 * (I - 1), 59).Value _
                     = IIf(IsDBNull(dt2(0)!公費2負担者番号.ToString()) = True, "", Microsoft.VisualBasic.Right(dt2(0)!公費2負担者番号.ToString(), 1))
                 End If
-                If 利用者登録.txt公費1負担者番号.Text <> "" Then
+                If I = 3 AndAlso 利用者登録.txt公費3負担者番号.Text <> "" Then
 
                     .Cells(3 + 62 * (I - 1), 24).Value _
                     = IIf(IsDBNull(dt2(0)!公費3負担者番号.ToString()) = True, "", Microsoft.VisualBasic.Left(dt2(0)!公費3負担者番号.ToString(), 1))
