@@ -420,12 +420,12 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
                         .Cells(43 + (icnt - 1) * 62, 41) = Mid(dt(0)("計画単位数1").ToString, 3, 1)
                         .Cells(43 + (icnt - 1) * 62, 45) = Right(dt(0)("計画単位数1").ToString, 1)
                     End If
-                    If Len(dt(0)("計画単位数1").ToString) = 3 Then
+                    If Len(dt(0)("計画単位数1").ToString) <= 3 Then
                         .Cells(43 + (icnt - 1) * 62, 25) = ""
                         .Cells(43 + (icnt - 1) * 62, 29) = ""
                         .Cells(43 + (icnt - 1) * 62, 33) = ""
-                        .Cells(43 + (icnt - 1) * 62, 37) = Left(dt(0)("計画単位数1").ToString, 1)
-                        .Cells(43 + (icnt - 1) * 62, 41) = Mid(dt(0)("計画単位数1").ToString, 2, 1)
+                        .Cells(43 + (icnt - 1) * 62, 37) = IIf(Len(dt(0)("計画単位数1").ToString) = 3, Left(dt(0)("計画単位数1").ToString, 1), "")
+                        .Cells(43 + (icnt - 1) * 62, 41) = IIf(Len(dt(0)("計画単位数1").ToString) = 3, Mid(dt(0)("計画単位数1").ToString, 2, 1), IIf(Len(dt(0)("計画単位数1").ToString) = 2, Left(dt(0)("計画単位数1").ToString, 1), ""))
                         .Cells(43 + (icnt - 1) * 62, 45) = Right(dt(0)("計画単位数1").ToString, 1)
                     End If
                 End If
@@ -512,12 +512,12 @@ Partial Module 帳票サービス提供証明書2複数公費3作成
                         .Cells(44 + (icnt - 1) * 62, 41) = Mid(dt(0)("限度額管理対象単位数1").ToString, 3, 1)
                         .Cells(44 + (icnt - 1) * 62, 45) = Right(dt(0)("限度額管理対象単位数1").ToString, 1)
                     End If
-                    If Len(dt(0)("限度額管理対象単位数1").ToString) = 3 Then
+                    If Len(dt(0)("限度額管理対象単位数1").ToString) <= 3 Then
                         .Cells(44 + (icnt - 1) * 62, 25) = ""
                         .Cells(44 + (icnt - 1) * 62, 29) = ""
                         .Cells(44 + (icnt - 1) * 62, 33) = ""
-                        .Cells(44 + (icnt - 1) * 62, 37) = Left(dt(0)("限度額管理対象単位数1").ToString, 1)
-                        .Cells(44 + (icnt - 1) * 62, 41) = Mid(dt(0)("限度額管理対象単位数1").ToString, 2, 1)
+                        .Cells(44 + (icnt - 1) * 62, 37) = IIf(Len(dt(0)("限度額管理対象単位数1").ToString) = 3, Left(dt(0)("限度額管理対象単位数1").ToString, 1), "")
+                        .Cells(44 + (icnt - 1) * 62, 41) = IIf(Len(dt(0)("限度額管理対象単位数1").ToString) = 3, Mid(dt(0)("限度額管理対象単位数1").ToString, 2, 1), IIf(Len(dt(0)("限度額管理対象単位数1").ToString) = 2, Left(dt(0)("限度額管理対象単位数1").ToString, 1), ""))
                         .Cells(44 + (icnt - 1) * 62, 45) = Right(dt(0)("限度額管理対象単位数1").ToString, 1)
                     End If
                 End If
