@@ -15,7 +15,7 @@ Public Class 証明書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("証明四郎", "証明公費", "証明老健", "証明特養", "証明居宅", "証明訪介", "証明訪看", "証明三公", "証明短生", "証明短病", "証明療養", "証明特公", "証明老公",
-                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二", "証明予三", "証明五二", "証明予老", "証明短公", "証明予短公", "証明七公", "証明七三", "b予老三", "h訪看三", "i短老三", "証明老緊")
+                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二", "証明予三", "証明五二", "証明予老", "証明短公", "証明予短公", "証明七公", "証明七三", "b予老三", "h訪看三", "i短老三", "証明老緊", "j訪看二", "k予リ二")
     End Sub
 
     Private Shared Sub 証明書を作る()
@@ -157,6 +157,19 @@ Public Class 証明書Tests
                 ' 要介護3: the label on copies 2 and 3, 64 rows down each
                 Dim 区分 = "要介護　１　・　２　・　３　・　４　・　５"
                 Assert.Equal({区分, 区分}, {枠(ws, "U78"), 枠(ws, "U142")})
+            End Sub)
+    End Sub
+    <Fact>
+    Public Sub 公費二つの訪問看護の証明書は二枚とも生年月日が入る()
+        Run(Sub()
+                ' S10.05.20 on row 13 of each copy (it went to rows 77 and 141)
+                利用者を登録("j訪看二", "介護", "訪問看護", 2)
+                サービスを入力("131111", 7)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書1複数公費", "j訪看二"))
+                For Each r In {13, 77}
+                    Assert.Equal("100520", 枠(ws, "U" & r, "X" & r, "AD" & r, "AG" & r, "AM" & r, "AP" & r))
+                Next
             End Sub)
     End Sub
     <Fact>
