@@ -173,6 +173,18 @@ Public Class 証明書Tests
             End Sub)
     End Sub
     <Fact>
+    Public Sub 公費二つの介護予防の証明書は写しごとにその公費の負担者番号が入る()
+        Run(Sub()
+                ' copy 1 公費1's 51136018, copy 2 (62 rows down) 公費2's 12131010 (both copies had 公費2's)
+                利用者を登録("k予リ二", "予防", "介護予防通所リハビリテーション", 2)
+                サービスを入力("661111", 1)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書2複数公費", "k予リ二"))
+                Dim 負担者番号 = Function(r As Integer) 枠(ws, "X" & r, "AC" & r, "AH" & r, "AM" & r, "AR" & r, "AW" & r, "BB" & r, "BG" & r)
+                Assert.Equal({"51136018", "12131010"}, {負担者番号(3), 負担者番号(65)})
+            End Sub)
+    End Sub
+    <Fact>
     Public Sub 短期入所生活介護の証明書に入所日と請求額が入る()
         Run(Sub()
                 利用者を登録("証明短生", "介護", "短期入所生活介護", 0)
