@@ -59,6 +59,7 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
         ' At least one row must match, because every read below uses dt(0) without checking the
         ' row count.
         da.Fill(dt)
+        cnt.Close()
 
         ' The sheet holds two copies of the form, 56 rows apart. For example, row 3 in the first
         ' copy is row 59 in the second.
