@@ -5,8 +5,7 @@ Imports System.IO
 Partial Module 帳票サービス提供証明書3複数公費3作成
     ''' <summary>
     ''' Fills all three copies of the certificate from one 様式第三 row and saves it as an .xlsx named
-    ''' after the recipient and month. Any failure before SaveAs leaves the hidden Excel instance
-    ''' running.
+    ''' after the recipient and month.
     ''' </summary>
     Public Sub 様式第三1()
         'データベース接続文字列定義
@@ -52,6 +51,7 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
         ds1 = New DataTable
         'データ取得
         da1.Fill(ds1)
+        cn1.Close()
         ' Only the first row is read. With no matching row, ds1(0) raises an exception before any
         ' cell is written. A DBNull field becomes an empty string through ToString, so its boxes
         ' are left blank.
