@@ -46,6 +46,7 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
 
         ds = New System.Data.DataTable
         da.Fill(ds)
+        conn.Close()
 
         Dim i As Integer
         For i = 0 To My.Forms.提供サービス_実績フォロー.DataGridView2.RowCount - 1
