@@ -53,6 +53,7 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
         da.SelectCommand.Parameters.AddWithValue("@整理番号", Val(提供サービス_実績フォロー.txt整理番号.Text))
         dt = New DataTable
         da.Fill(dt)
+        cn.Close()
 
         ' Each copy of the certificate is 62 rows below the previous one: copy 1 uses row 3 and
         ' copy 2 uses row 65.
