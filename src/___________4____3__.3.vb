@@ -76,6 +76,7 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
         objDa.SelectCommand.Parameters.AddWithValue("@整理番号", Val(提供サービス_実績フォロー.txt整理番号.Text))
         objDs = New DataTable
         objDa.Fill(objDs)
+        objCon.Close()
         '******************************************************************************************************************************
         With xlSheet
             ctlXs = xlSheet.Shapes
@@ -376,7 +377,7 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
                     ' than from the record, so the rate is written only while that form's text box
                     ' is filled.
                     If 利用者登録.txt公費1受給者番号.Text <> "" Then
-                        If IsDBNull(objDs(0)("公費1給付率").ToString) = False Then
+                        If IsDBNull(objDs(0)("公費1給付率")) = False Then
                             ' Like the insurance rate, this rate is compared with 100 without
                             ' scaling, so it is expected as a whole percentage. For example, 90
                             ' gives blank, 9, 0.
@@ -384,7 +385,7 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
                             .Cells(40 + (62) * (AF - 1), 60) = IIf(objDs(0)("公費1給付率").ToString < 100, Left(objDs(0)("公費1給付率").ToString, 1), 0)
                             .Cells(40 + (62) * (AF - 1), 65) = Right(objDs(0)("公費1給付率").ToString, 1)
                         End If
-                        If IsDBNull(objDs(0)("公費1給付率").ToString) = False Then
+                        If IsDBNull(objDs(0)("公費1給付率")) = False Then
                             .Cells(40 + (62) * (AF - 1), 55) = IIf(objDs(0)("公費1給付率").ToString = 100, 1, "")
                             .Cells(40 + (62) * (AF - 1), 60) = IIf(objDs(0)("公費1給付率").ToString < 100, Left(objDs(0)("公費1給付率").ToString, 1), 0)
                             .Cells(40 + (62) * (AF - 1), 65) = Right(objDs(0)("公費1給付率").ToString, 1)
