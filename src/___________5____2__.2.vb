@@ -108,6 +108,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
         ' If no row matches the month and 整理番号, dt(0) raises an error before anything is written
         ' or saved.
         da.Fill(dt)
+        con.Close()
         With sFrom
 
             For intI = 1 To 2
