@@ -52,6 +52,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
         ' with none, the first Stbl(0) access throws before any cell is written. If more rows
         ' match, only the first is used.
         SRDT.Fill(Stbl)
+        swData.Close()
 
         With Excel5
 
@@ -301,7 +302,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
 
             '費用単価
             For i = 1 To 2
-                If Not (IsDBNull(Stbl(0).Item("費用単価1").ToString)) = True Then
+                If Not (IsDBNull(Stbl(0).Item("費用単価1"))) = True Then
                     ' The unit price is right-aligned over four boxes at columns 43, 46, 49 and
                     ' 52. "850" gives blank, 8, 5, 0, and "1200" gives 1, 2, 0, 0. A value of five
                     ' or more characters leaves the first three boxes blank and shows only its
@@ -314,21 +315,21 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
                     .Cells(56 + 64 * (i - 1), 52) = IIf(CStr(Stbl(0).Item("費用単価1").ToString) = 0, "", Right(Stbl(0).Item("費用単価1").ToString, 1))
                 End If
 
-                If Not (IsDBNull(Stbl(0).Item("費用単価2").ToString)) = True Then
+                If Not (IsDBNull(Stbl(0).Item("費用単価2"))) = True Then
                     .Cells(57 + 64 * (i - 1), 43) = IIf(Len(Stbl(0).Item("費用単価2").ToString) = 4, Left(Stbl(0).Item("費用単価2").ToString, 1), "")
                     .Cells(57 + 64 * (i - 1), 46) = IIf(Len(Stbl(0).Item("費用単価2").ToString) = 4, Mid(Stbl(0).Item("費用単価2").ToString, 2, 1), IIf(Len(Stbl(0).Item("費用単価2").ToString) = 3, Left(Stbl(0).Item("費用単価2").ToString, 1), ""))
                     .Cells(57 + 64 * (i - 1), 49) = IIf(Len(Stbl(0).Item("費用単価2").ToString) = 4, Mid(Stbl(0).Item("費用単価2").ToString, 3, 1), IIf(Len(Stbl(0).Item("費用単価2").ToString) = 3, Mid(Stbl(0).Item("費用単価2").ToString, 2, 1), IIf(Len(Stbl(0).Item("費用単価2").ToString) = 2, Left(Stbl(0).Item("費用単価2").ToString, 1), "")))
                     .Cells(57 + 64 * (i - 1), 52) = IIf(CStr(Stbl(0).Item("費用単価2").ToString) = 0, "", Right(Stbl(0).Item("費用単価2").ToString, 1))
                 End If
 
-                If Not (IsDBNull(Stbl(0).Item("費用単価3").ToString)) = True Then
+                If Not (IsDBNull(Stbl(0).Item("費用単価3"))) = True Then
                     .Cells(58 + 64 * (i - 1), 43) = IIf(Len(Stbl(0).Item("費用単価3").ToString) = 4, Left(Stbl(0).Item("費用単価3").ToString, 1), "")
                     .Cells(58 + 64 * (i - 1), 46) = IIf(Len(Stbl(0).Item("費用単価3").ToString) = 4, Mid(Stbl(0).Item("費用単価3").ToString, 2, 1), IIf(Len(Stbl(0).Item("費用単価3").ToString) = 3, Left(Stbl(0).Item("費用単価3").ToString, 1), ""))
                     .Cells(58 + 64 * (i - 1), 49) = IIf(Len(Stbl(0).Item("費用単価3").ToString) = 4, Mid(Stbl(0).Item("費用単価3").ToString, 3, 1), IIf(Len(Stbl(0).Item("費用単価3").ToString) = 3, Mid(Stbl(0).Item("費用単価3").ToString, 2, 1), IIf(Len(Stbl(0).Item("費用単価3").ToString) = 2, Left(Stbl(0).Item("費用単価3").ToString, 1), "")))
                     .Cells(58 + 64 * (i - 1), 52) = IIf(CStr(Stbl(0).Item("費用単価3").ToString) = 0, "", Right(Stbl(0).Item("費用単価3").ToString, 1))
                 End If
 
-                If Not (IsDBNull(Stbl(0).Item("費用単価4").ToString)) = True Then
+                If Not (IsDBNull(Stbl(0).Item("費用単価4"))) = True Then
                     .Cells(59 + 64 * (i - 1), 43) = IIf(Len(Stbl(0).Item("費用単価4").ToString) = 4, Left(Stbl(0).Item("費用単価4").ToString, 1), "")
                     .Cells(59 + 64 * (i - 1), 46) = IIf(Len(Stbl(0).Item("費用単価4").ToString) = 4, Mid(Stbl(0).Item("費用単価4").ToString, 2, 1), IIf(Len(Stbl(0).Item("費用単価4").ToString) = 3, Left(Stbl(0).Item("費用単価4").ToString, 1), ""))
                     .Cells(59 + 64 * (i - 1), 49) = IIf(Len(Stbl(0).Item("費用単価4").ToString) = 4, Mid(Stbl(0).Item("費用単価4").ToString, 3, 1), IIf(Len(Stbl(0).Item("費用単価4").ToString) = 3, Mid(Stbl(0).Item("費用単価4").ToString, 2, 1), IIf(Len(Stbl(0).Item("費用単価4").ToString) = 2, Left(Stbl(0).Item("費用単価4").ToString, 1), "")))
@@ -340,25 +341,25 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
             For i = 1 To 2
                 ' The burden limit uses the same four-box right alignment as the unit price, at
                 ' columns 55, 58, 61 and 64. "390" gives blank, 3, 9, 0.
-                If Not (IsDBNull(Stbl(0).Item("負担限度額1").ToString)) = True Then
+                If Not (IsDBNull(Stbl(0).Item("負担限度額1"))) = True Then
                     .Cells(56 + 64 * (i - 1), 55) = IIf(Len(Stbl(0).Item("負担限度額1").ToString) = 4, Left(Stbl(0).Item("負担限度額1").ToString, 1), "")
                     .Cells(56 + 64 * (i - 1), 58) = IIf(Len(Stbl(0).Item("負担限度額1").ToString) = 4, Mid(Stbl(0).Item("負担限度額1").ToString, 2, 1), IIf(Len(Stbl(0).Item("負担限度額1").ToString) = 3, Left(Stbl(0).Item("負担限度額1").ToString, 1), ""))
                     .Cells(56 + 64 * (i - 1), 61) = IIf(Len(Stbl(0).Item("負担限度額1").ToString) = 4, Mid(Stbl(0).Item("負担限度額1").ToString, 3, 1), IIf(Len(Stbl(0).Item("負担限度額1").ToString) = 3, Mid(Stbl(0).Item("負担限度額1").ToString, 2, 1), IIf(Len(Stbl(0).Item("負担限度額1").ToString) = 2, Left(Stbl(0).Item("負担限度額1").ToString, 1), "")))
                     .Cells(56 + 64 * (i - 1), 64) = IIf(CStr(Stbl(0).Item("負担限度額1").ToString) = 0, "", Right(Stbl(0).Item("負担限度額1").ToString, 1))
                 End If
-                If Not (IsDBNull(Stbl(0).Item("負担限度額2").ToString)) = True Then
+                If Not (IsDBNull(Stbl(0).Item("負担限度額2"))) = True Then
                     .Cells(57 + 64 * (i - 1), 55) = IIf(Len(Stbl(0).Item("負担限度額2").ToString) = 4, Left(Stbl(0).Item("負担限度額2").ToString, 1), "")
                     .Cells(57 + 64 * (i - 1), 58) = IIf(Len(Stbl(0).Item("負担限度額2").ToString) = 4, Mid(Stbl(0).Item("負担限度額2").ToString, 2, 1), IIf(Len(Stbl(0).Item("負担限度額2").ToString) = 3, Left(Stbl(0).Item("負担限度額2").ToString, 1), ""))
                     .Cells(57 + 64 * (i - 1), 61) = IIf(Len(Stbl(0).Item("負担限度額2").ToString) = 4, Mid(Stbl(0).Item("負担限度額2").ToString, 3, 1), IIf(Len(Stbl(0).Item("負担限度額2").ToString) = 3, Mid(Stbl(0).Item("負担限度額2").ToString, 2, 1), IIf(Len(Stbl(0).Item("負担限度額2").ToString) = 2, Left(Stbl(0).Item("負担限度額2").ToString, 1), "")))
                     .Cells(57 + 64 * (i - 1), 64) = IIf(CStr(Stbl(0).Item("負担限度額2").ToString) = 0, "", Right(Stbl(0).Item("負担限度額2").ToString, 1))
                 End If
-                If Not (IsDBNull(Stbl(0).Item("負担限度額3").ToString)) = True Then
+                If Not (IsDBNull(Stbl(0).Item("負担限度額3"))) = True Then
                     .Cells(58 + 64 * (i - 1), 55) = IIf(Len(Stbl(0).Item("負担限度額3").ToString) = 4, Left(Stbl(0).Item("負担限度額3").ToString, 1), "")
                     .Cells(58 + 64 * (i - 1), 58) = IIf(Len(Stbl(0).Item("負担限度額3").ToString) = 4, Mid(Stbl(0).Item("負担限度額3").ToString, 2, 1), IIf(Len(Stbl(0).Item("負担限度額3").ToString) = 3, Left(Stbl(0).Item("負担限度額3").ToString, 1), ""))
                     .Cells(58 + 64 * (i - 1), 61) = IIf(Len(Stbl(0).Item("負担限度額3").ToString) = 4, Mid(Stbl(0).Item("負担限度額3").ToString, 3, 1), IIf(Len(Stbl(0).Item("負担限度額3").ToString) = 3, Mid(Stbl(0).Item("負担限度額3").ToString, 2, 1), IIf(Len(Stbl(0).Item("負担限度額3").ToString) = 2, Left(Stbl(0).Item("負担限度額3").ToString, 1), "")))
                     .Cells(58 + 64 * (i - 1), 64) = IIf(CStr(Stbl(0).Item("負担限度額3").ToString) = 0, "", Right(Stbl(0).Item("負担限度額3").ToString, 1))
                 End If
-                If Not (IsDBNull(Stbl(0).Item("負担限度額4").ToString)) = True Then
+                If Not (IsDBNull(Stbl(0).Item("負担限度額4"))) = True Then
                     .Cells(59 + 64 * (i - 1), 55) = IIf(Len(Stbl(0).Item("負担限度額4").ToString) = 4, Left(Stbl(0).Item("負担限度額4").ToString, 1), "")
                     .Cells(59 + 64 * (i - 1), 58) = IIf(Len(Stbl(0).Item("負担限度額4").ToString) = 4, Mid(Stbl(0).Item("負担限度額4").ToString, 2, 1), IIf(Len(Stbl(0).Item("負担限度額4").ToString) = 3, Left(Stbl(0).Item("負担限度額4").ToString, 1), ""))
                     .Cells(59 + 64 * (i - 1), 61) = IIf(Len(Stbl(0).Item("負担限度額4").ToString) = 4, Mid(Stbl(0).Item("負担限度額4").ToString, 3, 1), IIf(Len(Stbl(0).Item("負担限度額4").ToString) = 3, Mid(Stbl(0).Item("負担限度額4").ToString, 2, 1), IIf(Len(Stbl(0).Item("負担限度額4").ToString) = 2, Left(Stbl(0).Item("負担限度額4").ToString, 1), "")))
