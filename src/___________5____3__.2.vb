@@ -48,6 +48,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
         ' use of dataset(0) throws before anything is saved. Any further matching rows are
         ' ignored.
         adapter1.Fill(dataset)
+        CN1.Close()
 
         With EX_WorkSheet
 
