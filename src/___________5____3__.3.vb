@@ -49,6 +49,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
         ' Every field below reads only tbTable(0). If no row matches, the first read throws. If
         ' several rows match, only the first is printed.
         daData.Fill(tbTable)
+        cnCon.Close()
 
         For 認定有効期間開始 As Integer = 1 To 3
             ' Row 15 + 64 × (n − 1) places the same field in each of the three copies on the
@@ -276,7 +277,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
             ' fund is non-empty. That form must therefore hold the same client as the query.
             If 公費1給付率 = 1 Then
                 If Not 利用者登録.txt公費1受給者番号.Text = "" Then
-                    If Not IsDBNull(tbTable(0).Item("公費1給付率").ToString) Then
+                    If Not IsDBNull(tbTable(0).Item("公費1給付率")) Then
                         ' Public-fund rates are stored as whole percentages and compared directly
                         ' with 100, like 保険給付率. A rate of 100
                         ' writes 1, 0, 0. A rate of 90 writes blank, 9, 0.
