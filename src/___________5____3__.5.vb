@@ -62,6 +62,7 @@ Module 帳票サービス提供証明書5複数公費3作成
         da.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
         dt = New DataTable
         da.Fill(dt)
+        cnn.Close()
 
         With sheet1
 
