@@ -394,12 +394,12 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
                 End If
                 If AF = 2 Then
                     If 利用者登録.txt公費2受給者番号.Text <> "" Then
-                        If IsDBNull(objDs(0)("公費2給付率").ToString) = False Then
+                        If IsDBNull(objDs(0)("公費2給付率")) = False Then
                             .Cells(40 + (62) * (AF - 1), 55) = IIf(objDs(0)("公費2給付率").ToString = 100, 1, "")
                             .Cells(40 + (62) * (AF - 1), 60) = IIf(objDs(0)("公費2給付率").ToString < 100, Left(objDs(0)("公費2給付率").ToString, 1), 0)
                             .Cells(40 + (62) * (AF - 1), 65) = Right(objDs(0)("公費2給付率").ToString, 1)
                         End If
-                        If IsDBNull(objDs(0)("公費2給付率").ToString) = False Then
+                        If IsDBNull(objDs(0)("公費2給付率")) = False Then
                             .Cells(40 + (62) * (AF - 1), 55) = IIf(objDs(0)("公費2給付率").ToString = 100, 1, "")
                             .Cells(40 + (62) * (AF - 1), 60) = IIf(objDs(0)("公費2給付率").ToString < 100, Left(objDs(0)("公費2給付率").ToString, 1), 0)
                             .Cells(40 + (62) * (AF - 1), 65) = Right(objDs(0)("公費2給付率").ToString, 1)
