@@ -288,7 +288,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
                 End If
             ElseIf 公費1給付率 = 2 Then
                 If Not 利用者登録.txt公費2受給者番号.Text = "" Then
-                    If Not IsDBNull(tbTable(0).Item("公費2給付率").ToString) Then
+                    If Not IsDBNull(tbTable(0).Item("公費2給付率")) Then
                         objSheet.Cells(51 + (64 * (公費1給付率 - 1)), 55) = IIf(tbTable(0).Item("公費2給付率").ToString = 100, 1, "")
                         objSheet.Cells(51 + (64 * (公費1給付率 - 1)), 60) = IIf(tbTable(0).Item("公費2給付率").ToString < 100, Left(tbTable(0).Item("公費2給付率").ToString, 1), 0)
                         objSheet.Cells(51 + (64 * (公費1給付率 - 1)), 65) = Right(tbTable(0).Item("公費2給付率").ToString, 1)
@@ -296,7 +296,7 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
                 End If
             ElseIf 公費1給付率 = 3 Then
                 If Not 利用者登録.txt公費3受給者番号.Text = "" Then
-                    If Not IsDBNull(tbTable(0).Item("公費2給付率").ToString) Then
+                    If Not IsDBNull(tbTable(0).Item("公費3給付率")) Then
                         objSheet.Cells(51 + (64 * (公費1給付率 - 1)), 55) = IIf(tbTable(0).Item("公費3給付率").ToString = 100, 1, "")
                         objSheet.Cells(51 + (64 * (公費1給付率 - 1)), 60) = IIf(tbTable(0).Item("公費3給付率").ToString < 100, Left(tbTable(0).Item("公費3給付率").ToString, 1), 0)
                         objSheet.Cells(51 + (64 * (公費1給付率 - 1)), 65) = Right(tbTable(0).Item("公費3給付率").ToString, 1)
