@@ -531,7 +531,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
             ' that copy's rate boxes keep whatever the workbook already holds.
             If KYOTAKUSABISUKEIKAKU_PAREA = 1 Then
                 If VALLATO.利用者登録.txt公費1受給者番号.Text <> "" Then
-                    If IsDBNull(dt(0).Item("公費1給付率").ToString) = False Then
+                    If IsDBNull(dt(0).Item("公費1給付率")) = False Then
                         ' 公費n給付率 is stored as a whole percentage and compared with 100 directly.
                         ' 保険給付率 is the same. A rate of 100 gives 1, 0, 0
                         ' across the three boxes, and 90 gives blank, 9, 0.
@@ -547,7 +547,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
             End If
             If KYOTAKUSABISUKEIKAKU_PAREA = 2 Then
                 If VALLATO.利用者登録.txt公費2受給者番号.Text <> "" Then
-                    If IsDBNull(dt(0).Item("公費2給付率").ToString) = False Then
+                    If IsDBNull(dt(0).Item("公費2給付率")) = False Then
                         mySheet.Cells(51 + (64 * (KYOTAKUSABISUKEIKAKU_PAREA - 1)), 55) =
                                     IIf(dt(0).Item("公費2給付率").ToString = 100, 1, "") '単位をｴﾘｱ分ける
                         mySheet.Cells(51 + (64 * (KYOTAKUSABISUKEIKAKU_PAREA - 1)), 60) =
