@@ -371,19 +371,19 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
             For i = 1 To 2
                 ' The day count goes into a tens box at column 67 and a units box at column 70.
                 ' Zero leaves both blank. A single digit such as "5" gives a blank and 5.
-                If Not (IsDBNull(Stbl(0).Item("日数1").ToString)) = True Then
+                If Not (IsDBNull(Stbl(0).Item("日数1"))) = True Then
                     .Cells(56 + 64 * (i - 1), 67) = IIf(Len(Stbl(0).Item("日数1").ToString) = 2, Left(Stbl(0).Item("日数1").ToString, 1), "")
                     .Cells(56 + 64 * (i - 1), 70) = IIf(CStr(Stbl(0).Item("日数1").ToString) = 0, "", Right(Stbl(0).Item("日数1").ToString, 1))
                 End If
-                If Not (IsDBNull(Stbl(0).Item("日数2").ToString)) = True Then
+                If Not (IsDBNull(Stbl(0).Item("日数2"))) = True Then
                     .Cells(57 + 64 * (i - 1), 67) = IIf(Len(Stbl(0).Item("日数2").ToString) = 2, Left(Stbl(0).Item("日数2").ToString, 1), "")
                     .Cells(57 + 64 * (i - 1), 70) = IIf(CStr(Stbl(0).Item("日数2").ToString) = 0, "", Right(Stbl(0).Item("日数2").ToString, 1))
                 End If
-                If Not (IsDBNull(Stbl(0).Item("日数3").ToString)) = True Then
+                If Not (IsDBNull(Stbl(0).Item("日数3"))) = True Then
                     .Cells(58 + 64 * (i - 1), 67) = IIf(Len(Stbl(0).Item("日数3").ToString) = 2, Left(Stbl(0).Item("日数3").ToString, 1), "")
                     .Cells(58 + 64 * (i - 1), 70) = IIf(CStr(Stbl(0).Item("日数3").ToString) = 0, "", Right(Stbl(0).Item("日数3").ToString, 1))
                 End If
-                If Not (IsDBNull(Stbl(0).Item("日数4").ToString)) = True Then
+                If Not (IsDBNull(Stbl(0).Item("日数4"))) = True Then
                     .Cells(59 + 64 * (i - 1), 67) = IIf(Len(Stbl(0).Item("日数4").ToString) = 2, Left(Stbl(0).Item("日数4").ToString, 1), "")
                     .Cells(59 + 64 * (i - 1), 70) = IIf(CStr(Stbl(0).Item("日数4").ToString) = 0, "", Right(Stbl(0).Item("日数4").ToString, 1))
                 End If
