@@ -471,6 +471,7 @@ Partial Module 帳票様式第二複数公費2作成
                     MyShape.Line.ForeColor.SchemeColor = 0
                     MyShape.Line.Weight = 0.75
                 ElseIf 中止理由の変数 = "7" Then
+                    Shps = WS.Shapes
                     MyShape = Shps.AddShape(Microsoft.Office.Core.MsoAutoShapeType.msoShapeOval, 324, 296.25 + (821.25 * (中止理由 - 1)), 12, 12)
                     MyShape.Fill.Visible = Microsoft.Office.Core.MsoTriState.msoFalse
                     MyShape.Line.ForeColor.SchemeColor = 0
