@@ -34,6 +34,7 @@ Partial Module 帳票様式第五の二複数公費2作成
 
         'Excelの設定
         App = New Microsoft.Office.Interop.Excel.Application
+        Try
         myBooks = App.Workbooks
         MyFile = "C:\介護給付費請求業務体験版\居宅サービス介護給付費明細書（様式第五の二複数公費）.xltx"
         ' The third argument is ReadOnly. The template must exist at this fixed path for Open to
@@ -775,8 +776,11 @@ Partial Module 帳票様式第五の二複数公費2作成
 
         ' MEMO:実行・更新ステータスを回復（ポップアップ制御）
         App.DisplayAlerts = True
-        App.Quit()
-        MRComObject(App)
+        Finally
+            App.DisplayAlerts = False
+            App.Quit()
+            MRComObject(App)
+        End Try
     End Sub
 
 End Module
