@@ -387,7 +387,7 @@ Module 帳票様式第三の二複数公費2作成
         For j As Integer = 1 To 2
             If j = 1 Then
                 If VALLATO.利用者登録.txt公費1受給者番号.Text <> "" Then
-                    If IsDBNull(dt(0)("公費1給付率").ToString) = False Then
+                    If IsDBNull(dt(0)("公費1給付率")) = False Then
                         With oSheet
                             ' 公費1給付率 is compared with 100 directly, with no scaling, so it must
                             ' already be a percentage, like 保険給付率. For 90 the cells get blank,
@@ -397,7 +397,7 @@ Module 帳票様式第三の二複数公費2作成
                             .Cells(40 + 62 * (j - 1), 65) = Right(dt(0)("公費1給付率").ToString, 1)
                         End With
                     End If
-                    If IsDBNull(dt(0)("公費1給付率").ToString) = False Then
+                    If IsDBNull(dt(0)("公費1給付率")) = False Then
                         With oSheet
                             .Cells(40 + 62 * (j - 1), 55) = IIf(dt(0)("公費1給付率").ToString = 100, 1, "")
                             .Cells(40 + 62 * (j - 1), 60) = IIf(dt(0)("公費1給付率").ToString < 100, Left(dt(0)("公費1給付率").ToString, 1), 0)
@@ -409,14 +409,14 @@ Module 帳票様式第三の二複数公費2作成
 
             If j = 2 Then
                 If VALLATO.利用者登録.txt公費2受給者番号.Text <> "" Then
-                    If IsDBNull(dt(0)("公費2給付率").ToString) = False Then
+                    If IsDBNull(dt(0)("公費2給付率")) = False Then
                         With oSheet
                             .Cells(40 + 62 * (j - 1), 55) = IIf(dt(0)("公費2給付率").ToString = 100, 1, "")
                             .Cells(40 + 62 * (j - 1), 60) = IIf(dt(0)("公費2給付率").ToString < 100, Left(dt(0)("公費2給付率").ToString, 1), 0)
                             .Cells(40 + 62 * (j - 1), 65) = Right(dt(0)("公費2給付率").ToString, 1)
                         End With
                     End If
-                    If IsDBNull(dt(0)("公費2給付率").ToString) = False Then
+                    If IsDBNull(dt(0)("公費2給付率")) = False Then
                         With oSheet
                             .Cells(40 + 62 * (j - 1), 55) = IIf(dt(0)("公費2給付率").ToString = 100, 1, "")
                             .Cells(40 + 62 * (j - 1), 60) = IIf(dt(0)("公費2給付率").ToString < 100, Left(dt(0)("公費2給付率").ToString, 1), 0)
