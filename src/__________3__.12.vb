@@ -181,12 +181,12 @@ Partial Module 帳票様式第二複数公費3作成
             For i = 1 To 3
                 ' Characters 1, 4 and 7 are skipped. Character 1 is the letter circled above. For
                 ' a nine-character value, the cells get characters 2, 3, 5, 6, 8 and 9.
-                .Cells(77 + 64 * (i - 1), 21) = IIf(IsDBNull(dsC(0)("生年月日").ToString), "", Mid(dsC(0)("生年月日").ToString, 2, 1)) '生年月日
-                .Cells(77 + 64 * (i - 1), 24) = IIf(IsDBNull(dsC(0)("生年月日").ToString), "", Mid(dsC(0)("生年月日").ToString, 3, 1))
-                .Cells(77 + 64 * (i - 1), 30) = IIf(IsDBNull(dsC(0)("生年月日").ToString), "", Mid(dsC(0)("生年月日").ToString, 5, 1))
-                .Cells(77 + 64 * (i - 1), 33) = IIf(IsDBNull(dsC(0)("生年月日").ToString), "", Mid(dsC(0)("生年月日").ToString, 6, 1))
-                .Cells(77 + 64 * (i - 1), 39) = IIf(IsDBNull(dsC(0)("生年月日").ToString), "", Mid(dsC(0)("生年月日").ToString, 8, 1))
-                .Cells(77 + 64 * (i - 1), 42) = IIf(IsDBNull(dsC(0)("生年月日").ToString), "", Right(dsC(0)("生年月日").ToString, 1))
+                .Cells(13 + 64 * (i - 1), 21) = IIf(IsDBNull(dsC(0)("生年月日").ToString), "", Mid(dsC(0)("生年月日").ToString, 2, 1)) '生年月日
+                .Cells(13 + 64 * (i - 1), 24) = IIf(IsDBNull(dsC(0)("生年月日").ToString), "", Mid(dsC(0)("生年月日").ToString, 3, 1))
+                .Cells(13 + 64 * (i - 1), 30) = IIf(IsDBNull(dsC(0)("生年月日").ToString), "", Mid(dsC(0)("生年月日").ToString, 5, 1))
+                .Cells(13 + 64 * (i - 1), 33) = IIf(IsDBNull(dsC(0)("生年月日").ToString), "", Mid(dsC(0)("生年月日").ToString, 6, 1))
+                .Cells(13 + 64 * (i - 1), 39) = IIf(IsDBNull(dsC(0)("生年月日").ToString), "", Mid(dsC(0)("生年月日").ToString, 8, 1))
+                .Cells(13 + 64 * (i - 1), 42) = IIf(IsDBNull(dsC(0)("生年月日").ToString), "", Right(dsC(0)("生年月日").ToString, 1))
             Next
             For t = 1 To 3
                 xlShapes = Sheet1.Shapes

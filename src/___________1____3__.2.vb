@@ -195,12 +195,12 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
                 ' Characters 2, 3, 5, 6, 8 and the last are written, skipping the era letter and
                 ' positions 4 and 7. For a nine-character value this fills three pairs of boxes:
                 ' columns 21/24, 30/33 and 39/42.
-                .Cells(77 + 64 * (j - 1), 21).Value = IIf(IsDBNull(DT1(0).Item("生年月日").ToString), "", Mid(DT1(0).Item("生年月日").ToString, 2, 1))
-                .Cells(77 + 64 * (j - 1), 24).Value = IIf(IsDBNull(DT1(0).Item("生年月日").ToString), "", Mid(DT1(0).Item("生年月日").ToString, 3, 1))
-                .Cells(77 + 64 * (j - 1), 30).Value = IIf(IsDBNull(DT1(0).Item("生年月日").ToString), "", Mid(DT1(0).Item("生年月日").ToString, 5, 1))
-                .Cells(77 + 64 * (j - 1), 33).Value = IIf(IsDBNull(DT1(0).Item("生年月日").ToString), "", Mid(DT1(0).Item("生年月日").ToString, 6, 1))
-                .Cells(77 + 64 * (j - 1), 39).Value = IIf(IsDBNull(DT1(0).Item("生年月日").ToString), "", Mid(DT1(0).Item("生年月日").ToString, 8, 1))
-                .Cells(77 + 64 * (j - 1), 42).Value = IIf(IsDBNull(DT1(0).Item("生年月日").ToString), "", Right(DT1(0).Item("生年月日").ToString, 1))
+                .Cells(13 + 64 * (j - 1), 21).Value = IIf(IsDBNull(DT1(0).Item("生年月日").ToString), "", Mid(DT1(0).Item("生年月日").ToString, 2, 1))
+                .Cells(13 + 64 * (j - 1), 24).Value = IIf(IsDBNull(DT1(0).Item("生年月日").ToString), "", Mid(DT1(0).Item("生年月日").ToString, 3, 1))
+                .Cells(13 + 64 * (j - 1), 30).Value = IIf(IsDBNull(DT1(0).Item("生年月日").ToString), "", Mid(DT1(0).Item("生年月日").ToString, 5, 1))
+                .Cells(13 + 64 * (j - 1), 33).Value = IIf(IsDBNull(DT1(0).Item("生年月日").ToString), "", Mid(DT1(0).Item("生年月日").ToString, 6, 1))
+                .Cells(13 + 64 * (j - 1), 39).Value = IIf(IsDBNull(DT1(0).Item("生年月日").ToString), "", Mid(DT1(0).Item("生年月日").ToString, 8, 1))
+                .Cells(13 + 64 * (j - 1), 42).Value = IIf(IsDBNull(DT1(0).Item("生年月日").ToString), "", Right(DT1(0).Item("生年月日").ToString, 1))
             Next
             For j = 1 To 3 Step +1
                 objShapes = xlSheet.Shapes
