@@ -186,14 +186,14 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
                                     IIf(Len(dtAccess(0)("軽減後利用者負担額65").ToString) = 3, Left(dtAccess(0)("軽減後利用者負担額65").ToString, 1), "")))))
 
 
-                    .Cells(59 + (62 * (nIndex - 1)), 151).Value = IIf(dtAccess(0)("軽減率").ToString = 0, "", _
+                    .Cells(59 + (62 * (nIndex - 1)), 111).Value = IIf(dtAccess(0)("軽減率").ToString = 0, "", _
                                    IIf(Len(dtAccess(0)("軽減後利用者負担額65").ToString) = 6, Mid(dtAccess(0)("軽減後利用者負担額65").ToString, 5, 1), _
                                    IIf(Len(dtAccess(0)("軽減後利用者負担額65").ToString) = 5, Mid(dtAccess(0)("軽減後利用者負担額65").ToString, 4, 1), _
                                    IIf(Len(dtAccess(0)("軽減後利用者負担額65").ToString) = 4, Mid(dtAccess(0)("軽減後利用者負担額65").ToString, 3, 1), _
                                    IIf(Len(dtAccess(0)("軽減後利用者負担額65").ToString) = 3, Mid(dtAccess(0)("軽減後利用者負担額65").ToString, 2, 1), _
                                    IIf(Len(dtAccess(0)("軽減後利用者負担額65").ToString) = 2, Left(dtAccess(0)("軽減後利用者負担額65").ToString, 1), ""))))))
 
-                    .Cells(59 + (62 * (nIndex - 1)), 155).Value = IIf(dtAccess(0)("軽減率").ToString = 0, "", Right(dtAccess(0)("軽減後利用者負担額65").ToString, 1))
+                    .Cells(59 + (62 * (nIndex - 1)), 115).Value = IIf(dtAccess(0)("軽減率").ToString = 0, "", Right(dtAccess(0)("軽減後利用者負担額65").ToString, 1))
 
                 End If
             Next
@@ -311,7 +311,7 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
                                 IIf(Len(dtAccess(0)("軽減後利用者負担額74").ToString) = 3, Left(dtAccess(0)("軽減後利用者負担額74").ToString, 1), "")))))
 
 
-                    .Cells(60 + (62 * (nIndex - 1)), 711).Value = IIf(dtAccess(0)("軽減率").ToString = 0, "", _
+                    .Cells(60 + (62 * (nIndex - 1)), 111).Value = IIf(dtAccess(0)("軽減率").ToString = 0, "", _
                                  IIf(Len(dtAccess(0)("軽減後利用者負担額74").ToString) = 6, Mid(dtAccess(0)("軽減後利用者負担額74").ToString, 5, 1), _
                                  IIf(Len(dtAccess(0)("軽減後利用者負担額74").ToString) = 5, Mid(dtAccess(0)("軽減後利用者負担額74").ToString, 4, 1), _
                                  IIf(Len(dtAccess(0)("軽減後利用者負担額74").ToString) = 4, Mid(dtAccess(0)("軽減後利用者負担額74").ToString, 3, 1), _
@@ -319,7 +319,7 @@ Partial Module 帳票サービス提供証明書2複数公費2作成
                                  IIf(Len(dtAccess(0)("軽減後利用者負担額74").ToString) = 2, Left(dtAccess(0)("軽減後利用者負担額74").ToString, 1), ""))))))
 
 
-                    .Cells(60 + (62 * (nIndex - 1)), 715).Value = IIf(dtAccess(0)("軽減率").ToString = 0, "", Right(dtAccess(0)("軽減後利用者負担額74").ToString, 1))
+                    .Cells(60 + (62 * (nIndex - 1)), 115).Value = IIf(dtAccess(0)("軽減率").ToString = 0, "", Right(dtAccess(0)("軽減後利用者負担額74").ToString, 1))
 
                 End If
             Next
