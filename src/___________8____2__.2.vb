@@ -552,7 +552,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                 ' 公費1. A blank 受給者番号 skips its block whatever the database holds.
                 If 利用者登録.txt公費1受給者番号.Text <> "" Then
                     ''保険給付額(給付率)１行目(請求)
-                    If IsDBNull(myDataTable(0)("公費1給付率").ToString) = False Then
+                    If IsDBNull(myDataTable(0)("公費1給付率")) = False Then
                         ' The 公費 rates are compared with 100 directly, so they are percentages,
                         ' unlike 保険給付率. Example: 100 gives 1, 0, 0; 90 gives blank, 9, 0.
                         .Cells(48 + (62 * (B - 1)), 55) = IIf(myDataTable(0)("公費1給付率").ToString = 100, 1, "")
@@ -562,7 +562,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                 End If
                 If 利用者登録.txt公費2受給者番号.Text <> "" Then
                     ''保険給付額(給付率)１行目(請求)
-                    If IsDBNull(myDataTable(0)("公費2給付率").ToString) = False Then
+                    If IsDBNull(myDataTable(0)("公費2給付率")) = False Then
                         .Cells(48 + (62 * (B - 1)), 55) = IIf(myDataTable(0)("公費2給付率").ToString = 100, 1, "")
                         .Cells(48 + (62 * (B - 1)), 60) = IIf(myDataTable(0)("公費2給付率").ToString < 100, Left(myDataTable(0)("公費2給付率").ToString, 1), 0)
                         .Cells(48 + (62 * (B - 1)), 65) = Right(myDataTable(0)("公費2給付率").ToString, 1)
@@ -570,7 +570,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                 End If
                 If 利用者登録.txt公費3受給者番号.Text <> "" Then
                     ''保険給付額(給付率)１行目(請求)
-                    If IsDBNull(myDataTable(0)("公費3給付率").ToString) = False Then
+                    If IsDBNull(myDataTable(0)("公費3給付率")) = False Then
                         .Cells(48 + (62 * (B - 1)), 55) = IIf(myDataTable(0)("公費3給付率").ToString = 100, 1, "")
                         .Cells(48 + (62 * (B - 1)), 60) = IIf(myDataTable(0)("公費3給付率").ToString < 100, Left(myDataTable(0)("公費3給付率").ToString, 1), 0)
                         .Cells(48 + (62 * (B - 1)), 65) = Right(myDataTable(0)("公費3給付率").ToString, 1)
