@@ -84,7 +84,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                 ' once 62 rows lower. For example, row 53 is written again at row 115 when intGyo
                 ' is 2. Rows 53 to 56 hold 保険分1 to 保険分4 in six boxes at columns 91 to 106, three
                 ' apart.
-                If IsDBNull(dtSeikyu.Rows(0)("保険分1").ToString) = False Then
+                If IsDBNull(dtSeikyu.Rows(0)("保険分1")) = False Then
                     .Cells(53 + 62 * (intGyo - 1), 91) = IIf(Len(dtSeikyu.Rows(0)("保険分1").ToString) = 6, Left(dtSeikyu.Rows(0)("保険分1").ToString, 1), "")                       '1行　空白
                     '1行　枚数
                     .Cells(53 + 62 * (intGyo - 1), 94) = IIf(Len(dtSeikyu.Rows(0)("保険分1").ToString) = 6, Mid(dtSeikyu.Rows(0)("保険分1").ToString, 2, 1), IIf(Len(dtSeikyu.Rows(0)("保険分1").ToString) = 5, Left(dtSeikyu.Rows(0)("保険分1").ToString, 1), ""))
@@ -97,7 +97,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                     .Cells(53 + 62 * (intGyo - 1), 106) = IIf(CDbl(dtSeikyu.Rows(0)("保険分1").ToString) = 0, "", Right(dtSeikyu.Rows(0)("保険分1").ToString, 1))
                 End If
 
-                If IsDBNull(dtSeikyu.Rows(0)("保険分2").ToString) = False Then
+                If IsDBNull(dtSeikyu.Rows(0)("保険分2")) = False Then
                     .Cells(54 + 62 * (intGyo - 1), 91) = IIf(Len(dtSeikyu.Rows(0)("保険分2").ToString) = 6, Left(dtSeikyu.Rows(0)("保険分2").ToString, 1), "")                       '1行　空白
                     '1行　枚数
                     .Cells(54 + 62 * (intGyo - 1), 94) = IIf(Len(dtSeikyu.Rows(0)("保険分2").ToString) = 6, Mid(dtSeikyu.Rows(0)("保険分2").ToString, 2, 1), IIf(Len(dtSeikyu.Rows(0)("保険分2").ToString) = 5, Left(dtSeikyu.Rows(0)("保険分2").ToString, 1), ""))
@@ -108,7 +108,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                 End If
 
                 '<保険3>
-                If IsDBNull(dtSeikyu.Rows(0)("保険分3").ToString) = False Then
+                If IsDBNull(dtSeikyu.Rows(0)("保険分3")) = False Then
                     .Cells(55 + 62 * (intGyo - 1), 91) = IIf(Len(dtSeikyu.Rows(0)("保険分3").ToString) = 6, Left(dtSeikyu.Rows(0)("保険分3").ToString, 1), "")                       '1行　空白
                     '1行　枚数
                     .Cells(55 + 62 * (intGyo - 1), 94) = IIf(Len(dtSeikyu.Rows(0)("保険分3").ToString) = 6, Mid(dtSeikyu.Rows(0)("保険分3").ToString, 2, 1), IIf(Len(dtSeikyu.Rows(0)("保険分3").ToString) = 5, Left(dtSeikyu.Rows(0)("保険分3").ToString, 1), ""))
@@ -119,7 +119,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                 End If
 
                 '<保険4>
-                If IsDBNull(dtSeikyu.Rows(0)("保険分4").ToString) = False Then
+                If IsDBNull(dtSeikyu.Rows(0)("保険分4")) = False Then
                     .Cells(56 + 62 * (intGyo - 1), 91) = IIf(Len(dtSeikyu.Rows(0)("保険分4").ToString) = 6, Left(dtSeikyu.Rows(0)("保険分4").ToString, 1), "")                       '1行　空白
                     '1行　枚数
                     .Cells(56 + 62 * (intGyo - 1), 94) = IIf(Len(dtSeikyu.Rows(0)("保険分4").ToString) = 6, Mid(dtSeikyu.Rows(0)("保険分4").ToString, 2, 1), IIf(Len(dtSeikyu.Rows(0)("保険分4").ToString) = 5, Left(dtSeikyu.Rows(0)("保険分4").ToString, 1), ""))
@@ -134,7 +134,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                 ' starts with "0", so this blanks all six boxes of the 保険分1 row. It runs after the
                 ' fill above, so it overrides whatever was written there. If the first character
                 ' is not a digit, the conversion raises and the form stops.
-                If Left(dtSeikyu.Rows(0)("保険分1").ToString, 1) = 0 Then
+                If Not IsDBNull(dtSeikyu.Rows(0)("保険分1")) AndAlso Left(dtSeikyu.Rows(0)("保険分1").ToString, 1) = 0 Then
                     .Cells(53 + 62 * (intGyo - 1), 91) = "" '1行　空白
                     .Cells(53 + 62 * (intGyo - 1), 94) = ""
                     .Cells(53 + 62 * (intGyo - 1), 97) = ""
@@ -143,7 +143,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                     .Cells(53 + 62 * (intGyo - 1), 106) = "" '2行　枚数
                 End If
 
-                If Left(dtSeikyu.Rows(0)("保険分2").ToString, 1) = 0 Then
+                If Not IsDBNull(dtSeikyu.Rows(0)("保険分2")) AndAlso Left(dtSeikyu.Rows(0)("保険分2").ToString, 1) = 0 Then
                     .Cells(54 + 62 * (intGyo - 1), 91) = "" '1行　空白
                     .Cells(54 + 62 * (intGyo - 1), 94) = ""
                     .Cells(54 + 62 * (intGyo - 1), 97) = ""
@@ -152,7 +152,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                     .Cells(54 + 62 * (intGyo - 1), 106) = "" '2行　枚数
                 End If
 
-                If Left(dtSeikyu.Rows(0)("保険分3").ToString, 1) = 0 Then
+                If Not IsDBNull(dtSeikyu.Rows(0)("保険分3")) AndAlso Left(dtSeikyu.Rows(0)("保険分3").ToString, 1) = 0 Then
                     .Cells(55 + 62 * (intGyo - 1), 91) = "" '1行　空白
                     .Cells(55 + 62 * (intGyo - 1), 94) = ""
                     .Cells(55 + 62 * (intGyo - 1), 97) = ""
@@ -161,7 +161,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                     .Cells(55 + 62 * (intGyo - 1), 106) = "" '2行　枚数
                 End If
 
-                If Left(dtSeikyu.Rows(0)("保険分4").ToString, 1) = 0 Then
+                If Not IsDBNull(dtSeikyu.Rows(0)("保険分4")) AndAlso Left(dtSeikyu.Rows(0)("保険分4").ToString, 1) = 0 Then
                     .Cells(56 + 62 * (intGyo - 1), 91) = "" '1行　空白
                     .Cells(56 + 62 * (intGyo - 1), 94) = ""
                     .Cells(56 + 62 * (intGyo - 1), 97) = ""
@@ -199,7 +199,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                 End If
 
                 '<保険　特定治療給付率>
-                If IsDBNull(dtSeikyu.Rows(0)("保険分特定治療給付率").ToString) = False Then
+                If IsDBNull(dtSeikyu.Rows(0)("保険分特定治療給付率")) = False Then
                     ' Rate boxes sit at columns 85, 90 and 95. A rate of 100 writes 1, 0, 0. A
                     ' rate of 90 writes blank, 9, 0. A rate of 0 leaves all three blank.
                     .Cells(48 + 62 * (intGyo - 1), 85) = IIf(CDbl(dtSeikyu.Rows(0)("保険分特定治療給付率").ToString) = 100, 1, "")
@@ -255,7 +255,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                 End If
 
                 '<公費1特定治療給付率>
-                If IsDBNull(dtSeikyu.Rows(0)("公費分特定治療給付率").ToString) = False Then
+                If IsDBNull(dtSeikyu.Rows(0)("公費分特定治療給付率")) = False Then
                     ' A rate of 100 writes 1, 0, 0 at columns 115, 120 and 125, and a rate of 90
                     ' writes blank, 9, 0. Unlike the insurance rate above, there is no separate
                     ' test for zero here.
@@ -292,7 +292,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                 End If
 
                 '<利用者負担額1>
-                If IsDBNull(dtSeikyu.Rows(0)("利用者負担額1").ToString) = False Then
+                If IsDBNull(dtSeikyu.Rows(0)("利用者負担額1")) = False Then
                     ' Five boxes at columns 130 to 142, three apart, take the amount
                     ' right-aligned. For example 850 puts 8, 5 and 0 in columns 136, 139 and 142.
                     ' Zero leaves every box blank. A six-digit amount leaves 130 to 139 blank and
@@ -305,7 +305,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                 End If
 
                 '<利用者負担額2>
-                If IsDBNull(dtSeikyu.Rows(0)("利用者負担額2").ToString) = False Then
+                If IsDBNull(dtSeikyu.Rows(0)("利用者負担額2")) = False Then
                     ' Row 54 uses the same five-box layout as row 53.
                     .Cells(54 + 62 * (intGyo - 1), 130) = IIf(Len(dtSeikyu.Rows(0)("利用者負担額2").ToString) = 5, Left(dtSeikyu.Rows(0)("利用者負担額2").ToString, 1), "")
                     .Cells(54 + 62 * (intGyo - 1), 133) = IIf(Len(dtSeikyu.Rows(0)("利用者負担額2").ToString) = 5, Mid(dtSeikyu.Rows(0)("利用者負担額2").ToString, 2, 1), IIf(Len(dtSeikyu.Rows(0)("利用者負担額2").ToString) = 4, Left(dtSeikyu.Rows(0)("利用者負担額2").ToString, 1), ""))
@@ -315,7 +315,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                 End If
 
                 '<利用者負担額3>
-                If IsDBNull(dtSeikyu.Rows(0)("利用者負担額3").ToString) = False Then
+                If IsDBNull(dtSeikyu.Rows(0)("利用者負担額3")) = False Then
                     ' Row 55 uses the same five-box layout as row 53.
                     .Cells(55 + 62 * (intGyo - 1), 130) = IIf(Len(dtSeikyu.Rows(0)("利用者負担額3").ToString) = 5, Left(dtSeikyu.Rows(0)("利用者負担額3").ToString, 1), "")
                     .Cells(55 + 62 * (intGyo - 1), 133) = IIf(Len(dtSeikyu.Rows(0)("利用者負担額3").ToString) = 5, Mid(dtSeikyu.Rows(0)("利用者負担額3").ToString, 2, 1), IIf(Len(dtSeikyu.Rows(0)("利用者負担額3").ToString) = 4, Left(dtSeikyu.Rows(0)("利用者負担額3").ToString, 1), ""))
@@ -325,7 +325,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                 End If
 
                 '<利用者負担額4>
-                If IsDBNull(dtSeikyu.Rows(0)("利用者負担額4").ToString) = False Then
+                If IsDBNull(dtSeikyu.Rows(0)("利用者負担額4")) = False Then
                     ' Row 56 uses the same five-box layout as row 53.
                     .Cells(56 + 62 * (intGyo - 1), 130) = IIf(Len(dtSeikyu.Rows(0)("利用者負担額4").ToString) = 5, Left(dtSeikyu.Rows(0)("利用者負担額4").ToString, 1), "")
                     .Cells(56 + 62 * (intGyo - 1), 133) = IIf(Len(dtSeikyu.Rows(0)("利用者負担額4").ToString) = 5, Mid(dtSeikyu.Rows(0)("利用者負担額4").ToString, 2, 1), IIf(Len(dtSeikyu.Rows(0)("利用者負担額4").ToString) = 4, Left(dtSeikyu.Rows(0)("利用者負担額4").ToString, 1), ""))
@@ -335,7 +335,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                 End If
 
                 '***費用額
-                If IsDBNull(dtSeikyu.Rows(0)("費用額合計").ToString) = False Then
+                If IsDBNull(dtSeikyu.Rows(0)("費用額合計")) = False Then
                     ' 費用額合計 goes on row 57, in six boxes at columns 73 to 88, three apart.
                     .Cells(57 + 62 * (intGyo - 1), 73) = IIf(Len(dtSeikyu.Rows(0)("費用額合計").ToString) = 6, Left(dtSeikyu.Rows(0)("費用額合計").ToString, 1), "")
                     .Cells(57 + 62 * (intGyo - 1), 76) = IIf(Len(dtSeikyu.Rows(0)("費用額合計").ToString) = 6, Mid(dtSeikyu.Rows(0)("費用額合計").ToString, 2, 1), IIf(Len(dtSeikyu.Rows(0)("費用額合計").ToString) = 5, Left(dtSeikyu.Rows(0)("費用額合計").ToString, 1), ""))
@@ -349,7 +349,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
 
                 ' This blanks the whole 費用額合計 row for a zero total. It runs after the fill and
                 ' overrides it, like the 保険分 rows.
-                If Left(dtSeikyu.Rows(0)("費用額合計").ToString, 1) = 0 Then
+                If Not IsDBNull(dtSeikyu.Rows(0)("費用額合計")) AndAlso Left(dtSeikyu.Rows(0)("費用額合計").ToString, 1) = 0 Then
                     .Cells(57 + 62 * (intGyo - 1), 73) = "" '1行　空白
                     .Cells(57 + 62 * (intGyo - 1), 76) = ""
                     .Cells(57 + 62 * (intGyo - 1), 79) = ""
@@ -359,7 +359,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                 End If
 
                 '*****利用者負担額合計
-                If IsDBNull(dtSeikyu.Rows(0)("利用者負担額合計").ToString) = False Then
+                If IsDBNull(dtSeikyu.Rows(0)("利用者負担額合計")) = False Then
                     .Cells(57 + 62 * (intGyo - 1), 130) = IIf(Len(dtSeikyu.Rows(0)("利用者負担額合計").ToString) = 5, Left(dtSeikyu.Rows(0)("利用者負担額合計").ToString, 1), "")
                     .Cells(57 + 62 * (intGyo - 1), 133) = IIf(Len(dtSeikyu.Rows(0)("利用者負担額合計").ToString) = 5, Mid(dtSeikyu.Rows(0)("利用者負担額合計").ToString, 2, 1), IIf(Len(dtSeikyu.Rows(0)("利用者負担額合計").ToString) = 4, Left(dtSeikyu.Rows(0)("利用者負担額合計").ToString, 1), ""))
                     .Cells(57 + 62 * (intGyo - 1), 136) = IIf(Len(dtSeikyu.Rows(0)("利用者負担額合計").ToString) = 5, Mid(dtSeikyu.Rows(0)("利用者負担額合計").ToString, 3, 1), IIf(Len(dtSeikyu.Rows(0)("利用者負担額合計").ToString) = 4, Mid(dtSeikyu.Rows(0)("利用者負担額合計").ToString, 2, 1), IIf(Len(dtSeikyu.Rows(0)("利用者負担額合計").ToString) = 3, Left(dtSeikyu.Rows(0)("利用者負担額合計").ToString, 1), "")))
@@ -371,7 +371,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                 ''********************ここまで**********************
 
                 '<被保険者請求額>
-                If IsDBNull(dtSeikyu.Rows(0)("保険分請求額").ToString) = False Then
+                If IsDBNull(dtSeikyu.Rows(0)("保険分請求額")) = False Then
                     ' 保険分請求額 goes on row 58, in the same six columns as the 保険分 rows 53 to 56.
                     .Cells(58 + 62 * (intGyo - 1), 91) = IIf(Len(dtSeikyu.Rows(0)("保険分請求額").ToString) = 6, Left(dtSeikyu.Rows(0)("保険分請求額").ToString, 1), "")                       '1行　空白
                     '1行　枚数
@@ -384,7 +384,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
 
                 ' A zero claim blanks the six boxes on row 58. This overrides the fill above, so
                 ' it must stay after it.
-                If Left(dtSeikyu.Rows(0)("保険分請求額").ToString, 1) = 0 Then
+                If Not IsDBNull(dtSeikyu.Rows(0)("保険分請求額")) AndAlso Left(dtSeikyu.Rows(0)("保険分請求額").ToString, 1) = 0 Then
                     .Cells(58 + 62 * (intGyo - 1), 91) = "" '1行　空白
                     .Cells(58 + 62 * (intGyo - 1), 94) = ""
                     .Cells(58 + 62 * (intGyo - 1), 97) = ""
