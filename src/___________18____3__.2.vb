@@ -569,7 +569,7 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
             Next
 
             For aa = 1 To 3
-                If IsDBNull(dt(0)("単位数合計公費分").ToString) = False Then
+                If IsDBNull(dt(0)("単位数合計公費分")) = False Then
                     .Cells(48 + 61 * (aa - 1), 55) = IIf(Len(dt(0)("単位数合計公費分").ToString) = 6, Left(dt(0)("単位数合計公費分").ToString, 1), "")
                     .Cells(48 + 61 * (aa - 1), 60) = IIf(Len(dt(0)("単位数合計公費分").ToString) = 6, Mid(dt(0)("単位数合計公費分").ToString, 2, 1), IIf(Len(dt(0)("単位数合計公費分").ToString) = 5, Left(dt(0)("単位数合計公費分").ToString, 1), ""))
                     .Cells(48 + 61 * (aa - 1), 65) = IIf(Len(dt(0)("単位数合計公費分").ToString) = 6, Mid(dt(0)("単位数合計公費分").ToString, 3, 1), IIf(Len(dt(0)("単位数合計公費分").ToString) = 5, Mid(dt(0)("単位数合計公費分").ToString, 2, 1), IIf(Len(dt(0)("単位数合計公費分").ToString) = 4, Left(dt(0)("単位数合計公費分").ToString, 1), "")))
