@@ -53,7 +53,7 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
             ' is written three times with the row shifted by 61 * (i - 1). Row 51 becomes 51, 112
             ' and 173. A change to the template layout has to be matched in every loop below.
             For i = 1 To 3 Step 1
-                If IsDBNull(mydatatableM(0).Item("保険分特定治療請求額").ToString) = False Then
+                If IsDBNull(mydatatableM(0).Item("保険分特定治療請求額")) = False Then
                     ' Each amount is printed one digit per box, right aligned, across six cells
                     ' five columns apart (columns 85 to 110). The length of the text decides which
                     ' box gets the leading digit. For "12345", column 85 stays blank, 90 gets 1,
