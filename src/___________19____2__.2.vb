@@ -153,7 +153,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                 End If
 
                 If I = 2 Then
-                    If 利用者登録.txt公費1受給者番号.Text <> "" Then
+                    If 利用者登録.txt公費2受給者番号.Text <> "" Then
                         .Cells(4 + 58 * (I - 1), 24) = IIf(IsDBNull(dt1(0)("公費2受給者番号").ToString), "", Left(dt1(0)("公費2受給者番号").ToString, 1))
                         .Cells(4 + 58 * (I - 1), 29) = IIf(IsDBNull(dt1(0)("公費2受給者番号").ToString), "", Mid(dt1(0)("公費2受給者番号").ToString, 2, 1))
                         .Cells(4 + 58 * (I - 1), 34) = IIf(IsDBNull(dt1(0)("公費2受給者番号").ToString), "", Mid(dt1(0)("公費2受給者番号").ToString, 3, 1))
