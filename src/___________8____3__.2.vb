@@ -675,7 +675,7 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
 
                 If 利用者登録.txt公費1受給者番号.Text <> "" Then
 
-                    If Not IsDBNull(dt(0).Item("公費1給付率").ToString) Then
+                    If Not IsDBNull(dt(0).Item("公費1給付率")) Then
 
                         ' 公費 rates are compared with 100 directly, so unlike 保険給付率 they are stored
                         ' as whole percentages: "100" writes 1, 0, 0 and "90" writes blank, 9, 0.
@@ -690,7 +690,7 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
 
                 If 利用者登録.txt公費2受給者番号.Text <> "" Then
 
-                    If Not IsDBNull(dt(0).Item("公費2給付率").ToString) Then
+                    If Not IsDBNull(dt(0).Item("公費2給付率")) Then
 
                         .Cells(48 + 62 * (yi2 - 1), 55) = IIf(CDbl(dt(0).Item("公費2給付率").ToString) = 100, 1, "")
                         .Cells(48 + 62 * (yi2 - 1), 60) = IIf(CDbl(dt(0).Item("公費2給付率").ToString) < 100, Left(dt(0).Item("公費2給付率").ToString, 1), 0)
@@ -701,7 +701,7 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
 
                 If 利用者登録.txt公費3受給者番号.Text <> "" Then
 
-                    If Not IsDBNull(dt(0).Item("公費3給付率").ToString) Then
+                    If Not IsDBNull(dt(0).Item("公費3給付率")) Then
 
                         .Cells(48 + 62 * (yi2 - 1), 55) = IIf(CDbl(dt(0).Item("公費3給付率").ToString) = 100, 1, "")
                         .Cells(48 + 62 * (yi2 - 1), 60) = IIf(CDbl(dt(0).Item("公費3給付率").ToString) < 100, Left(dt(0).Item("公費3給付率").ToString, 1), 0)
