@@ -583,7 +583,7 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
             Next
 
             For aa = 1 To 3
-                If IsDBNull(dt(0)("保険分特定治療単位数合計").ToString) = False Then
+                If IsDBNull(dt(0)("保険分特定治療単位数合計")) = False Then
                     .Cells(48 + 61 * (aa - 1), 85) = IIf(Len(dt(0)("保険分特定治療単位数合計").ToString) = 6, Left(dt(0)("保険分特定治療単位数合計").ToString, 1), "")
                     .Cells(48 + 61 * (aa - 1), 90) = IIf(Len(dt(0)("保険分特定治療単位数合計").ToString) = 6, Mid(dt(0)("保険分特定治療単位数合計").ToString, 2, 1), IIf(Len(dt(0)("保険分特定治療単位数合計").ToString) = 5, Left(dt(0)("保険分特定治療単位数合計").ToString, 1), ""))
                     .Cells(48 + 61 * (aa - 1), 95) = IIf(Len(dt(0)("保険分特定治療単位数合計").ToString) = 6, Mid(dt(0)("保険分特定治療単位数合計").ToString, 3, 1), IIf(Len(dt(0)("保険分特定治療単位数合計").ToString) = 5, Mid(dt(0)("保険分特定治療単位数合計").ToString, 2, 1), IIf(Len(dt(0)("保険分特定治療単位数合計").ToString) = 4, Left(dt(0)("保険分特定治療単位数合計").ToString, 1), "")))
@@ -594,7 +594,7 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
             Next
 
             For aa = 1 To 3
-                If IsDBNull(dt(0)("公費分特定治療単位数合計").ToString) = False Then
+                If IsDBNull(dt(0)("公費分特定治療単位数合計")) = False Then
                     .Cells(48 + 61 * (aa - 1), 115) = IIf(Len(dt(0)("公費分特定治療単位数合計").ToString) = 6, Left(dt(0)("公費分特定治療単位数合計").ToString, 1), "")
                     .Cells(48 + 61 * (aa - 1), 120) = IIf(Len(dt(0)("公費分特定治療単位数合計").ToString) = 6, Mid(dt(0)("公費分特定治療単位数合計").ToString, 2, 1), IIf(Len(dt(0)("公費分特定治療単位数合計").ToString) = 5, Left(dt(0)("公費分特定治療単位数合計").ToString, 1), ""))
                     .Cells(48 + 61 * (aa - 1), 125) = IIf(Len(dt(0)("公費分特定治療単位数合計").ToString) = 6, Mid(dt(0)("公費分特定治療単位数合計").ToString, 3, 1), IIf(Len(dt(0)("公費分特定治療単位数合計").ToString) = 5, Mid(dt(0)("公費分特定治療単位数合計").ToString, 2, 1), IIf(Len(dt(0)("公費分特定治療単位数合計").ToString) = 4, Left(dt(0)("公費分特定治療単位数合計").ToString, 1), "")))
