@@ -71,7 +71,7 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
                 End If
             Next
             For i = 1 To 3 Step 1
-                If IsDBNull(mydatatableM(0).Item("公費分特定治療請求額").ToString) = False Then
+                If IsDBNull(mydatatableM(0).Item("公費分特定治療請求額")) = False Then
                     ' This uses the same six-digit layout as the insured amount, shifted to
                     ' columns 115 to 140 of the same row.
                     .Cells(51 + (61 * (i - 1)), 115) = IIf(Len(mydatatableM(0).Item("公費分特定治療請求額").ToString) = 6, Left(mydatatableM(0).Item("公費分特定治療請求額").ToString, 1), "")
@@ -98,7 +98,7 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
                 End If
             Next
             For i = 1 To 3 Step 1
-                If IsDBNull(mydatatableM(0).Item("利用者負担額公費分").ToString) = False Then
+                If IsDBNull(mydatatableM(0).Item("利用者負担額公費分")) = False Then
                     ' This is the same six-box layout for the public-fund burden at columns 55 to
                     ' 80; a zero leaves all boxes blank.
                     .Cells(52 + (61 * (i - 1)), 55) = IIf(Len(mydatatableM(0).Item("利用者負担額公費分").ToString) = 6, Left(mydatatableM(0).Item("利用者負担額公費分").ToString, 1), "")
@@ -110,7 +110,7 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
                 End If
             Next
             For i = 1 To 3 Step 1
-                If IsDBNull(mydatatableM(0).Item("保険分特定治療利用者負担額").ToString) = False Then
+                If IsDBNull(mydatatableM(0).Item("保険分特定治療利用者負担額")) = False Then
                     .Cells(52 + (61 * (i - 1)), 85) = IIf(Len(mydatatableM(0).Item("保険分特定治療利用者負担額").ToString) = 6, Left(mydatatableM(0).Item("保険分特定治療利用者負担額").ToString, 1), "")
                     .Cells(52 + (61 * (i - 1)), 90) = IIf(Len(mydatatableM(0).Item("保険分特定治療利用者負担額").ToString) = 6, Mid(mydatatableM(0).Item("保険分特定治療利用者負担額").ToString, 2, 1), IIf(Len(mydatatableM(0).Item("保険分特定治療利用者負担額").ToString) = 5, Left(mydatatableM(0).Item("保険分特定治療利用者負担額").ToString, 1), ""))
                     .Cells(52 + (61 * (i - 1)), 95) = IIf(Len(mydatatableM(0).Item("保険分特定治療利用者負担額").ToString) = 6, Mid(mydatatableM(0).Item("保険分特定治療利用者負担額").ToString, 3, 1), IIf(Len(mydatatableM(0).Item("保険分特定治療利用者負担額").ToString) = 5, Mid(mydatatableM(0).Item("保険分特定治療利用者負担額").ToString, 2, 1), IIf(Len(mydatatableM(0).Item("保険分特定治療利用者負担額").ToString) = 4, Left(mydatatableM(0).Item("保険分特定治療利用者負担額").ToString, 1), "")))
@@ -120,7 +120,7 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
                 End If
             Next
             For i = 1 To 3 Step 1
-                If IsDBNull(mydatatableM(0).Item("公費分特定治療利用者負担額").ToString) = False Then
+                If IsDBNull(mydatatableM(0).Item("公費分特定治療利用者負担額")) = False Then
                     .Cells(52 + (61 * (i - 1)), 115) = IIf(Len(mydatatableM(0).Item("公費分特定治療利用者負担額").ToString) = 6, Left(mydatatableM(0).Item("公費分特定治療利用者負担額").ToString, 1), "")
                     .Cells(52 + (61 * (i - 1)), 120) = IIf(Len(mydatatableM(0).Item("公費分特定治療利用者負担額").ToString) = 6, Mid(mydatatableM(0).Item("公費分特定治療利用者負担額").ToString, 2, 1), IIf(Len(mydatatableM(0).Item("公費分特定治療利用者負担額").ToString) = 5, Left(mydatatableM(0).Item("公費分特定治療利用者負担額").ToString, 1), ""))
                     .Cells(52 + (61 * (i - 1)), 125) = IIf(Len(mydatatableM(0).Item("公費分特定治療利用者負担額").ToString) = 6, Mid(mydatatableM(0).Item("公費分特定治療利用者負担額").ToString, 3, 1), IIf(Len(mydatatableM(0).Item("公費分特定治療利用者負担額").ToString) = 5, Mid(mydatatableM(0).Item("公費分特定治療利用者負担額").ToString, 2, 1), IIf(Len(mydatatableM(0).Item("公費分特定治療利用者負担額").ToString) = 4, Left(mydatatableM(0).Item("公費分特定治療利用者負担額").ToString, 1), "")))
@@ -167,12 +167,12 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
                     ' The value is written whole into a single cell, not split into boxes.
                     .Cells(32 + (61 * (i - 1)), 36) = mydatatableM(0).Item("緊急時治療管理単位数計").ToString
                 End If
-                If IsDBNull(mydatatableM(0).Item("緊急時治療管理単位数").ToString) = False Then
+                If IsDBNull(mydatatableM(0).Item("緊急時治療管理単位数")) = False Then
                     ' A zero unit count is left blank instead of printing 0, and the value goes
                     ' into one cell whole.
                     .Cells(32 + (61 * (i - 1)), 54) = IIf(mydatatableM(0).Item("緊急時治療管理単位数").ToString = 0, "", mydatatableM(0).Item("緊急時治療管理単位数").ToString)
                 End If
-                If IsDBNull(mydatatableM(0).Item("緊急時治療管理日").ToString) = False Then
+                If IsDBNull(mydatatableM(0).Item("緊急時治療管理日")) = False Then
                     ' The day count takes two boxes: tens only when the value has two digits, and
                     ' a zero leaves the units box blank.
                     .Cells(32 + (61 * (i - 1)), 72) = IIf(Len(mydatatableM(0).Item("緊急時治療管理日").ToString) = 2, Left(mydatatableM(0).Item("緊急時治療管理日").ToString, 1), "")
@@ -351,7 +351,7 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
             Next
 
             For i = 1 To 3 Step 1
-                If IsDBNull(mydatatableM(0).Item("保険分単位数合計").ToString) = False Then
+                If IsDBNull(mydatatableM(0).Item("保険分単位数合計")) = False Then
                     ' The insured unit total uses the five-box layout of the per-line units at row
                     ' 45, and a zero leaves all boxes blank.
                     .Cells(45 + (61 * (i - 1)), 68) = IIf(Len(mydatatableM(0).Item("保険分単位数合計").ToString) = 5, Left(mydatatableM(0).Item("保険分単位数合計").ToString, 1), "")
