@@ -57,6 +57,7 @@ Partial Module 帳票サービス提供証明書6複数公費2作成
 
         'SQL文を実行し、取得したデータをデータセットに格納
         myOleDbDataAdapter.Fill(mydatatable)
+        myOleDbConnection.Close()
 
         ' Every field below reads row 0. An empty result throws at the first access, and any rows
         ' after the first are ignored.
@@ -558,7 +559,6 @@ Partial Module 帳票サービス提供証明書6複数公費2作成
             XlsApp.ActiveWorkbook.Close(True)
         End If
         XlsApp.DisplayAlerts = True
-        myOleDbConnection.Close()
         Finally
             XlsApp.DisplayAlerts = False
             XlsApp.Quit()
