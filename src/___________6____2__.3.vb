@@ -88,6 +88,7 @@ Partial Module 帳票サービス提供証明書6複数公費2作成
         ' Everything below reads only the first returned row. If no row matches, the first
         ' dataTable1(0) access throws and nothing is saved.
         objCmd.Fill(dataTable1)
+        objCN.Close()
 
         '緊急時傷病名1から緊急時傷病名3
         With xlSheet
@@ -408,7 +409,6 @@ Partial Module 帳票サービス提供証明書6複数公費2作成
         ' Alerts are restored only after the save and close, so the overwrite above is never
         ' interrupted by a prompt.
         xlApp.DisplayAlerts = True
-        objCN.Close()
         Finally
             xlApp.DisplayAlerts = False
             xlApp.Quit()
