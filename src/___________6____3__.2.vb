@@ -74,6 +74,7 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
 
         'SQL文の実行と返されたレコードの取得
         da.Fill(tbl)
+        cn.Close()
 
         '明細
         With wsj
@@ -452,7 +453,6 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
             app.ActiveWorkbook.Close(True)
         End If
         app.DisplayAlerts = True
-        cn.Close()
         Finally
             app.DisplayAlerts = False
             app.Quit()
