@@ -59,6 +59,7 @@ Partial Module 帳票サービス提供証明書7複数公費2作成
         ' Every field below reads row 0 of this result. The code assumes the query returns at
         ' least one row, and any further rows are ignored.
         da.Fill(dt)
+        cn.Close()
 
         With ExcelSheet
             For i = 1 To 2
@@ -361,7 +362,6 @@ Partial Module 帳票サービス提供証明書7複数公費2作成
         End If
         ' Restores prompts for this Excel instance after the save.
         ExcelApp.DisplayAlerts = True
-        cn.Close()
         Finally
             ExcelApp.DisplayAlerts = False
             ExcelApp.Quit()
