@@ -92,6 +92,7 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
         ' Every write below reads dt(0) only. With no matching row the first dt(0) throws before
         ' anything is saved, and any further rows are ignored.
         da.Fill(dt)
+        cn.Close()
 
         With xlsSheet3
 
@@ -510,7 +511,6 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
         'Excel の警告メッセージを表示する
 
         ObjExcel.DisplayAlerts = True
-        cn.Close()
         Finally
             ObjExcel.DisplayAlerts = False
             ObjExcel.Quit()
