@@ -15,7 +15,7 @@ Public Class 証明書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("証明四郎", "証明公費", "証明老健", "証明特養", "証明居宅", "証明訪介", "証明訪看", "証明三公", "証明短生", "証明短病", "証明療養", "証明特公", "証明老公",
-                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二", "証明予三", "証明五二", "証明予老", "証明短公", "証明予短公", "証明七公", "証明七三", "b予老三", "h訪看三", "i短老三", "証明老緊", "j訪看二", "k予リ二", "証明予短三", "証明療二")
+                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二", "証明予三", "証明五二", "証明予老", "証明短公", "証明予短公", "証明七公", "証明七三", "b予老三", "h訪看三", "i短老三", "証明老緊", "j訪看二", "k予リ二", "証明予短三", "証明療二", "k短病三")
     End Sub
 
     Private Shared Sub 証明書を作る()
@@ -580,6 +580,18 @@ Public Class 証明書Tests
                 Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書18", "証明老緊"))
                 ' 処置 120 × 公費日数の割合 1 is the 公費分 特定治療 total: one digit per box on row 45 (the whole number went into each box)
                 Assert.Equal("120", 枠(ws, "CR45", "CV45", "CZ45", "DD45", "DH45"))
+            End Sub)
+    End Sub
+    <Fact>
+    Public Sub 公費三つの短期入所療養介護_医療施設等_の証明書は三枚とも頁番号まで書く()
+        Run(Sub()
+                利用者を登録("k短病三", "介護", "短期入所療養介護(医療施設等)", 3)
+                サービスを入力("231111", 7)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書7複数公費1", "k短病三"))
+                ' 様式第五5, the last of the five steps, numbers the three copies (rows 62, 124, 186)
+                Assert.Equal("123", 枠(ws, "DZ62", "DZ124", "DZ186"))
+                Assert.Contains(Messages, Function(m) m.Contains("「サービス提供証明書」を作成しました。"))
             End Sub)
     End Sub
 End Class
