@@ -15,7 +15,7 @@ Public Class 証明書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("証明四郎", "証明公費", "証明老健", "証明特養", "証明居宅", "証明訪介", "証明訪看", "証明三公", "証明短生", "証明短病", "証明療養", "証明特公", "証明老公",
-                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二", "証明予三", "証明五二", "証明予老", "証明短公", "証明予短公", "証明七公", "証明七三", "b予老三", "h訪看三", "i短老三", "証明老緊")
+                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二", "証明予三", "証明五二", "証明予老", "証明短公", "証明予短公", "証明七公", "証明七三", "b予老三", "h訪看三", "i短老三", "証明老緊", "j訪看二", "k予リ二", "証明予短三", "証明療二", "k短病三")
     End Sub
 
     Private Shared Sub 証明書を作る()
@@ -160,6 +160,31 @@ Public Class 証明書Tests
             End Sub)
     End Sub
     <Fact>
+    Public Sub 公費二つの訪問看護の証明書は二枚とも生年月日が入る()
+        Run(Sub()
+                ' S10.05.20 on row 13 of each copy (it went to rows 77 and 141)
+                利用者を登録("j訪看二", "介護", "訪問看護", 2)
+                サービスを入力("131111", 7)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書1複数公費", "j訪看二"))
+                For Each r In {13, 77}
+                    Assert.Equal("100520", 枠(ws, "U" & r, "X" & r, "AD" & r, "AG" & r, "AM" & r, "AP" & r))
+                Next
+            End Sub)
+    End Sub
+    <Fact>
+    Public Sub 公費二つの介護予防の証明書は写しごとにその公費の負担者番号が入る()
+        Run(Sub()
+                ' copy 1 公費1's 51136018, copy 2 (62 rows down) 公費2's 12131010 (both copies had 公費2's)
+                利用者を登録("k予リ二", "予防", "介護予防通所リハビリテーション", 2)
+                サービスを入力("661111", 1)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書2複数公費", "k予リ二"))
+                Dim 負担者番号 = Function(r As Integer) 枠(ws, "X" & r, "AC" & r, "AH" & r, "AM" & r, "AR" & r, "AW" & r, "BB" & r, "BG" & r)
+                Assert.Equal({"51136018", "12131010"}, {負担者番号(3), 負担者番号(65)})
+            End Sub)
+    End Sub
+    <Fact>
     Public Sub 短期入所生活介護の証明書に入所日と請求額が入る()
         Run(Sub()
                 利用者を登録("証明短生", "介護", "短期入所生活介護", 0)
@@ -183,6 +208,17 @@ Public Class 証明書Tests
                 ' 3210 units, 公費 too; the 公費 claims Int(35631 × 0.1)
                 Assert.Equal("3210", 枠(ws, "BC38", "BH38", "BM38", "BR38", "BW38", "CB38"))
                 Assert.Equal("3563", 枠(ws, "BC41", "BH41", "BM41", "BR41", "BW41", "CB41"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費三つの介護予防短期入所生活介護の証明書は公費1の給付率が入る()
+        Run(Sub()
+                利用者を登録("証明予短三", "予防", "介護予防短期入所生活介護", 3)
+                サービスを入力("241111", 2)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書4複数公費1", "証明予短三"))
+                Assert.Equal("100", 枠(ws, "BC40", "BH40", "BM40"))
             End Sub)
     End Sub
 
@@ -279,6 +315,19 @@ Public Class 証明書Tests
                 Assert.Equal("療養施設1", 枠(ws, "F23"))
                 Assert.Equal("4487", 枠(ws, "AI43", "AN43", "AS43", "AX43"))
                 Assert.Equal("44017", 枠(ws, "AD46", "AI46", "AN46", "AS46", "AX46"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費二つの介護老人療養施設の証明書は公費1の受給者番号がなくても二枚目に公費2の受給者番号が入る()
+        Run(Sub()
+                利用者を登録("証明療二", "介護", "介護老人療養施設", 2)
+                サービスを入力("531111", 7)
+                Global.VALLATO.My.MyProject.Forms.利用者登録.txt公費1受給者番号.Text = ""
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書19複数公費", "証明療二"))
+                ' the second copy (58 rows down) is 公費2's: its 受給者番号 on row 62
+                Assert.Equal("7654321", 枠(ws, "X62", "AC62", "AH62", "AM62", "AR62", "AW62", "BB62"))
             End Sub)
     End Sub
 
@@ -531,6 +580,18 @@ Public Class 証明書Tests
                 Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書18", "証明老緊"))
                 ' 処置 120 × 公費日数の割合 1 is the 公費分 特定治療 total: one digit per box on row 45 (the whole number went into each box)
                 Assert.Equal("120", 枠(ws, "CR45", "CV45", "CZ45", "DD45", "DH45"))
+            End Sub)
+    End Sub
+    <Fact>
+    Public Sub 公費三つの短期入所療養介護_医療施設等_の証明書は三枚とも頁番号まで書く()
+        Run(Sub()
+                利用者を登録("k短病三", "介護", "短期入所療養介護(医療施設等)", 3)
+                サービスを入力("231111", 7)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書7複数公費1", "k短病三"))
+                ' 様式第五5, the last of the five steps, numbers the three copies (rows 62, 124, 186)
+                Assert.Equal("123", 枠(ws, "DZ62", "DZ124", "DZ186"))
+                Assert.Contains(Messages, Function(m) m.Contains("「サービス提供証明書」を作成しました。"))
             End Sub)
     End Sub
 End Class
