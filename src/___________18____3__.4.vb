@@ -392,7 +392,6 @@ Module 帳票サービス提供証明書18複数公費3作成
             oAppWord.ActiveWorkbook.Close(SaveChanges:=True)
         End If
         oAppWord.DisplayAlerts = True
-        cnOLEDB.Close()
         Finally
             oAppWord.DisplayAlerts = False
             oAppWord.Quit()

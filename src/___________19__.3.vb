@@ -274,7 +274,6 @@ Partial Module 帳票サービス提供証明書19作成
 
         ' Alerts are turned back on so that later use of this Excel instance prompts as usual.
         xlApp.DisplayAlerts = True
-        cn.Close()
         Finally
             xlApp.DisplayAlerts = False
             xlApp.Quit()

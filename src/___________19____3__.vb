@@ -327,7 +327,6 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
         End If
         ' Restores alerts for this Excel instance once the save and close are done.
         xlsApp.DisplayAlerts = True
-        cnAccess.Close()
         Finally
             xlsApp.DisplayAlerts = False
             xlsApp.Quit()

@@ -315,7 +315,6 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
         End If
 
         appXls.DisplayAlerts = True
-        cnt.Close()
         Finally
             appXls.DisplayAlerts = False
             appXls.Quit()

@@ -344,7 +344,6 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
             xlApp.ActiveWorkbook.Close(True)
         End If
         xlApp.DisplayAlerts = True
-        cn1.Close()
         Finally
             xlApp.DisplayAlerts = False
             xlApp.Quit()

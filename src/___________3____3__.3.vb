@@ -517,7 +517,6 @@ Partial Module 帳票サービス提供証明書3複数公費3作成
             ap.ActiveWorkbook.Close(True)
         End If
         ap.DisplayAlerts = True
-        conn.Close()
         Finally
             ap.DisplayAlerts = False
             ap.Quit()

@@ -372,7 +372,6 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
             ExcelApl.ActiveWorkbook.Close(True)
         End If
         ExcelApl.DisplayAlerts = True
-        cn.Close()
         Finally
             ExcelApl.DisplayAlerts = False
             ExcelApl.Quit()

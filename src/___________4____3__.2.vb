@@ -327,7 +327,6 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
 
             '上書き確認のメッセージを表示する
             oExcel.DisplayAlerts = True
-            cn.Close()
             Finally
                 oExcel.DisplayAlerts = False
                 oExcel.Quit()

@@ -438,7 +438,6 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
 
         ' Alerts are turned back on for this Excel instance.
         xlApp.DisplayAlerts = True
-        objCon.Close()
         Finally
             xlApp.DisplayAlerts = False
             xlApp.Quit()

@@ -432,7 +432,6 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
         End If
 
         excelApp.DisplayAlerts = True
-        con.Close()
         Finally
             excelApp.DisplayAlerts = False
             excelApp.Quit()

@@ -855,7 +855,6 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
             app.ActiveWorkbook.Close(True)
         End If
         app.DisplayAlerts = True
-        cnn.Close()
         Finally
             app.DisplayAlerts = False
             app.Quit()

@@ -409,7 +409,6 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
             Excel1.ActiveWorkbook.Close(True)
         End If
         Excel1.DisplayAlerts = True
-        swData.Close()
         Finally
             Excel1.DisplayAlerts = False
             Excel1.Quit()

@@ -368,7 +368,6 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
             EX_Sheet.ActiveWorkbook.Close(True)
         End If
         EX_Sheet.DisplayAlerts = True
-        CN1.Close()
         Finally
             EX_Sheet.DisplayAlerts = False
             EX_Sheet.Quit()

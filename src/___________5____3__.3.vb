@@ -423,7 +423,6 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
         End If
         ' Alerts are turned back on, so prompts return for any later use of this Excel instance.
         objXL.DisplayAlerts = True
-        cnCon.Close()
         Finally
             objXL.DisplayAlerts = False
             objXL.Quit()

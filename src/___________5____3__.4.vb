@@ -548,7 +548,6 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
         End If
 
         oXls.DisplayAlerts = True
-        cn.Close()
         Finally
             oXls.DisplayAlerts = False
             oXls.Quit()

@@ -298,7 +298,6 @@ Module 帳票サービス提供証明書5複数公費3作成
 
         End If
         sWORLD.DisplayAlerts = True
-        cnn.Close()
         Finally
             sWORLD.DisplayAlerts = False
             sWORLD.Quit()

@@ -497,7 +497,6 @@ Module 帳票サービス提供証明書7複数公費3作成
             APP1.ActiveWorkbook.Close(True)
         End If
         APP1.DisplayAlerts = True
-        cnn.Close()
         Finally
             APP1.DisplayAlerts = False
             APP1.Quit()

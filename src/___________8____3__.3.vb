@@ -332,7 +332,6 @@ Module 帳票サービス提供証明書8複数公費3作成
             oExcel.ActiveWorkbook.Close(True)
         End If
         oExcel.DisplayAlerts = True
-        cn.Close()
         Finally
             oExcel.DisplayAlerts = False
             oExcel.Quit()
