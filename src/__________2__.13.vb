@@ -269,12 +269,12 @@ Partial Module 帳票様式第二複数公費2作成
         If Cn IsNot Nothing Then Cn.Dispose()
 
         'オブジェクト変数の解放
-        If objWorkSheet IsNot Nothing Then MRComObject(Of Microsoft.Office.Interop.Excel.Worksheet)(objWorkSheet, False)
+        MRComObject(Of Microsoft.Office.Interop.Excel.Worksheet)(objWorkSheet, False)
         ' References are released from the innermost object outward: worksheet, then sheets, then
         ' workbook, then workbooks. Each is let go only after the object that came from it.
-        If objWorkSheets IsNot Nothing Then MRComObject(Of Microsoft.Office.Interop.Excel.Sheets)(objWorkSheets, False)
-        If objWorkBook IsNot Nothing Then MRComObject(Of Microsoft.Office.Interop.Excel.Workbook)(objWorkBook, False)
-        If objWorkBooks IsNot Nothing Then MRComObject(Of Microsoft.Office.Interop.Excel.Workbooks)(objWorkBooks, False)
+        MRComObject(Of Microsoft.Office.Interop.Excel.Sheets)(objWorkSheets, False)
+        MRComObject(Of Microsoft.Office.Interop.Excel.Workbook)(objWorkBook, False)
+        MRComObject(Of Microsoft.Office.Interop.Excel.Workbooks)(objWorkBooks, False)
         ' Quit is called while the Application reference is still held, and that reference is
         ' released last.
         objXLAPP.Quit()

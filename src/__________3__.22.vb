@@ -542,10 +542,10 @@ Partial Module 帳票様式第八複数公費3作成
         Finally
         ' The worksheet, Sheets, workbook and Workbooks go through MRComObject before Quit, and
         ' the application object goes last.
-        If oWS IsNot Nothing Then MRComObject(oWS, False)
-        If oSheets IsNot Nothing Then MRComObject(oSheets, False)
-        If oWB IsNot Nothing Then MRComObject(oWB, False)
-        If oBooks IsNot Nothing Then MRComObject(oBooks, False)
+        MRComObject(oWS, False)
+        MRComObject(oSheets, False)
+        MRComObject(oWB, False)
+        MRComObject(oBooks, False)
         xlApp.DisplayAlerts = False
         xlApp.Quit()
         MRComObject(xlApp, False)

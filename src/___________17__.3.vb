@@ -588,10 +588,10 @@ Partial Module 帳票サービス提供証明書17作成
 
         ' The COM objects taken above are handed to MRComObject: worksheet first, then the sheets
         ' collection, workbook and workbooks. The application object comes last, after Quit.
-        If mySheet IsNot Nothing Then MRComObject(mySheet, False)
-        If mySheets IsNot Nothing Then MRComObject(mySheets, False)
-        If BOOK IsNot Nothing Then MRComObject(BOOK, False)
-        If BOOKS IsNot Nothing Then MRComObject(BOOKS, False)
+        MRComObject(mySheet, False)
+        MRComObject(mySheets, False)
+        MRComObject(BOOK, False)
+        MRComObject(BOOKS, False)
         'データベース閉じる
         If CN IsNot Nothing Then CN.Close()
         'エクセルを終了

@@ -788,10 +788,10 @@ Partial Module 帳票サービス提供証明書17作成
 
         Finally
             If con IsNot Nothing Then con.Close()
-            If xlSheet IsNot Nothing Then MRComObject(xlSheet, False)
-            If xlSheets IsNot Nothing Then MRComObject(xlSheets, False)
-            If xlBook IsNot Nothing Then MRComObject(xlBook, False)
-            If xlBooks IsNot Nothing Then MRComObject(xlBooks, False)
+            MRComObject(xlSheet, False)
+            MRComObject(xlSheets, False)
+            MRComObject(xlBook, False)
+            MRComObject(xlBooks, False)
             If xlApp IsNot Nothing Then
                 xlApp.DisplayAlerts = False
                 xlApp.Quit()

@@ -554,10 +554,10 @@ Partial Module 帳票サービス提供証明書19複数公費3作成
         Finally
         ' The sheet, the sheets collection, the book and the books collection go to MRComObject
         ' innermost first, before Quit. The application object goes last, after Quit.
-        If ExcelSheet1 IsNot Nothing Then MRComObject(ExcelSheet1, False)
-        If ExcelSheets IsNot Nothing Then MRComObject(ExcelSheets, False)
-        If ExcelBook IsNot Nothing Then MRComObject(ExcelBook, False)
-        If ExcelBooks IsNot Nothing Then MRComObject(ExcelBooks, False)
+        MRComObject(ExcelSheet1, False)
+        MRComObject(ExcelSheets, False)
+        MRComObject(ExcelBook, False)
+        MRComObject(ExcelBooks, False)
 
         ExcelApp.DisplayAlerts = False
         ExcelApp.Quit()

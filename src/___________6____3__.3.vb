@@ -444,12 +444,12 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
         Finally
         If DB_介護保険 IsNot Nothing Then DB_介護保険.Close()
         'excelの処理
-        If xlSheet01 IsNot Nothing Then MRComObject(xlSheet01, False)
+        MRComObject(xlSheet01, False)
         ' References are released from the innermost object outward, and the application itself
         ' only after Quit.
-        If xlSheets IsNot Nothing Then MRComObject(xlSheets, False)
-        If xlBook IsNot Nothing Then MRComObject(xlBook, False)
-        If xlBooks IsNot Nothing Then MRComObject(xlBooks, False)
+        MRComObject(xlSheets, False)
+        MRComObject(xlBook, False)
+        MRComObject(xlBooks, False)
 
         xlApp.Quit()
         MRComObject(xlApp, False)

@@ -573,9 +573,9 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
         If cn IsNot Nothing Then cn.Dispose()
         ' References are released in this order: sheet, sheets, book, books. The application is
         ' released last, after Quit.
-        If xlSheet1 IsNot Nothing Then MRComObject(xlSheet1, False)
-        If xlSheets IsNot Nothing Then MRComObject(xlSheets, False)
-        If xlBook IsNot Nothing Then MRComObject(xlBook, False)
+        MRComObject(xlSheet1, False)
+        MRComObject(xlSheets, False)
+        MRComObject(xlBook, False)
         MRComObject(xlBooks, False)
         ' Quit runs before the application reference is released, so no other reference to Excel
         ' is still held when it closes.

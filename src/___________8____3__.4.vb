@@ -547,10 +547,10 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
 
         ' Objects are handed over from the innermost outward. Quit must come before the
         ' application object is passed, because Quit still needs that reference.
-        If xlWorkSheet IsNot Nothing Then MRComObject(xlWorkSheet, False)
-        If xlWorkSheets IsNot Nothing Then MRComObject(xlWorkSheets, False)
-        If xlWork IsNot Nothing Then MRComObject(xlWork, False)
-        If xlWorkBooks IsNot Nothing Then MRComObject(xlWorkBooks, False)
+        MRComObject(xlWorkSheet, False)
+        MRComObject(xlWorkSheets, False)
+        MRComObject(xlWork, False)
+        MRComObject(xlWorkBooks, False)
         oApp.Quit()
         MRComObject(oApp, False)
         End Try
