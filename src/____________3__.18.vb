@@ -69,7 +69,7 @@ Partial Module 帳票様式第四の二複数公費3作成
             ' rows 57–59 and the row passed as xlExcel8, k = 2 adds 64, and k = 3 adds 128.
             For k = 1 To 3
 
-                If Not IsDBNull(dt(0)("保険分1").ToString()) Then
+                If Not IsDBNull(dt(0)("保険分1")) Then
                     ' The six digit cells sit three columns apart, from 91 to 106, and the amount
                     ' is right-aligned into them. For example, "12345" (length 5) leaves column 91
                     ' blank and puts 1, 2, 3, 4, 5 into columns 94, 97, 100, 103 and 106. A value
@@ -83,7 +83,7 @@ Partial Module 帳票様式第四の二複数公費3作成
                     ' amount leaves the whole row empty instead of showing a lone 0.
                     .Cells(xlExcel8 + 64 * (k - 1), 106) = IIf(dt(0)("保険分1").ToString() = 0, "", Right(dt(0)("保険分1").ToString(), 1))
                 End If
-                If Not IsDBNull(dt(0)("保険分2").ToString()) Then
+                If Not IsDBNull(dt(0)("保険分2")) Then
                     .Cells(57 + 64 * (k - 1), 91) = IIf(Len(dt(0)("保険分2").ToString()) = 6, Left(dt(0)("保険分2").ToString(), 1), "")
                     .Cells(57 + 64 * (k - 1), 94) = IIf(Len(dt(0)("保険分2").ToString()) = 6, Mid(dt(0)("保険分2").ToString(), 2, 1), IIf(Len(dt(0)("保険分2").ToString()) = 5, Left(dt(0)("保険分2").ToString(), 1), ""))
                     .Cells(57 + 64 * (k - 1), 97) = IIf(Len(dt(0)("保険分2").ToString()) = 6, Mid(dt(0)("保険分2").ToString(), 3, 1), IIf(Len(dt(0)("保険分2").ToString()) = 5, Mid(dt(0)("保険分2").ToString(), 2, 1), IIf(Len(dt(0)("保険分2").ToString()) = 4, Left(dt(0)("保険分2").ToString(), 1), "")))
@@ -92,7 +92,7 @@ Partial Module 帳票様式第四の二複数公費3作成
                     .Cells(57 + 64 * (k - 1), 106) = IIf(dt(0)("保険分2").ToString() = 0, "", Right(dt(0)("保険分2").ToString(), 1))
 
                 End If
-                If Not IsDBNull(dt(0)("保険分3").ToString()) Then
+                If Not IsDBNull(dt(0)("保険分3")) Then
                     .Cells(58 + 64 * (k - 1), 91) = IIf(Len(dt(0)("保険分3").ToString()) = 6, Left(dt(0)("保険分3").ToString(), 1), "")
                     .Cells(58 + 64 * (k - 1), 94) = IIf(Len(dt(0)("保険分3").ToString()) = 6, Mid(dt(0)("保険分3").ToString(), 2, 1), IIf(Len(dt(0)("保険分3").ToString()) = 5, Left(dt(0)("保険分3").ToString(), 1), ""))
                     .Cells(58 + 64 * (k - 1), 97) = IIf(Len(dt(0)("保険分3").ToString()) = 6, Mid(dt(0)("保険分3").ToString(), 3, 1), IIf(Len(dt(0)("保険分3").ToString()) = 5, Mid(dt(0)("保険分3").ToString(), 2, 1), IIf(Len(dt(0)("保険分3").ToString()) = 4, Left(dt(0)("保険分3").ToString(), 1), "")))
@@ -100,7 +100,7 @@ Partial Module 帳票様式第四の二複数公費3作成
                     .Cells(58 + 64 * (k - 1), 103) = IIf(Len(dt(0)("保険分3").ToString()) = 6, Mid(dt(0)("保険分3").ToString(), 5, 1), IIf(Len(dt(0)("保険分3").ToString()) = 5, Mid(dt(0)("保険分3").ToString(), 4, 1), IIf(Len(dt(0)("保険分3").ToString()) = 4, Mid(dt(0)("保険分3").ToString(), 3, 1), IIf(Len(dt(0)("保険分3").ToString()) = 3, Mid(dt(0)("保険分3").ToString(), 2, 1), IIf(Len(dt(0)("保険分3").ToString()) = 2, Left(dt(0)("保険分3").ToString(), 1), "")))))
                     .Cells(58 + 64 * (k - 1), 106) = IIf(dt(0)("保険分3").ToString() = 0, "", Right(dt(0)("保険分3").ToString(), 1))
                 End If
-                If Not IsDBNull(dt(0)("保険分4").ToString()) Then
+                If Not IsDBNull(dt(0)("保険分4")) Then
                     .Cells(59 + 64 * (k - 1), 91) = IIf(Len(dt(0)("保険分4").ToString()) = 6, Left(dt(0)("保険分4").ToString(), 1), "")
                     .Cells(59 + 64 * (k - 1), 94) = IIf(Len(dt(0)("保険分4").ToString()) = 6, Mid(dt(0)("保険分4").ToString(), 2, 1), IIf(Len(dt(0)("保険分4").ToString()) = 5, Left(dt(0)("保険分4").ToString(), 1), ""))
                     .Cells(59 + 64 * (k - 1), 97) = IIf(Len(dt(0)("保険分4").ToString()) = 6, Mid(dt(0)("保険分4").ToString(), 3, 1), IIf(Len(dt(0)("保険分4").ToString()) = 5, Mid(dt(0)("保険分4").ToString(), 2, 1), IIf(Len(dt(0)("保険分4").ToString()) = 4, Left(dt(0)("保険分4").ToString(), 1), "")))
@@ -113,7 +113,7 @@ Partial Module 帳票様式第四の二複数公費3作成
                 ' This blanks all six cells when the amount's first character is "0", covering a
                 ' stored 0 after the digit writes above. It has to run after those writes to
                 ' override them.
-                If Left(dt(0)("保険分1").ToString(), 1) = 0 Then
+                If Not IsDBNull(dt(0)("保険分1")) AndAlso Left(dt(0)("保険分1").ToString(), 1) = 0 Then
                     .Cells(xlExcel8 + 64 * (k - 1), 91) = ""
                     .Cells(xlExcel8 + 64 * (k - 1), 94) = ""
                     .Cells(xlExcel8 + 64 * (k - 1), 97) = ""
@@ -121,7 +121,7 @@ Partial Module 帳票様式第四の二複数公費3作成
                     .Cells(xlExcel8 + 64 * (k - 1), 103) = ""
                     .Cells(xlExcel8 + 64 * (k - 1), 106) = ""
                 End If
-                If Left(dt(0)("保険分2").ToString(), 1) = 0 Then
+                If Not IsDBNull(dt(0)("保険分2")) AndAlso Left(dt(0)("保険分2").ToString(), 1) = 0 Then
                     .Cells(57 + 64 * (k - 1), 91) = ""
                     .Cells(57 + 64 * (k - 1), 94) = ""
                     .Cells(57 + 64 * (k - 1), 97) = ""
@@ -129,7 +129,7 @@ Partial Module 帳票様式第四の二複数公費3作成
                     .Cells(57 + 64 * (k - 1), 103) = ""
                     .Cells(57 + 64 * (k - 1), 106) = ""
                 End If
-                If Left(dt(0)("保険分3").ToString(), 1) = 0 Then
+                If Not IsDBNull(dt(0)("保険分3")) AndAlso Left(dt(0)("保険分3").ToString(), 1) = 0 Then
                     .Cells(58 + 64 * (k - 1), 91) = ""
                     .Cells(58 + 64 * (k - 1), 94) = ""
                     .Cells(58 + 64 * (k - 1), 97) = ""
@@ -137,7 +137,7 @@ Partial Module 帳票様式第四の二複数公費3作成
                     .Cells(58 + 64 * (k - 1), 103) = ""
                     .Cells(58 + 64 * (k - 1), 106) = ""
                 End If
-                If Left(dt(0)("保険分4").ToString(), 1) = 0 Then
+                If Not IsDBNull(dt(0)("保険分4")) AndAlso Left(dt(0)("保険分4").ToString(), 1) = 0 Then
                     .Cells(59 + 64 * (k - 1), 91) = ""
                     .Cells(59 + 64 * (k - 1), 94) = ""
                     .Cells(59 + 64 * (k - 1), 97) = ""
@@ -152,7 +152,7 @@ Partial Module 帳票様式第四の二複数公費3作成
             ' run from 115 to 140.
             For i = 1 To 3
 
-                If Not IsDBNull(dt(0)("保険分特定治療給付単位数").ToString()) Then
+                If Not IsDBNull(dt(0)("保険分特定治療給付単位数")) Then
                     ' This uses the same right-aligned six-digit split as the 保険分 rows, with a
                     ' five-column step. For example, "250" puts 2, 5, 0 into columns 100, 105 and
                     ' 110.
@@ -167,7 +167,7 @@ Partial Module 帳票様式第四の二複数公費3作成
 
                 End If
 
-                If Not IsDBNull(dt(0)("保険分特定治療給付率").ToString()) Then
+                If Not IsDBNull(dt(0)("保険分特定治療給付率")) Then
                     ' The rate is split across three cells. For 100 they get 1, 0, 0; for 90 they
                     ' get blank, 9, 0. The comparisons treat the text as a number, so the stored
                     ' value must be numeric text.
@@ -177,7 +177,7 @@ Partial Module 帳票様式第四の二複数公費3作成
                     .Cells(51 + 64 * (i - 1), 90) = IIf(dt(0)("保険分特定治療給付率").ToString() < 100, Left(dt(0)("保険分特定治療給付率").ToString(), 1), 0)
                     .Cells(51 + 64 * (i - 1), 95) = Right(dt(0)("保険分特定治療給付率").ToString(), 1)
                 End If
-                If Not IsDBNull(dt(0)("保険分特定治療請求額").ToString()) Then
+                If Not IsDBNull(dt(0)("保険分特定治療請求額")) Then
                     .Cells(52 + 64 * (i - 1), 85) = IIf(Len(dt(0)("保険分特定治療請求額").ToString()) = 6, Left(dt(0)("保険分特定治療請求額").ToString(), 1), "")
                     .Cells(52 + 64 * (i - 1), 90) = IIf(Len(dt(0)("保険分特定治療請求額").ToString()) = 6, Mid(dt(0)("保険分特定治療請求額").ToString(), 2, 1), IIf(Len(dt(0)("保険分特定治療請求額").ToString()) = 5, Left(dt(0)("保険分特定治療請求額").ToString(), 1), ""))
                     .Cells(52 + 64 * (i - 1), 95) = IIf(Len(dt(0)("保険分特定治療請求額").ToString()) = 6, Mid(dt(0)("保険分特定治療請求額").ToString(), 3, 1), IIf(Len(dt(0)("保険分特定治療請求額").ToString()) = 5, Mid(dt(0)("保険分特定治療請求額").ToString(), 2, 1), IIf(Len(dt(0)("保険分特定治療請求額").ToString()) = 4, Left(dt(0)("保険分特定治療請求額").ToString(), 1), "")))
@@ -185,7 +185,7 @@ Partial Module 帳票様式第四の二複数公費3作成
                     .Cells(52 + 64 * (i - 1), 105) = IIf(Len(dt(0)("保険分特定治療請求額").ToString()) = 6, Mid(dt(0)("保険分特定治療請求額").ToString(), 5, 1), IIf(Len(dt(0)("保険分特定治療請求額").ToString()) = 5, Mid(dt(0)("保険分特定治療請求額").ToString(), 4, 1), IIf(Len(dt(0)("保険分特定治療請求額").ToString()) = 4, Mid(dt(0)("保険分特定治療請求額").ToString(), 3, 1), IIf(Len(dt(0)("保険分特定治療請求額").ToString()) = 3, Mid(dt(0)("保険分特定治療請求額").ToString(), 2, 1), IIf(Len(dt(0)("保険分特定治療請求額").ToString()) = 2, Left(dt(0)("保険分特定治療請求額").ToString(), 1), "")))))
                     .Cells(52 + 64 * (i - 1), 110) = Right(dt(0)("保険分特定治療請求額").ToString(), 1)
                 End If
-                If Not IsDBNull(dt(0)("保険分特定治療利用者負担額").ToString()) Then
+                If Not IsDBNull(dt(0)("保険分特定治療利用者負担額")) Then
                     .Cells(53 + 64 * (i - 1), 85) = IIf(Len(dt(0)("保険分特定治療利用者負担額").ToString()) = 6, Left(dt(0)("保険分特定治療利用者負担額").ToString(), 1), "")
                     .Cells(53 + 64 * (i - 1), 90) = IIf(Len(dt(0)("保険分特定治療利用者負担額").ToString()) = 6, Mid(dt(0)("保険分特定治療利用者負担額").ToString(), 2, 1), IIf(Len(dt(0)("保険分特定治療利用者負担額").ToString()) = 5, Left(dt(0)("保険分特定治療利用者負担額").ToString(), 1), ""))
                     .Cells(53 + 64 * (i - 1), 95) = IIf(Len(dt(0)("保険分特定治療利用者負担額").ToString()) = 6, Mid(dt(0)("保険分特定治療利用者負担額").ToString(), 3, 1), IIf(Len(dt(0)("保険分特定治療利用者負担額").ToString()) = 5, Mid(dt(0)("保険分特定治療利用者負担額").ToString(), 2, 1), IIf(Len(dt(0)("保険分特定治療利用者負担額").ToString()) = 4, Left(dt(0)("保険分特定治療利用者負担額").ToString(), 1), "")))
@@ -196,7 +196,7 @@ Partial Module 帳票様式第四の二複数公費3作成
 
                 ' The 公費分 unit count is written inside the same loop as the 保険分 special-treatment
                 ' values. Its rate, claim and burden amounts follow in the next loop.
-                If Not IsDBNull(dt(0)("公費分特定治療給付単位数").ToString()) Then
+                If Not IsDBNull(dt(0)("公費分特定治療給付単位数")) Then
                     .Cells(49 + 64 * (i - 1), 115) = IIf(Len(dt(0)("公費分特定治療給付単位数").ToString()) = 6, Left(dt(0)("公費分特定治療給付単位数").ToString(), 1), "")
                     .Cells(49 + 64 * (i - 1), 120) = IIf(Len(dt(0)("公費分特定治療給付単位数").ToString()) = 6, Mid(dt(0)("公費分特定治療給付単位数").ToString(), 2, 1), IIf(Len(dt(0)("公費分特定治療給付単位数").ToString()) = 5, Left(dt(0)("公費分特定治療給付単位数").ToString(), 1), ""))
                     .Cells(49 + 64 * (i - 1), 125) = IIf(Len(dt(0)("公費分特定治療給付単位数").ToString()) = 6, Mid(dt(0)("公費分特定治療給付単位数").ToString(), 3, 1), IIf(Len(dt(0)("公費分特定治療給付単位数").ToString()) = 5, Mid(dt(0)("公費分特定治療給付単位数").ToString(), 2, 1), IIf(Len(dt(0)("公費分特定治療給付単位数").ToString()) = 4, Left(dt(0)("公費分特定治療給付単位数").ToString(), 1), "")))
@@ -211,14 +211,14 @@ Partial Module 帳票様式第四の二複数公費3作成
             ' above. The separate counter changes nothing in the layout.
             For j = 1 To 3
 
-                If Not IsDBNull(dt(0)("公費分特定治療給付率").ToString()) Then
+                If Not IsDBNull(dt(0)("公費分特定治療給付率")) Then
                     ' This follows the same three-cell rate layout as the 保険分 rate, moved to
                     ' columns 115, 120 and 125.
                     .Cells(51 + 64 * (j - 1), 115) = IIf(dt(0)("公費分特定治療給付率").ToString() = 100, 1, "")
                     .Cells(51 + 64 * (j - 1), 120) = IIf(dt(0)("公費分特定治療給付率").ToString() < 100, Left(dt(0)("公費分特定治療給付率").ToString(), 1), 0)
                     .Cells(51 + 64 * (j - 1), 125) = Right(dt(0)("公費分特定治療給付率").ToString(), 1)
                 End If
-                If Not IsDBNull(dt(0)("公費分特定治療請求額").ToString()) Then
+                If Not IsDBNull(dt(0)("公費分特定治療請求額")) Then
                     .Cells(52 + 64 * (j - 1), 115) = IIf(Len(dt(0)("公費分特定治療請求額").ToString()) = 6, Left(dt(0)("公費分特定治療請求額").ToString(), 1), "")
                     .Cells(52 + 64 * (j - 1), 120) = IIf(Len(dt(0)("公費分特定治療請求額").ToString()) = 6, Mid(dt(0)("公費分特定治療請求額").ToString(), 2, 1), IIf(Len(dt(0)("公費分特定治療請求額").ToString()) = 5, Left(dt(0)("公費分特定治療請求額").ToString(), 1), ""))
                     .Cells(52 + 64 * (j - 1), 125) = IIf(Len(dt(0)("公費分特定治療請求額").ToString()) = 6, Mid(dt(0)("公費分特定治療請求額").ToString(), 3, 1), IIf(Len(dt(0)("公費分特定治療請求額").ToString()) = 5, Mid(dt(0)("公費分特定治療請求額").ToString(), 2, 1), IIf(Len(dt(0)("公費分特定治療請求額").ToString()) = 4, Left(dt(0)("公費分特定治療請求額").ToString(), 1), "")))
@@ -226,7 +226,7 @@ Partial Module 帳票様式第四の二複数公費3作成
                     .Cells(52 + 64 * (j - 1), 135) = IIf(Len(dt(0)("公費分特定治療請求額").ToString()) = 6, Mid(dt(0)("公費分特定治療請求額").ToString(), 5, 1), IIf(Len(dt(0)("公費分特定治療請求額").ToString()) = 5, Mid(dt(0)("公費分特定治療請求額").ToString(), 4, 1), IIf(Len(dt(0)("公費分特定治療請求額").ToString()) = 4, Mid(dt(0)("公費分特定治療請求額").ToString(), 3, 1), IIf(Len(dt(0)("公費分特定治療請求額").ToString()) = 3, Mid(dt(0)("公費分特定治療請求額").ToString(), 2, 1), IIf(Len(dt(0)("公費分特定治療請求額").ToString()) = 2, Left(dt(0)("公費分特定治療請求額").ToString(), 1), "")))))
                     .Cells(52 + 64 * (j - 1), 140) = Right(dt(0)("公費分特定治療請求額").ToString(), 1)
                 End If
-                If Not IsDBNull(dt(0)("公費分特定治療利用者負担額").ToString()) Then
+                If Not IsDBNull(dt(0)("公費分特定治療利用者負担額")) Then
                     .Cells(53 + 64 * (j - 1), 115) = IIf(Len(dt(0)("公費分特定治療利用者負担額").ToString()) = 6, Left(dt(0)("公費分特定治療利用者負担額").ToString(), 1), "")
                     .Cells(53 + 64 * (j - 1), 120) = IIf(Len(dt(0)("公費分特定治療利用者負担額").ToString()) = 6, Mid(dt(0)("公費分特定治療利用者負担額").ToString(), 2, 1), IIf(Len(dt(0)("公費分特定治療利用者負担額").ToString()) = 5, Left(dt(0)("公費分特定治療利用者負担額").ToString(), 1), ""))
                     .Cells(53 + 64 * (j - 1), 125) = IIf(Len(dt(0)("公費分特定治療利用者負担額").ToString()) = 6, Mid(dt(0)("公費分特定治療利用者負担額").ToString(), 3, 1), IIf(Len(dt(0)("公費分特定治療利用者負担額").ToString()) = 5, Mid(dt(0)("公費分特定治療利用者負担額").ToString(), 2, 1), IIf(Len(dt(0)("公費分特定治療利用者負担額").ToString()) = 4, Left(dt(0)("公費分特定治療利用者負担額").ToString(), 1), "")))
@@ -235,7 +235,7 @@ Partial Module 帳票様式第四の二複数公費3作成
                     .Cells(53 + 64 * (j - 1), 140) = Right(dt(0)("公費分特定治療利用者負担額").ToString(), 1)
                 End If
 
-                If Not IsDBNull(dt(0)("利用者負担額1").ToString()) Then
+                If Not IsDBNull(dt(0)("利用者負担額1")) Then
                     ' User burden amounts have only five digit cells, three columns apart from 130
                     ' to 142. For example, "1500" leaves column 130 blank and puts 1, 5, 0, 0 into
                     ' columns 133–142. Longer values fill only the last cell.
@@ -247,21 +247,21 @@ Partial Module 帳票様式第四の二複数公費3作成
                     ' step clears the other four cells for a leading "0".
                     .Cells(xlExcel8 + 64 * (j - 1), 142) = IIf(dt(0)("利用者負担額1").ToString() = 0, "", Right(dt(0)("利用者負担額1").ToString(), 1))
                 End If
-                If Not IsDBNull(dt(0)("利用者負担額2").ToString()) Then
+                If Not IsDBNull(dt(0)("利用者負担額2")) Then
                     .Cells(57 + 64 * (j - 1), 130) = IIf(Len(dt(0)("利用者負担額2").ToString()) = 5, Left(dt(0)("利用者負担額2").ToString(), 1), "")
                     .Cells(57 + 64 * (j - 1), 133) = IIf(Len(dt(0)("利用者負担額2").ToString()) = 5, Mid(dt(0)("利用者負担額2").ToString(), 2, 1), IIf(Len(dt(0)("利用者負担額2").ToString()) = 4, Left(dt(0)("利用者負担額2").ToString(), 1), ""))
                     .Cells(57 + 64 * (j - 1), 136) = IIf(Len(dt(0)("利用者負担額2").ToString()) = 5, Mid(dt(0)("利用者負担額2").ToString(), 3, 1), IIf(Len(dt(0)("利用者負担額2").ToString()) = 4, Mid(dt(0)("利用者負担額2").ToString(), 2, 1), IIf(Len(dt(0)("利用者負担額2").ToString()) = 3, Left(dt(0)("利用者負担額2").ToString(), 1), "")))
                     .Cells(57 + 64 * (j - 1), 139) = IIf(Len(dt(0)("利用者負担額2").ToString()) = 5, Mid(dt(0)("利用者負担額2").ToString(), 4, 1), IIf(Len(dt(0)("利用者負担額2").ToString()) = 4, Mid(dt(0)("利用者負担額2").ToString(), 3, 1), IIf(Len(dt(0)("利用者負担額2").ToString()) = 3, Mid(dt(0)("利用者負担額2").ToString(), 2, 1), IIf(Len(dt(0)("利用者負担額2").ToString()) = 2, Left(dt(0)("利用者負担額2").ToString(), 1), ""))))
                     .Cells(57 + 64 * (j - 1), 142) = IIf(dt(0)("利用者負担額2").ToString() = 0, "", Right(dt(0)("利用者負担額2").ToString(), 1))
                 End If
-                If Not IsDBNull(dt(0)("利用者負担額3").ToString()) Then
+                If Not IsDBNull(dt(0)("利用者負担額3")) Then
                     .Cells(58 + 64 * (j - 1), 130) = IIf(Len(dt(0)("利用者負担額3").ToString()) = 5, Left(dt(0)("利用者負担額3").ToString(), 1), "")
                     .Cells(58 + 64 * (j - 1), 133) = IIf(Len(dt(0)("利用者負担額3").ToString()) = 5, Mid(dt(0)("利用者負担額3").ToString(), 2, 1), IIf(Len(dt(0)("利用者負担額3").ToString()) = 4, Left(dt(0)("利用者負担額3").ToString(), 1), ""))
                     .Cells(58 + 64 * (j - 1), 136) = IIf(Len(dt(0)("利用者負担額3").ToString()) = 5, Mid(dt(0)("利用者負担額3").ToString(), 3, 1), IIf(Len(dt(0)("利用者負担額3").ToString()) = 4, Mid(dt(0)("利用者負担額3").ToString(), 2, 1), IIf(Len(dt(0)("利用者負担額3").ToString()) = 3, Left(dt(0)("利用者負担額3").ToString(), 1), "")))
                     .Cells(58 + 64 * (j - 1), 139) = IIf(Len(dt(0)("利用者負担額3").ToString()) = 5, Mid(dt(0)("利用者負担額3").ToString(), 4, 1), IIf(Len(dt(0)("利用者負担額3").ToString()) = 4, Mid(dt(0)("利用者負担額3").ToString(), 3, 1), IIf(Len(dt(0)("利用者負担額3").ToString()) = 3, Mid(dt(0)("利用者負担額3").ToString(), 2, 1), IIf(Len(dt(0)("利用者負担額3").ToString()) = 2, Left(dt(0)("利用者負担額3").ToString(), 1), ""))))
                     .Cells(58 + 64 * (j - 1), 142) = IIf(dt(0)("利用者負担額3").ToString() = 0, "", Right(dt(0)("利用者負担額3").ToString(), 1))
                 End If
-                If Not IsDBNull(dt(0)("利用者負担額4").ToString()) Then
+                If Not IsDBNull(dt(0)("利用者負担額4")) Then
                     .Cells(59 + 64 * (j - 1), 130) = IIf(Len(dt(0)("利用者負担額4").ToString()) = 5, Left(dt(0)("利用者負担額4").ToString(), 1), "")
                     .Cells(59 + 64 * (j - 1), 133) = IIf(Len(dt(0)("利用者負担額4").ToString()) = 5, Mid(dt(0)("利用者負担額4").ToString(), 2, 1), IIf(Len(dt(0)("利用者負担額4").ToString()) = 4, Left(dt(0)("利用者負担額4").ToString(), 1), ""))
                     .Cells(59 + 64 * (j - 1), 136) = IIf(Len(dt(0)("利用者負担額4").ToString()) = 5, Mid(dt(0)("利用者負担額4").ToString(), 3, 1), IIf(Len(dt(0)("利用者負担額4").ToString()) = 4, Mid(dt(0)("利用者負担額4").ToString(), 2, 1), IIf(Len(dt(0)("利用者負担額4").ToString()) = 3, Left(dt(0)("利用者負担額4").ToString(), 1), "")))
@@ -271,7 +271,7 @@ Partial Module 帳票様式第四の二複数公費3作成
 
                 ' The total cost goes on the row after the four detail rows. It uses six cells
                 ' three columns apart, from 73 to 88.
-                If Not IsDBNull(dt(0)("費用額合計").ToString()) Then
+                If Not IsDBNull(dt(0)("費用額合計")) Then
                     .Cells(60 + 64 * (j - 1), 73) = IIf(Len(dt(0)("費用額合計").ToString()) = 6, Left(dt(0)("費用額合計").ToString(), 1), "")
                     .Cells(60 + 64 * (j - 1), 76) = IIf(Len(dt(0)("費用額合計").ToString()) = 6, Mid(dt(0)("費用額合計").ToString(), 2, 1), IIf(Len(dt(0)("費用額合計").ToString()) = 5, Left(dt(0)("費用額合計").ToString(), 1), ""))
                     .Cells(60 + 64 * (j - 1), 79) = IIf(Len(dt(0)("費用額合計").ToString()) = 6, Mid(dt(0)("費用額合計").ToString(), 3, 1), IIf(Len(dt(0)("費用額合計").ToString()) = 5, Mid(dt(0)("費用額合計").ToString(), 2, 1), IIf(Len(dt(0)("費用額合計").ToString()) = 4, Left(dt(0)("費用額合計").ToString(), 1), "")))
@@ -281,7 +281,7 @@ Partial Module 帳票様式第四の二複数公費3作成
                 End If
                 ' This blanks the total-cost row when its first character is "0". It must stay
                 ' after the digit writes for that row.
-                If Left(dt(0)("費用額合計").ToString(), 1) = 0 Then
+                If Not IsDBNull(dt(0)("費用額合計")) AndAlso Left(dt(0)("費用額合計").ToString(), 1) = 0 Then
                     .Cells(60 + 64 * (j - 1), 73) = ""
                     .Cells(60 + 64 * (j - 1), 76) = ""
                     .Cells(60 + 64 * (j - 1), 79) = ""
@@ -292,7 +292,7 @@ Partial Module 帳票様式第四の二複数公費3作成
 
                 ' The burden total shares the five-cell layout of 利用者負担額1–4 on the total row, with
                 ' the same blank units cell for 0.
-                If Not IsDBNull(dt(0)("利用者負担額合計").ToString()) Then
+                If Not IsDBNull(dt(0)("利用者負担額合計")) Then
                     .Cells(60 + 64 * (j - 1), 130) = IIf(Len(dt(0)("利用者負担額合計").ToString()) = 5, Left(dt(0)("利用者負担額合計").ToString(), 1), "")
                     .Cells(60 + 64 * (j - 1), 133) = IIf(Len(dt(0)("利用者負担額合計").ToString()) = 5, Mid(dt(0)("利用者負担額合計").ToString(), 2, 1), IIf(Len(dt(0)("利用者負担額合計").ToString()) = 4, Left(dt(0)("利用者負担額合計").ToString(), 1), ""))
                     .Cells(60 + 64 * (j - 1), 136) = IIf(Len(dt(0)("利用者負担額合計").ToString()) = 5, Mid(dt(0)("利用者負担額合計").ToString(), 3, 1), IIf(Len(dt(0)("利用者負担額合計").ToString()) = 4, Mid(dt(0)("利用者負担額合計").ToString(), 2, 1), IIf(Len(dt(0)("利用者負担額合計").ToString()) = 3, Left(dt(0)("利用者負担額合計").ToString(), 1), "")))
@@ -302,7 +302,7 @@ Partial Module 帳票様式第四の二複数公費3作成
 
                 ' The insurance claim amount goes on the row below the totals and uses the 保険分
                 ' columns 91–106.
-                If Not IsDBNull(dt(0)("保険分請求額").ToString()) Then
+                If Not IsDBNull(dt(0)("保険分請求額")) Then
                     .Cells(61 + 64 * (j - 1), 91) = IIf(Len(dt(0)("保険分請求額").ToString()) = 6, Left(dt(0)("保険分請求額").ToString(), 1), "")
                     .Cells(61 + 64 * (j - 1), 94) = IIf(Len(dt(0)("保険分請求額").ToString()) = 6, Mid(dt(0)("保険分請求額").ToString(), 2, 1), IIf(Len(dt(0)("保険分請求額").ToString()) = 5, Left(dt(0)("保険分請求額").ToString(), 1), ""))
                     .Cells(61 + 64 * (j - 1), 97) = IIf(Len(dt(0)("保険分請求額").ToString()) = 6, Mid(dt(0)("保険分請求額").ToString(), 3, 1), IIf(Len(dt(0)("保険分請求額").ToString()) = 5, Mid(dt(0)("保険分請求額").ToString(), 2, 1), IIf(Len(dt(0)("保険分請求額").ToString()) = 4, Left(dt(0)("保険分請求額").ToString(), 1), "")))
@@ -312,7 +312,7 @@ Partial Module 帳票様式第四の二複数公費3作成
                 End If
 
                 ' This blanks the claim row for a leading "0", the same as the other 保険分 rows.
-                If Left(dt(0)("保険分請求額").ToString(), 1) = 0 Then
+                If Not IsDBNull(dt(0)("保険分請求額")) AndAlso Left(dt(0)("保険分請求額").ToString(), 1) = 0 Then
                     .Cells(61 + 64 * (j - 1), 91) = ""
                     .Cells(61 + 64 * (j - 1), 94) = ""
                     .Cells(61 + 64 * (j - 1), 97) = ""
