@@ -215,13 +215,13 @@ Partial Module 帳票様式第二の二複数公費3作成
             Next
 
             For kk = 1 To 3
-                ' These six boxes take characters 2, 3, 5, 6 and 7 and the last character of the
+                ' These six boxes take characters 2, 3, 5, 6 and 8 and the last character of the
                 ' stored text.
                 .Cells(22 + (62 * (kk - 1)), 91) = IIf(IsDBNull(ds2.AsEnumerable.ElementAtOrDefault(0).Item("受給中止日").ToString), "", Mid(ds2.AsEnumerable.ElementAtOrDefault(0).Item("受給中止日").ToString, 2, 1))
                 .Cells(22 + (62 * (kk - 1)), 97) = IIf(IsDBNull(ds2.AsEnumerable.ElementAtOrDefault(0).Item("受給中止日").ToString), "", Mid(ds2.AsEnumerable.ElementAtOrDefault(0).Item("受給中止日").ToString, 3, 1))
                 .Cells(22 + (62 * (kk - 1)), 109) = IIf(IsDBNull(ds2.AsEnumerable.ElementAtOrDefault(0).Item("受給中止日").ToString), "", Mid(ds2.AsEnumerable.ElementAtOrDefault(0).Item("受給中止日").ToString, 5, 1))
                 .Cells(22 + (62 * (kk - 1)), 115) = IIf(IsDBNull(ds2.AsEnumerable.ElementAtOrDefault(0).Item("受給中止日").ToString), "", Mid(ds2.AsEnumerable.ElementAtOrDefault(0).Item("受給中止日").ToString, 6, 1))
-                .Cells(22 + (62 * (kk - 1)), 127) = IIf(IsDBNull(ds2.AsEnumerable.ElementAtOrDefault(0).Item("受給中止日").ToString), "", Mid(ds2.AsEnumerable.ElementAtOrDefault(0).Item("受給中止日").ToString, 7, 1))
+                .Cells(22 + (62 * (kk - 1)), 127) = IIf(IsDBNull(ds2.AsEnumerable.ElementAtOrDefault(0).Item("受給中止日").ToString), "", Mid(ds2.AsEnumerable.ElementAtOrDefault(0).Item("受給中止日").ToString, 8, 1))
                 .Cells(22 + (62 * (kk - 1)), 133) = IIf(IsDBNull(ds2.AsEnumerable.ElementAtOrDefault(0).Item("受給中止日").ToString), "", Microsoft.VisualBasic.Right(ds2.AsEnumerable.ElementAtOrDefault(0).Item("受給中止日").ToString, 1))
             Next
 
@@ -400,7 +400,7 @@ Partial Module 帳票様式第二の二複数公費3作成
             For yy = 1 To 3
                 ' The six boxes are right-aligned, so the last character always lands in column
                 ' 45. The length picks the first box used. For "1234", columns 25 and 29 are
-                ' cleared and columns 33 to 45 get 1, 2, 3 and 4. A length outside 3 to 6 matches
+                ' cleared and columns 33 to 45 get 1, 2, 3 and 4. A length above 6 matches
                 ' no branch and leaves these six cells as the template had them.
                 If Not IsDBNull(ds2.AsEnumerable.ElementAtOrDefault(0).Item("計画単位数1").ToString) Then
                     If Len(ds2.AsEnumerable.ElementAtOrDefault(0).Item("計画単位数1").ToString) = 6 Then
@@ -435,6 +435,14 @@ Partial Module 帳票様式第二の二複数公費3作成
                         .Cells(43 + (62 * (yy - 1)), 33) = ""
                         .Cells(43 + (62 * (yy - 1)), 37) = Microsoft.VisualBasic.Left(ds2.AsEnumerable.ElementAtOrDefault(0).Item("計画単位数1").ToString, 1)
                         .Cells(43 + (62 * (yy - 1)), 41) = Mid(ds2.AsEnumerable.ElementAtOrDefault(0).Item("計画単位数1").ToString, 2, 1)
+                        .Cells(43 + (62 * (yy - 1)), 45) = Microsoft.VisualBasic.Right(ds2.AsEnumerable.ElementAtOrDefault(0).Item("計画単位数1").ToString, 1)
+                    End If
+                    If Len(ds2.AsEnumerable.ElementAtOrDefault(0).Item("計画単位数1").ToString) < 3 Then
+                        .Cells(43 + (62 * (yy - 1)), 25) = ""
+                        .Cells(43 + (62 * (yy - 1)), 29) = ""
+                        .Cells(43 + (62 * (yy - 1)), 33) = ""
+                        .Cells(43 + (62 * (yy - 1)), 37) = ""
+                        .Cells(43 + (62 * (yy - 1)), 41) = IIf(Len(ds2.AsEnumerable.ElementAtOrDefault(0).Item("計画単位数1").ToString) = 2, Microsoft.VisualBasic.Left(ds2.AsEnumerable.ElementAtOrDefault(0).Item("計画単位数1").ToString, 1), "")
                         .Cells(43 + (62 * (yy - 1)), 45) = Microsoft.VisualBasic.Right(ds2.AsEnumerable.ElementAtOrDefault(0).Item("計画単位数1").ToString, 1)
                     End If
                 End If
@@ -486,7 +494,7 @@ Partial Module 帳票様式第二の二複数公費3作成
 
             For CC1 = 1 To 3
                 ' The 限度額管理対象単位数 row is row 44 and uses the same explicit right alignment as
-                ' 計画単位数1. A length outside 3 to 6 leaves the cells untouched.
+                ' 計画単位数1. A length above 6 leaves the cells untouched.
                 If Not IsDBNull(ds2.AsEnumerable.ElementAtOrDefault(0).Item("限度額管理対象単位数1").ToString) Then
                     If Len(ds2.AsEnumerable.ElementAtOrDefault(0).Item("限度額管理対象単位数1").ToString) = 6 Then
                         .Cells(44 + (62 * (CC1 - 1)), 25) = Microsoft.VisualBasic.Left(ds2.AsEnumerable.ElementAtOrDefault(0).Item("限度額管理対象単位数1").ToString, 1)
@@ -518,6 +526,14 @@ Partial Module 帳票様式第二の二複数公費3作成
                         .Cells(44 + (62 * (CC1 - 1)), 33) = ""
                         .Cells(44 + (62 * (CC1 - 1)), 37) = Microsoft.VisualBasic.Left(ds2.AsEnumerable.ElementAtOrDefault(0).Item("限度額管理対象単位数1").ToString, 1)
                         .Cells(44 + (62 * (CC1 - 1)), 41) = Mid(ds2.AsEnumerable.ElementAtOrDefault(0).Item("限度額管理対象単位数1").ToString, 2, 1)
+                        .Cells(44 + (62 * (CC1 - 1)), 45) = Microsoft.VisualBasic.Right(ds2.AsEnumerable.ElementAtOrDefault(0).Item("限度額管理対象単位数1").ToString, 1)
+                    End If
+                    If Len(ds2.AsEnumerable.ElementAtOrDefault(0).Item("限度額管理対象単位数1").ToString) < 3 Then
+                        .Cells(44 + (62 * (CC1 - 1)), 25) = ""
+                        .Cells(44 + (62 * (CC1 - 1)), 29) = ""
+                        .Cells(44 + (62 * (CC1 - 1)), 33) = ""
+                        .Cells(44 + (62 * (CC1 - 1)), 37) = ""
+                        .Cells(44 + (62 * (CC1 - 1)), 41) = IIf(Len(ds2.AsEnumerable.ElementAtOrDefault(0).Item("限度額管理対象単位数1").ToString) = 2, Microsoft.VisualBasic.Left(ds2.AsEnumerable.ElementAtOrDefault(0).Item("限度額管理対象単位数1").ToString, 1), "")
                         .Cells(44 + (62 * (CC1 - 1)), 45) = Microsoft.VisualBasic.Right(ds2.AsEnumerable.ElementAtOrDefault(0).Item("限度額管理対象単位数1").ToString, 1)
                     End If
                 End If
