@@ -236,7 +236,7 @@ Partial Class 提供サービス_実績フォロー
         '
         'txt標準負担額_日額
         '
-        Me.txt標準負担額_日額.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.食事費用情報BindingSource, "標準負担額_月額", True))
+        Me.txt標準負担額_日額.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.食事費用情報BindingSource, "標準負担額_日額", True))
         Me.txt標準負担額_日額.Location = New System.Drawing.Point(110, 98)
         Me.txt標準負担額_日額.Name = "txt標準負担額_日額"
         Me.txt標準負担額_日額.Size = New System.Drawing.Size(54, 19)
