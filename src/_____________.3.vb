@@ -22,6 +22,9 @@ Public Class 介護保険制度改訂に伴う保守
         ' Drawn after the gray copy and 4 pixels up and left of it, so the gray shows as a shadow;
         ' swapping the order hides it.
         e.Graphics.DrawString(s, f, b2, 56, 46)
+        b2.Dispose()
+        b1.Dispose()
+        f.Dispose()
     End Sub
 
     Private Sub 介護保険制度改訂に伴う保守_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
