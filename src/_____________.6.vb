@@ -311,7 +311,7 @@ Partial Module 帳票様式第四複数公費3作成
                     .Cells(56 + (f - 1) * 64, 49) = IIf(Len(ds(0).Item("費用単価1").ToString) = 4, Mid(ds(0).Item("費用単価1").ToString, 3, 1), IIf(Len(ds(0).Item("費用単価1").ToString) = 3, Mid(ds(0).Item("費用単価1").ToString, 2, 1), IIf(Len(ds(0).Item("費用単価1").ToString) = 2, Left(ds(0).Item("費用単価1").ToString, 1), "")))
                     ' The text is compared numerically with 0, so a price of "0" leaves the last
                     ' box blank instead of printing 0.
-                    .Cells(56 + (f - 1) * 64, 52) = IIf(ds(0).Item("費用単価1").ToString = 0, "", Right(ds(0).Item("費用単価1").ToString, 1))
+                    .Cells(56 + (f - 1) * 64, 52) = IIf(Val(ds(0).Item("費用単価1").ToString) = 0, "", Right(ds(0).Item("費用単価1").ToString, 1))
                 End If
 
                 v = Not (IsDBNull(ds(0).Item("費用単価2").ToString))
@@ -319,7 +319,7 @@ Partial Module 帳票様式第四複数公費3作成
                     .Cells(57 + (f - 1) * 64, 43) = IIf(Len(ds(0).Item("費用単価2").ToString) = 4, Left(ds(0).Item("費用単価2").ToString, 1), "")
                     .Cells(57 + (f - 1) * 64, 46) = IIf(Len(ds(0).Item("費用単価2").ToString) = 4, Mid(ds(0).Item("費用単価2").ToString, 2, 1), IIf(Len(ds(0).Item("費用単価2").ToString) = 3, Left(ds(0).Item("費用単価2").ToString, 1), ""))
                     .Cells(57 + (f - 1) * 64, 49) = IIf(Len(ds(0).Item("費用単価2").ToString) = 4, Mid(ds(0).Item("費用単価2").ToString, 3, 1), IIf(Len(ds(0).Item("費用単価2").ToString) = 3, Mid(ds(0).Item("費用単価2").ToString, 2, 1), IIf(Len(ds(0).Item("費用単価2").ToString) = 2, Left(ds(0).Item("費用単価2").ToString, 1), "")))
-                    .Cells(57 + (f - 1) * 64, 52) = IIf(ds(0).Item("費用単価2").ToString = 0, "", Right(ds(0).Item("費用単価2").ToString, 1))
+                    .Cells(57 + (f - 1) * 64, 52) = IIf(Val(ds(0).Item("費用単価2").ToString) = 0, "", Right(ds(0).Item("費用単価2").ToString, 1))
                 End If
 
 
@@ -328,7 +328,7 @@ Partial Module 帳票様式第四複数公費3作成
                     .Cells(58 + (f - 1) * 64, 43) = IIf(Len(ds(0).Item("費用単価3").ToString) = 4, Left(ds(0).Item("費用単価3").ToString, 1), "")
                     .Cells(58 + (f - 1) * 64, 46) = IIf(Len(ds(0).Item("費用単価3").ToString) = 4, Mid(ds(0).Item("費用単価3").ToString, 2, 1), IIf(Len(ds(0).Item("費用単価3").ToString) = 3, Left(ds(0).Item("費用単価3").ToString, 1), ""))
                     .Cells(58 + (f - 1) * 64, 49) = IIf(Len(ds(0).Item("費用単価3").ToString) = 4, Mid(ds(0).Item("費用単価3").ToString, 3, 1), IIf(Len(ds(0).Item("費用単価3").ToString) = 3, Mid(ds(0).Item("費用単価3").ToString, 2, 1), IIf(Len(ds(0).Item("費用単価3").ToString) = 2, Left(ds(0).Item("費用単価3").ToString, 1), "")))
-                    .Cells(58 + (f - 1) * 64, 52) = IIf(ds(0).Item("費用単価3").ToString = 0, "", Right(ds(0).Item("費用単価3").ToString, 1))
+                    .Cells(58 + (f - 1) * 64, 52) = IIf(Val(ds(0).Item("費用単価3").ToString) = 0, "", Right(ds(0).Item("費用単価3").ToString, 1))
                 End If
 
                 v = Not (IsDBNull(ds(0).Item("費用単価4").ToString))
@@ -336,7 +336,7 @@ Partial Module 帳票様式第四複数公費3作成
                     .Cells(59 + (f - 1) * 64, 43) = IIf(Len(ds(0).Item("費用単価4").ToString) = 4, Left(ds(0).Item("費用単価4").ToString, 1), "")
                     .Cells(59 + (f - 1) * 64, 46) = IIf(Len(ds(0).Item("費用単価4").ToString) = 4, Mid(ds(0).Item("費用単価4").ToString, 2, 1), IIf(Len(ds(0).Item("費用単価4").ToString) = 3, Left(ds(0).Item("費用単価4").ToString, 1), ""))
                     .Cells(59 + (f - 1) * 64, 49) = IIf(Len(ds(0).Item("費用単価4").ToString) = 4, Mid(ds(0).Item("費用単価4").ToString, 3, 1), IIf(Len(ds(0).Item("費用単価4").ToString) = 3, Mid(ds(0).Item("費用単価4").ToString, 2, 1), IIf(Len(ds(0).Item("費用単価4").ToString) = 2, Left(ds(0).Item("費用単価4").ToString, 1), "")))
-                    .Cells(59 + (f - 1) * 64, 52) = IIf(ds(0).Item("費用単価4").ToString = 0, "", Right(ds(0).Item("費用単価4").ToString, 1))
+                    .Cells(59 + (f - 1) * 64, 52) = IIf(Val(ds(0).Item("費用単価4").ToString) = 0, "", Right(ds(0).Item("費用単価4").ToString, 1))
                 End If
 
             Next
@@ -350,14 +350,14 @@ Partial Module 帳票様式第四複数公費3作成
                     .Cells(56 + (g - 1) * 64, 55) = IIf(Len(ds(0).Item("負担限度額1").ToString) = 4, Left(ds(0).Item("負担限度額1").ToString, 1), "")
                     .Cells(56 + (g - 1) * 64, 58) = IIf(Len(ds(0).Item("負担限度額1").ToString) = 4, Mid(ds(0).Item("負担限度額1").ToString, 2, 1), IIf(Len(ds(0).Item("負担限度額1").ToString) = 3, Left(ds(0).Item("負担限度額1").ToString, 1), ""))
                     .Cells(56 + (g - 1) * 64, 61) = IIf(Len(ds(0).Item("負担限度額1").ToString) = 4, Mid(ds(0).Item("負担限度額1").ToString, 3, 1), IIf(Len(ds(0).Item("負担限度額1").ToString) = 3, Mid(ds(0).Item("負担限度額1").ToString, 2, 1), IIf(Len(ds(0).Item("負担限度額1").ToString) = 2, Left(ds(0).Item("負担限度額1").ToString, 1), "")))
-                    .Cells(56 + (g - 1) * 64, 64) = IIf(ds(0).Item("負担限度額1").ToString = 0, "", Right(ds(0).Item("負担限度額1").ToString, 1))
+                    .Cells(56 + (g - 1) * 64, 64) = IIf(Val(ds(0).Item("負担限度額1").ToString) = 0, "", Right(ds(0).Item("負担限度額1").ToString, 1))
                 End If
                 v = Not (IsDBNull(ds(0).Item("負担限度額2").ToString))
                 If v Then
                     .Cells(57 + (g - 1) * 64, 55) = IIf(Len(ds(0).Item("負担限度額2").ToString) = 4, Left(ds(0).Item("負担限度額2").ToString, 1), "")
                     .Cells(57 + (g - 1) * 64, 58) = IIf(Len(ds(0).Item("負担限度額2").ToString) = 4, Mid(ds(0).Item("負担限度額2").ToString, 2, 1), IIf(Len(ds(0).Item("負担限度額2").ToString) = 3, Left(ds(0).Item("負担限度額2").ToString, 1), ""))
                     .Cells(57 + (g - 1) * 64, 61) = IIf(Len(ds(0).Item("負担限度額2").ToString) = 4, Mid(ds(0).Item("負担限度額2").ToString, 3, 1), IIf(Len(ds(0).Item("負担限度額2").ToString) = 3, Mid(ds(0).Item("負担限度額2").ToString, 2, 1), IIf(Len(ds(0).Item("負担限度額2").ToString) = 2, Left(ds(0).Item("負担限度額2").ToString, 1), "")))
-                    .Cells(57 + (g - 1) * 64, 64) = IIf(ds(0).Item("負担限度額2").ToString = 0, "", Right(ds(0).Item("負担限度額2").ToString, 1))
+                    .Cells(57 + (g - 1) * 64, 64) = IIf(Val(ds(0).Item("負担限度額2").ToString) = 0, "", Right(ds(0).Item("負担限度額2").ToString, 1))
                 End If
 
                 v = Not (IsDBNull(ds(0).Item("負担限度額3").ToString))
@@ -365,14 +365,14 @@ Partial Module 帳票様式第四複数公費3作成
                     .Cells(58 + (g - 1) * 64, 55) = IIf(Len(ds(0).Item("負担限度額3").ToString) = 4, Left(ds(0).Item("負担限度額3").ToString, 1), "")
                     .Cells(58 + (g - 1) * 64, 58) = IIf(Len(ds(0).Item("負担限度額3").ToString) = 4, Mid(ds(0).Item("負担限度額3").ToString, 2, 1), IIf(Len(ds(0).Item("負担限度額3").ToString) = 3, Left(ds(0).Item("負担限度額3").ToString, 1), ""))
                     .Cells(58 + (g - 1) * 64, 61) = IIf(Len(ds(0).Item("負担限度額3").ToString) = 4, Mid(ds(0).Item("負担限度額3").ToString, 3, 1), IIf(Len(ds(0).Item("負担限度額3").ToString) = 3, Mid(ds(0).Item("負担限度額3").ToString, 2, 1), IIf(Len(ds(0).Item("負担限度額3").ToString) = 2, Left(ds(0).Item("負担限度額3").ToString, 1), "")))
-                    .Cells(58 + (g - 1) * 64, 64) = IIf(ds(0).Item("負担限度額3").ToString = 0, "", Right(ds(0).Item("負担限度額3").ToString, 1))
+                    .Cells(58 + (g - 1) * 64, 64) = IIf(Val(ds(0).Item("負担限度額3").ToString) = 0, "", Right(ds(0).Item("負担限度額3").ToString, 1))
                 End If
                 v = Not (IsDBNull(ds(0).Item("負担限度額4").ToString))
                 If v Then
                     .Cells(59 + (g - 1) * 64, 55) = IIf(Len(ds(0).Item("負担限度額4").ToString) = 4, Left(ds(0).Item("負担限度額4").ToString, 1), "")
                     .Cells(59 + (g - 1) * 64, 58) = IIf(Len(ds(0).Item("負担限度額4").ToString) = 4, Mid(ds(0).Item("負担限度額4").ToString, 2, 1), IIf(Len(ds(0).Item("負担限度額4").ToString) = 3, Left(ds(0).Item("負担限度額4").ToString, 1), ""))
                     .Cells(59 + (g - 1) * 64, 61) = IIf(Len(ds(0).Item("負担限度額4").ToString) = 4, Mid(ds(0).Item("負担限度額4").ToString, 3, 1), IIf(Len(ds(0).Item("負担限度額4").ToString) = 3, Mid(ds(0).Item("負担限度額4").ToString, 2, 1), IIf(Len(ds(0).Item("負担限度額4").ToString) = 2, Left(ds(0).Item("負担限度額4").ToString, 1), "")))
-                    .Cells(59 + (g - 1) * 64, 64) = IIf(ds(0).Item("負担限度額4").ToString = 0, "", Right(ds(0).Item("負担限度額4").ToString, 1))
+                    .Cells(59 + (g - 1) * 64, 64) = IIf(Val(ds(0).Item("負担限度額4").ToString) = 0, "", Right(ds(0).Item("負担限度額4").ToString, 1))
                 End If
             Next
 
@@ -384,22 +384,22 @@ Partial Module 帳票様式第四複数公費3作成
                     ' The day count goes into two boxes. "15" gives 1 and 5, "7" gives blank and
                     ' 7, and "0" leaves both boxes empty.
                     .Cells(56 + (a - 1) * 64, 67) = IIf(Len(ds(0).Item("日数1").ToString) = 2, Left(ds(0).Item("日数1").ToString, 1), "")
-                    .Cells(56 + (a - 1) * 64, 70) = IIf(ds(0).Item("日数1").ToString = 0, "", Right(ds(0).Item("日数1").ToString, 1))
+                    .Cells(56 + (a - 1) * 64, 70) = IIf(Val(ds(0).Item("日数1").ToString) = 0, "", Right(ds(0).Item("日数1").ToString, 1))
                 End If
                 v = Not (IsDBNull(ds(0).Item("日数2").ToString))
                 If v Then
                     .Cells(57 + (a - 1) * 64, 67) = IIf(Len(ds(0).Item("日数2").ToString) = 2, Left(ds(0).Item("日数2").ToString, 1), "")
-                    .Cells(57 + (a - 1) * 64, 70) = IIf(ds(0).Item("日数2").ToString = 0, "", Right(ds(0).Item("日数2").ToString, 1))
+                    .Cells(57 + (a - 1) * 64, 70) = IIf(Val(ds(0).Item("日数2").ToString) = 0, "", Right(ds(0).Item("日数2").ToString, 1))
                 End If
                 v = Not (IsDBNull(ds(0).Item("日数3").ToString))
                 If v Then
                     .Cells(58 + (a - 1) * 64, 67) = IIf(Len(ds(0).Item("日数3").ToString) = 2, Left(ds(0).Item("日数3").ToString, 1), "")
-                    .Cells(58 + (a - 1) * 64, 70) = IIf(ds(0).Item("日数3").ToString = 0, "", Right(ds(0).Item("日数3").ToString, 1))
+                    .Cells(58 + (a - 1) * 64, 70) = IIf(Val(ds(0).Item("日数3").ToString) = 0, "", Right(ds(0).Item("日数3").ToString, 1))
                 End If
                 v = Not (IsDBNull(ds(0).Item("日数4").ToString))
                 If v Then
                     .Cells(59 + (a - 1) * 64, 67) = IIf(Len(ds(0).Item("日数4").ToString) = 2, Left(ds(0).Item("日数4").ToString, 1), "")
-                    .Cells(59 + (a - 1) * 64, 70) = IIf(ds(0).Item("日数4").ToString = 0, "", Right(ds(0).Item("日数4").ToString, 1))
+                    .Cells(59 + (a - 1) * 64, 70) = IIf(Val(ds(0).Item("日数4").ToString) = 0, "", Right(ds(0).Item("日数4").ToString, 1))
                 End If
             Next
         End With
