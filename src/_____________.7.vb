@@ -23,13 +23,13 @@ Partial Public Class 提供サービス_実績フォロー
     ''' IndexOutOfRangeException. While haba is Nothing it throws NullReferenceException.
     ''' </summary>
     Private Function upGetHabaTotal() As Integer
-        Dim total As Integer = 0
+        Dim total As Single = 0
         For i As Integer = 0 To 6
-            ' Each sum is a Single converted back to Integer, rounding half to even at every step,
-            ' so fractions are lost per entry. Seven widths of 10.5 give 70, not 73.5.
+            ' Sums are kept as Single and converted to Integer once at the end, rounding half to even,
+            ' so fractions are kept until then. Seven widths of 10.5 give 74 (73.5 rounded).
             total = total + haba(i).Width
         Next
-        Return total
+        Return CInt(total)
 
     End Function
     ''' <summary>
