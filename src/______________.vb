@@ -127,7 +127,7 @@ Partial Module 介護給付費請求書別紙情報保存
                         If DT2(0)("通所リハビリテーション").ToString = "16" Then
                             tr.サービス種類コード = "16"
                         End If
-                        If DT2(0)("福祉用具貸与").ToString = "16" Then
+                        If DT2(0)("福祉用具貸与").ToString = "17" Then
                             tr.サービス種類コード = "17"
                         End If
                         If DT2(0)("短期入所生活介護").ToString = "21" Then
@@ -136,7 +136,7 @@ Partial Module 介護給付費請求書別紙情報保存
                         If DT2(0)("短期入所療養介護_保健").ToString = "22" Then
                             tr.サービス種類コード = "22"
                         End If
-                        If DT2(0)("短期入所療養介護_医療施設等").ToString = "22" Then
+                        If DT2(0)("短期入所療養介護_医療施設等").ToString = "23" Then
                             tr.サービス種類コード = "23"
                         End If
                         If DT2(0)("介護予防短期入所生活介護").ToString = "24" Then
@@ -145,7 +145,7 @@ Partial Module 介護給付費請求書別紙情報保存
                         If DT2(0)("介護予防短期入所療養介護_保健").ToString = "25" Then
                             tr.サービス種類コード = "25"
                         End If
-                        If DT2(0)("短期入所療養介護_医療施設等").ToString = "26" Then
+                        If DT2(0)("介護予防短期入所療養介護_医療施設等").ToString = "26" Then
                             tr.サービス種類コード = "26"
                         End If
                         If DT2(0)("居宅療養管理指導").ToString = "31" Then
@@ -432,16 +432,16 @@ Partial Module 介護給付費請求書別紙情報保存
                         If DT2(0)("認知症対応型通所介護施設等の区分").ToString = "3" Then
                             tr.施設等の区分コード = "3"
                         End If
-                        If DT2(0)("介護老人福祉施設施設等の区分").ToString = "1" Then
+                        If DT2(0)("地域密着型介護老人福祉施設施設等の区分").ToString = "1" Then
                             tr.施設等の区分コード = "1"
                         End If
-                        If DT2(0)("介護老人福祉施設施設等の区分").ToString = "2" Then
+                        If DT2(0)("地域密着型介護老人福祉施設施設等の区分").ToString = "2" Then
                             tr.施設等の区分コード = "2"
                         End If
-                        If DT2(0)("介護老人福祉施設施設等の区分").ToString = "3" Then
+                        If DT2(0)("地域密着型介護老人福祉施設施設等の区分").ToString = "3" Then
                             tr.施設等の区分コード = "3"
                         End If
-                        If DT2(0)("介護老人福祉施設施設等の区分").ToString = "4" Then
+                        If DT2(0)("地域密着型介護老人福祉施設施設等の区分").ToString = "4" Then
                             tr.施設等の区分コード = "4"
                         End If
                         If DT2(0)("地域密着型特定施設入居者介護施設等の区分").ToString = "1" Then
@@ -573,7 +573,7 @@ Partial Module 介護給付費請求書別紙情報保存
                         If DT2(0)("地域密着型介護老人福祉施設人員配置区分").ToString = "1" Then
                             tr.人員配置区分コード = "1"
                         End If
-                        If DT2(0)("地域密着型介護老人福祉施設人員配置区分").ToString = "1" Then
+                        If DT2(0)("地域密着型介護老人福祉施設人員配置区分").ToString = "2" Then
                             tr.人員配置区分コード = "2"
                         End If
                         ' All five pairs in this group have an Else, so each one overwrites the
