@@ -55,8 +55,8 @@ Module 介護予防_日常生活総合事業費請求書情報保存
                         'クエリの法別の頭が　0 の場合、ファイル名から介護予防か日常生活総合事業のいずれかを判断して、
                         '途中で振分が発生するのを回避するために　02　を予め入力しておく
                         If dt1(0).Item("法別").ToString Like "0*" Then
-                            Select Case dt1(0).Item("ファイル名").ToString
-                                Case "様式第七*"
+                            Select Case True
+                                Case dt1(0).Item("ファイル名").ToString Like "様式第七*"
                                     dr.請求情報区分コード = "02" '訪問看護療養費レコードを入力
                                 Case Else
                                     dr.請求情報区分コード = "01"   '通常  請求のレコードを入力
@@ -65,8 +65,8 @@ Module 介護予防_日常生活総合事業費請求書情報保存
                         'クエリの法別の内容が 12 の場合、ファイル名から介護予防か日常生活総合事業のいずれかを判断して、
                         '02　または 01 とする
                         ElseIf dt1(0).Item("法別").ToString = "12" Then
-                            Select Case dt1(0).Item("ファイル名").ToString
-                                Case "様式第七*"
+                            Select Case True
+                                Case dt1(0).Item("ファイル名").ToString Like "様式第七*"
                                     dr.請求情報区分コード = "02" '訪問看護療養費レコードを入力
                                 Case Else
                                     dr.請求情報区分コード = "01"   '通常  請求のレコードを入力
@@ -92,8 +92,11 @@ Module 介護予防_日常生活総合事業費請求書情報保存
 
                 Catch ex As Exception
                     MsgBox("更新が失敗しました" & vbCrLf & vbCrLf & ex.Message)
-                    ' If Update fails after Rows.Add, the row stays in the dataset as added and is
-                    ' written by the next Update.
+                    ' If Update fails after Rows.Add, the added row is taken out of the dataset so
+                    ' that a later Update does not write it.
+                    If dr.RowState = DataRowState.Added Then
+                        CSV形式データ保存1.介護給付費請求業務_H27FYTrialDataSet.介護予防日常生活支援総合事業請求書情報.Rows.Remove(dr)
+                    End If
                     Exit Sub
                 End Try
             End If
@@ -116,7 +119,7 @@ Module 介護予防_日常生活総合事業費請求書情報保存
         da1.SelectCommand.Parameters.AddWithValue("?", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
         Dim dt1 As New DataTable()
         da1.Fill(dt1)
-        If dt.Rows.Count = 0 Then
+        If dt.Rows.Count > 0 Then
             If dt1.Rows.Count > 0 Then
                 Dim myOleConn As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")   'コネクション作成
                 Dim myCmd As OleDb.OleDbCommand
@@ -127,8 +130,8 @@ Module 介護予防_日常生活総合事業費請求書情報保存
                     ' Opened explicitly because ExecuteNonQuery needs an open connection; Finally
                     ' disposes it even after an error.
                     myOleConn.Open()
-                    myCmd.CommandText = "UPDATE 介護予防日常生活支援総合事業請求書情報 SET 交換情報識別番号 ='7112' & サービス提供年月 =?" & " " & "事業所番号 =?" & " " & "保険_公費等区分コード =?" & ", " & "法別番号 =?" & ", " & "サービス費用件数 =?" & ", " & "サービス費用単位数 =?" & " " & "サービス費用費用合計 =?" & ", " & "サービス費用事業費請求額 =?" & ", " & "サービス費用公費請求額 =?" & ", " & "サービス費用利用者負担 =?" & " "
-                    ' OleDb binds "?" by position, not name, so these ten values must stay in the
+                    myCmd.CommandText = "UPDATE 介護予防日常生活支援総合事業請求書情報 SET 交換情報識別番号 ='7112', サービス提供年月 =?" & ", " & "事業所番号 =?" & ", " & "保険_公費等区分コード =?" & ", " & "法別番号 =?" & ", " & "サービス費用件数 =?" & ", " & "サービス費用単位数 =?" & ", " & "サービス費用費用合計 =?" & ", " & "サービス費用事業費請求額 =?" & ", " & "サービス費用公費請求額 =?" & ", " & "サービス費用利用者負担 =?" & " WHERE サービス提供年月=? AND 事業所番号=?"
+                    ' OleDb binds "?" by position, not name, so these values must stay in the
                     ' same order as the placeholders in the UPDATE text.
                     myCmd.Parameters.AddWithValue("?", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) + 1988 & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
                     myCmd.Parameters.AddWithValue("?", 利用者登録.居宅サービス業者番号.Text)
@@ -140,33 +143,35 @@ Module 介護予防_日常生活総合事業費請求書情報保存
                     myCmd.Parameters.AddWithValue("?", IIf(IsDBNull(dt1(0).Item("保険請求額").ToString), "", dt1(0).Item("保険請求額").ToString))
                     myCmd.Parameters.AddWithValue("?", IIf(Not IsDBNull(dt1(0).Item("公費請求額").ToString), dt1(0).Item("公費請求額").ToString, ""))
                     myCmd.Parameters.AddWithValue("?", IIf(IsDBNull(dt1(0).Item("利用者負担額").ToString), "", dt1(0).Item("利用者負担額").ToString))
+                    myCmd.Parameters.AddWithValue("?", Val(Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2)) + 1988 & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
+                    myCmd.Parameters.AddWithValue("?", 利用者登録.居宅サービス業者番号.Text)
                     myCmd.ExecuteNonQuery()
-                    ' Cleared so the following UPDATE statements, which have no placeholders, run
-                    ' without leftover parameters.
+                    ' Cleared and refilled with the month and office so the following UPDATE
+                    ' statements match only this record.
                     myCmd.Parameters.Clear()
+                    myCmd.Parameters.AddWithValue("?", Val(Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2)) + 1988 & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
+                    myCmd.Parameters.AddWithValue("?", 利用者登録.居宅サービス業者番号.Text)
 
                     If dt1(0).Item("法別").ToString Like "0*" Then
-                        Select Case dt1(0).Item("ファイル名").ToString
-                            Case "様式第七*"
-                                myCmd.CommandText = "UPDATE 介護予防日常生活支援総合事業請求書情報 SET 請求情報区分コード ='02' "
+                        Select Case True
+                            Case dt1(0).Item("ファイル名").ToString Like "様式第七*"
+                                myCmd.CommandText = "UPDATE 介護予防日常生活支援総合事業請求書情報 SET 請求情報区分コード ='02' WHERE サービス提供年月=? AND 事業所番号=?"
                                 myCmd.ExecuteNonQuery()
                             Case Else
-                                myCmd.CommandText = "UPDATE 介護予防日常生活支援総合事業請求書情報 SET 請求情報区分コード ='01' "
+                                myCmd.CommandText = "UPDATE 介護予防日常生活支援総合事業請求書情報 SET 請求情報区分コード ='01' WHERE サービス提供年月=? AND 事業所番号=?"
                                 myCmd.ExecuteNonQuery()
                         End Select
-                    End If
-
-                    If dt1(0).Item("法別").ToString = "12" Then
-                        Select Case dt1(0).Item("ファイル名").ToString
-                            Case "様式第七*"
-                                myCmd.CommandText = "UPDATE 介護予防日常生活支援総合事業請求書情報 SET 請求情報区分コード ='02' "
+                    ElseIf dt1(0).Item("法別").ToString = "12" Then
+                        Select Case True
+                            Case dt1(0).Item("ファイル名").ToString Like "様式第七*"
+                                myCmd.CommandText = "UPDATE 介護予防日常生活支援総合事業請求書情報 SET 請求情報区分コード ='02' WHERE サービス提供年月=? AND 事業所番号=?"
                                 myCmd.ExecuteNonQuery()
                             Case Else
-                                myCmd.CommandText = "UPDATE 介護給付費請求書 SET 請求情報区分コード ='01' "
+                                myCmd.CommandText = "UPDATE 介護予防日常生活支援総合事業請求書情報 SET 請求情報区分コード ='01' WHERE サービス提供年月=? AND 事業所番号=?"
                                 myCmd.ExecuteNonQuery()
                         End Select
                     Else
-                        myCmd.CommandText = "UPDATE 介護予防日常生活支援総合事業請求書情報 SET 請求情報区分コード ='0' "
+                        myCmd.CommandText = "UPDATE 介護予防日常生活支援総合事業請求書情報 SET 請求情報区分コード ='0' WHERE サービス提供年月=? AND 事業所番号=?"
                         myCmd.ExecuteNonQuery()
                     End If
 

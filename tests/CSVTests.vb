@@ -412,7 +412,8 @@ Public Class CSVTests
                 CSVファイル保存()
                 Dim c = Global.VALLATO.My.MyProject.Forms.CSV形式データ保存2
                 保存(c.TabControl1, c.cmd保存, 0)
-                Assert.Equal({"7112,201504,1310000001,1,0,01,1,1720,19608,17647,1961,0,1961"}, 行(Path.Combine(請求書CSV, "介護予防・日常生活支援総合事業請求書情報.csv")))
+                ' 請求情報区分 02: the 請求書 of a 介護予防ケアマネジメント is a 様式第七.
+                Assert.Equal({"7112,201504,1310000001,1,0,02,1,1720,19608,17647,1961,0,1961"}, 行(Path.Combine(請求書CSV, "介護予防・日常生活支援総合事業請求書情報.csv")))
                 保存(c.TabControl1, c.cmd保存, 1)
                 Dim 結合 = 行(Path.Combine(明細書CSV, "介護予防日常生活支援総合事業請求書情報(0000000011).csv"))
                 Assert.Equal(3, 結合.Length)
