@@ -104,12 +104,10 @@ Partial Public Class 提供サービス_実績フォロー
 
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
 
-        Dim n As Integer
+        Static n As Integer
 
-        ' All seven cases run within this one tick, so the tab ends on index 6, the interval set
-        ' in cases 0 to 5 is overwritten before it takes effect, and the statement is produced on
-        ' the first tick.
-        For n = 0 To 6
+        ' One case runs per tick, so the interval set in cases 0 to 5 is the wait before the next
+        ' tab, and the statement is produced on the seventh tick.
             Me.TabControl1.SelectedIndex = n
             Select Case TabControl1.SelectedIndex
                 Case 0
@@ -135,16 +133,15 @@ Partial Public Class 提供サービス_実績フォロー
                     Me.Visible = True
                     帳票作成.介護給付費明細書()
             End Select
-        Next
+        n = (n + 1) Mod 7
     End Sub
 
     Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer3.Tick
 
-        Dim n As Integer
+        Static n As Integer
 
         ' Same pass as Timer2, ending with the service-provision certificate instead of the
         ' benefit statement.
-        For n = 0 To 6
             Me.TabControl1.SelectedIndex = n
             Select Case TabControl1.SelectedIndex
                 Case 0
@@ -168,7 +165,7 @@ Partial Public Class 提供サービス_実績フォロー
                     Me.Visible = True
                     帳票作成.サービス提供証明書()
             End Select
-        Next
+        n = (n + 1) Mod 7
     End Sub
 
     '現在の日付時刻表示
