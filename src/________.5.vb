@@ -336,7 +336,7 @@ Partial Module 帳票様式第七の二作成
                         ' the length.
                         .cells(29 + intCount, 65) = IIf(Len(Dt22(intCount)("単位数").ToString) = 4, Left(Dt22(intCount)("単位数").ToString, 1), "")
                         .cells(29 + intCount, 69) = IIf(Len(Dt22(intCount)("単位数").ToString) = 4, Mid(Dt22(intCount)("単位数").ToString, 2, 1), IIf(Len(Dt22(intCount)("単位数").ToString) = 3, Left(Dt22(intCount)("単位数").ToString, 1), ""))
-                        .cells(29 + intCount, 73) = IIf(Len(Dt22(intCount)("単位数").ToString) = 4, Mid(Dt22(intCount)("単位数").ToString, 3, 1), IIf(Len(Dt22(intCount)("単位数").ToString) = 3, Mid(Dt22(intCount)("単位数").ToString, 2, 1), IIf(Len(Dt22(intCount)("単位数").ToString) = 4, Left(Dt22(intCount)("単位数").ToString, 1), "")))
+                        .cells(29 + intCount, 73) = IIf(Len(Dt22(intCount)("単位数").ToString) = 4, Mid(Dt22(intCount)("単位数").ToString, 3, 1), IIf(Len(Dt22(intCount)("単位数").ToString) = 3, Mid(Dt22(intCount)("単位数").ToString, 2, 1), IIf(Len(Dt22(intCount)("単位数").ToString) = 2, Left(Dt22(intCount)("単位数").ToString, 1), "")))
                         .cells(29 + intCount, 77) = Microsoft.VisualBasic.Right(Dt22(intCount)("単位数").ToString, 1)
 
                     End If
@@ -529,7 +529,7 @@ Partial Module 帳票様式第七の二作成
                     If Not IsDBNull(Dt222(Int)("単位数").ToString) Then
                         .cells(50 + Int, 65) = IIf(Len(Dt222(Int)("単位数").ToString) = 4, Left(Dt222(Int)("単位数").ToString, 1), "")
                         .cells(50 + Int, 69) = IIf(Len(Dt222(Int)("単位数").ToString) = 4, Mid(Dt222(Int)("単位数").ToString, 2, 1), IIf(Len(Dt222(Int)("単位数").ToString) = 3, Left(Dt222(Int)("単位数").ToString, 1), ""))
-                        .cells(50 + Int, 73) = IIf(Len(Dt222(Int)("単位数").ToString) = 4, Mid(Dt222(Int)("単位数").ToString, 3, 1), IIf(Len(Dt222(Int)("単位数").ToString) = 3, Mid(Dt222(Int)("単位数").ToString, 2, 1), IIf(Len(Dt222(Int)("単位数").ToString) = 4, Left(Dt222(Int)("単位数").ToString, 1), "")))
+                        .cells(50 + Int, 73) = IIf(Len(Dt222(Int)("単位数").ToString) = 4, Mid(Dt222(Int)("単位数").ToString, 3, 1), IIf(Len(Dt222(Int)("単位数").ToString) = 3, Mid(Dt222(Int)("単位数").ToString, 2, 1), IIf(Len(Dt222(Int)("単位数").ToString) = 2, Left(Dt222(Int)("単位数").ToString, 1), "")))
                         .cells(50 + Int, 77) = Microsoft.VisualBasic.Right(Dt222(Int)("単位数").ToString, 1)
 
                     End If
