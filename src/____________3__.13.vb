@@ -76,9 +76,8 @@ Partial Module 帳票様式第五の二複数公費3作成
             '公費
             For i = 1 To 3
                 ' Whether a funder prints depends on the 利用者登録 form's text boxes, not on the
-                ' fetched row. All three funders write the same cells, so the last filled one (3
-                ' over 2 over 1) is the one that remains.
-                If 利用者登録.txt公費1負担者番号.Text <> "" Then
+                ' fetched row. Funder n prints only on copy n.
+                If i = 1 AndAlso 利用者登録.txt公費1負担者番号.Text <> "" Then
                     .Cells(3 + (62 * (i - 1)), 24) = IIf(IsDBNull(dt(0)("公費1負担者番号").ToString), "", Microsoft.VisualBasic.Left(dt(0)("公費1負担者番号").ToString, 1))
                     .Cells(3 + (62 * (i - 1)), 29) = IIf(IsDBNull(dt(0)("公費1負担者番号").ToString), "", Mid(dt(0)("公費1負担者番号").ToString, 2, 1))
                     .Cells(3 + (62 * (i - 1)), 34) = IIf(IsDBNull(dt(0)("公費1負担者番号").ToString), "", Mid(dt(0)("公費1負担者番号").ToString, 3, 1))
@@ -88,7 +87,7 @@ Partial Module 帳票様式第五の二複数公費3作成
                     .Cells(3 + (62 * (i - 1)), 54) = IIf(IsDBNull(dt(0)("公費1負担者番号").ToString), "", Mid(dt(0)("公費1負担者番号").ToString, 7, 1))
                     .Cells(3 + (62 * (i - 1)), 59) = IIf(IsDBNull(dt(0)("公費1負担者番号").ToString), "", Microsoft.VisualBasic.Right(dt(0)("公費1負担者番号").ToString, 1))
                 End If
-                If 利用者登録.txt公費2負担者番号.Text <> "" Then
+                If i = 2 AndAlso 利用者登録.txt公費2負担者番号.Text <> "" Then
                     .Cells(3 + (62 * (i - 1)), 24) = IIf(IsDBNull(dt(0)("公費2負担者番号").ToString), "", Microsoft.VisualBasic.Left(dt(0)("公費2負担者番号").ToString, 1))
                     .Cells(3 + (62 * (i - 1)), 29) = IIf(IsDBNull(dt(0)("公費2負担者番号").ToString), "", Mid(dt(0)("公費2負担者番号").ToString, 2, 1))
                     .Cells(3 + (62 * (i - 1)), 34) = IIf(IsDBNull(dt(0)("公費2負担者番号").ToString), "", Mid(dt(0)("公費2負担者番号").ToString, 3, 1))
@@ -98,7 +97,7 @@ Partial Module 帳票様式第五の二複数公費3作成
                     .Cells(3 + (62 * (i - 1)), 54) = IIf(IsDBNull(dt(0)("公費2負担者番号").ToString), "", Mid(dt(0)("公費2負担者番号").ToString, 7, 1))
                     .Cells(3 + (62 * (i - 1)), 59) = IIf(IsDBNull(dt(0)("公費2負担者番号").ToString), "", Microsoft.VisualBasic.Right(dt(0)("公費2負担者番号").ToString, 1))
                 End If
-                If 利用者登録.txt公費3負担者番号.Text <> "" Then
+                If i = 3 AndAlso 利用者登録.txt公費3負担者番号.Text <> "" Then
                     .Cells(3 + (62 * (i - 1)), 24) = IIf(IsDBNull(dt(0)("公費3負担者番号").ToString), "", Microsoft.VisualBasic.Left(dt(0)("公費3負担者番号").ToString, 1))
                     .Cells(3 + (62 * (i - 1)), 29) = IIf(IsDBNull(dt(0)("公費3負担者番号").ToString), "", Mid(dt(0)("公費3負担者番号").ToString, 2, 1))
                     .Cells(3 + (62 * (i - 1)), 34) = IIf(IsDBNull(dt(0)("公費3負担者番号").ToString), "", Mid(dt(0)("公費3負担者番号").ToString, 3, 1))
@@ -111,9 +110,8 @@ Partial Module 帳票様式第五の二複数公費3作成
             Next
             '受給者番号
             For i = 1 To 3
-                ' Same overwrite rule as the funder numbers: only the highest-numbered filled
-                ' 受給者番号 box survives on the sheet.
-                If (利用者登録.txt公費1受給者番号.Text <> "") Then
+                ' As the funder numbers: recipient n prints only on copy n.
+                If i = 1 AndAlso (利用者登録.txt公費1受給者番号.Text <> "") Then
                     .Cells(4 + (62 * (i - 1)), 24) = IIf(IsDBNull(dt(0)("公費1受給者番号").ToString), "", Microsoft.VisualBasic.Left(dt(0)("公費1受給者番号").ToString, 1))
                     .Cells(4 + (62 * (i - 1)), 29) = IIf(IsDBNull(dt(0)("公費1受給者番号").ToString), "", Mid(dt(0)("公費1受給者番号").ToString, 2, 1))
                     .Cells(4 + (62 * (i - 1)), 34) = IIf(IsDBNull(dt(0)("公費1受給者番号").ToString), "", Mid(dt(0)("公費1受給者番号").ToString, 3, 1))
@@ -123,7 +121,7 @@ Partial Module 帳票様式第五の二複数公費3作成
                     .Cells(4 + (62 * (i - 1)), 54) = IIf(IsDBNull(dt(0)("公費1受給者番号").ToString), "", Microsoft.VisualBasic.Right(dt(0)("公費1受給者番号").ToString, 1))
                 End If
 
-                If (利用者登録.txt公費2受給者番号.Text <> "") Then
+                If i = 2 AndAlso (利用者登録.txt公費2受給者番号.Text <> "") Then
                     .Cells(4 + (62 * (i - 1)), 24) = IIf(IsDBNull(dt(0)("公費2受給者番号").ToString), "", Microsoft.VisualBasic.Left(dt(0)("公費2受給者番号").ToString, 1))
                     .Cells(4 + (62 * (i - 1)), 29) = IIf(IsDBNull(dt(0)("公費2受給者番号").ToString), "", Mid(dt(0)("公費2受給者番号").ToString, 2, 1))
                     .Cells(4 + (62 * (i - 1)), 34) = IIf(IsDBNull(dt(0)("公費2受給者番号").ToString), "", Mid(dt(0)("公費2受給者番号").ToString, 3, 1))
@@ -132,7 +130,7 @@ Partial Module 帳票様式第五の二複数公費3作成
                     .Cells(4 + (62 * (i - 1)), 49) = IIf(IsDBNull(dt(0)("公費2受給者番号").ToString), "", Mid(dt(0)("公費2受給者番号").ToString, 6, 1))
                     .Cells(4 + (62 * (i - 1)), 54) = IIf(IsDBNull(dt(0)("公費2受給者番号").ToString), "", Microsoft.VisualBasic.Right(dt(0)("公費2受給者番号").ToString, 1))
                 End If
-                If (利用者登録.txt公費3受給者番号.Text <> "") Then
+                If i = 3 AndAlso (利用者登録.txt公費3受給者番号.Text <> "") Then
                     .Cells(4 + (62 * (i - 1)), 24) = IIf(IsDBNull(dt(0)("公費3受給者番号").ToString), "", Microsoft.VisualBasic.Left(dt(0)("公費3受給者番号").ToString, 1))
                     .Cells(4 + (62 * (i - 1)), 29) = IIf(IsDBNull(dt(0)("公費3受給者番号").ToString), "", Mid(dt(0)("公費3受給者番号").ToString, 2, 1))
                     .Cells(4 + (62 * (i - 1)), 34) = IIf(IsDBNull(dt(0)("公費3受給者番号").ToString), "", Mid(dt(0)("公費3受給者番号").ToString, 3, 1))
@@ -522,9 +520,8 @@ Partial Module 帳票様式第五の二複数公費3作成
             '公費給付率（上段に上が数字が大きい>最大3ヶ所）
             For i = 1 To 3
                 ' 公費n給付率 is compared with 100 directly, so it is held as a percent, unlike the
-                ' insurance rate above. When several funder boxes on 利用者登録 are filled, each block
-                ' overwrites the same three cells, so the highest-numbered filled funder wins.
-                If 利用者登録.txt公費1受給者番号.Text <> "" Then
+                ' insurance rate above. Fund n's rate prints only on copy n.
+                If i = 1 AndAlso 利用者登録.txt公費1受給者番号.Text <> "" Then
                     If Not IsDBNull(dt(0)("公費1給付率").ToString) Then
                         ' IIf evaluates both branches whatever the condition, so every part must
                         ' convert without error. 100 prints as 1, 0, 0. 90 prints as blank, 9, 0.
@@ -533,14 +530,14 @@ Partial Module 帳票様式第五の二複数公費3作成
                         .Cells(48 + (62 * (i - 1)), 65) = Microsoft.VisualBasic.Right(dt(0)("公費1給付率").ToString, 1)
                     End If
                 End If
-                If 利用者登録.txt公費2受給者番号.Text <> "" Then
+                If i = 2 AndAlso 利用者登録.txt公費2受給者番号.Text <> "" Then
                     If Not IsDBNull(dt(0)("公費2給付率").ToString) Then
                         .Cells(48 + (62 * (i - 1)), 55) = IIf(dt(0)("公費2給付率").ToString = 100, 1, "")
                         .Cells(48 + (62 * (i - 1)), 60) = IIf(dt(0)("公費2給付率").ToString < 100, Microsoft.VisualBasic.Left(dt(0)("公費2給付率").ToString, 1), 0)
                         .Cells(48 + (62 * (i - 1)), 65) = Microsoft.VisualBasic.Right(dt(0)("公費2給付率").ToString, 1)
                     End If
                 End If
-                If 利用者登録.txt公費3受給者番号.Text <> "" Then
+                If i = 3 AndAlso 利用者登録.txt公費3受給者番号.Text <> "" Then
                     If Not IsDBNull(dt(0)("公費3給付率").ToString) Then
                         .Cells(48 + (62 * (i - 1)), 55) = IIf(dt(0)("公費3給付率").ToString = 100, 1, "")
                         .Cells(48 + (62 * (i - 1)), 60) = IIf(dt(0)("公費3給付率").ToString < 100, Microsoft.VisualBasic.Left(dt(0)("公費3給付率").ToString, 1), 0)
