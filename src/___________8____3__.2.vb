@@ -124,12 +124,11 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
             '------------------------------------------------------------------------------
             '公費負担者番号
             For wi = 1 To 3
-                ' The three 公費 blocks write the same cells. When more than one scheme is
-                ' registered, the highest-numbered one wins. The tests read the 利用者登録 form's text
+                ' Scheme n's number goes only to copy n. The tests read the 利用者登録 form's text
                 ' boxes, not the database row. The boxes fill by position from the left and the
                 ' last box always takes the final character, so the value is expected to be
                 ' exactly eight characters long.
-                If 利用者登録.txt公費1負担者番号.Text <> "" Then
+                If wi = 1 AndAlso 利用者登録.txt公費1負担者番号.Text <> "" Then
                     .Cells(3 + 62 * (wi - 1), 24) = IIf(IsDBNull(dt(0).Item("公費1負担者番号").ToString), "", Left(dt(0).Item("公費1負担者番号").ToString, 1))
                     .Cells(3 + 62 * (wi - 1), 29) = IIf(IsDBNull(dt(0).Item("公費1負担者番号").ToString), "", Mid(dt(0).Item("公費1負担者番号").ToString, 2, 1))
                     .Cells(3 + 62 * (wi - 1), 34) = IIf(IsDBNull(dt(0).Item("公費1負担者番号").ToString), "", Mid(dt(0).Item("公費1負担者番号").ToString, 3, 1))
@@ -139,7 +138,7 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
                     .Cells(3 + 62 * (wi - 1), 54) = IIf(IsDBNull(dt(0).Item("公費1負担者番号").ToString), "", Mid(dt(0).Item("公費1負担者番号").ToString, 7, 1))
                     .Cells(3 + 62 * (wi - 1), 59) = IIf(IsDBNull(dt(0).Item("公費1負担者番号").ToString), "", Right(dt(0).Item("公費1負担者番号").ToString, 1))
                 End If
-                If 利用者登録.txt公費2負担者番号.Text <> "" Then
+                If wi = 2 AndAlso 利用者登録.txt公費2負担者番号.Text <> "" Then
                     .Cells(3 + 62 * (wi - 1), 24) = IIf(IsDBNull(dt(0).Item("公費2負担者番号").ToString), "", Left(dt(0).Item("公費2負担者番号").ToString, 1))
                     .Cells(3 + 62 * (wi - 1), 29) = IIf(IsDBNull(dt(0).Item("公費2負担者番号").ToString), "", Mid(dt(0).Item("公費2負担者番号").ToString, 2, 1))
                     .Cells(3 + 62 * (wi - 1), 34) = IIf(IsDBNull(dt(0).Item("公費2負担者番号").ToString), "", Mid(dt(0).Item("公費2負担者番号").ToString, 3, 1))
@@ -149,7 +148,7 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
                     .Cells(3 + 62 * (wi - 1), 54) = IIf(IsDBNull(dt(0).Item("公費2負担者番号").ToString), "", Mid(dt(0).Item("公費2負担者番号").ToString, 7, 1))
                     .Cells(3 + 62 * (wi - 1), 59) = IIf(IsDBNull(dt(0).Item("公費2負担者番号").ToString), "", Right(dt(0).Item("公費2負担者番号").ToString, 1))
                 End If
-                If 利用者登録.txt公費3負担者番号.Text <> "" Then
+                If wi = 3 AndAlso 利用者登録.txt公費3負担者番号.Text <> "" Then
                     .Cells(3 + 62 * (wi - 1), 24) = IIf(IsDBNull(dt(0).Item("公費3負担者番号").ToString), "", Left(dt(0).Item("公費3負担者番号").ToString, 1))
                     .Cells(3 + 62 * (wi - 1), 29) = IIf(IsDBNull(dt(0).Item("公費3負担者番号").ToString), "", Mid(dt(0).Item("公費3負担者番号").ToString, 2, 1))
                     .Cells(3 + 62 * (wi - 1), 34) = IIf(IsDBNull(dt(0).Item("公費3負担者番号").ToString), "", Mid(dt(0).Item("公費3負担者番号").ToString, 3, 1))
@@ -163,9 +162,9 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
             '------------------------------------------------------------------------------
             '公費受給者番号
             For xi = 1 To 3
-                ' Same overwrite order as the 負担者番号 section. The 受給者番号 fills seven boxes and is
+                ' Copy n as in the 負担者番号 section. The 受給者番号 fills seven boxes and is
                 ' expected to be exactly seven characters long.
-                If 利用者登録.txt公費1受給者番号.Text <> "" Then
+                If xi = 1 AndAlso 利用者登録.txt公費1受給者番号.Text <> "" Then
                     .Cells(4 + 62 * (xi - 1), 24) = IIf(IsDBNull(dt(0).Item("公費1受給者番号").ToString), "", Left(dt(0).Item("公費1受給者番号").ToString, 1))
                     .Cells(4 + 62 * (xi - 1), 29) = IIf(IsDBNull(dt(0).Item("公費1受給者番号").ToString), "", Mid(dt(0).Item("公費1受給者番号").ToString, 2, 1))
                     .Cells(4 + 62 * (xi - 1), 34) = IIf(IsDBNull(dt(0).Item("公費1受給者番号").ToString), "", Mid(dt(0).Item("公費1受給者番号").ToString, 3, 1))
@@ -174,7 +173,7 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
                     .Cells(4 + 62 * (xi - 1), 49) = IIf(IsDBNull(dt(0).Item("公費1受給者番号").ToString), "", Mid(dt(0).Item("公費1受給者番号").ToString, 6, 1))
                     .Cells(4 + 62 * (xi - 1), 54) = IIf(IsDBNull(dt(0).Item("公費1受給者番号").ToString), "", Right(dt(0).Item("公費1受給者番号").ToString, 1))
                 End If
-                If 利用者登録.txt公費2受給者番号.Text <> "" Then
+                If xi = 2 AndAlso 利用者登録.txt公費2受給者番号.Text <> "" Then
                     .Cells(4 + 62 * (xi - 1), 24) = IIf(IsDBNull(dt(0).Item("公費2受給者番号").ToString), "", Left(dt(0).Item("公費2受給者番号").ToString, 1))
                     .Cells(4 + 62 * (xi - 1), 29) = IIf(IsDBNull(dt(0).Item("公費2受給者番号").ToString), "", Mid(dt(0).Item("公費2受給者番号").ToString, 2, 1))
                     .Cells(4 + 62 * (xi - 1), 34) = IIf(IsDBNull(dt(0).Item("公費2受給者番号").ToString), "", Mid(dt(0).Item("公費2受給者番号").ToString, 3, 1))
@@ -183,7 +182,7 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
                     .Cells(4 + 62 * (xi - 1), 49) = IIf(IsDBNull(dt(0).Item("公費2受給者番号").ToString), "", Mid(dt(0).Item("公費2受給者番号").ToString, 6, 1))
                     .Cells(4 + 62 * (xi - 1), 54) = IIf(IsDBNull(dt(0).Item("公費2受給者番号").ToString), "", Right(dt(0).Item("公費2受給者番号").ToString, 1))
                 End If
-                If 利用者登録.txt公費3受給者番号.Text <> "" Then
+                If xi = 3 AndAlso 利用者登録.txt公費3受給者番号.Text <> "" Then
                     .Cells(4 + 62 * (xi - 1), 24) = IIf(IsDBNull(dt(0).Item("公費3受給者番号").ToString), "", Left(dt(0).Item("公費3受給者番号").ToString, 1))
                     .Cells(4 + 62 * (xi - 1), 29) = IIf(IsDBNull(dt(0).Item("公費3受給者番号").ToString), "", Mid(dt(0).Item("公費3受給者番号").ToString, 2, 1))
                     .Cells(4 + 62 * (xi - 1), 34) = IIf(IsDBNull(dt(0).Item("公費3受給者番号").ToString), "", Mid(dt(0).Item("公費3受給者番号").ToString, 3, 1))
@@ -673,14 +672,13 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
             '公費給付率
             For yi2 = 1 To 3
 
-                If 利用者登録.txt公費1受給者番号.Text <> "" Then
+                If yi2 = 1 AndAlso 利用者登録.txt公費1受給者番号.Text <> "" Then
 
                     If Not IsDBNull(dt(0).Item("公費1給付率")) Then
 
                         ' 公費 rates are compared with 100 directly, so unlike 保険給付率 they are stored
                         ' as whole percentages: "100" writes 1, 0, 0 and "90" writes blank, 9, 0.
-                        ' The same overwrite order applies: the highest-numbered scheme with a
-                        ' 受給者番号 on 利用者登録 wins. That scheme's rate must be numeric text for CDbl.
+                        ' Scheme n's rate goes only to copy n and must be numeric text for CDbl.
                         .Cells(48 + 62 * (yi2 - 1), 55) = IIf(CDbl(dt(0).Item("公費1給付率").ToString) = 100, 1, "")
                         .Cells(48 + 62 * (yi2 - 1), 60) = IIf(CDbl(dt(0).Item("公費1給付率").ToString) < 100, Left(dt(0).Item("公費1給付率").ToString, 1), 0)
                         .Cells(48 + 62 * (yi2 - 1), 65) = Right(dt(0).Item("公費1給付率").ToString, 1)
@@ -688,7 +686,7 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
                     End If
                 End If
 
-                If 利用者登録.txt公費2受給者番号.Text <> "" Then
+                If yi2 = 2 AndAlso 利用者登録.txt公費2受給者番号.Text <> "" Then
 
                     If Not IsDBNull(dt(0).Item("公費2給付率")) Then
 
@@ -699,7 +697,7 @@ Partial Module 帳票サービス提供証明書8複数公費3作成
                     End If
                 End If
 
-                If 利用者登録.txt公費3受給者番号.Text <> "" Then
+                If yi2 = 3 AndAlso 利用者登録.txt公費3受給者番号.Text <> "" Then
 
                     If Not IsDBNull(dt(0).Item("公費3給付率")) Then
 
