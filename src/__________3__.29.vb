@@ -326,7 +326,7 @@ Partial Module 帳票様式第四複数公費3作成
                 ' is not empty, so the current contents of that form decide what is printed.
                 If xvi = 1 Then
                     If 利用者登録.txt公費1受給者番号.Text <> "" Then
-                        If (Not IsDBNull(dtAccess(0).Item("公費1給付率").ToString)) Then
+                        If (Not IsDBNull(dtAccess(0).Item("公費1給付率"))) Then
                             ' Like 保険給付率, the 公費 rates are compared with 100 as they stand, so
                             ' they are stored as whole percentages: 100 → 1,0,0 and 90 → "",9,0.
                             .Cells(51 + (64 * (xvi - 1)), 55) = IIf(dtAccess(0).Item("公費1給付率").ToString = 100, 1, "") '公費1給付率100%時に１表示
@@ -337,7 +337,7 @@ Partial Module 帳票様式第四複数公費3作成
                 End If
                 If xvi = 2 Then
                     If 利用者登録.txt公費2受給者番号.Text <> "" Then
-                        If (Not IsDBNull(dtAccess(0).Item("公費2給付率").ToString)) Then
+                        If (Not IsDBNull(dtAccess(0).Item("公費2給付率"))) Then
                             .Cells(51 + (64 * (xvi - 1)), 55) = IIf(dtAccess(0).Item("公費2給付率").ToString = 100, 1, "") '公費2給付率100%時に１表示
                             .Cells(51 + (64 * (xvi - 1)), 60) = IIf(dtAccess(0).Item("公費2給付率").ToString < 100, Left(dtAccess(0).Item("公費2給付率").ToString, 1), 0) '公費2給付率100%未満時に１位数表示
                             .Cells(51 + (64 * (xvi - 1)), 65) = Right(dtAccess(0).Item("公費2給付率").ToString, 1) '公費2給付率(1位)
@@ -346,7 +346,7 @@ Partial Module 帳票様式第四複数公費3作成
                 End If
                 If xvi = 3 Then
                     If 利用者登録.txt公費3受給者番号.Text <> "" Then
-                        If (Not IsDBNull(dtAccess(0).Item("公費2給付率").ToString)) Then
+                        If (Not IsDBNull(dtAccess(0).Item("公費3給付率"))) Then
                             .Cells(51 + (64 * (xvi - 1)), 55) = IIf(dtAccess(0).Item("公費3給付率").ToString = 100, 1, "") '公費3給付率100%時に１表示
                             .Cells(51 + (64 * (xvi - 1)), 60) = IIf(dtAccess(0).Item("公費3給付率").ToString < 100, Left(dtAccess(0).Item("公費3給付率").ToString, 1), 0) '公費3給付率100%未満時に１位数表示
                             .Cells(51 + (64 * (xvi - 1)), 65) = Right(dtAccess(0).Item("公費3給付率").ToString, 1) '公費3給付率(1位)
