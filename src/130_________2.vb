@@ -334,7 +334,7 @@ Partial Module 帳票様式第三複数公費2作成
                 ' two pages are not identical copies. These rates are compared with 100 directly,
                 ' so they are stored as whole percents, unlike the insurance rate.
                 If a = 1 Then
-                    If Not IsDBNull(ds(0).Item("公費1給付率").ToString) Then
+                    If Not IsDBNull(ds(0).Item("公費1給付率")) Then
                         .Cells(40 + 56 * (a - 1), 55) = IIf(ds(0).Item("公費1給付率").ToString = 100, 1, "")
                         .Cells(40 + 56 * (a - 1), 60) = IIf(ds(0).Item("公費1給付率").ToString < 100, Left(ds(0).Item("公費1給付率").ToString, 1), 0)
                         .Cells(40 + 56 * (a - 1), 65) = Right(ds(0).Item("公費1給付率").ToString, 1)
@@ -342,7 +342,7 @@ Partial Module 帳票様式第三複数公費2作成
                 End If
 
                 If a = 2 Then
-                    If Not IsDBNull(ds(0).Item("公費2給付率").ToString) Then
+                    If Not IsDBNull(ds(0).Item("公費2給付率")) Then
                         .Cells(40 + 56 * (a - 1), 55) = IIf(ds(0).Item("公費2給付率").ToString = 100, 1, "")
                         .Cells(40 + 56 * (a - 1), 60) = IIf(ds(0).Item("公費2給付率").ToString < 100, Left(ds(0).Item("公費2給付率").ToString, 1), 0)
                         .Cells(40 + 56 * (a - 1), 65) = Right(ds(0).Item("公費2給付率").ToString, 1)

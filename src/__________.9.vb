@@ -365,7 +365,7 @@ Partial Module 帳票様式第六の三作成
             .Cells(41, 30) = IIf(dt(0)("保険給付率").ToString < 100, Left(dt(0)("保険給付率").ToString, 1), 0)
             .Cells(41, 35) = Microsoft.VisualBasic.Right(dt(0)("保険給付率").ToString, 1)
             If 利用者登録.txt公費1受給者番号.Text <> "" Then
-                If IsDBNull(dt(0)("公費1給付率").ToString) = False Then
+                If IsDBNull(dt(0)("公費1給付率")) = False Then
                     ' Like 保険給付率, the 公費 rates are compared and split without scaling, so they
                     ' are expected to be stored as percentages already. For example, 100 prints as
                     ' 1,0,0.
@@ -375,14 +375,14 @@ Partial Module 帳票様式第六の三作成
                 End If
             End If
             If 利用者登録.txt公費2受給者番号.Text <> "" Then
-                If IsDBNull(dt(0)("公費2給付率").ToString) = False Then
+                If IsDBNull(dt(0)("公費2給付率")) = False Then
                     .Cells(41, 55) = IIf(dt(0)("公費2給付率").ToString = 100, 1, "")
                     .Cells(41, 60) = IIf(dt(0)("公費2給付率").ToString < 100, Left(dt(0)("公費2給付率").ToString, 1), 0)
                     .Cells(41, 65) = Microsoft.VisualBasic.Right(dt(0)("公費2給付率").ToString, 1)
                 End If
             End If
             If 利用者登録.txt公費3受給者番号.Text <> "" Then
-                If IsDBNull(dt(0)("公費3給付率").ToString) = False Then
+                If IsDBNull(dt(0)("公費3給付率")) = False Then
                     .Cells(41, 55) = IIf(dt(0)("公費3給付率").ToString = 100, 1, "")
                     .Cells(41, 60) = IIf(dt(0)("公費3給付率").ToString < 100, Left(dt(0)("公費3給付率").ToString, 1), 0)
                     .Cells(41, 65) = Microsoft.VisualBasic.Right(dt(0)("公費3給付率").ToString, 1)

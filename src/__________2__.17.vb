@@ -178,7 +178,7 @@ Partial Module 帳票様式第五複数公費2作成
                 ' Otherwise the template's cells are left as they are.
                 If i = 1 Then
                     If My.Forms.利用者登録.txt公費1受給者番号.Text <> "" Then
-                        If Not IsDBNull(dtb(0).Item("公費1給付率").ToString) Then
+                        If Not IsDBNull(dtb(0).Item("公費1給付率")) Then
                             ' The public-expense rate is already a percentage and is compared with
                             ' 100 without scaling. 100 gives 1, 0, 0, and 90 gives blank, 9, 0.
                             .Cells(48 + (61 * (i - 1)), 55) = IIf(dtb(0).Item("公費1給付率").ToString = 100, 1, "") '公費1給付率
@@ -189,7 +189,7 @@ Partial Module 帳票様式第五複数公費2作成
                 End If
                 If i = 2 Then
                     If My.Forms.利用者登録.txt公費2受給者番号.Text <> "" Then
-                        If Not IsDBNull(dtb(0).Item("公費2給付率").ToString) Then
+                        If Not IsDBNull(dtb(0).Item("公費2給付率")) Then
                             .Cells(48 + (61 * (i - 1)), 55) = IIf(dtb(0).Item("公費2給付率").ToString = 100, 1, "") '公費2給付率
                             .Cells(48 + (61 * (i - 1)), 60) = IIf(dtb(0).Item("公費2給付率").ToString < 100, Microsoft.VisualBasic.Left(dtb(0).Item("公費2給付率").ToString, 1), 0) '公費2給付率
                             .Cells(48 + (61 * (i - 1)), 65) = Microsoft.VisualBasic.Right(dtb(0).Item("公費2給付率").ToString, 1) '公費2給付率

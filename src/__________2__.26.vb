@@ -308,7 +308,7 @@ Partial Module 帳票様式第四の二複数公費2作成
                 ' That condition reads the form's current text, not the query row.
                 If i = 1 Then
                     If 利用者登録.txt公費1受給者番号.Text <> "" Then
-                        If Not IsDBNull(newDataTable1(0)("公費1給付率").ToString) Then
+                        If Not IsDBNull(newDataTable1(0)("公費1給付率")) Then
                             .Cells(51 + (64 * (i - 1)), 55) = IIf(CDbl(newDataTable1(0)("公費1給付率").ToString) = 100, 1, "")
                             ' Fund rates are stored as whole percentages and used without scaling.
                             ' For example, "90" prints blank, 9, 0 and "100" prints 1, 0, 0. Left
@@ -322,7 +322,7 @@ Partial Module 帳票様式第四の二複数公費2作成
                 End If
                 If i = 2 Then
                     If 利用者登録.txt公費2受給者番号.Text <> "" Then
-                        If Not IsDBNull(newDataTable1(0)("公費2給付率").ToString) Then
+                        If Not IsDBNull(newDataTable1(0)("公費2給付率")) Then
                             .Cells(51 + (64 * (i - 1)), 55) = IIf(CDbl(newDataTable1(0)("公費2給付率").ToString) = 100, 1, "")
                             .Cells(51 + (64 * (i - 1)), 60) = IIf(CDbl(newDataTable1(0)("公費2給付率").ToString) < 100, Strings.Left(newDataTable1(0)("公費2給付率").ToString, 1), 0)
                             .Cells(51 + (64 * (i - 1)), 65) = Strings.Right(newDataTable1(0)("公費2給付率").ToString, 1)

@@ -337,7 +337,7 @@ Partial Module 帳票様式第四複数公費2作成
                     ' not from the query row. An empty text box leaves this copy's rate boxes
                     ' blank.
                     If 利用者登録.txt公費1受給者番号.Text <> "" Then
-                        If Not IsDBNull(dtbDB(0).Item("公費1給付率").ToString) Then
+                        If Not IsDBNull(dtbDB(0).Item("公費1給付率")) Then
                             ' Public rates are compared with 100 without scaling, so 公費1給付率 and
                             ' 公費2給付率 are stored as whole percentages, like 保険給付率. Example: 90
                             ' prints blank, 9, 0.
@@ -349,7 +349,7 @@ Partial Module 帳票様式第四複数公費2作成
                 End If
                 If xxi = 2 Then
                     If 利用者登録.txt公費2受給者番号.Text <> "" Then
-                        If Not IsDBNull(dtbDB(0).Item("公費2給付率").ToString) Then
+                        If Not IsDBNull(dtbDB(0).Item("公費2給付率")) Then
                             .Cells(51 + 64 * (xxi - 1), 55) = IIf(dtbDB(0).Item("公費2給付率").ToString = 100, 1, "")
                             .Cells(51 + 64 * (xxi - 1), 60) = IIf((dtbDB(0).Item("公費2給付率").ToString < 100), Left(dtbDB(0).Item("公費2給付率").ToString, 1), 0)
                             .Cells(51 + 64 * (xxi - 1), 65) = Right(dtbDB(0).Item("公費2給付率").ToString, 1)

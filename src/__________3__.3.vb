@@ -305,19 +305,19 @@ Partial Module 帳票様式第三複数公費3作成
                 ' 保険給付率; 100 is written as 1, 0, 0. The comparison converts the text, so the field
                 ' must hold a number.
                 If x = 1 Then
-                    If IsDBNull(tbl.Rows(0)("公費1給付率").ToString) = False Then
+                    If IsDBNull(tbl.Rows(0)("公費1給付率")) = False Then
                         .Cells(40 + xlExcel8 * (x - 1), 55) = IIf(tbl.Rows(0)("公費1給付率").ToString = 100, 1, "")
                         .Cells(40 + xlExcel8 * (x - 1), 60) = IIf(tbl.Rows(0)("公費1給付率").ToString < 100, Left(tbl.Rows(0)("公費1給付率").ToString, 1), 0)
                         .Cells(40 + xlExcel8 * (x - 1), 65) = Right(tbl.Rows(0)("公費1給付率").ToString, 1)
                     End If
                 ElseIf x = 2 Then
-                    If IsDBNull(tbl.Rows(0)("公費2給付率").ToString) = False Then
+                    If IsDBNull(tbl.Rows(0)("公費2給付率")) = False Then
                         .Cells(40 + xlExcel8 * (x - 1), 55) = IIf(tbl.Rows(0)("公費2給付率").ToString = 100, 1, "")
                         .Cells(40 + xlExcel8 * (x - 1), 60) = IIf(tbl.Rows(0)("公費2給付率").ToString < 100, Left(tbl.Rows(0)("公費2給付率").ToString, 1), 0)
                         .Cells(40 + xlExcel8 * (x - 1), 65) = Right(tbl.Rows(0)("公費2給付率").ToString, 1)
                     End If
                 ElseIf x = 3 Then
-                    If IsDBNull(tbl.Rows(0)("公費3給付率").ToString) = False Then
+                    If IsDBNull(tbl.Rows(0)("公費3給付率")) = False Then
                         .Cells(40 + xlExcel8 * (x - 1), 55) = IIf(tbl.Rows(0)("公費3給付率").ToString = 100, 1, "")
                         .Cells(40 + xlExcel8 * (x - 1), 60) = IIf(tbl.Rows(0)("公費3給付率").ToString < 100, Left(tbl.Rows(0)("公費3給付率").ToString, 1), 0)
                         .Cells(40 + xlExcel8 * (x - 1), 65) = Right(tbl.Rows(0)("公費3給付率").ToString, 1)

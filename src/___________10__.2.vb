@@ -488,7 +488,7 @@ Partial Module 帳票サービス提供証明書10作成
         ' A public-fund rate is written only when the matching 受給者番号 box on the 利用者登録 form is not
         ' empty.
         If My.Forms.利用者登録.txt公費1受給者番号.Text <> "" Then
-            If IsDBNull(dtA(0).Item("公費1給付率").ToString) = False Then
+            If IsDBNull(dtA(0).Item("公費1給付率")) = False Then
                 ' Unlike the insurance rate, this rate is compared with 100 directly, so it is
                 ' expected as a whole percentage. For example, "90" fills the boxes as blank, 9,
                 ' 0.
@@ -501,7 +501,7 @@ Partial Module 帳票サービス提供証明書10作成
         ' The three public-fund blocks share cells (41,55) to (41,65). Whichever is the last to
         ' pass its checks stays on the sheet, in the order 1, 2, 3.
         If My.Forms.利用者登録.txt公費2受給者番号.Text <> "" Then
-            If IsDBNull(dtA(0).Item("公費2給付率").ToString) = False Then
+            If IsDBNull(dtA(0).Item("公費2給付率")) = False Then
                 excelsheet.Cells(41, 55) = IIf(dtA(0).Item("公費2給付率").ToString = 100, 1, "")
                 excelsheet.Cells(41, 60) = IIf(dtA(0).Item("公費2給付率").ToString < 100, Left(dtA(0).Item("公費2給付率").ToString, 1), 0)
                 excelsheet.Cells(41, 65) = Right(dtA(0).Item("公費2給付率").ToString, 1)
@@ -509,7 +509,7 @@ Partial Module 帳票サービス提供証明書10作成
         End If
 
         If My.Forms.利用者登録.txt公費3受給者番号.Text <> "" Then
-            If IsDBNull(dtA(0).Item("公費3給付率").ToString) = False Then
+            If IsDBNull(dtA(0).Item("公費3給付率")) = False Then
                 excelsheet.Cells(41, 55) = IIf(dtA(0).Item("公費3給付率").ToString = 100, 1, "")
                 excelsheet.Cells(41, 60) = IIf(dtA(0).Item("公費3給付率").ToString < 100, Left(dtA(0).Item("公費3給付率").ToString, 1), 0)
                 excelsheet.Cells(41, 65) = Right(dtA(0).Item("公費3給付率").ToString, 1)

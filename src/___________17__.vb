@@ -529,7 +529,7 @@ Partial Module 帳票サービス提供証明書17作成
 
             '公費給付率
             If 利用者登録.txt公費1受給者番号.Text <> "" Then
-                If IsDBNull(ds1(0).Item("公費1給付率").ToString) = False Then
+                If IsDBNull(ds1(0).Item("公費1給付率")) = False Then
                     ' This uses the same three-box layout as the insurance rate. 100 prints 1, 0,
                     ' 0 and 90 prints "", 9, 0.
                     .Cells(37, 55) = IIf(ds1(0).Item("公費1給付率").ToString = 100, 1, "")

@@ -213,7 +213,7 @@ Module 帳票サービス提供証明書7複数公費2作成
                 ' Reads the 利用者登録 form, so that form must hold the same user as the one being
                 ' printed.
                 If 利用者登録.txt公費1受給者番号.Text <> "" Then
-                    If IsDBNull(dt(0)("公費1給付率").ToString) = False Then
+                    If IsDBNull(dt(0)("公費1給付率")) = False Then
                         ' Public rates are stored as percentages, unlike the insurance rate, so no
                         ' scaling is applied. 100 writes 1, 0, 0, and 90 writes "", 9, 0.
                         ws.Cells(48 + 61 * (xi - 1), 55) = IIf(dt(0)("公費1給付率").ToString = 100, 1, "")
@@ -225,7 +225,7 @@ Module 帳票サービス提供証明書7複数公費2作成
             End If
             If xi = 2 Then
                 If 利用者登録.txt公費2受給者番号.Text <> "" Then
-                    If IsDBNull(dt(0)("公費2給付率").ToString) = False Then
+                    If IsDBNull(dt(0)("公費2給付率")) = False Then
 
                         ws.Cells(48 + 61 * (xi - 1), 55) = IIf(dt(0)("公費2給付率").ToString = 100, 1, "")
                         ws.Cells(48 + 61 * (xi - 1), 60) = IIf(dt(0)("公費2給付率").ToString < 100, Left(dt(0)("公費2給付率").ToString, 1), 0)

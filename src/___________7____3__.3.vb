@@ -293,7 +293,7 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
                     ' on the 利用者登録 form at call time, not on the database row. An empty box leaves
                     ' that block's rate blank.
                     If 利用者登録.txt公費1受給者番号.Text <> "" Then
-                        flag = Not IsDBNull(dtDBtbl(0)("公費1給付率").ToString)
+                        flag = Not IsDBNull(dtDBtbl(0)("公費1給付率"))
                         If flag = True Then
 
                             ' Public-expense rates are stored as whole percents (100 or 90), not
@@ -309,7 +309,7 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
                 If iRow11 = 2 Then
                     If 利用者登録.txt公費2受給者番号.Text <> "" Then
 
-                        flag = Not IsDBNull(dtDBtbl(0)("公費2給付率").ToString)
+                        flag = Not IsDBNull(dtDBtbl(0)("公費2給付率"))
 
                         If flag = True Then
 
@@ -323,7 +323,7 @@ Partial Module 帳票サービス提供証明書7複数公費3作成
                     If 利用者登録.txt公費3受給者番号.Text <> "" Then
 
 
-                        flag = Not IsDBNull(dtDBtbl(0)("公費3給付率").ToString)
+                        flag = Not IsDBNull(dtDBtbl(0)("公費3給付率"))
 
                         If flag = True Then
 

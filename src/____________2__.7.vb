@@ -95,14 +95,14 @@ Partial Module 帳票様式第二の二複数公費2作成
             ' rate 1 goes to row 50 and public rate 2 to row 112, so each block carries one rate.
             For n = 1 To 2
                 If n = 1 Then
-                    If IsDBNull(dt(0).Item("公費1給付率").ToString) = False Then
+                    If IsDBNull(dt(0).Item("公費1給付率")) = False Then
                         .Cells(50 + 62 * (n - 1), 133) = IIf(Len(dt(0).Item("公費1給付率").ToString) = 3, 1, "")
                         .Cells(50 + 62 * (n - 1), 137) = IIf(Len(dt(0).Item("公費1給付率").ToString) = 2, Left(dt(0).Item("公費1給付率").ToString, 1), 0)
                         .Cells(50 + 62 * (n - 1), 141) = Right(dt(0).Item("公費1給付率").ToString, 1)
                     End If
                 End If
                 If n = 2 Then
-                    If IsDBNull(dt(0).Item("公費2給付率").ToString) = False Then
+                    If IsDBNull(dt(0).Item("公費2給付率")) = False Then
                         .Cells(50 + 62 * (n - 1), 133) = IIf(Len(dt(0).Item("公費2給付率").ToString) = 3, 1, "")
                         .Cells(50 + 62 * (n - 1), 137) = IIf(Len(dt(0).Item("公費2給付率").ToString) = 2, Left(dt(0).Item("公費2給付率").ToString, 1), 0)
                         .Cells(50 + 62 * (n - 1), 141) = Right(dt(0).Item("公費2給付率").ToString, 1)

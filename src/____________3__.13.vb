@@ -522,7 +522,7 @@ Partial Module 帳票様式第五の二複数公費3作成
                 ' 公費n給付率 is compared with 100 directly, so it is held as a percent, unlike the
                 ' insurance rate above. Fund n's rate prints only on copy n.
                 If i = 1 AndAlso 利用者登録.txt公費1受給者番号.Text <> "" Then
-                    If Not IsDBNull(dt(0)("公費1給付率").ToString) Then
+                    If Not IsDBNull(dt(0)("公費1給付率")) Then
                         ' IIf evaluates both branches whatever the condition, so every part must
                         ' convert without error. 100 prints as 1, 0, 0. 90 prints as blank, 9, 0.
                         .Cells(48 + (62 * (i - 1)), 55) = IIf(dt(0)("公費1給付率").ToString = 100, 1, "")
@@ -531,14 +531,14 @@ Partial Module 帳票様式第五の二複数公費3作成
                     End If
                 End If
                 If i = 2 AndAlso 利用者登録.txt公費2受給者番号.Text <> "" Then
-                    If Not IsDBNull(dt(0)("公費2給付率").ToString) Then
+                    If Not IsDBNull(dt(0)("公費2給付率")) Then
                         .Cells(48 + (62 * (i - 1)), 55) = IIf(dt(0)("公費2給付率").ToString = 100, 1, "")
                         .Cells(48 + (62 * (i - 1)), 60) = IIf(dt(0)("公費2給付率").ToString < 100, Microsoft.VisualBasic.Left(dt(0)("公費2給付率").ToString, 1), 0)
                         .Cells(48 + (62 * (i - 1)), 65) = Microsoft.VisualBasic.Right(dt(0)("公費2給付率").ToString, 1)
                     End If
                 End If
                 If i = 3 AndAlso 利用者登録.txt公費3受給者番号.Text <> "" Then
-                    If Not IsDBNull(dt(0)("公費3給付率").ToString) Then
+                    If Not IsDBNull(dt(0)("公費3給付率")) Then
                         .Cells(48 + (62 * (i - 1)), 55) = IIf(dt(0)("公費3給付率").ToString = 100, 1, "")
                         .Cells(48 + (62 * (i - 1)), 60) = IIf(dt(0)("公費3給付率").ToString < 100, Microsoft.VisualBasic.Left(dt(0)("公費3給付率").ToString, 1), 0)
                         .Cells(48 + (62 * (i - 1)), 65) = Microsoft.VisualBasic.Right(dt(0)("公費3給付率").ToString, 1)

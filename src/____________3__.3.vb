@@ -336,7 +336,7 @@ Partial Module 帳票様式第三の二複数公費3作成
                     ' on the 利用者登録 form, not on this record. That form must hold the same person's
                     ' data when this runs.
                     If 利用者登録.txt公費1受給者番号.Text <> "" Then
-                        If IsDBNull(dtOrders1(0)("公費1給付率").ToString) = False Then
+                        If IsDBNull(dtOrders1(0)("公費1給付率")) = False Then
                             ' At 100 the boxes read 1, 0, 0. A rate of 90 reads blank, 9, 0. A
                             ' single-digit rate such as 5 puts 5 in both the tens box and the ones
                             ' box, because Left and Right return the same character.
@@ -344,7 +344,7 @@ Partial Module 帳票様式第三の二複数公費3作成
                             .Cells(40 + 62 * (i1 - 1), 60) = IIf(CStr(CStr(dtOrders1(0)("公費1給付率").ToString)) < 100, Left(CStr(dtOrders1(0)("公費1給付率").ToString), 1), 0)
                             .Cells(40 + 62 * (i1 - 1), 65) = Right(CStr(dtOrders1(0)("公費1給付率").ToString), 1)
                         End If
-                        If IsDBNull(dtOrders1(0)("公費1給付率").ToString) = False Then
+                        If IsDBNull(dtOrders1(0)("公費1給付率")) = False Then
                             .Cells(40 + 62 * (i1 - 1), 55) = IIf(CStr(dtOrders1(0)("公費1給付率").ToString) = 100, 1, "")
                             .Cells(40 + 62 * (i1 - 1), 60) = IIf(CStr(CStr(dtOrders1(0)("公費1給付率").ToString)) < 100, Left(CStr(dtOrders1(0)("公費1給付率").ToString), 1), 0)
                             .Cells(40 + 62 * (i1 - 1), 65) = Right(CStr(dtOrders1(0)("公費1給付率").ToString), 1)
@@ -353,12 +353,12 @@ Partial Module 帳票様式第三の二複数公費3作成
                 End If
                 If i1 = 2 Then
                     If 利用者登録.txt公費2受給者番号.Text <> "" Then
-                        If IsDBNull(dtOrders1(0)("公費2給付率").ToString) = False Then
+                        If IsDBNull(dtOrders1(0)("公費2給付率")) = False Then
                             .Cells(40 + 62 * (i1 - 1), 55) = IIf(CStr(dtOrders1(0)("公費2給付率").ToString) = 100, 1, "")
                             .Cells(40 + 62 * (i1 - 1), 60) = IIf(CStr(CStr(dtOrders1(0)("公費2給付率").ToString)) < 100, Left(CStr(dtOrders1(0)("公費2給付率").ToString), 1), 0)
                             .Cells(40 + 62 * (i1 - 1), 65) = Right(CStr(dtOrders1(0)("公費2給付率").ToString), 1)
                         End If
-                        If IsDBNull(dtOrders1(0)("公費2給付率").ToString) = False Then
+                        If IsDBNull(dtOrders1(0)("公費2給付率")) = False Then
                             .Cells(40 + 62 * (i1 - 1), 55) = IIf(CStr(dtOrders1(0)("公費2給付率").ToString) = 100, 1, "")
                             .Cells(40 + 62 * (i1 - 1), 60) = IIf(CStr(CStr(dtOrders1(0)("公費2給付率").ToString)) < 100, Left(CStr(dtOrders1(0)("公費2給付率").ToString), 1), 0)
                             .Cells(40 + 62 * (i1 - 1), 65) = Right(CStr(dtOrders1(0)("公費2給付率").ToString), 1)

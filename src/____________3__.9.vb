@@ -96,7 +96,7 @@ Partial Module 帳票様式第二の二複数公費3作成
             ' gives blank, 0, digit.
             For i行 = 1 To 3
                 If i行 = 1 Then
-                    If Not IsDBNull(DBTB2(0).Item("公費1給付率").ToString) Then
+                    If Not IsDBNull(DBTB2(0).Item("公費1給付率")) Then
                         .Cells(50 + 62 * (i行 - 1), 133) = IIf(Len(DBTB2(0).Item("公費1給付率").ToString) = 3, 1, "")
                         .Cells(50 + 62 * (i行 - 1), 137) = IIf(Len(DBTB2(0).Item("公費1給付率").ToString) = 2, Left(DBTB2(0).Item("公費1給付率").ToString, 1), 0)
                         .Cells(50 + 62 * (i行 - 1), 141) = VB.Right(DBTB2(0).Item("公費1給付率").ToString, 1)
@@ -104,7 +104,7 @@ Partial Module 帳票様式第二の二複数公費3作成
                 End If
 
                 If i行 = 2 Then
-                    If Not IsDBNull(DBTB2(0).Item("公費2給付率").ToString) Then
+                    If Not IsDBNull(DBTB2(0).Item("公費2給付率")) Then
                         .Cells(50 + 62 * (i行 - 1), 133) = IIf(Len(DBTB2(0).Item("公費2給付率").ToString) = 3, 1, "")
                         .Cells(50 + 62 * (i行 - 1), 137) = IIf(Len(DBTB2(0).Item("公費2給付率").ToString) = 2, Left(DBTB2(0).Item("公費2給付率").ToString, 1), 0)
                         .Cells(50 + 62 * (i行 - 1), 141) = VB.Right(DBTB2(0).Item("公費2給付率").ToString, 1)
