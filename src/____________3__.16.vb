@@ -546,8 +546,8 @@ Partial Module 帳票様式第四の二複数公費3作成
 
             ' Whether a fund rate is printed depends on the recipient number boxes of the
             ' registration form, not on the fetched record.
-            If Not 利用者登録.txt公費1受給者番号.Text = "" Then
-                If IsDBNull(帳票パターン帳票パターンDataTable(0)("公費1給付率").ToString) = False Then
+            If i = 1 AndAlso Not 利用者登録.txt公費1受給者番号.Text = "" Then
+                If IsDBNull(帳票パターン帳票パターンDataTable(0)("公費1給付率")) = False Then
                     ' Public fund rates are compared with 100 directly, so they are expected as
                     ' whole percentages, not fractions. "90" gives blank, 9, 0 and "100" gives 1,
                     ' 0, 0.
@@ -557,11 +557,9 @@ Partial Module 帳票様式第四の二複数公費3作成
                 End If
             End If
 
-            ' Funds 2 and 3 write to the same three cells as fund 1. When several funds qualify,
-            ' the last one in the order 1, 2, 3 is what stays on the sheet. Reordering these
-            ' blocks changes the printed rate.
-            If Not 利用者登録.txt公費2受給者番号.Text = "" Then
-                If IsDBNull(帳票パターン帳票パターンDataTable(0)("公費2給付率").ToString) = False Then
+            ' Fund n's rate goes only to copy n, beside that copy's burden number.
+            If i = 2 AndAlso Not 利用者登録.txt公費2受給者番号.Text = "" Then
+                If IsDBNull(帳票パターン帳票パターンDataTable(0)("公費2給付率")) = False Then
                     objXlBook.Worksheets(1).Cells(((i)) * 64 - 13, 55) = IIf(帳票パターン帳票パターンDataTable(0)("公費2給付率").ToString = 100, 1, "")
                     objXlBook.Worksheets(1).Cells(((i)) * 64 - 13, 60) = IIf(帳票パターン帳票パターンDataTable(0)("公費2給付率").ToString < 100, Left(帳票パターン帳票パターンDataTable(0)("公費2給付率").ToString, 1), 0)
                     objXlBook.Worksheets(1).Cells(((i)) * 64 - 13, 65) = Right(帳票パターン帳票パターンDataTable(0)("公費2給付率").ToString, 1)
@@ -569,8 +567,8 @@ Partial Module 帳票様式第四の二複数公費3作成
             End If
 
 
-            If Not 利用者登録.txt公費3受給者番号.Text = "" Then
-                If IsDBNull(帳票パターン帳票パターンDataTable(0)("公費3給付率").ToString) = False Then
+            If i = 3 AndAlso Not 利用者登録.txt公費3受給者番号.Text = "" Then
+                If IsDBNull(帳票パターン帳票パターンDataTable(0)("公費3給付率")) = False Then
                     objXlBook.Worksheets(1).Cells(((i)) * 64 - 13, 55) = IIf(帳票パターン帳票パターンDataTable(0)("公費3給付率").ToString = 100, 1, "")
                     objXlBook.Worksheets(1).Cells(((i)) * 64 - 13, 60) = IIf(帳票パターン帳票パターンDataTable(0)("公費3給付率").ToString < 100, Left(帳票パターン帳票パターンDataTable(0)("公費3給付率").ToString, 1), 0)
                     objXlBook.Worksheets(1).Cells(((i)) * 64 - 13, 65) = Right(帳票パターン帳票パターンDataTable(0)("公費3給付率").ToString, 1)
