@@ -1061,6 +1061,20 @@ Public Class 明細書Tests
     End Sub
 
     <Fact>
+    Public Sub 公費三つの介護予防短期入所療養介護_老健_の明細書は各枚に自分の公費の給付率を書く()
+        Run(Sub()
+                ' 様式第四の二1 wrote each fund's rate on all three copies, so every copy showed 公費3's
+                利用者を登録("明細四二率", "予防", "介護予防短期入所療養介護(介護老人保健施設)", 3, 公費1と2を入れ替える:=True)
+                サービスを入力("251111", 5)
+                Global.VALLATO.My.MyProject.Forms.利用者登録.txt公費3給付率.Text = "0.9"
+                明細書を作る()
+                失敗なく作った(1)
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第四の二複数公費1）", "明細四二率"))
+                Assert.Equal({"100", "100", "90"}, {枠(ws, "BC51", "BH51", "BM51"), 枠(ws, "BC115", "BH115", "BM115"), 枠(ws, "BC179", "BH179", "BM179")})
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 介護予防短期入所療養介護_医療施設等_の明細書に単位数と請求額が入る()
         Run(Sub()
                 利用者を登録("明細五二", "予防", "介護予防短期入所療養介護(医療施設等)", 0)
