@@ -76,35 +76,35 @@ Module 社会福祉法人軽減額情報保存
                             ' The service-type blocks all write the same five fields of one row.
                             ' When several blocks run, the row keeps the values of the last one
                             ' that ran.
-                            If Not IsDBNull(DT様式第二(0)("軽減額11").ToString) Then
+                            If Not IsDBNull(DT様式第二(0)("軽減額11")) Then
                                 DR社会福祉法人軽減額情報.サービス種類コード = CStr(11)
                                 DR社会福祉法人軽減額情報.受領すべき利用者負担の総額 = DT様式第二(0)("受領すべき利用者負担の総額11").ToString
                                 DR社会福祉法人軽減額情報.軽減額 = DT様式第二(0)("軽減額11").ToString
                                 DR社会福祉法人軽減額情報.軽減後利用者負担額 = DT様式第二(0)("軽減後利用者負担額11").ToString
                                 DR社会福祉法人軽減額情報.備考 = DT様式第二(0)("備考11").ToString
                             End If
-                            If Not IsDBNull(DT様式第二(0)("軽減額15").ToString) Then
+                            If Not IsDBNull(DT様式第二(0)("軽減額15")) Then
                                 DR社会福祉法人軽減額情報.サービス種類コード = CStr(15)
                                 DR社会福祉法人軽減額情報.受領すべき利用者負担の総額 = DT様式第二(0)("受領すべき利用者負担の総額15").ToString
                                 DR社会福祉法人軽減額情報.軽減額 = DT様式第二(0)("軽減額15").ToString
                                 DR社会福祉法人軽減額情報.軽減後利用者負担額 = DT様式第二(0)("軽減後利用者負担額15").ToString
                                 DR社会福祉法人軽減額情報.備考 = DT様式第二(0)("備考15").ToString
                             End If
-                            If Not IsDBNull(DT様式第二(0)("軽減額71").ToString) Then
+                            If Not IsDBNull(DT様式第二(0)("軽減額71")) Then
                                 DR社会福祉法人軽減額情報.サービス種類コード = CStr(71)
                                 DR社会福祉法人軽減額情報.受領すべき利用者負担の総額 = DT様式第二(0)("受領すべき利用者負担の総額71").ToString
                                 DR社会福祉法人軽減額情報.軽減額 = DT様式第二(0)("軽減額71").ToString
                                 DR社会福祉法人軽減額情報.軽減後利用者負担額 = DT様式第二(0)("軽減後利用者負担額71").ToString
                                 DR社会福祉法人軽減額情報.備考 = DT様式第二(0)("備考71").ToString
                             End If
-                            If Not IsDBNull(DT様式第二(0)("軽減額72").ToString) Then
+                            If Not IsDBNull(DT様式第二(0)("軽減額72")) Then
                                 DR社会福祉法人軽減額情報.サービス種類コード = CStr(72)
                                 DR社会福祉法人軽減額情報.受領すべき利用者負担の総額 = DT様式第二(0)("受領すべき利用者負担の総額72").ToString
                                 DR社会福祉法人軽減額情報.軽減額 = DT様式第二(0)("軽減額72").ToString
                                 DR社会福祉法人軽減額情報.軽減後利用者負担額 = DT様式第二(0)("軽減後利用者負担額72").ToString
                                 DR社会福祉法人軽減額情報.備考 = DT様式第二(0)("備考72").ToString
                             End If
-                            If Not IsDBNull(DT様式第二(0)("軽減額73").ToString) Then
+                            If Not IsDBNull(DT様式第二(0)("軽減額73")) Then
                                 DR社会福祉法人軽減額情報.サービス種類コード = CStr(73)
                                 DR社会福祉法人軽減額情報.受領すべき利用者負担の総額 = DT様式第二(0)("受領すべき利用者負担の総額73").ToString
                                 DR社会福祉法人軽減額情報.軽減額 = DT様式第二(0)("軽減額73").ToString
@@ -244,7 +244,7 @@ Skip2:
                                 DR社会福祉法人軽減額情報.軽減後利用者負担額 = DT様式第二(0)("軽減後利用者負担額51").ToString
                                 DR社会福祉法人軽減額情報.備考 = DT様式第二(0)("備考51").ToString
                             End If
-                            If Not IsDBNull(DT様式第二(0)("軽減額54").ToString) Then
+                            If Not IsDBNull(DT様式第二(0)("軽減額54")) Then
                                 ' This block sets the same type from サービスコード1, so both blocks
                                 ' write one type value.
                                 DR社会福祉法人軽減額情報.サービス種類コード = Microsoft.VisualBasic.Left(DT様式第二(0)("サービスコード1").ToString, 2)
@@ -346,7 +346,7 @@ Skip2:
                                 ' Each service-type statement sets the same columns on the same
                                 ' rows. When several run, the values of the last one that ran
                                 ' remain.
-                                If Not IsDBNull(DT様式第二(0)("軽減額11").ToString) Then
+                                If Not IsDBNull(DT様式第二(0)("軽減額11")) Then
                                     oleCom2.CommandText = "UPDATE 社会福祉法人軽減額情報 SET 被保険者番号 = ?, " & _
                                     "サービス種類コード ='" & CStr(11) & "', " & _
                                     "受領すべき利用者負担の総額 = ?, " & _
@@ -366,7 +366,7 @@ Skip2:
                                     oleCom2.Parameters.AddWithValue("?", .txt被保険者番号.Text)
                                     oleCom2.ExecuteNonQuery()
                                 End If
-                                If Not IsDBNull(DT様式第二(0)("軽減額15").ToString) Then
+                                If Not IsDBNull(DT様式第二(0)("軽減額15")) Then
                                     oleCom2.CommandText = "UPDATE 社会福祉法人軽減額情報 SET 被保険者番号 = ?, " & _
                                     "サービス種類コード ='" & CStr(15) & "', " & _
                                     "受領すべき利用者負担の総額 = ?, " & _
@@ -384,7 +384,7 @@ Skip2:
                                     oleCom2.Parameters.AddWithValue("?", .txt被保険者番号.Text)
                                     oleCom2.ExecuteNonQuery()
                                 End If
-                                If Not IsDBNull(DT様式第二(0)("軽減額71").ToString) Then
+                                If Not IsDBNull(DT様式第二(0)("軽減額71")) Then
                                     oleCom2.CommandText = "UPDATE 社会福祉法人軽減額情報 SET 被保険者番号 = ?, " & _
                                     "サービス種類コード ='" & CStr(71) & "', " & _
                                     "受領すべき利用者負担の総額 = ?, " & _
@@ -402,7 +402,7 @@ Skip2:
                                     oleCom2.Parameters.AddWithValue("?", .txt被保険者番号.Text)
                                     oleCom2.ExecuteNonQuery()
                                 End If
-                                If Not IsDBNull(DT様式第二(0)("軽減額72").ToString) Then
+                                If Not IsDBNull(DT様式第二(0)("軽減額72")) Then
                                     oleCom2.CommandText = "UPDATE 社会福祉法人軽減額情報 SET 被保険者番号 = ?, " & _
                                     "サービス種類コード ='" & CStr(72) & "', " & _
                                     "受領すべき利用者負担の総額 = ?, " & _
@@ -420,7 +420,7 @@ Skip2:
                                     oleCom2.Parameters.AddWithValue("?", .txt被保険者番号.Text)
                                     oleCom2.ExecuteNonQuery()
                                 End If
-                                If Not IsDBNull(DT様式第二(0)("軽減額73").ToString) Then
+                                If Not IsDBNull(DT様式第二(0)("軽減額73")) Then
                                     oleCom2.CommandText = "UPDATE 社会福祉法人軽減額情報 SET 被保険者番号 = ?, " & _
                                     "サービス種類コード ='" & CStr(73) & "', " & _
                                     "受領すべき利用者負担の総額 = ?, " & _
@@ -615,9 +615,9 @@ Skip2:
                                     oleCom2.Parameters.AddWithValue("?", .txt被保険者番号.Text)
                                     oleCom2.ExecuteNonQuery()
                                 End If
-                                ' Runs after the 51 statement on the same rows, so its amounts
-                                ' overwrite those just written.
-                                If Not IsDBNull(DT様式第二(0)("軽減額54").ToString) Then
+                                ' Runs only when the form holds 54 amounts, after the 51 statement
+                                ' on the same rows.
+                                If Not IsDBNull(DT様式第二(0)("軽減額54")) Then
                                     oleCom2.CommandText = "UPDATE 社会福祉法人軽減額情報 SET 被保険者番号 = ?, " & _
                                     "サービス種類コード = ?, " & _
                                     "受領すべき利用者負担の総額 = ?, " & _
