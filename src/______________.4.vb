@@ -209,7 +209,7 @@ Partial Module 特定診療_特別療養費情報保存
                             com.Parameters.AddWithValue("?", IIf(Val(myDataset2.AsEnumerable.ElementAtOrDefault(0).Item("公費回数31").ToString) = 0, 0, Val(myDataset2.AsEnumerable.ElementAtOrDefault(0).Item("公費回数31").ToString)))
                             com.Parameters.AddWithValue("?", IIf(Val(myDataset2.AsEnumerable.ElementAtOrDefault(0).Item("公費分単位数31").ToString) = 0, 0, Val(myDataset2.AsEnumerable.ElementAtOrDefault(0).Item("公費分単位数31").ToString)))
                             com.Parameters.AddWithValue("?", IIf(myDataset2.AsEnumerable.ElementAtOrDefault(0).Item("公費分単位数合計").ToString = "", "", myDataset2.AsEnumerable.ElementAtOrDefault(0).Item("公費分単位数合計").ToString))
-                            com.Parameters.AddWithValue("?", IIf(Val(myDataset2.AsEnumerable.ElementAtOrDefault(0).Item("摘要1").ToString) = 0, 0, Val(myDataset2.AsEnumerable.ElementAtOrDefault(0).Item("摘要1").ToString)))
+                            com.Parameters.AddWithValue("?", IIf(myDataset2.AsEnumerable.ElementAtOrDefault(0).Item("摘要1").ToString = "", "", myDataset2.AsEnumerable.ElementAtOrDefault(0).Item("摘要1").ToString))
                             ' Last markers, the WHERE month and number. They must stay after all
                             ' the SET values.
                             com.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Right(.cbo実施年月.Text, 2))
