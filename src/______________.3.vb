@@ -353,7 +353,7 @@ Partial Module 特定診療_特別療養費情報保存
 
                     If ds2.Rows.Count > 1 Then
 
-                        For i = 1 To ds2.Rows.Count - 1
+                        For i = 0 To ds2.Rows.Count - 1
 
                             Dim dr As 介護給付費請求業務_H27FYTrialDataSet._特定診療費_特別療養費情報Row = .介護給付費請求業務_H27FYTrialDataSet._特定診療費_特別療養費情報.New_特定診療費_特別療養費情報Row
 
