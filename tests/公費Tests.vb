@@ -381,6 +381,28 @@ Public Class 公費Tests
     End Sub
 
     <Fact>
+    Public Sub 特定診療費の摘要は文字のままCSVの特定診療費情報に載る()
+        Run(Sub()
+                利用者を登録("公費特定", "介護", "短期入所療養介護(医療施設等)", 0)
+                サービスを入力("231111", 7)
+                Dim s = 特定診療費を入れる(Tuple.Create("05", 4))
+                s.摘要1.Text = "週二回実施"
+                s.cmd戻る.PerformClick()
+                Pump()
+                Dim f = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+                帳票ボタンを押す(f.cmd介護給付費明細書, f.Timer2)
+                ' the CSV button on the second tab; CSV形式データ保存1 writes the month's records as it opens
+                f.TabControl1.SelectedIndex = 1
+                f.cmdCSVファイル保存.PerformClick()
+                Pump()
+                ' read without the typed lengths: the stand-in keeps the numbers 更新保存 sends as "123.0"
+                Dim ds As New 介護給付費請求業務_H27FYTrialDataSet With {.EnforceConstraints = False}
+                Call New 特定診療費_特別療養費情報TableAdapter().Fill(ds._特定診療費_特別療養費情報)
+                Assert.Equal("週二回実施", ds._特定診療費_特別療養費情報.Single(Function(x) x.被保険者番号 = "1234567890").摘要)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 緊急時施設療養を保存すると開き直して読めて様式第四に載る()
         Run(Sub()
                 利用者がいる(2, "短期入所療養介護(介護老人保健施設)", "221111")
