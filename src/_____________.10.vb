@@ -322,12 +322,12 @@ Partial Public Class 提供サービス_実績フォロー
             Next 月w
 
             ' VB evaluates For bounds once, so rows removed inside these loops do not shrink the
-            ' ranges. At 7 rows or fewer, x stops four rows from the end; otherwise it stops three
-            ' rows from the end.
+            ' ranges; y < RowCount skips the indexes past the rows left. At 7 rows or fewer, x stops
+            ' four rows from the end; otherwise it stops three rows from the end.
             If DataGridView2.Rows.Count <= 7 Then
                 For x = 0 To DataGridView2.RowCount - 4
                     For y = 1 To DataGridView2.RowCount - 3
-                        If x < y Then
+                        If x < y AndAlso y < DataGridView2.RowCount Then
                             If DataGridView2.Rows(x).Cells(2).Value = DataGridView2.Rows(y).Cells(2).Value Then
                                 ' Only rows with x < y are compared. The earlier row is removed
                                 ' and x stays put, so the next y is compared with the row that
@@ -340,7 +340,7 @@ Partial Public Class 提供サービス_実績フォロー
             Else
                 For x = 0 To DataGridView2.RowCount - 3
                     For y = 1 To DataGridView2.RowCount - 2
-                        If x < y Then
+                        If x < y AndAlso y < DataGridView2.RowCount Then
 
                             If DataGridView2.Rows(x).Cells(2).Value = DataGridView2.Rows(y).Cells(2).Value Then
                                 DataGridView2.Rows.RemoveAt(x)
