@@ -395,7 +395,7 @@ Partial Public Class 提供サービス_実績フォロー
             MODB = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
             ' Through OleDb, Jet uses ANSI wildcards, so % matches the rest. The brackets limit
             ' only the first letter of よみ.
-            MODT = New OleDbDataAdapter("SELECT  氏名  FROM 共通項目 WHERE よみ LIKE '[タ-ト]%'", MODB)
+            MODT = New OleDbDataAdapter("SELECT  氏名  FROM 共通項目 WHERE よみ LIKE '[タ-ド]%'", MODB)
             MODS = New DataTable
             ' Fill opens and closes the connection itself. Only 氏名 is fetched, so two clients with
             ' the same name appear as two equal entries.

@@ -67,7 +67,7 @@ Partial Public Class 提供サービス_実績フォロー
 
         Dim 氏名DB As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         Dim 氏名DA As New OleDbDataAdapter _
-            ("SELECT  氏名  FROM 共通項目 WHERE よみ LIKE '[カ-コ]%'", 氏名DB)
+            ("SELECT  氏名  FROM 共通項目 WHERE よみ LIKE '[カ-ゴ]%'", 氏名DB)
         Dim dtab As New DataTable
         氏名DA.Fill(dtab)
         よみ選択.ListBox1.Items.Clear()
@@ -87,7 +87,7 @@ Partial Public Class 提供サービス_実績フォロー
 
         Dim 氏名DB As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         Dim 氏名DA As New OleDbDataAdapter _
-            ("SELECT  氏名  FROM 共通項目 WHERE よみ LIKE '[サ-ソ]%'", 氏名DB)
+            ("SELECT  氏名  FROM 共通項目 WHERE よみ LIKE '[サ-ゾ]%'", 氏名DB)
         Dim dtab As New DataTable
         氏名DA.Fill(dtab)
         よみ選択.ListBox1.Items.Clear()
