@@ -27,7 +27,7 @@ Partial Public Class 利用者登録
         ' The bracket range tests only the first character of よみ, by character order between the
         ' two kana. The list follows 整理番号, not the reading.
         Dim tbアダプ個々 As New System.Data.OleDb.OleDbDataAdapter(
-        "SELECT  氏名  FROM 共通項目 WHERE よみ LIKE '[タ-ト]%' ORDER BY 整理番号",
+        "SELECT  氏名  FROM 共通項目 WHERE よみ LIKE '[タ-ド]%' ORDER BY 整理番号",
         tbこんつ個々)
 
         ' A new table is made on each click, so rows from a previously chosen kana row never carry
@@ -178,7 +178,7 @@ Partial Public Class 利用者登録
    "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
 
         Dim tbアダプ個々 As New System.Data.OleDb.OleDbDataAdapter(
-        "SELECT  氏名  FROM 共通項目 WHERE よみ LIKE '[カ-コ]%' ORDER BY 整理番号",
+        "SELECT  氏名  FROM 共通項目 WHERE よみ LIKE '[カ-ゴ]%' ORDER BY 整理番号",
         tbこんつ個々)
 
         Dim tbテーブ個々 As New DataTable
@@ -201,7 +201,7 @@ Partial Public Class 利用者登録
    "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
 
         Dim tbアダプ個々 As New System.Data.OleDb.OleDbDataAdapter(
-        "SELECT  氏名  FROM 共通項目 WHERE よみ LIKE '[サ-ソ]%' ORDER BY 整理番号",
+        "SELECT  氏名  FROM 共通項目 WHERE よみ LIKE '[サ-ゾ]%' ORDER BY 整理番号",
         tbこんつ個々)
 
         Dim tbテーブ個々 As New DataTable
