@@ -103,7 +103,7 @@ Public Class 帳票抽出
         よみ選択.Location = New Point(Me.Left + 560, Me.Top + 100)
         Dim Hudt As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         Dim ad As New OleDb.OleDbDataAdapter _
-            ("SELECT  *  FROM 共通項目 WHERE よみ LIKE '[カ-コ]%' ORDER BY 整理番号", Hudt)
+            ("SELECT  *  FROM 共通項目 WHERE よみ LIKE '[カ-ゴ]%' ORDER BY 整理番号", Hudt)
         Dim dt As New DataTable
         ad.Fill(dt)
         よみ選択.ListBox1.Items.Clear()
@@ -118,7 +118,7 @@ Public Class 帳票抽出
         よみ選択.Location = New Point(Me.Left + 560, Me.Top + 100)
         Dim Hudt As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         Dim ad As New OleDb.OleDbDataAdapter _
-            ("SELECT  *  FROM 共通項目 WHERE よみ LIKE '[サ-ソ]%' ORDER BY 整理番号", Hudt)
+            ("SELECT  *  FROM 共通項目 WHERE よみ LIKE '[サ-ゾ]%' ORDER BY 整理番号", Hudt)
         Dim dt As New DataTable
         ad.Fill(dt)
         よみ選択.ListBox1.Items.Clear()
@@ -133,7 +133,7 @@ Public Class 帳票抽出
         よみ選択.Location = New Point(Me.Left + 560, Me.Top + 100)
         Dim Hudt As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         Dim ad As New OleDb.OleDbDataAdapter _
-            ("SELECT  *  FROM 共通項目 WHERE よみ LIKE '[タ-ト]%' ORDER BY 整理番号", Hudt)
+            ("SELECT  *  FROM 共通項目 WHERE よみ LIKE '[タ-ド]%' ORDER BY 整理番号", Hudt)
         Dim dt As New DataTable
         ad.Fill(dt)
         よみ選択.ListBox1.Items.Clear()
@@ -164,7 +164,7 @@ Public Class 帳票抽出
         よみ選択.Location = New Point(Me.Left + 560, Me.Top + 100)
         Dim Hudt As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         Dim ad As New OleDb.OleDbDataAdapter _
-            ("SELECT  *  FROM 共通項目 WHERE よみ LIKE '[ハ-ホ]%' ORDER BY 整理番号", Hudt)
+            ("SELECT  *  FROM 共通項目 WHERE よみ LIKE '[ハ-ポ]%' ORDER BY 整理番号", Hudt)
         Dim dt As New DataTable
         ad.Fill(dt)
         よみ選択.ListBox1.Items.Clear()
