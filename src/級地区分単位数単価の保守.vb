@@ -106,11 +106,11 @@ Partial Public Class 級地区分単位数単価の保守
     ''' </summary>
     Private Function 読み() As String
         If tglあ.Checked Then Return "[ア-オ]%"
-        If tglか.Checked Then Return "[カ-コ]%"
-        If tglさ.Checked Then Return "[サ-ソ]%"
-        If tglた.Checked Then Return "[タ-ト]%"
+        If tglか.Checked Then Return "[カ-ゴ]%"
+        If tglさ.Checked Then Return "[サ-ゾ]%"
+        If tglた.Checked Then Return "[タ-ド]%"
         If tglな.Checked Then Return "[ナ-ノ]%"
-        If tglは.Checked Then Return "[ハ-ホ]%"
+        If tglは.Checked Then Return "[ハ-ポ]%"
         If tglま.Checked Then Return "[マ-モ]%"
         If tglや.Checked Then Return "[ヤ-ン]%"
         Return "%"
