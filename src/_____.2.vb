@@ -11,18 +11,18 @@ Partial Public Class 利用者登録
 
     ''' <summary>
     ''' Sums the widths of the first seven entries of haba, so haba must hold at least seven items.
-    ''' Each Single sum is narrowed to Integer on every pass, with ties rounding to even: 10.5 +
-    ''' 10.5 gives 10, then 20.
+    ''' The sum is kept as Single and narrowed to Integer once at the end, with ties rounding to
+    ''' even: 10.5 + 10.5 gives 21.
     ''' </summary>
     Private Function upGetHabaTotal() As Integer
 
-        Dim tmpHaba As Integer = 0
+        Dim tmpHaba As Single = 0
 
         For i = 0 To 6
             tmpHaba += haba(i).Width
         Next
 
-        Return tmpHaba
+        Return CInt(tmpHaba)
 
     End Function
     ''' <summary>
