@@ -347,6 +347,23 @@ Public Class 提供サービス実績フォローTests
     End Sub
 
     <Fact>
+    Public Sub 濁音で始まるよみの人もその行のボタンで並ぶ()
+        Run(Sub()
+                Dim f = 実績フォローを開く()
+                Dim r = Global.VALLATO.My.MyProject.Forms.利用者登録
+                f.btn閉じる.PerformClick()
+                r.cmdAddNew.PerformClick()
+                利用者を登録(r, "後藤一郎", "ゴトウイチロウ", "0000000002")
+                r.btn提供サービス実績フォロー.PerformClick()
+                Pump()
+                f = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+                f.tglカ.PerformClick()
+                Dim y = Global.VALLATO.My.MyProject.Forms.よみ選択
+                Assert.Equal({"後藤一郎"}, y.ListBox1.Items.Cast(Of String)())
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 空のコード一覧でコード欄をクリックするとコード表が並ぶ()
         Run(Sub()
                 Dim f = 実績フォローを開く()
