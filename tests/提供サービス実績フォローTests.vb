@@ -415,6 +415,12 @@ Public Class 提供サービス実績フォローTests
                         f.TabControl1.SelectedIndex = 1
                         b.Button.PerformClick()
                         Assert.True(b.Timer.Enabled)
+                        ' The show steps one tab a tick and makes the report on the seventh.
+                        For n = 0 To 5
+                            tick.Invoke(b.Timer, {EventArgs.Empty})
+                            Assert.Equal(n, f.TabControl1.SelectedIndex)
+                            Assert.True(b.Timer.Enabled)
+                        Next
                         Try
                             tick.Invoke(b.Timer, {EventArgs.Empty})
                         Catch ex As TargetInvocationException

@@ -140,6 +140,7 @@ Friend Module 帳票テスト
         ボタン.PerformClick()
         Dim 期限 = Now.AddSeconds(20)
         Do While 紙芝居.Enabled AndAlso Now < 期限
+            紙芝居.Interval = 1 ' the show's pauses between its tabs, cut short
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         Loop
