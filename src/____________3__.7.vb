@@ -68,11 +68,12 @@ Partial Module 帳票様式第二の二複数公費3作成
                 .Cells(3 + (62 * (i - 1)), 133) = IIf(IsDBNull(ds(0)("実施年月").ToString()) = True, "", Strings.Right(ds(0)("実施年月").ToString(), 1))
             Next
 
+            ' Page 1 gets 公費1's payer number, page 2 公費2's and page 3 公費3's, as the 受給者番号 below.
             ' Whether a payer block is written depends on the registration form's text box. The
             ' digits themselves come from the claim record. The number is split into 8 boxes: the
             ' first 7 characters, then the last character.
             For i = 1 To 3
-                If 利用者登録.txt公費1負担者番号.Text <> "" Then
+                If i = 1 AndAlso 利用者登録.txt公費1負担者番号.Text <> "" Then
                     .Cells(3 + (62 * (i - 1)), 24) = IIf(IsDBNull(ds(0)("公費1負担者番号").ToString()) = True, "", Strings.Left(ds(0)("公費1負担者番号").ToString(), 1))
                     .Cells(3 + (62 * (i - 1)), 29) = IIf(IsDBNull(ds(0)("公費1負担者番号").ToString()) = True, "", Mid(ds(0)("公費1負担者番号").ToString(), 2, 1))
                     .Cells(3 + (62 * (i - 1)), 34) = IIf(IsDBNull(ds(0)("公費1負担者番号").ToString()) = True, "", Mid(ds(0)("公費1負担者番号").ToString(), 3, 1))
@@ -83,7 +84,7 @@ Partial Module 帳票様式第二の二複数公費3作成
                     .Cells(3 + (62 * (i - 1)), 59) = IIf(IsDBNull(ds(0)("公費1負担者番号").ToString()) = True, "", Strings.Right(ds(0)("公費1負担者番号").ToString(), 1))
                 End If
 
-                If 利用者登録.txt公費2負担者番号.Text <> "" Then
+                If i = 2 AndAlso 利用者登録.txt公費2負担者番号.Text <> "" Then
                     .Cells(3 + (62 * (i - 1)), 24) = IIf(IsDBNull(ds(0)("公費2負担者番号").ToString()) = True, "", Strings.Left(ds(0)("公費2負担者番号").ToString(), 1))
                     .Cells(3 + (62 * (i - 1)), 29) = IIf(IsDBNull(ds(0)("公費2負担者番号").ToString()) = True, "", Mid(ds(0)("公費2負担者番号").ToString(), 2, 1))
                     .Cells(3 + (62 * (i - 1)), 34) = IIf(IsDBNull(ds(0)("公費2負担者番号").ToString()) = True, "", Mid(ds(0)("公費2負担者番号").ToString(), 3, 1))
@@ -94,7 +95,7 @@ Partial Module 帳票様式第二の二複数公費3作成
                     .Cells(3 + (62 * (i - 1)), 59) = IIf(IsDBNull(ds(0)("公費2負担者番号").ToString()) = True, "", Strings.Right(ds(0)("公費2負担者番号").ToString(), 1))
                 End If
 
-                If 利用者登録.txt公費3負担者番号.Text <> "" Then
+                If i = 3 AndAlso 利用者登録.txt公費3負担者番号.Text <> "" Then
                     .Cells(3 + (62 * (i - 1)), 24) = IIf(IsDBNull(ds(0)("公費3負担者番号").ToString()) = True, "", Strings.Left(ds(0)("公費3負担者番号").ToString(), 1))
                     .Cells(3 + (62 * (i - 1)), 29) = IIf(IsDBNull(ds(0)("公費3負担者番号").ToString()) = True, "", Mid(ds(0)("公費3負担者番号").ToString(), 2, 1))
                     .Cells(3 + (62 * (i - 1)), 34) = IIf(IsDBNull(ds(0)("公費3負担者番号").ToString()) = True, "", Mid(ds(0)("公費3負担者番号").ToString(), 3, 1))
