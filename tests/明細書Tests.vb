@@ -980,6 +980,21 @@ Public Class 明細書Tests
     End Sub
 
     <Fact>
+    Public Sub 公費三つの介護予防訪問看護の明細書は各枚に自分の公費負担者番号と受給中止日を書く()
+        Run(Sub()
+                ' 様式第二1 (公費三つ) wrote every 公費's 負担者番号 into each copy's row 3, so all three
+                ' copies showed 公費3's; 様式第二2 took the stop date's separator for the day's tens digit
+                利用者を登録("a明細予三", "予防", "介護予防訪問看護", 3)
+                サービスを入力("631111", 1)
+                Global.VALLATO.My.MyProject.Forms.利用者登録.txt受給中止日.Text = "H27.10.25"
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第二の二複数公費1）", "a明細予三"))
+                Assert.Equal({"51136018", "12131010", "81136015"}, {3, 65, 127}.Select(Function(r) 枠(ws, "X" & r, "AC" & r, "AH" & r, "AM" & r, "AR" & r, "AW" & r, "BB" & r, "BG" & r)).ToArray())
+                Assert.Equal("271025", 枠(ws, "CM22", "CS22", "DE22", "DK22", "DW22", "EC22"))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 介護予防短期入所療養介護_老健_の明細書に単位数と保険請求額が入る()
         Run(Sub()
                 利用者を登録("明細四二", "予防", "介護予防短期入所療養介護(介護老人保健施設)", 0)
