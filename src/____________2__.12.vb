@@ -89,10 +89,9 @@ Partial Module 帳票様式第五の二複数公費2作成
 
         '公費負担
         For p = 1 To 2
-            ' Both payer branches write the same eight cells, so when both form boxes hold text
-            ' the 公費2 digits replace the 公費1 digits. The checks read the 利用者登録 form, not the
-            ' record, so that form decides which number is printed.
-            If 利用者登録.txt公費1負担者番号.Text <> "" Then
+            ' Copy 1 gets 公費1's number and copy 2 公費2's. The checks read the 利用者登録 form, not
+            ' the record, so that form decides whether a number is printed.
+            If p = 1 AndAlso 利用者登録.txt公費1負担者番号.Text <> "" Then
                 ' Each cell takes one character by position, with Right for the last cell, so the
                 ' value needs exactly as many characters as there are cells. An eight-character
                 ' number fills all eight cells. A seven-character one prints its last character
@@ -108,7 +107,7 @@ Partial Module 帳票様式第五の二複数公費2作成
                 Sheet1.Cells(3 + 62 * (p - 1), 59) = IIf(IsDBNull(dt(0)("公費1負担者番号").ToString) = True, "", Right(dt(0)("公費1負担者番号").ToString, 1))
             End If
 
-            If 利用者登録.txt公費2負担者番号.Text <> "" Then
+            If p = 2 AndAlso 利用者登録.txt公費2負担者番号.Text <> "" Then
                 Sheet1.Cells(3 + 62 * (p - 1), 24) = IIf(IsDBNull(dt(0)("公費2負担者番号").ToString) = True, "", Left(dt(0)("公費2負担者番号").ToString, 1))
                 Sheet1.Cells(3 + 62 * (p - 1), 29) = IIf(IsDBNull(dt(0)("公費2負担者番号").ToString) = True, "", Mid(dt(0)("公費2負担者番号").ToString, 2, 1))
                 Sheet1.Cells(3 + 62 * (p - 1), 34) = IIf(IsDBNull(dt(0)("公費2負担者番号").ToString) = True, "", Mid(dt(0)("公費2負担者番号").ToString, 3, 1))
@@ -123,9 +122,8 @@ Partial Module 帳票様式第五の二複数公費2作成
 
         '公費受給者番号
         For q = 1 To 2
-            ' As with 負担者番号, both branches share row 4's cells, so 公費2 wins when both boxes hold
-            ' text.
-            If 利用者登録.txt公費1受給者番号.Text <> "" Then
+            ' As with 負担者番号, copy 1 gets 公費1's and copy 2 公費2's.
+            If q = 1 AndAlso 利用者登録.txt公費1受給者番号.Text <> "" Then
                 ' 受給者番号 fills seven cells from positions 1 to 6 and the last character.
                 Sheet1.Cells(4 + 62 * (q - 1), 24) = IIf(IsDBNull(dt(0)("公費1受給者番号").ToString) = True, "", Left(dt(0)("公費1受給者番号").ToString, 1))
                 Sheet1.Cells(4 + 62 * (q - 1), 29) = IIf(IsDBNull(dt(0)("公費1受給者番号").ToString) = True, "", Mid(dt(0)("公費1受給者番号").ToString, 2, 1))
@@ -136,7 +134,7 @@ Partial Module 帳票様式第五の二複数公費2作成
                 Sheet1.Cells(4 + 62 * (q - 1), 54) = IIf(IsDBNull(dt(0)("公費1受給者番号").ToString) = True, "", Right(dt(0)("公費1受給者番号").ToString, 1))
             End If
 
-            If 利用者登録.txt公費2受給者番号.Text <> "" Then
+            If q = 2 AndAlso 利用者登録.txt公費2受給者番号.Text <> "" Then
                 Sheet1.Cells(4 + 62 * (q - 1), 24) = IIf(IsDBNull(dt(0)("公費2受給者番号").ToString) = True, "", Left(dt(0)("公費2受給者番号").ToString, 1))
                 Sheet1.Cells(4 + 62 * (q - 1), 29) = IIf(IsDBNull(dt(0)("公費2受給者番号").ToString) = True, "", Mid(dt(0)("公費2受給者番号").ToString, 2, 1))
                 Sheet1.Cells(4 + 62 * (q - 1), 34) = IIf(IsDBNull(dt(0)("公費2受給者番号").ToString) = True, "", Mid(dt(0)("公費2受給者番号").ToString, 3, 1))
