@@ -106,10 +106,9 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
             Next B
 
             For j = 1 To 2 Step 1
-                ' The 公費1 and 公費2 digits go into the same cells of row 3, so with both 負担者番号
-                ' registered the 公費2 number is what stays. Whether a block runs depends on the
-                ' 利用者登録 text boxes, not on the fetched record.
-                If 利用者登録.txt公費1負担者番号.Text <> "" Then
+                ' Copy 1 gets 公費1's 負担者番号 and copy 2 公費2's. Whether a block runs depends on
+                ' the 利用者登録 text boxes, not on the fetched record.
+                If j = 1 AndAlso 利用者登録.txt公費1負担者番号.Text <> "" Then
                     ''②被保険者情報の公費負担者番号１行目(公費1)
                     .Cells(3 + (62 * (j - 1)), 24) = IIf(IsDBNull(myDataTable(0)("公費1負担者番号").ToString) = True, "", Left(myDataTable(0)("公費1負担者番号").ToString, 1))
                     .Cells(3 + (62 * (j - 1)), 29) = IIf(IsDBNull(myDataTable(0)("公費1負担者番号").ToString) = True, "", Mid(myDataTable(0)("公費1負担者番号").ToString, 2, 1))
@@ -120,7 +119,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                     .Cells(3 + (62 * (j - 1)), 54) = IIf(IsDBNull(myDataTable(0)("公費1負担者番号").ToString) = True, "", Mid(myDataTable(0)("公費1負担者番号").ToString, 7, 1))
                     .Cells(3 + (62 * (j - 1)), 59) = IIf(IsDBNull(myDataTable(0)("公費1負担者番号").ToString) = True, "", Right(myDataTable(0)("公費1負担者番号").ToString, 1))
                 End If
-                If 利用者登録.txt公費2負担者番号.Text <> "" Then
+                If j = 2 AndAlso 利用者登録.txt公費2負担者番号.Text <> "" Then
                     ''②被保険者情報の公費負担者番号１行目(公費2)
                     .Cells(3 + (62 * (j - 1)), 24) = IIf(IsDBNull(myDataTable(0)("公費2負担者番号").ToString) = True, "", Left(myDataTable(0)("公費2負担者番号").ToString, 1))
                     .Cells(3 + (62 * (j - 1)), 29) = IIf(IsDBNull(myDataTable(0)("公費2負担者番号").ToString) = True, "", Mid(myDataTable(0)("公費2負担者番号").ToString, 2, 1))
@@ -134,9 +133,8 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
             Next j
 
             For k = 1 To 2 Step 1
-                ' As with the 負担者番号, both 受給者番号 share the row 4 cells, and the 公費2 block runs
-                ' second.
-                If 利用者登録.txt公費1受給者番号.Text <> "" Then
+                ' As with the 負担者番号, copy 1 gets 公費1's 受給者番号 and copy 2 公費2's.
+                If k = 1 AndAlso 利用者登録.txt公費1受給者番号.Text <> "" Then
                     ''③公費負担期間の公費受給者番号(公費1)
                     .Cells(4 + (62 * (k - 1)), 24) = IIf(IsDBNull(myDataTable(0)("公費1受給者番号").ToString) = True, "", Left(myDataTable(0)("公費1受給者番号").ToString, 1))
                     .Cells(4 + (62 * (k - 1)), 29) = IIf(IsDBNull(myDataTable(0)("公費1受給者番号").ToString) = True, "", Mid(myDataTable(0)("公費1受給者番号").ToString, 2, 1))
@@ -146,7 +144,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                     .Cells(4 + (62 * (k - 1)), 49) = IIf(IsDBNull(myDataTable(0)("公費1受給者番号").ToString) = True, "", Mid(myDataTable(0)("公費1受給者番号").ToString, 6, 1))
                     .Cells(4 + (62 * (k - 1)), 54) = IIf(IsDBNull(myDataTable(0)("公費1受給者番号").ToString) = True, "", Right(myDataTable(0)("公費1受給者番号").ToString, 1))
                 End If
-                If 利用者登録.txt公費2受給者番号.Text <> "" Then
+                If k = 2 AndAlso 利用者登録.txt公費2受給者番号.Text <> "" Then
                     ''③公費負担期間の公費受給者番号(公費2)
                     .Cells(4 + (62 * (k - 1)), 24) = IIf(IsDBNull(myDataTable(0)("公費2受給者番号").ToString) = True, "", Left(myDataTable(0)("公費2受給者番号").ToString, 1))
                     .Cells(4 + (62 * (k - 1)), 29) = IIf(IsDBNull(myDataTable(0)("公費2受給者番号").ToString) = True, "", Mid(myDataTable(0)("公費2受給者番号").ToString, 2, 1))
