@@ -351,9 +351,8 @@ Partial Module 帳票様式第二複数公費3作成
             '計画単位数
             For k = 1 To 3
                 ' 計画単位数1 is right-aligned into six cells, columns 25 to 45, four columns apart,
-                ' with a branch per length. For example, "1250" gives "", "", 1, 2, 5, 0. Lengths
-                ' other than three to six write nothing, so those cells keep their template
-                ' content.
+                ' with a branch per length. For example, "1250" gives "", "", 1, 2, 5, 0. One or
+                ' two characters fill only the last cell or last two cells, as columns 2 to 4 do.
                 If Not IsDBNull(ds(0)("計画単位数1").ToString) Then
                     If Len(ds(0)("計画単位数1").ToString) = 6 Then
                         .Cells(43 + 64 * (k - 1), 25) = Microsoft.VisualBasic.Left(ds(0)("計画単位数1").ToString, 1)
@@ -387,13 +386,20 @@ Partial Module 帳票様式第二複数公費3作成
                         .Cells(43 + 64 * (k - 1), 41) = Microsoft.VisualBasic.Mid(ds(0)("計画単位数1").ToString, 2, 1)
                         .Cells(43 + 64 * (k - 1), 45) = Microsoft.VisualBasic.Right(ds(0)("計画単位数1").ToString, 1)
                     End If
+                    If Len(ds(0)("計画単位数1").ToString) < 3 Then
+                        .Cells(43 + 64 * (k - 1), 25) = ""
+                        .Cells(43 + 64 * (k - 1), 29) = ""
+                        .Cells(43 + 64 * (k - 1), 33) = ""
+                        .Cells(43 + 64 * (k - 1), 37) = ""
+                        .Cells(43 + 64 * (k - 1), 41) = IIf(Len(ds(0)("計画単位数1").ToString) = 2, Microsoft.VisualBasic.Left(ds(0)("計画単位数1").ToString, 1), "")
+                        .Cells(43 + 64 * (k - 1), 45) = Microsoft.VisualBasic.Right(ds(0)("計画単位数1").ToString, 1)
+                    End If
                 End If
                 ' This is the chained-IIf form of the same right alignment into columns 49 to 69,
                 ' four columns apart. IIf evaluates every argument, so all the Left and Mid calls
                 ' run whatever the length. Mid with a start past the end returns "", so nothing
-                ' throws. Example: "4321" gives "", "", 4, 3, 2, 1. Unlike the column-1 block
-                ' above, this form also fills values of one or two characters, with only the last
-                ' cell or last two cells set.
+                ' throws. Example: "4321" gives "", "", 4, 3, 2, 1. As in the column-1 block
+                ' above, values of one or two characters set only the last cell or last two cells.
                 If Not IsDBNull(ds(0)("計画単位数2").ToString) Then
                     .Cells(43 + 64 * (k - 1), 49) = IIf(Len(ds(0)("計画単位数2").ToString) = 6, Microsoft.VisualBasic.Left(ds(0)("計画単位数2").ToString, 1), "")
                     .Cells(43 + 64 * (k - 1), 53) = IIf(Len(ds(0)("計画単位数2").ToString) = 6, Microsoft.VisualBasic.Mid(ds(0)("計画単位数2").ToString, 2, 1), IIf(Len(ds(0)("計画単位数2").ToString) = 5, Microsoft.VisualBasic.Left(ds(0)("計画単位数2").ToString, 1), ""))
@@ -423,8 +429,7 @@ Partial Module 帳票様式第二複数公費3作成
             ''-----限度額管理対象単位数------'
             For l = 1 To 3
                 ' 限度額管理対象単位数 uses the same layout and the same length rules as the 計画単位数 row, one
-                ' row lower at 44. Column 1 takes lengths three to six only, and columns 2 to 4
-                ' take lengths one to six.
+                ' row lower at 44. All four columns take lengths one to six.
                 If Not IsDBNull(ds(0)("限度額管理対象単位数1").ToString) Then
                     If Len(ds(0)("限度額管理対象単位数1").ToString) = 6 Then
                         .Cells(44 + 64 * (l - 1), 25) = Microsoft.VisualBasic.Left(ds(0)("限度額管理対象単位数1").ToString, 1)
@@ -456,6 +461,14 @@ Partial Module 帳票様式第二複数公費3作成
                         .Cells(44 + 64 * (l - 1), 33) = ""
                         .Cells(44 + 64 * (l - 1), 37) = Microsoft.VisualBasic.Left(ds(0)("限度額管理対象単位数1").ToString, 1)
                         .Cells(44 + 64 * (l - 1), 41) = Microsoft.VisualBasic.Mid(ds(0)("限度額管理対象単位数1").ToString, 2, 1)
+                        .Cells(44 + 64 * (l - 1), 45) = Microsoft.VisualBasic.Right(ds(0)("限度額管理対象単位数1").ToString, 1)
+                    End If
+                    If Len(ds(0)("限度額管理対象単位数1").ToString) < 3 Then
+                        .Cells(44 + 64 * (l - 1), 25) = ""
+                        .Cells(44 + 64 * (l - 1), 29) = ""
+                        .Cells(44 + 64 * (l - 1), 33) = ""
+                        .Cells(44 + 64 * (l - 1), 37) = ""
+                        .Cells(44 + 64 * (l - 1), 41) = IIf(Len(ds(0)("限度額管理対象単位数1").ToString) = 2, Microsoft.VisualBasic.Left(ds(0)("限度額管理対象単位数1").ToString, 1), "")
                         .Cells(44 + 64 * (l - 1), 45) = Microsoft.VisualBasic.Right(ds(0)("限度額管理対象単位数1").ToString, 1)
                     End If
                 End If
