@@ -172,10 +172,9 @@ Partial Module 帳票様式第二複数公費2作成
             '計画単位数1
             For i = 1 To 2
                 If Not (IsDBNull((dt(0)("計画単位数1").ToString))) Then
-                    ' This right-aligns a 3- to 6-digit figure into the six cells at columns 25,
+                    ' This right-aligns a 1- to 6-digit figure into the six cells at columns 25,
                     ' 29, 33, 37, 41 and 45, and blanks the leading cells that are not used. For
-                    ' example, "1234" gives blank, blank, 1, 2, 3, 4. A string of any other length
-                    ' writes nothing, so the cells keep what the template holds.
+                    ' example, "1234" gives blank, blank, 1, 2, 3, 4.
                     If Len(dt(0)("計画単位数1").ToString) = 6 Then
                         .Cells(43 + 64 * (i - 1), 25) = Left(dt(0)("計画単位数1").ToString, 1)
                         .Cells(43 + 64 * (i - 1), 29) = Mid(dt(0)("計画単位数1").ToString, 2, 1)
@@ -207,6 +206,14 @@ Partial Module 帳票様式第二複数公費2作成
                         .Cells(43 + 64 * (i - 1), 33) = ""
                         .Cells(43 + 64 * (i - 1), 37) = Left(dt(0)("計画単位数1").ToString, 1)
                         .Cells(43 + 64 * (i - 1), 41) = Mid(dt(0)("計画単位数1").ToString, 2, 1)
+                        .Cells(43 + 64 * (i - 1), 45) = Right(dt(0)("計画単位数1").ToString, 1)
+                    End If
+                    If Len(dt(0)("計画単位数1").ToString) < 3 Then
+                        .Cells(43 + 64 * (i - 1), 25) = ""
+                        .Cells(43 + 64 * (i - 1), 29) = ""
+                        .Cells(43 + 64 * (i - 1), 33) = ""
+                        .Cells(43 + 64 * (i - 1), 37) = ""
+                        .Cells(43 + 64 * (i - 1), 41) = IIf(Len(dt(0)("計画単位数1").ToString) = 2, Left(dt(0)("計画単位数1").ToString, 1), "")
                         .Cells(43 + 64 * (i - 1), 45) = Right(dt(0)("計画単位数1").ToString, 1)
                     End If
                 End If
@@ -280,6 +287,14 @@ Partial Module 帳票様式第二複数公費2作成
                         .Cells(44 + 64 * (i - 1), 33) = ""
                         .Cells(44 + 64 * (i - 1), 37) = Left(dt(0)("限度額管理対象単位数1").ToString, 1)
                         .Cells(44 + 64 * (i - 1), 41) = Mid(dt(0)("限度額管理対象単位数1").ToString, 2, 1)
+                        .Cells(44 + 64 * (i - 1), 45) = Right(dt(0)("限度額管理対象単位数1").ToString, 1)
+                    End If
+                    If Len(dt(0)("限度額管理対象単位数1").ToString) < 3 Then
+                        .Cells(44 + 64 * (i - 1), 25) = ""
+                        .Cells(44 + 64 * (i - 1), 29) = ""
+                        .Cells(44 + 64 * (i - 1), 33) = ""
+                        .Cells(44 + 64 * (i - 1), 37) = ""
+                        .Cells(44 + 64 * (i - 1), 41) = IIf(Len(dt(0)("限度額管理対象単位数1").ToString) = 2, Left(dt(0)("限度額管理対象単位数1").ToString, 1), "")
                         .Cells(44 + 64 * (i - 1), 45) = Right(dt(0)("限度額管理対象単位数1").ToString, 1)
                     End If
                 End If
