@@ -156,9 +156,7 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
             ' blanked. Example: "1234" leaves 25 and 29 empty and writes 1, 2, 3, 4 into 33, 37,
             ' 41 and 45.
             For i2 = 1 To 2
-                ' Slot 1 handles only lengths 3 to 6. Any other length writes nothing, so the
-                ' template's own content stays in those boxes. Slots 2 to 4 also cover lengths 1
-                ' and 2.
+                ' Slot 1, like slots 2 to 4, also covers lengths 1 and 2.
                 If Not IsDBNull(dt(0).Item("計画単位数1").ToString) Then
                     If Len(dt(0).Item("計画単位数1").ToString) = 6 Then
                         .Cells(43 + (64 * (i2 - 1)), 25) = Left(dt(0).Item("計画単位数1").ToString, 1)
@@ -190,6 +188,14 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
                         .Cells(43 + (64 * (i2 - 1)), 33) = ""
                         .Cells(43 + (64 * (i2 - 1)), 37) = Left(dt(0).Item("計画単位数1").ToString, 1)
                         .Cells(43 + (64 * (i2 - 1)), 41) = Mid(dt(0).Item("計画単位数1").ToString, 2, 1)
+                        .Cells(43 + (64 * (i2 - 1)), 45) = Right(dt(0).Item("計画単位数1").ToString, 1)
+                    End If
+                    If Len(dt(0).Item("計画単位数1").ToString) < 3 Then
+                        .Cells(43 + (64 * (i2 - 1)), 25) = ""
+                        .Cells(43 + (64 * (i2 - 1)), 29) = ""
+                        .Cells(43 + (64 * (i2 - 1)), 33) = ""
+                        .Cells(43 + (64 * (i2 - 1)), 37) = ""
+                        .Cells(43 + (64 * (i2 - 1)), 41) = IIf(Len(dt(0).Item("計画単位数1").ToString) = 2, Left(dt(0).Item("計画単位数1").ToString, 1), "")
                         .Cells(43 + (64 * (i2 - 1)), 45) = Right(dt(0).Item("計画単位数1").ToString, 1)
                     End If
                 End If
@@ -261,6 +267,14 @@ Partial Module 帳票サービス提供証明書1複数公費2作成
                         .Cells(44 + (64 * (i3 - 1)), 33) = ""
                         .Cells(44 + (64 * (i3 - 1)), 37) = Left(dt(0).Item("限度額管理対象単位数1").ToString, 1)
                         .Cells(44 + (64 * (i3 - 1)), 41) = Mid(dt(0).Item("限度額管理対象単位数1").ToString, 2, 1)
+                        .Cells(44 + (64 * (i3 - 1)), 45) = Right(dt(0).Item("限度額管理対象単位数1").ToString, 1)
+                    End If
+                    If Len(dt(0).Item("限度額管理対象単位数1").ToString) < 3 Then
+                        .Cells(44 + (64 * (i3 - 1)), 25) = ""
+                        .Cells(44 + (64 * (i3 - 1)), 29) = ""
+                        .Cells(44 + (64 * (i3 - 1)), 33) = ""
+                        .Cells(44 + (64 * (i3 - 1)), 37) = ""
+                        .Cells(44 + (64 * (i3 - 1)), 41) = IIf(Len(dt(0).Item("限度額管理対象単位数1").ToString) = 2, Left(dt(0).Item("限度額管理対象単位数1").ToString, 1), "")
                         .Cells(44 + (64 * (i3 - 1)), 45) = Right(dt(0).Item("限度額管理対象単位数1").ToString, 1)
                     End If
                 End If
