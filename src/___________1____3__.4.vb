@@ -359,9 +359,8 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
 
         For i = 1 To 3
             ' Type 1 is right-aligned so that column 45 always holds the units digit. For "1234",
-            ' columns 25 and 29 get "" and columns 33, 37, 41 and 45 get 1, 2, 3 and 4. Only
-            ' lengths 3 to 6 are handled. A value of another length leaves all six cells of this
-            ' row as they are.
+            ' columns 25 and 29 get "" and columns 33, 37, 41 and 45 get 1, 2, 3 and 4. Lengths 1
+            ' to 6 are handled. A longer value leaves all six cells of this row as they are.
             If Not (IsDBNull(ds1(0)("計画単位数1").ToString)) Then
                 If Microsoft.VisualBasic.Len(ds1(0)("計画単位数1").ToString) = 6 Then
                     ExcelSheet1.Cells(43 + (64 * (i - 1)), 25) = Microsoft.VisualBasic.Left(ds1(0)("計画単位数1").ToString, 1)
@@ -393,6 +392,14 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
                     ExcelSheet1.Cells(43 + (64 * (i - 1)), 33) = ""
                     ExcelSheet1.Cells(43 + (64 * (i - 1)), 37) = Microsoft.VisualBasic.Left(ds1(0)("計画単位数1").ToString, 1)
                     ExcelSheet1.Cells(43 + (64 * (i - 1)), 41) = Microsoft.VisualBasic.Mid(ds1(0)("計画単位数1").ToString, 2, 1)
+                    ExcelSheet1.Cells(43 + (64 * (i - 1)), 45) = Microsoft.VisualBasic.Right(ds1(0)("計画単位数1").ToString, 1)
+                End If
+                If Microsoft.VisualBasic.Len(ds1(0)("計画単位数1").ToString) < 3 Then
+                    ExcelSheet1.Cells(43 + (64 * (i - 1)), 25) = ""
+                    ExcelSheet1.Cells(43 + (64 * (i - 1)), 29) = ""
+                    ExcelSheet1.Cells(43 + (64 * (i - 1)), 33) = ""
+                    ExcelSheet1.Cells(43 + (64 * (i - 1)), 37) = ""
+                    ExcelSheet1.Cells(43 + (64 * (i - 1)), 41) = IIf(Microsoft.VisualBasic.Len(ds1(0)("計画単位数1").ToString) = 2, Microsoft.VisualBasic.Left(ds1(0)("計画単位数1").ToString, 1), "")
                     ExcelSheet1.Cells(43 + (64 * (i - 1)), 45) = Microsoft.VisualBasic.Right(ds1(0)("計画単位数1").ToString, 1)
                 End If
             End If
@@ -435,7 +442,7 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
 
         For i = 1 To 3
             ' This row follows the same layout as the planned units, in row 44. Type 1 again
-            ' handles only lengths 3 to 6 and otherwise leaves its six cells unchanged. For
+            ' handles lengths 1 to 6 and otherwise leaves its six cells unchanged. For
             ' "98765", column 25 gets "" and columns 29 to 45 get 9, 8, 7, 6 and 5.
             If Not (IsDBNull(ds1(0)("限度額管理対象単位数1").ToString)) Then
                 If Microsoft.VisualBasic.Len(ds1(0)("限度額管理対象単位数1").ToString) = 6 Then
@@ -468,6 +475,14 @@ Partial Module 帳票サービス提供証明書1複数公費3作成
                     ExcelSheet1.Cells(44 + (64 * (i - 1)), 33) = ""
                     ExcelSheet1.Cells(44 + (64 * (i - 1)), 37) = Microsoft.VisualBasic.Left(ds1(0)("限度額管理対象単位数1").ToString, 1)
                     ExcelSheet1.Cells(44 + (64 * (i - 1)), 41) = Microsoft.VisualBasic.Mid(ds1(0)("限度額管理対象単位数1").ToString, 2, 1)
+                    ExcelSheet1.Cells(44 + (64 * (i - 1)), 45) = Microsoft.VisualBasic.Right(ds1(0)("限度額管理対象単位数1").ToString, 1)
+                End If
+                If Microsoft.VisualBasic.Len(ds1(0)("限度額管理対象単位数1").ToString) < 3 Then
+                    ExcelSheet1.Cells(44 + (64 * (i - 1)), 25) = ""
+                    ExcelSheet1.Cells(44 + (64 * (i - 1)), 29) = ""
+                    ExcelSheet1.Cells(44 + (64 * (i - 1)), 33) = ""
+                    ExcelSheet1.Cells(44 + (64 * (i - 1)), 37) = ""
+                    ExcelSheet1.Cells(44 + (64 * (i - 1)), 41) = IIf(Microsoft.VisualBasic.Len(ds1(0)("限度額管理対象単位数1").ToString) = 2, Microsoft.VisualBasic.Left(ds1(0)("限度額管理対象単位数1").ToString, 1), "")
                     ExcelSheet1.Cells(44 + (64 * (i - 1)), 45) = Microsoft.VisualBasic.Right(ds1(0)("限度額管理対象単位数1").ToString, 1)
                 End If
             End If
