@@ -391,8 +391,8 @@ Partial Module 帳票様式第二の二複数公費2作成
             Dim moji_len As Integer
             ' Units are right-aligned in six digit cells four columns apart (25 to 45), and unused
             ' leading cells are blanked. For example, "12345" leaves column 25 blank and puts 1,
-            ' 2, 3, 4 and 5 into columns 29 to 45. Only lengths 3 to 6 are handled here. A value
-            ' of 1, 2 or more than 6 characters leaves these cells as the template has them.
+            ' 2, 3, 4 and 5 into columns 29 to 45. Lengths 1 to 6 are handled here. A value of
+            ' more than 6 characters leaves these cells as the template has them.
             For i = 1 To 2
                 If Not IsDBNull(dt2(0)("計画単位数1").ToString) Then
                     ' This is the text length, so any separators or spaces in the stored value are
@@ -428,6 +428,14 @@ Partial Module 帳票様式第二の二複数公費2作成
                         .Cells(43 + 62 * (i - 1), 33) = ""
                         .Cells(43 + 62 * (i - 1), 37) = Left(dt2(0)("計画単位数1").ToString, 1)
                         .Cells(43 + 62 * (i - 1), 41) = Mid(dt2(0)("計画単位数1").ToString, 2, 1)
+                        .Cells(43 + 62 * (i - 1), 45) = Right(dt2(0)("計画単位数1").ToString, 1)
+                    End If
+                    If moji_len < 3 Then
+                        .Cells(43 + 62 * (i - 1), 25) = ""
+                        .Cells(43 + 62 * (i - 1), 29) = ""
+                        .Cells(43 + 62 * (i - 1), 33) = ""
+                        .Cells(43 + 62 * (i - 1), 37) = ""
+                        .Cells(43 + 62 * (i - 1), 41) = IIf(moji_len = 2, Left(dt2(0)("計画単位数1").ToString, 1), "")
                         .Cells(43 + 62 * (i - 1), 45) = Right(dt2(0)("計画単位数1").ToString, 1)
                     End If
                 End If
@@ -491,8 +499,7 @@ Partial Module 帳票様式第二の二複数公費2作成
 
             '' 限度額管理対象単位数
             For i = 1 To 2
-                ' This uses the same length-keyed blocks as 計画単位数1, so only lengths 3 to 6 write
-                ' anything. Lengths 1 and 2 leave the cells untouched.
+                ' This uses the same length-keyed blocks as 計画単位数1, for lengths 1 to 6.
                 If Not IsDBNull(dt2(0)("限度額管理対象単位数1").ToString) Then
 
                     If Len(dt2(0)("限度額管理対象単位数1").ToString) = 6 Then
@@ -528,6 +535,14 @@ Partial Module 帳票様式第二の二複数公費2作成
                         .Cells(44 + 62 * (i - 1), 33) = ""
                         .Cells(44 + 62 * (i - 1), 37) = Left(dt2(0)("限度額管理対象単位数1").ToString, 1)
                         .Cells(44 + 62 * (i - 1), 41) = Mid(dt2(0)("限度額管理対象単位数1").ToString, 2, 1)
+                        .Cells(44 + 62 * (i - 1), 45) = Right(dt2(0)("限度額管理対象単位数1").ToString, 1)
+                    End If
+                    If Len(dt2(0)("限度額管理対象単位数1").ToString) < 3 Then
+                        .Cells(44 + 62 * (i - 1), 25) = ""
+                        .Cells(44 + 62 * (i - 1), 29) = ""
+                        .Cells(44 + 62 * (i - 1), 33) = ""
+                        .Cells(44 + 62 * (i - 1), 37) = ""
+                        .Cells(44 + 62 * (i - 1), 41) = IIf(Len(dt2(0)("限度額管理対象単位数1").ToString) = 2, Left(dt2(0)("限度額管理対象単位数1").ToString, 1), "")
                         .Cells(44 + 62 * (i - 1), 45) = Right(dt2(0)("限度額管理対象単位数1").ToString, 1)
                     End If
 
