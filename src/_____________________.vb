@@ -152,7 +152,7 @@ Module 介護予防_日常生活支援総合事業明細情報保存
 
             ' This path only runs when a record already exists for the month and insured number.
             If dt居宅介護サービス.Rows.Count <> 0 Then
-                If dt介護記録サブ.Rows.Count = 0 Then
+                If dt介護記録サブ.Rows.Count > 0 Then
 
                     With 利用者登録
 
@@ -210,8 +210,8 @@ Module 介護予防_日常生活支援総合事業明細情報保存
                                 cmd.Parameters.AddWithValue("?", .txt被保険者番号.Text)
                                 cmd.ExecuteNonQuery()
 
-                                ' When the recipient number is blank, this statement is skipped
-                                ' and the stored public-expense values stay as they were.
+                                ' When a recipient number is blank, its statement is skipped and
+                                ' the stored public-expense values stay as they were.
                                 If .txt公費1受給者番号.Text <> "" Then
                                     cmd.CommandText = ("UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_明細情報 SET " & _
                                                 "被保険者番号 = ?, " & _
@@ -222,6 +222,34 @@ Module 介護予防_日常生活支援総合事業明細情報保存
                                     cmd.Parameters.AddWithValue("?", CStr(IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text)))
                                     cmd.Parameters.AddWithValue("?", CStr(Val((dt介護記録サブ(0)("実績計").ToString)) * Val(.txt公費日数の割合1.Text)))
                                     cmd.Parameters.AddWithValue("?", CStr(Val(dt介護記録サブ(0)("合成単位数").ToString) * Val((dt介護記録サブ(0)("実績計").ToString)) * Val(.txt公費日数の割合1.Text)))
+                                    cmd.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Strings.Right(.cbo実施年月.Text, 2))
+                                    cmd.Parameters.AddWithValue("?", .txt被保険者番号.Text)
+                                    cmd.ExecuteNonQuery()
+                                End If
+                                If .txt公費2受給者番号.Text <> "" Then
+                                    cmd.CommandText = ("UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_明細情報 SET " & _
+                                                "被保険者番号 = ?, " & _
+                                                "公費2対象日数_回数 = ?, " & _
+                                                "公費2対象サービス単位数 = ? " & _
+                                                "WHERE サービス提供年月 = ? AND 被保険者番号 = ?")
+                                    cmd.Parameters.Clear()
+                                    cmd.Parameters.AddWithValue("?", CStr(IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text)))
+                                    cmd.Parameters.AddWithValue("?", CStr(Val((dt介護記録サブ(0)("実績計").ToString)) * Val(.txt公費日数の割合2.Text)))
+                                    cmd.Parameters.AddWithValue("?", CStr(Val(dt介護記録サブ(0)("合成単位数").ToString) * Val((dt介護記録サブ(0)("実績計").ToString)) * Val(.txt公費日数の割合2.Text)))
+                                    cmd.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Strings.Right(.cbo実施年月.Text, 2))
+                                    cmd.Parameters.AddWithValue("?", .txt被保険者番号.Text)
+                                    cmd.ExecuteNonQuery()
+                                End If
+                                If .txt公費3受給者番号.Text <> "" Then
+                                    cmd.CommandText = ("UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_明細情報 SET " & _
+                                                "被保険者番号 = ?, " & _
+                                                "公費3対象日数_回数 = ?, " & _
+                                                "公費3対象サービス単位数 = ? " & _
+                                                "WHERE サービス提供年月 = ? AND 被保険者番号 = ?")
+                                    cmd.Parameters.Clear()
+                                    cmd.Parameters.AddWithValue("?", CStr(IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text)))
+                                    cmd.Parameters.AddWithValue("?", CStr(Val((dt介護記録サブ(0)("実績計").ToString)) * Val(.txt公費日数の割合3.Text)))
+                                    cmd.Parameters.AddWithValue("?", CStr(Val(dt介護記録サブ(0)("合成単位数").ToString) * Val((dt介護記録サブ(0)("実績計").ToString)) * Val(.txt公費日数の割合3.Text)))
                                     cmd.Parameters.AddWithValue("?", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Strings.Right(.cbo実施年月.Text, 2))
                                     cmd.Parameters.AddWithValue("?", .txt被保険者番号.Text)
                                     cmd.ExecuteNonQuery()
