@@ -190,15 +190,15 @@ Module 介護予防_日常生活支援総合事業_住所地特例明細書保�
                                                   "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
                                 cmd.Parameters.Clear()
                                 cmd.Parameters.AddWithValue("@新被保険者番号", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
-                                cmd.Parameters.AddWithValue("@単位数", dt記録サブ(0)("合成単位数").ToString)
+                                cmd.Parameters.AddWithValue("@単位数", IIf(.cbo介護の種類.Text = "福祉用具貸与" Or .cbo介護の種類.Text = "夜間対応型訪問介護" Or .cbo介護の種類.Text = "小規模多機能型居宅介護", "NULL", dt記録サブ(0)("合成単位数").ToString))
                                 ' The service units are recomputed here as the count times the
                                 ' composite units, just as they are on insert.
                                 cmd.Parameters.AddWithValue("@サービス単位数", CStr(Val(dt記録サブ(0)("実績計").ToString) * Val(dt記録サブ(0)("合成単位数").ToString)))
                                 cmd.Parameters.AddWithValue("@条件サービス提供年月", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
                                 cmd.Parameters.AddWithValue("@被保険者番号", .txt被保険者番号.Text)
                                 cmd.ExecuteNonQuery()
-                                ' Only the first subsidy is rewritten on update. Its shares use
-                                ' the same count, units and ratio products as the insert.
+                                ' Each subsidy with a recipient number is rewritten on update. Its
+                                ' shares use the same count, units and ratio products as the insert.
                                 If .txt公費1受給者番号.Text <> "" Then
                                     cmd.CommandText = "UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_明細情報_住所地特例 SET " & _
                                                       "被保険者番号 = ?, " & _
@@ -209,6 +209,34 @@ Module 介護予防_日常生活支援総合事業_住所地特例明細書保�
                                     cmd.Parameters.AddWithValue("@新被保険者番号", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
                                     cmd.Parameters.AddWithValue("@公費1対象日数_回数", CStr(Val(dt記録サブ(0)("実績計").ToString) * Val(.txt公費日数の割合1.Text)))
                                     cmd.Parameters.AddWithValue("@公費1対象サービス単位数", CStr(Val(dt記録サブ(0)("合成単位数").ToString) * Val(dt記録サブ(0)("実績計").ToString) * Val(.txt公費日数の割合1.Text)))
+                                    cmd.Parameters.AddWithValue("@条件サービス提供年月", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
+                                    cmd.Parameters.AddWithValue("@被保険者番号", .txt被保険者番号.Text)
+                                    cmd.ExecuteNonQuery()
+                                End If
+                                If .txt公費2受給者番号.Text <> "" Then
+                                    cmd.CommandText = "UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_明細情報_住所地特例 SET " & _
+                                                      "被保険者番号 = ?, " & _
+                                                      "公費2対象日数_回数 = ?, " & _
+                                                      "公費2対象サービス単位数 = ? " & _
+                                                      "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
+                                    cmd.Parameters.Clear()
+                                    cmd.Parameters.AddWithValue("@新被保険者番号", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
+                                    cmd.Parameters.AddWithValue("@公費2対象日数_回数", CStr(Val(dt記録サブ(0)("実績計").ToString) * Val(.txt公費日数の割合2.Text)))
+                                    cmd.Parameters.AddWithValue("@公費2対象サービス単位数", CStr(Val(dt記録サブ(0)("合成単位数").ToString) * Val(dt記録サブ(0)("実績計").ToString) * Val(.txt公費日数の割合2.Text)))
+                                    cmd.Parameters.AddWithValue("@条件サービス提供年月", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
+                                    cmd.Parameters.AddWithValue("@被保険者番号", .txt被保険者番号.Text)
+                                    cmd.ExecuteNonQuery()
+                                End If
+                                If .txt公費3受給者番号.Text <> "" Then
+                                    cmd.CommandText = "UPDATE 介護予防日常生活支援総合事業_介護予防ケアマネジメント_明細情報_住所地特例 SET " & _
+                                                      "被保険者番号 = ?, " & _
+                                                      "公費3対象日数_回数 = ?, " & _
+                                                      "公費3対象サービス単位数 = ? " & _
+                                                      "WHERE サービス提供年月 = ? AND 被保険者番号 = ?"
+                                    cmd.Parameters.Clear()
+                                    cmd.Parameters.AddWithValue("@新被保険者番号", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
+                                    cmd.Parameters.AddWithValue("@公費3対象日数_回数", CStr(Val(dt記録サブ(0)("実績計").ToString) * Val(.txt公費日数の割合3.Text)))
+                                    cmd.Parameters.AddWithValue("@公費3対象サービス単位数", CStr(Val(dt記録サブ(0)("合成単位数").ToString) * Val(dt記録サブ(0)("実績計").ToString) * Val(.txt公費日数の割合3.Text)))
                                     cmd.Parameters.AddWithValue("@条件サービス提供年月", Mid(.cbo実施年月.Text, 2, 2) + 1988 & Microsoft.VisualBasic.Right(.cbo実施年月.Text, 2))
                                     cmd.Parameters.AddWithValue("@被保険者番号", .txt被保険者番号.Text)
                                     cmd.ExecuteNonQuery()
