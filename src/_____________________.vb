@@ -202,7 +202,7 @@ Module 介護予防_日常生活支援総合事業明細情報保存
                                                 "WHERE サービス提供年月 = ? AND 被保険者番号 = ?")
                                 cmd.Parameters.Clear()
                                 cmd.Parameters.AddWithValue("?", CStr(IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text)))
-                                cmd.Parameters.AddWithValue("?", dt介護記録サブ(0)("合成単位数").ToString)
+                                cmd.Parameters.AddWithValue("?", IIf(.cbo介護の種類.Text = "福祉用具貸与" Or .cbo介護の種類.Text = "夜間対応型訪問介護" Or .cbo介護の種類.Text = "小規模多機能型居宅介護", "NULL", dt介護記録サブ(0)("合成単位数").ToString))
                                 ' The product is passed as text, just as the composite units above
                                 ' are.
                                 cmd.Parameters.AddWithValue("?", CStr(Val(dt介護記録サブ(0)("実績計").ToString) * Val(dt介護記録サブ(0)("合成単位数").ToString)))
