@@ -209,7 +209,7 @@ Partial Module 介護給付費請求書別紙情報保存
 
                             End If
 
-                            If Dt(0)("短期入所療養介護_医療施設等").ToString() = "26" Then
+                            If Dt(0)("介護予防短期入所療養介護_医療施設等").ToString() = "26" Then
                                 cm.CommandText = "UPDATE 介護給付費請求書別紙情報 SET サービス種類コード ='26'"
                                 cm.ExecuteNonQuery()
 
@@ -720,25 +720,24 @@ Partial Module 介護給付費請求書別紙情報保存
 
                             End If
 
-                            ' These checks repeat the 介護老人福祉施設 checks made earlier. Because they
-                            ' run after the unconditional 夜間対応型 write, a value from this column
-                            ' takes effect here.
-                            If Dt(0)("介護老人福祉施設施設等の区分").ToString() = "1" Then
+                            ' The 地域密着型介護老人福祉施設 division. Because these checks run after the
+                            ' unconditional 夜間対応型 write, a value from this column takes effect here.
+                            If Dt(0)("地域密着型介護老人福祉施設施設等の区分").ToString() = "1" Then
                                 cm.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1'"
                                 cm.ExecuteNonQuery()
 
                             End If
-                            If Dt(0)("介護老人福祉施設施設等の区分").ToString() = "2" Then
+                            If Dt(0)("地域密着型介護老人福祉施設施設等の区分").ToString() = "2" Then
                                 cm.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2'"
                                 cm.ExecuteNonQuery()
 
                             End If
-                            If Dt(0)("介護老人福祉施設施設等の区分").ToString() = "3" Then
+                            If Dt(0)("地域密着型介護老人福祉施設施設等の区分").ToString() = "3" Then
                                 cm.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '3'"
                                 cm.ExecuteNonQuery()
 
                             End If
-                            If Dt(0)("介護老人福祉施設施設等の区分").ToString() = "4" Then
+                            If Dt(0)("地域密着型介護老人福祉施設施設等の区分").ToString() = "4" Then
                                 cm.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '4'"
                                 cm.ExecuteNonQuery()
 
@@ -981,8 +980,8 @@ Partial Module 介護給付費請求書別紙情報保存
 
                             End If
 
-                            If Dt(0)("地域密着型介護老人福祉施設人員配置区分").ToString() = "1" Then
-                                cm.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード ='1'"
+                            If Dt(0)("地域密着型介護老人福祉施設人員配置区分").ToString() = "2" Then
+                                cm.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード ='2'"
                                 cm.ExecuteNonQuery()
 
                             End If
