@@ -108,8 +108,8 @@ Module 介護給付費請求書情報保存
     End Sub
 
     ''' <summary>
-    ''' Writes the claim summary through direct SQL on its own connection. Like 新規保存, it only acts
-    ''' when no summary row exists for the month and office and an invoice row is found.
+    ''' Writes the claim summary through direct SQL on its own connection. Unlike 新規保存, it only acts
+    ''' when a summary row exists for the month and office and an invoice row is found.
     ''' </summary>
     Public Sub 更新保存()
         'データベースに接続
@@ -129,9 +129,9 @@ Module 介護給付費請求書情報保存
         da2.SelectCommand.Parameters.AddWithValue("整理番号", Val(提供サービス_実績フォロー.txt整理番号.Text))
         Dim dset2 As New DataTable
         da2.Fill(dset2)
-        If dset1.Rows.Count = 0 Then
+        If dset1.Rows.Count > 0 Then
 
-            ' データが無ければ
+            ' データが有れば
             If dset2.Rows.Count > 0 Then
                 ' データの作成
                 Using cn2 = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
@@ -140,12 +140,12 @@ Module 介護給付費請求書情報保存
                         Dim cmd = cn2.CreateCommand()
                         cn2.Open()
 
-                        cmd.CommandText = "UPDATE 介護給付費請求書情報 SET 交換情報識別番号 ='7111' & サービス提供年月 =? " &
-                        "事業所番号 =? " &
+                        cmd.CommandText = "UPDATE 介護給付費請求書情報 SET 交換情報識別番号 ='7111', サービス提供年月 =?, " &
+                        "事業所番号 =?, " &
                         "保険_公費等区分コード =?, " &
                         "法別番号 =?, " &
                         "サービス費用件数 =?, " &
-                        "サービス費用単位数 =? " &
+                        "サービス費用単位数 =?, " &
                         "サービス費用費用合計 =?, " &
                         "サービス費用保険請求額 =?, " &
                         "サービス費用公費請求額 =?, " &
@@ -155,7 +155,7 @@ Module 介護給付費請求書情報保存
                         "特定入所者介護サービス費等費用合計 =?, " &
                         "特定入所者介護サービス費等利用者負担 =?, " &
                         "特定入所者介護サービス費等公費請求額 =?, " &
-                        "特定入所者介護サービス費等保険請求額 =?"
+                        "特定入所者介護サービス費等保険請求額 =? WHERE サービス提供年月=? AND 事業所番号=?"
                         ' OleDb ignores parameter names and binds by position, so these must stay
                         ' in the same order as the ? placeholders.
                         cmd.Parameters.AddWithValue("サービス提供年月", CDbl(Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2)) + 1988 & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
@@ -174,32 +174,36 @@ Module 介護給付費請求書情報保存
                         cmd.Parameters.AddWithValue("特定入所者介護サービス費等利用者負担", IIf(Not IsDBNull(dset2(0)("標準負担額").ToString), dset2(0)("標準負担額").ToString, ""))
                         cmd.Parameters.AddWithValue("特定入所者介護サービス費等公費請求額", IIf(Not IsDBNull(dset2(0)("食事公費請求額").ToString), dset2(0)("食事公費請求額").ToString, ""))
                         cmd.Parameters.AddWithValue("特定入所者介護サービス費等保険請求額", IIf(Not IsDBNull(dset2(0)("食事保険請求額").ToString), dset2(0)("食事保険請求額").ToString, ""))
+                        cmd.Parameters.AddWithValue("サービス提供年月", Val(Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2)) + 1988 & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
+                        cmd.Parameters.AddWithValue("事業所番号", 利用者登録.居宅サービス業者番号.Text)
                         cmd.ExecuteNonQuery()
-                        ' Clearing the parameters lets the following classification updates run
-                        ' without leftover values.
+                        ' Cleared and refilled with the month and office, so the following
+                        ' classification updates match only this row.
                         cmd.Parameters.Clear()
+                        cmd.Parameters.AddWithValue("サービス提供年月", Val(Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2)) + 1988 & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
+                        cmd.Parameters.AddWithValue("事業所番号", 利用者登録.居宅サービス業者番号.Text)
                         ' 明細別請求情報区分
                         If dset2(0)("法別").ToString Like "0*" Then
                             Dim stFile As String = dset2(0)("ファイル名").ToString
                             If stFile Like "様式第七*" Then
-                                cmd.CommandText = "UPDATE 介護給付費請求書情報 SET 請求情報区分コード ='02' "
+                                cmd.CommandText = "UPDATE 介護給付費請求書情報 SET 請求情報区分コード ='02' WHERE サービス提供年月=? AND 事業所番号=?"
                                 cmd.ExecuteNonQuery()
                             Else
-                                cmd.CommandText = "UPDATE 介護給付費請求書情報 SET 請求情報区分コード ='01' "
+                                cmd.CommandText = "UPDATE 介護給付費請求書情報 SET 請求情報区分コード ='01' WHERE サービス提供年月=? AND 事業所番号=?"
                                 cmd.ExecuteNonQuery()
                             End If
                         ' 明細別請求情報区分
                         ElseIf dset2(0)("法別").ToString = "12" Then
                             Dim stFile As String = dset2(0)("ファイル名").ToString
                             If stFile Like "様式第七*" Then
-                                cmd.CommandText = "UPDATE 介護給付費請求書情報 SET 請求情報区分コード ='02' "
+                                cmd.CommandText = "UPDATE 介護給付費請求書情報 SET 請求情報区分コード ='02' WHERE サービス提供年月=? AND 事業所番号=?"
                                 cmd.ExecuteNonQuery()
                             Else
-                                cmd.CommandText = "UPDATE 介護給付費請求書情報 SET 請求情報区分コード ='01' "
+                                cmd.CommandText = "UPDATE 介護給付費請求書情報 SET 請求情報区分コード ='01' WHERE サービス提供年月=? AND 事業所番号=?"
                                 cmd.ExecuteNonQuery()
                             End If
                         Else
-                            cmd.CommandText = "UPDATE 介護給付費請求書情報 SET 請求情報区分コード ='0' "
+                            cmd.CommandText = "UPDATE 介護給付費請求書情報 SET 請求情報区分コード ='0' WHERE サービス提供年月=? AND 事業所番号=?"
                             cmd.ExecuteNonQuery()
                         End If
                     Catch ex As Exception

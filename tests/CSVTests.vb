@@ -183,7 +183,7 @@ Public Class CSVTests
                     c.cmd閉じる.PerformClick()
                 Next
 
-                ' The month's claim of the office, from the first recipient's 請求書, and its 別紙.
+                ' The month's claim of the office, from the 請求書 of the recipient shown, and its 別紙.
                 CSVファイル保存()
                 Dim c1 = Global.VALLATO.My.MyProject.Forms.CSV形式データ保存1
                 保存(c1.TabControl1, c1.cmd保存, 0)
