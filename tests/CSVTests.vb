@@ -111,12 +111,12 @@ Public Class CSVTests
         If 総合事業 Then f.rdb日常生活支援総合事業.PerformClick()
     End Sub
 
-    ''' <summary>The first code of the recipient's care type, 4 times, with a 摘要; cmd入力.</summary>
-    Private Shared Sub 入力(ByVal 摘要 As String)
+    ''' <summary>The first code of the recipient's care type, 4 times (or 回数), with a 摘要; cmd入力.</summary>
+    Private Shared Sub 入力(ByVal 摘要 As String, Optional ByVal 回数 As String = "4")
         Dim f = 実績フォロー()
         f.DataGridView1.CurrentCell = f.DataGridView1.Rows(0).Cells(0)
         f.txtサービスコード.Text = CStr(f.DataGridView1.Rows(0).Cells(0).Value)
-        f.回数.Text = "4"
+        f.回数.Text = 回数
         f.摘要.Text = 摘要
         続けて(Sub() f.cmd入力.PerformClick())
     End Sub
@@ -423,6 +423,28 @@ Public Class CSVTests
                 ' 集計: AF, 1720 units at 11.40, claim Int(1720 × 11.4 × 0.9)
                 Assert.StartsWith("8171,10,201504,1310000001,131016,0000000011,AF,,,,,,,1720,11.4,17647,", 結合(2))
                 Assert.Empty(行(Path.Combine(明細書CSV, "介護予防・日常生活支援総合事業(介護予防ケアマネジメント)明細情報(住所地特例).csv")))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 総合事業の記録を直して作り直した明細書は請求書情報と明細情報を直す()
+        Run(Sub()
+                登録("山田花子", "0000000011", True)
+                入力("山田花子の摘要")
+                明細書を作る()
+                CSVファイル保存()
+                Global.VALLATO.My.MyProject.Forms.CSV形式データ保存2.cmd閉じる.PerformClick()
+                ' The line was 4 times, not 6: corrected, the 明細書 made again, the CSV saved again.
+                実績フォロー().TabControl1.SelectedIndex = 0
+                入力("山田花子の摘要", "6")
+                明細書を作る()
+                CSVファイル保存()
+                Dim c = Global.VALLATO.My.MyProject.Forms.CSV形式データ保存2
+                保存(c.TabControl1, c.cmd保存, 0)
+                ' 430 units × 6 = 2580 at 11.40: 29412, claim Int(2580 × 11.4 × 0.9) = 26470, user 2942
+                Assert.Equal({"7112,201504,1310000001,1,0,02,1,2580,29412,26470,2942,0,2942"}, 行(Path.Combine(請求書CSV, "介護予防・日常生活支援総合事業請求書情報.csv")))
+                保存(c.TabControl1, c.cmd保存, 1)
+                Assert.Equal({"8171,02,201504,1310000001,131016,0000000011,AF,1111,430,6,,,,2580,,,,山田花子の摘要"}, 行(Path.Combine(明細書CSV, "介護予防・日常生活支援総合事業(介護予防ケアマネジメント)明細情報.csv")))
             End Sub)
     End Sub
 End Class
