@@ -545,10 +545,9 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
             Next AL
 
             For B = 1 To 2 Step 1
-                ' All three 公費 blocks write the same three cells. When more than one 受給者番号 is
-                ' filled in on 利用者登録, the later block's rate is what remains: 公費3 over 公費2 over
-                ' 公費1. A blank 受給者番号 skips its block whatever the database holds.
-                If 利用者登録.txt公費1受給者番号.Text <> "" Then
+                ' 公費n's rate goes only to copy n. A blank 受給者番号 skips its block whatever the
+                ' database holds.
+                If B = 1 AndAlso 利用者登録.txt公費1受給者番号.Text <> "" Then
                     ''保険給付額(給付率)１行目(請求)
                     If IsDBNull(myDataTable(0)("公費1給付率")) = False Then
                         ' The 公費 rates are compared with 100 directly, so they are percentages,
@@ -558,7 +557,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                         .Cells(48 + (62 * (B - 1)), 65) = Right(myDataTable(0)("公費1給付率").ToString, 1)
                     End If
                 End If
-                If 利用者登録.txt公費2受給者番号.Text <> "" Then
+                If B = 2 AndAlso 利用者登録.txt公費2受給者番号.Text <> "" Then
                     ''保険給付額(給付率)１行目(請求)
                     If IsDBNull(myDataTable(0)("公費2給付率")) = False Then
                         .Cells(48 + (62 * (B - 1)), 55) = IIf(myDataTable(0)("公費2給付率").ToString = 100, 1, "")
@@ -566,7 +565,7 @@ Partial Module 帳票サービス提供証明書8複数公費2作成
                         .Cells(48 + (62 * (B - 1)), 65) = Right(myDataTable(0)("公費2給付率").ToString, 1)
                     End If
                 End If
-                If 利用者登録.txt公費3受給者番号.Text <> "" Then
+                If B = 3 AndAlso 利用者登録.txt公費3受給者番号.Text <> "" Then
                     ''保険給付額(給付率)１行目(請求)
                     If IsDBNull(myDataTable(0)("公費3給付率")) = False Then
                         .Cells(48 + (62 * (B - 1)), 55) = IIf(myDataTable(0)("公費3給付率").ToString = 100, 1, "")

@@ -652,10 +652,9 @@ Partial Module 帳票様式第五の二複数公費2作成
         For r1 = 1 To 2
 
             '公費1
-            If 利用者登録.txt公費1受給者番号.Text <> "" Then
+            If r1 = 1 AndAlso 利用者登録.txt公費1受給者番号.Text <> "" Then
                 ' 公費 rates are held as whole percentages: "90" prints blank, "9", "0", and "100"
-                ' prints 1, 0, "0". This guard tests the String from ToString, so it never skips a
-                ' null rate; the null becomes "" and CType then throws.
+                ' prints 1, 0, "0". 公費n's rate goes only to copy n.
                 If Not IsDBNull(dt(0)("公費1給付率")) Then
                     Sheet1.Cells(48 + 62 * (r1 - 1), 55) = IIf(CType(dt(0)("公費1給付率").ToString, Double) = 100, 1, _
                                                                "")
@@ -665,7 +664,7 @@ Partial Module 帳票様式第五の二複数公費2作成
             End If
 
             '公費2
-            If 利用者登録.txt公費2受給者番号.Text <> "" Then
+            If r1 = 2 AndAlso 利用者登録.txt公費2受給者番号.Text <> "" Then
                 If Not IsDBNull(dt(0)("公費2給付率")) Then
 
                     Sheet1.Cells(48 + 62 * (r1 - 1), 55) = IIf(CType(dt(0)("公費2給付率").ToString, Double) = 100, 1, _
@@ -676,7 +675,7 @@ Partial Module 帳票様式第五の二複数公費2作成
             End If
 
             '公費3
-            If 利用者登録.txt公費3受給者番号.Text <> "" Then
+            If r1 = 3 AndAlso 利用者登録.txt公費3受給者番号.Text <> "" Then
                 ' 公費1, 2 and 3 all write columns 55, 60 and 65 of row 48, so 公費3, written last,
                 ' replaces the others whenever its form box holds text.
                 If Not IsDBNull(dt(0)("公費3給付率")) Then
