@@ -140,6 +140,7 @@ Friend Module 帳票テスト
         ボタン.PerformClick()
         Dim 期限 = Now.AddSeconds(20)
         Do While 紙芝居.Enabled AndAlso Now < 期限
+            紙芝居.Interval = 1 ' the show's pauses between its tabs, cut short
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         Loop
@@ -194,7 +195,7 @@ Public Class 明細書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("明細四郎", "明細公費", "明細居宅", "明細老健", "明細三公", "明細訪介", "明細訪看", "明細短生", "明細短病", "明細病三", "明細療養", "明細療公", "明細特養", "明細特公", "明細老公", "明細GH", "明細特定",
-                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二", "明細四公", "明細四二公", "明細予看", "明細三二公", "明細七三", "明細予二", "明細五二", "明細予支", "明細四三公", "明細四二三公", "a明細訪三", "a明細短公", "c療養特定", "c福祉特定", "c老公特定", "a明細予三")
+                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二", "明細四公", "明細四二公", "明細予看", "明細三二公", "明細七三", "明細予二", "明細五二", "明細予支", "明細四三公", "明細四二三公", "a明細訪三", "a明細短公", "c療養特定", "c福祉特定", "c五二特定", "c老公特定", "a明細予三")
     End Sub
 
     Private Shared Sub 明細書を作る()
@@ -604,6 +605,21 @@ Public Class 明細書Tests
     End Sub
 
     <Fact>
+    Public Sub 公費三つの介護予防短期入所療養介護_医療施設等_の明細書は特定入所者の額を一桁ずつ書く()
+        Run(Sub()
+                利用者を登録("c五二特定", "予防", "介護予防短期入所療養介護(医療施設等)", 3)
+                サービスを入力("261111", 6)
+                特定入所者を入力()
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第五の二複数公費1）", "c五二特定"))
+                ' 特定入所者介護サービス費: line 1's 保険分, 費用額合計 and 保険分請求額: cost 1380 × 10, insurance (1380 − 390) × 10
+                Assert.Equal("9900", 枠(ws, "CM53", "CP53", "CS53", "CV53", "CY53", "DB53"))
+                Assert.Equal("13800", 枠(ws, "BU57", "BX57", "CA57", "CD57", "CG57", "CJ57"))
+                Assert.Equal("9900", 枠(ws, "CM58", "CP58", "CS58", "CV58", "CY58", "DB58"))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 介護老人福祉施設の明細書にサービスと請求額が入る()
         Run(Sub()
                 利用者を登録("明細特養", "介護", "介護老人福祉施設", 0)
@@ -964,6 +980,21 @@ Public Class 明細書Tests
     End Sub
 
     <Fact>
+    Public Sub 公費三つの介護予防訪問看護の明細書は各枚に自分の公費負担者番号と受給中止日を書く()
+        Run(Sub()
+                ' 様式第二1 (公費三つ) wrote every 公費's 負担者番号 into each copy's row 3, so all three
+                ' copies showed 公費3's; 様式第二2 took the stop date's separator for the day's tens digit
+                利用者を登録("a明細予三", "予防", "介護予防訪問看護", 3)
+                サービスを入力("631111", 1)
+                Global.VALLATO.My.MyProject.Forms.利用者登録.txt受給中止日.Text = "H27.10.25"
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第二の二複数公費1）", "a明細予三"))
+                Assert.Equal({"51136018", "12131010", "81136015"}, {3, 65, 127}.Select(Function(r) 枠(ws, "X" & r, "AC" & r, "AH" & r, "AM" & r, "AR" & r, "AW" & r, "BB" & r, "BG" & r)).ToArray())
+                Assert.Equal("271025", 枠(ws, "CM22", "CS22", "DE22", "DK22", "DW22", "EC22"))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 介護予防短期入所療養介護_老健_の明細書に単位数と保険請求額が入る()
         Run(Sub()
                 利用者を登録("明細四二", "予防", "介護予防短期入所療養介護(介護老人保健施設)", 0)
@@ -1042,6 +1073,20 @@ Public Class 明細書Tests
                 帳票ボタンを押す(g.cmdサービス提供証明書, g.Timer3)
                 Assert.DoesNotContain(Messages, Function(m) m.Contains("失敗"))
                 Assert.Equal("3133", 枠(帳票を開く(帳票ファイル("サービス提供証明書6複数公費1", "明細四二三公")), "BM52", "BR52", "BW52", "CB52"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費三つの介護予防短期入所療養介護_老健_の明細書は各枚に自分の公費の給付率を書く()
+        Run(Sub()
+                ' 様式第四の二1 wrote each fund's rate on all three copies, so every copy showed 公費3's
+                利用者を登録("明細四二率", "予防", "介護予防短期入所療養介護(介護老人保健施設)", 3, 公費1と2を入れ替える:=True)
+                サービスを入力("251111", 5)
+                Global.VALLATO.My.MyProject.Forms.利用者登録.txt公費3給付率.Text = "0.9"
+                明細書を作る()
+                失敗なく作った(1)
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第四の二複数公費1）", "明細四二率"))
+                Assert.Equal({"100", "100", "90"}, {枠(ws, "BC51", "BH51", "BM51"), 枠(ws, "BC115", "BH115", "BM115"), 枠(ws, "BC179", "BH179", "BM179")})
             End Sub)
     End Sub
 
