@@ -107,8 +107,10 @@ Partial Public Class 提供サービス_実績フォロー
         Static n As Integer
 
         ' One case runs per tick, so the interval set in cases 0 to 5 is the wait before the next
-        ' tab, and the statement is produced on the seventh tick.
+        ' tab, and the statement is produced on the seventh tick. The step moves on before the
+        ' case runs, so after a report that fails the next show still starts at tab 0.
             Me.TabControl1.SelectedIndex = n
+        n = (n + 1) Mod 7
             Select Case TabControl1.SelectedIndex
                 Case 0
                     Me.Timer2.Interval = 1000
@@ -133,7 +135,6 @@ Partial Public Class 提供サービス_実績フォロー
                     Me.Visible = True
                     帳票作成.介護給付費明細書()
             End Select
-        n = (n + 1) Mod 7
     End Sub
 
     Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer3.Tick
@@ -143,6 +144,7 @@ Partial Public Class 提供サービス_実績フォロー
         ' Same pass as Timer2, ending with the service-provision certificate instead of the
         ' benefit statement.
             Me.TabControl1.SelectedIndex = n
+        n = (n + 1) Mod 7
             Select Case TabControl1.SelectedIndex
                 Case 0
                     Me.Timer3.Interval = 1000
@@ -165,7 +167,6 @@ Partial Public Class 提供サービス_実績フォロー
                     Me.Visible = True
                     帳票作成.サービス提供証明書()
             End Select
-        n = (n + 1) Mod 7
     End Sub
 
     '現在の日付時刻表示
