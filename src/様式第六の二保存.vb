@@ -175,32 +175,32 @@ Module 様式第六の二保存
                             mR請求書Row.件数 = 1
                             mR請求書Row._単位数_点数 = Val(IIf(IsDBNull(tb(0).Item("単位数合計保険分").ToString) = True, "", tb(0).Item("単位数合計保険分").ToString))
 
-                            ' Despite their names, these three hold the insurer claim, the subsidy
+                            ' These three hold the insurer claim, the subsidy
                             ' claim and the copay read from the claim row. Val returns a Double,
                             ' and assigning it to Integer rounds half to even, so 2.5 becomes 2.
-                            Dim 単位数合計保険分 As Integer = Val(tb(0).Item("請求額保険分").ToString)
-                            Dim 単位数単価保険分 As Integer
-                            Dim 保険給付率 As Integer
+                            Dim 保険請求額 As Integer = Val(tb(0).Item("請求額保険分").ToString)
+                            Dim 公費請求額 As Integer
+                            Dim 利用者負担額 As Integer
 
                             If IsDBNull(tb(0).Item("請求額公費1分").ToString) = False Then
-                                単位数単価保険分 = Val(tb(0).Item("請求額公費1分").ToString)
+                                公費請求額 = Val(tb(0).Item("請求額公費1分").ToString)
                             Else
-                                単位数単価保険分 = 0
+                                公費請求額 = 0
                             End If
 
-                            保険給付率 = Val(tb(0).Item("利用者負担額保険分").ToString)
+                            利用者負担額 = Val(tb(0).Item("利用者負担額保険分").ToString)
 
                             ' The invoice total is the sum of the three shares, e.g. 9,000 + 0 +
                             ' 1,000 = 10,000.
-                            mR請求書Row.費用合計 = Int(単位数合計保険分 + 単位数単価保険分 + 保険給付率)
-                            mR請求書Row.保険請求額 = 単位数合計保険分
+                            mR請求書Row.費用合計 = Int(保険請求額 + 公費請求額 + 利用者負担額)
+                            mR請求書Row.保険請求額 = 保険請求額
 
                             If IsDBNull(tb(0).Item("公費1負担者番号").ToString) = False Then
-                                mR請求書Row.公費請求額 = 単位数単価保険分
+                                mR請求書Row.公費請求額 = 公費請求額
                             Else
                                 mR請求書Row.公費請求額 = 0
                             End If
-                            mR請求書Row.利用者負担額 = 保険給付率
+                            mR請求書Row.利用者負担額 = 利用者負担額
                             .介護給付費請求業務_H27FYTrialDataSet.請求書.Add請求書Row(mR請求書Row)
 
                             'テーブルの一覧をデータベースへ更新
@@ -734,33 +734,33 @@ Module 様式第六の二保存
                         Command02.ExecuteNonQuery()
                         Command02.Parameters.Clear()
 
-                        Dim 単位数合計保険分 As Integer = Val(tb(0).Item("請求額保険分").ToString)
-                        Dim 単位数単価保険分 As Integer
-                        Dim 保険給付率 As Integer
+                        Dim 保険請求額 As Integer = Val(tb(0).Item("請求額保険分").ToString)
+                        Dim 公費請求額 As Integer
+                        Dim 利用者負担額 As Integer
 
                         If IsDBNull(tb(0).Item("請求額公費1分").ToString) = False Then
-                            単位数単価保険分 = Val(tb(0).Item("請求額公費1分").ToString)
+                            公費請求額 = Val(tb(0).Item("請求額公費1分").ToString)
                         Else
-                            単位数単価保険分 = 0
+                            公費請求額 = 0
                         End If
 
-                        保険給付率 = Val(tb(0).Item("利用者負担額保険分").ToString)
+                        利用者負担額 = Val(tb(0).Item("利用者負担額保険分").ToString)
 
-                        Command02.CommandText = "UPDATE 請求書 SET 保険請求額='" & 単位数合計保険分 & "', 費用合計 ='" & Int(単位数合計保険分 + 単位数単価保険分 + 保険給付率) & _
+                        Command02.CommandText = "UPDATE 請求書 SET 保険請求額='" & 保険請求額 & "', 費用合計 ='" & Int(保険請求額 + 公費請求額 + 利用者負担額) & _
                         "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         Command02.ExecuteNonQuery()
 
                         ' With a public payer number present, the subsidy share goes to 公費請求額;
                         ' otherwise it is written as 0.
                         If IsDBNull(tb(0).Item("公費1負担者番号").ToString) = False Then
-                            Command02.CommandText = "UPDATE 請求書 SET 公費請求額 ='" & 単位数単価保険分 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            Command02.CommandText = "UPDATE 請求書 SET 公費請求額 ='" & 公費請求額 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             Command02.ExecuteNonQuery()
                         Else
                             Command02.CommandText = "UPDATE 請求書 SET 公費請求額 ='0' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             Command02.ExecuteNonQuery()
                         End If
 
-                        Command02.CommandText = "UPDATE 請求書 SET 利用者負担額 ='" & 保険給付率 & _
+                        Command02.CommandText = "UPDATE 請求書 SET 利用者負担額 ='" & 利用者負担額 & _
                         "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         Command02.ExecuteNonQuery()
 
