@@ -75,8 +75,8 @@ Partial Public Class 種類支給限度基準額
         End If
     End Sub
 
-    Private Sub opt介護予防_CheckedChanged(sender As Object, e As EventArgs) Handles opt介護給付.CheckedChanged
-        ' Checks opt介護給付 despite this handler's name, and does nothing unless it is checked.
+    Private Sub opt介護給付_CheckedChanged(sender As Object, e As EventArgs) Handles opt介護給付.CheckedChanged
+        ' Does nothing unless opt介護給付 is checked.
         If Me.opt介護給付.Checked = True Then
             Me.lbl種類支給1.Text = "訪問介護:"
             Me.lbl種類支給2.Text = "訪問入浴介護:"
