@@ -85,7 +85,7 @@ Partial Module 帳票作成
                             サービス提供票予防給付作成.サービス提供票()
                             提供サービス_実績フォロー.ToolStripProgressBar1.Value = 70
                             ' MsgBox blocks, so the annex is built only after the user presses OK.
-                            MsgBox("お待たせしました。もう少しで終了します。" & vbCrLf & "「OK」ボタンを押し、お待ちください。", 64, "ステータス")
+                            MsgBox("お待たせしました。もう少しで終了します。" & vbCrLf & "「OK」ボタンを押し、お待ちください。", MsgBoxStyle.Information, "ステータス")
                             サービス提供票予防給付作成.サービス提供票別表()
                             提供サービス_実績フォロー.ToolStripProgressBar1.Value = 100
                         Else
@@ -96,7 +96,7 @@ Partial Module 帳票作成
                             提供サービス_実績フォロー.ToolStripProgressBar1.Value = 80
                             帳票サービス提供票作成.サービス提供票3()
                             提供サービス_実績フォロー.ToolStripProgressBar1.Value = 90
-                            MsgBox("お待たせしました。もう少しで終了します。" & vbCrLf & "「OK」ボタンを押し、お待ちください。", 64, "ステータス")
+                            MsgBox("お待たせしました。もう少しで終了します。" & vbCrLf & "「OK」ボタンを押し、お待ちください。", MsgBoxStyle.Information, "ステータス")
                             帳票サービス提供票作成.サービス提供票別表()
                             提供サービス_実績フォロー.ToolStripProgressBar1.Value = 100
                         End If
@@ -106,14 +106,14 @@ Partial Module 帳票作成
                         If 提供サービス_実績フォロー.rdb予防給付.Checked = True Then
                             サービス提供票予防給付作成.サービス提供票()
                             提供サービス_実績フォロー.ToolStripProgressBar1.Value = 90
-                            MsgBox("お待たせしました。もう少しで終了します。" & vbCrLf & "「OK」ボタンを押し、お待ちください。", 64, "ステータス")
+                            MsgBox("お待たせしました。もう少しで終了します。" & vbCrLf & "「OK」ボタンを押し、お待ちください。", MsgBoxStyle.Information, "ステータス")
                             サービス提供票予防給付作成.サービス提供票別表()
                         Else
                             帳票サービス提供票作成.サービス提供票1()
                             帳票サービス提供票作成.サービス提供票2()
                             帳票サービス提供票作成.サービス提供票3()
                             提供サービス_実績フォロー.ToolStripProgressBar1.Value = 90
-                            MsgBox("お待たせしました。もう少しで終了します。" & vbCrLf & "「OK」ボタンを押し、お待ちください。", 64, "ステータス")
+                            MsgBox("お待たせしました。もう少しで終了します。" & vbCrLf & "「OK」ボタンを押し、お待ちください。", MsgBoxStyle.Information, "ステータス")
 
                             帳票サービス提供票作成.サービス提供票別表()
                         End If

@@ -515,9 +515,8 @@ Partial Module 帳票様式第五複数公費3作成
         If xlApp.Version >= 12 Then
             ' The copy goes to the user's Documents folder under the same name as the source file.
             strFilePass = System.Environment.GetFolderPath(System.Environment.SpecialFolder.MyDocuments) + "\居宅サービス介護給付費明細書（様式第五複数公費1）(" & 提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx"
-            ' The value 51 passed as the file format is xlOpenXMLWorkbook, the .xlsx format the
-            ' name ends in.
-            xlApp.ActiveWorkbook.SaveAs(strFilePass, 51)    'xlOpenXMLWorkbook
+            ' xlOpenXMLWorkbook is the .xlsx format the name ends in.
+            xlApp.ActiveWorkbook.SaveAs(strFilePass, Microsoft.Office.Interop.Excel.XlFileFormat.xlOpenXMLWorkbook)
             '名前をつけて保存
 
             提供サービス_実績フォロー.Cursor = Cursors.Default

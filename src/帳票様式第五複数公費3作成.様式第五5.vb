@@ -647,13 +647,13 @@ Partial Module 帳票様式第五複数公費3作成
         '確認ダイアログを表示しない
         exObj.DisplayAlerts = False
 
-        ' Version 12 is the first Excel version with the .xlsx format, and FileFormat 51 is that
-        ' format. Below version 12 the book is neither saved nor closed here.
+        ' Version 12 is the first Excel version with the .xlsx format, xlOpenXMLWorkbook. Below
+        ' version 12 the book is neither saved nor closed here.
         If exObj.Version >= 12 Then
 
             '名前を付けて保存
             exBook.SaveAs(Filename:=Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\居宅サービス介護給付費明細書（様式第五複数公費1）(" & _
-             提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx", FileFormat:=51)
+             提供サービス_実績フォロー.氏名.Text & "_" & 提供サービス_実績フォロー.cbo実施年月.Text & ").xlsx", FileFormat:=Microsoft.Office.Interop.Excel.XlFileFormat.xlOpenXMLWorkbook)
 
 
             提供サービス_実績フォロー.Cursor = Cursors.Default
