@@ -101,12 +101,12 @@ Public Class CSVファイル送信
         ' Only the first Login row fills the settings. If the table is empty, every mail field
         ' stays blank.
         If dataSet1.Rows.Count > 0 Then
-            SMTPサーバー.Text = CStr(dataSet1.Rows(0).Item("SMTP").ToString)
-            ユーザー名.Text = CStr(dataSet1.Rows(0).Item("ユーザー名").ToString)
-            送信元メールアドレス.Text = CStr(dataSet1.Rows(0).Item("送信元EMail").ToString)
-            パスワード.Text = CStr(dataSet1.Rows(0).Item("メールパスワード").ToString)
-            宛先.Text = CStr(dataSet1.Rows(0).Item("送信先").ToString)
-            txtEmailAddress.Text = CStr(dataSet1.Rows(0).Item("送信先EMail").ToString)
+            SMTPサーバー.Text = dataSet1.Rows(0).Item("SMTP").ToString
+            ユーザー名.Text = dataSet1.Rows(0).Item("ユーザー名").ToString
+            送信元メールアドレス.Text = dataSet1.Rows(0).Item("送信元EMail").ToString
+            パスワード.Text = dataSet1.Rows(0).Item("メールパスワード").ToString
+            宛先.Text = dataSet1.Rows(0).Item("送信先").ToString
+            txtEmailAddress.Text = dataSet1.Rows(0).Item("送信先EMail").ToString
         End If
 
         If 提供サービス_実績フォロー.rdb日常生活支援総合事業.Checked = True Then

@@ -159,7 +159,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
         For intYEAR_Rnum = 1 To 2 Step +1
             '請求事業者事業所名称
             mySheet.Cells(9 + (64 * (intYEAR_Rnum - 1)), 95) =
-                       IIf(IsDBNull(dt(0).Item("請求事業者事業所名称").ToString) = True, "", CStr(dt(0).Item("請求事業者事業所名称").ToString))
+                       IIf(IsDBNull(dt(0).Item("請求事業者事業所名称").ToString) = True, "", dt(0).Item("請求事業者事業所名称").ToString)
         Next
 
         ' The postal code fills seven single-character boxes with characters 1–3 and 5–8
@@ -184,13 +184,13 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
         For intTODOKEDE_Rnum = 1 To 2 Step +1
             '請求事業者所在地
             mySheet.Cells(12 + (64 * (intTODOKEDE_Rnum - 1)), 95) =
-                      IIf(IsDBNull(dt(0).Item("請求事業者所在地").ToString) = True, "", CStr(dt(0).Item("請求事業者所在地").ToString))
+                      IIf(IsDBNull(dt(0).Item("請求事業者所在地").ToString) = True, "", dt(0).Item("請求事業者所在地").ToString)
         Next
 
         For intSEINEN_RNum = 1 To 2 Step +1
             '請求事業者連絡先
             mySheet.Cells(15 + (64 * (intSEINEN_RNum - 1)), 108) =
-                       IIf(IsDBNull(dt(0).Item("請求事業者連絡先").ToString) = True, "", CStr(dt(0).Item("請求事業者連絡先").ToString))
+                       IIf(IsDBNull(dt(0).Item("請求事業者連絡先").ToString) = True, "", dt(0).Item("請求事業者連絡先").ToString)
         Next
 
         '居宅サービス計画
@@ -246,7 +246,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
         For intHIHOKENSHABANGO_9S_Rnum = 1 To 2 Step +1
             '居宅サービス計画事業所名称
             mySheet.Cells(20 + (64 * (intHIHOKENSHABANGO_9S_Rnum - 1)), 21) =
-                      IIf(IsDBNull(dt(0).Item("居宅サービス計画事業所名称").ToString) = True, "", CStr(dt(0).Item("居宅サービス計画事業所名称").ToString))
+                      IIf(IsDBNull(dt(0).Item("居宅サービス計画事業所名称").ToString) = True, "", dt(0).Item("居宅サービス計画事業所名称").ToString)
         Next
 
         For intHIHOKENSHABANGO_Rnum = 1 To 2 Step +1
@@ -643,7 +643,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
                 ' a whole number by Int, minus 利用者負担額公費分. Example: 1000 units, price 10.21, 公費2給付率
                 ' 100, 保険給付率 90 gives Int(1000 × 10.21 × 10 / 100) = 1021, and a burden of 0
                 ' leaves 1021. Both rates are stored as percentages.
-                intSERVICETANIGOUKEI_rnum21 = Int(Val(dt(0).Item("給付単位数公費分").ToString) * Val(dt(0).Item("単位数単価").ToString) * (Val(CStr(dt(0).Item("公費2給付率").ToString)) - Val(dt(0).Item("保険給付率").ToString)) / 100) - Val(dt(0).Item("利用者負担額公費分").ToString)
+                intSERVICETANIGOUKEI_rnum21 = Int(Val(dt(0).Item("給付単位数公費分").ToString) * Val(dt(0).Item("単位数単価").ToString) * (Val(dt(0).Item("公費2給付率").ToString) - Val(dt(0).Item("保険給付率").ToString)) / 100) - Val(dt(0).Item("利用者負担額公費分").ToString)
                 If IsDBNull(intSERVICETANIGOUKEI_rnum21) = False Then
                     ' The derived amount is split the same way as the stored amounts:
                     ' right-aligned over six boxes, with only the last digit kept when it is

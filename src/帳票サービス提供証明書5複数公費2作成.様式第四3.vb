@@ -312,28 +312,28 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
                     .Cells(56 + 64 * (i - 1), 49) = IIf(Len(Stbl(0).Item("費用単価1").ToString) = 4, Mid(Stbl(0).Item("費用単価1").ToString, 3, 1), IIf(Len(Stbl(0).Item("費用単価1").ToString) = 3, Mid(Stbl(0).Item("費用単価1").ToString, 2, 1), IIf(Len(Stbl(0).Item("費用単価1").ToString) = 2, Left(Stbl(0).Item("費用単価1").ToString, 1), "")))
                     ' CStr(...) = 0 compares numerically, so a value equal to zero leaves the
                     ' units box blank. With "0", all four boxes stay empty.
-                    .Cells(56 + 64 * (i - 1), 52) = IIf(CStr(Stbl(0).Item("費用単価1").ToString) = 0, "", Right(Stbl(0).Item("費用単価1").ToString, 1))
+                    .Cells(56 + 64 * (i - 1), 52) = IIf(Stbl(0).Item("費用単価1").ToString = 0, "", Right(Stbl(0).Item("費用単価1").ToString, 1))
                 End If
 
                 If Not (IsDBNull(Stbl(0).Item("費用単価2"))) = True Then
                     .Cells(57 + 64 * (i - 1), 43) = IIf(Len(Stbl(0).Item("費用単価2").ToString) = 4, Left(Stbl(0).Item("費用単価2").ToString, 1), "")
                     .Cells(57 + 64 * (i - 1), 46) = IIf(Len(Stbl(0).Item("費用単価2").ToString) = 4, Mid(Stbl(0).Item("費用単価2").ToString, 2, 1), IIf(Len(Stbl(0).Item("費用単価2").ToString) = 3, Left(Stbl(0).Item("費用単価2").ToString, 1), ""))
                     .Cells(57 + 64 * (i - 1), 49) = IIf(Len(Stbl(0).Item("費用単価2").ToString) = 4, Mid(Stbl(0).Item("費用単価2").ToString, 3, 1), IIf(Len(Stbl(0).Item("費用単価2").ToString) = 3, Mid(Stbl(0).Item("費用単価2").ToString, 2, 1), IIf(Len(Stbl(0).Item("費用単価2").ToString) = 2, Left(Stbl(0).Item("費用単価2").ToString, 1), "")))
-                    .Cells(57 + 64 * (i - 1), 52) = IIf(CStr(Stbl(0).Item("費用単価2").ToString) = 0, "", Right(Stbl(0).Item("費用単価2").ToString, 1))
+                    .Cells(57 + 64 * (i - 1), 52) = IIf(Stbl(0).Item("費用単価2").ToString = 0, "", Right(Stbl(0).Item("費用単価2").ToString, 1))
                 End If
 
                 If Not (IsDBNull(Stbl(0).Item("費用単価3"))) = True Then
                     .Cells(58 + 64 * (i - 1), 43) = IIf(Len(Stbl(0).Item("費用単価3").ToString) = 4, Left(Stbl(0).Item("費用単価3").ToString, 1), "")
                     .Cells(58 + 64 * (i - 1), 46) = IIf(Len(Stbl(0).Item("費用単価3").ToString) = 4, Mid(Stbl(0).Item("費用単価3").ToString, 2, 1), IIf(Len(Stbl(0).Item("費用単価3").ToString) = 3, Left(Stbl(0).Item("費用単価3").ToString, 1), ""))
                     .Cells(58 + 64 * (i - 1), 49) = IIf(Len(Stbl(0).Item("費用単価3").ToString) = 4, Mid(Stbl(0).Item("費用単価3").ToString, 3, 1), IIf(Len(Stbl(0).Item("費用単価3").ToString) = 3, Mid(Stbl(0).Item("費用単価3").ToString, 2, 1), IIf(Len(Stbl(0).Item("費用単価3").ToString) = 2, Left(Stbl(0).Item("費用単価3").ToString, 1), "")))
-                    .Cells(58 + 64 * (i - 1), 52) = IIf(CStr(Stbl(0).Item("費用単価3").ToString) = 0, "", Right(Stbl(0).Item("費用単価3").ToString, 1))
+                    .Cells(58 + 64 * (i - 1), 52) = IIf(Stbl(0).Item("費用単価3").ToString = 0, "", Right(Stbl(0).Item("費用単価3").ToString, 1))
                 End If
 
                 If Not (IsDBNull(Stbl(0).Item("費用単価4"))) = True Then
                     .Cells(59 + 64 * (i - 1), 43) = IIf(Len(Stbl(0).Item("費用単価4").ToString) = 4, Left(Stbl(0).Item("費用単価4").ToString, 1), "")
                     .Cells(59 + 64 * (i - 1), 46) = IIf(Len(Stbl(0).Item("費用単価4").ToString) = 4, Mid(Stbl(0).Item("費用単価4").ToString, 2, 1), IIf(Len(Stbl(0).Item("費用単価4").ToString) = 3, Left(Stbl(0).Item("費用単価4").ToString, 1), ""))
                     .Cells(59 + 64 * (i - 1), 49) = IIf(Len(Stbl(0).Item("費用単価4").ToString) = 4, Mid(Stbl(0).Item("費用単価4").ToString, 3, 1), IIf(Len(Stbl(0).Item("費用単価4").ToString) = 3, Mid(Stbl(0).Item("費用単価4").ToString, 2, 1), IIf(Len(Stbl(0).Item("費用単価4").ToString) = 2, Left(Stbl(0).Item("費用単価4").ToString, 1), "")))
-                    .Cells(59 + 64 * (i - 1), 52) = IIf(CStr(Stbl(0).Item("費用単価4").ToString) = 0, "", Right(Stbl(0).Item("費用単価4").ToString, 1))
+                    .Cells(59 + 64 * (i - 1), 52) = IIf(Stbl(0).Item("費用単価4").ToString = 0, "", Right(Stbl(0).Item("費用単価4").ToString, 1))
                 End If
             Next i
 
@@ -345,25 +345,25 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
                     .Cells(56 + 64 * (i - 1), 55) = IIf(Len(Stbl(0).Item("負担限度額1").ToString) = 4, Left(Stbl(0).Item("負担限度額1").ToString, 1), "")
                     .Cells(56 + 64 * (i - 1), 58) = IIf(Len(Stbl(0).Item("負担限度額1").ToString) = 4, Mid(Stbl(0).Item("負担限度額1").ToString, 2, 1), IIf(Len(Stbl(0).Item("負担限度額1").ToString) = 3, Left(Stbl(0).Item("負担限度額1").ToString, 1), ""))
                     .Cells(56 + 64 * (i - 1), 61) = IIf(Len(Stbl(0).Item("負担限度額1").ToString) = 4, Mid(Stbl(0).Item("負担限度額1").ToString, 3, 1), IIf(Len(Stbl(0).Item("負担限度額1").ToString) = 3, Mid(Stbl(0).Item("負担限度額1").ToString, 2, 1), IIf(Len(Stbl(0).Item("負担限度額1").ToString) = 2, Left(Stbl(0).Item("負担限度額1").ToString, 1), "")))
-                    .Cells(56 + 64 * (i - 1), 64) = IIf(CStr(Stbl(0).Item("負担限度額1").ToString) = 0, "", Right(Stbl(0).Item("負担限度額1").ToString, 1))
+                    .Cells(56 + 64 * (i - 1), 64) = IIf(Stbl(0).Item("負担限度額1").ToString = 0, "", Right(Stbl(0).Item("負担限度額1").ToString, 1))
                 End If
                 If Not (IsDBNull(Stbl(0).Item("負担限度額2"))) = True Then
                     .Cells(57 + 64 * (i - 1), 55) = IIf(Len(Stbl(0).Item("負担限度額2").ToString) = 4, Left(Stbl(0).Item("負担限度額2").ToString, 1), "")
                     .Cells(57 + 64 * (i - 1), 58) = IIf(Len(Stbl(0).Item("負担限度額2").ToString) = 4, Mid(Stbl(0).Item("負担限度額2").ToString, 2, 1), IIf(Len(Stbl(0).Item("負担限度額2").ToString) = 3, Left(Stbl(0).Item("負担限度額2").ToString, 1), ""))
                     .Cells(57 + 64 * (i - 1), 61) = IIf(Len(Stbl(0).Item("負担限度額2").ToString) = 4, Mid(Stbl(0).Item("負担限度額2").ToString, 3, 1), IIf(Len(Stbl(0).Item("負担限度額2").ToString) = 3, Mid(Stbl(0).Item("負担限度額2").ToString, 2, 1), IIf(Len(Stbl(0).Item("負担限度額2").ToString) = 2, Left(Stbl(0).Item("負担限度額2").ToString, 1), "")))
-                    .Cells(57 + 64 * (i - 1), 64) = IIf(CStr(Stbl(0).Item("負担限度額2").ToString) = 0, "", Right(Stbl(0).Item("負担限度額2").ToString, 1))
+                    .Cells(57 + 64 * (i - 1), 64) = IIf(Stbl(0).Item("負担限度額2").ToString = 0, "", Right(Stbl(0).Item("負担限度額2").ToString, 1))
                 End If
                 If Not (IsDBNull(Stbl(0).Item("負担限度額3"))) = True Then
                     .Cells(58 + 64 * (i - 1), 55) = IIf(Len(Stbl(0).Item("負担限度額3").ToString) = 4, Left(Stbl(0).Item("負担限度額3").ToString, 1), "")
                     .Cells(58 + 64 * (i - 1), 58) = IIf(Len(Stbl(0).Item("負担限度額3").ToString) = 4, Mid(Stbl(0).Item("負担限度額3").ToString, 2, 1), IIf(Len(Stbl(0).Item("負担限度額3").ToString) = 3, Left(Stbl(0).Item("負担限度額3").ToString, 1), ""))
                     .Cells(58 + 64 * (i - 1), 61) = IIf(Len(Stbl(0).Item("負担限度額3").ToString) = 4, Mid(Stbl(0).Item("負担限度額3").ToString, 3, 1), IIf(Len(Stbl(0).Item("負担限度額3").ToString) = 3, Mid(Stbl(0).Item("負担限度額3").ToString, 2, 1), IIf(Len(Stbl(0).Item("負担限度額3").ToString) = 2, Left(Stbl(0).Item("負担限度額3").ToString, 1), "")))
-                    .Cells(58 + 64 * (i - 1), 64) = IIf(CStr(Stbl(0).Item("負担限度額3").ToString) = 0, "", Right(Stbl(0).Item("負担限度額3").ToString, 1))
+                    .Cells(58 + 64 * (i - 1), 64) = IIf(Stbl(0).Item("負担限度額3").ToString = 0, "", Right(Stbl(0).Item("負担限度額3").ToString, 1))
                 End If
                 If Not (IsDBNull(Stbl(0).Item("負担限度額4"))) = True Then
                     .Cells(59 + 64 * (i - 1), 55) = IIf(Len(Stbl(0).Item("負担限度額4").ToString) = 4, Left(Stbl(0).Item("負担限度額4").ToString, 1), "")
                     .Cells(59 + 64 * (i - 1), 58) = IIf(Len(Stbl(0).Item("負担限度額4").ToString) = 4, Mid(Stbl(0).Item("負担限度額4").ToString, 2, 1), IIf(Len(Stbl(0).Item("負担限度額4").ToString) = 3, Left(Stbl(0).Item("負担限度額4").ToString, 1), ""))
                     .Cells(59 + 64 * (i - 1), 61) = IIf(Len(Stbl(0).Item("負担限度額4").ToString) = 4, Mid(Stbl(0).Item("負担限度額4").ToString, 3, 1), IIf(Len(Stbl(0).Item("負担限度額4").ToString) = 3, Mid(Stbl(0).Item("負担限度額4").ToString, 2, 1), IIf(Len(Stbl(0).Item("負担限度額4").ToString) = 2, Left(Stbl(0).Item("負担限度額4").ToString, 1), "")))
-                    .Cells(59 + 64 * (i - 1), 64) = IIf(CStr(Stbl(0).Item("負担限度額4").ToString) = 0, "", Right(Stbl(0).Item("負担限度額4").ToString, 1))
+                    .Cells(59 + 64 * (i - 1), 64) = IIf(Stbl(0).Item("負担限度額4").ToString = 0, "", Right(Stbl(0).Item("負担限度額4").ToString, 1))
                 End If
             Next i
 
@@ -373,19 +373,19 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
                 ' Zero leaves both blank. A single digit such as "5" gives a blank and 5.
                 If Not (IsDBNull(Stbl(0).Item("日数1"))) = True Then
                     .Cells(56 + 64 * (i - 1), 67) = IIf(Len(Stbl(0).Item("日数1").ToString) = 2, Left(Stbl(0).Item("日数1").ToString, 1), "")
-                    .Cells(56 + 64 * (i - 1), 70) = IIf(CStr(Stbl(0).Item("日数1").ToString) = 0, "", Right(Stbl(0).Item("日数1").ToString, 1))
+                    .Cells(56 + 64 * (i - 1), 70) = IIf(Stbl(0).Item("日数1").ToString = 0, "", Right(Stbl(0).Item("日数1").ToString, 1))
                 End If
                 If Not (IsDBNull(Stbl(0).Item("日数2"))) = True Then
                     .Cells(57 + 64 * (i - 1), 67) = IIf(Len(Stbl(0).Item("日数2").ToString) = 2, Left(Stbl(0).Item("日数2").ToString, 1), "")
-                    .Cells(57 + 64 * (i - 1), 70) = IIf(CStr(Stbl(0).Item("日数2").ToString) = 0, "", Right(Stbl(0).Item("日数2").ToString, 1))
+                    .Cells(57 + 64 * (i - 1), 70) = IIf(Stbl(0).Item("日数2").ToString = 0, "", Right(Stbl(0).Item("日数2").ToString, 1))
                 End If
                 If Not (IsDBNull(Stbl(0).Item("日数3"))) = True Then
                     .Cells(58 + 64 * (i - 1), 67) = IIf(Len(Stbl(0).Item("日数3").ToString) = 2, Left(Stbl(0).Item("日数3").ToString, 1), "")
-                    .Cells(58 + 64 * (i - 1), 70) = IIf(CStr(Stbl(0).Item("日数3").ToString) = 0, "", Right(Stbl(0).Item("日数3").ToString, 1))
+                    .Cells(58 + 64 * (i - 1), 70) = IIf(Stbl(0).Item("日数3").ToString = 0, "", Right(Stbl(0).Item("日数3").ToString, 1))
                 End If
                 If Not (IsDBNull(Stbl(0).Item("日数4"))) = True Then
                     .Cells(59 + 64 * (i - 1), 67) = IIf(Len(Stbl(0).Item("日数4").ToString) = 2, Left(Stbl(0).Item("日数4").ToString, 1), "")
-                    .Cells(59 + 64 * (i - 1), 70) = IIf(CStr(Stbl(0).Item("日数4").ToString) = 0, "", Right(Stbl(0).Item("日数4").ToString, 1))
+                    .Cells(59 + 64 * (i - 1), 70) = IIf(Stbl(0).Item("日数4").ToString = 0, "", Right(Stbl(0).Item("日数4").ToString, 1))
                 End If
             Next i
 

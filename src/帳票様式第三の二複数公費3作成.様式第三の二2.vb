@@ -117,20 +117,20 @@ Partial Module 帳票様式第三の二複数公費3作成
             ' fills 1, 2, 3, 4, 5, 6. A null field becomes "" through ToString, and Mid and Right
             ' of "" give "", so the boxes stay blank.
             For i1 = 1 To 3 Step 1
-                .Cells(15 + 62 * (i1 - 1), 28) = CStr(IIf(IsDBNull(dtOrders1(0)("認定有効期間開始").ToString) = True, "", Mid(CStr(dtOrders1(0)("認定有効期間開始").ToString), 2, 1)))
-                .Cells(15 + 62 * (i1 - 1), 32) = CStr(IIf(IsDBNull(dtOrders1(0)("認定有効期間開始").ToString) = True, "", Mid(CStr(dtOrders1(0)("認定有効期間開始").ToString), 3, 1)))
-                .Cells(15 + 62 * (i1 - 1), 40) = CStr(IIf(IsDBNull(dtOrders1(0)("認定有効期間開始").ToString) = True, "", Mid(CStr(dtOrders1(0)("認定有効期間開始").ToString), 5, 1)))
-                .Cells(15 + 62 * (i1 - 1), 44) = CStr(IIf(IsDBNull(dtOrders1(0)("認定有効期間開始").ToString) = True, "", Mid(CStr(dtOrders1(0)("認定有効期間開始").ToString), 6, 1)))
-                .Cells(15 + 62 * (i1 - 1), 52) = CStr(IIf(IsDBNull(dtOrders1(0)("認定有効期間開始").ToString) = True, "", Mid(CStr(dtOrders1(0)("認定有効期間開始").ToString), 8, 1)))
-                .Cells(15 + 62 * (i1 - 1), xlExcel8) = CStr(IIf(IsDBNull(dtOrders1(0)("認定有効期間開始").ToString) = True, "", Right(CStr(dtOrders1(0)("認定有効期間開始").ToString), 1)))
+                .Cells(15 + 62 * (i1 - 1), 28) = CStr(IIf(IsDBNull(dtOrders1(0)("認定有効期間開始").ToString) = True, "", Mid(dtOrders1(0)("認定有効期間開始").ToString, 2, 1)))
+                .Cells(15 + 62 * (i1 - 1), 32) = CStr(IIf(IsDBNull(dtOrders1(0)("認定有効期間開始").ToString) = True, "", Mid(dtOrders1(0)("認定有効期間開始").ToString, 3, 1)))
+                .Cells(15 + 62 * (i1 - 1), 40) = CStr(IIf(IsDBNull(dtOrders1(0)("認定有効期間開始").ToString) = True, "", Mid(dtOrders1(0)("認定有効期間開始").ToString, 5, 1)))
+                .Cells(15 + 62 * (i1 - 1), 44) = CStr(IIf(IsDBNull(dtOrders1(0)("認定有効期間開始").ToString) = True, "", Mid(dtOrders1(0)("認定有効期間開始").ToString, 6, 1)))
+                .Cells(15 + 62 * (i1 - 1), 52) = CStr(IIf(IsDBNull(dtOrders1(0)("認定有効期間開始").ToString) = True, "", Mid(dtOrders1(0)("認定有効期間開始").ToString, 8, 1)))
+                .Cells(15 + 62 * (i1 - 1), xlExcel8) = CStr(IIf(IsDBNull(dtOrders1(0)("認定有効期間開始").ToString) = True, "", Right(dtOrders1(0)("認定有効期間開始").ToString, 1)))
             Next
             For i1 = 1 To 3 Step 1
-                .Cells(16 + 62 * (i1 - 1), 28) = CStr(IIf(IsDBNull(dtOrders1(0)("認定有効期間終了").ToString) = True, "", Mid(CStr(dtOrders1(0)("認定有効期間終了").ToString), 2, 1)))
-                .Cells(16 + 62 * (i1 - 1), 32) = CStr(IIf(IsDBNull(dtOrders1(0)("認定有効期間終了").ToString) = True, "", Mid(CStr(dtOrders1(0)("認定有効期間終了").ToString), 3, 1)))
-                .Cells(16 + 62 * (i1 - 1), 40) = CStr(IIf(IsDBNull(dtOrders1(0)("認定有効期間終了").ToString) = True, "", Mid(CStr(dtOrders1(0)("認定有効期間終了").ToString), 5, 1)))
-                .Cells(16 + 62 * (i1 - 1), 44) = CStr(IIf(IsDBNull(dtOrders1(0)("認定有効期間終了").ToString) = True, "", Mid(CStr(dtOrders1(0)("認定有効期間終了").ToString), 6, 1)))
-                .Cells(16 + 62 * (i1 - 1), 52) = CStr(IIf(IsDBNull(dtOrders1(0)("認定有効期間終了").ToString) = True, "", Mid(CStr(dtOrders1(0)("認定有効期間終了").ToString), 8, 1)))
-                .Cells(16 + 62 * (i1 - 1), xlExcel8) = CStr(IIf(IsDBNull(dtOrders1(0)("認定有効期間終了").ToString) = True, "", Right(CStr(dtOrders1(0)("認定有効期間終了").ToString), 1)))
+                .Cells(16 + 62 * (i1 - 1), 28) = CStr(IIf(IsDBNull(dtOrders1(0)("認定有効期間終了").ToString) = True, "", Mid(dtOrders1(0)("認定有効期間終了").ToString, 2, 1)))
+                .Cells(16 + 62 * (i1 - 1), 32) = CStr(IIf(IsDBNull(dtOrders1(0)("認定有効期間終了").ToString) = True, "", Mid(dtOrders1(0)("認定有効期間終了").ToString, 3, 1)))
+                .Cells(16 + 62 * (i1 - 1), 40) = CStr(IIf(IsDBNull(dtOrders1(0)("認定有効期間終了").ToString) = True, "", Mid(dtOrders1(0)("認定有効期間終了").ToString, 5, 1)))
+                .Cells(16 + 62 * (i1 - 1), 44) = CStr(IIf(IsDBNull(dtOrders1(0)("認定有効期間終了").ToString) = True, "", Mid(dtOrders1(0)("認定有効期間終了").ToString, 6, 1)))
+                .Cells(16 + 62 * (i1 - 1), 52) = CStr(IIf(IsDBNull(dtOrders1(0)("認定有効期間終了").ToString) = True, "", Mid(dtOrders1(0)("認定有効期間終了").ToString, 8, 1)))
+                .Cells(16 + 62 * (i1 - 1), xlExcel8) = CStr(IIf(IsDBNull(dtOrders1(0)("認定有効期間終了").ToString) = True, "", Right(dtOrders1(0)("認定有効期間終了").ToString, 1)))
 
             Next
 
@@ -138,38 +138,38 @@ Partial Module 帳票様式第三の二複数公費3作成
             ' each page. Only characters 1 to 9 and the last one are shown, so a number longer
             ' than 10 characters loses its middle characters.
             For i1 = 1 To 3 Step 1
-                .Cells(7 + 62 * (i1 - 1), 95) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Left(CStr(dtOrders1(0)("請求事業者事業所番号").ToString), 1)))
-                .Cells(7 + 62 * (i1 - 1), 100) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者事業所番号").ToString), 2, 1)))
-                .Cells(7 + 62 * (i1 - 1), 105) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者事業所番号").ToString), 3, 1)))
-                .Cells(7 + 62 * (i1 - 1), 110) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者事業所番号").ToString), 4, 1)))
-                .Cells(7 + 62 * (i1 - 1), 115) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者事業所番号").ToString), 5, 1)))
-                .Cells(7 + 62 * (i1 - 1), 120) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者事業所番号").ToString), 6, 1)))
-                .Cells(7 + 62 * (i1 - 1), 125) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者事業所番号").ToString), 7, 1)))
-                .Cells(7 + 62 * (i1 - 1), 130) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者事業所番号").ToString), 8, 1)))
-                .Cells(7 + 62 * (i1 - 1), 135) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者事業所番号").ToString), 9, 1)))
-                .Cells(7 + 62 * (i1 - 1), 140) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Right(CStr(dtOrders1(0)("請求事業者事業所番号").ToString), 1)))
+                .Cells(7 + 62 * (i1 - 1), 95) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Left(dtOrders1(0)("請求事業者事業所番号").ToString, 1)))
+                .Cells(7 + 62 * (i1 - 1), 100) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(dtOrders1(0)("請求事業者事業所番号").ToString, 2, 1)))
+                .Cells(7 + 62 * (i1 - 1), 105) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(dtOrders1(0)("請求事業者事業所番号").ToString, 3, 1)))
+                .Cells(7 + 62 * (i1 - 1), 110) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(dtOrders1(0)("請求事業者事業所番号").ToString, 4, 1)))
+                .Cells(7 + 62 * (i1 - 1), 115) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(dtOrders1(0)("請求事業者事業所番号").ToString, 5, 1)))
+                .Cells(7 + 62 * (i1 - 1), 120) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(dtOrders1(0)("請求事業者事業所番号").ToString, 6, 1)))
+                .Cells(7 + 62 * (i1 - 1), 125) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(dtOrders1(0)("請求事業者事業所番号").ToString, 7, 1)))
+                .Cells(7 + 62 * (i1 - 1), 130) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(dtOrders1(0)("請求事業者事業所番号").ToString, 8, 1)))
+                .Cells(7 + 62 * (i1 - 1), 135) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(dtOrders1(0)("請求事業者事業所番号").ToString, 9, 1)))
+                .Cells(7 + 62 * (i1 - 1), 140) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Right(dtOrders1(0)("請求事業者事業所番号").ToString, 1)))
             Next
             For i1 = 1 To 3 Step 1
-                .Cells(9 + 62 * (i1 - 1), 95) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所名称").ToString) = True, "", CStr(dtOrders1(0)("請求事業者事業所名称").ToString)))
+                .Cells(9 + 62 * (i1 - 1), 95) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所名称").ToString) = True, "", dtOrders1(0)("請求事業者事業所名称").ToString))
             Next
             ' The postal code has 7 boxes. The step from column 107 to 115 skips one box between
             ' the third and fourth digit. Of the stored "123-4567", characters 1–3 and 5–8 fill
             ' them; the hyphen takes no box.
             For i1 = 1 To 3 Step 1
-                .Cells(11 + 62 * (i1 - 1), 99) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者郵便番号").ToString) = True, "", Left(CStr(dtOrders1(0)("請求事業者郵便番号").ToString), 1)))
-                .Cells(11 + 62 * (i1 - 1), 103) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者郵便番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者郵便番号").ToString), 2, 1)))
-                .Cells(11 + 62 * (i1 - 1), 107) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者郵便番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者郵便番号").ToString), 3, 1)))
-                .Cells(11 + 62 * (i1 - 1), 115) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者郵便番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者郵便番号").ToString), 5, 1)))
-                .Cells(11 + 62 * (i1 - 1), 119) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者郵便番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者郵便番号").ToString), 6, 1)))
-                .Cells(11 + 62 * (i1 - 1), 123) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者郵便番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者郵便番号").ToString), 7, 1)))
-                .Cells(11 + 62 * (i1 - 1), 127) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者郵便番号").ToString) = True, "", Right(CStr(dtOrders1(0)("請求事業者郵便番号").ToString), 1)))
+                .Cells(11 + 62 * (i1 - 1), 99) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者郵便番号").ToString) = True, "", Left(dtOrders1(0)("請求事業者郵便番号").ToString, 1)))
+                .Cells(11 + 62 * (i1 - 1), 103) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者郵便番号").ToString) = True, "", Mid(dtOrders1(0)("請求事業者郵便番号").ToString, 2, 1)))
+                .Cells(11 + 62 * (i1 - 1), 107) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者郵便番号").ToString) = True, "", Mid(dtOrders1(0)("請求事業者郵便番号").ToString, 3, 1)))
+                .Cells(11 + 62 * (i1 - 1), 115) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者郵便番号").ToString) = True, "", Mid(dtOrders1(0)("請求事業者郵便番号").ToString, 5, 1)))
+                .Cells(11 + 62 * (i1 - 1), 119) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者郵便番号").ToString) = True, "", Mid(dtOrders1(0)("請求事業者郵便番号").ToString, 6, 1)))
+                .Cells(11 + 62 * (i1 - 1), 123) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者郵便番号").ToString) = True, "", Mid(dtOrders1(0)("請求事業者郵便番号").ToString, 7, 1)))
+                .Cells(11 + 62 * (i1 - 1), 127) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者郵便番号").ToString) = True, "", Right(dtOrders1(0)("請求事業者郵便番号").ToString, 1)))
             Next
             For i1 = 1 To 3 Step 1
-                .Cells(12 + 62 * (i1 - 1), 95) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者所在地").ToString) = True, "", CStr(dtOrders1(0)("請求事業者所在地").ToString)))
+                .Cells(12 + 62 * (i1 - 1), 95) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者所在地").ToString) = True, "", dtOrders1(0)("請求事業者所在地").ToString))
             Next
 
             For i1 = 1 To 3 Step 1
-                .Cells(15 + 62 * (i1 - 1), 108) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者連絡先").ToString) = True, "", CStr(dtOrders1(0)("請求事業者連絡先").ToString)))
+                .Cells(15 + 62 * (i1 - 1), 108) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者連絡先").ToString) = True, "", dtOrders1(0)("請求事業者連絡先").ToString))
             Next
 
             ' The oval at 58.5 marks a plan made by a support provider, either of the two names
@@ -190,49 +190,49 @@ Partial Module 帳票様式第三の二複数公費3作成
             ' The same office number is printed again on row 19 with boxes four columns apart. It
             ' is the billing provider's number, not a separate plan-office field.
             For i1 = 1 To 3 Step 1
-                .Cells(19 + 62 * (i1 - 1), 21) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Left(CStr(dtOrders1(0)("請求事業者事業所番号").ToString), 1)))
-                .Cells(19 + 62 * (i1 - 1), 25) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者事業所番号").ToString), 2, 1)))
-                .Cells(19 + 62 * (i1 - 1), 29) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者事業所番号").ToString), 3, 1)))
-                .Cells(19 + 62 * (i1 - 1), 33) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者事業所番号").ToString), 4, 1)))
-                .Cells(19 + 62 * (i1 - 1), 37) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者事業所番号").ToString), 5, 1)))
-                .Cells(19 + 62 * (i1 - 1), 41) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者事業所番号").ToString), 6, 1)))
-                .Cells(19 + 62 * (i1 - 1), 45) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者事業所番号").ToString), 7, 1)))
-                .Cells(19 + 62 * (i1 - 1), 49) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者事業所番号").ToString), 8, 1)))
-                .Cells(19 + 62 * (i1 - 1), 53) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(CStr(dtOrders1(0)("請求事業者事業所番号").ToString), 9, 1)))
-                .Cells(19 + 62 * (i1 - 1), 57) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Right(CStr(dtOrders1(0)("請求事業者事業所番号").ToString), 1)))
+                .Cells(19 + 62 * (i1 - 1), 21) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Left(dtOrders1(0)("請求事業者事業所番号").ToString, 1)))
+                .Cells(19 + 62 * (i1 - 1), 25) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(dtOrders1(0)("請求事業者事業所番号").ToString, 2, 1)))
+                .Cells(19 + 62 * (i1 - 1), 29) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(dtOrders1(0)("請求事業者事業所番号").ToString, 3, 1)))
+                .Cells(19 + 62 * (i1 - 1), 33) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(dtOrders1(0)("請求事業者事業所番号").ToString, 4, 1)))
+                .Cells(19 + 62 * (i1 - 1), 37) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(dtOrders1(0)("請求事業者事業所番号").ToString, 5, 1)))
+                .Cells(19 + 62 * (i1 - 1), 41) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(dtOrders1(0)("請求事業者事業所番号").ToString, 6, 1)))
+                .Cells(19 + 62 * (i1 - 1), 45) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(dtOrders1(0)("請求事業者事業所番号").ToString, 7, 1)))
+                .Cells(19 + 62 * (i1 - 1), 49) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(dtOrders1(0)("請求事業者事業所番号").ToString, 8, 1)))
+                .Cells(19 + 62 * (i1 - 1), 53) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Mid(dtOrders1(0)("請求事業者事業所番号").ToString, 9, 1)))
+                .Cells(19 + 62 * (i1 - 1), 57) = CStr(IIf(IsDBNull(dtOrders1(0)("請求事業者事業所番号").ToString) = True, "", Right(dtOrders1(0)("請求事業者事業所番号").ToString, 1)))
             Next
             For i1 = 1 To 3 Step 1
-                .Cells(20 + 62 * (i1 - 1), 21) = CStr(IIf(IsDBNull(dtOrders1(0)("居宅サービス計画事業所名称").ToString) = True, "", CStr(dtOrders1(0)("居宅サービス計画事業所名称").ToString)))
+                .Cells(20 + 62 * (i1 - 1), 21) = CStr(IIf(IsDBNull(dtOrders1(0)("居宅サービス計画事業所名称").ToString) = True, "", dtOrders1(0)("居宅サービス計画事業所名称").ToString))
             Next
 
             ' These are the same fixed-position date splits as the certification period, for the
             ' admission and discharge dates on rows 18 and 19.
             For i1 = 1 To 3 Step 1
                 If IsDBNull(dtOrders1(0)("入所年月日").ToString) = False Then
-                    .Cells(18 + 62 * (i1 - 1), 109) = Mid(CStr(dtOrders1(0)("入所年月日").ToString), 2, 1)
-                    .Cells(18 + 62 * (i1 - 1), 113) = Mid(CStr(dtOrders1(0)("入所年月日").ToString), 3, 1)
-                    .Cells(18 + 62 * (i1 - 1), 121) = Mid(CStr(dtOrders1(0)("入所年月日").ToString), 5, 1)
-                    .Cells(18 + 62 * (i1 - 1), 125) = Mid(CStr(dtOrders1(0)("入所年月日").ToString), 6, 1)
-                    .Cells(18 + 62 * (i1 - 1), 133) = Mid(CStr(dtOrders1(0)("入所年月日").ToString), 8, 1)
-                    .Cells(18 + 62 * (i1 - 1), 137) = Right(CStr(dtOrders1(0)("入所年月日").ToString), 1)
+                    .Cells(18 + 62 * (i1 - 1), 109) = Mid(dtOrders1(0)("入所年月日").ToString, 2, 1)
+                    .Cells(18 + 62 * (i1 - 1), 113) = Mid(dtOrders1(0)("入所年月日").ToString, 3, 1)
+                    .Cells(18 + 62 * (i1 - 1), 121) = Mid(dtOrders1(0)("入所年月日").ToString, 5, 1)
+                    .Cells(18 + 62 * (i1 - 1), 125) = Mid(dtOrders1(0)("入所年月日").ToString, 6, 1)
+                    .Cells(18 + 62 * (i1 - 1), 133) = Mid(dtOrders1(0)("入所年月日").ToString, 8, 1)
+                    .Cells(18 + 62 * (i1 - 1), 137) = Right(dtOrders1(0)("入所年月日").ToString, 1)
                 End If
             Next
             For i1 = 1 To 3 Step 1
                 If IsDBNull(dtOrders1(0)("退所年月日").ToString) = False Then
-                    .Cells(19 + 62 * (i1 - 1), 109) = Mid(CStr(dtOrders1(0)("退所年月日").ToString), 2, 1)
-                    .Cells(19 + 62 * (i1 - 1), 113) = Mid(CStr(dtOrders1(0)("退所年月日").ToString), 3, 1)
-                    .Cells(19 + 62 * (i1 - 1), 121) = Mid(CStr(dtOrders1(0)("退所年月日").ToString), 5, 1)
-                    .Cells(19 + 62 * (i1 - 1), 125) = Mid(CStr(dtOrders1(0)("退所年月日").ToString), 6, 1)
-                    .Cells(19 + 62 * (i1 - 1), 133) = Mid(CStr(dtOrders1(0)("退所年月日").ToString), 8, 1)
-                    .Cells(19 + 62 * (i1 - 1), 137) = Right(CStr(dtOrders1(0)("退所年月日").ToString), 1)
+                    .Cells(19 + 62 * (i1 - 1), 109) = Mid(dtOrders1(0)("退所年月日").ToString, 2, 1)
+                    .Cells(19 + 62 * (i1 - 1), 113) = Mid(dtOrders1(0)("退所年月日").ToString, 3, 1)
+                    .Cells(19 + 62 * (i1 - 1), 121) = Mid(dtOrders1(0)("退所年月日").ToString, 5, 1)
+                    .Cells(19 + 62 * (i1 - 1), 125) = Mid(dtOrders1(0)("退所年月日").ToString, 6, 1)
+                    .Cells(19 + 62 * (i1 - 1), 133) = Mid(dtOrders1(0)("退所年月日").ToString, 8, 1)
+                    .Cells(19 + 62 * (i1 - 1), 137) = Right(dtOrders1(0)("退所年月日").ToString, 1)
                 End If
             Next
 
             For i1 = 1 To 3 Step 1
                 ' Day counts have two boxes. The tens box is filled only when the text is exactly
                 ' two characters long, so 7 gives "" and "7", and 15 gives "1" and "5".
-                .Cells(20 + 62 * (i1 - 1), 137) = IIf(Len(dtOrders1(0)("短期入所実日数").ToString) = 2, Left(CStr(dtOrders1(0)("短期入所実日数").ToString), 1), "")
-                .Cells(20 + 62 * (i1 - 1), 141) = Right(CStr(dtOrders1(0)("短期入所実日数").ToString), 1)
+                .Cells(20 + 62 * (i1 - 1), 137) = IIf(Len(dtOrders1(0)("短期入所実日数").ToString) = 2, Left(dtOrders1(0)("短期入所実日数").ToString, 1), "")
+                .Cells(20 + 62 * (i1 - 1), 141) = Right(dtOrders1(0)("短期入所実日数").ToString, 1)
             Next
 
             ' Unit counts are right-aligned in six boxes, five columns apart. Each box checks the
@@ -244,38 +244,38 @@ Partial Module 帳票様式第三の二複数公費3作成
 
                     ' Column 25 is the leading digit and is filled only when the value has six
                     ' digits.
-                    .Cells(35 + 62 * (i1 - 1), 25) = IIf(Len(CStr(dtOrders1(0)("計画単位数").ToString)) = 6, Left(CStr(dtOrders1(0)("計画単位数").ToString), 1), "")
-                    .Cells(35 + 62 * (i1 - 1), 30) = IIf(Len(CStr(dtOrders1(0)("計画単位数").ToString)) = 6, Mid(CStr(dtOrders1(0)("計画単位数").ToString), 2, 1), IIf(Len(CStr(dtOrders1(0)("計画単位数").ToString)) = 5, Left(CStr(dtOrders1(0)("計画単位数").ToString), 1), ""))
-                    .Cells(35 + 62 * (i1 - 1), 35) = IIf(Len(CStr(dtOrders1(0)("計画単位数").ToString)) = 6, Mid(CStr(dtOrders1(0)("計画単位数").ToString), 3, 1), IIf(Len(CStr(dtOrders1(0)("計画単位数").ToString)) = 5, Mid(CStr(dtOrders1(0)("計画単位数").ToString), 2, 1), IIf(Len(CStr(dtOrders1(0)("計画単位数").ToString)) = 4, Left(CStr(dtOrders1(0)("計画単位数").ToString), 1), "")))
-                    .Cells(35 + 62 * (i1 - 1), 40) = IIf(Len(CStr(dtOrders1(0)("計画単位数").ToString)) = 6, Mid(CStr(dtOrders1(0)("計画単位数").ToString), 4, 1), IIf(Len(CStr(dtOrders1(0)("計画単位数").ToString)) = 5, Mid(CStr(dtOrders1(0)("計画単位数").ToString), 3, 1), IIf(Len(CStr(dtOrders1(0)("計画単位数").ToString)) = 4, Mid(CStr(dtOrders1(0)("計画単位数").ToString), 2, 1), IIf(Len(CStr(dtOrders1(0)("計画単位数").ToString)) = 3, Left(CStr(dtOrders1(0)("計画単位数").ToString), 1), ""))))
-                    .Cells(35 + 62 * (i1 - 1), 45) = IIf(Len(CStr(dtOrders1(0)("計画単位数").ToString)) = 6, Mid(CStr(dtOrders1(0)("計画単位数").ToString), 5, 1), IIf(Len(CStr(dtOrders1(0)("計画単位数").ToString)) = 5, Mid(CStr(dtOrders1(0)("計画単位数").ToString), 4, 1), IIf(Len(CStr(dtOrders1(0)("計画単位数").ToString)) = 4, Mid(CStr(dtOrders1(0)("計画単位数").ToString), 3, 1), IIf(Len(CStr(dtOrders1(0)("計画単位数").ToString)) = 3, Mid(CStr(dtOrders1(0)("計画単位数").ToString), 2, 1), IIf(Len(CStr(dtOrders1(0)("計画単位数").ToString)) = 2, Left(CStr(dtOrders1(0)("計画単位数").ToString), 1), "")))))
+                    .Cells(35 + 62 * (i1 - 1), 25) = IIf(Len(dtOrders1(0)("計画単位数").ToString) = 6, Left(dtOrders1(0)("計画単位数").ToString, 1), "")
+                    .Cells(35 + 62 * (i1 - 1), 30) = IIf(Len(dtOrders1(0)("計画単位数").ToString) = 6, Mid(dtOrders1(0)("計画単位数").ToString, 2, 1), IIf(Len(dtOrders1(0)("計画単位数").ToString) = 5, Left(dtOrders1(0)("計画単位数").ToString, 1), ""))
+                    .Cells(35 + 62 * (i1 - 1), 35) = IIf(Len(dtOrders1(0)("計画単位数").ToString) = 6, Mid(dtOrders1(0)("計画単位数").ToString, 3, 1), IIf(Len(dtOrders1(0)("計画単位数").ToString) = 5, Mid(dtOrders1(0)("計画単位数").ToString, 2, 1), IIf(Len(dtOrders1(0)("計画単位数").ToString) = 4, Left(dtOrders1(0)("計画単位数").ToString, 1), "")))
+                    .Cells(35 + 62 * (i1 - 1), 40) = IIf(Len(dtOrders1(0)("計画単位数").ToString) = 6, Mid(dtOrders1(0)("計画単位数").ToString, 4, 1), IIf(Len(dtOrders1(0)("計画単位数").ToString) = 5, Mid(dtOrders1(0)("計画単位数").ToString, 3, 1), IIf(Len(dtOrders1(0)("計画単位数").ToString) = 4, Mid(dtOrders1(0)("計画単位数").ToString, 2, 1), IIf(Len(dtOrders1(0)("計画単位数").ToString) = 3, Left(dtOrders1(0)("計画単位数").ToString, 1), ""))))
+                    .Cells(35 + 62 * (i1 - 1), 45) = IIf(Len(dtOrders1(0)("計画単位数").ToString) = 6, Mid(dtOrders1(0)("計画単位数").ToString, 5, 1), IIf(Len(dtOrders1(0)("計画単位数").ToString) = 5, Mid(dtOrders1(0)("計画単位数").ToString, 4, 1), IIf(Len(dtOrders1(0)("計画単位数").ToString) = 4, Mid(dtOrders1(0)("計画単位数").ToString, 3, 1), IIf(Len(dtOrders1(0)("計画単位数").ToString) = 3, Mid(dtOrders1(0)("計画単位数").ToString, 2, 1), IIf(Len(dtOrders1(0)("計画単位数").ToString) = 2, Left(dtOrders1(0)("計画単位数").ToString, 1), "")))))
                     ' The ones digit is always written, so a zero or empty count still fills this
                     ' last box.
-                    .Cells(35 + 62 * (i1 - 1), 50) = Right(CStr(dtOrders1(0)("計画単位数").ToString), 1)
+                    .Cells(35 + 62 * (i1 - 1), 50) = Right(dtOrders1(0)("計画単位数").ToString, 1)
                 End If
             Next
 
             ' This uses the same six-box right-aligned layout on row 36.
             For i1 = 1 To 3 Step 1
                 If IsDBNull(dtOrders1(0)("限度額管理対象単位数").ToString) = False Then
-                    .Cells(36 + 62 * (i1 - 1), 25) = IIf(Len(CStr(dtOrders1(0)("限度額管理対象単位数").ToString)) = 6, Left(CStr(dtOrders1(0)("限度額管理対象単位数").ToString), 1), "")
-                    .Cells(36 + 62 * (i1 - 1), 30) = IIf(Len(CStr(dtOrders1(0)("限度額管理対象単位数").ToString)) = 6, Mid(CStr(dtOrders1(0)("限度額管理対象単位数").ToString), 2, 1), IIf(Len(CStr(dtOrders1(0)("限度額管理対象単位数").ToString)) = 5, Left(CStr(dtOrders1(0)("限度額管理対象単位数").ToString), 1), ""))
-                    .Cells(36 + 62 * (i1 - 1), 35) = IIf(Len(CStr(dtOrders1(0)("限度額管理対象単位数").ToString)) = 6, Mid(CStr(dtOrders1(0)("限度額管理対象単位数").ToString), 3, 1), IIf(Len(CStr(dtOrders1(0)("限度額管理対象単位数").ToString)) = 5, Mid(CStr(dtOrders1(0)("限度額管理対象単位数").ToString), 2, 1), IIf(Len(CStr(dtOrders1(0)("限度額管理対象単位数").ToString)) = 4, Left(CStr(dtOrders1(0)("限度額管理対象単位数").ToString), 1), "")))
-                    .Cells(36 + 62 * (i1 - 1), 40) = IIf(Len(CStr(dtOrders1(0)("限度額管理対象単位数").ToString)) = 6, Mid(CStr(dtOrders1(0)("限度額管理対象単位数").ToString), 4, 1), IIf(Len(CStr(dtOrders1(0)("限度額管理対象単位数").ToString)) = 5, Mid(CStr(dtOrders1(0)("限度額管理対象単位数").ToString), 3, 1), IIf(Len(CStr(dtOrders1(0)("限度額管理対象単位数").ToString)) = 4, Mid(CStr(dtOrders1(0)("限度額管理対象単位数").ToString), 2, 1), IIf(Len(CStr(dtOrders1(0)("限度額管理対象単位数").ToString)) = 3, Left(CStr(dtOrders1(0)("限度額管理対象単位数").ToString), 1), ""))))
-                    .Cells(36 + 62 * (i1 - 1), 45) = IIf(Len(CStr(dtOrders1(0)("限度額管理対象単位数").ToString)) = 6, Mid(CStr(dtOrders1(0)("限度額管理対象単位数").ToString), 5, 1), IIf(Len(CStr(dtOrders1(0)("限度額管理対象単位数").ToString)) = 5, Mid(CStr(dtOrders1(0)("限度額管理対象単位数").ToString), 4, 1), IIf(Len(CStr(dtOrders1(0)("限度額管理対象単位数").ToString)) = 4, Mid(CStr(dtOrders1(0)("限度額管理対象単位数").ToString), 3, 1), IIf(Len(CStr(dtOrders1(0)("限度額管理対象単位数").ToString)) = 3, Mid(CStr(dtOrders1(0)("限度額管理対象単位数").ToString), 2, 1), IIf(Len(CStr(dtOrders1(0)("限度額管理対象単位数").ToString)) = 2, Left(CStr(dtOrders1(0)("限度額管理対象単位数").ToString), 1), "")))))
-                    .Cells(36 + 62 * (i1 - 1), 50) = Right(CStr(dtOrders1(0)("限度額管理対象単位数").ToString), 1)
+                    .Cells(36 + 62 * (i1 - 1), 25) = IIf(Len(dtOrders1(0)("限度額管理対象単位数").ToString) = 6, Left(dtOrders1(0)("限度額管理対象単位数").ToString, 1), "")
+                    .Cells(36 + 62 * (i1 - 1), 30) = IIf(Len(dtOrders1(0)("限度額管理対象単位数").ToString) = 6, Mid(dtOrders1(0)("限度額管理対象単位数").ToString, 2, 1), IIf(Len(dtOrders1(0)("限度額管理対象単位数").ToString) = 5, Left(dtOrders1(0)("限度額管理対象単位数").ToString, 1), ""))
+                    .Cells(36 + 62 * (i1 - 1), 35) = IIf(Len(dtOrders1(0)("限度額管理対象単位数").ToString) = 6, Mid(dtOrders1(0)("限度額管理対象単位数").ToString, 3, 1), IIf(Len(dtOrders1(0)("限度額管理対象単位数").ToString) = 5, Mid(dtOrders1(0)("限度額管理対象単位数").ToString, 2, 1), IIf(Len(dtOrders1(0)("限度額管理対象単位数").ToString) = 4, Left(dtOrders1(0)("限度額管理対象単位数").ToString, 1), "")))
+                    .Cells(36 + 62 * (i1 - 1), 40) = IIf(Len(dtOrders1(0)("限度額管理対象単位数").ToString) = 6, Mid(dtOrders1(0)("限度額管理対象単位数").ToString, 4, 1), IIf(Len(dtOrders1(0)("限度額管理対象単位数").ToString) = 5, Mid(dtOrders1(0)("限度額管理対象単位数").ToString, 3, 1), IIf(Len(dtOrders1(0)("限度額管理対象単位数").ToString) = 4, Mid(dtOrders1(0)("限度額管理対象単位数").ToString, 2, 1), IIf(Len(dtOrders1(0)("限度額管理対象単位数").ToString) = 3, Left(dtOrders1(0)("限度額管理対象単位数").ToString, 1), ""))))
+                    .Cells(36 + 62 * (i1 - 1), 45) = IIf(Len(dtOrders1(0)("限度額管理対象単位数").ToString) = 6, Mid(dtOrders1(0)("限度額管理対象単位数").ToString, 5, 1), IIf(Len(dtOrders1(0)("限度額管理対象単位数").ToString) = 5, Mid(dtOrders1(0)("限度額管理対象単位数").ToString, 4, 1), IIf(Len(dtOrders1(0)("限度額管理対象単位数").ToString) = 4, Mid(dtOrders1(0)("限度額管理対象単位数").ToString, 3, 1), IIf(Len(dtOrders1(0)("限度額管理対象単位数").ToString) = 3, Mid(dtOrders1(0)("限度額管理対象単位数").ToString, 2, 1), IIf(Len(dtOrders1(0)("限度額管理対象単位数").ToString) = 2, Left(dtOrders1(0)("限度額管理対象単位数").ToString, 1), "")))))
+                    .Cells(36 + 62 * (i1 - 1), 50) = Right(dtOrders1(0)("限度額管理対象単位数").ToString, 1)
                 End If
             Next
 
             ' This uses the same six-box right-aligned layout on row 37.
             For i1 = 1 To 3 Step 1
                 If IsDBNull(dtOrders1(0)("限度額管理対象外単位数").ToString) = False Then
-                    .Cells(37 + 62 * (i1 - 1), 25) = IIf(Len(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString)) = 6, Left(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString), 1), "")
-                    .Cells(37 + 62 * (i1 - 1), 30) = IIf(Len(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString)) = 6, Mid(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString), 2, 1), IIf(Len(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString)) = 5, Left(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString), 1), ""))
-                    .Cells(37 + 62 * (i1 - 1), 35) = IIf(Len(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString)) = 6, Mid(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString), 3, 1), IIf(Len(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString)) = 5, Mid(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString), 2, 1), IIf(Len(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString)) = 4, Left(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString), 1), "")))
-                    .Cells(37 + 62 * (i1 - 1), 40) = IIf(Len(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString)) = 6, Mid(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString), 4, 1), IIf(Len(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString)) = 5, Mid(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString), 3, 1), IIf(Len(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString)) = 4, Mid(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString), 2, 1), IIf(Len(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString)) = 3, Left(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString), 1), ""))))
-                    .Cells(37 + 62 * (i1 - 1), 45) = IIf(Len(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString)) = 6, Mid(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString), 5, 1), IIf(Len(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString)) = 5, Mid(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString), 4, 1), IIf(Len(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString)) = 4, Mid(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString), 3, 1), IIf(Len(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString)) = 3, Mid(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString), 2, 1), IIf(Len(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString)) = 2, Left(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString), 1), "")))))
-                    .Cells(37 + 62 * (i1 - 1), 50) = Right(CStr(dtOrders1(0)("限度額管理対象外単位数").ToString), 1)
+                    .Cells(37 + 62 * (i1 - 1), 25) = IIf(Len(dtOrders1(0)("限度額管理対象外単位数").ToString) = 6, Left(dtOrders1(0)("限度額管理対象外単位数").ToString, 1), "")
+                    .Cells(37 + 62 * (i1 - 1), 30) = IIf(Len(dtOrders1(0)("限度額管理対象外単位数").ToString) = 6, Mid(dtOrders1(0)("限度額管理対象外単位数").ToString, 2, 1), IIf(Len(dtOrders1(0)("限度額管理対象外単位数").ToString) = 5, Left(dtOrders1(0)("限度額管理対象外単位数").ToString, 1), ""))
+                    .Cells(37 + 62 * (i1 - 1), 35) = IIf(Len(dtOrders1(0)("限度額管理対象外単位数").ToString) = 6, Mid(dtOrders1(0)("限度額管理対象外単位数").ToString, 3, 1), IIf(Len(dtOrders1(0)("限度額管理対象外単位数").ToString) = 5, Mid(dtOrders1(0)("限度額管理対象外単位数").ToString, 2, 1), IIf(Len(dtOrders1(0)("限度額管理対象外単位数").ToString) = 4, Left(dtOrders1(0)("限度額管理対象外単位数").ToString, 1), "")))
+                    .Cells(37 + 62 * (i1 - 1), 40) = IIf(Len(dtOrders1(0)("限度額管理対象外単位数").ToString) = 6, Mid(dtOrders1(0)("限度額管理対象外単位数").ToString, 4, 1), IIf(Len(dtOrders1(0)("限度額管理対象外単位数").ToString) = 5, Mid(dtOrders1(0)("限度額管理対象外単位数").ToString, 3, 1), IIf(Len(dtOrders1(0)("限度額管理対象外単位数").ToString) = 4, Mid(dtOrders1(0)("限度額管理対象外単位数").ToString, 2, 1), IIf(Len(dtOrders1(0)("限度額管理対象外単位数").ToString) = 3, Left(dtOrders1(0)("限度額管理対象外単位数").ToString, 1), ""))))
+                    .Cells(37 + 62 * (i1 - 1), 45) = IIf(Len(dtOrders1(0)("限度額管理対象外単位数").ToString) = 6, Mid(dtOrders1(0)("限度額管理対象外単位数").ToString, 5, 1), IIf(Len(dtOrders1(0)("限度額管理対象外単位数").ToString) = 5, Mid(dtOrders1(0)("限度額管理対象外単位数").ToString, 4, 1), IIf(Len(dtOrders1(0)("限度額管理対象外単位数").ToString) = 4, Mid(dtOrders1(0)("限度額管理対象外単位数").ToString, 3, 1), IIf(Len(dtOrders1(0)("限度額管理対象外単位数").ToString) = 3, Mid(dtOrders1(0)("限度額管理対象外単位数").ToString, 2, 1), IIf(Len(dtOrders1(0)("限度額管理対象外単位数").ToString) = 2, Left(dtOrders1(0)("限度額管理対象外単位数").ToString, 1), "")))))
+                    .Cells(37 + 62 * (i1 - 1), 50) = Right(dtOrders1(0)("限度額管理対象外単位数").ToString, 1)
                 End If
             Next
 
@@ -283,12 +283,12 @@ Partial Module 帳票様式第三の二複数公費3作成
             For i1 = 1 To 3 Step 1
                 If IsDBNull(dtOrders1(0)("給付単位数保険分").ToString) = False Then
 
-                    .Cells(38 + 62 * (i1 - 1), 25) = IIf(Len(CStr(dtOrders1(0)("給付単位数保険分").ToString)) = 6, Left(CStr(dtOrders1(0)("給付単位数保険分").ToString), 1), "")
-                    .Cells(38 + 62 * (i1 - 1), 30) = IIf(Len(CStr(dtOrders1(0)("給付単位数保険分").ToString)) = 6, Mid(CStr(dtOrders1(0)("給付単位数保険分").ToString), 2, 1), IIf(Len(CStr(dtOrders1(0)("給付単位数保険分").ToString)) = 5, Left(CStr(dtOrders1(0)("給付単位数保険分").ToString), 1), ""))
-                    .Cells(38 + 62 * (i1 - 1), 35) = IIf(Len(CStr(dtOrders1(0)("給付単位数保険分").ToString)) = 6, Mid(CStr(dtOrders1(0)("給付単位数保険分").ToString), 3, 1), IIf(Len(CStr(dtOrders1(0)("給付単位数保険分").ToString)) = 5, Mid(CStr(dtOrders1(0)("給付単位数保険分").ToString), 2, 1), IIf(Len(CStr(dtOrders1(0)("給付単位数保険分").ToString)) = 4, Left(CStr(dtOrders1(0)("給付単位数保険分").ToString), 1), "")))
-                    .Cells(38 + 62 * (i1 - 1), 40) = IIf(Len(CStr(dtOrders1(0)("給付単位数保険分").ToString)) = 6, Mid(CStr(dtOrders1(0)("給付単位数保険分").ToString), 4, 1), IIf(Len(CStr(dtOrders1(0)("給付単位数保険分").ToString)) = 5, Mid(CStr(dtOrders1(0)("給付単位数保険分").ToString), 3, 1), IIf(Len(CStr(dtOrders1(0)("給付単位数保険分").ToString)) = 4, Mid(CStr(dtOrders1(0)("給付単位数保険分").ToString), 2, 1), IIf(Len(CStr(dtOrders1(0)("給付単位数保険分").ToString)) = 3, Left(CStr(dtOrders1(0)("給付単位数保険分").ToString), 1), ""))))
-                    .Cells(38 + 62 * (i1 - 1), 45) = IIf(Len(CStr(dtOrders1(0)("給付単位数保険分").ToString)) = 6, Mid(CStr(dtOrders1(0)("給付単位数保険分").ToString), 5, 1), IIf(Len(CStr(dtOrders1(0)("給付単位数保険分").ToString)) = 5, Mid(CStr(dtOrders1(0)("給付単位数保険分").ToString), 4, 1), IIf(Len(CStr(dtOrders1(0)("給付単位数保険分").ToString)) = 4, Mid(CStr(dtOrders1(0)("給付単位数保険分").ToString), 3, 1), IIf(Len(CStr(dtOrders1(0)("給付単位数保険分").ToString)) = 3, Mid(CStr(dtOrders1(0)("給付単位数保険分").ToString), 2, 1), IIf(Len(CStr(dtOrders1(0)("給付単位数保険分").ToString)) = 2, Left(CStr(dtOrders1(0)("給付単位数保険分").ToString), 1), "")))))
-                    .Cells(38 + 62 * (i1 - 1), 50) = Right(CStr(dtOrders1(0)("給付単位数保険分").ToString), 1)
+                    .Cells(38 + 62 * (i1 - 1), 25) = IIf(Len(dtOrders1(0)("給付単位数保険分").ToString) = 6, Left(dtOrders1(0)("給付単位数保険分").ToString, 1), "")
+                    .Cells(38 + 62 * (i1 - 1), 30) = IIf(Len(dtOrders1(0)("給付単位数保険分").ToString) = 6, Mid(dtOrders1(0)("給付単位数保険分").ToString, 2, 1), IIf(Len(dtOrders1(0)("給付単位数保険分").ToString) = 5, Left(dtOrders1(0)("給付単位数保険分").ToString, 1), ""))
+                    .Cells(38 + 62 * (i1 - 1), 35) = IIf(Len(dtOrders1(0)("給付単位数保険分").ToString) = 6, Mid(dtOrders1(0)("給付単位数保険分").ToString, 3, 1), IIf(Len(dtOrders1(0)("給付単位数保険分").ToString) = 5, Mid(dtOrders1(0)("給付単位数保険分").ToString, 2, 1), IIf(Len(dtOrders1(0)("給付単位数保険分").ToString) = 4, Left(dtOrders1(0)("給付単位数保険分").ToString, 1), "")))
+                    .Cells(38 + 62 * (i1 - 1), 40) = IIf(Len(dtOrders1(0)("給付単位数保険分").ToString) = 6, Mid(dtOrders1(0)("給付単位数保険分").ToString, 4, 1), IIf(Len(dtOrders1(0)("給付単位数保険分").ToString) = 5, Mid(dtOrders1(0)("給付単位数保険分").ToString, 3, 1), IIf(Len(dtOrders1(0)("給付単位数保険分").ToString) = 4, Mid(dtOrders1(0)("給付単位数保険分").ToString, 2, 1), IIf(Len(dtOrders1(0)("給付単位数保険分").ToString) = 3, Left(dtOrders1(0)("給付単位数保険分").ToString, 1), ""))))
+                    .Cells(38 + 62 * (i1 - 1), 45) = IIf(Len(dtOrders1(0)("給付単位数保険分").ToString) = 6, Mid(dtOrders1(0)("給付単位数保険分").ToString, 5, 1), IIf(Len(dtOrders1(0)("給付単位数保険分").ToString) = 5, Mid(dtOrders1(0)("給付単位数保険分").ToString, 4, 1), IIf(Len(dtOrders1(0)("給付単位数保険分").ToString) = 4, Mid(dtOrders1(0)("給付単位数保険分").ToString, 3, 1), IIf(Len(dtOrders1(0)("給付単位数保険分").ToString) = 3, Mid(dtOrders1(0)("給付単位数保険分").ToString, 2, 1), IIf(Len(dtOrders1(0)("給付単位数保険分").ToString) = 2, Left(dtOrders1(0)("給付単位数保険分").ToString, 1), "")))))
+                    .Cells(38 + 62 * (i1 - 1), 50) = Right(dtOrders1(0)("給付単位数保険分").ToString, 1)
                 End If
             Next
 
@@ -296,12 +296,12 @@ Partial Module 帳票様式第三の二複数公費3作成
             ' 80.
             For i1 = 1 To 3 Step 1
                 If IsDBNull(dtOrders1(0)("給付単位数公費分").ToString) = False Then
-                    .Cells(38 + 62 * (i1 - 1), 55) = IIf(Len(CStr(dtOrders1(0)("給付単位数公費分").ToString)) = 6, Left(CStr(dtOrders1(0)("給付単位数公費分").ToString), 1), "")
-                    .Cells(38 + 62 * (i1 - 1), 60) = IIf(Len(CStr(dtOrders1(0)("給付単位数公費分").ToString)) = 6, Mid(CStr(dtOrders1(0)("給付単位数公費分").ToString), 2, 1), IIf(Len(CStr(dtOrders1(0)("給付単位数公費分").ToString)) = 5, Left(CStr(dtOrders1(0)("給付単位数公費分").ToString), 1), ""))
-                    .Cells(38 + 62 * (i1 - 1), 65) = IIf(Len(CStr(dtOrders1(0)("給付単位数公費分").ToString)) = 6, Mid(CStr(dtOrders1(0)("給付単位数公費分").ToString), 3, 1), IIf(Len(CStr(dtOrders1(0)("給付単位数公費分").ToString)) = 5, Mid(CStr(dtOrders1(0)("給付単位数公費分").ToString), 2, 1), IIf(Len(CStr(dtOrders1(0)("給付単位数公費分").ToString)) = 4, Left(CStr(dtOrders1(0)("給付単位数公費分").ToString), 1), "")))
-                    .Cells(38 + 62 * (i1 - 1), 70) = IIf(Len(CStr(dtOrders1(0)("給付単位数公費分").ToString)) = 6, Mid(CStr(dtOrders1(0)("給付単位数公費分").ToString), 4, 1), IIf(Len(CStr(dtOrders1(0)("給付単位数公費分").ToString)) = 5, Mid(CStr(dtOrders1(0)("給付単位数公費分").ToString), 3, 1), IIf(Len(CStr(dtOrders1(0)("給付単位数公費分").ToString)) = 4, Mid(CStr(dtOrders1(0)("給付単位数公費分").ToString), 2, 1), IIf(Len(CStr(dtOrders1(0)("給付単位数公費分").ToString)) = 3, Left(CStr(dtOrders1(0)("給付単位数公費分").ToString), 1), ""))))
-                    .Cells(38 + 62 * (i1 - 1), 75) = IIf(Len(CStr(dtOrders1(0)("給付単位数公費分").ToString)) = 6, Mid(CStr(dtOrders1(0)("給付単位数公費分").ToString), 5, 1), IIf(Len(CStr(dtOrders1(0)("給付単位数公費分").ToString)) = 5, Mid(CStr(dtOrders1(0)("給付単位数公費分").ToString), 4, 1), IIf(Len(CStr(dtOrders1(0)("給付単位数公費分").ToString)) = 4, Mid(CStr(dtOrders1(0)("給付単位数公費分").ToString), 3, 1), IIf(Len(CStr(dtOrders1(0)("給付単位数公費分").ToString)) = 3, Mid(CStr(dtOrders1(0)("給付単位数公費分").ToString), 2, 1), IIf(Len(CStr(dtOrders1(0)("給付単位数公費分").ToString)) = 2, Left(CStr(dtOrders1(0)("給付単位数公費分").ToString), 1), "")))))
-                    .Cells(38 + 62 * (i1 - 1), 80) = Right(CStr(dtOrders1(0)("給付単位数公費分").ToString), 1)
+                    .Cells(38 + 62 * (i1 - 1), 55) = IIf(Len(dtOrders1(0)("給付単位数公費分").ToString) = 6, Left(dtOrders1(0)("給付単位数公費分").ToString, 1), "")
+                    .Cells(38 + 62 * (i1 - 1), 60) = IIf(Len(dtOrders1(0)("給付単位数公費分").ToString) = 6, Mid(dtOrders1(0)("給付単位数公費分").ToString, 2, 1), IIf(Len(dtOrders1(0)("給付単位数公費分").ToString) = 5, Left(dtOrders1(0)("給付単位数公費分").ToString, 1), ""))
+                    .Cells(38 + 62 * (i1 - 1), 65) = IIf(Len(dtOrders1(0)("給付単位数公費分").ToString) = 6, Mid(dtOrders1(0)("給付単位数公費分").ToString, 3, 1), IIf(Len(dtOrders1(0)("給付単位数公費分").ToString) = 5, Mid(dtOrders1(0)("給付単位数公費分").ToString, 2, 1), IIf(Len(dtOrders1(0)("給付単位数公費分").ToString) = 4, Left(dtOrders1(0)("給付単位数公費分").ToString, 1), "")))
+                    .Cells(38 + 62 * (i1 - 1), 70) = IIf(Len(dtOrders1(0)("給付単位数公費分").ToString) = 6, Mid(dtOrders1(0)("給付単位数公費分").ToString, 4, 1), IIf(Len(dtOrders1(0)("給付単位数公費分").ToString) = 5, Mid(dtOrders1(0)("給付単位数公費分").ToString, 3, 1), IIf(Len(dtOrders1(0)("給付単位数公費分").ToString) = 4, Mid(dtOrders1(0)("給付単位数公費分").ToString, 2, 1), IIf(Len(dtOrders1(0)("給付単位数公費分").ToString) = 3, Left(dtOrders1(0)("給付単位数公費分").ToString, 1), ""))))
+                    .Cells(38 + 62 * (i1 - 1), 75) = IIf(Len(dtOrders1(0)("給付単位数公費分").ToString) = 6, Mid(dtOrders1(0)("給付単位数公費分").ToString, 5, 1), IIf(Len(dtOrders1(0)("給付単位数公費分").ToString) = 5, Mid(dtOrders1(0)("給付単位数公費分").ToString, 4, 1), IIf(Len(dtOrders1(0)("給付単位数公費分").ToString) = 4, Mid(dtOrders1(0)("給付単位数公費分").ToString, 3, 1), IIf(Len(dtOrders1(0)("給付単位数公費分").ToString) = 3, Mid(dtOrders1(0)("給付単位数公費分").ToString, 2, 1), IIf(Len(dtOrders1(0)("給付単位数公費分").ToString) = 2, Left(dtOrders1(0)("給付単位数公費分").ToString, 1), "")))))
+                    .Cells(38 + 62 * (i1 - 1), 80) = Right(dtOrders1(0)("給付単位数公費分").ToString, 1)
                 End If
             Next
 
@@ -309,23 +309,23 @@ Partial Module 帳票様式第三の二複数公費3作成
             ' Position 3 is the decimal point and is skipped. For example, "10.84" gives 1, 0, 8,
             ' 4, and "10.9" gives 1, 0, 9 and a 0 added as the last digit.
             For i1 = 1 To 3 Step 1
-                .Cells(39 + 62 * (i1 - 1), 25) = Left(CStr(dtOrders1(0)("単位数単価").ToString), 1)
-                .Cells(39 + 62 * (i1 - 1), 30) = Mid(CStr(dtOrders1(0)("単位数単価").ToString), 2, 1)
+                .Cells(39 + 62 * (i1 - 1), 25) = Left(dtOrders1(0)("単位数単価").ToString, 1)
+                .Cells(39 + 62 * (i1 - 1), 30) = Mid(dtOrders1(0)("単位数単価").ToString, 2, 1)
                 ' A two-character price such as "10" has no fraction, so this box gets 0. The next
                 ' box takes Right, which is the second digit, so "10" prints 1, 0, 0, 0.
-                .Cells(39 + 62 * (i1 - 1), 35) = IIf(Len(CStr(dtOrders1(0)("単位数単価").ToString)) = 2, 0, Mid(CStr(dtOrders1(0)("単位数単価").ToString), 4, 1))
-                .Cells(39 + 62 * (i1 - 1), 40) = IIf(Len(CStr(dtOrders1(0)("単位数単価").ToString)) = 4, 0, Right(CStr(dtOrders1(0)("単位数単価").ToString), 1))
+                .Cells(39 + 62 * (i1 - 1), 35) = IIf(Len(dtOrders1(0)("単位数単価").ToString) = 2, 0, Mid(dtOrders1(0)("単位数単価").ToString, 4, 1))
+                .Cells(39 + 62 * (i1 - 1), 40) = IIf(Len(dtOrders1(0)("単位数単価").ToString) = 4, 0, Right(dtOrders1(0)("単位数単価").ToString, 1))
             Next
 
             For i1 = 1 To 3 Step 1
                 ' The insurance rate is stored as a percentage and split as it is. For
                 ' example, 90 gives blank, 9, 0, and 100 gives 1, 0, 0. The
                 ' string-to-number conversion relies on Option Strict being off.
-                .Cells(40 + 62 * (i1 - 1), 25) = IIf(CStr(dtOrders1(0)("保険給付率").ToString) = 100, 1, "")
+                .Cells(40 + 62 * (i1 - 1), 25) = IIf(dtOrders1(0)("保険給付率").ToString = 100, 1, "")
 
                 ' Only rates below 100 put their tens digit here. At 100 this box shows 0.
-                .Cells(40 + 62 * (i1 - 1), 30) = IIf(CStr(dtOrders1(0)("保険給付率").ToString) < 100, Left(CStr(CStr(dtOrders1(0)("保険給付率").ToString)), 1), 0)
-                .Cells(40 + 62 * (i1 - 1), 35) = Right(CStr(CStr(dtOrders1(0)("保険給付率").ToString)), 1)
+                .Cells(40 + 62 * (i1 - 1), 30) = IIf(dtOrders1(0)("保険給付率").ToString < 100, Left(dtOrders1(0)("保険給付率").ToString, 1), 0)
+                .Cells(40 + 62 * (i1 - 1), 35) = Right(dtOrders1(0)("保険給付率").ToString, 1)
             Next
 
             ' Public rates are stored as whole percentages, with no multiplying by 100. The first
@@ -340,28 +340,28 @@ Partial Module 帳票様式第三の二複数公費3作成
                             ' At 100 the boxes read 1, 0, 0. A rate of 90 reads blank, 9, 0. A
                             ' single-digit rate such as 5 puts 5 in both the tens box and the ones
                             ' box, because Left and Right return the same character.
-                            .Cells(40 + 62 * (i1 - 1), 55) = IIf(CStr(dtOrders1(0)("公費1給付率").ToString) = 100, 1, "")
-                            .Cells(40 + 62 * (i1 - 1), 60) = IIf(CStr(CStr(dtOrders1(0)("公費1給付率").ToString)) < 100, Left(CStr(dtOrders1(0)("公費1給付率").ToString), 1), 0)
-                            .Cells(40 + 62 * (i1 - 1), 65) = Right(CStr(dtOrders1(0)("公費1給付率").ToString), 1)
+                            .Cells(40 + 62 * (i1 - 1), 55) = IIf(dtOrders1(0)("公費1給付率").ToString = 100, 1, "")
+                            .Cells(40 + 62 * (i1 - 1), 60) = IIf(dtOrders1(0)("公費1給付率").ToString < 100, Left(dtOrders1(0)("公費1給付率").ToString, 1), 0)
+                            .Cells(40 + 62 * (i1 - 1), 65) = Right(dtOrders1(0)("公費1給付率").ToString, 1)
                         End If
                         If IsDBNull(dtOrders1(0)("公費1給付率")) = False Then
-                            .Cells(40 + 62 * (i1 - 1), 55) = IIf(CStr(dtOrders1(0)("公費1給付率").ToString) = 100, 1, "")
-                            .Cells(40 + 62 * (i1 - 1), 60) = IIf(CStr(CStr(dtOrders1(0)("公費1給付率").ToString)) < 100, Left(CStr(dtOrders1(0)("公費1給付率").ToString), 1), 0)
-                            .Cells(40 + 62 * (i1 - 1), 65) = Right(CStr(dtOrders1(0)("公費1給付率").ToString), 1)
+                            .Cells(40 + 62 * (i1 - 1), 55) = IIf(dtOrders1(0)("公費1給付率").ToString = 100, 1, "")
+                            .Cells(40 + 62 * (i1 - 1), 60) = IIf(dtOrders1(0)("公費1給付率").ToString < 100, Left(dtOrders1(0)("公費1給付率").ToString, 1), 0)
+                            .Cells(40 + 62 * (i1 - 1), 65) = Right(dtOrders1(0)("公費1給付率").ToString, 1)
                         End If
                     End If
                 End If
                 If i1 = 2 Then
                     If 利用者登録.txt公費2受給者番号.Text <> "" Then
                         If IsDBNull(dtOrders1(0)("公費2給付率")) = False Then
-                            .Cells(40 + 62 * (i1 - 1), 55) = IIf(CStr(dtOrders1(0)("公費2給付率").ToString) = 100, 1, "")
-                            .Cells(40 + 62 * (i1 - 1), 60) = IIf(CStr(CStr(dtOrders1(0)("公費2給付率").ToString)) < 100, Left(CStr(dtOrders1(0)("公費2給付率").ToString), 1), 0)
-                            .Cells(40 + 62 * (i1 - 1), 65) = Right(CStr(dtOrders1(0)("公費2給付率").ToString), 1)
+                            .Cells(40 + 62 * (i1 - 1), 55) = IIf(dtOrders1(0)("公費2給付率").ToString = 100, 1, "")
+                            .Cells(40 + 62 * (i1 - 1), 60) = IIf(dtOrders1(0)("公費2給付率").ToString < 100, Left(dtOrders1(0)("公費2給付率").ToString, 1), 0)
+                            .Cells(40 + 62 * (i1 - 1), 65) = Right(dtOrders1(0)("公費2給付率").ToString, 1)
                         End If
                         If IsDBNull(dtOrders1(0)("公費2給付率")) = False Then
-                            .Cells(40 + 62 * (i1 - 1), 55) = IIf(CStr(dtOrders1(0)("公費2給付率").ToString) = 100, 1, "")
-                            .Cells(40 + 62 * (i1 - 1), 60) = IIf(CStr(CStr(dtOrders1(0)("公費2給付率").ToString)) < 100, Left(CStr(dtOrders1(0)("公費2給付率").ToString), 1), 0)
-                            .Cells(40 + 62 * (i1 - 1), 65) = Right(CStr(dtOrders1(0)("公費2給付率").ToString), 1)
+                            .Cells(40 + 62 * (i1 - 1), 55) = IIf(dtOrders1(0)("公費2給付率").ToString = 100, 1, "")
+                            .Cells(40 + 62 * (i1 - 1), 60) = IIf(dtOrders1(0)("公費2給付率").ToString < 100, Left(dtOrders1(0)("公費2給付率").ToString, 1), 0)
+                            .Cells(40 + 62 * (i1 - 1), 65) = Right(dtOrders1(0)("公費2給付率").ToString, 1)
                         End If
                     End If
                 End If
@@ -371,12 +371,12 @@ Partial Module 帳票様式第三の二複数公費3作成
             For i1 = 1 To 3 Step 1
                 If IsDBNull(dtOrders1(0)("保険請求額保険分").ToString) = False Then
 
-                    .Cells(41 + 62 * (i1 - 1), 25) = IIf(Len(CStr(dtOrders1(0)("保険請求額保険分").ToString)) = 6, Left(CStr(dtOrders1(0)("保険請求額保険分").ToString), 1), "")
-                    .Cells(41 + 62 * (i1 - 1), 30) = IIf(Len(CStr(dtOrders1(0)("保険請求額保険分").ToString)) = 6, Mid(CStr(dtOrders1(0)("保険請求額保険分").ToString), 2, 1), IIf(Len(CStr(dtOrders1(0)("保険請求額保険分").ToString)) = 5, Left(CStr(dtOrders1(0)("保険請求額保険分").ToString), 1), ""))
-                    .Cells(41 + 62 * (i1 - 1), 35) = IIf(Len(CStr(dtOrders1(0)("保険請求額保険分").ToString)) = 6, Mid(CStr(dtOrders1(0)("保険請求額保険分").ToString), 3, 1), IIf(Len(CStr(dtOrders1(0)("保険請求額保険分").ToString)) = 5, Mid(CStr(dtOrders1(0)("保険請求額保険分").ToString), 2, 1), IIf(Len(CStr(dtOrders1(0)("保険請求額保険分").ToString)) = 4, Left(CStr(dtOrders1(0)("保険請求額保険分").ToString), 1), "")))
-                    .Cells(41 + 62 * (i1 - 1), 40) = IIf(Len(CStr(dtOrders1(0)("保険請求額保険分").ToString)) = 6, Mid(CStr(dtOrders1(0)("保険請求額保険分").ToString), 4, 1), IIf(Len(CStr(dtOrders1(0)("保険請求額保険分").ToString)) = 5, Mid(CStr(dtOrders1(0)("保険請求額保険分").ToString), 3, 1), IIf(Len(CStr(dtOrders1(0)("保険請求額保険分").ToString)) = 4, Mid(CStr(dtOrders1(0)("保険請求額保険分").ToString), 2, 1), IIf(Len(CStr(dtOrders1(0)("保険請求額保険分").ToString)) = 3, Left(CStr(dtOrders1(0)("保険請求額保険分").ToString), 1), ""))))
-                    .Cells(41 + 62 * (i1 - 1), 45) = IIf(Len(CStr(dtOrders1(0)("保険請求額保険分").ToString)) = 6, Mid(CStr(dtOrders1(0)("保険請求額保険分").ToString), 5, 1), IIf(Len(CStr(dtOrders1(0)("保険請求額保険分").ToString)) = 5, Mid(CStr(dtOrders1(0)("保険請求額保険分").ToString), 4, 1), IIf(Len(CStr(dtOrders1(0)("保険請求額保険分").ToString)) = 4, Mid(CStr(dtOrders1(0)("保険請求額保険分").ToString), 3, 1), IIf(Len(CStr(dtOrders1(0)("保険請求額保険分").ToString)) = 3, Mid(CStr(dtOrders1(0)("保険請求額保険分").ToString), 2, 1), IIf(Len(CStr(dtOrders1(0)("保険請求額保険分").ToString)) = 2, Left(CStr(dtOrders1(0)("保険請求額保険分").ToString), 1), "")))))
-                    .Cells(41 + 62 * (i1 - 1), 50) = Right(CStr(dtOrders1(0)("保険請求額保険分").ToString), 1)
+                    .Cells(41 + 62 * (i1 - 1), 25) = IIf(Len(dtOrders1(0)("保険請求額保険分").ToString) = 6, Left(dtOrders1(0)("保険請求額保険分").ToString, 1), "")
+                    .Cells(41 + 62 * (i1 - 1), 30) = IIf(Len(dtOrders1(0)("保険請求額保険分").ToString) = 6, Mid(dtOrders1(0)("保険請求額保険分").ToString, 2, 1), IIf(Len(dtOrders1(0)("保険請求額保険分").ToString) = 5, Left(dtOrders1(0)("保険請求額保険分").ToString, 1), ""))
+                    .Cells(41 + 62 * (i1 - 1), 35) = IIf(Len(dtOrders1(0)("保険請求額保険分").ToString) = 6, Mid(dtOrders1(0)("保険請求額保険分").ToString, 3, 1), IIf(Len(dtOrders1(0)("保険請求額保険分").ToString) = 5, Mid(dtOrders1(0)("保険請求額保険分").ToString, 2, 1), IIf(Len(dtOrders1(0)("保険請求額保険分").ToString) = 4, Left(dtOrders1(0)("保険請求額保険分").ToString, 1), "")))
+                    .Cells(41 + 62 * (i1 - 1), 40) = IIf(Len(dtOrders1(0)("保険請求額保険分").ToString) = 6, Mid(dtOrders1(0)("保険請求額保険分").ToString, 4, 1), IIf(Len(dtOrders1(0)("保険請求額保険分").ToString) = 5, Mid(dtOrders1(0)("保険請求額保険分").ToString, 3, 1), IIf(Len(dtOrders1(0)("保険請求額保険分").ToString) = 4, Mid(dtOrders1(0)("保険請求額保険分").ToString, 2, 1), IIf(Len(dtOrders1(0)("保険請求額保険分").ToString) = 3, Left(dtOrders1(0)("保険請求額保険分").ToString, 1), ""))))
+                    .Cells(41 + 62 * (i1 - 1), 45) = IIf(Len(dtOrders1(0)("保険請求額保険分").ToString) = 6, Mid(dtOrders1(0)("保険請求額保険分").ToString, 5, 1), IIf(Len(dtOrders1(0)("保険請求額保険分").ToString) = 5, Mid(dtOrders1(0)("保険請求額保険分").ToString, 4, 1), IIf(Len(dtOrders1(0)("保険請求額保険分").ToString) = 4, Mid(dtOrders1(0)("保険請求額保険分").ToString, 3, 1), IIf(Len(dtOrders1(0)("保険請求額保険分").ToString) = 3, Mid(dtOrders1(0)("保険請求額保険分").ToString, 2, 1), IIf(Len(dtOrders1(0)("保険請求額保険分").ToString) = 2, Left(dtOrders1(0)("保険請求額保険分").ToString, 1), "")))))
+                    .Cells(41 + 62 * (i1 - 1), 50) = Right(dtOrders1(0)("保険請求額保険分").ToString, 1)
                 End If
             Next
         End With
