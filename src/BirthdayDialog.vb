@@ -69,7 +69,7 @@ Public Class BirthdayDialog
                             利用者登録.lbl年齢.Text = DateDiff("yyyy", verdate, Now) - 1 & " 歳"
 
                         ElseIf Month(Now) >= Val(Mid(利用者登録.txt生年月日.Text, 4, 1)) Then
-                            If Date.Today < verdate Then
+                            If Date.Today < verdate.AddYears(Year(Now) - Year(verdate)) Then
                                 '同じ月だけども、誕生日来ていない場合
                                 '→現在の歳=年（現在）－年（誕生日）－１  
                                 利用者登録.lbl年齢.Text = DateDiff("yyyy", verdate, Now) - 1 & " 歳"
@@ -87,7 +87,7 @@ Public Class BirthdayDialog
                             '→現在の歳=年（現在）－年（誕生日）－１
                             利用者登録.lbl年齢.Text = DateDiff("yyyy", verdate, Now) - 1 & " 歳"
                         ElseIf Month(Now) >= Val(Mid(利用者登録.txt生年月日.Text, 4, 2)) Then
-                            If Date.Today < verdate Then
+                            If Date.Today < verdate.AddYears(Year(Now) - Year(verdate)) Then
                                 '同じ月だけども、誕生日来ていない場合
                                 '→現在の歳=年（現在）－年（誕生日）－１  
                                 利用者登録.lbl年齢.Text = DateDiff("yyyy", verdate, Now) - 1 & " 歳"
@@ -107,7 +107,7 @@ Public Class BirthdayDialog
                             '→現在の歳=年（現在）－年（誕生日）－１
                             利用者登録.lbl年齢.Text = DateDiff("yyyy", verdate, Now) - 1 & " 歳"
                         ElseIf Month(Now) >= Val(Mid(利用者登録.txt生年月日.Text, 5, 1)) Then
-                            If Date.Today < verdate Then
+                            If Date.Today < verdate.AddYears(Year(Now) - Year(verdate)) Then
                                 '同じ月だけども、誕生日来ていない場合
                                 '→現在の歳=年（現在）－年（誕生日）－１  
                                 利用者登録.lbl年齢.Text = DateDiff("yyyy", verdate, Now) - 1 & " 歳"
@@ -126,7 +126,7 @@ Public Class BirthdayDialog
                             '→現在の歳=年（現在）－年（誕生日）－１
                             利用者登録.lbl年齢.Text = DateDiff("yyyy", verdate, Now) - 1 & " 歳"
                         ElseIf Month(Now) >= Val(Mid(利用者登録.txt生年月日.Text, 5, 2)) Then
-                            If Date.Today < verdate Then
+                            If Date.Today < verdate.AddYears(Year(Now) - Year(verdate)) Then
                                 '同じ月だけども、誕生日来ていない場合
                                 '→現在の歳=年（現在）－年（誕生日）－１  
                                 利用者登録.lbl年齢.Text = DateDiff("yyyy", verdate, Now) - 1 & " 歳"
@@ -149,7 +149,7 @@ Public Class BirthdayDialog
                             '→現在の歳=年（現在）－年（誕生日）－１
                             利用者登録.lbl年齢.Text = DateDiff("yyyy", verdate, Now) - 1 & " 歳"
                         ElseIf Month(Now) >= Val(Mid(利用者登録.txt生年月日.Text, 4, 1)) Then
-                            If Date.Today < verdate Then
+                            If Date.Today < verdate.AddYears(Year(Now) - Year(verdate)) Then
                                 '同じ月だけども、誕生日来ていない場合
                                 '→現在の歳=年（現在）－年（誕生日）－１  
                                 利用者登録.lbl年齢.Text = DateDiff("yyyy", verdate, Now) - 1 & " 歳"
@@ -167,7 +167,7 @@ Public Class BirthdayDialog
                             利用者登録.lbl年齢.Text = DateDiff("yyyy", verdate, Now) - 1 & " 歳"
 
                         ElseIf Month(Now) >= Val(Mid(利用者登録.txt生年月日.Text, 4, 2)) Then
-                            If Date.Today < verdate Then
+                            If Date.Today < verdate.AddYears(Year(Now) - Year(verdate)) Then
                                 '同じ月だけども、誕生日来ていない場合
                                 '→現在の歳=年（現在）－年（誕生日）－１  
                                 利用者登録.lbl年齢.Text = DateDiff("yyyy", verdate, Now) - 1 & " 歳"
@@ -186,7 +186,7 @@ Public Class BirthdayDialog
                             '→現在の歳=年（現在）－年（誕生日）－１
                             利用者登録.lbl年齢.Text = DateDiff("yyyy", verdate, Now) - 1 & " 歳"
                         ElseIf Month(Now) >= Val(Mid(利用者登録.txt生年月日.Text, 5, 1)) Then
-                            If Date.Today < verdate Then
+                            If Date.Today < verdate.AddYears(Year(Now) - Year(verdate)) Then
                                 '同じ月だけども、誕生日来ていない場合
                                 '→現在の歳=年（現在）－年（誕生日）－１  
                                 利用者登録.lbl年齢.Text = DateDiff("yyyy", verdate, Now) - 1 & " 歳"
@@ -204,7 +204,7 @@ Public Class BirthdayDialog
                             '→現在の歳=年（現在）－年（誕生日）－１
                             利用者登録.lbl年齢.Text = DateDiff("yyyy", verdate, Now) - 1 & " 歳"
                         ElseIf Month(Now) >= Val(Mid(利用者登録.txt生年月日.Text, 5, 2)) Then
-                            If Date.Today < verdate Then
+                            If Date.Today < verdate.AddYears(Year(Now) - Year(verdate)) Then
                                 '同じ月だけども、誕生日来ていない場合
                                 '→現在の歳=年（現在）－年（誕生日）－１  
                                 利用者登録.lbl年齢.Text = DateDiff("yyyy", verdate, Now) - 1 & " 歳"
@@ -228,7 +228,7 @@ Public Class BirthdayDialog
                             利用者登録.lbl年齢.Text = DateDiff("yyyy", verdate, Now) - 1 & " 歳"
 
                         ElseIf Month(Now) >= Val(Mid(利用者登録.txt生年月日.Text, 4, 1)) Then
-                            If Date.Today < verdate Then
+                            If Date.Today < verdate.AddYears(Year(Now) - Year(verdate)) Then
                                 '同じ月だけども、誕生日来ていない場合
                                 '→現在の歳=年（現在）－年（誕生日）－１  
                                 利用者登録.lbl年齢.Text = DateDiff("yyyy", verdate, Now) - 1 & " 歳"
@@ -246,7 +246,7 @@ Public Class BirthdayDialog
                             利用者登録.lbl年齢.Text = DateDiff("yyyy", verdate, Now) - 1 & " 歳"
 
                         ElseIf Month(Now) >= Val(Mid(利用者登録.txt生年月日.Text, 4, 2)) Then
-                            If Date.Today < verdate Then
+                            If Date.Today < verdate.AddYears(Year(Now) - Year(verdate)) Then
                                 '同じ月だけども、誕生日来ていない場合
                                 '→現在の歳=年（現在）－年（誕生日）－１  
                                 利用者登録.lbl年齢.Text = DateDiff("yyyy", verdate, Now) - 1 & " 歳"
@@ -265,7 +265,7 @@ Public Class BirthdayDialog
                             '→現在の歳=年（現在）－年（誕生日）－１
                             利用者登録.lbl年齢.Text = DateDiff("yyyy", verdate, Now) - 1 & " 歳"
                         ElseIf Month(Now) >= Val(Mid(利用者登録.txt生年月日.Text, 5, 1)) Then
-                            If Date.Today < verdate Then
+                            If Date.Today < verdate.AddYears(Year(Now) - Year(verdate)) Then
                                 '同じ月だけども、誕生日来ていない場合
                                 '→現在の歳=年（現在）－年（誕生日）－１  
                                 利用者登録.lbl年齢.Text = DateDiff("yyyy", verdate, Now) - 1 & " 歳"
@@ -283,7 +283,7 @@ Public Class BirthdayDialog
                             '→現在の歳=年（現在）－年（誕生日）－１
                             利用者登録.lbl年齢.Text = DateDiff("yyyy", verdate, Now) - 1 & " 歳"
                         ElseIf Month(Now) >= Val(Mid(利用者登録.txt生年月日.Text, 5, 2)) Then
-                            If Date.Today < verdate Then
+                            If Date.Today < verdate.AddYears(Year(Now) - Year(verdate)) Then
                                 '同じ月だけども、誕生日来ていない場合
                                 '→現在の歳=年（現在）－年（誕生日）－１  
                                 利用者登録.lbl年齢.Text = DateDiff("yyyy", verdate, Now) - 1 & " 歳"

@@ -466,6 +466,28 @@ Public Class 利用者登録Tests
     End Sub
 
     <Fact>
+    Public Sub 昭和の誕生月でまだ誕生日の前なら年齢は一つ少ない()
+        ' S40, this month, the day after today (on the month's last day, that day itself)
+        Dim 日 = Math.Min(Date.Today.Day + 1, Date.DaysInMonth(1965, Date.Today.Month))
+        Run(Sub()
+                Dim f = 利用者登録を開く()
+                OnDialog(Sub(d)
+                             Dim b = CType(d, BirthdayDialog)
+                             開くまで待つ(b)
+                             b.tgl昭和.Checked = True
+                             b.cbo年.SelectedItem = 40
+                             b.cbo月.Text = Date.Today.Month.ToString("00")
+                             b.Controls.Find("tglDays" & 日, True).OfType(Of RadioButton)().First().Checked = True
+                             b.OK_Button.PerformClick()
+                         End Sub)
+                日付欄に入る(f.txt生年月日)
+                Pump()
+                Assert.Equal("S40." & Date.Today.Month.ToString("00") & "." & 日.ToString("00"), f.txt生年月日.Text)
+                Assert.Equal(満年齢(New Date(1965, Date.Today.Month, 日)), f.lbl年齢.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 特定入所者介護を選ぶと月の記録にそのコードが並ぶ()
         Run(Sub()
                 Dim f = 利用者登録を開く()
