@@ -289,41 +289,39 @@ Partial Module 帳票様式第六の三作成
             End If
 
             If 利用者登録.opt居宅.Checked = True Then
-                If 利用者登録.opt居宅.Checked = True Then
-                    oEx.ActiveSheet.Shapes("円/楕円 19").Visible = True
-                    oEx.ActiveSheet.Shapes("円/楕円 20").Visible = False
-                    oEx.ActiveSheet.Shapes("円/楕円 21").Visible = False
-                    oEx.ActiveSheet.Shapes("円/楕円 22").Visible = False
-                    oEx.ActiveSheet.Shapes("円/楕円 23").Visible = False
-                End If
-                If 利用者登録.opt介護施設2.Checked = True Then
-                    oEx.ActiveSheet.Shapes("円/楕円 19").Visible = False
-                    oEx.ActiveSheet.Shapes("円/楕円 20").Visible = True
-                    oEx.ActiveSheet.Shapes("円/楕円 21").Visible = False
-                    oEx.ActiveSheet.Shapes("円/楕円 22").Visible = False
-                    oEx.ActiveSheet.Shapes("円/楕円 23").Visible = False
-                End If
-                If 利用者登録.opt医療機関入院2.Checked = True Then
-                    oEx.ActiveSheet.Shapes("円/楕円 19").Visible = False
-                    oEx.ActiveSheet.Shapes("円/楕円 20").Visible = False
-                    oEx.ActiveSheet.Shapes("円/楕円 21").Visible = True
-                    oEx.ActiveSheet.Shapes("円/楕円 22").Visible = False
-                    oEx.ActiveSheet.Shapes("円/楕円 23").Visible = False
-                End If
-                If 利用者登録.opt死亡2.Checked = True Then
-                    oEx.ActiveSheet.Shapes("円/楕円 19").Visible = False
-                    oEx.ActiveSheet.Shapes("円/楕円 20").Visible = False
-                    oEx.ActiveSheet.Shapes("円/楕円 21").Visible = False
-                    oEx.ActiveSheet.Shapes("円/楕円 22").Visible = True
-                    oEx.ActiveSheet.Shapes("円/楕円 23").Visible = False
-                End If
-                If 利用者登録.optその他2.Checked = True Then
-                    oEx.ActiveSheet.Shapes("円/楕円 19").Visible = False
-                    oEx.ActiveSheet.Shapes("円/楕円 20").Visible = False
-                    oEx.ActiveSheet.Shapes("円/楕円 21").Visible = False
-                    oEx.ActiveSheet.Shapes("円/楕円 22").Visible = False
-                    oEx.ActiveSheet.Shapes("円/楕円 23").Visible = True
-                End If
+                oEx.ActiveSheet.Shapes("円/楕円 19").Visible = True
+                oEx.ActiveSheet.Shapes("円/楕円 20").Visible = False
+                oEx.ActiveSheet.Shapes("円/楕円 21").Visible = False
+                oEx.ActiveSheet.Shapes("円/楕円 22").Visible = False
+                oEx.ActiveSheet.Shapes("円/楕円 23").Visible = False
+            End If
+            If 利用者登録.opt介護施設2.Checked = True Then
+                oEx.ActiveSheet.Shapes("円/楕円 19").Visible = False
+                oEx.ActiveSheet.Shapes("円/楕円 20").Visible = True
+                oEx.ActiveSheet.Shapes("円/楕円 21").Visible = False
+                oEx.ActiveSheet.Shapes("円/楕円 22").Visible = False
+                oEx.ActiveSheet.Shapes("円/楕円 23").Visible = False
+            End If
+            If 利用者登録.opt医療機関入院2.Checked = True Then
+                oEx.ActiveSheet.Shapes("円/楕円 19").Visible = False
+                oEx.ActiveSheet.Shapes("円/楕円 20").Visible = False
+                oEx.ActiveSheet.Shapes("円/楕円 21").Visible = True
+                oEx.ActiveSheet.Shapes("円/楕円 22").Visible = False
+                oEx.ActiveSheet.Shapes("円/楕円 23").Visible = False
+            End If
+            If 利用者登録.opt死亡2.Checked = True Then
+                oEx.ActiveSheet.Shapes("円/楕円 19").Visible = False
+                oEx.ActiveSheet.Shapes("円/楕円 20").Visible = False
+                oEx.ActiveSheet.Shapes("円/楕円 21").Visible = False
+                oEx.ActiveSheet.Shapes("円/楕円 22").Visible = True
+                oEx.ActiveSheet.Shapes("円/楕円 23").Visible = False
+            End If
+            If 利用者登録.optその他2.Checked = True Then
+                oEx.ActiveSheet.Shapes("円/楕円 19").Visible = False
+                oEx.ActiveSheet.Shapes("円/楕円 20").Visible = False
+                oEx.ActiveSheet.Shapes("円/楕円 21").Visible = False
+                oEx.ActiveSheet.Shapes("円/楕円 22").Visible = False
+                oEx.ActiveSheet.Shapes("円/楕円 23").Visible = True
             End If
 
             'サービス単位数合計

@@ -707,6 +707,20 @@ Public Class 明細書Tests
     End Sub
 
     <Fact>
+    Public Sub 退所後の状況が医療機関入院なら明細書はその丸だけを付ける()
+        Run(Sub()
+                利用者を登録("明細GH", "介護", "認知症対応型共同生活介護(短期利用以外)", 0)
+                Global.VALLATO.My.MyProject.Forms.利用者登録.opt医療機関入院2.Checked = True
+                サービスを入力("321111", 20)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第六の三）", "明細GH"))
+                ' 居宅, 介護保険施設, 医療機関入院, 死亡, その他
+                Assert.Equal({"False", "False", "True", "False", "False"},
+                             {19, 20, 21, 22, 23}.Select(Function(n) CStr(ws.Shapes.Item("円/楕円 " & n).Visible = Microsoft.Office.Core.MsoTriState.msoTrue)).ToArray())
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 特定施設入居者生活介護の明細書に単位数が入る()
         Run(Sub()
                 利用者を登録("明細特定", "介護", "特定施設入居者生活介護", 0)
