@@ -241,7 +241,7 @@ Partial Public Class 利用者登録
             End If
         Loop
         Dim con As OleDbConnection
-        con = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:介護給付費請求業務_27FYRev\介護給付費請求業務_H27FYTrial.mdb")
+        con = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\介護給付費請求業務体験版\介護給付費請求業務_H27FYTrial.mdb")
         ' This lookup uses the postal code exactly as typed, hyphen included, unlike the
         ' seven-digit match above.
         Dim comm_ As New System.Data.OleDb.OleDbDataAdapter("SELECT * FROM ZIPJIS WHERE YUBIN=?", con)
