@@ -58,10 +58,10 @@ Partial Module 帳票様式第九複数公費3作成
             ' shows only its last digit. The loop repeats the block at rows 51, 112 and 173, one
             ' per statement copy on the sheet.
             For 明細枚数 = 1 To 3                                                                                                            '保険分特定治療請求額
-                ' The test is on the text form, which is never DBNull, so the block always runs
-                ' and a null field arrives here as empty text. IIf evaluates every branch, which
-                ' is harmless because Left and Mid return empty text when the string is too short.
-                If Not IsDBNull(DS(0)("保険分特定治療請求額").ToString) = True Then
+                ' A null field skips the block, and its boxes stay as the template has them. IIf
+                ' evaluates every branch, which is harmless because Left and Mid return empty
+                ' text when the string is too short.
+                If Not IsDBNull(DS(0)("保険分特定治療請求額")) = True Then
                     .Cells(51 + (61 * (明細枚数 - 1)), 85) = IIf(Len(DS(0)("保険分特定治療請求額").ToString) = 6, Left(DS(0)("保険分特定治療請求額").ToString, 1), "")
                     .Cells(51 + (61 * (明細枚数 - 1)), 90) = IIf(Len(DS(0)("保険分特定治療請求額").ToString) = 6, Mid(DS(0)("保険分特定治療請求額").ToString, 2, 1), IIf(Len(DS(0)("保険分特定治療請求額").ToString) = 5, Left(DS(0)("保険分特定治療請求額").ToString, 1), ""))
                     .Cells(51 + (61 * (明細枚数 - 1)), 95) = IIf(Len(DS(0)("保険分特定治療請求額").ToString) = 6, Mid(DS(0)("保険分特定治療請求額").ToString, 3, 1), IIf(Len(DS(0)("保険分特定治療請求額").ToString) = 5, Mid(DS(0)("保険分特定治療請求額").ToString, 2, 1), IIf(Len(DS(0)("保険分特定治療請求額").ToString) = 4, Left(DS(0)("保険分特定治療請求額").ToString, 1), "")))
@@ -74,7 +74,7 @@ Partial Module 帳票様式第九複数公費3作成
             Next
             ' Row 51, columns 115 to 140, beside the insurance column.
             For 明細枚数 = 1 To 3                                                                                                            '公費分特定治療請求額
-                If Not IsDBNull(DS(0)("公費分特定治療請求額").ToString) = True Then
+                If Not IsDBNull(DS(0)("公費分特定治療請求額")) = True Then
                     .Cells(51 + (61 * (明細枚数 - 1)), 115) = IIf(Len(DS(0)("公費分特定治療請求額").ToString) = 6, Left(DS(0)("公費分特定治療請求額").ToString, 1), "")
                     .Cells(51 + (61 * (明細枚数 - 1)), 120) = IIf(Len(DS(0)("公費分特定治療請求額").ToString) = 6, Mid(DS(0)("公費分特定治療請求額").ToString, 2, 1), IIf(Len(DS(0)("公費分特定治療請求額").ToString) = 5, Left(DS(0)("公費分特定治療請求額").ToString, 1), ""))
                     .Cells(51 + (61 * (明細枚数 - 1)), 125) = IIf(Len(DS(0)("公費分特定治療請求額").ToString) = 6, Mid(DS(0)("公費分特定治療請求額").ToString, 3, 1), IIf(Len(DS(0)("公費分特定治療請求額").ToString) = 5, Mid(DS(0)("公費分特定治療請求額").ToString, 2, 1), IIf(Len(DS(0)("公費分特定治療請求額").ToString) = 4, Left(DS(0)("公費分特定治療請求額").ToString, 1), "")))
@@ -86,7 +86,7 @@ Partial Module 帳票様式第九複数公費3作成
             ' Row 52 holds the user-charge amounts. This block fills columns 25 to 50 with the
             ' same six-box layout.
             For 明細枚数 = 1 To 3                                                                                                            '利用者負担額保険分
-                If Not IsDBNull(DS(0)("利用者負担額保険分").ToString) = True Then
+                If Not IsDBNull(DS(0)("利用者負担額保険分")) = True Then
                     .Cells(52 + (61 * (明細枚数 - 1)), 25) = IIf(Len(DS(0)("利用者負担額保険分").ToString) = 6, Left(DS(0)("利用者負担額保険分").ToString, 1), "")
                     .Cells(52 + (61 * (明細枚数 - 1)), 30) = IIf(Len(DS(0)("利用者負担額保険分").ToString) = 6, Mid(DS(0)("利用者負担額保険分").ToString, 2, 1), IIf(Len(DS(0)("利用者負担額保険分").ToString) = 5, Left(DS(0)("利用者負担額保険分").ToString, 1), ""))
                     .Cells(52 + (61 * (明細枚数 - 1)), 35) = IIf(Len(DS(0)("利用者負担額保険分").ToString) = 6, Mid(DS(0)("利用者負担額保険分").ToString, 3, 1), IIf(Len(DS(0)("利用者負担額保険分").ToString) = 5, Mid(DS(0)("利用者負担額保険分").ToString, 2, 1), IIf(Len(DS(0)("利用者負担額保険分").ToString) = 4, Left(DS(0)("利用者負担額保険分").ToString, 1), "")))
@@ -99,7 +99,7 @@ Partial Module 帳票様式第九複数公費3作成
             Next
             ' Same six-box layout at row 52, columns 55 to 80.
             For 明細枚数 = 1 To 3                                                                                                            '利用者負担額公費分
-                If Not IsDBNull(DS(0)("利用者負担額公費分").ToString) = True Then
+                If Not IsDBNull(DS(0)("利用者負担額公費分")) = True Then
                     .Cells(52 + (61 * (明細枚数 - 1)), 55) = IIf(Len(DS(0)("利用者負担額公費分").ToString) = 6, Left(DS(0)("利用者負担額公費分").ToString, 1), "")
                     .Cells(52 + (61 * (明細枚数 - 1)), 60) = IIf(Len(DS(0)("利用者負担額公費分").ToString) = 6, Mid(DS(0)("利用者負担額公費分").ToString, 2, 1), IIf(Len(DS(0)("利用者負担額公費分").ToString) = 5, Left(DS(0)("利用者負担額公費分").ToString, 1), ""))
                     .Cells(52 + (61 * (明細枚数 - 1)), 65) = IIf(Len(DS(0)("利用者負担額公費分").ToString) = 6, Mid(DS(0)("利用者負担額公費分").ToString, 3, 1), IIf(Len(DS(0)("利用者負担額公費分").ToString) = 5, Mid(DS(0)("利用者負担額公費分").ToString, 2, 1), IIf(Len(DS(0)("利用者負担額公費分").ToString) = 4, Left(DS(0)("利用者負担額公費分").ToString, 1), "")))
@@ -110,7 +110,7 @@ Partial Module 帳票様式第九複数公費3作成
             Next
             ' Row 52, columns 85 to 110, under the insurance treatment claim on row 51.
             For 明細枚数 = 1 To 3                                                                                                            '保険分特定治療利用者負担額
-                If Not IsDBNull(DS(0)("保険分特定治療利用者負担額").ToString) = True Then
+                If Not IsDBNull(DS(0)("保険分特定治療利用者負担額")) = True Then
                     .Cells(52 + (61 * (明細枚数 - 1)), 85) = IIf(Len(DS(0)("保険分特定治療利用者負担額").ToString) = 6, Left(DS(0)("保険分特定治療利用者負担額").ToString, 1), "")
                     .Cells(52 + (61 * (明細枚数 - 1)), 90) = IIf(Len(DS(0)("保険分特定治療利用者負担額").ToString) = 6, Mid(DS(0)("保険分特定治療利用者負担額").ToString, 2, 1), IIf(Len(DS(0)("保険分特定治療利用者負担額").ToString) = 5, Left(DS(0)("保険分特定治療利用者負担額").ToString, 1), ""))
                     .Cells(52 + (61 * (明細枚数 - 1)), 95) = IIf(Len(DS(0)("保険分特定治療利用者負担額").ToString) = 6, Mid(DS(0)("保険分特定治療利用者負担額").ToString, 3, 1), IIf(Len(DS(0)("保険分特定治療利用者負担額").ToString) = 5, Mid(DS(0)("保険分特定治療利用者負担額").ToString, 2, 1), IIf(Len(DS(0)("保険分特定治療利用者負担額").ToString) = 4, Left(DS(0)("保険分特定治療利用者負担額").ToString, 1), "")))
@@ -121,7 +121,7 @@ Partial Module 帳票様式第九複数公費3作成
             Next
             ' Row 52, columns 115 to 140.
             For 明細枚数 = 1 To 3                                                                                                            '公費分特定治療利用者負担額
-                If Not IsDBNull(DS(0)("公費分特定治療利用者負担額").ToString) = True Then
+                If Not IsDBNull(DS(0)("公費分特定治療利用者負担額")) = True Then
                     .Cells(52 + (61 * (明細枚数 - 1)), 115) = IIf(Len(DS(0)("公費分特定治療利用者負担額").ToString) = 6, Left(DS(0)("公費分特定治療利用者負担額").ToString, 1), "")
                     .Cells(52 + (61 * (明細枚数 - 1)), 120) = IIf(Len(DS(0)("公費分特定治療利用者負担額").ToString) = 6, Mid(DS(0)("公費分特定治療利用者負担額").ToString, 2, 1), IIf(Len(DS(0)("公費分特定治療利用者負担額").ToString) = 5, Left(DS(0)("公費分特定治療利用者負担額").ToString, 1), ""))
                     .Cells(52 + (61 * (明細枚数 - 1)), 125) = IIf(Len(DS(0)("公費分特定治療利用者負担額").ToString) = 6, Mid(DS(0)("公費分特定治療利用者負担額").ToString, 3, 1), IIf(Len(DS(0)("公費分特定治療利用者負担額").ToString) = 5, Mid(DS(0)("公費分特定治療利用者負担額").ToString, 2, 1), IIf(Len(DS(0)("公費分特定治療利用者負担額").ToString) = 4, Left(DS(0)("公費分特定治療利用者負担額").ToString, 1), "")))
@@ -135,7 +135,7 @@ Partial Module 帳票様式第九複数公費3作成
                 .Cells(29 + (61 * (y - 1)), 23) = IIf(IsDBNull(DS(0)("緊急時傷病名1").ToString), "", DS(0)("緊急時傷病名1").ToString)
                 .Cells(30 + (61 * (y - 1)), 23) = IIf(IsDBNull(DS(0)("緊急時傷病名2").ToString), "", DS(0)("緊急時傷病名2").ToString)
                 .Cells(31 + (61 * (y - 1)), 23) = IIf(IsDBNull(DS(0)("緊急時傷病名3").ToString), "", DS(0)("緊急時傷病名3").ToString)
-                If Not IsDBNull(DS(0)("緊急治療開始年月日1").ToString) = True Then
+                If Not IsDBNull(DS(0)("緊急治療開始年月日1")) = True Then
                     ' Characters 2–3, 5–6, the 8th and the last of the stored date go to box pairs
                     ' at columns 100/105, 115/120 and 130/135. Characters 1, 4 and 7 are never
                     ' written.
@@ -146,7 +146,7 @@ Partial Module 帳票様式第九複数公費3作成
                     .Cells(29 + (61 * (y - 1)), 130) = Mid(DS(0)("緊急治療開始年月日1").ToString, 8, 1)
                     .Cells(29 + (61 * (y - 1)), 135) = Right(DS(0)("緊急治療開始年月日1").ToString, 1)
                 End If
-                If Not IsDBNull(DS(0)("緊急治療開始年月日2").ToString) = True Then
+                If Not IsDBNull(DS(0)("緊急治療開始年月日2")) = True Then
                     .Cells(30 + (61 * (y - 1)), 100) = Mid(DS(0)("緊急治療開始年月日2").ToString, 2, 1)   '緊急治療開始年月日2
                     .Cells(30 + (61 * (y - 1)), 105) = Mid(DS(0)("緊急治療開始年月日2").ToString, 3, 1)
                     .Cells(30 + (61 * (y - 1)), 115) = Mid(DS(0)("緊急治療開始年月日2").ToString, 5, 1)
@@ -154,7 +154,7 @@ Partial Module 帳票様式第九複数公費3作成
                     .Cells(30 + (61 * (y - 1)), 130) = Mid(DS(0)("緊急治療開始年月日2").ToString, 8, 1)
                     .Cells(30 + (61 * (y - 1)), 135) = Right(DS(0)("緊急治療開始年月日2").ToString, 1)
                 End If
-                If Not IsDBNull(DS(0)("緊急治療開始年月日3").ToString) = True Then
+                If Not IsDBNull(DS(0)("緊急治療開始年月日3")) = True Then
                     .Cells(31 + (61 * (y - 1)), 100) = Mid(DS(0)("緊急治療開始年月日3").ToString, 2, 1)   '緊急治療開始年月日3
                     .Cells(31 + (61 * (y - 1)), 105) = Mid(DS(0)("緊急治療開始年月日3").ToString, 3, 1)
                     .Cells(31 + (61 * (y - 1)), 115) = Mid(DS(0)("緊急治療開始年月日3").ToString, 5, 1)
@@ -163,29 +163,29 @@ Partial Module 帳票様式第九複数公費3作成
                     .Cells(31 + (61 * (y - 1)), 135) = Right(DS(0)("緊急治療開始年月日3").ToString, 1)
                 End If
                 ' Written as one value, not split into boxes.
-                If Not IsDBNull(DS(0)("緊急時治療管理単位数計").ToString) = True Then .Cells(32 + (61 * (y - 1)), 36) = DS(0)("緊急時治療管理単位数計").ToString
-                If Not IsDBNull(DS(0)("緊急時治療管理単位数").ToString) = True Then .Cells(32 + (61 * (y - 1)), 54) = IIf(DS(0)("緊急時治療管理単位数").ToString = 0, "", DS(0)("緊急時治療管理単位数").ToString)
+                If Not IsDBNull(DS(0)("緊急時治療管理単位数計")) = True Then .Cells(32 + (61 * (y - 1)), 36) = DS(0)("緊急時治療管理単位数計").ToString
+                If Not IsDBNull(DS(0)("緊急時治療管理単位数")) = True Then .Cells(32 + (61 * (y - 1)), 54) = IIf(DS(0)("緊急時治療管理単位数").ToString = 0, "", DS(0)("緊急時治療管理単位数").ToString)
                 ' In a single-line If, every statement after the colon is also conditional. The
                 ' day is split into tens at column 72 and units at 76. A one-digit day leaves the
                 ' tens box blank, and zero blanks both.
-                If Not IsDBNull(DS(0)("緊急時治療管理日").ToString) = True Then .Cells(32 + (61 * (y - 1)), 72) = IIf(Len(DS(0)("緊急時治療管理日").ToString) = 2, Left(DS(0)("緊急時治療管理日").ToString, 1), "") : .Cells(32 + (61 * (y - 1)), 76) = IIf(DS(0)("緊急時治療管理日").ToString = 0, "", Right(DS(0)("緊急時治療管理日").ToString, 1))
-                If Not IsDBNull(DS(0)("リハビリテーション").ToString) = True Then .Cells(33 + (61 * (y - 1)), 36) = DS(0)("リハビリテーション").ToString
-                If Not IsDBNull(DS(0)("処置").ToString) = True Then .Cells(34 + (61 * (y - 1)), 36) = DS(0)("処置").ToString
-                If Not IsDBNull(DS(0)("手術").ToString) = True Then .Cells(35 + (61 * (y - 1)), 36) = DS(0)("手術").ToString
-                If Not IsDBNull(DS(0)("麻酔").ToString) = True Then .Cells(36 + (61 * (y - 1)), 36) = DS(0)("麻酔").ToString
-                If Not IsDBNull(DS(0)("放射線治療").ToString) = True Then .Cells(37 + (61 * (y - 1)), 36) = DS(0)("放射線治療").ToString
+                If Not IsDBNull(DS(0)("緊急時治療管理日")) = True Then .Cells(32 + (61 * (y - 1)), 72) = IIf(Len(DS(0)("緊急時治療管理日").ToString) = 2, Left(DS(0)("緊急時治療管理日").ToString, 1), "") : .Cells(32 + (61 * (y - 1)), 76) = IIf(DS(0)("緊急時治療管理日").ToString = 0, "", Right(DS(0)("緊急時治療管理日").ToString, 1))
+                If Not IsDBNull(DS(0)("リハビリテーション")) = True Then .Cells(33 + (61 * (y - 1)), 36) = DS(0)("リハビリテーション").ToString
+                If Not IsDBNull(DS(0)("処置")) = True Then .Cells(34 + (61 * (y - 1)), 36) = DS(0)("処置").ToString
+                If Not IsDBNull(DS(0)("手術")) = True Then .Cells(35 + (61 * (y - 1)), 36) = DS(0)("手術").ToString
+                If Not IsDBNull(DS(0)("麻酔")) = True Then .Cells(36 + (61 * (y - 1)), 36) = DS(0)("麻酔").ToString
+                If Not IsDBNull(DS(0)("放射線治療")) = True Then .Cells(37 + (61 * (y - 1)), 36) = DS(0)("放射線治療").ToString
                 ' 合計 only decides whether the row is written. The printed value is recomputed from
                 ' the five fields above, with Val turning empty text into 0. For 120, 30, 0, 0, 0
                 ' it prints 150.
-                If Not IsDBNull(DS(0)("合計").ToString) = True Then .Cells(38 + (61 * (y - 1)), 36) = IIf(IsDBNull(DS(0)("リハビリテーション").ToString), 0, Val(DS(0)("リハビリテーション").ToString)) + IIf(IsDBNull(DS(0)("処置").ToString), 0, Val(DS(0)("処置").ToString)) + IIf(IsDBNull(DS(0)("手術").ToString), 0, Val(DS(0)("手術").ToString)) + IIf(IsDBNull(DS(0)("麻酔").ToString), 0, Val(DS(0)("麻酔").ToString)) + IIf(IsDBNull(DS(0)("放射線治療").ToString), 0, Val(DS(0)("放射線治療").ToString))
+                If Not IsDBNull(DS(0)("合計")) = True Then .Cells(38 + (61 * (y - 1)), 36) = IIf(IsDBNull(DS(0)("リハビリテーション").ToString), 0, Val(DS(0)("リハビリテーション").ToString)) + IIf(IsDBNull(DS(0)("処置").ToString), 0, Val(DS(0)("処置").ToString)) + IIf(IsDBNull(DS(0)("手術").ToString), 0, Val(DS(0)("手術").ToString)) + IIf(IsDBNull(DS(0)("麻酔").ToString), 0, Val(DS(0)("麻酔").ToString)) + IIf(IsDBNull(DS(0)("放射線治療").ToString), 0, Val(DS(0)("放射線治療").ToString))
                 ' Unlike the day at column 76, the units box here has no zero check, so 0 days
                 ' prints "0"; the same holds for 通院日数 below.
-                If Not IsDBNull(DS(0)("往診日数").ToString) = True Then .Cells(39 + (61 * (y - 1)), 19) = IIf(Len(DS(0)("往診日数").ToString) = 2, Left(DS(0)("往診日数").ToString, 1), "") : .Cells(39 + (61 * (y - 1)), 23) = Right(DS(0)("往診日数").ToString, 1)
-                If Not IsDBNull(DS(0)("往診医療機関名").ToString) = True Then .Cells(39 + (61 * (y - 1)), 44) = DS(0)("往診医療機関名").ToString
-                If Not IsDBNull(DS(0)("通院日数").ToString) = True Then .Cells(39 + (61 * (y - 1)), 91) = IIf(Len(DS(0)("通院日数").ToString) = 2, Left(DS(0)("通院日数").ToString, 1), "") : .Cells(39 + (61 * (y - 1)), 95) = Right(DS(0)("通院日数").ToString, 1)
-                If Not IsDBNull(DS(0)("通院医療機関名").ToString) = True Then .Cells(39 + (61 * (y - 1)), 116) = DS(0)("通院医療機関名").ToString
+                If Not IsDBNull(DS(0)("往診日数")) = True Then .Cells(39 + (61 * (y - 1)), 19) = IIf(Len(DS(0)("往診日数").ToString) = 2, Left(DS(0)("往診日数").ToString, 1), "") : .Cells(39 + (61 * (y - 1)), 23) = Right(DS(0)("往診日数").ToString, 1)
+                If Not IsDBNull(DS(0)("往診医療機関名")) = True Then .Cells(39 + (61 * (y - 1)), 44) = DS(0)("往診医療機関名").ToString
+                If Not IsDBNull(DS(0)("通院日数")) = True Then .Cells(39 + (61 * (y - 1)), 91) = IIf(Len(DS(0)("通院日数").ToString) = 2, Left(DS(0)("通院日数").ToString, 1), "") : .Cells(39 + (61 * (y - 1)), 95) = Right(DS(0)("通院日数").ToString, 1)
+                If Not IsDBNull(DS(0)("通院医療機関名")) = True Then .Cells(39 + (61 * (y - 1)), 116) = DS(0)("通院医療機関名").ToString
                 ' 摘要 goes to row 34, column 54, beside 処置 in column 36.
-                If Not IsDBNull(DS(0)("摘要").ToString) = True Then .Cells(34 + (61 * (y - 1)), 54) = DS(0)("摘要").ToString
+                If Not IsDBNull(DS(0)("摘要")) = True Then .Cells(34 + (61 * (y - 1)), 54) = DS(0)("摘要").ToString
             Next
             For Cnt = 1 To 3                                                                                                            '傷病名
                 ' Row 43, column 16 is written again with 内容1 a few lines down, so this value does
@@ -302,7 +302,7 @@ Partial Module 帳票様式第九複数公費3作成
             ' Row 45 holds the unit totals: five boxes at columns 68 to 84, where zero blanks only
             ' the last box.
             For Cnt = 1 To 3                                                                                                            '単位数
-                If Not IsDBNull(DS(0)("保険分単位数合計").ToString) = True Then
+                If Not IsDBNull(DS(0)("保険分単位数合計")) = True Then
                     .Cells(45 + (61 * (Cnt - 1)), 68) = IIf(Len(DS(0)("保険分単位数合計").ToString) = 5, Left(DS(0)("保険分単位数合計").ToString, 1), "")
                     .Cells(45 + (61 * (Cnt - 1)), 72) = IIf(Len(DS(0)("保険分単位数合計").ToString) = 5, Mid(DS(0)("保険分単位数合計").ToString, 2, 1), IIf(Len(DS(0)("保険分単位数合計").ToString) = 4, Left(DS(0)("保険分単位数合計").ToString, 1), ""))
                     .Cells(45 + (61 * (Cnt - 1)), 76) = IIf(Len(DS(0)("保険分単位数合計").ToString) = 5, Mid(DS(0)("保険分単位数合計").ToString, 3, 1), IIf(Len(DS(0)("保険分単位数合計").ToString) = 4, Mid(DS(0)("保険分単位数合計").ToString, 2, 1), IIf(Len(DS(0)("保険分単位数合計").ToString) = 3, Left(DS(0)("保険分単位数合計").ToString, 1), "")))

@@ -71,7 +71,7 @@ Partial Module 帳票様式第十複数公費2作成
                 '保険の部
 
 
-                If Not IsDBNull(dt1(0)("保険分1").ToString) Then
+                If Not IsDBNull(dt1(0)("保険分1")) Then
                     ' Each amount is split over six boxes, 3 columns apart, from 88 to 103. The
                     ' nested IIf picks which character goes in each box from the string's length,
                     ' so shorter numbers are padded on the left with empty boxes. For example,
@@ -91,7 +91,7 @@ Partial Module 帳票様式第十複数公費2作成
                     .Cells(50 + 58 * (i - 1), 103) = IIf(dt1(0)("保険分1").ToString = 0, "", Right(dt1(0)("保険分1").ToString, 1))
 
                 End If
-                If Not IsDBNull(dt1(0)("保険分2").ToString) Then
+                If Not IsDBNull(dt1(0)("保険分2")) Then
                     .Cells(51 + 58 * (i - 1), 88) = IIf(Len(dt1(0)("保険分2").ToString) = 6, Left(dt1(0)("保険分2").ToString, 1), "")
                     .Cells(51 + 58 * (i - 1), 91) = IIf(Len(dt1(0)("保険分2").ToString) = 6, Mid(dt1(0)("保険分2").ToString, 2, 1), IIf(Len(dt1(0)("保険分2").ToString) = 5, Left(dt1(0)("保険分2").ToString, 1), ""))
                     .Cells(51 + 58 * (i - 1), 94) = IIf(Len(dt1(0)("保険分2").ToString) = 6, Mid(dt1(0)("保険分2").ToString, 3, 1), IIf(Len(dt1(0)("保険分2").ToString) = 5, Mid(dt1(0)("保険分2").ToString, 2, 1), IIf(Len(dt1(0)("保険分2").ToString) = 4, Left(dt1(0)("保険分2").ToString, 1), "")))
@@ -100,7 +100,7 @@ Partial Module 帳票様式第十複数公費2作成
                     .Cells(51 + 58 * (i - 1), 103) = IIf(dt1(0)("保険分2").ToString = 0, "", Right(dt1(0)("保険分2").ToString, 1))
 
                 End If
-                If Not IsDBNull(dt1(0)("保険分3").ToString) Then
+                If Not IsDBNull(dt1(0)("保険分3")) Then
                     .Cells(52 + 58 * (i - 1), 88) = IIf(Len(dt1(0)("保険分3").ToString) = 6, Left(dt1(0)("保険分3").ToString, 1), "")
                     .Cells(52 + 58 * (i - 1), 91) = IIf(Len(dt1(0)("保険分3").ToString) = 6, Mid(dt1(0)("保険分3").ToString, 2, 1), IIf(Len(dt1(0)("保険分3").ToString) = 5, Left(dt1(0)("保険分3").ToString, 1), ""))
                     .Cells(52 + 58 * (i - 1), 94) = IIf(Len(dt1(0)("保険分3").ToString) = 6, Mid(dt1(0)("保険分3").ToString, 3, 1), IIf(Len(dt1(0)("保険分3").ToString) = 5, Mid(dt1(0)("保険分3").ToString, 2, 1), IIf(Len(dt1(0)("保険分3").ToString) = 4, Left(dt1(0)("保険分3").ToString, 1), "")))
@@ -109,7 +109,7 @@ Partial Module 帳票様式第十複数公費2作成
                     .Cells(52 + 58 * (i - 1), 103) = IIf(dt1(0)("保険分3").ToString = 0, "", Right(dt1(0)("保険分3").ToString, 1))
 
                 End If
-                If Not IsDBNull(dt1(0)("保険分4").ToString) Then
+                If Not IsDBNull(dt1(0)("保険分4")) Then
 
                     .Cells(53 + 58 * (i - 1), 88) = IIf(Len(dt1(0)("保険分4").ToString) = 6, Left(dt1(0)("保険分4").ToString, 1), "")
                     .Cells(53 + 58 * (i - 1), 91) = IIf(Len(dt1(0)("保険分4").ToString) = 6, Mid(dt1(0)("保険分4").ToString, 2, 1), IIf(Len(dt1(0)("保険分4").ToString) = 5, Left(dt1(0)("保険分4").ToString, 1), ""))
@@ -120,11 +120,11 @@ Partial Module 帳票様式第十複数公費2作成
 
                 End If
                 '整数
-                If Left(dt1(0)("保険分1").ToString, 1) = 0 Then
+                If Left(dt1(0)("保険分1").ToString, 1) = "0" Then
                     ' This runs after the digit writes above and overrides them. When an amount
                     ' starts with "0", all six boxes of that line are cleared, so a zero amount
-                    ' shows as a blank line. The first character is compared as a number, so only
-                    ' a leading "0" triggers it.
+                    ' shows as a blank line. The first character is compared as text, so a null
+                    ' amount, whose text is empty, leaves the line as it is.
                     .Cells(50 + 58 * (i - 1), 88) = ""
                     .Cells(50 + 58 * (i - 1), 91) = ""
                     .Cells(50 + 58 * (i - 1), 94) = ""
@@ -132,7 +132,7 @@ Partial Module 帳票様式第十複数公費2作成
                     .Cells(50 + 58 * (i - 1), 100) = ""
                     .Cells(50 + 58 * (i - 1), 103) = ""
                 End If
-                If Left(dt1(0)("保険分2").ToString, 1) = 0 Then
+                If Left(dt1(0)("保険分2").ToString, 1) = "0" Then
                     .Cells(51 + 58 * (i - 1), 88) = ""
                     .Cells(51 + 58 * (i - 1), 91) = ""
                     .Cells(51 + 58 * (i - 1), 94) = ""
@@ -140,7 +140,7 @@ Partial Module 帳票様式第十複数公費2作成
                     .Cells(51 + 58 * (i - 1), 100) = ""
                     .Cells(51 + 58 * (i - 1), 103) = ""
                 End If
-                If Left(dt1(0)("保険分3").ToString, 1) = 0 Then
+                If Left(dt1(0)("保険分3").ToString, 1) = "0" Then
                     .Cells(52 + 58 * (i - 1), 88) = ""
                     .Cells(52 + 58 * (i - 1), 91) = ""
                     .Cells(52 + 58 * (i - 1), 94) = ""
@@ -148,7 +148,7 @@ Partial Module 帳票様式第十複数公費2作成
                     .Cells(52 + 58 * (i - 1), 100) = ""
                     .Cells(52 + 58 * (i - 1), 103) = ""
                 End If
-                If Left(dt1(0)("保険分4").ToString, 1) = 0 Then
+                If Left(dt1(0)("保険分4").ToString, 1) = "0" Then
                     .Cells(53 + 58 * (i - 1), 88) = ""
                     .Cells(53 + 58 * (i - 1), 91) = ""
                     .Cells(53 + 58 * (i - 1), 94) = ""
@@ -160,7 +160,7 @@ Partial Module 帳票様式第十複数公費2作成
                 '公費の部
 
 
-                If Not IsDBNull(dt1(0)("公費日数1").ToString) Then
+                If Not IsDBNull(dt1(0)("公費日数1")) Then
 
                     ' Days use only two boxes, 106 for tens and 109 for units. For example, "12"
                     ' gives 1 and 2, and "5" leaves 106 empty and puts 5 in 109. Unlike the
@@ -169,20 +169,20 @@ Partial Module 帳票様式第十複数公費2作成
                     .Cells(50 + 58 * (i - 1), 109) = IIf(dt1(0)("公費日数1").ToString = 0, "", Right(dt1(0)("公費日数1").ToString, 1))
 
                 End If
-                If Not IsDBNull(dt1(0)("公費日数2").ToString) Then
+                If Not IsDBNull(dt1(0)("公費日数2")) Then
 
                     .Cells(51 + 58 * (i - 1), 106) = IIf(Len(dt1(0)("公費日数2").ToString) = 2, Left(dt1(0)("公費日数2").ToString, 1), "")
                     .Cells(51 + 58 * (i - 1), 109) = IIf(dt1(0)("公費日数2").ToString = 0, "", Right(dt1(0)("公費日数2").ToString, 1))
 
                 End If
-                If Not IsDBNull(dt1(0)("公費日数3").ToString) Then
+                If Not IsDBNull(dt1(0)("公費日数3")) Then
 
                     .Cells(52 + 58 * (i - 1), 106) = IIf(Len(dt1(0)("公費日数3").ToString) = 2, Left(dt1(0)("公費日数3").ToString, 1), "")
                     .Cells(52 + 58 * (i - 1), 109) = IIf(dt1(0)("公費日数3").ToString = 0, "", Right(dt1(0)("公費日数3").ToString, 1))
 
                 End If
 
-                If Not IsDBNull(dt1(0)("公費日数4").ToString) Then
+                If Not IsDBNull(dt1(0)("公費日数4")) Then
                     .Cells(53 + 58 * (i - 1), 106) = IIf(Len(dt1(0)("公費日数4").ToString) = 2, Left(dt1(0)("公費日数4").ToString, 1), "")
                     .Cells(53 + 58 * (i - 1), 109) = IIf(dt1(0)("公費日数4").ToString = 0, "", Right(dt1(0)("公費日数4").ToString, 1))
 
@@ -190,7 +190,7 @@ Partial Module 帳票様式第十複数公費2作成
 
                 '公費の部
 
-                If Not IsDBNull(dt1(0)("公費分1").ToString) Then
+                If Not IsDBNull(dt1(0)("公費分1")) Then
                     ' Public funding amounts use the same six-box layout as insurance, at columns
                     ' 112 to 127 on the same four detail rows.
                     .Cells(50 + 58 * (i - 1), 112) = IIf(Len(dt1(0)("公費分1").ToString) = 6, Left(dt1(0)("公費分1").ToString, 1), "")
@@ -202,7 +202,7 @@ Partial Module 帳票様式第十複数公費2作成
 
 
                 End If
-                If Not IsDBNull(dt1(0)("公費分2").ToString) Then
+                If Not IsDBNull(dt1(0)("公費分2")) Then
                     .Cells(51 + 58 * (i - 1), 112) = IIf(Len(dt1(0)("公費分2").ToString) = 6, Left(dt1(0)("公費分2").ToString, 1), "")
                     .Cells(51 + 58 * (i - 1), 115) = IIf(Len(dt1(0)("公費分2").ToString) = 6, Mid(dt1(0)("公費分2").ToString, 2, 1), IIf(Len(dt1(0)("公費分2").ToString) = 5, Left(dt1(0)("公費分2").ToString, 1), ""))
                     .Cells(51 + 58 * (i - 1), 118) = IIf(Len(dt1(0)("公費分2").ToString) = 6, Mid(dt1(0)("公費分2").ToString, 3, 1), IIf(Len(dt1(0)("公費分2").ToString) = 5, Mid(dt1(0)("公費分2").ToString, 2, 1), IIf(Len(dt1(0)("公費分2").ToString) = 4, Left(dt1(0)("公費分2").ToString, 1), "")))
@@ -212,7 +212,7 @@ Partial Module 帳票様式第十複数公費2作成
 
 
                 End If
-                If Not IsDBNull(dt1(0)("公費分3").ToString) Then
+                If Not IsDBNull(dt1(0)("公費分3")) Then
                     .Cells(52 + 58 * (i - 1), 112) = IIf(Len(dt1(0)("公費分3").ToString) = 6, Left(dt1(0)("公費分3").ToString, 1), "")
                     .Cells(52 + 58 * (i - 1), 115) = IIf(Len(dt1(0)("公費分3").ToString) = 6, Mid(dt1(0)("公費分3").ToString, 2, 1), IIf(Len(dt1(0)("公費分3").ToString) = 5, Left(dt1(0)("公費分3").ToString, 1), ""))
                     .Cells(52 + 58 * (i - 1), 118) = IIf(Len(dt1(0)("公費分3").ToString) = 6, Mid(dt1(0)("公費分3").ToString, 3, 1), IIf(Len(dt1(0)("公費分3").ToString) = 5, Mid(dt1(0)("公費分3").ToString, 2, 1), IIf(Len(dt1(0)("公費分3").ToString) = 4, Left(dt1(0)("公費分3").ToString, 1), "")))
@@ -222,7 +222,7 @@ Partial Module 帳票様式第十複数公費2作成
 
 
                 End If
-                If Not IsDBNull(dt1(0)("公費分4").ToString) Then
+                If Not IsDBNull(dt1(0)("公費分4")) Then
                     .Cells(53 + 58 * (i - 1), 112) = IIf(Len(dt1(0)("公費分4").ToString) = 6, Left(dt1(0)("公費分4").ToString, 1), "")
                     .Cells(53 + 58 * (i - 1), 115) = IIf(Len(dt1(0)("公費分4").ToString) = 6, Mid(dt1(0)("公費分4").ToString, 2, 1), IIf(Len(dt1(0)("公費分4").ToString) = 5, Left(dt1(0)("公費分4").ToString, 1), ""))
                     .Cells(53 + 58 * (i - 1), 118) = IIf(Len(dt1(0)("公費分4").ToString) = 6, Mid(dt1(0)("公費分4").ToString, 3, 1), IIf(Len(dt1(0)("公費分4").ToString) = 5, Mid(dt1(0)("公費分4").ToString, 2, 1), IIf(Len(dt1(0)("公費分4").ToString) = 4, Left(dt1(0)("公費分4").ToString, 1), "")))
@@ -235,7 +235,7 @@ Partial Module 帳票様式第十複数公費2作成
                 '利用者負担の部
 
 
-                If Not IsDBNull(dt1(0)("利用者負担額1").ToString) Then
+                If Not IsDBNull(dt1(0)("利用者負担額1")) Then
                     ' Co-payments have only five boxes, at columns 130 to 142, so they cover
                     ' values up to five digits. A six-digit value matches no length here, and only
                     ' its last digit is written.
@@ -246,7 +246,7 @@ Partial Module 帳票様式第十複数公費2作成
                     .Cells(50 + 58 * (i - 1), 142) = IIf(dt1(0)("利用者負担額1").ToString = 0, "", Right(dt1(0)("利用者負担額1").ToString, 1))
 
                 End If
-                If Not IsDBNull(dt1(0)("利用者負担額2").ToString) Then
+                If Not IsDBNull(dt1(0)("利用者負担額2")) Then
                     .Cells(51 + 58 * (i - 1), 130) = IIf(Len(dt1(0)("利用者負担額2").ToString) = 5, Left(dt1(0)("利用者負担額2").ToString, 1), "")
                     .Cells(51 + 58 * (i - 1), 133) = IIf(Len(dt1(0)("利用者負担額2").ToString) = 5, Mid(dt1(0)("利用者負担額2").ToString, 2, 1), IIf(Len(dt1(0)("利用者負担額2").ToString) = 4, Left(dt1(0)("利用者負担額2").ToString, 1), ""))
                     .Cells(51 + 58 * (i - 1), 136) = IIf(Len(dt1(0)("利用者負担額2").ToString) = 5, Mid(dt1(0)("利用者負担額2").ToString, 3, 1), IIf(Len(dt1(0)("利用者負担額2").ToString) = 4, Mid(dt1(0)("利用者負担額2").ToString, 2, 1), IIf(Len(dt1(0)("利用者負担額2").ToString) = 3, Left(dt1(0)("利用者負担額2").ToString, 1), "")))
@@ -254,7 +254,7 @@ Partial Module 帳票様式第十複数公費2作成
                     .Cells(51 + 58 * (i - 1), 142) = IIf(dt1(0)("利用者負担額2").ToString = 0, "", Right(dt1(0)("利用者負担額2").ToString, 1))
 
                 End If
-                If Not IsDBNull(dt1(0)("利用者負担額3").ToString) Then
+                If Not IsDBNull(dt1(0)("利用者負担額3")) Then
                     .Cells(52 + 58 * (i - 1), 130) = IIf(Len(dt1(0)("利用者負担額3").ToString) = 5, Left(dt1(0)("利用者負担額3").ToString, 1), "")
                     .Cells(52 + 58 * (i - 1), 133) = IIf(Len(dt1(0)("利用者負担額3").ToString) = 5, Mid(dt1(0)("利用者負担額3").ToString, 2, 1), IIf(Len(dt1(0)("利用者負担額3").ToString) = 4, Left(dt1(0)("利用者負担額3").ToString, 1), ""))
                     .Cells(52 + 58 * (i - 1), 136) = IIf(Len(dt1(0)("利用者負担額3").ToString) = 5, Mid(dt1(0)("利用者負担額3").ToString, 3, 1), IIf(Len(dt1(0)("利用者負担額3").ToString) = 4, Mid(dt1(0)("利用者負担額3").ToString, 2, 1), IIf(Len(dt1(0)("利用者負担額3").ToString) = 3, Left(dt1(0)("利用者負担額3").ToString, 1), "")))
@@ -262,7 +262,7 @@ Partial Module 帳票様式第十複数公費2作成
                     .Cells(52 + 58 * (i - 1), 142) = IIf(dt1(0)("利用者負担額3").ToString = 0, "", Right(dt1(0)("利用者負担額3").ToString, 1))
 
                 End If
-                If Not IsDBNull(dt1(0)("利用者負担額4").ToString) Then
+                If Not IsDBNull(dt1(0)("利用者負担額4")) Then
                     .Cells(53 + 58 * (i - 1), 130) = IIf(Len(dt1(0)("利用者負担額4").ToString) = 5, Left(dt1(0)("利用者負担額4").ToString, 1), "")
                     .Cells(53 + 58 * (i - 1), 133) = IIf(Len(dt1(0)("利用者負担額4").ToString) = 5, Mid(dt1(0)("利用者負担額4").ToString, 2, 1), IIf(Len(dt1(0)("利用者負担額4").ToString) = 4, Left(dt1(0)("利用者負担額4").ToString, 1), ""))
                     .Cells(53 + 58 * (i - 1), 136) = IIf(Len(dt1(0)("利用者負担額4").ToString) = 5, Mid(dt1(0)("利用者負担額4").ToString, 3, 1), IIf(Len(dt1(0)("利用者負担額4").ToString) = 4, Mid(dt1(0)("利用者負担額4").ToString, 2, 1), IIf(Len(dt1(0)("利用者負担額4").ToString) = 3, Left(dt1(0)("利用者負担額4").ToString, 1), "")))
@@ -271,7 +271,7 @@ Partial Module 帳票様式第十複数公費2作成
 
                 End If
 
-                If Not IsDBNull(dt1(0)("費用額合計").ToString) Then
+                If Not IsDBNull(dt1(0)("費用額合計")) Then
                     ' The total cost goes into row 54 of each copy. Its six boxes sit further
                     ' left, at columns 70 to 85, with the same right alignment.
                     .Cells(54 + 58 * (i - 1), 70) = IIf(Len(dt1(0)("費用額合計").ToString) = 6, Left(dt1(0)("費用額合計").ToString, 1), "")
@@ -283,7 +283,7 @@ Partial Module 帳票様式第十複数公費2作成
 
                 End If
 
-                If Not IsDBNull(dt1(0)("公費分合計").ToString) Then
+                If Not IsDBNull(dt1(0)("公費分合計")) Then
                     ' The public funding total shares columns 112 to 127 with the detail lines
                     ' above it, one row below the last detail line.
                     .Cells(54 + 58 * (i - 1), 112) = IIf(Len(dt1(0)("公費分合計").ToString) = 6, Left(dt1(0)("公費分合計").ToString, 1), "")
@@ -297,7 +297,7 @@ Partial Module 帳票様式第十複数公費2作成
                 '利用者負担の部
 
 
-                If Not IsDBNull(dt1(0)("利用者負担額合計").ToString) Then
+                If Not IsDBNull(dt1(0)("利用者負担額合計")) Then
                     ' The co-payment total uses the same five-box layout as the detail
                     ' co-payments, on the totals row.
                     .Cells(54 + 58 * (i - 1), 130) = IIf(Len(dt1(0)("利用者負担額合計").ToString) = 5, Left(dt1(0)("利用者負担額合計").ToString, 1), "")
@@ -308,7 +308,7 @@ Partial Module 帳票様式第十複数公費2作成
 
                 End If
 
-                If Not IsDBNull(dt1(0)("保険分請求額").ToString) Then
+                If Not IsDBNull(dt1(0)("保険分請求額")) Then
                     .Cells(55 + 58 * (i - 1), 88) = IIf(Len(dt1(0)("保険分請求額").ToString) = 6, Left(dt1(0)("保険分請求額").ToString, 1), "")
                     .Cells(55 + 58 * (i - 1), 91) = IIf(Len(dt1(0)("保険分請求額").ToString) = 6, Mid(dt1(0)("保険分請求額").ToString, 2, 1), IIf(Len(dt1(0)("保険分請求額").ToString) = 5, Left(dt1(0)("保険分請求額").ToString, 1), ""))
                     .Cells(55 + 58 * (i - 1), 94) = IIf(Len(dt1(0)("保険分請求額").ToString) = 6, Mid(dt1(0)("保険分請求額").ToString, 3, 1), IIf(Len(dt1(0)("保険分請求額").ToString) = 5, Mid(dt1(0)("保険分請求額").ToString, 2, 1), IIf(Len(dt1(0)("保険分請求額").ToString) = 4, Left(dt1(0)("保険分請求額").ToString, 1), "")))
@@ -320,7 +320,7 @@ Partial Module 帳票様式第十複数公費2作成
                 '公費の部
 
 
-                If Not IsDBNull(dt1(0)("公費分請求額").ToString) Then
+                If Not IsDBNull(dt1(0)("公費分請求額")) Then
                     ' This uses the same row 55 as the insurance claim amount, in the public
                     ' funding columns 112 to 127.
                     .Cells(55 + 58 * (i - 1), 112) = IIf(Len(dt1(0)("公費分請求額").ToString) = 6, Left(dt1(0)("公費分請求額").ToString, 1), "")
@@ -336,7 +336,7 @@ Partial Module 帳票様式第十複数公費2作成
                 '公費の部
 
 
-                If Not IsDBNull(dt1(0)("公費分本人負担月額").ToString) Then
+                If Not IsDBNull(dt1(0)("公費分本人負担月額")) Then
                     ' The monthly personal share sits on row 56 in the five co-payment boxes.
                     .Cells(56 + 58 * (i - 1), 130) = IIf(Len(dt1(0)("公費分本人負担月額").ToString) = 5, Left(dt1(0)("公費分本人負担月額").ToString, 1), "")
                     .Cells(56 + 58 * (i - 1), 133) = IIf(Len(dt1(0)("公費分本人負担月額").ToString) = 5, Mid(dt1(0)("公費分本人負担月額").ToString, 2, 1), IIf(Len(dt1(0)("公費分本人負担月額").ToString) = 4, Left(dt1(0)("公費分本人負担月額").ToString, 1), ""))

@@ -195,7 +195,7 @@ Public Class 明細書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("明細四郎", "明細公費", "明細居宅", "明細老健", "明細三公", "明細訪介", "明細訪看", "明細短生", "明細短病", "明細病三", "明細療養", "明細療公", "明細特養", "明細特公", "明細老公", "明細GH", "明細特定",
-                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二", "明細四公", "明細四二公", "明細予看", "明細三二公", "明細七三", "明細予二", "明細五二", "明細予支", "明細四三公", "明細四二三公", "a明細訪三", "a明細短公", "c療養特定", "c福祉特定", "c五二特定", "c老公特定", "a明細予三")
+                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二", "明細四公", "明細四二公", "明細予看", "明細三二公", "明細七三", "明細予二", "明細五二", "明細予支", "明細四三公", "明細四二三公", "a明細訪三", "a明細短公", "c療養特定", "c福祉特定", "c五二特定", "c老公特定", "a明細予三", "明細老三")
     End Sub
 
     Private Shared Sub 明細書を作る()
@@ -559,6 +559,36 @@ Public Class 明細書Tests
             End Sub)
     End Sub
 
+    ''' <summary>Empties one column of the recipient's 様式 row, as a row the 保存 left unfilled has it.</summary>
+    Private Shared Sub 欄を空にする(ByVal 様式 As String, ByVal 欄 As String)
+        Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+        Dim cn = g.様式第十TableAdapter.Connection
+        Dim cmd = cn.CreateCommand()
+        cmd.CommandText = "UPDATE " & 様式 & " SET " & 欄 & " = NULL WHERE 整理番号 = ?"
+        cmd.Parameters.AddWithValue("?", Val(g.txt整理番号.Text))
+        cn.Open()
+        cmd.ExecuteNonQuery()
+        cn.Close()
+    End Sub
+
+    <Fact>
+    Public Sub 公費二つの介護老人療養施設は保険分の空いた行があっても明細書を作る()
+        Run(Sub()
+                利用者を登録("明細療公", "介護", "介護老人療養施設", 2)
+                サービスを入力("531111", 7)
+                特定入所者を入力()
+                明細書を作る()
+                ' 保険分1 (line 1 of 特定入所者介護サービス費) left empty: that line stays blank, the rest is written
+                欄を空にする("様式第十", "保険分1")
+                帳票様式第十複数公費2作成.様式第十3()
+                Dim ws = 帳票を開く(帳票ファイル("施設サービス介護給付費明細書（様式第十複数公費）", "明細療公"))
+                ' the 保険分請求額, (1380 − 390) × 10, on both copies
+                For Each 行 In {55, 113}
+                    Assert.Equal("9900", 枠(ws, "CJ" & 行, "CM" & 行, "CP" & 行, "CS" & 行, "CV" & 行, "CY" & 行))
+                Next
+            End Sub)
+    End Sub
+
     ''' <summary>利用者登録's 負担限度 screen: one 特定入所者 line at 1380 yen a day, 390 the limit, 10 days.</summary>
     Private Shared Sub 特定入所者を入力()
         Dim r = Global.VALLATO.My.MyProject.Forms.利用者登録
@@ -682,6 +712,21 @@ Public Class 明細書Tests
                 g.様式第九TableAdapter.Fill(g.介護給付費請求業務_H27FYTrialDataSet.様式第九)
                 Assert.Equal("0", g.介護給付費請求業務_H27FYTrialDataSet.様式第九(0)("公費分特定治療請求額").ToString)
                 Assert.Equal("100", g.介護給付費請求業務_H27FYTrialDataSet.様式第九(0)("公費分特定治療給付率").ToString)
+            End Sub)
+    End Sub
+    <Fact>
+    Public Sub 公費三つの介護老人保健施設は保険分特定治療請求額が空いていても明細書を作る()
+        Run(Sub()
+                利用者を登録("明細老三", "介護", "介護老人保健施設", 3)
+                サービスを入力("521111", 8)
+                明細書を作る()
+                欄を空にする("様式第九", "保険分特定治療請求額")
+                帳票様式第九複数公費3作成.様式第九2()
+                Dim ws = 帳票を開く(帳票ファイル("施設サービス介護給付費明細書（様式第九複数公費1）", "明細老三"))
+                ' the rest still written: the 利用者負担額保険分, 10 % of Int(5560 × 10.90), on all three pages
+                For Each 行 In {52, 113, 174}
+                    Assert.Equal("6061", 枠(ws, "Y" & 行, "AD" & 行, "AI" & 行, "AN" & 行, "AS" & 行, "AX" & 行))
+                Next
             End Sub)
     End Sub
     <Fact>
