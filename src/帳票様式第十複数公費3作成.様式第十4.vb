@@ -647,27 +647,27 @@ Partial Module 帳票様式第十複数公費3作成
                     .Cells(139 + ct + (58 * (cd - 1)), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(ct).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(ct).Cells(10).Value)
                 Next
 
-                ' Totals row per page is 31 + 58 × (ct − 1): ct = 1 gives row 31, ct = 2 gives row
-                ' 89, ct = 3 gives row 147. dt needs at least one matching row, because only its
-                ' first row is read. サービス単位数合計 is right-aligned into six boxes, columns 71 to 86.
+                ' Row 147 is the totals row of the third page, whose lines this block writes from
+                ' row 139. dt needs at least one matching row, because only its first row is read.
+                ' サービス単位数合計 is right-aligned into six boxes, columns 71 to 86.
                 ' For "12345", 71 stays empty, then 74 to 86 get 1, 2, 3, 4 and 5.
-                .Cells(31 + (58 * (ct - 1)), 71) = IIf(Len(dt(0)("サービス単位数合計").ToString) = 6, Microsoft.VisualBasic.Left(dt(0)("サービス単位数合計").ToString, 1), "")
-                .Cells(31 + (58 * (ct - 1)), 74) = IIf(Len(dt(0)("サービス単位数合計").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("サービス単位数合計").ToString, 2, 1), IIf(Len(dt(0)("サービス単位数合計").ToString) = 5, Microsoft.VisualBasic.Left(dt(0)("サービス単位数合計").ToString, 1), ""))
-                .Cells(31 + (58 * (ct - 1)), 77) = IIf(Len(dt(0)("サービス単位数合計").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("サービス単位数合計").ToString, 3, 1), IIf(Len(dt(0)("サービス単位数合計").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("サービス単位数合計").ToString, 2, 1), IIf(Len(dt(0)("サービス単位数合計").ToString) = 4, Microsoft.VisualBasic.Left(dt(0)("サービス単位数合計").ToString, 1), "")))
-                .Cells(31 + (58 * (ct - 1)), 80) = IIf(Len(dt(0)("サービス単位数合計").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("サービス単位数合計").ToString, 4, 1), IIf(Len(dt(0)("サービス単位数合計").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("サービス単位数合計").ToString, 3, 1), IIf(Len(dt(0)("サービス単位数合計").ToString) = 4, Microsoft.VisualBasic.Mid(dt(0)("サービス単位数合計").ToString, 2, 1), IIf(Len(dt(0)("サービス単位数合計").ToString) = 3, Microsoft.VisualBasic.Left(dt(0)("サービス単位数合計").ToString, 1), ""))))
-                .Cells(31 + (58 * (ct - 1)), 83) = IIf(Len(dt(0)("サービス単位数合計").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("サービス単位数合計").ToString, 5, 1), IIf(Len(dt(0)("サービス単位数合計").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("サービス単位数合計").ToString, 4, 1), IIf(Len(dt(0)("サービス単位数合計").ToString) = 4, Microsoft.VisualBasic.Mid(dt(0)("サービス単位数合計").ToString, 3, 1), IIf(Len(dt(0)("サービス単位数合計").ToString) = 3, Microsoft.VisualBasic.Mid(dt(0)("サービス単位数合計").ToString, 2, 1), IIf(Len(dt(0)("サービス単位数合計").ToString) = 2, Microsoft.VisualBasic.Left(dt(0)("サービス単位数合計").ToString, 1), "")))))
-                .Cells(31 + (58 * (ct - 1)), 86) = Microsoft.VisualBasic.Right(dt(0)("サービス単位数合計").ToString, 1)
+                .Cells(147, 71) = IIf(Len(dt(0)("サービス単位数合計").ToString) = 6, Microsoft.VisualBasic.Left(dt(0)("サービス単位数合計").ToString, 1), "")
+                .Cells(147, 74) = IIf(Len(dt(0)("サービス単位数合計").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("サービス単位数合計").ToString, 2, 1), IIf(Len(dt(0)("サービス単位数合計").ToString) = 5, Microsoft.VisualBasic.Left(dt(0)("サービス単位数合計").ToString, 1), ""))
+                .Cells(147, 77) = IIf(Len(dt(0)("サービス単位数合計").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("サービス単位数合計").ToString, 3, 1), IIf(Len(dt(0)("サービス単位数合計").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("サービス単位数合計").ToString, 2, 1), IIf(Len(dt(0)("サービス単位数合計").ToString) = 4, Microsoft.VisualBasic.Left(dt(0)("サービス単位数合計").ToString, 1), "")))
+                .Cells(147, 80) = IIf(Len(dt(0)("サービス単位数合計").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("サービス単位数合計").ToString, 4, 1), IIf(Len(dt(0)("サービス単位数合計").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("サービス単位数合計").ToString, 3, 1), IIf(Len(dt(0)("サービス単位数合計").ToString) = 4, Microsoft.VisualBasic.Mid(dt(0)("サービス単位数合計").ToString, 2, 1), IIf(Len(dt(0)("サービス単位数合計").ToString) = 3, Microsoft.VisualBasic.Left(dt(0)("サービス単位数合計").ToString, 1), ""))))
+                .Cells(147, 83) = IIf(Len(dt(0)("サービス単位数合計").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("サービス単位数合計").ToString, 5, 1), IIf(Len(dt(0)("サービス単位数合計").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("サービス単位数合計").ToString, 4, 1), IIf(Len(dt(0)("サービス単位数合計").ToString) = 4, Microsoft.VisualBasic.Mid(dt(0)("サービス単位数合計").ToString, 3, 1), IIf(Len(dt(0)("サービス単位数合計").ToString) = 3, Microsoft.VisualBasic.Mid(dt(0)("サービス単位数合計").ToString, 2, 1), IIf(Len(dt(0)("サービス単位数合計").ToString) = 2, Microsoft.VisualBasic.Left(dt(0)("サービス単位数合計").ToString, 1), "")))))
+                .Cells(147, 86) = Microsoft.VisualBasic.Right(dt(0)("サービス単位数合計").ToString, 1)
 
 
                 ' 公費対象単位数合計 is right-aligned into five boxes, columns 95 to 107. For "345", 95 and
                 ' 98 stay empty, then 101, 104 and 107 get 3, 4 and 5.
-                .Cells(31 + (58 * (ct - 1)), 95) = IIf(Len(dt(0)("公費対象単位数合計").ToString) = 5, Microsoft.VisualBasic.Left(dt(0)("公費対象単位数合計").ToString, 1), "")
-                .Cells(31 + (58 * (ct - 1)), 98) = IIf(Len(dt(0)("公費対象単位数合計").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("公費対象単位数合計").ToString, 2, 1), IIf(Len(dt(0)("公費対象単位数合計").ToString) = 4, Microsoft.VisualBasic.Left(dt(0)("公費対象単位数合計").ToString, 1), ""))
-                .Cells(31 + (58 * (ct - 1)), 101) = IIf(Len(dt(0)("公費対象単位数合計").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("公費対象単位数合計").ToString, 3, 1), IIf(Len(dt(0)("公費対象単位数合計").ToString) = 4, Microsoft.VisualBasic.Mid(dt(0)("公費対象単位数合計").ToString, 2, 1), IIf(Len(dt(0)("公費対象単位数合計").ToString) = 3, Microsoft.VisualBasic.Left(dt(0)("公費対象単位数合計").ToString, 1), "")))
-                .Cells(31 + (58 * (ct - 1)), 104) = IIf(Len(dt(0)("公費対象単位数合計").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("公費対象単位数合計").ToString, 4, 1), IIf(Len(dt(0)("公費対象単位数合計").ToString) = 4, Microsoft.VisualBasic.Mid(dt(0)("公費対象単位数合計").ToString, 3, 1), IIf(Len(dt(0)("公費対象単位数合計").ToString) = 3, Microsoft.VisualBasic.Mid(dt(0)("公費対象単位数合計").ToString, 2, 1), IIf(Len(dt(0)("公費対象単位数合計").ToString) = 2, Microsoft.VisualBasic.Left(dt(0)("公費対象単位数合計").ToString, 1), ""))))
+                .Cells(147, 95) = IIf(Len(dt(0)("公費対象単位数合計").ToString) = 5, Microsoft.VisualBasic.Left(dt(0)("公費対象単位数合計").ToString, 1), "")
+                .Cells(147, 98) = IIf(Len(dt(0)("公費対象単位数合計").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("公費対象単位数合計").ToString, 2, 1), IIf(Len(dt(0)("公費対象単位数合計").ToString) = 4, Microsoft.VisualBasic.Left(dt(0)("公費対象単位数合計").ToString, 1), ""))
+                .Cells(147, 101) = IIf(Len(dt(0)("公費対象単位数合計").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("公費対象単位数合計").ToString, 3, 1), IIf(Len(dt(0)("公費対象単位数合計").ToString) = 4, Microsoft.VisualBasic.Mid(dt(0)("公費対象単位数合計").ToString, 2, 1), IIf(Len(dt(0)("公費対象単位数合計").ToString) = 3, Microsoft.VisualBasic.Left(dt(0)("公費対象単位数合計").ToString, 1), "")))
+                .Cells(147, 104) = IIf(Len(dt(0)("公費対象単位数合計").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("公費対象単位数合計").ToString, 4, 1), IIf(Len(dt(0)("公費対象単位数合計").ToString) = 4, Microsoft.VisualBasic.Mid(dt(0)("公費対象単位数合計").ToString, 3, 1), IIf(Len(dt(0)("公費対象単位数合計").ToString) = 3, Microsoft.VisualBasic.Mid(dt(0)("公費対象単位数合計").ToString, 2, 1), IIf(Len(dt(0)("公費対象単位数合計").ToString) = 2, Microsoft.VisualBasic.Left(dt(0)("公費対象単位数合計").ToString, 1), ""))))
                 ' The last box is left empty when the total equals 0. With the shorter-length
                 ' branches above, a total of "0" leaves all five boxes empty.
-                .Cells(31 + (58 * (ct - 1)), 107) = IIf(dt(0)("公費対象単位数合計").ToString = 0, "", Microsoft.VisualBasic.Right(dt(0)("公費対象単位数合計").ToString, 1))
+                .Cells(147, 107) = IIf(dt(0)("公費対象単位数合計").ToString = 0, "", Microsoft.VisualBasic.Right(dt(0)("公費対象単位数合計").ToString, 1))
             Next
 
             ' Rows 58, 116 and 174 are the last rows of the three 58-row pages. Column 115 gets 3
