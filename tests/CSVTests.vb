@@ -413,7 +413,7 @@ Public Class CSVTests
                 Dim c = Global.VALLATO.My.MyProject.Forms.CSV形式データ保存2
                 保存(c.TabControl1, c.cmd保存, 0)
                 ' 請求情報区分 02: the 請求書 of a 介護予防ケアマネジメント is a 様式第七.
-                Assert.Equal({"7112,201504,1310000001,1,0,02,1,1720,19608,17647,1961,0,1961"}, 行(Path.Combine(請求書CSV, "介護予防・日常生活支援総合事業請求書情報.csv")))
+                Assert.Equal({"7112,201504,1310000001,1,0,02,1,1720,19608,17647,0,1961"}, 行(Path.Combine(請求書CSV, "介護予防・日常生活支援総合事業請求書情報.csv")))
                 保存(c.TabControl1, c.cmd保存, 1)
                 Dim 結合 = 行(Path.Combine(明細書CSV, "介護予防日常生活支援総合事業請求書情報(0000000011).csv"))
                 Assert.Equal(3, 結合.Length)
@@ -442,7 +442,7 @@ Public Class CSVTests
                 Dim c = Global.VALLATO.My.MyProject.Forms.CSV形式データ保存2
                 保存(c.TabControl1, c.cmd保存, 0)
                 ' 430 units × 6 = 2580 at 11.40: 29412, claim Int(2580 × 11.4 × 0.9) = 26470, user 2942
-                Assert.Equal({"7112,201504,1310000001,1,0,02,1,2580,29412,26470,2942,0,2942"}, 行(Path.Combine(請求書CSV, "介護予防・日常生活支援総合事業請求書情報.csv")))
+                Assert.Equal({"7112,201504,1310000001,1,0,02,1,2580,29412,26470,0,2942"}, 行(Path.Combine(請求書CSV, "介護予防・日常生活支援総合事業請求書情報.csv")))
                 保存(c.TabControl1, c.cmd保存, 1)
                 Assert.Equal({"8171,02,201504,1310000001,131016,0000000011,AF,1111,430,6,,,,2580,,,,山田花子の摘要"}, 行(Path.Combine(明細書CSV, "介護予防・日常生活支援総合事業(介護予防ケアマネジメント)明細情報.csv")))
             End Sub)
