@@ -111,8 +111,7 @@ Partial Module 明細情報保存
                             If .cbo介護の種類.Text = "福祉用具貸与" Or .cbo介護の種類.Text = "夜間対応型訪問介護" Or .cbo介護の種類.Text = "小規模多機能型居宅介護" Then
                                 row1.単位数 = "NULL"
                             Else
-                                ' Here 単位数 takes 合成単位数, while the other blocks take the 単位数 column
-                                ' instead.
+                                ' Here 単位数 takes 合成単位数, as the other blocks do.
                                 row1.単位数 = dt介護記録サブ(i)("合成単位数").ToString()
                             End If
                             row1.日数_回数 = dt介護記録サブ(i)("実績計").ToString()
@@ -160,8 +159,8 @@ Partial Module 明細情報保存
         '明細情報テーブルを読み込み
         If 提供サービス_実績フォロー.txtサービスコード.Text Like "21*" Or 提供サービス_実績フォロー.txtサービスコード.Text Like "24*" Then
 
-            ' Same steps as the first block, for codes starting with 21 or 24. Here 単位数 comes from
-            ' the 単位数 column, and the 介護記録サブ query is sorted.
+            ' Same steps as the first block, for codes starting with 21 or 24. Here the 介護記録サブ
+            ' query is sorted.
             Dim daMEISAI As OleDbDataAdapter
             Dim dtMEISAI As DataTable
 
@@ -197,7 +196,8 @@ Partial Module 明細情報保存
             ' ORDER BY サービスコード makes row 0 the result with the lowest code, so that row supplies
             ' the values written below.
             da介護記録サブ = New OleDbDataAdapter(
-                "SELECT * FROM 介護記録サブ WHERE 介護記録サブ.サービスコード Like '21%' Or 介護記録サブ.サービスコード Like '24%' And 介護記録サブ.整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " ORDER BY 介護記録サブ.サービスコード;", cn)
+                "SELECT * FROM 介護記録サブ WHERE (介護記録サブ.サービスコード Like '21%' Or 介護記録サブ.サービスコード Like '24%') And 介護記録サブ.実施年月=? And 介護記録サブ.整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " ORDER BY 介護記録サブ.サービスコード;", cn)
+            da介護記録サブ.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
             dt介護記録サブ = New DataTable()
             '　実績をデータテーブルにセット
             da介護記録サブ.Fill(dt介護記録サブ)
@@ -221,9 +221,8 @@ Partial Module 明細情報保存
                             row1.被保険者番号 = IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text)
                             row1.サービス種類コード = Microsoft.VisualBasic.Left(dt介護記録サブ(0)("サービスコード").ToString(), 2)
                             row1.サービス項目コード = Microsoft.VisualBasic.Right(dt介護記録サブ(0)("サービスコード").ToString(), 4)
-                            ' 単位数 comes from the 単位数 column, while サービス単位数 at 171 multiplies by
-                            ' 合成単位数, so the two can differ.
-                            row1.単位数 = dt介護記録サブ(0)("単位数").ToString()
+                            ' 単位数 is 合成単位数, and サービス単位数 multiplies it by 実績計.
+                            row1.単位数 = dt介護記録サブ(0)("合成単位数").ToString()
                             row1.日数_回数 = dt介護記録サブ(0)("実績計").ToString()
                             If .txt公費1受給者番号.Text <> "" Then row1.公費1対象日数_回数 = Val(dt介護記録サブ(0)("実績計").ToString()) * Val(.txt公費日数の割合1.Text)
                             If .txt公費2受給者番号.Text <> "" Then row1.公費2対象日数_回数 = Val(dt介護記録サブ(0)("実績計").ToString()) * Val(.txt公費日数の割合2.Text)
@@ -284,13 +283,14 @@ Partial Module 明細情報保存
             Dim dt介護記録サブ As DataTable
 
             da介護記録サブ = New OleDbDataAdapter(
-                "SELECT * FROM 介護記録サブ WHERE 介護記録サブ.サービスコード Like '22%' Or 介護記録サブ.サービスコード Like '25%' And 介護記録サブ.整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " ORDER BY 介護記録サブ.サービスコード;", cn)
+                "SELECT * FROM 介護記録サブ WHERE (介護記録サブ.サービスコード Like '22%' Or 介護記録サブ.サービスコード Like '25%') And 介護記録サブ.実施年月=? And 介護記録サブ.整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " ORDER BY 介護記録サブ.サービスコード;", cn)
+            da介護記録サブ.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
             dt介護記録サブ = New DataTable()
             '　実績をデータテーブルにセット
             da介護記録サブ.Fill(dt介護記録サブ)
 
             If dtMEISAI.Rows.Count = 0 Then
-                If dt介護記録サブ.Rows.Count = 0 Then
+                If dt介護記録サブ.Rows.Count > 0 Then
                     Dim DataNew As 利用者登録
 
                     DataNew = 利用者登録
@@ -308,7 +308,7 @@ Partial Module 明細情報保存
                             row1.被保険者番号 = IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text)
                             row1.サービス種類コード = Microsoft.VisualBasic.Left(dt介護記録サブ(0)("サービスコード").ToString(), 2)
                             row1.サービス項目コード = Microsoft.VisualBasic.Right(dt介護記録サブ(0)("サービスコード").ToString(), 4)
-                            row1.単位数 = dt介護記録サブ(0)("単位数").ToString()
+                            row1.単位数 = dt介護記録サブ(0)("合成単位数").ToString()
                             row1.日数_回数 = dt介護記録サブ(0)("実績計").ToString()
                             If .txt公費1受給者番号.Text <> "" Then row1.公費1対象日数_回数 = Val(dt介護記録サブ(0)("実績計").ToString()) * Val(.txt公費日数の割合1.Text)
                             If .txt公費2受給者番号.Text <> "" Then row1.公費2対象日数_回数 = Val(dt介護記録サブ(0)("実績計").ToString()) * Val(.txt公費日数の割合2.Text)
@@ -368,13 +368,14 @@ Partial Module 明細情報保存
             Dim dt介護記録サブ As DataTable
 
             da介護記録サブ = New OleDbDataAdapter(
-                "SELECT * FROM 介護記録サブ WHERE 介護記録サブ.サービスコード Like '23%' Or 介護記録サブ.サービスコード Like '26%' And 介護記録サブ.整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " ORDER BY 介護記録サブ.サービスコード;", cn)
+                "SELECT * FROM 介護記録サブ WHERE (介護記録サブ.サービスコード Like '23%' Or 介護記録サブ.サービスコード Like '26%') And 介護記録サブ.実施年月=? And 介護記録サブ.整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " ORDER BY 介護記録サブ.サービスコード;", cn)
+            da介護記録サブ.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
             dt介護記録サブ = New DataTable()
             '　実績をデータテーブルにセット
             da介護記録サブ.Fill(dt介護記録サブ)
 
             If dtMEISAI.Rows.Count = 0 Then
-                If dt介護記録サブ.Rows.Count = 0 Then
+                If dt介護記録サブ.Rows.Count > 0 Then
                     Dim DataNew As 利用者登録
 
                     DataNew = 利用者登録
@@ -392,7 +393,7 @@ Partial Module 明細情報保存
                             row1.被保険者番号 = IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text)
                             row1.サービス種類コード = Microsoft.VisualBasic.Left(dt介護記録サブ(0)("サービスコード").ToString(), 2)
                             row1.サービス項目コード = Microsoft.VisualBasic.Right(dt介護記録サブ(0)("サービスコード").ToString(), 4)
-                            row1.単位数 = dt介護記録サブ(0)("単位数").ToString()
+                            row1.単位数 = dt介護記録サブ(0)("合成単位数").ToString()
                             row1.日数_回数 = dt介護記録サブ(0)("実績計").ToString()
                             If .txt公費1受給者番号.Text <> "" Then row1.公費1対象日数_回数 = Val(dt介護記録サブ(0)("実績計").ToString()) * Val(.txt公費日数の割合1.Text)
                             If .txt公費2受給者番号.Text <> "" Then row1.公費2対象日数_回数 = Val(dt介護記録サブ(0)("実績計").ToString()) * Val(.txt公費日数の割合2.Text)
@@ -452,13 +453,14 @@ Partial Module 明細情報保存
             Dim dt介護記録サブ As DataTable
 
             da介護記録サブ = New OleDbDataAdapter(
-                "SELECT * FROM 介護記録サブ WHERE 介護記録サブ.サービスコード Like '32%' Or 介護記録サブ.サービスコード Like '37%'  Or 介護記録サブ.サービスコード Like '33%'  Or 介護記録サブ.サービスコード Like '72%'  Or 介護記録サブ.サービスコード Like '35%' And 介護記録サブ.整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " ORDER BY 介護記録サブ.サービスコード;", cn)
+                "SELECT * FROM 介護記録サブ WHERE (介護記録サブ.サービスコード Like '32%' Or 介護記録サブ.サービスコード Like '38%' Or 介護記録サブ.サービスコード Like '33%' Or 介護記録サブ.サービスコード Like '37%' Or 介護記録サブ.サービスコード Like '39%' Or 介護記録サブ.サービスコード Like '35%') And 介護記録サブ.実施年月=? And 介護記録サブ.整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " ORDER BY 介護記録サブ.サービスコード;", cn)
+            da介護記録サブ.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
             dt介護記録サブ = New DataTable()
             '　実績をデータテーブルにセット
             da介護記録サブ.Fill(dt介護記録サブ)
 
             If dtMEISAI.Rows.Count = 0 Then
-                If dt介護記録サブ.Rows.Count = 0 Then
+                If dt介護記録サブ.Rows.Count > 0 Then
                     Dim DataNew As 利用者登録
 
                     DataNew = 利用者登録
@@ -476,7 +478,7 @@ Partial Module 明細情報保存
                             row1.被保険者番号 = IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text)
                             row1.サービス種類コード = Microsoft.VisualBasic.Left(dt介護記録サブ(0)("サービスコード").ToString(), 2)
                             row1.サービス項目コード = Microsoft.VisualBasic.Right(dt介護記録サブ(0)("サービスコード").ToString(), 4)
-                            row1.単位数 = dt介護記録サブ(0)("単位数").ToString()
+                            row1.単位数 = dt介護記録サブ(0)("合成単位数").ToString()
                             row1.日数_回数 = dt介護記録サブ(0)("実績計").ToString()
                             If .txt公費1受給者番号.Text <> "" Then row1.公費1対象日数_回数 = Val(dt介護記録サブ(0)("実績計").ToString()) * Val(.txt公費日数の割合1.Text)
                             If .txt公費2受給者番号.Text <> "" Then row1.公費2対象日数_回数 = Val(dt介護記録サブ(0)("実績計").ToString()) * Val(.txt公費日数の割合2.Text)
@@ -536,13 +538,14 @@ Partial Module 明細情報保存
             Dim dt介護記録サブ As DataTable
 
             da介護記録サブ = New OleDbDataAdapter(
-                "SELECT * FROM 介護記録サブ WHERE 介護記録サブ.サービスコード Like '32%' Or 介護記録サブ.サービスコード Like '38%'  Or 介護記録サブ.サービスコード Like '33%'  Or 介護記録サブ.サービスコード Like '72%'  Or 介護記録サブ.サービスコード Like '39%' And 介護記録サブ.整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " ORDER BY 介護記録サブ.サービスコード;", cn)
+                "SELECT * FROM 介護記録サブ WHERE (介護記録サブ.サービスコード Like '51%' Or 介護記録サブ.サービスコード Like '54%') And 介護記録サブ.実施年月=? And 介護記録サブ.整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " ORDER BY 介護記録サブ.サービスコード;", cn)
+            da介護記録サブ.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
             dt介護記録サブ = New DataTable()
             '　実績をデータテーブルにセット
             da介護記録サブ.Fill(dt介護記録サブ)
 
             If dtMEISAI.Rows.Count = 0 Then
-                If dt介護記録サブ.Rows.Count = 0 Then
+                If dt介護記録サブ.Rows.Count > 0 Then
                     Dim DataNew As 利用者登録
 
                     DataNew = 利用者登録
@@ -560,7 +563,7 @@ Partial Module 明細情報保存
                             row1.被保険者番号 = IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text)
                             row1.サービス種類コード = Microsoft.VisualBasic.Left(dt介護記録サブ(0)("サービスコード").ToString(), 2)
                             row1.サービス項目コード = Microsoft.VisualBasic.Right(dt介護記録サブ(0)("サービスコード").ToString(), 4)
-                            row1.単位数 = dt介護記録サブ(0)("単位数").ToString()
+                            row1.単位数 = dt介護記録サブ(0)("合成単位数").ToString()
                             row1.日数_回数 = dt介護記録サブ(0)("実績計").ToString()
                             If .txt公費1受給者番号.Text <> "" Then row1.公費1対象日数_回数 = Val(dt介護記録サブ(0)("実績計").ToString()) * Val(.txt公費日数の割合1.Text)
                             If .txt公費2受給者番号.Text <> "" Then row1.公費2対象日数_回数 = Val(dt介護記録サブ(0)("実績計").ToString()) * Val(.txt公費日数の割合2.Text)
@@ -620,13 +623,14 @@ Partial Module 明細情報保存
             Dim dt介護記録サブ As DataTable
 
             da介護記録サブ = New OleDbDataAdapter(
-                "SELECT * FROM 介護記録サブ WHERE 介護記録サブ.サービスコード Like '32%' Or 介護記録サブ.サービスコード Like '38%'  Or 介護記録サブ.サービスコード Like '33%'  Or 介護記録サブ.サービスコード Like '72%'  Or 介護記録サブ.サービスコード Like '39%' And 介護記録サブ.整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " ORDER BY 介護記録サブ.サービスコード;", cn)
+                "SELECT * FROM 介護記録サブ WHERE (介護記録サブ.サービスコード Like '52%') And 介護記録サブ.実施年月=? And 介護記録サブ.整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " ORDER BY 介護記録サブ.サービスコード;", cn)
+            da介護記録サブ.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
             dt介護記録サブ = New DataTable()
             '　実績をデータテーブルにセット
             da介護記録サブ.Fill(dt介護記録サブ)
 
             If dtMEISAI.Rows.Count = 0 Then
-                If dt介護記録サブ.Rows.Count = 0 Then
+                If dt介護記録サブ.Rows.Count > 0 Then
                     Dim DataNew As 利用者登録
 
                     DataNew = 利用者登録
@@ -644,7 +648,7 @@ Partial Module 明細情報保存
                             row1.被保険者番号 = IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text)
                             row1.サービス種類コード = Microsoft.VisualBasic.Left(dt介護記録サブ(0)("サービスコード").ToString(), 2)
                             row1.サービス項目コード = Microsoft.VisualBasic.Right(dt介護記録サブ(0)("サービスコード").ToString(), 4)
-                            row1.単位数 = dt介護記録サブ(0)("単位数").ToString()
+                            row1.単位数 = dt介護記録サブ(0)("合成単位数").ToString()
                             row1.日数_回数 = dt介護記録サブ(0)("実績計").ToString()
                             If .txt公費1受給者番号.Text <> "" Then row1.公費1対象日数_回数 = Val(dt介護記録サブ(0)("実績計").ToString()) * Val(.txt公費日数の割合1.Text)
                             If .txt公費2受給者番号.Text <> "" Then row1.公費2対象日数_回数 = Val(dt介護記録サブ(0)("実績計").ToString()) * Val(.txt公費日数の割合2.Text)
@@ -704,13 +708,14 @@ Partial Module 明細情報保存
             Dim dt介護記録サブ As DataTable
 
             da介護記録サブ = New OleDbDataAdapter(
-                "SELECT * FROM 介護記録サブ WHERE 介護記録サブ.サービスコード Like '32%' Or 介護記録サブ.サービスコード Like '38%'  Or 介護記録サブ.サービスコード Like '33%'  Or 介護記録サブ.サービスコード Like '72%'  Or 介護記録サブ.サービスコード Like '39%' And 介護記録サブ.整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " ORDER BY 介護記録サブ.サービスコード;", cn)
+                "SELECT * FROM 介護記録サブ WHERE (介護記録サブ.サービスコード Like '53%') And 介護記録サブ.実施年月=? And 介護記録サブ.整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " ORDER BY 介護記録サブ.サービスコード;", cn)
+            da介護記録サブ.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
             dt介護記録サブ = New DataTable()
             '　実績をデータテーブルにセット
             da介護記録サブ.Fill(dt介護記録サブ)
 
             If dtMEISAI.Rows.Count = 0 Then
-                If dt介護記録サブ.Rows.Count = 0 Then
+                If dt介護記録サブ.Rows.Count > 0 Then
                     Dim DataNew As 利用者登録
 
                     DataNew = 利用者登録
@@ -728,7 +733,7 @@ Partial Module 明細情報保存
                             row1.被保険者番号 = IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text)
                             row1.サービス種類コード = Microsoft.VisualBasic.Left(dt介護記録サブ(0)("サービスコード").ToString(), 2)
                             row1.サービス項目コード = Microsoft.VisualBasic.Right(dt介護記録サブ(0)("サービスコード").ToString(), 4)
-                            row1.単位数 = dt介護記録サブ(0)("単位数").ToString()
+                            row1.単位数 = dt介護記録サブ(0)("合成単位数").ToString()
                             row1.日数_回数 = dt介護記録サブ(0)("実績計").ToString()
                             If .txt公費1受給者番号.Text <> "" Then row1.公費1対象日数_回数 = Val(dt介護記録サブ(0)("実績計").ToString()) * Val(.txt公費日数の割合1.Text)
                             If .txt公費2受給者番号.Text <> "" Then row1.公費2対象日数_回数 = Val(dt介護記録サブ(0)("実績計").ToString()) * Val(.txt公費日数の割合2.Text)
@@ -788,13 +793,14 @@ Partial Module 明細情報保存
             Dim dt介護記録サブ As DataTable
 
             da介護記録サブ = New OleDbDataAdapter(
-                "SELECT * FROM 介護記録サブ WHERE 介護記録サブ.サービスコード Like '32%' Or 介護記録サブ.サービスコード Like '38%'  Or 介護記録サブ.サービスコード Like '33%'  Or 介護記録サブ.サービスコード Like '72%'  Or 介護記録サブ.サービスコード Like '39%' And 介護記録サブ.整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " ORDER BY 介護記録サブ.サービスコード;", cn)
+                "SELECT * FROM 介護記録サブ WHERE (介護記録サブ.サービスコード Like 'A1%' Or 介護記録サブ.サービスコード Like 'A2%' Or 介護記録サブ.サービスコード Like 'A3%' Or 介護記録サブ.サービスコード Like 'A4%' Or 介護記録サブ.サービスコード Like 'A5%' Or 介護記録サブ.サービスコード Like 'A6%' Or 介護記録サブ.サービスコード Like 'A7%' Or 介護記録サブ.サービスコード Like 'A8%' Or 介護記録サブ.サービスコード Like 'A9%' Or 介護記録サブ.サービスコード Like 'AA%' Or 介護記録サブ.サービスコード Like 'AB%' Or 介護記録サブ.サービスコード Like 'AC%' Or 介護記録サブ.サービスコード Like 'AD%' Or 介護記録サブ.サービスコード Like 'AE%') And 介護記録サブ.実施年月=? And 介護記録サブ.整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " ORDER BY 介護記録サブ.サービスコード;", cn)
+            da介護記録サブ.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
             dt介護記録サブ = New DataTable()
             '　実績をデータテーブルにセット
             da介護記録サブ.Fill(dt介護記録サブ)
 
             If dtMEISAI.Rows.Count = 0 Then
-                If dt介護記録サブ.Rows.Count = 0 Then
+                If dt介護記録サブ.Rows.Count > 0 Then
                     Dim DataNew As 利用者登録
 
                     DataNew = 利用者登録
@@ -814,7 +820,7 @@ Partial Module 明細情報保存
                             row1.被保険者番号 = IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text)
                             row1.サービス種類コード = Microsoft.VisualBasic.Left(dt介護記録サブ(0)("サービスコード").ToString(), 2)
                             row1.サービス項目コード = Microsoft.VisualBasic.Right(dt介護記録サブ(0)("サービスコード").ToString(), 4)
-                            row1.単位数 = dt介護記録サブ(0)("単位数").ToString()
+                            row1.単位数 = dt介護記録サブ(0)("合成単位数").ToString()
                             row1.日数_回数 = dt介護記録サブ(0)("実績計").ToString()
                             If .txt公費1受給者番号.Text <> "" Then row1.公費1対象日数_回数 = Val(dt介護記録サブ(0)("実績計").ToString()) * Val(.txt公費日数の割合1.Text)
                             If .txt公費2受給者番号.Text <> "" Then row1.公費2対象日数_回数 = Val(dt介護記録サブ(0)("実績計").ToString()) * Val(.txt公費日数の割合2.Text)
@@ -874,13 +880,14 @@ Partial Module 明細情報保存
             Dim dt介護記録サブ As DataTable
 
             da介護記録サブ = New OleDbDataAdapter(
-                "SELECT * FROM 介護記録サブ WHERE 介護記録サブ.サービスコード Like '32%' Or 介護記録サブ.サービスコード Like '38%'  Or 介護記録サブ.サービスコード Like '33%'  Or 介護記録サブ.サービスコード Like '72%'  Or 介護記録サブ.サービスコード Like '39%' And 介護記録サブ.整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " ORDER BY 介護記録サブ.サービスコード;", cn)
+                "SELECT * FROM 介護記録サブ WHERE (介護記録サブ.サービスコード Like '27%' Or 介護記録サブ.サービスコード Like '28%') And 介護記録サブ.実施年月=? And 介護記録サブ.整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " ORDER BY 介護記録サブ.サービスコード;", cn)
+            da介護記録サブ.SelectCommand.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
             dt介護記録サブ = New DataTable()
             '　実績をデータテーブルにセット
             da介護記録サブ.Fill(dt介護記録サブ)
 
             If dtMEISAI.Rows.Count = 0 Then
-                If dt介護記録サブ.Rows.Count = 0 Then
+                If dt介護記録サブ.Rows.Count > 0 Then
                     Dim DataNew As 利用者登録
 
                     DataNew = 利用者登録
@@ -898,7 +905,7 @@ Partial Module 明細情報保存
                             row1.被保険者番号 = IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text)
                             row1.サービス種類コード = Microsoft.VisualBasic.Left(dt介護記録サブ(0)("サービスコード").ToString(), 2)
                             row1.サービス項目コード = Microsoft.VisualBasic.Right(dt介護記録サブ(0)("サービスコード").ToString(), 4)
-                            row1.単位数 = dt介護記録サブ(0)("単位数").ToString()
+                            row1.単位数 = dt介護記録サブ(0)("合成単位数").ToString()
                             row1.日数_回数 = dt介護記録サブ(0)("実績計").ToString()
                             If .txt公費1受給者番号.Text <> "" Then row1.公費1対象日数_回数 = Val(dt介護記録サブ(0)("実績計").ToString()) * Val(.txt公費日数の割合1.Text)
                             If .txt公費2受給者番号.Text <> "" Then row1.公費2対象日数_回数 = Val(dt介護記録サブ(0)("実績計").ToString()) * Val(.txt公費日数の割合2.Text)

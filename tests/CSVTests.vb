@@ -369,6 +369,21 @@ Public Class CSVTests
     End Sub
 
     <Fact>
+    Public Sub 短期入所療養介護の明細書情報は記録の明細を書く()
+        Run(Sub()
+                利用者を登録("CSV訪介", "介護", "短期入所療養介護(介護老人保健施設)", 0)
+                サービスを入力("221111", 7)
+                明細書を作る()
+                CSVファイル保存()
+                Dim c = Global.VALLATO.My.MyProject.Forms.CSV形式データ保存1
+                保存(c.TabControl1, c.cmd保存, 1)
+                ' 明細: 短期療養老健1, 750 units × 7 days = 5250
+                Assert.Contains(行(Path.Combine(明細書CSV, "介護給付費明細書情報(1234567890).csv")), Function(l) l.StartsWith("7131,02,201510,1310000001,131011,1234567890,22,1111,750,7,,,,5250,"))
+                c.cmd閉じる.PerformClick()
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 二つの種類の介護給付の明細書情報は種類ごとに集計を書く()
         Run(Sub()
                 利用者を登録("d集計二種", "介護", "訪問介護", 0)
