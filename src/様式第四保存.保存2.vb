@@ -521,9 +521,9 @@ Partial Module 様式第四保存
                             cm.ExecuteNonQuery()
 
                             If DT9.Rows.Count <> 0 Then
-                                If DT9(0).Item("認定証公費負担者番号").ToString Like "12%" Then
-                                    If IsDBNull(DT9(0).Item("短期入所療養介護本人負担額額").ToString) <> True Then
-                                        cm.CommandText = "UPDATE 様式第四 SET 利用者負担公費分 ='" & Val(DT9(0).Item("短期入所療養介護本人負担額").ToString) & "' " & _
+                                If DT9(0).Item("認定証公費負担者番号").ToString Like "12*" Then
+                                    If IsDBNull(DT9(0).Item("短期入所療養介護本人負担額").ToString) <> True Then
+                                        cm.CommandText = "UPDATE 様式第四 SET 利用者負担額公費分 ='" & Val(DT9(0).Item("短期入所療養介護本人負担額").ToString) & "' " & _
                                          "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                         cm.ExecuteNonQuery()
                                     End If

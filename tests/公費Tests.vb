@@ -302,6 +302,24 @@ Public Class 公費Tests
     End Sub
 
     <Fact>
+    Public Sub 生活保護対象者の短期入所療養介護は介護券の本人負担額を様式第四の公費分の利用者負担にする()
+        Run(Sub()
+                利用者がいる(2, "短期入所療養介護(介護老人保健施設)", "221111")
+                Dim r = 利用者登録を開く("短期入所療養介護(介護老人保健施設)")
+                Dim v = 介護券を開く(r)
+                v.短期入所療養介護本人負担額.Text = "1000"
+                v.btn戻る.PerformClick()
+                Pump()
+                r.btn提供サービス実績フォロー.PerformClick()
+                Pump()
+                ' the 1級地 its provider row holds, as 利用者登録 shows it for a provider with an address
+                r.txt級地区分.Text = "1級地"
+                ' 認定証公費負担者番号 12136019 (生活保護)
+                Assert.Equal(1000, CInt(様式第四()("利用者負担額公費分")))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 介護券の本人負担額を空にして保存すると0になる()
         Run(Sub()
                 利用者がいる(2, "介護老人保健施設", "521111")
