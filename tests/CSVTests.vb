@@ -369,6 +369,21 @@ Public Class CSVTests
     End Sub
 
     <Fact>
+    Public Sub 短期入所療養介護の明細書情報は記録の明細を書く()
+        Run(Sub()
+                利用者を登録("CSV訪介", "介護", "短期入所療養介護(介護老人保健施設)", 0)
+                サービスを入力("221111", 7)
+                明細書を作る()
+                CSVファイル保存()
+                Dim c = Global.VALLATO.My.MyProject.Forms.CSV形式データ保存1
+                保存(c.TabControl1, c.cmd保存, 1)
+                ' 明細: 短期療養老健1, 750 units × 7 days = 5250
+                Assert.Contains(行(Path.Combine(明細書CSV, "介護給付費明細書情報(1234567890).csv")), Function(l) l.StartsWith("7131,02,201510,1310000001,131011,1234567890,22,1111,750,7,,,,5250,"))
+                c.cmd閉じる.PerformClick()
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 二つの種類の介護給付の明細書情報は種類ごとに集計を書く()
         Run(Sub()
                 利用者を登録("d集計二種", "介護", "訪問介護", 0)
@@ -413,7 +428,7 @@ Public Class CSVTests
                 Dim c = Global.VALLATO.My.MyProject.Forms.CSV形式データ保存2
                 保存(c.TabControl1, c.cmd保存, 0)
                 ' 請求情報区分 02: the 請求書 of a 介護予防ケアマネジメント is a 様式第七.
-                Assert.Equal({"7112,201504,1310000001,1,0,02,1,1720,19608,17647,1961,0,1961"}, 行(Path.Combine(請求書CSV, "介護予防・日常生活支援総合事業請求書情報.csv")))
+                Assert.Equal({"7112,201504,1310000001,1,0,02,1,1720,19608,17647,0,1961"}, 行(Path.Combine(請求書CSV, "介護予防・日常生活支援総合事業請求書情報.csv")))
                 保存(c.TabControl1, c.cmd保存, 1)
                 Dim 結合 = 行(Path.Combine(明細書CSV, "介護予防日常生活支援総合事業請求書情報(0000000011).csv"))
                 Assert.Equal(3, 結合.Length)
@@ -442,7 +457,7 @@ Public Class CSVTests
                 Dim c = Global.VALLATO.My.MyProject.Forms.CSV形式データ保存2
                 保存(c.TabControl1, c.cmd保存, 0)
                 ' 430 units × 6 = 2580 at 11.40: 29412, claim Int(2580 × 11.4 × 0.9) = 26470, user 2942
-                Assert.Equal({"7112,201504,1310000001,1,0,02,1,2580,29412,26470,2942,0,2942"}, 行(Path.Combine(請求書CSV, "介護予防・日常生活支援総合事業請求書情報.csv")))
+                Assert.Equal({"7112,201504,1310000001,1,0,02,1,2580,29412,26470,0,2942"}, 行(Path.Combine(請求書CSV, "介護予防・日常生活支援総合事業請求書情報.csv")))
                 保存(c.TabControl1, c.cmd保存, 1)
                 Assert.Equal({"8171,02,201504,1310000001,131016,0000000011,AF,1111,430,6,,,,2580,,,,山田花子の摘要"}, 行(Path.Combine(明細書CSV, "介護予防・日常生活支援総合事業(介護予防ケアマネジメント)明細情報.csv")))
             End Sub)
