@@ -2,8 +2,8 @@ Imports System.Data.OleDb
 Partial Module 様式第九保存
     ''' <summary>
     ''' Rebuilds the 様式第九 row for the resident and month chosen on 提供サービス_実績フォロー, then refreshes the
-    ''' matching 請求書 row. Every UPDATE matches on 整理番号 only, so it reaches every row with that
-    ''' number, whatever its month. The statements run one at a time with no transaction. If one
+    ''' matching 請求書 row. Every UPDATE matches on 整理番号 and the chosen month, so rows of other
+    ''' months stay as they are. The statements run one at a time with no transaction. If one
     ''' fails, the statements before it stay written.
     ''' </summary>
     Public Sub 様式第九2()
@@ -68,7 +68,7 @@ Partial Module 様式第九保存
                     "公費1受給者番号 = ?, " & _
                     "公費2受給者番号 = ?, " & _
                     "公費3受給者番号 = ? " & _
-                    "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     ' An empty public-fund payer or recipient number is stored as 0, not as an
                     ' empty string.
                     cmd2.Parameters.AddWithValue("?", IIf(.txt公費1負担者番号.Text = "", 0, .txt公費1負担者番号.Text))
@@ -77,6 +77,7 @@ Partial Module 様式第九保存
                     cmd2.Parameters.AddWithValue("?", IIf(.txt公費1受給者番号.Text = "", 0, .txt公費1受給者番号.Text))
                     cmd2.Parameters.AddWithValue("?", IIf(.txt公費2受給者番号.Text = "", 0, .txt公費2受給者番号.Text))
                     cmd2.Parameters.AddWithValue("?", IIf(.txt公費3受給者番号.Text = "", 0, .txt公費3受給者番号.Text))
+                    cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                     cmd2.ExecuteNonQuery()
                     cmd2.Parameters.Clear()
 
@@ -90,7 +91,7 @@ Partial Module 様式第九保存
                     "認定有効期間開始 =?, " & _
                     "認定有効期間終了 = ?,  " & _
                     "実施年月 = ? " & _
-                    "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     cmd2.Parameters.AddWithValue("?", IIf(.txt被保険者番号.Text = "", "", .txt被保険者番号.Text))
                     cmd2.Parameters.AddWithValue("?", IIf(.よみ.Text = "", "", .よみ.Text))
                     cmd2.Parameters.AddWithValue("?", IIf(.氏名.Text = "", "", .氏名.Text))
@@ -100,6 +101,7 @@ Partial Module 様式第九保存
                     cmd2.Parameters.AddWithValue("?", IIf(.txt認定有効期間開始.Text = "", "", .txt認定有効期間開始.Text))
                     cmd2.Parameters.AddWithValue("?", IIf(.txt認定有効期間終了.Text = "", "", .txt認定有効期間終了.Text))
                     cmd2.Parameters.AddWithValue("?", IIf(.cbo実施年月.Text = "", "", .cbo実施年月.Text))
+                    cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                     cmd2.ExecuteNonQuery()
                     cmd2.Parameters.Clear()
 
@@ -113,7 +115,7 @@ Partial Module 様式第九保存
                     "請求事業者連絡先 = ?, " & _
                     "入所年月日 = ?, " & _
                     "退所年月日 =? " & _
-                    "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     cmd2.Parameters.AddWithValue("?", IIf(.保険者番号.Text = "", 0, .保険者番号.Text))
                     cmd2.Parameters.AddWithValue("?", DT9(0)("居宅サービス業者番号").ToString)
                     cmd2.Parameters.AddWithValue("?", DT9(0)("居宅サービス業者事業所名").ToString)
@@ -122,6 +124,7 @@ Partial Module 様式第九保存
                     cmd2.Parameters.AddWithValue("?", DT9(0)("居宅サービス業者事業所連絡先").ToString)
                     cmd2.Parameters.AddWithValue("?", IIf(.txt入所日.Text = "", "", .txt入所日.Text))
                     cmd2.Parameters.AddWithValue("?", IIf(.txt退所日.Text = "", "", .txt退所日.Text))
+                    cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                     cmd2.ExecuteNonQuery()
                     cmd2.Parameters.Clear()
 
@@ -134,8 +137,10 @@ Partial Module 様式第九保存
                         ' 30-day month, admitted on day 11, 3 outing days: 30 − 3 − 11 + 1 = 17.
                         ' Admitted on day 1 with no outings gives the full 30.
                         Dim XY As Integer = i - Val(.txt外泊日数.Text) - 入所実日数の初日(DT2(0)("入所年月日").ToString) + 1
-                        cmd2.CommandText = "UPDATE 様式第九 SET 入所実日数 ='" & XY & "' WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.CommandText = "UPDATE 様式第九 SET 入所実日数 ='" & XY & "' WHERE 実施年月=? AND 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd2.ExecuteNonQuery()
+                        cmd2.Parameters.Clear()
                     ElseIf Not IsDBNull(DT2(0)("入所年月日")) And DT2(0)("退所年月日").ToString <> "0" Then
 
                         ' The stored date is split by position: characters 2–3 plus 1988 give the
@@ -150,84 +155,100 @@ Partial Module 様式第九保存
                         ' outing days that leaves 14, so the count is updated.
                         If DateDiff("d", AAA, BBB) + 1 - Val(.txt外泊日数.Text) > 9 Then
                             XT = DateDiff("d", AAA, BBB) + 1 - Val(.txt外泊日数.Text)
-                            cmd2.CommandText = "UPDATE 様式第九 SET 入所実日数 ='" & XT & "' WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd2.CommandText = "UPDATE 様式第九 SET 入所実日数 ='" & XT & "' WHERE 実施年月=? AND 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cmd2.ExecuteNonQuery()
+                            cmd2.Parameters.Clear()
                         End If
                     End If
 
                     cmd2.CommandText = "UPDATE 様式第九 SET " & _
                      "外泊日数 =? " & _
-                     "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                     "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     cmd2.Parameters.AddWithValue("?", IIf(.txt外泊日数.Text = "", 0, .txt外泊日数.Text))
+                    cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                     cmd2.ExecuteNonQuery()
                     cmd2.Parameters.Clear()
 
                     cmd2.CommandText = "UPDATE 様式第九 SET " & _
                    "主傷病 =? " & _
-                   "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                   "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     cmd2.Parameters.AddWithValue("?", IIf(.txt主傷病.Text = "", "", .txt主傷病.Text))
+                    cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                     cmd2.ExecuteNonQuery()
                     cmd2.Parameters.Clear()
 
                     ' The first checked option, in this order, gives the code 1 to 8. With none
                     ' checked the code is 0.
                     cmd2.CommandText = "UPDATE 様式第九 SET 入所前の状況 ='" & IIf(.rdo居宅.Checked, 1, IIf(.rdo医療機関.Checked, 2, IIf(.rdo介護老人福祉施設.Checked, 3, IIf(.rdo介護老人保健施設.Checked, 4, IIf(.rdo介護療養型医療施設.Checked, 5, IIf(.rdo認知症対応型共同生活介護.Checked, 6, IIf(.rdo特定施設入居者生活介護.Checked, 7, IIf(.opt医療機関入院2.Checked, 8, 0)))))))) & "' " & _
-                    "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                     cmd2.ExecuteNonQuery()
+                    cmd2.Parameters.Clear()
 
                     ' Same rule as above: the first checked option gives 1 to 8, otherwise 0.
                     cmd2.CommandText = "UPDATE 様式第九 SET 退所後の状況 ='" & IIf(.opt居宅.Checked, 1, IIf(.opt介護施設2.Checked, 2, IIf(.opt医療機関入院2.Checked, 3, IIf(.opt死亡2.Checked, 4, IIf(.optその他2.Checked, 5, IIf(.opt介護福祉施設入所2.Checked, 6, IIf(.opt介護保険施設入所2.Checked, 7, IIf(.opt介護療養型医療施設入院2.Checked, 8, 0)))))))) & "' " & _
-                    "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                     cmd2.ExecuteNonQuery()
+                    cmd2.Parameters.Clear()
 
                     If DT6.Rows.Count > 0 Then
                         ' The column text is converted to Boolean. "True", "False" or a number
                         ' work. An empty value throws and ends in the Catch at the bottom, leaving
                         ' the earlier updates in place.
                         ' 緊急時治療管理のない月は 0（帳票は 0 を空欄にする）。
-                        cmd2.CommandText = "UPDATE 様式第九 SET 緊急時治療管理単位数計 =0, 緊急時治療管理単位数 =0, 緊急時治療管理日 =0 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.CommandText = "UPDATE 様式第九 SET 緊急時治療管理単位数計 =0, 緊急時治療管理単位数 =0, 緊急時治療管理日 =0 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd2.ExecuteNonQuery()
+                        cmd2.Parameters.Clear()
                         If DT6(0)("緊急時診療有").ToString Then
                             If Not IsDBNull(DT6(0)("緊急時傷病名1").ToString) Then
                                 cmd2.CommandText = "UPDATE 様式第九 SET 緊急時傷病名1 =? " & _
-                                "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd2.Parameters.AddWithValue("?", IIf(IsDBNull(DT6(0)("緊急時傷病名1").ToString), "", DT6(0)("緊急時傷病名1").ToString))
+                                cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd2.ExecuteNonQuery()
                                 cmd2.Parameters.Clear()
                             End If
                             If Not IsDBNull(DT6(0)("緊急時傷病名2").ToString) Then
                                 cmd2.CommandText = "UPDATE 様式第九 SET 緊急時傷病名2 =? " & _
-                            "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd2.Parameters.AddWithValue("?", IIf(IsDBNull(DT6(0)("緊急時傷病名2").ToString), "", DT6(0)("緊急時傷病名2").ToString))
+                                cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd2.ExecuteNonQuery()
                                 cmd2.Parameters.Clear()
                             End If
                             If Not IsDBNull(DT6(0)("緊急時傷病名3").ToString) Then
                                 cmd2.CommandText = "UPDATE 様式第九 SET " & _
                                 "緊急時傷病名3 =? " & _
-                                "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd2.Parameters.AddWithValue("?", IIf(IsDBNull(DT6(0)("緊急時傷病名3").ToString), "", DT6(0)("緊急時傷病名3").ToString))
+                                cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd2.ExecuteNonQuery()
                                 cmd2.Parameters.Clear()
                             End If
                             If Not IsDBNull(DT6(0)("緊急時治療開始月日1").ToString) Then
                                 cmd2.CommandText = "UPDATE 様式第九 SET 緊急治療開始年月日1 =? " & _
-                                  "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                  "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd2.Parameters.AddWithValue("?", IIf(IsDBNull(DT6(0)("緊急時治療開始月日1").ToString), "", DT6(0)("緊急時治療開始月日1").ToString))
+                                cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd2.ExecuteNonQuery()
                                 cmd2.Parameters.Clear()
                             End If
                             If Not IsDBNull(DT6(0)("緊急時治療開始月日2").ToString) Then
                                 cmd2.CommandText = "UPDATE 様式第九 SET 緊急治療開始年月日2 =? " & _
-                                "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd2.Parameters.AddWithValue("?", IIf(IsDBNull(DT6(0)("緊急時治療開始月日2").ToString), "", DT6(0)("緊急時治療開始月日2").ToString))
+                                cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd2.ExecuteNonQuery()
                                 cmd2.Parameters.Clear()
                             End If
                             If Not IsDBNull(DT6(0)("緊急時治療開始月日3").ToString) Then
                                 cmd2.CommandText = "UPDATE 様式第九 SET 緊急治療開始年月日3 =? " & _
-                            "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 cmd2.Parameters.AddWithValue("?", IIf(IsDBNull(DT6(0)("緊急時治療開始月日3").ToString), "", DT6(0)("緊急時治療開始月日3").ToString))
+                                cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd2.ExecuteNonQuery()
                                 cmd2.Parameters.Clear()
                             End If
@@ -239,8 +260,10 @@ Partial Module 様式第九保存
                                     cmd2.CommandText = "UPDATE 様式第九 SET 緊急時治療管理単位数計 ='" & (IIf(IsDBNull(DT7(0)("実績計").ToString), 0, Val(DT7(0)("実績計").ToString)) * IIf(IsDBNull(DT7(0)("合成単位数").ToString), 0, Val(DT7(0)("合成単位数").ToString))) & "', " & _
                            "緊急時治療管理単位数 ='" & IIf(IsDBNull(DT7(0)("合成単位数").ToString), 0, Val(DT7(0)("合成単位数").ToString)) & "', " & _
                            "緊急時治療管理単位数 ='" & IIf(IsDBNull(DT7(0)("合成単位数").ToString), 0, Val(DT7(0)("合成単位数").ToString)) & "' " & _
-                           "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                           "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                    cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                                     cmd2.ExecuteNonQuery()
+                                    cmd2.Parameters.Clear()
                                 End If
                             Next
                         End If
@@ -250,38 +273,49 @@ Partial Module 様式第九保存
                            "手術 = '" & IIf(IsDBNull(DT6(0)("手術").ToString), 0, Val(DT6(0)("手術").ToString)) & "', " & _
                            "麻酔 ='" & IIf(IsDBNull(DT6(0)("麻酔").ToString), 0, Val(DT6(0)("麻酔").ToString)) & "', " & _
                            "放射線治療 = '" & IIf(IsDBNull(DT6(0)("放射線治療").ToString), 0, Val(DT6(0)("放射線治療").ToString)) & "' " & _
-                           "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                           "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cmd2.ExecuteNonQuery()
+                            cmd2.Parameters.Clear()
 
                             ' 合計 is the sum of the five special-treatment amounts written just
                             ' above. Blanks read as 0 through Val.
                             cmd2.CommandText = "UPDATE 様式第九 SET 合計 ='" & IIf(IsDBNull(DT6(0)("リハビリテーション").ToString), 0, Val(DT6(0)("リハビリテーション").ToString)) + IIf(IsDBNull(DT6(0)("処置").ToString), 0, Val(DT6(0)("処置").ToString)) + IIf(IsDBNull(DT6(0)("手術").ToString), 0, Val(DT6(0)("手術").ToString)) + IIf(IsDBNull(DT6(0)("麻酔").ToString), 0, Val(DT6(0)("麻酔").ToString)) + IIf(IsDBNull(DT6(0)("放射線治療").ToString), 0, Val(DT6(0)("放射線治療").ToString)) & "' " & _
-                            "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cmd2.ExecuteNonQuery()
+                            cmd2.Parameters.Clear()
 
                             cmd2.CommandText = "UPDATE 様式第九 SET 往診日数 ='" & IIf(IsDBNull(DT6(0)("往診日数").ToString), "", Val(DT6(0)("往診日数").ToString)) & "' " & _
-                            "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cmd2.ExecuteNonQuery()
+                            cmd2.Parameters.Clear()
 
                             cmd2.CommandText = "UPDATE 様式第九 SET 往診医療機関名 =? " & _
-                            "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             cmd2.Parameters.AddWithValue("?", IIf(IsDBNull(DT6(0)("医療機関名往診").ToString), "", DT6(0)("医療機関名往診").ToString))
+                            cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cmd2.ExecuteNonQuery()
                             cmd2.Parameters.Clear()
 
                             cmd2.CommandText = "UPDATE 様式第九 SET 通院日数 ='" & IIf(IsDBNull(DT6(0)("通院日数").ToString), "", Val(DT6(0)("通院日数").ToString)) & "' " & _
-                            "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cmd2.ExecuteNonQuery()
+                            cmd2.Parameters.Clear()
 
                             cmd2.CommandText = "UPDATE 様式第九 SET 通院医療機関名 =? " & _
-                            "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             cmd2.Parameters.AddWithValue("?", IIf(IsDBNull(DT6(0)("医療機関名通院").ToString), "", DT6(0)("医療機関名通院").ToString))
+                            cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cmd2.ExecuteNonQuery()
                             cmd2.Parameters.Clear()
 
                             cmd2.CommandText = "UPDATE 様式第九 SET 摘要 =? " & _
-                            "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                             cmd2.Parameters.AddWithValue("?", IIf(IsDBNull(DT6(0)("摘要").ToString), "", DT6(0)("摘要").ToString))
+                            cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cmd2.ExecuteNonQuery()
                             cmd2.Parameters.Clear()
                         End If
@@ -291,30 +325,39 @@ Partial Module 様式第九保存
                     ' non-numeric rate throws. A rate entered as 1 is stored as 100, and any other
                     ' value is stored as typed.
                     If .txt保険給付率.Text = 1 Then
-                        cmd2.CommandText = "UPDATE 様式第九 SET 保険給付率 = 100 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.CommandText = "UPDATE 様式第九 SET 保険給付率 = 100 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd2.ExecuteNonQuery()
+                        cmd2.Parameters.Clear()
                     Else
-                        cmd2.CommandText = "UPDATE 様式第九 SET 保険給付率 = ? WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.CommandText = "UPDATE 様式第九 SET 保険給付率 = ? WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cmd2.Parameters.AddWithValue("?", .txt保険給付率.Text)
+                        cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd2.ExecuteNonQuery()
                         cmd2.Parameters.Clear()
                     End If
 
                     If DT4.Rows.Count > 0 Then
                         If .txt公費1給付率.Text = 1 Then
-                            cmd2.CommandText = "UPDATE 様式第九 SET 公費1給付率 = 100 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd2.CommandText = "UPDATE 様式第九 SET 公費1給付率 = 100 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cmd2.ExecuteNonQuery()
+                            cmd2.Parameters.Clear()
                         ElseIf DT4(0)("公費給付率1").ToString <> "" Then
-                            cmd2.CommandText = "UPDATE 様式第九 SET 公費1給付率 ='" & IIf(.txt公費1給付率.Text = "", 0, Val(.txt公費1給付率.Text)) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd2.CommandText = "UPDATE 様式第九 SET 公費1給付率 ='" & IIf(.txt公費1給付率.Text = "", 0, Val(.txt公費1給付率.Text)) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cmd2.ExecuteNonQuery()
+                            cmd2.Parameters.Clear()
                         End If
                     End If
                     ' 公費2・公費3 の給付率も同じく、1 は 100 として（入力のないときは 0）。利用者負担額公費分は 0 から
                     ' （法別12 の本人負担額は下で入れる）。特定診療費・特別療養費の欄は記録がないので 0（帳票は 0 を空欄にする）。
                     cmd2.CommandText = "UPDATE 様式第九 SET 公費2給付率 ='" & IIf(.txt公費2給付率.Text = "1", 100, Val(.txt公費2給付率.Text)) & "', 公費3給付率 ='" & IIf(.txt公費3給付率.Text = "1", 100, Val(.txt公費3給付率.Text)) & "', 利用者負担額公費分 =0, " &
                         "識別番号1 ='0', 識別番号2 ='0', 保険分単位数1 =0, 保険分単位数2 =0, 保険分単位数合計 =0, 公費回数1 =0, 公費回数2 =0, 公費分単位数1 =0, 公費分単位数2 =0, 公費分単位数合計 =0, " &
-                        "特別療養費単位数1 =0, 特別療養費単位数2 =0, 特別療養費回数1 =0, 特別療養費回数2 =0, 公費日数1 =0, 公費日数2 =0, 公費分1 =0, 公費分2 =0 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        "特別療養費単位数1 =0, 特別療養費単位数2 =0, 特別療養費回数1 =0, 特別療養費回数2 =0, 公費日数1 =0, 公費日数2 =0, 公費分1 =0, 公費分2 =0 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                     cmd2.ExecuteNonQuery()
+                    cmd2.Parameters.Clear()
 
                     Dim DK As Integer = 0
                     ' Column 5 of DataGridView2 holds the insurance units per row. Val reads empty
@@ -326,8 +369,9 @@ Partial Module 様式第九保存
                     ' This also rewrites 整理番号 with the value from 利用者登録. The later statements
                     ' still filter on the number from 提供サービス_実績フォロー, so they find the row only
                     ' while both forms show the same number.
-                    cmd2.CommandText = "UPDATE 様式第九 SET 整理番号 = ?, サービス単位数合計 ='" & DK & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    cmd2.CommandText = "UPDATE 様式第九 SET 整理番号 = ?, サービス単位数合計 ='" & DK & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     cmd2.Parameters.AddWithValue("?", .txt整理番号.Text)
+                    cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                     cmd2.ExecuteNonQuery()
                     cmd2.Parameters.Clear()
 
@@ -336,8 +380,10 @@ Partial Module 様式第九保存
                     For DP = 0 To 提供サービス_実績フォロー.DataGridView2.Rows.Count - 1
                         DK7 = DK7 + Val(提供サービス_実績フォロー.DataGridView2.Rows(DP).Cells(7).Value)
                     Next
-                    cmd2.CommandText = "UPDATE 様式第九 SET 公費対象単位数合計 = '" & DK7 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    cmd2.CommandText = "UPDATE 様式第九 SET 公費対象単位数合計 = '" & DK7 & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                     cmd2.ExecuteNonQuery()
+                    cmd2.Parameters.Clear()
 
                     ' Progress values only. They have no effect on the data.
                     .ToolStripProgressBar1.Value = 18
@@ -347,11 +393,15 @@ Partial Module 様式第九保存
                     For DP = 0 To 提供サービス_実績フォロー.DataGridView2.Rows.Count - 1
                         DK = DK + Val(提供サービス_実績フォロー.DataGridView2.Rows(DP).Cells(5).Value)
                     Next
-                    cmd2.CommandText = "UPDATE 様式第九 SET 単位数合計保険分 ='" & DK & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    cmd2.CommandText = "UPDATE 様式第九 SET 単位数合計保険分 ='" & DK & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                     cmd2.ExecuteNonQuery()
+                    cmd2.Parameters.Clear()
                     If DT2.Rows.Count = 0 Then
-                        cmd2.CommandText = "UPDATE 様式第九 SET 公費対象単位数合計 = 0 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.CommandText = "UPDATE 様式第九 SET 公費対象単位数合計 = 0 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd2.ExecuteNonQuery()
+                        cmd2.Parameters.Clear()
                     End If
                     ' Unit prices for service type 52. The name of the second column picks which
                     ' grade column supplies the price, and only the first row is read.
@@ -367,36 +417,52 @@ Partial Module 様式第九保存
                     ' The provider's 級地区分 for the month picks the 地域区分 column of that name. A
                     ' 級地区分 not in the list leaves 単位数単価保険分 unchanged.
                     If DT1(0)("級地区分").ToString = "1級地" Then
-                        cmd2.CommandText = "UPDATE 様式第九 SET 単位数単価保険分 ='" & Val(DT8(0)("1級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.CommandText = "UPDATE 様式第九 SET 単位数単価保険分 ='" & Val(DT8(0)("1級地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd2.ExecuteNonQuery()
+                        cmd2.Parameters.Clear()
                     End If
                     If DT1(0)("級地区分").ToString = "2級地" Then
-                        cmd2.CommandText = "UPDATE 様式第九 SET 単位数単価保険分 ='" & Val(DT8(0)("2級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.CommandText = "UPDATE 様式第九 SET 単位数単価保険分 ='" & Val(DT8(0)("2級地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd2.ExecuteNonQuery()
+                        cmd2.Parameters.Clear()
                     End If
                     If DT1(0)("級地区分").ToString = "3級地" Then
-                        cmd2.CommandText = "UPDATE 様式第九 SET 単位数単価保険分 ='" & Val(DT8(0)("3級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.CommandText = "UPDATE 様式第九 SET 単位数単価保険分 ='" & Val(DT8(0)("3級地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd2.ExecuteNonQuery()
+                        cmd2.Parameters.Clear()
                     End If
                     If DT1(0)("級地区分").ToString = "4級地" Then
-                        cmd2.CommandText = "UPDATE 様式第九 SET 単位数単価保険分 ='" & Val(DT8(0)("4級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.CommandText = "UPDATE 様式第九 SET 単位数単価保険分 ='" & Val(DT8(0)("4級地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd2.ExecuteNonQuery()
+                        cmd2.Parameters.Clear()
                     End If
                     If DT1(0)("級地区分").ToString = "5級地" Then
-                        cmd2.CommandText = "UPDATE 様式第九 SET 単位数単価保険分 ='" & Val(DT8(0)("5級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.CommandText = "UPDATE 様式第九 SET 単位数単価保険分 ='" & Val(DT8(0)("5級地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd2.ExecuteNonQuery()
+                        cmd2.Parameters.Clear()
                     End If
                     If DT1(0)("級地区分").ToString = "6級地" Then
-                        cmd2.CommandText = "UPDATE 様式第九 SET 単位数単価保険分 ='" & Val(DT8(0)("6級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.CommandText = "UPDATE 様式第九 SET 単位数単価保険分 ='" & Val(DT8(0)("6級地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd2.ExecuteNonQuery()
+                        cmd2.Parameters.Clear()
                     End If
                     If DT1(0)("級地区分").ToString = "7級地" Then
-                        cmd2.CommandText = "UPDATE 様式第九 SET 単位数単価保険分 ='" & Val(DT8(0)("7級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.CommandText = "UPDATE 様式第九 SET 単位数単価保険分 ='" & Val(DT8(0)("7級地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd2.ExecuteNonQuery()
+                        cmd2.Parameters.Clear()
                     End If
                     If DT1(0)("級地区分").ToString = "その他" Then
-                        cmd2.CommandText = "UPDATE 様式第九 SET 単位数単価保険分 ='" & Val(DT8(0)("その他").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.CommandText = "UPDATE 様式第九 SET 単位数単価保険分 ='" & Val(DT8(0)("その他").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd2.ExecuteNonQuery()
+                        cmd2.Parameters.Clear()
                     End If
                     .ToolStripProgressBar1.Value = 66
 
@@ -416,27 +482,35 @@ Partial Module 様式第九保存
                         ' other branch is chosen.
                         XT = Int(IIf(IsDBNull(DT2(0)("単位数合計保険分").ToString), 0, Int((Val(DT2(0)("単位数合計保険分").ToString)) * IIf(DT2(0)("単位数単価保険分").ToString = "", 0, Val(DT2(0)("単位数単価保険分").ToString))) * IIf(IsDBNull(DT2(0)("保険給付率").ToString), 0, DT2(0)("保険給付率").ToString / 100)))
                     End If
-                    cmd2.CommandText = "UPDATE 様式第九 SET 請求額保険分 ='" & XT & "' WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    cmd2.CommandText = "UPDATE 様式第九 SET 請求額保険分 ='" & XT & "' WHERE 実施年月=? AND 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                     cmd2.ExecuteNonQuery()
+                    cmd2.Parameters.Clear()
                     If DT4.Rows.Count > 0 Then
                         ' Applies only to payer numbers starting with "12". Their personal-charge
                         ' amount becomes 利用者負担額公費分.
                         If DT4(0)("介護券公費負担者番号").ToString Like "12*" Then
                             If IsDBNull(DT4(0)("介護老人保険施設本人負担額").ToString) Then
-                                cmd2.CommandText = "UPDATE 様式第九 SET 利用者負担額公費分 =0 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd2.CommandText = "UPDATE 様式第九 SET 利用者負担額公費分 =0 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd2.ExecuteNonQuery()
+                                cmd2.Parameters.Clear()
                             Else
                                 cmd2.CommandText = "UPDATE 様式第九 SET 利用者負担額公費分 ='" & IIf(IsDBNull(DT4(0)("介護老人保険施設本人負担額").ToString), 0, Val(DT4(0)("介護老人保険施設本人負担額").ToString)) & "' " & _
-                                "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd2.ExecuteNonQuery()
+                                cmd2.Parameters.Clear()
                             End If
                         End If
                     End If
                     If DT4.Rows.Count > 0 Then
                         If Not IsDBNull(DT2(0)("公費対象単位数合計").ToString) Then
                             cmd2.CommandText = "UPDATE 様式第九 SET  単位数合計公費分 ='" & IIf(IsDBNull(DT2(0)("公費対象単位数合計").ToString), "", Val(DT2(0)("公費対象単位数合計").ToString)) & "' " & _
-                                 "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                 "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cmd2.ExecuteNonQuery()
+                            cmd2.Parameters.Clear()
                         End If
                         DT2.Clear() : DA2.Fill(DT2)
                         If DT2(0)("単位数単価保険分").ToString = "" Then
@@ -450,8 +524,10 @@ Partial Module 様式第九保存
                             ' .txt保険給付率 text must be numeric, or the product throws.
                             XT = Int(Int(IIf(IsDBNull(DT2(0)("単位数合計公費分").ToString), 0, Val(DT2(0)("単位数合計公費分").ToString)) * IIf(IsDBNull(DT2(0)("単位数単価保険分").ToString), 0, Val(DT2(0)("単位数単価保険分").ToString))) * IIf(IsDBNull(DT4(0)("公費給付率1").ToString), 0, Val(DT4(0)("公費給付率1").ToString)) / 100) - Int(Int(IIf(IsDBNull(DT2(0)("単位数合計公費分").ToString), 0, Val(DT2(0)("単位数合計公費分").ToString)) * IIf(IsDBNull(DT2(0)("単位数単価保険分").ToString), 0, Val(DT2(0)("単位数単価保険分").ToString))) * .txt保険給付率.Text / 100) - IIf(IsDBNull(DT2(0)("利用者負担額公費分").ToString), 0, Val(DT2(0)("利用者負担額公費分").ToString))
                         End If
-                        cmd2.CommandText = "UPDATE 様式第九 SET 請求額公費分 ='" & XT & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.CommandText = "UPDATE 様式第九 SET 請求額公費分 ='" & XT & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd2.ExecuteNonQuery()
+                        cmd2.Parameters.Clear()
                     End If
                     .ToolStripProgressBar1.Value = 81
 
@@ -475,38 +551,50 @@ Partial Module 様式第九保存
                             ' claim it is 123450 − 111105 = 12345.
                             XT = Int(IIf(IsDBNull(DT2(0)("単位数合計保険分").ToString), 0, (Val(DT2(0)("単位数合計保険分").ToString))) * (IIf(IsDBNull(DT2(0)("単位数単価保険分").ToString), 0, Val(DT2(0)("単位数単価保険分").ToString))) - IIf(IsDBNull(DT2(0)("請求額保険分").ToString), 0, Val(DT2(0)("請求額保険分").ToString)) - IIf(IsDBNull(DT2(0)("請求額公費分").ToString), 0, Val(DT2(0)("請求額公費分").ToString)) - IIf(IsDBNull(DT2(0)("利用者負担額公費分").ToString), 0, Val(DT2(0)("利用者負担額公費分").ToString)))
                         End If
-                        cmd2.CommandText = "UPDATE 様式第九 SET 利用者負担額保険分 ='" & XT & "', 利用者負担額公費分='" & X4 & "' WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.CommandText = "UPDATE 様式第九 SET 利用者負担額保険分 ='" & XT & "', 利用者負担額公費分='" & X4 & "' WHERE 実施年月=? AND 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd2.ExecuteNonQuery()
+                        cmd2.Parameters.Clear()
                     Else
 
 
                         XT = Int((Val(DT2(0)("単位数合計保険分").ToString) * Val(DT2(0)("単位数単価保険分").ToString)) - IIf(IsDBNull(DT2(0)("請求額保険分").ToString), 0, Val(DT2(0)("請求額保険分").ToString)) - IIf(IsDBNull(DT2(0)("請求額公費分").ToString), 0, Val(DT2(0)("請求額公費分").ToString)) - IIf(IsDBNull(DT2(0)("利用者負担額公費分").ToString), 0, Val(DT2(0)("利用者負担額公費分").ToString)))
-                        cmd2.CommandText = "UPDATE 様式第九 SET 利用者負担額保険分 ='" & XT & "' WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.CommandText = "UPDATE 様式第九 SET 利用者負担額保険分 ='" & XT & "' WHERE 実施年月=? AND 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd2.ExecuteNonQuery()
+                        cmd2.Parameters.Clear()
                     End If
                     If IsDBNull(DT2(0)("利用者負担額保険分").ToString) Then
                         If DT2(0)("利用者負担額保険分").ToString <= 1 Then
-                            cmd2.CommandText = "UPDATE 様式第九 SET 利用者負担額保険分 = 0, 利用者負担額公費分 = 0 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd2.CommandText = "UPDATE 様式第九 SET 利用者負担額保険分 = 0, 利用者負担額公費分 = 0 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cmd2.ExecuteNonQuery()
+                            cmd2.Parameters.Clear()
                         End If
                     End If
                     DT2.Clear() : DA2.Fill(DT2)
                     If Not IsDBNull(DT2(0)("合計").ToString) Then
-                        cmd2.CommandText = "UPDATE 様式第九 SET 保険分特定治療単位数合計 = '" & IIf(IsDBNull(DT2(0)("合計").ToString), 0, Val(DT2(0)("合計").ToString)) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.CommandText = "UPDATE 様式第九 SET 保険分特定治療単位数合計 = '" & IIf(IsDBNull(DT2(0)("合計").ToString), 0, Val(DT2(0)("合計").ToString)) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd2.ExecuteNonQuery()
+                        cmd2.Parameters.Clear()
                     End If
 
                     If Not IsDBNull(DT2(0)("保険給付率").ToString) Then
-                        cmd2.CommandText = "UPDATE 様式第九 SET 保険分特定治療給付率 ='" & IIf(.txt保険給付率.Text = "", 0, Val(.txt保険給付率.Text)) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.CommandText = "UPDATE 様式第九 SET 保険分特定治療給付率 ='" & IIf(.txt保険給付率.Text = "", 0, Val(.txt保険給付率.Text)) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd2.ExecuteNonQuery()
+                        cmd2.Parameters.Clear()
                     End If
 
                     DT2.Clear() : DA2.Fill(DT2)
                     If Not IsDBNull(DT2(0)("保険分特定治療単位数合計").ToString) Then
                         ' Special-treatment insurer claim = units × 10 × rate / 100. Example: 200
                         ' × 10 × 90 / 100 = 1800. A blank rate gives 0.
-                        cmd2.CommandText = "UPDATE 様式第九 SET 保険分特定治療請求額 ='" & IIf(IsDBNull(DT2(0)("保険分特定治療単位数合計").ToString), 0, Val(DT2(0)("保険分特定治療単位数合計").ToString)) * 10 * IIf(.txt保険給付率.Text = "", 0, Val(.txt保険給付率.Text)) / 100 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.CommandText = "UPDATE 様式第九 SET 保険分特定治療請求額 ='" & IIf(IsDBNull(DT2(0)("保険分特定治療単位数合計").ToString), 0, Val(DT2(0)("保険分特定治療単位数合計").ToString)) * 10 * IIf(.txt保険給付率.Text = "", 0, Val(.txt保険給付率.Text)) / 100 & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd2.ExecuteNonQuery()
+                        cmd2.Parameters.Clear()
                     End If
 
                     If 利用者登録.txt公費日数の割合1.Text = "" Then
@@ -516,8 +604,10 @@ Partial Module 様式第九保存
                         ' Integer. Example: 300 × 0.5 = 150. A blank ratio leaves DK at 0.
                         DK = Val(DT2(0)("合計").ToString) * IIf(利用者登録.txt公費日数の割合1.Text = "", 0, Val(利用者登録.txt公費日数の割合1.Text))
                     End If
-                    cmd2.CommandText = "UPDATE 様式第九 SET 公費分特定治療単位数合計 ='" & DK & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    cmd2.CommandText = "UPDATE 様式第九 SET 公費分特定治療単位数合計 ='" & DK & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                     cmd2.ExecuteNonQuery()
+                    cmd2.Parameters.Clear()
 
                     ' The public rate is stored as a percentage (1 as 100); a blank one as 0.
                     If 利用者登録.txt公費1給付率.Text = "" Then
@@ -525,36 +615,48 @@ Partial Module 様式第九保存
                     Else
                         DK7 = Val(利用者登録.txt公費1給付率.Text) * 100
                     End If
-                    cmd2.CommandText = "UPDATE 様式第九 SET 公費分特定治療給付率 ='" & DK7 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    cmd2.CommandText = "UPDATE 様式第九 SET 公費分特定治療給付率 ='" & DK7 & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                     cmd2.ExecuteNonQuery()
+                    cmd2.Parameters.Clear()
 
                     DT2.Clear() : DA2.Fill(DT2)
                     If IsDBNull(DT2(0)("公費分特定治療単位数合計").ToString) Then
-                        cmd2.CommandText = "UPDATE 様式第九 SET 公費分特定治療請求額 = 0 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.CommandText = "UPDATE 様式第九 SET 公費分特定治療請求額 = 0 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd2.ExecuteNonQuery()
+                        cmd2.Parameters.Clear()
                     End If
 
                     If Not IsDBNull(DT2(0)("公費分特定治療単位数合計").ToString) Then
                         If IsDBNull(DT2(0)("公費分特定治療給付率").ToString) Then
-                            cmd2.CommandText = "UPDATE 様式第九 SET 公費分特定治療請求額 ='" & IIf(IsDBNull(DT2(0)("公費分特定治療単位数合計").ToString), 0, Val(DT2(0)("公費分特定治療単位数合計").ToString)) * 10 * 0 - IIf(IsDBNull(DT2(0)("保険分特定治療給付率").ToString), 0, Val(DT2(0)("保険分特定治療給付率").ToString)) / 100 - IIf(IsDBNull(DT2(0)("利用者負担額公費分").ToString), 0, Val(DT2(0)("利用者負担額公費分").ToString)) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd2.CommandText = "UPDATE 様式第九 SET 公費分特定治療請求額 ='" & IIf(IsDBNull(DT2(0)("公費分特定治療単位数合計").ToString), 0, Val(DT2(0)("公費分特定治療単位数合計").ToString)) * 10 * 0 - IIf(IsDBNull(DT2(0)("保険分特定治療給付率").ToString), 0, Val(DT2(0)("保険分特定治療給付率").ToString)) / 100 - IIf(IsDBNull(DT2(0)("利用者負担額公費分").ToString), 0, Val(DT2(0)("利用者負担額公費分").ToString)) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cmd2.ExecuteNonQuery()
+                            cmd2.Parameters.Clear()
 
                         End If
                         If Not IsDBNull(DT2(0)("公費分特定治療給付率").ToString) Then
                             If IsDBNull(DT2(0)("利用者負担額公費分").ToString) Then
-                                cmd2.CommandText = "UPDATE 様式第九 SET 公費分特定治療請求額 =0 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd2.CommandText = "UPDATE 様式第九 SET 公費分特定治療請求額 =0 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd2.ExecuteNonQuery()
+                                cmd2.Parameters.Clear()
                             Else
                                 DK = IIf(IsDBNull(DT2(0)("公費分特定治療単位数合計").ToString), 0, Val(DT2(0)("公費分特定治療単位数合計").ToString)) * 10 * (IIf(IsDBNull(DT2(0)("公費分特定治療給付率").ToString), 0, Val(DT2(0)("公費分特定治療給付率").ToString)) - IIf(IsDBNull(DT2(0)("保険分特定治療給付率").ToString), 0, Val(DT2(0)("保険分特定治療給付率").ToString))) / 100 - IIf(IsDBNull(DT2(0)("利用者負担額公費分").ToString), 0, Val(DT2(0)("利用者負担額公費分").ToString))
-                                cmd2.CommandText = "UPDATE 様式第九 SET 公費分特定治療請求額 ='" & DK & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd2.CommandText = "UPDATE 様式第九 SET 公費分特定治療請求額 ='" & DK & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd2.ExecuteNonQuery()
+                                cmd2.Parameters.Clear()
                             End If
                         End If
 
                     End If
                     If IsDBNull(DT2(0)("公費分特定治療単位数合計").ToString) Then
-                        cmd2.CommandText = "UPDATE 様式第九 SET 保険分特定治療利用者負担額 = 0 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.CommandText = "UPDATE 様式第九 SET 保険分特定治療利用者負担額 = 0 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd2.ExecuteNonQuery()
+                        cmd2.Parameters.Clear()
                     End If
                     ' The block from here writes the resident's special-treatment co-pay twice.
                     ' The second block, from the next If on 利用者負担額公費分, always runs after the
@@ -562,32 +664,46 @@ Partial Module 様式第九保存
                     If Not IsDBNull(DT2(0)("公費分特定治療単位数合計").ToString) Then
                         If IsDBNull(DT2(0)("利用者負担額公費分").ToString) Then
                             If Not IsDBNull(DT2(0)("保険分特定治療請求額").ToString) Then
-                                cmd2.CommandText = "UPDATE 様式第九 SET 保険分特定治療利用者負担額 ='" & IIf(IsDBNull(DT2(0)("保険分特定治療単位数合計").ToString), 0, Val(DT2(0)("保険分特定治療単位数合計").ToString)) * 10 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd2.CommandText = "UPDATE 様式第九 SET 保険分特定治療利用者負担額 ='" & IIf(IsDBNull(DT2(0)("保険分特定治療単位数合計").ToString), 0, Val(DT2(0)("保険分特定治療単位数合計").ToString)) * 10 & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd2.ExecuteNonQuery()
+                                cmd2.Parameters.Clear()
                             Else
-                                cmd2.CommandText = "UPDATE 様式第九 SET 保険分特定治療利用者負担額 ='" & (IIf(IsDBNull(DT2(0)("保険分特定治療単位数合計").ToString), 0, Val(DT2(0)("保険分特定治療単位数合計").ToString)) * 10 - Val(DT2(0)("保険分特定治療請求額").ToString)) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd2.CommandText = "UPDATE 様式第九 SET 保険分特定治療利用者負担額 ='" & (IIf(IsDBNull(DT2(0)("保険分特定治療単位数合計").ToString), 0, Val(DT2(0)("保険分特定治療単位数合計").ToString)) * 10 - Val(DT2(0)("保険分特定治療請求額").ToString)) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd2.ExecuteNonQuery()
+                                cmd2.Parameters.Clear()
                             End If
                         Else
                             If IsDBNull(DT2(0)("保険分特定治療請求額").ToString) Then
-                                cmd2.CommandText = "UPDATE 様式第九 SET 保険分特定治療利用者負担額 ='" & (IIf(IsDBNull(DT2(0)("保険分特定治療単位数合計").ToString), 0, Val(DT2(0)("保険分特定治療単位数合計").ToString)) * 10 - IIf(IsDBNull(DT2(0)("利用者負担額公費分").ToString), 0, Val(DT2(0)("利用者負担額公費分").ToString))) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd2.CommandText = "UPDATE 様式第九 SET 保険分特定治療利用者負担額 ='" & (IIf(IsDBNull(DT2(0)("保険分特定治療単位数合計").ToString), 0, Val(DT2(0)("保険分特定治療単位数合計").ToString)) * 10 - IIf(IsDBNull(DT2(0)("利用者負担額公費分").ToString), 0, Val(DT2(0)("利用者負担額公費分").ToString))) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd2.ExecuteNonQuery()
+                                cmd2.Parameters.Clear()
                             Else
-                                cmd2.CommandText = "UPDATE 様式第九 SET 保険分特定治療利用者負担額 ='" & (IIf(IsDBNull(DT2(0)("保険分特定治療単位数合計").ToString), 0, Val(DT2(0)("保険分特定治療単位数合計").ToString)) * 10 - Val(DT2(0)("保険分特定治療請求額").ToString) - Val(DT2(0)("利用者負担額公費分").ToString)) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd2.CommandText = "UPDATE 様式第九 SET 保険分特定治療利用者負担額 ='" & (IIf(IsDBNull(DT2(0)("保険分特定治療単位数合計").ToString), 0, Val(DT2(0)("保険分特定治療単位数合計").ToString)) * 10 - Val(DT2(0)("保険分特定治療請求額").ToString) - Val(DT2(0)("利用者負担額公費分").ToString)) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd2.ExecuteNonQuery()
+                                cmd2.Parameters.Clear()
                             End If
                         End If
                         If IsDBNull(DT2(0)("利用者負担額公費分").ToString) Then
                             If IsDBNull(DT2(0)("保険分特定治療請求額").ToString) Then
-                                cmd2.CommandText = "UPDATE 様式第九 SET 保険分特定治療利用者負担額 ='" & (IIf(IsDBNull(DT2(0)("保険分特定治療単位数合計").ToString), 0, Val(DT2(0)("保険分特定治療単位数合計").ToString)) * 10) - IIf(IsDBNull(DT2(0)("公費分特定治療請求額").ToString), 0, Val(DT2(0)("公費分特定治療請求額").ToString)) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd2.CommandText = "UPDATE 様式第九 SET 保険分特定治療利用者負担額 ='" & (IIf(IsDBNull(DT2(0)("保険分特定治療単位数合計").ToString), 0, Val(DT2(0)("保険分特定治療単位数合計").ToString)) * 10) - IIf(IsDBNull(DT2(0)("公費分特定治療請求額").ToString), 0, Val(DT2(0)("公費分特定治療請求額").ToString)) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd2.ExecuteNonQuery()
+                                cmd2.Parameters.Clear()
                             Else
-                                cmd2.CommandText = "UPDATE 様式第九 SET 保険分特定治療利用者負担額 ='" & IIf(IsDBNull(DT2(0)("保険分特定治療単位数合計").ToString), 0, Val(DT2(0)("保険分特定治療単位数合計").ToString)) * 10 - Val(DT2(0)("保険分特定治療請求額").ToString) - IIf(IsDBNull(DT2(0)("公費分特定治療請求額").ToString) = 0, 0, Val(DT2(0)("公費分特定治療請求額").ToString)) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd2.CommandText = "UPDATE 様式第九 SET 保険分特定治療利用者負担額 ='" & IIf(IsDBNull(DT2(0)("保険分特定治療単位数合計").ToString), 0, Val(DT2(0)("保険分特定治療単位数合計").ToString)) * 10 - Val(DT2(0)("保険分特定治療請求額").ToString) - IIf(IsDBNull(DT2(0)("公費分特定治療請求額").ToString) = 0, 0, Val(DT2(0)("公費分特定治療請求額").ToString)) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd2.ExecuteNonQuery()
+                                cmd2.Parameters.Clear()
                             End If
                         Else
-                            cmd2.CommandText = "UPDATE 様式第九 SET 保険分特定治療利用者負担額 ='" & IIf(IsDBNull(DT2(0)("保険分特定治療単位数合計").ToString), 0, Val(DT2(0)("保険分特定治療単位数合計").ToString)) * 10 - Val(DT2(0)("保険分特定治療請求額").ToString) - IIf(IsDBNull(DT2(0)("公費分特定治療請求額").ToString), 0, Val(DT2(0)("公費分特定治療請求額").ToString)) - IIf(IsDBNull(DT2(0)("利用者負担額公費分").ToString), 0, Val(DT2(0)("利用者負担額公費分").ToString)) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd2.CommandText = "UPDATE 様式第九 SET 保険分特定治療利用者負担額 ='" & IIf(IsDBNull(DT2(0)("保険分特定治療単位数合計").ToString), 0, Val(DT2(0)("保険分特定治療単位数合計").ToString)) * 10 - Val(DT2(0)("保険分特定治療請求額").ToString) - IIf(IsDBNull(DT2(0)("公費分特定治療請求額").ToString), 0, Val(DT2(0)("公費分特定治療請求額").ToString)) - IIf(IsDBNull(DT2(0)("利用者負担額公費分").ToString), 0, Val(DT2(0)("利用者負担額公費分").ToString)) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cmd2.ExecuteNonQuery()
+                            cmd2.Parameters.Clear()
                         End If
                     End If
                     ' Val reads a blank public co-pay as 0. That value is copied to 公費分特定治療利用者負担額
@@ -599,11 +715,15 @@ Partial Module 様式第九保存
                     End If
 
                     If IsDBNull(DT2(0)("公費分特定治療単位数合計").ToString) Then
-                        cmd2.CommandText = "UPDATE 様式第九 SET 公費分特定治療利用者負担額 = 0 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.CommandText = "UPDATE 様式第九 SET 公費分特定治療利用者負担額 = 0 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd2.ExecuteNonQuery()
+                        cmd2.Parameters.Clear()
                     Else
-                        cmd2.CommandText = "UPDATE 様式第九 SET 公費分特定治療利用者負担額 ='" & DK & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.CommandText = "UPDATE 様式第九 SET 公費分特定治療利用者負担額 ='" & DK & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd2.ExecuteNonQuery()
+                        cmd2.Parameters.Clear()
                     End If
 
                     ' Copies up to four service lines and their totals from DT6(0). Text goes in
@@ -627,7 +747,7 @@ Partial Module 様式第九保存
                          "負担限度額2 ='" & IIf(IsDBNull(DT6(0)("負担限度額2").ToString), 0, Val(DT6(0)("負担限度額2").ToString)) & "', " & _
                          "負担限度額3 ='" & IIf(IsDBNull(DT6(0)("負担限度額3").ToString), 0, Val(DT6(0)("負担限度額3").ToString)) & "', " & _
                          "負担限度額4 ='" & IIf(IsDBNull(DT6(0)("負担限度額4").ToString), 0, Val(DT6(0)("負担限度額4").ToString)) & "' " & _
-                         "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                         "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cmd2.Parameters.AddWithValue("?", IIf(IsDBNull(DT6(0)("サービス内容1").ToString), "", DT6(0)("サービス内容1").ToString))
                         cmd2.Parameters.AddWithValue("?", IIf(IsDBNull(DT6(0)("サービス内容2").ToString), "", DT6(0)("サービス内容2").ToString))
                         cmd2.Parameters.AddWithValue("?", IIf(IsDBNull(DT6(0)("サービス内容3").ToString), "", DT6(0)("サービス内容3").ToString))
@@ -636,6 +756,7 @@ Partial Module 様式第九保存
                         cmd2.Parameters.AddWithValue("?", IIf(IsDBNull(DT6(0)("サービスコード2").ToString), "", DT6(0)("サービスコード2").ToString))
                         cmd2.Parameters.AddWithValue("?", IIf(IsDBNull(DT6(0)("サービスコード3").ToString), "", DT6(0)("サービスコード3").ToString))
                         cmd2.Parameters.AddWithValue("?", IIf(IsDBNull(DT6(0)("サービスコード4").ToString), "", DT6(0)("サービスコード4").ToString))
+                        cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd2.ExecuteNonQuery()
                         cmd2.Parameters.Clear()
 
@@ -656,8 +777,10 @@ Partial Module 様式第九保存
                         "公費日数12 ='" & IIf(IsDBNull(DT6(0)("公費日数2").ToString), 0, Val(DT6(0)("公費日数2").ToString)) & "', " & _
                         "公費日数13 ='" & IIf(IsDBNull(DT6(0)("公費日数3").ToString), 0, Val(DT6(0)("公費日数3").ToString)) & "', " & _
                         "公費日数14 ='" & IIf(IsDBNull(DT6(0)("公費日数4").ToString), 0, Val(DT6(0)("公費日数4").ToString)) & "' " & _
-                        "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd2.ExecuteNonQuery()
+                        cmd2.Parameters.Clear()
 
                         cmd2.CommandText = "UPDATE 様式第九  SET " & _
                          "公費分111 ='" & IIf(IsDBNull(DT6(0)("公費分1").ToString), 0, Val(DT6(0)("公費分1").ToString)) & "', " & _
@@ -676,24 +799,32 @@ Partial Module 様式第九保存
                          "公費分本人負担月額 ='" & IIf(IsDBNull(DT6(0)("公費分本人負担月額").ToString), 0, Val(DT6(0)("公費分本人負担月額").ToString)) & "', " & _
                          "枚中 = 1,  " & _
                          "枚目 = 1 " & _
-                         "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                         "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd2.ExecuteNonQuery()
+                        cmd2.Parameters.Clear()
                     End If
 
                     ' Both statements run one after the other, so the row ends up as page 2 of 2.
                     ' This replaces the 1 of 1 written in the block above.
-                    cmd2.CommandText = "UPDATE 様式第九 SET 枚中 = 2, 枚目 = 1 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    cmd2.CommandText = "UPDATE 様式第九 SET 枚中 = 2, 枚目 = 1 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                     cmd2.ExecuteNonQuery()
-                    cmd2.CommandText = "UPDATE 様式第九 SET 枚中 = 2, 枚目 = 2 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    cmd2.Parameters.Clear()
+                    cmd2.CommandText = "UPDATE 様式第九 SET 枚中 = 2, 枚目 = 2 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                     cmd2.ExecuteNonQuery()
+                    cmd2.Parameters.Clear()
 
                     If DT4.Rows.Count > 0 Then
                         ' For payer numbers starting with these digits, both resident co-pays and
                         ' the public claim are set to 0. Left is compared to a number here, so a
                         ' non-numeric prefix throws.
                         If Left(.txt公費1負担者番号.Text, 2) = 19 Or Left(.txt公費1負担者番号.Text, 2) = 86 Or Left(.txt公費1負担者番号.Text, 2) = 88 Or Left(.txt公費1負担者番号.Text, 2) = 87 Or Left(.txt公費1負担者番号.Text, 2) = 66 Then
-                            cmd2.CommandText = "UPDATE 様式第九 SET 利用者負担額保険分 = 0, 利用者負担額公費分 = 0, 請求額公費分 = 0 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd2.CommandText = "UPDATE 様式第九 SET 利用者負担額保険分 = 0, 利用者負担額公費分 = 0, 請求額公費分 = 0 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cmd2.ExecuteNonQuery()
+                            cmd2.Parameters.Clear()
                         End If
                     End If
 
@@ -708,8 +839,10 @@ Partial Module 様式第九保存
                         ' Same prefix rule, applied to the payer number as stored when DT2 was
                         ' loaded, not to the text on the form.
                         If Val(Left(DT2(0)("公費1負担者番号").ToString, 2)) = 19 Or Val(Left(DT2(0)("公費1負担者番号").ToString, 2)) = 86 Or Val(Left(DT2(0)("公費1負担者番号").ToString, 2)) = 88 Or Val(Left(DT2(0)("公費1負担者番号").ToString, 2)) = 87 Or Val(Left(DT2(0)("公費1負担者番号").ToString, 2)) = 66 Then
-                            cmd2.CommandText = "UPDATE 様式第九 SET 利用者負担額保険分 = 0, 利用者負担額公費分 = 0, 請求額公費2分 = 0 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd2.CommandText = "UPDATE 様式第九 SET 利用者負担額保険分 = 0, 利用者負担額公費分 = 0, 請求額公費2分 = 0 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cmd2.ExecuteNonQuery()
+                            cmd2.Parameters.Clear()
                         End If
                     End If
                     .ToolStripProgressBar1.Value = 80
@@ -762,13 +895,14 @@ Partial Module 様式第九保存
                         "法別=?, " & _
                         "件数 ='" & 1 & "', " & _
                         "単位数・点数 ='" & IIf(IsDBNull(DT2(0)("単位数合計保険分").ToString), 0, DT2(0)("単位数合計保険分").ToString) & "' " & _
-                        "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        "WHERE サービス提供年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     cmd2.Parameters.AddWithValue("?", ファイル名)
                     ' The same key as the lookup above.
                     cmd2.Parameters.AddWithValue("?", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
                     ' 法別 is the first two characters of the public payer number, or 0 when it is
                     ' blank.
                     cmd2.Parameters.AddWithValue("?", IIf(.txt公費1負担者番号.Text = "", 0, Left(.txt公費1負担者番号.Text, 2)))
+                    cmd2.Parameters.AddWithValue("?", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
                     cmd2.ExecuteNonQuery()
                     cmd2.Parameters.Clear()
 
@@ -792,23 +926,33 @@ Partial Module 様式第九保存
                     ' loaded at the top. Example: 111105 + 12345 + 0 = 123450, the units times the
                     ' unit price. K0 starts at 0, so it stays 0 unless the stored value parses.
                     XT = Int(DK9 + K0 + K1)
-                    cmd2.CommandText = "UPDATE 請求書 SET 費用合計 ='" & XT & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    cmd2.CommandText = "UPDATE 請求書 SET 費用合計 ='" & XT & "' WHERE サービス提供年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    cmd2.Parameters.AddWithValue("?", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
                     cmd2.ExecuteNonQuery()
-                    cmd2.CommandText = "UPDATE 請求書 SET 保険請求額 ='" & DK9 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    cmd2.Parameters.Clear()
+                    cmd2.CommandText = "UPDATE 請求書 SET 保険請求額 ='" & DK9 & "' WHERE サービス提供年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
 
+                    cmd2.Parameters.AddWithValue("?", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
                     cmd2.ExecuteNonQuery()
+                    cmd2.Parameters.Clear()
                     ' With no public payer number on the form, 公費請求額 is 0 whatever amount is
                     ' stored.
                     If .txt公費1負担者番号.Text <> "" Then
-                        cmd2.CommandText = "UPDATE 請求書 SET 公費請求額 ='" & K0 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.CommandText = "UPDATE 請求書 SET 公費請求額 ='" & K0 & "' WHERE サービス提供年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
 
+                        cmd2.Parameters.AddWithValue("?", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
                         cmd2.ExecuteNonQuery()
+                        cmd2.Parameters.Clear()
                     Else
-                        cmd2.CommandText = "UPDATE 請求書 SET 公費請求額 = 0 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.CommandText = "UPDATE 請求書 SET 公費請求額 = 0 WHERE サービス提供年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd2.Parameters.AddWithValue("?", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
                         cmd2.ExecuteNonQuery()
+                        cmd2.Parameters.Clear()
                     End If
-                    cmd2.CommandText = "UPDATE 請求書 SET 利用者負担額 ='" & K1 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    cmd2.CommandText = "UPDATE 請求書 SET 利用者負担額 ='" & K1 & "' WHERE サービス提供年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    cmd2.Parameters.AddWithValue("?", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
                     cmd2.ExecuteNonQuery()
+                    cmd2.Parameters.Clear()
                 Catch ex As Exception
                     MsgBox("更新が失敗しました" & vbCrLf & vbCrLf & ex.Message)
                 Finally

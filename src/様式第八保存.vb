@@ -213,7 +213,7 @@ Module 様式第八保存
                         SQL文 = "UPDATE 様式第八 SET 公費1負担者番号 =?, " & "公費2負担者番号 =?, " & "公費3負担者番号 =?, " & "公費1受給者番号 = ?, " & "公費2受給者番号 = ?, " & "公費3受給者番号 = ?, " &
                                 "被保険者番号 =?, " & "フリガナ = ?, " & "氏名 = ?, " & " 生年月日 = ?, " & "性別 =?, " & "要介護状態区分 = ?, " & "認定有効期間開始 =?, " & "認定有効期間終了 = ?,  " & "実施年月 = ?, " & "給付 =2, " &
                                 "保険者番号 = ?, " & "請求事業者事業所番号 = ?, " & "請求事業者事業所名称 = ?, " & "請求事業者郵便番号 = ?, " & "請求事業者所在地 = ?, " & "請求事業者連絡先 = ?, " &
-                                "入所年月日 = ?, " & "退所年月日 =? " & "WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                                "入所年月日 = ?, " & "退所年月日 =? " & "WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                         COM文.CommandText = SQL文
                         ' OleDb parameters bind by position, not name. The order of these
                         ' AddWithValue calls must match the order of the ? marks in the SET list:
@@ -243,6 +243,7 @@ Module 様式第八保存
                         COM文.Parameters.AddWithValue("@請求事業者連絡先", Table6(0)("居宅サービス業者事業所連絡先").ToString)
                         COM文.Parameters.AddWithValue("@入所年月日", IIf(.txt入所日.Text = "", "", .txt入所日.Text))
                         COM文.Parameters.AddWithValue("@退所年月日", IIf(.txt退所日.Text = "", "", .txt退所日.Text))
+                        COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                         COM文.ExecuteNonQuery()
                         ' COM文 is reused for every statement below. Leftover parameters must be
                         ' cleared before the next command, including the later ? commands that add
@@ -256,9 +257,11 @@ Module 様式第八保存
                             ' 30-day month, admitted on the 10th, 2 nights out: 30 − 2 − 10 + 1 =
                             ' 19.
                             Dim 入所日数 As Integer = DayCount - Val(.txt外泊日数.Text) - 入所実日数の初日(Table(0)("入所年月日").ToString) + 1
-                            SQL文 = "UPDATE 様式第八 SET 入所実日数 ='" & 入所日数 & "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                            SQL文 = "UPDATE 様式第八 SET 入所実日数 ='" & 入所日数 & "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
+                            COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                             COM文.ExecuteNonQuery()
+                            COM文.Parameters.Clear()
                         Else
                             If Not IsDBNull(Table(0)("入所年月日")) And Table(0)("退所年月日").ToString <> "0" Then
                                 ' Characters 2–3 of the stored date are read as a two-digit year
@@ -272,28 +275,36 @@ Module 様式第八保存
                                 ' to the 15th with 3 nights out gives 12 and is written.
                                 If (DateDiff("d", Date3, Date4) + 1) - Val(.txt外泊日数.Text) > 9 Then
                                     SQL文 = "UPDATE 様式第八 SET 入所実日数 ='" & DateDiff("d", Date3, Date4) + 1 - Val(.txt外泊日数.Text) &
-                                                "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                                                "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                                     COM文.CommandText = SQL文
+                                    COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                                     COM文.ExecuteNonQuery()
+                                    COM文.Parameters.Clear()
                                 End If
                             End If
                         End If
                         ' Table3(0) throws when the resident has no 共通項目 row, and the Catch then
                         ' skips every remaining step.
                         SQL文 = "UPDATE 様式第八 SET 外泊日数 ='" & IIf(Table3(0)("外泊日数").ToString = "", 0, Val(Table3(0)("外泊日数").ToString)) &
-                        "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                        "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                         COM文.CommandText = SQL文
+                        COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                         COM文.ExecuteNonQuery()
+                        COM文.Parameters.Clear()
                         ' The values "1" to "8" are kept as they are; any other text, including
                         ' empty, is stored as 0.
                         SQL文 = "UPDATE 様式第八 SET 入所前の状況 ='" & IIf(Table3(0)("入所前の状況").ToString = "1", 1, IIf(Table3(0)("入所前の状況").ToString = "2", 2, IIf(Table3(0)("入所前の状況").ToString = "3", 3, IIf(Table3(0)("入所前の状況").ToString = "4", 4, IIf(Table3(0)("入所前の状況").ToString = "5", 5, IIf(Table3(0)("入所前の状況").ToString = "6", 6, IIf(Table3(0)("入所前の状況").ToString = "7", 7, IIf(Table3(0)("入所前の状況").ToString = "8", 8, 0)))))))) &
-                            "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                            "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                         COM文.CommandText = SQL文
+                        COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                         COM文.ExecuteNonQuery()
+                        COM文.Parameters.Clear()
                         SQL文 = "UPDATE 様式第八 SET 退所後の状況 ='" & IIf(Table3(0)("退所後の状況").ToString = "1", 1, IIf(Table3(0)("退所後の状況").ToString = "2", 2, IIf(Table3(0)("退所後の状況").ToString = "3", 3, IIf(Table3(0)("退所後の状況").ToString = "4", 4, IIf(Table3(0)("退所後の状況").ToString = "5", 5, IIf(Table3(0)("退所後の状況").ToString = "6", 6, IIf(Table3(0)("退所後の状況").ToString = "7", 7, IIf(Table3(0)("退所後の状況").ToString = "8", 8, 0)))))))) &
-                            "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                            "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                         COM文.CommandText = SQL文
+                        COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                         COM文.ExecuteNonQuery()
+                        COM文.Parameters.Clear()
 
                         Dim tanni As Integer
                         ' Column index 5 of the grid holds units. Val turns non-numeric or empty
@@ -301,29 +312,37 @@ Module 様式第八保存
                         For R As Integer = 0 To My.Forms.提供サービス_実績フォロー.DataGridView2.Rows.Count - 1
                             tanni += Val(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(R).Cells(5).Value)
                         Next
-                        SQL文 = "UPDATE 様式第八 SET 単位数合計保険分 ='" & tanni & "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                        SQL文 = "UPDATE 様式第八 SET 単位数合計保険分 ='" & tanni & "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                         COM文.CommandText = SQL文
+                        COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                         COM文.ExecuteNonQuery()
+                        COM文.Parameters.Clear()
 
                         If .txt保険給付率.Text <> "" Then
                             '利用者負担額保険分の前に
-                            SQL文 = "UPDATE 様式第八 SET 保険給付率 ='" & Val(.txt保険給付率.Text) & "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                            SQL文 = "UPDATE 様式第八 SET 保険給付率 ='" & Val(.txt保険給付率.Text) & "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
+                            COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                             COM文.ExecuteNonQuery()
+                            COM文.Parameters.Clear()
                         End If
                         If .txt公費1給付率.Text <> "" Then
                             '利用者負担額保険分の前に
-                            SQL文 = "UPDATE 様式第八 SET 公費1給付率 ='" & Val(.txt公費1給付率.Text) * 100 & "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                            SQL文 = "UPDATE 様式第八 SET 公費1給付率 ='" & Val(.txt公費1給付率.Text) * 100 & "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
+                            COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                             COM文.ExecuteNonQuery()
+                            COM文.Parameters.Clear()
                         End If
                         Dim 単位 As Integer = 0
                         For k As Integer = 0 To My.Forms.提供サービス_実績フォロー.DataGridView2.Rows.Count - 1
                             単位 += Val(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(k).Cells(5).Value)
                         Next
-                        SQL文 = "UPDATE 様式第八 SET サービス単位数合計 ='" & 単位 & "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                        SQL文 = "UPDATE 様式第八 SET サービス単位数合計 ='" & 単位 & "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                         COM文.CommandText = SQL文
+                        COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                         COM文.ExecuteNonQuery()
+                        COM文.Parameters.Clear()
 
                         If Table2.Rows.Count > 0 Then
 
@@ -334,9 +353,11 @@ Module 様式第八保存
                                 ' number, e.g. 100 × 0.5 adds 50. An empty ratio box throws.
                                 KbTanni += Val(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(k).Cells(5).Value) * .txt公費日数の割合1.Text
                             Next
-                            SQL文 = "UPDATE 様式第八 SET 公費対象単位数合計 ='" & KbTanni & "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                            SQL文 = "UPDATE 様式第八 SET 公費対象単位数合計 ='" & KbTanni & "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
+                            COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                             COM文.ExecuteNonQuery()
+                            COM文.Parameters.Clear()
                         End If
                         .ToolStripProgressBar1.Value = 18
                         Dim adapterKB2 As New OleDbDataAdapter("SELECT 地域区分.* From 地域区分 WHERE Val(地域区分.サービス種類コード)= " & 51, db)
@@ -353,44 +374,60 @@ Module 様式第八保存
                         ' unchanged. With no rows, tableKB2(0) or Table4a(0) throws and the Catch ends
                         ' the update.
                         If Table4a(0)("級地区分").ToString = "1級地" Then
-                            SQL文 = "UPDATE 様式第八 SET 単位数単価保険分 ='" & Val(tableKB2(0)("1級地").ToString) & "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                            SQL文 = "UPDATE 様式第八 SET 単位数単価保険分 ='" & Val(tableKB2(0)("1級地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
+                            COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                             COM文.ExecuteNonQuery()
+                            COM文.Parameters.Clear()
                         End If
                         If Table4a(0)("級地区分").ToString = "2級地" Then
-                            SQL文 = "UPDATE 様式第八 SET 単位数単価保険分 ='" & Val(tableKB2(0)("2級地").ToString) & "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                            SQL文 = "UPDATE 様式第八 SET 単位数単価保険分 ='" & Val(tableKB2(0)("2級地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
+                            COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                             COM文.ExecuteNonQuery()
+                            COM文.Parameters.Clear()
                         End If
                         If Table4a(0)("級地区分").ToString = "3級地" Then
-                            SQL文 = "UPDATE 様式第八 SET 単位数単価保険分 ='" & Val(tableKB2(0)("3級地").ToString) & "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                            SQL文 = "UPDATE 様式第八 SET 単位数単価保険分 ='" & Val(tableKB2(0)("3級地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
+                            COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                             COM文.ExecuteNonQuery()
+                            COM文.Parameters.Clear()
                         End If
                         If Table4a(0)("級地区分").ToString = "4級地" Then
-                            SQL文 = "UPDATE 様式第八 SET 単位数単価保険分 ='" & Val(tableKB2(0)("4級地").ToString) & "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                            SQL文 = "UPDATE 様式第八 SET 単位数単価保険分 ='" & Val(tableKB2(0)("4級地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
+                            COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                             COM文.ExecuteNonQuery()
+                            COM文.Parameters.Clear()
                         End If
                         If Table4a(0)("級地区分").ToString = "5級地" Then
-                            SQL文 = "UPDATE 様式第八 SET 単位数単価保険分 ='" & Val(tableKB2(0)("5級地").ToString) & "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                            SQL文 = "UPDATE 様式第八 SET 単位数単価保険分 ='" & Val(tableKB2(0)("5級地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
+                            COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                             COM文.ExecuteNonQuery()
+                            COM文.Parameters.Clear()
                         End If
                         If Table4a(0)("級地区分").ToString = "6級地" Then
-                            SQL文 = "UPDATE 様式第八 SET 単位数単価保険分 ='" & Val(tableKB2(0)("6級地").ToString) & "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                            SQL文 = "UPDATE 様式第八 SET 単位数単価保険分 ='" & Val(tableKB2(0)("6級地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
+                            COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                             COM文.ExecuteNonQuery()
+                            COM文.Parameters.Clear()
                         End If
                         If Table4a(0)("級地区分").ToString = "7級地" Then
-                            SQL文 = "UPDATE 様式第八 SET 単位数単価保険分 ='" & Val(tableKB2(0)("7級地").ToString) & "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                            SQL文 = "UPDATE 様式第八 SET 単位数単価保険分 ='" & Val(tableKB2(0)("7級地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
+                            COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                             COM文.ExecuteNonQuery()
+                            COM文.Parameters.Clear()
                         End If
                         If Table4a(0)("級地区分").ToString = "その他" Then
-                            SQL文 = "UPDATE 様式第八 SET 単位数単価保険分 ='" & Val(tableKB2(0)("その他").ToString) & "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                            SQL文 = "UPDATE 様式第八 SET 単位数単価保険分 ='" & Val(tableKB2(0)("その他").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
+                            COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                             COM文.ExecuteNonQuery()
+                            COM文.Parameters.Clear()
                         End If
                         .ToolStripProgressBar1.Value = 66
                         ' Table is read again, so the unit total, unit price and benefit rate are
@@ -399,16 +436,20 @@ Module 様式第八保存
                         Table.Clear() : Adapter.Fill(Table)
                         XT = Int(IIf(IsDBNull(Table(0)("単位数合計保険分").ToString), 0, (Val(Table(0)("単位数合計保険分").ToString) * IIf(IsDBNull(Table(0)("単位数単価保険分").ToString), 0, Val(Table(0)("単位数単価保険分").ToString))) * IIf(IsDBNull(Table(0)("保険給付率").ToString), 0, (Val(Table(0)("保険給付率").ToString) / 100))))    'ROUNDUPまたはROUNDDOWNで、0.5の位で四捨五入、切り下げが発生しているので注意
                         SQL文 = "UPDATE 様式第八 SET 請求額保険分 ='" & IIf(IsDBNull(Table(0)("単位数単価保険分").ToString), 0, XT) &
-                        "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                        "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                         COM文.CommandText = SQL文
+                        COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                         COM文.ExecuteNonQuery()
+                        COM文.Parameters.Clear()
                         If Table2.Rows.Count > 0 Then
                             ' The self-pay amount is copied only when 公費1負担者番号 starts with "12".
                             If .txt公費1負担者番号.Text Like "12*" Then
                                 SQL文 = "UPDATE 様式第八 SET 利用者負担額公費分 ='" & IIf(IsDBNull(Table2(0)("介護老人福祉施設本人負担額").ToString), 0, Val(Table2(0)("介護老人福祉施設本人負担額").ToString)) &
-                                    "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                                    "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                                 COM文.CommandText = SQL文
+                                COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                                 COM文.ExecuteNonQuery()
+                                COM文.Parameters.Clear()
                             End If
                         End If
                         If Table2.Rows.Count > 0 Then
@@ -417,9 +458,11 @@ Module 様式第八保存
                                 ' Column index 7 of the grid holds public-expense units.
                                 TB += Val(My.Forms.提供サービス_実績フォロー.DataGridView2.Rows(k).Cells(7).Value)
                             Next
-                            SQL文 = "UPDATE 様式第八 SET 単位数合計公費分 ='" & TB & "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                            SQL文 = "UPDATE 様式第八 SET 単位数合計公費分 ='" & TB & "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
+                            COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                             COM文.ExecuteNonQuery()
+                            COM文.Parameters.Clear()
                             Table.Clear() : Adapter.Fill(Table)
                             ' The price is compared as text, so only a stored "0" takes this
                             ' branch; the claim is then just the negated self-pay, e.g. 5000
@@ -440,9 +483,11 @@ Module 様式第八保存
                                 XT = XT + Math.Max(Int(公費2費用 * Val(.txt公費2給付率.Text)) - Int(公費2費用 * IIf(TB = 0, Val(.txt保険給付率.Text), Val(.txt公費1給付率.Text) * 100) / 100), 0)
                             End If
                             SQL文 = "UPDATE 様式第八 SET 請求額公費分 ='" & XT &
-                            "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                            "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
+                            COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                             COM文.ExecuteNonQuery()
+                            COM文.Parameters.Clear()
                         End If
                         .ToolStripProgressBar1.Value = 81
                         If Table4.Rows.Count > 0 Then
@@ -460,7 +505,7 @@ Module 様式第八保存
                                 "', " & "負担限度額2 ='" & IIf(IsDBNull(Table4(0)("負担限度額2").ToString), 0, Val(Table4(0)("負担限度額2").ToString)) &
                                 "', " & "負担限度額3 ='" & IIf(IsDBNull(Table4(0)("負担限度額3").ToString), 0, Val(Table4(0)("負担限度額3").ToString)) &
                                 "', " & "負担限度額4 ='" & IIf(IsDBNull(Table4(0)("負担限度額4").ToString), 0, Val(Table4(0)("負担限度額4").ToString)) &
-                                "' " & "WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                                "' " & "WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
                             COM文.Parameters.AddWithValue("@サービス内容1", IIf(IsDBNull(Table4(0)("サービス内容1").ToString), "", Table4(0)("サービス内容1").ToString))
                             COM文.Parameters.AddWithValue("@サービス内容2", IIf(IsDBNull(Table4(0)("サービス内容2").ToString), "", Table4(0)("サービス内容2").ToString))
@@ -470,6 +515,7 @@ Module 様式第八保存
                             COM文.Parameters.AddWithValue("@サービスコード2", IIf(IsDBNull(Table4(0)("サービスコード2").ToString), "", Table4(0)("サービスコード2").ToString))
                             COM文.Parameters.AddWithValue("@サービスコード3", IIf(IsDBNull(Table4(0)("サービスコード3").ToString), "", Table4(0)("サービスコード3").ToString))
                             COM文.Parameters.AddWithValue("@サービスコード4", IIf(IsDBNull(Table4(0)("サービスコード4").ToString), "", Table4(0)("サービスコード4").ToString))
+                            COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                             COM文.ExecuteNonQuery()
                             COM文.Parameters.Clear()
                             SQL文 = "UPDATE 様式第八  SET 日数1 ='" & IIf(IsDBNull(Table4(0)("日数1").ToString), 0, Val(Table4(0)("日数1").ToString)) &
@@ -488,9 +534,11 @@ Module 様式第八保存
                                 "', " & "公費日数12 ='" & IIf(IsDBNull(Table4(0)("公費日数2").ToString), 0, Val(Table4(0)("公費日数2").ToString)) &
                                 "', " & "公費日数13 ='" & IIf(IsDBNull(Table4(0)("公費日数3").ToString), 0, Val(Table4(0)("公費日数3").ToString)) &
                                 "', " & "公費日数14 ='" & IIf(IsDBNull(Table4(0)("公費日数4").ToString), 0, Val(Table4(0)("公費日数4").ToString)) &
-                                "' " & "WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                                "' " & "WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
+                            COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                             COM文.ExecuteNonQuery()
+                            COM文.Parameters.Clear()
                             SQL文 = "UPDATE 様式第八  SET 公費分11 ='" & IIf(IsDBNull(Table4(0)("公費分1").ToString), 0, Val(Table4(0)("公費分1").ToString)) &
                                 "', " & "公費分12 ='" & IIf(IsDBNull(Table4(0)("公費分2").ToString), 0, Val(Table4(0)("公費分2").ToString)) &
                                 "', " & "公費分13 ='" & IIf(IsDBNull(Table4(0)("公費分3").ToString), 0, Val(Table4(0)("公費分3").ToString)) &
@@ -505,59 +553,75 @@ Module 様式第八保存
                                 "', " & "保険分請求額 ='" & IIf(IsDBNull(Table4(0)("保険分請求額").ToString), 0, Val(Table4(0)("保険分請求額").ToString)) &
                                 "', " & "公費分請求額 ='" & IIf(IsDBNull(Table4(0)("公費分請求額").ToString), 0, Val(Table4(0)("公費分請求額").ToString)) &
                                 "', " & "公費分本人負担月額 ='" & IIf(IsDBNull(Table4(0)("公費分本人負担月額").ToString), 0, Val(Table4(0)("公費分本人負担月額").ToString)) &
-                                "', " & "枚中 = 1,  " & "枚目 = 1 " & "WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                                "', " & "枚中 = 1,  " & "枚目 = 1 " & "WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
+                            COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                             COM文.ExecuteNonQuery()
+                            COM文.Parameters.Clear()
                         End If
                         SQL文 = "UPDATE 様式第八 SET 軽減率 =?" &
-                                 " WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                                 " WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                         COM文.CommandText = SQL文
                         ' A blank reduction-rate box stores 0.
                         COM文.Parameters.AddWithValue("@軽減率", IIf(.txt軽減率.Text = "", 0, .txt軽減率.Text))
+                        COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                         COM文.ExecuteNonQuery()
                         COM文.Parameters.Clear()
 
                         ' The 51 and 54 totals both take the same 利用者負担額保険分 value from the
                         ' snapshot.
                         SQL文 = "UPDATE 様式第八 SET 受領すべき利用者負担の総額51 ='" & IIf(IsDBNull(Table(0)("利用者負担額保険分").ToString), 0, Val(Table(0)("利用者負担額保険分").ToString)) &
-                         "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                         "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                         COM文.CommandText = SQL文
+                        COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                         COM文.ExecuteNonQuery()
+                        COM文.Parameters.Clear()
                         SQL文 = "UPDATE 様式第八 SET 受領すべき利用者負担の総額54 ='" & IIf(IsDBNull(Table(0)("利用者負担額保険分").ToString), 0, Val(Table(0)("利用者負担額保険分").ToString)) &
-                         "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                         "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                         COM文.CommandText = SQL文
+                        COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                         COM文.ExecuteNonQuery()
+                        COM文.Parameters.Clear()
                         ' Total and rate both come from the snapshot taken at the start. The rate
                         ' multiplies as a fraction, e.g. 10000 × 0.25 = 2500; Int drops any
                         ' remainder.
                         SQL文 = "UPDATE 様式第八 SET 軽減額51 ='" & Int(IIf(IsDBNull(Table(0)("受領すべき利用者負担の総額51").ToString), 0, Val(Table(0)("受領すべき利用者負担の総額51").ToString)) * IIf(IsDBNull(Table(0)("軽減率").ToString), 0, Val(Table(0)("軽減率").ToString))) &
-                         "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                         "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                         COM文.CommandText = SQL文
+                        COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                         COM文.ExecuteNonQuery()
+                        COM文.Parameters.Clear()
                         SQL文 = "UPDATE 様式第八 SET 軽減額54 ='" & Int(IIf(IsDBNull(Table(0)("受領すべき利用者負担の総額54").ToString), 0, Val(Table(0)("受領すべき利用者負担の総額54").ToString)) * IIf(IsDBNull(Table(0)("軽減率").ToString), 0, Val(Table(0)("軽減率").ToString))) &
-                         "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                         "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                         COM文.CommandText = SQL文
+                        COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                         COM文.ExecuteNonQuery()
+                        COM文.Parameters.Clear()
                         If IsDBNull(Table(0)("軽減率").ToString) <> True Then
                             '利用者負担額保険分の前に
                             If IsDBNull(Table(0)("軽減額51").ToString) <> True Then
                                 SQL文 = "UPDATE 様式第八 SET 軽減後利用者負担額51 ='" & IIf(IsDBNull(Table(0)("受領すべき利用者負担の総額51").ToString), 0, Val(Table(0)("受領すべき利用者負担の総額51").ToString)) - IIf(IsDBNull(Table(0)("軽減額51").ToString), 0, Val(Table(0)("軽減額51").ToString)) &
-                        "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                        "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                                 COM文.CommandText = SQL文
+                                COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                                 COM文.ExecuteNonQuery()
+                                COM文.Parameters.Clear()
                             End If
                             If IsDBNull(Table(0)("軽減額54").ToString) <> True Then
                                 SQL文 = "UPDATE 様式第八 SET 軽減後利用者負担額54 ='" & IIf(IsDBNull(Table(0)("受領すべき利用者負担の総額54").ToString), 0, Val(Table(0)("受領すべき利用者負担の総額54").ToString)) - IIf(IsDBNull(Table(0)("軽減額54").ToString), 0, Val(Table(0)("軽減額54").ToString)) &
-                        "' WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                        "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                                 COM文.CommandText = SQL文
+                                COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                                 COM文.ExecuteNonQuery()
+                                COM文.Parameters.Clear()
                             End If
                         End If
                         If IsDBNull(Table(0)("軽減率").ToString) <> True Then
                             COM文.CommandText = "UPDATE 様式第八 SET 備考51 =?, " & "備考54 =?" &
-                               " WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                               " WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.Parameters.AddWithValue("@備考51", .txt確認番号.Text)
                             COM文.Parameters.AddWithValue("@備考54", .txt確認番号.Text)
+                            COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                             COM文.ExecuteNonQuery()
                             COM文.Parameters.Clear()
                         End If
@@ -566,16 +630,22 @@ Module 様式第八保存
                             ' Allowance type 3 or 5 marks the sheet as two pages; any other type
                             ' marks it as one; a blank type counts as neither.
                             If Val(Table2(0)("公費摘要区分").ToString) = 3 Or Val(Table2(0)("公費摘要区分").ToString) = 5 Then
-                                SQL文 = "UPDATE 様式第八 SET 枚中 = 2, 枚目 = 1 WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                                SQL文 = "UPDATE 様式第八 SET 枚中 = 2, 枚目 = 1 WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                                 COM文.CommandText = SQL文
+                                COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                                 COM文.ExecuteNonQuery()
-                                SQL文 = "UPDATE 様式第八 SET 枚中 = 2, 枚目 = 2 WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                                COM文.Parameters.Clear()
+                                SQL文 = "UPDATE 様式第八 SET 枚中 = 2, 枚目 = 2 WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                                 COM文.CommandText = SQL文
+                                COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                                 COM文.ExecuteNonQuery()
+                                COM文.Parameters.Clear()
                             Else
-                                SQL文 = "UPDATE 様式第八 SET 枚中 = 1, 枚目 = 1 WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                                SQL文 = "UPDATE 様式第八 SET 枚中 = 1, 枚目 = 1 WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                                 COM文.CommandText = SQL文
+                                COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                                 COM文.ExecuteNonQuery()
+                                COM文.Parameters.Clear()
                             End If
                         End If
                         If Table2.Rows.Count > 0 Then
@@ -586,10 +656,11 @@ Module 様式第八保存
                    "公費1給付率 = " & 100 & ", " & "請求額保険分 =" & 0 &
                    ", " & "利用者負担額保険分 = '" & 0 &
                    "', " & "利用者負担額公費分 =" & 0 &
-                   " WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                   " WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                             COM文.CommandText = SQL文
                             COM文.Parameters.AddWithValue("@公費2負担者番号", IIf(.txt公費2負担者番号.Text = "", 0, .txt公費2負担者番号.Text))
                             COM文.Parameters.AddWithValue("@保険給付率", IIf(.txt保険給付率.Text = "", 0, .txt保険給付率.Text))
+                            COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                             COM文.ExecuteNonQuery()
                             COM文.Parameters.Clear()
                         End If
@@ -600,9 +671,11 @@ Module 様式第八保存
                             If .txt公費2負担者番号.Text Like "81*" Then
                                 SQL文 = "UPDATE 様式第八 SET 利用者負担額保険分 = " & 0 & ", " & "利用者負担額公費分 = " & 0 &
                    ", " & "請求額公費分 = " & 0 &
-                   " WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                   " WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                                 COM文.CommandText = SQL文
+                                COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                                 COM文.ExecuteNonQuery()
+                                COM文.Parameters.Clear()
                             End If
                         End If
                     Catch ex As Exception
@@ -640,7 +713,7 @@ Module 様式第八保存
                "', " & "費用合計 = '" & Int(Val(Table(0)("単位数合計保険分").ToString) * Val(Table(0)("単位数単価保険分").ToString)) &
                "', " & "利用者負担額 = '" & Int(Val(Table(0)("単位数合計保険分").ToString) * Val(Table(0)("単位数単価保険分").ToString)) - Val(Table(0)("請求額保険分").ToString) - Val(Table(0)("請求額公費分").ToString) &
                "', " & "単位数・点数 ='" & IIf(IsDBNull(Table(0)("単位数合計保険分").ToString), 0, Val(Table(0)("単位数合計保険分").ToString)) &
-                                 "' " & "WHERE 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
+                                 "' " & "WHERE サービス提供年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                         COM文.CommandText = SQL文
                         COM文.Parameters.AddWithValue("@ファイル名", 共通項目ファイル)
                         COM文.Parameters.AddWithValue("@作成日付", Date.Now.ToShortDateString())
@@ -648,7 +721,9 @@ Module 様式第八保存
                         ' in the lookup above. Both give the part after the separator, e.g.
                         ' "x27/04" gives "27/04".
                         COM文.Parameters.AddWithValue("@サービス提供年月", Mid(My.Forms.提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Mid(My.Forms.提供サービス_実績フォロー.cbo実施年月.Text, 5, 2))
+                        COM文.Parameters.AddWithValue("@サービス提供年月", Mid(My.Forms.提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(My.Forms.提供サービス_実績フォロー.cbo実施年月.Text, 2))
                         COM文.ExecuteNonQuery()
+                        COM文.Parameters.Clear()
                     Catch ex As Exception
                         MsgBox("更新が失敗しました" & vbCrLf & vbCrLf & ex.Message)  '更新失敗
                     End Try

@@ -333,6 +333,27 @@ Public Class 明細書Tests
     End Sub
 
     <Fact>
+    Public Sub 介護老人保健施設の明細書は次の月を作っても前の月の行を残す()
+        Run(Sub()
+                利用者を登録("明細老健", "介護", "介護老人保健施設", 0)
+                サービスを入力("521111", 10)
+                明細書を作る()
+                ' the next month, made for the same resident
+                Global.VALLATO.My.MyProject.Forms.利用者登録.cbo実施年月.Text = "H27.11"
+                Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー.cbo実施年月.Text = "H27.11"
+                Pump()
+                サービスを入力("521111", 10)
+                明細書を作る()
+                Dim t As New 介護給付費請求業務_H27FYTrialDataSet.様式第九DataTable()
+                Call New 介護給付費請求業務_H27FYTrialDataSetTableAdapters.様式第九TableAdapter().Fill(t)
+                Assert.Equal({"H27.10", "H27.11"}, t.Where(Function(r) r.氏名 = "明細老健").Select(Function(r) r.実施年月).OrderBy(Function(m) m))
+                Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+                g.請求書TableAdapter.Fill(g.介護給付費請求業務_H27FYTrialDataSet.請求書)
+                Assert.Equal({"27/10", "27/11"}, g.介護給付費請求業務_H27FYTrialDataSet.請求書.Select(Function(r) r.サービス提供年月).OrderBy(Function(m) m))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 公費三つなら三枚目のある様式で作る()
         Run(Sub()
                 利用者を登録("明細三公", "介護", "短期入所療養介護(介護老人保健施設)", 3)
@@ -635,6 +656,27 @@ Public Class 明細書Tests
                 Assert.Equal("83777", 枠(ws, "AD38", "AI38", "AN38", "AS38", "AX38"))
                 Assert.Equal("9309", 枠(ws, "AI39", "AN39", "AS39", "AX39"))
                 Assert.Equal({93086, 83777, 0, 9309}, 請求書の金額())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 介護老人福祉施設の明細書は次の月を保存しても前の月の行を残す()
+        Run(Sub()
+                利用者を登録("明細特養", "介護", "介護老人福祉施設", 0)
+                サービスを入力("511111", 10)
+                明細書を作る()
+                ' the next month saved for the same resident, as the 明細書 saves it
+                Global.VALLATO.My.MyProject.Forms.利用者登録.cbo実施年月.Text = "H27.11"
+                Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー.cbo実施年月.Text = "H27.11"
+                Pump()
+                様式第八保存.様式第八1()
+                様式第八保存.様式第八2()
+                Dim t As New 介護給付費請求業務_H27FYTrialDataSet.様式第八DataTable()
+                Call New 介護給付費請求業務_H27FYTrialDataSetTableAdapters.様式第八TableAdapter().Fill(t)
+                Assert.Equal({"H27.10", "H27.11"}, t.Where(Function(r) r.氏名 = "明細特養").Select(Function(r) r.実施年月).OrderBy(Function(m) m))
+                Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+                g.請求書TableAdapter.Fill(g.介護給付費請求業務_H27FYTrialDataSet.請求書)
+                Assert.Equal({"27/10", "27/11"}, g.介護給付費請求業務_H27FYTrialDataSet.請求書.Select(Function(r) r.サービス提供年月).OrderBy(Function(m) m))
             End Sub)
     End Sub
 
