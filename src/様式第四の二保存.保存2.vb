@@ -76,9 +76,7 @@ Partial Module 様式第四の二保存
                         cn1.Open()
                         ' OleDb binds ? placeholders by position and ignores parameter names. The
                         ' AddWithValue calls below must stay in the same order as this SET list.
-                        ' 居宅サービス計画 appears twice here, and its two placeholders take the values
-                        ' added for 居宅サービス計画1 and 居宅サービス計画2, in that order.
-                        cmd.CommandText = "UPDATE 様式第四 SET 公費負担者番号=?, " & "公費受給者番号=?, " & "被保険者番号=?, " & "フリガナ=?, " & "氏名=?, " & "生年月日 =?, " & "性別= ?, " & "要介護状態区分= ?, " & "認定有効期間開始 =?, " & "認定有効期間終了 =?, " & "実施年月 =?, " & "保険者番号 =?, " & "請求事業者事業所番号 =?, " & "請求事業者事業所名称 =?, " & "請求事業者郵便番号 =?, " & "請求事業者連絡先 =?, " & "居宅サービス計画 =?, " & "居宅サービス計画 =?, " & "居宅サービス計画事業所番号 =?, " & "居宅サービス計画事業所名称 =?, " & "入所年月日 =?, " & "退所年月日 =? " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd.CommandText = "UPDATE 様式第四 SET 公費負担者番号=?, " & "公費受給者番号=?, " & "被保険者番号=?, " & "フリガナ=?, " & "氏名=?, " & "生年月日 =?, " & "性別= ?, " & "要介護状態区分= ?, " & "認定有効期間開始 =?, " & "認定有効期間終了 =?, " & "実施年月 =?, " & "保険者番号 =?, " & "請求事業者事業所番号 =?, " & "請求事業者事業所名称 =?, " & "請求事業者郵便番号 =?, " & "請求事業者連絡先 =?, " & "居宅サービス計画 =?, " & "居宅サービス計画事業所番号 =?, " & "居宅サービス計画事業所名称 =?, " & "入所年月日 =?, " & "退所年月日 =? " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cmd.Parameters.Clear()
                         ' The IIf returns the text in both branches, so an empty box is stored as
                         ' an empty string, never NULL.
@@ -98,8 +96,7 @@ Partial Module 様式第四の二保存
                         cmd.Parameters.AddWithValue("請求事業者事業所名称", IIf(.居宅サービス業者事業所名.Text = "", "", .居宅サービス業者事業所名.Text))
                         cmd.Parameters.AddWithValue("請求事業者郵便番号", IIf(.郵便番号.Text = "", "", .郵便番号.Text))
                         cmd.Parameters.AddWithValue("請求事業者連絡先", IIf(.居宅サービス業者事業所連絡先.Text = "", "", .居宅サービス業者事業所連絡先.Text))
-                        cmd.Parameters.AddWithValue("居宅サービス計画1", IIf(.opt居宅介護支援事業所作成.Checked = True, "", "居宅介護支援事業者作成").ToString)
-                        cmd.Parameters.AddWithValue("居宅サービス計画2", IIf(.opt自己作成.Checked = True, "", "被保険者自己作成").ToString)
+                        cmd.Parameters.AddWithValue("居宅サービス計画", IIf(.opt自己作成.Checked = True, "", "被保険者自己作成").ToString)
                         cmd.Parameters.AddWithValue("居宅サービス計画事業所番号", IIf(.cbo介護支援事業所番号.Text = "", "", .cbo介護支援事業所番号.Text))
                         cmd.Parameters.AddWithValue("居宅サービス計画事業所名称", IIf(.介護支援事業所.Text = "", "", .介護支援事業所.Text))
                         cmd.Parameters.AddWithValue("入所年月日", IIf(.txt入所日.Text = "", "", .txt入所日.Text))
