@@ -102,7 +102,7 @@ Partial Module 様式第十保存
                     "請求事業者連絡先 = ?, " & _
                     "入所年月日 = ?, " & _
                     "退所年月日 =? " & _
-                    "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     ' OLE DB binds "?" by position, so these calls must stay in the same order as
                     ' the columns in the SET list. Empty public-funding numbers are sent as the
                     ' number 0; the other fields go through as text.
@@ -130,6 +130,7 @@ Partial Module 様式第十保存
                     DBコマンド2.Parameters.AddWithValue("?", IIf(利用者f.txt入所日.Text = "", "", 利用者f.txt入所日.Text))
                     DBコマンド2.Parameters.AddWithValue("?", IIf(利用者f.txt退所日.Text = "", "", 利用者f.txt退所日.Text))
 
+                    DBコマンド2.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                     DBコマンド2.ExecuteNonQuery()
                     ' The same command object is reused for every statement below, so its
                     ' parameters are cleared before the next statements are built.
@@ -144,9 +145,11 @@ Partial Module 様式第十保存
 
                         DBコマンド2.CommandText = "UPDATE 様式第十 SET " & _
                         "入所実日数 ='" & 入所実日数1 & "' " & _
-                        "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
 
+                        DBコマンド2.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                         DBコマンド2.ExecuteNonQuery()
+                        DBコマンド2.Parameters.Clear()
 
                     Else
 
@@ -172,9 +175,11 @@ Partial Module 様式第十保存
                             If DateDiff("d", とし月日1, とし月日2) + 1 - Val(利用者f.txt外泊日数.Text) > 9 Then
                                 DBコマンド2.CommandText = "UPDATE 様式第十 SET " & _
                                 "入所実日数 ='" & DateDiff("d", とし月日1, とし月日2) + 1 - Val(利用者f.txt外泊日数.Text) & "' " & _
-                                "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
 
+                                DBコマンド2.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 DBコマンド2.ExecuteNonQuery()
+                                DBコマンド2.Parameters.Clear()
                             End If
                         End If
 
@@ -182,16 +187,19 @@ Partial Module 様式第十保存
 
                     DBコマンド2.CommandText = "UPDATE 様式第十 SET " & _
                     "外泊日数 ='" & IIf(利用者f.txt外泊日数.Text = "", 0, Val(利用者f.txt外泊日数.Text)) & "'  " & _
-                    "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
 
+                    DBコマンド2.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                     DBコマンド2.ExecuteNonQuery()
+                    DBコマンド2.Parameters.Clear()
 
                     '3行目主傷病
                     DBコマンド2.CommandText = "UPDATE 様式第十 SET " & _
                     "主傷病 =? " & _
-                    "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     DBコマンド2.Parameters.AddWithValue("?", IIf(利用者f.txt主傷病.Text = "", "", 利用者f.txt主傷病.Text))
 
+                    DBコマンド2.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                     DBコマンド2.ExecuteNonQuery()
                     DBコマンド2.Parameters.Clear()
 
@@ -199,23 +207,29 @@ Partial Module 様式第十保存
                     'コマンドを実行
                     DBコマンド2.CommandText = "UPDATE 様式第十 SET " & _
                     "入所前の状況 ='" & IIf(Val(利用者DT(0)("入所前の状況").ToString) = 1, 1, IIf(Val(利用者DT(0)("入所前の状況").ToString) = 2, 2, IIf(Val(利用者DT(0)("入所前の状況").ToString) = 3, 3, IIf(Val(利用者DT(0)("入所前の状況").ToString) = 4, 4, IIf(Val(利用者DT(0)("入所前の状況").ToString) = 5, 5, IIf(Val(利用者DT(0)("入所前の状況").ToString) = 6, 6, IIf(Val(利用者DT(0)("入所前の状況").ToString) = 7, 7, IIf(Val(利用者DT(0)("入所前の状況").ToString) = 8, 8, 0)))))))) & "' " & _
-                    "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
 
+                    DBコマンド2.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                     DBコマンド2.ExecuteNonQuery()
+                    DBコマンド2.Parameters.Clear()
 
 
                     DBコマンド2.CommandText = "UPDATE 様式第十 SET " & _
                     "退所後の状況 ='" & IIf(Val(利用者DT(0)("退所後の状況").ToString) = 1, 1, IIf(Val(利用者DT(0)("退所後の状況").ToString) = 2, 2, IIf(Val(利用者DT(0)("退所後の状況").ToString) = 3, 3, IIf(Val(利用者DT(0)("退所後の状況").ToString) = 4, 4, IIf(Val(利用者DT(0)("退所後の状況").ToString) = 5, 5, IIf(Val(利用者DT(0)("退所後の状況").ToString) = 6, 6, IIf(Val(利用者DT(0)("退所後の状況").ToString) = 7, 7, IIf(Val(利用者DT(0)("退所後の状況").ToString) = 8, 8, 0)))))))) & "' " & _
-                    "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
 
+                    DBコマンド2.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                     DBコマンド2.ExecuteNonQuery()
+                    DBコマンド2.Parameters.Clear()
 
                     If 退所理由DT.Rows.Count > 0 Then
                         DBコマンド2.CommandText = "UPDATE 様式第十 SET " & _
                         "傷病名 ='" & IIf(IsDBNull(退所理由DT(0)("特定診療傷病名").ToString), "", 退所理由DT(0)("特定診療傷病名").ToString) & "' " & _
-                        "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
 
+                        DBコマンド2.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                         DBコマンド2.ExecuteNonQuery()
+                        DBコマンド2.Parameters.Clear()
                     End If
 
                 Catch ex As Exception
@@ -262,7 +276,7 @@ Partial Module 様式第十保存
                         列 = 列 & "サービス内容" & k & " =?, サービスコード" & k & " =?, 費用単価" & k & " =?, 負担限度額" & k & " =?, 日数" & k & " =?, 費用額" & k & " =?, 保険分" & k & " =?, 公費日数1" & k & " =?, 公費分1" & k & " =?, 公費日数" & k & " =?, 公費分" & k & " =?, 利用者負担額" & k & " =?, "
                     Next
                     DBコマンド3.CommandText = "UPDATE 様式第十 SET " & 列 & "傷病名 =?, 費用額合計 =?, 公費分合計 =?, 利用者負担額合計 =?, 保険分請求額 =?, 公費分請求額 =?, 公費分本人負担月額 =?, " &
-                        "公費2給付率 =?, 保険分特定診療費給付率 =?, 公費分特定診療費給付率 =?, 利用者負担額公費分 =0, 公費対象単位数合計 =0, 単位数合計公費分 =0, 請求額公費分 =0 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        "公費2給付率 =?, 保険分特定診療費給付率 =?, 公費分特定診療費給付率 =?, 利用者負担額公費分 =0, 公費対象単位数合計 =0, 単位数合計公費分 =0, 請求額公費分 =0 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     Dim 診療 As DataTable = 特定診療費.特定診療の行(提供サービス_実績フォロー.txt整理番号.Text, 提供サービス_実績フォロー.cbo実施年月.Text)
                     If 診療.Rows.Count = 0 Then 診療.Rows.Add()
                     For k = 1 To 5
@@ -295,6 +309,7 @@ Partial Module 様式第十保存
                     DBコマンド3.Parameters.AddWithValue("?", IIf(利用者f.txt公費2給付率.Text = "1", 100, Val(利用者f.txt公費2給付率.Text)))
                     DBコマンド3.Parameters.AddWithValue("?", Val(利用者f.txt保険給付率.Text))
                     DBコマンド3.Parameters.AddWithValue("?", IIf(利用者f.txt公費1給付率.Text = "1", 100, Val(利用者f.txt公費1給付率.Text)))
+                    DBコマンド3.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                     DBコマンド3.ExecuteNonQuery()
                     DBコマンド3.Parameters.Clear()
 

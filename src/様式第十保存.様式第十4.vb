@@ -49,12 +49,14 @@ Partial Module 様式第十保存
                         Dim cmd As OleDb.OleDbCommand = cnn5.CreateCommand
                         cnn5.Open()
 
-                        ' Each UPDATE matches on 整理番号 only, so every 様式第十 row with that number
-                        ' changes, whatever its month.
+                        ' Each UPDATE matches on 整理番号 and the chosen month, so rows of other months
+                        ' stay as they are.
                         cmd.CommandText = "UPDATE 様式第十 SET 保険分単位数合計 ='" & (IIf(IsDBNull(dt9(0).Item("保険分単位数1").ToString) = True, 0, Val(dt9(0).Item("保険分単位数1").ToString)) + IIf(IsDBNull(dt9(0).Item("保険分単位数2").ToString) = True, 0, Val(dt9(0).Item("保険分単位数2").ToString)) + IIf(IsDBNull(dt9(0).Item("保険分単位数3").ToString) = True, 0, Val(dt9(0).Item("保険分単位数3").ToString)) + IIf(IsDBNull(dt9(0).Item("保険分単位数4").ToString) = True, 0, Val(dt9(0).Item("保険分単位数4").ToString)) + IIf(IsDBNull(dt9(0).Item("保険分単位数5").ToString) = True, 0, Val(dt9(0).Item("保険分単位数5").ToString))) & "', " &
                                 "公費分単位数合計 ='" & (IIf(IsDBNull(dt9(0).Item("公費分単位数11").ToString) = True, 0, Val(dt9(0).Item("公費分単位数11").ToString)) + IIf(IsDBNull(dt9(0).Item("公費分単位数12").ToString) = True, 0, Val(dt9(0).Item("公費分単位数12").ToString)) + IIf(IsDBNull(dt9(0).Item("公費分単位数13").ToString) = True, 0, Val(dt9(0).Item("公費分単位数13").ToString)) + IIf(IsDBNull(dt9(0).Item("公費分単位数14").ToString) = True, 0, Val(dt9(0).Item("公費分単位数14").ToString)) + IIf(IsDBNull(dt9(0).Item("公費分単位数15").ToString) = True, 0, Val(dt9(0).Item("公費分単位数15").ToString))) & "' " &
-                                "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd.ExecuteNonQuery()
+                        cmd.Parameters.Clear()
 
                         ' Rates and grid unit totals are written only when the user has sub
                         ' records with service codes starting with "53".
@@ -62,22 +64,30 @@ Partial Module 様式第十保存
                             ' A stored rate of 1 is written as 100. Any other value is taken
                             ' from the rate on the registration form.
                             If dt6(0).Item("保険給付率") = 1 Then
-                                cmd.CommandText = "UPDATE 様式第十 SET 保険給付率 =100 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第十 SET 保険給付率 =100 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd.ExecuteNonQuery()
+                                cmd.Parameters.Clear()
                             Else
-                                cmd.CommandText = "UPDATE 様式第十 SET 保険給付率 ='" & Val(.txt保険給付率.Text) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第十 SET 保険給付率 ='" & Val(.txt保険給付率.Text) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd.ExecuteNonQuery()
+                                cmd.Parameters.Clear()
                             End If
 
                             If dt10.Rows.Count > 0 Then
                                 If .txt公費1給付率.Text = 1 Then
-                                    cmd.CommandText = "UPDATE 様式第十 SET 公費1給付率 = 100 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                    cmd.CommandText = "UPDATE 様式第十 SET 公費1給付率 = 100 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                    cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                     cmd.ExecuteNonQuery()
+                                    cmd.Parameters.Clear()
                                 Else
                                     ' The public rate is stored as a fraction and saved as a
                                     ' percent. Example: 0.9 → 90.
-                                    cmd.CommandText = "UPDATE 様式第十 SET 公費1給付率 = '" & (IIf(IsDBNull(dt10(0).Item("公費給付率1").ToString) = True, 0, dt10(0).Item("公費給付率1").ToString) * 100) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                    cmd.CommandText = "UPDATE 様式第十 SET 公費1給付率 = '" & (IIf(IsDBNull(dt10(0).Item("公費給付率1").ToString) = True, 0, dt10(0).Item("公費給付率1").ToString) * 100) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                    cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                     cmd.ExecuteNonQuery()
+                                    cmd.Parameters.Clear()
                                 End If
                             End If
 
@@ -90,8 +100,10 @@ Partial Module 様式第十保存
                             Next
                             ' The same grid total is written both as the service unit total
                             ' and as the insured unit total.
-                            cmd.CommandText = "UPDATE 様式第十 SET サービス単位数合計 = '" & X & "', 単位数合計保険分 = '" & X & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd.CommandText = "UPDATE 様式第十 SET サービス単位数合計 = '" & X & "', 単位数合計保険分 = '" & X & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cmd.ExecuteNonQuery()
+                            cmd.Parameters.Clear()
 
                             If dt10.Rows.Count > 0 Then
                                 Dim X1 As Integer = 0
@@ -100,8 +112,10 @@ Partial Module 様式第十保存
                                     ' whole number each time a row's units × ratio is added.
                                     X1 = X1 + Val(提供サービス_実績フォロー.DataGridView2.Rows(qq).Cells(5).Value) * Val(.txt公費日数の割合1.Text)
                                 Next
-                                cmd.CommandText = "UPDATE 様式第十 SET 公費対象単位数合計 = '" & (X1) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第十 SET 公費対象単位数合計 = '" & (X1) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd.ExecuteNonQuery()
+                                cmd.Parameters.Clear()
                             End If
                         End If
                         ' The unit price comes from the first region row for service type 53,
@@ -115,17 +129,17 @@ Partial Module 様式第十保存
                         Dim dt12 As New DataTable
                         da12.Fill(dt12)
 
-                        If dt11.Columns(1).ColumnName = "1級地" Then cmd.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(dt11(0).Item("1級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                        If dt11.Columns(1).ColumnName = "2級地" Then cmd.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(dt11(0).Item("2級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                        If dt11.Columns(1).ColumnName = "3級地" Then cmd.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(dt11(0).Item("3級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                        If dt11.Columns(1).ColumnName = "4級地" Then cmd.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(dt11(0).Item("4級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                        If dt11.Columns(1).ColumnName = "5級地" Then cmd.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(dt11(0).Item("5級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                        If dt11.Columns(1).ColumnName = "6級地" Then cmd.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(dt11(0).Item("6級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                        If dt11.Columns(1).ColumnName = "7級地" Then cmd.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(dt11(0).Item("7級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                        If dt11.Columns(1).ColumnName = "その地" Then cmd.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(dt11(0).Item("その地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        If dt11.Columns(1).ColumnName = "1級地" Then cmd.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(dt11(0).Item("1級地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        If dt11.Columns(1).ColumnName = "2級地" Then cmd.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(dt11(0).Item("2級地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        If dt11.Columns(1).ColumnName = "3級地" Then cmd.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(dt11(0).Item("3級地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        If dt11.Columns(1).ColumnName = "4級地" Then cmd.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(dt11(0).Item("4級地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        If dt11.Columns(1).ColumnName = "5級地" Then cmd.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(dt11(0).Item("5級地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        If dt11.Columns(1).ColumnName = "6級地" Then cmd.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(dt11(0).Item("6級地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        If dt11.Columns(1).ColumnName = "7級地" Then cmd.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(dt11(0).Item("7級地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        If dt11.Columns(1).ColumnName = "その地" Then cmd.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(dt11(0).Item("その地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
 
                         .ToolStripProgressBar1.Value = 66
-                        If IsDBNull(dt9(0).Item("保険給付率").ToString) = True Then cmd.CommandText = "UPDATE 様式第十 SET 保険給付率 ='" & (.txt保険給付率.Text) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        If IsDBNull(dt9(0).Item("保険給付率").ToString) = True Then cmd.CommandText = "UPDATE 様式第十 SET 保険給付率 ='" & (.txt保険給付率.Text) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
 
                         ' Insurance claim = units × unit price × insurance rate / 100, floored
                         ' by Int. Example: 1000 units × 10 × 90 / 100 = 9000.
@@ -135,38 +149,50 @@ Partial Module 様式第十保存
                         Else
                             XT = Int((((IIf(IsDBNull(dt9(0).Item("単位数合計保険分").ToString) = True, 0, Val(dt9(0).Item("単位数合計保険分").ToString)) * IIf(IsDBNull(dt9(0).Item("単位数単価保険分").ToString) = True, 0, Val(dt9(0).Item("単位数単価保険分").ToString))) * Val(.txt保険給付率.Text)) / 100))
                         End If
-                        cmd.CommandText = "UPDATE 様式第十 SET 請求額保険分 ='" & (XT) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd.CommandText = "UPDATE 様式第十 SET 請求額保険分 ='" & (XT) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd.ExecuteNonQuery()
+                        cmd.Parameters.Clear()
                         dt9.Clear() : da9.Fill(dt9)
                         If dt10.Rows.Count > 0 Then
                             ' Only public payer numbers beginning with "12" copy 介護老人保険施設本人負担額
                             ' into the user's public share.
                             If dt10(0).Item("介護券公費負担者番号").ToString Like "12*" Then
                                 If IsDBNull(dt10(0).Item("介護老人保険施設本人負担額").ToString) = True Then
-                                    cmd.CommandText = "UPDATE 様式第十 SET 利用者負担額公費分 =0 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                    cmd.CommandText = "UPDATE 様式第十 SET 利用者負担額公費分 =0 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                    cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                     cmd.ExecuteNonQuery()
+                                    cmd.Parameters.Clear()
                                 ElseIf IsDBNull(dt10(0).Item("介護老人保険施設本人負担額").ToString) = False Then
-                                    cmd.CommandText = "UPDATE 様式第十 SET 利用者負担額公費分 ='" & (IIf(IsDBNull(dt10(0).Item("介護老人保険施設本人負担額").ToString) = True, 0, Val(dt10(0).Item("介護老人保険施設本人負担額").ToString))) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                    cmd.CommandText = "UPDATE 様式第十 SET 利用者負担額公費分 ='" & (IIf(IsDBNull(dt10(0).Item("介護老人保険施設本人負担額").ToString) = True, 0, Val(dt10(0).Item("介護老人保険施設本人負担額").ToString))) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                    cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                     cmd.ExecuteNonQuery()
+                                    cmd.Parameters.Clear()
                                 End If
                             End If
                         End If
 
                         If dt10.Rows.Count > 0 Then
                             If IsDBNull(dt9(0).Item("公費対象単位数合計").ToString) = True Then
-                                cmd.CommandText = "UPDATE 様式第十 SET 単位数合計公費分 =0 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第十 SET 単位数合計公費分 =0 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd.ExecuteNonQuery()
+                                cmd.Parameters.Clear()
                             Else
-                                cmd.CommandText = "UPDATE 様式第十 SET 単位数合計公費分 ='" & (IIf(IsDBNull(dt9(0).Item("公費対象単位数合計").ToString) = True, 0, Val(dt9(0).Item("公費対象単位数合計").ToString))) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第十 SET 単位数合計公費分 ='" & (IIf(IsDBNull(dt9(0).Item("公費対象単位数合計").ToString) = True, 0, Val(dt9(0).Item("公費対象単位数合計").ToString))) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd.ExecuteNonQuery()
+                                cmd.Parameters.Clear()
                             End If
                             dt9.Clear() : da9.Fill(dt9)
                             If IsDBNull(dt9(0).Item("単位数単価保険分").ToString) = True Then
                                 ' Without a unit price the public claim is just the negative
                                 ' of the user's public share.
                                 XT = Int((0 - (IIf(IsDBNull(dt9(0).Item("利用者負担額公費分").ToString) = True, 0, Val(dt9(0).Item("利用者負担額公費分").ToString)))))
-                                cmd.CommandText = "UPDATE 様式第十 SET 請求額公費分 ='" & (XT) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第十 SET 請求額公費分 ='" & (XT) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd.ExecuteNonQuery()
+                                cmd.Parameters.Clear()
                             Else
                                 ' Public claim = units × unit price × (public rate − insurance
                                 ' rate) / 100 − the user's public share. The public rate text
@@ -174,8 +200,10 @@ Partial Module 様式第十保存
                                 ' 1000 units, price 10, public 1 → 100, insurance 90: 1000 ×
                                 ' 10 × 10 / 100 = 1000, minus the public share.
                                 XT = Int((((IIf(IsDBNull(dt9(0).Item("単位数合計公費分").ToString) = True, 0, Val(dt9(0).Item("単位数合計公費分").ToString)) * IIf(IsDBNull(dt9(0).Item("単位数単価保険分").ToString) = True, 0, Val(dt9(0).Item("単位数単価保険分").ToString))) * (.txt公費1給付率.Text * 100 - .txt保険給付率.Text)) / 100) - (IIf(IsDBNull(dt9(0).Item("利用者負担額公費分").ToString) = True, 0, Val(dt9(0).Item("利用者負担額公費分").ToString))))
-                                cmd.CommandText = "UPDATE 様式第十 SET 請求額公費分 ='" & (XT) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第十 SET 請求額公費分 ='" & (XT) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd.ExecuteNonQuery()
+                                cmd.Parameters.Clear()
                             End If
                         End If
                         dt9.Clear() : da9.Fill(dt9)
@@ -184,104 +212,140 @@ Partial Module 様式第十保存
                         If .txt公費1負担者番号.Text <> "" Then
                             If IsDBNull(dt9(0).Item("単位数単価保険分").ToString) = True Then
                                 XT = Int((0 - (IIf(IsDBNull(dt9(0).Item("利用者負担額公費分").ToString) = True, 0, Val(dt9(0).Item("利用者負担額公費分").ToString)))))
-                                cmd.CommandText = "UPDATE 様式第十 SET 利用者負担額保険分 = '" & (XT) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第十 SET 利用者負担額保険分 = '" & (XT) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd.ExecuteNonQuery()
+                                cmd.Parameters.Clear()
                             Else
                                 ' With a public payer, the user's share is whatever the
                                 ' insurance claim, the public claim and the public user share
                                 ' leave of units × price.
                                 XT = Int((((IIf(IsDBNull(dt9(0).Item("単位数合計保険分").ToString) = True, 0, Val(dt9(0).Item("単位数合計保険分").ToString)) * IIf(IsDBNull(dt9(0).Item("単位数単価保険分").ToString) = True, 0, Val(dt9(0).Item("単位数単価保険分").ToString))) - (IIf(IsDBNull(dt9(0).Item("請求額保険分").ToString) = True, 0, Val(dt9(0).Item("請求額保険分").ToString)))) - (IIf(IsDBNull(dt9(0).Item("請求額公費分").ToString) = True, 0, Val(dt9(0).Item("請求額公費分").ToString)))) - (IIf(IsDBNull(dt9(0).Item("利用者負担額公費分").ToString) = True, 0, Val(dt9(0).Item("利用者負担額公費分").ToString))))
-                                cmd.CommandText = "UPDATE 様式第十 SET 利用者負担額保険分 = '" & (XT) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第十 SET 利用者負担額保険分 = '" & (XT) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd.ExecuteNonQuery()
+                                cmd.Parameters.Clear()
                             End If
                             ' A share of 1 or less, negative ones included, is stored as 0.
                             If XT <= 1 Then
                                 XT = 0
-                                cmd.CommandText = "UPDATE 様式第十 SET 利用者負担額保険分 ='" & (XT) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第十 SET 利用者負担額保険分 ='" & (XT) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd.ExecuteNonQuery()
+                                cmd.Parameters.Clear()
                             End If
                         Else
                             If IsDBNull(dt9(0).Item("単位数単価保険分").ToString) = True Then
                                 XT = 0
-                                cmd.CommandText = "UPDATE 様式第十 SET 利用者負担額保険分 = '" & (XT) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第十 SET 利用者負担額保険分 = '" & (XT) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd.ExecuteNonQuery()
+                                cmd.Parameters.Clear()
                             Else
                                 ' Without a public payer the user pays the remaining percent.
                                 ' Example: 1000 × 10 × (100 − 90) / 100 = 1000.
                                 XT = Int((((IIf(IsDBNull(dt9(0).Item("単位数合計保険分").ToString) = True, 0, Val(dt9(0).Item("単位数合計保険分").ToString)) * IIf(IsDBNull(dt9(0).Item("単位数単価保険分").ToString) = True, 0, Val(dt9(0).Item("単位数単価保険分").ToString))) * (100 - Val(.txt保険給付率.Text))) / 100))
-                                cmd.CommandText = "UPDATE 様式第十 SET 利用者負担額保険分 = '" & (XT) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第十 SET 利用者負担額保険分 = '" & (XT) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd.ExecuteNonQuery()
+                                cmd.Parameters.Clear()
                             End If
                         End If
 
                         If IsDBNull(dt9(0).Item("利用者負担額保険分").ToString) = False Then
                             If XT <= 1 Then
                                 XT = 0
-                                cmd.CommandText = "UPDATE 様式第十 SET 利用者負担額保険分 ='" & (XT) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第十 SET 利用者負担額保険分 ='" & (XT) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd.ExecuteNonQuery()
+                                cmd.Parameters.Clear()
                             End If
                         End If
 
                         If IsDBNull(dt9(0).Item("保険分単位数合計").ToString) = False Then
-                            cmd.CommandText = "UPDATE 様式第十 SET 保険分特定治療単位数合計 ='" & (IIf(IsDBNull(dt9(0).Item("保険分単位数合計").ToString) = True, 0, Val(dt9(0).Item("保険分単位数合計").ToString))) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd.CommandText = "UPDATE 様式第十 SET 保険分特定治療単位数合計 ='" & (IIf(IsDBNull(dt9(0).Item("保険分単位数合計").ToString) = True, 0, Val(dt9(0).Item("保険分単位数合計").ToString))) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cmd.ExecuteNonQuery()
+                            cmd.Parameters.Clear()
                         End If
                         If IsDBNull(dt9(0).Item("保険分特定治療単位数合計").ToString) = False Then
                             ' Every unit here counts as 10 at a fixed rate, not the regional
                             ' price. Example: 500 units × 10 × 90 / 100 = 4500.
-                            cmd.CommandText = "UPDATE 様式第十 SET 保険分特定治療請求額 ='" & (IIf(IsDBNull(dt9(0).Item("保険分特定治療単位数合計").ToString) = True, 0, Val(dt9(0).Item("保険分特定治療単位数合計").ToString)) * 10 * Val(.txt保険給付率.Text) / 100) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd.CommandText = "UPDATE 様式第十 SET 保険分特定治療請求額 ='" & (IIf(IsDBNull(dt9(0).Item("保険分特定治療単位数合計").ToString) = True, 0, Val(dt9(0).Item("保険分特定治療単位数合計").ToString)) * 10 * Val(.txt保険給付率.Text) / 100) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cmd.ExecuteNonQuery()
+                            cmd.Parameters.Clear()
                         End If
 
                         If .txt公費日数の割合1.Text <> "" Then
                             If IsDBNull(dt9(0).Item("保険分単位数合計").ToString) = False Then
                                 If .txt公費日数の割合1.Text = "" Then
-                                    cmd.CommandText = "UPDATE 様式第十 SET 公費分特定治療単位数合計 =0 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                    cmd.CommandText = "UPDATE 様式第十 SET 公費分特定治療単位数合計 =0 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                    cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                     cmd.ExecuteNonQuery()
+                                    cmd.Parameters.Clear()
                                 Else
                                     ' Public units = insured units total × the public day
                                     ' ratio. Example: 1200 × 0.5 = 600.
-                                    cmd.CommandText = "UPDATE 様式第十 SET 公費分特定治療単位数合計 ='" & (IIf(IsDBNull(dt9(0).Item("保険分単位数合計").ToString) = True, 0, Val(dt9(0).Item("保険分単位数合計").ToString))) * Val(.txt公費日数の割合1.Text) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                    cmd.CommandText = "UPDATE 様式第十 SET 公費分特定治療単位数合計 ='" & (IIf(IsDBNull(dt9(0).Item("保険分単位数合計").ToString) = True, 0, Val(dt9(0).Item("保険分単位数合計").ToString))) * Val(.txt公費日数の割合1.Text) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                    cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                     cmd.ExecuteNonQuery()
+                                    cmd.Parameters.Clear()
                                 End If
                                 If IsDBNull(dt9(0).Item("公費分特定治療単位数合計").ToString) = True Then
-                                    cmd.CommandText = "UPDATE 様式第十 SET 公費分特定治療請求額 = 0 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                    cmd.CommandText = "UPDATE 様式第十 SET 公費分特定治療請求額 = 0 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                    cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                     cmd.ExecuteNonQuery()
+                                    cmd.Parameters.Clear()
                                 Else
                                     ' Unlike the formula above, 公費1給付率 is read already as a
                                     ' percent. Example: 600 units × 10 × (100 − 90) / 100 =
                                     ' 600, minus the user's public share.
-                                    cmd.CommandText = "UPDATE 様式第十 SET 公費分特定治療請求額 ='" & ((((IIf(IsDBNull(dt9(0).Item("公費分特定治療単位数合計").ToString) = True, 0, Val(dt9(0).Item("公費分特定治療単位数合計").ToString)) * 10) * (IIf(IsDBNull(dt9(0).Item("公費1給付率").ToString) = True, 0, Val(dt9(0).Item("公費1給付率").ToString)) - Val(.txt保険給付率.Text))) / 100) - (IIf(IsDBNull(dt9(0).Item("利用者負担額公費分").ToString) = True, 0, Val(dt9(0).Item("利用者負担額公費分").ToString)))) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                    cmd.CommandText = "UPDATE 様式第十 SET 公費分特定治療請求額 ='" & ((((IIf(IsDBNull(dt9(0).Item("公費分特定治療単位数合計").ToString) = True, 0, Val(dt9(0).Item("公費分特定治療単位数合計").ToString)) * 10) * (IIf(IsDBNull(dt9(0).Item("公費1給付率").ToString) = True, 0, Val(dt9(0).Item("公費1給付率").ToString)) - Val(.txt保険給付率.Text))) / 100) - (IIf(IsDBNull(dt9(0).Item("利用者負担額公費分").ToString) = True, 0, Val(dt9(0).Item("利用者負担額公費分").ToString)))) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                    cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                     cmd.ExecuteNonQuery()
+                                    cmd.Parameters.Clear()
                                 End If
                             End If
 
                             If IsDBNull(dt9(0).Item("公費分特定治療単位数合計").ToString) = True Then
-                                cmd.CommandText = "UPDATE 様式第十 SET 保険分特定治療利用者負担額 = 0  WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第十 SET 保険分特定治療利用者負担額 = 0  WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd.ExecuteNonQuery()
+                                cmd.Parameters.Clear()
                             ElseIf Val(dt9(0).Item("公費分特定治療単位数合計").ToString) = 0 Then
-                                cmd.CommandText = "UPDATE 様式第十 SET 保険分特定治療利用者負担額 = 0  WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第十 SET 保険分特定治療利用者負担額 = 0  WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd.ExecuteNonQuery()
+                                cmd.Parameters.Clear()
                             Else
                                 ' The user's treatment share is the insured units × 10 minus
                                 ' the insurance claim, the public claim and the public user
                                 ' share.
-                                cmd.CommandText = "UPDATE 様式第十 SET 保険分特定治療利用者負担額 ='" & ((IIf(IsDBNull(dt9(0).Item("保険分特定治療単位数合計").ToString) = True, 0, Val(dt9(0).Item("保険分特定治療単位数合計").ToString)) * 10 - IIf(IsDBNull(dt9(0).Item("保険分特定治療請求額").ToString) = True, 0, Val(dt9(0).Item("保険分特定治療請求額").ToString)) - IIf(IsDBNull(dt9(0).Item("公費分特定治療請求額").ToString) = True, 0, Val(dt9(0).Item("公費分特定治療請求額").ToString)) - IIf(IsDBNull(dt9(0).Item("利用者負担額公費分").ToString) = True, 0, Val(dt9(0).Item("利用者負担額公費分").ToString)))) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第十 SET 保険分特定治療利用者負担額 ='" & ((IIf(IsDBNull(dt9(0).Item("保険分特定治療単位数合計").ToString) = True, 0, Val(dt9(0).Item("保険分特定治療単位数合計").ToString)) * 10 - IIf(IsDBNull(dt9(0).Item("保険分特定治療請求額").ToString) = True, 0, Val(dt9(0).Item("保険分特定治療請求額").ToString)) - IIf(IsDBNull(dt9(0).Item("公費分特定治療請求額").ToString) = True, 0, Val(dt9(0).Item("公費分特定治療請求額").ToString)) - IIf(IsDBNull(dt9(0).Item("利用者負担額公費分").ToString) = True, 0, Val(dt9(0).Item("利用者負担額公費分").ToString)))) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd.ExecuteNonQuery()
+                                cmd.Parameters.Clear()
                             End If
 
                             If IsDBNull(dt9(0).Item("公費分特定治療単位数合計").ToString) = True Then
-                                cmd.CommandText = "UPDATE 様式第十 SET 公費分特定治療利用者負担額 =0 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第十 SET 公費分特定治療利用者負担額 =0 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd.ExecuteNonQuery()
+                                cmd.Parameters.Clear()
                             ElseIf IsDBNull(dt9(0).Item("利用者負担額公費分").ToString) = False Then
-                                cmd.CommandText = "UPDATE 様式第十 SET 公費分特定治療利用者負担額 ='" & (IIf(IsDBNull(dt9(0).Item("利用者負担額公費分").ToString) = True, 0, Val(dt9(0).Item("利用者負担額公費分").ToString))) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.CommandText = "UPDATE 様式第十 SET 公費分特定治療利用者負担額 ='" & (IIf(IsDBNull(dt9(0).Item("利用者負担額公費分").ToString) = True, 0, Val(dt9(0).Item("利用者負担額公費分").ToString))) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cmd.ExecuteNonQuery()
+                                cmd.Parameters.Clear()
                             End If
                         End If
 
                         ' The form is always saved as sheet 1 of 1.
-                        cmd.CommandText = "UPDATE 様式第十 SET 枚中 = 1, 枚目 = 1 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd.CommandText = "UPDATE 様式第十 SET 枚中 = 1, 枚目 = 1 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cmd.ExecuteNonQuery()
+                        cmd.Parameters.Clear()
                     Catch ex As Exception
                         ' There is no transaction, so an error leaves every UPDATE that ran
                         ' before it in place and skips the rest.
@@ -315,7 +379,7 @@ Partial Module 様式第十保存
                                           "法別=?, " & _
                                           "件数 =1, " & _
                                           "単位数・点数 ='" & Val(dt9(0).Item("単位数合計保険分").ToString) & "' " & _
-                                          "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                          "WHERE サービス提供年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cmd.Parameters.AddWithValue("@ファイル名", "様式第十(" & 提供サービス_実績フォロー.氏名.Text & 提供サービス_実績フォロー.cbo実施年月.Text & ")")
                         cmd.Parameters.AddWithValue("@作成日付", Date.Now.ToShortDateString)
                         ' This takes the month from characters 5–6, not the last two as in the
@@ -325,6 +389,7 @@ Partial Module 様式第十保存
                         ' 法別 is the first two characters of the public payer number, or "0"
                         ' when there is none.
                         cmd.Parameters.AddWithValue("@法別", CStr(IIf(.txt公費1負担者番号.Text = "", 0, Microsoft.VisualBasic.Left(.txt公費1負担者番号.Text, 2))))
+                        cmd.Parameters.AddWithValue("@サービス提供年月", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
                         cmd.ExecuteNonQuery()
                         cmd.Parameters.Clear()
 
@@ -344,24 +409,34 @@ Partial Module 様式第十保存
 
                         ' Total cost = insurance claim + public claim + user share, all read
                         ' from dt9 as loaded at the start.
-                        cmd.CommandText = "UPDATE 請求書 SET 費用合計 ='" & Int(X1 + X2 + X3) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd.CommandText = "UPDATE 請求書 SET 費用合計 ='" & Int(X1 + X2 + X3) & "' WHERE サービス提供年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd.Parameters.AddWithValue("@サービス提供年月", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
                         cmd.ExecuteNonQuery()
+                        cmd.Parameters.Clear()
 
-                        cmd.CommandText = "UPDATE 請求書 SET 保険請求額 ='" & (X1) & "'  WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd.CommandText = "UPDATE 請求書 SET 保険請求額 ='" & (X1) & "'  WHERE サービス提供年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd.Parameters.AddWithValue("@サービス提供年月", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
                         cmd.ExecuteNonQuery()
+                        cmd.Parameters.Clear()
 
                         ' With no public payer the public claim is forced to 0, whatever X2
                         ' holds.
                         If .txt公費1負担者番号.Text <> "" Then
-                            cmd.CommandText = "UPDATE 請求書 SET 公費請求額 ='" & (X2) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd.CommandText = "UPDATE 請求書 SET 公費請求額 ='" & (X2) & "' WHERE サービス提供年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd.Parameters.AddWithValue("@サービス提供年月", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
                             cmd.ExecuteNonQuery()
+                            cmd.Parameters.Clear()
                         Else
-                            cmd.CommandText = "UPDATE 請求書 SET 公費請求額 = 0 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd.CommandText = "UPDATE 請求書 SET 公費請求額 = 0 WHERE サービス提供年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cmd.Parameters.AddWithValue("@サービス提供年月", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
                             cmd.ExecuteNonQuery()
+                            cmd.Parameters.Clear()
                         End If
 
-                        cmd.CommandText = "UPDATE 請求書 SET 利用者負担額 ='" & (X3) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd.CommandText = "UPDATE 請求書 SET 利用者負担額 ='" & (X3) & "' WHERE サービス提供年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cmd.Parameters.AddWithValue("@サービス提供年月", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
                         cmd.ExecuteNonQuery()
+                        cmd.Parameters.Clear()
 
                     Catch ex As Exception
                         MsgBox("更新が失敗しました" + vbCrLf + vbCrLf + ex.Message)

@@ -111,43 +111,57 @@ Partial Module 様式第十保存
                                     & "公費分単位数13 ='" & (IIf(IsDBNull(dt(0).Item("公費回数13").ToString), 0, Val(dt(0).Item("公費回数13").ToString)) * (Val(dt(0).Item("単位数3").ToString))) & "', " _
                                     & "公費分単位数14 ='" & (IIf(IsDBNull(dt(0).Item("公費回数14").ToString), 0, Val(dt(0).Item("公費回数14").ToString)) * (Val(dt(0).Item("単位数4").ToString))) & "', " _
                                     & "公費分単位数15 ='" & (IIf(IsDBNull(dt(0).Item("公費回数15").ToString), 0, Val(dt(0).Item("公費回数15").ToString)) * (Val(dt(0).Item("単位数5").ToString))) & "' " _
-                                    & "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                    & "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cm.ExecuteNonQuery()
+                            cm.Parameters.Clear()
                         End If
 
-                        ' Every UPDATE filters only on 整理番号, so every 様式第十 row with that number is
-                        ' written, whatever its 実施年月.
+                        ' Every UPDATE filters on 整理番号 and 実施年月, so the 様式第十 rows of other months
+                        ' stay as they are.
                         cm.CommandText = "UPDATE 様式第十 " _
                                        & "SET 保険分単位数合計='" & (IIf(IsDBNull(dt(0).Item("保険分単位数1").ToString), 0, Val(dt(0).Item("保険分単位数1").ToString)) + IIf(IsDBNull(dt(0).Item("保険分単位数2").ToString), 0, Val(dt(0).Item("保険分単位数2").ToString)) +
                                                                   IIf(IsDBNull(dt(0).Item("保険分単位数3").ToString), 0, Val(dt(0).Item("保険分単位数3").ToString)) + IIf(IsDBNull(dt(0).Item("保険分単位数4").ToString), 0, Val(dt(0).Item("保険分単位数4").ToString)) +
-                                                                  IIf(IsDBNull(dt(0).Item("保険分単位数5").ToString), 0, Val(dt(0).Item("保険分単位数5").ToString))) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                                                  IIf(IsDBNull(dt(0).Item("保険分単位数5").ToString), 0, Val(dt(0).Item("保険分単位数5").ToString))) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cm.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cm.ExecuteNonQuery()
+                        cm.Parameters.Clear()
 
                         cm.CommandText = "UPDATE 様式第十 " _
                                        & "SET 公費分単位数合計 ='" & (IIf(IsDBNull(dt(0).Item("公費分単位数11").ToString), 0, Val(dt(0).Item("公費分単位数11").ToString)) + IIf(IsDBNull(dt(0).Item("公費分単位数12").ToString), 0, Val(dt(0).Item("公費分単位数12").ToString)) +
                                                                      IIf(IsDBNull(dt(0).Item("公費分単位数13").ToString), 0, Val(dt(0).Item("公費分単位数13").ToString)) + IIf(IsDBNull(dt(0).Item("公費分単位数14").ToString), 0, Val(dt(0).Item("公費分単位数14").ToString)) +
-                                                                     IIf(IsDBNull(dt(0).Item("公費分単位数15").ToString), 0, Val(dt(0).Item("公費分単位数15").ToString))) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                                                     IIf(IsDBNull(dt(0).Item("公費分単位数15").ToString), 0, Val(dt(0).Item("公費分単位数15").ToString))) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cm.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cm.ExecuteNonQuery()
+                        cm.Parameters.Clear()
 
                         ' A rate entered as 1 is stored as 100. Any other value is stored as
                         ' typed.
                         If .txt保険給付率.Text = 1 Then
-                            cm.CommandText = "UPDATE 様式第十 SET 保険給付率 = 100 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.CommandText = "UPDATE 様式第十 SET 保険給付率 = 100 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cm.ExecuteNonQuery()
+                            cm.Parameters.Clear()
                         Else
-                            cm.CommandText = "UPDATE 様式第十 SET 保険給付率 = '" & Val(.txt保険給付率.Text) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.CommandText = "UPDATE 様式第十 SET 保険給付率 = '" & Val(.txt保険給付率.Text) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cm.ExecuteNonQuery()
+                            cm.Parameters.Clear()
                         End If
 
                         If dtK.Rows.Count > 0 Then
                             ' A public rate of 1 becomes 100. Any other rate is the form value ×
                             ' 100, for example 0.9 becomes 90.
                             If dtK(0).Item("公費給付率1") = 1 Then
-                                cm.CommandText = "UPDATE 様式第十 SET 公費1給付率 = 100 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cm.CommandText = "UPDATE 様式第十 SET 公費1給付率 = 100 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cm.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cm.ExecuteNonQuery()
+                                cm.Parameters.Clear()
                             Else
-                                cm.CommandText = "UPDATE 様式第十 SET 公費1給付率 ='" & (Val(.txt公費1給付率.Text) * 100) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cm.CommandText = "UPDATE 様式第十 SET 公費1給付率 ='" & (Val(.txt公費1給付率.Text) * 100) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cm.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cm.ExecuteNonQuery()
+                                cm.Parameters.Clear()
                             End If
                         End If
                         X = 0
@@ -157,8 +171,10 @@ Partial Module 様式第十保存
                             X = X + (Val(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value))
                         Next i
 
-                        cm.CommandText = "UPDATE 様式第十 SET サービス単位数合計 ='" & (Val(X)) & "', 単位数合計保険分 = '" & (Val(X)) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cm.CommandText = "UPDATE 様式第十 SET サービス単位数合計 ='" & (Val(X)) & "', 単位数合計保険分 = '" & (Val(X)) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cm.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cm.ExecuteNonQuery()
+                        cm.Parameters.Clear()
 
                         ' The public target total is only written when a public-benefit row exists
                         ' for this client and month.
@@ -169,8 +185,10 @@ Partial Module 様式第十保存
                                 ' 200 units at ratio 0.5 give 100.
                                 X1 = X1 + (Val(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value) * Val(.txt公費日数の割合1.Text))
                             Next i
-                            cm.CommandText = "UPDATE 様式第十 SET 公費対象単位数合計 ='" & (Val(X1)) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.CommandText = "UPDATE 様式第十 SET 公費対象単位数合計 ='" & (Val(X1)) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cm.ExecuteNonQuery()
+                            cm.Parameters.Clear()
                         End If
 
                         Dim Adss As String
@@ -200,36 +218,52 @@ Partial Module 様式第十保存
                         ' region row. An empty result throws and ends here through the Catch. A
                         ' 級地区分 outside these eight labels leaves 単位数単価保険分 unchanged.
                         If H(0).Item("級地区分") = "1級地" Then
-                            cm.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(Ad(0).Item("1級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(Ad(0).Item("1級地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cm.ExecuteNonQuery()
+                            cm.Parameters.Clear()
                         End If
                         If H(0).Item("級地区分") = "2級地" Then
-                            cm.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(Ad(0).Item("2級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(Ad(0).Item("2級地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cm.ExecuteNonQuery()
+                            cm.Parameters.Clear()
                         End If
                         If H(0).Item("級地区分") = "3級地" Then
-                            cm.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(Ad(0).Item("3級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(Ad(0).Item("3級地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cm.ExecuteNonQuery()
+                            cm.Parameters.Clear()
                         End If
                         If H(0).Item("級地区分") = "4級地" Then
-                            cm.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(Ad(0).Item("4級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(Ad(0).Item("4級地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cm.ExecuteNonQuery()
+                            cm.Parameters.Clear()
                         End If
                         If H(0).Item("級地区分") = "5級地" Then
-                            cm.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(Ad(0).Item("5級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(Ad(0).Item("5級地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cm.ExecuteNonQuery()
+                            cm.Parameters.Clear()
                         End If
                         If H(0).Item("級地区分") = "6級地" Then
-                            cm.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(Ad(0).Item("6級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(Ad(0).Item("6級地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cm.ExecuteNonQuery()
+                            cm.Parameters.Clear()
                         End If
                         If H(0).Item("級地区分") = "7級地" Then
-                            cm.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(Ad(0).Item("7級地").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(Ad(0).Item("7級地").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cm.ExecuteNonQuery()
+                            cm.Parameters.Clear()
                         End If
                         If H(0).Item("級地区分") = "その他" Then
-                            cm.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(Ad(0).Item("その他").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.CommandText = "UPDATE 様式第十 SET 単位数単価保険分 ='" & Val(Ad(0).Item("その他").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cm.ExecuteNonQuery()
+                            cm.Parameters.Clear()
                         End If
 
                         ' Progress reaches 66 once the unit price is written, and 81 after the
@@ -240,51 +274,69 @@ Partial Module 様式第十保存
                             ' The public co-payment is copied only when the public payer number
                             ' starts with "12". Otherwise 利用者負担額公費分 keeps its stored value.
                             If dtK(0).Item("介護券公費負担者番号").ToString Like "12*" Then
-                                cm.CommandText = "UPDATE 様式第十 SET 利用者負担額公費分 ='" & Val(dtK(0).Item("介護療養型医療施設本人負担額").ToString) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cm.CommandText = "UPDATE 様式第十 SET 利用者負担額公費分 ='" & Val(dtK(0).Item("介護療養型医療施設本人負担額").ToString) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                cm.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 cm.ExecuteNonQuery()
+                                cm.Parameters.Clear()
                             End If
                         End If
                         .ToolStripProgressBar1.Value = 81
 
-                        cm.CommandText = "UPDATE 様式第十 SET 保険分特定治療単位数合計 ='" & (IIf(IsDBNull(dt(0).Item("保険分単位数合計").ToString), 0, Val(dt(0).Item("保険分単位数合計").ToString))) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cm.CommandText = "UPDATE 様式第十 SET 保険分特定治療単位数合計 ='" & (IIf(IsDBNull(dt(0).Item("保険分単位数合計").ToString), 0, Val(dt(0).Item("保険分単位数合計").ToString))) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cm.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cm.ExecuteNonQuery()
+                        cm.Parameters.Clear()
 
                         ' Insurance claim uses a fixed 10 per unit, not the stored regional unit
                         ' price. For example, 1000 units at rate 90 give 1000 × 10 × 90 / 100 =
                         ' 9000.
-                        cm.CommandText = "UPDATE 様式第十 SET 保険分特定治療請求額 = '" & (IIf(IsDBNull(dt(0).Item("保険分特定治療単位数合計").ToString), 0, Val(dt(0).Item("保険分特定治療単位数合計").ToString)) * 10 * Val(.txt保険給付率.Text)) / 100 & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cm.CommandText = "UPDATE 様式第十 SET 保険分特定治療請求額 = '" & (IIf(IsDBNull(dt(0).Item("保険分特定治療単位数合計").ToString), 0, Val(dt(0).Item("保険分特定治療単位数合計").ToString)) * 10 * Val(.txt保険給付率.Text)) / 100 & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cm.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cm.ExecuteNonQuery()
+                        cm.Parameters.Clear()
 
-                        cm.CommandText = "UPDATE 様式第十 SET 公費分特定治療単位数合計 ='" & (IIf(IsDBNull(dt(0).Item("保険分単位数合計").ToString), 0, Val(dt(0).Item("保険分単位数合計").ToString)) * Val(.txt公費日数の割合1.Text)) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cm.CommandText = "UPDATE 様式第十 SET 公費分特定治療単位数合計 ='" & (IIf(IsDBNull(dt(0).Item("保険分単位数合計").ToString), 0, Val(dt(0).Item("保険分単位数合計").ToString)) * Val(.txt公費日数の割合1.Text)) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
 
                         If IsDBNull(dt(0).Item("公費分特定治療単位数合計").ToString) Then
-                            cm.CommandText = "UPDATE 様式第十 SET 公費分特定治療請求額 = 0 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.CommandText = "UPDATE 様式第十 SET 公費分特定治療請求額 = 0 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cm.ExecuteNonQuery()
+                            cm.Parameters.Clear()
                         Else
                             ' Public claim is units × 10 × (public rate − insurance rate) / 100,
                             ' minus the public co-payment. For example, 1000 × 10 × (100 − 90) /
                             ' 100 − 500 = 500.
-                            cm.CommandText = "UPDATE 様式第十 SET 公費分特定治療請求額 ='" & (IIf(IsDBNull(dt(0).Item("公費分特定治療単位数合計").ToString), 0, Val(dt(0).Item("公費分特定治療単位数合計").ToString)) * 10 * (IIf(IsDBNull(dt(0).Item("公費1給付率").ToString), 0, Val(dt(0).Item("公費1給付率").ToString)) - Val(.txt保険給付率.Text)) / 100 - IIf(IsDBNull(dt(0).Item("利用者負担額公費分").ToString), 0, Val(dt(0).Item("利用者負担額公費分").ToString))) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.CommandText = "UPDATE 様式第十 SET 公費分特定治療請求額 ='" & (IIf(IsDBNull(dt(0).Item("公費分特定治療単位数合計").ToString), 0, Val(dt(0).Item("公費分特定治療単位数合計").ToString)) * 10 * (IIf(IsDBNull(dt(0).Item("公費1給付率").ToString), 0, Val(dt(0).Item("公費1給付率").ToString)) - Val(.txt保険給付率.Text)) / 100 - IIf(IsDBNull(dt(0).Item("利用者負担額公費分").ToString), 0, Val(dt(0).Item("利用者負担額公費分").ToString))) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cm.ExecuteNonQuery()
+                            cm.Parameters.Clear()
                         End If
 
                         If IsDBNull(dt(0).Item("公費分特定治療単位数合計").ToString) Then
-                            cm.CommandText = "UPDATE 様式第十 SET 保険分特定治療利用者負担額 = 0 WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.CommandText = "UPDATE 様式第十 SET 保険分特定治療利用者負担額 = 0 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cm.ExecuteNonQuery()
+                            cm.Parameters.Clear()
                         Else
                             ' Insured co-payment is the full amount minus the insurance claim, the
                             ' public claim and the public co-payment. For example, with 1000
                             ' units: 10000 − 9000 − 500 − 500 = 0.
-                            cm.CommandText = "UPDATE 様式第十 SET 保険分特定治療利用者負担額 ='" & (IIf(IsDBNull(dt(0).Item("保険分特定治療単位数合計").ToString), 0, Val(dt(0).Item("保険分特定治療単位数合計").ToString)) * 10 - IIf(IsDBNull(dt(0).Item("保険分特定治療請求額").ToString), 0, Val(dt(0).Item("保険分特定治療請求額").ToString)) - IIf(IsDBNull(Val(dt(0).Item("公費分特定治療請求額").ToString)), 0, Val(dt(0).Item("公費分特定治療請求額").ToString)) - IIf(IsDBNull(Val(dt(0).Item("利用者負担額公費分").ToString)), 0, IIf(IsDBNull(dt(0).Item("利用者負担額公費分").ToString), 0, Val(dt(0).Item("利用者負担額公費分").ToString)))) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.CommandText = "UPDATE 様式第十 SET 保険分特定治療利用者負担額 ='" & (IIf(IsDBNull(dt(0).Item("保険分特定治療単位数合計").ToString), 0, Val(dt(0).Item("保険分特定治療単位数合計").ToString)) * 10 - IIf(IsDBNull(dt(0).Item("保険分特定治療請求額").ToString), 0, Val(dt(0).Item("保険分特定治療請求額").ToString)) - IIf(IsDBNull(Val(dt(0).Item("公費分特定治療請求額").ToString)), 0, Val(dt(0).Item("公費分特定治療請求額").ToString)) - IIf(IsDBNull(Val(dt(0).Item("利用者負担額公費分").ToString)), 0, IIf(IsDBNull(dt(0).Item("利用者負担額公費分").ToString), 0, Val(dt(0).Item("利用者負担額公費分").ToString)))) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                            cm.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                             cm.ExecuteNonQuery()
+                            cm.Parameters.Clear()
                         End If
 
-                        cm.CommandText = "UPDATE 様式第十 SET 公費分特定治療利用者負担額 ='" & (IIf(IsDBNull(dt(0).Item("公費分特定治療単位数合計").ToString), 0, IIf(IsDBNull(dt(0).Item("利用者負担額公費分").ToString), 0, Val(dt(0).Item("利用者負担額公費分").ToString)))) & "' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cm.CommandText = "UPDATE 様式第十 SET 公費分特定治療利用者負担額 ='" & (IIf(IsDBNull(dt(0).Item("公費分特定治療単位数合計").ToString), 0, IIf(IsDBNull(dt(0).Item("利用者負担額公費分").ToString), 0, Val(dt(0).Item("利用者負担額公費分").ToString)))) & "' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cm.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cm.ExecuteNonQuery()
+                        cm.Parameters.Clear()
 
                         ' The sheet number is always written as sheet 1 of 2.
-                        cm.CommandText = "UPDATE 様式第十 SET  枚中 = '2', 枚目 = '1' WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cm.CommandText = "UPDATE 様式第十 SET  枚中 = '2', 枚目 = '1' WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                        cm.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
                         cm.ExecuteNonQuery()
+                        cm.Parameters.Clear()
 
                     Catch ex As Exception
                         MsgBox("更新が失敗しました" + vbCrLf & vbCrLf & ex.Message)

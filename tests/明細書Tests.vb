@@ -550,6 +550,30 @@ Public Class 明細書Tests
     End Sub
 
     <Fact>
+    Public Sub 介護老人療養施設の明細書は次の月を保存しても前の月の行を残す()
+        Run(Sub()
+                利用者を登録("明細療養", "介護", "介護老人療養施設", 0)
+                サービスを入力("531111", 7)
+                明細書を作る()
+                ' the next month saved for the same resident, as the 明細書 saves it
+                Global.VALLATO.My.MyProject.Forms.利用者登録.cbo実施年月.Text = "H27.11"
+                Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー.cbo実施年月.Text = "H27.11"
+                Pump()
+                様式第十保存.様式第十1()
+                様式第十保存.様式第十2()
+                様式第十保存.様式第十3()
+                様式第十保存.様式第十5()
+                様式第十保存.様式第十4()
+                Dim t As New 介護給付費請求業務_H27FYTrialDataSet.様式第十DataTable()
+                Call New 介護給付費請求業務_H27FYTrialDataSetTableAdapters.様式第十TableAdapter().Fill(t)
+                Assert.Equal({"H27.10", "H27.11"}, t.Where(Function(r) r.氏名 = "明細療養").Select(Function(r) r.実施年月).OrderBy(Function(m) m))
+                Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+                g.請求書TableAdapter.Fill(g.介護給付費請求業務_H27FYTrialDataSet.請求書)
+                Assert.Equal({"27/10", "27/11"}, g.介護給付費請求業務_H27FYTrialDataSet.請求書.Select(Function(r) r.サービス提供年月).OrderBy(Function(m) m))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 公費二つの介護老人療養施設は公費の請求額も入る()
         Run(Sub()
                 利用者を登録("明細療公", "介護", "介護老人療養施設", 2)
