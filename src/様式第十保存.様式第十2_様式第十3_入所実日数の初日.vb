@@ -130,7 +130,7 @@ Partial Module 様式第十保存
                     DBコマンド2.Parameters.AddWithValue("?", IIf(利用者f.txt入所日.Text = "", "", 利用者f.txt入所日.Text))
                     DBコマンド2.Parameters.AddWithValue("?", IIf(利用者f.txt退所日.Text = "", "", 利用者f.txt退所日.Text))
 
-                    DBコマンド2.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
+                    DBコマンド2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                     DBコマンド2.ExecuteNonQuery()
                     ' The same command object is reused for every statement below, so its
                     ' parameters are cleared before the next statements are built.
@@ -147,7 +147,7 @@ Partial Module 様式第十保存
                         "入所実日数 ='" & 入所実日数1 & "' " & _
                         "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
 
-                        DBコマンド2.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
+                        DBコマンド2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                         DBコマンド2.ExecuteNonQuery()
                         DBコマンド2.Parameters.Clear()
 
@@ -177,7 +177,7 @@ Partial Module 様式第十保存
                                 "入所実日数 ='" & DateDiff("d", とし月日1, とし月日2) + 1 - Val(利用者f.txt外泊日数.Text) & "' " & _
                                 "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
 
-                                DBコマンド2.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
+                                DBコマンド2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                                 DBコマンド2.ExecuteNonQuery()
                                 DBコマンド2.Parameters.Clear()
                             End If
@@ -189,7 +189,7 @@ Partial Module 様式第十保存
                     "外泊日数 ='" & IIf(利用者f.txt外泊日数.Text = "", 0, Val(利用者f.txt外泊日数.Text)) & "'  " & _
                     "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
 
-                    DBコマンド2.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
+                    DBコマンド2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                     DBコマンド2.ExecuteNonQuery()
                     DBコマンド2.Parameters.Clear()
 
@@ -199,7 +199,7 @@ Partial Module 様式第十保存
                     "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     DBコマンド2.Parameters.AddWithValue("?", IIf(利用者f.txt主傷病.Text = "", "", 利用者f.txt主傷病.Text))
 
-                    DBコマンド2.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
+                    DBコマンド2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                     DBコマンド2.ExecuteNonQuery()
                     DBコマンド2.Parameters.Clear()
 
@@ -209,7 +209,7 @@ Partial Module 様式第十保存
                     "入所前の状況 ='" & IIf(Val(利用者DT(0)("入所前の状況").ToString) = 1, 1, IIf(Val(利用者DT(0)("入所前の状況").ToString) = 2, 2, IIf(Val(利用者DT(0)("入所前の状況").ToString) = 3, 3, IIf(Val(利用者DT(0)("入所前の状況").ToString) = 4, 4, IIf(Val(利用者DT(0)("入所前の状況").ToString) = 5, 5, IIf(Val(利用者DT(0)("入所前の状況").ToString) = 6, 6, IIf(Val(利用者DT(0)("入所前の状況").ToString) = 7, 7, IIf(Val(利用者DT(0)("入所前の状況").ToString) = 8, 8, 0)))))))) & "' " & _
                     "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
 
-                    DBコマンド2.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
+                    DBコマンド2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                     DBコマンド2.ExecuteNonQuery()
                     DBコマンド2.Parameters.Clear()
 
@@ -218,7 +218,7 @@ Partial Module 様式第十保存
                     "退所後の状況 ='" & IIf(Val(利用者DT(0)("退所後の状況").ToString) = 1, 1, IIf(Val(利用者DT(0)("退所後の状況").ToString) = 2, 2, IIf(Val(利用者DT(0)("退所後の状況").ToString) = 3, 3, IIf(Val(利用者DT(0)("退所後の状況").ToString) = 4, 4, IIf(Val(利用者DT(0)("退所後の状況").ToString) = 5, 5, IIf(Val(利用者DT(0)("退所後の状況").ToString) = 6, 6, IIf(Val(利用者DT(0)("退所後の状況").ToString) = 7, 7, IIf(Val(利用者DT(0)("退所後の状況").ToString) = 8, 8, 0)))))))) & "' " & _
                     "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
 
-                    DBコマンド2.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
+                    DBコマンド2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                     DBコマンド2.ExecuteNonQuery()
                     DBコマンド2.Parameters.Clear()
 
@@ -227,7 +227,7 @@ Partial Module 様式第十保存
                         "傷病名 ='" & IIf(IsDBNull(退所理由DT(0)("特定診療傷病名").ToString), "", 退所理由DT(0)("特定診療傷病名").ToString) & "' " & _
                         "WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
 
-                        DBコマンド2.Parameters.AddWithValue("@実施年月", 提供サービス_実績フォロー.cbo実施年月.Text)
+                        DBコマンド2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                         DBコマンド2.ExecuteNonQuery()
                         DBコマンド2.Parameters.Clear()
                     End If
