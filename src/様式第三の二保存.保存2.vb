@@ -223,9 +223,9 @@ Partial Module 様式第三の二保存
                         Insert1.ExecuteNonQuery()
 
                         If DbTable3.Rows.Count Then
-                            If DbTable3(0)("認定証公費負担者番号").ToString Like "12%" Then
+                            If DbTable3(0)("認定証公費負担者番号").ToString Like "12*" Then
 
-                                Insert1.CommandText = "UPDATE 様式第三 SET" & "利用者負担額公費分 ='" & SQL文字列(IIf(IsDBNull(DbTable3(0)("短期入所生活介護本人負担額").ToString), "", DbTable3(0)("短期入所生活介護本人負担額").ToString)) & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                                Insert1.CommandText = "UPDATE 様式第三 SET " & "利用者負担額公費分 ='" & SQL文字列(IIf(IsDBNull(DbTable3(0)("短期入所生活介護本人負担額").ToString), "", DbTable3(0)("短期入所生活介護本人負担額").ToString)) & "' " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                                 Insert1.ExecuteNonQuery()
 
                             End If

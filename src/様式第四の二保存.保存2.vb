@@ -315,9 +315,9 @@ Partial Module 様式第四の二保存
                         End If
 
                         If ds3.Rows.Count <> 0 Then
-                            If ds3(0)("認定証公費負担者番号").ToString Like "12%" Then
+                            If ds3(0)("認定証公費負担者番号").ToString Like "12*" Then
                                 cmd.CommandText = "UPDATE 様式第四 SET 利用者負担額公費分 =? " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                                cmd.Parameters.AddWithValue("利用者負担額公費分", IIf(IsDBNull(ds3(0)("短期入所生活介護本人負担額").ToString), "", ds3(0)("短期入所生活介護本人負担額").ToString))
+                                cmd.Parameters.AddWithValue("利用者負担額公費分", IIf(IsDBNull(ds3(0)("短期入所療養介護本人負担額").ToString), "", ds3(0)("短期入所療養介護本人負担額").ToString))
                                 cmd.ExecuteNonQuery()
                                 cmd.Parameters.Clear()
                             End If
@@ -341,7 +341,7 @@ Partial Module 様式第四の二保存
                                 cmd.ExecuteNonQuery()
 
                                 cmd.CommandText = "UPDATE 様式第四 SET 利用者負担額公費分 =? " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                                cmd.Parameters.AddWithValue("利用者負担額公費分", IIf(IsDBNull(ds3(0)("短期入所生活介護本人負担額").ToString), "", ds3(0)("短期入所生活介護本人負担額").ToString))
+                                cmd.Parameters.AddWithValue("利用者負担額公費分", IIf(IsDBNull(ds3(0)("短期入所療養介護本人負担額").ToString), "", ds3(0)("短期入所療養介護本人負担額").ToString))
                                 cmd.ExecuteNonQuery()
                                 cmd.Parameters.Clear()
                                 ds1.Clear() : da1.Fill(ds1)
@@ -381,7 +381,7 @@ Partial Module 様式第四の二保存
                                 Dim num9 As Integer = Val(ds1(0)("公費2給付率").ToString)
                                 Dim num10 As Integer = Int(num8 * num9)
                                 cmd.CommandText = "UPDATE 様式第四 SET 利用者負担額公費分 =? " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                                cmd.Parameters.AddWithValue("利用者負担額公費分", IIf(IsDBNull(ds3(0)("短期入所生活介護本人負担額").ToString), "", ds3(0)("短期入所生活介護本人負担額").ToString))
+                                cmd.Parameters.AddWithValue("利用者負担額公費分", IIf(IsDBNull(ds3(0)("短期入所療養介護本人負担額").ToString), "", ds3(0)("短期入所療養介護本人負担額").ToString))
                                 cmd.ExecuteNonQuery()
                                 cmd.Parameters.Clear()
                                 ds1.Clear() : da1.Fill(ds1)
@@ -410,7 +410,7 @@ Partial Module 様式第四の二保存
                                 Dim num9 As Integer = Val(ds1(0)("公費3給付率").ToString)
                                 Dim num10 As Integer = Int(num8 * num9)
                                 cmd.CommandText = "UPDATE 様式第四 SET 利用者負担額公費分 =? " & "WHERE 整理番号=" & Val(提供サービス_実績フォロー.txt整理番号.Text)
-                                cmd.Parameters.AddWithValue("利用者負担額公費分", IIf(IsDBNull(ds3(0)("短期入所生活介護本人負担額").ToString), "", ds3(0)("短期入所生活介護本人負担額").ToString))
+                                cmd.Parameters.AddWithValue("利用者負担額公費分", IIf(IsDBNull(ds3(0)("短期入所療養介護本人負担額").ToString), "", ds3(0)("短期入所療養介護本人負担額").ToString))
                                 cmd.ExecuteNonQuery()
                                 cmd.Parameters.Clear()
 

@@ -320,6 +320,28 @@ Public Class 公費Tests
     End Sub
 
     <Fact>
+    Public Sub 生活保護対象者の介護予防短期入所療養介護は介護券の短期入所療養介護本人負担額を様式第四の公費分の利用者負担にする()
+        Run(Sub()
+                利用者がいる(2, "介護予防短期入所療養介護(介護老人保健施設)", "251111")
+                Dim r = 利用者登録を開く("介護予防短期入所療養介護(介護老人保健施設)")
+                Dim v = 介護券を開く(r)
+                v.短期入所生活介護本人負担額.Text = "500"
+                v.短期入所療養介護本人負担額.Text = "1000"
+                v.btn戻る.PerformClick()
+                Pump()
+                r.btn提供サービス実績フォロー.PerformClick()
+                Pump()
+                r.txt級地区分.Text = "1級地"
+                実績フォローの月(2, "251111")
+                様式第四の二保存.保存()
+                様式第四の二保存.保存2()
+                Dim t As New 介護給付費請求業務_H27FYTrialDataSet.様式第四DataTable
+                Call New 様式第四TableAdapter().Fill(t)
+                Assert.Equal(1000, CInt(t.Single(Function(x) x.整理番号 = 2)("利用者負担額公費分")))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 介護券の本人負担額を空にして保存すると0になる()
         Run(Sub()
                 利用者がいる(2, "介護老人保健施設", "521111")
