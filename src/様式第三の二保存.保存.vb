@@ -258,7 +258,7 @@ Partial Module 様式第三の二保存
 
                         If 公費給付DataTable.Rows.Count <> 0 Then
                             If 公費給付DataTable(0)("認定証公費負担者番号").ToString Like "12*" Then
-                                R.利用者負担額公費分 = IIf(IsDBNull(公費給付DataTable(0)("短期入所生活介護本人負担額").ToString), "", 公費給付DataTable(0)("短期入所生活介護本人負担額").ToString)
+                                R.利用者負担額公費分 = Val(公費給付DataTable(0)("短期入所生活介護本人負担額").ToString())
                             End If
                         End If
 

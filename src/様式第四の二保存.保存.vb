@@ -377,7 +377,7 @@ Module 様式第四の二保存
 
                         If dt3.Rows.Count <> 0 Then
                             If dt3(0).Item("認定証公費負担者番号").ToString Like "12*" Then
-                                m6.利用者負担額公費分 = IIf(IsDBNull(dt3(0).Item("短期入所療養介護本人負担額").ToString) = True, "", dt3(0).Item("短期入所療養介護本人負担額").ToString)
+                                m6.利用者負担額公費分 = Val(dt3(0).Item("短期入所療養介護本人負担額").ToString)
                             End If
                         End If
                         '公費があれば！
