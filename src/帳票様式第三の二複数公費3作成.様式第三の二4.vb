@@ -556,111 +556,111 @@ Partial Module 帳票様式第三の二複数公費3作成
 
             Next i17
 
-            ' Page 3 lists the grid from sheet row 135.
+            ' Page 3 lists the grid from sheet row 150, which is 88 + 62.
             For i18 = 0 To (提供サービス_実績フォロー.DataGridView2.RowCount - 1)
-                .Cells(135 + i18, 6) = 提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(1).Value
-                .Cells(135 + i18, 35) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(2).Value, 1)
-                .Cells(135 + i18, 38) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(2).Value, 2, 1)
-                .Cells(135 + i18, 41) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(2).Value, 3, 1)
-                .Cells(135 + i18, 44) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(2).Value, 4, 1)
-                .Cells(135 + i18, 47) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(2).Value, 5, 1)
-                .Cells(135 + i18, 50) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(2).Value, 1)
+                .Cells(150 + i18, 6) = 提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(1).Value
+                .Cells(150 + i18, 35) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(2).Value, 1)
+                .Cells(150 + i18, 38) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(2).Value, 2, 1)
+                .Cells(150 + i18, 41) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(2).Value, 3, 1)
+                .Cells(150 + i18, 44) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(2).Value, 4, 1)
+                .Cells(150 + i18, 47) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(2).Value, 5, 1)
+                .Cells(150 + i18, 50) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(2).Value, 1)
 
                 If Len(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(3).Value) = 4 Then
-                    .Cells(135 + i18, 53) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(3).Value, 1)
-                    .Cells(135 + i18, 56) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(3).Value, 2, 1)
-                    .Cells(135 + i18, 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(3).Value, 3, 1)
-                    .Cells(135 + i18, 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(3).Value, 1)
+                    .Cells(150 + i18, 53) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(3).Value, 1)
+                    .Cells(150 + i18, 56) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(3).Value, 2, 1)
+                    .Cells(150 + i18, 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(3).Value, 3, 1)
+                    .Cells(150 + i18, 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(3).Value, 1)
                 End If
                 If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(3).Value)) = 3 Then
-                    .Cells(135 + i18, 53) = ""
-                    .Cells(135 + i18, 56) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(3).Value, 1)
-                    .Cells(135 + i18, 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(3).Value, 2, 1)
-                    .Cells(135 + i18, 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(3).Value, 1)
+                    .Cells(150 + i18, 53) = ""
+                    .Cells(150 + i18, 56) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(3).Value, 1)
+                    .Cells(150 + i18, 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(3).Value, 2, 1)
+                    .Cells(150 + i18, 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(3).Value, 1)
                 End If
                 If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(3).Value)) = 2 Then
-                    .Cells(135 + i18, 53) = ""
-                    .Cells(135 + i18, 56) = ""
-                    .Cells(135 + i18, 59) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(3).Value, 1)
-                    .Cells(135 + i18, 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(3).Value, 1)
+                    .Cells(150 + i18, 53) = ""
+                    .Cells(150 + i18, 56) = ""
+                    .Cells(150 + i18, 59) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(3).Value, 1)
+                    .Cells(150 + i18, 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(3).Value, 1)
                 End If
                 ' As on page 2, columns 65 to 86 are cleared and cells 4 and 5 are not written.
-                .Cells(135 + i18, 65) = ""
-                .Cells(135 + i18, 68) = ""
-                .Cells(135 + i18, 71) = ""
-                .Cells(135 + i18, 74) = ""
-                .Cells(135 + i18, 77) = ""
-                .Cells(135 + i18, 80) = ""
-                .Cells(135 + i18, 83) = ""
-                .Cells(135 + i18, 86) = ""
+                .Cells(150 + i18, 65) = ""
+                .Cells(150 + i18, 68) = ""
+                .Cells(150 + i18, 71) = ""
+                .Cells(150 + i18, 74) = ""
+                .Cells(150 + i18, 77) = ""
+                .Cells(150 + i18, 80) = ""
+                .Cells(150 + i18, 83) = ""
+                .Cells(150 + i18, 86) = ""
 
                 If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(6).Value) = True Then
 
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(6).Value)) = 2 Then
-                        .Cells(135 + i18, 89) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(6).Value, 1)
-                        .Cells(135 + i18, 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(6).Value, 1)
+                        .Cells(150 + i18, 89) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(6).Value, 1)
+                        .Cells(150 + i18, 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(6).Value, 1)
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(6).Value)) = 1 Then
-                        .Cells(135 + i18, 89) = ""
-                        .Cells(135 + i18, 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(6).Value, 1)
+                        .Cells(150 + i18, 89) = ""
+                        .Cells(150 + i18, 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(6).Value, 1)
                     End If
 
                 Else
-                    .Cells(135 + i18, 89) = ""
-                    .Cells(135 + i18, 92) = ""
+                    .Cells(150 + i18, 89) = ""
+                    .Cells(150 + i18, 92) = ""
                 End If
 
 
                 If Not IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value) = True Then
 
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value)) = 5 Then
-                        .Cells(135 + i18, 95) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 1)
-                        .Cells(135 + i18, 98) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 2, 1)
-                        .Cells(135 + i18, 101) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 3, 1)
-                        .Cells(135 + i18, 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 4, 1)
-                        .Cells(135 + i18, 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 1)
+                        .Cells(150 + i18, 95) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 1)
+                        .Cells(150 + i18, 98) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 2, 1)
+                        .Cells(150 + i18, 101) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 3, 1)
+                        .Cells(150 + i18, 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 4, 1)
+                        .Cells(150 + i18, 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 1)
 
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value)) = 4 Then
-                        .Cells(135 + i18, 95) = ""
-                        .Cells(135 + i18, 98) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 1)
-                        .Cells(135 + i18, 101) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 2, 1)
-                        .Cells(135 + i18, 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 3, 1)
-                        .Cells(135 + i18, 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 1)
+                        .Cells(150 + i18, 95) = ""
+                        .Cells(150 + i18, 98) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 1)
+                        .Cells(150 + i18, 101) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 2, 1)
+                        .Cells(150 + i18, 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 3, 1)
+                        .Cells(150 + i18, 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 1)
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value)) = 3 Then
-                        .Cells(135 + i18, 95) = ""
-                        .Cells(135 + i18, 98) = ""
-                        .Cells(135 + i18, 101) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 1)
-                        .Cells(135 + i18, 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 2, 1)
-                        .Cells(135 + i18, 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 1)
+                        .Cells(150 + i18, 95) = ""
+                        .Cells(150 + i18, 98) = ""
+                        .Cells(150 + i18, 101) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 1)
+                        .Cells(150 + i18, 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 2, 1)
+                        .Cells(150 + i18, 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 1)
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value)) = 2 Then
-                        .Cells(135 + i18, 95) = ""
-                        .Cells(135 + i18, 98) = ""
-                        .Cells(135 + i18, 101) = ""
-                        .Cells(135 + i18, 104) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 1)
-                        .Cells(135 + i18, 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 1)
+                        .Cells(150 + i18, 95) = ""
+                        .Cells(150 + i18, 98) = ""
+                        .Cells(150 + i18, 101) = ""
+                        .Cells(150 + i18, 104) = Left(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 1)
+                        .Cells(150 + i18, 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 1)
 
                     End If
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value)) = 1 Then
-                        .Cells(135 + i18, 95) = ""
-                        .Cells(135 + i18, 98) = ""
-                        .Cells(135 + i18, 101) = ""
-                        .Cells(135 + i18, 104) = ""
-                        .Cells(135 + i18, 107) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 1))
+                        .Cells(150 + i18, 95) = ""
+                        .Cells(150 + i18, 98) = ""
+                        .Cells(150 + i18, 101) = ""
+                        .Cells(150 + i18, 104) = ""
+                        .Cells(150 + i18, 107) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(7).Value, 1))
                     End If
 
                 Else
-                    .Cells(135 + i18, 95) = ""
-                    .Cells(135 + i18, 98) = ""
-                    .Cells(135 + i18, 101) = ""
-                    .Cells(135 + i18, 104) = ""
-                    .Cells(135 + i18, 107) = ""
+                    .Cells(150 + i18, 95) = ""
+                    .Cells(150 + i18, 98) = ""
+                    .Cells(150 + i18, 101) = ""
+                    .Cells(150 + i18, 104) = ""
+                    .Cells(150 + i18, 107) = ""
                 End If
 
 
-                .Cells(135 + i18, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(10).Value)
+                .Cells(150 + i18, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i18).Cells(10).Value)
 
             Next i18
 

@@ -335,7 +335,7 @@ Partial Module 帳票様式第二の二複数公費2作成
                     ' the registration form is filled in.
                     If 利用者登録.txt公費2受給者番号.Text <> "" Then
                         If IsDBNull(dt(0).Item("公費請求額21").ToString) = False Then
-                            X1234 = Int(dt(0).Item("給付単位数1").ToString * dt(0).Item("単位数単価1").ToString - dt(0).Item("給付単位数1").ToString * dt(0).Item("保険給付率").ToString / 100 - dt(0).Item("給付単位数1").ToString * dt(0).Item("単位数単価1").ToString * (Val(dt(0).Item("公費2給付率").ToString) - Val(dt(0).Item("保険給付率").ToString)) / 100)
+                            X1234 = Int(dt(0).Item("給付単位数1").ToString * dt(0).Item("単位数単価1").ToString - Int(Int(Val(dt(0).Item("給付単位数1").ToString) * Val(dt(0).Item("単位数単価1").ToString)) * Val(dt(0).Item("保険給付率").ToString) / 100) - dt(0).Item("給付単位数1").ToString * dt(0).Item("単位数単価1").ToString * (Val(dt(0).Item("公費2給付率").ToString) - Val(dt(0).Item("保険給付率").ToString)) / 100)
                             .Cells(54 + 62 * (X112 - 1), 25) = IIf(Len(X1234) = 6, Left(dt(0).Item("公費請求額21").ToString, 1), "")
                             .Cells(54 + 62 * (X112 - 1), 29) = IIf(Len(X1234) = 6, Mid(X1234, 2, 1), IIf(Len(X1234) = 5, Left(X1234, 1), ""))
                             .Cells(54 + 62 * (X112 - 1), 33) = IIf(Len(X1234) = 6, Mid(X1234, 3, 1), IIf(Len(X1234) = 5, Mid(X1234, 2, 1), IIf(Len(X1234) = 4, Left(X1234, 1), "")))

@@ -319,11 +319,11 @@ Partial Module 帳票様式第二の二複数公費3作成
                             ' Fund 2's claim for block 2 is computed here rather than read from
                             ' 公費請求額21; the stored column is only checked before the computation.
                             ' The formula uses group 1's units and unit price: units × price −
-                            ' units × insurance rate / 100 − units × price × (fund 2 rate −
-                            ' insurance rate) / 100. Int floors the result, so 9360.6 gives 9360
-                            ' and −0.4 gives −1. A negative result keeps its minus sign as a
-                            ' character, which takes up one of the six digit cells.
-                            i公費請求額_21 = Int(DBTB2(0).Item("給付単位数1").ToString * DBTB2(0).Item("単位数単価1").ToString - DBTB2(0).Item("給付単位数1").ToString * DBTB2(0).Item("保険給付率").ToString / 100 - DBTB2(0).Item("給付単位数1").ToString * DBTB2(0).Item("単位数単価1").ToString * (Val(DBTB2(0).Item("公費2給付率").ToString) - Val(DBTB2(0).Item("保険給付率").ToString)) / 100)
+                            ' the insurance claim, Int(Int(units × price) × insurance rate / 100) −
+                            ' units × price × (fund 2 rate − insurance rate) / 100. Int floors the
+                            ' result, so 9360.6 gives 9360 and −0.4 gives −1. A negative result keeps
+                            ' its minus sign as a character, which takes up one of the six digit cells.
+                            i公費請求額_21 = Int(DBTB2(0).Item("給付単位数1").ToString * DBTB2(0).Item("単位数単価1").ToString - Int(Int(Val(DBTB2(0).Item("給付単位数1").ToString) * Val(DBTB2(0).Item("単位数単価1").ToString)) * Val(DBTB2(0).Item("保険給付率").ToString) / 100) - DBTB2(0).Item("給付単位数1").ToString * DBTB2(0).Item("単位数単価1").ToString * (Val(DBTB2(0).Item("公費2給付率").ToString) - Val(DBTB2(0).Item("保険給付率").ToString)) / 100)
                             .Cells(54 + 62 * (i行 - 1), 25) = IIf(Len(CStr(i公費請求額_21)) = 6, Left(DBTB2(0).Item("公費請求額21").ToString, 1), "")
                             .Cells(54 + 62 * (i行 - 1), 29) = IIf(Len(CStr(i公費請求額_21)) = 6, Mid(i公費請求額_21, 2, 1), IIf(Len(CStr(i公費請求額_21)) = 5, Left(i公費請求額_21, 1), ""))
                             .Cells(54 + 62 * (i行 - 1), 33) = IIf(Len(CStr(i公費請求額_21)) = 6, Mid(i公費請求額_21, 3, 1), IIf(Len(CStr(i公費請求額_21)) = 5, Mid(i公費請求額_21, 2, 1), IIf(Len(CStr(i公費請求額_21)) = 4, Left(i公費請求額_21, 1), "")))
@@ -337,7 +337,7 @@ Partial Module 帳票様式第二の二複数公費3作成
                     If Not (利用者登録.txt公費2受給者番号.Text) = "" Then
                         If Not IsDBNull(DBTB2(0).Item("公費請求額31").ToString) Then
                             ' Same formula as block 2, using 公費3給付率 in place of fund 2's rate.
-                            i公費請求額_31 = Int(DBTB2(0).Item("給付単位数1").ToString * DBTB2(0).Item("単位数単価1").ToString - DBTB2(0).Item("給付単位数1").ToString * DBTB2(0).Item("保険給付率").ToString / 100 - DBTB2(0).Item("給付単位数1").ToString * DBTB2(0).Item("単位数単価1").ToString * (Val(DBTB2(0).Item("公費3給付率").ToString) - Val(DBTB2(0).Item("保険給付率").ToString)) / 100)
+                            i公費請求額_31 = Int(DBTB2(0).Item("給付単位数1").ToString * DBTB2(0).Item("単位数単価1").ToString - Int(Int(Val(DBTB2(0).Item("給付単位数1").ToString) * Val(DBTB2(0).Item("単位数単価1").ToString)) * Val(DBTB2(0).Item("保険給付率").ToString) / 100) - DBTB2(0).Item("給付単位数1").ToString * DBTB2(0).Item("単位数単価1").ToString * (Val(DBTB2(0).Item("公費3給付率").ToString) - Val(DBTB2(0).Item("保険給付率").ToString)) / 100)
                             .Cells(54 + 62 * (i行 - 1), 25) = IIf(Len(CStr(i公費請求額_31)) = 6, Left(DBTB2(0).Item("公費請求額21").ToString, 1), "")
                             .Cells(54 + 62 * (i行 - 1), 29) = IIf(Len(CStr(i公費請求額_31)) = 6, Mid(i公費請求額_31, 2, 1), IIf(Len(CStr(i公費請求額_31)) = 5, Left(i公費請求額_31, 1), ""))
                             .Cells(54 + 62 * (i行 - 1), 33) = IIf(Len(CStr(i公費請求額_31)) = 6, Mid(i公費請求額_31, 3, 1), IIf(Len(CStr(i公費請求額_31)) = 5, Mid(i公費請求額_31, 2, 1), IIf(Len(CStr(i公費請求額_31)) = 4, Left(i公費請求額_31, 1), "")))
