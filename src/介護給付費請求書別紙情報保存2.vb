@@ -698,640 +698,644 @@ Module 介護給付費請求書別紙情報保存2
                     ' earlier statements written and skips the rest.
                     cn.Open()
                     ' The two ? placeholders bind by position to the parameters added next, in the
-                    ' same order.
-                    cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 交換情報識別番号 ='7121', サービス提供年月 = ?, 事業所番号 = ?"
+                    ' same order: the two new values, then the row's month and provider number.
+                    cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 交換情報識別番号 ='7121', サービス提供年月 = ?, 事業所番号 = ? WHERE サービス提供年月=? AND 事業所番号=?"
                     ' Without Val, the two characters are converted to a number by VB before 1988
                     ' is added. Non-numeric text throws, and the Catch reports it before any field
                     ' below is written.
                     cmd.Parameters.AddWithValue("サービス提供年月", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) + 1988 & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
                     cmd.Parameters.AddWithValue("事業所番号", IIf(利用者登録.居宅サービス業者番号.Text = "", "", 利用者登録.居宅サービス業者番号.Text))
+                    cmd.Parameters.AddWithValue("サービス提供年月", Val(Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2)) + 1988 & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
+                    cmd.Parameters.AddWithValue("事業所番号", 利用者登録.居宅サービス業者番号.Text)
                     cmd.ExecuteNonQuery()
-                    ' Clears the parameters so that the later fixed-text statements, which have no
-                    ' placeholders, run with an empty collection.
+                    ' Sets the parameters to the row's month and provider number, which every
+                    ' statement below matches in its WHERE clause.
                     cmd.Parameters.Clear()
+                    cmd.Parameters.AddWithValue("サービス提供年月", Val(Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2)) + 1988 & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
+                    cmd.Parameters.AddWithValue("事業所番号", 利用者登録.居宅サービス業者番号.Text)
 
                     ' Each option button checked here issues its own UPDATE on 施設等の区分コード. The last
                     ' statement executed sets the stored value, so the order of these blocks
                     ' decides the result.
                     If .opt訪問介護施設等の区分1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt訪問介護施設等の区分2.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt訪問介護施設等の区分3.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '3'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '3' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     ' This If/Else always executes one UPDATE, setting "1" or "2" and replacing
                     ' whatever the checks above wrote.
                     If .opt訪問看護施設等の区分1.Checked = True = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt通所介護施設等の区分1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt通所介護施設等の区分2.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt通所介護施設等の区分3.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '3'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '3' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt通所介護施設等の区分4.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '4'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '4' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt通所介護施設等の区分5.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '5'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '5' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     If .opt通所リハ施設等の区分1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt通所リハ施設等の区分2.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt通所リハ施設等の区分3.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '3'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '3' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     If .opt短期入所生活介護施設等の区分1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所生活介護施設等の区分2.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所生活介護施設等の区分3.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '3'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '3' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所生活介護施設等の区分4.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '4'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '4' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     If .opt短期入所療養老健施設等の区分1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所療養老健施設等の区分2.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所療養老健施設等の区分3.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '3'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '3' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所療養老健施設等の区分4.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '4'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '4' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所療養老健施設等の区分5.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '5'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '5' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所療養老健施設等の区分6.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '6'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '6' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     If .opt短期入所療養病院施設等区分1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所療養病院施設等区分2.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所療養病院施設等区分3.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '3'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '3' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所療養病院施設等区分4.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '4'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '4' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所療養病院施設等区分5.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '5'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '5' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所療養病院施設等区分6.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '6'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '6' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所療養病院施設等区分7.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '7'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '7' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     If .opt特定施設施設等の区分1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt特定施設施設等の区分2.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt特定施設施設等の区分3.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '3'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '3' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt特定施設施設等の区分4.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '4'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '4' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt特定施設施設等の区分5.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '5'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '5' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt特定施設施設等の区分6.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '6'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '6' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt特定施設施設等の区分7.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '7'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '7' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護老人福祉施設施設等の区分１.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護老人福祉施設施設等の区分2.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護老人福祉施設施設等の区分3.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '3'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '3' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護老人福祉施設施設等の区分4.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '4'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '4' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     If .opt介護老人保健施設施設等の区分1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護老人保健施設施設等の区分2.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護老人保健施設施設等の区分3.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '3'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '3' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護老人保健施設施設等の区分4.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '4'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '4' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護老人保健施設施設等の区分5.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '5'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '5' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護老人保健施設施設等の区分6.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '6'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '6' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     If .opt介護療養型医療施設施設等の区分1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護療養型医療施設施設等の区分2.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護療養型医療施設施設等の区分3.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '3'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '3' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護療養型医療施設施設等の区分4.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '4'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '4' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護療養型医療施設施設等の区分5.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '5'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '5' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護療養型医療施設施設等の区分6.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '6'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '6' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護療養型医療施設施設等の区分7.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '7'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '7' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     ' This If/Else always writes "1" or "2". After it, only a checked 認知症対応型通所介護,
                     ' 地域密着型介護老人福祉施設 or 地域密着型特定施設 button changes 施設等の区分コード again.
                     If .opt夜間対応型訪問介護施設等の区分1.Checked = True = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt認知症対応型通所介護施設等の区分1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt認知症対応型通所介護施設等の区分2.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt認知症対応型通所介護施設等の区分3.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '3'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '3' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt地域密着型介護老人福祉施設等の区分1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt地域密着型介護老人福祉施設等の区分2.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt地域密着型介護老人福祉施設等の区分3.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '3'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '3' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt地域密着型介護老人福祉施設等の区分4.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '4'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '4' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     If .opt地域密着型特定施設施設等の区分1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt地域密着型特定施設施設等の区分2.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt地域密着型特定施設施設等の区分3.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '3'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '3' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt地域密着型特定施設施設等の区分4.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '4'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '4' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt地域密着型特定施設施設等の区分5.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '5'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '5' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt地域密着型特定施設施設等の区分6.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '6'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '6' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt地域密着型特定施設施設等の区分7.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '7'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '7' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt地域密着型特定施設施設等の区分8.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '8'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 施設等の区分コード = '8' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     ' Rows 843–950 all update 人員配置区分コード. The If/Else at row 947 runs last and
                     ' always executes, so its "1" or "2" is the stored value.
                     If .opt短期入所生活介護人員配置区分1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所生活介護人員配置区分2.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所生活介護人員配置区分3.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '3'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '3' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     ' This If/Else always executes one UPDATE, replacing the value the three
                     ' checks above may have written.
                     If .opt短期入所療養老健人員配置区分1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     If .opt短期入所病院病院療養型人員配置区分1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所病院病院療養型人員配置区分2.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所病院病院療養型人員配置区分3.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '3'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '3' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     If .opt短期入所病院診療所療養型人員配置区分1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所病院認知症疾患型人員配置区分1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所病院認知症疾患型人員配置区分2.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所病院認知症疾患型人員配置区分3.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '3'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '3' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所病院認知症疾患型人員配置区分4.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '4'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '4' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     If .opt特定施設有料老人ホーム人員配置区分1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     If .opt特定施設軽費老人ホーム人員配置区分1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     If .opt特定施設養護老人ホーム人員配置区分.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     If .opt特定施設高齢者専用賃貸住宅人員配置区分1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     If .opt介護療養型医療施設療養型人員配置区分1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護療養型医療施設療養型人員配置区分2.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護療養型医療施設療養型人員配置区分3.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '3'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '3' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     If .opt介護療養型医療施設診療所型人員配置区分1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     If .opt介護療養型医療施設認知症疾患型人員配置区分1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護療養型医療施設認知症疾患型人員配置区分2.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護療養型医療施設認知症疾患型人員配置区分3.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '3'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '3' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護療養型医療施設認知症疾患型人員配置区分4.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '4'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '4' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護療養型医療施設認知症疾患型人員配置区分5.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '5'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '5' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     If .opt介護療養型医療施設ユニット認知症疾患型人員配置区分1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     If .opt地域密着型介護老人福祉人員配置区分1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 人員配置区分コード = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     ' Every block from here on runs one UPDATE whether or not the button is
                     ' checked, because the Else writes "2". For each field, the last block that
                     ' writes it decides the stored value.
                     If .opt訪問介護特別地域加算無.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別地域加算の有無 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別地域加算の有無 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別地域加算の有無 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別地域加算の有無 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     If .opt訪問入浴介護特別地域加算無.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別地域加算の有無 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別地域加算の有無 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別地域加算の有無 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別地域加算の有無 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     If .opt訪問看護特別地域加算無.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別地域加算の有無 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別地域加算の有無 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別地域加算の有無 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別地域加算の有無 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     If .opt福祉用具貸与特別地域加算無.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別地域加算の有無 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別地域加算の有無 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別地域加算の有無 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別地域加算の有無 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     If .opt居宅介護支援特別地域加算1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別地域加算の有無 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別地域加算の有無 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別地域加算の有無 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別地域加算の有無 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     ' This field has a single source button. Checked gives '1', and any other
                     ' state gives '2'.
                     If .opt訪問看護緊急時訪問看護加算無.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 緊急時訪問看護加算の有無 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 緊急時訪問看護加算の有無 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 緊急時訪問看護加算の有無 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 緊急時訪問看護加算の有無 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     If .opt訪問看護特別管理加算対応不可.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別管理体制 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別管理体制 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別管理体制 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別管理体制 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     ' The six blocks for 機能訓練体制の有無 always execute. The stored value follows
                     ' opt地域密着型特定施設機能訓練指導体制1.
                     If .opt通所介護機能訓練指導体制無.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 機能訓練体制の有無 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 機能訓練体制の有無 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 機能訓練体制の有無 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 機能訓練体制の有無 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所生活機能訓練指導体制1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 機能訓練体制の有無 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 機能訓練体制の有無 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 機能訓練体制の有無 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 機能訓練体制の有無 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt特定施設機能訓練指導体制1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 機能訓練体制の有無 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 機能訓練体制の有無 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 機能訓練体制の有無 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 機能訓練体制の有無 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護老人福祉機能訓練指導体制1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 機能訓練体制の有無 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 機能訓練体制の有無 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 機能訓練体制の有無 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 機能訓練体制の有無 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt地域密着型介護老人福祉機能訓練指導体制1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 機能訓練体制の有無 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 機能訓練体制の有無 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 機能訓練体制の有無 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 機能訓練体制の有無 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt地域密着型特定施設機能訓練指導体制1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 機能訓練体制の有無 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 機能訓練体制の有無 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 機能訓練体制の有無 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 機能訓練体制の有無 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     ' Both blocks always execute, so 食事提供体制の有無 follows opt通所リハ食事提供体制無.
                     If .opt通所介護食事提供体制無.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 食事提供体制の有無 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 食事提供体制の有無 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 食事提供体制の有無 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 食事提供体制の有無 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt通所リハ食事提供体制無.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 食事提供体制の有無 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 食事提供体制の有無 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 食事提供体制の有無 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 食事提供体制の有無 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     ' The three blocks for 入浴介助加算の有無 always execute. The stored value follows
                     ' opt認知症対応型通所介護入浴介助加算1.
                     If .opt通所介護入浴介助体制無.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 入浴介助加算の有無 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 入浴介助加算の有無 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 入浴介助加算の有無 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 入浴介助加算の有無 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt通所リハ食事提供体制無.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 入浴介助加算の有無 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 入浴介助加算の有無 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 入浴介助加算の有無 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 入浴介助加算の有無 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt認知症対応型通所介護入浴介助加算1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 入浴介助加算の有無 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 入浴介助加算の有無 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 入浴介助加算の有無 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 入浴介助加算の有無 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     ' Both blocks always execute, so 特別入浴介助加算の有無 follows the 通所リハ button.
                     If .opt通所介護特別入浴介助体制無.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別入浴介助加算の有無 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別入浴介助加算の有無 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別入浴介助加算の有無 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別入浴介助加算の有無 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt通所リハ特別入浴介助体制無.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別入浴介助加算の有無 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別入浴介助加算の有無 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別入浴介助加算の有無 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 特別入浴介助加算の有無 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     ' Both blocks always execute, so リハビリテーション体制の有無 follows opt介護老人保健施設リハビリ体制1.
                     If .opt短期入所療養老健リハビリ体制1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET リハビリテーション体制の有無 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET リハビリテーション体制の有無 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET リハビリテーション体制の有無 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET リハビリテーション体制の有無 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護老人保健施設リハビリ体制1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET リハビリテーション体制の有無 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET リハビリテーション体制の有無 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET リハビリテーション体制の有無 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET リハビリテーション体制の有無 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     ' Both blocks always execute, so 常勤専従医師配置の有無 follows the 地域密着型 button.
                     If .opt介護老人福祉常勤専従医師配置1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 常勤専従医師配置の有無 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 常勤専従医師配置の有無 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 常勤専従医師配置の有無 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 常勤専従医師配置の有無 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt地域密着型介護老人福祉常勤専従医師配置1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 常勤専従医師配置の有無 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 常勤専従医師配置の有無 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 常勤専従医師配置の有無 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 常勤専従医師配置の有無 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     ' Both blocks always execute, so 医師の配置 follows the 介護療養型医療施設 button.
                     If .opt短期入所病院病院療養型医師の配置基準1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 医師の配置 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 医師の配置 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 医師の配置 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 医師の配置 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護療養型医療施設療養型医師の配置基準1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 医師の配置 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 医師の配置 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 医師の配置 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 医師の配置 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     ' Both blocks always execute, so 精神科医師定期診療の有無 follows the 地域密着型 button.
                     If .opt介護老人福祉精神科医師定期的療養指導1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 精神科医師定期診療の有無 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 精神科医師定期診療の有無 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 精神科医師定期診療の有無 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 精神科医師定期診療の有無 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt地域密着型介護老人福祉精神科医師定期的療養指導1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 精神科医師定期診療の有無 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 精神科医師定期診療の有無 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 精神科医師定期診療の有無 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 精神科医師定期診療の有無 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     ' Rows 1106–1159 all update 夜間勤務条件. The If/Else at row 1156 runs last and
                     ' always executes, so its '1' or '2' is what remains.
                     If .opt短期入所生活夜間勤務条件基準1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     If .opt短期入所病院病院療養型夜間勤務条件基準1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所病院病院療養型夜間勤務条件基準2.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所病院病院療養型夜間勤務条件基準3.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '3'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '3' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所病院病院療養型夜間勤務条件基準4.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '4'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '4' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所病院病院療養型夜間勤務条件基準5.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '5'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '5' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所病院病院療養型夜間勤務条件基準6.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '6'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '6' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     ' This If/Else always executes, replacing any value from '1' to '6' written by
                     ' the block above.
                     If .opt介護老人福祉夜間勤務条件基準1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     If .opt介護療養型医療施設療養型夜間勤務条件基準1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護療養型医療施設療養型夜間勤務条件基準2.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護療養型医療施設療養型夜間勤務条件基準3.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '3'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '3' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護療養型医療施設療養型夜間勤務条件基準4.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '4'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '4' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護療養型医療施設療養型夜間勤務条件基準5.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '5'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '5' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護療養型医療施設療養型夜間勤務条件基準6.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '6'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '6' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     If .opt地域密着型介護老人福祉夜間勤務条件基準1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 夜間勤務条件 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
 
                     ' Both blocks always execute, so 認知症専門棟の有無 follows opt介護老人保健施設認知症専門棟1.
                     If .opt短期入所療養老健認知症専門棟無.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 認知症専門棟の有無 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 認知症専門棟の有無 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 認知症専門棟の有無 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 認知症専門棟の有無 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt介護老人保健施設認知症専門棟1.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 認知症専門棟の有無 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 認知症専門棟の有無 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 認知症専門棟の有無 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 認知症専門棟の有無 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     ' The eight blocks for 送迎体制 always execute, and the last one, at row 1207,
                     ' decides the stored value.
                     If .opt通所介護送迎体制対応不可.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt通所リハ送迎体制対応不可.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所生活介護送迎体制対応不可.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所療養老健送迎体制不可.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所病院病院療養型送迎体制対応不可.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所病院診療所療養型送迎体制対応不可.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所病院認知症疾患型送迎体制対応不可.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                     If .opt短期入所病院ユニット認知症疾患型人員配置区分Ⅰ型.Checked = True Then
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '1'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '1' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     Else
-                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '2'" : cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE 介護給付費請求書別紙情報 SET 送迎体制 = '2' WHERE サービス提供年月=? AND 事業所番号=?" : cmd.ExecuteNonQuery()
                     End If
                 Catch ex As Exception
                     ' Shows the message and swallows the exception, so the caller cannot tell a
