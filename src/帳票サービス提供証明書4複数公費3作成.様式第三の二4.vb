@@ -750,115 +750,115 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
         For intFor_DGV2 = 0 To 提供サービス_実績フォロー.DataGridView2.RowCount - 1
 
             '改行項目後のデータの書き込み開始
-            sheet.Cells(135 + intFor_DGV2, 6) = 提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(1).Value
+            sheet.Cells(150 + intFor_DGV2, 6) = 提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(1).Value
 
-            ' The page 3 grid starts at row 135, with the same column layout as pages 1 and 2.
-            sheet.Cells(135 + intFor_DGV2, 35) = Left(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(2).Value, 1) '一桁目の数字
-            sheet.Cells(135 + intFor_DGV2, 38) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(2).Value, 2, 1) '二桁目の数字
-            sheet.Cells(135 + intFor_DGV2, 41) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(2).Value, 3, 1) '三桁目の数字
-            sheet.Cells(135 + intFor_DGV2, 44) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(2).Value, 4, 1) '四桁目の数字
-            sheet.Cells(135 + intFor_DGV2, 47) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(2).Value, 5, 1) '五桁目の数字
-            sheet.Cells(135 + intFor_DGV2, 50) = Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(2).Value, 1) '六桁目の数字
+            ' The page 3 grid starts at row 150 (88 + 62), with the same column layout as pages 1 and 2.
+            sheet.Cells(150 + intFor_DGV2, 35) = Left(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(2).Value, 1) '一桁目の数字
+            sheet.Cells(150 + intFor_DGV2, 38) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(2).Value, 2, 1) '二桁目の数字
+            sheet.Cells(150 + intFor_DGV2, 41) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(2).Value, 3, 1) '三桁目の数字
+            sheet.Cells(150 + intFor_DGV2, 44) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(2).Value, 4, 1) '四桁目の数字
+            sheet.Cells(150 + intFor_DGV2, 47) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(2).Value, 5, 1) '五桁目の数字
+            sheet.Cells(150 + intFor_DGV2, 50) = Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(2).Value, 1) '六桁目の数字
 
             If Len(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(事業所番号).Value) = 4 Then
 
-                sheet.Cells(135 + intFor_DGV2, 53) = Left(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(事業所番号).Value, 1) '一桁目
-                sheet.Cells(135 + intFor_DGV2, 56) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(事業所番号).Value, 2, 1) '二桁目
-                sheet.Cells(135 + intFor_DGV2, 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(事業所番号).Value, 3, 1) '三桁目
-                sheet.Cells(135 + intFor_DGV2, 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(事業所番号).Value, 1) '四桁目
+                sheet.Cells(150 + intFor_DGV2, 53) = Left(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(事業所番号).Value, 1) '一桁目
+                sheet.Cells(150 + intFor_DGV2, 56) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(事業所番号).Value, 2, 1) '二桁目
+                sheet.Cells(150 + intFor_DGV2, 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(事業所番号).Value, 3, 1) '三桁目
+                sheet.Cells(150 + intFor_DGV2, 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(事業所番号).Value, 1) '四桁目
             End If
             If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(事業所番号).Value)) = 3 Then
 
-                sheet.Cells(135 + intFor_DGV2, 53) = "" '一桁目
-                sheet.Cells(135 + intFor_DGV2, 56) = Left(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(事業所番号).Value, 1) '二桁目
-                sheet.Cells(135 + intFor_DGV2, 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(事業所番号).Value, 2, 1) '三桁目
-                sheet.Cells(135 + intFor_DGV2, 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(事業所番号).Value, 1) '四桁目
+                sheet.Cells(150 + intFor_DGV2, 53) = "" '一桁目
+                sheet.Cells(150 + intFor_DGV2, 56) = Left(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(事業所番号).Value, 1) '二桁目
+                sheet.Cells(150 + intFor_DGV2, 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(事業所番号).Value, 2, 1) '三桁目
+                sheet.Cells(150 + intFor_DGV2, 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(事業所番号).Value, 1) '四桁目
 
             End If
             If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(事業所番号).Value)) = 2 Then
 
-                sheet.Cells(135 + intFor_DGV2, 53) = "" '一桁目
-                sheet.Cells(135 + intFor_DGV2, 56) = "" '二桁目
+                sheet.Cells(150 + intFor_DGV2, 53) = "" '一桁目
+                sheet.Cells(150 + intFor_DGV2, 56) = "" '二桁目
 
-                sheet.Cells(135 + intFor_DGV2, 59) = Left(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(事業所番号).Value, 1) '三桁目
-                sheet.Cells(135 + intFor_DGV2, 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(事業所番号).Value, 1) '四桁目
+                sheet.Cells(150 + intFor_DGV2, 59) = Left(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(事業所番号).Value, 1) '三桁目
+                sheet.Cells(150 + intFor_DGV2, 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(事業所番号).Value, 1) '四桁目
 
             End If
 
             ' As on page 2, the burden columns 65 to 86 are cleared here.
-            sheet.Cells(135 + intFor_DGV2, 65) = ""
-            sheet.Cells(135 + intFor_DGV2, 68) = ""
-            sheet.Cells(135 + intFor_DGV2, 71) = ""
-            sheet.Cells(135 + intFor_DGV2, 74) = ""
-            sheet.Cells(135 + intFor_DGV2, 77) = ""
-            sheet.Cells(135 + intFor_DGV2, 80) = ""
-            sheet.Cells(135 + intFor_DGV2, 83) = ""
-            sheet.Cells(135 + intFor_DGV2, 86) = ""
+            sheet.Cells(150 + intFor_DGV2, 65) = ""
+            sheet.Cells(150 + intFor_DGV2, 68) = ""
+            sheet.Cells(150 + intFor_DGV2, 71) = ""
+            sheet.Cells(150 + intFor_DGV2, 74) = ""
+            sheet.Cells(150 + intFor_DGV2, 77) = ""
+            sheet.Cells(150 + intFor_DGV2, 80) = ""
+            sheet.Cells(150 + intFor_DGV2, 83) = ""
+            sheet.Cells(150 + intFor_DGV2, 86) = ""
 
             '軽減額６  開始
             If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(6).Value) = False Then
                 If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(6).Value)) = 2 Then
-                    sheet.Cells(135 + intFor_DGV2, 89) = Left(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(6).Value, 1)
-                    sheet.Cells(135 + intFor_DGV2, 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(6).Value, 1)
+                    sheet.Cells(150 + intFor_DGV2, 89) = Left(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(6).Value, 1)
+                    sheet.Cells(150 + intFor_DGV2, 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(6).Value, 1)
                 End If
                 If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(6).Value)) = 1 Then
-                    sheet.Cells(135 + intFor_DGV2, 89) = ""
-                    sheet.Cells(135 + intFor_DGV2, 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(6).Value, 1)
+                    sheet.Cells(150 + intFor_DGV2, 89) = ""
+                    sheet.Cells(150 + intFor_DGV2, 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(6).Value, 1)
                 End If
             Else
-                sheet.Cells(135 + intFor_DGV2, 89) = ""
-                sheet.Cells(135 + intFor_DGV2, 92) = ""
+                sheet.Cells(150 + intFor_DGV2, 89) = ""
+                sheet.Cells(150 + intFor_DGV2, 92) = ""
             End If
 
             If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value) = False Then
                 If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value)) = 5 Then
-                    sheet.Cells(135 + intFor_DGV2, 95) = Left(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 1)
-                    sheet.Cells(135 + intFor_DGV2, 98) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 2, 1)
-                    sheet.Cells(135 + intFor_DGV2, 101) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 3, 1)
-                    sheet.Cells(135 + intFor_DGV2, 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 4, 1)
-                    sheet.Cells(135 + intFor_DGV2, 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 1)
+                    sheet.Cells(150 + intFor_DGV2, 95) = Left(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 1)
+                    sheet.Cells(150 + intFor_DGV2, 98) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 2, 1)
+                    sheet.Cells(150 + intFor_DGV2, 101) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 3, 1)
+                    sheet.Cells(150 + intFor_DGV2, 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 4, 1)
+                    sheet.Cells(150 + intFor_DGV2, 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 1)
                 End If
 
                 If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value)) = 4 Then
-                    sheet.Cells(135 + intFor_DGV2, 95) = ""
-                    sheet.Cells(135 + intFor_DGV2, 98) = Left(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 1)
-                    sheet.Cells(135 + intFor_DGV2, 101) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 2, 1)
-                    sheet.Cells(135 + intFor_DGV2, 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 3, 1)
-                    sheet.Cells(135 + intFor_DGV2, 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 1)
+                    sheet.Cells(150 + intFor_DGV2, 95) = ""
+                    sheet.Cells(150 + intFor_DGV2, 98) = Left(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 1)
+                    sheet.Cells(150 + intFor_DGV2, 101) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 2, 1)
+                    sheet.Cells(150 + intFor_DGV2, 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 3, 1)
+                    sheet.Cells(150 + intFor_DGV2, 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 1)
                 End If
 
                 If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value)) = 3 Then
-                    sheet.Cells(135 + intFor_DGV2, 95) = ""
-                    sheet.Cells(135 + intFor_DGV2, 98) = ""
-                    sheet.Cells(135 + intFor_DGV2, 101) = Left(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 1)
-                    sheet.Cells(135 + intFor_DGV2, 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 2, 1)
-                    sheet.Cells(135 + intFor_DGV2, 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 1)
+                    sheet.Cells(150 + intFor_DGV2, 95) = ""
+                    sheet.Cells(150 + intFor_DGV2, 98) = ""
+                    sheet.Cells(150 + intFor_DGV2, 101) = Left(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 1)
+                    sheet.Cells(150 + intFor_DGV2, 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 2, 1)
+                    sheet.Cells(150 + intFor_DGV2, 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 1)
                 End If
 
                 If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value)) = 2 Then
-                    sheet.Cells(135 + intFor_DGV2, 95) = ""
-                    sheet.Cells(135 + intFor_DGV2, 98) = ""
-                    sheet.Cells(135 + intFor_DGV2, 101) = ""
-                    sheet.Cells(135 + intFor_DGV2, 104) = Left(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 1)
-                    sheet.Cells(135 + intFor_DGV2, 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 1)
+                    sheet.Cells(150 + intFor_DGV2, 95) = ""
+                    sheet.Cells(150 + intFor_DGV2, 98) = ""
+                    sheet.Cells(150 + intFor_DGV2, 101) = ""
+                    sheet.Cells(150 + intFor_DGV2, 104) = Left(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 1)
+                    sheet.Cells(150 + intFor_DGV2, 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 1)
                 End If
 
                 If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value)) = 1 Then
-                    sheet.Cells(135 + intFor_DGV2, 95) = ""
-                    sheet.Cells(135 + intFor_DGV2, 98) = ""
-                    sheet.Cells(135 + intFor_DGV2, 101) = ""
-                    sheet.Cells(135 + intFor_DGV2, 104) = ""
-                    sheet.Cells(135 + intFor_DGV2, 107) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 1))
+                    sheet.Cells(150 + intFor_DGV2, 95) = ""
+                    sheet.Cells(150 + intFor_DGV2, 98) = ""
+                    sheet.Cells(150 + intFor_DGV2, 101) = ""
+                    sheet.Cells(150 + intFor_DGV2, 104) = ""
+                    sheet.Cells(150 + intFor_DGV2, 107) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(7).Value, 1))
                 End If
             Else
-                sheet.Cells(135 + intFor_DGV2, 95) = ""
-                sheet.Cells(135 + intFor_DGV2, 98) = ""
-                sheet.Cells(135 + intFor_DGV2, 101) = ""
-                sheet.Cells(135 + intFor_DGV2, 104) = ""
-                sheet.Cells(135 + intFor_DGV2, 107) = ""
+                sheet.Cells(150 + intFor_DGV2, 95) = ""
+                sheet.Cells(150 + intFor_DGV2, 98) = ""
+                sheet.Cells(150 + intFor_DGV2, 101) = ""
+                sheet.Cells(150 + intFor_DGV2, 104) = ""
+                sheet.Cells(150 + intFor_DGV2, 107) = ""
             End If
 
-            sheet.Cells(135 + intFor_DGV2, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(10).Value)
+            sheet.Cells(150 + intFor_DGV2, 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(intFor_DGV2).Cells(10).Value)
         Next
 
 
