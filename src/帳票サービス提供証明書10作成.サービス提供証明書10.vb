@@ -299,12 +299,11 @@ Partial Module 帳票サービス提供証明書10作成
             End If
         End If
 
-        ' This writes the same two boxes as the actual-days count above. When both counts are
-        ' positive, the overnight-stay count is what remains on the sheet.
+        ' The overnight-stay count has its own two boxes, to the right of the actual-days count.
         If IsDBNull(dtA(0).Item("外泊日数").ToString) = False Then
             If Val(dtA(0).Item("外泊日数").ToString) > 0 Then
-                excelsheet.Cells(18, 107) = IIf(Len(dtA(0).Item("外泊日数").ToString) = 2, Left(dtA(0).Item("外泊日数").ToString, 1), "")
-                excelsheet.Cells(18, 111) = Right(dtA(0).Item("外泊日数").ToString, 1)
+                excelsheet.Cells(18, 125) = IIf(Len(dtA(0).Item("外泊日数").ToString) = 2, Left(dtA(0).Item("外泊日数").ToString, 1), "")
+                excelsheet.Cells(18, 129) = Right(dtA(0).Item("外泊日数").ToString, 1)
             End If
         End If
 

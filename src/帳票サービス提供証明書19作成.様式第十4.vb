@@ -248,7 +248,7 @@ Partial Module 帳票サービス提供証明書19作成
             .Cells(31, 86) = Right(dt9.AsEnumerable()(0)("サービス単位数合計").ToString(), 1)
 
             '公費対象単位数
-            If Not IsDBNull(dt9.AsEnumerable()(0)("公費対象単位数合計").ToString()) Then
+            If Not IsDBNull(dt9.AsEnumerable()(0)("公費対象単位数合計")) Then
                 '公費負担がある場合
 
                 .Cells(31, 95) = IIf(Len(dt9.AsEnumerable()(0)("公費対象単位数合計").ToString()) = 5, Left(dt9.AsEnumerable()(0)("公費対象単位数合計").ToString(), 1), "")

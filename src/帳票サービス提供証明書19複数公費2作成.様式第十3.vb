@@ -60,7 +60,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
             ' Two passes write the same figures into two copies of the form on one sheet, 58 rows
             ' apart. Pass 1 fills rows 50 to 54; pass 2 fills rows 108 to 112 (50 + 58 = 108).
             For i = 1 To 2 Step 1
-                If IsDBNull(dt(0)("保険分1").ToString) = False Then
+                If IsDBNull(dt(0)("保険分1")) = False Then
                     ' Amounts are written right-aligned, one digit per cell, in six columns three
                     ' apart (88, 91, 94, 97, 100, 103). The length of the text decides which
                     ' columns get a digit. For 12345, column 88 is blank, 91 gets 1, 94 gets 2, 97
@@ -83,7 +83,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
 
                 End If
 
-                If IsDBNull(dt(0)("保険分2").ToString) = False Then
+                If IsDBNull(dt(0)("保険分2")) = False Then
                     .Cells(51 + 58 * (i - 1), 88) = IIf(Len(dt(0)("保険分2").ToString) = 6, Microsoft.VisualBasic.Left(dt(0)("保険分2").ToString, 1), "")
                     .Cells(51 + 58 * (i - 1), 91) = IIf(Len(dt(0)("保険分2").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("保険分2").ToString, 2, 1), IIf(Len(dt(0)("保険分2").ToString) = 5, Microsoft.VisualBasic.Left(dt(0)("保険分2").ToString, 1), ""))
                     .Cells(51 + 58 * (i - 1), 94) = IIf(Len(dt(0)("保険分2").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("保険分2").ToString, 3, 1), IIf(Len(dt(0)("保険分2").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("保険分2").ToString, 2, 1), IIf(Len(dt(0)("保険分2").ToString) = 4, Microsoft.VisualBasic.Left(dt(0)("保険分2").ToString, 1), "")))
@@ -92,7 +92,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                     .Cells(51 + 58 * (i - 1), 103) = IIf(dt(0)("保険分2").ToString = 0, "", Microsoft.VisualBasic.Right(dt(0)("保険分2").ToString, 1))
                 End If
 
-                If IsDBNull(dt(0)("保険分3").ToString) = False Then
+                If IsDBNull(dt(0)("保険分3")) = False Then
                     .Cells(52 + 58 * (i - 1), 88) = IIf(Len(dt(0)("保険分3").ToString) = 6, Microsoft.VisualBasic.Left(dt(0)("保険分3").ToString, 1), "")
                     .Cells(52 + 58 * (i - 1), 91) = IIf(Len(dt(0)("保険分3").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("保険分3").ToString, 2, 1), IIf(Len(dt(0)("保険分3").ToString) = 5, Microsoft.VisualBasic.Left(dt(0)("保険分3").ToString, 1), ""))
                     .Cells(52 + 58 * (i - 1), 94) = IIf(Len(dt(0)("保険分3").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("保険分3").ToString, 3, 1), IIf(Len(dt(0)("保険分3").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("保険分3").ToString, 2, 1), IIf(Len(dt(0)("保険分3").ToString) = 4, Microsoft.VisualBasic.Left(dt(0)("保険分3").ToString, 1), "")))
@@ -101,7 +101,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                     .Cells(52 + 58 * (i - 1), 103) = IIf(dt(0)("保険分3").ToString = 0, "", Microsoft.VisualBasic.Right(dt(0)("保険分3").ToString, 1))
                 End If
 
-                If IsDBNull(dt(0)("保険分4").ToString) = False Then
+                If IsDBNull(dt(0)("保険分4")) = False Then
                     .Cells(53 + 58 * (i - 1), 88) = IIf(Len(dt(0)("保険分4").ToString) = 6, Microsoft.VisualBasic.Left(dt(0)("保険分4").ToString, 1), "")
                     .Cells(53 + 58 * (i - 1), 91) = IIf(Len(dt(0)("保険分4").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("保険分4").ToString, 2, 1), IIf(Len(dt(0)("保険分4").ToString) = 5, Microsoft.VisualBasic.Left(dt(0)("保険分4").ToString, 1), ""))
                     .Cells(53 + 58 * (i - 1), 94) = IIf(Len(dt(0)("保険分4").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("保険分4").ToString, 3, 1), IIf(Len(dt(0)("保険分4").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("保険分4").ToString, 2, 1), IIf(Len(dt(0)("保険分4").ToString) = 4, Microsoft.VisualBasic.Left(dt(0)("保険分4").ToString, 1), "")))
@@ -113,7 +113,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                 ' those writes would refill the cells. A value whose text begins with 0, such as 0
                 ' itself, leaves all six cells of its row empty. Only the four insurance rows are
                 ' cleared this way.
-                If Microsoft.VisualBasic.Left(dt(0)("保険分1").ToString, 1) = 0 Then
+                If Microsoft.VisualBasic.Left(dt(0)("保険分1").ToString, 1) = "0" Then
                     .Cells(50 + 58 * (i - 1), 88) = ""
                     .Cells(50 + 58 * (i - 1), 91) = ""
                     .Cells(50 + 58 * (i - 1), 94) = ""
@@ -121,7 +121,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                     .Cells(50 + 58 * (i - 1), 100) = ""
                     .Cells(50 + 58 * (i - 1), 103) = ""
                 End If
-                If Microsoft.VisualBasic.Left(dt(0)("保険分2").ToString, 1) = 0 Then
+                If Microsoft.VisualBasic.Left(dt(0)("保険分2").ToString, 1) = "0" Then
                     .Cells(51 + 58 * (i - 1), 88) = ""
                     .Cells(51 + 58 * (i - 1), 91) = ""
                     .Cells(51 + 58 * (i - 1), 94) = ""
@@ -129,7 +129,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                     .Cells(51 + 58 * (i - 1), 100) = ""
                     .Cells(51 + 58 * (i - 1), 103) = ""
                 End If
-                If Microsoft.VisualBasic.Left(dt(0)("保険分3").ToString, 1) = 0 Then
+                If Microsoft.VisualBasic.Left(dt(0)("保険分3").ToString, 1) = "0" Then
                     .Cells(52 + 58 * (i - 1), 88) = ""
                     .Cells(52 + 58 * (i - 1), 91) = ""
                     .Cells(52 + 58 * (i - 1), 94) = ""
@@ -137,7 +137,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                     .Cells(52 + 58 * (i - 1), 100) = ""
                     .Cells(52 + 58 * (i - 1), 103) = ""
                 End If
-                If Microsoft.VisualBasic.Left(dt(0)("保険分4").ToString, 1) = 0 Then
+                If Microsoft.VisualBasic.Left(dt(0)("保険分4").ToString, 1) = "0" Then
                     .Cells(53 + 58 * (i - 1), 88) = ""
                     .Cells(53 + 58 * (i - 1), 91) = ""
                     .Cells(53 + 58 * (i - 1), 94) = ""
@@ -149,26 +149,26 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                 ' Days take two cells. 15 puts 1 in column 106 and 5 in 109; 7 leaves 106 blank
                 ' and puts 7 in 109; 0 leaves both blank. A value longer than two characters
                 ' leaves 106 blank and shows only its last digit.
-                If IsDBNull(dt(0)("公費日数1").ToString) = False Then
+                If IsDBNull(dt(0)("公費日数1")) = False Then
                     .Cells(50 + 58 * (i - 1), 106) = IIf(Len(dt(0)("公費日数1").ToString) = 2, Microsoft.VisualBasic.Left(dt(0)("公費日数1").ToString, 1), "")
                     .Cells(50 + 58 * (i - 1), 109) = IIf(dt(0)("公費日数1").ToString = 0, "", Microsoft.VisualBasic.Right(dt(0)("公費日数1").ToString, 1))
                 End If
-                If IsDBNull(dt(0)("公費日数2").ToString) = False Then
+                If IsDBNull(dt(0)("公費日数2")) = False Then
                     .Cells(51 + 58 * (i - 1), 106) = IIf(Len(dt(0)("公費日数2").ToString) = 2, Microsoft.VisualBasic.Left(dt(0)("公費日数2").ToString, 1), "")
                     .Cells(51 + 58 * (i - 1), 109) = IIf(dt(0)("公費日数2").ToString = 0, "", Microsoft.VisualBasic.Right(dt(0)("公費日数2").ToString, 1))
                 End If
-                If IsDBNull(dt(0)("公費日数3").ToString) = False Then
+                If IsDBNull(dt(0)("公費日数3")) = False Then
                     .Cells(52 + 58 * (i - 1), 106) = IIf(Len(dt(0)("公費日数3").ToString) = 2, Microsoft.VisualBasic.Left(dt(0)("公費日数3").ToString, 1), "")
                     .Cells(52 + 58 * (i - 1), 109) = IIf(dt(0)("公費日数3").ToString = 0, "", Microsoft.VisualBasic.Right(dt(0)("公費日数3").ToString, 1))
                 End If
-                If IsDBNull(dt(0)("公費日数4").ToString) = False Then
+                If IsDBNull(dt(0)("公費日数4")) = False Then
                     .Cells(53 + 58 * (i - 1), 106) = IIf(Len(dt(0)("公費日数4").ToString) = 2, Microsoft.VisualBasic.Left(dt(0)("公費日数4").ToString, 1), "")
                     .Cells(53 + 58 * (i - 1), 109) = IIf(dt(0)("公費日数4").ToString = 0, "", Microsoft.VisualBasic.Right(dt(0)("公費日数4").ToString, 1))
                 End If
 
                 ' Public-fund amounts use the same six-digit right-aligned layout as the insurance
                 ' amounts, in columns 112 to 127 on the same four rows.
-                If IsDBNull(dt(0)("公費分1").ToString) = False Then
+                If IsDBNull(dt(0)("公費分1")) = False Then
                     .Cells(50 + 58 * (i - 1), 112) = IIf(Len(dt(0)("公費分1").ToString) = 6, Microsoft.VisualBasic.Left(dt(0)("公費分1").ToString, 1), "")
                     .Cells(50 + 58 * (i - 1), 115) = IIf(Len(dt(0)("公費分1").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("公費分1").ToString, 2, 1), IIf(Len(dt(0)("公費分1").ToString) = 5, Microsoft.VisualBasic.Left(dt(0)("公費分1").ToString, 1), ""))
                     .Cells(50 + 58 * (i - 1), 118) = IIf(Len(dt(0)("公費分1").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("公費分1").ToString, 3, 1), IIf(Len(dt(0)("公費分1").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("公費分1").ToString, 2, 1), IIf(Len(dt(0)("公費分1").ToString) = 4, Microsoft.VisualBasic.Left(dt(0)("公費分1").ToString, 1), "")))
@@ -177,7 +177,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                     .Cells(50 + 58 * (i - 1), 127) = IIf(dt(0)("公費分1").ToString = 0, "", Microsoft.VisualBasic.Right(dt(0)("公費分1").ToString, 1))
                 End If
 
-                If IsDBNull(dt(0)("公費分2").ToString) = False Then
+                If IsDBNull(dt(0)("公費分2")) = False Then
                     .Cells(51 + 58 * (i - 1), 112) = IIf(Len(dt(0)("公費分2").ToString) = 6, Microsoft.VisualBasic.Left(dt(0)("公費分2").ToString, 1), "")
                     .Cells(51 + 58 * (i - 1), 115) = IIf(Len(dt(0)("公費分2").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("公費分2").ToString, 2, 1), IIf(Len(dt(0)("公費分2").ToString) = 5, Microsoft.VisualBasic.Left(dt(0)("公費分2").ToString, 1), ""))
                     .Cells(51 + 58 * (i - 1), 118) = IIf(Len(dt(0)("公費分2").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("公費分2").ToString, 3, 1), IIf(Len(dt(0)("公費分2").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("公費分2").ToString, 2, 1), IIf(Len(dt(0)("公費分2").ToString) = 4, Microsoft.VisualBasic.Left(dt(0)("公費分2").ToString, 1), "")))
@@ -186,7 +186,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                     .Cells(51 + 58 * (i - 1), 127) = IIf(dt(0)("公費分2").ToString = 0, "", Microsoft.VisualBasic.Right(dt(0)("公費分2").ToString, 1))
                 End If
 
-                If IsDBNull(dt(0)("公費分3").ToString) = False Then
+                If IsDBNull(dt(0)("公費分3")) = False Then
                     .Cells(52 + 58 * (i - 1), 112) = IIf(Len(dt(0)("公費分3").ToString) = 6, Microsoft.VisualBasic.Left(dt(0)("公費分3").ToString, 1), "")
                     .Cells(52 + 58 * (i - 1), 115) = IIf(Len(dt(0)("公費分3").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("公費分3").ToString, 2, 1), IIf(Len(dt(0)("公費分3").ToString) = 5, Microsoft.VisualBasic.Left(dt(0)("公費分3").ToString, 1), ""))
                     .Cells(52 + 58 * (i - 1), 118) = IIf(Len(dt(0)("公費分3").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("公費分3").ToString, 3, 1), IIf(Len(dt(0)("公費分3").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("公費分3").ToString, 2, 1), IIf(Len(dt(0)("公費分3").ToString) = 4, Microsoft.VisualBasic.Left(dt(0)("公費分3").ToString, 1), "")))
@@ -195,7 +195,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                     .Cells(52 + 58 * (i - 1), 127) = IIf(dt(0)("公費分3").ToString = 0, "", Microsoft.VisualBasic.Right(dt(0)("公費分3").ToString, 1))
                 End If
 
-                If IsDBNull(dt(0)("公費分4").ToString) = False Then
+                If IsDBNull(dt(0)("公費分4")) = False Then
                     .Cells(53 + 58 * (i - 1), 112) = IIf(Len(dt(0)("公費分4").ToString) = 6, Microsoft.VisualBasic.Left(dt(0)("公費分4").ToString, 1), "")
                     .Cells(53 + 58 * (i - 1), 115) = IIf(Len(dt(0)("公費分4").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("公費分4").ToString, 2, 1), IIf(Len(dt(0)("公費分4").ToString) = 5, Microsoft.VisualBasic.Left(dt(0)("公費分4").ToString, 1), ""))
                     .Cells(53 + 58 * (i - 1), 118) = IIf(Len(dt(0)("公費分4").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("公費分4").ToString, 3, 1), IIf(Len(dt(0)("公費分4").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("公費分4").ToString, 2, 1), IIf(Len(dt(0)("公費分4").ToString) = 4, Microsoft.VisualBasic.Left(dt(0)("公費分4").ToString, 1), "")))
@@ -207,7 +207,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                 ' User charges allow five digits, in columns 130 to 142, three apart. 4321 leaves
                 ' 130 blank and puts 4, 3, 2, 1 in 133, 136, 139 and 142. Six or more characters
                 ' leave 130 to 139 blank and show only the last digit in 142.
-                If IsDBNull(dt(0)("利用者負担額1").ToString) = False Then
+                If IsDBNull(dt(0)("利用者負担額1")) = False Then
                     .Cells(50 + 58 * (i - 1), 130) = IIf(Len(dt(0)("利用者負担額1").ToString) = 5, Microsoft.VisualBasic.Left(dt(0)("利用者負担額1").ToString, 1), "")
                     .Cells(50 + 58 * (i - 1), 133) = IIf(Len(dt(0)("利用者負担額1").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("利用者負担額1").ToString, 2, 1), IIf(Len(dt(0)("利用者負担額1").ToString) = 4, Microsoft.VisualBasic.Left(dt(0)("利用者負担額1").ToString, 1), ""))
                     .Cells(50 + 58 * (i - 1), 136) = IIf(Len(dt(0)("利用者負担額1").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("利用者負担額1").ToString, 3, 1), IIf(Len(dt(0)("利用者負担額1").ToString) = 4, Microsoft.VisualBasic.Mid(dt(0)("利用者負担額1").ToString, 2, 1), IIf(Len(dt(0)("利用者負担額1").ToString) = 3, Microsoft.VisualBasic.Left(dt(0)("利用者負担額1").ToString, 1), "")))
@@ -215,7 +215,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                     .Cells(50 + 58 * (i - 1), 142) = IIf(dt(0)("利用者負担額1").ToString = 0, "", Microsoft.VisualBasic.Right(dt(0)("利用者負担額1").ToString, 1))
                 End If
 
-                If IsDBNull(dt(0)("利用者負担額2").ToString) = False Then
+                If IsDBNull(dt(0)("利用者負担額2")) = False Then
                     .Cells(51 + 58 * (i - 1), 130) = IIf(Len(dt(0)("利用者負担額2").ToString) = 5, Microsoft.VisualBasic.Left(dt(0)("利用者負担額2").ToString, 1), "")
                     .Cells(51 + 58 * (i - 1), 133) = IIf(Len(dt(0)("利用者負担額2").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("利用者負担額2").ToString, 2, 1), IIf(Len(dt(0)("利用者負担額2").ToString) = 4, Microsoft.VisualBasic.Left(dt(0)("利用者負担額2").ToString, 1), ""))
                     .Cells(51 + 58 * (i - 1), 136) = IIf(Len(dt(0)("利用者負担額2").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("利用者負担額2").ToString, 3, 1), IIf(Len(dt(0)("利用者負担額2").ToString) = 4, Microsoft.VisualBasic.Mid(dt(0)("利用者負担額2").ToString, 2, 1), IIf(Len(dt(0)("利用者負担額2").ToString) = 3, Microsoft.VisualBasic.Left(dt(0)("利用者負担額2").ToString, 1), "")))
@@ -223,7 +223,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                     .Cells(51 + 58 * (i - 1), 142) = IIf(dt(0)("利用者負担額2").ToString = 0, "", Microsoft.VisualBasic.Right(dt(0)("利用者負担額2").ToString, 1))
                 End If
 
-                If IsDBNull(dt(0)("利用者負担額3").ToString) = False Then
+                If IsDBNull(dt(0)("利用者負担額3")) = False Then
                     .Cells(52 + 58 * (i - 1), 130) = IIf(Len(dt(0)("利用者負担額3").ToString) = 5, Microsoft.VisualBasic.Left(dt(0)("利用者負担額3").ToString, 1), "")
                     .Cells(52 + 58 * (i - 1), 133) = IIf(Len(dt(0)("利用者負担額3").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("利用者負担額3").ToString, 2, 1), IIf(Len(dt(0)("利用者負担額3").ToString) = 4, Microsoft.VisualBasic.Left(dt(0)("利用者負担額3").ToString, 1), ""))
                     .Cells(52 + 58 * (i - 1), 136) = IIf(Len(dt(0)("利用者負担額3").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("利用者負担額3").ToString, 3, 1), IIf(Len(dt(0)("利用者負担額3").ToString) = 4, Microsoft.VisualBasic.Mid(dt(0)("利用者負担額3").ToString, 2, 1), IIf(Len(dt(0)("利用者負担額3").ToString) = 3, Microsoft.VisualBasic.Left(dt(0)("利用者負担額3").ToString, 1), "")))
@@ -231,7 +231,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                     .Cells(52 + 58 * (i - 1), 142) = IIf(dt(0)("利用者負担額3").ToString = 0, "", Microsoft.VisualBasic.Right(dt(0)("利用者負担額3").ToString, 1))
                 End If
 
-                If IsDBNull(dt(0)("利用者負担額4").ToString) = False Then
+                If IsDBNull(dt(0)("利用者負担額4")) = False Then
                     .Cells(53 + 58 * (i - 1), 130) = IIf(Len(dt(0)("利用者負担額4").ToString) = 5, Microsoft.VisualBasic.Left(dt(0)("利用者負担額4").ToString, 1), "")
                     .Cells(53 + 58 * (i - 1), 133) = IIf(Len(dt(0)("利用者負担額4").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("利用者負担額4").ToString, 2, 1), IIf(Len(dt(0)("利用者負担額4").ToString) = 4, Microsoft.VisualBasic.Left(dt(0)("利用者負担額4").ToString, 1), ""))
                     .Cells(53 + 58 * (i - 1), 136) = IIf(Len(dt(0)("利用者負担額4").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("利用者負担額4").ToString, 3, 1), IIf(Len(dt(0)("利用者負担額4").ToString) = 4, Microsoft.VisualBasic.Mid(dt(0)("利用者負担額4").ToString, 2, 1), IIf(Len(dt(0)("利用者負担額4").ToString) = 3, Microsoft.VisualBasic.Left(dt(0)("利用者負担額4").ToString, 1), "")))
@@ -242,7 +242,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                 ' The cost total sits on row 54, below the four service rows, in columns 70 to 85.
                 ' It uses the same six-digit layout: 123456 fills all six cells from 1 in column
                 ' 70 to 6 in column 85.
-                If IsDBNull(dt(0)("費用額合計").ToString) = False Then
+                If IsDBNull(dt(0)("費用額合計")) = False Then
                     .Cells(54 + 58 * (i - 1), 70) = IIf(Len(dt(0)("費用額合計").ToString) = 6, Microsoft.VisualBasic.Left(dt(0)("費用額合計").ToString, 1), "")
                     .Cells(54 + 58 * (i - 1), 73) = IIf(Len(dt(0)("費用額合計").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("費用額合計").ToString, 2, 1), IIf(Len(dt(0)("費用額合計").ToString) = 5, Microsoft.VisualBasic.Left(dt(0)("費用額合計").ToString, 1), ""))
                     .Cells(54 + 58 * (i - 1), 76) = IIf(Len(dt(0)("費用額合計").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("費用額合計").ToString, 3, 1), IIf(Len(dt(0)("費用額合計").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("費用額合計").ToString, 2, 1), IIf(Len(dt(0)("費用額合計").ToString) = 4, Microsoft.VisualBasic.Left(dt(0)("費用額合計").ToString, 1), "")))
@@ -254,7 +254,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
 
                 ' This total lines up under the public-fund columns 112 to 127 used by rows 50 to
                 ' 53.
-                If IsDBNull(dt(0)("公費分合計").ToString) = False Then
+                If IsDBNull(dt(0)("公費分合計")) = False Then
                     .Cells(54 + 58 * (i - 1), 112) = IIf(Len(dt(0)("公費分合計").ToString) = 6, Microsoft.VisualBasic.Left(dt(0)("公費分合計").ToString, 1), "")
                     .Cells(54 + 58 * (i - 1), 115) = IIf(Len(dt(0)("公費分合計").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("公費分合計").ToString, 2, 1), IIf(Len(dt(0)("公費分合計").ToString) = 5, Microsoft.VisualBasic.Left(dt(0)("公費分合計").ToString, 1), ""))
                     .Cells(54 + 58 * (i - 1), 118) = IIf(Len(dt(0)("公費分合計").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("公費分合計").ToString, 3, 1), IIf(Len(dt(0)("公費分合計").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("公費分合計").ToString, 2, 1), IIf(Len(dt(0)("公費分合計").ToString) = 4, Microsoft.VisualBasic.Left(dt(0)("公費分合計").ToString, 1), "")))
@@ -265,7 +265,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
 
                 ' This total lines up under the user-charge columns 130 to 142, with the same
                 ' five-digit limit.
-                If IsDBNull(dt(0)("利用者負担額合計").ToString) = False Then
+                If IsDBNull(dt(0)("利用者負担額合計")) = False Then
                     .Cells(54 + 58 * (i - 1), 130) = IIf(Len(dt(0)("利用者負担額合計").ToString) = 5, Microsoft.VisualBasic.Left(dt(0)("利用者負担額合計").ToString, 1), "")
                     .Cells(54 + 58 * (i - 1), 133) = IIf(Len(dt(0)("利用者負担額合計").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("利用者負担額合計").ToString, 2, 1), IIf(Len(dt(0)("利用者負担額合計").ToString) = 4, Microsoft.VisualBasic.Left(dt(0)("利用者負担額合計").ToString, 1), ""))
                     .Cells(54 + 58 * (i - 1), 136) = IIf(Len(dt(0)("利用者負担額合計").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("利用者負担額合計").ToString, 3, 1), IIf(Len(dt(0)("利用者負担額合計").ToString) = 4, Microsoft.VisualBasic.Mid(dt(0)("利用者負担額合計").ToString, 2, 1), IIf(Len(dt(0)("利用者負担額合計").ToString) = 3, Microsoft.VisualBasic.Left(dt(0)("利用者負担額合計").ToString, 1), "")))
@@ -274,7 +274,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                 End If
 
                 ' Rows 55 and 56, 58 rows down on the second copy.
-                If IsDBNull(dt(0)("保険分請求額").ToString) = False Then
+                If IsDBNull(dt(0)("保険分請求額")) = False Then
                     .Cells(55 + 58 * (i - 1), 88) = IIf(Len(dt(0)("保険分請求額").ToString) = 6, Microsoft.VisualBasic.Left(dt(0)("保険分請求額").ToString, 1), "")
                     .Cells(55 + 58 * (i - 1), 91) = IIf(Len(dt(0)("保険分請求額").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("保険分請求額").ToString, 2, 1), IIf(Len(dt(0)("保険分請求額").ToString) = 5, Microsoft.VisualBasic.Left(dt(0)("保険分請求額").ToString, 1), ""))
                     .Cells(55 + 58 * (i - 1), 94) = IIf(Len(dt(0)("保険分請求額").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("保険分請求額").ToString, 3, 1), IIf(Len(dt(0)("保険分請求額").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("保険分請求額").ToString, 2, 1), IIf(Len(dt(0)("保険分請求額").ToString) = 4, Microsoft.VisualBasic.Left(dt(0)("保険分請求額").ToString, 1), "")))
@@ -283,7 +283,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
                     .Cells(55 + 58 * (i - 1), 103) = IIf(dt(0)("保険分請求額").ToString = 0, "", Microsoft.VisualBasic.Right(dt(0)("保険分請求額").ToString, 1))
                 End If
 
-                If IsDBNull(dt(0)("公費分請求額").ToString) = False Then
+                If IsDBNull(dt(0)("公費分請求額")) = False Then
                     .Cells(55 + 58 * (i - 1), 112) = IIf(Len(dt(0)("公費分請求額").ToString) = 6, Microsoft.VisualBasic.Left(dt(0)("公費分請求額").ToString, 1), "")
                     .Cells(55 + 58 * (i - 1), 115) = IIf(Len(dt(0)("公費分請求額").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("公費分請求額").ToString, 2, 1), IIf(Len(dt(0)("公費分請求額").ToString) = 5, Microsoft.VisualBasic.Left(dt(0)("公費分請求額").ToString, 1), ""))
                     .Cells(55 + 58 * (i - 1), 118) = IIf(Len(dt(0)("公費分請求額").ToString) = 6, Microsoft.VisualBasic.Mid(dt(0)("公費分請求額").ToString, 3, 1), IIf(Len(dt(0)("公費分請求額").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("公費分請求額").ToString, 2, 1), IIf(Len(dt(0)("公費分請求額").ToString) = 4, Microsoft.VisualBasic.Left(dt(0)("公費分請求額").ToString, 1), "")))
@@ -294,7 +294,7 @@ Partial Module 帳票サービス提供証明書19複数公費2作成
 
                 ' Five digits in columns 130 to 142 on row 56, laid out like the user charges
                 ' above.
-                If IsDBNull(dt(0)("公費分本人負担月額").ToString) = False Then
+                If IsDBNull(dt(0)("公費分本人負担月額")) = False Then
                     .Cells(56 + 58 * (i - 1), 130) = IIf(Len(dt(0)("公費分本人負担月額").ToString) = 5, Microsoft.VisualBasic.Left(dt(0)("公費分本人負担月額").ToString, 1), "")
                     .Cells(56 + 58 * (i - 1), 133) = IIf(Len(dt(0)("公費分本人負担月額").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("公費分本人負担月額").ToString, 2, 1), IIf(Len(dt(0)("公費分本人負担月額").ToString) = 4, Microsoft.VisualBasic.Left(dt(0)("公費分本人負担月額").ToString, 1), ""))
                     .Cells(56 + 58 * (i - 1), 136) = IIf(Len(dt(0)("公費分本人負担月額").ToString) = 5, Microsoft.VisualBasic.Mid(dt(0)("公費分本人負担月額").ToString, 3, 1), IIf(Len(dt(0)("公費分本人負担月額").ToString) = 4, Microsoft.VisualBasic.Mid(dt(0)("公費分本人負担月額").ToString, 2, 1), IIf(Len(dt(0)("公費分本人負担月額").ToString) = 3, Microsoft.VisualBasic.Left(dt(0)("公費分本人負担月額").ToString, 1), "")))

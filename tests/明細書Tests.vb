@@ -605,7 +605,7 @@ Public Class 明細書Tests
     End Sub
 
     ''' <summary>Empties one column of the recipient's 様式 row, as a row the 保存 left unfilled has it.</summary>
-    Private Shared Sub 欄を空にする(ByVal 様式 As String, ByVal 欄 As String)
+    Friend Shared Sub 欄を空にする(ByVal 様式 As String, ByVal 欄 As String)
         Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
         Dim cn = g.様式第十TableAdapter.Connection
         Dim cmd = cn.CreateCommand()
@@ -649,7 +649,7 @@ Public Class 明細書Tests
     End Sub
 
     ''' <summary>利用者登録's 負担限度 screen: one 特定入所者 line at 1380 yen a day, 390 the limit, 10 days.</summary>
-    Private Shared Sub 特定入所者を入力()
+    Friend Shared Sub 特定入所者を入力()
         Dim r = Global.VALLATO.My.MyProject.Forms.利用者登録
         r.Show()
         r.TabControl1.SelectedIndex = 0

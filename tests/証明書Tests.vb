@@ -15,7 +15,7 @@ Public Class 証明書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("証明四郎", "証明公費", "証明老健", "証明特養", "証明居宅", "証明訪介", "証明訪看", "証明三公", "証明短生", "証明短病", "証明療養", "証明特公", "証明老公",
-                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二", "証明予三", "証明五二", "証明予老", "証明短公", "証明予短公", "証明七公", "証明七三", "b予老三", "h訪看三", "i短老三", "証明老緊", "j訪看二", "k予リ二", "証明予短三", "証明療二", "k短病三")
+                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二", "証明予三", "証明五二", "証明予老", "証明短公", "証明予短公", "証明七公", "証明七三", "b予老三", "h訪看三", "i短老三", "証明老緊", "j訪看二", "k予リ二", "証明予短三", "証明療二", "k短病三", "h3予GH", "h3療養", "h3療二")
     End Sub
 
     Private Shared Sub 証明書を作る()
@@ -319,6 +319,21 @@ Public Class 証明書Tests
     End Sub
 
     <Fact>
+    Public Sub 介護老人療養施設の証明書は公費対象単位数合計が空でも作る()
+        Run(Sub()
+                ' the null check read the field's text, so CDbl("") threw and no certificate was saved
+                利用者を登録("h3療養", "介護", "介護老人療養施設", 0)
+                サービスを入力("531111", 7)
+                証明書を作る()
+                明細書Tests.欄を空にする("様式第十", "公費対象単位数合計")
+                帳票サービス提供証明書19作成.様式第十4()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書19", "h3療養"))
+                Assert.Equal("4487", 枠(ws, "BS31", "BV31", "BY31", "CB31", "CE31", "CH31"))
+                Assert.Equal("", 枠(ws, "CQ31", "CT31", "CW31", "CZ31", "DC31"))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 公費二つの介護老人療養施設の証明書は公費1の受給者番号がなくても二枚目に公費2の受給者番号が入る()
         Run(Sub()
                 利用者を登録("証明療二", "介護", "介護老人療養施設", 2)
@@ -328,6 +343,24 @@ Public Class 証明書Tests
                 Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書19複数公費", "証明療二"))
                 ' the second copy (58 rows down) is 公費2's: its 受給者番号 on row 62
                 Assert.Equal("7654321", 枠(ws, "X62", "AC62", "AH62", "AM62", "AR62", "AW62", "BB62"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費二つの介護老人療養施設の証明書は空いた金額欄があっても作る()
+        Run(Sub()
+                利用者を登録("h3療二", "介護", "介護老人療養施設", 2)
+                サービスを入力("531111", 7)
+                明細書Tests.特定入所者を入力()
+                証明書を作る()
+                ' 保険分2 (line 2 of 特定入所者介護サービス費, unused) left empty: that line stays blank, the rest is written
+                明細書Tests.欄を空にする("様式第十", "保険分2")
+                帳票サービス提供証明書19複数公費2作成.様式第十3()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書19複数公費", "h3療二"))
+                ' the 保険分請求額, (1380 − 390) × 10, on both copies
+                For Each 行 In {55, 113}
+                    Assert.Equal("9900", 枠(ws, "CJ" & 行, "CM" & 行, "CP" & 行, "CS" & 行, "CV" & 行, "CY" & 行))
+                Next
             End Sub)
     End Sub
 
@@ -430,6 +463,31 @@ Public Class 証明書Tests
                 Assert.Equal("152055", 枠(ws, "Y42", "AD42", "AI42", "AN42", "AS42", "AX42"))
                 Assert.Equal("16895", 枠(ws, "AD43", "AI43", "AN43", "AS43", "AX43"))
                 Assert.Equal(15500, 請求書の行()._単位数_点数) ' the month's 請求書 row holds the units
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 外泊のある介護予防認知症対応型共同生活介護の証明書は外泊日数を実日数とは別の枠に書く()
+        Run(Sub()
+                ' the 外泊日数 went into the 入所実日数 boxes and the actual days were lost
+                利用者を登録("h3予GH", "地域", "介護予防認知症対応型共同生活介護(短期利用以外)", 0)
+                サービスを入力("371111", 20)
+                Global.VALLATO.My.MyProject.Forms.利用者登録.txt外泊日数.Text = "3"
+                証明書を作る()
+                ' 入所実日数 is the month's 予定計, which no screen here fills: 20 days put in its place
+                Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+                Dim cn = g.様式第十TableAdapter.Connection
+                Dim cmd = cn.CreateCommand()
+                cmd.CommandText = "UPDATE 様式第六 SET 入所実日数 = ? WHERE 整理番号 = ?"
+                cmd.Parameters.AddWithValue("?", 20)
+                cmd.Parameters.AddWithValue("?", Val(g.txt整理番号.Text))
+                cn.Open()
+                cmd.ExecuteNonQuery()
+                cn.Close()
+                帳票サービス提供証明書10作成.サービス提供証明書10()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書10", "h3予GH"))
+                Assert.Equal("20", 枠(ws, "DC18", "DG18"))
+                Assert.Equal("3", 枠(ws, "DU18", "DY18"))
             End Sub)
     End Sub
 
