@@ -15,7 +15,7 @@ Public Class 証明書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("証明四郎", "証明公費", "証明老健", "証明特養", "証明居宅", "証明訪介", "証明訪看", "証明三公", "証明短生", "証明短病", "証明療養", "証明特公", "証明老公",
-                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二", "証明予三", "証明五二", "証明予老", "証明短公", "証明予短公", "証明七公", "証明七三", "b予老三", "h訪看三", "i短老三", "証明老緊", "j訪看二", "k予リ二", "証明予短三", "証明療二", "k短病三")
+                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二", "証明予三", "証明五二", "証明予老", "証明短公", "証明予短公", "証明七公", "証明七三", "b予老三", "h訪看三", "i短老三", "証明老緊", "j訪看二", "k予リ二", "証明予短三", "証明療二", "k短病三", "h4短生三")
     End Sub
 
     Private Shared Sub 証明書を作る()
@@ -195,6 +195,27 @@ Public Class 証明書Tests
                 Assert.Equal("短期生活1", 枠(ws, "F26"))
                 Assert.Equal("43356", 枠(ws, "AD41", "AI41", "AN41", "AS41", "AX41"))
                 Assert.Equal("4818", 枠(ws, "AI42", "AN42", "AS42", "AX42"))
+            End Sub)
+    End Sub
+    <Fact>
+    Public Sub 公費三つの短期入所生活介護の証明書は軽減率が空でも作る()
+        Run(Sub()
+                利用者を登録("h4短生三", "介護", "短期入所生活介護", 3)
+                サービスを入力("211111", 7)
+                証明書を作る()
+                ' 軽減率 left empty (NULL) in 様式第三: the 軽減 boxes stay blank (the writer threw on "" = 1)
+                Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+                Dim cn = g.様式第三TableAdapter.Connection
+                Dim cmd = cn.CreateCommand()
+                cmd.CommandText = "UPDATE 様式第三 SET 軽減率 = NULL WHERE 整理番号 = ?"
+                cmd.Parameters.AddWithValue("?", Val(g.txt整理番号.Text))
+                cn.Open()
+                cmd.ExecuteNonQuery()
+                cn.Close()
+                帳票サービス提供証明書3複数公費3作成.様式第三5()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書3複数公費1", "h4短生三"))
+                Assert.Equal("", 枠(ws, "W53", "AA53", "AE53", "AI53"))
+                Assert.Equal("", 枠(ws, "AU54", "AY54", "BC54", "BG54", "BK54", "BO54"))
             End Sub)
     End Sub
     <Fact>
