@@ -34,14 +34,14 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
             For u = 1 To 2
                 ' データセット(0) needs at least one matching row; an empty result fails on this first
                 ' access. Only the first row is ever used.
-                If IsDBNull(データセット(0)("軽減率").ToString) = False Then
+                If IsDBNull(データセット(0)("軽減率")) = False Then
                     .Cells(53 + xlExcel8 * (u - 1), 23).Value = IIf(データセット(0)("軽減率").ToString = 1, "1", "")
                     ' The rate string is multiplied by 100 through implicit numeric conversion
                     ' before its digits, to one decimal place, are taken. For "0.25" this gives
                     ' 25.0, so columns 27, 31 and 35 get "2", "5" and "0".
-                    .Cells(53 + xlExcel8 * (u - 1), 27).Value = IIf(データセット(0)("軽減率").ToString = 0, "", Mid(Format(データセット(0)("軽減率").ToString * 100, "000.0"), 2, 1))
-                    .Cells(53 + xlExcel8 * (u - 1), 31) = IIf(データセット(0)("軽減率").ToString = 0, "", Mid(Format(データセット(0)("軽減率").ToString * 100, "000.0"), 3, 1))
-                    .Cells(53 + xlExcel8 * (u - 1), 35).Value = IIf(データセット(0)("軽減率").ToString = 0, "", Right(Format(データセット(0)("軽減率").ToString * 100, "000.0"), 1))
+                    .Cells(53 + xlExcel8 * (u - 1), 27).Value = IIf(Val(データセット(0)("軽減率").ToString) = 0, "", Mid(Format(データセット(0)("軽減率").ToString * 100, "000.0"), 2, 1))
+                    .Cells(53 + xlExcel8 * (u - 1), 31) = IIf(Val(データセット(0)("軽減率").ToString) = 0, "", Mid(Format(データセット(0)("軽減率").ToString * 100, "000.0"), 3, 1))
+                    .Cells(53 + xlExcel8 * (u - 1), 35).Value = IIf(Val(データセット(0)("軽減率").ToString) = 0, "", Right(Format(データセット(0)("軽減率").ToString * 100, "000.0"), 1))
 
                 End If
             Next
@@ -53,12 +53,12 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
                     ' Amounts are right-aligned across six cells four columns apart (47 to 67),
                     ' one digit each. For "12345" (length 5), column 47 stays blank, 51 gets "1",
                     ' 55 "2", 59 "3", 63 "4" and 67 "5". A one-digit amount fills only column 67.
-                    .Cells(54 + xlExcel8 * (u - 1), 47).Value = IIf(データセット(0)("軽減率").ToString = 0, "", IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 6, Left(データセット(0)("受領すべき利用者負担の総額21").ToString, 1), ""))
-                    .Cells(54 + xlExcel8 * (u - 1), 51).Value = IIf(データセット(0)("軽減率").ToString = 0, "", IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 6, Mid(データセット(0)("受領すべき利用者負担の総額21").ToString, 2, 1), IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 5, Left(データセット(0)("受領すべき利用者負担の総額21").ToString, 1), "")))
-                    .Cells(54 + xlExcel8 * (u - 1), 55).Value = IIf(データセット(0)("軽減率").ToString = 0, "", IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 6, Mid(データセット(0)("受領すべき利用者負担の総額21").ToString, 3, 1), IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 5, Mid(データセット(0)("受領すべき利用者負担の総額21").ToString, 2, 1), IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 4, Left(データセット(0)("受領すべき利用者負担の総額21").ToString, 1), ""))))
-                    .Cells(54 + xlExcel8 * (u - 1), 59).Value = IIf(データセット(0)("軽減率").ToString = 0, "", IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 6, Mid(データセット(0)("受領すべき利用者負担の総額21").ToString, 4, 1), IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 5, Mid(データセット(0)("受領すべき利用者負担の総額21").ToString, 3, 1), IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 4, Mid(データセット(0)("受領すべき利用者負担の総額21").ToString, 2, 1), IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 3, Left(データセット(0)("受領すべき利用者負担の総額21").ToString, 1), "")))))
-                    .Cells(54 + xlExcel8 * (u - 1), 63).Value = IIf(データセット(0)("軽減率").ToString = 0, "", IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 6, Mid(データセット(0)("受領すべき利用者負担の総額21").ToString, 5, 1), IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 5, Mid(データセット(0)("受領すべき利用者負担の総額21").ToString, 4, 1), IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 4, Mid(データセット(0)("受領すべき利用者負担の総額21").ToString, 3, 1), IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 3, Mid(データセット(0)("受領すべき利用者負担の総額21").ToString, 2, 1), IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 2, Left(データセット(0)("受領すべき利用者負担の総額21").ToString, 1), ""))))))
-                    .Cells(54 + xlExcel8 * (u - 1), 67).Value = IIf(データセット(0)("軽減率").ToString = 0, "", Right(データセット(0)("受領すべき利用者負担の総額21").ToString, 1))
+                    .Cells(54 + xlExcel8 * (u - 1), 47).Value = IIf(Val(データセット(0)("軽減率").ToString) = 0, "", IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 6, Left(データセット(0)("受領すべき利用者負担の総額21").ToString, 1), ""))
+                    .Cells(54 + xlExcel8 * (u - 1), 51).Value = IIf(Val(データセット(0)("軽減率").ToString) = 0, "", IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 6, Mid(データセット(0)("受領すべき利用者負担の総額21").ToString, 2, 1), IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 5, Left(データセット(0)("受領すべき利用者負担の総額21").ToString, 1), "")))
+                    .Cells(54 + xlExcel8 * (u - 1), 55).Value = IIf(Val(データセット(0)("軽減率").ToString) = 0, "", IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 6, Mid(データセット(0)("受領すべき利用者負担の総額21").ToString, 3, 1), IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 5, Mid(データセット(0)("受領すべき利用者負担の総額21").ToString, 2, 1), IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 4, Left(データセット(0)("受領すべき利用者負担の総額21").ToString, 1), ""))))
+                    .Cells(54 + xlExcel8 * (u - 1), 59).Value = IIf(Val(データセット(0)("軽減率").ToString) = 0, "", IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 6, Mid(データセット(0)("受領すべき利用者負担の総額21").ToString, 4, 1), IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 5, Mid(データセット(0)("受領すべき利用者負担の総額21").ToString, 3, 1), IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 4, Mid(データセット(0)("受領すべき利用者負担の総額21").ToString, 2, 1), IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 3, Left(データセット(0)("受領すべき利用者負担の総額21").ToString, 1), "")))))
+                    .Cells(54 + xlExcel8 * (u - 1), 63).Value = IIf(Val(データセット(0)("軽減率").ToString) = 0, "", IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 6, Mid(データセット(0)("受領すべき利用者負担の総額21").ToString, 5, 1), IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 5, Mid(データセット(0)("受領すべき利用者負担の総額21").ToString, 4, 1), IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 4, Mid(データセット(0)("受領すべき利用者負担の総額21").ToString, 3, 1), IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 3, Mid(データセット(0)("受領すべき利用者負担の総額21").ToString, 2, 1), IIf(Len(データセット(0)("受領すべき利用者負担の総額21").ToString) = 2, Left(データセット(0)("受領すべき利用者負担の総額21").ToString, 1), ""))))))
+                    .Cells(54 + xlExcel8 * (u - 1), 67).Value = IIf(Val(データセット(0)("軽減率").ToString) = 0, "", Right(データセット(0)("受領すべき利用者負担の総額21").ToString, 1))
 
                 End If
                 Next
@@ -67,12 +67,12 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
                 If IsDBNull(データセット(0)("軽減額21").ToString) = False Then
                     ' The reduction amount uses the same six-cell, right-aligned digit layout,
                     ' here in columns 71 to 91.
-                    .Cells(54 + xlExcel8 * (u - 1), 71).Value = IIf(データセット(0)("軽減率").ToString = 0, "", IIf(Len(データセット(0)("軽減額21").ToString) = 6, Left(データセット(0)("軽減額21").ToString, 1), ""))
-                    .Cells(54 + xlExcel8 * (u - 1), 75).Value = IIf(データセット(0)("軽減率").ToString = 0, "", IIf(Len(データセット(0)("軽減額21").ToString) = 6, Mid(データセット(0)("軽減額21").ToString, 2, 1), IIf(Len(データセット(0)("軽減額21").ToString) = 5, Left(データセット(0)("軽減額21").ToString, 1), "")))
-                    .Cells(54 + xlExcel8 * (u - 1), 79).Value = IIf(データセット(0)("軽減率").ToString = 0, "", IIf(Len(データセット(0)("軽減額21").ToString) = 6, Mid(データセット(0)("軽減額21").ToString, 3, 1), IIf(Len(データセット(0)("軽減額21").ToString) = 5, Mid(データセット(0)("軽減額21").ToString, 2, 1), IIf(Len(データセット(0)("軽減額21").ToString) = 4, Left(データセット(0)("軽減額21").ToString, 1), ""))))
-                    .Cells(54 + xlExcel8 * (u - 1), 83).Value = IIf(データセット(0)("軽減率").ToString = 0, "", IIf(Len(データセット(0)("軽減額21").ToString) = 6, Mid(データセット(0)("軽減額21").ToString, 4, 1), IIf(Len(データセット(0)("軽減額21").ToString) = 5, Mid(データセット(0)("軽減額21").ToString, 3, 1), IIf(Len(データセット(0)("軽減額21").ToString) = 4, Mid(データセット(0)("軽減額21").ToString, 2, 1), IIf(Len(データセット(0)("軽減額21").ToString) = 3, Left(データセット(0)("軽減額21").ToString, 1), "")))))
-                    .Cells(54 + xlExcel8 * (u - 1), 87).Value = IIf(データセット(0)("軽減率").ToString = 0, "", IIf(Len(データセット(0)("軽減額21").ToString) = 6, Mid(データセット(0)("軽減額21").ToString, 5, 1), IIf(Len(データセット(0)("軽減額21").ToString) = 5, Mid(データセット(0)("軽減額21").ToString, 4, 1), IIf(Len(データセット(0)("軽減額21").ToString) = 4, Mid(データセット(0)("軽減額21").ToString, 3, 1), IIf(Len(データセット(0)("軽減額21").ToString) = 3, Mid(データセット(0)("軽減額21").ToString, 2, 1), IIf(Len(データセット(0)("軽減額21").ToString) = 2, Left(データセット(0)("軽減額21").ToString, 1), ""))))))
-                    .Cells(54 + xlExcel8 * (u - 1), 91).Value = IIf(データセット(0)("軽減率").ToString = 0, "", Right(データセット(0)("軽減額21").ToString, 1))
+                    .Cells(54 + xlExcel8 * (u - 1), 71).Value = IIf(Val(データセット(0)("軽減率").ToString) = 0, "", IIf(Len(データセット(0)("軽減額21").ToString) = 6, Left(データセット(0)("軽減額21").ToString, 1), ""))
+                    .Cells(54 + xlExcel8 * (u - 1), 75).Value = IIf(Val(データセット(0)("軽減率").ToString) = 0, "", IIf(Len(データセット(0)("軽減額21").ToString) = 6, Mid(データセット(0)("軽減額21").ToString, 2, 1), IIf(Len(データセット(0)("軽減額21").ToString) = 5, Left(データセット(0)("軽減額21").ToString, 1), "")))
+                    .Cells(54 + xlExcel8 * (u - 1), 79).Value = IIf(Val(データセット(0)("軽減率").ToString) = 0, "", IIf(Len(データセット(0)("軽減額21").ToString) = 6, Mid(データセット(0)("軽減額21").ToString, 3, 1), IIf(Len(データセット(0)("軽減額21").ToString) = 5, Mid(データセット(0)("軽減額21").ToString, 2, 1), IIf(Len(データセット(0)("軽減額21").ToString) = 4, Left(データセット(0)("軽減額21").ToString, 1), ""))))
+                    .Cells(54 + xlExcel8 * (u - 1), 83).Value = IIf(Val(データセット(0)("軽減率").ToString) = 0, "", IIf(Len(データセット(0)("軽減額21").ToString) = 6, Mid(データセット(0)("軽減額21").ToString, 4, 1), IIf(Len(データセット(0)("軽減額21").ToString) = 5, Mid(データセット(0)("軽減額21").ToString, 3, 1), IIf(Len(データセット(0)("軽減額21").ToString) = 4, Mid(データセット(0)("軽減額21").ToString, 2, 1), IIf(Len(データセット(0)("軽減額21").ToString) = 3, Left(データセット(0)("軽減額21").ToString, 1), "")))))
+                    .Cells(54 + xlExcel8 * (u - 1), 87).Value = IIf(Val(データセット(0)("軽減率").ToString) = 0, "", IIf(Len(データセット(0)("軽減額21").ToString) = 6, Mid(データセット(0)("軽減額21").ToString, 5, 1), IIf(Len(データセット(0)("軽減額21").ToString) = 5, Mid(データセット(0)("軽減額21").ToString, 4, 1), IIf(Len(データセット(0)("軽減額21").ToString) = 4, Mid(データセット(0)("軽減額21").ToString, 3, 1), IIf(Len(データセット(0)("軽減額21").ToString) = 3, Mid(データセット(0)("軽減額21").ToString, 2, 1), IIf(Len(データセット(0)("軽減額21").ToString) = 2, Left(データセット(0)("軽減額21").ToString, 1), ""))))))
+                    .Cells(54 + xlExcel8 * (u - 1), 91).Value = IIf(Val(データセット(0)("軽減率").ToString) = 0, "", Right(データセット(0)("軽減額21").ToString, 1))
                 End If
                 Next
 
@@ -80,12 +80,12 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
                 If IsDBNull(データセット(0)("軽減後利用者負担額21").ToString) = False Then
                     ' The post-reduction charge uses the same digit layout in columns 71 to 115,
                     ' stepping by four.
-                    .Cells(54 + xlExcel8 * (u - 1), 95).Value = IIf(データセット(0)("軽減率").ToString = 0, "", IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 6, Left(データセット(0)("軽減後利用者負担額21").ToString, 1), ""))
-                    .Cells(54 + xlExcel8 * (u - 1), 99).Value = IIf(データセット(0)("軽減率").ToString = 0, "", IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 6, Mid(データセット(0)("軽減後利用者負担額21").ToString, 2, 1), IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 5, Left(データセット(0)("軽減後利用者負担額21").ToString, 1), "")))
-                    .Cells(54 + xlExcel8 * (u - 1), 103).Value = IIf(データセット(0)("軽減率").ToString = 0, "", IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 6, Mid(データセット(0)("軽減後利用者負担額21").ToString, 3, 1), IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 5, Mid(データセット(0)("軽減後利用者負担額21").ToString, 2, 1), IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 4, Left(データセット(0)("軽減後利用者負担額21").ToString, 1), ""))))
-                    .Cells(54 + xlExcel8 * (u - 1), 107).Value = IIf(データセット(0)("軽減率").ToString = 0, "", IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 6, Mid(データセット(0)("軽減後利用者負担額21").ToString, 4, 1), IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 5, Mid(データセット(0)("軽減後利用者負担額21").ToString, 3, 1), IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 4, Mid(データセット(0)("軽減後利用者負担額21").ToString, 2, 1), IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 3, Left(データセット(0)("軽減後利用者負担額21").ToString, 1), "")))))
-                    .Cells(54 + xlExcel8 * (u - 1), 111).Value = IIf(データセット(0)("軽減率").ToString = 0, "", IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 6, Mid(データセット(0)("軽減後利用者負担額21").ToString, 5, 1), IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 5, Mid(データセット(0)("軽減後利用者負担額21").ToString, 4, 1), IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 4, Mid(データセット(0)("軽減後利用者負担額21").ToString, 3, 1), IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 3, Mid(データセット(0)("軽減後利用者負担額21").ToString, 2, 1), IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 2, Left(データセット(0)("軽減後利用者負担額21").ToString, 1), ""))))))
-                    .Cells(54 + xlExcel8 * (u - 1), 115).Value = IIf(データセット(0)("軽減率").ToString = 0, "", Right(データセット(0)("軽減後利用者負担額21").ToString, 1))
+                    .Cells(54 + xlExcel8 * (u - 1), 95).Value = IIf(Val(データセット(0)("軽減率").ToString) = 0, "", IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 6, Left(データセット(0)("軽減後利用者負担額21").ToString, 1), ""))
+                    .Cells(54 + xlExcel8 * (u - 1), 99).Value = IIf(Val(データセット(0)("軽減率").ToString) = 0, "", IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 6, Mid(データセット(0)("軽減後利用者負担額21").ToString, 2, 1), IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 5, Left(データセット(0)("軽減後利用者負担額21").ToString, 1), "")))
+                    .Cells(54 + xlExcel8 * (u - 1), 103).Value = IIf(Val(データセット(0)("軽減率").ToString) = 0, "", IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 6, Mid(データセット(0)("軽減後利用者負担額21").ToString, 3, 1), IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 5, Mid(データセット(0)("軽減後利用者負担額21").ToString, 2, 1), IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 4, Left(データセット(0)("軽減後利用者負担額21").ToString, 1), ""))))
+                    .Cells(54 + xlExcel8 * (u - 1), 107).Value = IIf(Val(データセット(0)("軽減率").ToString) = 0, "", IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 6, Mid(データセット(0)("軽減後利用者負担額21").ToString, 4, 1), IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 5, Mid(データセット(0)("軽減後利用者負担額21").ToString, 3, 1), IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 4, Mid(データセット(0)("軽減後利用者負担額21").ToString, 2, 1), IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 3, Left(データセット(0)("軽減後利用者負担額21").ToString, 1), "")))))
+                    .Cells(54 + xlExcel8 * (u - 1), 111).Value = IIf(Val(データセット(0)("軽減率").ToString) = 0, "", IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 6, Mid(データセット(0)("軽減後利用者負担額21").ToString, 5, 1), IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 5, Mid(データセット(0)("軽減後利用者負担額21").ToString, 4, 1), IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 4, Mid(データセット(0)("軽減後利用者負担額21").ToString, 3, 1), IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 3, Mid(データセット(0)("軽減後利用者負担額21").ToString, 2, 1), IIf(Len(データセット(0)("軽減後利用者負担額21").ToString) = 2, Left(データセット(0)("軽減後利用者負担額21").ToString, 1), ""))))))
+                    .Cells(54 + xlExcel8 * (u - 1), 115).Value = IIf(Val(データセット(0)("軽減率").ToString) = 0, "", Right(データセット(0)("軽減後利用者負担額21").ToString, 1))
                 End If
                 Next
 
@@ -93,7 +93,7 @@ Partial Module 帳票サービス提供証明書3複数公費2作成
             For u = 1 To 2
                 ' Whenever the rate is zero, the remark and every amount digit are written blank,
                 ' whatever the amount fields hold.
-                .Cells(54 + xlExcel8 * (u - 1), 119).Value = IIf(データセット(0)("軽減率").ToString = 0, "", データセット(0)("備考21").ToString)
+                .Cells(54 + xlExcel8 * (u - 1), 119).Value = IIf(Val(データセット(0)("軽減率").ToString) = 0, "", データセット(0)("備考21").ToString)
 
             Next
             ' Column 119 holds 2 on both pages while column 132 holds 1 and then 2, so the two

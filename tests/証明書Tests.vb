@@ -15,7 +15,7 @@ Public Class 証明書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("証明四郎", "証明公費", "証明老健", "証明特養", "証明居宅", "証明訪介", "証明訪看", "証明三公", "証明短生", "証明短病", "証明療養", "証明特公", "証明老公",
-                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二", "証明予三", "証明五二", "証明予老", "証明短公", "証明予短公", "証明七公", "証明七三", "b予老三", "h訪看三", "i短老三", "証明老緊", "j訪看二", "k予リ二", "証明予短三", "証明療二", "k短病三", "h3予GH", "h3療養", "h3療二", "h4短生三")
+                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二", "証明予三", "証明五二", "証明予老", "証明短公", "証明予短公", "証明七公", "証明七三", "b予老三", "h訪看三", "i短老三", "証明老緊", "j訪看二", "k予リ二", "証明予短三", "証明療二", "k短病三", "h3予GH", "h3療養", "h3療二", "h4短生三", "証明短軽")
     End Sub
 
     Private Shared Sub 証明書を作る()
@@ -219,6 +219,27 @@ Public Class 証明書Tests
             End Sub)
     End Sub
     <Fact>
+    Public Sub 短期入所生活介護の証明書は軽減率が空でも作る()
+        Run(Sub()
+                利用者を登録("証明短軽", "介護", "短期入所生活介護", 0)
+                サービスを入力("211111", 7)
+                証明書を作る()
+                ' 軽減率 NULL in 様式第三: the one- and two-公費 writer threw on "" = 0 in the 備考 box
+                Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
+                Dim cn = g.様式第三TableAdapter.Connection
+                Dim cmd = cn.CreateCommand()
+                cmd.CommandText = "UPDATE 様式第三 SET 軽減率 = NULL WHERE 整理番号 = ?"
+                cmd.Parameters.AddWithValue("?", Val(g.txt整理番号.Text))
+                cn.Open()
+                cmd.ExecuteNonQuery()
+                cn.Close()
+                帳票サービス提供証明書3複数公費2作成.様式第三5()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書3複数公費", "証明短軽"))
+                Assert.Equal("", 枠(ws, "W53", "AA53", "AE53", "AI53"))
+                Assert.Equal("43356", 枠(ws, "AD41", "AI41", "AN41", "AS41", "AX41"))
+            End Sub)
+    End Sub
+    <Fact>
     Public Sub 公費のある介護予防短期入所生活介護の証明書は公費の単位数と請求額も入る()
         Run(Sub()
                 利用者を登録("証明予短公", "予防", "介護予防短期入所生活介護", 1)
@@ -240,6 +261,8 @@ Public Class 証明書Tests
                 証明書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書4複数公費1", "証明予短三"))
                 Assert.Equal("100", 枠(ws, "BC40", "BH40", "BM40"))
+                ' each page lists the lines at the same place: rows 26, 88 and 150 (page 3 began at 135, in its header)
+                Assert.Equal({"予防短期生活1", "予防短期生活1", "予防短期生活1"}, {26, 88, 150}.Select(Function(r) 枠(ws, "F" & r)).ToArray())
             End Sub)
     End Sub
 
