@@ -56,7 +56,7 @@ Partial Module 帳票様式第三の二複数公費2作成
       '2 利用者負担額合計(償還払い分を含む)
       For 利用者負担額1 As Integer = 1 To 2
 
-        If IsDBNull(dt(0)("利用者負担額1").ToString) = False Then
+        If IsDBNull(dt(0)("利用者負担額1")) = False Then
           ' Right-aligns an amount of up to five digits over columns 130, 133, 136, 139 and 142,
           ' leaving unused leading cells blank. For "1234", column 130 is blank, then "1", "2",
           ' "3", "4". With six or more characters only the units cell gets a digit.
@@ -70,7 +70,7 @@ Partial Module 帳票様式第三の二複数公費2作成
           .Cells(45 + 62 * (利用者負担額1 - 1), 142) = IIf(CDbl(dt(0)("利用者負担額1").ToString) = 0, "", Right(dt(0)("利用者負担額1").ToString, 1))
         End If
 
-        If IsDBNull(dt(0)("利用者負担額2").ToString) = False Then
+        If IsDBNull(dt(0)("利用者負担額2")) = False Then
           .Cells(46 + 62 * (利用者負担額1 - 1), 130) = IIf(Len(dt(0)("利用者負担額2").ToString) = 5, Left(dt(0)("利用者負担額2").ToString, 1), "")
           .Cells(46 + 62 * (利用者負担額1 - 1), 133) = IIf(Len(dt(0)("利用者負担額2").ToString) = 5, Mid(dt(0)("利用者負担額2").ToString, 2, 1), IIf(Len(dt(0)("利用者負担額2").ToString) = 4, Left(dt(0)("利用者負担額2").ToString, 1), ""))
           .Cells(46 + 62 * (利用者負担額1 - 1), 136) = IIf(Len(dt(0)("利用者負担額2").ToString) = 5, Mid(dt(0)("利用者負担額2").ToString, 3, 1), IIf(Len(dt(0)("利用者負担額2").ToString) = 4, Mid(dt(0)("利用者負担額2").ToString, 2, 1), IIf(Len(dt(0)("利用者負担額2").ToString) = 3, Left(dt(0)("利用者負担額2").ToString, 1), "")))
@@ -78,7 +78,7 @@ Partial Module 帳票様式第三の二複数公費2作成
           .Cells(46 + 62 * (利用者負担額1 - 1), 142) = IIf(CDbl(dt(0)("利用者負担額2").ToString) = 0, "", Right(dt(0)("利用者負担額2").ToString, 1))
         End If
 
-        If IsDBNull(dt(0)("利用者負担額3").ToString) = False Then
+        If IsDBNull(dt(0)("利用者負担額3")) = False Then
           .Cells(47 + 62 * (利用者負担額1 - 1), 130) = IIf(Len(dt(0)("利用者負担額3").ToString) = 5, Left(dt(0)("利用者負担額3").ToString, 1), "")
           .Cells(47 + 62 * (利用者負担額1 - 1), 133) = IIf(Len(dt(0)("利用者負担額3").ToString) = 5, Mid(dt(0)("利用者負担額3").ToString, 2, 1), IIf(Len(dt(0)("利用者負担額3").ToString) = 4, Left(dt(0)("利用者負担額3").ToString, 1), ""))
           .Cells(47 + 62 * (利用者負担額1 - 1), 136) = IIf(Len(dt(0)("利用者負担額3").ToString) = 5, Mid(dt(0)("利用者負担額3").ToString, 3, 1), IIf(Len(dt(0)("利用者負担額3").ToString) = 4, Mid(dt(0)("利用者負担額3").ToString, 2, 1), IIf(Len(dt(0)("利用者負担額3").ToString) = 3, Left(dt(0)("利用者負担額3").ToString, 1), "")))
@@ -86,7 +86,7 @@ Partial Module 帳票様式第三の二複数公費2作成
           .Cells(47 + 62 * (利用者負担額1 - 1), 142) = IIf(CDbl(dt(0)("利用者負担額3").ToString) = 0, "", Right(dt(0)("利用者負担額3").ToString, 1))
         End If
 
-        If IsDBNull(dt(0)("利用者負担額4").ToString) = False Then
+        If IsDBNull(dt(0)("利用者負担額4")) = False Then
           .Cells(48 + 62 * (利用者負担額1 - 1), 130) = IIf(Len(dt(0)("利用者負担額4").ToString) = 5, Left(dt(0)("利用者負担額4").ToString, 1), "")
           .Cells(48 + 62 * (利用者負担額1 - 1), 133) = IIf(Len(dt(0)("利用者負担額4").ToString) = 5, Mid(dt(0)("利用者負担額4").ToString, 2, 1), IIf(Len(dt(0)("利用者負担額4").ToString) = 4, Left(dt(0)("利用者負担額4").ToString, 1), ""))
           .Cells(48 + 62 * (利用者負担額1 - 1), 136) = IIf(Len(dt(0)("利用者負担額4").ToString) = 5, Mid(dt(0)("利用者負担額4").ToString, 3, 1), IIf(Len(dt(0)("利用者負担額4").ToString) = 4, Mid(dt(0)("利用者負担額4").ToString, 2, 1), IIf(Len(dt(0)("利用者負担額4").ToString) = 3, Left(dt(0)("利用者負担額4").ToString, 1), "")))
@@ -97,7 +97,7 @@ Partial Module 帳票様式第三の二複数公費2作成
 
       For 費用額合計 As Integer = 1 To 2
         '2 利用者負担額合計(償還払い分を含む)
-        If IsDBNull(dt(0)("費用額合計").ToString) = False Then
+        If IsDBNull(dt(0)("費用額合計")) = False Then
           ' Same right-aligned split as above, but for up to six digits over columns 73 to 88,
           ' three columns apart. For "12345", column 73 is blank and 76 to 88 get "1" to "5".
           .Cells(49 + 62 * (費用額合計 - 1), 73) = IIf(Len(dt(0)("費用額合計").ToString) = 6, Left(dt(0)("費用額合計").ToString, 1), "")
@@ -110,7 +110,7 @@ Partial Module 帳票様式第三の二複数公費2作成
         End If
 
         '2 利用者負担額合計(償還払い分を含む)
-        If Left(dt(0)("費用額合計").ToString, 1) = 0 Then
+        If Left(dt(0)("費用額合計").ToString, 1) = "0" Then
           .Cells(49 + 62 * (費用額合計 - 1), 73) = ""
           .Cells(49 + 62 * (費用額合計 - 1), 76) = ""
           .Cells(49 + 62 * (費用額合計 - 1), 79) = ""
@@ -123,7 +123,7 @@ Partial Module 帳票様式第三の二複数公費2作成
 
       For 利用者負担額合計 As Integer = 1 To 2
         '2 利用者負担額合計(償還払い分を含む)
-        If IsDBNull(dt(0)("利用者負担額合計").ToString) = False Then
+        If IsDBNull(dt(0)("利用者負担額合計")) = False Then
           .Cells(49 + 62 * (利用者負担額合計 - 1), 130) = IIf(Len(dt(0)("利用者負担額合計").ToString) = 5, Left(dt(0)("利用者負担額合計").ToString, 1), "")
           .Cells(49 + 62 * (利用者負担額合計 - 1), 133) = IIf(Len(dt(0)("利用者負担額合計").ToString) = 5, Mid(dt(0)("利用者負担額合計").ToString, 2, 1), IIf(Len(dt(0)("利用者負担額合計").ToString) = 4, Left(dt(0)("利用者負担額合計").ToString, 1), ""))
           .Cells(49 + 62 * (利用者負担額合計 - 1), 136) = IIf(Len(dt(0)("利用者負担額合計").ToString) = 5, Mid(dt(0)("利用者負担額合計").ToString, 3, 1), IIf(Len(dt(0)("利用者負担額合計").ToString) = 4, Mid(dt(0)("利用者負担額合計").ToString, 2, 1), IIf(Len(dt(0)("利用者負担額合計").ToString) = 3, Left(dt(0)("利用者負担額合計").ToString, 1), "")))
@@ -135,7 +135,7 @@ Partial Module 帳票様式第三の二複数公費2作成
       For 保険分請求額 As Integer = 1 To 2
         ' Six-digit right-aligned split over columns 91 to 106. A zero value leaves the units cell
         ' blank.
-        If IsDBNull(dt(0)("保険分請求額").ToString) = False Then
+        If IsDBNull(dt(0)("保険分請求額")) = False Then
           .Cells(50 + 62 * (保険分請求額 - 1), 91) = IIf(Len(dt(0)("保険分請求額").ToString) = 6, Left(dt(0)("保険分請求額").ToString, 1), "")
           .Cells(50 + 62 * (保険分請求額 - 1), 94) = IIf(Len(dt(0)("保険分請求額").ToString) = 6, Mid(dt(0)("保険分請求額").ToString, 2, 1), IIf(Len(dt(0)("保険分請求額").ToString) = 5, Left(dt(0)("保険分請求額").ToString, 1), ""))
           .Cells(50 + 62 * (保険分請求額 - 1), 97) = IIf(Len(dt(0)("保険分請求額").ToString) = 6, Mid(dt(0)("保険分請求額").ToString, 3, 1), IIf(Len(dt(0)("保険分請求額").ToString) = 5, Mid(dt(0)("保険分請求額").ToString, 2, 1), IIf(Len(dt(0)("保険分請求額").ToString) = 4, Left(dt(0)("保険分請求額").ToString, 1), "")))
@@ -145,7 +145,7 @@ Partial Module 帳票様式第三の二複数公費2作成
         End If
 
         '2 利用者負担額合計(償還払い分を含む)
-        If Left(dt(0)("保険分請求額").ToString, 1) = 0 Then
+        If Left(dt(0)("保険分請求額").ToString, 1) = "0" Then
           .Cells(50 + 62 * (保険分請求額 - 1), 91) = ""
           .Cells(50 + 62 * (保険分請求額 - 1), 94) = ""
           .Cells(50 + 62 * (保険分請求額 - 1), 97) = ""
@@ -156,7 +156,7 @@ Partial Module 帳票様式第三の二複数公費2作成
       Next
 
       For 減額割合 As Integer = 1 To 2
-        If IsDBNull(dt(0)("軽減率").ToString) = False Then
+        If IsDBNull(dt(0)("軽減率")) = False Then
           ' The rate is stored as a fraction and printed as its value times 100 to one decimal
           ' place, split into characters. A rate of 1 becomes "100.0", giving "1" in column 23 and
           ' "0", "0", "0" in columns 27, 31 and 35.
@@ -169,7 +169,7 @@ Partial Module 帳票様式第三の二複数公費2作成
       Next
 
       For 提供サービス24軽減前 As Integer = 1 To 2
-        If IsDBNull(dt(0)("受領すべき利用者負担の総額24").ToString) = False Then
+        If IsDBNull(dt(0)("受領すべき利用者負担の総額24")) = False Then
           ' Every cell in this and the next three blocks is blanked when the rate is zero,
           ' including the units digit. The reduction rows only print for a client with a nonzero
           ' rate. When the rate is nonzero, the amount is right-aligned over six cells, four
@@ -189,7 +189,7 @@ Partial Module 帳票様式第三の二複数公費2作成
 
 
       For 軽減額24 As Integer = 1 To 2
-        If IsDBNull(dt(0)("軽減額24").ToString) = False Then
+        If IsDBNull(dt(0)("軽減額24")) = False Then
 
           ' Reduction amount, with the same zero-rate rule, over columns 71 to 91.
           .Cells(54 + 62 * (軽減額24 - 1), 71) = IIf(CDbl(dt(0)("軽減率").ToString) = 0, "", IIf(Len(dt(0)("軽減額24").ToString) = 6, Left(dt(0)("軽減額24").ToString, 1), ""))
@@ -205,7 +205,7 @@ Partial Module 帳票様式第三の二複数公費2作成
 
 
       For 軽減後利用者負担額24 As Integer = 1 To 2
-        If IsDBNull(dt(0)("軽減後利用者負担額24").ToString) = False Then
+        If IsDBNull(dt(0)("軽減後利用者負担額24")) = False Then
 
           ' Amount after reduction, with the same zero-rate rule, over columns 95 to 115.
           .Cells(54 + 62 * (軽減後利用者負担額24 - 1), 95) = IIf(CDbl(dt(0)("軽減率").ToString) = 0, "", IIf(Len(dt(0)("軽減後利用者負担額24").ToString) = 6, Left(dt(0)("軽減後利用者負担額24").ToString, 1), ""))

@@ -42,67 +42,67 @@ Partial Module 帳票様式第九複数公費3作成
 
         With MySheet
 
-            ' One iteration per grid row. The inner loop writes each row twice, insurance first
-            ' and then public expense.
+            ' One iteration per grid row. The inner loop writes each row twice: on page one, then
+            ' on page two, which the next loop writes again with the same values.
             For i As Integer = 0 To 提供サービス_実績フォロー.DataGridView2.RowCount - 1     ' 行数分、繰り返す
                 For j As Integer = 1 To 2   '1回目　保険　2回目　公費
 
-                    ' Row is the block start plus the grid index, and the public-expense pass (j =
-                    ' 2) lands 58 rows lower. For example, grid row i = 2 goes to row 25 on the
-                    ' insurance pass and row 83 on the public-expense pass.
-                    .Cells(23 + i + (58 * (j - 1)), 6).Value = 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(1).Value         '日付
+                    ' Row is the block start plus the grid index, and the second pass (j = 2)
+                    ' lands one page (61 rows) lower. For example, grid row i = 2 goes to row 25 on
+                    ' the first pass and row 86 on the second.
+                    .Cells(23 + i + (61 * (j - 1)), 6).Value = 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(1).Value         '日付
 
                     ' Six boxes, one every third column. Only a six-character value maps one
                     ' character per box, because the last box always takes the final character
                     ' whatever the length.
-                    .Cells(23 + i + (58 * (j - 1)), 35).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 1)          '事業所番号
-                    .Cells(23 + i + (58 * (j - 1)), 38).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 2, 1)
-                    .Cells(23 + i + (58 * (j - 1)), 41).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 3, 1)
-                    .Cells(23 + i + (58 * (j - 1)), 44).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 4, 1)
-                    .Cells(23 + i + (58 * (j - 1)), 47).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 5, 1)
-                    .Cells(23 + i + (58 * (j - 1)), 50).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 1)
+                    .Cells(23 + i + (61 * (j - 1)), 35).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 1)          '事業所番号
+                    .Cells(23 + i + (61 * (j - 1)), 38).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 2, 1)
+                    .Cells(23 + i + (61 * (j - 1)), 41).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 3, 1)
+                    .Cells(23 + i + (61 * (j - 1)), 44).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 4, 1)
+                    .Cells(23 + i + (61 * (j - 1)), 47).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 5, 1)
+                    .Cells(23 + i + (61 * (j - 1)), 50).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 1)
 
                     ' 事業所名_1 is right-aligned into four boxes, and shorter values blank the
                     ' leading boxes. A length of 0, 1 or more than 4 matches no branch and leaves
                     ' the four boxes as they were.
                     If Len(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value) = 4 Then                                           '事業所名_1
-                        .Cells(23 + i + (58 * (j - 1)), 53).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
-                        .Cells(23 + i + (58 * (j - 1)), 56) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 2, 1)
-                        .Cells(23 + i + (58 * (j - 1)), 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 3, 1)
-                        .Cells(23 + i + (58 * (j - 1)), 62) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(23 + i + (61 * (j - 1)), 53).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(23 + i + (61 * (j - 1)), 56) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 2, 1)
+                        .Cells(23 + i + (61 * (j - 1)), 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 3, 1)
+                        .Cells(23 + i + (61 * (j - 1)), 62) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
                     End If
 
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value)) = 3 Then
-                        .Cells(23 + i + (58 * (j - 1)), 53).Value = ""
-                        .Cells(23 + i + (58 * (j - 1)), 56) = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
-                        .Cells(23 + i + (58 * (j - 1)), 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 2, 1)
-                        .Cells(23 + i + (58 * (j - 1)), 62) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(23 + i + (61 * (j - 1)), 53).Value = ""
+                        .Cells(23 + i + (61 * (j - 1)), 56) = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(23 + i + (61 * (j - 1)), 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 2, 1)
+                        .Cells(23 + i + (61 * (j - 1)), 62) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
                     End If
 
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value)) = 2 Then
-                        .Cells(23 + i + (58 * (j - 1)), 53).Value = ""
-                        .Cells(23 + i + (58 * (j - 1)), 56) = ""
-                        .Cells(23 + i + (58 * (j - 1)), 59).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
-                        .Cells(23 + i + (58 * (j - 1)), 62) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(23 + i + (61 * (j - 1)), 53).Value = ""
+                        .Cells(23 + i + (61 * (j - 1)), 56) = ""
+                        .Cells(23 + i + (61 * (j - 1)), 59).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(23 + i + (61 * (j - 1)), 62) = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
                     End If
 
 
                     If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value) = False Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value)) = 2 Then                                                '算定加算_1
-                            ' These fields take the 58-row offset, so the public-expense rows
+                            ' These fields take the 61-row offset, so the second pass's rows
                             ' receive them too.
-                            .Cells(23 + i + (58 * (j - 1)), 65).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
-                            .Cells(23 + i + (58 * (j - 1)), 68).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
+                            .Cells(23 + i + (61 * (j - 1)), 65).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
+                            .Cells(23 + i + (61 * (j - 1)), 68).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
                         End If
                         ' A one-digit value fills only the right box, and column 65 is not
                         ' written.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value)) = 1 Then
-                            .Cells(23 + i + (58 * (j - 1)), 68).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
+                            .Cells(23 + i + (61 * (j - 1)), 68).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(4).Value, 1)
                         End If
                     Else
                         ' With no value both boxes are blanked.
-                        .Cells(23 + i + (58 * (j - 1)), 65).Value = ""
-                        .Cells(23 + i + (58 * (j - 1)), 68).Value = ""
+                        .Cells(23 + i + (61 * (j - 1)), 65).Value = ""
+                        .Cells(23 + i + (61 * (j - 1)), 68).Value = ""
                     End If
 
 
@@ -110,56 +110,56 @@ Partial Module 帳票様式第九複数公費3作成
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 6 Then
                             ' Six boxes, right-aligned. A zero in the first digit prints
                             ' as a blank box, so "012340" gives blank, 1, 2, 3, 4, 0.
-                            .Cells(23 + i + (58 * (j - 1)), 71).Value = IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
-                            .Cells(23 + i + (58 * (j - 1)), 74).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
-                            .Cells(23 + i + (58 * (j - 1)), 77).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
-                            .Cells(23 + i + (58 * (j - 1)), 80).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 4, 1)
-                            .Cells(23 + i + (58 * (j - 1)), 83).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 5, 1)
-                            .Cells(23 + i + (58 * (j - 1)), 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(23 + i + (61 * (j - 1)), 71).Value = IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
+                            .Cells(23 + i + (61 * (j - 1)), 74).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
+                            .Cells(23 + i + (61 * (j - 1)), 77).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
+                            .Cells(23 + i + (61 * (j - 1)), 80).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 4, 1)
+                            .Cells(23 + i + (61 * (j - 1)), 83).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 5, 1)
+                            .Cells(23 + i + (61 * (j - 1)), 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
                         ' Five characters fill boxes two to six and blank the first, so "12345"
                         ' gives blank, 1, 2, 3, 4, 5.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 5 Then
-                            .Cells(23 + i + (58 * (j - 1)), 71).Value = ""
-                            .Cells(23 + i + (58 * (j - 1)), 74).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
-                            .Cells(23 + i + (58 * (j - 1)), 77).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
-                            .Cells(23 + i + (58 * (j - 1)), 80).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
-                            .Cells(23 + i + (58 * (j - 1)), 83).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 4, 1)
-                            .Cells(23 + i + (58 * (j - 1)), 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(23 + i + (61 * (j - 1)), 71).Value = ""
+                            .Cells(23 + i + (61 * (j - 1)), 74).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(23 + i + (61 * (j - 1)), 77).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
+                            .Cells(23 + i + (61 * (j - 1)), 80).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
+                            .Cells(23 + i + (61 * (j - 1)), 83).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 4, 1)
+                            .Cells(23 + i + (61 * (j - 1)), 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 4 Then
-                            .Cells(23 + i + (58 * (j - 1)), 71).Value = ""
-                            .Cells(23 + i + (58 * (j - 1)), 74).Value = ""
-                            .Cells(23 + i + (58 * (j - 1)), 77).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
-                            .Cells(23 + i + (58 * (j - 1)), 80).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
-                            .Cells(23 + i + (58 * (j - 1)), 83).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
-                            .Cells(23 + i + (58 * (j - 1)), 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(23 + i + (61 * (j - 1)), 71).Value = ""
+                            .Cells(23 + i + (61 * (j - 1)), 74).Value = ""
+                            .Cells(23 + i + (61 * (j - 1)), 77).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(23 + i + (61 * (j - 1)), 80).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
+                            .Cells(23 + i + (61 * (j - 1)), 83).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 3, 1)
+                            .Cells(23 + i + (61 * (j - 1)), 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 3 Then
-                            .Cells(23 + i + (58 * (j - 1)), 71).Value = ""
-                            .Cells(23 + i + (58 * (j - 1)), 74).Value = ""
-                            .Cells(23 + i + (58 * (j - 1)), 77).Value = ""
+                            .Cells(23 + i + (61 * (j - 1)), 71).Value = ""
+                            .Cells(23 + i + (61 * (j - 1)), 74).Value = ""
+                            .Cells(23 + i + (61 * (j - 1)), 77).Value = ""
                             ' With three characters a leading zero is also shown blank.
                             ' "105" prints 1, 0, 5, and "100" prints 1, 0, 0.
-                            .Cells(23 + i + (58 * (j - 1)), 80).Value = IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
-                            .Cells(23 + i + (58 * (j - 1)), 83).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
-                            .Cells(23 + i + (58 * (j - 1)), 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(23 + i + (61 * (j - 1)), 80).Value = IIf(Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1) = 0, "", Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1))
+                            .Cells(23 + i + (61 * (j - 1)), 83).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 2, 1)
+                            .Cells(23 + i + (61 * (j - 1)), 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value)) = 2 Then
-                            .Cells(23 + i + (58 * (j - 1)), 71).Value = ""
-                            .Cells(23 + i + (58 * (j - 1)), 74).Value = ""
-                            .Cells(23 + i + (58 * (j - 1)), 77).Value = ""
-                            .Cells(23 + i + (58 * (j - 1)), 80).Value = ""
-                            .Cells(23 + i + (58 * (j - 1)), 83).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
-                            .Cells(23 + i + (58 * (j - 1)), 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(23 + i + (61 * (j - 1)), 71).Value = ""
+                            .Cells(23 + i + (61 * (j - 1)), 74).Value = ""
+                            .Cells(23 + i + (61 * (j - 1)), 77).Value = ""
+                            .Cells(23 + i + (61 * (j - 1)), 80).Value = ""
+                            .Cells(23 + i + (61 * (j - 1)), 83).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
+                            .Cells(23 + i + (61 * (j - 1)), 86).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(5).Value, 1)
                         End If
                     Else
-                        .Cells(23 + i + (58 * (j - 1)), 71).Value = ""
-                        .Cells(23 + i + (58 * (j - 1)), 74).Value = ""
-                        .Cells(23 + i + (58 * (j - 1)), 77).Value = ""
-                        .Cells(23 + i + (58 * (j - 1)), 80).Value = ""
-                        .Cells(23 + i + (58 * (j - 1)), 83).Value = ""
-                        .Cells(23 + i + (58 * (j - 1)), 86).Value = ""
+                        .Cells(23 + i + (61 * (j - 1)), 71).Value = ""
+                        .Cells(23 + i + (61 * (j - 1)), 74).Value = ""
+                        .Cells(23 + i + (61 * (j - 1)), 77).Value = ""
+                        .Cells(23 + i + (61 * (j - 1)), 80).Value = ""
+                        .Cells(23 + i + (61 * (j - 1)), 83).Value = ""
+                        .Cells(23 + i + (61 * (j - 1)), 86).Value = ""
                     End If
 
 
@@ -169,16 +169,16 @@ Partial Module 帳票様式第九複数公費3作成
                         ' blanked, so 7 gives blank, 7. Any other length leaves both boxes
                         ' unchanged.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value)) = 2 Then
-                            .Cells(23 + i + 58 * (j - 1), 89).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
-                            .Cells(23 + i + 58 * (j - 1), 92).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
+                            .Cells(23 + i + 61 * (j - 1), 89).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
+                            .Cells(23 + i + 61 * (j - 1), 92).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value)) = 1 Then
-                            .Cells(23 + i + 58 * (j - 1), 89).Value = ""
-                            .Cells(23 + i + 58 * (j - 1), 92).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
+                            .Cells(23 + i + 61 * (j - 1), 89).Value = ""
+                            .Cells(23 + i + 61 * (j - 1), 92).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
                         End If
                     Else
-                        .Cells(23 + i + 58 * (j - 1), 89).Value = ""
-                        .Cells(23 + i + 58 * (j - 1), 92).Value = ""
+                        .Cells(23 + i + 61 * (j - 1), 89).Value = ""
+                        .Cells(23 + i + 61 * (j - 1), 92).Value = ""
                     End If
 
                     '計画単位数1
@@ -187,53 +187,53 @@ Partial Module 帳票様式第九複数公費3作成
                         ' and "850" gives blank, blank, 8, 5, 0. A value longer than five
                         ' characters matches no branch and leaves the boxes unchanged.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)) = 5 Then
-                            .Cells(23 + i + 58 * (j - 1), 95).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
-                            .Cells(23 + i + 58 * (j - 1), 98).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
-                            .Cells(23 + i + 58 * (j - 1), 101).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 3, 1)
-                            .Cells(23 + i + 58 * (j - 1), 104).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 4, 1)
-                            .Cells(23 + i + 58 * (j - 1), 107).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(23 + i + 61 * (j - 1), 95).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(23 + i + 61 * (j - 1), 98).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
+                            .Cells(23 + i + 61 * (j - 1), 101).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 3, 1)
+                            .Cells(23 + i + 61 * (j - 1), 104).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 4, 1)
+                            .Cells(23 + i + 61 * (j - 1), 107).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)) = 4 Then
-                            .Cells(23 + i + 58 * (j - 1), 95).Value = ""
-                            .Cells(23 + i + 58 * (j - 1), 98).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
-                            .Cells(23 + i + 58 * (j - 1), 101).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
-                            .Cells(23 + i + 58 * (j - 1), 104).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 3, 1)
-                            .Cells(23 + i + 58 * (j - 1), 107).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(23 + i + 61 * (j - 1), 95).Value = ""
+                            .Cells(23 + i + 61 * (j - 1), 98).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(23 + i + 61 * (j - 1), 101).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
+                            .Cells(23 + i + 61 * (j - 1), 104).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 3, 1)
+                            .Cells(23 + i + 61 * (j - 1), 107).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)) = 3 Then
-                            .Cells(23 + i + 58 * (j - 1), 95).Value = ""
-                            .Cells(23 + i + 58 * (j - 1), 98).Value = ""
-                            .Cells(23 + i + 58 * (j - 1), 101).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
-                            .Cells(23 + i + 58 * (j - 1), 104).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
-                            .Cells(23 + i + 58 * (j - 1), 107).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(23 + i + 61 * (j - 1), 95).Value = ""
+                            .Cells(23 + i + 61 * (j - 1), 98).Value = ""
+                            .Cells(23 + i + 61 * (j - 1), 101).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(23 + i + 61 * (j - 1), 104).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
+                            .Cells(23 + i + 61 * (j - 1), 107).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)) = 2 Then
-                            .Cells(23 + i + 58 * (j - 1), 95).Value = ""
-                            .Cells(23 + i + 58 * (j - 1), 98).Value = ""
-                            .Cells(23 + i + 58 * (j - 1), 101).Value = ""
-                            .Cells(23 + i + 58 * (j - 1), 104).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
-                            .Cells(23 + i + 58 * (j - 1), 107).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(23 + i + 61 * (j - 1), 95).Value = ""
+                            .Cells(23 + i + 61 * (j - 1), 98).Value = ""
+                            .Cells(23 + i + 61 * (j - 1), 101).Value = ""
+                            .Cells(23 + i + 61 * (j - 1), 104).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(23 + i + 61 * (j - 1), 107).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)) = 1 Then
-                            .Cells(23 + i + 58 * (j - 1), 95).Value = ""
-                            .Cells(23 + i + 58 * (j - 1), 98).Value = ""
-                            .Cells(23 + i + 58 * (j - 1), 101).Value = ""
-                            .Cells(23 + i + 58 * (j - 1), 104).Value = ""
+                            .Cells(23 + i + 61 * (j - 1), 95).Value = ""
+                            .Cells(23 + i + 61 * (j - 1), 98).Value = ""
+                            .Cells(23 + i + 61 * (j - 1), 101).Value = ""
+                            .Cells(23 + i + 61 * (j - 1), 104).Value = ""
                             ' A single "0" prints as an all-blank field.
-                            .Cells(23 + i + 58 * (j - 1), 107).Value =
+                            .Cells(23 + i + 61 * (j - 1), 107).Value =
                                 IIf(Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1) = 0, "", Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1))
                         End If
                     Else
-                        .Cells(23 + i + 58 * (j - 1), 95).Value = ""
-                        .Cells(23 + i + 58 * (j - 1), 98).Value = ""
-                        .Cells(23 + i + 58 * (j - 1), 101).Value = ""
-                        .Cells(23 + i + 58 * (j - 1), 104).Value = ""
-                        .Cells(23 + i + 58 * (j - 1), 107).Value = ""
+                        .Cells(23 + i + 61 * (j - 1), 95).Value = ""
+                        .Cells(23 + i + 61 * (j - 1), 98).Value = ""
+                        .Cells(23 + i + 61 * (j - 1), 101).Value = ""
+                        .Cells(23 + i + 61 * (j - 1), 104).Value = ""
+                        .Cells(23 + i + 61 * (j - 1), 107).Value = ""
                     End If
 
                     '公費給付対象単位数
 
-                    .Cells(23 + i + 58 * (j - 1), 110).Value = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
+                    .Cells(23 + i + 61 * (j - 1), 110).Value = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
 
                 Next
@@ -246,36 +246,36 @@ Partial Module 帳票様式第九複数公費3作成
             For i As Integer = 0 To 提供サービス_実績フォロー.DataGridView2.RowCount - 1     ' 行数分、繰り返す
                 For j As Integer = 1 To 2   '1回目　保険　2回目　公費
 
-                    ' Page two starts 61 rows below page one, and its public-expense pass again
-                    ' adds 58. For example, i = 0 writes rows 84 and 142.
-                    .Cells(84 + i + (58 * (j - 1)), 6).Value = 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(1).Value         '日付
+                    ' Page two starts 61 rows below page one, and its second pass again adds
+                    ' 61, onto page three. For example, i = 0 writes rows 84 and 145.
+                    .Cells(84 + i + (61 * (j - 1)), 6).Value = 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(1).Value         '日付
 
-                    .Cells(84 + i + (58 * (j - 1)), 35).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 1)          '事業所番号
-                    .Cells(84 + i + (58 * (j - 1)), 38).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 2, 1)
-                    .Cells(84 + i + (58 * (j - 1)), 41).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 3, 1)
-                    .Cells(84 + i + (58 * (j - 1)), 44).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 4, 1)
-                    .Cells(84 + i + (58 * (j - 1)), 47).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 5, 1)
-                    .Cells(84 + i + (58 * (j - 1)), 50).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 1)
+                    .Cells(84 + i + (61 * (j - 1)), 35).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 1)          '事業所番号
+                    .Cells(84 + i + (61 * (j - 1)), 38).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 2, 1)
+                    .Cells(84 + i + (61 * (j - 1)), 41).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 3, 1)
+                    .Cells(84 + i + (61 * (j - 1)), 44).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 4, 1)
+                    .Cells(84 + i + (61 * (j - 1)), 47).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 5, 1)
+                    .Cells(84 + i + (61 * (j - 1)), 50).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 1)
 
                     If Len(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value) = 4 Then                                           '事業所名_1
-                        .Cells(84 + i + (58 * (j - 1)), 53).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
-                        .Cells(84 + i + (58 * (j - 1)), 56).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 2, 1)
-                        .Cells(84 + i + (58 * (j - 1)), 59).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 3, 1)
-                        .Cells(84 + i + (58 * (j - 1)), 62).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(84 + i + (61 * (j - 1)), 53).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(84 + i + (61 * (j - 1)), 56).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 2, 1)
+                        .Cells(84 + i + (61 * (j - 1)), 59).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 3, 1)
+                        .Cells(84 + i + (61 * (j - 1)), 62).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
                     End If
 
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value)) = 3 Then
-                        .Cells(84 + i + (58 * (j - 1)), 53).Value = ""
-                        .Cells(84 + i + (58 * (j - 1)), 56).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
-                        .Cells(84 + i + (58 * (j - 1)), 59).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 2, 1)
-                        .Cells(84 + i + (58 * (j - 1)), 62).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(84 + i + (61 * (j - 1)), 53).Value = ""
+                        .Cells(84 + i + (61 * (j - 1)), 56).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(84 + i + (61 * (j - 1)), 59).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 2, 1)
+                        .Cells(84 + i + (61 * (j - 1)), 62).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
                     End If
 
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value)) = 2 Then
-                        .Cells(84 + i + (58 * (j - 1)), 53).Value = ""
-                        .Cells(84 + i + (58 * (j - 1)), 56).Value = ""
-                        .Cells(84 + i + (58 * (j - 1)), 59).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
-                        .Cells(84 + i + (58 * (j - 1)), 62).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(84 + i + (61 * (j - 1)), 53).Value = ""
+                        .Cells(84 + i + (61 * (j - 1)), 56).Value = ""
+                        .Cells(84 + i + (61 * (j - 1)), 59).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(84 + i + (61 * (j - 1)), 62).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
                     End If
 
                     ' On pages two and three the 算定加算 and サービス種類 boxes are always blanked for each
@@ -292,106 +292,105 @@ Partial Module 帳票様式第九複数公費3作成
                     '実日数1
                     If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value) = False Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value)) = 2 Then
-                            .Cells(84 + i + 58 * (j - 1), 89).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
-                            .Cells(84 + i + 58 * (j - 1), 92).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
+                            .Cells(84 + i + 61 * (j - 1), 89).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
+                            .Cells(84 + i + 61 * (j - 1), 92).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value)) = 1 Then
-                            .Cells(84 + i + 58 * (j - 1), 89).Value = ""
-                            .Cells(84 + i + 58 * (j - 1), 92).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
+                            .Cells(84 + i + 61 * (j - 1), 89).Value = ""
+                            .Cells(84 + i + 61 * (j - 1), 92).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
                         End If
                     Else
-                        .Cells(84 + i + 58 * (j - 1), 89).Value = ""
-                        .Cells(84 + i + 58 * (j - 1), 92).Value = ""
+                        .Cells(84 + i + 61 * (j - 1), 89).Value = ""
+                        .Cells(84 + i + 61 * (j - 1), 92).Value = ""
                     End If
 
                     '計画単位数1
                     If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value) = False Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)) = 5 Then
-                            .Cells(84 + i + 58 * (j - 1), 95).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
-                            .Cells(84 + i + 58 * (j - 1), 98).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
-                            .Cells(84 + i + 58 * (j - 1), 101).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 3, 1)
-                            .Cells(84 + i + 58 * (j - 1), 104).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 4, 1)
-                            .Cells(84 + i + 58 * (j - 1), 107).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(84 + i + 61 * (j - 1), 95).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(84 + i + 61 * (j - 1), 98).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
+                            .Cells(84 + i + 61 * (j - 1), 101).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 3, 1)
+                            .Cells(84 + i + 61 * (j - 1), 104).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 4, 1)
+                            .Cells(84 + i + 61 * (j - 1), 107).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)) = 4 Then
-                            .Cells(84 + i + 58 * (j - 1), 95).Value = ""
-                            .Cells(84 + i + 58 * (j - 1), 98).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
-                            .Cells(84 + i + 58 * (j - 1), 101).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
-                            .Cells(84 + i + 58 * (j - 1), 104).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 3, 1)
-                            .Cells(84 + i + 58 * (j - 1), 107).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(84 + i + 61 * (j - 1), 95).Value = ""
+                            .Cells(84 + i + 61 * (j - 1), 98).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(84 + i + 61 * (j - 1), 101).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
+                            .Cells(84 + i + 61 * (j - 1), 104).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 3, 1)
+                            .Cells(84 + i + 61 * (j - 1), 107).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)) = 3 Then
-                            .Cells(84 + i + 58 * (j - 1), 95).Value = ""
-                            .Cells(84 + i + 58 * (j - 1), 98).Value = ""
-                            .Cells(84 + i + 58 * (j - 1), 101).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
-                            .Cells(84 + i + 58 * (j - 1), 104).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
-                            .Cells(84 + i + 58 * (j - 1), 107).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(84 + i + 61 * (j - 1), 95).Value = ""
+                            .Cells(84 + i + 61 * (j - 1), 98).Value = ""
+                            .Cells(84 + i + 61 * (j - 1), 101).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(84 + i + 61 * (j - 1), 104).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
+                            .Cells(84 + i + 61 * (j - 1), 107).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)) = 2 Then
-                            .Cells(84 + i + 58 * (j - 1), 95).Value = ""
-                            .Cells(84 + i + 58 * (j - 1), 98).Value = ""
-                            .Cells(84 + i + 58 * (j - 1), 101).Value = ""
-                            .Cells(84 + i + 58 * (j - 1), 104).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
-                            .Cells(84 + i + 58 * (j - 1), 107).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(84 + i + 61 * (j - 1), 95).Value = ""
+                            .Cells(84 + i + 61 * (j - 1), 98).Value = ""
+                            .Cells(84 + i + 61 * (j - 1), 101).Value = ""
+                            .Cells(84 + i + 61 * (j - 1), 104).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(84 + i + 61 * (j - 1), 107).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)) = 1 Then
-                            .Cells(84 + i + 58 * (j - 1), 95).Value = ""
-                            .Cells(84 + i + 58 * (j - 1), 98).Value = ""
-                            .Cells(84 + i + 58 * (j - 1), 101).Value = ""
-                            .Cells(84 + i + 58 * (j - 1), 104).Value = ""
-                            .Cells(84 + i + 58 * (j - 1), 107).Value =
+                            .Cells(84 + i + 61 * (j - 1), 95).Value = ""
+                            .Cells(84 + i + 61 * (j - 1), 98).Value = ""
+                            .Cells(84 + i + 61 * (j - 1), 101).Value = ""
+                            .Cells(84 + i + 61 * (j - 1), 104).Value = ""
+                            .Cells(84 + i + 61 * (j - 1), 107).Value =
                                 IIf(Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1) = 0, "", Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1))
                         End If
                     Else
-                        .Cells(84 + i + 58 * (j - 1), 95).Value = ""
-                        .Cells(84 + i + 58 * (j - 1), 98).Value = ""
-                        .Cells(84 + i + 58 * (j - 1), 101).Value = ""
-                        .Cells(84 + i + 58 * (j - 1), 104).Value = ""
-                        .Cells(84 + i + 58 * (j - 1), 107).Value = ""
+                        .Cells(84 + i + 61 * (j - 1), 95).Value = ""
+                        .Cells(84 + i + 61 * (j - 1), 98).Value = ""
+                        .Cells(84 + i + 61 * (j - 1), 101).Value = ""
+                        .Cells(84 + i + 61 * (j - 1), 104).Value = ""
+                        .Cells(84 + i + 61 * (j - 1), 107).Value = ""
                     End If
 
                     '公費給付対象単位数
 
-                    .Cells(84 + i + 58 * (j - 1), 110).Value = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
+                    .Cells(84 + i + 61 * (j - 1), 110).Value = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
                 Next
             Next
 
-            ' Third copy of the grid. It runs last, so it wins over any page-two row it also
-            ' writes.
+            ' Third copy of the grid. It runs last, so it wins over any page-three row the
+            ' second pass above also wrote. No page follows it, so it makes one pass only.
             For i As Integer = 0 To 提供サービス_実績フォロー.DataGridView2.RowCount - 1     ' 行数分、繰り返す
-                For j As Integer = 1 To 2   '1回目　保険　2回目　公費
+                For j As Integer = 1 To 1   '1回目　保険　2回目　公費
 
-                    ' Page three starts at row 145, another 61 rows down, so i = 0 writes rows 145
-                    ' and 203.
-                    .Cells(145 + i + (58 * (j - 1)), 6).Value = 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(1).Value         '日付
+                    ' Page three starts at row 145, another 61 rows down, so i = 0 writes row 145.
+                    .Cells(145 + i + (61 * (j - 1)), 6).Value = 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(1).Value         '日付
 
-                    .Cells(145 + i + (58 * (j - 1)), 35).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 1)          '事業所番号
-                    .Cells(145 + i + (58 * (j - 1)), 38).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 2, 1)
-                    .Cells(145 + i + (58 * (j - 1)), 41).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 3, 1)
-                    .Cells(145 + i + (58 * (j - 1)), 44).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 4, 1)
-                    .Cells(145 + i + (58 * (j - 1)), 47).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 5, 1)
-                    .Cells(145 + i + (58 * (j - 1)), 50).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 1)
+                    .Cells(145 + i + (61 * (j - 1)), 35).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 1)          '事業所番号
+                    .Cells(145 + i + (61 * (j - 1)), 38).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 2, 1)
+                    .Cells(145 + i + (61 * (j - 1)), 41).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 3, 1)
+                    .Cells(145 + i + (61 * (j - 1)), 44).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 4, 1)
+                    .Cells(145 + i + (61 * (j - 1)), 47).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 5, 1)
+                    .Cells(145 + i + (61 * (j - 1)), 50).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(2).Value, 1)
 
                     If Len(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value) = 4 Then                                           '事業所名_1
-                        .Cells(145 + i + (58 * (j - 1)), 53).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
-                        .Cells(145 + i + (58 * (j - 1)), 56).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 2, 1)
-                        .Cells(145 + i + (58 * (j - 1)), 59).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 3, 1)
-                        .Cells(145 + i + (58 * (j - 1)), 62).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(145 + i + (61 * (j - 1)), 53).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(145 + i + (61 * (j - 1)), 56).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 2, 1)
+                        .Cells(145 + i + (61 * (j - 1)), 59).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 3, 1)
+                        .Cells(145 + i + (61 * (j - 1)), 62).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
                     End If
 
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value)) = 3 Then
-                        .Cells(145 + i + (58 * (j - 1)), 53).Value = ""
-                        .Cells(145 + i + (58 * (j - 1)), 56).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
-                        .Cells(145 + i + (58 * (j - 1)), 59).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 2, 1)
-                        .Cells(145 + i + (58 * (j - 1)), 62).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(145 + i + (61 * (j - 1)), 53).Value = ""
+                        .Cells(145 + i + (61 * (j - 1)), 56).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(145 + i + (61 * (j - 1)), 59).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 2, 1)
+                        .Cells(145 + i + (61 * (j - 1)), 62).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
                     End If
 
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value)) = 2 Then
-                        .Cells(145 + i + (58 * (j - 1)), 53).Value = ""
-                        .Cells(145 + i + (58 * (j - 1)), 56).Value = ""
-                        .Cells(145 + i + (58 * (j - 1)), 59).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
-                        .Cells(145 + i + (58 * (j - 1)), 62).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(145 + i + (61 * (j - 1)), 53).Value = ""
+                        .Cells(145 + i + (61 * (j - 1)), 56).Value = ""
+                        .Cells(145 + i + (61 * (j - 1)), 59).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
+                        .Cells(145 + i + (61 * (j - 1)), 62).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(3).Value, 1)
                     End If
 
                     .Cells(145 + i, 65).Value = ""
@@ -406,67 +405,67 @@ Partial Module 帳票様式第九複数公費3作成
                     '実日数1
                     If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value) = False Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value)) = 2 Then
-                            .Cells(145 + i + 58 * (j - 1), 89).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
-                            .Cells(145 + i + 58 * (j - 1), 92).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
+                            .Cells(145 + i + 61 * (j - 1), 89).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
+                            .Cells(145 + i + 61 * (j - 1), 92).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value)) = 1 Then
-                            .Cells(145 + i + 58 * (j - 1), 89).Value = ""
-                            .Cells(145 + i + 58 * (j - 1), 92).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
+                            .Cells(145 + i + 61 * (j - 1), 89).Value = ""
+                            .Cells(145 + i + 61 * (j - 1), 92).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(6).Value, 1)
                         End If
                     Else
-                        .Cells(145 + i + 58 * (j - 1), 89).Value = ""
-                        .Cells(145 + i + 58 * (j - 1), 92).Value = ""
+                        .Cells(145 + i + 61 * (j - 1), 89).Value = ""
+                        .Cells(145 + i + 61 * (j - 1), 92).Value = ""
                     End If
 
                     '計画単位数1
                     If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value) = False Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)) = 5 Then
-                            .Cells(145 + i + 58 * (j - 1), 95).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
-                            .Cells(145 + i + 58 * (j - 1), 98).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
-                            .Cells(145 + i + 58 * (j - 1), 101).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 3, 1)
-                            .Cells(145 + i + 58 * (j - 1), 104).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 4, 1)
-                            .Cells(145 + i + 58 * (j - 1), 107).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(145 + i + 61 * (j - 1), 95).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(145 + i + 61 * (j - 1), 98).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
+                            .Cells(145 + i + 61 * (j - 1), 101).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 3, 1)
+                            .Cells(145 + i + 61 * (j - 1), 104).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 4, 1)
+                            .Cells(145 + i + 61 * (j - 1), 107).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)) = 4 Then
-                            .Cells(145 + i + 58 * (j - 1), 95).Value = ""
-                            .Cells(145 + i + 58 * (j - 1), 98).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
-                            .Cells(145 + i + 58 * (j - 1), 101).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
-                            .Cells(145 + i + 58 * (j - 1), 104).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 3, 1)
-                            .Cells(145 + i + 58 * (j - 1), 107).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(145 + i + 61 * (j - 1), 95).Value = ""
+                            .Cells(145 + i + 61 * (j - 1), 98).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(145 + i + 61 * (j - 1), 101).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
+                            .Cells(145 + i + 61 * (j - 1), 104).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 3, 1)
+                            .Cells(145 + i + 61 * (j - 1), 107).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)) = 3 Then
-                            .Cells(145 + i + 58 * (j - 1), 95).Value = ""
-                            .Cells(145 + i + 58 * (j - 1), 98).Value = ""
-                            .Cells(145 + i + 58 * (j - 1), 101).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
-                            .Cells(145 + i + 58 * (j - 1), 104).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
-                            .Cells(145 + i + 58 * (j - 1), 107).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(145 + i + 61 * (j - 1), 95).Value = ""
+                            .Cells(145 + i + 61 * (j - 1), 98).Value = ""
+                            .Cells(145 + i + 61 * (j - 1), 101).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(145 + i + 61 * (j - 1), 104).Value = Mid(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 2, 1)
+                            .Cells(145 + i + 61 * (j - 1), 107).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)) = 2 Then
-                            .Cells(145 + i + 58 * (j - 1), 95).Value = ""
-                            .Cells(145 + i + 58 * (j - 1), 98).Value = ""
-                            .Cells(145 + i + 58 * (j - 1), 101).Value = ""
-                            .Cells(145 + i + 58 * (j - 1), 104).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
-                            .Cells(145 + i + 58 * (j - 1), 107).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(145 + i + 61 * (j - 1), 95).Value = ""
+                            .Cells(145 + i + 61 * (j - 1), 98).Value = ""
+                            .Cells(145 + i + 61 * (j - 1), 101).Value = ""
+                            .Cells(145 + i + 61 * (j - 1), 104).Value = Microsoft.VisualBasic.Left(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
+                            .Cells(145 + i + 61 * (j - 1), 107).Value = Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1)
                         End If
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value)) = 1 Then
-                            .Cells(145 + i + 58 * (j - 1), 95).Value = ""
-                            .Cells(145 + i + 58 * (j - 1), 98).Value = ""
-                            .Cells(145 + i + 58 * (j - 1), 101).Value = ""
-                            .Cells(145 + i + 58 * (j - 1), 104).Value = ""
-                            .Cells(145 + i + 58 * (j - 1), 107).Value =
+                            .Cells(145 + i + 61 * (j - 1), 95).Value = ""
+                            .Cells(145 + i + 61 * (j - 1), 98).Value = ""
+                            .Cells(145 + i + 61 * (j - 1), 101).Value = ""
+                            .Cells(145 + i + 61 * (j - 1), 104).Value = ""
+                            .Cells(145 + i + 61 * (j - 1), 107).Value =
                                 IIf(Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1) = 0, "", Microsoft.VisualBasic.Right(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(7).Value, 1))
                         End If
                     Else
-                        .Cells(145 + i + 58 * (j - 1), 95).Value = ""
-                        .Cells(145 + i + 58 * (j - 1), 98).Value = ""
-                        .Cells(145 + i + 58 * (j - 1), 101).Value = ""
-                        .Cells(145 + i + 58 * (j - 1), 104).Value = ""
-                        .Cells(145 + i + 58 * (j - 1), 107).Value = ""
+                        .Cells(145 + i + 61 * (j - 1), 95).Value = ""
+                        .Cells(145 + i + 61 * (j - 1), 98).Value = ""
+                        .Cells(145 + i + 61 * (j - 1), 101).Value = ""
+                        .Cells(145 + i + 61 * (j - 1), 104).Value = ""
+                        .Cells(145 + i + 61 * (j - 1), 107).Value = ""
                     End If
 
                     '公費給付対象単位数
 
-                    .Cells(145 + i + 58 * (j - 1), 110).Value = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
+                    .Cells(145 + i + 61 * (j - 1), 110).Value = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value), "", 提供サービス_実績フォロー.DataGridView2.Rows(i).Cells(10).Value)
 
                 Next
             Next

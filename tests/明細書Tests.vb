@@ -809,6 +809,20 @@ Public Class 明細書Tests
                 Next
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub 公費三つの介護老人保健施設は明細を各ページの明細行にだけ書く()
+        Run(Sub()
+                ' 様式第九4's second pass went 58 rows down on pages 61 rows long: onto rows 81 and 142,
+                ' above the lines of pages two and three, and row 203, below the last page
+                利用者を登録("明細老三", "介護", "介護老人保健施設", 3)
+                サービスを入力("521111", 8)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("施設サービス介護給付費明細書（様式第九複数公費1）", "明細老三"))
+                Assert.Equal({"保健施設1", "保健施設1", "保健施設1"}, {23, 84, 145}.Select(Function(r) 枠(ws, "F" & r)).ToArray())
+                Assert.Equal({"", "", "", ""}, {81, 142, 203, 206}.Select(Function(r) 枠(ws, "F" & r)).ToArray())
+            End Sub)
+    End Sub
     <Fact>
     Public Sub 認知症対応型共同生活介護の明細書に単位数と請求額が入る()
         Run(Sub()
@@ -1041,6 +1055,23 @@ Public Class 明細書Tests
                 Assert.Equal("3210", 枠(ws, "BC38", "BH38", "BM38", "BR38", "BW38", "CB38"))
                 Assert.Equal("3563", 枠(ws, "BC41", "BH41", "BM41", "BR41", "BW41", "CB41"))
                 Assert.Equal({35631, 32067, 3563, 1}, 請求書の金額())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費のある介護予防短期入所生活介護は利用者負担額の空いた行があっても明細書を作る()
+        Run(Sub()
+                ' 様式第三の二4 tested the amount's text for null, never true, and CDbl("") threw
+                利用者を登録("明細三二公", "予防", "介護予防短期入所生活介護", 1)
+                サービスを入力("241111", 2)
+                明細書を作る()
+                欄を空にする("様式第三", "利用者負担額1")
+                帳票様式第三の二複数公費2作成.様式第三の二4()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第三の二複数公費）", "明細三二公"))
+                ' the lines still written on both copies: 461 × 2
+                For Each r In {26, 88}
+                    Assert.Equal("922", 枠(ws, "BS" & r, "BV" & r, "BY" & r, "CB" & r, "CE" & r, "CH" & r))
+                Next
             End Sub)
     End Sub
 
