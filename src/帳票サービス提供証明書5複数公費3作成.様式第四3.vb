@@ -260,8 +260,10 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
             For i As Integer = 1 To 3
 
                 '摘要
+                ' The 摘要 box beside the treatment items (row 38, column 54), as the 様式第九 writers
+                ' put it beside theirs; row 43, column 116 is 通院医療機関名's.
                 If Not IsDBNull(dt(0)("摘要").ToString) Then _
-                    .Cells(43 + (i - 1) * 64, 116) = dt(0)("摘要").ToString
+                    .Cells(38 + (i - 1) * 64, 54) = dt(0)("摘要").ToString
 
             Next
 

@@ -72,9 +72,8 @@ Partial Module 帳票サービス提供証明書5複数公費3作成
             For i = 0 To 提供サービス_実績フォロー.DataGridView2.RowCount - 1
 
                 ' The first two characters of the first public funder number pick the branch. The
-                ' string is compared with Integer cases, so it is converted to a number: "10"
-                ' matches Case 10, while an empty or non-numeric prefix cannot be converted and
-                ' raises an error.
+                ' Select is on a String, so each Integer case is turned into text ("10") and compared
+                ' as text: "10" matches Case 10, and an empty or non-numeric prefix goes to Case Else.
                 Dim 公費負担者番号 As String = Left(利用者登録.txt公費1負担者番号.Text, 2)
 
                 ' Prefixes 10, 86, 25 and 12 all run the same steps; any other prefix blanks every

@@ -15,7 +15,7 @@ Public Class 証明書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("証明四郎", "証明公費", "証明老健", "証明特養", "証明居宅", "証明訪介", "証明訪看", "証明三公", "証明短生", "証明短病", "証明療養", "証明特公", "証明老公",
-                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二", "証明予三", "証明五二", "証明予老", "証明短公", "証明予短公", "証明七公", "証明七三", "b予老三", "h訪看三", "i短老三", "証明老緊", "j訪看二", "k予リ二", "証明予短三", "証明療二", "k短病三")
+                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二", "証明予三", "証明五二", "証明予老", "証明短公", "証明予短公", "証明七公", "証明七三", "b予老三", "h訪看三", "i短老三", "証明老緊", "j訪看二", "k予リ二", "証明予短三", "証明療二", "k短病三", "p短老摘")
     End Sub
 
     Private Shared Sub 証明書を作る()
@@ -302,6 +302,24 @@ Public Class 証明書Tests
                 ' 要介護3: the label on copies 2 and 3, 64 rows down each, as on copy 1
                 Dim 区分 = "要介護　１　・　２　・　３　・　４　・　５"
                 Assert.Equal({区分, 区分, 区分}, {枠(ws, "U14"), 枠(ws, "U78"), 枠(ws, "U142")})
+            End Sub)
+    End Sub
+    <Fact>
+    Public Sub 公費三つの短期入所療養介護_老健_の証明書は通院医療機関名と摘要を別の枠に書く()
+        Run(Sub()
+                利用者を登録("p短老摘", "介護", "短期入所療養介護(介護老人保健施設)", 3)
+                サービスを入力("221111", 3)
+                Global.VALLATO.My.MyProject.Forms.利用者登録.opt緊急時施設治療有.Checked = True
+                Pump()
+                Dim q = Global.VALLATO.My.MyProject.Forms.緊急時施設診療費
+                q.Controls("txt医療機関名通院").Text = "中央病院"
+                q.Controls("txt摘要").Text = "肺炎で通院"
+                q.btn戻る.PerformClick()
+                Pump()
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書5複数公費1", "p短老摘"))
+                ' 通院医療機関名 at row 43, column 116 and 摘要 at row 38, column 54, on copies 1 and 3
+                Assert.Equal({"中央病院", "肺炎で通院", "中央病院", "肺炎で通院"}, {枠(ws, "DL43"), 枠(ws, "BB38"), 枠(ws, "DL171"), 枠(ws, "BB166")})
             End Sub)
     End Sub
     <Fact>
