@@ -219,7 +219,7 @@ Partial Module 帳票サービス提供証明書5複数公費2作成
             '摘要
             For i = 1 To 2
                 If Not (IsDBNull(Stbl(0).Item("摘要").ToString)) = True Then
-                    .Cells(43 + 64 * (i - 1), 116) = Stbl(0).Item("摘要").ToString
+                    .Cells(38 + 64 * (i - 1), 54) = Stbl(0).Item("摘要").ToString
                 End If
             Next i
 

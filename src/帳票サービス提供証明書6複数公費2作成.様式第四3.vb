@@ -242,9 +242,9 @@ Partial Module 帳票サービス提供証明書6複数公費2作成
             '摘要
             For ZA = 1 To 2
                 If Not IsDBNull(dataTable1(0).Item("摘要").ToString) Then
-                    ' This writes to the same cell as 通院医療機関名, column 116 of row 43. Because it
-                    ' runs later, its value is the one left in the cell.
-                    .Cells(43 + (ZA - 1) * 64, 116) = dataTable1(0).Item("摘要").ToString
+                    ' The 摘要 box beside the treatment items (row 38, column 54); row 43, column 116 is
+                    ' 通院医療機関名's.
+                    .Cells(38 + (ZA - 1) * 64, 54) = dataTable1(0).Item("摘要").ToString
                 End If
             Next
             'サービス内容1から4

@@ -244,7 +244,7 @@ Partial Module 帳票サービス提供証明書6複数公費3作成
                 End If
 
                 If Not IsDBNull(ExTable(0).Item("通院医療機関名").ToString) Then .Cells(13 + 30 + 64 * (q - 1), 116).Value = ExTable(0).Item("通院医療機関名").ToString
-                If Not IsDBNull(ExTable(0).Item("摘要").ToString) Then .Cells(13 + 30 + 64 * (q - 1), 116).Value = ExTable(0).Item("摘要").ToString
+                If Not IsDBNull(ExTable(0).Item("摘要").ToString) Then .Cells(8 + 30 + 64 * (q - 1), 54).Value = ExTable(0).Item("摘要").ToString
             Next q
 
             For r = 1 To 3  'D列サービスコード ',1260-1318

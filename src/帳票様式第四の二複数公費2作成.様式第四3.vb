@@ -196,7 +196,7 @@ Partial Module 帳票様式第四の二複数公費2作成
             Next
             For gyo = 1 To 2 Step 1
                 If IsDBNull(様式第四DT1(0)("摘要").ToString) = False Then
-                    .Cells(43 + (64 * (gyo - 1)), 116) = 様式第四DT1(0)("摘要").ToString
+                    .Cells(38 + (64 * (gyo - 1)), 54) = 様式第四DT1(0)("摘要").ToString
                 End If
             Next
 

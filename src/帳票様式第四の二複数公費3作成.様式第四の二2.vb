@@ -231,7 +231,7 @@ Partial Module 帳票様式第四の二複数公費3作成
                     .Cells(43 + (64 * (p - 1)), 95) = Right(j(0).Item("通院日数").ToString, 1)
                 End If
                 If Not IsDBNull(j(0).Item("通院医療機関名").ToString) Then .Cells(43 + (64 * (p - 1)), 116) = j(0).Item("通院医療機関名").ToString
-                If Not IsDBNull(j(0).Item("摘要").ToString) Then .Cells(43 + (64 * (p - 1)), 116) = j(0).Item("摘要").ToString
+                If Not IsDBNull(j(0).Item("摘要").ToString) Then .Cells(38 + (64 * (p - 1)), 54) = j(0).Item("摘要").ToString
 
                 p = p + 1
             Next

@@ -217,9 +217,9 @@ Partial Module 帳票様式第四複数公費2作成
             '---摘要---
             For gyo3 = 1 To 2
                 If IsDBNull(table(0)("摘要").ToString) = False Then
-                    ' This writes to the same cell as 通院医療機関名 (row 43, column 116), so 摘要 is the
-                    ' value that remains there.
-                    .Cells((43 + (64 * (gyo3 - 1))), 116) = table(0)("摘要").ToString
+                    ' The 摘要 box beside the treatment items (row 38, column 54); row 43, column 116 is
+                    ' 通院医療機関名's.
+                    .Cells((38 + (64 * (gyo3 - 1))), 54) = table(0)("摘要").ToString
                 End If
             Next
 

@@ -230,7 +230,7 @@ Partial Module 帳票様式第四複数公費3作成
             For u = 1 To 3
                 v = Not (IsDBNull(ds(0).Item("摘要").ToString))
                 If v Then
-                    .Cells(43 + (u - 1) * 64, 116) = ds(0).Item("摘要").ToString
+                    .Cells(38 + (u - 1) * 64, 54) = ds(0).Item("摘要").ToString
                 End If
             Next
 
