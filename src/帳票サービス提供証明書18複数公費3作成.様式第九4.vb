@@ -74,27 +74,29 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
         Adapter_様式第九.Fill(Datatable_様式第九)
 
 
-        ' Grid row r, written in pass p of a block, lands on sheet row base + r + 58 * (p - 1).
-        ' The base is 23, 84 and 145 for the three blocks, so r = 2, p = 2 in the first block
-        ' gives row 83. Digits sit in columns 3 apart, so a field of n digits spans 3 * n columns.
+        ' Grid row r, written in pass p of a block, lands on sheet row base + r + 61 * (p - 1),
+        ' one page lower. The base is 23, 84 and 145 for the three blocks, so r = 2, p = 2 in the
+        ' first block gives row 86. Digits sit in columns 3 apart, so a field of n digits spans
+        ' 3 * n columns.
         With obook
 
             ' An empty grid writes nothing here and leaves the template's cells as they are.
             For 行 = 0 To 提供サービス_実績フォロー.DataGridView2.RowCount - 1
 
-                ' Each grid row is written twice, 58 rows apart. For r = 0 that is rows 23 and 81.
+                ' Each grid row is written twice: on page one, then on page two, which the next loop
+                ' writes again. For r = 0 that is rows 23 and 84.
                 For 行数2 = 1 To 2
                     'データグリッド=>エクセル
-                    .Cells(23 + 行 + 58 * (行数2 - 1), 6) = 提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(1).Value
+                    .Cells(23 + 行 + 61 * (行数2 - 1), 6) = 提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(1).Value
                     ' Grid cell 2 is split into six single characters for columns 35 to 50. Left
                     ' and Right take the first and last character, so the layout assumes exactly
                     ' six characters.
-                    .Cells(23 + 行 + 58 * (行数2 - 1), 35) = Strings.Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(2).Value, 1)
-                    .Cells(23 + 行 + 58 * (行数2 - 1), 38) = Strings.Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(2).Value, 2, 1)
-                    .Cells(23 + 行 + 58 * (行数2 - 1), 41) = Strings.Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(2).Value, 3, 1)
-                    .Cells(23 + 行 + 58 * (行数2 - 1), 44) = Strings.Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(2).Value, 4, 1)
-                    .Cells(23 + 行 + 58 * (行数2 - 1), 47) = Strings.Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(2).Value, 5, 1)
-                    .Cells(23 + 行 + 58 * (行数2 - 1), 50) = Strings.Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(2).Value, 1)
+                    .Cells(23 + 行 + 61 * (行数2 - 1), 35) = Strings.Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(2).Value, 1)
+                    .Cells(23 + 行 + 61 * (行数2 - 1), 38) = Strings.Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(2).Value, 2, 1)
+                    .Cells(23 + 行 + 61 * (行数2 - 1), 41) = Strings.Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(2).Value, 3, 1)
+                    .Cells(23 + 行 + 61 * (行数2 - 1), 44) = Strings.Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(2).Value, 4, 1)
+                    .Cells(23 + 行 + 61 * (行数2 - 1), 47) = Strings.Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(2).Value, 5, 1)
+                    .Cells(23 + 行 + 61 * (行数2 - 1), 50) = Strings.Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(2).Value, 1)
 
 
                     ' Grid cell 3 fills columns 53 to 62, right-aligned. Four characters fill all
@@ -103,46 +105,46 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
                     ' the storage size in bytes (4 for Integer). A length outside 2 to 4 writes
                     ' nothing and keeps what the sheet held.
                     If Len(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(3).Value) = 4 Then
-                        .Cells(23 + 行 + 58 * (行数2 - 1), 53) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(3).Value, 1)
-                        .Cells(23 + 行 + 58 * (行数2 - 1), 56) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(3).Value, 2, 1)
-                        .Cells(23 + 行 + 58 * (行数2 - 1), 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(3).Value, 3, 1)
-                        .Cells(23 + 行 + 58 * (行数2 - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(3).Value, 1)
+                        .Cells(23 + 行 + 61 * (行数2 - 1), 53) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(3).Value, 1)
+                        .Cells(23 + 行 + 61 * (行数2 - 1), 56) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(3).Value, 2, 1)
+                        .Cells(23 + 行 + 61 * (行数2 - 1), 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(3).Value, 3, 1)
+                        .Cells(23 + 行 + 61 * (行数2 - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(3).Value, 1)
                     End If
 
 
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(3).Value)) = 3 Then
-                        .Cells(23 + 行 + 58 * (行数2 - 1), 53) = ""
-                        .Cells(23 + 行 + 58 * (行数2 - 1), 56) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(3).Value, 1)
-                        .Cells(23 + 行 + 58 * (行数2 - 1), 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(3).Value, 2, 1)
-                        .Cells(23 + 行 + 58 * (行数2 - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(3).Value, 1)
+                        .Cells(23 + 行 + 61 * (行数2 - 1), 53) = ""
+                        .Cells(23 + 行 + 61 * (行数2 - 1), 56) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(3).Value, 1)
+                        .Cells(23 + 行 + 61 * (行数2 - 1), 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(3).Value, 2, 1)
+                        .Cells(23 + 行 + 61 * (行数2 - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(3).Value, 1)
                     End If
 
 
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(3).Value)) = 2 Then
-                        .Cells(23 + 行 + 58 * (行数2 - 1), 53) = ""
-                        .Cells(23 + 行 + 58 * (行数2 - 1), 56) = ""
-                        .Cells(23 + 行 + 58 * (行数2 - 1), 59) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(3).Value, 1)
-                        .Cells(23 + 行 + 58 * (行数2 - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(3).Value, 1)
+                        .Cells(23 + 行 + 61 * (行数2 - 1), 53) = ""
+                        .Cells(23 + 行 + 61 * (行数2 - 1), 56) = ""
+                        .Cells(23 + 行 + 61 * (行数2 - 1), 59) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(3).Value, 1)
+                        .Cells(23 + 行 + 61 * (行数2 - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(3).Value, 1)
                     End If
 
 
-                    ' Grid cell 4 goes to columns 65 and 68 with the 58-row offset, so each pass
+                    ' Grid cell 4 goes to columns 65 and 68 with the 61-row offset, so each pass
                     ' writes its own row. DBNull blanks both, and a one-character value leaves
                     ' column 65 untouched.
                     If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(4).Value) = False Then
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(4).Value)) = 2 Then
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(4).Value, 1)
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(4).Value, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 65) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(4).Value, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(4).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(4).Value)) = 1 Then
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(4).Value, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 68) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(4).Value, 1)
                         End If
 
                     Else
-                        .Cells(23 + 行 + 58 * (行数2 - 1), 65) = ""
-                        .Cells(23 + 行 + 58 * (行数2 - 1), 68) = ""
+                        .Cells(23 + 行 + 61 * (行数2 - 1), 65) = ""
+                        .Cells(23 + 行 + 61 * (行数2 - 1), 68) = ""
                     End If
 
                     ' Grid cell 5 also takes the offset. DBNull clears all six columns, and
@@ -155,83 +157,83 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
                             ' and 0. IIf evaluates both branches, and comparing the
                             ' one-character string with 0 goes through VB's numeric conversion, so
                             ' a non-digit there raises an exception.
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1))
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 2, 1)
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 3, 1)
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 4, 1)
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 5, 1)
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 71) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1))
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 74) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 2, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 3, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 4, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 5, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
                         End If
 
 
                         ' Five characters leave column 71 blank and fill 74 to 86, and no digit is
                         ' blanked for being 0.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value)) = 5 Then
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 71) = ""
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 2, 1)
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 3, 1)
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 4, 1)
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 71) = ""
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 74) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 77) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 2, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 3, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 4, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
                         End If
 
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value)) = 4 Then
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 71) = ""
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 74) = ""
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 2, 1)
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 3, 1)
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 71) = ""
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 74) = ""
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 77) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 80) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 2, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 3, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
                         End If
 
 
                         ' Three characters fill columns 80 to 86, with the first blanked
                         ' when 0. "205" gives 2, 0, 5, and "250" gives 2, 5, 0.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value)) = 3 Then
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 71) = ""
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 74) = ""
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 77) = ""
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1))
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 2, 1)
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 71) = ""
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 74) = ""
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 77) = ""
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 80) = IIf(Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1) = 0, "", Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1))
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 83) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 2, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
                         End If
 
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value)) = 2 Then
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 71) = ""
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 74) = ""
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 77) = ""
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 80) = ""
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 71) = ""
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 74) = ""
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 77) = ""
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 80) = ""
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 83) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 86) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(5).Value, 1)
                         End If
                     Else
-                        .Cells(23 + 行 + 58 * (行数2 - 1), 71) = ""
-                        .Cells(23 + 行 + 58 * (行数2 - 1), 74) = ""
-                        .Cells(23 + 行 + 58 * (行数2 - 1), 77) = ""
-                        .Cells(23 + 行 + 58 * (行数2 - 1), 80) = ""
-                        .Cells(23 + 行 + 58 * (行数2 - 1), 83) = ""
-                        .Cells(23 + 行 + 58 * (行数2 - 1), 86) = ""
+                        .Cells(23 + 行 + 61 * (行数2 - 1), 71) = ""
+                        .Cells(23 + 行 + 61 * (行数2 - 1), 74) = ""
+                        .Cells(23 + 行 + 61 * (行数2 - 1), 77) = ""
+                        .Cells(23 + 行 + 61 * (行数2 - 1), 80) = ""
+                        .Cells(23 + 行 + 61 * (行数2 - 1), 83) = ""
+                        .Cells(23 + 行 + 61 * (行数2 - 1), 86) = ""
                     End If
 
                     ' Grid cell 6 fills columns 89 and 92, right-aligned, and a one-character
                     ' value blanks column 89.
                     If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(6).Value) = False Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(6).Value)) = 2 Then
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 89) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(6).Value, 1)
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(6).Value, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 89) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(6).Value, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(6).Value, 1)
                         End If
 
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(6).Value)) = 1 Then
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 89) = ""
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(6).Value, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 89) = ""
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(6).Value, 1)
                         End If
 
                     Else
-                        .Cells(23 + 行 + 58 * (行数2 - 1), 89) = ""
-                        .Cells(23 + 行 + 58 * (行数2 - 1), 92) = ""
+                        .Cells(23 + 行 + 61 * (行数2 - 1), 89) = ""
+                        .Cells(23 + 行 + 61 * (行数2 - 1), 92) = ""
                     End If
 
                     ' Grid cell 7 fills columns 95 to 107, right-aligned, with one blank per
@@ -239,111 +241,110 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
                     If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value) = False Then
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value)) = 5 Then
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 95) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 1)
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 98) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 2, 1)
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 101) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 3, 1)
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 4, 1)
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 95) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 98) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 2, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 101) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 3, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 4, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 1)
                         End If
 
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value)) = 4 Then
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 95) = ""
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 98) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 1)
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 101) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 2, 1)
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 3, 1)
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 95) = ""
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 98) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 101) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 2, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 3, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 1)
                         End If
 
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value)) = 3 Then
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 95) = ""
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 98) = ""
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 101) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 1)
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 2, 1)
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 95) = ""
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 98) = ""
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 101) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 2, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 1)
                         End If
 
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value)) = 2 Then
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 95) = ""
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 98) = ""
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 101) = ""
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 104) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 1)
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 95) = ""
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 98) = ""
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 101) = ""
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 104) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 1)
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 1)
                         End If
 
 
                         ' A lone 0 is shown as all blanks, while longer values keep their 0
                         ' digits.
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value)) = 1 Then
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 95) = ""
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 98) = ""
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 101) = ""
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 104) = ""
-                            .Cells(23 + 行 + 58 * (行数2 - 1), 107) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 1))
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 95) = ""
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 98) = ""
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 101) = ""
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 104) = ""
+                            .Cells(23 + 行 + 61 * (行数2 - 1), 107) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(7).Value, 1))
                         End If
 
                     Else
-                        .Cells(23 + 行 + 58 * (行数2 - 1), 95) = ""
-                        .Cells(23 + 行 + 58 * (行数2 - 1), 98) = ""
-                        .Cells(23 + 行 + 58 * (行数2 - 1), 101) = ""
-                        .Cells(23 + 行 + 58 * (行数2 - 1), 104) = ""
-                        .Cells(23 + 行 + 58 * (行数2 - 1), 107) = ""
+                        .Cells(23 + 行 + 61 * (行数2 - 1), 95) = ""
+                        .Cells(23 + 行 + 61 * (行数2 - 1), 98) = ""
+                        .Cells(23 + 行 + 61 * (行数2 - 1), 101) = ""
+                        .Cells(23 + 行 + 61 * (行数2 - 1), 104) = ""
+                        .Cells(23 + 行 + 61 * (行数2 - 1), 107) = ""
                     End If
 
                     ' Grid cell 10 is copied whole into column 110, and DBNull becomes an empty
                     ' cell.
-                    .Cells(23 + 行 + 58 * (行数2 - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(10).Value)
+                    .Cells(23 + 行 + 61 * (行数2 - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(行).Cells(10).Value)
 
                 Next
             Next
 
 
-            ' The second block uses the same layout from base row 84 (rows 84 and 142 for r = 0),
-            ' except that grid cells 4 and 5 are not carried over. Once the grid has four or more
-            ' rows, the first block's second pass (81 + r) and this block's first pass (84 + r)
-            ' share sheet rows. The block written later sets the final value, so reordering the
-            ' blocks changes the output.
+            ' The second block uses the same layout from base row 84 (rows 84 and 145 for r = 0),
+            ' except that grid cells 4 and 5 are not carried over. The first block's second pass
+            ' and this block's first pass share sheet rows (84 + r). The block written later sets
+            ' the final value, so reordering the blocks changes the output.
             For 行数2_i = 0 To 提供サービス_実績フォロー.DataGridView2.RowCount - 1
 
                 For 行数2_ii = 1 To 2
                     'データグリッド=>エクセル
-                    .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 6) = 提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(1).Value
-                    .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 35) = Strings.Left(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(2).Value, 1)
-                    .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 38) = Strings.Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(2).Value, 2, 1)
-                    .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 41) = Strings.Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(2).Value, 3, 1)
-                    .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 44) = Strings.Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(2).Value, 4, 1)
-                    .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 47) = Strings.Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(2).Value, 5, 1)
-                    .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 50) = Strings.Right(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(2).Value, 1)
+                    .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 6) = 提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(1).Value
+                    .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 35) = Strings.Left(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(2).Value, 1)
+                    .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 38) = Strings.Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(2).Value, 2, 1)
+                    .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 41) = Strings.Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(2).Value, 3, 1)
+                    .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 44) = Strings.Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(2).Value, 4, 1)
+                    .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 47) = Strings.Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(2).Value, 5, 1)
+                    .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 50) = Strings.Right(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(2).Value, 1)
 
 
                     If Len(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(3).Value) = 4 Then
-                        .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 53) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(3).Value, 1)
-                        .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 56) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(3).Value, 2, 1)
-                        .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(3).Value, 3, 1)
-                        .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(3).Value, 1)
+                        .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 53) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(3).Value, 1)
+                        .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 56) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(3).Value, 2, 1)
+                        .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(3).Value, 3, 1)
+                        .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(3).Value, 1)
                     End If
 
 
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(3).Value)) = 3 Then
-                        .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 53) = ""
-                        .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 56) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(3).Value, 1)
-                        .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(3).Value, 2, 1)
-                        .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(3).Value, 1)
+                        .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 53) = ""
+                        .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 56) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(3).Value, 1)
+                        .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(3).Value, 2, 1)
+                        .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(3).Value, 1)
                     End If
 
 
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(3).Value)) = 2 Then
-                        .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 53) = ""
-                        .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 56) = ""
-                        .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 59) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(3).Value, 1)
-                        .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(3).Value, 1)
+                        .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 53) = ""
+                        .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 56) = ""
+                        .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 59) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(3).Value, 1)
+                        .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(3).Value, 1)
                     End If
 
 
-                    ' Columns 65 to 86 are cleared on row 84 + r only, with no 58-row offset, so
-                    ' rows 142 + r keep whatever the template has in these columns.
+                    ' Columns 65 to 86 are cleared on row 84 + r only, with no 61-row offset; the
+                    ' third block clears them on rows 145 + r.
                     .Cells(84 + 行数2_i, 65) = ""
                     .Cells(84 + 行数2_i, 68) = ""
                     .Cells(84 + 行数2_i, 71) = ""
@@ -355,111 +356,111 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
 
                     If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(6).Value) = False Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(6).Value)) = 2 Then
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 89) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(6).Value, 1)
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(6).Value, 1)
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 89) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(6).Value, 1)
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(6).Value, 1)
                         End If
 
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(6).Value)) = 1 Then
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 89) = ""
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(6).Value, 1)
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 89) = ""
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(6).Value, 1)
                         End If
 
 
                     Else
-                        .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 89) = ""
-                        .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 92) = ""
+                        .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 89) = ""
+                        .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 92) = ""
                     End If
 
                     If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value) = False Then
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value)) = 5 Then
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 95) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 1)
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 98) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 2, 1)
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 101) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 3, 1)
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 4, 1)
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 1)
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 95) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 1)
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 98) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 2, 1)
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 101) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 3, 1)
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 4, 1)
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value)) = 4 Then
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 95) = ""
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 98) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 1)
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 101) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 2, 1)
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 3, 1)
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 1)
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 95) = ""
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 98) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 1)
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 101) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 2, 1)
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 3, 1)
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value)) = 3 Then
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 95) = ""
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 98) = ""
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 101) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 1)
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 2, 1)
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 1)
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 95) = ""
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 98) = ""
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 101) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 1)
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 2, 1)
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value)) = 2 Then
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 95) = ""
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 98) = ""
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 101) = ""
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 104) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 1)
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 1)
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 95) = ""
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 98) = ""
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 101) = ""
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 104) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 1)
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value)) = 1 Then
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 95) = ""
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 98) = ""
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 101) = ""
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 104) = ""
-                            .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 107) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 1))
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 95) = ""
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 98) = ""
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 101) = ""
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 104) = ""
+                            .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 107) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(7).Value, 1))
                         End If
                     Else
-                        .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 95) = ""
-                        .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 98) = ""
-                        .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 101) = ""
-                        .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 104) = ""
-                        .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 107) = ""
+                        .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 95) = ""
+                        .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 98) = ""
+                        .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 101) = ""
+                        .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 104) = ""
+                        .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 107) = ""
                     End If
 
-                    .Cells(84 + 行数2_i + 58 * (行数2_ii - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(10).Value)
+                    .Cells(84 + 行数2_i + 61 * (行数2_ii - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(行数2_i).Cells(10).Value)
                 Next
             Next
 
-            ' The third block uses base row 145 (rows 145 and 203 for r = 0), with the same layout
-            ' as the second block.
+            ' The third block uses base row 145 (row 145 for r = 0), with the same layout as the
+            ' second block. No page follows it, so it makes one pass only.
             For 行数3 = 0 To 提供サービス_実績フォロー.DataGridView2.RowCount - 1
 
-                For 行数3_ii = 1 To 2
+                For 行数3_ii = 1 To 1
 
-                    .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 6) = 提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(1).Value
-                    .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 35) = Strings.Left(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(2).Value, 1)
-                    .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 38) = Strings.Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(2).Value, 2, 1)
-                    .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 41) = Strings.Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(2).Value, 3, 1)
-                    .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 44) = Strings.Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(2).Value, 4, 1)
-                    .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 47) = Strings.Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(2).Value, 5, 1)
-                    .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 50) = Strings.Right(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(2).Value, 1)
+                    .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 6) = 提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(1).Value
+                    .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 35) = Strings.Left(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(2).Value, 1)
+                    .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 38) = Strings.Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(2).Value, 2, 1)
+                    .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 41) = Strings.Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(2).Value, 3, 1)
+                    .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 44) = Strings.Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(2).Value, 4, 1)
+                    .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 47) = Strings.Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(2).Value, 5, 1)
+                    .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 50) = Strings.Right(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(2).Value, 1)
 
 
                     If Len(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(3).Value) = 4 Then
-                        .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 53) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(3).Value, 1)
-                        .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 56) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(3).Value, 2, 1)
-                        .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(3).Value, 3, 1)
-                        .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(3).Value, 1)
+                        .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 53) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(3).Value, 1)
+                        .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 56) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(3).Value, 2, 1)
+                        .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(3).Value, 3, 1)
+                        .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(3).Value, 1)
                     End If
 
 
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(3).Value)) = 3 Then
-                        .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 53) = ""
-                        .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 56) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(3).Value, 1)
-                        .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(3).Value, 2, 1)
-                        .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(3).Value, 1)
+                        .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 53) = ""
+                        .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 56) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(3).Value, 1)
+                        .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 59) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(3).Value, 2, 1)
+                        .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(3).Value, 1)
                     End If
 
 
                     If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(3).Value)) = 2 Then
-                        .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 53) = ""
-                        .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 56) = ""
-                        .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 59) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(3).Value, 1)
-                        .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(3).Value, 1)
+                        .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 53) = ""
+                        .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 56) = ""
+                        .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 59) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(3).Value, 1)
+                        .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 62) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(3).Value, 1)
                     End If
 
                     ' As in the second block, fields 4 and 5 are cleared on row 145 + r only.
@@ -474,72 +475,72 @@ Partial Module 帳票サービス提供証明書18複数公費3作成
 
                     If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(6).Value) = False Then
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(6).Value)) = 2 Then
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 89) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(6).Value, 1)
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(6).Value, 1)
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 89) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(6).Value, 1)
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(6).Value, 1)
                         End If
 
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(6).Value)) = 1 Then
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 89) = ""
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(6).Value, 1)
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 89) = ""
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 92) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(6).Value, 1)
                         End If
 
 
                     Else
-                        .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 89) = ""
-                        .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 92) = ""
+                        .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 89) = ""
+                        .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 92) = ""
                     End If
 
                     If IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value) = False Then
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value)) = 5 Then
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 95) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 1)
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 98) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 2, 1)
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 101) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 3, 1)
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 4, 1)
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 1)
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 95) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 1)
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 98) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 2, 1)
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 101) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 3, 1)
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 4, 1)
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value)) = 4 Then
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 95) = ""
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 98) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 1)
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 101) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 2, 1)
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 3, 1)
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 1)
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 95) = ""
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 98) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 1)
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 101) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 2, 1)
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 3, 1)
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value)) = 3 Then
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 95) = ""
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 98) = ""
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 101) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 1)
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 2, 1)
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 1)
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 95) = ""
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 98) = ""
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 101) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 1)
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 104) = Mid(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 2, 1)
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value)) = 2 Then
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 95) = ""
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 98) = ""
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 101) = ""
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 104) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 1)
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 1)
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 95) = ""
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 98) = ""
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 101) = ""
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 104) = Left(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 1)
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 107) = Right(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 1)
                         End If
 
                         If Len(CStr(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value)) = 1 Then
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 95) = ""
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 98) = ""
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 101) = ""
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 104) = ""
-                            .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 107) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 1))
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 95) = ""
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 98) = ""
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 101) = ""
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 104) = ""
+                            .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 107) = IIf(Right(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 1) = 0, "", Right(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(7).Value, 1))
                         End If
                     Else
-                        .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 95) = ""
-                        .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 98) = ""
-                        .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 101) = ""
-                        .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 104) = ""
-                        .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 107) = ""
+                        .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 95) = ""
+                        .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 98) = ""
+                        .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 101) = ""
+                        .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 104) = ""
+                        .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 107) = ""
                     End If
 
-                    .Cells(145 + 行数3 + 58 * (行数3_ii - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(10).Value)
+                    .Cells(145 + 行数3 + 61 * (行数3_ii - 1), 110) = IIf(IsDBNull(提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(10).Value) = True, "", 提供サービス_実績フォロー.DataGridView2.Rows(行数3).Cells(10).Value)
                 Next
             Next
 

@@ -15,7 +15,7 @@ Public Class 証明書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("証明四郎", "証明公費", "証明老健", "証明特養", "証明居宅", "証明訪介", "証明訪看", "証明三公", "証明短生", "証明短病", "証明療養", "証明特公", "証明老公",
-                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二", "証明予三", "証明五二", "証明予老", "証明短公", "証明予短公", "証明七公", "証明七三", "b予老三", "h訪看三", "i短老三", "証明老緊", "j訪看二", "k予リ二", "証明予短三", "証明療二", "k短病三", "h3予GH", "h3療養", "h3療二", "h4短生三", "証明短軽")
+                 "証明予リ", "証明予GH", "証明老二", "証明特二", "証明総合", "証明短二", "証明予三", "証明五二", "証明予老", "証明短公", "証明予短公", "証明七公", "証明七三", "b予老三", "h訪看三", "i短老三", "証明老緊", "j訪看二", "k予リ二", "証明予短三", "証明療二", "k短病三", "h3予GH", "h3療養", "h3療二", "h4短生三", "証明短軽", "証明老三")
     End Sub
 
     Private Shared Sub 証明書を作る()
@@ -433,6 +433,20 @@ Public Class 証明書Tests
                 ' the line's units on both copies, and their 小計 on row 27
                 Assert.Equal({"4865", "4865", "4865"}, {枠(ws, "BY23", "CB23", "CE23", "CH23"), 枠(ws, "BY84", "CB84", "CE84", "CH84"), 枠(ws, "BS27", "BV27", "BY27", "CB27", "CE27", "CH27")})
                 Assert.Equal("47725", 枠(ws, "AD51", "AI51", "AN51", "AS51", "AX51"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費三つの介護老人保健施設の証明書は明細を各ページの明細行にだけ書く()
+        Run(Sub()
+                ' 様式第九4's second pass went 58 rows down on pages 61 rows long: onto rows 81 and 142,
+                ' above the lines of pages two and three, and row 203, below the last page
+                利用者を登録("証明老三", "介護", "介護老人保健施設", 3)
+                サービスを入力("521111", 8)
+                証明書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第九複数公費1）", "証明老三"))
+                Assert.Equal({"保健施設1", "保健施設1", "保健施設1"}, {23, 84, 145}.Select(Function(r) 枠(ws, "F" & r)).ToArray())
+                Assert.Equal({"", "", "", ""}, {81, 142, 203, 206}.Select(Function(r) 枠(ws, "F" & r)).ToArray())
             End Sub)
     End Sub
 
