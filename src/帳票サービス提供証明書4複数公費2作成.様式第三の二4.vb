@@ -65,7 +65,7 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
             For I = 1 To 2
                 ' Only the first returned row is used. At least one row must match the month and
                 ' reference number, because Rows(0) is read with no count check.
-                If IsDBNull(dtbPasori.Rows(0)("利用者負担額1").ToString) = False Then
+                If IsDBNull(dtbPasori.Rows(0)("利用者負担額1")) = False Then
                     ' Digits are right-aligned into five boxes three columns apart (130 to 142),
                     ' with the units digit always in 142. For "1234": 130 is blank, 133 "1", 136
                     ' "2", 139 "3", 142 "4". A value of 0 leaves all five boxes blank, and a value
@@ -81,7 +81,7 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
                     .Cells(45 + (I - 1) * 62, 142) = IIf(dtbPasori.Rows(0)("利用者負担額1").ToString = 0, "", Microsoft.VisualBasic.Right(dtbPasori.Rows(0)("利用者負担額1").ToString, 1))
                 End If
 
-                If IsDBNull(dtbPasori.Rows(0)("利用者負担額2").ToString) = False Then
+                If IsDBNull(dtbPasori.Rows(0)("利用者負担額2")) = False Then
                     .Cells(46 + (I - 1) * 62, 130) = IIf(Len(dtbPasori.Rows(0)("利用者負担額2").ToString) = 5, Left(dtbPasori.Rows(0)("利用者負担額2").ToString, 1), "")
                     .Cells(46 + (I - 1) * 62, 133) = IIf(Len(dtbPasori.Rows(0)("利用者負担額2").ToString) = 5, Mid(dtbPasori.Rows(0)("利用者負担額2").ToString, 2, 1), IIf(Len(dtbPasori.Rows(0)("利用者負担額2").ToString) = 4, Left(dtbPasori.Rows(0)("利用者負担額2").ToString, 1), ""))
                     .Cells(46 + (I - 1) * 62, 136) = IIf(Len(dtbPasori.Rows(0)("利用者負担額2").ToString) = 5, Mid(dtbPasori.Rows(0)("利用者負担額2").ToString, 3, 1), IIf(Len(dtbPasori.Rows(0)("利用者負担額2").ToString) = 4, Mid(dtbPasori.Rows(0)("利用者負担額2").ToString, 2, 1), IIf(Len(dtbPasori.Rows(0)("利用者負担額2").ToString) = 3, Left(dtbPasori.Rows(0)("利用者負担額2").ToString, 1), "")))
@@ -89,7 +89,7 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
                     .Cells(46 + (I - 1) * 62, 142) = IIf(dtbPasori.Rows(0)("利用者負担額2").ToString = 0, "", Microsoft.VisualBasic.Right(dtbPasori.Rows(0)("利用者負担額2").ToString, 1))
                 End If
 
-                If IsDBNull(dtbPasori.Rows(0)("利用者負担額3").ToString) = False Then
+                If IsDBNull(dtbPasori.Rows(0)("利用者負担額3")) = False Then
                     .Cells(47 + (I - 1) * 62, 130) = IIf(Len(dtbPasori.Rows(0)("利用者負担額3").ToString) = 5, Left(dtbPasori.Rows(0)("利用者負担額3").ToString, 1), "")
                     .Cells(47 + (I - 1) * 62, 133) = IIf(Len(dtbPasori.Rows(0)("利用者負担額3").ToString) = 5, Mid(dtbPasori.Rows(0)("利用者負担額3").ToString, 2, 1), IIf(Len(dtbPasori.Rows(0)("利用者負担額3").ToString) = 4, Left(dtbPasori.Rows(0)("利用者負担額3").ToString, 1), ""))
                     .Cells(47 + (I - 1) * 62, 136) = IIf(Len(dtbPasori.Rows(0)("利用者負担額3").ToString) = 5, Mid(dtbPasori.Rows(0)("利用者負担額3").ToString, 3, 1), IIf(Len(dtbPasori.Rows(0)("利用者負担額3").ToString) = 4, Mid(dtbPasori.Rows(0)("利用者負担額3").ToString, 2, 1), IIf(Len(dtbPasori.Rows(0)("利用者負担額3").ToString) = 3, Left(dtbPasori.Rows(0)("利用者負担額3").ToString, 1), "")))
@@ -98,7 +98,7 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
                 End If
 
 
-                If IsDBNull(dtbPasori.Rows(0)("利用者負担額4").ToString) = False Then
+                If IsDBNull(dtbPasori.Rows(0)("利用者負担額4")) = False Then
                     .Cells(48 + (I - 1) * 62, 130) = IIf(Len(dtbPasori.Rows(0)("利用者負担額4").ToString) = 5, Left(dtbPasori.Rows(0)("利用者負担額4").ToString, 1), "")
                     .Cells(48 + (I - 1) * 62, 133) = IIf(Len(dtbPasori.Rows(0)("利用者負担額4").ToString) = 5, Mid(dtbPasori.Rows(0)("利用者負担額4").ToString, 2, 1), IIf(Len(dtbPasori.Rows(0)("利用者負担額4").ToString) = 4, Left(dtbPasori.Rows(0)("利用者負担額4").ToString, 1), ""))
                     .Cells(48 + (I - 1) * 62, 136) = IIf(Len(dtbPasori.Rows(0)("利用者負担額4").ToString) = 5, Mid(dtbPasori.Rows(0)("利用者負担額4").ToString, 3, 1), IIf(Len(dtbPasori.Rows(0)("利用者負担額4").ToString) = 4, Mid(dtbPasori.Rows(0)("利用者負担額4").ToString, 2, 1), IIf(Len(dtbPasori.Rows(0)("利用者負担額4").ToString) = 3, Left(dtbPasori.Rows(0)("利用者負担額4").ToString, 1), "")))
@@ -109,7 +109,7 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
 
             '61行目設定
             For I = 1 To 2
-                If IsDBNull(dtbPasori.Rows(0)("費用額合計").ToString) = False Then
+                If IsDBNull(dtbPasori.Rows(0)("費用額合計")) = False Then
                     ' Six-box field in columns 73 to 88. A six-digit total such as "123456" fills
                     ' every box, while "98765" leaves 73 blank.
                     .Cells(49 + (I - 1) * 62, 73) = IIf(Len(dtbPasori.Rows(0)("費用額合計").ToString) = 6, Left(dtbPasori.Rows(0)("費用額合計").ToString, 1), "")
@@ -121,7 +121,7 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
                 End If
                 ' A total whose text starts with "0" blanks all six boxes, overriding what the
                 ' block above wrote. For a plain number this happens only when the total is 0.
-                If Left(dtbPasori.Rows(0)("費用額合計").ToString, 1) = 0 Then
+                If Left(dtbPasori.Rows(0)("費用額合計").ToString, 1) = "0" Then
                     .Cells(49 + (I - 1) * 62, 73) = ""
                     .Cells(49 + (I - 1) * 62, 76) = ""
                     .Cells(49 + (I - 1) * 62, 79) = ""
@@ -134,7 +134,7 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
 
             '62行目設定1
             For I = 1 To 2
-                If IsDBNull(dtbPasori.Rows(0)("利用者負担額合計").ToString) = False Then
+                If IsDBNull(dtbPasori.Rows(0)("利用者負担額合計")) = False Then
                     ' Shares row 49 with 費用額合計 but uses the five-box columns 130 to 142, like the
                     ' four 利用者負担額 rows 45 to 48.
                     .Cells(49 + (I - 1) * 62, 130) = IIf(Len(dtbPasori.Rows(0)("利用者負担額合計").ToString) = 5, Left(dtbPasori.Rows(0)("利用者負担額合計").ToString, 1), "")
@@ -148,7 +148,7 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
 
             '63行目設定1
             For I = 1 To 2
-                If IsDBNull(dtbPasori.Rows(0)("保険分請求額").ToString) = False Then
+                If IsDBNull(dtbPasori.Rows(0)("保険分請求額")) = False Then
                     ' Same six-box layout at row 50, columns 91 to 106, followed by the same
                     ' leading-zero check.
                     .Cells(50 + (I - 1) * 62, 91) = IIf(Len(dtbPasori.Rows(0)("保険分請求額").ToString) = 6, Left(dtbPasori.Rows(0)("保険分請求額").ToString, 1), "")
@@ -158,7 +158,7 @@ Partial Module 帳票サービス提供証明書4複数公費2作成
                     .Cells(50 + (I - 1) * 62, 103) = IIf(Len(dtbPasori.Rows(0)("保険分請求額").ToString) = 6, Mid(dtbPasori.Rows(0)("保険分請求額").ToString, 5, 1), IIf(Len(dtbPasori.Rows(0)("保険分請求額").ToString) = 5, Mid(dtbPasori.Rows(0)("保険分請求額").ToString, 4, 1), IIf(Len(dtbPasori.Rows(0)("保険分請求額").ToString) = 4, Mid(dtbPasori.Rows(0)("保険分請求額").ToString, 3, 1), IIf(Len(dtbPasori.Rows(0)("保険分請求額").ToString) = 3, Mid(dtbPasori.Rows(0)("保険分請求額").ToString, 2, 1), IIf(Len(dtbPasori.Rows(0)("保険分請求額").ToString) = 2, Left(dtbPasori.Rows(0)("保険分請求額").ToString, 1), "")))))
                     .Cells(50 + (I - 1) * 62, 106) = IIf(dtbPasori.Rows(0)("保険分請求額").ToString = 0, "", Microsoft.VisualBasic.Right(dtbPasori.Rows(0)("保険分請求額").ToString, 1))
                 End If
-                If Left(dtbPasori.Rows(0)("保険分請求額").ToString, 1) = 0 Then
+                If Left(dtbPasori.Rows(0)("保険分請求額").ToString, 1) = "0" Then
                     .Cells(50 + (I - 1) * 62, 91) = ""
                     .Cells(50 + (I - 1) * 62, 94) = ""
                     .Cells(50 + (I - 1) * 62, 97) = ""

@@ -85,7 +85,7 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
 
             ' Each pass writes the same record to one of the three pages. Page n sits 62*(n-1)
             ' rows below page 1, so rows 45 to 48 become 107 to 110 and then 169 to 172.
-            If IsDBNull(ds.Rows(0)("利用者負担額1").ToString()) = False Then
+            If IsDBNull(ds.Rows(0)("利用者負担額1")) = False Then
 
                 ' Amounts print right-aligned, one digit per cell, in columns 130, 133, 136, 139
                 ' and 142, so five places at most. Example: "1234" has length 4, so 130 gets "",
@@ -103,15 +103,14 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
                 sheet.Cells(45 + (62 * (intFor_利用者負担額1 - 1)), 139) = IIf(Len(ds.Rows(0)("利用者負担額1").ToString) = 5, Mid(ds.Rows(0)("利用者負担額1").ToString, 4, 1), IIf(Len(ds.Rows(0)("利用者負担額1").ToString) = 4, Mid(ds.Rows(0)("利用者負担額1").ToString, 3, 1), IIf(Len(ds.Rows(0)("利用者負担額1").ToString) = 3, Mid(ds.Rows(0)("利用者負担額1").ToString, 2, 1), IIf(Len(ds.Rows(0)("利用者負担額1").ToString) = 2, Left(ds.Rows(0)("利用者負担額1").ToString, 1), ""))))
 
                 ' Text is compared with the number 0 by late binding. A zero amount leaves the
-                ' units cell blank too, so the whole row prints empty. Text that is empty, as a
-                ' null field gives, or that is not numeric makes this comparison throw
-                ' InvalidCastException.
+                ' units cell blank too, so the whole row prints empty. Text that is not numeric
+                ' makes this comparison throw InvalidCastException; a null field never gets here.
                 sheet.Cells(45 + (62 * (intFor_利用者負担額1 - 1)), 142) = IIf(ds.Rows(0)("利用者負担額1").ToString = 0, "", Right(ds.Rows(0)("利用者負担額1").ToString, 1))
 
             End If
 
             ' Rows 46, 47 and 48 hold 利用者負担額2, 3 and 4, in the same five-place layout as row 45.
-            If IsDBNull(ds.Rows(0)("利用者負担額2").ToString()) = False Then
+            If IsDBNull(ds.Rows(0)("利用者負担額2")) = False Then
 
                 sheet.Cells(46 + (62 * (intFor_利用者負担額1 - 1)), 130) = IIf(Len(ds.Rows(0)("利用者負担額2").ToString) = 5, Left(ds.Rows(0)("利用者負担額2").ToString, 1), "")
 
@@ -128,7 +127,7 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
 
             End If
 
-            If IsDBNull(ds.Rows(0)("利用者負担額3").ToString()) = False Then
+            If IsDBNull(ds.Rows(0)("利用者負担額3")) = False Then
 
                 sheet.Cells(47 + (62 * (intFor_利用者負担額1 - 1)), 130) = IIf(Len(ds.Rows(0)("利用者負担額3").ToString) = 5, Left(ds.Rows(0)("利用者負担額3").ToString, 1), "")
 
@@ -147,7 +146,7 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
 
 
 
-            If IsDBNull(ds.Rows(0)("利用者負担額4").ToString()) = False Then
+            If IsDBNull(ds.Rows(0)("利用者負担額4")) = False Then
 
                 sheet.Cells(48 + (62 * (intFor_利用者負担額1 - 1)), 130) = IIf(Len(ds.Rows(0)("利用者負担額4").ToString) = 5, Left(ds.Rows(0)("利用者負担額4").ToString, 1), "")
 
@@ -174,7 +173,7 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
 
             ' The cost total takes six places, columns 73 to 88 in steps of 3, on row 49 of each
             ' page. Example: 45678 has length 5, so 73 is blank and the rest get 4, 5, 6, 7 and 8.
-            If IsDBNull(ds.Rows(0)("費用額合計").ToString()) = False Then
+            If IsDBNull(ds.Rows(0)("費用額合計")) = False Then
 
 
                 '費用額合計
@@ -194,9 +193,9 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
             End If
 
             ' This runs after the block above and overwrites it. Any value whose text starts with
-            ' "0", such as 0, clears all six cells. Empty text throws here, as it does in any
-            ' comparison with 0.
-            If Left(ds.Rows(0)("費用額合計").ToString, 1) = 0 Then
+            ' "0", such as 0, clears all six cells. The first character is compared with "0" as
+            ' text, so empty text from a null field clears nothing.
+            If Left(ds.Rows(0)("費用額合計").ToString, 1) = "0" Then
 
                 sheet.Cells(49 + (62 * (intFor_費用額合計 - 1)), 73) = "" '十万台
                 sheet.Cells(49 + (62 * (intFor_費用額合計 - 1)), 76) = "" '万台
@@ -216,7 +215,7 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
 
             ' The user burden total shares row 49 with the cost total, but uses the five-place
             ' columns 130 to 142 like rows 45 to 48.
-            If IsDBNull(ds.Rows(0)("利用者負担額合計").ToString()) = False Then
+            If IsDBNull(ds.Rows(0)("利用者負担額合計")) = False Then
 
                 '利用者負担額合計の表示　開始
                 sheet.Cells(49 + (62 * (intFor_利用者負担額合計 - 1)), 130) = IIf(Len(ds.Rows(0)("利用者負担額合計").ToString) = 5, Left(ds.Rows(0)("利用者負担額合計").ToString, 1), "")
@@ -239,7 +238,7 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
 
             ' The insurance claim goes on row 50, in columns 91 to 106, with six places like the
             ' cost total.
-            If IsDBNull(ds.Rows(0)("保険分請求額").ToString()) = False Then
+            If IsDBNull(ds.Rows(0)("保険分請求額")) = False Then
                 sheet.Cells(50 + (62 * (intFor_保険分請求額 - 1)), 91) = IIf(Len(ds.Rows(0)("保険分請求額").ToString) = 6, Left(ds.Rows(0)("保険分請求額").ToString, 1), "") '十万台
 
                 sheet.Cells(50 + (62 * (intFor_保険分請求額 - 1)), 94) = IIf(Len(ds.Rows(0)("保険分請求額").ToString) = 6, Mid(ds.Rows(0)("保険分請求額").ToString, 2, 1), IIf(Len(ds.Rows(0)("保険分請求額").ToString) = 5, Left(ds.Rows(0)("保険分請求額").ToString, 1), "")) '万台
@@ -258,7 +257,7 @@ Partial Module 帳票サービス提供証明書4複数公費3作成
 
             ' The same zero rule as the cost total applies: text starting with "0" blanks the six
             ' cells just written.
-            If Left(ds.Rows(0)("保険分請求額").ToString, 1) = 0 Then
+            If Left(ds.Rows(0)("保険分請求額").ToString, 1) = "0" Then
 
 
                 sheet.Cells(50 + (62 * (intFor_保険分請求額 - 1)), 91) = "" '十万台

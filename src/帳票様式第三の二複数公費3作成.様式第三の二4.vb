@@ -79,7 +79,7 @@ Partial Module 帳票様式第三の二複数公費3作成
             ' Each For 1 To 3 loop writes the same value onto all three pages. Page i uses the
             ' base row + 62 * (i - 1), so base row 45 becomes rows 45, 107 and 169.
             For i6 = 1 To 3
-                If Not IsDBNull(DtSet(0)("利用者負担額1").ToString) = True Then
+                If Not IsDBNull(DtSet(0)("利用者負担額1")) = True Then
 
                     ' Amounts are right-aligned, one digit per box, in five boxes from column 130
                     ' to 142, three columns apart. The length of the text decides where the first
@@ -94,7 +94,7 @@ Partial Module 帳票様式第三の二複数公費3作成
                     .Cells(45 + 62 * (i6 - 1), 142).Value = IIf(CDbl(DtSet(0)("利用者負担額1").ToString()) = 0, "", Right(DtSet(0)("利用者負担額1").ToString(), 1))
                 End If
 
-                If Not IsDBNull(DtSet(0)("利用者負担額2").ToString) = True Then
+                If Not IsDBNull(DtSet(0)("利用者負担額2")) = True Then
 
                     .Cells(46 + 62 * (i6 - 1), 130).Value = IIf(Len(DtSet(0)("利用者負担額2").ToString()) = 5, Left(DtSet(0)("利用者負担額2").ToString(), 1), "")
                     .Cells(46 + 62 * (i6 - 1), 133).Value = IIf(Len(DtSet(0)("利用者負担額2").ToString()) = 5, Mid(DtSet(0)("利用者負担額2").ToString(), 2, 1), IIf(Len(DtSet(0)("利用者負担額2").ToString()) = 4, Left(DtSet(0)("利用者負担額2").ToString(), 1), ""))
@@ -103,7 +103,7 @@ Partial Module 帳票様式第三の二複数公費3作成
                     .Cells(46 + 62 * (i6 - 1), 142).Value = IIf(CDbl(DtSet(0)("利用者負担額2").ToString()) = 0, "", Right(DtSet(0)("利用者負担額2").ToString(), 1))
                 End If
 
-                If Not IsDBNull(DtSet(0)("利用者負担額3").ToString) = True Then
+                If Not IsDBNull(DtSet(0)("利用者負担額3")) = True Then
 
                     .Cells(47 + 62 * (i6 - 1), 130).Value = IIf(Len(DtSet(0)("利用者負担額3").ToString()) = 5, Left(DtSet(0)("利用者負担額3").ToString(), 1), "")
                     .Cells(47 + 62 * (i6 - 1), 133).Value = IIf(Len(DtSet(0)("利用者負担額3").ToString()) = 5, Mid(DtSet(0)("利用者負担額3").ToString(), 2, 1), IIf(Len(DtSet(0)("利用者負担額3").ToString()) = 4, Left(DtSet(0)("利用者負担額3").ToString(), 1), ""))
@@ -112,7 +112,7 @@ Partial Module 帳票様式第三の二複数公費3作成
                     .Cells(47 + 62 * (i6 - 1), 142).Value = IIf(CDbl(DtSet(0)("利用者負担額3").ToString()) = 0, "", Right(DtSet(0)("利用者負担額3").ToString(), 1))
                 End If
 
-                If Not IsDBNull(DtSet(0)("利用者負担額4").ToString) = True Then
+                If Not IsDBNull(DtSet(0)("利用者負担額4")) = True Then
 
                     .Cells(48 + 62 * (i6 - 1), 130).Value = IIf(Len(DtSet(0)("利用者負担額4").ToString()) = 5, Left(DtSet(0)("利用者負担額4").ToString(), 1), "")
                     .Cells(48 + 62 * (i6 - 1), 133).Value = IIf(Len(DtSet(0)("利用者負担額4").ToString()) = 5, Mid(DtSet(0)("利用者負担額4").ToString(), 2, 1), IIf(Len(DtSet(0)("利用者負担額4").ToString()) = 4, Left(DtSet(0)("利用者負担額4").ToString(), 1), ""))
@@ -124,7 +124,7 @@ Partial Module 帳票様式第三の二複数公費3作成
             Next
 
             For i7 = 1 To 3
-                If Not IsDBNull(DtSet(0)("費用額合計").ToString) = True Then
+                If Not IsDBNull(DtSet(0)("費用額合計")) = True Then
 
                     ' Six boxes, from column 73 to 88. Example: "12345" leaves 73 blank and writes
                     ' 1 to 5 into 76, 79, 82, 85, 88.
@@ -136,10 +136,9 @@ Partial Module 帳票様式第三の二複数公費3作成
                     .Cells(49 + 62 * (i7 - 1), 88).Value = IIf(CDbl(DtSet(0)("費用額合計").ToString()) = 0, "", Right(DtSet(0)("費用額合計").ToString(), 1))
                 End If
                 ' This runs after the digit fill and overrides it: when the first character is 0,
-                ' all six boxes are cleared. With Option Strict Off, the one-character string is
-                ' compared with 0 as a number. Moving this block above the fill would let the zero
-                ' digits through.
-                If Left(DtSet(0)("費用額合計").ToString(), 1) = 0 Then
+                ' all six boxes are cleared. The one-character string is compared with "0" as
+                ' text. Moving this block above the fill would let the zero digits through.
+                If Left(DtSet(0)("費用額合計").ToString(), 1) = "0" Then
                     .Cells(49 + 62 * (i7 - 1), 73).Value = ""
                     .Cells(49 + 62 * (i7 - 1), 76).Value = ""
                     .Cells(49 + 62 * (i7 - 1), 79).Value = ""
@@ -153,7 +152,7 @@ Partial Module 帳票様式第三の二複数公費3作成
 
 
             For i8 = 1 To 3
-                If Not IsDBNull(DtSet(0)("利用者負担額合計").ToString) = True Then
+                If Not IsDBNull(DtSet(0)("利用者負担額合計")) = True Then
 
                     .Cells(49 + 62 * (i8 - 1), 130).Value = IIf(Len(DtSet(0)("利用者負担額合計").ToString()) = 5, Left(DtSet(0)("利用者負担額合計").ToString(), 1), "")
                     .Cells(49 + 62 * (i8 - 1), 133).Value = IIf(Len(DtSet(0)("利用者負担額合計").ToString()) = 5, Mid(DtSet(0)("利用者負担額合計").ToString(), 2, 1), IIf(Len(DtSet(0)("利用者負担額合計").ToString()) = 4, Left(DtSet(0)("利用者負担額合計").ToString(), 1), ""))
@@ -166,7 +165,7 @@ Partial Module 帳票様式第三の二複数公費3作成
 
 
             For i9 = 1 To 3
-                If Not IsDBNull(DtSet(0)("保険分請求額").ToString) = True Then
+                If Not IsDBNull(DtSet(0)("保険分請求額")) = True Then
 
                     ' Same six-box layout as 費用額合計, one row lower, in columns 91 to 106.
                     .Cells(50 + 62 * (i9 - 1), 91).Value = IIf(Len(DtSet(0)("保険分請求額").ToString()) = 6, Left(DtSet(0)("保険分請求額").ToString(), 1), "")
@@ -178,7 +177,7 @@ Partial Module 帳票様式第三の二複数公費3作成
                 End If
 
                 ' Same clearing rule as for 費用額合計, and it must likewise stay after the fill above.
-                If Left(DtSet(0)("保険分請求額").ToString(), 1) = 0 Then
+                If Left(DtSet(0)("保険分請求額").ToString(), 1) = "0" Then
                     .Cells(50 + 62 * (i9 - 1), 91).Value = ""
                     .Cells(50 + 62 * (i9 - 1), 94).Value = ""
                     .Cells(50 + 62 * (i9 - 1), 97).Value = ""

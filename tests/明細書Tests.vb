@@ -1089,6 +1089,22 @@ Public Class 明細書Tests
     End Sub
 
     <Fact>
+    Public Sub 公費三つの介護予防短期入所生活介護は利用者負担額の空いた行があっても明細書を作る()
+        Run(Sub()
+                ' 様式第三の二4 (公費三つ) tested the amount's text for null, never true, and CDbl("") threw
+                利用者を登録("a明細三二三", "予防", "介護予防短期入所生活介護", 3)
+                サービスを入力("241111", 2)
+                明細書を作る()
+                欄を空にする("様式第三", "利用者負担額1")
+                帳票様式第三の二複数公費3作成.様式第三の二4()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第三の二複数公費1）", "a明細三二三"))
+                ' the lines still written on all three pages, and 461 × 2 on page 1
+                Assert.Equal({"予防短期生活1", "予防短期生活1", "予防短期生活1"}, {26, 88, 150}.Select(Function(r) 枠(ws, "F" & r)).ToArray())
+                Assert.Equal("922", 枠(ws, "BS26", "BV26", "BY26", "CB26", "CE26", "CH26"))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 介護予防訪問看護の明細書に明細と請求額が入る()
         Run(Sub()
                 ' 様式第二の二: the 明細書 ran no amount step (様式第二3 then threw on the rate, read as "90%",

@@ -254,6 +254,23 @@ Public Class 証明書Tests
     End Sub
 
     <Fact>
+    Public Sub 公費のある介護予防短期入所生活介護の証明書は利用者負担額の空いた行があっても作る()
+        Run(Sub()
+                ' 様式第三の二4 tested the amount's text for null, never true, and "" = 0 threw
+                利用者を登録("証明予短公", "予防", "介護予防短期入所生活介護", 1)
+                サービスを入力("241111", 2)
+                証明書を作る()
+                明細書Tests.欄を空にする("様式第三", "利用者負担額1")
+                帳票サービス提供証明書4複数公費2作成.様式第三の二4()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書4複数公費", "証明予短公"))
+                ' the lines still written on both copies: 461 × 2
+                For Each r In {26, 88}
+                    Assert.Equal("922", 枠(ws, "BS" & r, "BV" & r, "BY" & r, "CB" & r, "CE" & r, "CH" & r))
+                Next
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 公費三つの介護予防短期入所生活介護の証明書は公費1の給付率が入る()
         Run(Sub()
                 利用者を登録("証明予短三", "予防", "介護予防短期入所生活介護", 3)
@@ -263,6 +280,22 @@ Public Class 証明書Tests
                 Assert.Equal("100", 枠(ws, "BC40", "BH40", "BM40"))
                 ' each page lists the lines at the same place: rows 26, 88 and 150 (page 3 began at 135, in its header)
                 Assert.Equal({"予防短期生活1", "予防短期生活1", "予防短期生活1"}, {26, 88, 150}.Select(Function(r) 枠(ws, "F" & r)).ToArray())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費三つの介護予防短期入所生活介護の証明書は利用者負担額の空いた行があっても作る()
+        Run(Sub()
+                ' 様式第三の二4 (公費三つ) tested the amount's text for null, never true, and "" = 0 threw
+                利用者を登録("証明予短三", "予防", "介護予防短期入所生活介護", 3)
+                サービスを入力("241111", 2)
+                証明書を作る()
+                明細書Tests.欄を空にする("様式第三", "利用者負担額1")
+                帳票サービス提供証明書4複数公費3作成.様式第三の二4()
+                Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書4複数公費1", "証明予短三"))
+                ' the lines still written on all three pages, and 461 × 2 on page 1
+                Assert.Equal({"予防短期生活1", "予防短期生活1", "予防短期生活1"}, {26, 88, 150}.Select(Function(r) 枠(ws, "F" & r)).ToArray())
+                Assert.Equal("922", 枠(ws, "BS26", "BV26", "BY26", "CB26", "CE26", "CH26"))
             End Sub)
     End Sub
 
