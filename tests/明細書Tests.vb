@@ -270,18 +270,23 @@ Public Class 明細書Tests
             End Sub)
     End Sub
 
+    ''' <summary>Checks 緊急時施設治療有 on 利用者登録 and enters a 通院 clinic and a 摘要 on the 緊急時施設診療費 form it shows.</summary>
+    Friend Shared Sub 通院医療機関名と摘要を入力()
+        Global.VALLATO.My.MyProject.Forms.利用者登録.opt緊急時施設治療有.Checked = True
+        Pump()
+        Dim q = Global.VALLATO.My.MyProject.Forms.緊急時施設診療費
+        q.Controls("txt医療機関名通院").Text = "中央病院"
+        q.Controls("txt摘要").Text = "肺炎で通院"
+        q.btn戻る.PerformClick()
+        Pump()
+    End Sub
+
     <Fact>
     Public Sub 短期入所療養介護の明細書は通院医療機関名と摘要を別の枠に書く()
         Run(Sub()
                 利用者を登録("明細四郎", "介護", "短期入所療養介護(介護老人保健施設)", 0)
                 サービスを入力("221111", 3)
-                Global.VALLATO.My.MyProject.Forms.利用者登録.opt緊急時施設治療有.Checked = True
-                Pump()
-                Dim q = Global.VALLATO.My.MyProject.Forms.緊急時施設診療費
-                q.Controls("txt医療機関名通院").Text = "中央病院"
-                q.Controls("txt摘要").Text = "肺炎で通院"
-                q.btn戻る.PerformClick()
-                Pump()
+                通院医療機関名と摘要を入力()
                 明細書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第四複数公費）", "明細四郎"))
                 ' 摘要 went to row 43, column 116 too, over 通院医療機関名; it has row 38, column 54 (copies 1 and 2)

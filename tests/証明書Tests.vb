@@ -50,13 +50,7 @@ Public Class 証明書Tests
         Run(Sub()
                 利用者を登録("証明四郎", "介護", "短期入所療養介護(介護老人保健施設)", 0)
                 サービスを入力("221111", 3)
-                Global.VALLATO.My.MyProject.Forms.利用者登録.opt緊急時施設治療有.Checked = True
-                Pump()
-                Dim q = Global.VALLATO.My.MyProject.Forms.緊急時施設診療費
-                q.Controls("txt医療機関名通院").Text = "中央病院"
-                q.Controls("txt摘要").Text = "肺炎で通院"
-                q.btn戻る.PerformClick()
-                Pump()
+                明細書Tests.通院医療機関名と摘要を入力()
                 証明書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書5複数公費", "証明四郎"))
                 ' 摘要 went to row 43, column 116 too, over 通院医療機関名; it has row 38, column 54 (copies 1 and 2)
@@ -223,14 +217,7 @@ Public Class 証明書Tests
                 サービスを入力("211111", 7)
                 証明書を作る()
                 ' 軽減率 left empty (NULL) in 様式第三: the 軽減 boxes stay blank (the writer threw on "" = 1)
-                Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
-                Dim cn = g.様式第三TableAdapter.Connection
-                Dim cmd = cn.CreateCommand()
-                cmd.CommandText = "UPDATE 様式第三 SET 軽減率 = NULL WHERE 整理番号 = ?"
-                cmd.Parameters.AddWithValue("?", Val(g.txt整理番号.Text))
-                cn.Open()
-                cmd.ExecuteNonQuery()
-                cn.Close()
+                明細書Tests.欄を空にする("様式第三", "軽減率")
                 帳票サービス提供証明書3複数公費3作成.様式第三5()
                 Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書3複数公費1", "h4短生三"))
                 Assert.Equal("", 枠(ws, "W53", "AA53", "AE53", "AI53"))
@@ -244,14 +231,7 @@ Public Class 証明書Tests
                 サービスを入力("211111", 7)
                 証明書を作る()
                 ' 軽減率 NULL in 様式第三: the one- and two-公費 writer threw on "" = 0 in the 備考 box
-                Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
-                Dim cn = g.様式第三TableAdapter.Connection
-                Dim cmd = cn.CreateCommand()
-                cmd.CommandText = "UPDATE 様式第三 SET 軽減率 = NULL WHERE 整理番号 = ?"
-                cmd.Parameters.AddWithValue("?", Val(g.txt整理番号.Text))
-                cn.Open()
-                cmd.ExecuteNonQuery()
-                cn.Close()
+                明細書Tests.欄を空にする("様式第三", "軽減率")
                 帳票サービス提供証明書3複数公費2作成.様式第三5()
                 Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書3複数公費", "証明短軽"))
                 Assert.Equal("", 枠(ws, "W53", "AA53", "AE53", "AI53"))
@@ -405,13 +385,7 @@ Public Class 証明書Tests
         Run(Sub()
                 利用者を登録("p短老摘", "介護", "短期入所療養介護(介護老人保健施設)", 3)
                 サービスを入力("221111", 3)
-                Global.VALLATO.My.MyProject.Forms.利用者登録.opt緊急時施設治療有.Checked = True
-                Pump()
-                Dim q = Global.VALLATO.My.MyProject.Forms.緊急時施設診療費
-                q.Controls("txt医療機関名通院").Text = "中央病院"
-                q.Controls("txt摘要").Text = "肺炎で通院"
-                q.btn戻る.PerformClick()
-                Pump()
+                明細書Tests.通院医療機関名と摘要を入力()
                 証明書を作る()
                 Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書5複数公費1", "p短老摘"))
                 ' 通院医療機関名 at row 43, column 116 and 摘要 at row 38, column 54, on copies 1 and 3
