@@ -76,35 +76,35 @@ Partial Module 帳票サービス提供証明書7複数公費2作成
                 If iA = 1 Then
                     ' Rows 35–39 hold items 1–5 of this copy. Column 80 takes the count and column
                     ' 86 takes the public-fund unit amount.
-                    xlSht5.Cells(35 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数11").ToString), "", ds9(0)("公費回数11").ToString)
-                    xlSht5.Cells(36 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数12").ToString), "", ds9(0)("公費回数12").ToString)
-                    xlSht5.Cells(37 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数13").ToString), "", ds9(0)("公費回数13").ToString)
-                    xlSht5.Cells(38 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数14").ToString), "", ds9(0)("公費回数14").ToString)
-                    xlSht5.Cells(39 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数15").ToString), "", ds9(0)("公費回数15").ToString)
+                    xlSht5.Cells(35 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数11")), "", ds9(0)("公費回数11").ToString)
+                    xlSht5.Cells(36 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数12")), "", ds9(0)("公費回数12").ToString)
+                    xlSht5.Cells(37 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数13")), "", ds9(0)("公費回数13").ToString)
+                    xlSht5.Cells(38 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数14")), "", ds9(0)("公費回数14").ToString)
+                    xlSht5.Cells(39 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数15")), "", ds9(0)("公費回数15").ToString)
 
                     ' A count of 0 is written first and then blanked here, so a zero shows as an
                     ' empty box rather than "0". These checks have to stay after the writes above.
-                    ' The comparison converts the field text to Double, so each field must hold a
-                    ' number; empty text from a null field throws InvalidCastException.
-                    If ds9(0)("公費回数11").ToString = 0 Then xlSht5.Cells(35 + ((iA - 1) * 61), 80) = ""
-                    If ds9(0)("公費回数12").ToString = 0 Then xlSht5.Cells(36 + ((iA - 1) * 61), 80) = ""
-                    If ds9(0)("公費回数13").ToString = 0 Then xlSht5.Cells(37 + ((iA - 1) * 61), 80) = ""
-                    If ds9(0)("公費回数14").ToString = 0 Then xlSht5.Cells(38 + ((iA - 1) * 61), 80) = ""
-                    If ds9(0)("公費回数15").ToString = 0 Then xlSht5.Cells(39 + ((iA - 1) * 61), 80) = ""
+                    ' The comparison is made on the field text, "0"; a null field is empty text
+                    ' and its box stays blank.
+                    If ds9(0)("公費回数11").ToString = "0" Then xlSht5.Cells(35 + ((iA - 1) * 61), 80) = ""
+                    If ds9(0)("公費回数12").ToString = "0" Then xlSht5.Cells(36 + ((iA - 1) * 61), 80) = ""
+                    If ds9(0)("公費回数13").ToString = "0" Then xlSht5.Cells(37 + ((iA - 1) * 61), 80) = ""
+                    If ds9(0)("公費回数14").ToString = "0" Then xlSht5.Cells(38 + ((iA - 1) * 61), 80) = ""
+                    If ds9(0)("公費回数15").ToString = "0" Then xlSht5.Cells(39 + ((iA - 1) * 61), 80) = ""
 
                     ' The unit amounts follow the same rule as the counts above: they are written,
                     ' then blanked when zero.
-                    xlSht5.Cells(35 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数11").ToString), "", ds9(0)("公費分単位数11").ToString)
-                    xlSht5.Cells(36 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数12").ToString), "", ds9(0)("公費分単位数12").ToString)
-                    xlSht5.Cells(37 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数13").ToString), "", ds9(0)("公費分単位数13").ToString)
-                    xlSht5.Cells(38 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数14").ToString), "", ds9(0)("公費分単位数14").ToString)
-                    xlSht5.Cells(39 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数15").ToString), "", ds9(0)("公費分単位数15").ToString)
+                    xlSht5.Cells(35 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数11")), "", ds9(0)("公費分単位数11").ToString)
+                    xlSht5.Cells(36 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数12")), "", ds9(0)("公費分単位数12").ToString)
+                    xlSht5.Cells(37 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数13")), "", ds9(0)("公費分単位数13").ToString)
+                    xlSht5.Cells(38 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数14")), "", ds9(0)("公費分単位数14").ToString)
+                    xlSht5.Cells(39 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数15")), "", ds9(0)("公費分単位数15").ToString)
 
-                    If ds9(0)("公費分単位数11").ToString = 0 Then xlSht5.Cells(35 + ((iA - 1) * 61), 86) = ""
-                    If ds9(0)("公費分単位数12").ToString = 0 Then xlSht5.Cells(36 + ((iA - 1) * 61), 86) = ""
-                    If ds9(0)("公費分単位数13").ToString = 0 Then xlSht5.Cells(37 + ((iA - 1) * 61), 86) = ""
-                    If ds9(0)("公費分単位数14").ToString = 0 Then xlSht5.Cells(38 + ((iA - 1) * 61), 86) = ""
-                    If ds9(0)("公費分単位数15").ToString = 0 Then xlSht5.Cells(39 + ((iA - 1) * 61), 86) = ""
+                    If ds9(0)("公費分単位数11").ToString = "0" Then xlSht5.Cells(35 + ((iA - 1) * 61), 86) = ""
+                    If ds9(0)("公費分単位数12").ToString = "0" Then xlSht5.Cells(36 + ((iA - 1) * 61), 86) = ""
+                    If ds9(0)("公費分単位数13").ToString = "0" Then xlSht5.Cells(37 + ((iA - 1) * 61), 86) = ""
+                    If ds9(0)("公費分単位数14").ToString = "0" Then xlSht5.Cells(38 + ((iA - 1) * 61), 86) = ""
+                    If ds9(0)("公費分単位数15").ToString = "0" Then xlSht5.Cells(39 + ((iA - 1) * 61), 86) = ""
                 End If
             End If
 
@@ -112,57 +112,57 @@ Partial Module 帳票サービス提供証明書7複数公費2作成
             ' blank, rows 96–100 of columns 80 and 86 keep whatever the template holds.
             If 利用者登録.txt公費2負担者番号.Text <> "" Then
                 If iA = 2 Then
-                    xlSht5.Cells(35 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数21").ToString), "", ds9(0)("公費回数21").ToString)
-                    xlSht5.Cells(36 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数22").ToString), "", ds9(0)("公費回数22").ToString)
-                    xlSht5.Cells(37 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数23").ToString), "", ds9(0)("公費回数23").ToString)
-                    xlSht5.Cells(38 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数24").ToString), "", ds9(0)("公費回数24").ToString)
-                    xlSht5.Cells(39 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数25").ToString), "", ds9(0)("公費回数25").ToString)
+                    xlSht5.Cells(35 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数21")), "", ds9(0)("公費回数21").ToString)
+                    xlSht5.Cells(36 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数22")), "", ds9(0)("公費回数22").ToString)
+                    xlSht5.Cells(37 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数23")), "", ds9(0)("公費回数23").ToString)
+                    xlSht5.Cells(38 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数24")), "", ds9(0)("公費回数24").ToString)
+                    xlSht5.Cells(39 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数25")), "", ds9(0)("公費回数25").ToString)
 
-                    If ds9(0)("公費回数21").ToString = 0 Then xlSht5.Cells(35 + ((iA - 1) * 61), 80) = ""
-                    If ds9(0)("公費回数22").ToString = 0 Then xlSht5.Cells(36 + ((iA - 1) * 61), 80) = ""
-                    If ds9(0)("公費回数23").ToString = 0 Then xlSht5.Cells(37 + ((iA - 1) * 61), 80) = ""
-                    If ds9(0)("公費回数24").ToString = 0 Then xlSht5.Cells(38 + ((iA - 1) * 61), 80) = ""
-                    If ds9(0)("公費回数25").ToString = 0 Then xlSht5.Cells(39 + ((iA - 1) * 61), 80) = ""
+                    If ds9(0)("公費回数21").ToString = "0" Then xlSht5.Cells(35 + ((iA - 1) * 61), 80) = ""
+                    If ds9(0)("公費回数22").ToString = "0" Then xlSht5.Cells(36 + ((iA - 1) * 61), 80) = ""
+                    If ds9(0)("公費回数23").ToString = "0" Then xlSht5.Cells(37 + ((iA - 1) * 61), 80) = ""
+                    If ds9(0)("公費回数24").ToString = "0" Then xlSht5.Cells(38 + ((iA - 1) * 61), 80) = ""
+                    If ds9(0)("公費回数25").ToString = "0" Then xlSht5.Cells(39 + ((iA - 1) * 61), 80) = ""
 
-                    xlSht5.Cells(35 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数21").ToString), "", ds9(0)("公費分単位数21").ToString)
-                    xlSht5.Cells(36 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数22").ToString), "", ds9(0)("公費分単位数22").ToString)
-                    xlSht5.Cells(37 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数23").ToString), "", ds9(0)("公費分単位数23").ToString)
-                    xlSht5.Cells(38 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数24").ToString), "", ds9(0)("公費分単位数24").ToString)
-                    xlSht5.Cells(39 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数25").ToString), "", ds9(0)("公費分単位数25").ToString)
+                    xlSht5.Cells(35 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数21")), "", ds9(0)("公費分単位数21").ToString)
+                    xlSht5.Cells(36 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数22")), "", ds9(0)("公費分単位数22").ToString)
+                    xlSht5.Cells(37 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数23")), "", ds9(0)("公費分単位数23").ToString)
+                    xlSht5.Cells(38 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数24")), "", ds9(0)("公費分単位数24").ToString)
+                    xlSht5.Cells(39 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数25")), "", ds9(0)("公費分単位数25").ToString)
 
-                    If ds9(0)("公費分単位数21").ToString = 0 Then xlSht5.Cells(35 + ((iA - 1) * 61), 86) = ""
-                    If ds9(0)("公費分単位数22").ToString = 0 Then xlSht5.Cells(36 + ((iA - 1) * 61), 86) = ""
-                    If ds9(0)("公費分単位数23").ToString = 0 Then xlSht5.Cells(37 + ((iA - 1) * 61), 86) = ""
-                    If ds9(0)("公費分単位数24").ToString = 0 Then xlSht5.Cells(38 + ((iA - 1) * 61), 86) = ""
-                    If ds9(0)("公費分単位数25").ToString = 0 Then xlSht5.Cells(39 + ((iA - 1) * 61), 86) = ""
+                    If ds9(0)("公費分単位数21").ToString = "0" Then xlSht5.Cells(35 + ((iA - 1) * 61), 86) = ""
+                    If ds9(0)("公費分単位数22").ToString = "0" Then xlSht5.Cells(36 + ((iA - 1) * 61), 86) = ""
+                    If ds9(0)("公費分単位数23").ToString = "0" Then xlSht5.Cells(37 + ((iA - 1) * 61), 86) = ""
+                    If ds9(0)("公費分単位数24").ToString = "0" Then xlSht5.Cells(38 + ((iA - 1) * 61), 86) = ""
+                    If ds9(0)("公費分単位数25").ToString = "0" Then xlSht5.Cells(39 + ((iA - 1) * 61), 86) = ""
                 End If
             End If
 
             If 利用者登録.txt公費3負担者番号.Text <> "" Then
                 If iA = 3 Then
-                    xlSht5.Cells(35 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数31").ToString), "", ds9(0)("公費回数31").ToString)
-                    xlSht5.Cells(36 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数32").ToString), "", ds9(0)("公費回数32").ToString)
-                    xlSht5.Cells(37 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数33").ToString), "", ds9(0)("公費回数33").ToString)
-                    xlSht5.Cells(38 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数34").ToString), "", ds9(0)("公費回数34").ToString)
-                    xlSht5.Cells(39 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数35").ToString), "", ds9(0)("公費回数34").ToString)
+                    xlSht5.Cells(35 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数31")), "", ds9(0)("公費回数31").ToString)
+                    xlSht5.Cells(36 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数32")), "", ds9(0)("公費回数32").ToString)
+                    xlSht5.Cells(37 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数33")), "", ds9(0)("公費回数33").ToString)
+                    xlSht5.Cells(38 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数34")), "", ds9(0)("公費回数34").ToString)
+                    xlSht5.Cells(39 + ((iA - 1) * 61), 80) = IIf(IsDBNull(ds9(0)("公費回数35")), "", ds9(0)("公費回数34").ToString)
 
-                    If ds9(0)("公費回数31").ToString = 0 Then xlSht5.Cells(35 + ((iA - 1) * 61), 80) = ""
-                    If ds9(0)("公費回数32").ToString = 0 Then xlSht5.Cells(36 + ((iA - 1) * 61), 80) = ""
-                    If ds9(0)("公費回数33").ToString = 0 Then xlSht5.Cells(37 + ((iA - 1) * 61), 80) = ""
-                    If ds9(0)("公費回数34").ToString = 0 Then xlSht5.Cells(38 + ((iA - 1) * 61), 80) = ""
-                    If ds9(0)("公費回数35").ToString = 0 Then xlSht5.Cells(39 + ((iA - 1) * 61), 80) = ""
+                    If ds9(0)("公費回数31").ToString = "0" Then xlSht5.Cells(35 + ((iA - 1) * 61), 80) = ""
+                    If ds9(0)("公費回数32").ToString = "0" Then xlSht5.Cells(36 + ((iA - 1) * 61), 80) = ""
+                    If ds9(0)("公費回数33").ToString = "0" Then xlSht5.Cells(37 + ((iA - 1) * 61), 80) = ""
+                    If ds9(0)("公費回数34").ToString = "0" Then xlSht5.Cells(38 + ((iA - 1) * 61), 80) = ""
+                    If ds9(0)("公費回数35").ToString = "0" Then xlSht5.Cells(39 + ((iA - 1) * 61), 80) = ""
 
-                    xlSht5.Cells(35 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数31").ToString), "", ds9(0)("公費分単位数31").ToString)
-                    xlSht5.Cells(36 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数32").ToString), "", ds9(0)("公費分単位数32").ToString)
-                    xlSht5.Cells(37 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数33").ToString), "", ds9(0)("公費分単位数33").ToString)
-                    xlSht5.Cells(38 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数34").ToString), "", ds9(0)("公費分単位数34").ToString)
-                    xlSht5.Cells(39 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数35").ToString), "", ds9(0)("公費分単位数35").ToString)
+                    xlSht5.Cells(35 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数31")), "", ds9(0)("公費分単位数31").ToString)
+                    xlSht5.Cells(36 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数32")), "", ds9(0)("公費分単位数32").ToString)
+                    xlSht5.Cells(37 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数33")), "", ds9(0)("公費分単位数33").ToString)
+                    xlSht5.Cells(38 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数34")), "", ds9(0)("公費分単位数34").ToString)
+                    xlSht5.Cells(39 + ((iA - 1) * 61), 86) = IIf(IsDBNull(ds9(0)("公費分単位数35")), "", ds9(0)("公費分単位数35").ToString)
 
-                    If ds9(0)("公費分単位数31").ToString = 0 Then xlSht5.Cells(35 + ((iA - 1) * 61), 86) = ""
-                    If ds9(0)("公費分単位数32").ToString = 0 Then xlSht5.Cells(36 + ((iA - 1) * 61), 86) = ""
-                    If ds9(0)("公費分単位数33").ToString = 0 Then xlSht5.Cells(37 + ((iA - 1) * 61), 86) = ""
-                    If ds9(0)("公費分単位数34").ToString = 0 Then xlSht5.Cells(38 + ((iA - 1) * 61), 86) = ""
-                    If ds9(0)("公費分単位数35").ToString = 0 Then xlSht5.Cells(39 + ((iA - 1) * 61), 86) = ""
+                    If ds9(0)("公費分単位数31").ToString = "0" Then xlSht5.Cells(35 + ((iA - 1) * 61), 86) = ""
+                    If ds9(0)("公費分単位数32").ToString = "0" Then xlSht5.Cells(36 + ((iA - 1) * 61), 86) = ""
+                    If ds9(0)("公費分単位数33").ToString = "0" Then xlSht5.Cells(37 + ((iA - 1) * 61), 86) = ""
+                    If ds9(0)("公費分単位数34").ToString = "0" Then xlSht5.Cells(38 + ((iA - 1) * 61), 86) = ""
+                    If ds9(0)("公費分単位数35").ToString = "0" Then xlSht5.Cells(39 + ((iA - 1) * 61), 86) = ""
                 End If
             End If
 

@@ -72,34 +72,34 @@ Module 帳票サービス提供証明書7複数公費3作成
                     ' Funder 1's counts and units are written only on page 1, and only when a
                     ' funder 1 number is registered. Pages 2 and 3 never receive funder 1 values.
                     If Bu = 1 Then
-                        .Cells(35 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数11").ToString), "", dt(0)("公費回数11").ToString)
-                        .Cells(36 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数12").ToString), "", dt(0)("公費回数12").ToString)
-                        .Cells(37 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数13").ToString), "", dt(0)("公費回数13").ToString)
-                        .Cells(38 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数14").ToString), "", dt(0)("公費回数14").ToString)
-                        .Cells(39 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数15").ToString), "", dt(0)("公費回数15").ToString)
+                        .Cells(35 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数11")), "", dt(0)("公費回数11").ToString)
+                        .Cells(36 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数12")), "", dt(0)("公費回数12").ToString)
+                        .Cells(37 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数13")), "", dt(0)("公費回数13").ToString)
+                        .Cells(38 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数14")), "", dt(0)("公費回数14").ToString)
+                        .Cells(39 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数15")), "", dt(0)("公費回数15").ToString)
 
-                        ' Comparing the text with 0 makes VB convert it to a number, so "0" blanks
-                        ' the count cell that was just filled. This must run after the fill above,
-                        ' or the zero would stay printed.
+                        ' A count of "0" blanks the count cell that was just filled; a null count is
+                        ' empty text and stays blank. This must run after the fill above, or the
+                        ' zero would stay printed.
                         If Val(dt(0)("公費回数11").ToString) = 0 Then .Cells(35 + 61 * (Bu - 1), 80) = ""
-                        If dt(0)("公費回数12").ToString = 0 Then .Cells(36 + 61 * (Bu - 1), 80) = ""
-                        If dt(0)("公費回数13").ToString = 0 Then .Cells(37 + 61 * (Bu - 1), 80) = ""
-                        If dt(0)("公費回数14").ToString = 0 Then .Cells(38 + 61 * (Bu - 1), 80) = ""
-                        If dt(0)("公費回数15").ToString = 0 Then .Cells(39 + 61 * (Bu - 1), 80) = ""
+                        If dt(0)("公費回数12").ToString = "0" Then .Cells(36 + 61 * (Bu - 1), 80) = ""
+                        If dt(0)("公費回数13").ToString = "0" Then .Cells(37 + 61 * (Bu - 1), 80) = ""
+                        If dt(0)("公費回数14").ToString = "0" Then .Cells(38 + 61 * (Bu - 1), 80) = ""
+                        If dt(0)("公費回数15").ToString = "0" Then .Cells(39 + 61 * (Bu - 1), 80) = ""
 
-                        .Cells(35 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数11").ToString), "", dt(0)("公費分単位数11").ToString)
-                        .Cells(36 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数12").ToString), "", dt(0)("公費分単位数12").ToString)
-                        .Cells(37 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数13").ToString), "", dt(0)("公費分単位数13").ToString)
-                        .Cells(38 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数14").ToString), "", dt(0)("公費分単位数14").ToString)
-                        .Cells(39 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数15").ToString), "", dt(0)("公費分単位数15").ToString)
+                        .Cells(35 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数11")), "", dt(0)("公費分単位数11").ToString)
+                        .Cells(36 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数12")), "", dt(0)("公費分単位数12").ToString)
+                        .Cells(37 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数13")), "", dt(0)("公費分単位数13").ToString)
+                        .Cells(38 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数14")), "", dt(0)("公費分単位数14").ToString)
+                        .Cells(39 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数15")), "", dt(0)("公費分単位数15").ToString)
 
                         ' Same zero rule for the units in column 86: a unit count of "0" leaves
                         ' the cell blank.
-                        If dt(0)("公費分単位数11").ToString = 0 Then .Cells(35 + 61 * (Bu - 1), 86) = ""
-                        If dt(0)("公費分単位数12").ToString = 0 Then .Cells(36 + 61 * (Bu - 1), 86) = ""
-                        If dt(0)("公費分単位数13").ToString = 0 Then .Cells(37 + 61 * (Bu - 1), 86) = ""
-                        If dt(0)("公費分単位数14").ToString = 0 Then .Cells(38 + 61 * (Bu - 1), 86) = ""
-                        If dt(0)("公費分単位数15").ToString = 0 Then .Cells(39 + 61 * (Bu - 1), 86) = ""
+                        If dt(0)("公費分単位数11").ToString = "0" Then .Cells(35 + 61 * (Bu - 1), 86) = ""
+                        If dt(0)("公費分単位数12").ToString = "0" Then .Cells(36 + 61 * (Bu - 1), 86) = ""
+                        If dt(0)("公費分単位数13").ToString = "0" Then .Cells(37 + 61 * (Bu - 1), 86) = ""
+                        If dt(0)("公費分単位数14").ToString = "0" Then .Cells(38 + 61 * (Bu - 1), 86) = ""
+                        If dt(0)("公費分単位数15").ToString = "0" Then .Cells(39 + 61 * (Bu - 1), 86) = ""
                     End If
 
                 End If
@@ -109,30 +109,30 @@ Module 帳票サービス提供証明書7複数公費3作成
                     ' Funder 2's counts and units go only on page 2, and only when a funder 2
                     ' number is registered.
                     If Bu = 2 Then
-                        .Cells(35 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数21").ToString), "", dt(0)("公費回数21").ToString)
-                        .Cells(36 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数22").ToString), "", dt(0)("公費回数22").ToString)
-                        .Cells(37 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数23").ToString), "", dt(0)("公費回数23").ToString)
-                        .Cells(38 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数24").ToString), "", dt(0)("公費回数24").ToString)
-                        .Cells(39 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数25").ToString), "", dt(0)("公費回数25").ToString)
+                        .Cells(35 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数21")), "", dt(0)("公費回数21").ToString)
+                        .Cells(36 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数22")), "", dt(0)("公費回数22").ToString)
+                        .Cells(37 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数23")), "", dt(0)("公費回数23").ToString)
+                        .Cells(38 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数24")), "", dt(0)("公費回数24").ToString)
+                        .Cells(39 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数25")), "", dt(0)("公費回数25").ToString)
 
 
-                        If dt(0)("公費回数21").ToString = 0 Then .Cells(35 + 61 * (Bu - 1), 80) = ""
-                        If dt(0)("公費回数22").ToString = 0 Then .Cells(36 + 61 * (Bu - 1), 80) = ""
-                        If dt(0)("公費回数23").ToString = 0 Then .Cells(37 + 61 * (Bu - 1), 80) = ""
-                        If dt(0)("公費回数24").ToString = 0 Then .Cells(38 + 61 * (Bu - 1), 80) = ""
-                        If dt(0)("公費回数25").ToString = 0 Then .Cells(39 + 61 * (Bu - 1), 80) = ""
+                        If dt(0)("公費回数21").ToString = "0" Then .Cells(35 + 61 * (Bu - 1), 80) = ""
+                        If dt(0)("公費回数22").ToString = "0" Then .Cells(36 + 61 * (Bu - 1), 80) = ""
+                        If dt(0)("公費回数23").ToString = "0" Then .Cells(37 + 61 * (Bu - 1), 80) = ""
+                        If dt(0)("公費回数24").ToString = "0" Then .Cells(38 + 61 * (Bu - 1), 80) = ""
+                        If dt(0)("公費回数25").ToString = "0" Then .Cells(39 + 61 * (Bu - 1), 80) = ""
 
-                        .Cells(35 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数21").ToString), "", dt(0)("公費分単位数21").ToString)
-                        .Cells(36 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数22").ToString), "", dt(0)("公費分単位数22").ToString)
-                        .Cells(37 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数23").ToString), "", dt(0)("公費分単位数23").ToString)
-                        .Cells(38 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数24").ToString), "", dt(0)("公費分単位数24").ToString)
-                        .Cells(39 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数25").ToString), "", dt(0)("公費分単位数25").ToString)
+                        .Cells(35 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数21")), "", dt(0)("公費分単位数21").ToString)
+                        .Cells(36 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数22")), "", dt(0)("公費分単位数22").ToString)
+                        .Cells(37 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数23")), "", dt(0)("公費分単位数23").ToString)
+                        .Cells(38 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数24")), "", dt(0)("公費分単位数24").ToString)
+                        .Cells(39 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数25")), "", dt(0)("公費分単位数25").ToString)
 
-                        If dt(0)("公費分単位数21").ToString = 0 Then .Cells(35 + 61 * (Bu - 1), 86) = ""
-                        If dt(0)("公費分単位数22").ToString = 0 Then .Cells(36 + 61 * (Bu - 1), 86) = ""
-                        If dt(0)("公費分単位数23").ToString = 0 Then .Cells(37 + 61 * (Bu - 1), 86) = ""
-                        If dt(0)("公費分単位数24").ToString = 0 Then .Cells(38 + 61 * (Bu - 1), 86) = ""
-                        If dt(0)("公費分単位数25").ToString = 0 Then .Cells(39 + 61 * (Bu - 1), 86) = ""
+                        If dt(0)("公費分単位数21").ToString = "0" Then .Cells(35 + 61 * (Bu - 1), 86) = ""
+                        If dt(0)("公費分単位数22").ToString = "0" Then .Cells(36 + 61 * (Bu - 1), 86) = ""
+                        If dt(0)("公費分単位数23").ToString = "0" Then .Cells(37 + 61 * (Bu - 1), 86) = ""
+                        If dt(0)("公費分単位数24").ToString = "0" Then .Cells(38 + 61 * (Bu - 1), 86) = ""
+                        If dt(0)("公費分単位数25").ToString = "0" Then .Cells(39 + 61 * (Bu - 1), 86) = ""
                     End If
                 End If
 
@@ -141,29 +141,29 @@ Module 帳票サービス提供証明書7複数公費3作成
                     ' Funder 3's counts and units go only on page 3, and only when a funder 3
                     ' number is registered.
                     If Bu = 3 Then
-                        .Cells(35 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数31").ToString), "", dt(0)("公費回数31").ToString)
-                        .Cells(36 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数32").ToString), "", dt(0)("公費回数32").ToString)
-                        .Cells(37 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数33").ToString), "", dt(0)("公費回数33").ToString)
-                        .Cells(38 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数34").ToString), "", dt(0)("公費回数34").ToString)
-                        .Cells(39 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数35").ToString), "", dt(0)("公費回数35").ToString)
+                        .Cells(35 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数31")), "", dt(0)("公費回数31").ToString)
+                        .Cells(36 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数32")), "", dt(0)("公費回数32").ToString)
+                        .Cells(37 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数33")), "", dt(0)("公費回数33").ToString)
+                        .Cells(38 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数34")), "", dt(0)("公費回数34").ToString)
+                        .Cells(39 + 61 * (Bu - 1), 80) = IIf(IsDBNull(dt(0)("公費回数35")), "", dt(0)("公費回数35").ToString)
 
-                        If dt(0)("公費回数31").ToString = 0 Then .Cells(35 + 61 * (Bu - 1), 80) = ""
-                        If dt(0)("公費回数32").ToString = 0 Then .Cells(36 + 61 * (Bu - 1), 80) = ""
-                        If dt(0)("公費回数33").ToString = 0 Then .Cells(37 + 61 * (Bu - 1), 80) = ""
-                        If dt(0)("公費回数34").ToString = 0 Then .Cells(38 + 61 * (Bu - 1), 80) = ""
-                        If dt(0)("公費回数35").ToString = 0 Then .Cells(39 + 61 * (Bu - 1), 80) = ""
+                        If dt(0)("公費回数31").ToString = "0" Then .Cells(35 + 61 * (Bu - 1), 80) = ""
+                        If dt(0)("公費回数32").ToString = "0" Then .Cells(36 + 61 * (Bu - 1), 80) = ""
+                        If dt(0)("公費回数33").ToString = "0" Then .Cells(37 + 61 * (Bu - 1), 80) = ""
+                        If dt(0)("公費回数34").ToString = "0" Then .Cells(38 + 61 * (Bu - 1), 80) = ""
+                        If dt(0)("公費回数35").ToString = "0" Then .Cells(39 + 61 * (Bu - 1), 80) = ""
 
-                        .Cells(35 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数31").ToString), "", dt(0)("公費分単位数31").ToString)
-                        .Cells(36 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数32").ToString), "", dt(0)("公費分単位数32").ToString)
-                        .Cells(37 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数33").ToString), "", dt(0)("公費分単位数33").ToString)
-                        .Cells(38 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数34").ToString), "", dt(0)("公費分単位数34").ToString)
-                        .Cells(39 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数35").ToString), "", dt(0)("公費分単位数35").ToString)
+                        .Cells(35 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数31")), "", dt(0)("公費分単位数31").ToString)
+                        .Cells(36 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数32")), "", dt(0)("公費分単位数32").ToString)
+                        .Cells(37 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数33")), "", dt(0)("公費分単位数33").ToString)
+                        .Cells(38 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数34")), "", dt(0)("公費分単位数34").ToString)
+                        .Cells(39 + 61 * (Bu - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数35")), "", dt(0)("公費分単位数35").ToString)
 
-                        If dt(0)("公費分単位数31").ToString = 0 Then .Cells(35 + 61 * (Bu - 1), 86) = ""
-                        If dt(0)("公費分単位数32").ToString = 0 Then .Cells(36 + 61 * (Bu - 1), 86) = ""
-                        If dt(0)("公費分単位数33").ToString = 0 Then .Cells(37 + 61 * (Bu - 1), 86) = ""
-                        If dt(0)("公費分単位数34").ToString = 0 Then .Cells(38 + 61 * (Bu - 1), 86) = ""
-                        If dt(0)("公費分単位数35").ToString = 0 Then .Cells(39 + 61 * (Bu - 1), 86) = ""
+                        If dt(0)("公費分単位数31").ToString = "0" Then .Cells(35 + 61 * (Bu - 1), 86) = ""
+                        If dt(0)("公費分単位数32").ToString = "0" Then .Cells(36 + 61 * (Bu - 1), 86) = ""
+                        If dt(0)("公費分単位数33").ToString = "0" Then .Cells(37 + 61 * (Bu - 1), 86) = ""
+                        If dt(0)("公費分単位数34").ToString = "0" Then .Cells(38 + 61 * (Bu - 1), 86) = ""
+                        If dt(0)("公費分単位数35").ToString = "0" Then .Cells(39 + 61 * (Bu - 1), 86) = ""
                     End If
 
                 End If

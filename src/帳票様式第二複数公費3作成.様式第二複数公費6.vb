@@ -160,7 +160,7 @@ Partial Module 帳票様式第二複数公費3作成
                 End If
 
                 ' Row 54 gets a 0 in the last place of each of the three burden columns (69, 93
-                ' and 117). The other five places of those columns are never written for this row.
+                ' and 117), until the second loop below writes the stored fund-1 amounts there.
                 If h = 1 Then
                     If Not IsDBNull(SQLデータセット(0)("サービス種類2").ToString) = True Then
                         .Cells(54 + 64 * (h - 1), 69) = 0
@@ -272,9 +272,9 @@ Partial Module 帳票様式第二複数公費3作成
             Next
 
             ' This second loop runs only after the first has finished, so each block it runs
-            ' replaces what the first loop wrote into the same cells. Row 118, columns 49 to 117,
-            ' ends up holding the stored fund-2 claim amounts from here, not the values written at
-            ' h = 2. The fund-3 blocks write row 182, 64 rows lower, the same stored amounts as h = 3.
+            ' replaces what the first loop wrote into the same cells. Columns 49 to 117 end up
+            ' holding the stored claim amounts of each fund's row: fund 1 on row 54 (over the zeros),
+            ' fund 2 on row 118 (not the values written at h = 2) and fund 3 on row 182, as at h = 3.
             For v = 1 To 3
                 If v = 1 Then
                     ' The same zeros as in the first loop are written into row 54 again.
@@ -290,21 +290,21 @@ Partial Module 帳票様式第二複数公費3作成
                 End If
 
                 If v = 2 Then
-                    ' The blocks for 公費請求額12 and 22 write the same cells, row 118 columns 49 to
-                    ' 69, and 22, the fund-2 amount, is written last and stays on the form. The
-                    ' block for 公費請求額32, the fund-3 amount, writes row 182.
+                    ' The blocks for 公費請求額12, 22 and 32 write columns 49 to 69 of their fund's
+                    ' row, 64 rows apart: 12, the fund-1 amount, row 54, 22, the fund-2 amount, row
+                    ' 118, and 32, the fund-3 amount, row 182.
                     If Not IsDBNull(SQLデータセット(0)("公費請求額12").ToString) = True Then
-                        .Cells(54 + 64 * (v - 1), 49) = IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 6, Left(SQLデータセット(0)("公費請求額12").ToString, 1), "") '負担額①第１位
+                        .Cells(54 + 64 * (v - 2), 49) = IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 6, Left(SQLデータセット(0)("公費請求額12").ToString, 1), "") '負担額①第１位
 
-                        .Cells(54 + 64 * (v - 1), 53) = IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 6, Mid(SQLデータセット(0)("公費請求額12").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 5, Left(SQLデータセット(0)("公費請求額12").ToString, 1), "")) '負担額①第２位
+                        .Cells(54 + 64 * (v - 2), 53) = IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 6, Mid(SQLデータセット(0)("公費請求額12").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 5, Left(SQLデータセット(0)("公費請求額12").ToString, 1), "")) '負担額①第２位
 
-                        .Cells(54 + 64 * (v - 1), 57) = IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 6, Mid(SQLデータセット(0)("公費請求額12").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 5, Mid(SQLデータセット(0)("公費請求額12").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 4, Left(SQLデータセット(0)("公費請求額12").ToString, 1), ""))) '負担額①第３位
+                        .Cells(54 + 64 * (v - 2), 57) = IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 6, Mid(SQLデータセット(0)("公費請求額12").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 5, Mid(SQLデータセット(0)("公費請求額12").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 4, Left(SQLデータセット(0)("公費請求額12").ToString, 1), ""))) '負担額①第３位
 
-                        .Cells(54 + 64 * (v - 1), 61) = IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 6, Mid(SQLデータセット(0)("公費請求額12").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 5, Mid(SQLデータセット(0)("公費請求額12").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 4, Mid(SQLデータセット(0)("公費請求額12").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 3, Left(SQLデータセット(0)("公費請求額12").ToString, 1), "")))) '負担額①第４位
+                        .Cells(54 + 64 * (v - 2), 61) = IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 6, Mid(SQLデータセット(0)("公費請求額12").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 5, Mid(SQLデータセット(0)("公費請求額12").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 4, Mid(SQLデータセット(0)("公費請求額12").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 3, Left(SQLデータセット(0)("公費請求額12").ToString, 1), "")))) '負担額①第４位
 
-                        .Cells(54 + 64 * (v - 1), 65) = IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 6, Mid(SQLデータセット(0)("公費請求額12").ToString, 5, 1), IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 5, Mid(SQLデータセット(0)("公費請求額12").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 4, Mid(SQLデータセット(0)("公費請求額12").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 3, Mid(SQLデータセット(0)("公費請求額12").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 2, Left(SQLデータセット(0)("公費請求額12").ToString, 1), ""))))) '負担額①第５位
+                        .Cells(54 + 64 * (v - 2), 65) = IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 6, Mid(SQLデータセット(0)("公費請求額12").ToString, 5, 1), IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 5, Mid(SQLデータセット(0)("公費請求額12").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 4, Mid(SQLデータセット(0)("公費請求額12").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 3, Mid(SQLデータセット(0)("公費請求額12").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額12").ToString) = 2, Left(SQLデータセット(0)("公費請求額12").ToString, 1), ""))))) '負担額①第５位
 
-                        .Cells(54 + 64 * (v - 1), 69) = IIf(SQLデータセット(0)("公費請求額12").ToString = 0, "", Right(SQLデータセット(0)("公費請求額12").ToString, 1)) '負担額①第６位
+                        .Cells(54 + 64 * (v - 2), 69) = IIf(SQLデータセット(0)("公費請求額12").ToString = 0, "", Right(SQLデータセット(0)("公費請求額12").ToString, 1)) '負担額①第６位
                     End If
                     If Not IsDBNull(SQLデータセット(0)("公費請求額22").ToString) = True Then
                         .Cells(54 + 64 * (v - 1), 49) = IIf(Len(SQLデータセット(0)("公費請求額22").ToString) = 6, Left(SQLデータセット(0)("公費請求額22").ToString, 1), "") '負担額④第１位
@@ -332,20 +332,20 @@ Partial Module 帳票様式第二複数公費3作成
 
                         .Cells(54 + 64 * v, 69) = IIf(SQLデータセット(0)("公費請求額32").ToString = 0, "", Right(SQLデータセット(0)("公費請求額32").ToString, 1)) '負担額⑦第６位
                     End If
-                    ' The same overwrite order applies to columns 73 to 93: 公費請求額13, then 23; 33
-                    ' goes to row 182.
+                    ' The same rows apply to columns 73 to 93: 公費請求額13 goes to row 54, 23 to row
+                    ' 118 and 33 to row 182.
                     If Not IsDBNull(SQLデータセット(0)("公費請求額13").ToString) = True Then
-                        .Cells(54 + 64 * (v - 1), 73) = IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 6, Left(SQLデータセット(0)("公費請求額13").ToString, 1), "") '負担額②第１位
+                        .Cells(54 + 64 * (v - 2), 73) = IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 6, Left(SQLデータセット(0)("公費請求額13").ToString, 1), "") '負担額②第１位
 
-                        .Cells(54 + 64 * (v - 1), 77) = IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 6, Mid(SQLデータセット(0)("公費請求額13").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 5, Left(SQLデータセット(0)("公費請求額13").ToString, 1), "")) '負担額②第２位
+                        .Cells(54 + 64 * (v - 2), 77) = IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 6, Mid(SQLデータセット(0)("公費請求額13").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 5, Left(SQLデータセット(0)("公費請求額13").ToString, 1), "")) '負担額②第２位
 
-                        .Cells(54 + 64 * (v - 1), 81) = IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 6, Mid(SQLデータセット(0)("公費請求額13").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 5, Mid(SQLデータセット(0)("公費請求額13").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 4, Left(SQLデータセット(0)("公費請求額13").ToString, 1), ""))) '負担額②第３位
+                        .Cells(54 + 64 * (v - 2), 81) = IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 6, Mid(SQLデータセット(0)("公費請求額13").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 5, Mid(SQLデータセット(0)("公費請求額13").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 4, Left(SQLデータセット(0)("公費請求額13").ToString, 1), ""))) '負担額②第３位
 
-                        .Cells(54 + 64 * (v - 1), 85) = IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 6, Mid(SQLデータセット(0)("公費請求額13").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 5, Mid(SQLデータセット(0)("公費請求額13").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 4, Mid(SQLデータセット(0)("公費請求額13").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 3, Left(SQLデータセット(0)("公費請求額13").ToString, 1), "")))) '負担額②第４位
+                        .Cells(54 + 64 * (v - 2), 85) = IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 6, Mid(SQLデータセット(0)("公費請求額13").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 5, Mid(SQLデータセット(0)("公費請求額13").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 4, Mid(SQLデータセット(0)("公費請求額13").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 3, Left(SQLデータセット(0)("公費請求額13").ToString, 1), "")))) '負担額②第４位
 
-                        .Cells(54 + 64 * (v - 1), 89) = IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 6, Mid(SQLデータセット(0)("公費請求額13").ToString, 5, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 5, Mid(SQLデータセット(0)("公費請求額13").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 4, Mid(SQLデータセット(0)("公費請求額13").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 3, Mid(SQLデータセット(0)("公費請求額13").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 2, Left(SQLデータセット(0)("公費請求額13").ToString, 1), ""))))) '負担額②第５位
+                        .Cells(54 + 64 * (v - 2), 89) = IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 6, Mid(SQLデータセット(0)("公費請求額13").ToString, 5, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 5, Mid(SQLデータセット(0)("公費請求額13").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 4, Mid(SQLデータセット(0)("公費請求額13").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 3, Mid(SQLデータセット(0)("公費請求額13").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額13").ToString) = 2, Left(SQLデータセット(0)("公費請求額13").ToString, 1), ""))))) '負担額②第５位
 
-                        .Cells(54 + 64 * (v - 1), 93) = IIf(SQLデータセット(0)("公費請求額13").ToString = 0, "", Right(SQLデータセット(0)("公費請求額13").ToString, 1)) '負担額②第６位
+                        .Cells(54 + 64 * (v - 2), 93) = IIf(SQLデータセット(0)("公費請求額13").ToString = 0, "", Right(SQLデータセット(0)("公費請求額13").ToString, 1)) '負担額②第６位
                     End If
                     If Not IsDBNull(SQLデータセット(0)("公費請求額23").ToString) = True Then
                         .Cells(54 + 64 * (v - 1), 73) = IIf(Len(SQLデータセット(0)("公費請求額23").ToString) = 6, Left(SQLデータセット(0)("公費請求額23").ToString, 1), "") '負担額⑤第１位
@@ -373,20 +373,20 @@ Partial Module 帳票様式第二複数公費3作成
 
                         .Cells(54 + 64 * v, 93) = IIf(SQLデータセット(0)("公費請求額33").ToString = 0, "", Right(SQLデータセット(0)("公費請求額33").ToString, 1)) '負担額⑧第６位
                     End If
-                    ' The same overwrite order applies to columns 97 to 117: 公費請求額14, then 24; 34
-                    ' goes to row 182.
+                    ' The same rows apply to columns 97 to 117: 公費請求額14 goes to row 54, 24 to row
+                    ' 118 and 34 to row 182.
                     If Not IsDBNull(SQLデータセット(0)("公費請求額14").ToString) = True Then
-                        .Cells(54 + 64 * (v - 1), 97) = IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 6, Left(SQLデータセット(0)("公費請求額14").ToString, 1), "") '負担額③第１位
+                        .Cells(54 + 64 * (v - 2), 97) = IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 6, Left(SQLデータセット(0)("公費請求額14").ToString, 1), "") '負担額③第１位
 
-                        .Cells(54 + 64 * (v - 1), 101) = IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 6, Mid(SQLデータセット(0)("公費請求額14").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 5, Left(SQLデータセット(0)("公費請求額14").ToString, 1), "")) '負担額③第２位
+                        .Cells(54 + 64 * (v - 2), 101) = IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 6, Mid(SQLデータセット(0)("公費請求額14").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 5, Left(SQLデータセット(0)("公費請求額14").ToString, 1), "")) '負担額③第２位
 
-                        .Cells(54 + 64 * (v - 1), 105) = IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 6, Mid(SQLデータセット(0)("公費請求額14").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 5, Mid(SQLデータセット(0)("公費請求額14").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 4, Left(SQLデータセット(0)("公費請求額14").ToString, 1), ""))) '負担額③第３位
+                        .Cells(54 + 64 * (v - 2), 105) = IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 6, Mid(SQLデータセット(0)("公費請求額14").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 5, Mid(SQLデータセット(0)("公費請求額14").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 4, Left(SQLデータセット(0)("公費請求額14").ToString, 1), ""))) '負担額③第３位
 
-                        .Cells(54 + 64 * (v - 1), 109) = IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 6, Mid(SQLデータセット(0)("公費請求額14").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 5, Mid(SQLデータセット(0)("公費請求額14").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 4, Mid(SQLデータセット(0)("公費請求額14").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 3, Left(SQLデータセット(0)("公費請求額14").ToString, 1), "")))) '負担額③第４位
+                        .Cells(54 + 64 * (v - 2), 109) = IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 6, Mid(SQLデータセット(0)("公費請求額14").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 5, Mid(SQLデータセット(0)("公費請求額14").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 4, Mid(SQLデータセット(0)("公費請求額14").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 3, Left(SQLデータセット(0)("公費請求額14").ToString, 1), "")))) '負担額③第４位
 
-                        .Cells(54 + 64 * (v - 1), 113) = IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 6, Mid(SQLデータセット(0)("公費請求額14").ToString, 5, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 5, Mid(SQLデータセット(0)("公費請求額14").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 4, Mid(SQLデータセット(0)("公費請求額14").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 3, Mid(SQLデータセット(0)("公費請求額14").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 2, Left(SQLデータセット(0)("公費請求額14").ToString, 1), ""))))) '負担額③第５位
+                        .Cells(54 + 64 * (v - 2), 113) = IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 6, Mid(SQLデータセット(0)("公費請求額14").ToString, 5, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 5, Mid(SQLデータセット(0)("公費請求額14").ToString, 4, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 4, Mid(SQLデータセット(0)("公費請求額14").ToString, 3, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 3, Mid(SQLデータセット(0)("公費請求額14").ToString, 2, 1), IIf(Len(SQLデータセット(0)("公費請求額14").ToString) = 2, Left(SQLデータセット(0)("公費請求額14").ToString, 1), ""))))) '負担額③第５位
 
-                        .Cells(54 + 64 * (v - 1), 117) = IIf(SQLデータセット(0)("公費請求額14").ToString = 0, "", Right(SQLデータセット(0)("公費請求額14").ToString, 1)) '負担額③第６位
+                        .Cells(54 + 64 * (v - 2), 117) = IIf(SQLデータセット(0)("公費請求額14").ToString = 0, "", Right(SQLデータセット(0)("公費請求額14").ToString, 1)) '負担額③第６位
                     End If
                     If Not IsDBNull(SQLデータセット(0)("公費請求額24").ToString) = True Then
                         .Cells(54 + 64 * (v - 1), 97) = IIf(Len(SQLデータセット(0)("公費請求額24").ToString) = 6, Left(SQLデータセット(0)("公費請求額24").ToString, 1), "") '負担額⑥第１位

@@ -61,83 +61,83 @@ Partial Module 帳票様式第五複数公費2作成
             ' only to the first block and source 2 only to the second.
             If 利用者登録.txt公費1負担者番号.Text <> "" Then
                 If i = 1 Then
-                    WS分1.Cells(35 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数11").ToString), "", Dt(0)("公費回数11").ToString)
-                    WS分1.Cells(36 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数12").ToString), "", Dt(0)("公費回数12").ToString)
-                    WS分1.Cells(37 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数13").ToString), "", Dt(0)("公費回数13").ToString)
-                    WS分1.Cells(38 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数14").ToString), "", Dt(0)("公費回数14").ToString)
-                    WS分1.Cells(39 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数15").ToString), "", Dt(0)("公費回数15").ToString)
-                    ' A count of 0 is printed as a blank cell, not as 0. The comparison converts
-                    ' the column text to a number, so the column must hold a number. A null column
-                    ' reaches this line as an empty string, and an empty string does not convert.
-                    If Dt(0)("公費回数11").ToString = 0 Then WS分1.Cells(35 + 61 * (i - 1), 80) = ""
-                    If Dt(0)("公費回数12").ToString = 0 Then WS分1.Cells(36 + 61 * (i - 1), 80) = ""
-                    If Dt(0)("公費回数13").ToString = 0 Then WS分1.Cells(37 + 61 * (i - 1), 80) = ""
-                    If Dt(0)("公費回数14").ToString = 0 Then WS分1.Cells(38 + 61 * (i - 1), 80) = ""
-                    If Dt(0)("公費回数15").ToString = 0 Then WS分1.Cells(39 + 61 * (i - 1), 80) = ""
+                    WS分1.Cells(35 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数11")), "", Dt(0)("公費回数11").ToString)
+                    WS分1.Cells(36 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数12")), "", Dt(0)("公費回数12").ToString)
+                    WS分1.Cells(37 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数13")), "", Dt(0)("公費回数13").ToString)
+                    WS分1.Cells(38 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数14")), "", Dt(0)("公費回数14").ToString)
+                    WS分1.Cells(39 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数15")), "", Dt(0)("公費回数15").ToString)
+                    ' A count of 0 is printed as a blank cell, not as 0. The comparison is made on
+                    ' the column text, "0"; a null column reaches this line as an empty string and
+                    ' its cell stays blank.
+                    If Dt(0)("公費回数11").ToString = "0" Then WS分1.Cells(35 + 61 * (i - 1), 80) = ""
+                    If Dt(0)("公費回数12").ToString = "0" Then WS分1.Cells(36 + 61 * (i - 1), 80) = ""
+                    If Dt(0)("公費回数13").ToString = "0" Then WS分1.Cells(37 + 61 * (i - 1), 80) = ""
+                    If Dt(0)("公費回数14").ToString = "0" Then WS分1.Cells(38 + 61 * (i - 1), 80) = ""
+                    If Dt(0)("公費回数15").ToString = "0" Then WS分1.Cells(39 + 61 * (i - 1), 80) = ""
 
                     ' Unit counts go in column 86, beside the visit counts in column 80. A unit
                     ' count of 0 is also shown as blank.
-                    WS分1.Cells(35 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数11").ToString), "", Dt(0)("公費分単位数11").ToString)
-                    WS分1.Cells(36 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数12").ToString), "", Dt(0)("公費分単位数12").ToString)
-                    WS分1.Cells(37 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数13").ToString), "", Dt(0)("公費分単位数13").ToString)
-                    WS分1.Cells(38 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数14").ToString), "", Dt(0)("公費分単位数14").ToString)
-                    WS分1.Cells(39 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数15").ToString), "", Dt(0)("公費分単位数15").ToString)
-                    If Dt(0)("公費分単位数11").ToString = 0 Then WS分1.Cells(35 + 61 * (i - 1), 86) = ""
-                    If Dt(0)("公費分単位数12").ToString = 0 Then WS分1.Cells(36 + 61 * (i - 1), 86) = ""
-                    If Dt(0)("公費分単位数13").ToString = 0 Then WS分1.Cells(37 + 61 * (i - 1), 86) = ""
-                    If Dt(0)("公費分単位数14").ToString = 0 Then WS分1.Cells(38 + 61 * (i - 1), 86) = ""
-                    If Dt(0)("公費分単位数15").ToString = 0 Then WS分1.Cells(39 + 61 * (i - 1), 86) = ""
+                    WS分1.Cells(35 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数11")), "", Dt(0)("公費分単位数11").ToString)
+                    WS分1.Cells(36 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数12")), "", Dt(0)("公費分単位数12").ToString)
+                    WS分1.Cells(37 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数13")), "", Dt(0)("公費分単位数13").ToString)
+                    WS分1.Cells(38 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数14")), "", Dt(0)("公費分単位数14").ToString)
+                    WS分1.Cells(39 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数15")), "", Dt(0)("公費分単位数15").ToString)
+                    If Dt(0)("公費分単位数11").ToString = "0" Then WS分1.Cells(35 + 61 * (i - 1), 86) = ""
+                    If Dt(0)("公費分単位数12").ToString = "0" Then WS分1.Cells(36 + 61 * (i - 1), 86) = ""
+                    If Dt(0)("公費分単位数13").ToString = "0" Then WS分1.Cells(37 + 61 * (i - 1), 86) = ""
+                    If Dt(0)("公費分単位数14").ToString = "0" Then WS分1.Cells(38 + 61 * (i - 1), 86) = ""
+                    If Dt(0)("公費分単位数15").ToString = "0" Then WS分1.Cells(39 + 61 * (i - 1), 86) = ""
                 End If
             End If
             If 利用者登録.txt公費2負担者番号.Text <> "" Then
                 If i = 2 Then
                     ' For source 2 the same layout lands 61 rows lower, in rows 96 to 100.
-                    WS分1.Cells(35 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数21").ToString), "", Dt(0)("公費回数21").ToString)
-                    WS分1.Cells(36 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数22").ToString), "", Dt(0)("公費回数22").ToString)
-                    WS分1.Cells(37 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数23").ToString), "", Dt(0)("公費回数23").ToString)
-                    WS分1.Cells(38 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数24").ToString), "", Dt(0)("公費回数24").ToString)
-                    WS分1.Cells(39 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数25").ToString), "", Dt(0)("公費回数25").ToString)
-                    If Dt(0)("公費回数21").ToString = 0 Then WS分1.Cells(35 + 61 * (i - 1), 80) = ""
-                    If Dt(0)("公費回数22").ToString = 0 Then WS分1.Cells(36 + 61 * (i - 1), 80) = ""
-                    If Dt(0)("公費回数23").ToString = 0 Then WS分1.Cells(37 + 61 * (i - 1), 80) = ""
-                    If Dt(0)("公費回数24").ToString = 0 Then WS分1.Cells(38 + 61 * (i - 1), 80) = ""
-                    If Dt(0)("公費回数25").ToString = 0 Then WS分1.Cells(39 + 61 * (i - 1), 80) = ""
+                    WS分1.Cells(35 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数21")), "", Dt(0)("公費回数21").ToString)
+                    WS分1.Cells(36 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数22")), "", Dt(0)("公費回数22").ToString)
+                    WS分1.Cells(37 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数23")), "", Dt(0)("公費回数23").ToString)
+                    WS分1.Cells(38 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数24")), "", Dt(0)("公費回数24").ToString)
+                    WS分1.Cells(39 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数25")), "", Dt(0)("公費回数25").ToString)
+                    If Dt(0)("公費回数21").ToString = "0" Then WS分1.Cells(35 + 61 * (i - 1), 80) = ""
+                    If Dt(0)("公費回数22").ToString = "0" Then WS分1.Cells(36 + 61 * (i - 1), 80) = ""
+                    If Dt(0)("公費回数23").ToString = "0" Then WS分1.Cells(37 + 61 * (i - 1), 80) = ""
+                    If Dt(0)("公費回数24").ToString = "0" Then WS分1.Cells(38 + 61 * (i - 1), 80) = ""
+                    If Dt(0)("公費回数25").ToString = "0" Then WS分1.Cells(39 + 61 * (i - 1), 80) = ""
 
-                    WS分1.Cells(35 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数21").ToString), "", Dt(0)("公費分単位数21").ToString)
-                    WS分1.Cells(36 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数22").ToString), "", Dt(0)("公費分単位数22").ToString)
-                    WS分1.Cells(37 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数23").ToString), "", Dt(0)("公費分単位数23").ToString)
-                    WS分1.Cells(38 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数24").ToString), "", Dt(0)("公費分単位数24").ToString)
-                    WS分1.Cells(39 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数25").ToString), "", Dt(0)("公費分単位数25").ToString)
-                    If Dt(0)("公費分単位数21").ToString = 0 Then WS分1.Cells(35 + 61 * (i - 1), 86) = ""
-                    If Dt(0)("公費分単位数22").ToString = 0 Then WS分1.Cells(36 + 61 * (i - 1), 86) = ""
-                    If Dt(0)("公費分単位数23").ToString = 0 Then WS分1.Cells(37 + 61 * (i - 1), 86) = ""
-                    If Dt(0)("公費分単位数24").ToString = 0 Then WS分1.Cells(38 + 61 * (i - 1), 86) = ""
-                    If Dt(0)("公費分単位数25").ToString = 0 Then WS分1.Cells(39 + 61 * (i - 1), 86) = ""
+                    WS分1.Cells(35 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数21")), "", Dt(0)("公費分単位数21").ToString)
+                    WS分1.Cells(36 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数22")), "", Dt(0)("公費分単位数22").ToString)
+                    WS分1.Cells(37 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数23")), "", Dt(0)("公費分単位数23").ToString)
+                    WS分1.Cells(38 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数24")), "", Dt(0)("公費分単位数24").ToString)
+                    WS分1.Cells(39 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数25")), "", Dt(0)("公費分単位数25").ToString)
+                    If Dt(0)("公費分単位数21").ToString = "0" Then WS分1.Cells(35 + 61 * (i - 1), 86) = ""
+                    If Dt(0)("公費分単位数22").ToString = "0" Then WS分1.Cells(36 + 61 * (i - 1), 86) = ""
+                    If Dt(0)("公費分単位数23").ToString = "0" Then WS分1.Cells(37 + 61 * (i - 1), 86) = ""
+                    If Dt(0)("公費分単位数24").ToString = "0" Then WS分1.Cells(38 + 61 * (i - 1), 86) = ""
+                    If Dt(0)("公費分単位数25").ToString = "0" Then WS分1.Cells(39 + 61 * (i - 1), 86) = ""
                 End If
             End If
             If 利用者登録.txt公費3負担者番号.Text <> "" Then
                 If i = 3 Then
-                    WS分1.Cells(35 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数31").ToString), "", Dt(0)("公費回数31").ToString)
-                    WS分1.Cells(36 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数32").ToString), "", Dt(0)("公費回数32").ToString)
-                    WS分1.Cells(37 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数33").ToString), "", Dt(0)("公費回数33").ToString)
-                    WS分1.Cells(38 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数34").ToString), "", Dt(0)("公費回数34").ToString)
-                    WS分1.Cells(39 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数35").ToString), "", Dt(0)("公費回数34").ToString)
-                    If Dt(0)("公費回数31").ToString = 0 Then WS分1.Cells(35 + 61 * (i - 1), 80) = ""
-                    If Dt(0)("公費回数32").ToString = 0 Then WS分1.Cells(36 + 61 * (i - 1), 80) = ""
-                    If Dt(0)("公費回数33").ToString = 0 Then WS分1.Cells(37 + 61 * (i - 1), 80) = ""
-                    If Dt(0)("公費回数34").ToString = 0 Then WS分1.Cells(38 + 61 * (i - 1), 80) = ""
-                    If Dt(0)("公費回数35").ToString = 0 Then WS分1.Cells(39 + 61 * (i - 1), 80) = ""
+                    WS分1.Cells(35 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数31")), "", Dt(0)("公費回数31").ToString)
+                    WS分1.Cells(36 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数32")), "", Dt(0)("公費回数32").ToString)
+                    WS分1.Cells(37 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数33")), "", Dt(0)("公費回数33").ToString)
+                    WS分1.Cells(38 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数34")), "", Dt(0)("公費回数34").ToString)
+                    WS分1.Cells(39 + 61 * (i - 1), 80) = IIf(IsDBNull(Dt(0)("公費回数35")), "", Dt(0)("公費回数34").ToString)
+                    If Dt(0)("公費回数31").ToString = "0" Then WS分1.Cells(35 + 61 * (i - 1), 80) = ""
+                    If Dt(0)("公費回数32").ToString = "0" Then WS分1.Cells(36 + 61 * (i - 1), 80) = ""
+                    If Dt(0)("公費回数33").ToString = "0" Then WS分1.Cells(37 + 61 * (i - 1), 80) = ""
+                    If Dt(0)("公費回数34").ToString = "0" Then WS分1.Cells(38 + 61 * (i - 1), 80) = ""
+                    If Dt(0)("公費回数35").ToString = "0" Then WS分1.Cells(39 + 61 * (i - 1), 80) = ""
 
-                    WS分1.Cells(35 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数31").ToString), "", Dt(0)("公費分単位数31").ToString)
-                    WS分1.Cells(36 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数32").ToString), "", Dt(0)("公費分単位数32").ToString)
-                    WS分1.Cells(37 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数33").ToString), "", Dt(0)("公費分単位数33").ToString)
-                    WS分1.Cells(38 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数34").ToString), "", Dt(0)("公費分単位数34").ToString)
-                    WS分1.Cells(39 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数35").ToString), "", Dt(0)("公費分単位数35").ToString)
-                    If Dt(0)("公費分単位数31").ToString = 0 Then WS分1.Cells(35 + 61 * (i - 1), 86) = ""
-                    If Dt(0)("公費分単位数32").ToString = 0 Then WS分1.Cells(36 + 61 * (i - 1), 86) = ""
-                    If Dt(0)("公費分単位数33").ToString = 0 Then WS分1.Cells(37 + 61 * (i - 1), 86) = ""
-                    If Dt(0)("公費分単位数34").ToString = 0 Then WS分1.Cells(38 + 61 * (i - 1), 86) = ""
-                    If Dt(0)("公費分単位数35").ToString = 0 Then WS分1.Cells(39 + 61 * (i - 1), 86) = ""
+                    WS分1.Cells(35 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数31")), "", Dt(0)("公費分単位数31").ToString)
+                    WS分1.Cells(36 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数32")), "", Dt(0)("公費分単位数32").ToString)
+                    WS分1.Cells(37 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数33")), "", Dt(0)("公費分単位数33").ToString)
+                    WS分1.Cells(38 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数34")), "", Dt(0)("公費分単位数34").ToString)
+                    WS分1.Cells(39 + 61 * (i - 1), 86) = IIf(IsDBNull(Dt(0)("公費分単位数35")), "", Dt(0)("公費分単位数35").ToString)
+                    If Dt(0)("公費分単位数31").ToString = "0" Then WS分1.Cells(35 + 61 * (i - 1), 86) = ""
+                    If Dt(0)("公費分単位数32").ToString = "0" Then WS分1.Cells(36 + 61 * (i - 1), 86) = ""
+                    If Dt(0)("公費分単位数33").ToString = "0" Then WS分1.Cells(37 + 61 * (i - 1), 86) = ""
+                    If Dt(0)("公費分単位数34").ToString = "0" Then WS分1.Cells(38 + 61 * (i - 1), 86) = ""
+                    If Dt(0)("公費分単位数35").ToString = "0" Then WS分1.Cells(39 + 61 * (i - 1), 86) = ""
 
                 End If
             End If

@@ -67,33 +67,33 @@ Partial Module 帳票様式第五複数公費3作成
                     If i = 1 Then
 
                         '公費回数
-                        .Cells(35 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数11").ToString), "", dt(0)("公費回数11").ToString)
-                        .Cells(36 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数12").ToString), "", dt(0)("公費回数12").ToString)
-                        .Cells(37 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数13").ToString), "", dt(0)("公費回数13").ToString)
-                        .Cells(38 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数14").ToString), "", dt(0)("公費回数14").ToString)
-                        .Cells(39 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数15").ToString), "", dt(0)("公費回数15").ToString)
+                        .Cells(35 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数11")), "", dt(0)("公費回数11").ToString)
+                        .Cells(36 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数12")), "", dt(0)("公費回数12").ToString)
+                        .Cells(37 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数13")), "", dt(0)("公費回数13").ToString)
+                        .Cells(38 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数14")), "", dt(0)("公費回数14").ToString)
+                        .Cells(39 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数15")), "", dt(0)("公費回数15").ToString)
 
                         ' A count equal to 0 is blanked after being written, so only non-zero
-                        ' counts show. The field must convert to a number for this comparison.
-                        If dt(0)("公費回数11").ToString = 0 Then .Cells(35 + 61 * (i - 1), 80) = ""
-                        If dt(0)("公費回数12").ToString = 0 Then .Cells(36 + 61 * (i - 1), 80) = ""
-                        If dt(0)("公費回数13").ToString = 0 Then .Cells(37 + 61 * (i - 1), 80) = ""
-                        If dt(0)("公費回数14").ToString = 0 Then .Cells(38 + 61 * (i - 1), 80) = ""
-                        If dt(0)("公費回数15").ToString = 0 Then .Cells(39 + 61 * (i - 1), 80) = ""
+                        ' counts show. The text is compared with "0", so a null count stays blank.
+                        If dt(0)("公費回数11").ToString = "0" Then .Cells(35 + 61 * (i - 1), 80) = ""
+                        If dt(0)("公費回数12").ToString = "0" Then .Cells(36 + 61 * (i - 1), 80) = ""
+                        If dt(0)("公費回数13").ToString = "0" Then .Cells(37 + 61 * (i - 1), 80) = ""
+                        If dt(0)("公費回数14").ToString = "0" Then .Cells(38 + 61 * (i - 1), 80) = ""
+                        If dt(0)("公費回数15").ToString = "0" Then .Cells(39 + 61 * (i - 1), 80) = ""
 
                         '公費分単位数
-                        .Cells(35 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数11").ToString), "", dt(0)("公費分単位数11").ToString)
-                        .Cells(36 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数12").ToString), "", dt(0)("公費分単位数12").ToString)
-                        .Cells(37 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数13").ToString), "", dt(0)("公費分単位数13").ToString)
-                        .Cells(38 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数14").ToString), "", dt(0)("公費分単位数14").ToString)
-                        .Cells(39 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数15").ToString), "", dt(0)("公費分単位数15").ToString)
+                        .Cells(35 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数11")), "", dt(0)("公費分単位数11").ToString)
+                        .Cells(36 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数12")), "", dt(0)("公費分単位数12").ToString)
+                        .Cells(37 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数13")), "", dt(0)("公費分単位数13").ToString)
+                        .Cells(38 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数14")), "", dt(0)("公費分単位数14").ToString)
+                        .Cells(39 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数15")), "", dt(0)("公費分単位数15").ToString)
 
                         ' A unit figure equal to 0 is blanked in the same way as the counts above.
-                        If dt(0)("公費分単位数11").ToString = 0 Then .Cells(35 + 61 * (i - 1), 86) = ""
-                        If dt(0)("公費分単位数12").ToString = 0 Then .Cells(36 + 61 * (i - 1), 86) = ""
-                        If dt(0)("公費分単位数13").ToString = 0 Then .Cells(37 + 61 * (i - 1), 86) = ""
-                        If dt(0)("公費分単位数14").ToString = 0 Then .Cells(38 + 61 * (i - 1), 86) = ""
-                        If dt(0)("公費分単位数15").ToString = 0 Then .Cells(39 + 61 * (i - 1), 86) = ""
+                        If dt(0)("公費分単位数11").ToString = "0" Then .Cells(35 + 61 * (i - 1), 86) = ""
+                        If dt(0)("公費分単位数12").ToString = "0" Then .Cells(36 + 61 * (i - 1), 86) = ""
+                        If dt(0)("公費分単位数13").ToString = "0" Then .Cells(37 + 61 * (i - 1), 86) = ""
+                        If dt(0)("公費分単位数14").ToString = "0" Then .Cells(38 + 61 * (i - 1), 86) = ""
+                        If dt(0)("公費分単位数15").ToString = "0" Then .Cells(39 + 61 * (i - 1), 86) = ""
                     End If
                 End If
 
@@ -101,30 +101,30 @@ Partial Module 帳票様式第五複数公費3作成
                 If 利用者登録.txt公費2負担者番号.Text <> "" Then
                     If i = 2 Then
                         '公費回数
-                        .Cells(35 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数21").ToString), "", dt(0)("公費回数21").ToString)
-                        .Cells(36 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数22").ToString), "", dt(0)("公費回数22").ToString)
-                        .Cells(37 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数23").ToString), "", dt(0)("公費回数23").ToString)
-                        .Cells(38 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数24").ToString), "", dt(0)("公費回数24").ToString)
-                        .Cells(39 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数25").ToString), "", dt(0)("公費回数25").ToString)
+                        .Cells(35 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数21")), "", dt(0)("公費回数21").ToString)
+                        .Cells(36 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数22")), "", dt(0)("公費回数22").ToString)
+                        .Cells(37 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数23")), "", dt(0)("公費回数23").ToString)
+                        .Cells(38 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数24")), "", dt(0)("公費回数24").ToString)
+                        .Cells(39 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数25")), "", dt(0)("公費回数25").ToString)
 
-                        If dt(0)("公費回数21").ToString = 0 Then .Cells(35 + 61 * (i - 1), 80) = ""
-                        If dt(0)("公費回数22").ToString = 0 Then .Cells(36 + 61 * (i - 1), 80) = ""
-                        If dt(0)("公費回数23").ToString = 0 Then .Cells(37 + 61 * (i - 1), 80) = ""
-                        If dt(0)("公費回数24").ToString = 0 Then .Cells(38 + 61 * (i - 1), 80) = ""
-                        If dt(0)("公費回数25").ToString = 0 Then .Cells(39 + 61 * (i - 1), 80) = ""
+                        If dt(0)("公費回数21").ToString = "0" Then .Cells(35 + 61 * (i - 1), 80) = ""
+                        If dt(0)("公費回数22").ToString = "0" Then .Cells(36 + 61 * (i - 1), 80) = ""
+                        If dt(0)("公費回数23").ToString = "0" Then .Cells(37 + 61 * (i - 1), 80) = ""
+                        If dt(0)("公費回数24").ToString = "0" Then .Cells(38 + 61 * (i - 1), 80) = ""
+                        If dt(0)("公費回数25").ToString = "0" Then .Cells(39 + 61 * (i - 1), 80) = ""
 
                         '公費分単位数
-                        .Cells(35 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数21").ToString), "", dt(0)("公費分単位数21").ToString)
-                        .Cells(36 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数22").ToString), "", dt(0)("公費分単位数22").ToString)
-                        .Cells(37 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数23").ToString), "", dt(0)("公費分単位数23").ToString)
-                        .Cells(38 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数24").ToString), "", dt(0)("公費分単位数24").ToString)
-                        .Cells(39 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数25").ToString), "", dt(0)("公費分単位数25").ToString)
+                        .Cells(35 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数21")), "", dt(0)("公費分単位数21").ToString)
+                        .Cells(36 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数22")), "", dt(0)("公費分単位数22").ToString)
+                        .Cells(37 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数23")), "", dt(0)("公費分単位数23").ToString)
+                        .Cells(38 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数24")), "", dt(0)("公費分単位数24").ToString)
+                        .Cells(39 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数25")), "", dt(0)("公費分単位数25").ToString)
 
-                        If dt(0)("公費分単位数21").ToString = 0 Then .Cells(35 + 61 * (i - 1), 86) = ""
-                        If dt(0)("公費分単位数22").ToString = 0 Then .Cells(36 + 61 * (i - 1), 86) = ""
-                        If dt(0)("公費分単位数23").ToString = 0 Then .Cells(37 + 61 * (i - 1), 86) = ""
-                        If dt(0)("公費分単位数24").ToString = 0 Then .Cells(38 + 61 * (i - 1), 86) = ""
-                        If dt(0)("公費分単位数25").ToString = 0 Then .Cells(39 + 61 * (i - 1), 86) = ""
+                        If dt(0)("公費分単位数21").ToString = "0" Then .Cells(35 + 61 * (i - 1), 86) = ""
+                        If dt(0)("公費分単位数22").ToString = "0" Then .Cells(36 + 61 * (i - 1), 86) = ""
+                        If dt(0)("公費分単位数23").ToString = "0" Then .Cells(37 + 61 * (i - 1), 86) = ""
+                        If dt(0)("公費分単位数24").ToString = "0" Then .Cells(38 + 61 * (i - 1), 86) = ""
+                        If dt(0)("公費分単位数25").ToString = "0" Then .Cells(39 + 61 * (i - 1), 86) = ""
                     End If
                 End If
 
@@ -132,30 +132,30 @@ Partial Module 帳票様式第五複数公費3作成
                 If 利用者登録.txt公費3負担者番号.Text <> "" Then
                     If i = 3 Then
                         '公費回数
-                        .Cells(35 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数31").ToString), "", dt(0)("公費回数31").ToString)
-                        .Cells(36 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数32").ToString), "", dt(0)("公費回数32").ToString)
-                        .Cells(37 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数33").ToString), "", dt(0)("公費回数33").ToString)
-                        .Cells(38 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数34").ToString), "", dt(0)("公費回数34").ToString)
-                        .Cells(39 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数35").ToString), "", dt(0)("公費回数35").ToString)
+                        .Cells(35 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数31")), "", dt(0)("公費回数31").ToString)
+                        .Cells(36 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数32")), "", dt(0)("公費回数32").ToString)
+                        .Cells(37 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数33")), "", dt(0)("公費回数33").ToString)
+                        .Cells(38 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数34")), "", dt(0)("公費回数34").ToString)
+                        .Cells(39 + 61 * (i - 1), 80) = IIf(IsDBNull(dt(0)("公費回数35")), "", dt(0)("公費回数35").ToString)
 
-                        If dt(0)("公費回数31").ToString = 0 Then .Cells(35 + 61 * (i - 1), 80) = ""
-                        If dt(0)("公費回数32").ToString = 0 Then .Cells(36 + 61 * (i - 1), 80) = ""
-                        If dt(0)("公費回数33").ToString = 0 Then .Cells(37 + 61 * (i - 1), 80) = ""
-                        If dt(0)("公費回数34").ToString = 0 Then .Cells(38 + 61 * (i - 1), 80) = ""
-                        If dt(0)("公費回数35").ToString = 0 Then .Cells(39 + 61 * (i - 1), 80) = ""
+                        If dt(0)("公費回数31").ToString = "0" Then .Cells(35 + 61 * (i - 1), 80) = ""
+                        If dt(0)("公費回数32").ToString = "0" Then .Cells(36 + 61 * (i - 1), 80) = ""
+                        If dt(0)("公費回数33").ToString = "0" Then .Cells(37 + 61 * (i - 1), 80) = ""
+                        If dt(0)("公費回数34").ToString = "0" Then .Cells(38 + 61 * (i - 1), 80) = ""
+                        If dt(0)("公費回数35").ToString = "0" Then .Cells(39 + 61 * (i - 1), 80) = ""
 
                         '公費分単位数
-                        .Cells(35 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数31").ToString), "", dt(0)("公費分単位数31").ToString)
-                        .Cells(36 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数32").ToString), "", dt(0)("公費分単位数32").ToString)
-                        .Cells(37 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数33").ToString), "", dt(0)("公費分単位数33").ToString)
-                        .Cells(38 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数34").ToString), "", dt(0)("公費分単位数34").ToString)
-                        .Cells(39 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数35").ToString), "", dt(0)("公費分単位数35").ToString)
+                        .Cells(35 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数31")), "", dt(0)("公費分単位数31").ToString)
+                        .Cells(36 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数32")), "", dt(0)("公費分単位数32").ToString)
+                        .Cells(37 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数33")), "", dt(0)("公費分単位数33").ToString)
+                        .Cells(38 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数34")), "", dt(0)("公費分単位数34").ToString)
+                        .Cells(39 + 61 * (i - 1), 86) = IIf(IsDBNull(dt(0)("公費分単位数35")), "", dt(0)("公費分単位数35").ToString)
 
-                        If dt(0)("公費分単位数31").ToString = 0 Then .Cells(35 + 61 * (i - 1), 86) = ""
-                        If dt(0)("公費分単位数32").ToString = 0 Then .Cells(36 + 61 * (i - 1), 86) = ""
-                        If dt(0)("公費分単位数33").ToString = 0 Then .Cells(37 + 61 * (i - 1), 86) = ""
-                        If dt(0)("公費分単位数34").ToString = 0 Then .Cells(38 + 61 * (i - 1), 86) = ""
-                        If dt(0)("公費分単位数35").ToString = 0 Then .Cells(39 + 61 * (i - 1), 86) = ""
+                        If dt(0)("公費分単位数31").ToString = "0" Then .Cells(35 + 61 * (i - 1), 86) = ""
+                        If dt(0)("公費分単位数32").ToString = "0" Then .Cells(36 + 61 * (i - 1), 86) = ""
+                        If dt(0)("公費分単位数33").ToString = "0" Then .Cells(37 + 61 * (i - 1), 86) = ""
+                        If dt(0)("公費分単位数34").ToString = "0" Then .Cells(38 + 61 * (i - 1), 86) = ""
+                        If dt(0)("公費分単位数35").ToString = "0" Then .Cells(39 + 61 * (i - 1), 86) = ""
                     End If
                 End If
 

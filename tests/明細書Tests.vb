@@ -195,7 +195,7 @@ Public Class 明細書Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
         帳票を消す("明細四郎", "明細公費", "明細居宅", "明細老健", "明細三公", "明細訪介", "明細訪看", "明細短生", "明細短病", "明細病三", "明細療養", "明細療公", "明細特養", "明細特公", "明細老公", "明細GH", "明細特定",
-                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二", "明細四公", "明細四二公", "明細予看", "明細三二公", "明細七三", "明細予二", "明細五二", "明細予支", "明細四三公", "明細四二三公", "a明細訪三", "a明細短公", "c療養特定", "c福祉特定", "c五二特定", "c老公特定", "a明細予三", "明細療三", "明細老三", "a明細三二三")
+                 "明細六四", "明細六七", "明細六五", "明細六二", "明細三二", "明細四二", "明細四公", "明細四二公", "明細予看", "明細三二公", "明細七三", "明細予二", "明細五二", "明細予支", "明細四三公", "明細四二三公", "a明細訪三", "a明細短公", "c療養特定", "c福祉特定", "c五二特定", "c老公特定", "a明細予三", "明細療三", "明細老三", "a明細三二三", "a明細訪二種")
     End Sub
 
     Private Shared Sub 明細書を作る()
@@ -478,6 +478,22 @@ Public Class 明細書Tests
                 Next
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub 公費三つの訪問介護と訪問看護の明細書は一枚目に公費1の二つ目の種類の請求額を書く()
+        Run(Sub()
+                利用者を登録("a明細訪二種", "介護", "訪問介護", 3)
+                サービスを入力("111111", 6)
+                Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー.tgl訪問看護.PerformClick()
+                Pump()
+                サービスを入力("131111", 2)
+                明細書を作る()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第二複数公費1）", "a明細訪二種"))
+                ' 公費1's claim on the second kind (13, 620 units at 11.40): Int(7068) − Int(7068 × 0.9) = 707, on page 1's
+                ' row 54 (it went to page 2's row 118, under 公費2's 0, and page 1 kept a lone 0)
+                Assert.Equal("707", 枠(ws, "AW54", "BA54", "BE54", "BI54", "BM54", "BQ54"))
+            End Sub)
+    End Sub
     <Fact>
     Public Sub 短期入所生活介護の明細書に単位数と請求額が入る()
         Run(Sub()
@@ -554,6 +570,22 @@ Public Class 明細書Tests
                 Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第五複数公費1）", "明細病三"))
                 Assert.Equal("1000001", 枠(ws, 郵便番号))
                 Assert.Equal("47450", 枠(ws, "AD49", "AI49", "AN49", "AS49", "AX49"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 公費三つの短期入所療養介護_医療施設等_は公費回数が空いていても明細書を作る()
+        Run(Sub()
+                ' 様式第五3 (公費三つ) tested the count's text for null, never true, and compared "" with 0, which threw
+                利用者を登録("明細病三", "介護", "短期入所療養介護(医療施設等)", 3)
+                サービスを入力("231111", 7)
+                明細書を作る()
+                欄を空にする("様式第五", "公費回数11")
+                帳票様式第五複数公費3作成.様式第五3()
+                Dim ws = 帳票を開く(帳票ファイル("居宅サービス介護給付費明細書（様式第五複数公費1）", "明細病三"))
+                ' the empty count stays blank and the rest is written: the 保険分単位数合計, 0, on all three pages
+                Assert.Equal("", 枠(ws, "CB35"))
+                Assert.Equal({"0", "0", "0"}, {40, 101, 162}.Select(Function(r) 枠(ws, "BJ" & r)).ToArray())
             End Sub)
     End Sub
     <Fact>
