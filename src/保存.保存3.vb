@@ -153,11 +153,11 @@ Partial Module 保存
                             ' The date is built from fixed character positions. Characters 2-3
                             ' plus 1988 give the year, characters 5-6 give the month, and the last
                             ' two give the day. For example, "27", "04" and "01" give
-                            ' DateSerial(2015, 4, 1). The same start date is written to all three
-                            ' period columns. Text that is shorter or not numeric makes the
-                            ' conversion fail, and only the message is shown.
+                            ' DateSerial(2015, 4, 1). 限度額適用期間終了 takes the end date, read the
+                            ' same way, and the two start columns the start date. Text that is
+                            ' shorter or not numeric makes the conversion fail; only the message shows.
                             cm2.CommandText = "UPDATE 介護記録マスタ SET 限度額適用期間開始='" & DateSerial(CInt(Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " & _
-                                                                        "限度額適用期間終了 ='" & DateSerial(CInt(Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " & _
+                                                                        "限度額適用期間終了 ='" & DateSerial(CInt(Mid(利用者登録.txt認定有効期間終了.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間終了.Text, 5, 2)), CInt(Right(利用者登録.txt認定有効期間終了.Text, 2))) & "', " & _
                                                                         "限度額管理期間開始='" & DateSerial(CInt(Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " & _
                                                                         "指定居宅特定施設入居者生活介護費 ='" & IIf(利用者登録.cbo介護区分.Text = "要支援1", dt区分支給限度基準額要支援1.AsEnumerable()(0)("外部サービス利用型の限度額"), IIf(利用者登録.cbo介護区分.Text = "要支援2", dt区分支給限度基準額要支援2.AsEnumerable()(0)("外部サービス利用型の限度額"), "")) & "' " & _
                                             "WHERE 整理番号 = " & Val(提供サービス_実績フォロー.txt整理番号.Text) & " AND 実施年月 = ?"
@@ -175,7 +175,7 @@ Partial Module 保存
                             ' This repeats the date rule above. The limit comes from the 要介護
                             ' tables' 外部サービス利用型の限度額.
                             cm2.CommandText = "UPDATE 介護記録マスタ SET 限度額適用期間開始='" & DateSerial(CInt(Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " & _
-                                                                        "限度額適用期間終了 ='" & DateSerial(CInt(Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " & _
+                                                                        "限度額適用期間終了 ='" & DateSerial(CInt(Mid(利用者登録.txt認定有効期間終了.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間終了.Text, 5, 2)), CInt(Right(利用者登録.txt認定有効期間終了.Text, 2))) & "', " & _
                                                                         "限度額管理期間開始='" & DateSerial(CInt(Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " & _
                                                                         "指定居宅特定施設入居者生活介護費 ='" & IIf(利用者登録.cbo介護区分.Text = "要介護1", dt区分支給限度基準額要介護1.AsEnumerable()(0)("外部サービス利用型の限度額"), IIf(利用者登録.cbo介護区分.Text = "要介護2", dt区分支給限度基準額要介護2.AsEnumerable()(0)("外部サービス利用型の限度額"), IIf(利用者登録.cbo介護区分.Text = "要介護3", dt区分支給限度基準額要介護3.AsEnumerable()(0)("外部サービス利用型の限度額"), IIf(利用者登録.cbo介護区分.Text = "要介護4", dt区分支給限度基準額要介護4.AsEnumerable()(0)("外部サービス利用型の限度額"), IIf(利用者登録.cbo介護区分.Text = "要介護5", dt区分支給限度基準額要介護5.AsEnumerable()(0)("外部サービス利用型の限度額"), ""))))) & "' " & _
                                             "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " AND 実施年月 = ?"
@@ -196,7 +196,7 @@ Partial Module 保存
                             ' This repeats the date rule. The limit comes from the 要支援 tables'
                             ' 区分支給限度基準額.
                             cm2.CommandText = "UPDATE 介護記録マスタ SET 限度額適用期間開始='" & DateSerial(CInt(Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " & _
-                                                                        "限度額適用期間終了 ='" & DateSerial(CInt(Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " & _
+                                                                        "限度額適用期間終了 ='" & DateSerial(CInt(Mid(利用者登録.txt認定有効期間終了.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間終了.Text, 5, 2)), CInt(Right(利用者登録.txt認定有効期間終了.Text, 2))) & "', " & _
                                                                         "限度額管理期間開始='" & DateSerial(CInt(Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " & _
                                                                         "指定居宅特定施設入居者生活介護費 ='" & IIf(利用者登録.cbo介護区分.Text = "要支援1", dt区分支給限度基準額要支援1.AsEnumerable()(0)("区分支給限度基準額"), IIf(利用者登録.cbo介護区分.Text = "要支援2", dt区分支給限度基準額要支援2.AsEnumerable()(0)("区分支給限度基準額"), "")) & "' " & _
                                             "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " AND 実施年月 = ?"
@@ -214,7 +214,7 @@ Partial Module 保存
                             ' This repeats the date rule. The limit comes from the 要介護 tables'
                             ' 区分支給限度基準額.
                             cm2.CommandText = "UPDATE 介護記録マスタ SET 限度額適用期間開始='" & DateSerial(CInt(Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " & _
-                                                                        "限度額適用期間終了 ='" & DateSerial(CInt(Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " & _
+                                                                        "限度額適用期間終了 ='" & DateSerial(CInt(Mid(利用者登録.txt認定有効期間終了.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間終了.Text, 5, 2)), CInt(Right(利用者登録.txt認定有効期間終了.Text, 2))) & "', " & _
                                                                         "限度額管理期間開始='" & DateSerial(CInt(Mid(利用者登録.txt認定有効期間開始.Text, 2, 2) + 1988), CInt(Mid(利用者登録.txt認定有効期間開始.Text, 5, 2)), CInt(Right(利用者登録.txt認定有効期間開始.Text, 2))) & "', " & _
                                                                         "指定居宅特定施設入居者生活介護費 ='" & IIf(利用者登録.cbo介護区分.Text = "要介護1", dt区分支給限度基準額要介護1.AsEnumerable()(0)("区分支給限度基準額"), IIf(利用者登録.cbo介護区分.Text = "要介護2", dt区分支給限度基準額要介護2.AsEnumerable()(0)("区分支給限度基準額"), IIf(利用者登録.cbo介護区分.Text = "要介護3", dt区分支給限度基準額要介護3.AsEnumerable()(0)("区分支給限度基準額"), IIf(利用者登録.cbo介護区分.Text = "要介護4", dt区分支給限度基準額要介護4.AsEnumerable()(0)("区分支給限度基準額"), IIf(利用者登録.cbo介護区分.Text = "要介護5", dt区分支給限度基準額要介護5.AsEnumerable()(0)("区分支給限度基準額"), ""))))) & "' " & _
                                             "WHERE 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text) & " AND 実施年月 = ?"

@@ -805,13 +805,13 @@ Partial Module 様式第九保存
                         cmd2.Parameters.Clear()
                     End If
 
-                    ' Both statements run one after the other, so the row ends up as page 2 of 2.
-                    ' This replaces the 1 of 1 written in the block above.
+                    ' Both statements run one after the other, so the row ends up as page 1 of 1,
+                    ' as 様式第九1 and the block above write it.
                     cmd2.CommandText = "UPDATE 様式第九 SET 枚中 = 2, 枚目 = 1 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                     cmd2.ExecuteNonQuery()
                     cmd2.Parameters.Clear()
-                    cmd2.CommandText = "UPDATE 様式第九 SET 枚中 = 2, 枚目 = 2 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
+                    cmd2.CommandText = "UPDATE 様式第九 SET 枚中 = 1, 枚目 = 1 WHERE 実施年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                     cmd2.Parameters.AddWithValue("?", 提供サービス_実績フォロー.cbo実施年月.Text)
                     cmd2.ExecuteNonQuery()
                     cmd2.Parameters.Clear()

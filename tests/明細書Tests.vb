@@ -378,6 +378,18 @@ Public Class 明細書Tests
     End Sub
 
     <Fact>
+    Public Sub 介護老人保健施設の一枚の明細書は一枚中の一枚目になる()
+        Run(Sub()
+                利用者を登録("明細老健", "介護", "介護老人保健施設", 0)
+                サービスを入力("521111", 10)
+                明細書を作る()
+                Dim t As New 介護給付費請求業務_H27FYTrialDataSet.様式第九DataTable()
+                Call New 介護給付費請求業務_H27FYTrialDataSetTableAdapters.様式第九TableAdapter().Fill(t)
+                Assert.Equal({1, 1}, {t.Single().枚中, t.Single().枚目})
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 公費三つなら三枚目のある様式で作る()
         Run(Sub()
                 利用者を登録("明細三公", "介護", "短期入所療養介護(介護老人保健施設)", 3)
