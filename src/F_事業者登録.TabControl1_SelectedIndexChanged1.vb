@@ -1053,16 +1053,16 @@ Partial Public Class F_事業者登録
                 Me.介護支援事業者DataGridView.DataSource = kaigosienjigyosyaDT
                 ' Cells are read by grid column index 0 to 7 of row 0, so the grid's columns must
                 ' keep this order: 整理番号, 事業所番号, 事業所名, 郵便番号, 住所, 連絡先, 担当, メールアドレス. A null cell
-                ' comes back as DBNull, which does not convert to text, so these eight columns
-                ' need values in the first row. Later rows appear only in the grid.
-                txt介護支援事業者整理番号.Text = 介護支援事業者DataGridView(0, 0).Value
-                txt介護支援事業所番号.Text = 介護支援事業者DataGridView(1, 0).Value
-                txt介護支援事業所名.Text = 介護支援事業者DataGridView(2, 0).Value
-                txt介護支援事業者郵便番号.Text = 介護支援事業者DataGridView(3, 0).Value
-                txt介護支援事業者住所.Text = 介護支援事業者DataGridView(4, 0).Value
-                txt介護支援事業者連絡先.Text = 介護支援事業者DataGridView(5, 0).Value
-                txt介護支援事業所担当.Text = 介護支援事業者DataGridView(6, 0).Value
-                txtメールアドレス.Text = 介護支援事業者DataGridView(7, 0).Value
+                ' comes back as DBNull, whose ToString leaves its box empty. Later rows appear only
+                ' in the grid.
+                txt介護支援事業者整理番号.Text = 介護支援事業者DataGridView(0, 0).Value.ToString
+                txt介護支援事業所番号.Text = 介護支援事業者DataGridView(1, 0).Value.ToString
+                txt介護支援事業所名.Text = 介護支援事業者DataGridView(2, 0).Value.ToString
+                txt介護支援事業者郵便番号.Text = 介護支援事業者DataGridView(3, 0).Value.ToString
+                txt介護支援事業者住所.Text = 介護支援事業者DataGridView(4, 0).Value.ToString
+                txt介護支援事業者連絡先.Text = 介護支援事業者DataGridView(5, 0).Value.ToString
+                txt介護支援事業所担当.Text = 介護支援事業者DataGridView(6, 0).Value.ToString
+                txtメールアドレス.Text = 介護支援事業者DataGridView(7, 0).Value.ToString
             Else
                 ' With no stored row, only 整理番号 is preset to 1; the integer becomes the text "1".
                 ' The other boxes and the grid's DataSource keep whatever they held before.

@@ -122,11 +122,13 @@ Partial Public Class F_事業者登録
         Dim dt As New DataTable
         da.Fill(dt)
 
-        ' dt(0) assumes Fill returned at least one row; with none, indexing throws. SIGAI is
+        ' With no ZIPJIS row both boxes keep their text. SIGAI is
         ' right-aligned to five characters: "0123" becomes " 0123" and "045" becomes "  045". Any
         ' other length gives an empty string.
-        txt連絡先.Text = IIf(Len(dt(0).Item("SIGAI").ToString()) = 5, dt(0).Item("SIGAI").ToString(), IIf(Len(dt(0).Item("SIGAI").ToString()) = 4, " " & dt(0).Item("SIGAI").ToString(), IIf(Len(dt(0).Item("SIGAI").ToString()) = 3, "  " & dt(0).Item("SIGAI").ToString(), "")))
-        txtFax.Text = IIf(Len(dt(0).Item("SIGAI").ToString()) = 5, dt(0).Item("SIGAI").ToString(), IIf(Len(dt(0).Item("SIGAI").ToString()) = 4, " " & dt(0).Item("SIGAI").ToString(), IIf(Len(dt(0).Item("SIGAI").ToString()) = 3, "  " & dt(0).Item("SIGAI").ToString(), "")))
+        If dt.Rows.Count > 0 Then
+            txt連絡先.Text = IIf(Len(dt(0).Item("SIGAI").ToString()) = 5, dt(0).Item("SIGAI").ToString(), IIf(Len(dt(0).Item("SIGAI").ToString()) = 4, " " & dt(0).Item("SIGAI").ToString(), IIf(Len(dt(0).Item("SIGAI").ToString()) = 3, "  " & dt(0).Item("SIGAI").ToString(), "")))
+            txtFax.Text = IIf(Len(dt(0).Item("SIGAI").ToString()) = 5, dt(0).Item("SIGAI").ToString(), IIf(Len(dt(0).Item("SIGAI").ToString()) = 4, " " & dt(0).Item("SIGAI").ToString(), IIf(Len(dt(0).Item("SIGAI").ToString()) = 3, "  " & dt(0).Item("SIGAI").ToString(), "")))
+        End If
 
         sr.Close()
 
@@ -308,8 +310,8 @@ Partial Public Class F_事業者登録
         Dim dt As New DataTable
         da.Fill(dt)
 
-        ' As above, this needs at least one ZIPJIS row, and SIGAI is padded to five characters.
-        txt介護支援事業者連絡先.Text = IIf(Len(dt(0).Item("SIGAI").ToString()) = 5, dt(0).Item("SIGAI").ToString(), IIf(Len(dt(0).Item("SIGAI").ToString()) = 4, " " & dt(0).Item("SIGAI").ToString(), IIf(Len(dt(0).Item("SIGAI").ToString()) = 3, "  " & dt(0).Item("SIGAI").ToString(), "")))
+        ' As above, a missing ZIPJIS row leaves the box alone, and SIGAI is padded to five characters.
+        If dt.Rows.Count > 0 Then txt介護支援事業者連絡先.Text = IIf(Len(dt(0).Item("SIGAI").ToString()) = 5, dt(0).Item("SIGAI").ToString(), IIf(Len(dt(0).Item("SIGAI").ToString()) = 4, " " & dt(0).Item("SIGAI").ToString(), IIf(Len(dt(0).Item("SIGAI").ToString()) = 3, "  " & dt(0).Item("SIGAI").ToString(), "")))
 
         sr.Close()
 
@@ -319,14 +321,14 @@ Partial Public Class F_事業者登録
 
         ' The row comes from CurrentCell, not from the event arguments. Grid columns 0 to 7 map in
         ' order to the eight fields below.
-        txt介護支援事業者整理番号.Text = 介護支援事業者DataGridView(0, 介護支援事業者DataGridView.CurrentCell.RowIndex).Value
-        txt介護支援事業所番号.Text = 介護支援事業者DataGridView(1, 介護支援事業者DataGridView.CurrentCell.RowIndex).Value
-        txt介護支援事業所名.Text = 介護支援事業者DataGridView(2, 介護支援事業者DataGridView.CurrentCell.RowIndex).Value
-        txt介護支援事業者郵便番号.Text = 介護支援事業者DataGridView(3, 介護支援事業者DataGridView.CurrentCell.RowIndex).Value
-        txt介護支援事業者住所.Text = 介護支援事業者DataGridView(4, 介護支援事業者DataGridView.CurrentCell.RowIndex).Value
-        txt介護支援事業者連絡先.Text = 介護支援事業者DataGridView(5, 介護支援事業者DataGridView.CurrentCell.RowIndex).Value
-        txt介護支援事業所担当.Text = 介護支援事業者DataGridView(6, 介護支援事業者DataGridView.CurrentCell.RowIndex).Value
-        txtメールアドレス.Text = 介護支援事業者DataGridView(7, 介護支援事業者DataGridView.CurrentCell.RowIndex).Value
+        txt介護支援事業者整理番号.Text = 介護支援事業者DataGridView(0, 介護支援事業者DataGridView.CurrentCell.RowIndex).Value.ToString
+        txt介護支援事業所番号.Text = 介護支援事業者DataGridView(1, 介護支援事業者DataGridView.CurrentCell.RowIndex).Value.ToString
+        txt介護支援事業所名.Text = 介護支援事業者DataGridView(2, 介護支援事業者DataGridView.CurrentCell.RowIndex).Value.ToString
+        txt介護支援事業者郵便番号.Text = 介護支援事業者DataGridView(3, 介護支援事業者DataGridView.CurrentCell.RowIndex).Value.ToString
+        txt介護支援事業者住所.Text = 介護支援事業者DataGridView(4, 介護支援事業者DataGridView.CurrentCell.RowIndex).Value.ToString
+        txt介護支援事業者連絡先.Text = 介護支援事業者DataGridView(5, 介護支援事業者DataGridView.CurrentCell.RowIndex).Value.ToString
+        txt介護支援事業所担当.Text = 介護支援事業者DataGridView(6, 介護支援事業者DataGridView.CurrentCell.RowIndex).Value.ToString
+        txtメールアドレス.Text = 介護支援事業者DataGridView(7, 介護支援事業者DataGridView.CurrentCell.RowIndex).Value.ToString
 
     End Sub
 

@@ -352,7 +352,7 @@ Partial Public Class 利用者登録
         sda.SelectCommand.Parameters.AddWithValue("?", 介護支援事業所郵便番号.Text)
         Dim dtb地域区分 As New DataTable
         sda.Fill(dtb地域区分)
-        介護支援事業所連絡先.Text = IIf(Len(dtb地域区分(0)("SIGAI").ToString) = 5, _
+        If dtb地域区分.Rows.Count > 0 Then 介護支援事業所連絡先.Text = IIf(Len(dtb地域区分(0)("SIGAI").ToString) = 5, _
         dtb地域区分(0)("SIGAI").ToString, _
         IIf(Len(dtb地域区分(0)("SIGAI").ToString) = 4, _
         " " & dtb地域区分(0)("SIGAI").ToString, _
@@ -438,7 +438,7 @@ Partial Public Class 利用者登録
         Dim dtb地域区分 As New DataTable
         sda.Fill(dtb地域区分)
         '電話市外局番の設定
-        居宅サービス業者事業所連絡先.Text = "(" & dtb地域区分(0)("SIGAI").ToString & ")-"
+        If dtb地域区分.Rows.Count > 0 Then 居宅サービス業者事業所連絡先.Text = "(" & dtb地域区分(0)("SIGAI").ToString & ")-"
         sra.Close()
 
     End Sub

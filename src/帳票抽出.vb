@@ -807,7 +807,7 @@ Public Class 帳票抽出
 
             End Select
             Select Case cbo介護の種類.Text
-                Case "特定施設入所者生活介護", "地域密着型特定施設入所者生活介護"
+                Case "特定施設入所者生活介護", "地域密着型特定施設入居者生活介護"
                     Dim xlmyFileName13 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書11(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook35 = xlBooks.Open( _
                      xlmyFileName13, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _
@@ -822,7 +822,7 @@ Public Class 帳票抽出
 
             End Select
             Select Case cbo介護の種類.Text
-                Case "介護予防特定施設入所者生活介護"
+                Case "介護予防特定施設入居者生活介護"
                     Dim xlmyFileName14 As String = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\サービス提供証明書12(" & 氏名.Text & "_" & cbo実施年月.Text & ").xlsx"
                     xlBook37 = xlBooks.Open( _
                      xlmyFileName14, Type.Missing, False, Type.Missing, Type.Missing, Type.Missing, _

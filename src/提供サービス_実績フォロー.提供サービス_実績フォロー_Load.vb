@@ -157,10 +157,12 @@ Partial Public Class 提供サービス_実績フォロー
                     ' pair.
                     If data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString Then
                         ' cn1 has been open since the start of this method, as ExecuteNonQuery
-                        ' requires. A fresh command is built for each match, and its ? takes the
-                        ' code compared above.
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        ' requires. A fresh command is built for each match, and its ? markers take
+                        ' the code compared above and the month and recipient data13 was read for.
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
@@ -169,16 +171,20 @@ Partial Public Class 提供サービス_実績フォロー
                 If data13.Rows.Count = 3 Then
 
                     If data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
 
                         'resultを更新
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
 
                         'resultを更新
                         cmd41.ExecuteNonQuery()
@@ -191,24 +197,30 @@ Partial Public Class 提供サービス_実績フォロー
                 If data13.Rows.Count = 4 Then
 
                     If data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
 
                         'resultを更新
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
 
                         'resultを更新
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(3)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
 
                         'resultを更新
                         cmd41.ExecuteNonQuery()
@@ -217,20 +229,26 @@ Partial Public Class 提供サービス_実績フォロー
                     ' From here on, the code deleted comes from row 1 or later, still the lower
                     ' index of each pair.
                     If data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(3)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(3)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
@@ -240,62 +258,82 @@ Partial Public Class 提供サービス_実績フォロー
                 If data13.Rows.Count = 5 Then
 
                     If data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(3)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(4)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(3)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(4)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(3)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(4)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(3)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(4)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(3)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
@@ -305,92 +343,122 @@ Partial Public Class 提供サービス_実績フォロー
                 If data13.Rows.Count = 6 Then
 
                     If data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(3)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(4)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(5)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(3)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(4)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(5)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(3)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(4)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(5)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(3)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(4)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(3)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(3)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(5)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(3)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(4)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(5)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(4)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
@@ -401,128 +469,170 @@ Partial Public Class 提供サービス_実績フォロー
                 If data13.Rows.Count = 7 Then
 
                     If data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(3)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(4)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(5)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(6)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(0)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(3)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(4)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(5)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(6)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(1)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(3)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(4)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(5)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(6)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(2)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(3)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(4)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(3)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(3)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(5)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(3)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(3)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(6)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(3)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(4)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(5)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(4)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(4)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(6)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(4)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
 
                     If data13.AsEnumerable().ElementAtOrDefault(5)("サービスコード").ToString = data13.AsEnumerable().ElementAtOrDefault(6)("サービスコード").ToString Then
-                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=?", cn1)
+                        Dim cmd41 = New OleDbCommand("DELETE FROM 介護記録マスタ WHERE サービスコード=? AND 実施年月=? AND 整理番号=?", cn1)
                         cmd41.Parameters.AddWithValue("?", data13.AsEnumerable().ElementAtOrDefault(5)("サービスコード").ToString)
+                        cmd41.Parameters.AddWithValue("?", cbo実施年月.Text)
+                        cmd41.Parameters.AddWithValue("?", Val(txt整理番号.Text))
                         cmd41.ExecuteNonQuery()
                     End If
                 End If

@@ -151,6 +151,27 @@ Public Class 保守Tests
     End Sub
 
     <Fact>
+    Public Sub 空欄のある介護支援事業者もタブと行のクリックで出る()
+        Run(Sub()
+                Dim t As New 介護給付費請求業務_H27FYTrialDataSet.介護支援事業者DataTable
+                Dim r = t.New介護支援事業者Row
+                r("整理番号") = 1 : r("事業所番号") = "1310000001" : r("事業所名") = "あおば居宅支援"
+                t.Add介護支援事業者Row(r)
+                Call New 介護給付費請求業務_H27FYTrialDataSetTableAdapters.介護支援事業者TableAdapter().Update(t)
+                保守メニュー().cmdサービス提供事業者.PerformClick()
+                Pump()
+                Dim f = Global.VALLATO.My.MyProject.Forms.F_事業者登録
+                f.TabControl1.SelectedIndex = 8
+                Assert.Equal({"あおば居宅支援", ""}, {f.txt介護支援事業所名.Text, f.txtメールアドレス.Text})
+                f.txt介護支援事業所名.Text = ""
+                f.介護支援事業者DataGridView.CurrentCell = f.介護支援事業者DataGridView.Rows(0).Cells(0)
+                GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+                    .Invoke(f.介護支援事業者DataGridView, {New DataGridViewCellEventArgs(0, 0)})
+                Assert.Equal("あおば居宅支援", f.txt介護支援事業所名.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 種類支給限度基準額は選んだ区分の額を出し直した所だけを残す()
         Run(Sub()
                 保守メニュー().cmd種類支給限度基準額のの保守.PerformClick()

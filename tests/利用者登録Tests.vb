@@ -316,6 +316,27 @@ Public Class 利用者登録Tests
     End Sub
 
     <Fact>
+    Public Sub 市外局番の表にない郵便番号でも事業所と支援事業所の住所が入る()
+        Dim temp = Path.Combine(Environment.CurrentDirectory, "C:", "Windows", "temp")
+        Directory.CreateDirectory(temp)
+        File.WriteAllText(Path.Combine(temp, "temp1"), "99999,""999  "",""9999999"",""ｶｸｳｼ"",""ｶｸｳｼ"",""ｶｸｳﾁｮｳ"",""北海道"",""架空市"",""架空町"",0,0,0,0,0,0" & vbCrLf,
+                          Encoding.GetEncoding("Shift_JIS"))
+        Run(Sub()
+                Dim f = 利用者登録を開く()
+                f.TabControl1.SelectedIndex = 2
+                Pump()
+                f.郵便番号.Text = "9999999"
+                f.btn郵便番号住所変換1.PerformClick()
+                Assert.Equal("架空市架空町", f.居宅サービス業者事業所所在地.Text)
+                f.TabControl1.SelectedIndex = 4
+                Pump()
+                f.介護支援事業所郵便番号.Text = "9999999"
+                f.btn郵便番号住所変換2.PerformClick()
+                Assert.Equal("架空市架空町", f.介護支援事業所所在地.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub 中止理由と退所後の状況と入退所日は押したものが残る()
         Run(Sub()
                 Dim f = 利用者登録を開く()

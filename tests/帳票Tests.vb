@@ -347,6 +347,19 @@ Public Class 帳票Tests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub 帳票抽出は特定施設の証明書を証明書の保存名で探す()
+        Run(Sub()
+                利用者を保存(5, "帳票五郎", "チョウヒョウゴロウ", False, "地域密着型特定施設入居者生活介護", "要介護3", "H27.10", "361111", 245, 4)
+                利用者を保存(6, "帳票六郎", "チョウヒョウロクロウ", True, "介護予防特定施設入居者生活介護", "要支援1", "H27.10", "351111", 245, 4)
+                For Each k In {Tuple.Create("帳票五郎", "11"), Tuple.Create("帳票六郎", "12")}
+                    Dim c = 帳票抽出で選ぶ(k.Item1, "H27.10", "サービス提供証明書")
+                    Dim ex = Assert.ThrowsAny(Of Runtime.InteropServices.COMException)(Sub() c.cmd抽出.PerformClick())
+                    Assert.Contains("サービス提供証明書" & k.Item2 & "(" & k.Item1 & "_H27.10).xlsx", ex.Message)
+                Next
+            End Sub)
+    End Sub
+
     ''' <summary>LoginSeikyu → 帳票抽出: the kana toggle of the reading, the name in よみ選択, the month and the kind.</summary>
     Private Function 帳票抽出で選ぶ(氏名 As String, 実施年月 As String, 種類 As String) As 帳票抽出
         Dim menu = Global.VALLATO.My.MyProject.Forms.LoginSeikyu

@@ -318,6 +318,32 @@ Public Class 提供サービス実績フォローTests
     End Sub
 
     <Fact>
+    Public Sub 月に二つある同じコードは開いた人のその月の分だけ消える()
+        Run(Sub()
+                Dim f = 実績フォローを開く()
+                Dim 月 = f.cbo実施年月.Text
+                f.btn閉じる.PerformClick()
+                ' Twice 111211 and once 112111 in the recipient's month (with the row registration made, four
+                ' rows, so every pair is compared), and 111211 for another recipient.
+                Dim t As New 介護給付費請求業務_H27FYTrialDataSet.介護記録マスタDataTable
+                For Each k In {Tuple.Create(1, "111211"), Tuple.Create(1, "111211"), Tuple.Create(1, "112111"), Tuple.Create(2, "111211")}
+                    Dim m = t.New介護記録マスタRow
+                    For Each c As DataColumn In t.Columns
+                        If c.DataType Is GetType(Boolean) Then m(c) = False
+                    Next
+                    m.整理番号 = k.Item1 : m.実施年月 = 月 : m.サービスコード = k.Item2
+                    t.Add介護記録マスタRow(m)
+                Next
+                Call New 介護給付費請求業務_H27FYTrialDataSetTableAdapters.介護記録マスタTableAdapter().Update(t)
+                Global.VALLATO.My.MyProject.Forms.利用者登録.btn提供サービス実績フォロー.PerformClick()
+                Pump()
+                t.Clear()
+                Call New 介護給付費請求業務_H27FYTrialDataSetTableAdapters.介護記録マスタTableAdapter().Fill(t)
+                Assert.Single(t.Where(Function(x) x.整理番号 = 2 AndAlso x("サービスコード").ToString = "111211"))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub よみで選んだ介護予防短期入所生活介護の人のコードが並ぶ()
         Run(Sub()
                 Dim f = 実績フォローを開く()
