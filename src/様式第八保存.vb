@@ -568,8 +568,8 @@ Module 様式第八保存
                         COM文.ExecuteNonQuery()
                         COM文.Parameters.Clear()
 
-                        ' The 51 and 54 totals both take the same 利用者負担額保険分 value from the
-                        ' snapshot.
+                        ' The 51 and 54 totals both take the same 利用者負担額保険分 value from Table
+                        ' as last read above.
                         SQL文 = "UPDATE 様式第八 SET 受領すべき利用者負担の総額51 ='" & IIf(IsDBNull(Table(0)("利用者負担額保険分").ToString), 0, Val(Table(0)("利用者負担額保険分").ToString)) &
                          "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                         COM文.CommandText = SQL文
@@ -582,9 +582,9 @@ Module 様式第八保存
                         COM文.Parameters.AddWithValue("@実施年月", My.Forms.提供サービス_実績フォロー.cbo実施年月.Text)
                         COM文.ExecuteNonQuery()
                         COM文.Parameters.Clear()
-                        ' Total and rate both come from the snapshot taken at the start. The rate
-                        ' multiplies as a fraction, e.g. 10000 × 0.25 = 2500; Int drops any
-                        ' remainder.
+                        ' Total and rate both come from Table as last read above, before 軽減率 and
+                        ' the totals just written. The rate multiplies as a fraction, e.g. 10000 ×
+                        ' 0.25 = 2500; Int drops any remainder.
                         SQL文 = "UPDATE 様式第八 SET 軽減額51 ='" & Int(IIf(IsDBNull(Table(0)("受領すべき利用者負担の総額51").ToString), 0, Val(Table(0)("受領すべき利用者負担の総額51").ToString)) * IIf(IsDBNull(Table(0)("軽減率").ToString), 0, Val(Table(0)("軽減率").ToString))) &
                          "' WHERE 実施年月=? AND 整理番号 =" & Val(My.Forms.提供サービス_実績フォロー.txt整理番号.Text)
                         COM文.CommandText = SQL文

@@ -37,10 +37,10 @@ Partial Module 様式第十保存
         adpre5.Fill(dtpre5)
 
 
-        ' dt9 is read once, before any UPDATE below, so every later formula that reads dt9
-        ' uses the figures saved by the previous run, not the ones written earlier in this
-        ' run. Saving twice lets totals written in the first pass feed the claim amounts in
-        ' the second. Nothing is written when no 様式第十 row exists for this name and month.
+        ' dt9 is read again after the amounts the later formulas rest on are written, so they
+        ' use the figures of this run; the insurance claim takes the unit total and price that
+        ' 様式第十5, run just before, has written. Nothing is written when no 様式第十 row exists
+        ' for this name and month.
         If dt9.Rows.Count > 0 Then
             With 利用者登録
                 ' Writes use their own connection. cnn1 serves only the reads.
@@ -407,8 +407,8 @@ Partial Module 様式第十保存
                             X3 = 0
                         End If
 
-                        ' Total cost = insurance claim + public claim + user share, all read
-                        ' from dt9 as loaded at the start.
+                        ' Total cost = insurance claim + public claim + user share, read from
+                        ' dt9 as written above.
                         cmd.CommandText = "UPDATE 請求書 SET 費用合計 ='" & Int(X1 + X2 + X3) & "' WHERE サービス提供年月=? AND 整理番号 =" & Val(提供サービス_実績フォロー.txt整理番号.Text)
                         cmd.Parameters.AddWithValue("@サービス提供年月", Mid(提供サービス_実績フォロー.cbo実施年月.Text, 2, 2) & "/" & Right(提供サービス_実績フォロー.cbo実施年月.Text, 2))
                         cmd.ExecuteNonQuery()

@@ -591,6 +591,9 @@ Public Class 明細書Tests
                 Dim t As New 介護給付費請求業務_H27FYTrialDataSet.様式第十DataTable()
                 Call New 介護給付費請求業務_H27FYTrialDataSetTableAdapters.様式第十TableAdapter().Fill(t)
                 Assert.Equal({"H27.10", "H27.11"}, t.Where(Function(r) r.氏名 = "明細療養").Select(Function(r) r.実施年月).OrderBy(Function(m) m))
+                ' October keeps its 641 × 7 = 4487 units and claim 44017; November has no services
+                Dim 十月 = t.Single(Function(r) r.氏名 = "明細療養" AndAlso r.実施年月 = "H27.10")
+                Assert.Equal({4487, 44017}, {十月.サービス単位数合計, 十月.請求額保険分})
                 Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
                 g.請求書TableAdapter.Fill(g.介護給付費請求業務_H27FYTrialDataSet.請求書)
                 Assert.Equal({"27/10", "27/11"}, g.介護給付費請求業務_H27FYTrialDataSet.請求書.Select(Function(r) r.サービス提供年月).OrderBy(Function(m) m))
