@@ -677,10 +677,16 @@ Public Class 明細書Tests
 
     ''' <summary>Empties one column of the recipient's 様式 row, as a row the 保存 left unfilled has it.</summary>
     Friend Shared Sub 欄を空にする(ByVal 様式 As String, ByVal 欄 As String)
+        欄に入れる(様式, 欄, DBNull.Value)
+    End Sub
+
+    ''' <summary>Puts a value into one column of the recipient's 様式 row.</summary>
+    Friend Shared Sub 欄に入れる(ByVal 様式 As String, ByVal 欄 As String, ByVal 値 As Object)
         Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
         Dim cn = g.様式第十TableAdapter.Connection
         Dim cmd = cn.CreateCommand()
-        cmd.CommandText = "UPDATE " & 様式 & " SET " & 欄 & " = NULL WHERE 整理番号 = ?"
+        cmd.CommandText = "UPDATE " & 様式 & " SET " & 欄 & " = ? WHERE 整理番号 = ?"
+        cmd.Parameters.AddWithValue("?", 値)
         cmd.Parameters.AddWithValue("?", Val(g.txt整理番号.Text))
         cn.Open()
         cmd.ExecuteNonQuery()

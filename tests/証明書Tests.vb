@@ -577,15 +577,7 @@ Public Class 証明書Tests
                 Global.VALLATO.My.MyProject.Forms.利用者登録.txt外泊日数.Text = "3"
                 証明書を作る()
                 ' 入所実日数 is the month's 予定計, which no screen here fills: 20 days put in its place
-                Dim g = Global.VALLATO.My.MyProject.Forms.提供サービス_実績フォロー
-                Dim cn = g.様式第十TableAdapter.Connection
-                Dim cmd = cn.CreateCommand()
-                cmd.CommandText = "UPDATE 様式第六 SET 入所実日数 = ? WHERE 整理番号 = ?"
-                cmd.Parameters.AddWithValue("?", 20)
-                cmd.Parameters.AddWithValue("?", Val(g.txt整理番号.Text))
-                cn.Open()
-                cmd.ExecuteNonQuery()
-                cn.Close()
+                明細書Tests.欄に入れる("様式第六", "入所実日数", 20)
                 帳票サービス提供証明書10作成.サービス提供証明書10()
                 Dim ws = 帳票を開く(帳票ファイル("サービス提供証明書10", "h3予GH"))
                 Assert.Equal("20", 枠(ws, "DC18", "DG18"))
